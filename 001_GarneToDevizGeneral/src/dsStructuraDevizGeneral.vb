@@ -1,0 +1,6 @@
+Partial Class dsStructuraDevizGeneral
+    Partial Class DevizDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,7 @@
+Partial Public Class dsDrepturiAplicatie
+
+    Partial Class DrepturiAplicatieDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmFormatareCheckBox
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,63 @@
+Imports System.Data
+Imports System.Data.SqlClient
+Imports GarneTo.utilDB
+
+Partial Public Class ClasaCursEuro
+
+    Public curs As Decimal
+    Public data As Date
+
+    ''' <summary>
+    ''' Latest rate with no upper date limit: Date.MaxValue goes to the overload that takes a
+    ''' command. The command timeout is set equal to the connection timeout.
+    ''' </summary>
+    Public Shared Function GetLastCurs() As ClasaCursEuro
+        Dim rezultat As New ClasaCursEuro
+        Dim con As New SqlConnection(dataBaseConnectionString)
+        Dim cmm As SqlCommand
+        con.Open()
+        cmm = New SqlCommand("", con)
+        cmm.CommandTimeout = con.ConnectionTimeout
+        rezultat = GetLastCurs(Date.MaxValue, cmm)
+        con.Close()
+        Return rezultat
+    End Function
+
+    ''' <summary>
+    ''' Same as the parameterless overload, but the lookup is bounded by the given date.
+    ''' </summary>
+    Public Shared Function GetLastCurs(ByVal data As Date) As ClasaCursEuro
+        Dim rezultat As New ClasaCursEuro
+        Dim con As New SqlConnection(dataBaseConnectionString)
+        Dim cmm As SqlCommand
+        con.Open()
+        cmm = New SqlCommand("", con)
+        cmm.CommandTimeout = con.ConnectionTimeout
+        rezultat = GetLastCurs(data, cmm)
+        con.Close()
+        Return rezultat
+    End Function
+
+    Public Shared Function GetStructuraCursEuro(ByVal codStructura As Long) As ClasaCursEuro
+        Dim strSql As String = "SELECT CursEuro, DataCurs FROM Structura WHERE codStructura = " & codStructura.ToString
+        Dim rezultat As New ClasaCursEuro
+        Dim con As New SqlConnection(dataBaseConnectionString)
+        Dim daCursEuro As New SqlDataAdapter(strSql, con)
+        Dim dtCurs As New DataTable
+
+        daCursEuro.Fill(dtCurs)
+        ' If the structure row is missing, callers still get a value: rate 1, dated today.
+        If dtCurs.Rows.Count > 0 Then
+            rezultat.curs = Optim.getDecimalValue(dtCurs.Rows(0).Item("CursEuro"))
+            rezultat.data = Optim.getDateValue(dtCurs.Rows(0).Item("DataCurs"))
+
+        Else
+            rezultat.data = Date.Today
+            rezultat.curs = 1
+        End If
+
+        Return rezultat
+
+    End Function
+
+End Class

@@ -1,0 +1,89 @@
+Option Explicit On
+Option Strict On
+
+Imports System.ComponentModel
+Imports System.Xml.Serialization
+
+Public Class DataGridViewBuf
+    Inherits DataGridView
+
+    ''' <summary>
+    ''' randVechi is Nothing on the first change.
+    ''' </summary>
+    Public Delegate Sub CurrentRowChangedEventHandler(ByRef randVechi As DataGridViewRow, ByRef randNou As DataGridViewRow)
+
+#Region "Private Members"
+
+    Private _autoGenerareColoane As Boolean = False
+    Public Event CurrentRowChanged As CurrentRowChangedEventHandler
+    Dim randCurent As DataGridViewRow
+
+#End Region 'Private Members
+
+#Region "Public Properties"
+
+    Public Property AutoGerenareColoane() As Boolean
+        Get
+            ' Reading also pushes the stored value onto AutoGenerateColumns, so a direct change to
+            ' that property is undone the next time this is read.
+            Me.AutoGenerateColumns = _autoGenerareColoane
+            Return _autoGenerareColoane
+        End Get
+        Set(ByVal value As Boolean)
+            _autoGenerareColoane = value
+            Me.AutoGenerateColumns = _autoGenerareColoane
+        End Set
+    End Property
+
+#End Region 'Public Properties
+
+#Region "Constructori"
+
+    Public Sub New()
+        ' This call is required by the Windows Form Designer.
+        Me.InitializeComponent()
+        ' Add any initialization after the InitializeComponent() call.
+        Me.SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint, True)
+    End Sub
+
+#End Region 'Constructori
+
+    Private Sub InitializeComponent()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'DataGridViewBuf
+        '
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    ' Acest cod permite pe CD la subsoluri sa dea enter in campul "DESC DETALII SUBSOL"
+    Protected Overrides Function ProcessDataGridViewKey(ByVal keyData As KeyEventArgs) As Boolean
+        ' Enter while editing text in the dgvCD_col_NotaSubsol column inserts a line break instead
+        ' of ending the edit. Grids without that column fall through to the normal handling.
+        If keyData.KeyData = Keys.Enter AndAlso Not IsNothing(Me.EditingControl) AndAlso Not IsDBNull(Me.EditingControl) AndAlso Me.EditingControl.GetType.ToString = "System.Windows.Forms.DataGridViewTextBoxEditingControl" AndAlso Not IsNothing(Me.Columns("dgvCD_col_NotaSubsol")) AndAlso Me.CurrentCell.ColumnIndex = Me.Columns("dgvCD_col_NotaSubsol").Index Then
+            Dim detCombo As DataGridViewTextBoxEditingControl = DirectCast(Me.EditingControl, DataGridViewTextBoxEditingControl)
+            Dim SelStart As Integer = detCombo.SelectionStart
+            detCombo.Text = detCombo.Text.Insert(detCombo.SelectionStart, vbCrLf)
+            ' The caret goes after the inserted pair. For example, a caret at 5 ends at 7.
+            detCombo.SelectionStart = SelStart + vbCrLf.Length
+            ' True marks the key as handled, so the grid does not commit the cell or move to the
+            ' next row.
+            Return True
+        Else
+            Return MyBase.ProcessDataGridViewKey(keyData)
+        End If
+    End Function
+
+    Private Sub DataGridViewBuf_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.CurrentCellChanged
+        ' Moving between cells in the same row raises nothing. A Nothing current row always raises
+        ' the event.
+        If IsNothing(Me.CurrentRow) OrElse Not Me.CurrentRow.Equals(randCurent) Then
+            RaiseEvent CurrentRowChanged(randCurent, Me.CurrentRow)
+        End If
+        randCurent = Me.CurrentRow
+    End Sub
+
+End Class

@@ -1,0 +1,4 @@
+Imports GarneTo.Utilitare
+Namespace Global.GarneTo.DSSocEduTableAdapters
+
+End Namespace

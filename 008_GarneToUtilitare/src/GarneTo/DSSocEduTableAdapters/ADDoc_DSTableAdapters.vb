@@ -1,0 +1,5 @@
+Imports GarneTo.Utilitare
+Namespace Global.GarneTo.DSSocEduTableAdapters
+
+
+End Namespace

@@ -1,0 +1,7 @@
+Imports GarneTo.Utilitare
+Imports System.Data.SqlClient
+Imports GarneTo.FunctiiUtile
+
+Namespace Global.GarneTo.DSSocEduTableAdapters
+ 
+End Namespace

@@ -1,0 +1,8 @@
+Imports GarneTo.Utilitare
+Namespace Global.GarneTo.DSSocEduTableAdapters
+
+    Partial Public Class tblTemplateContractTableAdapter
+
+    End Class
+
+End Namespace

@@ -1,0 +1,3 @@
+Public Class constanteUtilitare
+    Public Const Versiune As String = "485"
+End Class

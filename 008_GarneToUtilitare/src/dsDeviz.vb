@@ -1,0 +1,2 @@
+Partial Class dsDeviz
+End Class

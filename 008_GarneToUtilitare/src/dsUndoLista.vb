@@ -1,0 +1,2 @@
+Partial Class dsUndoLista
+End Class

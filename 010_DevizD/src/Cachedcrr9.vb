@@ -1,0 +1,52 @@
+Option Compare Text
+Imports CrystalDecisions.ReportSource
+
+''' <summary>
+''' Component wrapper that lets a viewer get crr9 through the Crystal report cache. Every property
+''' setter here discards its value, so the values below are fixed.
+''' </summary>
+<ToolboxBitmapAttribute(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class Cachedcrr9
+    Inherits System.ComponentModel.Component
+    Implements CrystalDecisions.ReportSource.ICachedReport
+    Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As System.TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal Value As System.TimeSpan)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Builds a new crr9 on each call and passes on this component's Site, so the report runs under
+    ''' the same container.
+    ''' </summary>
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rptDoc As crr9
+        rptDoc = New crr9
+        rptDoc.Site = Site
+        Return rptDoc
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        ' Nothing is returned for every request, so no request data goes into the cache key.
+        Dim key As String = Nothing
+        Return key
+    End Function
+End Class

@@ -1,0 +1,358 @@
+Option Compare Text
+Option Strict Off
+Option Explicit On
+
+Partial Public Class DSRapoarte
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class tmpCorpDevizDataTable
+        Inherits Global.System.Data.TypedTableBase(Of tmpCorpDevizRow)
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnAutoNr = New Global.System.Data.DataColumn("AutoNr", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAutoNr)
+            Me.columnCntDB = New Global.System.Data.DataColumn("CntDB", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCntDB)
+            Me.columnCantitateCuSpor = New Global.System.Data.DataColumn("CantitateCuSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCantitateCuSpor)
+            Me.columnCheltIndirUti = New Global.System.Data.DataColumn("CheltIndirUti", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCheltIndirUti)
+            Me.columncodDecont = New Global.System.Data.DataColumn("codDecont", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncodDecont)
+            Me.columnCodDeviz = New Global.System.Data.DataColumn("CodDeviz", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCodDeviz)
+            Me.columnCodNC = New Global.System.Data.DataColumn("CodNC", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCodNC)
+            Me.columncodTermen = New Global.System.Data.DataColumn("codTermen", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncodTermen)
+            Me.columnPoz_SF = New Global.System.Data.DataColumn("Poz_SF", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPoz_SF)
+            Me.columnPoz_0 = New Global.System.Data.DataColumn("Poz_0", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPoz_0)
+            Me.columnPoz_1 = New Global.System.Data.DataColumn("Poz_1", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPoz_1)
+            Me.columnDenumire = New Global.System.Data.DataColumn("Denumire", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDenumire)
+            Me.columnDenumireAlternativa = New Global.System.Data.DataColumn("DenumireAlternativa", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDenumireAlternativa)
+            Me.columnExplicitat = New Global.System.Data.DataColumn("Explicitat", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnExplicitat)
+            Me.columnExpandat = New Global.System.Data.DataColumn("Expandat", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnExpandat)
+            Me.columnGreutateTotalaMateriale = New Global.System.Data.DataColumn("GreutateTotalaMateriale", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGreutateTotalaMateriale)
+            Me.columnIndDirUti = New Global.System.Data.DataColumn("IndDirUti", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIndDirUti)
+            Me.columnNotaSubsol = New Global.System.Data.DataColumn("NotaSubsol", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNotaSubsol)
+            Me.columnnrNotaSubsol = New Global.System.Data.DataColumn("nrNotaSubsol", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnnrNotaSubsol)
+            Me.columnnrNotaSubsolNumeric = New Global.System.Data.DataColumn("nrNotaSubsolNumeric", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnnrNotaSubsolNumeric)
+            Me.columnPozitieRapoarte = New Global.System.Data.DataColumn("PozitieRapoarte", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPozitieRapoarte)
+            Me.columnPretManoperaMonedaLucru = New Global.System.Data.DataColumn("PretManoperaMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretManoperaMonedaLucru)
+            Me.columnPretMaterialeMonedaLucru = New Global.System.Data.DataColumn("PretMaterialeMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretMaterialeMonedaLucru)
+            Me.columnPretTransportMonedaLucru = New Global.System.Data.DataColumn("PretTransportMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTransportMonedaLucru)
+            Me.columnPretUnitarManoperaMonedaLucru = New Global.System.Data.DataColumn("PretUnitarManoperaMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretUnitarManoperaMonedaLucru)
+            Me.columnPretUnitarMaterialeMonedaLucru = New Global.System.Data.DataColumn("PretUnitarMaterialeMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretUnitarMaterialeMonedaLucru)
+            Me.columnPretUnitarMaterialMaruntMonedaLucru = New Global.System.Data.DataColumn("PretUnitarMaterialMaruntMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretUnitarMaterialMaruntMonedaLucru)
+            Me.columnPretUnitarTransportMonedaLucru = New Global.System.Data.DataColumn("PretUnitarTransportMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretUnitarTransportMonedaLucru)
+            Me.columnPretUnitarUtilajMonedaLucru = New Global.System.Data.DataColumn("PretUnitarUtilajMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretUnitarUtilajMonedaLucru)
+            Me.columnPretUtilajMonedaLucru = New Global.System.Data.DataColumn("PretUtilajMonedaLucru", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretUtilajMonedaLucru)
+            Me.columnProfitUti = New Global.System.Data.DataColumn("ProfitUti", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProfitUti)
+            Me.columnProvenienta = New Global.System.Data.DataColumn("Provenienta", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProvenienta)
+            Me.columnSimbolAfisat = New Global.System.Data.DataColumn("SimbolAfisat", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSimbolAfisat)
+            Me.columnSimbol = New Global.System.Data.DataColumn("Simbol", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSimbol)
+            Me.columnSursa = New Global.System.Data.DataColumn("Sursa", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSursa)
+            Me.columnTermen = New Global.System.Data.DataColumn("Termen", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTermen)
+            Me.columnTip = New Global.System.Data.DataColumn("Tip", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTip)
+            Me.columnTipCorectat = New Global.System.Data.DataColumn("TipCorectat", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTipCorectat)
+            Me.columnTipUtilaj = New Global.System.Data.DataColumn("TipUtilaj", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTipUtilaj)
+            Me.columnTotalGreutateMaterialeArticol = New Global.System.Data.DataColumn("TotalGreutateMaterialeArticol", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalGreutateMaterialeArticol)
+            Me.columnTotalGreutateMaterialeVagonabileArticol = New Global.System.Data.DataColumn("TotalGreutateMaterialeVagonabileArticol", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalGreutateMaterialeVagonabileArticol)
+            Me.columnTotalOreManoperaArticol = New Global.System.Data.DataColumn("TotalOreManoperaArticol", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalOreManoperaArticol)
+            Me.columnUM = New Global.System.Data.DataColumn("UM", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnUM)
+            Me.columnCantitateFaraSpor = New Global.System.Data.DataColumn("CantitateFaraSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCantitateFaraSpor)
+            Me.columnOfertatFaraSpor = New Global.System.Data.DataColumn("OfertatFaraSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOfertatFaraSpor)
+            Me.columnRealizatAnteriorFaraSpor = New Global.System.Data.DataColumn("RealizatAnteriorFaraSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRealizatAnteriorFaraSpor)
+            Me.columnRealizatFaraSpor = New Global.System.Data.DataColumn("RealizatFaraSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRealizatFaraSpor)
+            Me.columnRenuntatAnteriorFaraSpor = New Global.System.Data.DataColumn("RenuntatAnteriorFaraSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRenuntatAnteriorFaraSpor)
+            Me.columnRenuntatFaraSpor = New Global.System.Data.DataColumn("RenuntatFaraSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRenuntatFaraSpor)
+            Me.columnAdaugatFaraSpor = New Global.System.Data.DataColumn("AdaugatFaraSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAdaugatFaraSpor)
+            Me.columnOfertatCuSpor = New Global.System.Data.DataColumn("OfertatCuSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOfertatCuSpor)
+            Me.columnRealizatAnteriorCuSpor = New Global.System.Data.DataColumn("RealizatAnteriorCuSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRealizatAnteriorCuSpor)
+            Me.columnRealizatCuSpor = New Global.System.Data.DataColumn("RealizatCuSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRealizatCuSpor)
+            Me.columnRenuntatAnteriorCuSpor = New Global.System.Data.DataColumn("RenuntatAnteriorCuSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRenuntatAnteriorCuSpor)
+            Me.columnRenuntatCuSpor = New Global.System.Data.DataColumn("RenuntatCuSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRenuntatCuSpor)
+            Me.columnAdaugatCuSpor = New Global.System.Data.DataColumn("AdaugatCuSpor", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAdaugatCuSpor)
+            Me.columnPozitie = New Global.System.Data.DataColumn("Pozitie", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPozitie)
+            Me.columnPret1Indexat = New Global.System.Data.DataColumn("Pret1Indexat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret1Indexat)
+            Me.columnPret2Indexat = New Global.System.Data.DataColumn("Pret2Indexat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret2Indexat)
+            Me.columnPret3Indexat = New Global.System.Data.DataColumn("Pret3Indexat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret3Indexat)
+            Me.columnPret4Indexat = New Global.System.Data.DataColumn("Pret4Indexat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret4Indexat)
+            Me.columnPret5Indexat = New Global.System.Data.DataColumn("Pret5Indexat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret5Indexat)
+            Me.columnPret6Indexat = New Global.System.Data.DataColumn("Pret6Indexat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret6Indexat)
+            Me.columnPret7Indexat = New Global.System.Data.DataColumn("Pret7Indexat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret7Indexat)
+            Me.columnPretUnitar = New Global.System.Data.DataColumn("PretUnitar", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretUnitar)
+            Me.columnPretTotal1 = New Global.System.Data.DataColumn("PretTotal1", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTotal1)
+            Me.columnPretTotal3 = New Global.System.Data.DataColumn("PretTotal3", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTotal3)
+            Me.columnPretTotal2 = New Global.System.Data.DataColumn("PretTotal2", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTotal2)
+            Me.columnPretTotal4 = New Global.System.Data.DataColumn("PretTotal4", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTotal4)
+            Me.columnPretTotal5 = New Global.System.Data.DataColumn("PretTotal5", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTotal5)
+            Me.columnPretTotal6 = New Global.System.Data.DataColumn("PretTotal6", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTotal6)
+            Me.columnPretTotal7 = New Global.System.Data.DataColumn("PretTotal7", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTotal7)
+            Me.columnMonedaConvertit = New Global.System.Data.DataColumn("MonedaConvertit", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMonedaConvertit)
+            Me.columnPretTotal = New Global.System.Data.DataColumn("PretTotal", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPretTotal)
+            Me.columnIndex1Afisat = New Global.System.Data.DataColumn("Index1Afisat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIndex1Afisat)
+            Me.columnIndex3Afisat = New Global.System.Data.DataColumn("Index3Afisat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIndex3Afisat)
+            Me.columnIndex2Afisat = New Global.System.Data.DataColumn("Index2Afisat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIndex2Afisat)
+            Me.columnIndex4Afisat = New Global.System.Data.DataColumn("Index4Afisat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIndex4Afisat)
+            Me.columnIdxDB1 = New Global.System.Data.DataColumn("IdxDB1", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIdxDB1)
+            Me.columnIdxDB3 = New Global.System.Data.DataColumn("IdxDB3", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIdxDB3)
+            Me.columnIdxDB2 = New Global.System.Data.DataColumn("IdxDB2", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIdxDB2)
+            Me.columnIdxDB4 = New Global.System.Data.DataColumn("IdxDB4", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIdxDB4)
+            Me.columnIdxDB7 = New Global.System.Data.DataColumn("IdxDB7", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIdxDB7)
+            Me.columnSpor1Afisat = New Global.System.Data.DataColumn("Spor1Afisat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSpor1Afisat)
+            Me.columnSpor2Afisat = New Global.System.Data.DataColumn("Spor2Afisat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSpor2Afisat)
+            Me.columnSpor3Afisat = New Global.System.Data.DataColumn("Spor3Afisat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSpor3Afisat)
+            Me.columnSpor4Afisat = New Global.System.Data.DataColumn("Spor4Afisat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSpor4Afisat)
+            Me.columnSporDB1 = New Global.System.Data.DataColumn("SporDB1", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporDB1)
+            Me.columnSporDB2 = New Global.System.Data.DataColumn("SporDB2", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporDB2)
+            Me.columnSporDB3 = New Global.System.Data.DataColumn("SporDB3", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporDB3)
+            Me.columnSporDB4 = New Global.System.Data.DataColumn("SporDB4", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporDB4)
+            Me.columnXpnDB = New Global.System.Data.DataColumn("XpnDB", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnXpnDB)
+            Me.columnTotalGreutateMateriale = New Global.System.Data.DataColumn("TotalGreutateMateriale", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalGreutateMateriale)
+            Me.columnTotalGreutateMaterialeVagonagile = New Global.System.Data.DataColumn("TotalGreutateMaterialeVagonagile", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalGreutateMaterialeVagonagile)
+            Me.columnTotalOreManopera = New Global.System.Data.DataColumn("TotalOreManopera", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalOreManopera)
+            Me.columnTotalOreUtilaj = New Global.System.Data.DataColumn("TotalOreUtilaj", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalOreUtilaj)
+            Me.columnGreutate = New Global.System.Data.DataColumn("Greutate", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGreutate)
+            Me.columnOreManopera = New Global.System.Data.DataColumn("OreManopera", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOreManopera)
+            Me.columnOreUtilaj = New Global.System.Data.DataColumn("OreUtilaj", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOreUtilaj)
+            Me.columnNivel = New Global.System.Data.DataColumn("Nivel", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNivel)
+            Me.columnExpandatGridd = New Global.System.Data.DataColumn("ExpandatGridd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnExpandatGridd)
+            Me.columnExplicitatGridd = New Global.System.Data.DataColumn("ExplicitatGridd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnExplicitatGridd)
+            Me.columnConsumNivel1 = New Global.System.Data.DataColumn("ConsumNivel1", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnConsumNivel1)
+            Me.columnConsumNivel2 = New Global.System.Data.DataColumn("ConsumNivel2", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnConsumNivel2)
+            Me.columnConsumNivel3 = New Global.System.Data.DataColumn("ConsumNivel3", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnConsumNivel3)
+            Me.columnCnt_0 = New Global.System.Data.DataColumn("Cnt_0", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCnt_0)
+            Me.columnCnt_1 = New Global.System.Data.DataColumn("Cnt_1", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCnt_1)
+            Me.columnCnt_2 = New Global.System.Data.DataColumn("Cnt_2", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCnt_2)
+            Me.columnRest = New Global.System.Data.DataColumn("Rest", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRest)
+            Me.columnNumeGrupLA5 = New Global.System.Data.DataColumn("NumeGrupLA5", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNumeGrupLA5)
+            Me.columnGreutate_Reteta = New Global.System.Data.DataColumn("Greutate_Reteta", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGreutate_Reteta)
+            Me.columnGreutate_Explicitat = New Global.System.Data.DataColumn("Greutate_Explicitat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGreutate_Explicitat)
+            Me.columnOreManopera_Reteta = New Global.System.Data.DataColumn("OreManopera_Reteta", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOreManopera_Reteta)
+            Me.columnOreManopera_Explicitat = New Global.System.Data.DataColumn("OreManopera_Explicitat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOreManopera_Explicitat)
+            Me.columnOreUtilaj_Reteta = New Global.System.Data.DataColumn("OreUtilaj_Reteta", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOreUtilaj_Reteta)
+            Me.columnOreUtilaj_Explicitat = New Global.System.Data.DataColumn("OreUtilaj_Explicitat", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOreUtilaj_Explicitat)
+            Me.columnPret1 = New Global.System.Data.DataColumn("Pret1", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret1)
+            Me.columnPret1_Reteta_Convertit = New Global.System.Data.DataColumn("Pret1_Reteta_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret1_Reteta_Convertit)
+            Me.columnPret1_Explicitat_Convertit = New Global.System.Data.DataColumn("Pret1_Explicitat_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret1_Explicitat_Convertit)
+            Me.columnPret2 = New Global.System.Data.DataColumn("Pret2", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret2)
+            Me.columnPret2_Reteta_Convertit = New Global.System.Data.DataColumn("Pret2_Reteta_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret2_Reteta_Convertit)
+            Me.columnPret2_Explicitat_Convertit = New Global.System.Data.DataColumn("Pret2_Explicitat_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret2_Explicitat_Convertit)
+            Me.columnPret3 = New Global.System.Data.DataColumn("Pret3", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret3)
+            Me.columnPret3_Reteta_Convertit = New Global.System.Data.DataColumn("Pret3_Reteta_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret3_Reteta_Convertit)
+            Me.columnPret3_Explicitat_Convertit = New Global.System.Data.DataColumn("Pret3_Explicitat_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret3_Explicitat_Convertit)
+            Me.columnPret4 = New Global.System.Data.DataColumn("Pret4", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret4)
+            Me.columnPret4_Reteta_Convertit = New Global.System.Data.DataColumn("Pret4_Reteta_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret4_Reteta_Convertit)
+            Me.columnPret4_Explicitat_Convertit = New Global.System.Data.DataColumn("Pret4_Explicitat_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret4_Explicitat_Convertit)
+            Me.columnPret5 = New Global.System.Data.DataColumn("Pret5", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret5)
+            Me.columnPret5_Reteta_Convertit = New Global.System.Data.DataColumn("Pret5_Reteta_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret5_Reteta_Convertit)
+            Me.columnPret5_Explicitat_Convertit = New Global.System.Data.DataColumn("Pret5_Explicitat_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret5_Explicitat_Convertit)
+            Me.columnPret6 = New Global.System.Data.DataColumn("Pret6", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret6)
+            Me.columnPret6_Reteta_Convertit = New Global.System.Data.DataColumn("Pret6_Reteta_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret6_Reteta_Convertit)
+            Me.columnPret6_Explicitat_Convertit = New Global.System.Data.DataColumn("Pret6_Explicitat_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret6_Explicitat_Convertit)
+            Me.columnPret7 = New Global.System.Data.DataColumn("Pret7", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret7)
+            Me.columnPret7_Reteta_Convertit = New Global.System.Data.DataColumn("Pret7_Reteta_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret7_Reteta_Convertit)
+            Me.columnPret7_Explicitat_Convertit = New Global.System.Data.DataColumn("Pret7_Explicitat_Convertit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPret7_Explicitat_Convertit)
+            Me.columnNumarPuncte = New Global.System.Data.DataColumn("NumarPuncte", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNumarPuncte)
+            Me.columnTotalNumarPuncte = New Global.System.Data.DataColumn("TotalNumarPuncte", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalNumarPuncte)
+            Me.columnValoarePunct = New Global.System.Data.DataColumn("ValoarePunct", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoarePunct)
+            Me.columnTotalValoarePuncte = New Global.System.Data.DataColumn("TotalValoarePuncte", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalValoarePuncte)
+            Me.columnGreutateSantier = New Global.System.Data.DataColumn("GreutateSantier", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGreutateSantier)
+            Me.columnObservatiiInterne = New Global.System.Data.DataColumn("ObservatiiInterne", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnObservatiiInterne)
+            Me.columnAutoNr.AutoIncrement = true
+            Me.columnAutoNr.AutoIncrementSeed = 1
+            Me.columnExpandat.Caption = "Explicitat"
+            Me.columnSimbol.Caption = "SimbolAfisat"
+            Me.columnSursa.Caption = "SimbolAfisat"
+            Me.columnPret1Indexat.Caption = "Pret1"
+            Me.columnPret2Indexat.Caption = "Pret2"
+            Me.columnPret3Indexat.Caption = "Pret3"
+            Me.columnPret4Indexat.Caption = "Pret4"
+            Me.columnPret5Indexat.Caption = "Pret4"
+            Me.columnPret6Indexat.Caption = "Pret4"
+            Me.columnPret7Indexat.Caption = "Pret4"
+            Me.columnPretTotal1.Caption = "Pret1"
+            Me.columnPretTotal3.Caption = "Pret3"
+            Me.columnPretTotal2.Caption = "Pret2"
+            Me.columnPretTotal4.Caption = "Pret4"
+            Me.columnPretTotal5.Caption = "Pret4"
+            Me.columnPretTotal6.Caption = "Pret4"
+            Me.columnPretTotal7.Caption = "Pret4"
+            Me.columnIndex1Afisat.Caption = "Index1"
+            Me.columnIndex3Afisat.Caption = "Index3"
+            Me.columnIndex2Afisat.Caption = "Index2"
+            Me.columnIndex4Afisat.Caption = "Index4"
+            Me.columnIdxDB1.Caption = "Index1"
+            Me.columnIdxDB3.Caption = "Index3"
+            Me.columnIdxDB2.Caption = "Index2"
+            Me.columnIdxDB4.Caption = "Index4"
+            Me.columnIdxDB7.Caption = "Index7"
+            Me.columnSpor1Afisat.Caption = "Spor1"
+            Me.columnSpor2Afisat.Caption = "Spor2"
+            Me.columnSpor3Afisat.Caption = "Spor3"
+            Me.columnSpor4Afisat.Caption = "Spor4"
+            Me.columnSporDB1.Caption = "Spor1"
+            Me.columnSporDB2.Caption = "Spor2"
+            Me.columnSporDB3.Caption = "Spor3"
+            Me.columnSporDB4.Caption = "Spor4"
+            Me.columnTotalOreManopera.Caption = "TotalGreutate"
+            Me.columnGreutate.Caption = "TotalGreutateMateriale"
+            Me.columnOreManopera.Caption = "TotalGreutate"
+            Me.columnOreUtilaj.Caption = "TotalOreUtilaj"
+            Me.columnExpandatGridd.ReadOnly = true
+            Me.columnExplicitatGridd.ReadOnly = true
+            Me.columnConsumNivel1.Caption = "CantitateNC"
+            Me.columnConsumNivel2.Caption = "CantitateNC"
+            Me.columnPret5.Caption = "Pret4"
+            Me.columnPret5_Reteta_Convertit.Caption = "Pret4_Reteta_Convertit"
+            Me.columnPret5_Explicitat_Convertit.Caption = "Pret4_Explicitat_Convertit"
+            Me.columnPret6.Caption = "Pret4"
+            Me.columnPret6_Reteta_Convertit.Caption = "Pret4_Reteta_Convertit"
+            Me.columnPret6_Explicitat_Convertit.Caption = "Pret4_Explicitat_Convertit"
+            Me.columnPret7.Caption = "Pret4"
+            Me.columnPret7_Reteta_Convertit.Caption = "Pret4_Reteta_Convertit"
+            Me.columnPret7_Explicitat_Convertit.Caption = "Pret4_Explicitat_Convertit"
+            Me.columnNumarPuncte.Caption = "DataColumn7"
+        End Sub
+        
+    End Class
+    
+End Class

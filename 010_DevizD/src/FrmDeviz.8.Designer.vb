@@ -1,0 +1,55 @@
+Partial Class frmDeviz
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbRecap As System.Windows.Forms.ComboBox
+    Friend WithEvents cmsDeviz As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ctmStergArticol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ErrorProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents dvwCorpDeviz As System.Data.DataView
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cmnScadRes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnAdaugareArticol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerEditorDeviz As System.Windows.Forms.Timer
+    Friend WithEvents ctmModPoz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmExpliciteaza As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnInserareArticol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGrupareNC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmAdaugDinLista As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmCalcul As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnInlocuire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCntRealizat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRealizatDeloc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRealizatPartial As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRenuntArticol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRenuntComplet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRenuntPartial As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbtProprietati As System.Windows.Forms.ToolBarButton
+    Friend WithEvents dgvCorpDeviz As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents MenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDeviz As System.Windows.Forms.MenuStrip
+    Friend WithEvents tsmiRenuntDeloc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRealizatProcentual As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRealizatRest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRenuntProcentual As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRenuntRest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerSaveAutomat As System.Windows.Forms.Timer
+    Friend WithEvents ctmReindexarePozitii As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panRecap As System.Windows.Forms.Panel
+    Friend WithEvents TimerEditorDecont As System.Windows.Forms.Timer
+    Friend WithEvents dvwRecap As System.Data.DataView
+    Friend WithEvents btnRecapitulatiiEdit As System.Windows.Forms.Button
+    Friend WithEvents tsDeviz As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbtnArticol As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnProprietati As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnSalvare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnSalvareCa As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnIesire As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmiFisier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNou As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouDeviz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouResursa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouResursaMaterial As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouResursaManopera As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,7 @@
+Partial Class dsImportDevizeXLS_FisierTip
+
+    Partial Class DevizeDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class dsSalvareNorme
+End Class

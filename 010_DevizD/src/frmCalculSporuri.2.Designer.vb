@@ -1,0 +1,49 @@
+Partial Class frmCalculSporuri
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents lblValoareMateriale As System.Windows.Forms.Label
+    Private WithEvents lblValoareCheltuieliDirecte As System.Windows.Forms.Label
+    Private WithEvents lblValoareManopera As System.Windows.Forms.Label
+    Private WithEvents lblValoareTransport As System.Windows.Forms.Label
+    Private WithEvents lblValoareUtilaje As System.Windows.Forms.Label
+    Private WithEvents lblPreturiInitiale As System.Windows.Forms.Label
+    Private WithEvents txtValIniDirTransport As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValIniDirUtilaj As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValIniDirManopera As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValIniDirMaterial As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValIniCheltuieliDirecte As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtSporUtilaj As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtSporManopera As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtSporMaterial As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents ckbCalculeazaSporUtilaj As System.Windows.Forms.CheckBox
+    Private WithEvents ckbCalculeazaSporManopera As System.Windows.Forms.CheckBox
+    Private WithEvents ckbCalculeazaSporMaterial As System.Windows.Forms.CheckBox
+    Private WithEvents txtValSporitaDirUtilaj As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValSporitaDirManopera As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValSporitaDirMaterial As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValSporitaCheltuieliDirecte As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValSporitaDirTransport As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents lblPreturiFinale As System.Windows.Forms.Label
+    Private WithEvents lblSporuri As System.Windows.Forms.Label
+    Private WithEvents txtSporTransport As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents ckbCalculeazaSporTransport As System.Windows.Forms.CheckBox
+    Private WithEvents btnCalculeazaSporuriDinPret As System.Windows.Forms.Button
+    Private WithEvents btnCalculeazaPreturiDinSpor As System.Windows.Forms.Button
+    Private WithEvents CalculeazaPreturiPeTipDinPretArticol As System.Windows.Forms.Button
+    Private WithEvents chkSporestePretTotalCuRecapitulatie As System.Windows.Forms.CheckBox
+    Private WithEvents lblGreutateMateriale As System.Windows.Forms.Label
+    Private WithEvents txtValIniOre As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValIniGreutate As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValSporitaGreutate As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValSporitaOre As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents lblOreManopera As System.Windows.Forms.Label
+    Private WithEvents chkIncludeTVA As System.Windows.Forms.CheckBox
+    Private WithEvents txtIndexareCantArticole As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents lblIndexareCantitateArticole As System.Windows.Forms.Label
+    Private WithEvents chkSporesteValoareInclusivResursaDinLista As System.Windows.Forms.CheckBox
+    Private WithEvents ckbCalculeazaSporTransport_Santier As System.Windows.Forms.CheckBox
+    Private WithEvents txtSporTransport_Santier As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValIniDirTransport_Santier As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents txtValSporitaDirTransport_Santier As GarneTo.Utilitare.NumericTextBox
+    Private WithEvents lblValoareTransport_Fraht As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmComponenteAnexe
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tpUM As GarneTo.Utilitare.TabPageFilled
+    Friend WithEvents tpParteneri As GarneTo.Utilitare.TabPageFilled
+    Friend WithEvents tpFiseTehnice As GarneTo.Utilitare.TabPageFilled
+    Friend WithEvents tpDocumenteExterne As GarneTo.Utilitare.TabPageFilled
+    Friend WithEvents tpCategMijlTr As GarneTo.Utilitare.TabPageFilled
+    Friend WithEvents tpNoteSubsol As GarneTo.Utilitare.TabPageFilled
+    Friend WithEvents tpCheiCautare As GarneTo.Utilitare.TabPageFilled
+    Friend WithEvents scParteneri As System.Windows.Forms.SplitContainer
+    Friend WithEvents scFiseTehnice As System.Windows.Forms.SplitContainer
+    Friend WithEvents scDocumenteExterne As System.Windows.Forms.SplitContainer
+    Friend WithEvents scCategMijlTr As System.Windows.Forms.SplitContainer
+    Friend WithEvents scNoteSubsol As System.Windows.Forms.SplitContainer
+    Friend WithEvents scCheiCautare As System.Windows.Forms.SplitContainer
+    Friend WithEvents trvCheiCautare As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents dgvCheiCautare As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents trvParteneri As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents dgvParteneri As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents trvFiseTehnice As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents dgvFiseTehnice As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents trvDocumenteExterne As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents trvCategMijlTr As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents dgvCategMijlTr As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents trvNoteSubsol As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents dgvNoteSubsol As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents scUM As System.Windows.Forms.SplitContainer
+    Friend WithEvents trvUM As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents dgvUM As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents cmsTree As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmsGrid As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiAdaugareTree As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiStergereTree As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAdaugareGrid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiStergereGrid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dgcolcodTipAuto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcolDenumireAuto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tsmiModificareTree As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiModificareGrid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tpCriteriiFiltrare As GarneTo.Utilitare.TabPageFilled
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents DataSourceTreeView1 As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents DataGridViewExport1 As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn1 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents spCriteriiFiltrare As System.Windows.Forms.SplitContainer
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmDeviz
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dgvAdaugareExpert As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents TimerAdaugareExpert As System.Windows.Forms.Timer
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tsbtnTipAdaugareExpert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents pnlAdaugareExpert As System.Windows.Forms.Panel
+    Friend WithEvents lblAntetAdaugareExpert As System.Windows.Forms.Label
+    Friend WithEvents VizualizareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbtnActivareAdaugareExpert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents dg_RezultatAdaugare_ColumnSimbol As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dg_RezultatAdaugare_ColumnDenumire As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dg_RezultatAdaugare_ColumnUM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmbFiltruAdaugareExpert As System.Windows.Forms.ComboBox
+    Friend WithEvents tsbUndo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbRedo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tssUndo As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents tssRedo As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents cmsUndo As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmsRedo As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmi_Vizibilitate_PretTotalContainer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsPretTotalContainer As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmi_Vizibilitate_PretTotalMateriale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretTotalManopera As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretTotalUtilaj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretTotalTransport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_NumarPuncte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSetareNumarPuncte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_TotalNumarPuncte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLA4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLA5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuP5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretUnitarFaraSporTransport_ArticoleTRA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretUnitarFaraSporTransport_Fraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretUnitarFaraSporTransport_Santier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretUnitarCuSporTransport_ArticoleTRA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretUnitarCuSporTransport_Fraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretUnitarCuSporTransport_Santier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretTotalTransport_ArticoleTRA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretTotalTransport_Fraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_Vizibilitate_PretTotalTransport_Santier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmi_Vizibilitate_PretUnitarTransportSantier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSetarePretTransportSantier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiComenziAlias As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,59 @@
+Partial Class frmDosarRaportare1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tbtSalvareDosar As System.Windows.Forms.ToolBarButton
+    Friend WithEvents cmsDosarRaportare As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAdaugaSaltPagina As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStrergere As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbtSaveDosar As System.Windows.Forms.ToolBarButton
+    Friend WithEvents mnuDeschideRaport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddImagine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents bgwDosarRaportare As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents dgvDosarRaportare As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents trvInvestitii As GarneTo.DataSourceComponents.Investitii_DataSourceTreeview
+    Friend WithEvents dvwFisiere As System.Data.DataView
+    Friend WithEvents dvwDosarRaportare As System.Data.DataView
+
+    Friend WithEvents mnuDeschRapTabNou As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeschRapTabRecent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddPagAlba As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbtnSelToateRapoartele As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnDeselToateRapoartele As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents FixedToolStripBar1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsb___Cut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb___Copy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb___Paste As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb___Stergere As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tss___3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsb___MoveUp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb___MoveDown As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb___Expand As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb___Colapse As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tss___2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsb___Cautare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tss___1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnSalvare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnCalculPagini As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnTipareste As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnOptiuniRaportare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnIesire As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnDeselAll As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnSelInv As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnSelOb As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnSelDev As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnSelRapPart As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnSalvareCa As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmsAntet As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiDeschidRaport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalculPaginiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbAdaugarePaginaAlbaUltimaPoz As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAdaugareSaltPaginaUltimaPozitie As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnOptiuniSelectieTree As System.Windows.Forms.ToolStripButton
+End Class

@@ -1,0 +1,71 @@
+Partial Class frmEditareResursaLista
+    Inherits System.Windows.Forms.Form
+
+#Region "Nestedata"
+    Private WithEvents Panel2 As System.Windows.Forms.Panel
+    Private WithEvents Panel3 As System.Windows.Forms.Panel
+    Private WithEvents dgvProprietati As GarneTo.Utilitare.DataGridViewExport
+    Private WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents tbpagFraht As System.Windows.Forms.TabPage
+    Private WithEvents dgvCautareFraht As GarneTo.Utilitare.DataGridViewExport
+    Private WithEvents Panel4 As System.Windows.Forms.Panel
+    Private WithEvents Label2 As System.Windows.Forms.Label
+    Private WithEvents cmbCriteriuFraht As System.Windows.Forms.ComboBox
+    Private WithEvents cmbDupaCriteriulFraht As System.Windows.Forms.ComboBox
+    Private WithEvents DataGridViewTextBoxColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn34 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn38 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DataGridViewTextBoxColumn40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_Capacitate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_Denumire As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_TipAuto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_Proprietate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_VitezaMedie As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_PretAlteCheltuieli As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_MonedaAlteCheltuieli As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_PretManopera As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_MonedaManopera As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_ConsumCarburant As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_Data As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_Pret As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents dgvtbc_Fraht_Moneda As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents tsmiModificareFraht As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ltb_CampMaiMicCaValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb_CampMaiMareCaValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb_CampEgalValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb_CampMaiMareSauEgalCaValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb_CampMaiMicSauEgalCaValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb_CampIncepeCuValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb_CampIncepeCuSiContineValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb_CampContineValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb__CampMaiMicCaValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb__CampMaiMareCaValoare As GarneTo.Utilitare.LabelTextBox
+    Private WithEvents ltb__CampEgalValoare As GarneTo.Utilitare.LabelTextBox
+#End Region
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmIndicatoare
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmnTrvInd As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmnStergere As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnRedenumire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnReteta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents tsmiCautare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panSpecificatii As System.Windows.Forms.Panel
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents wbSpecificatii As System.Windows.Forms.WebBrowser
+    Friend WithEvents lblSpecificatii As System.Windows.Forms.Label
+    Friend WithEvents Splitter3 As System.Windows.Forms.Splitter
+    Friend WithEvents cmnSpecificatii As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnPrintRetete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColapPanel1 As GarneTo.Utilitare.ColapPanelCautare
+    Friend WithEvents bgwIndicatoare As System.ComponentModel.BackgroundWorker
+    Friend WithEvents cmnAdaugareNorma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnRetetaNorma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAnulareCautare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiTermeni As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dgvExplorer As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents btnOKTree As System.Windows.Forms.Button
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents imglstTreeIndicatoare As System.Windows.Forms.ImageList
+    Friend WithEvents cmnCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbtnCut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnCopy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnPaste As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnExpand As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnCollapse As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnFind As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnCancelFind As System.Windows.Forms.ToolStripButton
+    Friend WithEvents trvIndicatoare As GarneTo.DataSourceComponents.dataSourceTreeView
+    Friend WithEvents btnOKGrid As System.Windows.Forms.Button
+    Friend WithEvents panBtnOkGrid As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiAddEditor As frmRetetaArticol.RetetaArticolTooStripMenuItem
+    Friend WithEvents btnCancelGrid As System.Windows.Forms.Button
+    Friend WithEvents btnAddGrid As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,611 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmMaterialBeneficiar_2012
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMaterialBeneficiar_2012))
+        Me.lblInformatiiFisier = New System.Windows.Forms.Label()
+        Me.btnOK = New System.Windows.Forms.Button()
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.btnApply = New System.Windows.Forms.Button()
+        Me.dgv_ArticoleProvenienta = New GarneTo.Utilitare.DataGridViewExport()
+        Me.dvwMaterialBeneficiar = New System.Data.DataView()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.CompletToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ProcentualToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DelocToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.tsmiDistribuireCantBenefPartial = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Splitter1 = New System.Windows.Forms.Splitter()
+        Me.trvDevize = New GarneTo.DataSourceComponents.Investitii_DataSourceTreeview()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtCantitateTotal = New GarneTo.Utilitare.NumericTextBox()
+        Me.txtValoareTotal = New GarneTo.Utilitare.NumericTextBox()
+        Me.txtValoareMaterialBeneficiar = New GarneTo.Utilitare.NumericTextBox()
+        Me.txtCantitateMaterialBeneficiar = New GarneTo.Utilitare.NumericTextBox()
+        Me.cmsColoaneUtilizare = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.tsmiColoaneUtilizare_Pozitie = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsmiColoaneUtilizare_Simbol = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsmiColoaneUtilizare_Denumire = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsmiColoaneUtilizare_UM = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsmiColoaneUtilizare_Consum = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsmiColoaneUtilizare_CantiateArticol = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsmiColoaneUtilizare_TotalResursa = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.tsmiColoaneUtilizare_SalvareSetari = New System.Windows.Forms.ToolStripMenuItem()
+        Me.dgcol_ArticoleProvenienta_AutoNr = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_codDeviz = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_codGrupResursa = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_codResursa = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_PozitieDeviz = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_PozitieArticol = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_PozitieInInvestitie = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_Simbol = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_Denumire = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_UM = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_Pret = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_Moneda = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_CantitateInArticol = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_CantitateArticol = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_CantitateTotal = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_PretTotal = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_CantitateBeneficiar = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_TotalBeneficiar = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgcol_ArticoleProvenienta_PretBeneficiar = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.dgv_ArticoleProvenienta, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dvwMaterialBeneficiar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.cmsColoaneUtilizare.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lblInformatiiFisier
+        '
+        Me.lblInformatiiFisier.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblInformatiiFisier.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblInformatiiFisier.Location = New System.Drawing.Point(12, 9)
+        Me.lblInformatiiFisier.Name = "lblInformatiiFisier"
+        Me.lblInformatiiFisier.Size = New System.Drawing.Size(1096, 46)
+        Me.lblInformatiiFisier.TabIndex = 49
+        '
+        'btnOK
+        '
+        Me.btnOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnOK.Location = New System.Drawing.Point(910, 478)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(62, 23)
+        Me.btnOK.TabIndex = 52
+        Me.btnOK.Text = "OK"
+        Me.btnOK.UseVisualStyleBackColor = True
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnCancel.Location = New System.Drawing.Point(978, 478)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(62, 23)
+        Me.btnCancel.TabIndex = 51
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.UseVisualStyleBackColor = True
+        '
+        'btnApply
+        '
+        Me.btnApply.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnApply.Enabled = False
+        Me.btnApply.Location = New System.Drawing.Point(1046, 478)
+        Me.btnApply.Name = "btnApply"
+        Me.btnApply.Size = New System.Drawing.Size(62, 23)
+        Me.btnApply.TabIndex = 50
+        Me.btnApply.Text = "Apply"
+        Me.btnApply.UseVisualStyleBackColor = True
+        '
+        'dgv_ArticoleProvenienta
+        '
+        Me.dgv_ArticoleProvenienta.AfiseazaButonExport = True
+        Me.dgv_ArticoleProvenienta.AfiseazaButonExportPermanent = False
+        Me.dgv_ArticoleProvenienta.AllowUserToAddRows = False
+        Me.dgv_ArticoleProvenienta.AllowUserToDeleteRows = False
+        Me.dgv_ArticoleProvenienta.AutoGenerateColumns = False
+        Me.dgv_ArticoleProvenienta.AutoGerenareColoane = False
+        Me.dgv_ArticoleProvenienta.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
+        Me.dgv_ArticoleProvenienta.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.dgv_ArticoleProvenienta.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgv_ArticoleProvenienta.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv_ArticoleProvenienta.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgcol_ArticoleProvenienta_AutoNr, Me.dgcol_ArticoleProvenienta_codDeviz, Me.dgcol_ArticoleProvenienta_codGrupResursa, Me.dgcol_ArticoleProvenienta_codResursa, Me.dgcol_ArticoleProvenienta_PozitieDeviz, Me.dgcol_ArticoleProvenienta_PozitieArticol, Me.dgcol_ArticoleProvenienta_PozitieInInvestitie, Me.dgcol_ArticoleProvenienta_Simbol, Me.dgcol_ArticoleProvenienta_Denumire, Me.dgcol_ArticoleProvenienta_UM, Me.dgcol_ArticoleProvenienta_Pret, Me.dgcol_ArticoleProvenienta_Moneda, Me.dgcol_ArticoleProvenienta_CantitateInArticol, Me.dgcol_ArticoleProvenienta_CantitateArticol, Me.dgcol_ArticoleProvenienta_CantitateTotal, Me.dgcol_ArticoleProvenienta_PretTotal, Me.dgcol_ArticoleProvenienta_CantitateBeneficiar, Me.dgcol_ArticoleProvenienta_TotalBeneficiar, Me.dgcol_ArticoleProvenienta_PretBeneficiar})
+        Me.dgv_ArticoleProvenienta.DataSource = Me.dvwMaterialBeneficiar
+        Me.dgv_ArticoleProvenienta.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dgv_ArticoleProvenienta.Location = New System.Drawing.Point(189, 0)
+        Me.dgv_ArticoleProvenienta.Name = "dgv_ArticoleProvenienta"
+        Me.dgv_ArticoleProvenienta.PermiteEditareaMultipla = False
+        Me.dgv_ArticoleProvenienta.Size = New System.Drawing.Size(907, 383)
+        Me.dgv_ArticoleProvenienta.TabIndex = 53
+        '
+        'dvwMaterialBeneficiar
+        '
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CompletToolStripMenuItem, Me.ProcentualToolStripMenuItem, Me.DelocToolStripMenuItem, Me.ToolStripMenuItem1, Me.tsmiDistribuireCantBenefPartial})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(132, 98)
+        '
+        'CompletToolStripMenuItem
+        '
+        Me.CompletToolStripMenuItem.Name = "CompletToolStripMenuItem"
+        Me.CompletToolStripMenuItem.Size = New System.Drawing.Size(131, 22)
+        Me.CompletToolStripMenuItem.Text = "Complet"
+        '
+        'ProcentualToolStripMenuItem
+        '
+        Me.ProcentualToolStripMenuItem.Name = "ProcentualToolStripMenuItem"
+        Me.ProcentualToolStripMenuItem.Size = New System.Drawing.Size(131, 22)
+        Me.ProcentualToolStripMenuItem.Text = "Procentual"
+        '
+        'DelocToolStripMenuItem
+        '
+        Me.DelocToolStripMenuItem.Name = "DelocToolStripMenuItem"
+        Me.DelocToolStripMenuItem.Size = New System.Drawing.Size(131, 22)
+        Me.DelocToolStripMenuItem.Text = "Deloc"
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(128, 6)
+        '
+        'tsmiDistribuireCantBenefPartial
+        '
+        Me.tsmiDistribuireCantBenefPartial.Name = "tsmiDistribuireCantBenefPartial"
+        Me.tsmiDistribuireCantBenefPartial.Size = New System.Drawing.Size(131, 22)
+        Me.tsmiDistribuireCantBenefPartial.Text = "Partial"
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel1.Controls.Add(Me.dgv_ArticoleProvenienta)
+        Me.Panel1.Controls.Add(Me.Splitter1)
+        Me.Panel1.Controls.Add(Me.trvDevize)
+        Me.Panel1.Location = New System.Drawing.Point(12, 63)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(1096, 383)
+        Me.Panel1.TabIndex = 58
+        '
+        'Splitter1
+        '
+        Me.Splitter1.Location = New System.Drawing.Point(184, 0)
+        Me.Splitter1.Name = "Splitter1"
+        Me.Splitter1.Size = New System.Drawing.Size(5, 383)
+        Me.Splitter1.TabIndex = 55
+        Me.Splitter1.TabStop = False
+        '
+        'trvDevize
+        '
+        Me.trvDevize.AfiseazaPozitieConcatenat = False
+        Me.trvDevize.AfiseazaPozitieInParinte = False
+        Me.trvDevize.AfiseazaSimbol = False
+        Me.trvDevize.AfiseazaWBS = False
+        Me.trvDevize.AutoCheckFii = False
+        Me.trvDevize.BackColor = System.Drawing.SystemColors.Control
+        Me.trvDevize.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.trvDevize.codParinteTop = CType(0, Long)
+        Me.trvDevize.Dock = System.Windows.Forms.DockStyle.Left
+        Me.trvDevize.ImageIndex = 0
+        Me.trvDevize.IncarcareTreeComplet = True
+        Me.trvDevize.Indent = 20
+        Me.trvDevize.ItemHeight = 25
+        Me.trvDevize.Location = New System.Drawing.Point(0, 0)
+        Me.trvDevize.Name = "trvDevize"
+        Me.trvDevize.NiveluriAscunse = ""
+        Me.trvDevize.OrdonareNoduriInParinte = Nothing
+        Me.trvDevize.PierdeSelectiaLaClick = False
+        Me.trvDevize.SelectedDataSourceNode = Nothing
+        Me.trvDevize.SelectedImageIndex = 0
+        Me.trvDevize.SelectedNodeBackColor = System.Drawing.Color.Silver
+        Me.trvDevize.SelectedNodeForeColor = System.Drawing.Color.MidnightBlue
+        Me.trvDevize.SelectedNodeKeepsNodeIcon = False
+        Me.trvDevize.SelectNodeAfterEdit = True
+        Me.trvDevize.SelectNodeOnMouseDown = False
+        Me.trvDevize.Size = New System.Drawing.Size(184, 383)
+        Me.trvDevize.Sorted = True
+        Me.trvDevize.TabIndex = 54
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(699, 456)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(88, 13)
+        Me.Label1.TabIndex = 59
+        Me.Label1.Text = "Cantitate ofertata"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label2
+        '
+        Me.Label2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(867, 456)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(175, 13)
+        Me.Label2.TabIndex = 60
+        Me.Label2.Text = "din care aprovizionata de beneficiar"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtCantitateTotal
+        '
+        Me.txtCantitateTotal.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtCantitateTotal.Location = New System.Drawing.Point(787, 452)
+        Me.txtCantitateTotal.Name = "txtCantitateTotal"
+        Me.txtCantitateTotal.NumberFormat = "#,#0.00"
+        Me.txtCantitateTotal.ReadOnly = True
+        Me.txtCantitateTotal.Size = New System.Drawing.Size(67, 20)
+        Me.txtCantitateTotal.TabIndex = 57
+        Me.txtCantitateTotal.Text = "0.00"
+        Me.txtCantitateTotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtCantitateTotal.Valoare = New Decimal(New Integer() {0, 0, 0, 0})
+        '
+        'txtValoareTotal
+        '
+        Me.txtValoareTotal.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtValoareTotal.Location = New System.Drawing.Point(822, 477)
+        Me.txtValoareTotal.Name = "txtValoareTotal"
+        Me.txtValoareTotal.NumberFormat = "#,#0.00"
+        Me.txtValoareTotal.Size = New System.Drawing.Size(67, 20)
+        Me.txtValoareTotal.TabIndex = 56
+        Me.txtValoareTotal.Text = "0.00"
+        Me.txtValoareTotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtValoareTotal.Valoare = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtValoareTotal.Visible = False
+        '
+        'txtValoareMaterialBeneficiar
+        '
+        Me.txtValoareMaterialBeneficiar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtValoareMaterialBeneficiar.Location = New System.Drawing.Point(749, 477)
+        Me.txtValoareMaterialBeneficiar.Name = "txtValoareMaterialBeneficiar"
+        Me.txtValoareMaterialBeneficiar.NumberFormat = "#,#0.00"
+        Me.txtValoareMaterialBeneficiar.Size = New System.Drawing.Size(67, 20)
+        Me.txtValoareMaterialBeneficiar.TabIndex = 55
+        Me.txtValoareMaterialBeneficiar.Text = "0.00"
+        Me.txtValoareMaterialBeneficiar.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtValoareMaterialBeneficiar.Valoare = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtValoareMaterialBeneficiar.Visible = False
+        '
+        'txtCantitateMaterialBeneficiar
+        '
+        Me.txtCantitateMaterialBeneficiar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtCantitateMaterialBeneficiar.Location = New System.Drawing.Point(1041, 452)
+        Me.txtCantitateMaterialBeneficiar.Name = "txtCantitateMaterialBeneficiar"
+        Me.txtCantitateMaterialBeneficiar.NumberFormat = "#,#0.00"
+        Me.txtCantitateMaterialBeneficiar.Size = New System.Drawing.Size(67, 20)
+        Me.txtCantitateMaterialBeneficiar.TabIndex = 54
+        Me.txtCantitateMaterialBeneficiar.Text = "0.00"
+        Me.txtCantitateMaterialBeneficiar.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtCantitateMaterialBeneficiar.Valoare = New Decimal(New Integer() {0, 0, 0, 0})
+        '
+        'cmsColoaneUtilizare
+        '
+        Me.cmsColoaneUtilizare.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsmiColoaneUtilizare_Pozitie, Me.tsmiColoaneUtilizare_Simbol, Me.tsmiColoaneUtilizare_Denumire, Me.tsmiColoaneUtilizare_UM, Me.tsmiColoaneUtilizare_Consum, Me.tsmiColoaneUtilizare_CantiateArticol, Me.tsmiColoaneUtilizare_TotalResursa, Me.ToolStripSeparator1, Me.tsmiColoaneUtilizare_SalvareSetari})
+        Me.cmsColoaneUtilizare.Name = "cmsColoaneUtilizare"
+        Me.cmsColoaneUtilizare.Size = New System.Drawing.Size(155, 186)
+        '
+        'tsmiColoaneUtilizare_Pozitie
+        '
+        Me.tsmiColoaneUtilizare_Pozitie.Checked = True
+        Me.tsmiColoaneUtilizare_Pozitie.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.tsmiColoaneUtilizare_Pozitie.Name = "tsmiColoaneUtilizare_Pozitie"
+        Me.tsmiColoaneUtilizare_Pozitie.Size = New System.Drawing.Size(154, 22)
+        Me.tsmiColoaneUtilizare_Pozitie.Text = "Pozitie"
+        '
+        'tsmiColoaneUtilizare_Simbol
+        '
+        Me.tsmiColoaneUtilizare_Simbol.Checked = True
+        Me.tsmiColoaneUtilizare_Simbol.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.tsmiColoaneUtilizare_Simbol.Name = "tsmiColoaneUtilizare_Simbol"
+        Me.tsmiColoaneUtilizare_Simbol.Size = New System.Drawing.Size(154, 22)
+        Me.tsmiColoaneUtilizare_Simbol.Text = "Simbol"
+        '
+        'tsmiColoaneUtilizare_Denumire
+        '
+        Me.tsmiColoaneUtilizare_Denumire.Checked = True
+        Me.tsmiColoaneUtilizare_Denumire.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.tsmiColoaneUtilizare_Denumire.Name = "tsmiColoaneUtilizare_Denumire"
+        Me.tsmiColoaneUtilizare_Denumire.Size = New System.Drawing.Size(154, 22)
+        Me.tsmiColoaneUtilizare_Denumire.Text = "Denumire"
+        '
+        'tsmiColoaneUtilizare_UM
+        '
+        Me.tsmiColoaneUtilizare_UM.Checked = True
+        Me.tsmiColoaneUtilizare_UM.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.tsmiColoaneUtilizare_UM.Name = "tsmiColoaneUtilizare_UM"
+        Me.tsmiColoaneUtilizare_UM.Size = New System.Drawing.Size(154, 22)
+        Me.tsmiColoaneUtilizare_UM.Text = "UM"
+        '
+        'tsmiColoaneUtilizare_Consum
+        '
+        Me.tsmiColoaneUtilizare_Consum.Checked = True
+        Me.tsmiColoaneUtilizare_Consum.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.tsmiColoaneUtilizare_Consum.Name = "tsmiColoaneUtilizare_Consum"
+        Me.tsmiColoaneUtilizare_Consum.Size = New System.Drawing.Size(154, 22)
+        Me.tsmiColoaneUtilizare_Consum.Text = "Consum"
+        '
+        'tsmiColoaneUtilizare_CantiateArticol
+        '
+        Me.tsmiColoaneUtilizare_CantiateArticol.Checked = True
+        Me.tsmiColoaneUtilizare_CantiateArticol.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.tsmiColoaneUtilizare_CantiateArticol.Name = "tsmiColoaneUtilizare_CantiateArticol"
+        Me.tsmiColoaneUtilizare_CantiateArticol.Size = New System.Drawing.Size(154, 22)
+        Me.tsmiColoaneUtilizare_CantiateArticol.Text = "Cantiate articol"
+        '
+        'tsmiColoaneUtilizare_TotalResursa
+        '
+        Me.tsmiColoaneUtilizare_TotalResursa.Checked = True
+        Me.tsmiColoaneUtilizare_TotalResursa.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.tsmiColoaneUtilizare_TotalResursa.Name = "tsmiColoaneUtilizare_TotalResursa"
+        Me.tsmiColoaneUtilizare_TotalResursa.Size = New System.Drawing.Size(154, 22)
+        Me.tsmiColoaneUtilizare_TotalResursa.Text = "Total resursa"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(151, 6)
+        '
+        'tsmiColoaneUtilizare_SalvareSetari
+        '
+        Me.tsmiColoaneUtilizare_SalvareSetari.Name = "tsmiColoaneUtilizare_SalvareSetari"
+        Me.tsmiColoaneUtilizare_SalvareSetari.Size = New System.Drawing.Size(154, 22)
+        Me.tsmiColoaneUtilizare_SalvareSetari.Text = "Salvare setari"
+        '
+        'dgcol_ArticoleProvenienta_AutoNr
+        '
+        Me.dgcol_ArticoleProvenienta_AutoNr.DataPropertyName = "AutoNr"
+        Me.dgcol_ArticoleProvenienta_AutoNr.HeaderText = "Auto Nr"
+        Me.dgcol_ArticoleProvenienta_AutoNr.Name = "dgcol_ArticoleProvenienta_AutoNr"
+        Me.dgcol_ArticoleProvenienta_AutoNr.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_AutoNr.Visible = False
+        Me.dgcol_ArticoleProvenienta_AutoNr.Width = 30
+        '
+        'dgcol_ArticoleProvenienta_codDeviz
+        '
+        Me.dgcol_ArticoleProvenienta_codDeviz.DataPropertyName = "codDeviz"
+        Me.dgcol_ArticoleProvenienta_codDeviz.HeaderText = "cod Deviz"
+        Me.dgcol_ArticoleProvenienta_codDeviz.Name = "dgcol_ArticoleProvenienta_codDeviz"
+        Me.dgcol_ArticoleProvenienta_codDeviz.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_codDeviz.Visible = False
+        Me.dgcol_ArticoleProvenienta_codDeviz.Width = 45
+        '
+        'dgcol_ArticoleProvenienta_codGrupResursa
+        '
+        Me.dgcol_ArticoleProvenienta_codGrupResursa.DataPropertyName = "codGrupResursa"
+        Me.dgcol_ArticoleProvenienta_codGrupResursa.HeaderText = "cod Grup Resursa"
+        Me.dgcol_ArticoleProvenienta_codGrupResursa.Name = "dgcol_ArticoleProvenienta_codGrupResursa"
+        Me.dgcol_ArticoleProvenienta_codGrupResursa.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_codGrupResursa.Visible = False
+        Me.dgcol_ArticoleProvenienta_codGrupResursa.Width = 45
+        '
+        'dgcol_ArticoleProvenienta_codResursa
+        '
+        Me.dgcol_ArticoleProvenienta_codResursa.DataPropertyName = "codResursa"
+        Me.dgcol_ArticoleProvenienta_codResursa.HeaderText = "codResursa"
+        Me.dgcol_ArticoleProvenienta_codResursa.Name = "dgcol_ArticoleProvenienta_codResursa"
+        Me.dgcol_ArticoleProvenienta_codResursa.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_codResursa.Visible = False
+        Me.dgcol_ArticoleProvenienta_codResursa.Width = 45
+        '
+        'dgcol_ArticoleProvenienta_PozitieDeviz
+        '
+        Me.dgcol_ArticoleProvenienta_PozitieDeviz.DataPropertyName = "PozitieDeviz"
+        Me.dgcol_ArticoleProvenienta_PozitieDeviz.HeaderText = "Pozitie Deviz"
+        Me.dgcol_ArticoleProvenienta_PozitieDeviz.Name = "dgcol_ArticoleProvenienta_PozitieDeviz"
+        Me.dgcol_ArticoleProvenienta_PozitieDeviz.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_PozitieDeviz.Visible = False
+        '
+        'dgcol_ArticoleProvenienta_PozitieArticol
+        '
+        Me.dgcol_ArticoleProvenienta_PozitieArticol.DataPropertyName = "PozitieArticol"
+        Me.dgcol_ArticoleProvenienta_PozitieArticol.HeaderText = "Pozitie in Deviz"
+        Me.dgcol_ArticoleProvenienta_PozitieArticol.Name = "dgcol_ArticoleProvenienta_PozitieArticol"
+        Me.dgcol_ArticoleProvenienta_PozitieArticol.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_PozitieArticol.Visible = False
+        '
+        'dgcol_ArticoleProvenienta_PozitieInInvestitie
+        '
+        Me.dgcol_ArticoleProvenienta_PozitieInInvestitie.DataPropertyName = "PozitieInInvestitie"
+        Me.dgcol_ArticoleProvenienta_PozitieInInvestitie.HeaderText = "Pozitie"
+        Me.dgcol_ArticoleProvenienta_PozitieInInvestitie.Name = "dgcol_ArticoleProvenienta_PozitieInInvestitie"
+        '
+        'dgcol_ArticoleProvenienta_Simbol
+        '
+        Me.dgcol_ArticoleProvenienta_Simbol.DataPropertyName = "Simbol"
+        Me.dgcol_ArticoleProvenienta_Simbol.HeaderText = "Simbol"
+        Me.dgcol_ArticoleProvenienta_Simbol.Name = "dgcol_ArticoleProvenienta_Simbol"
+        Me.dgcol_ArticoleProvenienta_Simbol.ReadOnly = True
+        '
+        'dgcol_ArticoleProvenienta_Denumire
+        '
+        Me.dgcol_ArticoleProvenienta_Denumire.DataPropertyName = "Denumire"
+        Me.dgcol_ArticoleProvenienta_Denumire.HeaderText = "Denumire"
+        Me.dgcol_ArticoleProvenienta_Denumire.Name = "dgcol_ArticoleProvenienta_Denumire"
+        Me.dgcol_ArticoleProvenienta_Denumire.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_Denumire.Width = 350
+        '
+        'dgcol_ArticoleProvenienta_UM
+        '
+        Me.dgcol_ArticoleProvenienta_UM.DataPropertyName = "UM"
+        Me.dgcol_ArticoleProvenienta_UM.HeaderText = "UM"
+        Me.dgcol_ArticoleProvenienta_UM.Name = "dgcol_ArticoleProvenienta_UM"
+        Me.dgcol_ArticoleProvenienta_UM.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_UM.Width = 50
+        '
+        'dgcol_ArticoleProvenienta_Pret
+        '
+        Me.dgcol_ArticoleProvenienta_Pret.DataPropertyName = "Pret"
+        Me.dgcol_ArticoleProvenienta_Pret.HeaderText = "PU"
+        Me.dgcol_ArticoleProvenienta_Pret.Name = "dgcol_ArticoleProvenienta_Pret"
+        Me.dgcol_ArticoleProvenienta_Pret.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_Pret.Width = 75
+        '
+        'dgcol_ArticoleProvenienta_Moneda
+        '
+        Me.dgcol_ArticoleProvenienta_Moneda.DataPropertyName = "Moneda"
+        Me.dgcol_ArticoleProvenienta_Moneda.HeaderText = "Mon"
+        Me.dgcol_ArticoleProvenienta_Moneda.Name = "dgcol_ArticoleProvenienta_Moneda"
+        Me.dgcol_ArticoleProvenienta_Moneda.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_Moneda.Width = 50
+        '
+        'dgcol_ArticoleProvenienta_CantitateInArticol
+        '
+        Me.dgcol_ArticoleProvenienta_CantitateInArticol.DataPropertyName = "CantitateInArticol"
+        Me.dgcol_ArticoleProvenienta_CantitateInArticol.HeaderText = "Consum"
+        Me.dgcol_ArticoleProvenienta_CantitateInArticol.Name = "dgcol_ArticoleProvenienta_CantitateInArticol"
+        Me.dgcol_ArticoleProvenienta_CantitateInArticol.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_CantitateInArticol.Width = 75
+        '
+        'dgcol_ArticoleProvenienta_CantitateArticol
+        '
+        Me.dgcol_ArticoleProvenienta_CantitateArticol.DataPropertyName = "CantitateArticol"
+        Me.dgcol_ArticoleProvenienta_CantitateArticol.HeaderText = "Cantitate Articol"
+        Me.dgcol_ArticoleProvenienta_CantitateArticol.Name = "dgcol_ArticoleProvenienta_CantitateArticol"
+        Me.dgcol_ArticoleProvenienta_CantitateArticol.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_CantitateArticol.Width = 75
+        '
+        'dgcol_ArticoleProvenienta_CantitateTotal
+        '
+        Me.dgcol_ArticoleProvenienta_CantitateTotal.DataPropertyName = "CantitateTotal"
+        Me.dgcol_ArticoleProvenienta_CantitateTotal.HeaderText = "Total resursa"
+        Me.dgcol_ArticoleProvenienta_CantitateTotal.Name = "dgcol_ArticoleProvenienta_CantitateTotal"
+        Me.dgcol_ArticoleProvenienta_CantitateTotal.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_CantitateTotal.Width = 75
+        '
+        'dgcol_ArticoleProvenienta_PretTotal
+        '
+        Me.dgcol_ArticoleProvenienta_PretTotal.DataPropertyName = "PretTotal"
+        Me.dgcol_ArticoleProvenienta_PretTotal.HeaderText = "Total"
+        Me.dgcol_ArticoleProvenienta_PretTotal.Name = "dgcol_ArticoleProvenienta_PretTotal"
+        Me.dgcol_ArticoleProvenienta_PretTotal.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_PretTotal.Width = 75
+        '
+        'dgcol_ArticoleProvenienta_CantitateBeneficiar
+        '
+        Me.dgcol_ArticoleProvenienta_CantitateBeneficiar.DataPropertyName = "CantitateBeneficiar"
+        Me.dgcol_ArticoleProvenienta_CantitateBeneficiar.HeaderText = "Reteta Benef"
+        Me.dgcol_ArticoleProvenienta_CantitateBeneficiar.Name = "dgcol_ArticoleProvenienta_CantitateBeneficiar"
+        Me.dgcol_ArticoleProvenienta_CantitateBeneficiar.Width = 75
+        '
+        'dgcol_ArticoleProvenienta_TotalBeneficiar
+        '
+        Me.dgcol_ArticoleProvenienta_TotalBeneficiar.DataPropertyName = "CantitateTotalBeneficiar"
+        Me.dgcol_ArticoleProvenienta_TotalBeneficiar.HeaderText = "Total Benef"
+        Me.dgcol_ArticoleProvenienta_TotalBeneficiar.Name = "dgcol_ArticoleProvenienta_TotalBeneficiar"
+        Me.dgcol_ArticoleProvenienta_TotalBeneficiar.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_TotalBeneficiar.Width = 75
+        '
+        'dgcol_ArticoleProvenienta_PretBeneficiar
+        '
+        Me.dgcol_ArticoleProvenienta_PretBeneficiar.DataPropertyName = "PretBeneficiar"
+        Me.dgcol_ArticoleProvenienta_PretBeneficiar.HeaderText = "Pret Beneficiar"
+        Me.dgcol_ArticoleProvenienta_PretBeneficiar.Name = "dgcol_ArticoleProvenienta_PretBeneficiar"
+        Me.dgcol_ArticoleProvenienta_PretBeneficiar.ReadOnly = True
+        Me.dgcol_ArticoleProvenienta_PretBeneficiar.Width = 75
+        '
+        'frmMaterialBeneficiar_2012
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1120, 509)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.txtCantitateTotal)
+        Me.Controls.Add(Me.txtValoareTotal)
+        Me.Controls.Add(Me.txtValoareMaterialBeneficiar)
+        Me.Controls.Add(Me.txtCantitateMaterialBeneficiar)
+        Me.Controls.Add(Me.btnOK)
+        Me.Controls.Add(Me.btnCancel)
+        Me.Controls.Add(Me.btnApply)
+        Me.Controls.Add(Me.lblInformatiiFisier)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Name = "frmMaterialBeneficiar_2012"
+        Me.Text = "Material Beneficiar"
+        CType(Me.dgv_ArticoleProvenienta, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dvwMaterialBeneficiar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.Panel1.ResumeLayout(False)
+        Me.cmsColoaneUtilizare.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblInformatiiFisier As System.Windows.Forms.Label
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnApply As System.Windows.Forms.Button
+    Friend WithEvents dgv_ArticoleProvenienta As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents txtCantitateMaterialBeneficiar As GarneTo.Utilitare.NumericTextBox
+    Friend WithEvents txtValoareMaterialBeneficiar As GarneTo.Utilitare.NumericTextBox
+    Friend WithEvents txtValoareTotal As GarneTo.Utilitare.NumericTextBox
+    Friend WithEvents txtCantitateTotal As GarneTo.Utilitare.NumericTextBox
+    Friend WithEvents dvwMaterialBeneficiar As System.Data.DataView
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents trvDevize As GarneTo.DataSourceComponents.Investitii_DataSourceTreeview
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CompletToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProcentualToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DelocToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiDistribuireCantBenefPartial As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsColoaneUtilizare As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiColoaneUtilizare_Pozitie As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiColoaneUtilizare_Simbol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiColoaneUtilizare_Denumire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiColoaneUtilizare_UM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiColoaneUtilizare_Consum As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiColoaneUtilizare_CantiateArticol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiColoaneUtilizare_TotalResursa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiColoaneUtilizare_SalvareSetari As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents dgcol_ArticoleProvenienta_AutoNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_codDeviz As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_codGrupResursa As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_codResursa As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_PozitieDeviz As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_PozitieArticol As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_PozitieInInvestitie As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_Simbol As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_Denumire As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_UM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_Pret As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_Moneda As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_CantitateInArticol As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_CantitateArticol As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_CantitateTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_PretTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_CantitateBeneficiar As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_TotalBeneficiar As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgcol_ArticoleProvenienta_PretBeneficiar As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmPM
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gantt1 As PlexityHide.GTP.Gantt
+    Friend WithEvents DsGantt1 As DevizD.dsGantt
+    Friend WithEvents tsbtnExpandare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnRestrangere As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnLink As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnUnlink As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnRecalculare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tssbtnLinkCreateMode As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents tsmiDeplasareActivitati As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCreareLink As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnComasare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnDecomasare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsddbtnCalculProiect As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsmiCalculDirect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCalculInvers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbtnSalvare As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnInchidere As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmsPM As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiEditare As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents lgLoad As LabelGradient.LabelGradient
+    Friend WithEvents tmrInitializare As System.Windows.Forms.Timer
+    Friend WithEvents tsbtnProprietatiProiect As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnJos As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnSus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiSplit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAfisareColoanaCodActivitate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLink As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiUnlink As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiEliminareDecalaje As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsProiect As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsActivitate As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbtnDiverseAlteFunctii As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnBP As System.Windows.Forms.ToolStripButton
+    Friend WithEvents msPM As System.Windows.Forms.MenuStrip
+    Friend WithEvents tsmiPM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiActivitati As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsMsPM As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiProiect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiVizualizare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiOptiuni As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRapoarte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAjutor As System.Windows.Forms.ToolStripMenuItem
+End Class

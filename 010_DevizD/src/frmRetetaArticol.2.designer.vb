@@ -1,0 +1,52 @@
+Partial Class frmRetetaArticol
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dgvReteta As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents mainMenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents cmsGrid As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents FisierToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSalvare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiReinitializare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNou As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouMaterial As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouManopera As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouUtilaj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouTransport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNouListaMateriale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiIesire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dgvVarianteVizibile As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents tsmiAdaugare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiStergere As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents tssCopyLista As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ListaAnexaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSalvareCa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiModificare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tssOpCopy As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsColoane As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiSimbol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiDenumire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsVarianteVizibile As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents tsmiAfisVarViz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbtnCut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnCopy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnPaste As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnSus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnJos As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cpGrafic As GarneTo.Utilitare.ColapPanel
+    Friend WithEvents Chart1 As CristiPotlog.ChartControl.Chart
+End Class
