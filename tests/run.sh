@@ -1,0 +1,23 @@
+#!/usr/bin/env bash
+# Builds GarneTo.sln and runs every test assembly (tests/*/bin/Debug/*.Tests.dll) with xunit's
+# net48 console runner under Mono and Xvfb. Prints "N passed, N failed" last; exits 1 on a failure.
+set -u
+cd "$(dirname "$0")/.."
+export MONO_IOMAP=all
+dotnet build GarneTo.sln -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+out=$(mktemp -d)
+passed=0; failed=0
+for dll in tests/*/bin/Debug/*.Tests.dll; do
+  [ -e "$dll" ] || continue
+  name=$(basename "$dll" .dll)
+  (cd "$(dirname "$dll")" && timeout 900 xvfb-run -a mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
+  if [ -s "$out/$name.xml" ]; then
+    read p f < <(python3 -c "import sys,xml.etree.ElementTree as E;a=E.parse(sys.argv[1]).getroot().find('assembly');print(a.get('passed'),int(a.get('failed'))+int(a.get('errors') or 0))" "$out/$name.xml")
+  else
+    p=0; f=1; echo "$name: no results"
+  fi
+  passed=$((passed+p)); failed=$((failed+f))
+done
+echo "$passed passed, $failed failed"
+[ "$failed" = 0 ]
