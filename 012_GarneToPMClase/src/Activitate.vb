@@ -1,4 +1,5 @@
 Imports CSLA
+Imports Data = System.Data
 Imports System.Data.OleDb
 ''' <summary>
 ''' One activity of the plan. It keeps its dates, durations and resource totals. Its links run

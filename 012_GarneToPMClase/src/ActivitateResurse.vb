@@ -26,7 +26,7 @@ Public Class ActivitateResurse
     ''' Looks up by resource id and returns the first match, or Nothing if absent. The Boolean only
     ''' separates this overload from the index one and is never read.
     ''' </summary>
-    Default Public ReadOnly Property Item(ByVal IDResursa As Int64, ByVal b As Boolean) As ActivitateResursa
+    Default Public Shadows ReadOnly Property Item(ByVal IDResursa As Int64, ByVal b As Boolean) As ActivitateResursa
         Get
             For Each ds As ActivitateResursa In List
                 If ds.IDResursa = IDResursa Then
