@@ -126,6 +126,13 @@ Public Class clsDrepturiAplicatie
     Public Enum tipuriAplicatie
         Locala = 1
         Cloud
+        Desktop = Locala
+        Retea
+        Beneficiar
+        Firma
+        Master
+        ServerWAN
+        Terminal
     End Enum
 
     ''' <summary>
@@ -137,6 +144,11 @@ Public Class clsDrepturiAplicatie
         trial
         doarcitire
         student
+        ' the names the main window shows the licence type by
+        [Single] = full
+        Demo = trial
+        [ReadOnly] = doarcitire
+        Studenti = student
     End Enum
 #End Region
 
@@ -327,6 +339,8 @@ Public Class clsDrepturiAplicatie
         furat = 1
         defect = 2
         dezactivat = 3
+        ' a serial with no message of its own: its licence is active
+        licentaActiva = liber
     End Enum
 
     ''' <summary>

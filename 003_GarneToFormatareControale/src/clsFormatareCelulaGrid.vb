@@ -32,6 +32,21 @@ Public Class clsFormatareCelulaGrid
         Lipseste
         CodInvalid
         AltaEroare
+        ' the callers' names for a key found and readable
+        Ok = Prezent
+        PrezentaLicenta = Prezent
+        CheieExistentaSiValida = Prezent
+        ' stored into a module's TipActivare, where 0 is Inactiv
+        Absent = Nedeterminat
+    End Enum
+
+    ''' <summary>
+    ''' The digit a module has in the registration key (its X_Activ value): 1 licenses the module
+    ''' up to its expiry date, 2 licenses printing only. Both are checked against the dates.
+    ''' </summary>
+    Public Enum eTipCheieInregistrare
+        LicentaApp_LicentaTipar = 1
+        LicentaTiparire = 2
     End Enum
     ' --- structura pentru dimensiunea controlului 
     Public Class PozitieElement
@@ -927,11 +942,18 @@ Public Class clsFormatareCelulaGrid
         nedefinit
         local
         server
+        ' the network (server) key under the callers' names
+        HASP_NET50 = server
+        HASP_LPT = server
+        HASP_SERIAL = server
     End Enum
     Public Enum moduriDeLucru
         nedefinit
         client_server
         remote
+        NetworkUsersComsumer = remote
+        Corporatist
+        PrezentareReport
     End Enum
     Public Function getTipHASP() As tipuriHASP
         Return _tipHASP

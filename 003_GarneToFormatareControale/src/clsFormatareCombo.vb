@@ -181,7 +181,7 @@ Public Class clsFormatareCombo
 
     Public Shared Function getFolderParinteBazeDeDate(ByVal demo As Boolean) As String
 
-        Dim locatieFolderBazeDate As String = clsFormatareCheckBox.get_regKey_GarneTo_Value("", "Locatie Folder Baze Date").ToString
+        Dim locatieFolderBazeDate As String = clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date").ToString
 
         If locatieFolderBazeDate <> "novalue" AndAlso locatieFolderBazeDate <> "noreg" AndAlso locatieFolderBazeDate.Length > 0 Then
             If locatieFolderBazeDate(0) <> "\" Then
@@ -407,7 +407,7 @@ Public Class clsFormatareCombo
             If locatie.ToLower.IndexOf("garneto-date") > -1 Then
                 locatie = locatie.Substring(0, locatie.ToLower.IndexOf("garneto-date"))
             End If
-            clsFormatareCheckBox.set_regKey_GarneTo_Value("", "Locatie Folder Baze Date", locatie)
+            clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date") = locatie
             Return True
         Else
             Return False

@@ -493,7 +493,7 @@ Public Class clsFormatareRadioButton
         End If
     End Function
 
-    Public ReadOnly Property get_d_cheieActivareValida_PachetISDP_04(ByVal cheieLocala As String, ByVal cheieActivare As String, ByVal tip As String)
+    Public ReadOnly Property d_cheieActivareValida_PachetISDP_04(ByVal cheieLocala As String, ByVal cheieActivare As String, ByVal tip As String)
         Get
             Dim valid As Boolean = False
             Dim mesaj As String = ""
@@ -868,7 +868,7 @@ Public Class clsFormatareRadioButton
         Else
             idUser = objGrid.GetUserCurent
         End If
-        objGrid.SerieLocala(idUser) = Format(getSerialFirstPartition(), "0000000000")
+        objGrid.SerialHDD(idUser) = Format(getSerialFirstPartition(), "0000000000")
         objGrid.DataStart(idUser) = Now.ToOADate
 
         Dim Existenta As Integer

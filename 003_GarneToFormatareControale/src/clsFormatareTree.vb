@@ -12,6 +12,13 @@ Public Class clsFormatareTree
     ' Structura de date care va continne codul si denumirea pachetului curent
     Public pachet(99) As pachete
 
+    ''' <summary>
+    ''' Package codes, as in pachet(n).codPachet.
+    ''' </summary>
+    Enum CodPachete As Long
+        PachetISDP_02 = 12
+    End Enum
+
     Enum CodAplicatiiDisponibile_PachetISCM2009_ As Long
         WinDoc_Deviz = 1
         Contruct_Estimator

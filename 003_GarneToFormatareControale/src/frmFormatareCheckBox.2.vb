@@ -207,25 +207,25 @@ Partial Public Class frmFormatareCheckBox
             ' AppDisp.Data_Expirare_* values set here.
             Select Case AppDisp._CodPachet
                 Case 12
-                    AppDisp.Data_Expirare_Antemasuratoare = Me.Item(11, "date")
+                    AppDisp.Data_Expirare_Antemasuratoare = Me.getDataExpirare(11, "date")
                     AppDisp.Antemasuratoare_Activ = instance.Antemasuratoare_Activ(instance.GetUserCurent)
 
-                    AppDisp.Data_Expirare_Estimator = Me.Item(12, "date")
+                    AppDisp.Data_Expirare_Estimator = Me.getDataExpirare(12, "date")
                     AppDisp.Estimator_Activ = instance.Estimator_Activ(instance.GetUserCurent)
 
-                    AppDisp.Data_Expirare_Decontare = Me.Item(13, "date")
+                    AppDisp.Data_Expirare_Decontare = Me.getDataExpirare(13, "date")
                     AppDisp.Decontare_Activ = instance.Decontare_Activ(instance.GetUserCurent)
 
-                    AppDisp.Data_Expirare_Ofertare = Me.Item(14, "date")
+                    AppDisp.Data_Expirare_Ofertare = Me.getDataExpirare(14, "date")
                     AppDisp.Ofertare_Activ = instance.Ofertare_Activ(instance.GetUserCurent)
 
-                    AppDisp.Data_Expirare_Project_Manager = Me.Item(15, "date")
+                    AppDisp.Data_Expirare_Project_Manager = Me.getDataExpirare(15, "date")
                     AppDisp.Project_Manager_Activ = instance.ProjectManager_Activ(instance.GetUserCurent)
 
-                    AppDisp.Data_Expirare_Comparativ = Me.Item(16, "date")
+                    AppDisp.Data_Expirare_Comparativ = Me.getDataExpirare(16, "date")
                     AppDisp.Comparativ_Activ = instance.Comparativ_Activ(instance.GetUserCurent)
 
-                    AppDisp.Data_Expirare_Mentenanta = Me.Item(17, "date")
+                    AppDisp.Data_Expirare_Mentenanta = Me.getDataExpirare(17, "date")
                     AppDisp.Mentenanta_Activ = instance.Mentenanta_Activ(instance.GetUserCurent)
             End Select
         End If

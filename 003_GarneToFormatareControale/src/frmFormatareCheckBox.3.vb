@@ -404,156 +404,156 @@ Partial Public Class frmFormatareCheckBox
                         Case 11
                             Select Case tip
                                 Case "string"
-                                    If c.get_DataExpirareAntemasuratoare(c.GetUserCurent) - Today.ToOADate > 365 Then
+                                    If c.DataExpirareAntemasuratoare(c.GetUserCurent) - Today.ToOADate > 365 Then
                                         Return "niciodata"
                                     Else
                                         ' In a .NET custom format, "/" is replaced by the current
                                         ' culture's date separator.
-                                        Return Format(DateTime.FromOADate(c.get_DataExpirareAntemasuratoare(c.GetUserCurent)), "dd/MM/yyyy")
+                                        Return Format(DateTime.FromOADate(c.DataExpirareAntemasuratoare(c.GetUserCurent)), "dd/MM/yyyy")
                                     End If
                                 Case "date"
-                                    Dim d As Date = DateTime.FromOADate(c.get_DataExpirareAntemasuratoare(c.GetUserCurent))
+                                    Dim d As Date = DateTime.FromOADate(c.DataExpirareAntemasuratoare(c.GetUserCurent))
 
                                     If d.Year > AnDataPermanenta Then
                                         Dim dP As New Date(2100, 12, 31)
                                         Return dP
                                     Else
-                                        Return DateTime.FromOADate(c.get_DataExpirareAntemasuratoare(c.GetUserCurent))
+                                        Return DateTime.FromOADate(c.DataExpirareAntemasuratoare(c.GetUserCurent))
 
                                     End If
 
                                 Case Else
-                                    Return c.get_DataExpirareAntemasuratoare(c.GetUserCurent)
+                                    Return c.DataExpirareAntemasuratoare(c.GetUserCurent)
                             End Select
                         Case 12
                             Select Case tip
                                 Case "string"
-                                    If c.get_DataExpirareEstimator(c.GetUserCurent) - Today.ToOADate > 365 Then
+                                    If c.DataExpirareEstimator(c.GetUserCurent) - Today.ToOADate > 365 Then
                                         Return "niciodata"
                                     Else
-                                        Return Format(DateTime.FromOADate(c.get_DataExpirareEstimator(c.GetUserCurent)), "dd/MM/yyyy")
+                                        Return Format(DateTime.FromOADate(c.DataExpirareEstimator(c.GetUserCurent)), "dd/MM/yyyy")
 
                                     End If
                                 Case "date"
-                                    Dim d As Date = DateTime.FromOADate(c.get_DataExpirareEstimator(c.GetUserCurent))
+                                    Dim d As Date = DateTime.FromOADate(c.DataExpirareEstimator(c.GetUserCurent))
 
                                     If d.Year > AnDataPermanenta Then
                                         Dim dP As New Date(2100, 12, 31)
                                         Return dP
                                     Else
-                                        Return DateTime.FromOADate(c.get_DataExpirareEstimator(c.GetUserCurent))
+                                        Return DateTime.FromOADate(c.DataExpirareEstimator(c.GetUserCurent))
 
                                     End If
 
                                 Case Else
-                                    Return c.get_DataExpirareEstimator(c.GetUserCurent)
+                                    Return c.DataExpirareEstimator(c.GetUserCurent)
                             End Select
                         Case 13
                             Select Case tip
                                 Case "string"
-                                    If c.get_DataExpirareDecontare(c.GetUserCurent) - Today.ToOADate > 365 Then
+                                    If c.DataExpirareDecontare(c.GetUserCurent) - Today.ToOADate > 365 Then
                                         Return "niciodata"
                                     Else
-                                        Return Format(DateTime.FromOADate(c.get_DataExpirareDecontare(c.GetUserCurent)), "dd/MM/yyyy")
+                                        Return Format(DateTime.FromOADate(c.DataExpirareDecontare(c.GetUserCurent)), "dd/MM/yyyy")
 
                                     End If
                                 Case "date"
-                                    Dim d As Date = DateTime.FromOADate(c.get_DataExpirareDecontare(c.GetUserCurent))
+                                    Dim d As Date = DateTime.FromOADate(c.DataExpirareDecontare(c.GetUserCurent))
 
                                     If d.Year > AnDataPermanenta Then
                                         Dim dP As New Date(2100, 12, 31)
                                         Return dP
                                     Else
-                                        Return DateTime.FromOADate(c.get_DataExpirareDecontare(c.GetUserCurent))
+                                        Return DateTime.FromOADate(c.DataExpirareDecontare(c.GetUserCurent))
 
                                     End If
                                 Case Else
-                                    Return c.get_DataExpirareDecontare(c.GetUserCurent)
+                                    Return c.DataExpirareDecontare(c.GetUserCurent)
                             End Select
 
                         Case 14
                             Select Case tip '-DO
                                 Case "string"
-                                    If c.get_DataExpirareOfertare(c.GetUserCurent) - Today.ToOADate > 365 Then
+                                    If c.DataExpirareOfertare(c.GetUserCurent) - Today.ToOADate > 365 Then
                                         Return "niciodata"
                                     Else
-                                        Return Format(DateTime.FromOADate(c.get_DataExpirareOfertare(c.GetUserCurent)), "dd/MM/yyyy")
+                                        Return Format(DateTime.FromOADate(c.DataExpirareOfertare(c.GetUserCurent)), "dd/MM/yyyy")
 
                                     End If
                                 Case "date"
-                                    Dim d As Date = DateTime.FromOADate(c.get_DataExpirareOfertare(c.GetUserCurent))
+                                    Dim d As Date = DateTime.FromOADate(c.DataExpirareOfertare(c.GetUserCurent))
 
                                     If d.Year > AnDataPermanenta Then
                                         Dim dP As New Date(2100, 12, 31)
                                         Return dP
                                     Else
-                                        Return DateTime.FromOADate(c.get_DataExpirareOfertare(c.GetUserCurent))
+                                        Return DateTime.FromOADate(c.DataExpirareOfertare(c.GetUserCurent))
 
                                     End If
                                 Case Else
-                                    Return c.get_DataExpirareOfertare(c.GetUserCurent)
+                                    Return c.DataExpirareOfertare(c.GetUserCurent)
 
                             End Select
 
                         Case 15
                             Select Case tip '-DPM
                                 Case "string"
-                                    If c.get_DataExpirareProjectManager(c.GetUserCurent) - Today.ToOADate > 365 Then
+                                    If c.DataExpirareProjectManager(c.GetUserCurent) - Today.ToOADate > 365 Then
                                         Return "niciodata"
                                     Else
-                                        Return Format(DateTime.FromOADate(c.get_DataExpirareProjectManager(c.GetUserCurent)), "dd/MM/yyyy")
+                                        Return Format(DateTime.FromOADate(c.DataExpirareProjectManager(c.GetUserCurent)), "dd/MM/yyyy")
 
                                     End If
                                 Case "date"
-                                    Dim d As Date = DateTime.FromOADate(c.get_DataExpirareProjectManager(c.GetUserCurent))
+                                    Dim d As Date = DateTime.FromOADate(c.DataExpirareProjectManager(c.GetUserCurent))
 
                                     If d.Year > AnDataPermanenta Then
                                         Dim dP As New Date(2100, 12, 31)
                                         Return dP
                                     Else
-                                        Return DateTime.FromOADate(c.get_DataExpirareProjectManager(c.GetUserCurent))
+                                        Return DateTime.FromOADate(c.DataExpirareProjectManager(c.GetUserCurent))
 
                                     End If
                                 Case Else
-                                    Return c.get_DataExpirareProjectManager(c.GetUserCurent)
+                                    Return c.DataExpirareProjectManager(c.GetUserCurent)
                             End Select
 
                         Case 16
                             Select Case tip '-DPC
                                 Case "string"
-                                    If c.get_DataExpirareComparativ(c.GetUserCurent) - Today.ToOADate > 365 Then
+                                    If c.DataExpirareComparativ(c.GetUserCurent) - Today.ToOADate > 365 Then
                                         Return "niciodata"
                                     Else
-                                        Return Format(DateTime.FromOADate(c.get_DataExpirareComparativ(c.GetUserCurent)), "dd/MM/yyyy")
+                                        Return Format(DateTime.FromOADate(c.DataExpirareComparativ(c.GetUserCurent)), "dd/MM/yyyy")
 
                                     End If
                                 Case "date"
-                                    Dim d As Date = DateTime.FromOADate(c.get_DataExpirareComparativ(c.GetUserCurent))
+                                    Dim d As Date = DateTime.FromOADate(c.DataExpirareComparativ(c.GetUserCurent))
 
                                     If d.Year > AnDataPermanenta Then
                                         Dim dP As New Date(2100, 12, 31)
                                         Return dP
                                     Else
-                                        Return DateTime.FromOADate(c.get_DataExpirareComparativ(c.GetUserCurent))
+                                        Return DateTime.FromOADate(c.DataExpirareComparativ(c.GetUserCurent))
 
                                     End If
                                 Case Else
-                                    Return c.get_DataExpirareComparativ(c.GetUserCurent)
+                                    Return c.DataExpirareComparativ(c.GetUserCurent)
 
                             End Select
                         Case 17
                             Select Case tip '-DM
                                 Case "string"
-                                    If c.get_DataExpirareMentenanta(c.GetUserCurent) - Today.ToOADate > 365 Then
+                                    If c.DataExpirareMentenanta(c.GetUserCurent) - Today.ToOADate > 365 Then
                                         Return "niciodata"
                                     Else
-                                        Return Format(DateTime.FromOADate(c.get_DataExpirareMentenanta(c.GetUserCurent)), "dd/MM/yyyy")
+                                        Return Format(DateTime.FromOADate(c.DataExpirareMentenanta(c.GetUserCurent)), "dd/MM/yyyy")
 
                                     End If
                                 Case "date"
-                                    Return DateTime.FromOADate(c.get_DataExpirareMentenanta(c.GetUserCurent))
+                                    Return DateTime.FromOADate(c.DataExpirareMentenanta(c.GetUserCurent))
                                 Case Else
-                                    Return c.get_DataExpirareMentenanta(c.GetUserCurent)
+                                    Return c.DataExpirareMentenanta(c.GetUserCurent)
 
                             End Select
                     End Select
@@ -640,8 +640,8 @@ Partial Public Class frmFormatareCheckBox
         ' "nedefinit" is returned when there is no current user (-1) or the stored database path
         ' is empty.
         If c.GetUserCurent = -1 Then Return "nedefinit"
-        If c.get_CaleaBDserver(c.GetUserCurent) = "" Then Return "nedefinit"
-        Return c.get_CaleaBDserver(c.GetUserCurent)
+        If c.CaleaBDserver(c.GetUserCurent) = "" Then Return "nedefinit"
+        Return c.CaleaBDserver(c.GetUserCurent)
     End Function
 
 End Class

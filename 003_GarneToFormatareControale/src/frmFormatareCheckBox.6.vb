@@ -141,14 +141,14 @@ Partial Public Class frmFormatareCheckBox
                                         Else
                                             ' A valid registry entry is tagged "registrii" to set
                                             ' it apart from users read from the INI.
-                                            ch.set_NumeUser(ch.GetCountUseri - 1, "registrii")
+                                            ch.NumeUser(ch.GetCountUseri - 1) = "registrii"
                                         End If
                                 End Select
                                 ' The registry entry was appended as the last user slot. If it is
                                 ' not the user already matched on this disk, the registration
                                 ' belongs to another Windows user of this machine, so the session
                                 ' is refused.
-                                If ch.Item(ch.GetUserCurent) <> ch.Item(ch.GetCountUseri - 1) Then
+                                If ch(ch.GetUserCurent) <> ch(ch.GetCountUseri - 1) Then
                                     Dim MyFormatMessageBox As New frmFormatareMessageBox("Reporniti din nou aplicatia, si cereti cheie de inregistrare pentru acest user!" & vbNewLine & _
                                     "Daca problema persista copiati si transmiteti serviciului tehnic mesajul de mai jos: Protectie - Eroare 14", "Inregistrarea aplicatiei a fost facuta de catre alt user de pe acest sistem")
                                     MyFormatMessageBox.ShowDialog()
@@ -202,22 +202,22 @@ Partial Public Class frmFormatareCheckBox
                         ' LicentaTiparire and LicentaApp_LicentaTipar, no date check runs and the
                         ' module is allowed.
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                            If ch.Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
                                 ' This detects a clock set back. The saved "current date" is later
                                 ' than now, for example 45000.5 saved against 44990.2 now. Expiry
                                 ' dates on or after 1 Jan 2088 count as unlimited, so those
                                 ' licences skip this check.
-                                If ch.get_DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.get_DataExpirareAntemasuratoare(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
+                                If ch.DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.DataExpirareAntemasuratoare(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
                                     If afisareMesajAtentionare Then MessageBox.Show("Data sistemului dumneavoastra a fost modificata. Puteti modifica data sistemului inapoi la data initiala sau puteti face o reinregistrare a aplicatie cu noua data a sistemului.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                     Return False
                                 End If
                             End If
                         End If
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                            If ch.Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
                                 ' The comparison is >=, so the licence is expired from the exact
                                 ' moment stored as its expiry, not at the end of that day.
-                                If Now.ToOADate >= ch.get_DataExpirareAntemasuratoare(ch.GetUserCurent()) Then
+                                If Now.ToOADate >= ch.DataExpirareAntemasuratoare(ch.GetUserCurent()) Then
                                     If afisareMesajAtentionare Then MessageBox.Show(AppDisp.aplicatie(Common.TipAplicatii.SuprafetePenetranteMDM_Estimator).NumeAplicatie & " a expirat. Reinregistrati aplicatia ! ", "Modul expirat", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     Return False
                                 End If
@@ -225,8 +225,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
                     Case Common.TipAplicatii.SuprafetePenetranteMDM_Antemasuratoare
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If ch.get_DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.get_DataExpirareEstimator(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
+                            If ch.Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If ch.DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.DataExpirareEstimator(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
                                     If afisareMesajAtentionare Then MessageBox.Show("Data sistemului dumneavoastra a fost modificata. Puteti modifica data sistemului inapoi la data initiala sau puteti face o reinregistrare a aplicatie cu noua data a sistemului.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                     Return False
                                 End If
@@ -234,8 +234,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
 
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If Now.ToOADate >= ch.get_DataExpirareEstimator(ch.GetUserCurent()) Then
+                            If ch.Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If Now.ToOADate >= ch.DataExpirareEstimator(ch.GetUserCurent()) Then
                                     If afisareMesajAtentionare Then MessageBox.Show(AppDisp.aplicatie(Common.TipAplicatii.SuprafetePenetranteMDM_Antemasuratoare).NumeAplicatie & " a expirat. Reinregistrati aplicatia ! ", "Modul expirat", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     Return False
                                 End If
@@ -243,8 +243,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
                     Case Common.TipAplicatii.SuprafetePenetranteMDM_Decontare
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If ch.get_DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.get_DataExpirareDecontare(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
+                            If ch.Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If ch.DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.DataExpirareDecontare(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
                                     If afisareMesajAtentionare Then MessageBox.Show("Data sistemului dumneavoastra a fost modificata. Puteti modifica data sistemului inapoi la data initiala sau puteti face o reinregistrare a aplicatie cu noua data a sistemului.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                     Return False
                                 End If
@@ -252,8 +252,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
 
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If Now.ToOADate >= ch.get_DataExpirareDecontare(ch.GetUserCurent()) Then
+                            If ch.Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If Now.ToOADate >= ch.DataExpirareDecontare(ch.GetUserCurent()) Then
                                     If afisareMesajAtentionare Then MessageBox.Show(AppDisp.aplicatie(Common.TipAplicatii.SuprafetePenetranteMDM_Decontare).NumeAplicatie & " a expirat. Reinregistrati aplicatia ! ", "Modul expirat", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     Return False
                                 End If
@@ -261,8 +261,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
                     Case Common.TipAplicatii.SuprafetePenetranteMDM_Ofertare
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If ch.get_DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.get_DataExpirareOfertare(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
+                            If ch.Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If ch.DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.DataExpirareOfertare(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
                                     If afisareMesajAtentionare Then MessageBox.Show("Data sistemului dumneavoastra a fost modificata. Puteti modifica data sistemului inapoi la data initiala sau puteti face o reinregistrare a aplicatie cu noua data a sistemului.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                     Return False
                                 End If
@@ -270,8 +270,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
 
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If Now.ToOADate >= ch.get_DataExpirareOfertare(ch.GetUserCurent()) Then
+                            If ch.Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If Now.ToOADate >= ch.DataExpirareOfertare(ch.GetUserCurent()) Then
                                     If afisareMesajAtentionare Then MessageBox.Show(AppDisp.aplicatie(Common.TipAplicatii.SuprafetePenetranteMDM_Ofertare).NumeAplicatie & " a expirat. Reinregistrati aplicatia ! ", "Modul expirat", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     Return False
                                 End If
@@ -279,8 +279,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
                     Case Common.TipAplicatii.SuprafetePenetranteMDM_ProjectManager
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_ProjectManager_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_ProjectManager_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If ch.get_DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.get_DataExpirareProjectManager(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
+                            If ch.ProjectManager_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.ProjectManager_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If ch.DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.DataExpirareProjectManager(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
                                     If afisareMesajAtentionare Then MessageBox.Show("Data sistemului dumneavoastra a fost modificata. Puteti modifica data sistemului inapoi la data initiala sau puteti face o reinregistrare a aplicatie cu noua data a sistemului.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                     Return False
                                 End If
@@ -288,8 +288,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
 
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_ProjectManager_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_ProjectManager_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If Now.ToOADate >= ch.get_DataExpirareProjectManager(ch.GetUserCurent()) Then
+                            If ch.ProjectManager_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.ProjectManager_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If Now.ToOADate >= ch.DataExpirareProjectManager(ch.GetUserCurent()) Then
                                     If afisareMesajAtentionare Then MessageBox.Show(AppDisp.aplicatie(Common.TipAplicatii.SuprafetePenetranteMDM_ProjectManager).NumeAplicatie & " a expirat. Reinregistrati aplicatia ! ", "Modul expirat", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     Return False
                                 End If
@@ -297,8 +297,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
                     Case Common.TipAplicatii.SuprafetePenetranteMDM_Comparativ
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Comparativ_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Comparativ_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If ch.get_DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.get_DataExpirareComparativ(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
+                            If ch.Comparativ_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Comparativ_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If ch.DataCurenta(ch.GetUserCurent()) > Now.ToOADate() AndAlso ch.DataExpirareComparativ(ch.GetUserCurent()) < DataMaxima.ToOADate() Then
                                     If afisareMesajAtentionare Then MessageBox.Show("Data sistemului dumneavoastra a fost modificata. Puteti modifica data sistemului inapoi la data initiala sau puteti face o reinregistrare a aplicatie cu noua data a sistemului.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                     Return False
                                 End If
@@ -306,8 +306,8 @@ Partial Public Class frmFormatareCheckBox
                         End If
 
                         If ch.GetUserCurent() > -1 Then
-                            If ch.get_Comparativ_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Comparativ_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
-                                If Now.ToOADate >= ch.get_DataExpirareComparativ(ch.GetUserCurent()) Then
+                            If ch.Comparativ_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Comparativ_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                                If Now.ToOADate >= ch.DataExpirareComparativ(ch.GetUserCurent()) Then
                                     If afisareMesajAtentionare Then MessageBox.Show(AppDisp.aplicatie(Common.TipAplicatii.SuprafetePenetranteMDM_Comparativ).NumeAplicatie & " a expirat. Reinregistrati aplicatia ! ", "Modul expirat", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     Return False
                                 End If
@@ -333,8 +333,8 @@ Partial Public Class frmFormatareCheckBox
                         ' The days left are rounded down. Expiry 45003.0 with now 45000.75 gives
                         ' 2.25, shown as 2. An expired licence gives 0 or a negative number, which
                         ' also passes the <= 3 test.
-                        Dim ziRamase As Integer = Math.Floor((ch.get_DataExpirareAntemasuratoare(ch.GetUserCurent()) - Now.ToOADate))
-                        If ch.get_Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                        Dim ziRamase As Integer = Math.Floor((ch.DataExpirareAntemasuratoare(ch.GetUserCurent()) - Now.ToOADate))
+                        If ch.Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Antemasuratoare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
                             If ziRamase <= 3 Then
                                 If MessageBox.Show("Licenta dvs. expira in " & ziRamase & " zile. Reinregistrati aplicatia acum? ", "Confirmare", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                                     Return True
@@ -344,8 +344,8 @@ Partial Public Class frmFormatareCheckBox
                             End If
                         End If
                     Case Common.TipAplicatii.SuprafetePenetranteMDM_Antemasuratoare
-                        Dim ziRamase As Integer = Math.Floor((ch.get_DataExpirareEstimator(ch.GetUserCurent()) - Now.ToOADate))
-                        If ch.get_Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                        Dim ziRamase As Integer = Math.Floor((ch.DataExpirareEstimator(ch.GetUserCurent()) - Now.ToOADate))
+                        If ch.Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Estimator_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
                             If ziRamase <= 3 Then
                                 If MessageBox.Show("Licenta dvs. expira in " & ziRamase & " zile. Reinregistrati aplicatia acum? ", "Confirmare", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                                     Return True
@@ -355,8 +355,8 @@ Partial Public Class frmFormatareCheckBox
                             End If
                         End If
                     Case Common.TipAplicatii.SuprafetePenetranteMDM_Decontare
-                        Dim ziRamase As Integer = Math.Floor((ch.get_DataExpirareDecontare(ch.GetUserCurent()) - Now.ToOADate))
-                        If ch.get_Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                        Dim ziRamase As Integer = Math.Floor((ch.DataExpirareDecontare(ch.GetUserCurent()) - Now.ToOADate))
+                        If ch.Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Decontare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
                             If ziRamase <= 3 Then
                                 If MessageBox.Show("Licenta dvs. expira in " & ziRamase & " zile. Reinregistrati aplicatia acum? ", "Confirmare", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                                     Return True
@@ -366,8 +366,8 @@ Partial Public Class frmFormatareCheckBox
                             End If
                         End If
                     Case Common.TipAplicatii.SuprafetePenetranteMDM_Ofertare
-                        Dim ziRamase As Integer = Math.Floor((ch.get_DataExpirareOfertare(ch.GetUserCurent()) - Now.ToOADate))
-                        If ch.get_Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.get_Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
+                        Dim ziRamase As Integer = Math.Floor((ch.DataExpirareOfertare(ch.GetUserCurent()) - Now.ToOADate))
+                        If ch.Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaTiparire OrElse ch.Ofertare_Activ(ch.GetUserCurent()) = clsFormatareCelulaGrid.eTipCheieInregistrare.LicentaApp_LicentaTipar Then
                             If ziRamase <= 3 Then
                                 If MessageBox.Show("Licenta dvs. expira in " & ziRamase & " zile. Reinregistrati aplicatia acum? ", "Confirmare", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                                     Return True
@@ -532,8 +532,8 @@ Partial Public Class frmFormatareCheckBox
         chNoua = clsFormatareCelulaGrid.GetInstance
         ' The current date saved here is what the clock-set-back test in
         ' verifDataClient_DataExpirare compares against on the next start.
-        chNoua.set_DataCurenta(chNoua.GetUserCurent, Now.ToOADate())
-        chNoua.set_VariantaApp(chNoua.GetUserCurent, Varianta)
+        chNoua.DataCurenta(chNoua.GetUserCurent) = Now.ToOADate()
+        chNoua.VariantaApp(chNoua.GetUserCurent) = Varianta
 
         ' The INI is written before the registry value, and both are taken from the same
         ' current-user slot.

@@ -16,12 +16,18 @@ Partial Public Class frmFormatareCheckBox
     Private Enum HKEY_registru
         LOCAL_MACHINE = 0
         CURRENT_USER = 1
+        HKCU = CURRENT_USER
     End Enum
 
     Public Enum ScopInregistrare
         LicentaServer = 0 'program pe server
         Licente = 1
         ExpirareLicentaUSB = 2
+        ' start-up scopes set by the caller: a plain registration opens the licence page, an
+        ' expired key the expiry page, and none opens the form on no page
+        ModificaFormatari = Licente
+        cheie_HASP_expirata = ExpirareLicentaUSB
+        none = 3
     End Enum
 
     Public Enum TipCheieActivare
@@ -37,6 +43,22 @@ Partial Public Class frmFormatareCheckBox
         _4VersiuneCheieIncompatibila = 4
         _5LicentaPeServer_Alege = 5
         _6LicentaPeServer_Ocupata = 6
+        ' the caller's name for a passed check, and outcomes Protectie does not report
+        aplicatii_3_module = _2AplicatieInregistrata
+        NUL_1_module = 3
+        NUL_User = 7
+        CheiaHARD_expirata = 8
+        fantoma = 9
+    End Enum
+
+    ''' <summary>
+    ''' Package codes compared with AppDisp._CodPachet; only the professional package (12) has
+    ''' modules with expiry dates.
+    ''' </summary>
+    Public Enum TipPachet
+        Profesional_XP = 10
+        ProfesionalBIM_XP = 11
+        Profesional_9 = 12
     End Enum
 
 #Region "Date generice"

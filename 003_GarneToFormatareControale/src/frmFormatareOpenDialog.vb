@@ -13,7 +13,7 @@ Public Class frmFormatareOpenDialog
             ' Only called with exactly one selected item. The item text starts with the drive
             ' root, so the part before the first colon is the letter: "D:\ [Data]" is saved as
             ' "D:\".
-            clsFormatareCheckBox.set_regKey_GarneTo_Value("", "Locatie Folder Baze Date", lvPartitii.SelectedItems(0).Text.Substring(0, lvPartitii.SelectedItems(0).Text.IndexOf(":")) & ":\")
+            clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date") = lvPartitii.SelectedItems(0).Text.Substring(0, lvPartitii.SelectedItems(0).Text.IndexOf(":")) & ":\"
             DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         End If
