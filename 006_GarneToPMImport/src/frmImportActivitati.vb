@@ -481,7 +481,7 @@ Public Class frmImportActivitati
         di = UrmatoareaZiLucratoare(dref) 'di va fi data minima de inceput a tuturor activitatilor
         ds = AnterioaraZiLucratoare(dref) 'ds va fi data maxima de sfirsit a tuturor activitatilor
         resAdaugate = New Hashtable()
-        Dim str As String = DBUtils.ConnStringFromFile(caleDBPM)
+        DBUtils.ConnStringFromFile(caleDBPM)
 
         rDev = Me.DsReorganizareActivitati.detaliiInvObDev.Select("tip = 'O'", "SimbolObiect")
 
