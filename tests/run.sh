@@ -1,9 +1,11 @@
 #!/usr/bin/env bash
-# Builds GarneTo.sln and runs every test assembly (tests/*/bin/Debug/*.Tests.dll) with xunit's
+# Starts the test services, builds GarneTo.sln and runs every test assembly (tests/*/bin/Debug/*.Tests.dll) with xunit's
 # net48 console runner under Mono and Xvfb. Prints "N passed, N failed" last; exits 1 on a failure.
 set -u
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
+# The services the tests use: MariaDB for the error upload.
+bash tests/ErrorReporting.Tests/start-mariadb.sh || echo "MariaDB could not be started"
 dotnet build GarneTo.sln -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 out=$(mktemp -d)

@@ -208,9 +208,10 @@ Public Class frmSendEroare
         If (File.Exists(_logFile)) Then
             Dim fz As FastZip = New FastZip()
             ' Zips only the log file. The folder is the part of the path before the last backslash
-            ' and the filter is the file name, e.g. "C:\App\erori.log" gives folder "C:\App" and
-            ' filter "erori.log". A path without a backslash makes Substring(0, -1) throw.
-            fz.CreateZip(_logFile + ".zip", _logFile.Substring(0, _logFile.LastIndexOf("\")), False, _logFile.Substring(_logFile.LastIndexOf("\") + 1))
+            ' and the filter is the file name anchored at its end, e.g. "C:\App\erori.log" gives folder
+            ' "C:\App" and filter "erori.log$", which leaves out the zip being written beside it. A path
+            ' without a backslash makes Substring(0, -1) throw.
+            fz.CreateZip(_logFile + ".zip", _logFile.Substring(0, _logFile.LastIndexOf("\")), False, _logFile.Substring(_logFile.LastIndexOf("\") + 1) & "$")
             Vlog = File.ReadAllBytes(_logFile + ".zip")
             ' Both the temporary zip and the log are deleted here, before the INSERT runs, so the
             ' log is gone even when the upload below fails.
@@ -235,17 +236,17 @@ Public Class frmSendEroare
             cmd.Parameters.Add("?InfoContact", MySqlDbType.String, 255)
             cmd.Parameters.Add("?InfoSistem", MySqlDbType.String)
 
-            cmd.Parameters("CheieHard").Value = _cheie
+            cmd.Parameters("?CheieHard").Value = _cheie
             'Eroarea trebuie transmisa abia dupa ce utilizatorul apasa butonul "Trimite"
-            cmd.Parameters("Eroare").Value = "Fara eroare"
+            cmd.Parameters("?Eroare").Value = "Fara eroare"
             'Descrierea se pune intr-un textbox iar ce scrie utilizatorul sa trimite
-            cmd.Parameters("Descriere").Value = "Trimitere Log"
+            cmd.Parameters("?Descriere").Value = "Trimitere Log"
             'Versiunea trebuie sa vina ca parametru la initializarea clasei
-            cmd.Parameters("Versiune").Value = _versiune
-            cmd.Parameters("Log").Value = Vlog
-            cmd.Parameters("Ini").Value = vIni
+            cmd.Parameters("?Versiune").Value = _versiune
+            cmd.Parameters("?Log").Value = Vlog
+            cmd.Parameters("?Ini").Value = vIni
             'Persoana de contact poate fi furtizata ca parametru
-            cmd.Parameters("InfoSistem").Value = GetSystemInfos()
+            cmd.Parameters("?InfoSistem").Value = GetSystemInfos()
 
             cmd.ExecuteNonQuery()
             MsgBox("Fisierul log a fost trimis!")
@@ -272,7 +273,7 @@ Public Class frmSendEroare
 
         If (File.Exists(_logFile)) Then
             Dim fz As FastZip = New FastZip()
-            fz.CreateZip(_logFile + ".zip", _logFile.Substring(0, _logFile.LastIndexOf("\")), False, _logFile.Substring(_logFile.LastIndexOf("\") + 1))
+            fz.CreateZip(_logFile + ".zip", _logFile.Substring(0, _logFile.LastIndexOf("\")), False, _logFile.Substring(_logFile.LastIndexOf("\") + 1) & "$")
             Vlog = File.ReadAllBytes(_logFile + ".zip")
             File.Delete(_logFile + ".zip")
             ' As in SendLog, the log is deleted before the INSERT is attempted.
@@ -296,17 +297,17 @@ Public Class frmSendEroare
             Me.MySqlCommand1.Parameters.Add("?InfoContact", MySqlDbType.String, 255)
             Me.MySqlCommand1.Parameters.Add("?InfoSistem", MySqlDbType.String)
 
-            Me.MySqlCommand1.Parameters("CheieHard").Value = _cheie
+            Me.MySqlCommand1.Parameters("?CheieHard").Value = _cheie
             ' In grid mode txtEroare is never filled, so Eroare is sent as an empty string and the
             ' grid contents are not uploaded.
-            Me.MySqlCommand1.Parameters("Eroare").Value = Me.txtEroare.Text
-            Me.MySqlCommand1.Parameters("Descriere").Value = Me.txtDescriere.Text
-            Me.MySqlCommand1.Parameters("Versiune").Value = Me.txtVersiune.Text
-            Me.MySqlCommand1.Parameters("Log").Value = Vlog
-            Me.MySqlCommand1.Parameters("Ini").Value = vIni
+            Me.MySqlCommand1.Parameters("?Eroare").Value = Me.txtEroare.Text
+            Me.MySqlCommand1.Parameters("?Descriere").Value = Me.txtDescriere.Text
+            Me.MySqlCommand1.Parameters("?Versiune").Value = Me.txtVersiune.Text
+            Me.MySqlCommand1.Parameters("?Log").Value = Vlog
+            Me.MySqlCommand1.Parameters("?Ini").Value = vIni
             ' Sent as "firm, person". With both fields blank it is just ", ".
-            Me.MySqlCommand1.Parameters("InfoContact").Value = txtFirma.Text & ", " & txtPers.Text
-            Me.MySqlCommand1.Parameters("InfoSistem").Value = GetSystemInfos()
+            Me.MySqlCommand1.Parameters("?InfoContact").Value = txtFirma.Text & ", " & txtPers.Text
+            Me.MySqlCommand1.Parameters("?InfoSistem").Value = GetSystemInfos()
 
             Me.MySqlCommand1.ExecuteNonQuery()
             MsgBox("Eroarea a fost trimisa!")
