@@ -1,19 +1,23 @@
 #!/usr/bin/env bash
-# Starts the test services, builds GarneTo.sln and runs every test assembly (tests/*/bin/Debug/*.Tests.dll) with xunit's
-# net48 console runner under Mono and Xvfb. Prints "N passed, N failed" last; exits 1 on a failure.
+# Starts the test services, builds GarneTo.sln and runs every test assembly
+# (tests/*/bin/Debug/*.Tests.dll) with xunit's net48 console runner under Mono, on one Xvfb display.
+# Prints "N passed, N failed" last; exits 1 on a failure.
 set -u
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
-# The services the tests use: MariaDB for the error upload.
-bash tests/ErrorReporting.Tests/start-mariadb.sh || echo "MariaDB could not be started"
-dotnet build GarneTo.sln -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
+if [ "${1:-}" != "--inner" ]; then
+  # The services the tests use: MariaDB for the error upload.
+  bash tests/ErrorReporting.Tests/start-mariadb.sh || echo "MariaDB could not be started"
+  dotnet build GarneTo.sln -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
+  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" --inner
+fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 out=$(mktemp -d)
 passed=0; failed=0
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   [ -e "$dll" ] || continue
   name=$(basename "$dll" .dll)
-  (cd "$(dirname "$dll")" && timeout 900 xvfb-run -a mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
+  (cd "$(dirname "$dll")" && timeout 900 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
   if [ -s "$out/$name.xml" ]; then
     read p f < <(python3 -c "import sys,xml.etree.ElementTree as E;a=E.parse(sys.argv[1]).getroot().find('assembly');print(a.get('passed'),int(a.get('failed'))+int(a.get('errors') or 0))" "$out/$name.xml")
   else
