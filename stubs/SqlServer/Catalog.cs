@@ -1,0 +1,387 @@
+// Stand-in for SQL Server: the databases and their objects. Each database is one SQLite file
+// (data folder/<name>.sqlite, or the .mdf path it was attached from; the list is in
+// data folder/databases.txt). Procedures, functions, triggers and views keep their T-SQL text in
+// the table __modules of their database; sysobjects, syscolumns, sys.* and INFORMATION_SCHEMA.*
+// are temp views over sqlite_master and __modules.
+using System;
+using System.Collections.Generic;
+using System.IO;
+using System.Linq;
+using Microsoft.Data.Sqlite;
+
+namespace SqlServerStandIn
+{
+    public class Catalog
+    {
+        readonly Session _s;
+        public Catalog(Session s) { _s = s; }
+
+        // ------------------------------------------------------------------ database registry
+
+        static string RegistryFile(Server sv) => Path.Combine(sv.DataFolder, "databases.txt");
+
+        public static Dictionary<string, string> Databases(Server sv)
+        {
+            var d = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+            lock (sv.CatalogLock)
+            {
+                if (File.Exists(RegistryFile(sv)))
+                    foreach (var line in File.ReadAllLines(RegistryFile(sv)))
+                    {
+                        var p = line.Split('\t');
+                        if (p.Length == 2) d[p[0]] = p[1];
+                    }
+                if (!d.ContainsKey("master")) d["master"] = sv.DatabaseFile("master");
+                if (!d.ContainsKey("tempdb")) d["tempdb"] = sv.DatabaseFile("tempdb");
+            }
+            return d;
+        }
+
+        public static void SaveDatabases(Server sv, Dictionary<string, string> d)
+        {
+            lock (sv.CatalogLock)
+                File.WriteAllLines(RegistryFile(sv), d.Select(kv => kv.Key + "\t" + kv.Value));
+        }
+
+        public static string DatabaseFile(Server sv, string name)
+        {
+            var d = Databases(sv);
+            return d.TryGetValue(name, out var f) ? f : null;
+        }
+
+        public static string CanonicalName(Server sv, string name) => Databases(sv).Keys.FirstOrDefault(k => k.Equals(name, StringComparison.OrdinalIgnoreCase)) ?? name;
+
+        /// <summary>A Windows path the program names, as a path here.</summary>
+        public static string LocalPath(string p)
+        {
+            if (p == null) return null;
+            p = p.Replace('\\', '/');
+            if (p.Length >= 2 && p[1] == ':') p = p.Substring(2);
+            return p;
+        }
+
+        public static SqliteConnection Open(Server sv, string file)
+        {
+            var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file, Mode = SqliteOpenMode.ReadWriteCreate, Pooling = false }.ToString());
+            c.Open();
+            Values.Register(c);
+            using (var cmd = c.CreateCommand())
+            {
+                cmd.CommandText = "PRAGMA busy_timeout = 30000; PRAGMA journal_mode = WAL; PRAGMA foreign_keys = OFF; PRAGMA recursive_triggers = OFF; " +
+                                  "CREATE TABLE IF NOT EXISTS main.__modules (name TEXT PRIMARY KEY COLLATE NOCASE, type TEXT, parent TEXT COLLATE NOCASE, definition TEXT, disabled INTEGER DEFAULT 0, created TEXT); " +
+                                  "CREATE TABLE IF NOT EXISTS main.__pknames (tbl TEXT PRIMARY KEY COLLATE NOCASE, name TEXT);";
+                cmd.ExecuteNonQuery();
+            }
+            return c;
+        }
+
+        // ------------------------------------------------------------------ catalog views
+
+        public void Init()
+        {
+            const string userTables = "SELECT name FROM main.sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite%' AND name NOT LIKE '\\_\\_%' ESCAPE '\\'";
+            string objects =
+                "SELECT name, tsql_objid(name) AS object_id, 'U' AS type, 'USER_TABLE' AS type_desc, 0 AS parent_object_id, NULL AS definition FROM (" + userTables + ") " +
+                "UNION ALL SELECT name, tsql_objid(name), 'V', 'VIEW', 0, NULL FROM main.sqlite_master WHERE type = 'view' " +
+                "UNION ALL SELECT name, tsql_objid(name), type, CASE type WHEN 'P' THEN 'SQL_STORED_PROCEDURE' WHEN 'FN' THEN 'SQL_SCALAR_FUNCTION' WHEN 'IF' THEN 'SQL_INLINE_TABLE_VALUED_FUNCTION' WHEN 'TF' THEN 'SQL_TABLE_VALUED_FUNCTION' WHEN 'TR' THEN 'SQL_TRIGGER' ELSE type END, " +
+                "   CASE WHEN parent IS NULL THEN 0 ELSE tsql_objid(parent) END, definition FROM main.__modules WHERE type <> 'V' " +
+                "UNION ALL SELECT ifnull(p.name, 'PK_' || t.name), tsql_objid(ifnull(p.name, 'PK_' || t.name)), 'PK', 'PRIMARY_KEY_CONSTRAINT', tsql_objid(t.name), NULL " +
+                "   FROM (" + userTables + ") t LEFT JOIN main.__pknames p ON p.tbl = t.name WHERE EXISTS (SELECT 1 FROM pragma_table_info(t.name) WHERE pk > 0)";
+            string columns =
+                "SELECT tsql_objid(m.name) AS object_id, m.name AS table_name, c.name AS name, c.cid + 1 AS column_id, c.type AS decl, CASE WHEN c.\"notnull\" = 1 OR c.pk > 0 THEN 0 ELSE 1 END AS is_nullable, " +
+                " c.dflt_value AS dflt, c.pk AS pk, CASE WHEN c.pk = 1 AND upper(c.type) = 'INTEGER' AND m.sql LIKE '%AUTOINCREMENT%' THEN 1 ELSE 0 END AS is_identity, m.type AS ttype " +
+                " FROM main.sqlite_master m JOIN pragma_table_info(m.name) c WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%' AND m.name NOT LIKE '\\_\\_%' ESCAPE '\\'";
+            var views = new Dictionary<string, string>
+            {
+                ["sys.objects"] = "SELECT name, object_id, 1 AS schema_id, parent_object_id, type, type_desc, '2000-01-01 00:00:00.000' AS create_date, '2000-01-01 00:00:00.000' AS modify_date, 0 AS is_ms_shipped FROM (" + objects + ")",
+                ["sys.all_objects"] = "SELECT * FROM \"sys.objects\"",
+                ["sysobjects"] = "SELECT name, object_id AS id, type AS xtype, type, 1 AS uid, parent_object_id AS parent_obj, '2000-01-01 00:00:00.000' AS crdate, 0 AS status, 0 AS category FROM (" + objects + ")",
+                ["sys.tables"] = "SELECT name, object_id, 1 AS schema_id, 'U' AS type, 'USER_TABLE' AS type_desc, 0 AS is_ms_shipped FROM (" + objects + ") WHERE type = 'U'",
+                ["sys.views"] = "SELECT name, object_id, 1 AS schema_id, 'V' AS type FROM (" + objects + ") WHERE type = 'V'",
+                ["sys.procedures"] = "SELECT name, object_id, 1 AS schema_id, 'P' AS type FROM (" + objects + ") WHERE type = 'P'",
+                ["sys.triggers"] = "SELECT m.name, tsql_objid(m.name) AS object_id, tsql_objid(m.parent) AS parent_id, m.disabled AS is_disabled, 0 AS is_instead_of_trigger, 'TR' AS type FROM main.__modules m WHERE m.type = 'TR'",
+                ["sys.sql_modules"] = "SELECT tsql_objid(name) AS object_id, definition FROM main.__modules",
+                ["sys.schemas"] = "SELECT 'dbo' AS name, 1 AS schema_id",
+                ["sys.columns"] = "SELECT object_id, name, column_id, tsql_typeid(decl) AS system_type_id, tsql_typeid(decl) AS user_type_id, ifnull(tsql_typebytes(decl), 0) AS max_length, ifnull(tsql_typeprec(decl), 0) AS precision, ifnull(tsql_typescale(decl), 0) AS scale, is_nullable, is_identity, 0 AS is_computed, 0 AS default_object_id FROM (" + columns + ")",
+                ["sys.all_columns"] = "SELECT * FROM \"sys.columns\"",
+                ["syscolumns"] = "SELECT object_id AS id, name, column_id AS colid, tsql_typeid(decl) AS xtype, tsql_typeid(decl) AS type, ifnull(tsql_typebytes(decl), 0) AS length, ifnull(tsql_typeprec(decl), 0) AS prec, ifnull(tsql_typescale(decl), 0) AS scale, is_nullable AS isnullable FROM (" + columns + ")",
+                ["sys.types"] = "SELECT column1 AS name, column2 AS system_type_id, column2 AS user_type_id FROM (VALUES ('int',56),('bigint',127),('smallint',52),('tinyint',48),('bit',104),('decimal',106),('numeric',108),('money',60),('float',62),('real',59),('datetime',61),('smalldatetime',58),('date',40),('char',175),('varchar',167),('nchar',239),('nvarchar',231),('text',35),('ntext',99),('binary',173),('varbinary',165),('image',34),('uniqueidentifier',36))",
+                ["systypes"] = "SELECT name, system_type_id AS xtype, system_type_id AS xusertype FROM \"sys.types\"",
+                ["sys.indexes"] = "SELECT o.parent_object_id AS object_id, o.name, 1 AS index_id, 1 AS is_primary_key, 1 AS is_unique, 'CLUSTERED' AS type_desc FROM (" + objects + ") o WHERE o.type = 'PK' " +
+                                  "UNION ALL SELECT tsql_objid(i.tbl_name), i.name, 2, 0, CASE WHEN i.sql LIKE 'CREATE UNIQUE%' THEN 1 ELSE 0 END, 'NONCLUSTERED' FROM main.sqlite_master i WHERE i.type = 'index' AND i.sql IS NOT NULL",
+                ["sysindexes"] = "SELECT object_id AS id, name, index_id AS indid FROM \"sys.indexes\"",
+                ["sys.key_constraints"] = "SELECT name, object_id, parent_object_id, 'PK' AS type FROM (" + objects + ") WHERE type = 'PK'",
+                ["sys.foreign_keys"] = "SELECT NULL AS name, NULL AS object_id, NULL AS parent_object_id, NULL AS referenced_object_id, NULL AS type, 0 AS is_disabled WHERE 0",
+                ["sys.foreign_key_columns"] = "SELECT NULL AS constraint_object_id, NULL AS parent_object_id, NULL AS parent_column_id, NULL AS referenced_object_id, NULL AS referenced_column_id WHERE 0",
+                ["sys.server_principals"] = "SELECT 'sa' AS name, 1 AS principal_id, 'S' AS type, 'SQL_LOGIN' AS type_desc, 0 AS is_disabled",
+                ["sys.sql_logins"] = "SELECT 'sa' AS name, 1 AS principal_id, 'S' AS type, 'SQL_LOGIN' AS type_desc, 0 AS is_disabled",
+                ["sys.default_constraints"] = "SELECT 'DF_' || table_name || '_' || name AS name, tsql_objid('DF_' || table_name || '_' || name) AS object_id, object_id AS parent_object_id, column_id AS parent_column_id, '(' || dflt || ')' AS definition FROM (" + columns + ") WHERE dflt IS NOT NULL",
+                ["sys.check_constraints"] = "SELECT NULL AS name, NULL AS object_id, NULL AS parent_object_id WHERE 0",
+                ["sys.sysprocesses"] = "SELECT 51 AS spid, 'dbo' AS loginame, 5 AS dbid",
+                ["INFORMATION_SCHEMA.TABLES"] = "SELECT '" + _s.Database.Replace("'", "''") + "' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'U' THEN 'BASE TABLE' ELSE 'VIEW' END AS TABLE_TYPE FROM (" + objects + ") WHERE type IN ('U','V')",
+                ["INFORMATION_SCHEMA.VIEWS"] = "SELECT '" + _s.Database.Replace("'", "''") + "' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, m.definition AS VIEW_DEFINITION FROM main.__modules m WHERE type = 'V'",
+                ["INFORMATION_SCHEMA.COLUMNS"] = "SELECT '" + _s.Database.Replace("'", "''") + "' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, table_name AS TABLE_NAME, name AS COLUMN_NAME, column_id AS ORDINAL_POSITION, dflt AS COLUMN_DEFAULT, CASE is_nullable WHEN 1 THEN 'YES' ELSE 'NO' END AS IS_NULLABLE, tsql_typename(decl) AS DATA_TYPE, tsql_typelen(decl) AS CHARACTER_MAXIMUM_LENGTH, tsql_typelen(decl) AS CHARACTER_OCTET_LENGTH, tsql_typeprec(decl) AS NUMERIC_PRECISION, tsql_typescale(decl) AS NUMERIC_SCALE, NULL AS COLLATION_NAME FROM (" + columns + ")",
+                ["INFORMATION_SCHEMA.ROUTINES"] = "SELECT '" + _s.Database.Replace("'", "''") + "' AS ROUTINE_CATALOG, 'dbo' AS ROUTINE_SCHEMA, name AS ROUTINE_NAME, name AS SPECIFIC_NAME, CASE type WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE, definition AS ROUTINE_DEFINITION, created AS CREATED, created AS LAST_ALTERED FROM main.__modules WHERE type IN ('P','FN','IF','TF')",
+                ["INFORMATION_SCHEMA.TABLE_CONSTRAINTS"] = "SELECT '" + _s.Database.Replace("'", "''") + "' AS CONSTRAINT_CATALOG, 'dbo' AS CONSTRAINT_SCHEMA, o.name AS CONSTRAINT_NAME, 'dbo' AS TABLE_SCHEMA, t.name AS TABLE_NAME, 'PRIMARY KEY' AS CONSTRAINT_TYPE FROM (" + objects + ") o JOIN (" + objects + ") t ON t.object_id = o.parent_object_id AND t.type = 'U' WHERE o.type = 'PK'",
+                ["INFORMATION_SCHEMA.KEY_COLUMN_USAGE"] = "SELECT ifnull(p.name, 'PK_' || c.table_name) AS CONSTRAINT_NAME, 'dbo' AS TABLE_SCHEMA, c.table_name AS TABLE_NAME, c.name AS COLUMN_NAME, c.pk AS ORDINAL_POSITION FROM (" + columns + ") c LEFT JOIN main.__pknames p ON p.tbl = c.table_name WHERE c.pk > 0",
+                ["INFORMATION_SCHEMA.PARAMETERS"] = "SELECT NULL AS SPECIFIC_NAME, NULL AS PARAMETER_NAME WHERE 0",
+                ["INFORMATION_SCHEMA.SCHEMATA"] = "SELECT '" + _s.Database.Replace("'", "''") + "' AS CATALOG_NAME, 'dbo' AS SCHEMA_NAME",
+            };
+            var sb = new System.Text.StringBuilder();
+            foreach (var kv in views) sb.Append("CREATE TEMP VIEW IF NOT EXISTS ").Append(Translator.Quote(kv.Key)).Append(" AS ").Append(kv.Value).Append(";\n");
+            sb.Append("CREATE TEMP TABLE IF NOT EXISTS \"sys.databases\" (name TEXT COLLATE NOCASE, database_id INTEGER, state INTEGER, state_desc TEXT, create_date TEXT, compatibility_level INTEGER, physical_name TEXT);\n");
+            sb.Append("CREATE TEMP VIEW IF NOT EXISTS \"sys.master_files\" AS SELECT database_id, name, physical_name, 'ROWS' AS type_desc, 0 AS type FROM \"sys.databases\";\n");
+            sb.Append("CREATE TEMP VIEW IF NOT EXISTS \"sys.database_files\" AS SELECT 1 AS file_id, name, physical_name, 0 AS type, 'ROWS' AS type_desc FROM \"sys.databases\" WHERE name = '" + _s.Database.Replace("'", "''") + "';\n");
+            sb.Append("CREATE TEMP VIEW IF NOT EXISTS \"sys.sysdatabases\" AS SELECT name, database_id AS dbid, physical_name AS filename FROM \"sys.databases\";\n");
+            _s.Exec(sb.ToString());
+            foreach (var fn in Modules("FN")) RegisterFunction(fn);
+        }
+
+        /// <summary>Refreshes what a catalog view reads that is not in the database file.</summary>
+        public void Prepare(string view)
+        {
+            if (!view.Equals("sys.databases", StringComparison.OrdinalIgnoreCase) && !view.Equals("sys.master_files", StringComparison.OrdinalIgnoreCase) &&
+                !view.Equals("sys.sysdatabases", StringComparison.OrdinalIgnoreCase) && !view.Equals("sys.database_files", StringComparison.OrdinalIgnoreCase)) return;
+            _s.Exec("DELETE FROM temp.\"sys.databases\"");
+            int id = 1;
+            foreach (var kv in Databases(_s.Server))
+            {
+                using var c = _s.Conn.CreateCommand();
+                c.CommandText = "INSERT INTO temp.\"sys.databases\" VALUES (@n, @i, 0, 'ONLINE', '2000-01-01 00:00:00.000', 150, @p)";
+                c.Parameters.AddWithValue("@n", kv.Key); c.Parameters.AddWithValue("@i", id++); c.Parameters.AddWithValue("@p", kv.Value);
+                c.ExecuteNonQuery();
+            }
+        }
+
+        // ------------------------------------------------------------------ objects
+
+        public string Module(string name, string type)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT definition FROM main.__modules WHERE name = @n AND type = @t";
+            c.Parameters.AddWithValue("@n", name); c.Parameters.AddWithValue("@t", type);
+            return c.ExecuteScalar() as string;
+        }
+
+        public string ModuleType(string name)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT type FROM main.__modules WHERE name = @n";
+            c.Parameters.AddWithValue("@n", name);
+            return c.ExecuteScalar() as string;
+        }
+
+        public List<string> Modules(string type)
+        {
+            var l = new List<string>();
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT name FROM main.__modules WHERE type = @t";
+            c.Parameters.AddWithValue("@t", type);
+            using var r = c.ExecuteReader();
+            while (r.Read()) l.Add(r.GetString(0));
+            return l;
+        }
+
+        public void SaveModule(string name, string type, string parent, string text)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "INSERT OR REPLACE INTO main.__modules (name, type, parent, definition, disabled, created) VALUES (@n, @t, @p, @d, 0, @c)";
+            c.Parameters.AddWithValue("@n", name); c.Parameters.AddWithValue("@t", type); c.Parameters.AddWithValue("@p", (object)parent ?? DBNull.Value);
+            c.Parameters.AddWithValue("@d", text); c.Parameters.AddWithValue("@c", DateTime.Now.ToString(Values.DateFormat));
+            c.ExecuteNonQuery();
+            if (type == "FN") RegisterFunction(name);
+        }
+
+        public bool DropModule(string name, string type)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "DELETE FROM main.__modules WHERE name = @n" + (type != null ? " AND type = @t" : "");
+            c.Parameters.AddWithValue("@n", name); if (type != null) c.Parameters.AddWithValue("@t", type);
+            return c.ExecuteNonQuery() > 0;
+        }
+
+        public void SetTriggerDisabled(string table, string name, bool disabled)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "UPDATE main.__modules SET disabled = @d WHERE type = 'TR' AND " + (name != null ? "name = @n" : "parent = @p");
+            c.Parameters.AddWithValue("@d", disabled ? 1 : 0);
+            if (name != null) c.Parameters.AddWithValue("@n", name); else c.Parameters.AddWithValue("@p", table);
+            c.ExecuteNonQuery();
+        }
+
+        /// <summary>Enabled triggers on a table: name, the actions they fire on, text.</summary>
+        public List<(string, string, string)> Triggers(string table)
+        {
+            var l = new List<(string, string, string)>();
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT name, definition FROM main.__modules WHERE type = 'TR' AND parent = @p AND disabled = 0 ORDER BY created";
+            c.Parameters.AddWithValue("@p", table);
+            using var r = c.ExecuteReader();
+            while (r.Read())
+            {
+                string text = r.GetString(1);
+                var frag = _s.Parse(text);
+                var ts = ((Microsoft.SqlServer.TransactSql.ScriptDom.TSqlScript)frag).Batches.SelectMany(b => b.Statements).OfType<Microsoft.SqlServer.TransactSql.ScriptDom.TriggerStatementBody>().FirstOrDefault();
+                if (ts == null) continue;
+                string kinds = string.Join(",", ts.TriggerActions.Select(a => a.TriggerActionType.ToString().ToUpperInvariant()));
+                l.Add((r.GetString(0), kinds, text));
+            }
+            return l;
+        }
+
+        public bool HasIdentity(string table)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT sql FROM sqlite_master WHERE type = 'table' AND name = @n UNION ALL SELECT sql FROM sqlite_temp_master WHERE type = 'table' AND name = @n";
+            c.Parameters.AddWithValue("@n", table);
+            return (c.ExecuteScalar() as string)?.Contains("AUTOINCREMENT") == true;
+        }
+
+        /// <summary>Declared column types of a table (temp tables too).</summary>
+        public Dictionary<string, SqlType> ColumnTypes(string table)
+        {
+            var d = new Dictionary<string, SqlType>(StringComparer.OrdinalIgnoreCase);
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT name, type FROM pragma_table_info(@t)";
+            c.Parameters.AddWithValue("@t", table);
+            using var r = c.ExecuteReader();
+            while (r.Read()) { var t = SqlType.FromName(r.GetString(1)); if (t != null) d[r.GetString(0)] = t; }
+            return d;
+        }
+
+        public List<string> ColumnNames(string table)
+        {
+            var l = new List<string>();
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT name FROM pragma_table_info(@t)";
+            c.Parameters.AddWithValue("@t", table);
+            using var r = c.ExecuteReader();
+            while (r.Read()) l.Add(r.GetString(0));
+            return l;
+        }
+
+        public class ColInfo { public string Name, Type, Default; public bool NotNull; public int Pk; public bool Identity; }
+
+        public List<ColInfo> Columns(string table)
+        {
+            var l = new List<ColInfo>();
+            string sql;
+            using (var c0 = _s.Conn.CreateCommand())
+            {
+                c0.CommandText = "SELECT sql FROM main.sqlite_master WHERE type = 'table' AND name = @n";
+                c0.Parameters.AddWithValue("@n", table);
+                sql = c0.ExecuteScalar() as string;
+            }
+            if (sql == null) throw new SqlError(4902, "Cannot find the object \"" + table + "\" because it does not exist or you do not have permissions.");
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT name, type, \"notnull\", dflt_value, pk FROM pragma_table_info(@t)";
+            c.Parameters.AddWithValue("@t", table);
+            using var r = c.ExecuteReader();
+            while (r.Read())
+            {
+                var ci = new ColInfo { Name = r.GetString(0), Type = r.GetString(1), NotNull = r.GetInt64(2) == 1, Default = r.IsDBNull(3) ? null : r.GetString(3), Pk = (int)r.GetInt64(4) };
+                ci.Identity = ci.Pk == 1 && ci.Type.Equals("INTEGER", StringComparison.OrdinalIgnoreCase) && sql.Contains("AUTOINCREMENT");
+                l.Add(ci);
+            }
+            return l;
+        }
+
+        /// <summary>Builds the table anew with changed columns (SQLite's way to ALTER a column or key).</summary>
+        public void Rebuild(string table, List<ColInfo> cols, Dictionary<string, string> copyFrom)
+        {
+            var indexes = new List<string>();
+            using (var c = _s.Conn.CreateCommand())
+            {
+                c.CommandText = "SELECT sql FROM main.sqlite_master WHERE type = 'index' AND tbl_name = @t AND sql IS NOT NULL";
+                c.Parameters.AddWithValue("@t", table);
+                using var r = c.ExecuteReader();
+                while (r.Read()) indexes.Add(r.GetString(0));
+            }
+            var pk = cols.Where(c => c.Pk > 0 && !c.Identity).OrderBy(c => c.Pk).Select(c => Translator.Quote(c.Name)).ToList();
+            var defs = cols.Select(c =>
+            {
+                if (c.Identity) return Translator.Quote(c.Name) + " INTEGER PRIMARY KEY AUTOINCREMENT";
+                var st = SqlType.FromName(c.Type);
+                return Translator.Quote(c.Name) + " " + c.Type + (st?.Kind == SqlKind.NVarChar ? " COLLATE NOCASE" : "") + (c.NotNull ? " NOT NULL" : "") + (c.Default != null ? " DEFAULT (" + c.Default + ")" : "");
+            }).ToList();
+            if (pk.Count > 0 && !cols.Any(c => c.Identity)) defs.Add("PRIMARY KEY (" + string.Join(", ", pk) + ")");
+            else if (pk.Count > 0) defs.Add("UNIQUE (" + string.Join(", ", pk) + ")");
+            string tmp = "__rebuild_" + table;
+            var target = string.Join(", ", cols.Where(c => copyFrom.ContainsKey(c.Name)).Select(c => Translator.Quote(c.Name)));
+            var source = string.Join(", ", cols.Where(c => copyFrom.ContainsKey(c.Name)).Select(c => copyFrom[c.Name]));
+            _s.Exec("PRAGMA legacy_alter_table = ON");
+            try
+            {
+                _s.Exec("CREATE TABLE main." + Translator.Quote(tmp) + " (" + string.Join(", ", defs) + ")");
+                if (target.Length > 0) _s.Exec("INSERT INTO main." + Translator.Quote(tmp) + " (" + target + ") SELECT " + source + " FROM main." + Translator.Quote(table));
+                _s.Exec("DROP TABLE main." + Translator.Quote(table));
+                _s.Exec("ALTER TABLE main." + Translator.Quote(tmp) + " RENAME TO " + Translator.Quote(table));
+                foreach (var ix in indexes) try { _s.Exec(ix); } catch (SqlError) { }
+            }
+            finally { _s.Exec("PRAGMA legacy_alter_table = OFF"); }
+        }
+
+        public void SetPkName(string table, string name)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = name == null ? "DELETE FROM main.__pknames WHERE tbl = @t" : "INSERT OR REPLACE INTO main.__pknames VALUES (@t, @n)";
+            c.Parameters.AddWithValue("@t", table); if (name != null) c.Parameters.AddWithValue("@n", name);
+            c.ExecuteNonQuery();
+        }
+
+        public string PkName(string table)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT name FROM main.__pknames WHERE tbl = @t";
+            c.Parameters.AddWithValue("@t", table);
+            return (c.ExecuteScalar() as string) ?? "PK_" + table;
+        }
+
+        /// <summary>OBJECT_ID('name'[, 'type']).</summary>
+        public long? ObjectId(string name, string type)
+        {
+            if (name == null) return null;
+            var parts = name.Split('.').Select(Translator.Unquote).ToList();
+            string baseName = parts.Last();
+            using var c = _s.Conn.CreateCommand();
+            if (baseName.StartsWith("#"))
+            {
+                c.CommandText = "SELECT count(*) FROM sqlite_temp_master WHERE type = 'table' AND name = @n";
+                c.Parameters.AddWithValue("@n", baseName);
+                return Convert.ToInt64(c.ExecuteScalar()) > 0 ? Values.ObjectId(baseName) : (long?)null;
+            }
+            c.CommandText = "SELECT type FROM \"sys.objects\" WHERE name = @n";
+            c.Parameters.AddWithValue("@n", baseName);
+            var t = c.ExecuteScalar() as string;
+            if (t == null) return null;
+            if (type != null)
+            {
+                type = type.Trim().ToUpperInvariant();
+                if (type != t && !(type == "FN" && (t == "IF" || t == "TF"))) return null;
+            }
+            return Values.ObjectId(baseName);
+        }
+
+        public long? ColumnLength(string table, string column)
+        {
+            if (table == null || column == null) return null;
+            table = Translator.Unquote(table.Split('.').Last());
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT max_length FROM \"sys.columns\" WHERE object_id = tsql_objid(@t) AND name = @c";
+            c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@c", column);
+            var v = c.ExecuteScalar();
+            return v == null || v is DBNull ? (long?)null : Convert.ToInt64(v);
+        }
+
+        readonly HashSet<string> _registered = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+
+        /// <summary>Makes a T-SQL scalar function callable from SQLite.</summary>
+        public void RegisterFunction(string name)
+        {
+            if (_registered.Contains(name)) return;
+            var s = _s;
+            _s.Conn.CreateFunction<object>(name, (object[] args) => s.CallScalarFunction(name, args), false);
+            _registered.Add(name);
+        }
+    }
+}

@@ -1,0 +1,1189 @@
+// Stand-in for SQL Server: one client session. Parses each batch with ScriptDom, runs T-SQL's
+// procedural statements itself (DECLARE, SET, IF, WHILE, BEGIN/END, RETURN, EXEC, cursors,
+// transactions, procedures, functions, triggers) and hands each query to SQLite through the
+// Translator. One SQLite file per database (see Catalog.cs).
+using System;
+using System.Collections.Generic;
+using System.IO;
+using System.Linq;
+using System.Text;
+using Microsoft.Data.Sqlite;
+using Microsoft.SqlServer.TransactSql.ScriptDom;
+
+namespace SqlServerStandIn
+{
+    public class Var
+    {
+        public SqlType Type;
+        public object Value;  // as SQLite stores it
+    }
+
+    public class Frame
+    {
+        public readonly Dictionary<string, Var> Vars = new Dictionary<string, Var>(StringComparer.OrdinalIgnoreCase);
+        public readonly Dictionary<string, string> Tables = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+        public readonly Dictionary<string, Cursor> Cursors = new Dictionary<string, Cursor>(StringComparer.OrdinalIgnoreCase);
+        public string Proc;
+        public int ReturnValue;
+        public bool IsFunction;
+        public object Result;
+        /// <summary>#tables made inside a procedure: dropped when it ends.</summary>
+        public readonly List<string> TempTables = new List<string>();
+
+        public SqlType TypeOf(string name) => Vars.TryGetValue(name, out var v) ? v.Type : null;
+        public object Get(string name) => Vars.TryGetValue(name, out var v) ? v.Value : null;
+        public void Declare(string name, SqlType t, object value = null) => Vars[name] = new Var { Type = t, Value = Values.ToType(t, value) };
+        public void Set(string name, object value)
+        {
+            if (!Vars.TryGetValue(name, out var v)) throw new SqlError(137, "Must declare the scalar variable \"" + name + "\".", 15);
+            v.Value = Values.ToType(v.Type, value);
+        }
+    }
+
+    public class Cursor
+    {
+        public string Select;
+        public SelectStatement Statement;
+        public List<object[]> Rows;
+        public int Pos = -1;
+    }
+
+    enum Flow { Next, Break, Continue, Return, Goto }
+
+    public class Session : IDisposable
+    {
+        public readonly Server Server;
+        public readonly string User, App;
+        public string Database { get; private set; }
+        public string LoginDatabase;
+        public SqliteConnection Conn;
+        public Catalog Catalog;
+        public bool NoCount;
+        public bool FmtOnly;
+        string _bulkTable;
+        public int TranCount;
+        long _tranId;
+        long? _identity;
+        long _rowCount;
+        int _fetchStatus = -1;
+        int _error;
+        TdsConnection.Output _out;
+        int _depth;
+        readonly HashSet<string> _attached = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+        static readonly Dictionary<string, TSqlFragment> ParseCache = new Dictionary<string, TSqlFragment>();
+        static long _nextTran = 1;
+
+        public Session(Server s, string user, string app) { Server = s; User = string.IsNullOrEmpty(user) ? "dbo" : user; App = app; }
+
+        public void Dispose()
+        {
+            try { if (TranCount > 0) Exec("ROLLBACK"); } catch { }
+            Conn?.Dispose(); Conn = null;
+        }
+
+        /// <summary>Client asked to reset the pooled connection: drop temp tables and any open transaction.</summary>
+        public void Reset()
+        {
+            if (Conn == null) return;
+            try { if (TranCount > 0) Exec("ROLLBACK"); } catch { }
+            TranCount = 0; NoCount = false; FmtOnly = false;
+            Database = null;
+            UseDatabase(LoginDatabase ?? "master");   // as SQL Server: back to the login's database
+        }
+
+        public void UseDatabase(string name)
+        {
+            string file = Catalog.DatabaseFile(Server, name);
+            if (file == null) throw new SqlError(911, "Database '" + name + "' does not exist. Make sure that the name is entered correctly.");
+            if (TranCount > 0) { Exec("ROLLBACK"); TranCount = 0; }
+            Conn?.Dispose();
+            Conn = Catalog.Open(Server, file);
+            _attached.Clear();
+            Database = Catalog.CanonicalName(Server, name);
+            Catalog = new Catalog(this);
+            Catalog.Init();
+        }
+
+        public string Attach(string db)
+        {
+            if (_attached.Contains(db)) return db;
+            string file = Catalog.DatabaseFile(Server, db);
+            if (file == null) throw new SqlError(911, "Database '" + db + "' does not exist.");
+            using (var c = Conn.CreateCommand()) { c.CommandText = "ATTACH DATABASE @f AS " + Translator.Quote(db); c.Parameters.AddWithValue("@f", file); c.ExecuteNonQuery(); }
+            _attached.Add(db);
+            return db;
+        }
+
+        // ------------------------------------------------------------------ entry points
+
+        public void RunBatch(string sql, TdsConnection.Output o, Frame frame = null)
+        {
+            _out = o;
+            var f = frame ?? new Frame();
+            try
+            {
+                var script = Parse(sql);
+                foreach (var batch in ((TSqlScript)script).Batches)
+                {
+                    if (RunList(batch.Statements, f) == Flow.Return) break;
+                }
+            }
+            catch (SqlError e) { _error = e.Number; o.Error(e, f.Proc); }
+            catch (Exception e) when (!(e is IOException)) { Console.Error.WriteLine("batch: " + e); o.Error(new SqlError(50000, "The stand-in failed on this batch: " + e.Message), f.Proc); }
+            finally
+            {
+                DropTableVariables(f);
+                foreach (var t in _tempFunctionTables) try { Exec("DROP TABLE IF EXISTS temp." + Translator.Quote(t)); } catch { }
+                _tempFunctionTables.Clear();
+            }
+        }
+
+        public List<Parameter> RunRpc(string proc, List<Parameter> pars, TdsConnection.Output o, out int returnStatus)
+        {
+            _out = o;
+            returnStatus = 0;
+            string name = Translator.Unquote(proc.Split('.').Last());
+            if (name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase))
+            {
+                var f = new Frame();
+                string text = Values.ToText(pars[0].Value);
+                if (pars.Count > 1)
+                {
+                    var decl = ParseParamDecl(Values.ToText(pars[1].Value));
+                    foreach (var p in pars.Skip(2))
+                    {
+                        var t = decl.TryGetValue(p.Name, out var dt) ? dt : p.Type;
+                        f.Declare(p.Name, t, Values.ToDb(p.Value));
+                    }
+                }
+                RunBatch(text, o, f);
+                foreach (var p in pars.Skip(2)) if (p.Output) p.Value = Values.FromDb(p.Type, f.Get(p.Name));
+                return pars;
+            }
+            try
+            {
+                var args = pars.Select(p => (p.Name, (object)Values.ToDb(p.Value), p.Output, p.Type)).ToList();
+                var outs = CallProcedure(name, args, out returnStatus);
+                foreach (var p in pars)
+                    if (p.Output && outs.TryGetValue(p.Name, out object v))
+                    {
+                        // the value goes back in the procedure's own type for the parameter
+                        if (_lastOutTypes.TryGetValue(p.Name, out var pt)) p.Type = pt;
+                        p.Value = Values.FromDb(p.Type, v);
+                    }
+            }
+            catch (SqlError e) { _error = e.Number; o.Error(e, name); }
+            catch (Exception e) when (!(e is IOException)) { Console.Error.WriteLine("rpc: " + e); o.Error(new SqlError(50000, "The stand-in failed on this call: " + e.Message), name); }
+            return pars;
+        }
+
+        Dictionary<string, SqlType> ParseParamDecl(string decl)
+        {
+            var d = new Dictionary<string, SqlType>(StringComparer.OrdinalIgnoreCase);
+            if (string.IsNullOrWhiteSpace(decl)) return d;
+            var frag = Parse("CREATE PROCEDURE __p " + decl + " AS RETURN");
+            var cp = ((TSqlScript)frag).Batches[0].Statements[0] as CreateProcedureStatement;
+            foreach (var p in cp.Parameters) d[p.VariableName.Value] = TypeOf(p.DataType);
+            return d;
+        }
+
+        public TSqlFragment Parse(string sql)
+        {
+            lock (ParseCache) if (ParseCache.TryGetValue(sql, out var c)) return c;
+            var parser = new TSql160Parser(true);
+            var frag = parser.Parse(new StringReader(sql), out IList<ParseError> errors);
+            if (errors.Count > 0)
+            {
+                var e = errors[0];
+                throw new SqlError(102, e.Message.StartsWith("Incorrect syntax") ? e.Message : "Incorrect syntax: " + e.Message + " (line " + e.Line + ")", 15);
+            }
+            lock (ParseCache) { if (ParseCache.Count > 2000) ParseCache.Clear(); ParseCache[sql] = frag; }
+            return frag;
+        }
+
+        // ------------------------------------------------------------------ transactions
+
+        public void BeginTransaction(TdsConnection.Output o)
+        {
+            if (TranCount == 0)
+            {
+                Exec("BEGIN IMMEDIATE");
+                _tranId = System.Threading.Interlocked.Increment(ref _nextTran);
+                o?.TranBegin(_tranId);
+            }
+            TranCount++;
+        }
+
+        public void CommitTransaction(TdsConnection.Output o)
+        {
+            if (TranCount == 0) throw new SqlError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.");
+            TranCount--;
+            if (TranCount == 0) { Exec("COMMIT"); o?.TranEnd(_tranId, true); }
+        }
+
+        public void RollbackTransaction(TdsConnection.Output o)
+        {
+            if (TranCount == 0) throw new SqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.");
+            TranCount = 0;
+            Exec("ROLLBACK");
+            o?.TranEnd(_tranId, false);
+        }
+
+        // ------------------------------------------------------------------ SQLite access
+
+        public int Exec(string sql, IEnumerable<string> vars = null, Frame f = null)
+        {
+            using var c = Command(sql, vars, f);
+            try { return c.ExecuteNonQuery(); }
+            catch (SqliteException e) { throw Map(e, sql); }
+        }
+
+        static readonly bool Trace = Environment.GetEnvironmentVariable("SQLSTANDIN_TRACE") == "1";
+
+        SqliteCommand Command(string sql, IEnumerable<string> vars, Frame f)
+        {
+            if (Trace) Console.WriteLine("[sqlite] " + (sql.Length > 400 ? sql.Substring(0, 400) + "..." : sql));
+            var c = Conn.CreateCommand();
+            c.CommandText = sql;
+            if (vars != null)
+                foreach (var v in vars)
+                {
+                    if (f == null || !f.Vars.TryGetValue(v, out var val))
+                        throw new SqlError(137, "Must declare the scalar variable \"" + v + "\".", 15);
+                    c.Parameters.AddWithValue(Translator.ParamName(v), val.Value ?? DBNull.Value);
+                }
+            return c;
+        }
+
+        public static SqlError Map(SqliteException e, string sql)
+        {
+            string m = e.Message;
+            int i = m.IndexOf("'", StringComparison.Ordinal);
+            string detail = m.Contains(": ") ? m.Substring(m.LastIndexOf(": ", StringComparison.Ordinal) + 2).Trim().TrimEnd('.', '\'') : m;
+            if (m.Contains("no such table")) return new SqlError(208, "Invalid object name '" + detail + "'.");
+            if (m.Contains("no such column")) return new SqlError(207, "Invalid column name '" + detail + "'.");
+            if (m.Contains("UNIQUE constraint failed")) return new SqlError(2627, "Violation of PRIMARY KEY or UNIQUE KEY constraint. Cannot insert duplicate key (" + detail + ").", 14);
+            if (m.Contains("NOT NULL constraint failed")) return new SqlError(515, "Cannot insert the value NULL into column '" + detail + "'; column does not allow nulls. INSERT fails.");
+            if (m.Contains("already exists")) return new SqlError(2714, "There is already an object named '" + detail.Replace("table ", "").Replace("index ", "").Trim('"') + "' in the database.");
+            if (m.Contains("no such function")) return new SqlError(195, "'" + detail + "' is not a recognized built-in function name.", 15);
+            if (m.Contains("syntax error")) return new SqlError(102, "Incorrect syntax (" + m + ") in: " + sql, 15);
+            if (m.Contains("database is locked") || m.Contains("busy")) return new SqlError(1222, "Lock request time out period exceeded.");
+            if (e.InnerException is SqlError se) return se;
+            return new SqlError(50000, m + (Trace ? " in: " + sql : ""));
+        }
+
+        ResultSet Query(string sql, IEnumerable<string> vars, Frame f, List<SqlType> hints = null)
+        {
+            using var c = Command(sql, vars, f);
+            try
+            {
+                using var r = c.ExecuteReader();
+                return Read(r, hints, Conn);
+            }
+            catch (SqliteException e) { throw Map(e, sql); }
+            catch (Exception e) when (e.InnerException is SqlError se) { throw se; }
+        }
+
+        /// <summary>The declared type with its (precision, scale), which the reader's type name leaves out.</summary>
+        static string FullDeclType(SqliteDataReader r, int i, SqliteConnection conn)
+        {
+            try
+            {
+                var schema = r.GetSchemaTable();
+                var row = schema.Rows[i];
+                string table = row["BaseTableName"] as string, col = row["BaseColumnName"] as string;
+                if (string.IsNullOrEmpty(table) || string.IsNullOrEmpty(col)) return null;
+                using var c = conn.CreateCommand();
+                c.CommandText = "SELECT type FROM pragma_table_info(@t) WHERE name = @c";
+                c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@c", col);
+                return c.ExecuteScalar() as string;
+            }
+            catch { return null; }
+        }
+
+        static readonly HashSet<string> SizedTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "decimal", "numeric", "char", "varchar", "nchar", "nvarchar", "binary", "varbinary" };
+
+        static ResultSet Read(SqliteDataReader r, List<SqlType> hints, SqliteConnection conn)
+        {
+            var rs = new ResultSet();
+            int n = r.FieldCount;
+            var decl = new SqlType[n];
+            for (int i = 0; i < n; i++)
+            {
+                string dt = null;
+                try { dt = r.GetDataTypeName(i); } catch { }
+                if (dt != null && SizedTypes.Contains(dt)) dt = FullDeclType(r, i, conn) ?? (dt.EndsWith("char", StringComparison.OrdinalIgnoreCase) || dt.EndsWith("binary", StringComparison.OrdinalIgnoreCase) ? dt + "(-1)" : dt);
+                decl[i] = hints != null && i < hints.Count && hints[i] != null ? hints[i] : DeclType(dt);
+                rs.Columns.Add(new Column { Name = r.GetName(i) });
+            }
+            var raw = new List<object[]>();
+            while (r.Read())
+            {
+                var row = new object[n];
+                for (int i = 0; i < n; i++) row[i] = r.IsDBNull(i) ? null : r.GetValue(i);
+                raw.Add(row);
+            }
+            for (int i = 0; i < n; i++) rs.Columns[i].Type = decl[i] ?? Infer(raw, i);
+            if (Trace) Console.WriteLine("[types] " + string.Join(", ", rs.Columns.Select(c => c.Name + " " + c.Type)));
+            foreach (var row in raw)
+            {
+                var o = new object[n];
+                for (int i = 0; i < n; i++) o[i] = Values.FromDb(rs.Columns[i].Type, row[i]);
+                rs.Rows.Add(o);
+            }
+            return rs;
+        }
+
+        static SqlType DeclType(string dt)
+        {
+            if (string.IsNullOrEmpty(dt)) return null;
+            switch (dt.ToUpperInvariant())
+            {
+                case "INTEGER": return new SqlType(SqlKind.Int);
+                case "REAL": case "TEXT": case "BLOB": case "NUM": case "INT": case "NUMERIC": return null;
+            }
+            return SqlType.FromName(dt);
+        }
+
+        static SqlType Infer(List<object[]> rows, int i)
+        {
+            bool any = false, allInt = true, allNum = true, allDate = true, big = false, allGuid = true, bin = false;
+            foreach (var row in rows)
+            {
+                var v = row[i];
+                if (v == null) continue;
+                any = true;
+                if (v is long l) { if (l > int.MaxValue || l < int.MinValue) big = true; allDate = false; allGuid = false; }
+                else if (v is double) { allInt = false; allDate = false; allGuid = false; }
+                else if (v is string s) { allInt = false; allNum = false; if (!Values.LooksLikeDate(s)) allDate = false; if (!(s.Length == 36 && Guid.TryParse(s, out _))) allGuid = false; }
+                else if (v is byte[]) { bin = true; allInt = allNum = allDate = allGuid = false; }
+            }
+            if (!any) return new SqlType(SqlKind.Int);
+            if (bin) return new SqlType(SqlKind.VarBinary, -1);
+            if (allInt) return new SqlType(big ? SqlKind.BigInt : SqlKind.Int);
+            if (allNum) return new SqlType(SqlKind.Float);
+            if (allDate) return new SqlType(SqlKind.DateTime);
+            if (allGuid) return new SqlType(SqlKind.Guid);
+            return new SqlType(SqlKind.NVarChar, -1);
+        }
+
+        // ------------------------------------------------------------------ statements
+
+        string _gotoLabel;
+
+        Flow RunList(IEnumerable<TSqlStatement> list, Frame f)
+        {
+            var l = list as IList<TSqlStatement> ?? list.ToList();
+            for (int i = 0; i < l.Count; i++)
+            {
+                var fl = Run(l[i], f);
+                if (fl == Flow.Goto)
+                {
+                    // GOTO: resume after the label when it stands in this list, else look further out
+                    int at = -1;
+                    for (int k = 0; k < l.Count; k++)
+                        if (l[k] is LabelStatement ls && ls.Value.TrimEnd(':').Equals(_gotoLabel, StringComparison.OrdinalIgnoreCase)) { at = k; break; }
+                    if (at < 0) return fl;
+                    i = at;
+                    continue;
+                }
+                if (fl != Flow.Next) return fl;
+            }
+            return Flow.Next;
+        }
+
+        Flow Run(TSqlStatement st, Frame f)
+        {
+            switch (st)
+            {
+                case BeginEndBlockStatement b: return RunList(b.StatementList.Statements, f);
+                case IfStatement i:
+                    if (Truth(i.Predicate, f)) return Run(i.ThenStatement, f);
+                    return i.ElseStatement != null ? Run(i.ElseStatement, f) : Flow.Next;
+                case WhileStatement w:
+                    {
+                        int guard = 0;
+                        while (Truth(w.Predicate, f))
+                        {
+                            if (++guard > 10_000_000) throw new SqlError(50000, "WHILE loop ran too long.");
+                            var fl = Run(w.Statement, f);
+                            if (fl == Flow.Break) break;
+                            if (fl == Flow.Return || fl == Flow.Goto) return fl;
+                        }
+                        return Flow.Next;
+                    }
+                case BreakStatement _: return Flow.Break;
+                case ContinueStatement _: return Flow.Continue;
+                case ReturnStatement r when f.IsFunction:
+                    f.Result = r.Expression != null ? Eval(r.Expression, f) : null;
+                    return Flow.Return;
+                case ReturnStatement r:
+                    if (r.Expression != null) f.ReturnValue = Convert.ToInt32(Values.ToType(new SqlType(SqlKind.Int), Eval(r.Expression, f)) ?? 0L);
+                    return Flow.Return;
+                case DeclareVariableStatement d:
+                    foreach (var dv in d.Declarations)
+                    {
+                        if (dv.DataType is SqlDataTypeReference sd && sd.SqlDataTypeOption == SqlDataTypeOption.Cursor) { f.Cursors[dv.VariableName.Value] = new Cursor(); continue; }
+                        f.Declare(dv.VariableName.Value, TypeOf(dv.DataType), dv.Value != null ? Eval(dv.Value, f) : null);
+                    }
+                    return Flow.Next;
+                case DeclareTableVariableStatement dt: DeclareTableVariable(dt, f); return Flow.Next;
+                case SetVariableStatement sv: SetVariable(sv, f); return Flow.Next;
+                case PredicateSetStatement ps:
+                    if ((ps.Options & SetOptions.NoCount) != 0) NoCount = ps.IsOn;
+                    if ((ps.Options & SetOptions.FmtOnly) != 0) FmtOnly = ps.IsOn;
+                    return Flow.Next;
+                case SetIdentityInsertStatement _: case SetTransactionIsolationLevelStatement _: case SetRowCountStatement _:
+                case SetCommandStatement _: case SetOnOffStatement _:
+                    return Flow.Next;
+                case PrintStatement p: _out.Info(Values.ToText(Eval(p.Expression, f)) ?? ""); return Flow.Next;
+                case RaiseErrorStatement re:
+                    {
+                        string msg = Values.ToText(Eval(re.FirstParameter, f)) ?? "";
+                        var args = re.OptionalParameters.Select(a => Eval(a, f)).ToList();
+                        msg = FormatMessage(msg, args);
+                        int sev = Convert.ToInt32(Values.ToType(new SqlType(SqlKind.Int), Eval(re.SecondParameter, f)) ?? 16L);
+                        if (sev <= 10) { _out.Info(msg); return Flow.Next; }
+                        throw new SqlError(50000, msg, (byte)Math.Min(sev, 18));
+                    }
+                case ThrowStatement th:
+                    if (th.Message == null) throw new SqlError(_error, "Rethrown error.");
+                    throw new SqlError(Convert.ToInt32(Eval(th.ErrorNumber, f)), Values.ToText(Eval(th.Message, f)));
+                case TryCatchStatement tc:
+                    try { return RunList(tc.TryStatements.Statements, f); }
+                    catch (SqlError e) { _error = e.Number; _lastError = e; return RunList(tc.CatchStatements.Statements, f); }
+                case BeginTransactionStatement _: BeginTransaction(_out); return Flow.Next;
+                case CommitTransactionStatement _: CommitTransaction(_out); return Flow.Next;
+                case RollbackTransactionStatement _: RollbackTransaction(_out); return Flow.Next;
+                case SaveTransactionStatement _: return Flow.Next;
+                case UseStatement u:
+                    {
+                        string old = Database;
+                        UseDatabase(u.DatabaseName.Value);
+                        _out.DatabaseChanged(old, Database);
+                        return Flow.Next;
+                    }
+                case SelectStatement s: Select(s, f); return Flow.Next;
+                case InsertStatement ins: Insert(ins, f); return Flow.Next;
+                case InsertBulkStatement ib:
+                    _bulkTable = ib.To.BaseIdentifier.Value;
+                    if (Catalog.ObjectId(_bulkTable, null) == null && !_bulkTable.StartsWith("#")) throw new SqlError(208, "Invalid object name '" + _bulkTable + "'.");
+                    return Flow.Next;
+                case UpdateStatement _: case DeleteStatement _: Dml(st, f); return Flow.Next;
+                case ExecuteStatement ex: Execute(ex, f); return Flow.Next;
+                case DeclareCursorStatement dc:
+                    f.Cursors[dc.Name.Value] = new Cursor { Statement = dc.CursorDefinition.Select };
+                    return Flow.Next;
+                case OpenCursorStatement oc:
+                    {
+                        var cur = FindCursor(oc.Cursor, f);
+                        var tr = new Translator(this, f);
+                        string sql = tr.Translate(cur.Statement.QueryExpression);
+                        cur.Rows = Query(sql, tr.Variables, f).Rows.Select(r => r.Select(Values.ToDb).ToArray()).ToList();
+                        cur.Pos = -1;
+                        return Flow.Next;
+                    }
+                case FetchCursorStatement fc:
+                    {
+                        var cur = FindCursor(fc.Cursor, f);
+                        if (cur.Rows == null) throw new SqlError(16917, "Cursor is not open.");
+                        var kind = fc.FetchType?.Orientation ?? FetchOrientation.Next;
+                        if (kind == FetchOrientation.First) cur.Pos = 0;
+                        else if (kind == FetchOrientation.Last) cur.Pos = cur.Rows.Count - 1;
+                        else if (kind == FetchOrientation.Prior) cur.Pos--;
+                        else cur.Pos++;
+                        if (cur.Pos >= 0 && cur.Pos < cur.Rows.Count)
+                        {
+                            _fetchStatus = 0;
+                            var row = cur.Rows[cur.Pos];
+                            for (int i = 0; i < fc.IntoVariables.Count && i < row.Length; i++) f.Set(fc.IntoVariables[i].Name, row[i]);
+                        }
+                        else { _fetchStatus = -1; cur.Pos = Math.Max(-1, Math.Min(cur.Pos, cur.Rows.Count)); }
+                        return Flow.Next;
+                    }
+                case CloseCursorStatement cc: FindCursor(cc.Cursor, f).Rows = null; return Flow.Next;
+                case DeallocateCursorStatement dc2: f.Cursors.Remove(dc2.Cursor.Name.Value); return Flow.Next;
+                case GoToStatement gt: _gotoLabel = gt.LabelName.Value.TrimEnd(':'); return Flow.Goto;
+                case DbccStatement dbcc when dbcc.Command.ToString().Equals("UserOptions", StringComparison.OrdinalIgnoreCase):
+                    {
+                        var rs = new ResultSet();
+                        rs.Columns.Add(new Column { Name = "Set Option", Type = new SqlType(SqlKind.NVarChar, 128) });
+                        rs.Columns.Add(new Column { Name = "Value", Type = new SqlType(SqlKind.NVarChar, 128) });
+                        foreach (var (k, v) in new[] { ("textsize", "2147483647"), ("language", "us_english"), ("dateformat", "mdy"), ("datefirst", "7"),
+                                                       ("lock_timeout", "-1"), ("quoted_identifier", "SET"), ("arithabort", "SET"), ("ansi_null_dflt_on", "SET"),
+                                                       ("ansi_warnings", "SET"), ("ansi_padding", "SET"), ("ansi_nulls", "SET"), ("concat_null_yields_null", "SET"),
+                                                       ("isolation level", "read committed") })
+                            rs.Rows.Add(new object[] { k, v });
+                        if (_capture != null) _capture.Add(rs); else _out.Result(rs);
+                        return Flow.Next;
+                    }
+                case LabelStatement _: case WaitForStatement _: case CheckpointStatement _: case DbccStatement _:
+                    return Flow.Next;
+            }
+            Ddl(st, f);
+            return Flow.Next;
+        }
+
+        SqlError _lastError;
+        public SqlError LastError => _lastError;
+
+        static string FormatMessage(string msg, List<object> args)
+        {
+            int k = 0;
+            return System.Text.RegularExpressions.Regex.Replace(msg, @"%[-+ #0]*\d*(\.\d+)?[dsiuxXo]", m => k < args.Count ? Values.ToText(args[k++]) ?? "(null)" : m.Value);
+        }
+
+        Cursor FindCursor(CursorId id, Frame f)
+        {
+            string n = id.Name.Value;
+            if (f.Cursors.TryGetValue(n, out var c)) return c;
+            throw new SqlError(16916, "A cursor with the name '" + n + "' does not exist.");
+        }
+
+        public static SqlType TypeOf(DataTypeReference d) => SqlType.FromName(Translator.TypeText(d)) ?? new SqlType(SqlKind.NVarChar, -1);
+
+        // ---- expressions
+
+        public object Eval(ScalarExpression e, Frame f)
+        {
+            switch (e)
+            {
+                case null: return null;
+                case NullLiteral _: return null;
+                case StringLiteral s: return s.Value;
+                case IntegerLiteral i: return long.TryParse(i.Value, out long l) ? l : (object)double.Parse(i.Value, System.Globalization.CultureInfo.InvariantCulture);
+                case VariableReference v:
+                    if (!f.Vars.TryGetValue(v.Name, out var var)) throw new SqlError(137, "Must declare the scalar variable \"" + v.Name + "\".", 15);
+                    return var.Value;
+            }
+            var tr = new Translator(this, f);
+            string sql = "SELECT " + tr.Translate(e);
+            using var c = Command(sql, tr.Variables, f);
+            try { var r = c.ExecuteScalar(); return r is DBNull ? null : r; }
+            catch (SqliteException ex) { throw Map(ex, sql); }
+            catch (Exception ex) when (ex.InnerException is SqlError se) { throw se; }
+        }
+
+        bool Truth(BooleanExpression b, Frame f)
+        {
+            var tr = new Translator(this, f);
+            string sql = "SELECT CASE WHEN " + tr.Translate(b) + " THEN 1 ELSE 0 END";
+            using var c = Command(sql, tr.Variables, f);
+            try { return Convert.ToInt64(c.ExecuteScalar()) == 1; }
+            catch (SqliteException ex) { throw Map(ex, sql); }
+            catch (Exception ex) when (ex.InnerException is SqlError se) { throw se; }
+        }
+
+        void SetVariable(SetVariableStatement sv, Frame f)
+        {
+            if (sv.CursorDefinition != null) { f.Cursors[sv.Variable.Name] = new Cursor { Statement = sv.CursorDefinition.Select }; return; }
+            object v = Eval(sv.Expression, f);
+            if (sv.AssignmentKind != AssignmentKind.Equals)
+            {
+                object cur = f.Get(sv.Variable.Name);
+                var tr = new Translator(this, f);
+                string op = sv.AssignmentKind == AssignmentKind.AddEquals ? "tsql_add" : sv.AssignmentKind == AssignmentKind.SubtractEquals ? "tsql_sub" : null;
+                using var c = Conn.CreateCommand();
+                c.CommandText = op != null ? "SELECT " + op + "(@a, @b)" : sv.AssignmentKind == AssignmentKind.MultiplyEquals ? "SELECT @a * @b" : "SELECT @a / @b";
+                c.Parameters.AddWithValue("@a", cur ?? DBNull.Value); c.Parameters.AddWithValue("@b", v ?? DBNull.Value);
+                v = c.ExecuteScalar(); if (v is DBNull) v = null;
+            }
+            f.Set(sv.Variable.Name, v);
+        }
+
+        public string GlobalVariable(string name)
+        {
+            switch (name.ToUpperInvariant())
+            {
+                case "@@ROWCOUNT": return _rowCount.ToString();
+                case "@@IDENTITY": return _identity?.ToString() ?? "NULL";
+                case "@@ERROR": return _error.ToString();
+                case "@@FETCH_STATUS": return _fetchStatus.ToString();
+                case "@@TRANCOUNT": return TranCount.ToString();
+                case "@@SPID": return "51";
+                case "@@SERVERNAME": return "'" + Server.Name + "'";
+                case "@@VERSION": return "'Microsoft SQL Server stand-in 15.0 on SQLite'";
+                case "@@LANGUAGE": return "'us_english'";
+                case "@@DATEFIRST": return "7";
+                case "@@MAX_PRECISION": return "38";
+            }
+            return "NULL";
+        }
+
+        public string Identity(string table) => _identity?.ToString() ?? "NULL";
+
+        public string ServerProperty(string p)
+        {
+            switch ((p ?? "").ToLowerInvariant())
+            {
+                case "productversion": return "15.0.2000.5";
+                case "edition": return "Express Edition (64-bit)";
+                case "servername": case "machinename": return Server.Name;
+                case "productlevel": return "RTM";
+                case "engineedition": return "4";
+            }
+            return null;
+        }
+
+        // ---- SELECT / INSERT / UPDATE / DELETE
+
+        /// <summary>SUM/MIN/MAX/AVG of a table column (or ISNULL of one) has the column's type, as in SQL Server.</summary>
+        SqlType AggregateType(ScalarExpression e, QuerySpecification qs)
+        {
+            while (e is ParenthesisExpression p) e = p.Expression;
+            if (!(e is FunctionCall fc) || fc.Parameters.Count == 0) return null;
+            string fn = fc.FunctionName.Value.ToUpperInvariant();
+            if (fn == "ISNULL" || fn == "COALESCE") return AggregateType(fc.Parameters[0], qs);
+            if (fn != "SUM" && fn != "MIN" && fn != "MAX" && fn != "AVG") return null;
+            if (!(fc.Parameters[0] is ColumnReferenceExpression cr) || cr.MultiPartIdentifier == null || qs.FromClause == null) return null;
+            var ids = cr.MultiPartIdentifier.Identifiers;
+            string col = ids[ids.Count - 1].Value, qual = ids.Count > 1 ? ids[ids.Count - 2].Value : null;
+            var tables = new List<NamedTableReference>();
+            void Walk(TableReference t)
+            {
+                if (t is NamedTableReference n) tables.Add(n);
+                else if (t is JoinTableReference j) { Walk(j.FirstTableReference); Walk(j.SecondTableReference); }
+                else if (t is JoinParenthesisTableReference jp) Walk(jp.Join);
+            }
+            foreach (var t in qs.FromClause.TableReferences) Walk(t);
+            var cand = qual == null ? tables : tables.Where(n => (n.Alias?.Value ?? n.SchemaObject.BaseIdentifier.Value).Equals(qual, StringComparison.OrdinalIgnoreCase)).ToList();
+            foreach (var n in cand)
+            {
+                if (n.SchemaObject.SchemaIdentifier?.Value?.Equals("sys", StringComparison.OrdinalIgnoreCase) == true) continue;
+                Dictionary<string, SqlType> types;
+                try { types = Catalog.ColumnTypes(n.SchemaObject.BaseIdentifier.Value); } catch { continue; }
+                if (!types.TryGetValue(col, out var t)) continue;
+                if (fn == "SUM" || fn == "AVG")
+                {
+                    if (t.Kind == SqlKind.Decimal) return new SqlType(SqlKind.Decimal) { Precision = 38, Scale = fn == "AVG" ? Math.Max(t.Scale, (byte)6) : t.Scale };
+                    if (t.Kind == SqlKind.SmallInt || t.Kind == SqlKind.TinyInt) return new SqlType(SqlKind.Int);
+                    if (t.Kind == SqlKind.Real) return new SqlType(SqlKind.Float);
+                    if (t.Kind == SqlKind.Bit || t.Kind == SqlKind.NVarChar || t.Kind == SqlKind.DateTime || t.Kind == SqlKind.Guid || t.Kind == SqlKind.VarBinary) return null;
+                    if (t.Kind == SqlKind.Int && fn == "SUM") return null;   // int, or bigint when it outgrows int: read from the values
+                }
+                return t;
+            }
+            return null;
+        }
+
+        List<SqlType> Hints(QueryExpression q)
+        {
+            if (!(q is QuerySpecification qs)) return null;
+            var list = new List<SqlType>();
+            foreach (var el in qs.SelectElements)
+            {
+                SqlType t = null;
+                var e = (el as SelectScalarExpression)?.Expression;
+                while (e is ParenthesisExpression p) e = p.Expression;
+                if (e is CastCall cc) t = SqlType.FromName(Translator.TypeText(cc.DataType));
+                else if (e is ConvertCall cv) t = SqlType.FromName(Translator.TypeText(cv.DataType));
+                else if (e is FunctionCall fc && (fc.FunctionName.Value.Equals("GETDATE", StringComparison.OrdinalIgnoreCase) || fc.FunctionName.Value.Equals("DATEADD", StringComparison.OrdinalIgnoreCase))) t = new SqlType(SqlKind.DateTime);
+                else if (e is FunctionCall fc2 && fc2.FunctionName.Value.Equals("NEWID", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Guid);
+                else if (e is FunctionCall fc3 && fc3.FunctionName.Value.Equals("SCOPE_IDENTITY", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Decimal) { Precision = 38, Scale = 0 };
+                else if (e is GlobalVariableExpression g && g.Name.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Decimal) { Precision = 38, Scale = 0 };
+                else if (el is SelectStarExpression) return list.Count == 0 ? null : list;
+                else if (e is FunctionCall) t = AggregateType(e, qs);
+                list.Add(t);
+            }
+            return list;
+        }
+
+        void Select(SelectStatement s, Frame f)
+        {
+            var tr = new Translator(this, f) { SkipInto = s.Into };
+            string body = tr.Translate(s.QueryExpression);
+            string with = s.WithCtesAndXmlNamespaces != null ? new Translator(this, f).Translate(s.WithCtesAndXmlNamespaces) : "";
+            var vars = new HashSet<string>(tr.Variables, StringComparer.OrdinalIgnoreCase);
+            string sql = (with + " " + body).Trim();
+            if (s.WithCtesAndXmlNamespaces != null)
+            {
+                var t2 = new Translator(this, f); t2.Translate(s.WithCtesAndXmlNamespaces); vars.UnionWith(t2.Variables);
+            }
+            var qs = s.QueryExpression as QuerySpecification;
+            if (s.Into != null)
+            {
+                var into = s.Into;
+                string name = into.BaseIdentifier.Value;
+                SqliteDataReader rdr;
+                try { rdr = Command("SELECT * FROM (" + sql + ") LIMIT 0", vars, f).ExecuteReader(); }
+                catch (SqliteException e) { throw Map(e, sql); }
+                var cols = new List<string>();
+                for (int i = 0; i < rdr.FieldCount; i++)
+                {
+                    string dt = null; try { dt = rdr.GetDataTypeName(i); } catch { }
+                    if (dt == "INTEGER" || dt == "TEXT" || dt == "REAL" || dt == "BLOB") dt = null;
+                    cols.Add(Translator.Quote(rdr.GetName(i)) + " " + (dt ?? "") + (dt != null && SqlType.FromName(dt)?.Kind == SqlKind.NVarChar ? " COLLATE NOCASE" : ""));
+                }
+                rdr.Close();
+                string tname = Translator.Quote(name);
+                Exec("CREATE " + (name.StartsWith("#") ? "TEMP " : "") + "TABLE " + tname + " (" + string.Join(", ", cols) + ")");
+                if (name.StartsWith("#") && f.Proc != null) f.TempTables.Add(name);
+                int n = Exec("INSERT INTO " + tname + " " + sql, vars, f);
+                Count(n, 0xC3);
+                return;
+            }
+            if (tr.AssignTargets.Count > 0)
+            {
+                var rs = Query(sql, vars, f);
+                if (rs.Rows.Count > 0)
+                {
+                    var last = rs.Rows[rs.Rows.Count - 1];
+                    for (int i = 0; i < tr.AssignTargets.Count && i < last.Length; i++) f.Set(tr.AssignTargets[i], Values.ToDb(last[i]));
+                }
+                _rowCount = rs.Rows.Count;
+                return;
+            }
+            var result = Query(sql, vars, f, Hints(s.QueryExpression));
+            if (qs != null && !qs.SelectElements.Any(e => e is SelectStarExpression) && qs.SelectElements.Count == result.Columns.Count)
+                for (int i = 0; i < qs.SelectElements.Count; i++)
+                    if (qs.SelectElements[i] is SelectScalarExpression se && se.ColumnName == null && !(se.Expression is ColumnReferenceExpression))
+                        result.Columns[i].Name = "";   // an expression without alias has no name
+            if (FmtOnly)
+            {
+                result.Rows.Clear();
+                if (qs?.FromClause?.TableReferences.Count == 1 && qs.FromClause.TableReferences[0] is NamedTableReference nt)
+                {
+                    string tn = nt.SchemaObject.BaseIdentifier.Value;
+                    if (!tn.StartsWith("#"))
+                        foreach (var ci in Catalog.Columns(tn))
+                            foreach (var col in result.Columns)
+                                if (ci.Identity && col.Name.Equals(ci.Name, StringComparison.OrdinalIgnoreCase)) col.Identity = true;
+                }
+            }
+            _rowCount = result.Rows.Count;
+            if (_capture != null) { _capture.Add(result); return; }
+            _out.Result(result);
+        }
+
+        List<ResultSet> _capture;
+
+        /// <summary>Rows of a bulk load into the table named by the last INSERT BULK.</summary>
+        public int BulkInsert(List<string> names, List<object[]> rows)
+        {
+            if (_bulkTable == null) throw new SqlError(4807, "Bulk load without INSERT BULK.");
+            string sql = "INSERT INTO " + Translator.Quote(_bulkTable) + " (" + string.Join(", ", names.Select(Translator.Quote)) + ") VALUES (" + string.Join(", ", names.Select((_, i) => "@p" + i)) + ")";
+            using var c = Conn.CreateCommand();
+            c.CommandText = sql;
+            var ps = names.Select((_, i) => c.Parameters.Add(new SqliteParameter("@p" + i, null))).ToList();
+            int n = 0;
+            bool own = TranCount == 0;
+            if (own) Exec("BEGIN IMMEDIATE");
+            try
+            {
+                foreach (var row in rows)
+                {
+                    for (int i = 0; i < row.Length; i++) ps[i].Value = Values.ToDb(row[i]) ?? DBNull.Value;
+                    n += c.ExecuteNonQuery();
+                }
+                if (own) Exec("COMMIT");
+            }
+            catch (SqliteException e) { if (own) Exec("ROLLBACK"); throw Map(e, sql); }
+            _bulkTable = null;
+            return n;
+        }
+
+        void Count(long n, ushort cmd)
+        {
+            _rowCount = n;
+            if (_capture == null) _out.Count(n, cmd, NoCount);
+        }
+
+        void Insert(InsertStatement ins, Frame f)
+        {
+            var spec = ins.InsertSpecification;
+            if (spec.InsertSource is ExecuteInsertSource ex)
+            {
+                var saved = _capture; _capture = new List<ResultSet>();
+                List<ResultSet> got;
+                try { ExecuteSpecification(ex.Execute, f); got = _capture; }
+                finally { _capture = saved; }
+                var tr0 = new Translator(this, f);
+                string target = tr0.Emit(spec.Target);
+                var cols = spec.Columns.Count > 0 ? " (" + string.Join(", ", spec.Columns.Select(c => Translator.Quote(c.MultiPartIdentifier.Identifiers.Last().Value))) + ")" : "";
+                int n = 0;
+                foreach (var rs in got)
+                    foreach (var row in rs.Rows)
+                    {
+                        using var c = Conn.CreateCommand();
+                        c.CommandText = "INSERT INTO " + target + cols + " VALUES (" + string.Join(", ", row.Select((_, i) => "@p" + i)) + ")";
+                        for (int i = 0; i < row.Length; i++) c.Parameters.AddWithValue("@p" + i, Values.ToDb(row[i]) ?? DBNull.Value);
+                        try { n += c.ExecuteNonQuery(); } catch (SqliteException e) { throw Map(e, c.CommandText); }
+                    }
+                Count(n, 0xC3);
+                return;
+            }
+            string table = (spec.Target as NamedTableReference)?.SchemaObject.BaseIdentifier.Value;
+            Dml(ins, f);
+            if (table != null && Catalog.HasIdentity(table))
+                using (var c = Conn.CreateCommand()) { c.CommandText = "SELECT last_insert_rowid()"; _identity = (long)c.ExecuteScalar(); }
+        }
+
+        void Dml(TSqlStatement st, Frame f)
+        {
+            var tr = new Translator(this, f);
+            string sql = tr.Translate(st);
+            var table = TargetTable(st);
+            var trig = table != null ? Catalog.Triggers(table) : null;
+            if (trig != null && trig.Count > 0) { DmlWithTriggers(st, sql, tr, f, table, trig); return; }
+            int n = Exec(sql, tr.Variables, f);
+            Count(n, st is InsertStatement ? (ushort)0xC3 : st is DeleteStatement ? (ushort)0xC4 : (ushort)0xC5);
+        }
+
+        string TargetTable(TSqlStatement st)
+        {
+            TableReference t = st switch
+            {
+                InsertStatement i => i.InsertSpecification.Target,
+                UpdateStatement u => u.UpdateSpecification.Target,
+                DeleteStatement d => d.DeleteSpecification.Target,
+                _ => null
+            };
+            if (!(t is NamedTableReference n)) return null;
+            var from = (st as UpdateStatement)?.UpdateSpecification.FromClause ?? (st as DeleteStatement)?.DeleteSpecification.FromClause;
+            if (from != null)
+            {
+                var real = new Translator(this, new Frame()).FindTarget(from, t, out _) as NamedTableReference;
+                if (real != null) return real.SchemaObject.BaseIdentifier.Value;
+            }
+            return n.SchemaObject.BaseIdentifier.Value;
+        }
+
+        /// <summary>Runs a DML statement on a table with triggers: rows before/after go to temp tables inserted/deleted.</summary>
+        void DmlWithTriggers(TSqlStatement st, string sql, Translator tr, Frame f, string table, List<(string name, string kinds, string text)> triggers)
+        {
+            string q = Translator.Quote(table);
+            Exec("DROP TABLE IF EXISTS temp.\"__before\"");
+            Exec("CREATE TEMP TABLE \"__before\" AS SELECT rowid AS \"__rid\", * FROM main." + q);
+            long maxRow;
+            using (var c = Conn.CreateCommand()) { c.CommandText = "SELECT ifnull(max(rowid), 0) FROM main." + q; maxRow = (long)c.ExecuteScalar(); }
+            int n = Exec(sql, tr.Variables, f);
+            if (st is InsertStatement && Catalog.HasIdentity(table))
+                using (var c = Conn.CreateCommand()) { c.CommandText = "SELECT last_insert_rowid()"; _identity = (long)c.ExecuteScalar(); }
+            Count(n, st is InsertStatement ? (ushort)0xC3 : st is DeleteStatement ? (ushort)0xC4 : (ushort)0xC5);
+            string kind = st is InsertStatement ? "INSERT" : st is DeleteStatement ? "DELETE" : "UPDATE";
+            Exec("DROP TABLE IF EXISTS temp.\"inserted\""); Exec("DROP TABLE IF EXISTS temp.\"deleted\"");
+            var cols = Catalog.ColumnNames(table);
+            string colList = string.Join(", ", cols.Select(Translator.Quote));
+            if (kind == "INSERT")
+            {
+                Exec("CREATE TEMP TABLE \"inserted\" AS SELECT " + colList + " FROM main." + q + " WHERE rowid > " + maxRow);
+                Exec("CREATE TEMP TABLE \"deleted\" AS SELECT " + colList + " FROM main." + q + " WHERE 0");
+            }
+            else if (kind == "DELETE")
+            {
+                Exec("CREATE TEMP TABLE \"deleted\" AS SELECT " + colList + " FROM temp.\"__before\" WHERE \"__rid\" NOT IN (SELECT rowid FROM main." + q + ")");
+                Exec("CREATE TEMP TABLE \"inserted\" AS SELECT " + colList + " FROM main." + q + " WHERE 0");
+            }
+            else
+            {
+                // rows whose values changed, or all rows the statement touched when nothing changed is seen
+                string diff = string.Join(" OR ", cols.Select(c => "a." + Translator.Quote(c) + " IS NOT b." + Translator.Quote(c)));
+                Exec("CREATE TEMP TABLE \"__touched\" AS SELECT b.\"__rid\" AS rid FROM temp.\"__before\" b JOIN main." + q + " a ON a.rowid = b.\"__rid\" WHERE " + (diff.Length > 0 ? diff : "0"));
+                Exec("CREATE TEMP TABLE \"deleted\" AS SELECT " + string.Join(", ", cols.Select(c => "b." + Translator.Quote(c))) + " FROM temp.\"__before\" b WHERE b.\"__rid\" IN (SELECT rid FROM temp.\"__touched\")");
+                Exec("CREATE TEMP TABLE \"inserted\" AS SELECT " + colList + " FROM main." + q + " WHERE rowid IN (SELECT rid FROM temp.\"__touched\")");
+                Exec("DROP TABLE temp.\"__touched\"");
+            }
+            Exec("DROP TABLE temp.\"__before\"");
+            long savedRowCount = _rowCount;
+            foreach (var (name, kinds, text) in triggers)
+            {
+                if (!kinds.Contains(kind)) continue;
+                var frag = Parse(text);
+                var ts = ((TSqlScript)frag).Batches.SelectMany(b => b.Statements).OfType<TriggerStatementBody>().FirstOrDefault();
+                if (ts == null) continue;
+                var tf = new Frame { Proc = name };
+                bool savedNoCount = NoCount; NoCount = true;
+                var saved = _capture; _capture = new List<ResultSet>();
+                _depth++;
+                try { RunFramed(ts.StatementList.Statements, tf); }
+                finally { _depth--; _capture = saved; NoCount = savedNoCount; DropTableVariables(tf); }
+            }
+            Exec("DROP TABLE IF EXISTS temp.\"inserted\""); Exec("DROP TABLE IF EXISTS temp.\"deleted\"");
+            _rowCount = savedRowCount;
+        }
+
+        // ---- table variables
+
+        void DeclareTableVariable(DeclareTableVariableStatement dt, Frame f)
+        {
+            string v = dt.Body.VariableName.Value;
+            string tname = "@" + v.TrimStart('@') + "_" + System.Threading.Interlocked.Increment(ref _nextTran);
+            f.Tables[v] = tname;
+            Exec("CREATE TEMP TABLE " + Translator.Quote(tname) + " (" + ColumnDefs(dt.Body.Definition, f, tname, true) + ")");
+        }
+
+        public string TableVariableName(string v)
+        {
+            return _currentFrameTables != null && _currentFrameTables.TryGetValue(v, out var n) ? n : v;
+        }
+        Dictionary<string, string> _currentFrameTables => _frames.Count > 0 ? _frames.Peek().Tables : null;
+        readonly Stack<Frame> _frames = new Stack<Frame>();
+
+        void DropTableVariables(Frame f)
+        {
+            if (f.Proc != null)
+                foreach (var t in f.TempTables) try { Exec("DROP TABLE IF EXISTS temp." + Translator.Quote(t)); } catch { }
+            f.TempTables.Clear();
+            foreach (var t in f.Tables.Values) try { Exec("DROP TABLE IF EXISTS temp." + Translator.Quote(t)); } catch { }
+            f.Tables.Clear();
+        }
+
+        // ---- EXEC
+
+        void Execute(ExecuteStatement ex, Frame f) => ExecuteSpecification(ex.ExecuteSpecification, f);
+
+        void ExecuteSpecification(ExecuteSpecification spec, Frame f)
+        {
+            if (spec.ExecutableEntity is ExecutableStringList sl)
+            {
+                string text = string.Concat(sl.Strings.Select(s => Values.ToText(Eval(s, f))));
+                var inner = new Frame();
+                _depth++;
+                try { RunBatchInner(text, inner); }
+                finally { _depth--; DropTableVariables(inner); }
+                return;
+            }
+            var pr = spec.ExecutableEntity as ExecutableProcedureReference;
+            if (pr?.ProcedureReference?.ProcedureReference == null)
+            {
+                string vname = pr?.ProcedureReference?.ProcedureVariable?.Name;
+                if (vname == null) throw new SqlError(40000, "The stand-in does not run this EXEC form.");
+                pr.ProcedureReference.ProcedureReference = null;
+                string pn = Values.ToText(f.Get(vname));
+                RunProcByName(pn, pr, spec, f);
+                return;
+            }
+            string name = pr.ProcedureReference.ProcedureReference.Name.BaseIdentifier.Value;
+            RunProcByName(name, pr, spec, f);
+        }
+
+        void RunProcByName(string name, ExecutableProcedureReference pr, ExecuteSpecification spec, Frame f)
+        {
+            var args = new List<(string, object, bool, SqlType)>();
+            foreach (var p in pr.Parameters)
+            {
+                object v;
+                if (p.ParameterValue is ColumnReferenceExpression cr && cr.ColumnType == ColumnType.Regular && cr.MultiPartIdentifier?.Count == 1 && cr.MultiPartIdentifier.Identifiers[0].Value.Equals("DEFAULT", StringComparison.OrdinalIgnoreCase))
+                { if (p.Variable == null) continue; v = DefaultMarker; }
+                else if (p.ParameterValue is ColumnReferenceExpression cr2 && cr2.MultiPartIdentifier?.Count == 1)
+                    v = cr2.MultiPartIdentifier.Identifiers[0].Value;   // bare word argument: a name
+                else v = Eval(p.ParameterValue, f);
+                string outVar = p.IsOutput && p.ParameterValue is VariableReference vr ? vr.Name : null;
+                args.Add((p.Variable?.Name, v, p.IsOutput, outVar != null ? f.TypeOf(outVar) : null));
+            }
+            var outs = CallProcedure(name, args, out int rc);
+            int k = 0;
+            foreach (var p in pr.Parameters)
+            {
+                if (p.IsOutput && p.ParameterValue is VariableReference vr)
+                {
+                    string key = p.Variable?.Name ?? ("#" + k);
+                    if (outs.TryGetValue(key, out var v)) f.Set(vr.Name, v);
+                }
+                k++;
+            }
+            if (spec.Variable != null) f.Set(spec.Variable.Name, (long)rc);
+        }
+
+        public static readonly object DefaultMarker = new object();
+        readonly Dictionary<string, SqlType> _lastOutTypes = new Dictionary<string, SqlType>(StringComparer.OrdinalIgnoreCase);
+
+        internal void DropTables(Frame f) => DropTableVariables(f);
+
+        internal void RunBatchInner(string sql, Frame f)
+        {
+            var script = Parse(sql);
+            foreach (var batch in ((TSqlScript)script).Batches)
+                if (RunFramed(batch.Statements, f) == Flow.Return) break;
+        }
+
+        Flow RunFramed(IEnumerable<TSqlStatement> list, Frame f)
+        {
+            _frames.Push(f);
+            try { return RunList(list, f); }
+            finally { _frames.Pop(); }
+        }
+
+        /// <summary>Runs a procedure (system or stored). Output values are keyed by parameter name, or "#index" for positional ones.</summary>
+        public Dictionary<string, object> CallProcedure(string name, List<(string name, object value, bool output, SqlType type)> args, out int returnStatus)
+        {
+            returnStatus = 0;
+            var outs = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
+            name = Translator.Unquote(name.Split('.').Last());
+            if (SystemProcedures.Run(this, name, args, _out, _capture, outs)) return outs;
+            var text = Catalog.Module(name, "P");
+            if (text == null) throw new SqlError(2812, "Could not find stored procedure '" + name + "'.");
+            var cp = ((TSqlScript)Parse(text)).Batches.SelectMany(b => b.Statements).OfType<ProcedureStatementBody>().FirstOrDefault();
+            var f = new Frame { Proc = name };
+            var positional = args.Where(a => a.name == null).ToList();
+            int pi = 0;
+            var map = new Dictionary<string, int>(StringComparer.OrdinalIgnoreCase);
+            for (int i = 0; i < cp.Parameters.Count; i++)
+            {
+                var p = cp.Parameters[i];
+                string pn = p.VariableName.Value;
+                var t = TypeOf(p.DataType);
+                object v = null; bool given = false;
+                var named = args.FirstOrDefault(a => a.name != null && a.name.Equals(pn, StringComparison.OrdinalIgnoreCase));
+                if (named.name != null) { v = named.value; given = v != DefaultMarker; }
+                else if (pi < positional.Count) { v = positional[pi].value; given = v != DefaultMarker; map[pn] = pi; pi++; }
+                if (!given)
+                {
+                    if (p.Value != null) v = Eval(p.Value, f);
+                    else if (p.Modifier != ParameterModifier.Output && named.name == null && !(pi > 0 && map.ContainsKey(pn)))
+                        throw new SqlError(201, "Procedure or function '" + name + "' expects parameter '" + pn + "', which was not supplied.");
+                    else v = null;
+                }
+                f.Declare(pn, t, v);
+            }
+            var savedCapture = _capture;
+            bool savedNoCount = NoCount;
+            _depth++;
+            if (_depth > 32) throw new SqlError(217, "Maximum stored procedure nesting level exceeded (limit 32).");
+            try
+            {
+                RunFramed(cp.StatementList.Statements, f);
+            }
+            finally { _depth--; NoCount = savedNoCount; DropTableVariables(f); }
+            returnStatus = f.ReturnValue;
+            _lastOutTypes.Clear();
+            foreach (var p in cp.Parameters)
+            {
+                string pn = p.VariableName.Value;
+                var v = f.Get(pn);
+                outs[pn] = v;
+                _lastOutTypes[pn] = f.TypeOf(pn);
+                if (map.TryGetValue(pn, out int idx)) outs["#" + idx] = v;
+            }
+            return outs;
+        }
+
+        // ---- functions
+
+        public bool IsScalarFunction(string name) => Catalog.Module(name, "FN") != null;
+        public string ScalarFunctionSqlName(string name) { Catalog.RegisterFunction(name); return name; }
+
+        public bool IsInlineFunction(string name, out string text) { text = null; return false; }
+
+        /// <summary>A table-valued function in FROM: its rows go to a temp table first.</summary>
+        public string TableFunctionSql(SchemaObjectFunctionTableReference ft, Translator tr)
+        {
+            string name = ft.SchemaObject.BaseIdentifier.Value;
+            var f = tr.Frame ?? new Frame();
+            var text = Catalog.Module(name, "TF") ?? Catalog.Module(name, "IF");
+            if (text == null) throw new SqlError(208, "Invalid object name '" + name + "'.");
+            var cf = ((TSqlScript)Parse(text)).Batches.SelectMany(b => b.Statements).OfType<FunctionStatementBody>().First();
+            var args = ft.Parameters.Select(p => tr.Const(p) is string s && !(p is VariableReference) ? (object)s : Eval(p, f)).ToList();
+            var ff = new Frame { Proc = name };
+            for (int i = 0; i < cf.Parameters.Count; i++) ff.Declare(cf.Parameters[i].VariableName.Value, TypeOf(cf.Parameters[i].DataType), i < args.Count ? args[i] : null);
+            string tmp = "#fn_" + name + "_" + System.Threading.Interlocked.Increment(ref _nextTran);
+            if (cf.ReturnType is SelectFunctionReturnType sr)
+            {
+                var t2 = new Translator(this, ff);
+                QueryExpression qe = sr.SelectStatement.QueryExpression;
+                while (qe is QueryParenthesisExpression qp) qe = qp.QueryExpression;
+                string sql = t2.Translate(qe);
+                Exec("CREATE TEMP TABLE " + Translator.Quote(tmp) + " AS " + sql, t2.Variables, ff);
+            }
+            else if (cf.ReturnType is TableValuedFunctionReturnType tv)
+            {
+                string v = tv.DeclareTableVariableBody.VariableName.Value;
+                Exec("CREATE TEMP TABLE " + Translator.Quote(tmp) + " (" + ColumnDefs(tv.DeclareTableVariableBody.Definition, ff, tmp, true) + ")");
+                ff.Tables[v] = tmp;
+                _depth++;
+                try { RunFramed(cf.StatementList.Statements, ff); } finally { _depth--; }
+                ff.Tables.Remove(v);
+                DropTableVariables(ff);
+            }
+            _tempFunctionTables.Add(tmp);
+            return Translator.Quote(tmp);
+        }
+        readonly List<string> _tempFunctionTables = new List<string>();
+
+        /// <summary>Runs a scalar user function (called from SQLite while a statement runs).</summary>
+        public object CallScalarFunction(string name, object[] args)
+        {
+            var text = Catalog.Module(name, "FN");
+            var cf = ((TSqlScript)Parse(text)).Batches.SelectMany(b => b.Statements).OfType<FunctionStatementBody>().First();
+            var f = new Frame { Proc = name, IsFunction = true };
+            for (int i = 0; i < cf.Parameters.Count; i++) f.Declare(cf.Parameters[i].VariableName.Value, TypeOf(cf.Parameters[i].DataType), i < args.Length ? args[i] : null);
+            var rt = TypeOf((cf.ReturnType as ScalarFunctionReturnType)?.DataType);
+            var saved = _capture; _capture = new List<ResultSet>();
+            _depth++;
+            try { RunFramed(cf.StatementList.Statements, f); }
+            finally { _depth--; _capture = saved; DropTableVariables(f); }
+            return Values.ToType(rt, f.Result);
+        }
+
+        // ---- DDL and the rest
+
+        public string ColumnDefs(TableDefinition def, Frame f, string table, bool temp)
+        {
+            var parts = new List<string>();
+            var tr = new Translator(this, f);
+            string pkCols = null;
+            foreach (var con in def.TableConstraints)
+                if (con is UniqueConstraintDefinition u && u.IsPrimaryKey) pkCols = string.Join(",", u.Columns.Select(c => c.Column.MultiPartIdentifier.Identifiers.Last().Value));
+            bool identityIsPk = false;
+            foreach (var c in def.ColumnDefinitions)
+            {
+                string cname = c.ColumnIdentifier.Value;
+                if (c.ComputedColumnExpression != null)
+                {
+                    parts.Add(Translator.Quote(cname) + " GENERATED ALWAYS AS (" + tr.Emit(c.ComputedColumnExpression) + ") VIRTUAL");
+                    continue;
+                }
+                string type = Translator.TypeText(c.DataType);
+                var st = SqlType.FromName(type);
+                var sb = new StringBuilder(Translator.Quote(cname) + " ");
+                bool colPk = c.Constraints.OfType<UniqueConstraintDefinition>().Any(u => u.IsPrimaryKey);
+                if (c.IdentityOptions != null)
+                {
+                    sb.Append("INTEGER PRIMARY KEY AUTOINCREMENT");
+                    identityIsPk = true;
+                    if (pkCols != null && pkCols.Equals(cname, StringComparison.OrdinalIgnoreCase)) pkCols = null;
+                    parts.Add(sb.ToString());
+                    continue;
+                }
+                sb.Append(type);
+                if (st?.Kind == SqlKind.NVarChar) sb.Append(" COLLATE NOCASE");
+                foreach (var con in c.Constraints)
+                {
+                    if (con is NullableConstraintDefinition n) sb.Append(n.Nullable ? " NULL" : " NOT NULL");
+                    else if (con is UniqueConstraintDefinition u) sb.Append(u.IsPrimaryKey ? " PRIMARY KEY" : " UNIQUE");
+                }
+                if (c.DefaultConstraint != null) sb.Append(" DEFAULT (" + DefaultExpr(c.DefaultConstraint.Expression, tr) + ")");
+                parts.Add(sb.ToString());
+            }
+            foreach (var con in def.TableConstraints)
+            {
+                if (con is UniqueConstraintDefinition u)
+                {
+                    var cols = string.Join(", ", u.Columns.Select(c => Translator.Quote(c.Column.MultiPartIdentifier.Identifiers.Last().Value)));
+                    if (u.IsPrimaryKey && (identityIsPk || pkCols == null)) { if (identityIsPk && cols.Length > 0 && !cols.Contains(",")) continue; parts.Add("UNIQUE (" + cols + ")"); }
+                    else parts.Add((u.IsPrimaryKey ? "PRIMARY KEY (" : "UNIQUE (") + cols + ")");
+                    if (u.IsPrimaryKey && u.ConstraintIdentifier != null && !temp) Catalog.SetPkName(table, u.ConstraintIdentifier.Value);
+                }
+                else if (con is DefaultConstraintDefinition) { }
+            }
+            return string.Join(", ", parts);
+        }
+
+        string DefaultExpr(ScalarExpression e, Translator tr)
+        {
+            while (e is ParenthesisExpression p) e = p.Expression;
+            if (e is FunctionCall fc && (fc.FunctionName.Value.Equals("getdate", StringComparison.OrdinalIgnoreCase) || fc.FunctionName.Value.Equals("getutcdate", StringComparison.OrdinalIgnoreCase)))
+                return "strftime('%Y-%m-%d %H:%M:%f','now','localtime')";
+            if (e is FunctionCall fn && fn.FunctionName.Value.Equals("newid", StringComparison.OrdinalIgnoreCase)) return "tsql_newid()";
+            return tr.Emit(e);
+        }
+
+        void Ddl(TSqlStatement st, Frame f)
+        {
+            DdlRunner.Run(this, st, f, _out);
+        }
+
+        internal void CountOut(long n, ushort cmd) => Count(n, cmd);
+        internal string DefaultFor(ScalarExpression e, Frame f) => DefaultExpr(e, new Translator(this, f));
+    }
+}

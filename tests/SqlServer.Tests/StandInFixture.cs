@@ -1,0 +1,72 @@
+// Starts the SQL Server stand-in for the tests, or uses the one already listening on the port in
+// SQLSERVER_STANDIN_PORT. Started here: "dotnet stubs/SqlServer/bin/Debug/SqlServer.dll <free port>
+// <temp folder>", ended when the tests end.
+using System;
+using System.Data.SqlClient;
+using System.Diagnostics;
+using System.IO;
+using System.Net;
+using System.Net.Sockets;
+using System.Threading;
+using Xunit;
+
+namespace SqlServer.Tests
+{
+    public class StandInFixture : IDisposable
+    {
+        public int Port { get; }
+        Process _process;
+        string _data;
+
+        public StandInFixture()
+        {
+            string env = Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT");
+            if (!string.IsNullOrEmpty(env)) { Port = int.Parse(env); return; }
+            string dir = AppDomain.CurrentDomain.BaseDirectory;
+            string dll = Path.GetFullPath(Path.Combine(dir, "..", "..", "..", "..", "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll"));
+            if (!File.Exists(dll)) throw new FileNotFoundException("Build the stand-in first: dotnet build stubs/SqlServer", dll);
+            var l = new TcpListener(IPAddress.Loopback, 0);
+            l.Start(); Port = ((IPEndPoint)l.LocalEndpoint).Port; l.Stop();
+            _data = Path.Combine(Path.GetTempPath(), "sqlstandin-tests-" + Guid.NewGuid().ToString("N"));
+            var psi = new ProcessStartInfo("dotnet", "\"" + dll + "\" " + Port + " \"" + _data + "\"")
+            { UseShellExecute = false, RedirectStandardOutput = true, RedirectStandardError = true, CreateNoWindow = true };
+            _process = Process.Start(psi);
+            _process.OutputDataReceived += (s, e) => { };
+            _process.ErrorDataReceived += (s, e) => { };
+            _process.BeginOutputReadLine(); _process.BeginErrorReadLine();
+            for (int i = 0; i < 200; i++)
+            {
+                try { using (var c = new TcpClient()) { c.Connect(IPAddress.Loopback, Port); return; } }
+                catch (SocketException) { Thread.Sleep(100); }
+            }
+            throw new InvalidOperationException("The stand-in did not start on port " + Port);
+        }
+
+        public string ConnectionString(string database) =>
+            "Data Source=127.0.0.1," + Port + ";Initial Catalog=" + database + ";User ID=sa;Password=x;Connection TimeOut=30;Pooling=False";
+
+        /// <summary>A new empty database for one test class.</summary>
+        public string NewDatabase(string prefix)
+        {
+            string name = prefix + "_" + Guid.NewGuid().ToString("N").Substring(0, 8);
+            using (var c = new SqlConnection(ConnectionString("master")))
+            {
+                c.Open();
+                new SqlCommand("CREATE DATABASE [" + name + "]", c).ExecuteNonQuery();
+            }
+            return name;
+        }
+
+        public void Dispose()
+        {
+            if (_process != null)
+            {
+                try { if (!_process.HasExited) _process.Kill(); _process.WaitForExit(5000); } catch { }
+                try { Directory.Delete(_data, true); } catch { }
+            }
+        }
+    }
+
+    [CollectionDefinition("StandIn")]
+    public class StandInCollection : ICollectionFixture<StandInFixture> { }
+}

@@ -1,0 +1,259 @@
+// Runs the program's kinds of requests against the SQL Server stand-in through System.Data.SqlClient:
+// typed parameters, errors, transactions, stored procedures, temp tables, identity.
+using System;
+using System.Data;
+using System.Data.SqlClient;
+using System.Linq;
+using Xunit;
+
+namespace SqlServer.Tests
+{
+    [Collection("StandIn")]
+    public class StandInTests
+    {
+        readonly StandInFixture _fx;
+        readonly string _db;
+
+        public StandInTests(StandInFixture fx)
+        {
+            _fx = fx;
+            _db = fx.NewDatabase("t");
+        }
+
+        SqlConnection Open()
+        {
+            var c = new SqlConnection(_fx.ConnectionString(_db));
+            c.Open();
+            return c;
+        }
+
+        static int Exec(SqlConnection c, string sql, SqlTransaction tran = null) => new SqlCommand(sql, c, tran).ExecuteNonQuery();
+        static object Scalar(SqlConnection c, string sql, SqlTransaction tran = null) => new SqlCommand(sql, c, tran).ExecuteScalar();
+
+        [Fact]
+        public void ParametersOfEachTypeRoundTrip()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Tipuri (i int, bi bigint, si smallint, ti tinyint, b bit, d decimal(18,4), m money, f float, r real, dt datetime, " +
+                        "nv nvarchar(50), v varchar(50), nt ntext, vb varbinary(max), img image, g uniqueidentifier)");
+                var g = Guid.NewGuid();
+                var when = new DateTime(2021, 3, 4, 5, 6, 7, 890);
+                var bytes = new byte[] { 0, 1, 2, 255 };
+                var cmd = new SqlCommand("INSERT INTO Tipuri VALUES (@i, @bi, @si, @ti, @b, @d, @m, @f, @r, @dt, @nv, @v, @nt, @vb, @img, @g)", c);
+                cmd.Parameters.Add("@i", SqlDbType.Int).Value = -123456;
+                cmd.Parameters.Add("@bi", SqlDbType.BigInt).Value = 9000000000L;
+                cmd.Parameters.Add("@si", SqlDbType.SmallInt).Value = (short)-300;
+                cmd.Parameters.Add("@ti", SqlDbType.TinyInt).Value = (byte)200;
+                cmd.Parameters.Add("@b", SqlDbType.Bit).Value = true;
+                cmd.Parameters.Add("@d", SqlDbType.Decimal).Value = 1234.5678m;
+                cmd.Parameters.Add("@m", SqlDbType.Money).Value = 99.99m;
+                cmd.Parameters.Add("@f", SqlDbType.Float).Value = 1.5e10;
+                cmd.Parameters.Add("@r", SqlDbType.Real).Value = 2.5f;
+                cmd.Parameters.Add("@dt", SqlDbType.DateTime).Value = when;
+                cmd.Parameters.Add("@nv", SqlDbType.NVarChar, 50).Value = "Deviz ăîşţâ";
+                cmd.Parameters.Add("@v", SqlDbType.VarChar, 50).Value = "ansi text";
+                cmd.Parameters.Add("@nt", SqlDbType.NText).Value = new string('x', 5000);
+                cmd.Parameters.Add("@vb", SqlDbType.VarBinary, -1).Value = bytes;
+                cmd.Parameters.Add("@img", SqlDbType.Image).Value = bytes;
+                cmd.Parameters.Add("@g", SqlDbType.UniqueIdentifier).Value = g;
+                Assert.Equal(1, cmd.ExecuteNonQuery());
+
+                var sel = new SqlCommand("SELECT * FROM Tipuri WHERE g = @g AND dt = @dt AND nv = @nv", c);
+                sel.Parameters.AddWithValue("@g", g);
+                sel.Parameters.AddWithValue("@dt", when);
+                sel.Parameters.AddWithValue("@nv", "DEVIZ ĂÎŞŢÂ".ToLowerInvariant());
+                using (var r = sel.ExecuteReader())
+                {
+                    Assert.True(r.Read());
+                    Assert.Equal(-123456, r.GetInt32(0));
+                    Assert.Equal(9000000000L, r.GetInt64(1));
+                    Assert.Equal((short)-300, r.GetInt16(2));
+                    Assert.Equal((byte)200, r.GetByte(3));
+                    Assert.True(r.GetBoolean(4));
+                    Assert.Equal(1234.5678m, r.GetDecimal(5));
+                    Assert.Equal(99.99m, r.GetDecimal(6));
+                    Assert.Equal(1.5e10, r.GetDouble(7));
+                    Assert.Equal(2.5, Convert.ToDouble(r.GetValue(8)));
+                    Assert.Equal(when, r.GetDateTime(9));
+                    Assert.Equal("Deviz ăîşţâ", r.GetString(10));
+                    Assert.Equal("ansi text", r.GetString(11));
+                    Assert.Equal(5000, r.GetString(12).Length);
+                    Assert.Equal(bytes, (byte[])r.GetValue(13));
+                    Assert.Equal(bytes, (byte[])r.GetValue(14));
+                    Assert.Equal(g, r.GetGuid(15));
+                    Assert.False(r.Read());
+                }
+
+                // NULL of each type comes back as DBNull
+                Exec(c, "INSERT INTO Tipuri (i) VALUES (NULL)");
+                var dt = new DataTable();
+                new SqlDataAdapter("SELECT * FROM Tipuri WHERE i IS NULL", c).Fill(dt);
+                Assert.Single(dt.Rows);
+                foreach (DataColumn col in dt.Columns) Assert.Equal(DBNull.Value, dt.Rows[0][col]);
+                Assert.Equal(typeof(DateTime), dt.Columns["dt"].DataType);
+                Assert.Equal(typeof(decimal), dt.Columns["d"].DataType);
+                Assert.Equal(typeof(Guid), dt.Columns["g"].DataType);
+            }
+        }
+
+        [Fact]
+        public void ErrorsReachSqlExceptionWithNumberAndMessage()
+        {
+            using (var c = Open())
+            {
+                var e1 = Assert.Throws<SqlException>(() => Scalar(c, "SELECT COUNT(*) FROM TabelInexistent"));
+                Assert.Equal(208, e1.Number);
+                Assert.Contains("TabelInexistent", e1.Message);
+
+                var e2 = Assert.Throws<SqlException>(() => Exec(c, "RAISERROR('Devizul %s are %d linii', 16, 1, 'D1', 7)"));
+                Assert.Equal(50000, e2.Number);
+                Assert.Equal("Devizul D1 are 7 linii", e2.Errors[0].Message);
+                Assert.Contains("Devizul D1 are 7 linii", e2.Message);
+
+                Exec(c, "CREATE TABLE Unic (cod int PRIMARY KEY)");
+                Exec(c, "INSERT INTO Unic VALUES (1)");
+                var e3 = Assert.Throws<SqlException>(() => Exec(c, "INSERT INTO Unic VALUES (1)"));
+                Assert.Equal(2627, e3.Number);
+
+                // the connection stays usable after an error
+                Assert.Equal(1, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Unic")));
+            }
+        }
+
+        [Fact]
+        public void TransactionRollsBackAndCommits()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Miscari (cod int, valoare money)");
+                var t1 = c.BeginTransaction();
+                Assert.Equal(2, Exec(c, "INSERT INTO Miscari VALUES (1, 10) INSERT INTO Miscari VALUES (2, 20)", t1));
+                Assert.Equal(2, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Miscari", t1)));
+                t1.Rollback();
+                Assert.Equal(0, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Miscari")));
+
+                var t2 = c.BeginTransaction();
+                Exec(c, "INSERT INTO Miscari VALUES (3, 30)", t2);
+                t2.Commit();
+                using (var other = Open())
+                    Assert.Equal(30m, Convert.ToDecimal(Scalar(other, "SELECT SUM(valoare) FROM Miscari")));
+            }
+        }
+
+        [Fact]
+        public void StoredProcedureGivesRowsOutputParameterAndReturnValue()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Parteneri (codPartener int PRIMARY KEY, atribute varchar(255))");
+                Exec(c, "INSERT INTO Parteneri VALUES (1, 'Constructii SA') INSERT INTO Parteneri VALUES (2, 'Instalatii SRL') INSERT INTO Parteneri VALUES (3, 'Constructii Vest')");
+                // dbo.getParteneri as updateDBClient (step 000.0001) creates it
+                Exec(c, "IF OBJECT_ID ( 'dbo.getParteneri', 'P' ) IS NOT NULL \r\nDROP PROCEDURE dbo.getParteneri; ");
+                Exec(c, "CREATE PROCEDURE [dbo].[getParteneri] \r\n @atribute varchar(255) = NULL,@codPartener int = NULL  AS \r\n BEGIN\t\r\n" +
+                        "   SET NOCOUNT ON;\r\n   if @atribute IS NULL\r\n   begin \r\n      if @codPartener is NULL \r\n          select * from parteneri \r\n" +
+                        "      else \r\n         select * from parteneri where codPartener = @codPartener   End \r\n   else \r\n      if @codPartener is null \r\n" +
+                        "        \tselect * from parteneri where atribute like '%'+@atribute+'%' \r\n      else \r\n" +
+                        "         select * from parteneri where codPartener = @codPartener and atribute like '%'+@atribute+'%'\r\n End");
+                var cmd = new SqlCommand("getParteneri", c) { CommandType = CommandType.StoredProcedure };
+                cmd.Parameters.AddWithValue("@atribute", "constructii");
+                var dt = new DataTable();
+                new SqlDataAdapter(cmd).Fill(dt);
+                Assert.Equal(new[] { 1, 3 }, dt.Select("", "codPartener").Select(r => Convert.ToInt32(r["codPartener"])).ToArray());
+                cmd.Parameters.AddWithValue("@codPartener", 3);
+                var dt2 = new DataTable();
+                new SqlDataAdapter(cmd).Fill(dt2);
+                Assert.Equal("Constructii Vest", Assert.Single(dt2.Select())["atribute"]);
+
+                Exec(c, "CREATE PROCEDURE numarParteneri @atribute varchar(255), @numar int OUTPUT AS\r\n" +
+                        "BEGIN\r\n SELECT @numar = COUNT(*) FROM Parteneri WHERE atribute LIKE @atribute + '%'\r\n IF @numar = 0 RETURN 1\r\n RETURN 5\r\nEND");
+                var np = new SqlCommand("numarParteneri", c) { CommandType = CommandType.StoredProcedure };
+                np.Parameters.AddWithValue("@atribute", "constructii");
+                var numar = np.Parameters.Add("@numar", SqlDbType.Int); numar.Direction = ParameterDirection.Output;
+                var rv = np.Parameters.Add("@RETURN_VALUE", SqlDbType.Int); rv.Direction = ParameterDirection.ReturnValue;
+                np.ExecuteNonQuery();
+                Assert.Equal(2, numar.Value);
+                Assert.Equal(5, rv.Value);
+
+                var missing = new SqlCommand("nuExista", c) { CommandType = CommandType.StoredProcedure };
+                Assert.Equal(2812, Assert.Throws<SqlException>(() => missing.ExecuteNonQuery()).Number);
+            }
+        }
+
+        [Fact]
+        public void TempTableBelongsToItsConnection()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE #lucru (cod int, den nvarchar(20))");
+                Exec(c, "INSERT INTO #lucru VALUES (1, 'a') INSERT INTO #lucru VALUES (2, 'b')");
+                Exec(c, "SELECT cod * 10 AS cod, den INTO #copie FROM #lucru WHERE cod > 1");
+                Assert.Equal(20, Convert.ToInt32(Scalar(c, "SELECT cod FROM #copie")));
+                using (var other = Open())
+                    Assert.Equal(208, Assert.Throws<SqlException>(() => Scalar(other, "SELECT COUNT(*) FROM #lucru")).Number);
+                Exec(c, "DROP TABLE #lucru");
+                Assert.Null(Scalar(c, "SELECT OBJECT_ID('tempdb..#lucru')") as int?);
+            }
+        }
+
+        [Fact]
+        public void IdentityAndScopeIdentity()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Devize (codDeviz int IDENTITY(1,1) NOT NULL, denumire nvarchar(100), CONSTRAINT PK_Devize PRIMARY KEY (codDeviz))");
+                Exec(c, "CREATE TABLE Jurnal (x int)");
+                var ins = new SqlCommand("INSERT INTO Devize (denumire) VALUES (@d); INSERT INTO Jurnal VALUES (77); SELECT SCOPE_IDENTITY()", c);
+                ins.Parameters.AddWithValue("@d", "Primul");
+                Assert.Equal(1, Convert.ToInt32(ins.ExecuteScalar()));
+                ins.Parameters["@d"].Value = "Al doilea";
+                Assert.Equal(2, Convert.ToInt32(ins.ExecuteScalar()));
+                Assert.Equal(2, Convert.ToInt32(Scalar(c, "SELECT @@IDENTITY")));
+                Assert.Equal("Al doilea", Scalar(c, "SELECT denumire FROM Devize WHERE codDeviz = 2"));
+            }
+        }
+
+        [Fact]
+        public void BulkCopyInsertsRowsInsideTheTransaction()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Indicatoare (codIndicator int IDENTITY(1,1) PRIMARY KEY, Simbol nvarchar(20), Denumire nvarchar(255), Valoare decimal(18,2), Data datetime)");
+                var dt = new DataTable();
+                dt.Columns.Add("codIndicator", typeof(int)); dt.Columns.Add("Simbol", typeof(string)); dt.Columns.Add("Denumire", typeof(string));
+                dt.Columns.Add("Valoare", typeof(decimal)); dt.Columns.Add("Data", typeof(DateTime));
+                for (int i = 0; i < 250; i++) dt.Rows.Add(1000 + i, "S" + i, "Indicator " + i, i * 0.5m, new DateTime(2020, 1, 1).AddDays(i));
+                var tran = c.BeginTransaction();
+                using (var bulk = new SqlBulkCopy(c, SqlBulkCopyOptions.Default, tran) { DestinationTableName = "Indicatoare" })
+                    bulk.WriteToServer(dt);
+                Assert.Equal(250, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Indicatoare", tran)));
+                tran.Rollback();
+                Assert.Equal(0, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Indicatoare")));
+
+                using (var bulk = new SqlBulkCopy(c) { DestinationTableName = "Indicatoare" })
+                    bulk.WriteToServer(dt);
+                // the identity column is the server's: rows are numbered from 1, not from the source
+                Assert.Equal(250, Convert.ToInt32(Scalar(c, "SELECT MAX(codIndicator) FROM Indicatoare")));
+                Assert.Equal(124.5m, Convert.ToDecimal(Scalar(c, "SELECT Valoare FROM Indicatoare WHERE Simbol = 'S249'")));
+            }
+        }
+
+        [Fact]
+        public void UpdateAndDeleteWithJoinedFrom()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Resurse (cod int, pret money, grupa int) CREATE TABLE Grupe (grupa int, coef decimal(9,2))");
+                Exec(c, "INSERT INTO Resurse VALUES (1, 10, 1) INSERT INTO Resurse VALUES (2, 10, 2) INSERT INTO Resurse VALUES (3, 10, 3) " +
+                        "INSERT INTO Grupe VALUES (1, 1.5) INSERT INTO Grupe VALUES (2, 2)");
+                Assert.Equal(2, Exec(c, "UPDATE r SET r.pret = r.pret * g.coef FROM Resurse r INNER JOIN Grupe g ON g.grupa = r.grupa"));
+                Assert.Equal(1, Exec(c, "DELETE r FROM Resurse r LEFT JOIN Grupe g ON g.grupa = r.grupa WHERE g.grupa IS NULL"));
+                var dt = new DataTable();
+                new SqlDataAdapter("SELECT cod, pret FROM Resurse ORDER BY cod", c).Fill(dt);
+                Assert.Equal(2, dt.Rows.Count);
+                Assert.Equal(15m, dt.Rows[0]["pret"]);
+                Assert.Equal(20m, dt.Rows[1]["pret"]);
+            }
+        }
+    }
+}
