@@ -9,7 +9,7 @@ if [ "${1:-}" != "--inner" ]; then
   # The services the tests use: MariaDB for the error upload.
   bash tests/ErrorReporting.Tests/start-mariadb.sh || echo "MariaDB could not be started"
   dotnet build GarneTo.sln -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" --inner
+  exec xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" bash "$0" --inner
 fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 out=$(mktemp -d)

@@ -38,6 +38,33 @@ Partial Public Class ClasaCursEuro
         Return rezultat
     End Function
 
+    ''' <summary>
+    ''' The latest rate of the CursEuro table dated on or before the given day, read on the
+    ''' command's connection and transaction. With no such rate the result is 1, dated today.
+    ''' </summary>
+    Public Shared Function GetLastCurs(ByVal data As Date, ByVal cmm As SqlCommand) As ClasaCursEuro
+        Return GetLastCurs(data, cmm.Connection, cmm.Transaction)
+    End Function
+
+    Public Shared Function GetLastCurs(ByVal data As Date, ByVal cnn As SqlConnection, ByVal tran As SqlTransaction) As ClasaCursEuro
+        Dim rezultat As New ClasaCursEuro
+        Dim cmd As New SqlCommand("SELECT TOP 1 CursEuro, Data FROM CursEuro WHERE DATEDIFF(day,Data,@Data)>=0 ORDER BY Data DESC", cnn, tran)
+        cmd.CommandTimeout = cnn.ConnectionTimeout
+        cmd.Parameters.Add("@Data", SqlDbType.DateTime).Value = data.Date
+        Dim dtCurs As New DataTable
+        Using da As New SqlDataAdapter(cmd)
+            da.Fill(dtCurs)
+        End Using
+        If dtCurs.Rows.Count > 0 Then
+            rezultat.curs = Optim.getDecimalValue(dtCurs.Rows(0).Item("CursEuro"))
+            rezultat.data = Optim.getDateValue(dtCurs.Rows(0).Item("Data"))
+        Else
+            rezultat.data = Date.Today
+            rezultat.curs = 1
+        End If
+        Return rezultat
+    End Function
+
     Public Shared Function GetStructuraCursEuro(ByVal codStructura As Long) As ClasaCursEuro
         Dim strSql As String = "SELECT CursEuro, DataCurs FROM Structura WHERE codStructura = " & codStructura.ToString
         Dim rezultat As New ClasaCursEuro

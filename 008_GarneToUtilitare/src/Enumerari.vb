@@ -7,6 +7,19 @@ Public Enum RezultatDialog
     SaveAs = 1
     No = 2
     Cancel = 3
+    AnulareIesire = Cancel
+    Cancel1 = 4
+    Cancel2 = 5
+    Cancel3 = 6
+    Cancel4 = 7
+    Da = 8
+    FaraSalvare = No
+    Inchide = 9
+    NuSalvare = No
+    Salvare = Save
+    SalvareCa = SaveAs
+    SalvareInCuloareDiferita = 10
+    Tot = 11
 End Enum
 
 ''' <summary>
@@ -30,12 +43,31 @@ Public Enum TipuriFerestreInitiale
     ''' a loop or an array over the window kinds.
     ''' </summary>
     MaxValuePlus1
+    AM = Antemasuratoare
+    Decont = Contracte
+    DevizGeneral = Deviz_General
+    DosarOfertare = Deviz_General
+    Estimator = Oferte
+    Gol = Nimic
+    Ofertare = Oferte
+    PM = Construct_Project_Manager
+    ProjectManager = Construct_Project_Manager
+    ShowSelectDBForm = AdministrareBazeDate
+    Soft = ISDP_Online
+    TipAdministrare = AdministrareBazeDate
+    tipFereastra_antemasuratori = Antemasuratoare
+    tipFereastra_contract = Contracte
+    tipFereastra_Deviz_General = Deviz_General
+    tipFereastra_oferta = Oferte
+    tipFereastra_PM = Construct_Project_Manager
 End Enum
 
 Public Enum enumLista_TipuriPret
     adaugat = 0
     sters = 1
     nemodifiat = 2
+    Piata = 3
+    PretPropriu = 4
 End Enum
 
 Public Enum enum_tipPA
@@ -58,6 +90,28 @@ Public Enum enum_tipIncrenentare
     ''' </summary>
     UP = 1
     DOWN = -1
+    AdaugaPoz = UP
+    AdunaCuUn = UP
+    Anterioar = DOWN
+    Anterior = DOWN
+    Crestere = UP
+    Decrementare = DOWN
+    inainte = UP
+    inapoi = DOWN
+    Inceput = 2
+    Incrementare = UP
+    IncrementNegative = DOWN
+    IncrementPozitive = UP
+    Minus_1 = DOWN
+    Plus_1 = UP
+    prec = DOWN
+    ScadeDinUn = DOWN
+    ScadePoz = DOWN
+    Scadere = DOWN
+    Sfarsit = 3
+    urmat = UP
+    Urmatoareal = UP
+    Urmator = UP
 End Enum
 
 Public Enum enum_tipCalculPret
@@ -65,6 +119,8 @@ Public Enum enum_tipCalculPret
     Minim = 1
     Mediu = 2
     Actual = 3
+    maximum = Maxim
+    normal = 4
 End Enum
 
 ''' <summary>
@@ -167,6 +223,183 @@ Public Enum enum_NivelStructuri As Long
     InvestitieSabloane = 9012
     SubInvestitieSabloane = 9013
 
+    Agregat = 1702
+    ANEXA_ANEXA = 1703
+    antemasuratoare = Antemasurator
+    Articol = 1704
+    BALANTA = 1705
+    BazaDePret = FolderBazaDePret
+    bazaPret_an = 1706
+    bazaPret_judet_cheltuieli_sablonDeviz = 1707
+    BORDEROU = 1708
+    capitol = 1709
+    Capitol_Cheltuieli = 1710
+    Capitol_Realizari_Echipamente = 1711
+    Capitol_Situatie_Plata = 1712
+    Capitol_Utilaje = 1713
+    Capitol_Utilaje_Asoc = 1714
+    Capitol_Utilaje_Diverse = 1715
+    CapitolVirtual = 1716
+    categorieLucrari = 1717
+    centralizator = 1718
+    centralizator_deviz = 1719
+    centralizator_liste_echipamente = 1720
+    CentralizatorAF = 1721
+    CentralizatorArhivat_1203 = 1203
+    CentralizatorArhivat_1453 = 1453
+    CentralizatorMixt_1204 = 1204
+    CentralizatorMixt_1454 = 1454
+    CentralizatorNumeCategorieCheltuieli_1305 = 1305
+    CentralizatorNumeDeviz_1205 = 1205
+    CentralizatorNumeDeviz_1455 = 1455
+    CentralizatorPeDeviz_1202 = 1202
+    CentralizatorPeDeviz_1452 = 1452
+    CentralizatorSimplu_1201 = 1201
+    CentralizatorSimplu_1451 = 1451
+    CHELTUIELI = 1722
+    CHELTUIELI_AN = 1723
+    Colectie = 1724
+    Colectii_de_obiecte = 1725
+    comparativeInvestitii = ComparativInvestitii
+    CSP_Centralizator = 1726
+    CSP_Extrase_Resurse = 1727
+    CumulatSituatiiPlata = 1728
+    Decont = DecontDeviz
+    DecontareCentralizator = 1729
+    DecontareSituatii = 1730
+    DecontAsociat = 1731
+    DecontDeviz_Operatiuni = 1732
+    DecontDeviz_Manual = 1733
+    DecontEchipament_MFM = 1734
+    DecontEchipament_Manual = 1735
+    DecontEchipamente = DecontEchipament
+    DecontObiectFunctionalDeviz = 1736
+    DecontObiectFunctionalEchipamente = 1737
+    DECONTURI_BASE = 1738
+    DECONTURI_BASE_Temp = 1739
+    DeplasareInterna = 1740
+    Deviz_AchizitiiMateriale = 1741
+    Deviz_Centralizator = DevizCentralizatoare
+    deviz_oferta = 1742
+    DevizAsociat = 1743
+    Devize = 1744
+    DevizEchipamente = 1745
+    DeviziePersonal = 1746
+    DevizLucrari = Deviz
+    DevizOferta_Comparativ = 1748
+    DevizOfertaSmart = 1749
+    dosarAntemasuratori = 1750
+    DosarRaportare_Capitol = 1751
+    DosarRaportare_Obiect = 1752
+    ETAPA_CU_DEVIZ = 1753
+    Executie_Deviz = 1754
+    FACTURA = 1755
+    FisiereConstructie = 1756
+    FisierulezArhivaRapoarte = 1757
+    FolderDecont_1200 = 1200
+    FURNIZORI = 1758
+    indicator = 1759
+    Inginerie = 1760
+    InvestitieDevizDosarRaportare = 1761
+    Langa = 1762
+    LangaTVA = 1763
+    limita_obiecte = 1764
+    LINIE = 1765
+    Lista_Comparativa_Investitii = ComparativInvestitii
+    Lista_Echipamente = ListaEchipamente
+    Lista_Masuri = 1766
+    ListaEchipamenteFolder = ListaEchipamente
+    ListaMateriale = 1767
+    liste_echipamente = ListaEchipamente
+    LucrareExecutata = 1768
+    ManoperaGrup = 1769
+    MaterialGrup = 1770
+    NivelCentralizatorParametrii_1003 = 1003
+    NivelDeviz_1001 = 1001
+    NivelObiectv_100 = 100
+    NivelRaportPartial = RaportPartial
+    NivelRaportPartial_1009 = 1009
+    NivelSituatii_Plata_1008 = 1008
+    NivelSubDeviz_1002 = 1002
+    note_realizare = 1771
+    note_realizare_decont = 1772
+    note_realizare_lista_ef = 1773
+    note_realizare_liste_echip = 1774
+    note_renuntare = 1775
+    note_renuntare_decont = 1776
+    note_renuntare_lista_echip = 1777
+    note_renuntare_lista_ef = 1778
+    Obiect = 1779
+    Obiect_Antemasuratori = 1780
+    Obiect_Cheltuieli = 1781
+    Obiect_Cheltuieli_Asoc = 1782
+    Obiect_Cheltuieli_Asoc_Cumulat = 1783
+    Obiect_Cumulat = 1784
+    Obiect_de_investitii = Investitie
+    Obiect_Decontari = 1785
+    Obiect_Diverse = 1786
+    Obiect_Investitii = 1787
+    Obiect_Investitii_Asoc_Cumulat = 1788
+    Obiect_Investitii_Cumulat = 1789
+    Obiect_Utilaje = 1790
+    Obiect_Utilaje_Asoc_Cumulat = 1791
+    Obiect_Utilaje_Cumulat = 1792
+    ObiectFunctionalDeviz = 1793
+    obiectiv_de_investitii = Investitie
+    obSubcap_Categorie = 1794
+    Oferta = 1795
+    Ofertare = 1796
+    Pasi = 1797
+    POST = 1798
+    POST_DE_ANGAJAT = 1799
+    Proiect = 1800
+    Radacina = 1801
+    RapoarteDecont_NEW = 1802
+    RapoarteDecont_OLD = 1803
+    RapoarteDeviz = 1804
+    RapoarteSituatiaPlata_2008 = 1805
+    raport_contract = 1806
+    raport_contract_liste_echip = 1807
+    raport_decont = 1808
+    raport_decont_lista_ef = 1809
+    raport_platit = 1810
+    raport_platit_decont = 1811
+    raport_platit_lista_ef = 1812
+    raport_platit_liste_echip = 1813
+    sablon = Sabloane
+    sablonDevizGeneral = 1814
+    SDLocal = 1815
+    Simbol = 1816
+    simbol_capitol = 1817
+    Simulare = 1818
+    SituataPlata = DecontInvestitie
+    SituatiaPlata = DecontInvestitie
+    situatie_plata = DecontInvestitie
+    situatie_plata_centralizator = 1819
+    situatie_plata_decont = 1820
+    situatie_plata_lista_ef_decont = 1821
+    situatie_plata_liste_echip = 1822
+    situatieLucrari = 1823
+    SituatieLucrari_1304 = 1304
+    SituatieLucrari_ArhivatContract_1303 = 1303
+    SituatieLucrari_ArhivatDeviz_1302 = 1302
+    SituatieLucrari_SimplaLucrari_1301 = 1301
+    SituatiePlata = DecontInvestitie
+    SituatiePlata_Cumulat = 1824
+    SituatiePlata_Cumulat_CI = 1825
+    SituatiePlata_Cumulat_UTI = 1826
+    SituatiePlata_Defalcat = 1827
+    SituatiePlata_Defalcat_CI = 1828
+    SituatiePlata_Defalcat_UTI = 1829
+    SituatiePlataGenerala = 1830
+    Situatii = 1831
+    structura = 1832
+    StructuraInArbore = 1833
+    Subcapitol = 1834
+    SubFolderDecont = 1835
+    Subobiect = 1836
+    Utilaj_Cumulat_din_Centralizator = 1837
+    subproiect = DecontInvestitie
 End Enum
 
 
@@ -197,6 +430,14 @@ Public Enum enum_NivelFisier As Long
     SeparatorSaltInPagina = 6001
     PaginaAlba = 7001
     Cuprins = 8001
+    CSP = 8002
+    CSP_echipamente = 8003
+    NivelDecont = 8004
+    NivelDeviz = 8005
+    NivelInvestitie = 8006
+    NivelObiect = 8007
+    ProgramareFizica = 8008
+    SituatieafacturiOpis = 8009
 End Enum
 
 ''' <summary>
@@ -208,12 +449,30 @@ Public Enum enum_actiuneDosarRaportare_ReportProgress As Long
     contor = 25
     stergeDinLista = 26
     eroareGenerata = 27
+    AdaugareSursaDestinatie = 28
+    AdaugareText = 29
+    creazaRaport = 30
+    Eroare = 31
+    eroare_Print_Calcul = 32
+    NuS = 33
+    p0_updateText = 34
+    p_updateProgress = 35
+    printError_calcNrPag = 36
+    SalvarePDF = 37
+    start = 38
+    stergeInceput = 39
+    StergereText = 40
 End Enum
 
 Public Enum enum_actiuneDosarRaportare_TipRaportare As Long
     tipareste = 11
     calculpag = 12
     export = 13
+    Calcul = 14
+    calculNrPagini = 15
+    exportDiverseFormate = 16
+    Printare = 17
+    tiparire = 18
 End Enum
 
 
@@ -254,6 +513,23 @@ Public Enum enum_ModululFerestrei
     Contracte = 3
     DevizGeneral = 4
     ProjectManager = 5
+    AM = Antemasuratoare
+    AntemasuratoareState = Antemasuratoare
+    ConstructPMState = ProjectManager
+    Contract = Contracte
+    Deviz = 6
+    Deviz_General = DevizGeneral
+    Dictionar = 7
+    Indicatoare = 8
+    IndicatoareSysteHomeState = 9
+    Investitii = 10
+    Nedeterminat = Nedefinit
+    Ofertare = Oferte
+    PM = ProjectManager
+    ProjectManagerState = ProjectManager
+    Resurse = 11
+    Undefined = Nedefinit
+    WinDocState = 12
 End Enum
 
 
@@ -263,23 +539,57 @@ Public Enum enum_tipResursaImportata
     resurse_utilaj = 2
     resurse_transport = 3
     resurse_liste = 4
+    eListeSalarii = 5
+    eManopera = resurse_manopera
+    eMateriale = resurse_Materiale
+    eTransport = resurse_transport
+    eUtilaje = resurse_utilaj
+    import_liste = resurse_liste
+    import_manopera = resurse_manopera
+    import_materiale = resurse_Materiale
+    import_mijloctransport = resurse_transport
+    import_utilaje = resurse_utilaj
+    Liste = resurse_liste
+    ListeResurse = resurse_liste
+    Manopera = resurse_manopera
+    ManoperaDeviz = resurse_manopera
+    Materiale = resurse_Materiale
+    Transport = resurse_transport
+    Transporturi = resurse_transport
+    Utilaje = resurse_utilaj
 End Enum
 
 Public Enum enum_tipMaterialBeneficiar As Long
     Inainte_de_recapitulatie_si_sporuri = 0
     Dupa_recapitulatie_si_sporuri = 1
+    Dupa_Recap = Dupa_recapitulatie_si_sporuri
+    Inainte_Recap = Inainte_de_recapitulatie_si_sporuri
+    manopera = 2
+    Material = 3
+    Beneficiar = Inainte_de_recapitulatie_si_sporuri
+    Produs_beneficiar = Dupa_recapitulatie_si_sporuri
 End Enum
 
 Public Enum enum_tratareDateImportFisier
     suprascriere = 0
     intrebare = 1
     completare = 2
+    Actualizare = 3
+    AdaugaCuCodeNoi = completare
+    intrebaFiecare = intrebare
+    SuprascrieInBD = suprascriere
 End Enum
 
 Public Enum enum_TipDistributieMaterialBeneficiar As Long
     Procentual = 1
     Complet = 2
     Manual = 3
+    Deloc = 4
+    Ordonat = 5
+    [Partial] = 6
+    Proportional = Procentual
+    Sensitive = 7
+    SortByColoana = 8
 End Enum
 
 Public Enum enum_ValoriPreluateDinDeviz
@@ -290,6 +600,13 @@ Public Enum enum_ValoriPreluateDinDeviz
     CheltuieliDirecte = 5
     MaterialBeneficiar = 6
     Total = 7
+    indefinit = 8
+    valCheltuieliIndirecte = 9
+    valManopera = Manopera
+    valMaterialBeneficiar = MaterialBeneficiar
+    valMateriale = Material
+    valTransport = Transport
+    valUtilaj = Utilaj
 End Enum
 
 
@@ -309,11 +626,119 @@ Public Enum enum_TipFereastraInvestitii
     ''' </summary>
     ConfigurareSP = 123456
     ModificPozitia = 465461302
+    AchizitiiMateriale = 11
+    ActeAditionale = 12
+    AF = 13
+    AM = 14
+    Annexa05 = 15
+    Annexa08AM = 16
+    Antemasuratori = 17
+    AntemasuratoriAchizitieProiectare = 18
+    AntemasuratoriMemorii = 19
+    ArboreCheltuieli = 20
+    BazaDePret = 21
+    BazaDePreturi = 22
+    BazeDePret = 23
+    CA = 24
+    CalculRepFin = 25
+    Capitol = 26
+    Cheltuieli = 27
+    ComparativInvestitii = 28
+    complet = 29
+    Constructii = 30
+    Corectie = 31
+    CorelareContract = 32
+    DateInitiale = 33
+    DateInitIntroducere = 34
+    DateInitModificare = 35
+    Decont = 36
+    Decontare = 37
+    Decontari = 38
+    DefinireCantitatiSituatiiPlata = 39
+    Deviz = 40
+    Deviz_General = DevizGeneral
+    DevizD = 41
+    Devize = 42
+    DevizeGeneraleObiectiveCorespondentaSF2011 = 43
+    DG = 44
+    Echipamente = 45
+    Echipamente_Devize = 46
+    Echipamente_Investitii = 47
+    edCorect = 48
+    EnergieElectrica = 49
+    Estimativ = 50
+    Estimator = 51
+    Executie = 52
+    fDevizeGeneral = 53
+    frmCentralizatorGeneral = 54
+    FrmDeviz = 55
+    frmRapoarte_Decont = 56
+    FunctionareInstalatii = 57
+    FurnizareEnElectrica = 58
+    GestionareAntemasuratori = 59
+    IERu_CLR = 60
+    IERuIndicatori = 61
+    IERuObiect = 62
+    Income = 63
+    Indicatoare = 64
+    Indicatori = 65
+    Indicatori_Old = 66
+    InfoInvestitie = 67
+    Investitie = 68
+    Investitie_Antemasuratoare = 69
+    Investitie_Decontari = 70
+    Investitii = 71
+    investitii_Decont = 72
+    Investitii_Devize_Decont_cerere_contract = 73
+    InvestitiiContractateDV00 = 74
+    invObDev = 75
+    Lista = 76
+    ListeEchipamenteD = 77
+    Locatii = 78
+    Management = 79
+    Modificari = 80
+    NC = 81
+    Nimic = 82
+    Normal = 83
+    Obiecte = 84
+    Obiectiv = 85
+    Oferta = 86
+    Ofertare = 87
+    OfertareDecontare = 88
+    OrganizareProiect = 89
+    oz_reviz = 90
+    PlanuriImplementare = 91
+    PreturiDinDeviz = 92
+    PreturinDevizeDinInvestitii = 93
+    ProjectManager = 94
+    Propunere = 95
+    Propuneri = 96
+    RapoarteCentralizatoare = 97
+    RapoarteDecontare = 98
+    SabloaneCentralizatoare = 99
+    searchingOnly = 100
+    SerieNoua = 101
+    Sinteza = 102
+    structuraPropunereTemaProiectare = 103
+    structuraZeroPreliminarii = 104
+    SubcapitoleSabloane_DG = 105
+    TaxeConectare = 106
+    template = 107
+    VectoriDeviz = 108
+    Vizualizare = 109
 End Enum
 
 Public Enum enum_TipLista As Long
     Materiale = 1
     Utilaje = 3
+    enum_TipLista_Materiale = Materiale
+    enum_TipLista_Utilaje = Utilaje
+    ListaMateriale = Materiale
+    ListaResurse = 4
+    ListaUtilaje = Utilaje
+    LM = Materiale
+    LU = Utilaje
+    Nedefinit = 5
 End Enum
 
 Public Enum enum_TipFormatare
@@ -324,6 +749,9 @@ Public Enum enum_TipFormatare
     dublu = 3
     sir = 4
     data = 5
+    DataPentruSql = 6
+    DB_Num = 7
+    formatDataSql = 8
 End Enum
 
 Public Enum enum_TipEditor As Long
@@ -331,6 +759,141 @@ Public Enum enum_TipEditor As Long
     Decont = 2
     BazaDePret = 3
     Antemasurator = 4
+    AM = 5
+    anexaMemorand = 6
+    Antemasuratoare = 7
+    AntemasuratoareNoua = 8
+    BazaPret = 9
+    CheltuialaSablonDeviz = 10
+    Comparatii = 11
+    Comparativ_Investitii = 12
+    ConsSD = 13
+    Contract = 14
+    DE = 15
+    Decont_denominalizat = 16
+    Decontare = 17
+    Decontare_Live_Form = 18
+    Decontare_Live_SubForm = 19
+    Decontari = 20
+    DecontFinal = 21
+    DecontGeneral = 22
+    DecontN2N = 23
+    DecontNou = 24
+    Deviz_2012 = 25
+    Deviz_decontare = 26
+    Deviz_Executie = 27
+    Deviz_Fundamentare = 28
+    deviz_indicatori = 29
+    Deviz_ListaDecontari = 30
+    Deviz_Oferta = 31
+    Deviz_refacturare = 32
+    Deviz_STAS = 33
+    Deviz_STAS_incadrare = 34
+    DevizDeAplicat = 35
+    DevizDeviz = 36
+    Devize = 37
+    Devize_Sumar = 38
+    DevizGeneral = 39
+    DevizInvestitii = 40
+    DevizLucrari = 41
+    DevizNou = 42
+    DevizOferta = 43
+    devizOfertaSheet = 44
+    devizOfertaSheetConstr = 45
+    devizOfertaSheetStoc = 46
+    DevizS = 47
+    DF = 48
+    ecDecont = 49
+    ecDeviz = 50
+    ecDevizFinal = 51
+    ecOferta = 52
+    ED_Deviz = 53
+    ED_Suplimente = 54
+    EdBpResursa = 55
+    edCorect = 56
+    edDecont = 57
+    EdDevizOf = 58
+    Editabil = 59
+    EditareAvizAprov = 60
+    EditareDecont = 61
+    EditareDecont0_incarcare = 62
+    EditareDevizGeneral = 63
+    EDITOR_Actualizare_AM = 64
+    EDITOR_Actualizare_Deviz = 65
+    EDITOR_Baza_de_date = 66
+    EDITOR_Decont_AM = 67
+    Editor_Decontare = 68
+    EDITOR_DEVIZ = 69
+    EDITOR_Deviz_la_terminarea_investitiei_AM = 70
+    EditorDecontare = 71
+    enum_ENewFileFromDevizGeneral = 72
+    Estimativ = 73
+    Estimator_Deviz = 74
+    ET_Antemasuratoare = 75
+    ET_Catalog = 76
+    ET_Deviz = 77
+    FdM = 78
+    firma = 79
+    FisaArticol = 80
+    frmBP = 81
+    frmLista_Deviz = 82
+    frmLR = 83
+    frmProfile = 84
+    GeneratorAutomatDevize = 85
+    Lista = 86
+    ListaAntemasuratoare = 87
+    ListaBazaPret = 88
+    ListaDecont = 89
+    ListaDecont_2012 = 90
+    ListaDeconta = 91
+    ListaDeviz = 92
+    ListaManopera_2012 = 93
+    ListaMateriale_2012 = 94
+    ListaMaterialeSiManoperaPentruDecont = 95
+    listaPreturiOferta = 96
+    listaPreturiOfertaCentralizator = 97
+    ListaUtilaj_2012 = 98
+    Liste_cumparareMateriale = 99
+    Liste_decontareMateriale = 100
+    ListeMultiview = 101
+    ListeSingleView = 102
+    LPP_Decont = 103
+    lucrariObligatoriiDeviz = 104
+    Manopera = 105
+    Materiale = 106
+    Meniu = 107
+    NewItem = 108
+    Normal = 109
+    NotaDeComanda = 110
+    NoValuePath = 111
+    NumaiCitire = 112
+    Oferta = 113
+    ofertaFurnizor = 114
+    Ofertare = 115
+    OfertareMateriale = 116
+    Oferte = 117
+    PretReferinta = 118
+    ProiectPM = 119
+    Realizari = 120
+    Referinta = 121
+    Release = 122
+    Resurse = 123
+    RetetarPrestatie = 124
+    rezumatDecont = 125
+    sabloanDeviz = 126
+    SablonResurse = 127
+    Sinteza = 128
+    situatie = 129
+    situatii_plata_proiect = 130
+    Situratie = 131
+    Stoc = 132
+    StructuraDevizeSeparate = 133
+    structuri = 134
+    structuriDeviz = 135
+    StucturaLista = 136
+    TehnologieGigant = 137
+    tip_Deviz_ValoricCheltuieli = 138
+    Totaluri = 139
 End Enum
 
 ''' <summary>
@@ -354,6 +917,127 @@ Public Enum enum_TipResursaSelectat As Long
     Indicator = 20
     Capitol = 21
     Echipament = 6
+    Articol_Deviz = Articol
+    Articol_generic = ArticolGeneric
+    ArticolCalculat = 22
+    ArticolCatalog = 23
+    Articole = Articol
+    ArticolLibrarie = 24
+    Capitole = Capitol
+    catManopera = 25
+    catMateriale = 26
+    catTransport = 27
+    catUtilaj = 28
+    DevArt = 29
+    devizAntemasuratoare = 30
+    devizOferta = 31
+    dM = 32
+    dT = 33
+    echipamente = Echipament
+    Fraht = 34
+    grupResursaSimpla = 35
+    Indicatoare = Indicator
+    Informatii = 36
+    Label = 37
+    liniePremasuratoare = 38
+    lista = ListaResurse
+    ListaManopera = 39
+    ListaMateriale = 40
+    ListaText = 41
+    ListaTransport = 42
+    ListaUtilaje = 43
+    Liste = ListaResurse
+    ListeResurse = ListaResurse
+    Man = Manopera
+    ManoperaCalificata = 44
+    ManoperaNorma = 45
+    ManoperaPersonal = 46
+    ManoperaProprie = 47
+    ManoperaSpecifica = 48
+    ManoperaTehnologica = 49
+    ManopereSelectat = 50
+    materia_prima = 51
+    MaterialCatalog = 52
+    Materiale = Material
+    Materiale_ListaMateriale = 53
+    MaterialeSelectat = 54
+    MaterialeTehnologice = 55
+    MaterialEx = 56
+    MaterialOferta = OfertaMaterial
+    MaterialTehnologic = 57
+    NC = NormaCompusa
+    NCCalculat = 58
+    Neprecizat = 59
+    none = 60
+    Norma = 61
+    NORMA_COMPUSA = NormaCompusa
+    Normativ = 62
+    Norme = 63
+    norme_compuse = NormaCompusa
+    NormeCompuse = NormaCompusa
+    nuDevArt = 64
+    nuDM = 65
+    nuDU = 66
+    orar = 67
+    premateriale = 68
+    prematerialeweb = 69
+    Red = 70
+    resursa_Manopera = Manopera
+    resursa_Materiale = Material
+    resursa_Transp = Transport
+    resursa_Utilaje = Utilaj
+    resursaManopera = Manopera
+    resursaMaterial = Material
+    ResursaOferta = 71
+    resursaTransport = Transport
+    resursaUtilaj = Utilaj
+    ResursDiverse = 72
+    RetetaVarianta = 73
+    Sarcina = 74
+    Subcapitol = 75
+    TastaCapitol = 76
+    TermenAfiliati = 77
+    TermenBirouri = 78
+    TermenFurniz = 79
+    TermenLat = 80
+    TermenSantiere = 81
+    titluNivel1 = 82
+    titluNivel10 = 83
+    titluNivel2 = 84
+    titluNivel3 = 85
+    titluNivel4 = 86
+    titluNivel5 = 87
+    titluNivel6 = 88
+    titluNivel7 = 89
+    titluNivel8 = 90
+    titluNivel9 = 91
+    ToateResurseleSelectat = 92
+    TotalManopera = 93
+    TotalMateriale = 94
+    TR_Materiale = 95
+    TransportFrah = 96
+    TransportSelectat = 97
+    Transporturi = Transport
+    TransportUtilaj = 98
+    TRS_ARTICOLGENERIC = ArticolGeneric
+    TRS_MANOPERA = Manopera
+    TRS_MATERIAL = Material
+    TRS_STADIUFIZIC = StafiuFizicAM
+    TRS_TRANSPORTTEHNOLOGIC = 99
+    TRS_UTILAJ = Utilaj
+    UtilajCatalog = 100
+    Utilaje = Utilaj
+    UtilajeSelectat = 101
+    UtilajEx = 102
+    UtilajOferta = OfertaUtilaj
+    Utl = 103
+    Varianta = 104
+    VariantaDeviz = 105
+    VariantaGeneric = 106
+    VariantaSubFirma = 107
+    Variante = 108
+    VarianteBUF = 109
+    [Nothing] = -1
 End Enum
 
 Public Enum enum_TipNorma
@@ -400,6 +1084,38 @@ Public Enum enum_tipuriDialog
     obiectul = 21
     investitiaContr = 22
     obiectulContr = 23
+    AddImagine = 24
+    DIALOG_ACTUALIZARE_PRET_GENERAL = 25
+    DIALOG_ADAUGARE_DEVIZE = 26
+    DIALOG_ADAUGARE_IMAGINE_RAPORT = 27
+    DIALOG_ADAUGARE_INVESTITII = 28
+    DIALOG_ADAUGARE_OBIECTE = 29
+    DIALOG_COLECTII_DEVIZE_INVESTITII = 30
+    DIALOG_COLECTII_DEVIZE_OBIECTE = 31
+    DIALOG_COLECTII_INVESTITII = 32
+    DIALOG_COLECTII_OBIECTE = 33
+    DIALOG_DENUMIRE_CAPITOL = 34
+    DIALOG_DENUMIRE_CATEGORIE = 35
+    DIALOG_DENUMIRE_CENTRALIZATOR = 36
+    DIALOG_DENUMIRE_COLECTIE = 37
+    DIALOG_DENUMIRE_NOTA = 38
+    DIALOG_DENUMIRE_SET = 39
+    DIALOG_DENUMIRE_SUBCAPITOL = 40
+    DIALOG_DENUMIRE_SUBCATEGORIE = 41
+    DIALOG_MODIFICARE_COLECTIE = 42
+    DIALOG_MODIFICARE_DENUMIRE = 43
+    DIALOG_MODIFICARE_IMAGINE_RAPORT = 44
+    DIALOG_MODIFICARE_POZITIE = 45
+    DIALOG_MODIFICARE_SIMBOL = 46
+    DIALOG_NOUA_LUCRARI_ANEXA = 47
+    DIALOG_TIP_GENERAL = 48
+    dialognp0001 = 49
+    editText = 50
+    ModifImagine = 51
+    MutarePozitie = 52
+    SchimbaTextNod = 53
+    TextSimbol = 54
+    txtBox = 55
 End Enum
 
 ''' <summary>
@@ -418,6 +1134,59 @@ Public Enum enum_tipuriColectii
     rapoartediverse = 11
     sabloanepredefiniteinvestitii = 12
     sabloanepredefiniteinvestitiiAM = 13
+    antemasuratori = 14
+    atasatSecundar = 15
+    axRamase = 16
+    BazaPret = 17
+    BazeDePret = 18
+    Bifate = 19
+    Capitol = 20
+    CentralizatorDeCosturi = 21
+    Colectia_de_obiecte = 22
+    ColectieResurse = 23
+    ColectieVarianteStructuriDeviz = 24
+    coleEchipamente = 25
+    CosturiStructura = 26
+    DB_server = 27
+    Decont = 28
+    decontare = 29
+    DECONTARI = 30
+    Deviz = 31
+    Devize = 32
+    DevizeSimple = 33
+    enumColectieInvestitii = 34
+    Investitie = 35
+    Investitii = 36
+    InvestitiiCheltuieliBirouProiectare = 37
+    InvestitiiVenitBirouProiectare = 38
+    Liniar = 39
+    ListaEchipamente = 40
+    ListaPreturi = 41
+    Lucrari = 42
+    Lucrari_de_executii = 43
+    ManopereStructura = 44
+    Meniuri = 45
+    NiciunaDinColectiile__PrestabiliteInUtilitare__ = 46
+    nn_deviz = 47
+    Oferta = 48
+    ofertare = 49
+    Planuri_de_implementare = 50
+    pretActual = 51
+    ProgramAchizitie = 52
+    ProgramAsigurare = 53
+    ProiectPreview = 54
+    Propuneri = 55
+    RapoarteDeviz = 56
+    Release = 57
+    ReleaseOferta = 58
+    SablonProiect_AnexaHG = 59
+    SablonProiect_Obisnuit = 60
+    Sinteza = 61
+    sirCalcul = 62
+    snapshot = 63
+    Studiu = 64
+    SubFolder = 65
+    TehnologieSablon = 66
 End Enum
 
 ''' <summary>
@@ -434,6 +1203,15 @@ Public Enum enum_tipContinut_fisier_arhiva
     resurse_utilaj
     resurse_transport
     resurse_liseresurse
+    indicator = 9
+    indicatori = Indicatoare
+    info_oferta = Oferte
+    lista_resurse = resurse_liseresurse
+    manopera = resurse_manopera
+    materiale = resurse_materiale
+    pretObiect = 10
+    transport = resurse_transport
+    utilaj = resurse_utilaj
 End Enum
 
 Public Enum enum_pornireInitialaListeResurse As Long
@@ -444,6 +1222,51 @@ Public Enum enum_pornireInitialaListeResurse As Long
     materialDecontare_decontarePretAchizitie = 103
     materialDecontare_decontarePretNeactualizat = 104
     materialDecontare_decontareCursEuro = 105
+    ActualizareConsum = 106
+    Antemasuratoare = 107
+    BazaPret = 108
+    BazaPret_3_Preturi = 109
+    BazaPret_4_PreturiRealizatDecont = 110
+    BazaPret_4_Realizat = 111
+    BazaPret_4_RealizatDeCalculat = 112
+    BazaPret_4_RealizatSituatiiPlata = 113
+    BazaPret_4_RetineriFaraGarantie = 114
+    Breviar = 115
+    Breviar_DescarcaOferte = 116
+    Contract = 117
+    Decont = 118
+    decontDinOfertare = 119
+    DeschidereInitialaListaResurse_PENSIUNI = 120
+    Deviz = 121
+    Deviz_explicativ_Subcontract = 122
+    Deviz_general = 123
+    Deviz_Manopera = 124
+    Deviz_Materiale = 125
+    Deviz_Utilaje = 126
+    ExecutieSimplificata = 127
+    frmLstAchizitii = 128
+    frmLstDeviz = 129
+    frmLstPrestari = 130
+    frmLstReceptii = 131
+    frmLstTransport = 132
+    frmLstUtilaj = 133
+    FromActualizareK1 = 134
+    FromActualizareK2 = 135
+    FromActualizareK3 = 136
+    Manopera_Min = 137
+    Manopera_Min_Max = 138
+    Manopera_Min_NA_Max = 139
+    Oferta = 140
+    Punctuala = 141
+    PunctualaFiltrata = 142
+    PunctualaFiltrataStructuraCurenta = 143
+    RE_Deviz = 144
+    Recalculeaza_manopere = 145
+    Recalculeaza_utilaje_si_transport = 146
+    Revizuire = 147
+    Sintetic = 148
+    Situatii = 149
+    ULTIMUL_TAB_DESCHIS = 150
 End Enum
 ''' <summary>
 ''' Implicit values: Singulara is 0 and Multipla is 1.
@@ -451,6 +1274,17 @@ End Enum
 Public Enum enum_TipEditareGrid
     Singulara
     Multipla
+    ColoanaTot = 2
+    Edit = 3
+    Editabil = 4
+    EditareCoeficienti = 5
+    Multi = Multipla
+    Normal = 6
+    Read_Only = 7
+    SelectieMultipla = Multipla
+    SelectieSimpla = Singulara
+    [Single] = Singulara
+    Valoare = 8
 End Enum
 
 ''' <summary>
@@ -479,11 +1313,102 @@ Public Enum enum_TipAdaugareResursa
 
     InlocuireInReteta = 17
 
+    _None = 18
+    AdaugareCuCautareRapida = 19
+    AdaugareCuCautareRapidaReteta = 20
+    AdaugareDeviz = AdaugareInDeviz
+    AdaugareFoto3D = 21
+    AdaugareImagini = 22
+    AdaugareNew = 23
+    AdaugareOferteResurse = 24
+    AdaugareResursaDeviz = AdaugareInDeviz
+    AdaugareResursaDictionar = AdaugareInDictionar
+    AdaugareResursaInteroghetor = 25
+    AdaugareResursaLista = AdaugareResursaDinLista
+    AdaugareResursaNormaCompusa = AdaugareInNormaCompusa
+    AdaugareRetetaInVariantaCompozitie = 26
+    AdaugareSimpla = 27
+    Add_ArticolBP = AdaugareInBazaPret
+    Add_ArticolDictionar = AdaugareInDictionar
+    Add_NormaCompusa_Resursa = AdaugareInNormaCompusa
+    Add_Reteta_Resursa = AdaugareInReteta
+    Add_Reteta_Resursa_DraguInloc = 28
+    Articol = 29
+    cauta_produs_in_listaproduse = 30
+    CautareResursa = 31
+    ComparativDeviz = 32
+    ComparativInvest = 33
+    containerIncadDeviz = 34
+    containerIncadrarePoz = 35
+    CopieDinDataGridView = 36
+    DevAntArt = 37
+    DevAntPam = 38
+    Deviz = 39
+    GestionareResurse = 40
+    IESIRE = 41
+    Incadrare = 42
+    INCADRARE_ARTICOL_GENERIC_din_DicGenMat = 43
+    Incadrare_R = 44
+    Inlocuire = 45
+    Inlocuire_AM = 46
+    InlocuireFoto3D = 47
+    InlocuireInOferte = 48
+    InlocuireManopera = 49
+    InlocuireMaterial = 50
+    InlocuireResursaDeviz = InlocuireInDeviz
+    InlocuireResursaInteroghetor = 51
+    InlocuireResursaNew = 52
+    InlocuireResursaNormaCompusa = InlocuireInNormaCompusa
+    InlocuireTransport = 53
+    InlocuireUtilaj = 54
+    Inserare_in_NormaCompusa = InserareInNormaCompusa
+    InserareResursaInteroghetor = 55
+    ListaResurse = 56
+    Liste = 57
+    manopera = 58
+    Material = 59
+    materiale = 60
+    ModificareLista = 61
+    Neincarcat = 62
+    Norma_compusa = 63
+    OfertaPart = 64
+    ouNC = 65
+    PONTAJ_LUCRARI = 66
+    PRET_MANOPERA = 67
+    PRETMATERIAL = 68
+    PRETTRANSPORT = 69
+    ReinlocuireManopera = 70
+    ReinlocuireMaterial = 71
+    Replace_Articol_RezumatInvestitie = InlocuireArticolDinInvestitie
+    Replace_Deviz_Resursa = InlocuireInDeviz
+    Replace_NormaCompusa_Resursa = InlocuireInNormaCompusa
+    Replace_ResursaManoperaListaPreturi = InlocuireManoperaInListaPreturi
+    Replace_ResursaMaterialListaPreturi = InlocuireMaterialInListaPreturi
+    Replace_ResursaTransportListaPreturi = InlocuireTransportInListaPreturi
+    Replace_ResursaUtilajListaPreturi = InlocuireUtilajInListaPreturi
+    resursa = 72
+    RESURSA_UTILIZATA_IN_MANOPERA = 73
+    RETETA = 74
+    RETETA_LUCRARE_FAVORITA = 75
+    RETETA_UTILAJ = 76
+    selectieArticol = 77
+    SelectieImagini = 78
+    selectieIncadrare = 79
+    selectieInlocuire = 80
+    selectieResursaCuCantitate = 81
+    Transport = 82
+    transporturi = 83
+    TUTURORORESURSELOR = 84
+    Utilaj = 85
+    UTILAJ_MANOPERA_PONTAJ_ECHIPE = 86
+    UTILAJ_MANOPERA_PONTAJ_LUCRARI = 87
+    utilaje = 88
 End Enum
 
 Public Enum enum_domeniuBD
     Surse = 0
     Investitii = 1
+    Oferte = 2
 End Enum
 
 Public Enum enum_tabDeschisListaResurse As Long
@@ -492,11 +1417,25 @@ Public Enum enum_tabDeschisListaResurse As Long
     utilaj = 3
     transport = 4
     fraht = 5
+    frat = fraht
+    ManoperaResursa = manopera
+    Materiale = material
+    MaterialeFavorite = 6
+    TarifeUtilaj = 7
+    Transporturi = transport
+    Utilaje = utilaj
 End Enum
 
 Public Enum enum_tipCategorieOferteSauNorme
     constructii = 0
     instalatii = 1
+    indicator = 2
+    Indici = 3
+    Necunoscut = 4
+    Norme = 5
+    oferte_constructii = constructii
+    oferte_instalatii = instalatii
+    Recapitulatie_Neconforma = 6
 End Enum
 
 ''' <summary>
@@ -509,6 +1448,48 @@ Public Enum enum_tipDecont As Long
     ActualizatCAEN = 2
     ActualizatIndividual = 4
     Neactualizat = 3
+    Achizitii = 5
+    Actualizare = 6
+    ActualizareCAEN = 7
+    ActualizareCursEuro = 8
+    ActualizarePolinomiala = 9
+    ActualizatCurs = 10
+    ActualizatHG = 11
+    ActualizatPretAchizitie = 12
+    caen = 13
+    CERERE_FURNIZARE_EURO_DIFERENTA_CURS = 14
+    CERERE_FURNIZARE_POLINOM_AM = 15
+    CERERE_FURNIZARE_POLINOM_CAEN = 16
+    CERERE_FURNIZARE_REDISTRIBUIRI_IN_FRONT = 17
+    CERERE_FURNIZARE_SUPLIMENTUL_DE_FRONT_pomp = 18
+    Decontare = 19
+    decontEur = 20
+    deviz_fara_oferta = 21
+    deviz_oferta = 22
+    deviz_oferta_capitol = 23
+    deviz_oferta_finala = 24
+    dInstalatii = 25
+    Euro = 26
+    Manopera = 27
+    Manopera_Utilaj = 28
+    Material = 29
+    oferta = 30
+    polin = 31
+    Polinomial = 32
+    Polinomica = 33
+    Prestari = 34
+    Pret_CAEN = 35
+    Pret_Euro = 36
+    Pret_fix = 37
+    Pret_Polinomial = 38
+    PretFerm = 39
+    realizat = 40
+    Receptii = 41
+    Subcontractant_Mat = 42
+    suplimentar = 43
+    TOATE = 44
+    Transport = 45
+    Utilaj = 46
 End Enum
 
 ''' <summary>
@@ -527,6 +1508,31 @@ Public Enum enum_ColoanaOrdonare As Long
     Ordonat_Ascendent = 2001
     Ordonat_Descendent = 2002
 
+    Cant_In_Articol = 2003
+    Cantitate_Articol = 2004
+    Cantitate_Totala = 2005
+    Crescator = 2006
+    Denumire = 2007
+    Descrescator = 2008
+    Materiale_Denumire = 2009
+    Materiale_Simbol = 2010
+    materiale_UM = 2011
+    Ordonat_Cantitate = 2012
+    Ordonat_Cod_Resursa = 2013
+    Ordonat_Crescator = 2014
+    Ordonat_Descrescator = 2015
+    Ordonat_Material_Utilaj_Manopera = 2016
+    Ordonat_Materiale = 2017
+    Ordonat_Pozitie = 2018
+    Ordonat_Utilaje = 2019
+    Ordonat_Valori = 2020
+    Pozitie = 2021
+    PozitieInDeviz = 2022
+    Simbol = 2023
+    Special_CantitateArticol = 2024
+    Special_CantitateInArticol = 2025
+    Special_CantitateTotal = 2026
+    Unitate_Masura = 2027
 End Enum
 
 ''' <summary>
@@ -553,4 +1559,133 @@ End Enum
 Public Enum enum_MutarePozitie
     UP = -1
     DOWN = 1
+    Back = UP
+    dupa = DOWN
+    Forward = DOWN
+    inainte = UP
+    Jos = DOWN
+    JosSus = 2
+    MutarePozitieJos = DOWN
+    MutarePozitieSus = UP
+    Sus = UP
+    SusJos = 3
+End Enum
+
+''' <summary>
+''' Resource kinds numbered 1 to 4 as in enum_TipResursaSelectat and enum_ValoriPreluateDinDeviz.
+''' </summary>
+Public Enum enum_tipResursa
+    Material = 1
+    Manopera = 2
+    Utilaj = 3
+    Transport = 4
+End Enum
+
+''' <summary>
+''' The special entries of a report folder, stored as codFisier, take the codes of the matching
+''' enum_NivelFisier members.
+''' </summary>
+Public Enum enum_FisiereDosarRaportare_TipFisier As Long
+    Imagine = enum_NivelFisier.ImaginiDosarRaportare
+    SaltInPagina = enum_NivelFisier.SeparatorSaltInPagina
+    PaginaAlba = enum_NivelFisier.PaginaAlba
+    Cuprins = enum_NivelFisier.Cuprins
+End Enum
+
+''' <summary>
+''' Structura.TipColectie values; the kinds shared with enum_tipuriColectii keep its numbers.
+''' </summary>
+Public Enum enum_TipColectie
+    Oferta = enum_tipuriColectii.oferte
+    Arhiva = enum_tipuriColectii.arhiva
+    Contract = enum_tipuriColectii.contracte
+    Recycle = enum_tipuriColectii.recycle
+    Antemasuratoare = enum_tipuriColectii.antemasuratoare
+    Deviz_General_Recapitulatie = enum_tipuriColectii.devizgeneral
+    Deviz = 14
+    Lista = 15
+    Oferta_Deviz = 16
+    Arhiva_Oferte = 17
+    Arhiva_Antemasuratoare = 18
+    Deviz_Centralizator_NCS = 19
+    Locatie = 20
+    General = 21
+End Enum
+
+''' <summary>
+''' Structura.Nivel values of the investment tree; the levels shared with enum_NivelStructuri
+''' and enum_NivelFisier keep their numbers. Obiect to Obiect_UltimulNivel is the structure range.
+''' </summary>
+Public Enum Nivel As Long
+    Proiect = enum_NivelStructuri.Investitie
+    Obiect = enum_NivelStructuri.StructuraMin
+    Obiect_UltimulNivel = enum_NivelStructuri.StructuraMax
+    Deviz = enum_NivelStructuri.Deviz
+    Decont = enum_NivelStructuri.DecontDeviz
+    RaportPartial = enum_NivelStructuri.RaportPartial
+    Antemasuratoare = enum_NivelStructuri.Antemasurator
+    DosarRaportare = enum_NivelStructuri.DosarRaportare
+    Comparativ = enum_NivelStructuri.ComparativInvestitii
+    Fisier = enum_NivelFisier.Fisier
+    Structura = 1840
+    Structura_Deviz = 1841
+    Structura_pentru_devize = 1842
+    CategorieDeviz = 1843
+    Oferta = 1844
+    Articol_Deviz_din_Deviz_general = 1845
+    Articol_Deviz_din_Deviz_general_NCS = 1846
+    Rubrica_Externa_Structura_Deviz = 1847
+    Rubrica_Externa_Structura_Deviz_Copie = 1848
+    RaportPartial_NCS = 1849
+    RaportPartial_NCS_copie = 1850
+    RaportPartial_NCRia = 1851
+    RaportPartial_NCRia_copie = 1852
+    RaportPartial_NCRia_Realizat = 1853
+    RaportPartial_NCRia_Realizat_copie = 1854
+    RaportPartial_Realizat = 1855
+    RaportPartial_Realizat_copie = 1856
+    RaportPartial_Renuntat = 1857
+    RaportPartial_Renuntat_copie = 1858
+End Enum
+
+''' <summary>
+''' Structura.Nivel values that UtilInv's SQL maps to tree images. A level below
+''' cnmInvestitieNeactualizata is a collection; cnmSablon is compared with Structura.TipColectie.
+''' </summary>
+Public Enum colSrcCtor As Long
+    cnmInvestitieNeactualizata = enum_NivelStructuri.Investitie
+    cnmSablon = enum_tipuriColectii.sabloanepredefiniteinvestitii
+    cnmCapitolReferinta = 1860
+    cnmSubcapitolReferinta = 1861
+    cnmSubDeviz = 1862
+    cnmSubObiect = 1863
+    cnmLinieBugetara = 1864
+    cnmLucrareArt = 1865
+    cnmLucrareLucr = 1866
+    cnmDeviz_Cap7 = 1867
+    cnmDeviz_Cap8 = 1868
+    cnmDeviz_Cap9 = 1869
+    cnmCarteTehnica = 1870
+    cnmScenariu = 1871
+End Enum
+
+''' <summary>
+''' The kinds of child nodes in the investment tree. A child's node code is its own code plus this
+''' value times 10^12, so Structura starts at 1 to keep the codes apart from plain structure codes.
+''' </summary>
+Public Enum enum_nivele As Long
+    Structura = 1
+    Deviz = 2
+    RaportPartial = 3
+    Decont = 4
+    DosarRaportare = 5
+    ComparativInvestitii = 6
+End Enum
+
+''' <summary>
+''' Pozitie of the report folder and comparison nodes, after every numbered child of a structure.
+''' </summary>
+Public Enum enum_nivele_simbol As Long
+    DosarRaportare = 999998
+    ComparativInvestitii = 999999
 End Enum

@@ -147,7 +147,7 @@ Public Class Optim
                 Dim sel As String
 
 
-                Dim connectionString2 As String = utilDB.get_serverConnectionString("", 60)
+                Dim connectionString2 As String = utilDB.serverConnectionString("", 60)
                 cnn = New System.Data.SqlClient.SqlConnection(connectionString2)
 
                 sel = "DBCC USEROPTIONS"
@@ -679,6 +679,12 @@ Public Class Optim
     End Function
 
     Public Shared Function IIF(ByVal conditie As Boolean, ByVal valoareTrue As Long, ByVal valoareFalse As Long) As Long
+        If conditie Then Return valoareTrue
+
+        Return valoareFalse
+    End Function
+
+    Public Shared Function IIF(ByVal conditie As Boolean, ByVal valoareTrue As Object, ByVal valoareFalse As Object) As Object
         If conditie Then Return valoareTrue
 
         Return valoareFalse

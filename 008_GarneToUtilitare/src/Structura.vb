@@ -217,6 +217,8 @@ Public Class Structura
     Public Enum enum_TipDuplicare
         BP
         PM
+        curent = 2
+        Proiect_PM = 3
     End Enum
 #End Region
 

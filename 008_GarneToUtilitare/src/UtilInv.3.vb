@@ -205,7 +205,7 @@ Partial Public Class UtilInv
         "       , CASE WHEN " & cuvantFinal & " THEN ISNULL(CheltDirTransport,0.0) ELSE NULL END AS CheltDirTransport " & vbCrLf & _
         "       , CASE WHEN " & cuvantFinal & "" & _
         "               THEN (ISNULL(CheltDirMaterial,0) + ISNULL(CheltDirManopera,0) + IsNULL(CheltDirUtilaj,0) + ISNULL(CheltDirTransport,0) - ".Trim() & " " & vbCrLf & _
-        "                   CASE WHEN TipMaterialBeneficiar=".Trim() & " " & CInt(eTipMaterialatBeneficiar.Beneficiar) & _
+        "                   CASE WHEN TipMaterialBeneficiar=".Trim() & " " & CInt(enum_tipMaterialBeneficiar.Beneficiar) & _
         "                       THEN ValoareMaterialBeneficiar".Trim() & " " & _
         "                       ELSE 0".Trim() & " " & _
         "                   END".Trim() & _
@@ -214,7 +214,7 @@ Partial Public Class UtilInv
         "           END AS CheltDir ".Trim & " " & vbCrLf & _
         "       , CASE WHEN " & cuvantFinal & _
         "               THEN ISNULL(Valoare,0.0)-(ISNULL(CheltDirMaterial,0) + ISNULL(CheltDirManopera,0) + IsNULL(CheltDirUtilaj,0) + ISNULL(CheltDirTransport,0))+" & _
-        "                   CASE WHEN TipMaterialBeneficiar=".Trim() & " " & CInt(eTipMaterialatBeneficiar.Produs_beneficiar) & _
+        "                   CASE WHEN TipMaterialBeneficiar=".Trim() & " " & CInt(enum_tipMaterialBeneficiar.Produs_beneficiar) & _
         "                       THEN ValoareMaterialBeneficiar".Trim() & " " & _
         "                       ELSE 0".Trim() & " " & _
         "                   END".Trim() & _

@@ -647,4 +647,39 @@ Partial Public Class UtilInv
     End Function
 
 
+    ''' <summary>
+    ''' Structura.Nivel values inside an investment: the investment itself and the estimate keep
+    ''' their enum_NivelStructuri numbers, the parts of the investment lie in the structure range.
+    ''' </summary>
+    Public Enum enum_prLclInvestitie As Long
+        Investitie = enum_NivelStructuri.Investitie
+        Principal = 101
+        Obiect = 102
+        Nivel_componenta = 103
+        R_principal = 104
+        R_Obiect = 105
+        Decont_principal = 106
+        Decont_component = 107
+        Lucrari = 108
+        Utilaje = 109
+        Instalatii_si_montaj = 110
+        Montaj_utilaje_tehnologice = 111
+        Dotari = 112
+        Alte_cheltuieli_investitii = 113
+        Cheltuieli_dobanda_creditului = 114
+        Refacere_amplasament = 115
+        Contingente_imprevazute = 116
+        Beneficiar = 117
+        TVA = 118
+        Cap_3 = 119
+        SPV = 120
+        Fara_Tip = 121
+        Deviz = enum_NivelStructuri.Deviz
+        SDDeviz = 1872
+        SDCentralizator = 1873
+        SDComparativ = 1874
+        Comparativ = enum_NivelStructuri.ComparativInvestitii
+        Raport = enum_NivelStructuri.Raport
+    End Enum
+
 End Class

@@ -17,9 +17,9 @@ Partial Public Class UtilInv
                                          ByVal verificareNrFoldere As Boolean, _
                                          ByRef cnn As SqlConnection, _
                                          ByRef tran As SqlTransaction, _
-                                         ByVal tipColectie As Long, _
-                                         ByVal cuCodUnic As Boolean, _
-                                         ByVal DataSituatiePlata As Date) As Long
+                                         Optional ByVal tipColectie As Long = 0, _
+                                         Optional ByVal cuCodUnic As Boolean = True, _
+                                         Optional ByVal DataSituatiePlata As Date = Nothing) As Long
         Dim culoareLinie As New Drawing.Color
         culoareLinie = Drawing.Color.Black
         ' For levels above 2 with the folder check on, nothing is inserted, except for level

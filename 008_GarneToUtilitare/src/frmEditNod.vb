@@ -4,13 +4,26 @@ Public Class frmEditNod
     Private _denumireCamp As String
 
     ''' <summary>
+    ''' The rows to check a new name against and the column holding each row's name.
+    ''' </summary>
+    Public Class SurseDateVerificareDuplicat
+        Public ReadOnly DenumireCamp As String
+        Public ReadOnly Surse As DataRow()
+
+        Public Sub New(ByVal denumireCamp As String, ByVal surse As DataRow())
+            Me.DenumireCamp = denumireCamp
+            Me.Surse = surse
+        End Sub
+    End Class
+
+    ''' <summary>
     ''' Both values are set together: the rows to check against and the column holding each row's
     ''' name.
     ''' </summary>
-    WriteOnly Property SursaDateVerificareDuplicat(ByVal DenumireCamp As String) As DataRow()
-        Set(value As DataRow())
-            _SursaDateVerificareDuplicat = value
-            _denumireCamp = DenumireCamp
+    WriteOnly Property SursaDateVerificareDuplicat() As SurseDateVerificareDuplicat
+        Set(value As SurseDateVerificareDuplicat)
+            _SursaDateVerificareDuplicat = value.Surse
+            _denumireCamp = value.DenumireCamp
         End Set
     End Property
     ''' <summary>
@@ -40,7 +53,7 @@ Public Class frmEditNod
             txtEdit.Text = Value
         End Set
     End Property
-    Public Sub New(ByVal Titlu As String, ByVal Text As String, interzisGol As Boolean)
+    Public Sub New(ByVal Titlu As String, ByVal Text As String, Optional interzisGol As Boolean = False)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
         Me.Text = Titlu

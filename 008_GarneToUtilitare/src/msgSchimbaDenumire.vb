@@ -45,8 +45,8 @@ Public Class msgSchimbaDenumire
     End Sub
 
     Private Sub initcomun()
-        Me.BackColor = FormatareControale.SetariFormatare.CuloareFundalFereastraAplicatie
-        Me.txtInput.BackColor = FormatareControale.SetariFormatare.CuloareFundalTabeleEditabil
+        Me.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
+        Me.txtInput.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
     End Sub
 
     Private Sub btnDa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDa.Click

@@ -8,6 +8,19 @@ Partial Public Class utilCalculDecontDeviz
         Implicit = 0
         Ofertare = 1
         Decontare = 2
+        Actuale = 3
+        Decont = 4
+        FaraTVA = 5
+        FaraVariante = 6
+        Oferta = 7
+        Ofertate = 8
+        Preturi_Oferta = 9
+        PreturiContractate = 10
+        PreturiDeviz = 11
+        PreturiOferta = 12
+        preturiOfertate = 13
+        Real = 14
+        TP_PC = 15
     End Enum
 
     ''' <summary>
@@ -24,12 +37,72 @@ Partial Public Class utilCalculDecontDeviz
         Cantitate = 7
         Adaugat = 8
         Ofertat = 9
+        Calculat = 10
+        CantitateAdaugata = 11
+        CantitateAdeviz = 12
+        CantitateCentralizator = 13
+        CantitateContractata = 14
+        CantitateRealizata = 15
+        CantitateRealizataAnterior = 16
+        CantitateRenuntata = 17
+        CantitateRenuntataAnterior = 18
+        CantitateRest = 19
+        consum = 20
+        ContractatInitial = 21
+        Decontat = 22
+        InstEE_Total = 23
+        Ofertata = 24
+        PretTotalMateriale = 25
+        preturiActuale = 26
+        PreturiCalculate = 27
+        PreturiEstimateDiferenta = 28
+        Q_deviz = 29
+        Q_deviz_curent = 30
+        Q_PC = 31
+        Q_pr_incheiere = 32
+        Q_pv_incheiere = 33
+        Q_SC = 34
+        Ramas = 35
+        Realizat_Anterior = RealizatAnterior
+        RealizatCurent = 36
+        Realizate_Anterior = 37
+        Realizate_Total = 38
+        Renuntat_Anterior = RenuntatAnterior
+        Renuntate_Anterior = 39
+        Renuntate_Total = 40
+        Retea = 41
+        Suplimentara = 42
+        Suplimentat = 43
+        Suplimentate = 44
+        Toate = 45
+        Total = 46
+        TotalCalculMateriale = 47
+        ValoareFaraTVA = 48
+        ValoareMaterialeLM = 49
+        ValoareMaterialeSSV = 50
+        ValoareTotala = 51
     End Enum
 
     Public Enum tipRecapitulatie
         fara = 0
         inclusivCheltuieliDirecte = 1
         inclusivProfit = 2
+        Categorii = 3
+        cheltDirecte = 4
+        Cu_Recapitulatie = 5
+        CuRecapitulatie = 6
+        CuRecapitulatieCapitole = 7
+        Directe = 8
+        Directe_plus_indirecte = 9
+        Directe_plus_indirecte_plus_profit = 10
+        Fara_Recapitulatie = 11
+        Recapitulatie_Normala = 12
+        Recapitulatie_zero = 13
+        Siruri = 14
+        Standard = 15
+        Totale = 16
+        totalInclusivCD = 17
+        totalInclusivProfit = 18
     End Enum
 
     Public Enum tipPrefixPreturiCalculDecont
@@ -127,7 +200,7 @@ Partial Public Class utilCalculDecontDeviz
         sql &= "   SELECT codStructura"
         sql &= "    FROM Structura"
         ' Only Deviz-level structures hold equipment lists, so other levels are filtered out.
-        sql &= "    WHERE codStructura IN(" & sqlCoduri & ") AND Nivel=" & tipNivelStructura.Deviz
+        sql &= "    WHERE codStructura IN(" & sqlCoduri & ") AND Nivel=" & enum_NivelStructuri.Deviz
         Dim da As New SqlClient.SqlDataAdapter(cmm)
         da.SelectCommand.CommandText = sql
         Dim dt As New DataTable
@@ -230,7 +303,7 @@ Partial Public Class utilCalculDecontDeviz
         sql &= "           ON S.codStructura=LSPD.codStructuraDecont" & vbCrLf
         ' Only Decont-level structures linked to the payment situations under the chosen node are
         ' recalculated.
-        sql &= "   WHERE LSPD.codStructuraSituatiePlata IN(" & sqlCoduri & ") AND S.Nivel=" & tipNivelStructura.Decont
+        sql &= "   WHERE LSPD.codStructuraSituatiePlata IN(" & sqlCoduri & ") AND S.Nivel=" & enum_NivelStructuri.Decont
         Dim da As New SqlClient.SqlDataAdapter(cmm)
         da.SelectCommand.CommandText = sql
 

@@ -3,7 +3,7 @@ Imports GarneTo.Utilitare.utilEdDev.Resurse
 Imports GarneTo.Utilitare.utilCalculDevizeConstrMontaj.formulePtrCalcule
 Imports GarneTo.Utilitare.utilCalculDecontDeviz.tipPreturiCalculDecont
 
-Partial Public Class utilCalculDecontDeviz
+Partial Public Class utilCalculDecontDeviz_0
     '_____________________________________________
 #Region "Calcul decont dupa deviz"
 
@@ -1120,10 +1120,10 @@ Partial Public Class utilCalculDecontDeviz
                  "			AND MONTH(SSP.Data) = MONTH(SDec.Data)" & vbCrLf & _
                  "			AND DAY(  SSP.Data) = DAY(  SDec.Data)" & vbCrLf & _
                  "	WHERE   LDD.codDecont IN (" & coduriDecont & ")" & vbCrLf & _
-                 "		AND SInv.Nivel = " & nivelStructReport.investitie & vbCrLf & _
-                 "		AND SDev.Nivel = " & nivelStructReport.DevizLucrari & vbCrLf & _
-                 "		AND SDec.Nivel = " & nivelStructReport.decont & vbCrLf & _
-                 "		AND  SSP.Nivel = " & nivelStructReport.subproiect & vbCrLf & _
+                 "		AND SInv.Nivel = " & enum_NivelStructuri.investitie & vbCrLf & _
+                 "		AND SDev.Nivel = " & enum_NivelStructuri.DevizLucrari & vbCrLf & _
+                 "		AND SDec.Nivel = " & enum_NivelStructuri.decont & vbCrLf & _
+                 "		AND  SSP.Nivel = " & enum_NivelStructuri.subproiect & vbCrLf & _
                  "	GROUP BY SSP.codStructura"
         sTmp = utilDB.executeNonQuery(strSQL, cmm)
 

@@ -16,7 +16,8 @@ Imports GarneTo.Utilitare.utilDeconturiDeviz
 Imports GarneTo.Proiectare.utilCalculIndicatoriDeviz
 Imports GarneTo.Proiectare.utilCalculPretDeviz
 
-Partial Public Class utilCalculDecontDeviz
+Partial Public Class utilCalculDecontDeviz_0
+    Inherits utilCalculDecontDeviz
 #Region "Functii de calcul"
 
     ''' <summary>

@@ -8,6 +8,9 @@ Public Class utilControale
         ColoanaCurenta = 0
         ColoaneReadWrite = 1
         ToateColoanele = 2
+        FaraRaspandire = 3
+        Selectie = 4
+        ToateLunile = 5
     End Enum
 
 #Region "Mouse handling"

@@ -889,8 +889,8 @@ Public Class utilDB
                     "       INNER JOIN Structura AS StructuraCopil" & vbNewLine & _
                     "            ON Structura_Parinte.codStructura = StructuraCopil.codParinte" & vbNewLine & _
                     "   WHERE     Structura_Parinte.TipColectie <> StructuraCopil.TipColectie " & vbNewLine & _
-                    "       AND Structura_Parinte.TipColectie<>" & TipColectie.Locatie & vbNewLine & _
-                    "       AND Structura_Parinte.TipColectie<>" & TipColectie.General
+                    "       AND Structura_Parinte.TipColectie<>" & enum_TipColectie.Locatie & vbNewLine & _
+                    "       AND Structura_Parinte.TipColectie<>" & enum_TipColectie.General
         Do
             If executeNonQuery(sqlString, cnn, tran) <= 0 Then
                 Exit Do
@@ -898,7 +898,7 @@ Public Class utilDB
         Loop
 
         sqlString = "   UPDATE    Structura" & vbNewLine & _
-                    "   SET              TipColectie = " & TipColectie.Deviz & vbNewLine & _
+                    "   SET              TipColectie = " & enum_TipColectie.Deviz & vbNewLine & _
                     "   WHERE     codParinte IN(-700, -10000)"
         executeNonQuery(sqlString, cnn, tran)
     End Sub
@@ -1211,5 +1211,15 @@ Public Class utilDB
             dtDestinatie.ImportRow(drStru)
         Next
     End Sub
+
+    ''' <summary>
+    ''' The zero date of SQL Server, 1900-01-01, as a datetime expression: the date that stands for
+    ''' a missing date, so that date arithmetic such as "- 1" works on it.
+    ''' </summary>
+    Public Shared ReadOnly Property dataDeNules() As String
+        Get
+            Return "CAST(0 AS datetime)"
+        End Get
+    End Property
 
 End Class

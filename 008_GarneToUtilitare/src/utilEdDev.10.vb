@@ -160,11 +160,23 @@ Partial Public Class utilEdDev
 		Varianta = 0
 		NormaCompusa = 1
 		FaraAdaugare = 2
+		articol = 3
+		ARTICOLE = 4
+		CaNormaNoua = 5
+		Copii = 6
+		NormeCompuse = 7
 	End Enum
 
 	Public Enum tipProvenientaArticol As Long
 		Ofertare = 0
 		Adaugare = 1
+		Deviz = 2
+		DinExterior = 3
+		NedefinitInca = 4
+		Realizat = 5
+		Resursa = 6
+		Suplimentar = 7
+		Suplimentat = 8
 	End Enum
 
 	''' <summary>

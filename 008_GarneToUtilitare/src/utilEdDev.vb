@@ -397,4 +397,17 @@ Partial Public Class utilEdDev
 
 #End Region
 
+    ''' <summary>
+    ''' The Tip of an estimate row: an article, or a resource of kind 1 to 4 as in
+    ''' enum_TipResursaSelectat, or a resource list.
+    ''' </summary>
+    Public Enum tipElementDeviz
+        Articol = enum_TipResursaSelectat.Articol
+        Materiale = enum_TipResursaSelectat.Material
+        Manopera = enum_TipResursaSelectat.Manopera
+        Utilaj = enum_TipResursaSelectat.Utilaj
+        Transport = enum_TipResursaSelectat.Transport
+        Resurse = enum_TipResursaSelectat.ListaResurse
+    End Enum
+
 End Class

@@ -11,6 +11,73 @@ Public Class utilListePreturi
         Pret_Oferta = 12
         Pret_Meu = 13
         Pret_Import = 14
+        Actualizat = 15
+        BazaPret = 16
+        Calculat = 17
+        CatalogPredefinit = 18
+        CopiatDupaCheliDevizFolosit = 19
+        DatabasePretTransport = 20
+        DeLaMine = 21
+        Delta = 22
+        DevizD = 23
+        DinBazaDePret = 24
+        DinComparative = 25
+        DinIndexReferinta = 26
+        DinOferta = 27
+        DinOferte = 28
+        dinReferinta = 29
+        Egalizare_PretMaterialSelectie = 30
+        Fav = 31
+        GARNETO2008 = 32
+        Import = 33
+        IndexPretMaterial = 34
+        Introduse_rapid_in_deviz = 35
+        introdusManual = 36
+        LaserParts = 37
+        LibrarieDoclib = 38
+        Manual = 39
+        materialDinOferta = 40
+        NouIntrodusNou = 41
+        oferta = 42
+        OfertaMaterial = 43
+        PMedRef = 44
+        PRET_FAVORIT_MANOPERA = 45
+        PRET_REFERINTA_MATERIAL = 46
+        PretActIRef = 47
+        PretAutomat = 48
+        PretBaza = 49
+        PretCalculat = 50
+        PretDeReferinta = 51
+        PretEditatUtilizator = 52
+        PretFurnizorUtilaj = 53
+        PretIndexReferintaSimplu = 54
+        PretInteriorDeBaza = 55
+        PretMachetaUtilaj = 56
+        pretmanopera = 57
+        PretManual = 58
+        PretManual_Furnizor = 59
+        PretManual_Transport = 60
+        PretMaterialDirect = 61
+        PretMaterialOfertaActual = 62
+        PretMediuFavorit = 63
+        PretOferta = Pret_Oferta
+        PretReferinta = Pret_Referinta
+        PretReferintaZilnic = 64
+        PretTransport = 65
+        PretTransportActual = 66
+        PretTransportActualFavorit = 67
+        PretTransportFaraReferinta = 68
+        PretulMeu = 69
+        PretUnitarConsultOferte = 70
+        PretUtilajManualProdAlteUtilaj = 71
+        PretUtilajReferinta = 72
+        Propagare = 73
+        Ref = 74
+        Referinta = 75
+        SETAT_MANUAL = 76
+        Stabilit_cu_Windev = 77
+        Transport = 78
+        WinDev = 79
     End Enum
 
 
@@ -1235,5 +1302,22 @@ Public Class utilListePreturi
         End Select
         Return result
     End Function
+
+    ''' <summary>
+    ''' The resource kinds as stored in Tip: material 1, labour 2, equipment 3, transport 4.
+    ''' </summary>
+    Public Enum CategoriiResurse
+        Material = 1
+        Manopera = 2
+        Utilaj = 3
+        Transport = 4
+    End Enum
+
+    ''' <summary>
+    ''' The price sources written as text by the price-base update: a newly imported price and a
+    ''' price taken from an offer.
+    ''' </summary>
+    Public Const sp_NouImportat As SursaPret = SursaPret.Pret_Import
+    Public Const sp_PretOferta As SursaPret = SursaPret.Pret_Oferta
 
 End Class

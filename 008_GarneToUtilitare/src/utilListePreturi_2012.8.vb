@@ -161,7 +161,7 @@ Partial Public Class utilListePreturi_2012
                     "                      EditariStructuri AS ES ON ESEC.codStructura = ES.codStructura AND ESEC.codStructuraEditare = ES.codStructuraEditare INNER JOIN" & vbCrLf & _
                     "                      Alocare AS A ON ESEC.codSursa = A.codStructura" & vbCrLf & _
                     "WHERE     (ES.codStructura = " & codStructura & ") AND (ES.codStructuraEditare = " & codStructuraClona & ") AND (ES.TipDuplicare = " & tipDuplicare & ") AND (A.codStructura IN (" & in_codStructuri & ")) AND " & vbCrLf & _
-                    "                      (ESEC.Tip = " & clsNimic.enumTipStructura.Structura & ")"
+                    "                      (ESEC.Tip = " & tipCodDuplicat.Structura & ")"
                 Dim execNonQuery As Object = utilDB.executeNonQuery(StrSql_, cmm)
 
                 ' Linked files are copied only for PM duplication.
@@ -195,7 +195,7 @@ Partial Public Class utilListePreturi_2012
             Dim in_codDeviz As String = ""
             ' Unlike the structure step, every row of this Tip is mapped, whatever its
             ' IncrementCod.
-            For Each dr As dsLista_2012.EchivalenteCoduriRow In dtEchivalente.Select(dtEchivalente.TipColumn.ColumnName & " = " & clsNimic.enumTipStructura.Deviz)
+            For Each dr As dsLista_2012.EchivalenteCoduriRow In dtEchivalente.Select(dtEchivalente.TipColumn.ColumnName & " = " & tipCodDuplicat.Deviz)
                 StrCaseWhen_codDeviz &= vbCrLf & "           WHEN " & dr.codSursa & " THEN " & dr.codDestinatie
                 in_codDeviz &= ", " & dr.codSursa
             Next
@@ -227,7 +227,7 @@ Partial Public Class utilListePreturi_2012
                                     "                      EditariStructuriEchivalenteCoduri AS ESECStructura ON EditariStructuri.codStructura = ESECStructura.codStructura AND " & vbCrLf & _
                                     "                      EditariStructuri.codStructuraEditare = ESECStructura.codStructuraEditare AND Deviz.codStructura = ESECStructura.codSursa" & vbCrLf & _
                                     "WHERE     (EditariStructuri.codStructura = " & codStructura & ") AND (EditariStructuri.codStructuraEditare = " & codStructuraClona & ") AND (EditariStructuri.TipDuplicare = " & tipDuplicare & ") AND " & vbCrLf & _
-                                    "                      (Deviz.codDeviz IN (" & in_codDeviz & ")) AND (ESECDeviz.Tip = " & clsNimic.enumTipStructura.Deviz & ") AND (ESECStructura.Tip = " & clsNimic.enumTipStructura.Structura & ")"
+                                    "                      (Deviz.codDeviz IN (" & in_codDeviz & ")) AND (ESECDeviz.Tip = " & tipCodDuplicat.Deviz & ") AND (ESECStructura.Tip = " & tipCodDuplicat.Structura & ")"
                             ' A precedence link is copied only when both of its ends are in the
                             ' copied set. Links to estimates outside it are dropped.
                             Case "PrecedentaGrupResursa"
@@ -240,7 +240,7 @@ Partial Public Class utilListePreturi_2012
                                     "                      PrecedentaGrupResursa ON ESECDevizPredecesor.codSursa = PrecedentaGrupResursa.codDevizPredecesor AND " & vbCrLf & _
                                     "                      ESECDevizSuccesor.codSursa = PrecedentaGrupResursa.codDevizSuccesor" & vbCrLf & _
                                     "WHERE     (EditariStructuri.codStructura = " & codStructura & ") AND (EditariStructuri.codStructuraEditare = " & codStructuraClona & ") AND (EditariStructuri.TipDuplicare = " & tipDuplicare & ") AND " & vbCrLf & _
-                                    "                      (ESECDevizPredecesor.Tip = " & clsNimic.enumTipStructura.Deviz & ") AND (ESECDevizSuccesor.Tip = " & clsNimic.enumTipStructura.Deviz & ") AND (PrecedentaGrupResursa.codDevizPredecesor IN (" & in_codDeviz & ")) " & vbCrLf & _
+                                    "                      (ESECDevizPredecesor.Tip = " & tipCodDuplicat.Deviz & ") AND (ESECDevizSuccesor.Tip = " & tipCodDuplicat.Deviz & ") AND (PrecedentaGrupResursa.codDevizPredecesor IN (" & in_codDeviz & ")) " & vbCrLf & _
                                     "                      AND (PrecedentaGrupResursa.codDevizSuccesor IN (" & in_codDeviz & "))"
                             Case Else
                                 ' The list is wrapped in ", " on both ends so each Replace matches
@@ -256,7 +256,7 @@ Partial Public Class utilListePreturi_2012
                                     "                      EditariStructuriEchivalenteCoduri AS ESECDeviz ON EditariStructuri.codStructura = ESECDeviz.codStructura AND " & vbCrLf & _
                                     "                      EditariStructuri.codStructuraEditare = ESECDeviz.codStructuraEditare INNER JOIN" & vbCrLf & _
                                     "                      " & nume_Tabel & " AS TabelInteres ON ESECDeviz.codSursa = TabelInteres.codDeviz" & vbCrLf & _
-                                    "WHERE     (EditariStructuri.codStructura = " & codStructura & ") AND (EditariStructuri.codStructuraEditare = " & codStructuraClona & ") AND (EditariStructuri.TipDuplicare = " & tipDuplicare & ") AND (ESECDeviz.Tip = " & clsNimic.enumTipStructura.Deviz & ") " & vbCrLf & _
+                                    "WHERE     (EditariStructuri.codStructura = " & codStructura & ") AND (EditariStructuri.codStructuraEditare = " & codStructuraClona & ") AND (EditariStructuri.TipDuplicare = " & tipDuplicare & ") AND (ESECDeviz.Tip = " & tipCodDuplicat.Deviz & ") " & vbCrLf & _
                                     "                      AND (TabelInteres.codDeviz IN (" & in_codDeviz & "))"
                         End Select
                     End If

@@ -231,6 +231,12 @@ Partial Public Class utilListePreturi_2012
         Enum tipLiniiGrid
             Selectie
             Tot
+            LiniileSelectate = 2
+            liniiselectate = 3
+            materiale = 4
+            Nesetat = 5
+            tipLinieReper = 6
+            Toate = 7
         End Enum
         Public _tipLiniiGrid As tipLiniiGrid = tipLiniiGrid.Selectie
         Enum tipPret
@@ -239,6 +245,18 @@ Partial Public Class utilListePreturi_2012
             Maxim
             Actual
 
+            Imediat = 4
+            pretActual = 5
+            pretMax = 6
+            pretMaxim = 7
+            PretMaxOra = 8
+            pretMediu = 9
+            pretMin = 10
+            pretMinim = 11
+            PretMinOra = 12
+            Specific = 13
+            ToString = 14
+            ultimulPret = 15
         End Enum
         Public _tipPret As tipPret = tipPret.Actual
         Enum tipSursaPret
@@ -247,11 +265,32 @@ Partial Public Class utilListePreturi_2012
             BazaPret
             DenumireAlternativa
             ResursaSursa
+            Alias_ = 5
+            Deviz = 6
+            DinListePrincipale = 7
+            DupaGreutateCamioanele = 8
+            DupaNrContracte = 9
+            Favorit = 10
+            oferteMaterialFurnizori = 11
+            PretImpachetat = 12
+            PretPrincipal = 13
+            Reper = 14
+            reprezentativ = 15
+            Resursa = 16
+            specific = 17
         End Enum
         Public _tipSursaPret As tipSursaPret = tipSursaPret.Referinta
         Enum tipLimitare
             Nelimitat
             LimitareData
+            Limitata = 2
+            maxim = 3
+            Nelimitata = 4
+            nemaxim = 5
+            Periodat = 6
+            selectata = 7
+            Tot = 8
+            totala = 9
         End Enum
         Public _tipLimitare As tipLimitare = tipLimitare.Nelimitat
         ''' <summary>
@@ -278,6 +317,10 @@ Partial Public Class utilListePreturi_2012
     Enum tipCautareSurseOferta
         TextCautare
         DenumireResursa
+        CostCaracteristic = 2
+        DupaNumeDescriereUm = 3
+        Furnizori = 4
+        UmDescriere = 5
     End Enum
     ''' <summary>
     ''' These numbers are written into SQL and compared with the Tip column of the equivalence
@@ -287,6 +330,8 @@ Partial Public Class utilListePreturi_2012
         Structura = 1
         Deviz = 2
         Decont = 3
+        tipDeviz = 4
+        tipStructura = 5
     End Enum
     'Selectie oferi cu coduri recoltate din denumirea resursei
     Enum tipFiltruSelectat
@@ -294,11 +339,29 @@ Partial Public Class utilListePreturi_2012
         Contine
         IncepeCuSiContine
         Exact
+        Cod = 4
+        Data = 5
+        DeLa = 6
+        Din = 7
+        Pentru = 8
+        Pret = 9
+        TipAuto = 10
+        Toate = 11
+        VitezaAuto = 12
     End Enum
     'Pentru identificarea unei inregistrari, se foloseste un 'WHERE' sau o clauza 'Uniformizare'
     Enum tipIdentificareSalvare
         WHERE
         Uniformizare
+        CodInterior = 2
+        ColoaneEditabile = 3
+        Deviz = 4
+        dupaDenumire = 5
+        Implicit = 6
+        linie = 7
+        Manopera = 8
+        masura = 9
+        resursa = 10
     End Enum
 
     Enum tipTabel
@@ -308,6 +371,29 @@ Partial Public Class utilListePreturi_2012
         Transport
         Fraht
         Beneficiar
+        Alias_ = 6
+        Altele = 7
+        Consum = 8
+        Favorite = 9
+        FrahtMat = 10
+        ListaBeneficiar = 11
+        ListaLucrari = 12
+        ListaResurseCatalog = 13
+        LP_Fraht = 14
+        LP_Manopera = 15
+        LP_Material = 16
+        LP_Transport = 17
+        LP_Utilaj = 18
+        ManoperaPM = 19
+        Materiale = 20
+        Norme_Resurse = 21
+        NormeTransport = 22
+        NormeUtilaj = 23
+        Pret_Calculat = 24
+        Preturi = 25
+        Resurse = 26
+        ResurseSubCapitol = 27
+        TRA = 28
     End Enum
 
     Enum SursaPret

@@ -170,13 +170,13 @@ Partial Public Class utilListePreturi_2012
                 comanda = "       UPDATE Ss SET Ss.codStructuraBP=Sc.codStructuraBP, Ss.DenumireBP=Sc.DenumireBP" & vbCrLf & _
                           "       FROM Structura Ss INNER JOIN EditariStructuriEchivalenteCoduri E ON Ss.codStructura=E.codSursa " & vbCrLf & _
                           "                         INNER JOIN Structura Sc ON E.codDestinatie=Sc.codStructura " & vbCrLf & _
-                          "       WHERE Ss.codStructura IN (" & sCodStructura & ") AND E.Tip=" & enum_TipCodDuplicat_StructuraEditare.Structura
+                          "       WHERE Ss.codStructura IN (" & sCodStructura & ") AND E.Tip=" & tipCodDuplicat.Structura
                 res = utilDB.executeNonQuery(comanda, cmm)
 
                 comanda = "       UPDATE Ds SET Ds.codStructuraBP=Dc.codStructuraBP, Ds.DenumireBP=Dc.DenumireBP" & vbCrLf & _
                           "       FROM Deviz Ds INNER JOIN EditariStructuriEchivalenteCoduri E ON Ds.codDeviz=E.codSursa " & vbCrLf & _
                           "                     INNER JOIN Deviz Dc ON E.codDestinatie=Dc.codDeviz " & vbCrLf & _
-                          "       WHERE Ds.codDeviz IN (" & sCodDeviz & ") AND E.Tip=" & enum_TipCodDuplicat_StructuraEditare.Deviz
+                          "       WHERE Ds.codDeviz IN (" & sCodDeviz & ") AND E.Tip=" & tipCodDuplicat.Deviz
                 res = utilDB.executeNonQuery(comanda, cmm)
             End If
         End If

@@ -306,12 +306,12 @@ Public Class frmCadImport
         Dim ob1 As Object = CADImport.FaceModule.CADImportFace.EntityPropertyGrid.SelectedObject
         ' selectieMultipla makes setValoare collect into arrValori instead of writing each value.
         selectieMultipla = True
-        ' With no search text, every entity whose Name is "CADImport.ObjDimension" on the layer is
-        ' taken. Otherwise only entities named "DIMENSION" whose text starts with strCautare,
+        ' With no search text, every dimension (Name "DIMENSION") on the layer is taken. Otherwise
+        ' only the dimensions whose text starts with strCautare,
         ' ignoring case, are taken.
         If strCautare = "" Then
             For Each eObj As CADImport.ObjEntity In ob1.entitiesTypeList
-                If eObj.Name = "CADImport.ObjDimension" Then
+                If eObj.Name = "DIMENSION" Then
                     Dim oc As Object = eObj
                     Dim lay As String = eObj.Layer
                     ' A layer name containing "@" is compared by the part before it, trimmed and
@@ -1482,6 +1482,20 @@ Public Class frmCadImport
 
         DoResize()
         ResetScaling()
+    End Sub
+    ''' <summary>
+    ''' The visible area is the largest rectangle of the drawing's proportions that fits the box: a
+    ''' drawing 200 wide and 100 high in a box of 800x600 gets 800x400.
+    ''' </summary>
+    Private Sub DoResize()
+        Dim caseta As Rectangle = Me.cadImagine.ClientRectangle
+        If cadImageFld IsNot Nothing AndAlso cadImageFld.AbsWidth > 0 AndAlso cadImageFld.AbsHeight > 0 Then
+            Dim raport As Double = Math.Min(caseta.Width / cadImageFld.AbsWidth, caseta.Height / cadImageFld.AbsHeight)
+            Me.VisibleAreaSize = New SizeF(CSng(cadImageFld.AbsWidth * raport), CSng(cadImageFld.AbsHeight * raport))
+        Else
+            Me.VisibleAreaSize = New SizeF(caseta.Width, caseta.Height)
+        End If
+        Me.cadImagine.Invalidate()
     End Sub
     Public Sub ResetScaling()
         Me.ImageScale = 1

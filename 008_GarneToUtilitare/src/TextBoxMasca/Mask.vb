@@ -10,6 +10,18 @@ Namespace TextBoxMasca
         SSN
         [Decimal]
         Digit
+        Alphanumeric = 7
+        CodEx = 8
+        Decimal2 = 9
+        Libera = 10
+        Nr2 = 11
+        Numar = 12
+        Numeric = 13
+        NumericNeg = 14
+        Numerik = 15
+        PRETMATERIALOFERTA = 16
+        Text = 17
+        [Integer] = 18
     End Enum
 
 End Namespace

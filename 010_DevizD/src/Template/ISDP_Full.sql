@@ -1,0 +1,2037 @@
+-- Schema of the template database Template\ISDP_Full\ISDP_Full.mdf, in its plainest form.
+-- The program copies the template into GarneTo-Date\SQLServer and attaches it when the server has
+-- no database (frmWinDoc.createDBorModify); updateDBClient then raises it step by step from
+-- version "000", the first step it knows, to the version the program expects.
+-- These are the tables and columns that the upgrade steps and the program read and write at
+-- version "000": a column that a step adds later is not here, so that the step can add it.
+-- Codes are given by the program (no IDENTITY columns). Text is (n)varchar, amounts are float.
+-- Built into the template file through the SQL Server stand-in by PregatireStandIn.cs (pornire.sh).
+
+
+CREATE TABLE [AliasListeResurse] (
+    [codAliasListaResurse] int NULL,
+    [codListaResurse] bigint NULL,
+    [Alias] nvarchar(max) NULL
+)
+GO
+
+CREATE TABLE [AliasManopera] (
+    [codAliasManopera] int NOT NULL,
+    [codManopera] int NULL,
+    [Alias] nvarchar(max) NULL,
+    CONSTRAINT [PK_AliasManopera] PRIMARY KEY ([codAliasManopera])
+)
+GO
+
+CREATE TABLE [AliasMateriale] (
+    [codAliasMaterial] int NOT NULL,
+    [codMaterial] int NULL,
+    [Alias] nvarchar(max) NULL,
+    CONSTRAINT [PK_AliasMateriale] PRIMARY KEY ([codAliasMaterial])
+)
+GO
+
+CREATE TABLE [AliasTransport] (
+    [codAliasTransport] int NOT NULL,
+    [codTransport] int NULL,
+    [Alias] nvarchar(max) NULL,
+    CONSTRAINT [PK_AliasTransport] PRIMARY KEY ([codAliasTransport])
+)
+GO
+
+CREATE TABLE [AliasUtilaj] (
+    [codAliasUtilaj] int NOT NULL,
+    [codUtilaj] int NULL,
+    [Alias] nvarchar(max) NULL,
+    CONSTRAINT [PK_AliasUtilaj] PRIMARY KEY ([codAliasUtilaj])
+)
+GO
+
+CREATE TABLE [AliasVariante] (
+    [codAliasVarianta] int NOT NULL,
+    [codVarianta] bigint NULL,
+    [Alias] nvarchar(max) NULL,
+    CONSTRAINT [PK_AliasVariante] PRIMARY KEY ([codAliasVarianta])
+)
+GO
+
+CREATE TABLE [Articole] (
+    [codArticol] bigint NOT NULL,
+    [codCapitol] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Simbol] varchar(255) NULL,
+    CONSTRAINT [PK_Articole] PRIMARY KEY ([codArticol])
+)
+GO
+
+CREATE TABLE [BazaPret] (
+    [codBazaPret] int NOT NULL,
+    [Denumire] varchar(255) NULL,
+    CONSTRAINT [PK_BazaPret] PRIMARY KEY ([codBazaPret])
+)
+GO
+
+CREATE TABLE [CAEN] (
+    [codCAEN] int NOT NULL,
+    [90-92] float NULL,
+    [92-97] float NULL,
+    [97-2000] float NULL,
+    [CuvantCheie] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Manopera] float NULL,
+    [Pret449] float NULL,
+    CONSTRAINT [PK_CAEN] PRIMARY KEY ([codCAEN])
+)
+GO
+
+CREATE TABLE [CampuriDG] (
+    [codCampDevizGeneral] bigint NULL,
+    [codDevizGeneral] bigint NULL,
+    [Continut] varchar(max) NULL,
+    [Denumire] varchar(255) NULL,
+    [Editabil] bit NULL,
+    [IndexCamp] float NULL,
+    [Simbol] nvarchar(max) NULL,
+    [Tip] varchar(255) NULL,
+    [ValoareImplicita] float NULL,
+    [VizibilRaport] bit NULL
+)
+GO
+
+CREATE TABLE [CampuriDGStructura] (
+    [codDevizGeneral] bigint NULL,
+    [codStructura] bigint NULL,
+    [Continut] varchar(max) NULL,
+    [denumire] varchar(255) NULL,
+    [IndexCamp] float NULL,
+    [Simbol] nvarchar(max) NULL,
+    [Tip] varchar(255) NULL,
+    [ValoareImplicita] float NULL
+)
+GO
+
+CREATE TABLE [Capitole] (
+    [codCapitol] bigint NOT NULL,
+    [codColectie] bigint NULL,
+    [codIndicator] bigint NULL,
+    [DebifareRecursiva] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Simbol] nvarchar(max) NULL,
+    CONSTRAINT [PK_Capitole] PRIMARY KEY ([codCapitol])
+)
+GO
+
+CREATE TABLE [CategoriiCriteriiFiltrare] (
+    [codCategorie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    CONSTRAINT [PK_CategoriiCriteriiFiltrare] PRIMARY KEY ([codCategorie])
+)
+GO
+
+CREATE TABLE [CategoriiIndici] (
+    [codCategorie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    CONSTRAINT [PK_CategoriiIndici] PRIMARY KEY ([codCategorie])
+)
+GO
+
+CREATE TABLE [CategoriiParametri] (
+    [codCategorie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    [SelectedImageIndex] bit NULL,
+    CONSTRAINT [PK_CategoriiParametri] PRIMARY KEY ([codCategorie])
+)
+GO
+
+CREATE TABLE [CategoriiStructuri] (
+    [codStructura] bigint NULL,
+    [nume] varchar(50) NULL
+)
+GO
+
+CREATE TABLE [CategoriiUM] (
+    [codCategorie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    [Selected] bit NULL,
+    CONSTRAINT [PK_CategoriiUM] PRIMARY KEY ([codCategorie])
+)
+GO
+
+CREATE TABLE [ColectiiDocumente] (
+    [codColectie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    CONSTRAINT [PK_ColectiiDocumente] PRIMARY KEY ([codColectie])
+)
+GO
+
+CREATE TABLE [ColectiiFise] (
+    [codColectie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    [TipColectie] bigint NULL,
+    CONSTRAINT [PK_ColectiiFise] PRIMARY KEY ([codColectie])
+)
+GO
+
+CREATE TABLE [ColectiiIndicatoare] (
+    [codColectie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    [Pozitie] int NULL,
+    CONSTRAINT [PK_ColectiiIndicatoare] PRIMARY KEY ([codColectie])
+)
+GO
+
+CREATE TABLE [colectiiNote] (
+    [codColectie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    [TipColectie] bigint NULL,
+    CONSTRAINT [PK_colectiiNote] PRIMARY KEY ([codColectie])
+)
+GO
+
+CREATE TABLE [ColectiiRecapitulatii] (
+    [codColectie] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    CONSTRAINT [PK_ColectiiRecapitulatii] PRIMARY KEY ([codColectie])
+)
+GO
+
+CREATE TABLE [COR] (
+    [codCOR] int NOT NULL,
+    [Denumire] varchar(255) NULL,
+    CONSTRAINT [PK_COR] PRIMARY KEY ([codCOR])
+)
+GO
+
+CREATE TABLE [CPSA] (
+    [codCAEN] int NULL,
+    [codCPSA] int NULL,
+    [Denumire] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [CriteriiFiltrare] (
+    [codCategorie] bigint NULL,
+    [Cheie] varchar(255) NULL,
+    [Data] datetime NULL,
+    [NumeFiltrare] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [crs] (
+    [ID] int NULL
+)
+GO
+
+CREATE TABLE [CursEuro] (
+    [CursEuro] float NULL,
+    [Data] datetime NULL
+)
+GO
+
+CREATE TABLE [Decont] (
+    [codDecont] bigint NULL,
+    [codStructura] bigint NULL,
+    [CursEuro] float NULL,
+    [Data] datetime NULL,
+    [DataCurs] datetime NULL,
+    [DataEnergie] datetime NULL,
+    [DataIndiceTotal] datetime NULL,
+    [DataPretCarburant] datetime NULL,
+    [DataSalariuMediu] datetime NULL,
+    [Denumire] nvarchar(max) NULL,
+    [PretCarburant] float NULL,
+    [PretEnergie] float NULL,
+    [ProcentEnergieElectrica] float NULL,
+    [ProcentTransport] float NULL,
+    [SalariuMediu] float NULL,
+    [TipDecont] bigint NULL,
+    [ValoareIndiceTotal] float NULL,
+    [ValoareIndiceTotalCarburant] float NULL,
+    [ValoareIndiceTotalEnergie] float NULL
+)
+GO
+
+CREATE TABLE [Deviz] (
+    [codDeviz] bigint NOT NULL,
+    [codDestinatie] bigint NULL,
+    [codDictionar] bigint NULL,
+    [codInvestitie] bigint NULL,
+    [codObiect] int NULL,
+    [codParinte] bigint NULL,
+    [codPretInitial] bigint NULL,
+    [codRecapitulatie] int NULL,
+    [codStructura] bigint NULL,
+    [codStructuraBP] int NULL,
+    [codSubContractant] bigint NULL,
+    [__x__] __x__ NULL,
+    [Antreprenor] varchar(255) NULL,
+    [Baza_pret] varchar(255) NULL,
+    [Cantitate] float NULL,
+    [CheltDirManopera] float NULL,
+    [CheltDirMaterial] float NULL,
+    [CheltDirTransport] float NULL,
+    [CheltDirUtilaj] float NULL,
+    [CheltDirUtilajElectric] float NULL,
+    [CheltDirUtilajTermic] float NULL,
+    [CorpDevizSalvat] bit NULL,
+    [CuloareAfisata] varchar(255) NULL,
+    [CursEuro] float NULL,
+    [Data] datetime NULL,
+    [Data_generare] datetime NULL,
+    [DataCalcul] datetime NULL,
+    [DataCurs] datetime NULL,
+    [DataEnergie] datetime NULL,
+    [DataInceput] datetime NULL,
+    [DataInceputCalculPret] datetime NULL,
+    [DataIndiceTotal] datetime NULL,
+    [DataPretCarburant] datetime NULL,
+    [DataSalariuMediu] datetime NULL,
+    [DataSetarePret] datetime NULL,
+    [DataSfarsit] datetime NULL,
+    [DataSfarsitCalculPret] datetime NULL,
+    [Denumire] nvarchar(max) NULL,
+    [DenumireBP] varchar(255) NULL,
+    [GreutateMateriale] float NULL,
+    [IndexManoperaArticol] float NULL,
+    [IndexMaterialArticol] float NULL,
+    [IndexTransportArticol] float NULL,
+    [IndexUtilajArticol] float NULL,
+    [Investitia] varchar(255) NULL,
+    [MaterialBeneficiar] float NULL,
+    [Moneda] varchar(255) NULL,
+    [Obiect] bit NULL,
+    [OreManopera] float NULL,
+    [Pondere] float NULL,
+    [Pozitie] int NULL,
+    [PretCarburant] float NULL,
+    [PretEnergie] float NULL,
+    [ReadOnly] bit NULL,
+    [Reprezentativ] bit NULL,
+    [SalariuMediu] float NULL,
+    [Simbol] nvarchar(max) NULL,
+    [Spor_manopera] float NULL,
+    [Spor_materiale] float NULL,
+    [Spor_utilaj] float NULL,
+    [SporMan] float NULL,
+    [SporManoperaArticol] float NULL,
+    [SporMat] float NULL,
+    [SporMaterialArticol] float NULL,
+    [SporPretSantier] float NULL,
+    [SporTra] float NULL,
+    [SporTransportArticol] float NULL,
+    [SporUti] float NULL,
+    [SporUtilajArticol] float NULL,
+    [StructuraDeviz] varchar(255) NULL,
+    [StructuraObiect] varchar(255) NULL,
+    [SursaPret] varchar(255) NULL,
+    [Tip] varchar(255) NULL,
+    [TipColectie] bigint NULL,
+    [TipMaterialBeneficiar] bigint NULL,
+    [Total] float NULL,
+    [UM] varchar(255) NULL,
+    [Valoare] float NULL,
+    [Valoare_manopera] float NULL,
+    [Valoare_material] float NULL,
+    [Valoare_utilaj] float NULL,
+    [ValoareActuala] float NULL,
+    [ValoareCalculata] float NULL,
+    [ValoareEstimata] float NULL,
+    [ValoareEstimataManopera] float NULL,
+    [ValoareEstimataMaterial] float NULL,
+    [ValoareEstimataTransport] float NULL,
+    [ValoareEstimataUtilaj] float NULL,
+    [ValoareIndiceTotal] float NULL,
+    [ValoareIndiceTotalCarburant] float NULL,
+    [ValoareIndiceTotalEnergie] float NULL,
+    [ValoareMaterialBeneficiar] float NULL,
+    [ValoareRecapitulatie] float NULL,
+    [WBS_Propriu] varchar(255) NULL,
+    [WBS_Tree] varchar(255) NULL,
+    CONSTRAINT [PK_Deviz] PRIMARY KEY ([codDeviz])
+)
+GO
+
+CREATE TABLE [DevizGeneralStructura] (
+    [codDevizGeneral] bigint NULL,
+    [codSablonDevizGeneral] bigint NULL,
+    [codStructura] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [StrPozitie] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [Dictionar] (
+    [codDictionar] bigint NOT NULL,
+    [denumire] varchar(255) NULL,
+    [SimbolResursa] varchar(255) NULL,
+    CONSTRAINT [PK_Dictionar] PRIMARY KEY ([codDictionar])
+)
+GO
+
+CREATE TABLE [Documente] (
+    [codDocument] int NOT NULL,
+    [codColectie] bigint NULL,
+    [Cale] varchar(255) NULL,
+    [Titlu] varchar(255) NULL,
+    CONSTRAINT [PK_Documente] PRIMARY KEY ([codDocument])
+)
+GO
+
+CREATE TABLE [DosarRaportare] (
+    [codDosarRaportare] bigint NULL,
+    [codStructura] bigint NULL,
+    [CuloareFont] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Descriere] nvarchar(max) NULL,
+    [Extensie] varchar(max) NULL
+)
+GO
+
+CREATE TABLE [Echipament] (
+    [codEchipament] bigint NOT NULL,
+    [codStructura] bigint NOT NULL,
+    [Alte] nvarchar(max) NULL,
+    [AltePr] nvarchar(max) NULL,
+    [AlteProducator] nvarchar(max) NULL,
+    [ConditiiG] nvarchar(max) NULL,
+    [ConditiiGPr] nvarchar(max) NULL,
+    [ConditiiGProducator] nvarchar(max) NULL,
+    [ConditiiS] nvarchar(max) NULL,
+    [ConditiiSPr] nvarchar(max) NULL,
+    [ConditiiSProducator] nvarchar(max) NULL,
+    [Denumire] nvarchar(max) NULL,
+    [DenumireFisa] nvarchar(max) NULL,
+    [Parametrii] nvarchar(max) NULL,
+    [ParametriiPr] nvarchar(max) NULL,
+    [ParametriiProducator] nvarchar(max) NULL,
+    [Specificatii] nvarchar(max) NULL,
+    [SpecificatiiPr] nvarchar(max) NULL,
+    [SpecificatiiProducator] nvarchar(max) NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK__Echipament__42ACE4D4] PRIMARY KEY ([codEchipament], [codStructura])
+)
+GO
+
+CREATE TABLE [EchipamentDecont] (
+    [codDecont] bigint NOT NULL,
+    [codEchipament] bigint NOT NULL,
+    [codStructura] bigint NOT NULL,
+    [Alte] nvarchar(max) NULL,
+    [AltePr] nvarchar(max) NULL,
+    [AlteProducator] nvarchar(max) NULL,
+    [ConditiiG] nvarchar(max) NULL,
+    [ConditiiGPr] nvarchar(max) NULL,
+    [ConditiiGProducator] nvarchar(max) NULL,
+    [ConditiiS] nvarchar(max) NULL,
+    [ConditiiSPr] nvarchar(max) NULL,
+    [ConditiiSProducator] nvarchar(max) NULL,
+    [Denumire] nvarchar(max) NULL,
+    [DenumireFisa] nvarchar(max) NULL,
+    [Parametrii] nvarchar(max) NULL,
+    [ParametriiPr] nvarchar(max) NULL,
+    [ParametriiProducator] nvarchar(max) NULL,
+    [Specificatii] nvarchar(max) NULL,
+    [SpecificatiiPr] nvarchar(max) NULL,
+    [SpecificatiiProducator] nvarchar(max) NULL,
+    [UM] varchar(255) NULL,
+    [Valoare] float NULL,
+    CONSTRAINT [PK__EchipamentDecont__44952D46] PRIMARY KEY ([codDecont], [codEchipament], [codStructura])
+)
+GO
+
+CREATE TABLE [Echipamente] (
+    [codEchipament] bigint NOT NULL,
+    [codFisaTehnica] bigint NULL,
+    [Denumire] nvarchar(max) NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_Echipamente] PRIMARY KEY ([codEchipament])
+)
+GO
+
+CREATE TABLE [FisaTehnica] (
+    [codFisaTehnica] bigint NOT NULL,
+    [codColectie] bigint NULL,
+    [Alte] nvarchar(max) NULL,
+    [AltePr] nvarchar(max) NULL,
+    [AlteProducator] nvarchar(max) NULL,
+    [ConditiiG] nvarchar(max) NULL,
+    [ConditiiGPr] nvarchar(max) NULL,
+    [ConditiiGProducator] nvarchar(max) NULL,
+    [ConditiiS] nvarchar(max) NULL,
+    [ConditiiSPr] nvarchar(max) NULL,
+    [ConditiiSProducator] nvarchar(max) NULL,
+    [Denumire] nvarchar(max) NULL,
+    [Parametrii] nvarchar(max) NULL,
+    [ParametriiPr] nvarchar(max) NULL,
+    [ParametriiProducator] nvarchar(max) NULL,
+    [Specificatii] nvarchar(max) NULL,
+    [SpecificatiiPr] nvarchar(max) NULL,
+    [SpecificatiiProducator] nvarchar(max) NULL,
+    CONSTRAINT [PK_FisaTehnica] PRIMARY KEY ([codFisaTehnica])
+)
+GO
+
+CREATE TABLE [Fisier] (
+    [codFisier] bigint NOT NULL,
+    [CuloareFont] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Descriere] nvarchar(max) NULL,
+    [Extensie] varchar(max) NULL,
+    CONSTRAINT [PK_Fisier] PRIMARY KEY ([codFisier])
+)
+GO
+
+CREATE TABLE [FisierVizivbilitate] (
+    [codFisier] bigint NULL,
+    [NivelStructuraMaxim] int NULL,
+    [NivelStructuraMinim] int NULL,
+    [TipColectie] bigint NULL,
+    [Vizibil] bit NULL
+)
+GO
+
+CREATE TABLE [GrupResursa] (
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [codSursa] bigint NULL,
+    [DataFixa] bit NULL,
+    [Denumire] nvarchar(max) NULL,
+    [DenumireAlternativa] nvarchar(max) NULL,
+    [DistantaParcursa] float NULL,
+    [DurataZile] float NULL,
+    [GreutateMateriale] float NULL,
+    [MaterialBeneficiar] float NULL,
+    [Nivel] bigint NULL,
+    [NumarMuncitoriUtilizator] int NULL,
+    [OreManopera] float NULL,
+    [OreManoperaUtilizator] float NULL,
+    [OreUtilaj] float NULL,
+    [PozitieInDeviz] bigint NULL,
+    [PretUnitarManopera] float NULL,
+    [PretUnitarMateriale] float NULL,
+    [PretUnitarTransport] float NULL,
+    [PretUnitarUtilaj] float NULL,
+    [ProcentMaterialMarunt] float NULL,
+    [ProcentRealizat] float NULL,
+    [Simbol] nvarchar(max) NULL,
+    [Tip] varchar(255) NULL,
+    [ToneTransportate] float NULL,
+    [UM] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [GrupResursaDecont] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [denumire] nvarchar(max) NULL,
+    [DenumireAlternativa] nvarchar(max) NULL,
+    [Nivel] bigint NULL,
+    [PozitieInDeviz] bigint NULL,
+    [ProcentMaterialMarunt] float NULL,
+    [RealizatAnteriorPretTotalMateriale] float NULL,
+    [RealizatPretTotalMateriale] float NULL,
+    [RenuntatAnteriorPretTotalMateriale] float NULL,
+    [RenuntatPretTotalMateriale] float NULL,
+    [simbol] nvarchar(max) NULL,
+    [Tip] varchar(255) NULL,
+    [TotalOfertatPretTotalMateriale] float NULL
+)
+GO
+
+CREATE TABLE [GrupResursaParinti] (
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [codParinte] bigint NULL,
+    [Cantitate] float NULL,
+    [Explicitat] bit NULL,
+    [FormulaCantitateNC] varchar(255) NULL,
+    [IndexManopera] float NULL,
+    [IndexMaterial] float NULL,
+    [IndexTransport] float NULL,
+    [IndexUtilaj] float NULL,
+    [PozitieInDeviz] bigint NULL,
+    [PozitieInParinte] bigint NULL,
+    [SporManopera] float NULL,
+    [SporMaterial] float NULL,
+    [SporTransport] float NULL,
+    [SporUtilaj] float NULL
+)
+GO
+
+CREATE TABLE [GrupResursaParintiDecont] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [codParinte] bigint NULL,
+    [Adaugat] float NULL,
+    [cantitate] float NULL,
+    [Ofertat] float NULL,
+    [PozitieInDeviz] bigint NULL,
+    [Realizat] float NULL,
+    [RealizatAnterior] float NULL,
+    [Renuntat] float NULL,
+    [RenuntatAnterior] float NULL
+)
+GO
+
+CREATE TABLE [ImaginiInRapoarte] (
+    [codImagine] int NOT NULL,
+    [Cale] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Descriere] nvarchar(max) NULL,
+    CONSTRAINT [PK_ImaginiInRapoarte] PRIMARY KEY ([codImagine])
+)
+GO
+
+CREATE TABLE [IndexReferinta] (
+    [codManopera] int NULL,
+    [codPretManopera] int NULL,
+    [Data] datetime NULL,
+    [DataPretReferinta] datetime NULL,
+    [IndexPretReferinta] int NULL,
+    [Moneda] varchar(255) NULL,
+    [Pret] float NULL,
+    [PretManopera] float NULL,
+    [PretMaterialOferta] float NULL,
+    [PretMaterialTehnologic] float NULL
+)
+GO
+
+CREATE TABLE [Indicatoare] (
+    [codIndicator] bigint NOT NULL,
+    [codArticol] bigint NULL,
+    [codCapitol] bigint NULL,
+    [codColectie] bigint NULL,
+    [codVarianta] bigint NULL,
+    [BifaFiltru] bit NULL,
+    [Denumire] varchar(255) NULL,
+    [DenumireArticol] varchar(255) NULL,
+    [DenumireCapitol] varchar(255) NULL,
+    [DenumireColectie] varchar(255) NULL,
+    [DenumireIndicator] varchar(255) NULL,
+    [DenumireVarianta] varchar(255) NULL,
+    [SeriePachetDC] varchar(255) NULL,
+    [Simbol] varchar(255) NULL,
+    [UM] varchar(255) NULL,
+    [Versiune] varchar(255) NULL,
+    CONSTRAINT [PK_Indicatoare] PRIMARY KEY ([codIndicator])
+)
+GO
+
+CREATE TABLE [indiceCAEN] (
+    [codCAEN] int NULL,
+    [codIndice] int NULL,
+    [Data] datetime NULL,
+    [DataPretRef] datetime NULL,
+    [PrefixData] datetime NULL,
+    [PrefixPretRef] int NULL,
+    [Valoare] float NULL,
+    [Versiune] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [IndiceTotal] (
+    [codIndiceTotal] int NOT NULL,
+    [Data] datetime NULL,
+    [Valoare] float NULL,
+    [ValoareCarburant] float NULL,
+    [ValoareEnergie] float NULL,
+    CONSTRAINT [PK_IndiceTotal] PRIMARY KEY ([codIndiceTotal])
+)
+GO
+
+CREATE TABLE [Indici] (
+    [codDeviz] bigint NULL,
+    [codIndice] int NULL,
+    [codRecapitulatie] bigint NULL,
+    [AplicatGreutateMaterial] bit NULL,
+    [AplicatManopera] bit NULL,
+    [AplicatMaterial] bit NULL,
+    [AplicatOreManopera] bit NULL,
+    [AplicatTransport] bit NULL,
+    [AplicatUtilaj] bit NULL,
+    [Denumire] varchar(255) NULL,
+    [Nivel] bigint NULL,
+    [Pozitie] int NULL,
+    [TipValoare] varchar(255) NULL,
+    [Valoare] float NULL
+)
+GO
+
+CREATE TABLE [IndiciDecont] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codIndice] int NULL,
+    [codRecapitulatie] int NULL,
+    [AplicatGreutateMaterial] bit NULL,
+    [AplicatManopera] bit NULL,
+    [AplicatMaterial] bit NULL,
+    [AplicatOreManopera] bit NULL,
+    [AplicatTransport] bit NULL,
+    [AplicatUtilaj] bit NULL,
+    [Denumire] varchar(255) NULL,
+    [Nivel] bigint NULL,
+    [Pozitie] int NULL,
+    [TipValoare] varchar(255) NULL,
+    [Valoare] float NULL
+)
+GO
+
+CREATE TABLE [IndiciRecapitulatii] (
+    [CodIndice] int NOT NULL,
+    [codCategorie] bigint NULL,
+    [aplicat] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Tip] varchar(255) NULL,
+    CONSTRAINT [PK_IndiciRecapitulatii] PRIMARY KEY ([CodIndice])
+)
+GO
+
+CREATE TABLE [IstoricCautare] (
+    [Cheie] varchar(255) NULL,
+    [Tabela] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [IstoricInterogari] (
+    [codInterogare] int NULL,
+    [Interogare] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [ISUQID_NOSELXXXDATA] (
+    [ID] int NULL
+)
+GO
+
+CREATE TABLE [Judete] (
+    [codJudet] int NOT NULL,
+    [Judet] varchar(255) NULL,
+    CONSTRAINT [PK_Judete] PRIMARY KEY ([codJudet])
+)
+GO
+
+CREATE TABLE [Link_BazaPret_Manopera] (
+    [codBazaPret] int NULL,
+    [codManopera] int NULL,
+    [codPretManopera] int NULL,
+    [DataSetarePret] datetime NULL
+)
+GO
+
+CREATE TABLE [Link_BazaPret_Material] (
+    [codBazaPret] int NULL,
+    [codMaterial] int NULL,
+    [codPretManopera] int NULL,
+    [codPretMaterialOferta] int NULL,
+    [DataSetarePret] datetime NULL,
+    [Denumire] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [Link_BazaPret_Transport] (
+    [codBazaPret] int NULL,
+    [codPretTransport] int NULL,
+    [codTransport] int NULL,
+    [DataSetarePret] datetime NULL
+)
+GO
+
+CREATE TABLE [Link_BazaPret_Utilaj] (
+    [codBazaPret] int NULL,
+    [codPretUtilaj] int NULL,
+    [codUtilaj] int NULL,
+    [DataSetarePret] datetime NULL
+)
+GO
+
+CREATE TABLE [Link_Decont_Deviz] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [CheltDirManopera] float NULL,
+    [CheltDirMaterial] float NULL,
+    [CheltDirTransport] float NULL,
+    [CheltDirUtilaj] float NULL,
+    [cursEuro] float NULL,
+    [Data] datetime NULL,
+    [DataCurs] datetime NULL,
+    [DataEnergie] datetime NULL,
+    [DataIndiceTotal] datetime NULL,
+    [DataPretCarburant] datetime NULL,
+    [DataSalariuMediu] datetime NULL,
+    [denumire] nvarchar(max) NULL,
+    [Flag_NCS] varchar(255) NULL,
+    [Flag_Realizat] varchar(255) NULL,
+    [Flag_Renuntat] varchar(255) NULL,
+    [GreutateMaterialBeneficiar] float NULL,
+    [GreutateMateriale] float NULL,
+    [GreutateSantier] float NULL,
+    [OreManopera] float NULL,
+    [PretCarburant] float NULL,
+    [PretEnergie] float NULL,
+    [Realizat] float NULL,
+    [RealizatAnterior] float NULL,
+    [Renuntat] float NULL,
+    [RenuntatAnterior] float NULL,
+    [Rest] float NULL,
+    [SalariuMediu] float NULL,
+    [TotalAdaugat] float NULL,
+    [TotalOfertat] float NULL,
+    [Valoare] float NULL,
+    [ValoareIndiceTotal] float NULL,
+    [ValoareIndiceTotalCarburant] float NULL,
+    [ValoareIndiceTotalEnergie] float NULL,
+    [ValoareMaterialBeneficiar] float NULL
+)
+GO
+
+CREATE TABLE [Link_Decont_EchipamentDecont] (
+    [codDecont] bigint NULL,
+    [codEchipament] bigint NULL,
+    [codPartener] int NULL,
+    [codStructura] bigint NULL,
+    [Adaugat] float NULL,
+    [Cantitate] float NULL,
+    [DataPret] datetime NULL,
+    [DenumirePartener] varchar(255) NULL,
+    [EchipamentBeneficiar] bit NULL,
+    [Moneda] varchar(255) NULL,
+    [NotaSubsol] nvarchar(max) NULL,
+    [Ofertat] float NULL,
+    [Piese] float NULL,
+    [Pozitie] int NULL,
+    [Pret] float NULL,
+    [Realizat] float NULL,
+    [RealizatAnterior] float NULL,
+    [Renuntat] float NULL,
+    [RenuntatAnterior] float NULL,
+    [TipValoarePiese] varchar(max) NULL,
+    [TipValoareTransport] varchar(max) NULL,
+    [Transport] float NULL
+)
+GO
+
+CREATE TABLE [Link_Decont_GrupResursaDecont] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [Adaugat] float NULL,
+    [IndexManopera] float NULL,
+    [IndexMaterial] float NULL,
+    [IndexTransport] float NULL,
+    [IndexUtilaj] float NULL,
+    [Ofertat] float NULL,
+    [PozitieInDeviz] bigint NULL,
+    [Realizat] float NULL,
+    [RealizatAnterior] float NULL,
+    [Renuntat] float NULL,
+    [RenuntatAnterior] float NULL,
+    [SporManopera] float NULL,
+    [SporMaterial] float NULL,
+    [SporTransport] float NULL,
+    [SporUtilaj] float NULL
+)
+GO
+
+CREATE TABLE [Link_Deviz_GrupResursa] (
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [Cantitate] float NULL,
+    [Explicitat] bit NULL,
+    [FormulaCantitateNC] varchar(255) NULL,
+    [IndexManopera] float NULL,
+    [IndexMaterial] float NULL,
+    [IndexTransport] float NULL,
+    [IndexUtilaj] float NULL,
+    [PozitieInDeviz] bigint NULL,
+    [PozitieInParinte] bigint NULL,
+    [SporManopera] float NULL,
+    [SporMaterial] float NULL,
+    [SporTransport] float NULL,
+    [SporUtilaj] float NULL
+)
+GO
+
+CREATE TABLE [Link_DevizGeneralStructura_Structura] (
+    [codDevizGeneral] bigint NULL,
+    [codNod] int NULL,
+    [codParinte] bigint NULL,
+    [codStructura] bigint NULL,
+    [codStructura_Deviz] bigint NULL,
+    [CuloareFont] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [HasSubfolders] bit NULL,
+    [ImageIndex] int NULL,
+    [IsFolder] bit NULL,
+    [Nivel] bigint NULL,
+    [SelectedImageIndex] bit NULL,
+    [Simbol] nvarchar(max) NULL,
+    [ToolTip] varchar(255) NULL,
+    [ValoarePreluataDinDeviz] float NULL
+)
+GO
+
+CREATE TABLE [Link_DosarRaportare_Structura] (
+    [codDosarRaportare] bigint NULL,
+    [codFisier] bigint NULL,
+    [codStructura] bigint NULL,
+    [Denumire] nvarchar(max) NULL,
+    [Descriere] nvarchar(max) NULL,
+    [IncludeInCuprins] bit NULL,
+    [NrPaginiRaport] varchar(255) NULL,
+    [PaginaStart] int NULL,
+    [PaginaStartUrmatorulRaport] bigint NULL,
+    [Pozitia] bigint NULL,
+    [Tipareste] bit NULL
+)
+GO
+
+CREATE TABLE [Link_Echipamente_FisaTehnica] (
+    [codEchipament] bigint NULL,
+    [codFisaTehnica] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_GrupResursa_Resursa] (
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [codLista] int NULL,
+    [codResursa] bigint NULL,
+    [Cantitate] float NULL,
+    [CantitateBeneficiar] float NULL,
+    [CantitateCuSpor] float NULL,
+    [CantitateFaraSpor] float NULL,
+    [DenumireLista] varchar(255) NULL,
+    [DistantaParcursa] float NULL,
+    [Expandat] bit NULL,
+    [Explicitat] bit NULL,
+    [FiltruResurse] varchar(255) NULL,
+    [FiltruUM] varchar(255) NULL,
+    [FormulaCantitateNC] varchar(255) NULL,
+    [IndexManopera] float NULL,
+    [IndexMaterial] float NULL,
+    [IndexTransport] float NULL,
+    [IndexUtilaj] float NULL,
+    [PozitieImplicit] bigint NULL,
+    [PozitieInArticol] bigint NULL,
+    [PozitieInDeviz] bigint NULL,
+    [R] varchar(255) NULL,
+    [Resursa] varchar(255) NULL,
+    [SporManopera] float NULL,
+    [SporMaterial] float NULL,
+    [SporTransport] float NULL,
+    [SporUtilaj] float NULL,
+    [Sursa] varchar(255) NULL,
+    [TipBeneficiar] bigint NULL,
+    [UMLista] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [Link_GrupResursaDecont_ResursaDecont] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [codResursa] bigint NULL,
+    [Adaugat] float NULL,
+    [Cantitate] float NULL,
+    [Ofertat] float NULL,
+    [PozitieInArticol] bigint NULL,
+    [PozitieInDeviz] bigint NULL,
+    [Realizat] float NULL,
+    [RealizatAnterior] float NULL,
+    [Renuntat] float NULL,
+    [RenuntatAnterior] float NULL,
+    [SporManopera] float NULL,
+    [SporMaterial] float NULL,
+    [SporTransport] float NULL,
+    [SporUtilaj] float NULL
+)
+GO
+
+CREATE TABLE [Link_ListaResurse_ListaGeneric] (
+    [codListaGeneric] int NULL,
+    [codListaResurse] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_ListaResurse_Manopera] (
+    [codListaResurse] bigint NULL,
+    [codManopera] bigint NULL,
+    [Pozitie] bigint NULL,
+    [Raport] float NULL,
+    [Tip] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_ListaResurse_Material] (
+    [codCPSA] int NULL,
+    [codListaResurse] bigint NULL,
+    [codMaterial] bigint NULL,
+    [codMaterialOferta] int NULL,
+    [codPretMaterialOferta] int NULL,
+    [Data] datetime NULL,
+    [DataPretRef] datetime NULL,
+    [IndexPretReferinta] int NULL,
+    [MaterialeReferinta] varchar(255) NULL,
+    [Moneda] varchar(255) NULL,
+    [Pozitie] bigint NULL,
+    [prefixPretRef] int NULL,
+    [Pret] float NULL,
+    [Raport] float NULL,
+    [Tip] bigint NULL,
+    [Versiune] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [Link_ListaResurse_Transport] (
+    [codListaResurse] bigint NULL,
+    [codTransport] bigint NULL,
+    [Pozitie] bigint NULL,
+    [Raport] float NULL,
+    [Tip] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_ListaResurse_Utilaj] (
+    [codListaResurse] bigint NULL,
+    [codUtilaj] int NULL,
+    [Pozitie] int NULL,
+    [Raport] float NULL,
+    [Tip] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [Link_Manopera_COR] (
+    [codCOR] int NULL,
+    [codCOR2] int NULL,
+    [codManopera] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_Manopera_ManoperaOferta] (
+    [codManopera] int NULL,
+    [codManoperaOferta] int NULL
+)
+GO
+
+CREATE TABLE [Link_MaterialOferta_CPSA] (
+    [codCAEN] int NULL,
+    [codCPSA] int NULL,
+    [codMaterialOferta] int NULL
+)
+GO
+
+CREATE TABLE [Link_MaterialTehnologic_CPSA] (
+    [codCAEN] bigint NULL,
+    [codCPSA] bigint NULL,
+    [codMaterial] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_MaterialTehnologic_MaterialOferta] (
+    [codDecont] bigint NULL,
+    [codGrup1] bigint NULL,
+    [codGrup1Oferta] bigint NULL,
+    [codGrup2] bigint NULL,
+    [codGrup2Oferta] bigint NULL,
+    [codMaterial] int NULL,
+    [codMaterialOferta] int NULL,
+    [codPartener] int NULL,
+    [codSursa] bigint NULL,
+    [CapacitateAuto] float NULL,
+    [ConsumCarburant] float NULL,
+    [DataPret] datetime NULL,
+    [DataPretAuto] datetime NULL,
+    [DataSetarePret] datetime NULL,
+    [Denumire] varchar(255) NULL,
+    [DenumireAlternativa] nvarchar(max) NULL,
+    [DenumireAuto] varchar(255) NULL,
+    [DenumireGrup1] varchar(255) NULL,
+    [DenumireGrup1Oferta] varchar(255) NULL,
+    [DenumireGrup2] varchar(255) NULL,
+    [DenumireGrup2Oferta] varchar(255) NULL,
+    [DenumireOferta] varchar(255) NULL,
+    [DenumirePartener] varchar(255) NULL,
+    [DistantaAuto] float NULL,
+    [Greutate] float NULL,
+    [Moneda] varchar(255) NULL,
+    [MonedaCarburant] varchar(255) NULL,
+    [MonedaPretAuto] varchar(255) NULL,
+    [Pret] float NULL,
+    [Pret449] float NULL,
+    [PretCarburant] float NULL,
+    [ProprietateAuto] varchar(255) NULL,
+    [Raport] float NULL,
+    [Simbol] nvarchar(max) NULL,
+    [SimbolOferta] varchar(255) NULL,
+    [SursaPret] varchar(255) NULL,
+    [Tip] varchar(255) NULL,
+    [TipUtilaj] varchar(255) NULL,
+    [UM] varchar(255) NULL,
+    [UMOferta] varchar(255) NULL,
+    [VitezaAuto] float NULL
+)
+GO
+
+CREATE TABLE [Link_NormaCompusa_Manopera] (
+    [codManopera] bigint NULL,
+    [codNormaCompusa] bigint NULL,
+    [Cantitate] varchar(255) NULL,
+    [Pozitie] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_NormaCompusa_Material] (
+    [cod] int NULL,
+    [codMaterial] bigint NULL,
+    [codNormaCompusa] bigint NULL,
+    [Cantitate] varchar(255) NULL,
+    [Pozitie] bigint NULL,
+    [Tip] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [Link_NormaCompusa_Transport] (
+    [codNormaCompusa] bigint NULL,
+    [codTransport] bigint NULL,
+    [Cantitate] varchar(255) NULL,
+    [Pozitie] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_NormaCompusa_Utilaj] (
+    [codManopera] int NULL,
+    [codNormaCompusa] bigint NULL,
+    [codUtilaj] int NULL,
+    [Cantitate] float NULL,
+    [Pozitie] int NULL
+)
+GO
+
+CREATE TABLE [Link_NormaCompusa_Variante] (
+    [codNormaCompusa] bigint NULL,
+    [codVarianta] bigint NULL,
+    [Cantitate] float NULL,
+    [CereMaterialLista] bit NULL,
+    [Pozitie] int NULL
+)
+GO
+
+CREATE TABLE [Link_OptiuniRaportare_Structura] (
+    [codFisier] bigint NULL,
+    [codOptiune] bigint NULL,
+    [codStructura] bigint NULL,
+    [Valoare] float NULL
+)
+GO
+
+CREATE TABLE [Link_RaportPartial_Structura] (
+    [codRaportPartial] bigint NULL,
+    [codStructura] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_Recapitulatii_IndiciRecapitulatii] (
+    [CodIndice] int NULL,
+    [CodRecapitulatie] int NULL,
+    [Pozitie] int NULL,
+    [TipValoare] varchar(255) NULL,
+    [Valoare] float NULL
+)
+GO
+
+CREATE TABLE [Link_Structura_Echipament] (
+    [codEchipament] bigint NULL,
+    [codPartener] int NULL,
+    [codStructura] bigint NULL,
+    [Cantitate] float NULL,
+    [DataPret] datetime NULL,
+    [DenumirePartener] varchar(255) NULL,
+    [EchipamentBeneficiar] bit NULL,
+    [Moneda] varchar(255) NULL,
+    [NotaSubsol] nvarchar(max) NULL,
+    [Piese] float NULL,
+    [Pozitie] int NULL,
+    [Pret] float NULL,
+    [TipValoarePiese] varchar(max) NULL,
+    [TipValoareTransport] varchar(max) NULL,
+    [Transport] float NULL
+)
+GO
+
+CREATE TABLE [Link_Structura_Fisier] (
+    [codFisier] bigint NULL,
+    [codStructura] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_Utilaj_UtilajOferta] (
+    [codUtilaj] int NULL,
+    [codUtilajOferta] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_Variante_ListaResurse] (
+    [codListaResurse] bigint NULL,
+    [codVarianta] bigint NULL,
+    [Cantitate] float NULL,
+    [DenumireLista] varchar(255) NULL,
+    [FiltruResurse] varchar(255) NULL,
+    [FiltruUM] varchar(255) NULL,
+    [Pozitie] bigint NULL,
+    [PozitieImplicit] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_Variante_Manopera] (
+    [codManopera] bigint NULL,
+    [CodMaterial] int NULL,
+    [codVarianta] bigint NULL,
+    [Cantitate] float NULL,
+    [Pozitie] bigint NULL
+)
+GO
+
+CREATE TABLE [Link_Variante_Material] (
+    [codMaterial] int NULL,
+    [codVarianta] bigint NULL,
+    [Cantitate] float NULL,
+    [Pozitie] int NULL
+)
+GO
+
+CREATE TABLE [Link_Variante_Transport] (
+    [codTransport] int NULL,
+    [codVarianta] bigint NULL,
+    [Cantitate] float NULL,
+    [Pozitie] int NULL
+)
+GO
+
+CREATE TABLE [Link_Variante_Utilaj] (
+    [codUtilaj] bigint NULL,
+    [codVarianta] bigint NULL,
+    [Cantitate] float NULL,
+    [Pozitie] bigint NULL
+)
+GO
+
+CREATE TABLE [ListaResurse] (
+    [codListaResurse] bigint NOT NULL,
+    [codEx] varchar(255) NULL,
+    [codManopera] int NULL,
+    [codMaterial] int NULL,
+    [codTransport] int NULL,
+    [codUtilaj] int NULL,
+    [Denumire] varchar(255) NULL,
+    [Greutate] float NULL,
+    [ResursaNoua] int NULL,
+    [Tip] varchar(255) NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_ListaResurse] PRIMARY KEY ([codListaResurse])
+)
+GO
+
+CREATE TABLE [Manopera] (
+    [codManopera] bigint NOT NULL,
+    [codEx] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Greutate] float NULL,
+    [Pret449] float NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_Manopera] PRIMARY KEY ([codManopera])
+)
+GO
+
+CREATE TABLE [MaterialOferta] (
+    [codMaterialOferta] int NOT NULL,
+    [codEx] varchar(255) NULL,
+    [codPartener] int NULL,
+    [Data_DC] datetime NULL,
+    [DataExpirare_DC] datetime NULL,
+    [Denumire] varchar(255) NULL,
+    [Furnizor_DC] varchar(255) NULL,
+    [Judet_DC] varchar(255) NULL,
+    [Moneda_DC] varchar(255) NULL,
+    [Pret_DC] float NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_MaterialOferta] PRIMARY KEY ([codMaterialOferta])
+)
+GO
+
+CREATE TABLE [MaterialTehnologic] (
+    [codMaterial] bigint NOT NULL,
+    [codCAEN] int NULL,
+    [codEx] varchar(255) NULL,
+    [codGrupaMateriale_DC] int NULL,
+    [CAEN_DC] varchar(255) NULL,
+    [DataSetarePret_DC] datetime NULL,
+    [DataValidare_DC] datetime NULL,
+    [Denumire] varchar(255) NULL,
+    [FolositInLista_DC] bit NULL,
+    [FolositInVariante_DC] bit NULL,
+    [Greutate] float NULL,
+    [Grupa_DC] varchar(255) NULL,
+    [GrupaMateriale_DC] varchar(255) NULL,
+    [Index449New] bigint NULL,
+    [IndexPret_DC] float NULL,
+    [MonedaPret_DC] varchar(255) NULL,
+    [MonedaPretulMeu_DC] varchar(255) NULL,
+    [Obs_DC] varchar(255) NULL,
+    [Owner_DC] varchar(255) NULL,
+    [Pret449] float NULL,
+    [Pret449New] float NULL,
+    [Pret_DC] float NULL,
+    [PretulMeu_DC] float NULL,
+    [Simbol] nvarchar(max) NULL,
+    [TipPret_DC] int NULL,
+    [UM] varchar(255) NULL,
+    [Validat_DC] bit NULL,
+    [WebSite_DC] varchar(255) NULL,
+    CONSTRAINT [PK_MaterialTehnologic] PRIMARY KEY ([codMaterial])
+)
+GO
+
+CREATE TABLE [NiveluriCoeficienti] (
+    [codRecapitulatie] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Nivel] bigint NULL
+)
+GO
+
+CREATE TABLE [NormaCompusa] (
+    [codNormaCompusa] bigint NOT NULL,
+    [codArticol] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Simbol] varchar(255) NULL,
+    [Um] varchar(255) NULL,
+    CONSTRAINT [PK_NormaCompusa] PRIMARY KEY ([codNormaCompusa])
+)
+GO
+
+CREATE TABLE [NotaSubsol] (
+    [codNota] int NOT NULL,
+    [codColectie] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Detalii] varchar(max) NULL,
+    CONSTRAINT [PK_NotaSubsol] PRIMARY KEY ([codNota])
+)
+GO
+
+CREATE TABLE [OptiuniRap] (
+    [codOptiune] bigint NOT NULL,
+    [CorespondentLinie] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Descriere] nvarchar(max) NULL,
+    [Optiune] varchar(255) NULL,
+    [Pozitie] int NULL,
+    [tip] varchar(255) NULL,
+    CONSTRAINT [PK_OptiuniRap] PRIMARY KEY ([codOptiune])
+)
+GO
+
+CREATE TABLE [Parametri] (
+    [codParametru] int NOT NULL,
+    [codCategorie] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Formula] varchar(255) NULL,
+    [Simbol] nvarchar(max) NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_Parametri] PRIMARY KEY ([codParametru])
+)
+GO
+
+CREATE TABLE [ParametriiNC] (
+    [codNormaCompusa] bigint NULL,
+    [codParametruNC] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Diferenta] varchar(255) NULL,
+    [Formula] varchar(255) NULL,
+    [Simbol] varchar(255) NULL,
+    [UM] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [ParametriiNC_GrupResursa] (
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [codParametruNC] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Formula] varchar(255) NULL,
+    [PozitieInDeviz] bigint NULL,
+    [Simbol] nvarchar(max) NULL,
+    [UM] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [ParametriiNC_GrupResursaDecont] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [codParametruNC] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Formula] varchar(255) NULL,
+    [PozitieInDeviz] bigint NULL,
+    [Simbol] nvarchar(max) NULL,
+    [UM] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [ParcAuto] (
+    [codAuto] int NULL,
+    [codTipAuto] int NULL,
+    [Capacitatea] float NULL,
+    [Denumire] varchar(255) NULL,
+    [Proprietatea] varchar(255) NULL,
+    [VitezaMedie] smallint NULL
+)
+GO
+
+CREATE TABLE [Parteneri] (
+    [codPartener] int NOT NULL,
+    [CodCM] bigint NULL,
+    [CodFiscal] varchar(255) NULL,
+    [CodPostal] varchar(255) NULL,
+    [Adresa] varchar(255) NULL,
+    [Atribute] varchar(255) NULL,
+    [Banca] varchar(255) NULL,
+    [BifaFiltru] bit NULL,
+    [CNPContact] varchar(255) NULL,
+    [Cont] varchar(255) NULL,
+    [Contact] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Email] varchar(255) NULL,
+    [Fax] varchar(255) NULL,
+    [GrupaCM] varchar(255) NULL,
+    [Localitate] varchar(255) NULL,
+    [Mobil] varchar(255) NULL,
+    [RegCom] varchar(255) NULL,
+    [Telefon] varchar(255) NULL,
+    CONSTRAINT [PK_Parteneri] PRIMARY KEY ([codPartener])
+)
+GO
+
+CREATE TABLE [ParteneriStructura] (
+    [CodCM] bigint NULL,
+    [CodFiscal] varchar(255) NULL,
+    [codPartener] int NULL,
+    [CodPostal] varchar(255) NULL,
+    [codStructura] bigint NULL,
+    [Adresa] varchar(255) NULL,
+    [Atribute] varchar(255) NULL,
+    [Banca] varchar(255) NULL,
+    [BifaFiltru] bit NULL,
+    [CNPContact] varchar(255) NULL,
+    [Cont] varchar(255) NULL,
+    [Contact] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Email] varchar(255) NULL,
+    [Fax] varchar(255) NULL,
+    [GrupaCM] varchar(255) NULL,
+    [Localitate] varchar(255) NULL,
+    [Mobil] varchar(255) NULL,
+    [Pozitie] int NULL,
+    [RegCom] varchar(255) NULL,
+    [Relatie] varchar(255) NULL,
+    [Telefon] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [PMT] (
+    [codMaterial] int NULL,
+    [Pret] float NULL
+)
+GO
+
+CREATE TABLE [PretAuto] (
+    [codPretAuto] int NOT NULL,
+    [codAuto] int NULL,
+    [Data] datetime NULL,
+    [Moneda] varchar(255) NULL,
+    [Pret] float NULL,
+    CONSTRAINT [PK_PretAuto] PRIMARY KEY ([codPretAuto])
+)
+GO
+
+CREATE TABLE [PretCarburant] (
+    [data] datetime NULL,
+    [Pret] float NULL
+)
+GO
+
+CREATE TABLE [PretEchipament] (
+    [codPretEchipament] bigint NOT NULL,
+    [codEchipament] bigint NULL,
+    [codPartener] int NULL,
+    [Data] datetime NULL,
+    [Moneda] varchar(255) NULL,
+    [Pret] float NULL,
+    CONSTRAINT [PK_PretEchipament] PRIMARY KEY ([codPretEchipament]),
+    CONSTRAINT [FK____PretEchipament____Parteneri] FOREIGN KEY ([codPartener]) REFERENCES [Parteneri] ([codPartener])
+)
+GO
+
+CREATE TABLE [PretEnergieElectrica] (
+    [data] datetime NULL,
+    [PretEnergie] float NULL
+)
+GO
+
+CREATE TABLE [PretManopera] (
+    [codPretManopera] int NOT NULL,
+    [codManopera] int NULL,
+    [Data] datetime NULL,
+    [IndexPretReferinta] int NULL,
+    [Moneda] varchar(255) NULL,
+    [prefixPretRef] int NULL,
+    [Pret] float NULL,
+    [Versiune] varchar(255) NULL,
+    CONSTRAINT [PK_PretManopera] PRIMARY KEY ([codPretManopera])
+)
+GO
+
+CREATE TABLE [PretMaterialOferta] (
+    [codPretMaterialOferta] int NOT NULL,
+    [codCAEN] int NULL,
+    [codCPSA] int NULL,
+    [CodEx] varchar(255) NULL,
+    [codMaterialOferta] int NULL,
+    [codPartener] int NULL,
+    [Atribute] varchar(255) NULL,
+    [Data] datetime NULL,
+    [DataMax] datetime NULL,
+    [DataPretRef] datetime NULL,
+    [Denumire] varchar(255) NULL,
+    [IndexPretReferinta] int NULL,
+    [Localitate] varchar(255) NULL,
+    [Moneda] varchar(255) NULL,
+    [PrefixPretRef] int NULL,
+    [Pret] float NULL,
+    [UM] varchar(255) NULL,
+    [Versiune] varchar(255) NULL,
+    CONSTRAINT [PK_PretMaterialOferta] PRIMARY KEY ([codPretMaterialOferta])
+)
+GO
+
+CREATE TABLE [PretMaterialTehnologic] (
+    [codMaterial] int NULL,
+    [IndexPretReferinta] int NULL,
+    [Moneda] varchar(255) NULL,
+    [prefixPretRef] int NULL,
+    [Pret] float NULL,
+    [Versiune] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [PretTransport] (
+    [codPretTransport] int NOT NULL,
+    [codTransport] int NULL,
+    [Data] datetime NULL,
+    [IndexPretReferinta] int NULL,
+    [Moneda] varchar(255) NULL,
+    [Pret] float NULL,
+    CONSTRAINT [PK_PretTransport] PRIMARY KEY ([codPretTransport])
+)
+GO
+
+CREATE TABLE [PretUtilaj] (
+    [codPretUtilaj] int NOT NULL,
+    [codUtilaj] int NULL,
+    [Data] datetime NULL,
+    [IndexPretReferinta] int NULL,
+    [Moneda] varchar(255) NULL,
+    [prefixPretRef] int NULL,
+    [Pret] float NULL,
+    [Versiune] varchar(255) NULL,
+    CONSTRAINT [PK_PretUtilaj] PRIMARY KEY ([codPretUtilaj])
+)
+GO
+
+CREATE TABLE [PretUtilajOferta] (
+    [codPretUtilajOferta] int NOT NULL,
+    [codUtilajOferta] bigint NULL,
+    [Data] datetime NULL,
+    [IndexPretReferinta] int NULL,
+    [Moneda] varchar(255) NULL,
+    [Pret] float NULL,
+    CONSTRAINT [PK_PretUtilajOferta] PRIMARY KEY ([codPretUtilajOferta])
+)
+GO
+
+CREATE TABLE [RaportPartial] (
+    [codRaportPartial] bigint NULL,
+    [codStructura] bigint NULL,
+    [Denumire] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [Recapitulatie] (
+    [codDeviz] bigint NULL,
+    [codRecapitulatie] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [TotalIndiciGreutateMaterial_0] float NULL,
+    [TotalIndiciGreutateMaterial_1] float NULL,
+    [TotalIndiciGreutateMaterial_2] float NULL,
+    [TotalIndiciGreutateMaterial_3] float NULL,
+    [TotalIndiciManopera_0] float NULL,
+    [TotalIndiciManopera_1] float NULL,
+    [TotalIndiciManopera_2] float NULL,
+    [TotalIndiciManopera_3] float NULL,
+    [TotalIndiciMaterial_0] float NULL,
+    [TotalIndiciMaterial_1] float NULL,
+    [TotalIndiciMaterial_2] float NULL,
+    [TotalIndiciMaterial_3] float NULL,
+    [TotalIndiciOreManopera_0] float NULL,
+    [TotalIndiciOreManopera_1] float NULL,
+    [TotalIndiciOreManopera_2] float NULL,
+    [TotalIndiciOreManopera_3] float NULL,
+    [TotalIndiciTransport_0] float NULL,
+    [TotalIndiciTransport_1] float NULL,
+    [TotalIndiciTransport_2] float NULL,
+    [TotalIndiciTransport_3] float NULL,
+    [TotalIndiciUtilaj_0] float NULL,
+    [TotalIndiciUtilaj_1] float NULL,
+    [TotalIndiciUtilaj_2] float NULL,
+    [TotalIndiciUtilaj_3] float NULL
+)
+GO
+
+CREATE TABLE [RecapitulatieDecont] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codRecapitulatie] int NULL,
+    [Denumire] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [Recapitulatii] (
+    [CodRecapitulatie] bigint NOT NULL,
+    [codColectie] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Tip] bigint NULL,
+    CONSTRAINT [PK_Recapitulatii] PRIMARY KEY ([CodRecapitulatie])
+)
+GO
+
+CREATE TABLE [Resursa] (
+    [codDeviz] bigint NULL,
+    [codGrup1] bigint NULL,
+    [codGrup1Oferta] bigint NULL,
+    [codGrup2] bigint NULL,
+    [codGrup2Oferta] bigint NULL,
+    [codGrupaMateriale] bigint NULL,
+    [codPartener] int NULL,
+    [codPretSursa] bigint NULL,
+    [codResursa] bigint NULL,
+    [codSursa] bigint NULL,
+    [CantitateBeneficiar] float NULL,
+    [CantitateCuSpor] float NULL,
+    [CantitateFaraSpor] float NULL,
+    [ConsumCarburant] float NULL,
+    [DataPret] datetime NULL,
+    [DataPretAuto] datetime NULL,
+    [DataSetarePret] datetime NULL,
+    [denumire] nvarchar(max) NULL,
+    [DenumireAlternativa] nvarchar(max) NULL,
+    [DenumireAuto] varchar(255) NULL,
+    [DenumireGrup1] varchar(255) NULL,
+    [DenumireGrup1Oferta] varchar(255) NULL,
+    [DenumireGrup2] varchar(255) NULL,
+    [DenumireGrup2Oferta] varchar(255) NULL,
+    [DenumireGrupaArticulat] varchar(255) NULL,
+    [DenumireGrupaMateriale] varchar(255) NULL,
+    [DenumireOferta] varchar(255) NULL,
+    [DenumirePartener] varchar(255) NULL,
+    [DenumireTransport] varchar(255) NULL,
+    [DenumireTransportArticulat] varchar(255) NULL,
+    [DistantaAuto] float NULL,
+    [Greutate] float NULL,
+    [IndexPretReferinta] int NULL,
+    [IndiceCAENOferta] float NULL,
+    [IndiceTotalOferta] float NULL,
+    [Moneda] varchar(255) NULL,
+    [MonedaCarburant] varchar(255) NULL,
+    [MonedaPretAuto] varchar(255) NULL,
+    [NotaSubsol] nvarchar(max) NULL,
+    [NrDevize] int NULL,
+    [pret] float NULL,
+    [Pret449] float NULL,
+    [PretCarburant] float NULL,
+    [ProprietateAuto] varchar(255) NULL,
+    [R] varchar(255) NULL,
+    [Simbol] nvarchar(max) NULL,
+    [SimbolGrupaMateriale] varchar(255) NULL,
+    [SimbolOferta] varchar(255) NULL,
+    [SursaPret] varchar(255) NULL,
+    [tip] bigint NULL,
+    [TipUtilaj] varchar(255) NULL,
+    [UM] varchar(255) NULL,
+    [UMOferta] varchar(255) NULL,
+    [VitezaAuto] float NULL
+)
+GO
+
+CREATE TABLE [ResursaDecont] (
+    [codDecont] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codResursa] bigint NULL,
+    [CantitateBeneficiar] float NULL,
+    [DecontarePret] varchar(255) NULL,
+    [DecontarePretAuto] varchar(255) NULL,
+    [denumire] nvarchar(max) NULL,
+    [DenumireAlternativa] nvarchar(max) NULL,
+    [Greutate] float NULL,
+    [IndiceTotalDecont] float NULL,
+    [IndiceTotalOferta] float NULL,
+    [Moneda] varchar(255) NULL,
+    [OfertarePret] varchar(255) NULL,
+    [OfertarePretAuto] varchar(255) NULL,
+    [Pret] float NULL,
+    [Simbol] nvarchar(max) NULL,
+    [Tip] varchar(255) NULL,
+    [UM] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [SablondevizGeneral] (
+    [codSablonDevizGeneral] bigint NOT NULL,
+    [codParinte] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [ReadOnly] bit NULL,
+    CONSTRAINT [PK_SablondevizGeneral] PRIMARY KEY ([codSablonDevizGeneral])
+)
+GO
+
+CREATE TABLE [SablonOptiuniRaportare] (
+    [codFisier] bigint NULL,
+    [codOptiune] bigint NULL
+)
+GO
+
+CREATE TABLE [SalariuMediu] (
+    [data] datetime NULL,
+    [Salariu] float NULL
+)
+GO
+
+CREATE TABLE [sirCalculCantitate] (
+    [codArt] bigint NULL,
+    [codDeviz] bigint NULL,
+    [codGrupResursa] bigint NULL,
+    [codSir] bigint NOT NULL,
+    [denumire] varchar(255) NULL,
+    [Pozitie] int NULL,
+    [PozitieInDeviz] bigint NULL,
+    [sirul] varchar(max) NULL,
+    [Tip] tinyint NULL,
+    CONSTRAINT [PK_sirCalculCantitate] PRIMARY KEY ([codSir])
+)
+GO
+
+CREATE TABLE [Structura] (
+    [codStructura] bigint NOT NULL,
+    [codCaracteristica] int NULL,
+    [codDestinatie] bigint NULL,
+    [codDictionar] bigint NULL,
+    [codParinte] bigint NULL,
+    [codPretInitial] bigint NULL,
+    [codRecapitulatie] int NULL,
+    [codStructuraBP] int NULL,
+    [codSubContractant] bigint NULL,
+    [coduriUseriCuDreptConcatenati] int NULL,
+    [__x__] __x__ NULL,
+    [autonr] bigint NULL,
+    [BP] varchar(255) NULL,
+    [CalculRotunjitExtrase] varchar(255) NULL,
+    [CalculRotunjitNC] bit NULL,
+    [Cantitate] float NULL,
+    [CheltDirManopera] float NULL,
+    [CheltDirMaterial] float NULL,
+    [CheltDirTransport] float NULL,
+    [CheltDirUtilaj] float NULL,
+    [CorpDevizSalvat] bit NULL,
+    [CuLimitareDataCalculPret] bit NULL,
+    [CuloareAfisata] varchar(255) NULL,
+    [CursEuro] float NULL,
+    [Data] datetime NULL,
+    [DataCalcul] datetime NULL,
+    [DataCurs] datetime NULL,
+    [DataEnergie] datetime NULL,
+    [DataFixa] bit NULL,
+    [DataInceput] datetime NULL,
+    [DataInceputCalculPret] datetime NULL,
+    [DataIndiceTotal] datetime NULL,
+    [DataMaxima] datetime NULL,
+    [DataMinima] datetime NULL,
+    [DataPretCarburant] datetime NULL,
+    [DataSalariuMediu] datetime NULL,
+    [DataSfarsit] datetime NULL,
+    [DataSfarsitCalculPret] datetime NULL,
+    [Denumire] nvarchar(max) NULL,
+    [DenumireBP] varchar(255) NULL,
+    [Deviz] varchar(255) NULL,
+    [DurataZile] float NULL,
+    [Executant] varchar(255) NULL,
+    [Expanded] bit NULL,
+    [Flag_NCS] varchar(255) NULL,
+    [Flag_Realizat] varchar(255) NULL,
+    [Flag_Renuntat] varchar(255) NULL,
+    [GreutateMaterialBeneficiar] float NULL,
+    [GreutateMateriale] float NULL,
+    [GreutateSantier] float NULL,
+    [IndexManoperaArticol] float NULL,
+    [IndexMaterialArticol] float NULL,
+    [IndexTransportArticol] float NULL,
+    [IndexUtilajArticol] float NULL,
+    [MaterialBeneficiar] float NULL,
+    [Moneda] varchar(255) NULL,
+    [Nivel] bigint NULL,
+    [NrNecurat] int NULL,
+    [nrPlansa1] varchar(255) NULL,
+    [nrProiect1] varchar(255) NULL,
+    [NumarDevize] int NULL,
+    [NumarMuncitoriUtilizator] int NULL,
+    [OreManopera] float NULL,
+    [OreManoperaUtilizator] float NULL,
+    [Pondere] float NULL,
+    [PozDev] varchar(255) NULL,
+    [Pozitie] int NULL,
+    [PozitieConcatenat] varchar(255) NULL,
+    [PozitieDeviz] bigint NULL,
+    [PozitieInvestitie] int NULL,
+    [PozitieObiect] bigint NULL,
+    [PretCarburant] float NULL,
+    [PretEnergie] float NULL,
+    [ProcentRealizat] float NULL,
+    [Proiectant] varchar(255) NULL,
+    [ReadOnly] bit NULL,
+    [Realizat] float NULL,
+    [RealizatAnterior] float NULL,
+    [Renuntat] float NULL,
+    [RenuntatAnterior] float NULL,
+    [Reprezentativ] bit NULL,
+    [Rest] float NULL,
+    [SalariuMediu] float NULL,
+    [Simbol] nvarchar(max) NULL,
+    [SporMan] float NULL,
+    [SporManoperaArticol] float NULL,
+    [SporMat] float NULL,
+    [SporMaterialArticol] float NULL,
+    [SporPretSantier] float NULL,
+    [SporTra] float NULL,
+    [SporTransportArticol] float NULL,
+    [SporUti] float NULL,
+    [SporUtilajArticol] float NULL,
+    [Subcontractant] varchar(255) NULL,
+    [TipColectie] bigint NULL,
+    [TipMaterialBeneficiar] bigint NULL,
+    [TotalAdaugat] float NULL,
+    [TotalOfertat] float NULL,
+    [UM] varchar(255) NULL,
+    [Valoare] float NULL,
+    [ValoareActuala] float NULL,
+    [ValoareCalculata] float NULL,
+    [ValoareDevize] float NULL,
+    [ValoareEchipamente] float NULL,
+    [ValoareEstimata] float NULL,
+    [ValoareEstimataManopera] float NULL,
+    [ValoareEstimataMaterial] float NULL,
+    [ValoareEstimataTransport] float NULL,
+    [ValoareEstimataUtilaj] float NULL,
+    [ValoareIndiceTotal] float NULL,
+    [ValoareIndiceTotalCarburant] float NULL,
+    [ValoareIndiceTotalEnergie] float NULL,
+    [ValoareMaterialBeneficiar] float NULL,
+    [ValoareRecapitulatie] float NULL,
+    [ValoareRecapitulatieManopera] float NULL,
+    [ValoareRecapitulatieMaterial] float NULL,
+    [ValoareRecapitulatieTransport] float NULL,
+    [ValoareRecapitulatieTransportFraht] float NULL,
+    [ValoareRecapitulatieTransportSantier] float NULL,
+    [ValoareRecapitulatieTransportTRA] float NULL,
+    [ValoareRecapitulatieUtilaj] float NULL,
+    [WBS_Propriu] varchar(255) NULL,
+    [WBS_Tree] varchar(255) NULL,
+    CONSTRAINT [PK_Structura] PRIMARY KEY ([codStructura])
+)
+GO
+
+CREATE TABLE [StructuraSablonDevizGeneral] (
+    [codDevizGeneral] bigint NULL,
+    [codParinte] bigint NULL,
+    [codSablonDevizGeneral] bigint NULL,
+    [CapitolCheltuieliSantier] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [GrupStructuraDO] varchar(255) NULL,
+    [Nivel] bigint NULL,
+    [PozitieInParinte] bigint NULL,
+    [StrPozitie] varchar(255) NULL,
+    [ValoareCalcul] float NULL
+)
+GO
+
+CREATE TABLE [SubcategoriiStructuri] (
+    [codCategorie] bigint NULL,
+    [nume] varchar(50) NULL
+)
+GO
+
+CREATE TABLE [TermeniListaResurse] (
+    [codDictionar] bigint NULL,
+    [codExListaResurse] varchar(255) NULL,
+    [codTermenListaResurse] int NULL,
+    [Denumire] varchar(255) NULL,
+    [Predefinit] bit NULL
+)
+GO
+
+CREATE TABLE [TermeniManopera] (
+    [codDictionar] bigint NULL,
+    [codExManopera] varchar(255) NULL,
+    [codTermenManopera] int NULL,
+    [Denumire] varchar(255) NULL,
+    [Predefinit] bit NULL
+)
+GO
+
+CREATE TABLE [TermeniMaterial] (
+    [codDictionar] bigint NULL,
+    [codExMaterial] varchar(255) NULL,
+    [codTermenMaterial] int NULL,
+    [Denumire] varchar(255) NULL,
+    [Predefinit] bit NULL
+)
+GO
+
+CREATE TABLE [TermeniNormaCompusa] (
+    [codDictionar] bigint NULL,
+    [codTermenNormaCompusa] int NULL,
+    [Denumire] varchar(255) NULL,
+    [Predefinit] bit NULL,
+    [SimbolNormaCompusa] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [TermeniTransport] (
+    [codDictionar] bigint NULL,
+    [codExTransport] varchar(255) NULL,
+    [codTermenTransport] int NULL,
+    [Denumire] varchar(255) NULL,
+    [Predefinit] bit NULL
+)
+GO
+
+CREATE TABLE [TermeniUtilaj] (
+    [codDictionar] bigint NULL,
+    [codExUtilaj] varchar(255) NULL,
+    [codTermenUtilaj] int NULL,
+    [Denumire] varchar(255) NULL,
+    [Predefinit] bit NULL
+)
+GO
+
+CREATE TABLE [TermeniVariante] (
+    [codDictionar] bigint NULL,
+    [codTermenVarianta] int NULL,
+    [Denumire] varchar(255) NULL,
+    [Predefinit] bit NULL,
+    [SimbolVarianta] varchar(255) NULL
+)
+GO
+
+CREATE TABLE [TipAuto] (
+    [codTipAuto] int NOT NULL,
+    [Denumire] varchar(255) NULL,
+    CONSTRAINT [PK_TipAuto] PRIMARY KEY ([codTipAuto])
+)
+GO
+
+CREATE TABLE [Transport] (
+    [codTransport] bigint NOT NULL,
+    [codEx] varchar(255) NULL,
+    [Denumire] varchar(255) NULL,
+    [Greutate] float NULL,
+    [Pret449] float NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_Transport] PRIMARY KEY ([codTransport])
+)
+GO
+
+CREATE TABLE [UM] (
+    [codUM] bigint NOT NULL,
+    [codCategorie] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [Simbol] varchar(255) NULL,
+    CONSTRAINT [PK_UM] PRIMARY KEY ([codUM])
+)
+GO
+
+CREATE TABLE [Utilaj] (
+    [codUtilaj] int NOT NULL,
+    [codEx] varchar(255) NULL,
+    [ConsumCarburant] float NULL,
+    [Denumire] varchar(255) NULL,
+    [Greutate] float NULL,
+    [Pret449] float NULL,
+    [pretAlteChelt] float NULL,
+    [pretManopera] float NULL,
+    [Tip] varchar(255) NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_Utilaj] PRIMARY KEY ([codUtilaj])
+)
+GO
+
+CREATE TABLE [UtilajOferta] (
+    [codUtilajOferta] bigint NOT NULL,
+    [codEx] varchar(255) NULL,
+    [codPartener] int NULL,
+    [ConsumCarburant] float NULL,
+    [Denumire] varchar(255) NULL,
+    [Tip] varchar(255) NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_UtilajOferta] PRIMARY KEY ([codUtilajOferta])
+)
+GO
+
+CREATE TABLE [Utilizator] (
+    [hdd] varchar(255) NOT NULL,
+    [nume] varchar(255) NULL,
+    CONSTRAINT [PK_Utilizator_hdd] PRIMARY KEY ([hdd])
+)
+GO
+
+CREATE TABLE [ValoriPosibile] (
+    [codOptiune] bigint NULL,
+    [Pozitie] int NULL,
+    [Valoare] float NULL
+)
+GO
+
+CREATE TABLE [Variante] (
+    [codVarianta] bigint NOT NULL,
+    [codArticol] bigint NULL,
+    [Denumire] varchar(255) NULL,
+    [DenumireAlternativa] nvarchar(max) NULL,
+    [Personalizata] bit NULL,
+    [Simbol] varchar(255) NULL,
+    [UM] varchar(255) NULL,
+    CONSTRAINT [PK_Variante] PRIMARY KEY ([codVarianta])
+)
+GO
+
+CREATE TABLE [Versiune] (
+    [DataPretRef] datetime NULL,
+    [Descriere] nvarchar(max) NULL,
+    [LeuNou] bit NULL,
+    [PrefixPretRef] int NULL,
+    [ReindexarePreturi] bit NULL,
+    [Versiune] varchar(255) NULL,
+    [VersiuneStructura] varchar(255) NULL
+)
+GO
+
+INSERT INTO [Versiune] ([VersiuneStructura]) VALUES ('000')
+GO
+INSERT INTO [ISUQID_NOSELXXXDATA] ([ID]) VALUES (1)
+GO

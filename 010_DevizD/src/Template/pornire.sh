@@ -1,0 +1,32 @@
+#!/usr/bin/env bash
+# Start of the program here: starts the SQL Server stand-in (stubs/SqlServer) unless one listens on
+# the port, builds the template database and the working database from ISDP_Full.sql through it and
+# writes the settings utilDB reads into Mono's registry (PregatireStandIn.cs), then starts DevizD.exe.
+# Usage (from anywhere): bash 010_DevizD/src/Template/pornire.sh [port] [database] [--fara-program]
+set -eu
+radacina="$(cd "$(dirname "$0")/../../.." && pwd)"
+port="${1:-14330}"
+baza="${2:-ISDP}"
+date="${GARNETO_SQL_DATA:-$HOME/.garneto-sql}"
+instalare="$radacina/010_DevizD/src/bin/Debug"
+sablon="$radacina/010_DevizD/src/Template"
+export MONO_IOMAP=all
+
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; then
+  [ -f "$radacina/stubs/SqlServer/bin/Debug/SqlServer.dll" ] || dotnet build "$radacina/stubs/SqlServer" -nologo -v q
+  mkdir -p "$date"
+  nohup dotnet "$radacina/stubs/SqlServer/bin/Debug/SqlServer.dll" "$port" "$date" >"$date/standin.log" 2>&1 &
+  echo $! >"$date/standin.pid"
+  for i in $(seq 1 100); do (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.1; done
+fi
+
+mkdir -p "$instalare/Template"
+cp "$sablon/ISDP_Full.sql" "$instalare/Template/ISDP_Full.sql"
+unelte="$(mktemp -d)"
+mcs -nologo -r:System.Data.dll -out:"$unelte/PregatireStandIn.exe" "$sablon/PregatireStandIn.cs"
+mono "$unelte/PregatireStandIn.exe" "$port" "$instalare" "$baza"
+rm -rf "$unelte"
+
+for a in "$@"; do [ "$a" = "--fara-program" ] && exit 0; done
+cd "$instalare"
+if [ -n "${DISPLAY:-}" ]; then exec mono DevizD.exe; else exec xvfb-run -a mono DevizD.exe; fi
