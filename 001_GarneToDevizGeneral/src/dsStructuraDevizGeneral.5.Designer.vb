@@ -600,7 +600,7 @@ Partial Public Class dsStructuraDevizGeneral
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddGrupResursaRow(ByVal row As GrupResursaRow)
+        Public Overloads Sub AddGrupResursaRow(ByVal row As GrupResursaRow)
             Me.Rows.Add(row)
         End Sub
         

@@ -365,6 +365,15 @@ Public Class frmEditareDevizGeneral
         End Get
     End Property
     ''' <summary>
+    ''' The phases of getDtProprietati: the field columns (0), the function formulas copied to every
+    ''' row (1), then the computed columns and the names (2).
+    ''' </summary>
+    Public Enum enum_CategorieProprietate
+        denumire = 0
+        continutSDevizGen = 1
+        grupate = 2
+    End Enum
+    ''' <summary>
     ''' Construieste tabelul de proprietati in mai multe faze
     ''' </summary>
     ''' <remarks></remarks>

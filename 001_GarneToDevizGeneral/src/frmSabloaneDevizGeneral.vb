@@ -4,7 +4,7 @@ Imports GarneTo.DataSourceComponents
 Imports GarneTo.Utilitare
 Imports System.Data.SqlClient
 
-Partial Class frmSabloaneDevizGeneral
+Partial Public Class frmSabloaneDevizGeneral
     ''' <summary>
     ''' One open form per template code, shared by all callers.
     ''' </summary>
@@ -164,7 +164,7 @@ Partial Class frmSabloaneDevizGeneral
         If trvSabloane.SelectedNode Is Nothing Then Exit Sub
 
         Dim codNod As Long = trvSabloane.SelectedDataSourceNode.DataSource.codNod
-        Dim frm As New frmInformatii("SablonDevizGeneral", "Denumire", codNod)
+        Dim frm As New frmInformatii("SablonDevizGeneral", "Denumire", codNod, "codSablonDevizGeneral")
 
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim cmdText As String = "UPDATE SablonDevizGeneral SET Denumire='" & _
@@ -592,7 +592,7 @@ Partial Class frmSabloaneDevizGeneral
             0, "", 0, 0, 0, False, "", _
             Today, Today, Today, False, 0D)
 
-        utilControale.selectLinieInGrid(dgvValoriCampuri, "codDevizGeneral", codCapitol)
+        utilControale.selectLinieInGrid(dgvValoriCampuri, "codDevizGeneral", codCapitol, False)
 
         fillGridValoriCampuri(_codSablonAfisat)
 
@@ -1375,7 +1375,7 @@ Partial Class frmSabloaneDevizGeneral
         If trvSabloane.SelectedNode Is Nothing Then Exit Sub
 
         Dim codNod As Long = trvSabloane.SelectedDataSourceNode.DataSource.codNod
-        Dim frm As New frmInformatii("SablonDevizGeneral", "Denumire", codNod)
+        Dim frm As New frmInformatii("SablonDevizGeneral", "Denumire", codNod, "codSablonDevizGeneral")
 
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim cmdText As String = "UPDATE SablonDevizGeneral SET Denumire='" & _

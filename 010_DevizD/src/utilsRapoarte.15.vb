@@ -421,11 +421,11 @@ Partial Public Class utilsRapoarte
         codStructuraDG = CStr(GarneTo.Utilitare.utilDB.executeScalar(sql, conn))
 
         GarneTo.DevizGeneral.frmEditareDevizGeneral.fillTblTree(tblTree, codStructuraDG, codStructuraInvestitie)
-        dtCampuri = GarneTo.DevizGeneral.frmEditareDevizGeneral.get_getDtCampuri(codStructuraDG)
+        dtCampuri = GarneTo.DevizGeneral.frmEditareDevizGeneral.getDtCampuri(codStructuraDG)
         ' Property tables are built in this order: level 0, then field values loaded and applied
         ' to the root, then levels 1 and 2 on top of that.
         GarneTo.DevizGeneral.frmEditareDevizGeneral.getDtProprietati(0, dtProprietatiDIN_DG, dtCampuri, dtValoriCampuri, tblTree, dictionarTipuriCampDG)
-        dtValoriCampuri = GarneTo.DevizGeneral.frmEditareDevizGeneral.get_getDtValoriCampuri(codStructuraDG)
+        dtValoriCampuri = GarneTo.DevizGeneral.frmEditareDevizGeneral.getDtValoriCampuri(codStructuraDG)
         ' The root of the tree is the row with codParinte = -1; at least one such row must exist,
         ' or (0) throws.
         GarneTo.DevizGeneral.frmEditareDevizGeneral.fillTblValoriCampuri(tblTree.Select(tblTree.codParinteColumn.ColumnName & " = -1")(0), dtProprietatiDIN_DG, dtValoriCampuri)

@@ -231,10 +231,10 @@ Partial Public Class utilsRapoarte
         ' The tree, columns and values are loaded before the property tables are built in passes
         ' 0, 1 and 2. Each getDtProprietati pass works on the tables filled before it.
         frmEditareDevizGeneral.fillTblTree(dtTree, cod, _codStructura)
-        dtColoaneDeviz = frmEditareDevizGeneral.get_getDtCampuri(cod)
+        dtColoaneDeviz = frmEditareDevizGeneral.getDtCampuri(cod)
         frmEditareDevizGeneral.getDtProprietati(0, dtPropDeviz, dtColoaneDeviz, dtValDeviz, dtTree, htColoaneVale) 'coloanele   
 
-        dtValDeviz = frmEditareDevizGeneral.get_getDtValoriCampuri(cod)
+        dtValDeviz = frmEditareDevizGeneral.getDtValoriCampuri(cod)
         ' The root of the tree is the single row whose codParinte is -1. A tree without it throws
         ' on the index.
         frmEditareDevizGeneral.fillTblValoriCampuri(dtTree.Select(dtTree.codParinteColumn.ColumnName & " = " & "-1")(0), dtPropDeviz, dtValDeviz) 'valorile calclate

@@ -259,9 +259,9 @@ Partial Public Class utilsRapoarte
         codDevizGeneral = CLng(utilDB.executeScalar(strSql, conn))
 
         frmEditareDevizGeneral.fillTblTree(tblTree, codDevizGeneral, codStructuraInvestitie)
-        tblDGCampuri = frmEditareDevizGeneral.get_getDtCampuri(codDevizGeneral)
+        tblDGCampuri = frmEditareDevizGeneral.getDtCampuri(codDevizGeneral)
         frmEditareDevizGeneral.getDtProprietati(0, tblDGProprietati, tblDGCampuri, tblDGValoriCampuri, tblTree, ut_ReadOnlyProperties)
-        tblDGValoriCampuri = frmEditareDevizGeneral.get_getDtValoriCampuri(codDevizGeneral)
+        tblDGValoriCampuri = frmEditareDevizGeneral.getDtValoriCampuri(codDevizGeneral)
         ' The root is the tree row with codParinte = -1. Indexing (0) throws if there is none.
         frmEditareDevizGeneral.fillTblValoriCampuri(CType(tblTree.Select(tblTree.codParinteColumn.ColumnName & " = -1")(0), GarneTo.DataSourceComponents.DSDate.TreeViewSourceRow), tblDGProprietati, tblDGValoriCampuri)
         frmEditareDevizGeneral.getDtProprietati(1, tblDGProprietati, tblDGCampuri, tblDGValoriCampuri, tblTree, ut_ReadOnlyProperties)
