@@ -111,7 +111,7 @@ namespace Garneto.ComparativInvestitii
             // and ETAPA_CU_DEVIZ levels, whatever their numeric position. It is passed by ref, so
             // the callee may change it.
             string filtruNivel =
-              " (Nivel>"  + Optim.getLongValue( enum_NivelStructuri.OBIECT ) + "\n"
+              " (Nivel>"  + Optim.getLongValue( enum_NivelStructuri.Obiect ) + "\n"
             + "       AND Nivel<=" + Optim.getLongValue( enum_NivelStructuri.CHELTUIELI_AN ) + ")\n"
             + " OR Nivel IN(" + Optim.getLongValue( enum_NivelStructuri.BALANTA ) + ", " 
                               + Optim.getLongValue( enum_NivelStructuri.ETAPA_CU_DEVIZ ) + ")"
