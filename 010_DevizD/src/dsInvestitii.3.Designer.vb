@@ -6,7 +6,7 @@ Partial Public Class dsInvestitii
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Friend Sub InitVars(ByVal initTable As Boolean)
+    Friend Overloads Sub InitVars(ByVal initTable As Boolean)
         Me.tableDecont = CType(MyBase.Tables("Decont"),DecontDataTable)
         If (initTable = true) Then
             If (Not (Me.tableDecont) Is Nothing) Then
