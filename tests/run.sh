@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the test services, builds GarneTo.sln and runs every test assembly
-# (tests/*/bin/Debug/*.Tests.dll) with xunit's net48 console runner under Mono, on one Xvfb display.
+# (the tests/*.Tests projects of GarneTo.sln) with xunit's net48 console runner under Mono, on one Xvfb display.
 # Prints "N passed, N failed" last; exits 1 on a failure.
 set -u
 cd "$(dirname "$0")/.."
@@ -14,10 +14,10 @@ fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 out=$(mktemp -d)
 passed=0; failed=0
-for dll in tests/*/bin/Debug/*.Tests.dll; do
-  [ -e "$dll" ] || continue
-  name=$(basename "$dll" .dll)
-  (cd "$(dirname "$dll")" && timeout 900 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
+for proj in $(grep -oE 'tests\\[^"]+\.Tests\.(vb|cs)proj' GarneTo.sln | tr '\\' /); do
+  name=$(basename "${proj%.*}")
+  dll="$(dirname "$proj")/bin/Debug/$name.dll"
+  (cd "$(dirname "$dll")" && timeout 600 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
   if [ -s "$out/$name.xml" ]; then
     read p f < <(python3 -c "import sys,xml.etree.ElementTree as E;a=E.parse(sys.argv[1]).getroot().find('assembly');print(a.get('passed'),int(a.get('failed'))+int(a.get('errors') or 0))" "$out/$name.xml")
   else

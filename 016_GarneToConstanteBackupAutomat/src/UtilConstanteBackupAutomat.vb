@@ -14,17 +14,25 @@ Public Enum zileSaptamana
     [Duminica] = 7
 End Enum
 Public Enum tipSalvare As Long
-    [O_singura_data] = -1
-    [Zilnic] = -2
-    [Zile_din_saptamana] = -3
-    [Saptamanal] = -4
+    [LaDataSiOraSpecificata] = -1
+    [RegulatZilnic] = -2
+    [RegulatZilnic_SelectieLuniPanaDuminica] = -3
+    [SaptamanalFixEl1ZiSptSpecificata] = -4
     [Lunar] = -5
-    [La_interval_predefinit] = -6
+    [LaIntervaleRegulateDePoma] = -6
+    [LaFiecareSchimbareDeFisier] = -7
+    [RegulatZilnic_SelectieOPerioadaDinZi] = -8
+    [ManualPornestePrinButonulDeMaiJos] = -9
+    ' The names under which the configuration grid lists the types above.
+    [ZilnicFixLaOraSpecificata] = RegulatZilnic
+    [SaptamanalFixLaOraSpecificataInFiecare] = RegulatZilnic_SelectieLuniPanaDuminica
+    [LaFiecareOra] = LaIntervaleRegulateDePoma
+    [ZilnicDupaPornireagSoftWare] = LaFiecareSchimbareDeFisier
 End Enum
 Public Enum tipPastrareSalvari
-    [Nelimitat]
-    [Numar_de_zile]
-    [Numar_de_salvari]
+    [PastreazaSalvariAdaugateInUltimele]
+    [PastreazaSalvariPeUltimele]
+    [PastreazaUltimeleSalvariEfectuate]
 End Enum
 
 Public Class UtilConstanteBackupAutomat

@@ -35,6 +35,12 @@ namespace Garneto.Diagnoza
         TransferInDecontare,
         DeschidereDosarRaportare,
         FinalizareInvestitie,
+
+        // The names under which the investments window passes the triggers above.
+        InvestitieDeviz = General,
+        vInvestitii_Decontari = TransferInDecontare,
+        Raportare = DeschidereDosarRaportare,
+        DiagnoseCompensari = FinalizareInvestitie,
     }
 
     /// <summary>
