@@ -10,7 +10,7 @@ Public Class AddActRec
     Private pozitie As Integer
     Private inchid As Boolean = True
 
-    Public Sub New(ByVal ds As pmDataSet, ByVal codObiect As Long, ByVal pozitie As Integer)
+    Public Sub New(ByVal ds As pmDataSet, Optional ByVal codObiect As Long = 0, Optional ByVal pozitie As Integer = -1)
 
         Me.InitializeComponent()
         Me.codObiect = codObiect

@@ -13,7 +13,7 @@ Public Class Arhivare
     ''' </summary>
     Private Shared _pass As String = "PAROLA_ARHIVA" 'parola  utilizata la arhivarea si dezarhivarea fisierelor de urban
 
-    Public Shared Sub arhiveaza(ByVal FileName As String, ByVal dsexport As DataSet, ByVal modDeLucruRemote As Boolean, ByVal caleFolderRemote As String, Optional ByVal parola As String = "PAROLA_ARHIVA")
+    Public Shared Sub arhiveaza(ByVal FileName As String, ByVal dsexport As DataSet, Optional ByVal modDeLucruRemote As Boolean = False, Optional ByVal caleFolderRemote As String = "", Optional ByVal parola As String = "PAROLA_ARHIVA")
         _pass = parola
         'Arhivez continutul cuprins in dataset intr->un fisier xml pe care il salvez pe HDD(calea fisierului F Name)
         Dim temp() As Byte

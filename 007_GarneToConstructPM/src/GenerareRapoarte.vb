@@ -203,15 +203,15 @@ Public Class GenerareRapoarte
         Dim parField As New ParameterDiscreteValue
         ' Only types 1 to 5 get a title here.
         Select Case tipRes
-            Case 1
+            Case TipResursa.material
                 parField.Value = "Lista materiale (" & filtru & ")"
-            Case 2
+            Case TipResursa.manopera
                 parField.Value = "Lista manopera (" & filtru & ")"
-            Case 3
+            Case TipResursa.utilaj
                 parField.Value = "Lista utilaje (" & filtru & ")"
-            Case 4
+            Case TipResursa.transport
                 parField.Value = "Lista transporturi (" & filtru & ")"
-            Case 5
+            Case TipResursa.echipamente
                 parField.Value = "Lista echipamente (" & filtru & ")"
         End Select
         raport.ParameterFields.Find("Titlu", raport.Name).CurrentValues.AddValue(parField.Value)

@@ -1073,7 +1073,6 @@ Partial Public Class NewDataSet
     '''<summary>
     '''Row event argument class
     '''</summary>
-    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0")>  _
     Partial Public Class TaskRowChangeEvent
         Inherits Global.System.EventArgs
         

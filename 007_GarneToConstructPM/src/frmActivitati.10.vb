@@ -161,7 +161,7 @@ Partial Public Class frmActivitati
         Return -1
     End Function
 
-    Private WithEvents timerMesajDurata As System.Windows.Forms.Timer
+    Private WithEvents timerMesajDurata As New System.Windows.Forms.Timer
     Private Sub timerMesajDurata_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timerMesajDurata.Tick
         timerMesajDurata.Enabled = False
     End Sub

@@ -291,7 +291,7 @@ Partial Public Class frmActivitati
 
                             ComandaQuery(insertActivitate)
 
-                            Dim act As Activitate = Activitate.NewActivitate(idcde.ToString, True, currentDS.Activitate)
+                            Dim act As Activitate = PMClase.Activitate.NewActivitate(idcde.ToString, True, currentDS.Activitate)
                             act.IndexInParent = indexP
                             act.IDSalvare = 99
                             act.CodWindoc = codArtAdaugat

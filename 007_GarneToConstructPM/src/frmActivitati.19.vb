@@ -138,7 +138,7 @@ Partial Public Class frmActivitati
     ''' for Paste, and the clone is not saved here.
     ''' </summary>
     Private Function Clonare(ByVal act As Activitate) As Activitate
-        Dim clona As Activitate = Activitate.NewActivitate(True, Me.PmDataSet.Activitate)
+        Dim clona As Activitate = PMClase.Activitate.NewActivitate(True, Me.PmDataSet.Activitate)
         clona.CodWindoc = act.CodWindoc
         clona.Constrangere = act.Constrangere
         clona.Critica = act.Critica
@@ -186,7 +186,7 @@ Partial Public Class frmActivitati
         For Each rw In rws
             'ajustez elementele al caror index >= indexParinte
             If CInt(rw("indexInParent")) >= indexParinte Then
-                Dim actu As Activitate = Activitate.GetActivitate(CLng(rw("idActivitate")), True, Me.PmDataSet.Activitate)
+                Dim actu As Activitate = PMClase.Activitate.GetActivitate(CLng(rw("idActivitate")), True, Me.PmDataSet.Activitate)
                 actu.IndexInParent = actu.IndexInParent + 1
                 actu.Salvare(False)
             End If
@@ -222,7 +222,7 @@ Partial Public Class frmActivitati
             Dim rwL As PMDatasets.pmDataSet.ActivitateRow
             rwL = CType(cell.Node.ListItemWhenDataBound.Row, PMDatasets.pmDataSet.ActivitateRow)
 
-            curentActivitate = Activitate.GetActivitate(rwL("idActivitate"), True, Me.PmDataSet.Activitate, True)
+            curentActivitate = PMClase.Activitate.GetActivitate(rwL("idActivitate"), True, Me.PmDataSet.Activitate, True)
 
             'vad ce index am in grid - e indexusul ultimului copil
             urmIndex = -1
@@ -239,7 +239,7 @@ Partial Public Class frmActivitati
             ' an id not yet cloned.
             For i As Integer = 0 To listaIndici.Count - 1
 
-                editableChild = Activitate.GetActivitate(listaIndici.Values(i), True, Me.PmDataSet.Activitate, True)
+                editableChild = PMClase.Activitate.GetActivitate(listaIndici.Values(i), True, Me.PmDataSet.Activitate, True)
 
                 ' On a cut, siblings at or after the moved activity shift down by one to close the
                 ' gap it leaves.
@@ -252,7 +252,7 @@ Partial Public Class frmActivitati
                     For Each rw In rws
                         'ajustez elementele al caror index >= editableChild.IndexInParent
                         If CInt(rw("indexInParent")) >= editableChild.IndexInParent Then
-                            Dim actu As Activitate = Activitate.GetActivitate(CLng(rw("idActivitate")), True, Me.PmDataSet.Activitate)
+                            Dim actu As Activitate = PMClase.Activitate.GetActivitate(CLng(rw("idActivitate")), True, Me.PmDataSet.Activitate)
                             actu.IndexInParent = actu.IndexInParent - 1
                             actu.Salvare(False)
                         End If
@@ -300,7 +300,7 @@ Partial Public Class frmActivitati
                 'sterg activitatea copiata - daca e cazul 99 - pt lucrul in lucru
                 If eCut Then
                     ' A cut removes the original only after its clone is saved.
-                    Activitate.DeleteActivitate(editableChild.IDActivitate, True, Me.currentDS.Activitate)
+                    PMClase.Activitate.DeleteActivitate(editableChild.IDActivitate, True, Me.currentDS.Activitate)
                 End If
 
             Next
@@ -356,7 +356,7 @@ Partial Public Class frmActivitati
         Dim nextId As Long
         Dim firstId As Long
         Dim rw As Activitate
-        Dim rwRoot As Activitate = Activitate.GetActivitate(listaIndiciCopy.Values(0), True, Me.PmDataSet.Activitate)
+        Dim rwRoot As Activitate = PMClase.Activitate.GetActivitate(listaIndiciCopy.Values(0), True, Me.PmDataSet.Activitate)
         nextId = rwRoot.IDActivitate
         firstId = nextId
 
@@ -365,7 +365,7 @@ Partial Public Class frmActivitati
 
         While True
             For i As Integer = 1 To Me.listaIndiciCopy.Count - 1
-                rw = Activitate.GetActivitate(Me.listaIndiciCopy.Values(i), True, Me.PmDataSet.Activitate)
+                rw = PMClase.Activitate.GetActivitate(Me.listaIndiciCopy.Values(i), True, Me.PmDataSet.Activitate)
                 If rw.CodObiect = nextId Then
                     If Not (listId.Contains(rw.IDActivitate)) Then
                         listId.Add(rw.IDActivitate)

@@ -64,7 +64,7 @@ Partial Public Class frmActivitati
     Dim _graficComparativ As Boolean = False
 
     Private _grupare As String = ""
-    Private _filtrare As String = ""
+    Friend _filtrare As String = ""
     ''' <summary>
     ''' These labels match the empty filter in _filtrare, meaning no filter is applied.
     ''' </summary>
@@ -74,7 +74,7 @@ Partial Public Class frmActivitati
     Private cnn As New OleDb.OleDbConnection(GarneTo.PMClase.DBUtils.ConnString)
     Private cnnRE As New OleDb.OleDbConnection
 
-    Private primaData As Boolean = True
+    Friend primaData As Boolean = True
 
     Private WithEvents _dtAlocareOriginal As New PMDatasets.pmDataSet.AlocareDataTable
     Private WithEvents _dtAlocareCurent As New PMDatasets.pmDataSet.AlocareDataTable
@@ -82,11 +82,10 @@ Partial Public Class frmActivitati
 
     Private WithEvents _dtActivitati As PMDatasets.pmDataSet.ActivitateDataTable
 
-    Private mesajCurent As String = String.Empty
+    Friend mesajCurent As String = String.Empty
 
-    Private selectate As New ArrayList
+    Friend selectate As New ArrayList
 
-    Private timerMesajDurata As New Timer
 
     Private salvezFaraIntrebare As Boolean = False
 

@@ -72,13 +72,13 @@ Partial Public Class frmActivitati
                     e.Cancel = True
                     Exit Sub
                 End If
-                Dim act As Activitate = Activitate.GetActivitate(pereche.Value.idActivitate, True, PmDataSet.Activitate, , True)
+                Dim act As Activitate = PMClase.Activitate.GetActivitate(pereche.Value.idActivitate, True, PmDataSet.Activitate, , True)
                 If Not IsNothing(actPrec) Then
                     ' A failure while linking or saving one pair does not stop the loop. The
                     ' parent is still recalculated and progress still reported.
                     Try
                         If Not act.Predecesori.Contains(actPrec.IDActivitate) Then
-                            act.Predecesori.Adauga(actPrec.IDActivitate, 1)
+                            act.Predecesori.Adauga(actPrec.IDActivitate, 1, 0)
                             act.Predecesori(actPrec.IDActivitate, True).Denumire = actPrec.Denumire
                             If isDI Then
                                 act.Salvare(False)
@@ -87,7 +87,7 @@ Partial Public Class frmActivitati
                             End If
                         Else
                             If Not actPrec.Predecesori.Contains(act.IDActivitate) Then
-                                actPrec.Predecesori.Adauga(act.IDActivitate, 1)
+                                actPrec.Predecesori.Adauga(act.IDActivitate, 1, 0)
                                 actPrec.Predecesori(act.IDActivitate, True).Denumire = act.Denumire
                                 If isDI Then
                                     actPrec.Salvare(False)
@@ -117,10 +117,10 @@ Partial Public Class frmActivitati
             Next
             Dim obiecte As New ArrayList
             For Each pereche As KeyValuePair(Of String, ActivitateRow) In listaIduri
-                Dim actDinTop As PMClase.Activitate = Activitate.GetActivitate(pereche.Value.idActivitate, True, PmDataSet.Activitate, , True)
+                Dim actDinTop As PMClase.Activitate = PMClase.Activitate.GetActivitate(pereche.Value.idActivitate, True, PmDataSet.Activitate, , True)
                 Dim objVariante As Long = -1
                 If actDinTop.CodObiect <> 0 And Not obiecte.Contains(actDinTop.CodObiect) Then
-                    Dim act1 As Activitate = Activitate.GetActivitate(actDinTop.CodObiect, True, currentDS.Activitate)
+                    Dim act1 As Activitate = PMClase.Activitate.GetActivitate(actDinTop.CodObiect, True, currentDS.Activitate)
                     If act1.CodObiect <> objVariante Then
                         objVariante = act1.CodObiect
                     End If
@@ -204,8 +204,8 @@ Partial Public Class frmActivitati
                     e.Cancel = True
                     Exit Sub
                 End If
-                Dim act1 As Activitate = Activitate.GetActivitate(idObiectProiect.Item(i), True, PmDataSet.Activitate, , True)
-                Dim act2 As Activitate = Activitate.GetActivitate(idObiectProiect.Item(i + 1), True, PmDataSet.Activitate, , True)
+                Dim act1 As Activitate = PMClase.Activitate.GetActivitate(idObiectProiect.Item(i), True, PmDataSet.Activitate, , True)
+                Dim act2 As Activitate = PMClase.Activitate.GetActivitate(idObiectProiect.Item(i + 1), True, PmDataSet.Activitate, , True)
 
                 ' Only one direction is removed per pair. The link on act2 is checked first, and
                 ' the reverse is only looked at when act2 does not list act1.
@@ -246,11 +246,11 @@ Partial Public Class frmActivitati
 
             For i As Integer = 0 To idObiectProiect.Count - 2
 
-                Dim actDinTop As Activitate = Activitate.GetActivitate(idObiectProiect.Item(i), True, PmDataSet.Activitate, , True)
-                Dim actDinTop1 As Activitate = Activitate.GetActivitate(idObiectProiect.Item(i + 1), True, PmDataSet.Activitate, , True)
+                Dim actDinTop As Activitate = PMClase.Activitate.GetActivitate(idObiectProiect.Item(i), True, PmDataSet.Activitate, , True)
+                Dim actDinTop1 As Activitate = PMClase.Activitate.GetActivitate(idObiectProiect.Item(i + 1), True, PmDataSet.Activitate, , True)
                 Dim objVariante As Long = -1
                 If actDinTop1.CodObiect <> 0 And Not obiecte.Contains(actDinTop1.CodObiect) Then
-                    Dim act1 As Activitate = Activitate.GetActivitate(actDinTop1.CodObiect, True, currentDS.Activitate)
+                    Dim act1 As Activitate = PMClase.Activitate.GetActivitate(actDinTop1.CodObiect, True, currentDS.Activitate)
                     If act1.CodObiect <> objVariante Then
                         objVariante = act1.CodObiect
                     End If
@@ -270,7 +270,7 @@ Partial Public Class frmActivitati
         If Not celula Is Nothing Then
             Dim cso As Object = celula.Node.ListItemWhenDataBound
             Dim id As Integer = CType(celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
             AdaugaActivitateDeBaza(True, act)
         Else
             AdaugaActivitateDeBaza(True, Nothing)
@@ -283,7 +283,7 @@ Partial Public Class frmActivitati
             Dim cso As Object = celula.Node.ListItemWhenDataBound
             If cso Is Nothing Then Exit Sub
             Dim id As Integer = CType(celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
             codObiect = act.CodObiect
             AdaugaActivitateDeBaza(False, act)
         Else
@@ -295,7 +295,7 @@ Partial Public Class frmActivitati
         If Not celula Is Nothing Then
             Dim cso As Object = celula.Node.ListItemWhenDataBound
             Dim id As Integer = CType(celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
             ' Subactivities may only be added under activities that have no resources.
             If act.Resurse.Count = 0 Then
                 AdaugaActivitate(id)
@@ -311,7 +311,7 @@ Partial Public Class frmActivitati
         If Not celula Is Nothing Then
             Dim cso As Object = celula.Node.ListItemWhenDataBound
             Dim id As Integer = CType(celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
             codObiect = act.CodObiect
             Dim frm As New AddActRec(PmDataSet, act.CodObiect, -1)
             result = frm.ShowDialog
@@ -323,7 +323,7 @@ Partial Public Class frmActivitati
         ' a root activity, codObiect stays 0.
         If codObiect <> 0 Then
             If result = System.Windows.Forms.DialogResult.OK Then
-                Dim actNew As PMClase.Activitate = Activitate.GetActivitate(codObiect, True, currentDS.Activitate, , False)
+                Dim actNew As PMClase.Activitate = PMClase.Activitate.GetActivitate(codObiect, True, currentDS.Activitate, , False)
                 RecalculeazaDateObiecte1(codObiect)
             End If
         End If
@@ -336,7 +336,7 @@ Partial Public Class frmActivitati
         If Not celula Is Nothing Then
             Dim cso As Object = celula.Node.ListItemWhenDataBound
             Dim id As Integer = CType(celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
             AdaugaActivitateDeBaza(True, act)
         Else
             AdaugaActivitateDeBaza(True, Nothing)
@@ -348,7 +348,7 @@ Partial Public Class frmActivitati
         If Not celula Is Nothing Then   '!!!!!! Utilizatorul a dat click dreapta pe proiect
             Dim cso As Object = celula.Node.ListItemWhenDataBound
             Dim id As Integer = CType(celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
             codObiect = act.CodObiect
             AdaugaActivitateDeBaza(False, act, True)
         Else
@@ -364,7 +364,7 @@ Partial Public Class frmActivitati
         If Not celula Is Nothing Then
             Dim cso As Object = celula.Node.ListItemWhenDataBound
             Dim id As Integer = CType(celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
             AdaugaActivitateDeBaza(True, act, True)
         Else
             AdaugaActivitateDeBaza(True, Nothing)
@@ -377,7 +377,7 @@ Partial Public Class frmActivitati
         If Not celula Is Nothing Then
             Dim cso As Object = celula.Node.ListItemWhenDataBound
             Dim id As Integer = CType(celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, PmDataSet.Activitate)
             codObiect = act.CodObiect
             ' The insert variant passes the clicked activity's IndexInParent where the add variant
             ' passes -1.
@@ -390,7 +390,7 @@ Partial Public Class frmActivitati
         ' Nothing is recalculated or refiltered when the dialog is cancelled.
         If result = System.Windows.Forms.DialogResult.OK Then
             If codObiect <> 0 Then
-                Dim actNew As PMClase.Activitate = Activitate.GetActivitate(codObiect, True, currentDS.Activitate, , False)
+                Dim actNew As PMClase.Activitate = PMClase.Activitate.GetActivitate(codObiect, True, currentDS.Activitate, , False)
                 RecalculeazaDateObiecte1(codObiect)
             End If
             Filtrare(codObiect)
@@ -429,7 +429,7 @@ Partial Public Class frmActivitati
 
             Dim cso As Object = gr.Layers(0)(0).GanttRow.GridNode.ListItemWhenDataBound
             Dim id As Integer = CType(gr.Layers(0)(0).GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(cso), Integer)
-            Dim act As Activitate = Activitate.GetActivitate(CLng(id), True, currentDS.Activitate, , True)
+            Dim act As Activitate = PMClase.Activitate.GetActivitate(CLng(id), True, currentDS.Activitate, , True)
 
             ' Rebuilds the parent of the clicked activity, not the activity itself.
             RefaceSimbol(act.CodObiect)

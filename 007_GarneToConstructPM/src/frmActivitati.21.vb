@@ -298,7 +298,7 @@ Partial Public Class frmActivitati
         ' not handled again. The field starts False, so nothing happens until it is set to True.
         If dgvAlocare_CellValueChanged_Activ Then
             dgvAlocare_CellValueChanged_Activ = False
-            utilControale.EditareSelectie(dgvAlocare, dgvAlocare.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+            utilControale.EditareSelectie(dgvAlocare, dgvAlocare.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, utilControale.NivelRaspandire.ToateColoanele)
             dgvAlocare_CellValueChanged_Activ = True
         End If
     End Sub
@@ -494,7 +494,7 @@ Partial Public Class frmActivitati
                 Dim row As pmDataSet.ActivitateRow = CType(e.Row, pmDataSet.ActivitateRow)
                 Select Case CType(PmDataSet.Proiect.Rows(0), pmDataSet.ProiectRow).tinContDIDS
                     Case "DI"
-                        act.DataSfarsit = act.SetareDataSfarsit(act.DataInceput, CInt(e.ProposedValue))
+                        act.DataSfarsit = act.SetareDataSfarsit(act.DataInceput, CInt(e.ProposedValue), True)
                         row.dataSfarsit = act.DataSfarsit
                     Case "DS"
                         act.DataInceput = act.SetareDataInceput(act.DataSfarsit, CInt(e.ProposedValue))

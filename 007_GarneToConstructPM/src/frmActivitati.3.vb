@@ -278,7 +278,7 @@ Partial Public Class frmActivitati
   ''' afisata on branch rows to that result. Leaves that do not match are left unchanged, so the
   ''' caller must clear afisata first.
   ''' </summary>
-  Function Filtrare(ByVal codOb As Long, ByVal filtru As String) As Boolean
+  Function Filtrare(ByVal codOb As Long, Optional ByVal filtru As String = "") As Boolean
     Dim r As pmDataSet.ActivitateRow, a As pmDataSet.ActivitateRow
     Dim i As Integer, m As Integer
     Dim rezulta As Boolean = False

@@ -334,7 +334,7 @@ Partial Public Class frmActivitati
         End While
     End Sub
 
-    Public Sub AdaugaActivitateDeBaza(ByVal milestone As Boolean, ByVal act As Activitate, ByVal eInserare As Boolean)
+    Public Sub AdaugaActivitateDeBaza(ByVal milestone As Boolean, Optional ByVal act As Activitate = Nothing, Optional ByVal eInserare As Boolean = False)
         Dim deschis As Boolean = True
         Dim frmModAct As frmModificaActivitate = Nothing
         While deschis OrElse (Not frmModAct Is Nothing AndAlso frmModAct.cbOpen.Checked)

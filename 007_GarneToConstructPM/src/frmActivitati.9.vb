@@ -188,12 +188,12 @@ Partial Public Class frmActivitati
         If numezileLucratoare.IndexOf(d.DayOfWeek) = -1 Then
             ' A Zile row can override the weekly pattern. Type 2 or 3 makes a normally free day
             ' working, and type 1 makes a normally working day free.
-            If PmDataSet.Tables("Zile").Select("zi=#" & DateToString(d) & "# AND (tip=2 OR tip=3)").Length > 0 Then
+            If PmDataSet.Tables("Zile").Select("zi=#" & Utils.DateToString(d) & "# AND (tip=2 OR tip=3)").Length > 0 Then
                 Return True
             End If
             Return False
         Else
-            If PmDataSet.Tables("Zile").Select("zi=#" & DateToString(d) & "# AND tip=1").Length > 0 Then
+            If PmDataSet.Tables("Zile").Select("zi=#" & Utils.DateToString(d) & "# AND tip=1").Length > 0 Then
                 Return False
             End If
             Return True
@@ -308,11 +308,11 @@ Partial Public Class frmActivitati
 
         ' Explicit Zile rows win, checked in the order 3, 1, 2. Only without one does the weekly
         ' pattern decide.
-        If PmDataSet.Tables("Zile").Select("zi=#" & DateToString(d) & "# AND (tip=3)").Length > 0 Then
+        If PmDataSet.Tables("Zile").Select("zi=#" & Utils.DateToString(d) & "# AND (tip=3)").Length > 0 Then
             result = 3
-        ElseIf PmDataSet.Tables("Zile").Select("zi=#" & DateToString(d) & "# AND (tip=1)").Length > 0 Then
+        ElseIf PmDataSet.Tables("Zile").Select("zi=#" & Utils.DateToString(d) & "# AND (tip=1)").Length > 0 Then
             result = 1
-        ElseIf PmDataSet.Tables("Zile").Select("zi=#" & DateToString(d) & "# AND (tip=2)").Length > 0 Then
+        ElseIf PmDataSet.Tables("Zile").Select("zi=#" & Utils.DateToString(d) & "# AND (tip=2)").Length > 0 Then
             result = 2
         Else
 
@@ -381,8 +381,8 @@ Partial Public Class frmActivitati
 
         ' A type 3 row supplies its own "ore" value. Otherwise the weekly pattern gives the hours,
         ' and days missing from the pattern (such as type 2 extra days) count as 8.
-        If PmDataSet.Tables("Zile").Select("zi=#" & DateToString(d) & "# AND (tip=3)").Length > 0 Then
-            Return PmDataSet.Tables("Zile").Select("zi=#" & DateToString(d) & "# AND (tip=3)")(0)("ore")
+        If PmDataSet.Tables("Zile").Select("zi=#" & Utils.DateToString(d) & "# AND (tip=3)").Length > 0 Then
+            Return PmDataSet.Tables("Zile").Select("zi=#" & Utils.DateToString(d) & "# AND (tip=3)")(0)("ore")
         End If
 
         Dim oreZiNormala As Integer = 8

@@ -10,8 +10,6 @@ Partial Public Class frmModificaActivitate_2011
 
 #End Region
 
-    Private Property NumarMuncitoriNecesar As Integer
-    Private Property TotalManopera As Decimal
 
     ''' <summary>
     ''' Each row of the three tables holds a column name in "Camp" and its new value in "Valoare".

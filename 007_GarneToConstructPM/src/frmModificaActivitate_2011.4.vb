@@ -346,11 +346,11 @@ Partial Public Class frmModificaActivitate_2011
         Dim curentAct As Activitate
         If amFocusDataSfarsit Then
             If act IsNot Nothing Then
-                dtpDataInceput.Value = act.SetareDataSfarsit(dtpDataSfarsit.Value, txtDurata.Text, False)
+                dtpDataInceput.Value = act.SetareDataSfarsit(dtpDataSfarsit.Value, CInt(txtDurata.Text), False)
             Else
                 For idActIndex As Integer = 0 To _lstIdActivitati.Count - 1
                     curentAct = PMClase.Activitate.GetActivitate(_lstIdActivitati(idActIndex), True, _ds.Activitate, True, True, 99)
-                    dtpDataInceput.Value = curentAct.SetareDataSfarsit(dtpDataSfarsit.Value, txtDurata.Text, False)
+                    dtpDataInceput.Value = curentAct.SetareDataSfarsit(dtpDataSfarsit.Value, CInt(txtDurata.Text), False)
                 Next
             End If
         End If

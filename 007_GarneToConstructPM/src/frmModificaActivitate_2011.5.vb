@@ -37,7 +37,7 @@ Partial Public Class frmModificaActivitate_2011
             For i As Integer = 0 To _lstIdActivitati.Count - 1
                 Dim idAct As Long = _lstIdActivitati.Item(i)
                 Dim auxAct As Activitate = Activitate.GetActivitate(idAct, True, _ds.Activitate, True, True)
-                dtpDataSfarsit.Value = auxAct.SetareDataSfarsit(dtpDataInceput.Value, txtDurata.Text, True)
+                dtpDataSfarsit.Value = auxAct.SetareDataSfarsit(dtpDataInceput.Value, CInt(txtDurata.Text), True)
             Next
         End If
     End Sub

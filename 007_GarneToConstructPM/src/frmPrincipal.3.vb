@@ -20,7 +20,7 @@ Partial Public Class frmPrincipal
 
             ' DirectCast throws unless the active MDI child is an frmActivitati. MouseDown only
             ' checks that some child is active.
-            Dim frm As frmActivitati = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati)
+            Dim frm As frmActivitati = DirectCast(main.ActiveMdiChild, frmActivitati)
             main.cpm_tsbZoomOut.Enabled = True
 
             ' Zoom in keeps shrinking the range while the visible span is at least 10 days. At Day
@@ -99,7 +99,7 @@ Partial Public Class frmPrincipal
             onceZO = True
             main.cpm_tsbZoomOut.PerformClick()
 
-            Dim frm As frmActivitati = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati)
+            Dim frm As frmActivitati = DirectCast(main.ActiveMdiChild, frmActivitati)
             ' Any zoom-out tick makes zoom in possible again, which undoes the disable done in
             ' timerprocZI.
             main.cpm_tsbZoomIn.Enabled = True
@@ -165,7 +165,7 @@ Partial Public Class frmPrincipal
     End Sub
     Public Sub tsbZoomIn_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cpm_tsbZoomIn.MouseDown
         ' Holding the button does nothing when no MDI child is open.
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing Then
+        If Not main.ActiveMdiChild Is Nothing Then
             ' Start the timer
             timerZI.Interval = m_initdelay
             timerZI.Start()
@@ -182,7 +182,7 @@ Partial Public Class frmPrincipal
         ReincarcareChartFrmActivitati()
     End Sub
     Public Sub tsbZoomOut_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cpm_tsbZoomOut.MouseDown
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing Then
+        If Not main.ActiveMdiChild Is Nothing Then
             timerZO.Interval = m_initdelay
             ' Start the timer
             timerZO.Start()
@@ -198,9 +198,9 @@ Partial Public Class frmPrincipal
         ReincarcareChartFrmActivitati()
     End Sub
     Private Sub ReincarcareChartFrmActivitati()
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing AndAlso TypeOf CType(main, frmPrincipal).ActiveMdiChild Is frmActivitati Then
+        If Not main.ActiveMdiChild Is Nothing AndAlso TypeOf main.ActiveMdiChild Is frmActivitati Then
             ' The first argument is True only when a resource type is selected in cmbTipRes.
-            DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).ReincarcareChart(DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).cmbTipRes.SelectedIndex >= 0, True, False)
+            DirectCast(main.ActiveMdiChild, frmActivitati).ReincarcareChart(DirectCast(main.ActiveMdiChild, frmActivitati).cmbTipRes.SelectedIndex >= 0, True, False)
         End If
     End Sub
 
@@ -213,8 +213,8 @@ Partial Public Class frmPrincipal
     End Property
     
     Public Sub ImportaRaportExecutie(ByVal cale As String)
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing AndAlso TypeOf CType(main, frmPrincipal).ActiveMdiChild Is frmActivitati Then
-            DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).ImportRaportExecutie(cale)
+        If Not main.ActiveMdiChild Is Nothing AndAlso TypeOf main.ActiveMdiChild Is frmActivitati Then
+            DirectCast(main.ActiveMdiChild, frmActivitati).ImportRaportExecutie(cale)
         Else
             ' When no project form is active the report is not imported; the message asks the user
             ' to open the target project first.
@@ -278,8 +278,8 @@ Partial Public Class frmPrincipal
 
         ' The child's own toolbar follows the same state, but only when the active child is an
         ' frmActivitati.
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing AndAlso TypeOf CType(main, frmPrincipal).ActiveMdiChild Is frmActivitati Then
-            CType(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).ToolStrip1.Enabled = activare
+        If Not main.ActiveMdiChild Is Nothing AndAlso TypeOf main.ActiveMdiChild Is frmActivitati Then
+            CType(main.ActiveMdiChild, frmActivitati).ToolStrip1.Enabled = activare
         End If
 
     End Sub
@@ -289,9 +289,9 @@ Partial Public Class frmPrincipal
     ''' <param name="stare">true - activ, false - inactiv</param>
     ''' <remarks>martori folositi, butoane, meniuri</remarks>
     Public Sub StareButoane(ByVal stare As Boolean)
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing AndAlso _
-                TypeOf CType(main, frmPrincipal).ActiveMdiChild Is frmActivitati Then
-            CType(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).ToolStrip1.Enabled = stare
+        If Not main.ActiveMdiChild Is Nothing AndAlso _
+                TypeOf main.ActiveMdiChild Is frmActivitati Then
+            CType(main.ActiveMdiChild, frmActivitati).ToolStrip1.Enabled = stare
         End If
         main.cpm_tlsProiect.Enabled = stare
         main.cpm_tlsResurse.Enabled = stare
@@ -304,10 +304,10 @@ Partial Public Class frmPrincipal
     ''' <remarks>meniuri si butoanele din meniu</remarks>
     Public Sub StareMeniuri(ByVal stare As Boolean)
         main.tsmiConstructProjectManager.Enabled = stare
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing AndAlso _
-                TypeOf CType(main, frmPrincipal).ActiveMdiChild Is frmActivitati Then
-            CType(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).cmsGrid.Enabled = stare
-            CType(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).cmsTimeItem.Enabled = stare
+        If Not main.ActiveMdiChild Is Nothing AndAlso _
+                TypeOf main.ActiveMdiChild Is frmActivitati Then
+            CType(main.ActiveMdiChild, frmActivitati).cmsGrid.Enabled = stare
+            CType(main.ActiveMdiChild, frmActivitati).cmsTimeItem.Enabled = stare
         End If
     End Sub
 
@@ -502,18 +502,18 @@ Partial Public Class frmPrincipal
         RemoveHandler main.cpm_tscbGrupare.TextChanged, AddressOf tscbGrupare_SelectedIndexChanged
         ' With no rows in Campuri, the old items and text stay as they were. The active child must
         ' be an frmActivitati, or DirectCast throws.
-        If DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).DatasetLocal.Campuri.Rows.Count > 0 Then
+        If DirectCast(main.ActiveMdiChild, frmActivitati).DatasetLocal.Campuri.Rows.Count > 0 Then
             main.cpm_tscbGrupare.Items.Clear()
-            For Each element As String In DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).PosibileGrupari()
+            For Each element As String In DirectCast(main.ActiveMdiChild, frmActivitati).PosibileGrupari()
                 main.cpm_tscbGrupare.Items.Add(element)
             Next
-            main.cpm_tscbGrupare.Text = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).GrupareActuala
+            main.cpm_tscbGrupare.Text = DirectCast(main.ActiveMdiChild, frmActivitati).GrupareActuala
         End If
         AddHandler main.cpm_tscbGrupare.TextChanged, AddressOf tscbGrupare_SelectedIndexChanged
     End Sub
     Public Sub ActualizeazaListaFiltrari()
         RemoveHandler main.cpm_tscbFiltrare.SelectedIndexChanged, AddressOf tscbFiltrare_SelectedIndexChanged
-        main.cpm_tscbFiltrare.Text = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).FiltrareActualaText
+        main.cpm_tscbFiltrare.Text = DirectCast(main.ActiveMdiChild, frmActivitati).FiltrareActualaText
         ' _filtrareCurenta takes the combo text while the handler is still detached, so the
         ' handler does not run for this change.
         _filtrareCurenta = main.cpm_tscbFiltrare.Text
@@ -578,7 +578,7 @@ Partial Public Class frmPrincipal
 
     Public Sub frmPrincipal_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         ' Any other child type, or no child at all, turns the project commands off.
-        If CType(main, frmPrincipal).ActiveMdiChild Is Nothing OrElse Not TypeOf CType(main, frmPrincipal).ActiveMdiChild Is frmActivitati Then
+        If main.ActiveMdiChild Is Nothing OrElse Not TypeOf main.ActiveMdiChild Is frmActivitati Then
             ActivareButoane(False)
         Else
             ActivareButoane(True)
@@ -586,9 +586,9 @@ Partial Public Class frmPrincipal
             ' are taken from the newly active project form.
             main.cpm_tscbGrupare.SelectedIndex = -1
             main.cpm_tscbFiltrare.SelectedIndex = -1
-            main.cpm_tsmiGrafic.Checked = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).GraficIncarcareAfisat
-            main.cpm_AfiseazaDrumCriticToolStripMenuItem.Checked = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).DrumCriticAfisat
-            main.cpm_GraficGanttComparativToolStripMenuItem.Checked = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).GraficComparativ
+            main.cpm_tsmiGrafic.Checked = DirectCast(main.ActiveMdiChild, frmActivitati).GraficIncarcareAfisat
+            main.cpm_AfiseazaDrumCriticToolStripMenuItem.Checked = DirectCast(main.ActiveMdiChild, frmActivitati).DrumCriticAfisat
+            main.cpm_GraficGanttComparativToolStripMenuItem.Checked = DirectCast(main.ActiveMdiChild, frmActivitati).GraficComparativ
             main.cpm_tlsbListaResurse.CheckState = CheckState.Unchecked
             main.cpm_tlsbGantt.CheckState = CheckState.Checked
         End If
@@ -640,10 +640,10 @@ Partial Public Class frmPrincipal
     End Sub
 
     Public Sub tmnuImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cpm_tmnuImport.Click
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing AndAlso TypeOf CType(main, frmPrincipal).ActiveMdiChild Is frmActivitati Then
+        If Not main.ActiveMdiChild Is Nothing AndAlso TypeOf main.ActiveMdiChild Is frmActivitati Then
             ' The project is saved before existaValori runs.
-            DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).SalvarePM()
-            DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).existaValori()
+            DirectCast(main.ActiveMdiChild, frmActivitati).SalvarePM()
+            DirectCast(main.ActiveMdiChild, frmActivitati).existaValori()
         Else
             MsgBox("Selectati un proiect!")
         End If
@@ -654,24 +654,24 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub tmnuAdaugActivitate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not CType(main, frmPrincipal).ActiveMdiChild Is Nothing AndAlso TypeOf CType(main, frmPrincipal).ActiveMdiChild Is frmActivitati Then
-            If Not DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).celula Is Nothing Then
+        If Not main.ActiveMdiChild Is Nothing AndAlso TypeOf main.ActiveMdiChild Is frmActivitati Then
+            If Not DirectCast(main.ActiveMdiChild, frmActivitati).celula Is Nothing Then
                 Dim idActIns As Long
                 ' The selected cell's bound row supplies idActivitate through the currency
                 ' manager's property descriptors. Find is called with ignoreCase True, so
                 ' "IDActivitate" also matches.
-                Dim idAd As Object = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).celula.Node.ListItemWhenDataBound
+                Dim idAd As Object = DirectCast(main.ActiveMdiChild, frmActivitati).celula.Node.ListItemWhenDataBound
                 Dim val As Object
-                val = DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties().Find("idActivitate", True).GetValue(idAd)
+                val = DirectCast(main.ActiveMdiChild, frmActivitati).celula.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties().Find("idActivitate", True).GetValue(idAd)
                 idActIns = CType(val, Long)
                 Dim incResurse As Boolean = True
                 ' The selected activity is loaded with its resources (incResurse True) and passed
                 ' along to AdaugaActivitateDeBaza. With no selected cell the activity is added
                 ' without one.
-                Dim activ As Activitate = Activitate.GetActivitate(idActIns, incResurse, DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).PmDataSet.Activitate)
-                DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).AdaugaActivitateDeBaza(False, activ)
+                Dim activ As Activitate = Activitate.GetActivitate(idActIns, incResurse, DirectCast(main.ActiveMdiChild, frmActivitati).PmDataSet.Activitate)
+                DirectCast(main.ActiveMdiChild, frmActivitati).AdaugaActivitateDeBaza(False, activ)
             Else
-                DirectCast(CType(main, frmPrincipal).ActiveMdiChild, frmActivitati).AdaugaActivitateDeBaza(False)
+                DirectCast(main.ActiveMdiChild, frmActivitati).AdaugaActivitateDeBaza(False)
             End If
         Else
             MsgBox("Selectati un proiect!")

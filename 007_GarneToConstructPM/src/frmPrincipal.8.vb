@@ -127,11 +127,6 @@ Partial Public Class frmPrincipal
 
 #Region "Export in SIGRID"
 
-    Private Enum enum_tipRaportBugetFluxuri
-        Buget
-        Fluxuri
-    End Enum
-
     Private Sub ExportPlanificareInSIGRID()
         pregatireActivitati()
         Dim cn As New SqlConnection(utilDB.dataBaseConnectionString)

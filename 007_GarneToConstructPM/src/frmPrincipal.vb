@@ -25,6 +25,15 @@ Partial Public Class frmPrincipal
     ''' </summary>
     Public Shared _setari As Optiuni
 
+    ''' <summary>
+    ''' The version of this project-management part, written to the user's INI record.
+    ''' </summary>
+    Public Shared ReadOnly Property versiuneAplicatie() As String
+        Get
+            Return constanteConstructPM.Versiune
+        End Get
+    End Property
+
 #Region "Definitie ListaPuncteDeReferintaToolStripMenuItem"
 
 #End Region
