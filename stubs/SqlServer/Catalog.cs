@@ -8,6 +8,7 @@ using System.Collections.Generic;
 using System.IO;
 using System.Linq;
 using Microsoft.Data.Sqlite;
+using Microsoft.SqlServer.TransactSql.ScriptDom;
 
 namespace SqlServerStandIn
 {
@@ -69,7 +70,8 @@ namespace SqlServerStandIn
             {
                 cmd.CommandText = "PRAGMA busy_timeout = 30000; PRAGMA journal_mode = WAL; PRAGMA foreign_keys = OFF; PRAGMA recursive_triggers = OFF; " +
                                   "CREATE TABLE IF NOT EXISTS main.__modules (name TEXT PRIMARY KEY COLLATE NOCASE, type TEXT, parent TEXT COLLATE NOCASE, definition TEXT, disabled INTEGER DEFAULT 0, created TEXT); " +
-                                  "CREATE TABLE IF NOT EXISTS main.__pknames (tbl TEXT PRIMARY KEY COLLATE NOCASE, name TEXT);";
+                                  "CREATE TABLE IF NOT EXISTS main.__pknames (tbl TEXT PRIMARY KEY COLLATE NOCASE, name TEXT); " +
+                                  "CREATE TABLE IF NOT EXISTS main.__constraints (tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, type TEXT, col TEXT COLLATE NOCASE, PRIMARY KEY (tbl, name));";
                 cmd.ExecuteNonQuery();
             }
             return c;
@@ -335,6 +337,53 @@ namespace SqlServerStandIn
             c.CommandText = "SELECT name FROM main.__pknames WHERE tbl = @t";
             c.Parameters.AddWithValue("@t", table);
             return (c.ExecuteScalar() as string) ?? "PK_" + table;
+        }
+
+        /// <summary>Names of a table's constraints other than its primary key (F, C, UQ, D with its column), for DROP CONSTRAINT.</summary>
+        public void SetConstraint(string table, string name, string type, string col)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "INSERT OR REPLACE INTO main.__constraints VALUES (@t, @n, @y, @c)";
+            c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@n", name); c.Parameters.AddWithValue("@y", type); c.Parameters.AddWithValue("@c", (object)col ?? DBNull.Value);
+            c.ExecuteNonQuery();
+        }
+
+        /// <summary>The type and column of a named constraint; null when the table has none of that name.</summary>
+        public (string type, string col)? Constraint(string table, string name)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT type, col FROM main.__constraints WHERE tbl = @t AND name = @n";
+            c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@n", name);
+            using var r = c.ExecuteReader();
+            if (!r.Read()) return null;
+            return (r.GetString(0), r.IsDBNull(1) ? null : r.GetString(1));
+        }
+
+        /// <summary>Forgets one named constraint of a table, or all of them when <paramref name="name"/> is null.</summary>
+        public void DropConstraint(string table, string name)
+        {
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "DELETE FROM main.__constraints WHERE tbl = @t" + (name != null ? " AND name = @n" : "");
+            c.Parameters.AddWithValue("@t", table); if (name != null) c.Parameters.AddWithValue("@n", name);
+            c.ExecuteNonQuery();
+        }
+
+        /// <summary>Keeps the names of the named constraints (other than the primary key) in a table definition.</summary>
+        public void KeepConstraintNames(string table, TableDefinition def)
+        {
+            void Keep(ConstraintDefinition con, string col)
+            {
+                if (con.ConstraintIdentifier == null || con is UniqueConstraintDefinition u && u.IsPrimaryKey) return;
+                string type = con is ForeignKeyConstraintDefinition ? "F" : con is CheckConstraintDefinition ? "C" : con is DefaultConstraintDefinition ? "D" : "UQ";
+                SetConstraint(table, con.ConstraintIdentifier.Value, type, (con as DefaultConstraintDefinition)?.Column?.Value ?? col);
+            }
+            if (def == null) return;
+            foreach (var c in def.ColumnDefinitions)
+            {
+                foreach (var con in c.Constraints) Keep(con, c.ColumnIdentifier.Value);
+                if (c.DefaultConstraint != null) Keep(c.DefaultConstraint, c.ColumnIdentifier.Value);
+            }
+            foreach (var con in def.TableConstraints) Keep(con, null);
         }
 
         /// <summary>OBJECT_ID('name'[, 'type']).</summary>

@@ -53,12 +53,14 @@ namespace SqlServerStandIn
                         bool temp = name.StartsWith("#");
                         string defs = s.ColumnDefs(ct.Definition, f, name, temp);
                         s.Exec("CREATE " + (temp ? "TEMP " : "") + "TABLE " + tr.TableName(ct.SchemaObjectName) + " (" + defs + ")");
+                        if (!temp) s.Catalog.KeepConstraintNames(name, ct.Definition);
                         if (temp && f.Proc != null) f.TempTables.Add(name);
                         return;
                     }
                 case AlterTableAddTableElementStatement at:
                     {
                         string table = Name(at.SchemaObjectName);
+                        s.Catalog.KeepConstraintNames(table, at.Definition);
                         foreach (var c in at.Definition.ColumnDefinitions)
                         {
                             string type = Translator.TypeText(c.DataType);
@@ -78,7 +80,18 @@ namespace SqlServerStandIn
                             string sql = "ALTER TABLE " + tr.TableName(at.SchemaObjectName) + " ADD COLUMN " + Translator.Quote(c.ColumnIdentifier.Value) + " " + type +
                                          (stype?.Kind == SqlKind.NVarChar ? " COLLATE NOCASE" : "") + (notNull && def.Length > 0 ? " NOT NULL" : "") + def;
                             if (notNull && def.Length == 0) sql += " NOT NULL DEFAULT " + (stype?.Kind == SqlKind.NVarChar ? "''" : "0");
-                            s.Exec(sql);
+                            try { s.Exec(sql); }
+                            catch (SqlError e) when (e.Message.Contains("non-constant default"))
+                            {
+                                // SQLite adds a column with a default such as CAST(0 AS BIT) only to an empty table: the table is built anew
+                                var cols = s.Catalog.Columns(table);
+                                var copy = cols.ToDictionary(x => x.Name, x => Translator.Quote(x.Name));
+                                cols.Add(new Catalog.ColInfo { Name = c.ColumnIdentifier.Value, Type = type, NotNull = notNull, Default = s.DefaultFor(c.DefaultConstraint.Expression, f) });
+                                s.Catalog.Rebuild(table, cols, copy);
+                            }
+                            // as SQL Server: a nullable column's default is for new rows only, unless WITH VALUES
+                            if (!notNull && def.Length > 0 && !c.DefaultConstraint.WithValues)
+                                s.Exec("UPDATE " + tr.TableName(at.SchemaObjectName) + " SET " + Translator.Quote(c.ColumnIdentifier.Value) + " = NULL");
                         }
                         foreach (var con in at.Definition.TableConstraints)
                         {
@@ -143,11 +156,14 @@ namespace SqlServerStandIn
                 case AlterTableDropTableElementStatement ad:
                     {
                         string table = Name(ad.SchemaObjectName);
+                        var kind = TableElementType.NotSpecified;
                         foreach (var el in ad.AlterTableDropTableElements)
                         {
                             string n = el.Name.Value;
                             var cols = s.Catalog.Columns(table);
-                            if (el.TableElementType == TableElementType.Column)
+                            // DROP COLUMN a, b: the names after the first keep its kind
+                            if (el.TableElementType != TableElementType.NotSpecified) kind = el.TableElementType;
+                            if (kind == TableElementType.Column)
                             {
                                 if (!cols.Any(x => x.Name.Equals(n, StringComparison.OrdinalIgnoreCase)))
                                     throw new SqlError(4924, "ALTER TABLE DROP COLUMN failed because column '" + n + "' does not exist in table '" + table + "'.");
@@ -160,12 +176,18 @@ namespace SqlServerStandIn
                                 s.Catalog.Rebuild(table, cols, cols.ToDictionary(x => x.Name, x => Translator.Quote(x.Name)));
                                 s.Catalog.SetPkName(table, null);
                             }
-                            else if (n.StartsWith("DF_", StringComparison.OrdinalIgnoreCase))
+                            else
                             {
-                                var col = cols.FirstOrDefault(x => n.EndsWith("_" + x.Name, StringComparison.OrdinalIgnoreCase));
+                                var con = s.Catalog.Constraint(table, n);
+                                var col = con?.type == "D" ? cols.FirstOrDefault(x => x.Name.Equals(con?.col, StringComparison.OrdinalIgnoreCase))
+                                        : n.StartsWith("DF_", StringComparison.OrdinalIgnoreCase) ? cols.FirstOrDefault(x => n.EndsWith("_" + x.Name, StringComparison.OrdinalIgnoreCase)) : null;
+                                bool index = IndexExists(s, table + "_" + n);
+                                if (con == null && !index && col?.Default == null)
+                                    throw new SqlError(3728, "'" + n + "' is not a constraint. Could not drop constraint. See previous errors.");
                                 if (col != null && col.Default != null) { col.Default = null; s.Catalog.Rebuild(table, cols, cols.ToDictionary(x => x.Name, x => Translator.Quote(x.Name))); }
+                                if (index) s.Exec("DROP INDEX IF EXISTS " + Translator.Quote(table + "_" + n));
+                                s.Catalog.DropConstraint(table, n);
                             }
-                            else s.Exec("DROP INDEX IF EXISTS " + Translator.Quote(table + "_" + n));
                         }
                         return;
                     }
@@ -193,7 +215,7 @@ namespace SqlServerStandIn
                         if (!dt.IsIfExists && s.Catalog.ObjectId(name, null) == null && !name.StartsWith("#"))
                             throw new SqlError(3701, "Cannot drop the table '" + name + "', because it does not exist or you do not have permission.", 11);
                         s.Exec("DROP TABLE " + (dt.IsIfExists || name.StartsWith("#") ? "IF EXISTS " : "") + tr.TableName(n));
-                        if (!name.StartsWith("#")) { s.Exec("DELETE FROM main.__modules WHERE type = 'TR' AND parent = '" + name.Replace("'", "''") + "'"); s.Catalog.SetPkName(name, null); }
+                        if (!name.StartsWith("#")) { s.Exec("DELETE FROM main.__modules WHERE type = 'TR' AND parent = '" + name.Replace("'", "''") + "'"); s.Catalog.SetPkName(name, null); s.Catalog.DropConstraint(name, null); }
                     }
                     return;
                 case TruncateTableStatement tt: s.Exec("DELETE FROM " + tr.TableName(tt.TableName)); return;
@@ -316,6 +338,14 @@ namespace SqlServerStandIn
                     return;
             }
             throw new SqlError(40000, "The stand-in does not run " + st.GetType().Name.Replace("Statement", "") + " statements.");
+        }
+
+        static bool IndexExists(Session s, string name)
+        {
+            using var c = s.Conn.CreateCommand();
+            c.CommandText = "SELECT count(*) FROM main.sqlite_master WHERE type = 'index' AND name = @n";
+            c.Parameters.AddWithValue("@n", name);
+            return Convert.ToInt64(c.ExecuteScalar()) > 0;
         }
 
         static string DeviceName(Session s, DeviceInfo d, Frame f)

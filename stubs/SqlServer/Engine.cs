@@ -27,6 +27,8 @@ namespace SqlServerStandIn
         public int ReturnValue;
         public bool IsFunction;
         public object Result;
+        /// <summary>In a trigger: the columns UPDATE(column) is true for.</summary>
+        public HashSet<string> UpdatedColumns;
         /// <summary>#tables made inside a procedure: dropped when it ends.</summary>
         public readonly List<string> TempTables = new List<string>();
 
@@ -261,10 +263,15 @@ namespace SqlServerStandIn
             int i = m.IndexOf("'", StringComparison.Ordinal);
             string detail = m.Contains(": ") ? m.Substring(m.LastIndexOf(": ", StringComparison.Ordinal) + 2).Trim().TrimEnd('.', '\'') : m;
             if (m.Contains("no such table")) return new SqlError(208, "Invalid object name '" + detail + "'.");
-            if (m.Contains("no such column")) return new SqlError(207, "Invalid column name '" + detail + "'.");
+            if (m.Contains("no such column")) return new SqlError(207, "Invalid column name '" + detail.Substring(detail.LastIndexOf('.') + 1) + "'.");
             if (m.Contains("UNIQUE constraint failed")) return new SqlError(2627, "Violation of PRIMARY KEY or UNIQUE KEY constraint. Cannot insert duplicate key (" + detail + ").", 14);
             if (m.Contains("NOT NULL constraint failed")) return new SqlError(515, "Cannot insert the value NULL into column '" + detail + "'; column does not allow nulls. INSERT fails.");
-            if (m.Contains("already exists")) return new SqlError(2714, "There is already an object named '" + detail.Replace("table ", "").Replace("index ", "").Trim('"') + "' in the database.");
+            if (m.Contains("already exists"))
+            {
+                var am = System.Text.RegularExpressions.Regex.Match(m, "(?:table|index|view) \"?([^\"]+?)\"? already exists");
+                return new SqlError(2714, "There is already an object named '" + (am.Success ? am.Groups[1].Value : detail) + "' in the database.");
+            }
+            if (m.Contains("duplicate column name")) return new SqlError(2705, "Column names in each table must be unique. Column name '" + detail + "' is specified more than once.");
             if (m.Contains("no such function")) return new SqlError(195, "'" + detail + "' is not a recognized built-in function name.", 15);
             if (m.Contains("syntax error")) return new SqlError(102, "Incorrect syntax (" + m + ") in: " + sql, 15);
             if (m.Contains("database is locked") || m.Contains("busy")) return new SqlError(1222, "Lock request time out period exceeded.");
@@ -824,6 +831,7 @@ namespace SqlServerStandIn
             string sql = tr.Translate(st);
             var table = TargetTable(st);
             var trig = table != null ? Catalog.Triggers(table) : null;
+            trig?.RemoveAll(t => _triggers.Contains(t.Item1));   // no recursion of a running trigger (RECURSIVE_TRIGGERS OFF)
             if (trig != null && trig.Count > 0) { DmlWithTriggers(st, sql, tr, f, table, trig); return; }
             int n = Exec(sql, tr.Variables, f);
             Count(n, st is InsertStatement ? (ushort)0xC3 : st is DeleteStatement ? (ushort)0xC4 : (ushort)0xC5);
@@ -848,8 +856,27 @@ namespace SqlServerStandIn
             return n.SchemaObject.BaseIdentifier.Value;
         }
 
+        readonly List<string> _triggers = new List<string>();
+
         /// <summary>Runs a DML statement on a table with triggers: rows before/after go to temp tables inserted/deleted.</summary>
         void DmlWithTriggers(TSqlStatement st, string sql, Translator tr, Frame f, string table, List<(string name, string kinds, string text)> triggers)
+        {
+            int level = _triggers.Count;
+            if (level >= 32) throw new SqlError(217, "Maximum stored procedure, function, trigger, or view nesting level exceeded (limit 32).");
+            bool kept = false;
+            try { DmlWithTriggers(st, sql, tr, f, table, triggers, level, ref kept); }
+            finally
+            {
+                if (kept)
+                {
+                    Exec("DROP TABLE IF EXISTS temp.\"inserted\""); Exec("DROP TABLE IF EXISTS temp.\"deleted\"");
+                    Exec("ALTER TABLE temp.\"__inserted_" + level + "\" RENAME TO \"inserted\"");
+                    Exec("ALTER TABLE temp.\"__deleted_" + level + "\" RENAME TO \"deleted\"");
+                }
+            }
+        }
+
+        void DmlWithTriggers(TSqlStatement st, string sql, Translator tr, Frame f, string table, List<(string name, string kinds, string text)> triggers, int level, ref bool kept)
         {
             string q = Translator.Quote(table);
             Exec("DROP TABLE IF EXISTS temp.\"__before\"");
@@ -861,6 +888,13 @@ namespace SqlServerStandIn
                 using (var c = Conn.CreateCommand()) { c.CommandText = "SELECT last_insert_rowid()"; _identity = (long)c.ExecuteScalar(); }
             Count(n, st is InsertStatement ? (ushort)0xC3 : st is DeleteStatement ? (ushort)0xC4 : (ushort)0xC5);
             string kind = st is InsertStatement ? "INSERT" : st is DeleteStatement ? "DELETE" : "UPDATE";
+            if (level > 0)
+            {
+                // a statement of a trigger fires other triggers: the running one keeps its inserted/deleted
+                Exec("ALTER TABLE temp.\"inserted\" RENAME TO \"__inserted_" + level + "\"");
+                Exec("ALTER TABLE temp.\"deleted\" RENAME TO \"__deleted_" + level + "\"");
+                kept = true;
+            }
             Exec("DROP TABLE IF EXISTS temp.\"inserted\""); Exec("DROP TABLE IF EXISTS temp.\"deleted\"");
             var cols = Catalog.ColumnNames(table);
             string colList = string.Join(", ", cols.Select(Translator.Quote));
@@ -892,11 +926,14 @@ namespace SqlServerStandIn
                 var ts = ((TSqlScript)frag).Batches.SelectMany(b => b.Statements).OfType<TriggerStatementBody>().FirstOrDefault();
                 if (ts == null) continue;
                 var tf = new Frame { Proc = name };
+                tf.UpdatedColumns = new HashSet<string>(kind == "INSERT" ? cols : kind == "UPDATE" ?
+                    ((UpdateStatement)st).UpdateSpecification.SetClauses.OfType<AssignmentSetClause>().Where(a => a.Column != null).Select(a => a.Column.MultiPartIdentifier.Identifiers.Last().Value) :
+                    Enumerable.Empty<string>(), StringComparer.OrdinalIgnoreCase);
                 bool savedNoCount = NoCount; NoCount = true;
                 var saved = _capture; _capture = new List<ResultSet>();
-                _depth++;
+                _depth++; _triggers.Add(name);
                 try { RunFramed(ts.StatementList.Statements, tf); }
-                finally { _depth--; _capture = saved; NoCount = savedNoCount; DropTableVariables(tf); }
+                finally { _depth--; _triggers.RemoveAt(_triggers.Count - 1); _capture = saved; NoCount = savedNoCount; DropTableVariables(tf); }
             }
             Exec("DROP TABLE IF EXISTS temp.\"inserted\""); Exec("DROP TABLE IF EXISTS temp.\"deleted\"");
             _rowCount = savedRowCount;
@@ -1122,7 +1159,10 @@ namespace SqlServerStandIn
             var parts = new List<string>();
             var tr = new Translator(this, f);
             string pkCols = null;
-            foreach (var con in def.TableConstraints)
+            // CONSTRAINT ... PRIMARY KEY (cols) after the last column without a comma: a table constraint
+            var tableConstraints = def.TableConstraints.Concat(def.ColumnDefinitions.SelectMany(c => c.Constraints)
+                .OfType<UniqueConstraintDefinition>().Where(u => u.Columns.Count > 0)).ToList();
+            foreach (var con in tableConstraints)
                 if (con is UniqueConstraintDefinition u && u.IsPrimaryKey) pkCols = string.Join(",", u.Columns.Select(c => c.Column.MultiPartIdentifier.Identifiers.Last().Value));
             bool identityIsPk = false;
             foreach (var c in def.ColumnDefinitions)
@@ -1150,12 +1190,12 @@ namespace SqlServerStandIn
                 foreach (var con in c.Constraints)
                 {
                     if (con is NullableConstraintDefinition n) sb.Append(n.Nullable ? " NULL" : " NOT NULL");
-                    else if (con is UniqueConstraintDefinition u) sb.Append(u.IsPrimaryKey ? " PRIMARY KEY" : " UNIQUE");
+                    else if (con is UniqueConstraintDefinition u && u.Columns.Count == 0) sb.Append(u.IsPrimaryKey ? " PRIMARY KEY" : " UNIQUE");
                 }
                 if (c.DefaultConstraint != null) sb.Append(" DEFAULT (" + DefaultExpr(c.DefaultConstraint.Expression, tr) + ")");
                 parts.Add(sb.ToString());
             }
-            foreach (var con in def.TableConstraints)
+            foreach (var con in tableConstraints)
             {
                 if (con is UniqueConstraintDefinition u)
                 {

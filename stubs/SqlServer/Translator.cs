@@ -53,7 +53,7 @@ namespace SqlServerStandIn
                 case QuerySpecification _: case SelectScalarExpression _: case SelectSetVariable _:
                 case UpdateStatement _: case DeleteStatement _: case InsertStatement _:
                 case ColumnReferenceExpression _: case IIfCall _: case CoalesceExpression _: case ExistsPredicate _:
-                case QualifiedJoin _: case SelectStarExpression _:
+                case QualifiedJoin _: case SelectStarExpression _: case UpdateCall _:
                     return true;
                 case BinaryExpression b: return b.BinaryExpressionType == BinaryExpressionType.Add || b.BinaryExpressionType == BinaryExpressionType.Subtract;
                 case BooleanComparisonExpression _: return true;
@@ -266,6 +266,16 @@ namespace SqlServerStandIn
                         {
                             QualifiedJoinType.LeftOuter => "LEFT JOIN", QualifiedJoinType.RightOuter => "RIGHT JOIN", QualifiedJoinType.FullOuter => "FULL JOIN", _ => "INNER JOIN"
                         };
+                        if (qj.QualifiedJoinType == QualifiedJoinType.Inner && InnerLeaves(qj.SecondTableReference, null, null))
+                        {
+                            // A JOIN (B JOIN C ON c1) ON c2 of inner joins: SQLite would read the parenthesised
+                            // join as a subquery (no rowid of B or C); written flat as A JOIN B JOIN C ON c1 AND c2
+                            var leaves = new List<TableReference>(); var conds = new List<BooleanExpression>();
+                            InnerLeaves(qj.SecondTableReference, leaves, conds);
+                            conds.Add(qj.SearchCondition);
+                            return Emit(qj.FirstTableReference) + " " + string.Join(" ", leaves.Select(l => "INNER JOIN " + Emit(l))) +
+                                   " ON " + string.Join(" AND ", conds.Select(c => "(" + Emit(c) + ")"));
+                        }
                         string second = Emit(qj.SecondTableReference);
                         if (qj.SecondTableReference is JoinTableReference) second = "(" + second + ")";
                         return Emit(qj.FirstTableReference) + " " + kind + " " + second + " ON " + Emit(qj.SearchCondition);
@@ -290,6 +300,9 @@ namespace SqlServerStandIn
                     }
                     return null;
                 case GlobalVariableExpression g: return _s.GlobalVariable(g.Name);
+                case UpdateCall uc:
+                    // UPDATE(column) in a trigger: the column is in the SET list (INSERT: every column)
+                    return _f?.UpdatedColumns != null && _f.UpdatedColumns.Contains(uc.Identifier.Value) ? "1" : "0";
                 case FunctionCall fc: return Function(fc);
             }
             return null;
@@ -327,6 +340,22 @@ namespace SqlServerStandIn
                     return false;
             }
             return false;
+        }
+
+        /// <summary>True when <paramref name="t"/> is a join of inner joins only; collects its tables and ON conditions.</summary>
+        static bool InnerLeaves(TableReference t, List<TableReference> leaves, List<BooleanExpression> conds)
+        {
+            while (t is JoinParenthesisTableReference p) t = p.Join;
+            if (!(t is QualifiedJoin j) || j.QualifiedJoinType != QualifiedJoinType.Inner) return false;
+            foreach (var side in new[] { j.FirstTableReference, j.SecondTableReference })
+            {
+                var x = side;
+                while (x is JoinParenthesisTableReference p2) x = p2.Join;
+                if (x is JoinTableReference) { if (!InnerLeaves(x, leaves, conds)) return false; }
+                else leaves?.Add(x);
+            }
+            conds?.Add(j.SearchCondition);
+            return true;
         }
 
         static bool TypeIsString(DataTypeReference d) { var t = SqlType.FromName(TypeText(d)); return t != null && t.Kind == SqlKind.NVarChar; }

@@ -1,5 +1,6 @@
 // Runs the program's kinds of requests against the SQL Server stand-in through System.Data.SqlClient:
-// typed parameters, errors, transactions, stored procedures, temp tables, identity.
+// typed parameters, errors, transactions, stored procedures, temp tables, identity, and the SQL of the
+// database upgrade (updateDBClient): triggers with UPDATE(column), nested joins, table changes.
 using System;
 using System.Data;
 using System.Data.SqlClient;
@@ -253,6 +254,163 @@ namespace SqlServer.Tests
                 Assert.Equal(2, dt.Rows.Count);
                 Assert.Equal(15m, dt.Rows[0]["pret"]);
                 Assert.Equal(20m, dt.Rows[1]["pret"]);
+            }
+        }
+            [Fact]
+        public void TriggerBodiesSeeUpdateOfColumnAndKeepTheirInsertedRows()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Indicatoare (codIndicator bigint PRIMARY KEY, Denumire varchar(255), codUtilizator int) " +
+                        "CREATE TABLE Capitole (codCapitol bigint PRIMARY KEY, codIndicator bigint, codUtilizator int) " +
+                        "CREATE TABLE Articole (codArticol bigint PRIMARY KEY, codCapitol bigint, codUtilizator int) " +
+                        "CREATE TABLE Variante (codVarianta bigint PRIMARY KEY, codArticol bigint, codUtilizator int)");
+                // the codUtilizator triggers as step 000.0049 creates them (each fires the next: nested triggers)
+                Exec(c, "CREATE TRIGGER simbolDenumireArticolModificat ON Articole FOR UPDATE\r\nAS\r\nIF UPDATE(codUtilizator)\r\nBEGIN \r\n" +
+                        "\tUPDATE Variante  \r\n\t    SET Variante.codUtilizator = Articole.codUtilizator\r\n" +
+                        "\t    FROM Articole INNER JOIN Variante ON Variante.codArticol=Articole.codarticol\r\nEND");
+                Exec(c, "CREATE TRIGGER simbolCapitolModificat ON Capitole FOR UPDATE\r\nAS\r\nIF UPDATE(codUtilizator)\r\nBEGIN \r\n" +
+                        "\tUPDATE Articole  \r\n\t    SET Articole.codUtilizator = Capitole.codUtilizator\r\n" +
+                        "\t    FROM Capitole INNER JOIN Articole ON Articole.codCapitol = Capitole.codCapitol\r\n" +
+                        "\tUPDATE Variante  \r\n\t    SET Variante.codUtilizator = Capitole.codUtilizator\r\n" +
+                        "\t    FROM (Capitole INNER JOIN Articole ON Articole.codCapitol = Capitole.codCapitol)\r\n\t\t\tINNER JOIN Variante ON Variante.codArticol=Articole.codarticol\r\nEND");
+                Exec(c, "CREATE TRIGGER simbolIndicatorModificat ON Indicatoare FOR UPDATE\r\nAS\r\nIF UPDATE(codUtilizator)\r\nBEGIN \r\n" +
+                        "\tUPDATE Capitole  \r\n\t    SET Capitole.codUtilizator = Indicatoare.codUtilizator\r\n" +
+                        "\t    FROM Indicatoare INNER JOIN Capitole ON Capitole.codIndicator = Indicatoare.codIndicator\r\nEND");
+                Exec(c, "INSERT INTO Indicatoare VALUES (1, 'Drumuri', 0) INSERT INTO Capitole VALUES (10, 1, 0) " +
+                        "INSERT INTO Articole VALUES (100, 10, 0) INSERT INTO Variante VALUES (1000, 100, 0)");
+
+                Assert.Equal(1, Exec(c, "UPDATE Indicatoare SET codUtilizator = 7 WHERE codIndicator = 1"));
+                Assert.Equal(7, Convert.ToInt32(Scalar(c, "SELECT codUtilizator FROM Variante WHERE codVarianta = 1000")));
+                // codUtilizator not in the SET list: UPDATE(codUtilizator) is false, the body is skipped
+                Exec(c, "UPDATE Variante SET codUtilizator = 3");
+                Exec(c, "UPDATE Indicatoare SET Denumire = 'Poduri'");
+                Assert.Equal(3, Convert.ToInt32(Scalar(c, "SELECT codUtilizator FROM Variante")));
+
+                // a trigger in the form of UpdateWBSStructura (step 000.0077): it updates its own table
+                // (no recursion), fires another trigger of the table and reads inserted afterwards
+                Exec(c, "CREATE TABLE Structura (codStructura bigint PRIMARY KEY, codParinte bigint, Pozitie int, TIP_WBS int, WBS varchar(255), codUtilizator int, coduri varchar(255))");
+                Exec(c, "CREATE TRIGGER [dbo].[UpdateWBSStructura] \r\n     ON  [dbo].[Structura] \r\n   AFTER UPDATE \r\nAS \r\nBEGIN\r\nSET NOCOUNT ON;\r\n" +
+                        "\tdeclare @codStructura bigint\r\n" +
+                        "IF UPDATE(WBS) OR UPDATE(TIP_WBS) OR UPDATE(Pozitie)\r\nBEGIN\r\n" +
+                        "Declare cursorul CURSOR FOR SELECT codStructura from inserted\r\nopen cursorul\r\nFETCH cursorul into @codStructura\r\n" +
+                        "while (@@fetch_status=0)\r\nbegin\r\n" +
+                        "\tdeclare @pozitie int\r\n" +
+                        "\tupdate Structura set WBS = CAST(Pozitie AS Varchar), codUtilizator = 1 where codStructura = @codStructura\r\n" +
+                        "\tselect @pozitie = pozitie from inserted where codStructura = @codStructura\r\n" +
+                        "\tUPDATE Structura SET WBS = WBS + '.' + CAST(@pozitie AS Varchar) where codParinte = @codStructura\r\n" +
+                        "\tFETCH cursorul into @codStructura\r\nend\r\nclose cursorul\r\ndeallocate cursorul\r\nEND\r\nEND");
+                Exec(c, "CREATE TRIGGER UpdateOwnerSet_coduriUseriCuDreptConcatenati\r\n   ON Structura\r\n   AFTER UPDATE\r\nAS \r\nBEGIN\r\n\tSET NOCOUNT ON;\r\n" +
+                        "\tIF UPDATE(codUtilizator)\r\n\tBEGIN\r\n\t\tUPDATE Structura SET coduri = '_' + CAST(codUtilizator AS VARCHAR(MAX)) + '_' WHERE codStructura IN (SELECT codStructura FROM INSERTED)\r\n\tEND\r\nEND");
+                Exec(c, "INSERT INTO Structura (codStructura, codParinte, Pozitie, TIP_WBS, WBS) VALUES (1, NULL, 2, 0, '') " +
+                        "INSERT INTO Structura (codStructura, codParinte, Pozitie, TIP_WBS, WBS) VALUES (2, 1, 5, 0, 'x')");
+                Assert.Equal(1, Exec(c, "UPDATE Structura SET Pozitie = 3 WHERE codStructura = 1"));
+                var dt = new DataTable();
+                new SqlDataAdapter("SELECT codStructura, WBS, coduri FROM Structura ORDER BY codStructura", c).Fill(dt);
+                Assert.Equal("3", dt.Rows[0]["WBS"]);
+                Assert.Equal("_1_", dt.Rows[0]["coduri"]);
+                Assert.Equal("x.3", dt.Rows[1]["WBS"]);
+                // a trigger's statement that reads inserted and fires another trigger
+                Exec(c, "UPDATE Structura SET codUtilizator = 4 WHERE codStructura = 2");
+                Assert.Equal("_4_", Scalar(c, "SELECT coduri FROM Structura WHERE codStructura = 2"));
+            }
+        }
+
+        [Fact]
+        public void UpdateWhoseTargetStandsInANestedJoin()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Indicatoare (codIndicator bigint PRIMARY KEY, codColectie bigint, Denumire varchar(255), Simbol varchar(255)) " +
+                        "CREATE TABLE Capitole (codCapitol bigint PRIMARY KEY, codIndicator bigint, Denumire varchar(255), Simbol nvarchar(max)) " +
+                        "CREATE TABLE Articole (codArticol bigint PRIMARY KEY, codCapitol bigint, Denumire varchar(255), Simbol varchar(255))");
+                // collection 1 holds indicator 1 / chapter 10; the user's copy is indicator 2 / chapter 20
+                Exec(c, "INSERT INTO Indicatoare VALUES (1, 1, 'Drumuri', 'D') INSERT INTO Indicatoare VALUES (2, 5, 'Drumuri', 'D') " +
+                        "INSERT INTO Capitole VALUES (10, 1, 'Terasamente', 'T') INSERT INTO Capitole VALUES (20, 2, 'Terasamente', 'T') " +
+                        "INSERT INTO Articole VALUES (11, 10, 'Sapatura', 'S1') " +
+                        "INSERT INTO Articole VALUES (50000001, 20, 'Umplutura', 'U1') INSERT INTO Articole VALUES (50000002, 20, 'Sapatura', 'S1')");
+                // sqlUpdateArticole of step 130.0000
+                string sql = "UPDATE    Articole\r\n" +
+                    "SET              codCapitol = CapitoleColProprie.codCapitol\r\n" +
+                    "FROM         Indicatoare AS IndicatoareColProprie INNER JOIN\r\n" +
+                    "                      Capitole AS CapitoleColProprie ON IndicatoareColProprie.codIndicator = CapitoleColProprie.codIndicator INNER JOIN\r\n" +
+                    "                      Articole INNER JOIN\r\n" +
+                    "                      Capitole ON Articole.codCapitol = Capitole.codCapitol INNER JOIN\r\n" +
+                    "                      Indicatoare ON Capitole.codIndicator = Indicatoare.codIndicator ON CapitoleColProprie.Denumire = Capitole.Denumire AND \r\n" +
+                    "                      CapitoleColProprie.Simbol = Capitole.Simbol LEFT OUTER JOIN\r\n" +
+                    "                      Articole AS ArticoleColProprie ON CapitoleColProprie.codCapitol = ArticoleColProprie.codCapitol AND Articole.Denumire = ArticoleColProprie.Denumire AND \r\n" +
+                    "                      Articole.Simbol = ArticoleColProprie.Simbol\r\n" +
+                    "WHERE     (Indicatoare.codColectie <> 1) AND (Articole.codArticol >= 50000000) AND (ArticoleColProprie.codArticol IS NULL) AND (IndicatoareColProprie.codColectie = 1)";
+                Assert.Equal(1, Exec(c, sql));
+                Assert.Equal(10, Convert.ToInt32(Scalar(c, "SELECT codCapitol FROM Articole WHERE codArticol = 50000001")));
+                // the article with a twin in collection 1 stays where it was
+                Assert.Equal(20, Convert.ToInt32(Scalar(c, "SELECT codCapitol FROM Articole WHERE codArticol = 50000002")));
+            }
+        }
+
+        [Fact]
+        public void TableKeyAfterLastColumnWithoutCommaAndDropOfUnknownConstraint()
+        {
+            using (var c = Open())
+            {
+                // step 104.0013: the key clause follows the last column without a comma
+                Exec(c, "CREATE TABLE [dbo].[DrepturiAcces](\r\n\t[ID] [int] NOT NULL,\r\n" +
+                        "\t[DreptAcces] [varchar](50) COLLATE SQL_Latin1_General_CP1_CI_AS NULL,\r\n   [codGrup] int null\r\n" +
+                        " CONSTRAINT [PK_DreptAcces] PRIMARY KEY CLUSTERED \r\n(\r\n\t[ID] ASC\r\n)WITH (PAD_INDEX  = OFF, IGNORE_DUP_KEY = OFF) ON [PRIMARY]\r\n) ON [PRIMARY]");
+                Exec(c, "INSERT INTO [dbo].[DrepturiAcces]\r\n           ([ID],[DreptAcces],[codGrup])\r\n     VALUES\r\n           (1,'Administrare baze de date',1)");
+                Exec(c, "INSERT INTO [dbo].[DrepturiAcces]\r\n           ([ID],[DreptAcces],[codGrup])\r\n     VALUES\r\n           (2,'Administrare conturi',1)");
+                Assert.Equal(2627, Assert.Throws<SqlException>(() => Exec(c, "INSERT INTO DrepturiAcces (ID, DreptAcces, codGrup) VALUES (2, 'x', 2)")).Number);
+                // step 169.0002: a key of two columns in the same form
+                Exec(c, "   CREATE TABLE Link_ComparativInvestitii_ConfiguratiiColoane\r\n   (\r\n\t      codComparativ          BIGINT NOT NULL\r\n" +
+                        "\t    , Tip                    BIGINT NOT NULL\r\n\t    , codConfiguratieColoane BIGINT NOT NULL\r\n" +
+                        "       CONSTRAINT [PK_Link_ComparativInvestitii_ConfiguratiiColoane] PRIMARY KEY CLUSTERED \r\n       (\r\n\t        codComparativ ASC\r\n" +
+                        "\t      , Tip           ASC\r\n       )WITH (PAD_INDEX  = OFF, IGNORE_DUP_KEY = OFF) ON [PRIMARY]\r\n   ) ON [PRIMARY]");
+                Exec(c, "INSERT INTO Link_ComparativInvestitii_ConfiguratiiColoane VALUES (1, 1, 5) INSERT INTO Link_ComparativInvestitii_ConfiguratiiColoane VALUES (1, 2, 5)");
+                Assert.Equal(2627, Assert.Throws<SqlException>(() => Exec(c, "INSERT INTO Link_ComparativInvestitii_ConfiguratiiColoane VALUES (1, 1, 6)")).Number);
+
+                // DROP CONSTRAINT: a name the table has goes; another is an error (step 104.0007 tries two names for the key)
+                Exec(c, "CREATE TABLE DrepturiAccesAtribuite (IdUtilizator int, IdDrepturiAcces int)");
+                Exec(c, "ALTER TABLE [dbo].[DrepturiAccesAtribuite]  WITH NOCHECK ADD  CONSTRAINT [FK_DrepturiAccesAtribuite_DrepturiAcces] FOREIGN KEY([IdDrepturiAcces])\r\nREFERENCES [dbo].[DrepturiAcces] ([ID])");
+                Exec(c, "ALTER TABLE [dbo].[DrepturiAccesAtribuite] DROP CONSTRAINT [FK_DrepturiAccesAtribuite_DrepturiAcces]");
+                Assert.Equal(3728, Assert.Throws<SqlException>(() => Exec(c, "ALTER TABLE [dbo].[DrepturiAccesAtribuite] DROP CONSTRAINT [FK_DrepturiAccesAtribuite_DrepturiAcces]")).Number);
+                Assert.Equal(3728, Assert.Throws<SqlException>(() => Exec(c, "ALTER TABLE DrepturiAcces DROP CONSTRAINT PK__DrepturiA__3214EC27")).Number);
+                Exec(c, "ALTER TABLE DrepturiAcces DROP CONSTRAINT PK_DreptAcces");
+                Exec(c, "INSERT INTO DrepturiAcces (ID, DreptAcces, codGrup) VALUES (2, 'x', 2)");
+            }
+        }
+
+        [Fact]
+        public void InvalidColumnMessageNamesTheColumnAlone()
+        {
+            using (var c = Open())
+            {
+                // a version-000 database: Versiune has no Tip yet (FrmSelectDB.TipBD looks for 'Tip' in the message)
+                Exec(c, "CREATE TABLE Versiune (Versiune varchar(255)) CREATE TABLE ISUQID_NOSELXXXDATA (ID int)");
+                var e = Assert.Throws<SqlException>(() => new SqlDataAdapter("SELECT Versiune.Tip AS TipV, ISUQID_NOSELXXXDATA.Tip AS TipI FROM Versiune CROSS JOIN ISUQID_NOSELXXXDATA", c).Fill(new DataTable()));
+                Assert.Equal(207, e.Number);
+                Assert.Contains("'Tip'", e.Message);
+            }
+        }
+            [Fact]
+        public void AlterTableAddAndDropColumnsOfATableWithRows()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Structura (codStructura bigint PRIMARY KEY, TipComasare int, DataInceputGantt datetime, DataSfarsitGantt datetime, tinContDS bit) " +
+                        "INSERT INTO Structura (codStructura) VALUES (1)");
+                // step 000.0067: a nullable column's default is for rows added later
+                Exec(c, "ALTER TABLE Structura ADD TIP_WBS INTEGER DEFAULT 1");
+                Exec(c, "INSERT INTO Structura (codStructura) VALUES (2)");
+                Assert.Equal(DBNull.Value, Scalar(c, "SELECT TIP_WBS FROM Structura WHERE codStructura = 1"));
+                Assert.Equal(1, Convert.ToInt32(Scalar(c, "SELECT TIP_WBS FROM Structura WHERE codStructura = 2")));
+                // step 138.0008: NOT NULL with a default that is an expression fills the rows there are
+                Exec(c, "ALTER TABLE Structura      ADD PastreazaPozitia BIT NOT NULL DEFAULT CAST(0 AS BIT)");
+                Assert.Equal(2, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Structura WHERE PastreazaPozitia = 0")));
+                // step 375.0000: DROP Column a, b, c drops every column named
+                Exec(c, "ALTER TABLE Structura DROP Column TipComasare, DataInceputGantt, DataSfarsitGantt, tinContDS");
+                var dt = new DataTable();
+                new SqlDataAdapter("SELECT * FROM Structura", c).Fill(dt);
+                Assert.Equal(new[] { "codStructura", "TIP_WBS", "PastreazaPozitia" }, dt.Columns.Cast<DataColumn>().Select(x => x.ColumnName).ToArray());
             }
         }
     }

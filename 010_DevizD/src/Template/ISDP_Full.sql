@@ -392,21 +392,16 @@ CREATE TABLE [Echipament] (
     [codStructura] bigint NOT NULL,
     [Alte] nvarchar(max) NULL,
     [AltePr] nvarchar(max) NULL,
-    [AlteProducator] nvarchar(max) NULL,
     [ConditiiG] nvarchar(max) NULL,
     [ConditiiGPr] nvarchar(max) NULL,
-    [ConditiiGProducator] nvarchar(max) NULL,
     [ConditiiS] nvarchar(max) NULL,
     [ConditiiSPr] nvarchar(max) NULL,
-    [ConditiiSProducator] nvarchar(max) NULL,
     [Denumire] nvarchar(max) NULL,
     [DenumireFisa] nvarchar(max) NULL,
     [Parametrii] nvarchar(max) NULL,
     [ParametriiPr] nvarchar(max) NULL,
-    [ParametriiProducator] nvarchar(max) NULL,
     [Specificatii] nvarchar(max) NULL,
     [SpecificatiiPr] nvarchar(max) NULL,
-    [SpecificatiiProducator] nvarchar(max) NULL,
     [UM] varchar(255) NULL,
     CONSTRAINT [PK__Echipament__42ACE4D4] PRIMARY KEY ([codEchipament], [codStructura])
 )
@@ -418,21 +413,16 @@ CREATE TABLE [EchipamentDecont] (
     [codStructura] bigint NOT NULL,
     [Alte] nvarchar(max) NULL,
     [AltePr] nvarchar(max) NULL,
-    [AlteProducator] nvarchar(max) NULL,
     [ConditiiG] nvarchar(max) NULL,
     [ConditiiGPr] nvarchar(max) NULL,
-    [ConditiiGProducator] nvarchar(max) NULL,
     [ConditiiS] nvarchar(max) NULL,
     [ConditiiSPr] nvarchar(max) NULL,
-    [ConditiiSProducator] nvarchar(max) NULL,
     [Denumire] nvarchar(max) NULL,
     [DenumireFisa] nvarchar(max) NULL,
     [Parametrii] nvarchar(max) NULL,
     [ParametriiPr] nvarchar(max) NULL,
-    [ParametriiProducator] nvarchar(max) NULL,
     [Specificatii] nvarchar(max) NULL,
     [SpecificatiiPr] nvarchar(max) NULL,
-    [SpecificatiiProducator] nvarchar(max) NULL,
     [UM] varchar(255) NULL,
     [Valoare] float NULL,
     CONSTRAINT [PK__EchipamentDecont__44952D46] PRIMARY KEY ([codDecont], [codEchipament], [codStructura])
@@ -453,20 +443,15 @@ CREATE TABLE [FisaTehnica] (
     [codColectie] bigint NULL,
     [Alte] nvarchar(max) NULL,
     [AltePr] nvarchar(max) NULL,
-    [AlteProducator] nvarchar(max) NULL,
     [ConditiiG] nvarchar(max) NULL,
     [ConditiiGPr] nvarchar(max) NULL,
-    [ConditiiGProducator] nvarchar(max) NULL,
     [ConditiiS] nvarchar(max) NULL,
     [ConditiiSPr] nvarchar(max) NULL,
-    [ConditiiSProducator] nvarchar(max) NULL,
     [Denumire] nvarchar(max) NULL,
     [Parametrii] nvarchar(max) NULL,
     [ParametriiPr] nvarchar(max) NULL,
-    [ParametriiProducator] nvarchar(max) NULL,
     [Specificatii] nvarchar(max) NULL,
     [SpecificatiiPr] nvarchar(max) NULL,
-    [SpecificatiiProducator] nvarchar(max) NULL,
     CONSTRAINT [PK_FisaTehnica] PRIMARY KEY ([codFisaTehnica])
 )
 GO
@@ -1598,10 +1583,11 @@ CREATE TABLE [Recapitulatie] (
 GO
 
 CREATE TABLE [RecapitulatieDecont] (
-    [codDecont] bigint NULL,
-    [codDeviz] bigint NULL,
-    [codRecapitulatie] int NULL,
-    [Denumire] varchar(255) NULL
+    [codDecont] bigint NOT NULL,
+    [codDeviz] bigint NOT NULL,
+    [codRecapitulatie] int NOT NULL,
+    [Denumire] varchar(255) NULL,
+    CONSTRAINT [PK_RecapitulatieDecont] PRIMARY KEY ([codDeviz], [codDecont], [codRecapitulatie])
 )
 GO
 
@@ -2029,6 +2015,9 @@ CREATE TABLE [Versiune] (
     [Versiune] varchar(255) NULL,
     [VersiuneStructura] varchar(255) NULL
 )
+GO
+
+ALTER TABLE [IndiciDecont] ADD CONSTRAINT [FK____IndiciDecont____RecapitulatieDecont] FOREIGN KEY ([codDeviz], [codDecont], [codRecapitulatie]) REFERENCES [RecapitulatieDecont] ([codDeviz], [codDecont], [codRecapitulatie])
 GO
 
 INSERT INTO [Versiune] ([VersiuneStructura]) VALUES ('000')
