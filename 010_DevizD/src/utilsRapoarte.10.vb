@@ -283,9 +283,9 @@ Partial Public Class utilsRapoarte
         Dim codStructura As String = ""
         ' Only levels 100 to 999 get the list of permitted deviz structures.
         If nivelStructuraApelant = 100 Then
-            codStructura = UtilInv.getCoduriStructuriDeviz(_codStructura.ToString, Nothing)
+            codStructura = UtilInv.getCoduriStructuriDeviz(_codStructura.ToString)
         ElseIf nivelStructuraApelant > 100 AndAlso nivelStructuraApelant < 1000 Then
-            codStructura = UtilInv.getCoduriStructuriDeviz(_codStructura.ToString, Nothing)
+            codStructura = UtilInv.getCoduriStructuriDeviz(_codStructura.ToString)
         End If
         ' Falling back to "0" keeps the split result non-empty.
         If codStructura = "" Then codStructura = "0"

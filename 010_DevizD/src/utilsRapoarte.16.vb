@@ -53,9 +53,9 @@ Partial Public Class utilsRapoarte
         ' The caller's structure codes are fetched only for levels 100 to 999. Any other level
         ' leaves the list as "0".
         If nivelStructuraApelant = 100 Then
-            sir = (UtilInv.getCoduriStructuriDeviz(_codStructura.ToString, Nothing))
+            sir = (UtilInv.getCoduriStructuriDeviz(_codStructura.ToString))
         ElseIf nivelStructuraApelant > 100 AndAlso nivelStructuraApelant < 1000 Then
-            sir = (UtilInv.getCoduriStructuriDeviz(_codStructura.ToString, Nothing))
+            sir = (UtilInv.getCoduriStructuriDeviz(_codStructura.ToString))
         End If
         If sir = "" Then
             sir = "0"

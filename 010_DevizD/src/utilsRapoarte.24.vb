@@ -48,9 +48,9 @@ Partial Public Class utilsRapoarte
         ' Structure codes are loaded only for caller levels 100 to 999. For any other level, or
         ' when none are found, the list holds just "0", so it is never empty.
         If nivelStructuraApelant = 100 Then
-            coduriSTR = GarneTo.Utilitare.UtilInv.getCoduriStructuriDeviz(_codStructura.ToString, Nothing)
+            coduriSTR = GarneTo.Utilitare.UtilInv.getCoduriStructuriDeviz(_codStructura.ToString)
         ElseIf nivelStructuraApelant > 100 AndAlso nivelStructuraApelant < 1000 Then
-            coduriSTR = GarneTo.Utilitare.UtilInv.getCoduriStructuriDeviz(_codStructura.ToString, Nothing)
+            coduriSTR = GarneTo.Utilitare.UtilInv.getCoduriStructuriDeviz(_codStructura.ToString)
         End If
         If coduriSTR = "" Then
             coduriSTR = "0"

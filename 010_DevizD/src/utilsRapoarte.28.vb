@@ -12,7 +12,7 @@ Partial Public Class utilsRapoarte
     ''' header.
     ''' </summary>
     Private Sub FILL_BCP(ByRef linieOptiuni As DSRapoarte.OptiuniRaportareRow, ByVal dataInceput As DateTime, ByVal datasfarsit As DateTime)
-        Dim conn As New SqlClient.SqlConnection(utilDB.get_dataBaseConnectionString(utilDB.denumireBazaDate, 240))
+        Dim conn As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString(utilDB.denumireBazaDate, 240))
         Dim daStructuri As SqlClient.SqlDataAdapter
         Dim CodStructura As String = _codStructuraSursa.ToString
         Dim dupaTip As Boolean = False

@@ -50,7 +50,7 @@ Partial Public Class utilsRapoarte
     ''' connection.
     ''' </summary>
     Private Sub FILL_CSP(ByRef linieOptiuni As DSRapoarte.OptiuniRaportareRow, ByVal dataInceput As Date, ByVal datasfarsit As Date)
-        Dim cnn As New SqlConnection(utilDB.get_dataBaseConnectionString(utilDB.denumireBazaDate, 240))
+        Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString(utilDB.denumireBazaDate, 240))
         Dim adp As SqlDataAdapter
         Dim cmd As SqlCommand
 

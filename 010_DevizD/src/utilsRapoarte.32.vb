@@ -35,12 +35,12 @@ Partial Public Class utilsRapoarte
                 'modif: 13.07.2010
                 If linieTmp.Sursa = "A" Then
                     '26.01.2012
-                    linieTmp.Pret1 = Math.Round(getDecimalValue(linieTmp.Item("Pret1_Reteta")), linieOptiuni.Numar_zecimale_afisat_Pret_unitar, MidpointRounding.AwayFromZero)
+                    linieTmp.Pret1 = Math.Round(getDecimalValue(linieTmp.Item("Pret1_Reteta")), CInt(linieOptiuni.Numar_zecimale_afisat_Pret_unitar), MidpointRounding.AwayFromZero)
                     ' As with Pret1, prices are rounded to the decimals shown for unit prices,
                     ' with halves away from zero: 12.345 at 2 decimals gives 12.35.
-                    linieTmp.Pret2 = Math.Round(getDecimalValue(linieTmp.Item("Pret2_Reteta")), linieOptiuni.Numar_zecimale_afisat_Pret_unitar, MidpointRounding.AwayFromZero)
-                    linieTmp.Pret3 = Math.Round(getDecimalValue(linieTmp.Item("Pret3_Reteta")), linieOptiuni.Numar_zecimale_afisat_Pret_unitar, MidpointRounding.AwayFromZero)
-                    linieTmp.Pret4 = Math.Round(getDecimalValue(linieTmp.Item("Pret4_Reteta")), linieOptiuni.Numar_zecimale_afisat_Pret_unitar, MidpointRounding.AwayFromZero)
+                    linieTmp.Pret2 = Math.Round(getDecimalValue(linieTmp.Item("Pret2_Reteta")), CInt(linieOptiuni.Numar_zecimale_afisat_Pret_unitar), MidpointRounding.AwayFromZero)
+                    linieTmp.Pret3 = Math.Round(getDecimalValue(linieTmp.Item("Pret3_Reteta")), CInt(linieOptiuni.Numar_zecimale_afisat_Pret_unitar), MidpointRounding.AwayFromZero)
+                    linieTmp.Pret4 = Math.Round(getDecimalValue(linieTmp.Item("Pret4_Reteta")), CInt(linieOptiuni.Numar_zecimale_afisat_Pret_unitar), MidpointRounding.AwayFromZero)
                     If linieOptiuni.CalculRotunjitNC = True Then
                         '26.01.2012
                         If Not (ArticolPrec Is Nothing) Then

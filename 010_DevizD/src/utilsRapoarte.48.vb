@@ -117,7 +117,7 @@ Partial Public Class utilsRapoarte
         Else
             ' All other levels collect estimates from the node's whole substructure.
             Dim coduri As String = getCoduriStructuriFillare(codStructura)
-            r = getCoduriDeviz(coduri)
+            r = UtilInv.getCoduriDeviz(coduri)
             coduriDecont = ""
         End If
         ' An empty result becomes "0", so callers always get at least one code.

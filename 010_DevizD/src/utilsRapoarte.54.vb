@@ -32,7 +32,7 @@ Partial Public Class utilsRapoarte
         End Property
     End Class
 
-    Private Enum TipCentralizator
+    Friend Enum TipCentralizator
         Tip2002 = 0
         Tip2008 = 1
         Tip2016 = 2

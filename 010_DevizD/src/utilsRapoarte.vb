@@ -7,7 +7,6 @@ Imports Microsoft.VisualBasic
 Imports System.Data.SqlClient
 Imports System.Math
 Imports ConstantePV
-Imports Interop.VBScript_RegExp_55
 Imports getGestiuni
 Imports GarneTo.Diagnoza
 Imports CrystalDecisions.CrystalReports.Engine

@@ -673,8 +673,57 @@ namespace SqlServerStandIn
             return null;
         }
 
-        List<SqlType> Hints(QueryExpression q)
+        /// <summary>The type a CAST/CONVERT gives, or a CASE whose branches all give one type; else null.</summary>
+        SqlType CastHint(ScalarExpression e, QuerySpecification qs)
         {
+            while (e is ParenthesisExpression p) e = p.Expression;
+            if (e is ColumnReferenceExpression) return ColumnHint(e, qs);
+            if (e is CastCall cc) return SqlType.FromName(Translator.TypeText(cc.DataType));
+            if (e is ConvertCall cv) return SqlType.FromName(Translator.TypeText(cv.DataType));
+            IEnumerable<ScalarExpression> branches = null; ScalarExpression other = null;
+            if (e is SearchedCaseExpression sc) { branches = sc.WhenClauses.Select(w => w.ThenExpression); other = sc.ElseExpression; }
+            else if (e is SimpleCaseExpression si) { branches = si.WhenClauses.Select(w => w.ThenExpression); other = si.ElseExpression; }
+            if (branches == null) return null;
+            SqlType t = null;
+            foreach (var b in other == null ? branches : branches.Concat(new[] { other }))
+            {
+                var bt = CastHint(b, qs);
+                if (bt == null || (t != null && bt.Kind != t.Kind)) return null;
+                t = t ?? bt;
+            }
+            return t;
+        }
+
+        /// <summary>The declared type of the table column a column reference names; null when it is not a table's.</summary>
+        SqlType ColumnHint(ScalarExpression e, QuerySpecification qs)
+        {
+            if (!(e is ColumnReferenceExpression cr) || cr.MultiPartIdentifier == null || qs?.FromClause == null) return null;
+            var ids = cr.MultiPartIdentifier.Identifiers;
+            string col = ids[ids.Count - 1].Value, qual = ids.Count > 1 ? ids[ids.Count - 2].Value : null;
+            var tables = new List<NamedTableReference>();
+            void Walk(TableReference t)
+            {
+                if (t is NamedTableReference n) tables.Add(n);
+                else if (t is JoinTableReference j) { Walk(j.FirstTableReference); Walk(j.SecondTableReference); }
+                else if (t is JoinParenthesisTableReference jp) Walk(jp.Join);
+            }
+            foreach (var t in qs.FromClause.TableReferences) Walk(t);
+            var cand = qual == null ? tables : tables.Where(n => (n.Alias?.Value ?? n.SchemaObject.BaseIdentifier.Value).Equals(qual, StringComparison.OrdinalIgnoreCase)).ToList();
+            foreach (var n in cand)
+            {
+                Dictionary<string, SqlType> types;
+                try { types = Catalog.ColumnTypes(n.SchemaObject.BaseIdentifier.Value); } catch { continue; }
+                if (types.TryGetValue(col, out var t)) return t;
+            }
+            return null;
+        }
+
+        /// <summary>With full, null unless every column's position is known (no star left unexpanded).</summary>
+        List<SqlType> Hints(QueryExpression q, bool full = false)
+        {
+            while (q is QueryParenthesisExpression qp) q = qp.QueryExpression;
+            // A UNION takes its column types from its first query.
+            if (q is BinaryQueryExpression bq) return Hints(bq.FirstQueryExpression, full);
             if (!(q is QuerySpecification qs)) return null;
             var list = new List<SqlType>();
             foreach (var el in qs.SelectElements)
@@ -682,13 +731,24 @@ namespace SqlServerStandIn
                 SqlType t = null;
                 var e = (el as SelectScalarExpression)?.Expression;
                 while (e is ParenthesisExpression p) e = p.Expression;
-                if (e is CastCall cc) t = SqlType.FromName(Translator.TypeText(cc.DataType));
+                if (el is SelectStarExpression star && star.Qualifier != null && qs.FromClause != null && qs.FromClause.TableReferences.Count == 1
+                    && qs.FromClause.TableReferences[0] is QueryDerivedTable dtab && dtab.Alias != null
+                    && dtab.Alias.Value.Equals(star.Qualifier.Identifiers[star.Qualifier.Identifiers.Count - 1].Value, StringComparison.OrdinalIgnoreCase))
+                {
+                    // alias.* over the one derived table: its columns keep the derived query's types
+                    var inner = Hints(dtab.QueryExpression, true);
+                    if (inner == null) return full ? null : (list.Count == 0 ? null : list);
+                    list.AddRange(inner);
+                    continue;
+                }
+                if (e is SearchedCaseExpression || e is SimpleCaseExpression) t = CastHint(e, qs);
+                else if (e is CastCall cc) t = SqlType.FromName(Translator.TypeText(cc.DataType));
                 else if (e is ConvertCall cv) t = SqlType.FromName(Translator.TypeText(cv.DataType));
                 else if (e is FunctionCall fc && (fc.FunctionName.Value.Equals("GETDATE", StringComparison.OrdinalIgnoreCase) || fc.FunctionName.Value.Equals("DATEADD", StringComparison.OrdinalIgnoreCase))) t = new SqlType(SqlKind.DateTime);
                 else if (e is FunctionCall fc2 && fc2.FunctionName.Value.Equals("NEWID", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Guid);
                 else if (e is FunctionCall fc3 && fc3.FunctionName.Value.Equals("SCOPE_IDENTITY", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Decimal) { Precision = 38, Scale = 0 };
                 else if (e is GlobalVariableExpression g && g.Name.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Decimal) { Precision = 38, Scale = 0 };
-                else if (el is SelectStarExpression) return list.Count == 0 ? null : list;
+                else if (el is SelectStarExpression) return full ? null : (list.Count == 0 ? null : list);
                 else if (e is FunctionCall) t = AggregateType(e, qs);
                 list.Add(t);
             }

@@ -1,10 +1,11 @@
-// Runs the program's kinds of requests against the SQL Server stand-in through System.Data.SqlClient:
-// typed parameters, errors, transactions, stored procedures, temp tables, identity, and the SQL of the
-// database upgrade (updateDBClient): triggers with UPDATE(column), nested joins, table changes.
+// Runs the program's kinds of requests against the SQL Server stand-in, through 008's utilDB (typed
+// parameters, errors, transactions, stored procedures) and System.Data.SqlClient (temp tables, identity),
+// and the SQL of the database upgrade (updateDBClient): triggers with UPDATE(column), nested joins, table changes.
 using System;
 using System.Data;
 using System.Data.SqlClient;
 using System.Linq;
+using GarneTo.Utilitare;
 using Xunit;
 
 namespace SqlServer.Tests
@@ -34,151 +35,164 @@ namespace SqlServer.Tests
         [Fact]
         public void ParametersOfEachTypeRoundTrip()
         {
-            using (var c = Open())
-            {
-                Exec(c, "CREATE TABLE Tipuri (i int, bi bigint, si smallint, ti tinyint, b bit, d decimal(18,4), m money, f float, r real, dt datetime, " +
-                        "nv nvarchar(50), v varchar(50), nt ntext, vb varbinary(max), img image, g uniqueidentifier)");
-                var g = Guid.NewGuid();
-                var when = new DateTime(2021, 3, 4, 5, 6, 7, 890);
-                var bytes = new byte[] { 0, 1, 2, 255 };
-                var cmd = new SqlCommand("INSERT INTO Tipuri VALUES (@i, @bi, @si, @ti, @b, @d, @m, @f, @r, @dt, @nv, @v, @nt, @vb, @img, @g)", c);
-                cmd.Parameters.Add("@i", SqlDbType.Int).Value = -123456;
-                cmd.Parameters.Add("@bi", SqlDbType.BigInt).Value = 9000000000L;
-                cmd.Parameters.Add("@si", SqlDbType.SmallInt).Value = (short)-300;
-                cmd.Parameters.Add("@ti", SqlDbType.TinyInt).Value = (byte)200;
-                cmd.Parameters.Add("@b", SqlDbType.Bit).Value = true;
-                cmd.Parameters.Add("@d", SqlDbType.Decimal).Value = 1234.5678m;
-                cmd.Parameters.Add("@m", SqlDbType.Money).Value = 99.99m;
-                cmd.Parameters.Add("@f", SqlDbType.Float).Value = 1.5e10;
-                cmd.Parameters.Add("@r", SqlDbType.Real).Value = 2.5f;
-                cmd.Parameters.Add("@dt", SqlDbType.DateTime).Value = when;
-                cmd.Parameters.Add("@nv", SqlDbType.NVarChar, 50).Value = "Deviz ăîşţâ";
-                cmd.Parameters.Add("@v", SqlDbType.VarChar, 50).Value = "ansi text";
-                cmd.Parameters.Add("@nt", SqlDbType.NText).Value = new string('x', 5000);
-                cmd.Parameters.Add("@vb", SqlDbType.VarBinary, -1).Value = bytes;
-                cmd.Parameters.Add("@img", SqlDbType.Image).Value = bytes;
-                cmd.Parameters.Add("@g", SqlDbType.UniqueIdentifier).Value = g;
-                Assert.Equal(1, cmd.ExecuteNonQuery());
+            _fx.UtilDB(_db);
+            utilDB.executeNonQuery("CREATE TABLE Tipuri (i int, bi bigint, si smallint, ti tinyint, b bit, d decimal(18,4), m money, f float, r real, dt datetime, " +
+                    "nv nvarchar(50), v varchar(50), nt ntext, t text, vb varbinary(max), img image, g uniqueidentifier)");
+            utilDB.executeNonQuery("CREATE PROCEDURE adaugaTipuri @i int, @bi bigint, @si smallint, @ti tinyint, @b bit, @d decimal(18,4), @m money, @f float, @r real, @dt datetime, " +
+                    "@nv nvarchar(50), @v varchar(50), @nt ntext, @t text, @vb varbinary(max), @img image, @g uniqueidentifier AS\r\n" +
+                    "INSERT INTO Tipuri VALUES (@i, @bi, @si, @ti, @b, @d, @m, @f, @r, @dt, @nv, @v, @nt, @t, @vb, @img, @g)");
+            var g = Guid.NewGuid();
+            var when = new DateTime(2021, 3, 4, 5, 6, 7, 890);
+            var bytes = new byte[] { 0, 1, 2, 255 };
+            // as the program calls its procedures: utilDB's command, typed parameters, open, execute
+            var cmd = utilDB.createSProcCommand("adaugaTipuri");
+            cmd.Parameters.Add("@i", SqlDbType.Int).Value = -123456;
+            cmd.Parameters.Add("@bi", SqlDbType.BigInt).Value = 9000000000L;
+            cmd.Parameters.Add("@si", SqlDbType.SmallInt).Value = (short)-300;
+            cmd.Parameters.Add("@ti", SqlDbType.TinyInt).Value = (byte)200;
+            cmd.Parameters.Add("@b", SqlDbType.Bit).Value = true;
+            cmd.Parameters.Add("@d", SqlDbType.Decimal).Value = 1234.5678m;
+            cmd.Parameters.Add("@m", SqlDbType.Money).Value = 99.99m;
+            cmd.Parameters.Add("@f", SqlDbType.Float).Value = 1.5e10;
+            cmd.Parameters.Add("@r", SqlDbType.Real).Value = 2.5f;
+            cmd.Parameters.Add("@dt", SqlDbType.DateTime).Value = when;
+            cmd.Parameters.Add("@nv", SqlDbType.NVarChar, 50).Value = "Deviz ăîşţâ";
+            cmd.Parameters.Add("@v", SqlDbType.VarChar, 50).Value = "ansi text";
+            cmd.Parameters.Add("@nt", SqlDbType.NText).Value = new string('x', 5000);
+            cmd.Parameters.Add("@t", SqlDbType.Text).Value = new string('y', 9000);
+            cmd.Parameters.Add("@vb", SqlDbType.VarBinary, -1).Value = bytes;
+            cmd.Parameters.Add("@img", SqlDbType.Image).Value = bytes;
+            cmd.Parameters.Add("@g", SqlDbType.UniqueIdentifier).Value = g;
+            cmd.Connection.Open();
+            Assert.Equal(1, cmd.ExecuteNonQuery());
+            cmd.Connection.Close();
 
-                var sel = new SqlCommand("SELECT * FROM Tipuri WHERE g = @g AND dt = @dt AND nv = @nv", c);
-                sel.Parameters.AddWithValue("@g", g);
-                sel.Parameters.AddWithValue("@dt", when);
-                sel.Parameters.AddWithValue("@nv", "DEVIZ ĂÎŞŢÂ".ToLowerInvariant());
-                using (var r = sel.ExecuteReader())
-                {
-                    Assert.True(r.Read());
-                    Assert.Equal(-123456, r.GetInt32(0));
-                    Assert.Equal(9000000000L, r.GetInt64(1));
-                    Assert.Equal((short)-300, r.GetInt16(2));
-                    Assert.Equal((byte)200, r.GetByte(3));
-                    Assert.True(r.GetBoolean(4));
-                    Assert.Equal(1234.5678m, r.GetDecimal(5));
-                    Assert.Equal(99.99m, r.GetDecimal(6));
-                    Assert.Equal(1.5e10, r.GetDouble(7));
-                    Assert.Equal(2.5, Convert.ToDouble(r.GetValue(8)));
-                    Assert.Equal(when, r.GetDateTime(9));
-                    Assert.Equal("Deviz ăîşţâ", r.GetString(10));
-                    Assert.Equal("ansi text", r.GetString(11));
-                    Assert.Equal(5000, r.GetString(12).Length);
-                    Assert.Equal(bytes, (byte[])r.GetValue(13));
-                    Assert.Equal(bytes, (byte[])r.GetValue(14));
-                    Assert.Equal(g, r.GetGuid(15));
-                    Assert.False(r.Read());
-                }
+            // and read back through FillDataTable with a command that carries parameters
+            var sel = new SqlCommand("", new SqlConnection(utilDB.dataBaseConnectionString));
+            sel.Parameters.AddWithValue("@g", g);
+            sel.Parameters.AddWithValue("@dt", when);
+            sel.Parameters.AddWithValue("@nv", "DEVIZ ĂÎŞŢÂ".ToLowerInvariant());
+            var dt = new DataTable();
+            utilDB.FillDataTable("SELECT * FROM Tipuri WHERE g = @g AND dt = @dt AND nv = @nv", dt, sel);
+            var r = Assert.Single(dt.Select());
+            Assert.Equal(-123456, r["i"]);
+            Assert.Equal(9000000000L, r["bi"]);
+            Assert.Equal((short)-300, r["si"]);
+            Assert.Equal((byte)200, r["ti"]);
+            Assert.Equal(true, r["b"]);
+            Assert.Equal(1234.5678m, r["d"]);
+            Assert.Equal(99.99m, r["m"]);
+            Assert.Equal(1.5e10, r["f"]);
+            Assert.Equal(2.5, Convert.ToDouble(r["r"]));
+            Assert.Equal(when, r["dt"]);
+            Assert.Equal("Deviz ăîşţâ", r["nv"]);
+            Assert.Equal("ansi text", r["v"]);
+            Assert.Equal(new string('x', 5000), r["nt"]);
+            Assert.Equal(new string('y', 9000), r["t"]);
+            Assert.Equal(bytes, (byte[])r["vb"]);
+            Assert.Equal(bytes, (byte[])r["img"]);
+            Assert.Equal(g, r["g"]);
 
-                // NULL of each type comes back as DBNull
-                Exec(c, "INSERT INTO Tipuri (i) VALUES (NULL)");
-                var dt = new DataTable();
-                new SqlDataAdapter("SELECT * FROM Tipuri WHERE i IS NULL", c).Fill(dt);
-                Assert.Single(dt.Rows);
-                foreach (DataColumn col in dt.Columns) Assert.Equal(DBNull.Value, dt.Rows[0][col]);
-                Assert.Equal(typeof(DateTime), dt.Columns["dt"].DataType);
-                Assert.Equal(typeof(decimal), dt.Columns["d"].DataType);
-                Assert.Equal(typeof(Guid), dt.Columns["g"].DataType);
-            }
+            // NULL of each type comes back as DBNull
+            utilDB.executeNonQuery("INSERT INTO Tipuri (i) VALUES (NULL)");
+            var dn = new DataTable();
+            utilDB.FillDataTable("SELECT * FROM Tipuri WHERE i IS NULL", dn);
+            Assert.Single(dn.Rows);
+            foreach (DataColumn col in dn.Columns) Assert.Equal(DBNull.Value, dn.Rows[0][col]);
+            Assert.Equal(typeof(DateTime), dn.Columns["dt"].DataType);
+            Assert.Equal(typeof(decimal), dn.Columns["d"].DataType);
+            Assert.Equal(typeof(Guid), dn.Columns["g"].DataType);
         }
 
         [Fact]
         public void ErrorsReachSqlExceptionWithNumberAndMessage()
         {
-            using (var c = Open())
-            {
-                var e1 = Assert.Throws<SqlException>(() => Scalar(c, "SELECT COUNT(*) FROM TabelInexistent"));
-                Assert.Equal(208, e1.Number);
-                Assert.Contains("TabelInexistent", e1.Message);
+            _fx.UtilDB(_db);
+            // utilDB's calls catch nothing: the error reaches their caller
+            var e1 = Assert.Throws<SqlException>(() => utilDB.executeScalar("SELECT COUNT(*) FROM TabelInexistent"));
+            Assert.Equal(208, e1.Number);
+            Assert.Contains("TabelInexistent", e1.Message);
 
-                var e2 = Assert.Throws<SqlException>(() => Exec(c, "RAISERROR('Devizul %s are %d linii', 16, 1, 'D1', 7)"));
-                Assert.Equal(50000, e2.Number);
-                Assert.Equal("Devizul D1 are 7 linii", e2.Errors[0].Message);
-                Assert.Contains("Devizul D1 are 7 linii", e2.Message);
+            var e2 = Assert.Throws<SqlException>(() => utilDB.executeNonQuery("RAISERROR('Devizul %s are %d linii', 16, 1, 'D1', 7)"));
+            Assert.Equal(50000, e2.Number);
+            Assert.Equal("Devizul D1 are 7 linii", e2.Errors[0].Message);
+            Assert.Contains("Devizul D1 are 7 linii", e2.Message);
 
-                Exec(c, "CREATE TABLE Unic (cod int PRIMARY KEY)");
-                Exec(c, "INSERT INTO Unic VALUES (1)");
-                var e3 = Assert.Throws<SqlException>(() => Exec(c, "INSERT INTO Unic VALUES (1)"));
-                Assert.Equal(2627, e3.Number);
+            var cmm = new SqlCommand("", new SqlConnection(utilDB.dataBaseConnectionString));
+            cmm.Connection.Open();
+            utilDB.executeNonQuery("CREATE TABLE Unic (cod int PRIMARY KEY)", ref cmm);
+            utilDB.executeNonQuery("INSERT INTO Unic VALUES (1)", ref cmm);
+            var e3 = Assert.Throws<SqlException>(() => utilDB.executeNonQuery("INSERT INTO Unic VALUES (1)", ref cmm));
+            Assert.Equal(2627, e3.Number);
 
-                // the connection stays usable after an error
-                Assert.Equal(1, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Unic")));
-            }
+            // the connection stays usable after an error
+            Assert.Equal(1, Convert.ToInt32(utilDB.executeScalar("SELECT COUNT(*) FROM Unic", ref cmm)));
+            cmm.Connection.Close();
         }
 
         [Fact]
         public void TransactionRollsBackAndCommits()
         {
-            using (var c = Open())
-            {
-                Exec(c, "CREATE TABLE Miscari (cod int, valoare money)");
-                var t1 = c.BeginTransaction();
-                Assert.Equal(2, Exec(c, "INSERT INTO Miscari VALUES (1, 10) INSERT INTO Miscari VALUES (2, 20)", t1));
-                Assert.Equal(2, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Miscari", t1)));
-                t1.Rollback();
-                Assert.Equal(0, Convert.ToInt32(Scalar(c, "SELECT COUNT(*) FROM Miscari")));
+            _fx.UtilDB(_db);
+            utilDB.executeNonQuery("CREATE TABLE Miscari (cod int, valoare money)");
+            // as the program's editors do: a connection to utilDB's database, a transaction, utilDB's calls in it
+            var c = new SqlConnection(utilDB.dataBaseConnectionString);
+            c.Open();
+            var t1 = c.BeginTransaction();
+            Assert.Equal(2, utilDB.executeNonQuery("INSERT INTO Miscari VALUES (1, 10) INSERT INTO Miscari VALUES (2, 20)", ref c, ref t1));
+            Assert.Equal(2, Convert.ToInt32(utilDB.executeScalar("SELECT COUNT(*) FROM Miscari", ref c, ref t1)));
+            var dt = new DataTable();
+            utilDB.FillDataTable("SELECT cod FROM Miscari", dt, c, t1);
+            Assert.Equal(2, dt.Rows.Count);
+            t1.Rollback();
+            Assert.Equal(0, Convert.ToInt32(utilDB.executeScalar("SELECT COUNT(*) FROM Miscari")));
 
-                var t2 = c.BeginTransaction();
-                Exec(c, "INSERT INTO Miscari VALUES (3, 30)", t2);
-                t2.Commit();
-                using (var other = Open())
-                    Assert.Equal(30m, Convert.ToDecimal(Scalar(other, "SELECT SUM(valoare) FROM Miscari")));
-            }
+            var t2 = c.BeginTransaction();
+            utilDB.executeNonQuery("INSERT INTO Miscari VALUES (3, 30)", ref c, ref t2);
+            t2.Commit();
+            c.Close();
+            Assert.Equal(30m, Convert.ToDecimal(utilDB.executeScalar("SELECT SUM(valoare) FROM Miscari")));
         }
 
         [Fact]
         public void StoredProcedureGivesRowsOutputParameterAndReturnValue()
         {
-            using (var c = Open())
-            {
-                Exec(c, "CREATE TABLE Parteneri (codPartener int PRIMARY KEY, atribute varchar(255))");
-                Exec(c, "INSERT INTO Parteneri VALUES (1, 'Constructii SA') INSERT INTO Parteneri VALUES (2, 'Instalatii SRL') INSERT INTO Parteneri VALUES (3, 'Constructii Vest')");
-                // dbo.getParteneri as updateDBClient (step 000.0001) creates it
-                Exec(c, "IF OBJECT_ID ( 'dbo.getParteneri', 'P' ) IS NOT NULL \r\nDROP PROCEDURE dbo.getParteneri; ");
-                Exec(c, "CREATE PROCEDURE [dbo].[getParteneri] \r\n @atribute varchar(255) = NULL,@codPartener int = NULL  AS \r\n BEGIN\t\r\n" +
-                        "   SET NOCOUNT ON;\r\n   if @atribute IS NULL\r\n   begin \r\n      if @codPartener is NULL \r\n          select * from parteneri \r\n" +
-                        "      else \r\n         select * from parteneri where codPartener = @codPartener   End \r\n   else \r\n      if @codPartener is null \r\n" +
-                        "        \tselect * from parteneri where atribute like '%'+@atribute+'%' \r\n      else \r\n" +
-                        "         select * from parteneri where codPartener = @codPartener and atribute like '%'+@atribute+'%'\r\n End");
-                var cmd = new SqlCommand("getParteneri", c) { CommandType = CommandType.StoredProcedure };
-                cmd.Parameters.AddWithValue("@atribute", "constructii");
-                var dt = new DataTable();
-                new SqlDataAdapter(cmd).Fill(dt);
-                Assert.Equal(new[] { 1, 3 }, dt.Select("", "codPartener").Select(r => Convert.ToInt32(r["codPartener"])).ToArray());
-                cmd.Parameters.AddWithValue("@codPartener", 3);
-                var dt2 = new DataTable();
-                new SqlDataAdapter(cmd).Fill(dt2);
-                Assert.Equal("Constructii Vest", Assert.Single(dt2.Select())["atribute"]);
+            _fx.UtilDB(_db);
+            utilDB.executeNonQuery("CREATE TABLE Parteneri (codPartener int PRIMARY KEY, atribute varchar(255))");
+            utilDB.executeNonQuery("INSERT INTO Parteneri VALUES (1, 'Constructii SA') INSERT INTO Parteneri VALUES (2, 'Instalatii SRL') INSERT INTO Parteneri VALUES (3, 'Constructii Vest')");
+            // dbo.getParteneri as updateDBClient (step 000.0001) creates it, one statement a call
+            utilDB.executeNonQuery("IF OBJECT_ID ( 'dbo.getParteneri', 'P' ) IS NOT NULL \r\nDROP PROCEDURE dbo.getParteneri; ");
+            utilDB.executeNonQuery("CREATE PROCEDURE [dbo].[getParteneri] \r\n @atribute varchar(255) = NULL,@codPartener int = NULL  AS \r\n BEGIN\t\r\n" +
+                    "   SET NOCOUNT ON;\r\n   if @atribute IS NULL\r\n   begin \r\n      if @codPartener is NULL \r\n          select * from parteneri \r\n" +
+                    "      else \r\n         select * from parteneri where codPartener = @codPartener   End \r\n   else \r\n      if @codPartener is null \r\n" +
+                    "        \tselect * from parteneri where atribute like '%'+@atribute+'%' \r\n      else \r\n" +
+                    "         select * from parteneri where codPartener = @codPartener and atribute like '%'+@atribute+'%'\r\n End");
+            var cmd = utilDB.createSProcCommand("getParteneri");
+            cmd.Parameters.AddWithValue("@atribute", "constructii");
+            var dt = new DataTable();
+            utilDB.FillDataTable("getParteneri", dt, cmd);
+            Assert.Equal(new[] { 1, 3 }, dt.Select("", "codPartener").Select(r => Convert.ToInt32(r["codPartener"])).ToArray());
+            cmd.Parameters.AddWithValue("@codPartener", 3);
+            var dt2 = new DataTable();
+            utilDB.FillDataTable("getParteneri", dt2, cmd);
+            Assert.Equal("Constructii Vest", Assert.Single(dt2.Select())["atribute"]);
 
-                Exec(c, "CREATE PROCEDURE numarParteneri @atribute varchar(255), @numar int OUTPUT AS\r\n" +
-                        "BEGIN\r\n SELECT @numar = COUNT(*) FROM Parteneri WHERE atribute LIKE @atribute + '%'\r\n IF @numar = 0 RETURN 1\r\n RETURN 5\r\nEND");
-                var np = new SqlCommand("numarParteneri", c) { CommandType = CommandType.StoredProcedure };
-                np.Parameters.AddWithValue("@atribute", "constructii");
-                var numar = np.Parameters.Add("@numar", SqlDbType.Int); numar.Direction = ParameterDirection.Output;
-                var rv = np.Parameters.Add("@RETURN_VALUE", SqlDbType.Int); rv.Direction = ParameterDirection.ReturnValue;
-                np.ExecuteNonQuery();
-                Assert.Equal(2, numar.Value);
-                Assert.Equal(5, rv.Value);
+            utilDB.executeNonQuery("CREATE PROCEDURE numarParteneri @atribute varchar(255), @numar int OUTPUT AS\r\n" +
+                    "BEGIN\r\n SELECT @numar = COUNT(*) FROM Parteneri WHERE atribute LIKE @atribute + '%'\r\n IF @numar = 0 RETURN 1\r\n RETURN 5\r\nEND");
+            var np = utilDB.createSProcCommand("numarParteneri");
+            np.Parameters.AddWithValue("@atribute", "constructii");
+            var numar = np.Parameters.Add("@numar", SqlDbType.Int); numar.Direction = ParameterDirection.Output;
+            var rv = np.Parameters.Add("@RETURN_VALUE", SqlDbType.Int); rv.Direction = ParameterDirection.ReturnValue;
+            np.Connection.Open();
+            np.ExecuteNonQuery();
+            np.Connection.Close();
+            Assert.Equal(2, numar.Value);
+            Assert.Equal(5, rv.Value);
 
-                var missing = new SqlCommand("nuExista", c) { CommandType = CommandType.StoredProcedure };
-                Assert.Equal(2812, Assert.Throws<SqlException>(() => missing.ExecuteNonQuery()).Number);
-            }
+            var missing = utilDB.createSProcCommand("nuExista");
+            missing.Connection.Open();
+            Assert.Equal(2812, Assert.Throws<SqlException>(() => missing.ExecuteNonQuery()).Number);
+            missing.Connection.Close();
         }
 
         [Fact]

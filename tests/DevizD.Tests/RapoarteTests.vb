@@ -1,0 +1,247 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports DevizD
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+Imports Microsoft.Win32
+Imports Xunit
+
+''' <summary>
+''' A database on the SQL Server stand-in (stubs/SqlServer, started here on a free port, or the one
+''' listening on SQLSERVER_STANDIN_PORT) with the program's schema (010's Template\ISDP_Full.sql)
+''' and one estimate: investment 10, object 11, estimate structure 12 (deviz 100) with two articles
+''' of one resource each. The program reaches it through its own settings in the registry; the
+''' values that stood there before are put back at the end.
+''' </summary>
+Public Class RapoarteFixture
+    Implements IDisposable
+
+    Private Const caleRegistru As String = "Software\GarneTo\ISDP\Optiuni de configurare"
+    Private ReadOnly _numeSetari() As String = {"NumeServer", "ServerAuthenticationMode", "ServerUserName", "ServerPassword", "NumeBazaDate"}
+    Private ReadOnly _setariVechi As New Dictionary(Of String, Object)
+    Private _proces As Process
+    Private _folderDate As String
+
+    Public ReadOnly Port As Integer
+    Public ReadOnly NumeBazaDate As String = "Rap_" & Guid.NewGuid.ToString("N").Substring(0, 8)
+
+    Public Sub New()
+        Dim env As String = Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT")
+        If Not String.IsNullOrEmpty(env) Then
+            Port = Integer.Parse(env)
+        Else
+            Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+            Dim dll As String = Path.Combine(radacina, "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll")
+            If Not File.Exists(dll) Then Throw New FileNotFoundException("Build the stand-in first: dotnet build stubs/SqlServer", dll)
+            Dim l As New TcpListener(IPAddress.Loopback, 0)
+            l.Start()
+            Port = CType(l.LocalEndpoint, IPEndPoint).Port
+            l.Stop()
+            _folderDate = Path.Combine(Path.GetTempPath(), "sqlstandin-rap-" & Guid.NewGuid.ToString("N"))
+            Dim psi As New ProcessStartInfo("dotnet", """" & dll & """ " & Port & " """ & _folderDate & """")
+            psi.UseShellExecute = False
+            psi.RedirectStandardOutput = True
+            psi.RedirectStandardError = True
+            psi.CreateNoWindow = True
+            _proces = Process.Start(psi)
+            _proces.BeginOutputReadLine()
+            _proces.BeginErrorReadLine()
+            Dim pornit As Boolean = False
+            For i As Integer = 1 To 200
+                Try
+                    Using c As New TcpClient
+                        c.Connect(IPAddress.Loopback, Port)
+                    End Using
+                    pornit = True
+                    Exit For
+                Catch ex As SocketException
+                    Threading.Thread.Sleep(100)
+                End Try
+            Next
+            If Not pornit Then Throw New InvalidOperationException("The stand-in did not start on port " & Port)
+        End If
+
+        Try
+            pregateste()
+        Catch
+            Dispose()
+            Throw
+        End Try
+    End Sub
+
+    Private Sub pregateste()
+        Using c As New SqlConnection(sirConectare("master"))
+            c.Open()
+            Call New SqlCommand("CREATE DATABASE [" & NumeBazaDate & "]", c).ExecuteNonQuery()
+        End Using
+        Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+        Dim script As String = File.ReadAllText(Path.Combine(radacina, "010_DevizD", "src", "Template", "ISDP_Full.sql"))
+        For Each lot As String In Text.RegularExpressions.Regex.Split(script, "^GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
+            If lot.Trim.Length > 0 AndAlso lot.Contains("CREATE") Then Executa(lot)
+        Next
+        Executa("INSERT INTO Versiune (Versiune) VALUES ('485')")
+        ' Columns the upgrade steps add to the template's tables.
+        Executa("ALTER TABLE Structura ADD CalculRotunjit bit, P91 bit, TVA float, WBS nvarchar(max), Beneficiar nvarchar(max), Faza nvarchar(max), nrPlansa nvarchar(max), nrProiect nvarchar(max), titluPlansa nvarchar(max), titluProiect nvarchar(max), TIP_WBS nvarchar(max), WBS_Obiect nvarchar(max), WBS_Deviz nvarchar(max), codCategorieLucrari bigint, CategorieLucrari nvarchar(max), codCPV bigint, CPV nvarchar(max)")
+        Executa("ALTER TABLE GrupResursa ADD GreutateMateriale_Explicitat float, GreutateMateriale_Reteta float, GreutateSantier float, GreutateSantier_Explicitat float, GreutateSantier_Reteta float, IndexSantier float, NotaSubsol nvarchar(max), NumarPuncte float, ObservatiiInterne nvarchar(max), OreManopera_Explicitat float, OreManopera_Reteta float, OreUtilaj_Explicitat float, OreUtilaj_Reteta float, PretUnitarManopera_Explicitat float, PretUnitarManopera_Reteta float, PretUnitarMateriale_Explicitat float, PretUnitarMateriale_Reteta float, PretUnitarTransport_Explicitat float, PretUnitarTransport_Reteta float, PretUnitarTransportFraht float, PretUnitarTransportFraht_Explicitat float, PretUnitarTransportFraht_Reteta float, PretUnitarTransportResursa float, PretUnitarTransportResursa_Explicitat float, PretUnitarTransportResursa_Reteta float, PretUnitarTransportSantier float, PretUnitarTransportSantier_Explicitat float, PretUnitarTransportSantier_Reteta float, PretUnitarTransportSantierGrupResursa float, PretUnitarUtilaj_Explicitat float, PretUnitarUtilaj_Reteta float, sirCalcul nvarchar(max), ValoarePunct float")
+        Executa("ALTER TABLE GrupResursaParinti ADD Expandat bit, InaltimeLinie float, InaltimeLinieSirCalcul float, Pondere float")
+        Executa("ALTER TABLE Link_Deviz_GrupResursa ADD Expandat bit, InaltimeLinie float, InaltimeLinieSirCalcul float, PastreazaPozitia bit, Pondere float, Poz_SF nvarchar(max)")
+        Executa("ALTER TABLE Link_GrupResursa_Resursa ADD InaltimeLinie float, Pondere float")
+        Executa("ALTER TABLE Recapitulatie ADD TotalIndiciGreutateMaterial_4 float, TotalIndiciGreutateMaterial_5 float, TotalIndiciManopera_4 float, TotalIndiciManopera_5 float, TotalIndiciMaterial_4 float, TotalIndiciMaterial_5 float, TotalIndiciOreManopera_4 float, TotalIndiciOreManopera_5 float, TotalIndiciTransport_4 float, TotalIndiciTransport_5 float, TotalIndiciUtilaj_4 float, TotalIndiciUtilaj_5 float")
+        Executa("ALTER TABLE Resursa ADD ObservatiiInterne nvarchar(max), PretAuto float, ResursaTransportataSantier bit")
+        Executa("ALTER TABLE OptiuniRap ADD Vizibil bit, TipOptiune varchar(255)")
+        Executa("ALTER TABLE Fisier ADD DescriereAlternativa nvarchar(max)")
+        Executa("CREATE TABLE DependenteSablonOptiuniRaportare (codFisier bigint NOT NULL, codOptiune bigint NOT NULL, codFisierParinte bigint NOT NULL, codOptiuneParinte bigint NOT NULL, TipDependenta int NULL DEFAULT 1, PRIMARY KEY (codFisier, codOptiune, codFisierParinte, codOptiuneParinte))")
+        Executa("DROP TABLE Link_OptiuniRaportare_Structura")
+        Executa("CREATE TABLE Link_OptiuniRaportare_Structura (codFisier bigint NULL, codOptiune bigint NULL, codStructura bigint NULL, Valoare varchar(max) NULL, Pozitie bigint NULL)")
+        adaugaOptiuniRaportare()
+
+        ' Investment, object, and the estimate under it (lei, euro at 5).
+        Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, CursEuro, Data, Moneda) VALUES (10, 0, 100, 1, 'Scoala', 'INV', 5, '2024-03-01', 'lei')")
+        Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, CursEuro, Data, Moneda) VALUES (11, 10, 101, 1, 'Corp A', 'OB1', 5, '2024-03-01', 'lei')")
+        Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, CursEuro, Data, Moneda) VALUES (12, 11, 1001, 1, 'Fundatii', 'D1', 5, '2024-03-01', 'lei')")
+        Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (100, 12, 'Fundatii', 5, 'lei', '2024-03-01')")
+        ' Two articles: 10 m3 of concrete and 4 t of reinforcement, each made of one material.
+        Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, DenumireAlternativa, UM, Tip, PretUnitarMateriale, PretUnitarManopera, PretUnitarUtilaj, PretUnitarTransport, ProcentMaterialMarunt) VALUES (100, 501, 1, 1, 'CA01A1', 'Beton turnat', 'Beton turnat', 'mc', 'A', 300, 0, 0, 0, 0)")
+        Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, DenumireAlternativa, UM, Tip, PretUnitarMateriale, PretUnitarManopera, PretUnitarUtilaj, PretUnitarTransport, ProcentMaterialMarunt) VALUES (100, 502, 2, 1, 'CZ01A1', 'Armatura', 'Armatura', 't', 'A', 4000, 0, 0, 0, 0)")
+        Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (100, 501, 1, 1, 10)")
+        Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (100, 502, 2, 2, 4)")
+        Executa("INSERT INTO Resursa (codDeviz, codResursa, Simbol, denumire, DenumireAlternativa, UM, pret, Moneda, tip, Greutate) VALUES (100, 9001, '2600001', 'Beton C16/20', 'Beton C16/20', 'mc', 300, 'lei', 1, 2400)")
+        Executa("INSERT INTO Resursa (codDeviz, codResursa, Simbol, denumire, DenumireAlternativa, UM, pret, Moneda, tip, Greutate) VALUES (100, 9002, '3800002', 'Otel beton', 'Otel beton', 't', 4000, 'lei', 1, 1000)")
+        Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, PozitieInDeviz, codResursa, PozitieInArticol, Cantitate, Sursa, R) VALUES (100, 501, 1, 9001, 1, 1, 'M', 'M')")
+        Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, PozitieInDeviz, codResursa, PozitieInArticol, Cantitate, Sursa, R) VALUES (100, 502, 2, 9002, 1, 1, 'M', 'M')")
+
+        ' The program's settings, as the start command writes them.
+        Dim cheie As RegistryKey = Registry.CurrentUser.CreateSubKey(caleRegistru)
+        For Each nume As String In _numeSetari
+            _setariVechi(nume) = cheie.GetValue(nume)
+        Next
+        cheie.Close()
+        clsFormatareCheckBox.regKey_DevizD_Value("", "NumeServer") = "127.0.0.1," & Port
+        clsFormatareCheckBox.regKey_DevizD_Value("", "ServerAuthenticationMode") = 1
+        clsFormatareCheckBox.regKey_DevizD_Value("", "ServerUserName") = "sa"
+        clsFormatareCheckBox.regKey_DevizD_Value("", "ServerPassword") = "x"
+        clsFormatareCheckBox.regKey_DevizD_Value("", "NumeBazaDate") = NumeBazaDate
+        utilDB.caleServer(False).ToString()
+        If utilDB.denumireBazaDate <> NumeBazaDate Then Throw New InvalidOperationException("utilDB does not reach " & NumeBazaDate)
+    End Sub
+
+    ''' <summary>
+    ''' The report options as an installation holds them: one option (OptiuniRap) a column of the
+    ''' options row, set on the investment for form F3 (file 5): portrait, lei, two decimals, colours
+    ''' 0, every flag off.
+    ''' </summary>
+    Private Sub adaugaOptiuniRaportare()
+        Dim valori As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+            {"Orientare_Tip", "Portret"}, {"Moneda_Tip", "lei"}, {"Font_Tip", "Arial"}, {"Font_Size", "8"},
+            {"Recapitulatie_Tip", "Distinct"}, {"Valori_afisate_Tip", "unitare"}, {"Sortare_resurse_Camp", "Denumire"},
+            {"Sortare_resurse_Orientare", "Crescator"}}
+        Dim cod As Integer = 0
+        For Each col As DataColumn In New DSRapoarte().OptiuniRaportare.Columns
+            Dim tip As Integer
+            Dim valoare As String
+            Select Case Type.GetTypeCode(col.DataType)
+                Case TypeCode.Boolean
+                    tip = 3 : valoare = "False"
+                Case TypeCode.Int16, TypeCode.Int32, TypeCode.Int64
+                    tip = 0 : valoare = If(col.ColumnName.StartsWith("Numar_zecimale"), "2", "0")
+                Case TypeCode.Decimal, TypeCode.Double, TypeCode.Single
+                    tip = 1 : valoare = "0"
+                Case TypeCode.String
+                    tip = 2 : valoare = If(col.ColumnName.StartsWith("Culoare"), "0", "")
+                Case Else
+                    Continue For
+            End Select
+            If valori.ContainsKey(col.ColumnName) Then valoare = valori(col.ColumnName)
+            cod += 1
+            Executa("INSERT INTO OptiuniRap (codOptiune, CorespondentLinie, Denumire, Optiune, Pozitie, tip) VALUES (" & cod & ", '" & col.ColumnName & "', '" & col.ColumnName & "', 'Afisare', " & cod & ", '" & tip & "')")
+            Executa("INSERT INTO SablonOptiuniRaportare (codFisier, codOptiune) VALUES (5, " & cod & ")")
+            Executa("INSERT INTO Link_OptiuniRaportare_Structura (codFisier, codOptiune, codStructura, Valoare, Pozitie) VALUES (5, " & cod & ", 10, '" & valoare & "', " & cod & ")")
+        Next
+        Executa("INSERT INTO Fisier (codFisier, Denumire, Extensie, DescriereAlternativa) VALUES (5, 'C5', '.rpt', 'Lista cuprinzand cantitatile de lucrari')")
+        Executa("INSERT INTO CursEuro (CursEuro, Data) VALUES (5, '2024-01-01')")
+    End Sub
+
+    Private Function sirConectare(ByVal bazaDate As String) As String
+        Return "Data Source=127.0.0.1," & Port & ";Initial Catalog=" & bazaDate & ";User ID=sa;Password=x;Connection TimeOut=30;Pooling=False"
+    End Function
+
+    Public Sub Executa(ByVal sql As String)
+        Using c As New SqlConnection(sirConectare(NumeBazaDate))
+            c.Open()
+            Call New SqlCommand(sql, c).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim cheie As RegistryKey = Registry.CurrentUser.CreateSubKey(caleRegistru)
+        For Each nume As String In _setariVechi.Keys
+            If _setariVechi(nume) Is Nothing Then
+                cheie.DeleteValue(nume, False)
+            Else
+                cheie.SetValue(nume, _setariVechi(nume))
+            End If
+        Next
+        cheie.Close()
+        If _proces IsNot Nothing Then
+            Try
+                If Not _proces.HasExited Then _proces.Kill()
+                _proces.WaitForExit(5000)
+            Catch
+            End Try
+            Try
+                Directory.Delete(_folderDate, True)
+            Catch
+            End Try
+        End If
+    End Sub
+
+End Class
+
+''' <summary>
+''' The estimate reports as the report folder and the estimate window ask utilsRapoarte.getRaport
+''' for them: the report class for the code, bound to the DSRapoarte it filled from the database.
+''' </summary>
+Public Class RapoarteTests
+    Implements IClassFixture(Of RapoarteFixture)
+
+    Private ReadOnly _db As RapoarteFixture
+
+    Public Sub New(ByVal db As RapoarteFixture)
+        _db = db
+    End Sub
+
+    <Fact>
+    Public Sub F3_DinDeviz_ArticoleleCuValorileLor_SiExportulLeScrie()
+        ' Code 33 is form F3 (getC5 with tipRaportC5.F3) of estimate structure 12.
+        Dim rezultat As utilsRapoarte.RezultatRaport = utilsRapoarte.getRaport(1, 33, 12, 12, True, False, False, "F3.rpt", 1, False, False)
+
+        Assert.IsType(Of crr5)(rezultat.Raport)
+        Dim articole As New List(Of DSRapoarte.tmpCorpDevizRow)
+        For Each r As DSRapoarte.tmpCorpDevizRow In rezultat.DataSource.tmpCorpDeviz.Select("Sursa='A'", "PozitieInDeviz")
+            articole.Add(r)
+        Next
+        Assert.Equal(2, articole.Count)
+        Assert.Equal("CA01A1", articole(0).Simbol)
+        Assert.Equal(10D, CDec(articole(0)("Cantitate")))
+        Assert.Equal(4D, CDec(articole(1)("Cantitate")))
+        Dim total As Decimal = 0
+        For Each r As DSRapoarte.tmpCorpDevizRow In articole
+            total += CDec(r("Cantitate")) * CDec(r("Pret1"))
+        Next
+        Assert.Equal(10D * 300D + 4D * 4000D, total)
+
+        Dim fisier As String = Path.Combine(Path.GetTempPath(), "F3_" & Guid.NewGuid.ToString("N") & ".pdf")
+        Try
+            rezultat.Raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+            Dim text As String = File.ReadAllText(fisier)
+            Assert.Contains("[tmpCorpDeviz]", text)
+            Assert.Contains("CA01A1", text)
+            Assert.Contains("CZ01A1", text)
+        Finally
+            File.Delete(fisier)
+        End Try
+    End Sub
+
+End Class
