@@ -151,13 +151,13 @@ namespace ComparativInvestitii.Tests
         /// </summary>
         void AdaugaDate()
         {
-            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire) VALUES (1, 0, 1724, 1, 'Colectie')");
+            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire) VALUES (1, 0, 1, 1, 'Colectie')");
             Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire) VALUES (2, 1, 1607, 3, 'Comparativ Investitii')");
             Executa("INSERT INTO ComparativInvestitii (codComparativ, codStructura, Denumire, Descriere, Extensie) VALUES (1, 2, 'Comparativ Investitii', 'Comparativ Investitii', '.c')");
             Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Valoare) VALUES (10, 1, 100, 1, 'Scoala A', 1100)");
-            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CheltDirMaterial, Valoare) VALUES (12, 10, 1753, 1, 'Deviz A', 800, 1100)");
+            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CheltDirMaterial, Valoare) VALUES (12, 10, 1001, 1, 'Deviz A', 800, 1100)");
             Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Valoare) VALUES (20, 1, 100, 2, 'Scoala B', 1500)");
-            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CheltDirMaterial, Valoare) VALUES (22, 20, 1753, 1, 'Deviz B', 900, 1500)");
+            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CheltDirMaterial, Valoare) VALUES (22, 20, 1001, 1, 'Deviz B', 900, 1500)");
             Executa("INSERT INTO Deviz (codDeviz, codStructura) VALUES (100, 12)");
             Executa("INSERT INTO Deviz (codDeviz, codStructura) VALUES (200, 22)");
             Articol(100, 1, 1001, "1", "CA01A", "Beton A", 10, 50, 0, 20);
