@@ -306,6 +306,7 @@ Partial Public Class DSDateGrid
                 Private columncodParinte As Global.System.Data.DataColumn
                 Private columnDenumire As Global.System.Data.DataColumn
                 Private columnCuloareFont As Global.System.Data.DataColumn
+                Private columnCursEuro As Global.System.Data.DataColumn
                 Private columnPozitie As Global.System.Data.DataColumn
                 Private columnIsFolder As Global.System.Data.DataColumn
                 Private columnNivel As Global.System.Data.DataColumn
@@ -374,6 +375,14 @@ Partial Public Class DSDateGrid
         Public ReadOnly Property CuloareFontColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnCuloareFont
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property CursEuroColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCursEuro
             End Get
         End Property
         
@@ -481,6 +490,7 @@ Partial Public Class DSDateGrid
             Me.columncodParinte = MyBase.Columns("codParinte")
             Me.columnDenumire = MyBase.Columns("Denumire")
             Me.columnCuloareFont = MyBase.Columns("CuloareFont")
+            Me.columnCursEuro = MyBase.Columns("CursEuro")
             Me.columnPozitie = MyBase.Columns("Pozitie")
             Me.columnIsFolder = MyBase.Columns("IsFolder")
             Me.columnNivel = MyBase.Columns("Nivel")
@@ -498,6 +508,8 @@ Partial Public Class DSDateGrid
             MyBase.Columns.Add(Me.columnDenumire)
             Me.columnCuloareFont = New Global.System.Data.DataColumn("CuloareFont", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCuloareFont)
+            Me.columnCursEuro = New Global.System.Data.DataColumn("CursEuro", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCursEuro)
             Me.columnPozitie = New Global.System.Data.DataColumn("Pozitie", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPozitie)
             Me.columnIsFolder = New Global.System.Data.DataColumn("IsFolder", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
@@ -1078,6 +1090,21 @@ Partial Public Class DSDateGrid
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CursEuro() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.CursEuroColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CursEuro' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.CursEuroColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property Pozitie() As Integer
             Get
                 Try 
@@ -1170,6 +1197,18 @@ Partial Public Class DSDateGrid
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCuloareFontNull()
             Me(Me.tableTreeViewSource.CuloareFontColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsCursEuroNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.CursEuroColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetCursEuroNull()
+            Me(Me.tableTreeViewSource.CursEuroColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
