@@ -105,9 +105,10 @@ GROUP BY Investitie.codStructura, Investitie.Simbol, Investitie.Denumire, Obiect
             Dim lstTipuriMoneda As New List(Of utilCalculDecontDeviz.tipCantitateCalculDecont)
             lstTipuriMoneda.Add(utilCalculDecontDeviz.tipCantitateCalculDecont.Realizat)
             lstTipuriMoneda.Add(utilCalculDecontDeviz.tipCantitateCalculDecont.Total)
-            utilEdDev.SetExpressionsCorpDeviz(True, dtDez, moneda:="lei", cursValutar:=1, tipvaluta:="NULL", _
-                        afisSintetica:=True, individualCont:=True, cumulCont:=True, afisareMoneda:=lstTipuriMoneda, _
-                        toateValutele:=False, suprScadente:=False, areDescriere:=True, viewRealizat:=0)
+            utilEdDev.SetExpressionsCorpDeviz(True, dtDez, monedaConversie:="lei", RaportConversie:=1, NULLValue:="NULL", _
+                        afisPozSCC:=True, afisPozReteta:=True, afisPozListe:=True, coloanaCantitateCuSporDecont:=lstTipuriMoneda, _
+                        CalculRotunjit:=False, CalculRotunjitNC:=False, setExpresieRest:=True, numarZecimaleCantitate:=0, _
+                        numarZecimalePretUnitar:=0, numarZecimalePretTotal:=0)
 
             ' Clone also copies the column expressions. Clearing them makes the copy hold plain
             ' values, so ImportRow stores the computed amounts and the XML carries values rather
@@ -149,9 +150,9 @@ GROUP BY Investitie.codStructura, Investitie.Simbol, Investitie.Denumire, Obiect
         Catch ex As System.Exception
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Export intrerupt..."))
             GarneTo.ErrorReporting.MessageBoxEroare.Show(MessageBoxButtons.OK, _
-                 b_LogareAutomataEroare:=True, bShowMsg:=True, _
-                 msg:="Export esuat!", msgInfoAditional:="Export esuat! Luati legatura cu serviciul tehnic GarneTo!", _
-                 MyException:=ex)
+                 detailsButton:=True, copyButton:=True, _
+                 caption:="Export esuat!", ErrorMessage:="Export esuat! Luati legatura cu serviciul tehnic GarneTo!", _
+                 ex:=ex)
         Finally
             If okImportate Then MessageBox.Show("Exportul deconturilor catre CPM s-a realizat cu succes!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try

@@ -110,7 +110,7 @@ Public Class ExportPrimavera
         ' "0457" and tables EP1_0457 to EP6_0457. Codes shorter than four characters make
         ' Substring throw.
         Dim s As String = cInv.ToString.Substring(cInv.ToString.Length - 4, 4)
-        Dim cnn As OleDbConnection = New OleDbConnection(GarneTo.Utilitare.utilDB.get_dBaseConnectionStringOLEDB(cale))
+        Dim cnn As OleDbConnection = New OleDbConnection(GarneTo.Utilitare.utilDB.dBaseConnectionStringOLEDB(cale))
         Dim sqlToExec As String = "CREATE TABLE EP1_" + s + " (CODIN char(10),DENIN char(100),VALC numeric,DATOF DateTime,BENEF char(100))"
         GarneTo.Utilitare.utilDB.dBaseExecuteNonQuery(sqlToExec, cnn)
         sqlToExec = "CREATE TABLE EP2_" + s + " (CODOB char(10),DENOB char(100),VALC numeric)"
@@ -131,7 +131,7 @@ Public Class ExportPrimavera
             Return False
         End If
 
-        Dim connString As String = utilDB.get_dBaseConnectionStringOLEDB(_calePrimavera)
+        Dim connString As String = utilDB.dBaseConnectionStringOLEDB(_calePrimavera)
 
         Dim dBaseCnn As OleDbConnection = New OleDbConnection(connString)
 
@@ -144,7 +144,7 @@ Public Class ExportPrimavera
         ' OleDb binds parameters by position, so each table's Add calls must stay in the column
         ' order of its insert text. The last argument is the source column, which is how Update
         ' reads each row's value.
-        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP1.get_sqsAddCommand(s), dBaseCnn)
+        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP1.sqsAddCommand(s), dBaseCnn)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP1.CODINColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP1.CODINColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP1.DENINColumn.ColumnName, OleDbType.Char, 100, Me.dsExportPrimav.EP1.DENINColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP1.VALCColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP1.VALCColumn.ColumnName)
@@ -153,13 +153,13 @@ Public Class ExportPrimavera
         adp1.InsertCommand = oleDbInsertCommand
 
         'addComm2
-        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP2.get_sqsAddCommand(s), dBaseCnn)
+        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP2.sqsAddCommand(s), dBaseCnn)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP2.CODOBColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP2.CODOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP2.DENOBColumn.ColumnName, OleDbType.Char, 50, Me.dsExportPrimav.EP2.DENOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP2.VALCColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP2.VALCColumn.ColumnName)
         adp2.InsertCommand = oleDbInsertCommand
         'addComm3
-        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP3.get_sqsAddCommand(s), dBaseCnn)
+        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP3.sqsAddCommand(s), dBaseCnn)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.CODOBColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP3.CODOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.NRDEVColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP3.NRDEVColumn.ColumnName)
 
@@ -169,7 +169,7 @@ Public Class ExportPrimavera
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.P_PROFITColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP3.P_PROFITColumn.ColumnName)
         adp3.InsertCommand = oleDbInsertCommand
         'addComm4
-        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP4.get_sqsAddCommand(s), dBaseCnn)
+        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP4.sqsAddCommand(s), dBaseCnn)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.CODOBColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP4.CODOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.NRDEVColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP4.NRDEVColumn.ColumnName)
 
@@ -184,7 +184,7 @@ Public Class ExportPrimavera
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.COST_TOTColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP4.COST_TOTColumn.ColumnName)
         adp4.InsertCommand = oleDbInsertCommand
         'addComm5
-        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP5.get_sqsAddCommand(s), dBaseCnn)
+        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP5.sqsAddCommand(s), dBaseCnn)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.CODOBColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP5.CODOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.NRDEVColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP5.NRDEVColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.IDColumn.ColumnName, OleDbType.Char, 3, Me.dsExportPrimav.EP5.IDColumn.ColumnName)
@@ -199,7 +199,7 @@ Public Class ExportPrimavera
 
 
         'addComm6
-        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP6.get_sqsAddCommand(s), dBaseCnn)
+        oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP6.sqsAddCommand(s), dBaseCnn)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP6.TIPREColumn.ColumnName, OleDbType.Char, 1, Me.dsExportPrimav.EP6.TIPREColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP6.CODREColumn.ColumnName, OleDbType.Char, 20, Me.dsExportPrimav.EP6.CODREColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP6.DESCRColumn.ColumnName, OleDbType.Char, 60, Me.dsExportPrimav.EP6.DESCRColumn.ColumnName)
@@ -213,24 +213,24 @@ Public Class ExportPrimavera
 
         ' One adapter is reused for all six loads by changing only its CommandText.
         Dim sdaEpX As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter("", utilDB.dataBaseConnectionString)
-        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP1.get_sqsSelectFill(codInvestitie)
+        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP1.sqsSelectFill(codInvestitie)
         sdaEpX.Fill(dsExportPrimav.EP1)
         bgw.ReportProgress(1, New GarneTo.Utilitare.Class_Param_Progress(12, 1, "EP1..."))
 
-        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP2.get_sqsSelectFill(codInvestitie)
+        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP2.sqsSelectFill(codInvestitie)
         sdaEpX.Fill(dsExportPrimav.EP2)
         bgw.ReportProgress(1, New GarneTo.Utilitare.Class_Param_Progress(12, 2, "EP2..."))
 
-        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP3.get_sqsSelectFill(codInvestitie)
+        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP3.sqsSelectFill(codInvestitie)
         sdaEpX.Fill(dsExportPrimav.EP3)
         bgw.ReportProgress(1, New GarneTo.Utilitare.Class_Param_Progress(12, 3, "EP3..."))
 
         ' The user's answer picks which EP4 query is used; True spreads the estimate surcharge
         ' over the items. The question appears after EP1 to EP3 are already loaded.
         If System.Windows.Forms.MessageBox.Show("Se distribuie spor deviz pe articol (in EP4 si EP5)?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-            sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP4.get_sqsSelectFill(codInvestitie, True)
+            sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP4.sqsSelectFill(codInvestitie, True)
         Else
-            sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP4.get_sqsSelectFill(codInvestitie, False)
+            sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP4.sqsSelectFill(codInvestitie, False)
         End If      '' True-> daca doresc spor la valoare fara denumiri
         sdaEpX.Fill(dsExportPrimav.EP4)
         For Each c As dsExportPrimavera.EP4Row In dsExportPrimav.EP4.Select
@@ -245,7 +245,7 @@ Public Class ExportPrimavera
 
         bgw.ReportProgress(1, New GarneTo.Utilitare.Class_Param_Progress(12, 4, "EP4..."))
 
-        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP5.get_sqsSelectFill(codInvestitie)
+        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP5.sqsSelectFill(codInvestitie)
         sdaEpX.Fill(dsExportPrimav.EP5)
 
         ' CODART is copied from each EP4 row to the EP5 rows with the same CODOB, NRDEV and ID.
@@ -282,7 +282,7 @@ Public Class ExportPrimavera
         Next
 
         bgw.ReportProgress(1, New GarneTo.Utilitare.Class_Param_Progress(12, 5, "EP5..."))
-        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP6.get_sqsSelectFill(codInvestitie)
+        sdaEpX.SelectCommand.CommandText = ExportInPrimavera.EP6.sqsSelectFill(codInvestitie)
         ' Constraints are turned off before loading EP6 and are not turned back on for the rest of
         ' the export.
         Me.dsExportPrimav.EnforceConstraints = False

@@ -62,11 +62,11 @@ Partial Public Class FrmSelectDB
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        FormateazaDataGridViewExport(dgvDB)
+        SetariFormatare.FormateazaDataGridViewExport(dgvDB)
         Me.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
-        FormateazaToolStrip(Me.ToolStrip1)
-        FormateazaToolStrip(Me.ToolStrip2)
-        FormateazaDataGridViewExport(dgvImportWinDoc)
+        SetariFormatare.FormateazaToolStrip(Me.ToolStrip1)
+        SetariFormatare.FormateazaToolStrip(Me.ToolStrip2)
+        SetariFormatare.FormateazaDataGridViewExport(dgvImportWinDoc)
         ' CR LF splits the button caption over two lines.
         btnSQLServer.Text = "SQL" & (Chr(13) + Chr(10)) & "Server"
         tsbtnUtilizatoriSQL.Text = "Utilizatori" & (Chr(13) + Chr(10)) & "SQL"
@@ -164,7 +164,7 @@ Partial Public Class FrmSelectDB
                     passwordDecriptare = SerieLicentaUSB
                 End If
                 dsCertificat1.Clear()
-                dsCertificat1 = ClsArhivaP.ReturnDatasetContinutXML(Application.StartupPath & "\Certificate\" & "Certificat" & serieLicentaDecriptare & ".dc", ClsCriptareC.get_arhivaCertificatDC(passwordDecriptare))
+                dsCertificat1 = ClsArhivaP.ReturnDatasetContinutXML(Application.StartupPath & "\Certificate\" & "Certificat" & serieLicentaDecriptare & ".dc", ClsCriptareC.arhivaCertificatDC(passwordDecriptare))
             Catch Exp As Exception
                 MessageBox.Show("Incarcare certificat esuat: " & Exp.ToString())
                 Return False

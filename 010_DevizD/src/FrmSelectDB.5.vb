@@ -7,12 +7,6 @@ Imports Ionic.Zip
 Partial Public Class FrmSelectDB
     Inherits System.Windows.Forms.Form
 
-    Private Enum enum_adaugareBaza
-        noua
-        aleasa
-        exemplu
-        ISCP
-    End Enum
     ''' <summary>
     ''' Adds a database of the given kind. Every path either attaches a copy of a .mdf/_log.LDF pair
     ''' or restores a backup, then refreshes the list.
@@ -31,7 +25,7 @@ Partial Public Class FrmSelectDB
                     Dim numeBazaTemp As String = fi.Name.Substring(0, fi.Name.LastIndexOf(fi.Extension))
                     Dim folderGarnetoDate As String = (GarneTo.FormatareControale.clsFormatareCombo.getFolderParinteBazeDeDate(GarneTo.FormatareControale.clsDrepturiAplicatie.drepturiAplicatie.Demo) & "GarneTo-Date\SQLServer")
 
-                    Dim cnnServer As New SqlConnection(Utilitare.utilDB.get_serverConnectionString("", 60))
+                    Dim cnnServer As New SqlConnection(Utilitare.utilDB.serverConnectionString("", 60))
                     Dim adpt As New SqlDataAdapter("", cnnServer)
                     adpt.SelectCommand.CommandText = "sp_databases"
                     Dim dt As New DataTable
@@ -84,7 +78,7 @@ Partial Public Class FrmSelectDB
                     Finally
                         cnnServer.Close()
                     End Try
-                    Me.fillDBFromServer(Utilitare.utilDB.get_serverConnectionString("", 60), False)
+                    Me.fillDBFromServer(Utilitare.utilDB.serverConnectionString("", 60), False)
                     ' A backup is restored by AdaugareBazaNouaDinBak and never reaches the attach
                     ' code below.
                     Exit Sub
@@ -152,7 +146,7 @@ Partial Public Class FrmSelectDB
         If Not String.IsNullOrEmpty(denumireBD) AndAlso Not String.IsNullOrEmpty(cale) Then
 
             Dim dtBaze As New DataTable
-            Dim cnn As New SqlConnection(GarneTo.Utilitare.utilDB.get_serverConnectionString(Utilitare.utilDB.get_caleServer(False), 60))
+            Dim cnn As New SqlConnection(GarneTo.Utilitare.utilDB.serverConnectionString(Utilitare.utilDB.caleServer(False), 60))
 
             GarneTo.Utilitare.utilDB.fillDBServer(cnn, dtBaze)
             Dim extensie As String
@@ -230,9 +224,9 @@ Partial Public Class FrmSelectDB
                 ' In "-administrare" mode the new database is attached but not made the current
                 ' connection.
                 If frmWinDoc.getParametriiDeschidereAplicatie <> "-administrare" Then
-                    Me.set_conectareBazaDate(extensie, False, True)
+                    Me.conectareBazaDate(extensie, False) = True
                 End If
-                Me.fillDBFromServer(Utilitare.utilDB.get_serverConnectionString("", 60), False)
+                Me.fillDBFromServer(Utilitare.utilDB.serverConnectionString("", 60), False)
                 Me.Cursor = Cursors.Default
             End If
         End If
@@ -319,7 +313,7 @@ Partial Public Class FrmSelectDB
                 Dim forceRollback As Boolean = False
                 ' SQL Server holds the .mdf and .ldf files open while the database is attached, so
                 ' it is detached before the files are archived.
-                Me.detasareBaza(denumireBD, forceRollback, New SqlConnection(Utilitare.utilDB.get_dataBaseConnectionString("master")))
+                Me.detasareBaza(denumireBD, forceRollback, New SqlConnection(Utilitare.utilDB.dataBaseConnectionString("master")))
                 If dr.FolderValid Then
                     Dim cale As String = dr.CaleFolderDB & dr.NumeFolderGarnetoDate & "\" & dr.NumeFolderSQLServer & "\" & dr.NumeBazaFolder
                     ' Any existing file at the chosen path is removed before archiving.
@@ -336,8 +330,8 @@ Partial Public Class FrmSelectDB
                 ' Detaching removed the database from the server, so the data folder is rescanned
                 ' and its valid databases are attached again, whether or not an archive was
                 ' written.
-                utilDB.AtaseazaLaServerBazeleNeatasateSiValide(New SqlConnection(Utilitare.utilDB.get_serverConnectionString("", 60)), dr.CaleFolderDB & dr.NumeFolderGarnetoDate & "\" & dr.NumeFolderSQLServer, False)
-                Me.fillDBFromServer(Utilitare.utilDB.get_serverConnectionString("", 60), False)
+                utilDB.AtaseazaLaServerBazeleNeatasateSiValide(New SqlConnection(Utilitare.utilDB.serverConnectionString("", 60)), dr.CaleFolderDB & dr.NumeFolderGarnetoDate & "\" & dr.NumeFolderSQLServer, False)
+                Me.fillDBFromServer(Utilitare.utilDB.serverConnectionString("", 60), False)
                 splash.Close()
                 Me.Cursor = Cursors.Default
             End If
@@ -368,7 +362,7 @@ Partial Public Class FrmSelectDB
             atasat = utilDB.AtasarePropriuzisa(cnn, denumireBdComplet, caleMDFNou, caleLDFNou)
         End If
         ' A database that attaches but lacks the expected structure is detached again right away.
-        If atasat AndAlso Not Me.structuraCorecta(New SqlConnection(Utilitare.utilDB.get_dataBaseConnectionString(denumireBdComplet))) Then
+        If atasat AndAlso Not Me.structuraCorecta(New SqlConnection(Utilitare.utilDB.dataBaseConnectionString(denumireBdComplet))) Then
             detasareBaza(denumireBdComplet, False, cnn)
             MessageBox.Show("Baza de date " & denumireBdComplet & " nu este baza de date Garneto!", "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
@@ -377,14 +371,14 @@ Partial Public Class FrmSelectDB
     Private Shared Sub detasareBaza(ByVal numeBD As String, ByVal deblochezToateStructurile As Boolean, ByRef cnn As SqlConnection)
         Dim sqlString As String = "UPDATE    Utilizatori" & vbCrLf & _
                                     "SET              idCalculator = NULL, NumeCalculator = NULL"
-        utilDB.executeNonQuery(sqlString, New SqlConnection(utilDB.get_dataBaseConnectionString(numeBD)))
+        utilDB.executeNonQuery(sqlString, New SqlConnection(utilDB.dataBaseConnectionString(numeBD)))
         ' When set, every structure link is deleted except those for structures 50, 51 and 52.
         If deblochezToateStructurile Then
             sqlString = "DELETE FROM Link_Structura_Utilizatori" & vbCrLf & _
                          "WHERE     (NOT (codStructura IN (50, 51, 52)));" & vbCrLf & vbCrLf & _
                          "DELETE FROM Link_Structura_GrupuriSecuritate" & vbCrLf & _
                          "WHERE     (NOT (codStructura IN (50, 51, 52)))"
-            utilDB.executeNonQuery(sqlString, New SqlConnection(utilDB.get_dataBaseConnectionString(numeBD)))
+            utilDB.executeNonQuery(sqlString, New SqlConnection(utilDB.dataBaseConnectionString(numeBD)))
         End If
         ' Quotes in the name are doubled so it stays one T-SQL string literal.
         sqlString = "sp_detach_db '" & Replace(numeBD, "'", "''") & "'"
@@ -413,8 +407,8 @@ Partial Public Class FrmSelectDB
             f.Denumire = dr.Descriere
             If f.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim sqlString As String = "UPDATE Versiune SET Descriere='" & utilDB.OptimizareStrForSql(f.Denumire, True) & "'"
-                utilDB.executeNonQuery(sqlString, New SqlConnection(utilDB.get_dataBaseConnectionString(dr.Denumire)))
-                Me.fillDBFromServer(Utilitare.utilDB.get_serverConnectionString("", 60), False)
+                utilDB.executeNonQuery(sqlString, New SqlConnection(utilDB.dataBaseConnectionString(dr.Denumire)))
+                Me.fillDBFromServer(Utilitare.utilDB.serverConnectionString("", 60), False)
             End If
         End If
     End Sub
@@ -435,7 +429,7 @@ Partial Public Class FrmSelectDB
                 End If
                 Dim denumireBDOriginala As String = dr.Denumire
                 Dim forceRollback As Boolean = False
-                Me.detasareBaza(denumireBDOriginala, forceRollback, New SqlConnection(Utilitare.utilDB.get_dataBaseConnectionString("master")))
+                Me.detasareBaza(denumireBDOriginala, forceRollback, New SqlConnection(Utilitare.utilDB.dataBaseConnectionString("master")))
                 ' The folder is renamed first, so the files inside keep the old name until the two
                 ' MoveTo calls.
                 IO.Directory.Move(cale & "\" & dr.Denumire, cale & "\" & numeNou)
@@ -447,7 +441,7 @@ Partial Public Class FrmSelectDB
                 FLDF.MoveTo(path)
 
                 FMDF.MoveTo(pathldf)
-                Me.atasareBaza(New SqlConnection(Utilitare.utilDB.get_serverConnectionString("", 60)), numeNou, path, pathldf)
+                Me.atasareBaza(New SqlConnection(Utilitare.utilDB.serverConnectionString("", 60)), numeNou, path, pathldf)
                 denumireBDOriginala = dr.Denumire
                 If conectat Then
 
@@ -460,7 +454,7 @@ Partial Public Class FrmSelectDB
                     proc.WaitForExit()
                     retValue = True
                 End If
-                Me.fillDBFromServer(Utilitare.utilDB.get_serverConnectionString("", 60), False)
+                Me.fillDBFromServer(Utilitare.utilDB.serverConnectionString("", 60), False)
                 splash.Close()
             End If
         Else
@@ -481,7 +475,7 @@ Partial Public Class FrmSelectDB
                 ' An empty name means no copy was made, and the list is left as it was.
                 Dim denumireBdCopiata As String = CopiereBD.Copiaza(dr.Denumire, codInvestitii)
                 If Not String.IsNullOrEmpty(denumireBdCopiata) Then
-                    Me.fillDBFromServer(Utilitare.utilDB.get_serverConnectionString("", 60), False)
+                    Me.fillDBFromServer(Utilitare.utilDB.serverConnectionString("", 60), False)
                     MessageBox.Show("Copiere terminata cu succes", "Informatie", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
                 Me.Cursor = Cursors.Default

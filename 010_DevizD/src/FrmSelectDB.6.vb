@@ -42,7 +42,7 @@ Partial Public Class FrmSelectDB
                     OKProces = False
                 End If
 
-                Dim ScServerConnection As String = GarneTo.Utilitare.utilDB.get_serverConnectionString(GarneTo.Utilitare.utilDB.get_caleServer(False), 60)
+                Dim ScServerConnection As String = GarneTo.Utilitare.utilDB.serverConnectionString(GarneTo.Utilitare.utilDB.caleServer(False), 60)
 
                 Dim cpSer As SqlConnection = New SqlConnection(ScServerConnection)
 
@@ -116,11 +116,11 @@ Partial Public Class FrmSelectDB
         ' Attaching runs before the fill, so newly attached databases appear in the refreshed
         ' list.
         AtasareBazeNeatasateSiValide(False)
-        fillDBFromServer(utilDB.get_serverConnectionString("", 60), False)
+        fillDBFromServer(utilDB.serverConnectionString("", 60), False)
     End Sub
 
     Private Sub AtasareBazeNeatasateSiValide(ByVal TrateazaInternEroriAtasare As Boolean)
-        Dim cpSer As SqlConnection = New SqlConnection(GarneTo.Utilitare.utilDB.get_serverConnectionString("", 60))
+        Dim cpSer As SqlConnection = New SqlConnection(GarneTo.Utilitare.utilDB.serverConnectionString("", 60))
 
         Dim caleFolderBazeDeDate As String = "" ' valoare care va fi gasita pentru a fi trimisa la procedura de atasare a bazelor de date
 
@@ -149,7 +149,7 @@ Partial Public Class FrmSelectDB
 
         Try
 
-            Dim scConn As String = GarneTo.Utilitare.utilDB.get_serverConnectionString(GarneTo.Utilitare.utilDB.get_caleServer(False), 60)
+            Dim scConn As String = GarneTo.Utilitare.utilDB.serverConnectionString(GarneTo.Utilitare.utilDB.caleServer(False), 60)
             ' An empty connection string means there is no server. The merged toolbar is removed
             ' and the panel is disabled.
             If scConn = "" Then
@@ -235,7 +235,7 @@ Partial Public Class FrmSelectDB
             ' A backup cannot be connected, so clicking its checkbox does nothing. Otherwise the
             ' click inverts Conectat.
             If j = Me.ConectatDataGridViewCheckBoxColumn.Index AndAlso Not myRow.Salvare Then
-                set_conectareDB(myRow.codDB, False, Not myRow.Conectat)
+                conectareDB(myRow.codDB, False) = Not myRow.Conectat
             End If
         End If
     End Sub
@@ -303,7 +303,7 @@ Partial Public Class FrmSelectDB
                 ' The extra settings run only when the stored structure version equals "493", the
                 ' same value shown on the version label.
                 Dim srtStr_Verifica_Version As String = "SELECT VersiuneStructura FROM Versiune"
-                Dim cnStr As New SqlConnection(utilDB.get_dataBaseConnectionString(.Denumire))
+                Dim cnStr As New SqlConnection(utilDB.dataBaseConnectionString(.Denumire))
                 Dim strVersiuneDB As String = utilDB.executeScalar(srtStr_Verifica_Version, cnStr).ToString()
                 If strVersiuneDB = "493" Then
                     SetareSablonOptiuniRaportareXML(.Denumire)
@@ -314,14 +314,14 @@ Partial Public Class FrmSelectDB
             End With
         Next
 
-        fillDBFromServer(utilDB.get_serverConnectionString("", 60), False)
+        fillDBFromServer(utilDB.serverConnectionString("", 60), False)
         MessageBox.Show("Compactare terminata cu succes!", "Informatie", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.Cursor = Windows.Forms.Cursors.Default
     End Sub
 
 
     Private Sub AdaugareSituatiiPlataLipsaPentruDeconturi(ByVal DenumireDB As String)
-        Dim _cnSrc As SqlConnection = New SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB))
+        Dim _cnSrc As SqlConnection = New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB))
         _cnSrc.Open()
 
         Dim _cmSrc As SqlCommand = New SqlCommand("", _cnSrc)
@@ -336,7 +336,7 @@ Partial Public Class FrmSelectDB
     ''' This counts the structures whose codParinte is -666, shown in the compaction options dialog.
     ''' </summary>
     Private Function getNrStructuriMinus666(ByVal DenumireDB As String) As Integer
-        Dim SqlConnection As SqlConnection = New SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(DenumireDB, 100))
+        Dim SqlConnection As SqlConnection = New SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(DenumireDB, 100))
         Dim rezultat As Integer
         Dim scalarString As String = "SELECT COUNT(codStructura) FROM Structura WHERE codParinte=-666 "
         rezultat = GarneTo.Utilitare.Optim.getIntegerValue(GarneTo.Utilitare.utilDB.executeScalar(scalarString, SqlConnection))
@@ -344,7 +344,7 @@ Partial Public Class FrmSelectDB
     End Function
 
     Private Function getNrStructuriMinus10000(ByVal DenumireDB As String) As Integer
-        Dim SqlConnection As SqlConnection = New SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(DenumireDB, 100))
+        Dim SqlConnection As SqlConnection = New SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(DenumireDB, 100))
         Dim rezultat As Integer
         Dim scalarString As String = "SELECT COUNT(codStructura) FROM Structura WHERE codParinte=-10000 "
         rezultat = GarneTo.Utilitare.Optim.getIntegerValue(GarneTo.Utilitare.utilDB.executeScalar(scalarString, SqlConnection))
@@ -393,7 +393,7 @@ Partial Public Class FrmSelectDB
     ''' removed.
     ''' </summary>
     Private Function stergereColectii666_local(ByVal DenumireDB As String) As Integer
-        Dim ScCol As SqlConnection = New SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(DenumireDB, 200))
+        Dim ScCol As SqlConnection = New SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(DenumireDB, 200))
         Dim CodStructura As Long
         Dim strSel As String = "SELECT codStructura,codParinte FROM Structura WHERE codParinte=-666 AND Nivel<" & (100)
         Dim dtColectii10k As DataTable = New DataTable("Structura")

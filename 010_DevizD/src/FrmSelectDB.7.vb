@@ -12,7 +12,7 @@ Partial Public Class FrmSelectDB
     ''' transaction, and within it the work is committed every fifth deviz.
     ''' </summary>
     Private Function stergereInvestitii666_local(ByVal DenumireDB As String) As Integer
-        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(DenumireDB, 200))
+        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(DenumireDB, 200))
         Dim daStructura As SqlClient.SqlDataAdapter
         Dim codInvestitieDeSters As Long
         Dim txtSelect As String
@@ -229,7 +229,7 @@ Partial Public Class FrmSelectDB
     ''' transaction per row. Resources and links are looked up through the row's direct children.
     ''' </summary>
     Private Function stergereObiecte666(ByVal DenumireDB As String) As Integer
-        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(DenumireDB, 200))
+        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(DenumireDB, 200))
         Dim daStructura As SqlClient.SqlDataAdapter
         Dim codInvestitieDeSters As Long
         Dim txtSelect As String
@@ -328,7 +328,7 @@ Partial Public Class FrmSelectDB
     ''' interogariStergereDevize666 in its own transaction.
     ''' </summary>
     Private Function stergereDevize666(ByVal DenumireDB As String) As Integer
-        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(DenumireDB, 200))
+        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(DenumireDB, 200))
         Dim daStructura As SqlClient.SqlDataAdapter
         Dim codInvestitieDeSters As Long
         Dim txtSelect As String
@@ -380,7 +380,7 @@ Partial Public Class FrmSelectDB
     ''' are deleted.
     ''' </summary>
     Private Function stergereAlteStructuri(ByVal DenumireDB As String) As Integer
-        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(DenumireDB, 200))
+        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(DenumireDB, 200))
         Dim daStructura As SqlClient.SqlDataAdapter
         Dim codInvestitieDeSters As Long
         Dim txtSelect As String
@@ -500,7 +500,7 @@ Partial Public Class FrmSelectDB
     ''' Descendants are cleared three levels deep, deepest level first.
     ''' </summary>
     Public Shared Function stergereColectiiArhDel(ByVal DenumireDB As String, ByVal tipColectie As enum_tipColectie) As Integer
-        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(DenumireDB))
+        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(DenumireDB))
         Dim daStructura As SqlClient.SqlDataAdapter
         Dim codInvestitieDeSters As Long
         Dim txtSelect As String

@@ -20,7 +20,7 @@ Partial Public Class FrmSelectDB
     ''' them. It returns the number of rows selected.
     ''' </summary>
     Public Shared Function stergereInvestitiiArhDel(ByVal DenumireDB As String, ByVal tipColectie As enum_tipColectie) As Integer
-        Dim cnn As New SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB))
+        Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB))
         Dim dacTmp As SqlDataAdapter
         Dim codStructura, rezTmp As Long
         Dim com As String
@@ -123,7 +123,7 @@ Partial Public Class FrmSelectDB
     End Function
 
     Public Shared Function stergereObiecteArhDel(ByVal DenumireDB As String, ByVal tipColectie As enum_tipColectie) As Integer
-        Dim cnn As New SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB))
+        Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB))
         Dim dacTmp As SqlDataAdapter
         Dim codStructura, rezTmp As Long
         Dim com As String
@@ -201,7 +201,7 @@ Partial Public Class FrmSelectDB
     End Function
 
     Public Shared Function stergereDevizeArhDel(ByVal DenumireDB As String, ByVal tipColectie As enum_tipColectie) As Integer
-        Dim cnn As New SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB))
+        Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB))
         Dim dacTmp As SqlDataAdapter
         Dim codStructura, rezTmp As Long
         Dim com As String
@@ -297,7 +297,7 @@ Partial Public Class FrmSelectDB
 
 
     Private Function stergereDevizeMinus10000(ByVal DenumireDB As String) As Integer
-        Dim cnn As New SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB, 200))
+        Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB, 200))
         Dim dacTmp As SqlDataAdapter
         Dim codStructura, rezTmp As Long
         Dim com As String
@@ -395,7 +395,7 @@ Partial Public Class FrmSelectDB
 #End Region
 
     Private Sub stergTabeleXXX(ByVal DenumireDB As String)
-        Dim cnn As New SqlClient.SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB))
+        Dim cnn As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString(DenumireDB))
         ' Table names starting with xxx are dropped one by one on the same connection.
         Dim dac As New SqlClient.SqlDataAdapter("select TABLE_NAME from information_schema.tables where TABLE_NAME LIKE 'xxx%'", cnn)
         Dim dt As New DataTable
@@ -421,7 +421,7 @@ Partial Public Class FrmSelectDB
 
     Private Sub stergIstoricEditariRatacite(ByVal DenumireDB As String)
         Dim rez As System.Int64
-        Dim cnn As New SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB))
+        Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB))
         Try
 
 
@@ -470,7 +470,7 @@ Partial Public Class FrmSelectDB
 
         ' Uses the server-level connection string rather than one for DenumireDB, because the
         ' target database is named inside the DBCC command.
-        Dim cnn As New SqlConnection(utilDB.get_serverConnectionString(utilDB.get_caleServer(False), 60))
+        Dim cnn As New SqlConnection(utilDB.serverConnectionString(utilDB.caleServer(False), 60))
         Try
 
             ' The database name goes into an N'' literal with single quotes doubled.
@@ -496,7 +496,7 @@ Partial Public Class FrmSelectDB
                                 "    FROM sys.tables" & _
                                 "    WHERE type_desc='USER_TABLE' AND Name LIKE '" & Replace(denumTabelResursaTMP, "'", "''") & "%'" & _
                                 " OR Name LIKE '" & Replace(utilEdDev.denumireTabelTempCalculDeviz, "'", "''") & "%'"
-        cnn = New SqlClient.SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB))
+        cnn = New SqlClient.SqlConnection(utilDB.dataBaseConnectionString(DenumireDB))
         dac = New SqlClient.SqlDataAdapter(comanda, cnn)
         dt = New DataTable
         dac.Fill(dt)
@@ -509,7 +509,7 @@ Partial Public Class FrmSelectDB
     End Sub
 
     Private Sub SetareSablonOptiuniRaportareXML(ByVal DenumireDB As String)
-        Dim cm As New SqlCommand("", New SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB)))
+        Dim cm As New SqlCommand("", New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB)))
         cm.Connection.Open()
         ' Both values are in seconds, so the command may run as long as the connection timeout.
         cm.CommandTimeout = cm.Connection.ConnectionTimeout
@@ -526,7 +526,7 @@ Partial Public Class FrmSelectDB
 
 
     Private Sub SetarePozitieStructura(ByVal DenumireDB As String)
-        Dim cm As New SqlCommand("", New SqlConnection(utilDB.get_dataBaseConnectionString(DenumireDB)))
+        Dim cm As New SqlCommand("", New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB)))
         cm.Connection.Open()
         cm.CommandTimeout = cm.Connection.ConnectionTimeout
 
@@ -551,7 +551,7 @@ Partial Public Class FrmSelectDB
             Try
                 ' The server name comes from the registry value NumeServer and is trimmed before
                 ' the split.
-                Dim numeServer As String = CStr(GarneTo.FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value("", "NumeServer")).Trim
+                Dim numeServer As String = CStr(GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value("", "NumeServer")).Trim
                 StopSQLServer(numeServer)
             Finally
                 ActivareFereastra = True

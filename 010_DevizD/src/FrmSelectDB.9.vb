@@ -256,7 +256,7 @@ Partial Public Class FrmSelectDB
         Dim myServerConnection As System.Data.SqlClient.SqlConnection
         MultiProgressBar1.dataSource = Nothing
 
-        myServerConnection = New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_serverConnectionString(GarneTo.Utilitare.utilDB.get_caleServer(False), 60))
+        myServerConnection = New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.serverConnectionString(GarneTo.Utilitare.utilDB.caleServer(False), 60))
         fillDBFromServer(myServerConnection.ConnectionString, False)
     End Sub
 
@@ -288,7 +288,7 @@ Partial Public Class FrmSelectDB
 
         Dim numeBD As String = linieBD.Denumire.ToString()
         Dim caleServer As String = GarneTo.FormatareControale.clsFormatareCombo.getFolderParinteBazeDeDate(GarneTo.FormatareControale.clsDrepturiAplicatie.drepturiAplicatie.Demo) & "GarneTo-Date\SQLServer"
-        Dim myConnection As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString(numeBD))
+        Dim myConnection As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString(numeBD))
 
         ' Opened outside the Try, so a failed open skips the reload in Finally.
         myConnection.Open()
@@ -301,12 +301,12 @@ Partial Public Class FrmSelectDB
             GarneTo.ConstanteBackupAutomat.UtilConstanteBackupAutomat.ExecutareBackupBazaDate_V1(com, locatieDestinatie, Now)
         Finally
             myConnection.Close()
-            fillDBFromServer(GarneTo.Utilitare.utilDB.get_serverConnectionString("", 60), False)
+            fillDBFromServer(GarneTo.Utilitare.utilDB.serverConnectionString("", 60), False)
         End Try
     End Sub
 
     Private Sub CreazaSalvare(ByVal linieDB As dsFileManagementNew.BazeDateRow, ByVal stergereSalvariVechi As Boolean)
-        Dim myServerConnection As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_serverConnectionString(GarneTo.Utilitare.utilDB.get_caleServer(False), 60))
+        Dim myServerConnection As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.serverConnectionString(GarneTo.Utilitare.utilDB.caleServer(False), 60))
         ' AUTO_CLOSE ON plus clearing the pools lets SQL Server release the .mdf and .ldf once no
         ' connection holds the database, so File.Copy below can read them. A ']' in the name is
         ' doubled to stay inside the bracket quoting.
@@ -402,7 +402,7 @@ Partial Public Class FrmSelectDB
             End Try
             comandaSQLServer = "ALTER DATABASE [" & linieDB.Denumire.Replace("]", "]]") & "] SET AUTO_CLOSE OFF"
             GarneTo.Utilitare.utilDB.executeNonQuery(comandaSQLServer, myServerConnection)
-            fillDBFromServer(GarneTo.Utilitare.utilDB.get_serverConnectionString("", 60), False)
+            fillDBFromServer(GarneTo.Utilitare.utilDB.serverConnectionString("", 60), False)
         End Try
     End Sub
 
@@ -558,7 +558,7 @@ Partial Public Class FrmSelectDB
 
                 Try
                     ' Connects to master so this connection does not keep the database in use.
-                    detasareBaza(linieBD.Denumire, True, New System.Data.SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.get_dataBaseConnectionString("master")))
+                    detasareBaza(linieBD.Denumire, True, New System.Data.SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString("master")))
                 Catch ex As Exception
                     ' A failed detach is reported and the loop moves to the next selected row; the
                     ' service is still restarted afterwards.
@@ -573,7 +573,7 @@ Partial Public Class FrmSelectDB
             serviciuPornit = True
         End If
 
-        fillDBFromServer(GarneTo.Utilitare.utilDB.get_serverConnectionString("", 60), False)
+        fillDBFromServer(GarneTo.Utilitare.utilDB.serverConnectionString("", 60), False)
         Me.Cursor = Windows.Forms.Cursors.Default
     End Sub
 

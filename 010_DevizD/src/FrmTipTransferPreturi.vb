@@ -304,14 +304,14 @@ Public Class frmTipTransferPreturi
 
             Select Case row.Nivel
                 Case 1012L
-                    coduri = getCoduriDeviz(row.codNod.ToString)
+                    coduri = UtilInv.getCoduriDeviz(row.codNod.ToString)
                     If coduri.Length > 0 Then coduriSelectate &= ", " & coduri
                 Case Else
                     CodInvestitiiConcatenate = row.codNod.ToString
-                    Dim coduriAnexe As String = getCoduriSubStructuri(CodInvestitiiConcatenate, False, False, "")
+                    Dim coduriAnexe As String = UtilInv.getCoduriSubStructuri(CodInvestitiiConcatenate, False, False, "")
                     If coduriAnexe.Length > 0 Then coduriAnexe = ", " & coduriAnexe
                     coduriAnexe = row.codNod.ToString & coduriAnexe
-                    coduri = getCoduriDeviz(coduriAnexe)
+                    coduri = UtilInv.getCoduriDeviz(coduriAnexe)
                     If coduri.Length > 0 Then coduriSelectate &= ", " & coduri
             End Select
 

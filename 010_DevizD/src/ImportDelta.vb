@@ -81,7 +81,7 @@ Public Class ImportDelta
     Private Function BazaAtasata() As Boolean
         Dim dt As New DataTable
 
-        Dim sqlCNN As New SqlClient.SqlConnection(utilDB.get_serverConnectionString("", 60))
+        Dim sqlCNN As New SqlClient.SqlConnection(utilDB.serverConnectionString("", 60))
         utilDB.fillDBServer(sqlCNN, dt)
         If dt.Select("DATABASE_NAME IN('BDN_COCC')").Length > 0 AndAlso dt.Select("DATABASE_NAME IN('BDS_COCC')").Length > 0 Then
             Return True
@@ -98,7 +98,7 @@ Public Class ImportDelta
 
     Public Shared ReadOnly Property BDNConnectionString() As String
         Get
-            Dim numeServer As String = CStr(get_regKey_DevizD_Value("", "NumeServer")).Trim
+            Dim numeServer As String = CStr(regKey_DevizD_Value("", "NumeServer")).Trim
 
             Return "Data Source=" & numeServer & ";" & _
                    "Initial Catalog=BDN_COCC;Integrated Security=SSPI;" & _
@@ -109,7 +109,7 @@ Public Class ImportDelta
 
     Public Shared ReadOnly Property BDSConnectionString() As String
         Get
-            Dim numeServer As String = CStr(get_regKey_DevizD_Value("", "NumeServer")).Trim
+            Dim numeServer As String = CStr(regKey_DevizD_Value("", "NumeServer")).Trim
 
             Return "Data Source=" & numeServer & ";" & _
                    "Initial Catalog=BDS_COCC;Integrated Security=SSPI;" & _

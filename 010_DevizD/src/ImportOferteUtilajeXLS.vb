@@ -2,7 +2,7 @@ Option Compare Text
 Option Explicit On
 Option Strict Off
 
-Imports Excel
+Imports GarneTo.Excel
 Imports GarneTo.Utilitare.utilDB
 Imports GarneTo.Utilitare
 Imports System.Data.SqlClient

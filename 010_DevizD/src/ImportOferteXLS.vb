@@ -2,7 +2,7 @@ Option Compare Text
 
 Imports System.Data.SqlClient
 Imports GarneTo.Utilitare
-Imports Excel
+Imports GarneTo.Excel
 
 Partial Public Class ImportOferteXLS
 

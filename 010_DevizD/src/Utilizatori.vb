@@ -445,7 +445,7 @@ Public Class Utilizatori
         Dim codStructurile As String = Optim.getStringValue(codStructura)
 
         If InclusivParinti Then
-            Dim suplimentStructuriParinte As String = Structura.getCoduriStructuriParinte(codStructura)
+            Dim suplimentStructuriParinte As String = UtilInv.getCoduriStructuriParinte(codStructura)
             If Not String.IsNullOrEmpty(suplimentStructuriParinte) Then
                 codStructurile &= ", " & suplimentStructuriParinte
             End If
@@ -529,7 +529,7 @@ Public Class Utilizatori
         Dim codStructurile As String = coduriStructuri
 
         If InclusivParinti Then
-            Dim suplimentStructuriParinte As String = Structura.getCoduriStructuriParinte(coduriStructuri)
+            Dim suplimentStructuriParinte As String = UtilInv.getCoduriStructuriParinte(coduriStructuri)
             If Not String.IsNullOrEmpty(suplimentStructuriParinte) Then
                 codStructurile &= ", " & suplimentStructuriParinte
             End If
@@ -851,12 +851,12 @@ Public Class Utilizatori
     Private Shared Sub UpdateBlocatDevizeVerishori(ByVal codStructura As Long, ByVal codUtilizator As Long, ByVal blocare As Boolean)
         'marcare investitie si/sau obiecte.
         Dim codStructurile As String = Optim.getStringValue(codStructura)
-        Dim codParinte As String = Structura.getCoduriStructuriParinte(codStructura)
+        Dim codParinte As String = UtilInv.getCoduriStructuriParinte(codStructura)
         If Not String.IsNullOrEmpty(codParinte) Then codStructurile &= ", " & codParinte
 
         Optim.stergeVirgulaInitiala(codParinte)
 
-        codStructurile &= Structura.getCoduriSubStructuri(codStructura.ToString, False, True, "")
+        codStructurile &= UtilInv.getCoduriSubStructuri(codStructura.ToString, False, True, "")
 
         If blocare Then
             UpdateBlocatDeviz(codStructurile, codUtilizator)

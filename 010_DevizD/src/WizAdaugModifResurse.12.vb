@@ -10,9 +10,6 @@ Partial Public Class WizAdaugModifResurse
 #Region "Variables"
 
     'Surse Transport
-    Friend Const MesajCodExDuplicat As String = _
-"Codul ales exista in baza de date. Continuam cu acest cod? " & vbCrLf & _
-"Puteti alege alt cod cu ajutorul butonului de sugestie."
 
 #End Region
 

@@ -11,12 +11,11 @@ Imports GarneTo.Utilitare
 Partial Public Class WizAdaugModifResurse
     Inherits System.Windows.Forms.Form
 
-    Public Delegate Sub AdaugatManoperaEventHandler()
     Public Delegate Sub AdaugatMaterialEventHandler()
     Public Delegate Sub AdaugatTransportEventHandler()
     Public Delegate Sub AdaugatUtilajEventHandler()
 
-    Private Enum SortareCAEN
+    Public Enum SortareCAEN
         codCAEN
         cuvantCheie
         Denumire

@@ -40,15 +40,8 @@ Partial Public Class WizAdaugModifResurse
     '->Codul de oferta la Materiale
     Private _codFurnizor As Int64 = -1
 
-    Private Modificare As Boolean = False
+    Friend Modificare As Boolean = False
     Private tipAfisareMateriale As String = "123"
-    ''' <summary>
-    ''' codCAEN = 0 and dataCAEN = 1, so a new instance sorts by code.
-    ''' </summary>
-    Public Enum SortareCAEN As Integer
-        codCAEN
-        dataCAEN
-    End Enum
 
     Public tipSortareMateriale As SortareCAEN = SortareCAEN.codCAEN
 

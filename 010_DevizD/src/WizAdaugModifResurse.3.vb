@@ -426,7 +426,7 @@ Partial Public Class WizAdaugModifResurse
         If idFurnizorEchip <> "-1" Then sqlstr = sqlstr & " AND codPartener = " & idFurnizorEchip
 
         '.ToUpper să nu mai fie luat în considerare la Oracle !
-        Select Case isUnic(txtDenEchip.Text, "Echipamente", sqlstr)
+        Select Case Validare.isUnic(txtDenEchip.Text, "Echipamente", sqlstr)
             Case Validare.RaspunsUnicitate.Da
                 ErrorProvider1.SetError(txtDenEchip, "")
                 Return True
@@ -453,7 +453,7 @@ Partial Public Class WizAdaugModifResurse
     Private Function verificaPretEchipament(ByVal txtPretEchip As TextBox, ByVal cboFurnizor As System.Windows.Forms.ComboBox) As Boolean
         Dim idFurnizorEchip As Long
         Dim sqlstr As String
-        Select Case isDecimal(txtPretEchip.Text)
+        Select Case Validare.isDecimal(txtPretEchip.Text)
             Case Validare.RaspunsNumeric.NEnumeric
                 ErrorProvider1.SetError(txtPretEchip, "Pretul trebuie sa fie un numar real!")
                 Return False
@@ -470,7 +470,7 @@ Partial Public Class WizAdaugModifResurse
                          VirgulaInPunctDec(Optim.getDecimalValue(Optim.FormatareNumar(txtPretEchip.Text))) & " AND Moneda='" & _
                          Replace(cboMonedaEchip1.Text, "'", "''") & "' "
                 If _sursa = enum_Sursa.modifpretechipament Then sqlstr = sqlstr & " AND codPretEchipament<>" & _codPretResursa
-                Select Case isUnic(" ", "PretEchipament", sqlstr)
+                Select Case Validare.isUnic(" ", "PretEchipament", sqlstr)
                     Case Validare.RaspunsUnicitate.Da
                         ErrorProvider1.SetError(txtPretEchip, "")
                         Return True
@@ -498,7 +498,7 @@ Partial Public Class WizAdaugModifResurse
         If _codResursa <> -1 Then
             sqlstr = "codEchipament = " & CStr(_codResursa) & " AND " & "DATEDIFF(day,Data," & DataInString(dtpDataEchip.Value) & ") = 0 "
             If _sursa = enum_Sursa.modifpretechipament Then sqlstr = sqlstr & " AND codPretEchipament<>" & _codPretResursa
-            Select Case isUnic(" ", "PretEchipament", sqlstr)
+            Select Case Validare.isUnic(" ", "PretEchipament", sqlstr)
                 Case Is <> Validare.RaspunsUnicitate.Exista
                     ErrorProvider1.SetError(dtpDataEchip, "")
                     Return True
@@ -522,7 +522,7 @@ Partial Public Class WizAdaugModifResurse
     End Function
 
     Private Function verificaCantitate(ByVal txt As System.Windows.Forms.TextBox) As Boolean
-        Select Case isDecimal(txt.Text)
+        Select Case Validare.isDecimal(txt.Text)
             Case Validare.RaspunsNumeric.Pozitiv
                 ErrorProvider1.SetError(txt, "")
                 Return True

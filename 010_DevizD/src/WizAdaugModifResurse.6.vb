@@ -6,7 +6,6 @@ Imports System.Data.SqlClient
 Partial Public Class WizAdaugModifResurse
     Inherits System.Windows.Forms.Form
 
-    Friend Const MesajCodExDuplicat As String = "Codul ales exista in baza de date. Continuam cu acest cod? " & vbCrLf & "Puteti alege alt cod cu ajutorul butonului de sugestie."
 
     Private Sub adaugaPretUtilaj()
         frmWinDocBase.frmCronometru_startCronometrare()

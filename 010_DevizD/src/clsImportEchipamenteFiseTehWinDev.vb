@@ -159,7 +159,7 @@ Public Class clsImportEchipamenteFiseTehWinDev
                 End If
 
                 count = count + 1
-                _dsImportWinDev.FisierEchipamente.AddFisierEchipamenteRow(count, s, -1)
+                _dsImportWinDev.FisierEchipamente.AddFisierEchipamenteRow(CInt(count), s, -1)
                 adaugareDT = False
             End If
 
@@ -467,7 +467,7 @@ Public Class clsImportEchipamenteFiseTehWinDev
             s = reader.ReadLine
             If s IsNot Nothing AndAlso s.Trim <> "" AndAlso s.IndexOf(vbFormFeed) = -1 Then
                 count = count + 1
-                _dsImportWinDev.FisierFiseTehnice.AddFisierFiseTehniceRow(count, s, -1)
+                _dsImportWinDev.FisierFiseTehnice.AddFisierFiseTehniceRow(CInt(count), s, -1)
             End If
         Loop Until s Is Nothing
         reader.Close()

@@ -108,7 +108,7 @@ Partial Public Class clsImportToSQLServer
             Dim nume_DB As String = _caleDB.Substring(_caleDB.LastIndexOf("\") + 1, _caleDB.Length - _caleDB.LastIndexOf("\") - 5)
 
             Dim dt As New DataTable
-            Dim cnn As New SqlConnection(utilDB.get_serverConnectionString(utilDB.get_caleServer(False), 180))
+            Dim cnn As New SqlConnection(utilDB.serverConnectionString(utilDB.caleServer(False), 180))
             utilDB.fillDBServer(cnn, dt)
             Dim oldnr As String = ""
             ' Adds a numeric suffix until the name is unused on the server. If "Deviz" exists,
@@ -142,7 +142,7 @@ Partial Public Class clsImportToSQLServer
             utilDB.executeNonQuery(Sir_Execute, cnn)
 
 
-            Dim Sir_cnn As String = utilDB.get_dataBaseConnectionString(nume_DB)
+            Dim Sir_cnn As String = utilDB.dataBaseConnectionString(nume_DB)
             cnn = New SqlConnection(Sir_cnn)
             cnn.Open()
             ' One transaction covers both uploads and the identifier, and it is committed only

@@ -16,7 +16,7 @@ Partial Public Class clsImportToSQLServer
         _sqls = "SELECT StructuraSablondevizGeneral.* " & _
         "FROM StructuraSablondevizGeneral " & _
         "WHERE codSablonDevizGeneral = 1"
-        Dim dta As New OleDb.OleDbDataAdapter(_sqls, utilDBMSAccess.get_CnnString(caleSurse))
+        Dim dta As New OleDb.OleDbDataAdapter(_sqls, utilDBMSAccess.CnnString(caleSurse))
         Dim dt As New DataTable
         dta.Fill(dt)
 
@@ -46,7 +46,7 @@ Partial Public Class clsImportToSQLServer
         Dim cnn2 As New ADODB.Connection
         Dim catalog As New ADOX.Catalog
 
-        cnn2.Open(utilDBMSAccess.get_CnnString(caleDB))
+        cnn2.Open(utilDBMSAccess.CnnString(caleDB))
 
         catalog.ActiveConnection = cnn2
 
@@ -376,7 +376,7 @@ Reincearca:
         Dim dta As OleDb.OleDbDataAdapter
         Dim dt As DataTable
         Dim dr As DataRow
-        Dim cnnDBMSA As String = utilDBMSAccess.get_CnnString(caleDB)
+        Dim cnnDBMSA As String = utilDBMSAccess.CnnString(caleDB)
 
 
         _sqls = "SELECT [" & denumireTabel & "].* FROM [" & denumireTabel & "]"

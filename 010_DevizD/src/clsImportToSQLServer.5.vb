@@ -14,7 +14,7 @@ Partial Public Class clsImportToSQLServer
         End If
 
         Dim lista As New ArrayList
-        Dim cnnDB As New OleDbConnection(utilDBMSAccess.get_CnnString(caleDB))
+        Dim cnnDB As New OleDbConnection(utilDBMSAccess.CnnString(caleDB))
 
         ' Type=1 lists local tables, including the MSys system tables, which is why those are
         ' skipped below.

@@ -22,8 +22,8 @@ Partial Public Class clsImportToSQLServer
         ' Two connections to the same file. Reads go through connM and writes through connM1, so
         ' each DataReader stays open on its own connection while the loop sends UPDATE and DELETE
         ' commands over the other.
-        Dim connM As New OleDbConnection(utilDBMSAccess.get_CnnString(caleMainTemp))
-        Dim connM1 As New OleDbConnection(utilDBMSAccess.get_CnnString(caleMainTemp))
+        Dim connM As New OleDbConnection(utilDBMSAccess.CnnString(caleMainTemp))
+        Dim connM1 As New OleDbConnection(utilDBMSAccess.CnnString(caleMainTemp))
 
         Dim strSql As String = ""
         Dim cmd As OleDbDataAdapter

@@ -132,7 +132,7 @@ Partial Public Class frmAddArtNew
     ''' Runs after every column change, so the buffer count and remaining quantity always reflect
     ''' the latest edit.
     ''' </summary>
-    Private Sub _dtSursaAdagare_ColumnChanged(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles _dsSursaAdaugare.ColumnChanged
+    Private Sub _dtSursaAdagare_ColumnChanged(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles _dtSursaAdagare.ColumnChanged
         Dim criteriiLinieArticol As String
         criteriiLinieArticol = "codListaResurse=0"
 
@@ -265,7 +265,7 @@ Partial Public Class frmAddArtNew
         End If
     End Sub
 
-    Private Sub _dtSursaAdagare_ColumnChanging(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles _dsSursaAdaugare.ColumnChanging
+    Private Sub _dtSursaAdagare_ColumnChanging(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles _dtSursaAdagare.ColumnChanging
 
         Select Case e.Column.ColumnName
             Case Me._dsSursaAdaugare.CautareResurse.CantitateColumn.ColumnName
@@ -321,7 +321,7 @@ Partial Public Class frmAddArtNew
         End Select
     End Sub
 
-    Private Sub _dtSursaCautare_ColumnChanging(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles _dsSursaCautare.ColumnChanging
+    Private Sub _dtSursaCautare_ColumnChanging(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles _dtSursaCautare.ColumnChanging
         Select Case e.Column.ColumnName
             Case Me._dsSursaCautare.CautareResurse.CantitateColumn.ColumnName
                 Dim rowByPass As GarneTo.Utilitare.dsDeviz.CautareResurseRow

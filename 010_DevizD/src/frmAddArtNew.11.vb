@@ -193,7 +193,6 @@ Partial Public Class frmAddArtNew
 
     '-----------------------------------------------------------------------------------------
 
-    Private WithEvents componentaSelectata As Control
     Private Sub cmbFiltruGeneral_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbFiltruResurse.VisibleChanged
         If cmbFiltruResurse.Visible Then
         End If

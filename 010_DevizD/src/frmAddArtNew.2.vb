@@ -17,6 +17,8 @@ Partial Public Class frmAddArtNew
 
     Dim WithEvents _dsSursaCautare As New dsDeviz
     Dim WithEvents _dsSursaAdaugare As New dsDeviz
+    Dim WithEvents _dtSursaCautare As dsDeviz.CautareResurseDataTable = _dsSursaCautare.CautareResurse
+    Dim WithEvents _dtSursaAdagare As dsDeviz.CautareResurseDataTable = _dsSursaAdaugare.CautareResurse
 
     Dim _InaltimeMaiMulteRezultate As Integer = 350
 

@@ -12,15 +12,8 @@ Partial Public Class frmAddArtNew
 
 
 
-    Public Property FiltruUM As String
-    ''' <summary>
-    ''' Indica daca valoarea coloanelor pretUnitar se permite a fi afisata sau nu.
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public Property AfiseazaColoanaPreturi As Boolean
 #End Region
 
-    Private Property _dsSursaAdaugare As dsDeviz
 
 
 #Region "Prelucrari: Umplere DataGrid"

@@ -147,6 +147,7 @@ Partial Public Class frmAddArtNew
     ''' </summary>
     ''' <remarks></remarks>
     Private _flashWindowComponentaSelectata As Boolean
+    Private _componentaSelectata As Control
 
     ''' <summary>
     ''' Proprietatile de mai jos sunt necesare numai pentru a prelua corect functionalitatea 

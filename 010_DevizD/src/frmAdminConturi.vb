@@ -60,7 +60,7 @@ Public Class frmAdminConturi
             Dim dr As Data.SqlClient.SqlDataReader = cms.ExecuteReader
             Dim tnUtilizator As TreeNode
             While dr.Read()
-                tnUtilizator = New TreeNode(Utilizatori.get_decriptare(dr.GetString(0)) & "(" & dr.GetString(2) & ")", 1, 1)
+                tnUtilizator = New TreeNode(Utilizatori.decriptare(dr.GetString(0)) & "(" & dr.GetString(2) & ")", 1, 1)
                 tnUtilizator.Tag = dr.GetInt32(1)
                 tvUseri.Nodes(0).Nodes.Add(tnUtilizator)
             End While
@@ -98,7 +98,7 @@ Public Class frmAdminConturi
                 numeGrupuri &= ", " & drGrup("NumeAfisat").ToString
             Next
             Optim.stergeVirgulaInitiala(numeGrupuri)
-            Dim tnUser As New TreeNode(Utilizatori.get_decriptare((drUser("User").ToString)) & "(" & numeGrupuri & ")", 1, 1)
+            Dim tnUser As New TreeNode(Utilizatori.decriptare((drUser("User").ToString)) & "(" & numeGrupuri & ")", 1, 1)
             ' The id is stored as a string. The delete check compares it with "1", and the other
             ' handlers read it from here.
             tnUser.Tag = drUser("idUtilizator").ToString

@@ -6,8 +6,6 @@ Imports GarneTo.DataSourceComponents
 Partial Public Class frmAtasareEchipamente
     Inherits System.Windows.Forms.Form
 
-    Private Property _dtEchipamenteAtasate As GarneTo.Utilitare.dsEchipamente.EchipamenteAtasateDataTable
-    Private Property SalvareEnabled As Boolean
 
 #Region " Paste "
     Private Sub tsb___Paste_Click(sender As Object, e As System.EventArgs) Handles tsb___Paste.Click, tsmiPaste.Click

@@ -14,9 +14,7 @@ Partial Public Class frmAtasareEchipamente
 
 #Region "Propietati"
 
-    Private Property _dtEchipamenteAtasate As dsEchipamente.EchipamenteAtasateDataTable
 
-    Private Property SalvareEnabled() As Boolean
 
 #End Region
 

@@ -28,7 +28,7 @@ Partial Public Class frmComponenteAnexe
         Select Case FereastraSelectata
             Case PaginaInitiala.Parteneri
                 ' The locality column's DataSource must be a DataTable, or DirectCast throws.
-                Dim frm As New GarneTo.Utilitare.WizAdaugModifPartener(dtParteneri, DirectCast(dgcolLocalitatePartener.DataSource, DataTable))
+                Dim frm As New WizAdaugModifPartener(dtParteneri, DirectCast(dgcolLocalitatePartener.DataSource, DataTable))
                 frm.CodPartener = Me.PartenerSelectat_codPartener
                 frm.Denumire = Me.PartenerSelectat_Denumire
                 frm.Atribute = Me.PartenerSelectat_Atribute
@@ -237,23 +237,6 @@ Handles dgvParteneri.DataError, dgvFiseTehnice.DataError, dgvDocumenteExterne.Da
 
     Public Delegate Sub AdaugareParametruSolicitataEventHandler()
 
-    ''' <summary>
-    ''' These integer values identify the page in FereastraSelectata and in the Select Case
-    ''' branches.
-    ''' </summary>
-    Public Enum PaginaInitiala As Integer
-        UM = 0
-        IndiciRecapitulatii = 1
-        Parteneri = 2
-        FiseTehnice = 3
-        DocumenteExterne = 4
-        CategMijlTr = 5
-        NoteSubsol = 6
-        CheiCautare = 7
-        CriteriiFiltrare = 8
-        Parametrii = 9
-        Rapoarte = 10
-    End Enum
 
 
 #End Region

@@ -340,10 +340,10 @@ Partial Public Class frmComponenteAnexe
     ''' <summary>
     ''' Starts empty, so the first code appended has nothing in front of it.
     ''' </summary>
-    Dim _coduriIndiciAdaugati As String = String.Empty
-    Dim _NivelTreeIndiciRecapitulatie As Int64 = -1
+    Friend _coduriIndiciAdaugati As String = String.Empty
+    Friend _NivelTreeIndiciRecapitulatie As Int64 = -1
 
-    Dim lstDetaliiIndice As New List(Of dsIndiciRecapitulatii.IndiciRecapitulatiiRow)
+    Friend lstDetaliiIndice As New List(Of dsIndiciRecapitulatii.IndiciRecapitulatiiRow)
 
     ''' <summary>
     ''' Holds typed index rows, while the technical sheet list holds plain DataRow items.

@@ -12,12 +12,6 @@ Imports System.IO
 Partial Public Class frmComponenteAnexe
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Pairs of description and pattern separated by "|". The first pair groups all the supported
-    ''' types and is the one shown by default.
-    ''' </summary>
-    Private Const filtruOfd As String = "Toate fisierele|*.bmp;*.jpg;*.gif;*.png;*.pdf;*.doc;*.xls;*.txt" & _
-                                    "|Imagine|*.bmp;*.jpg;*.gif;*.png|Document PDF|*.pdf|Document Word|*.doc|Foaie Excel|*.xls|Document text|*.txt"
 
 #Region "Windows.Forms.Form"
 #End Region

@@ -155,7 +155,7 @@ Partial Public Class frmComponenteVariabile
             ' runs on a new connection every time the menu opens.
             Dim areIndexDate As Boolean = CInt(utilDB.executeScalar("SELECT     COUNT(*) AS numar" & vbCrLf & _
                  "FROM         IndexReferinta" & vbCrLf & _
-                 "WHERE     (DataPretReferinta = " & Optim.DataInString(get_DataSelectataTree(Me.trvICAEN)) & ")", New SqlConnection(utilDB.dataBaseConnectionString))) > 0
+                 "WHERE     (DataPretReferinta = " & Optim.DataInString(DataSelectataTree(Me.trvICAEN)) & ")", New SqlConnection(utilDB.dataBaseConnectionString))) > 0
             tsmiCrearePreturiReferintaTree.Enabled = Not areIndexDate
             tsmiSuprascrierePreturi.Enabled = True
         Else
@@ -192,7 +192,7 @@ Partial Public Class frmComponenteVariabile
     Private Sub AdaugareIndiciToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdaugareIndiciToolStripMenuItem.Click
         Select Case Me.TabControl1.SelectedTab.Name
             Case Me.tpICAEN.Name
-                Me.PanDateTimePicker1.Arata(get_DataSelectataTree(Me.trvICAEN), Me.trvICAEN)
+                Me.PanDateTimePicker1.Arata(DataSelectataTree(Me.trvICAEN), Me.trvICAEN)
             Case Else
                 MsgBox("Nu trebuie sa fie functional meniul de adaugare indici")
         End Select

@@ -19,7 +19,7 @@ Partial Public Class frmComponenteVariabile
 
     Private Sub adaugaCurs()
         Dim userForm As New frmSelectDataValoare("Curs", "Adaugare curs", "System.Decimal")
-        userForm.DataSelectata = DataDisponibila(_dtCursEuro, Optim.getDateValue(get_DataSelectataTree(trvCursEuro)))
+        userForm.DataSelectata = DataDisponibila(_dtCursEuro, Optim.getDateValue(DataSelectataTree(trvCursEuro)))
         If userForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The date the user confirms goes through DataDisponibila again. The stored date
             ' therefore follows the same rule as the proposed one, even if the user changed it.
@@ -66,14 +66,14 @@ Partial Public Class frmComponenteVariabile
     End Property
 
     Private Sub tsmiUpdateCoduriIndici_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiUpdateCoduriIndici.Click
-        Dim DataSelectata As Date = get_DataSelectataTree(trvICAEN)
+        Dim DataSelectata As Date = DataSelectataTree(trvICAEN)
         Dim userForm As New clsUpdateCoduriIndici(DataSelectata)
     End Sub
 
     Private Sub LunaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LunaToolStripMenuItem.Click
         ' Both menu items return the selected tree date to the caller through
         ' DataConstructDataIndice. They differ only in lunaExportDC.
-        _dataConstructDataIndice = get_DataSelectataTree(trvICAEN)
+        _dataConstructDataIndice = DataSelectataTree(trvICAEN)
         _lunaExportDC = True
         ' Setting DialogResult on a modal form closes it. Close also covers the case where the
         ' form is shown modeless.
@@ -82,7 +82,7 @@ Partial Public Class frmComponenteVariabile
     End Sub
 
     Private Sub DataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolStripMenuItem.Click
-        _dataConstructDataIndice = get_DataSelectataTree(trvICAEN)
+        _dataConstructDataIndice = DataSelectataTree(trvICAEN)
         _lunaExportDC = False
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
@@ -134,7 +134,7 @@ Partial Public Class frmComponenteVariabile
             Next
 
             ' Do the UPDATING for the work we already did:
-            For Each dr As DataRow In _dtGridCAEN.Select("Data='" & get_DataSelectataTree(trvICAEN) & "'")
+            For Each dr As DataRow In _dtGridCAEN.Select("Data='" & DataSelectataTree(trvICAEN) & "'")
                 If dt.Select("codCAEN=" & dr("codCAEN").ToString).Length <> 0 Then
                     dr(_denValoare) = Optim.getDoubleValue(dt.Select("codCAEN='" & dr("codCAEN").ToString & "'")(0)(_denValoare))
                 End If

@@ -18,7 +18,7 @@ Public Class frmConfigurareBackupAutomat
         ' This call is required by the designer.
         InitializeComponent()
         updateDBClient.CreareBazaTestScheduledJobs(True)
-        cnn = New SqlClient.SqlConnection(utilDB.get_dataBaseConnectionString("TestScheduledJobs"))
+        cnn = New SqlClient.SqlConnection(utilDB.dataBaseConnectionString("TestScheduledJobs"))
         dsFm = datatablebaze
         generareDt()
         fillBaze()

@@ -23,7 +23,7 @@ Public Class frmConfigurareBackupAutomatServiciu
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        MyBase.BackColor = CuloareFundalFereastraAplicatie()
+        MyBase.BackColor = CuloareFundalFereastraAplicatie
 
 
         Me._dataBaseConnectionString = dataBaseConnectionString

@@ -18,13 +18,13 @@ Public Class frmContNou
 #Region "Properties"
     Private ReadOnly Property UserCriptat() As String
         Get
-            Return Utilizatori.get_criptare(tbUser.Text.Trim)
+            Return Utilizatori.criptare(tbUser.Text.Trim)
         End Get
     End Property
 
     Private ReadOnly Property ParolaCriptata() As String
         Get
-            Return Utilizatori.get_criptare(tbParola.Text.Trim)
+            Return Utilizatori.criptare(tbParola.Text.Trim)
         End Get
     End Property
 #End Region
@@ -44,8 +44,8 @@ Public Class frmContNou
         Select Case Tip
             Case Operatiune.Modificare
                 clsOperatii.IntoarceInfoUser(idUser, InfoUser)
-                tbUser.Text = Utilizatori.get_decriptare(InfoUser("User"))
-                tbParola.Text = Utilizatori.get_decriptare(InfoUser("Parola"))
+                tbUser.Text = Utilizatori.decriptare(InfoUser("User"))
+                tbParola.Text = Utilizatori.decriptare(InfoUser("Parola"))
                 tbNume.Text = InfoUser("Nume")
                 tbPrenume.Text = InfoUser("Prenume")
                 incarcareGrupuriAtasate(idUser)

@@ -39,7 +39,7 @@ Public Class frmCreareLoginSQL
         "   FROM sys.server_principals " & vbNewLine & _
         "   WHERE type='S' AND name<>'sa'"
 
-        Dim da As New SqlDataAdapter(SQLString, utilDB.get_serverConnectionString("", 60))
+        Dim da As New SqlDataAdapter(SQLString, utilDB.serverConnectionString("", 60))
         da.Fill(_dt)
 
         DataView1.Table = _dt
@@ -50,7 +50,7 @@ Public Class frmCreareLoginSQL
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
-        Dim sqlConn As New SqlClient.SqlConnection(utilDB.get_serverConnectionString("", 60))
+        Dim sqlConn As New SqlClient.SqlConnection(utilDB.serverConnectionString("", 60))
         Dim sqlComm As String = ""
         Dim dt As New DataTable
         Dim da As SqlDataAdapter

@@ -28,7 +28,7 @@ Public Class frmDetaliiLogin
             ' Rewrites the caller's table in place, so the same table passed twice is decrypted
             ' twice. The table must have a User column, and the grid also binds NumeCalculator and
             ' NumeUtilizatorWindows.
-            _row("User") = Utilizatori.get_decriptare(_row("User").ToString)
+            _row("User") = Utilizatori.decriptare(_row("User").ToString)
         Next
 
         _dt.DefaultView.RowFilter = String.Empty

@@ -398,7 +398,7 @@ Partial Public Class frmDeviz
                         Dim cmdVerificare As New SqlCommand(cmdString, cn, tr)
                         ' The user name is passed as a parameter, not concatenated into the SQL
                         ' text.
-                        cmdVerificare.Parameters.AddWithValue("@numeUtilizator", Utilizatori.get_decriptare(Utilizatori.InfoUser("User").ToString()))
+                        cmdVerificare.Parameters.AddWithValue("@numeUtilizator", Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString()))
 
                         ' This user's earlier row for the source is deleted before the insert, so
                         ' this path leaves at most one row per user and source.
@@ -406,7 +406,7 @@ Partial Public Class frmDeviz
                             cmdString = "   DELETE FROM EditariDevize " & vbNewLine & _
                                         vbTab & "WHERE codDeviz=" & _codDevizSursa & " AND numeUtilizator=@numeUtilizator"
                             Dim cmdStergere As New SqlCommand(cmdString, cn, tr)
-                            cmdStergere.Parameters.AddWithValue("@numeUtilizator", Utilizatori.get_decriptare(Utilizatori.InfoUser("User").ToString()))
+                            cmdStergere.Parameters.AddWithValue("@numeUtilizator", Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString()))
                             cmdStergere.ExecuteNonQuery()
 
                         End If
@@ -428,7 +428,7 @@ Partial Public Class frmDeviz
                                     vbTab & ")"
                         Dim cmdInserare As New SqlCommand(cmdString, cn, tr)
                         cmdInserare.Parameters.AddWithValue("@numeCalculator", My.Computer.Name)
-                        cmdInserare.Parameters.AddWithValue("@numeUtilizator", Utilizatori.get_decriptare(Utilizatori.InfoUser("User").ToString()))
+                        cmdInserare.Parameters.AddWithValue("@numeUtilizator", Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString()))
                         cmdInserare.ExecuteNonQuery()
                     Case GarneTo.Utilitare.enum_TipEditor.Decont
                         _codDecont = CodDevizClone

@@ -107,7 +107,7 @@ Partial Public Class frmDeviz
         For Each dgvTot_Col As DataGridViewColumn In Me.dgvTotaluri.Columns
             dgvTot_Col.Width = Me.dgvTotaluri.Width / colCount
             dgvTot_Col.SortMode = DataGridViewColumnSortMode.NotSortable
-            dgvTot_Col.DefaultCellStyle.Format = getFormatNumere(NumarZecimalePretTotal)
+            dgvTot_Col.DefaultCellStyle.Format = SetariFormatare.getFormatNumere(NumarZecimalePretTotal)
             dgvTot_Col.HeaderText = dgvTot_Col.DataPropertyName.Replace("_", " ")
             Select Case dgvTot_Col.DataPropertyName
                 ' Ore_Manopera and Greutate_Materiale are shown only outside edCorect.
@@ -163,7 +163,7 @@ Partial Public Class frmDeviz
                 Case dgvCD_col_AdDB.Name, dgvCD_col_cntDB.Name, dgvCD_col_IndexDB1.Name, dgvCD_col_IndexDB2.Name, dgvCD_col_IndexDB3.Name, dgvCD_col_IndexDB4.Name, dgvCD_col_IndexDB7.Name, _
                 dgvCD_col_SporDB1.Name, dgvCD_col_SporDB2.Name, dgvCD_col_SporDB3.Name, dgvCD_col_SporDB4.Name, dgvCD_col_OfeDB.Name, dgvCD_col_RestDB.Name, dgvCD_col_RtAntDB.Name, dgvCD_col_RtDB.Name, _
                 dgvCD_col_RzAntDB.Name, dgvCD_col_RzDB.Name, dgvCD_col_NumarPuncte.Name
-                    Dim rez_ValoareNumerica As DialogResult = MessageBoxCheckReference.Show(ValoareNumericaGresita.bifat, ValoareNumericaGresita.rezultat, "NU ma mai avertiza in aceasta privinta", "Introducet o valoare numerica!", "Valoare nenumerica", MessageBoxButtons.RetryCancel)
+                    Dim rez_ValoareNumerica As DialogResult = MessageBoxCheckReference.Show(SetAplVolatile.ValoareNumericaGresita.bifat, SetAplVolatile.ValoareNumericaGresita.rezultat, "NU ma mai avertiza in aceasta privinta", "Introducet o valoare numerica!", "Valoare nenumerica", MessageBoxButtons.RetryCancel)
                     ' Retry cancels validation and keeps the cell in edit mode. Any other answer
                     ' discards the edit.
                     If rez_ValoareNumerica = DialogResult.Retry Then
@@ -323,17 +323,17 @@ Partial Public Class frmDeviz
             ' dgvCorpDeviz after its rows are redrawn. SuppressKeyPress keeps Enter from reaching
             ' the text box.
             If Me.ActiveControl Is dgvAdaugareExpert Then
-                clsAddInDeviz.cautareInGrid(EdDevCriteriuCautareNULL, _
-                                        EdDevCautareAjunsSfarsitFaraRezultat, _
-                                        EdDevCautareFaraRezultat, _
+                clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, _
+                                        SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, _
+                                        SetAplVolatile.EdDevCautareFaraRezultat, _
                                         Me.dgvAdaugareExpert, _
                                         -1, Me.tsb___Cautare___tstbCautare.Text)
                 e.SuppressKeyPress = True
             Else
                 Me.RedesenareLiniiGridCorpDeviz()
-                clsAddInDeviz.cautareInGrid(EdDevCriteriuCautareNULL, _
-                                        EdDevCautareAjunsSfarsitFaraRezultat, _
-                                        EdDevCautareFaraRezultat, _
+                clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, _
+                                        SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, _
+                                        SetAplVolatile.EdDevCautareFaraRezultat, _
                                         Me.dgvCorpDeviz, _
                                         -1, Me.tsb___Cautare___tstbCautare.Text)
                 e.SuppressKeyPress = True

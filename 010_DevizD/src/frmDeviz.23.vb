@@ -287,7 +287,7 @@ Partial Public Class frmDeviz
         itm.Checked = Not itm.Checked
 
         ' The new state is stored under the "\Linii" subkey, keyed by the item text.
-        GarneTo.FormatareControale.clsFormatareCheckBox.set_regKey_DevizD_Value(getLocatieRegistriTotaluri(Me._tipEditor) & "\Linii", itm.Text, itm.Checked)
+        GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(getLocatieRegistriTotaluri(Me._tipEditor) & "\Linii", itm.Text) = itm.Checked
 
         ' The filter starts with FALSE, so when no item is checked no total row is shown. Each
         ' checked item adds " OR <column>='<text>'" on the first grid column.
@@ -306,7 +306,7 @@ Partial Public Class frmDeviz
     Private Sub cmsTotaluriAfiseazaColoane_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsTotaluriAfiseazaColoane.ItemClicked
         Dim itm As ToolStripMenuItem = CType(e.ClickedItem, ToolStripMenuItem)
         itm.Checked = Not itm.Checked
-        GarneTo.FormatareControale.clsFormatareCheckBox.set_regKey_DevizD_Value(getLocatieRegistriTotaluri(Me._tipEditor) & "\Coloane", itm.Text, itm.Checked)
+        GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(getLocatieRegistriTotaluri(Me._tipEditor) & "\Coloane", itm.Text) = itm.Checked
 
         ' The Tag must hold the DataGridViewColumn. A column is shown only while its item is both
         ' checked and enabled.

@@ -62,7 +62,7 @@ Partial Public Class frmDeviz
          SetCurrentRowLiniiSelectateGridPunctUndo()
       End If
       Dim strTabeleInsertDeviz As String = getTabeleInsertCopyPaste(_tipEditor)
-      Dim strTabeleInsert_RevInvDeviz As String = inversareSubItemuri(strTabeleInsertDeviz)
+      Dim strTabeleInsert_RevInvDeviz As String = inversareSubItemuri(strTabeleInsertDeviz, ", ")
       Dim strTabeleInsertCatalog As String = ""
 
       ' Set before the deletion runs, so the flag is already true even if the deletion throws.
@@ -100,7 +100,7 @@ Partial Public Class frmDeviz
          ' This connection is opened only for the name lookup and is closed again before the
          ' update below.
          cnn.Open()
-         Dim si As StructuraInfo = getSimbolDenumire("Deviz", "codstructura", _codDevizSursa, "", "", "Simbol", "", "Denumire", denumire, cnn)
+         Dim si As Structura.StructuraInfo = Structura.getSimbolDenumire("Deviz", "codstructura", _codDevizSursa, "", "", "Simbol", "", "Denumire", denumire, cnn)
          cnn.Close()
          ' The filter uses _codDeviz, not the new _codDevizSursa assigned above.
          utilDB.executeNonQuery("UPDATE Deviz SET Denumire='" & utilDB.OptimizareStrForSql(si.Denumire, True) & "' WHERE codDeviz=" & _codDeviz, cnn)

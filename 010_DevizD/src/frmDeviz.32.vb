@@ -129,15 +129,15 @@ Partial Public Class frmDeviz
         tsmiCalculeazaInLei.Checked = False
         ' Both states are stored under value names taken from the item Text. Renaming a menu item
         ' loses its saved choice.
-        clsFormatareCheckBox.regKey_DevizD(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInLei.Text) = tsmiCalculeazaInLei.Checked
-        clsFormatareCheckBox.regKey_DevizD(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInEuro.Text) = tsmiCalculeazaInEuro.Checked
+        clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInLei.Text) = tsmiCalculeazaInLei.Checked
+        clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInEuro.Text) = tsmiCalculeazaInEuro.Checked
 
     End Sub
     Private Sub tsmiCalculeazaInLei_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiCalculeazaInLei.Click
         tsmiCalculeazaInEuro.Checked = False
         tsmiCalculeazaInLei.Checked = True
-        clsFormatareCheckBox.regKey_DevizD(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInLei.Text) = tsmiCalculeazaInLei.Checked
-        clsFormatareCheckBox.regKey_DevizD(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInEuro.Text) = tsmiCalculeazaInEuro.Checked
+        clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInLei.Text) = tsmiCalculeazaInLei.Checked
+        clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInEuro.Text) = tsmiCalculeazaInEuro.Checked
 
     End Sub
     Private Sub cmsOptiuniCalculare_Closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosingEventArgs) Handles cmsOptiuniCalculare.Closing
@@ -249,7 +249,7 @@ Partial Public Class frmDeviz
                 row.DefaultCellStyle.ForeColor = CuloriTipResursa.Liste
             Case enum_TipResursaSelectat.Informatii
                 ' randul de informatii va avea fundal diferit
-                row.DefaultCellStyle.BackColor = CuloareFundalTabeleReadOnly
+                row.DefaultCellStyle.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
                 row.DefaultCellStyle.SelectionBackColor = dgvCorpDeviz.DefaultCellStyle.SelectionBackColor
                 row.DefaultCellStyle.ForeColor = Color.Black
                 row.DefaultCellStyle.SelectionForeColor = Color.Black
@@ -268,7 +268,7 @@ Partial Public Class frmDeviz
                         For Each cell As DataGridViewCell In row.Cells
                             Select Case cell.OwningColumn.Name
                                 Case dgvCD_col_DenumireAlternativa.Name
-                                    cell.Style.BackColor = CuloareFundalTabeleEditabil
+                                    cell.Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                     cell.Style.SelectionBackColor = cell.OwningColumn.DefaultCellStyle.SelectionBackColor
                                     cell.ReadOnly = False
                                 ' Left untouched here; Pozitie is set by level in
@@ -352,26 +352,26 @@ Partial Public Class frmDeviz
                 (_tipEditor = enum_TipEditor.firma Or _tipEditor = enum_TipEditor.structuri) Then
 
             row.Cells(dgvCD_col_IndexDB7.Name).ReadOnly = False
-            row.Cells(dgvCD_col_IndexDB7.Name).Style.BackColor = CuloareFundalTabeleEditabil
+            row.Cells(dgvCD_col_IndexDB7.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
             row.Cells(dgvCD_col_PretUnitarTransportSantierGrupResursa.Name).ReadOnly = False
-            row.Cells(dgvCD_col_PretUnitarTransportSantierGrupResursa.Name).Style.BackColor = CuloareFundalTabeleEditabil
+            row.Cells(dgvCD_col_PretUnitarTransportSantierGrupResursa.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
         Else
             row.Cells(dgvCD_col_IndexDB7.Name).ReadOnly = True
-            row.Cells(dgvCD_col_IndexDB7.Name).Style.BackColor = CuloareFundalTabeleReadOnly
+            row.Cells(dgvCD_col_IndexDB7.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
             row.Cells(dgvCD_col_PretUnitarTransportSantierGrupResursa.Name).ReadOnly = True
-            row.Cells(dgvCD_col_PretUnitarTransportSantierGrupResursa.Name).Style.BackColor = CuloareFundalTabeleReadOnly
+            row.Cells(dgvCD_col_PretUnitarTransportSantierGrupResursa.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
         End If
 
         ' Other sources leave these two cells as they were; they are not reset to read-only here.
         If Sursa = "A" Or Sursa = "D" Then
             row.Cells(dgvCD_col_NumarPuncte.Name).ReadOnly = False
-            row.Cells(dgvCD_col_NumarPuncte.Name).Style.BackColor = CuloareFundalTabeleEditabil
+            row.Cells(dgvCD_col_NumarPuncte.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
             row.Cells(dgvCD_col_ValoarePunct.Name).ReadOnly = False
-            row.Cells(dgvCD_col_ValoarePunct.Name).Style.BackColor = CuloareFundalTabeleEditabil
+            row.Cells(dgvCD_col_ValoarePunct.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
         End If
         Dim cell As DataGridViewCell = row.Cells(dgvCD_col_Pozitie.Name)
         If nivel = 1 Then
-            cell.Style.BackColor = CuloareFundalTabeleEditabil
+            cell.Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
             cell.Style.SelectionBackColor = cell.OwningColumn.DefaultCellStyle.SelectionBackColor
             cell.ReadOnly = False
         Else

@@ -300,7 +300,7 @@ Partial Public Class frmDeviz
                 Using cmdSterge As New SqlClient.SqlCommand(sql, cnxSterge)
                     ' The stored user name is decrypted so it compares against numeUtilizator as
                     ' written in the history rows.
-                    cmdSterge.Parameters.AddWithValue("@numeUtilizator", Utilizatori.get_decriptare(Utilizatori.InfoUser("User").ToString()))
+                    cmdSterge.Parameters.AddWithValue("@numeUtilizator", Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString()))
                     cnxSterge.Open()
                     cmdSterge.ExecuteNonQuery()
                 End Using

@@ -304,7 +304,7 @@ Partial Public Class frmDeviz
 
         frmCronometru_timpIntermediar("         17. fillCorpDeviz - activare buton salvare")
 
-        If RefreshDeviz Or getBoolValue(get_regKey_DevizD_Value(LocatieRegistriSetari, "Refresh Grid Fill Deviz"), False) Then RedesenareLiniiGridCorpDeviz()
+        If RefreshDeviz Or getBoolValue(regKey_DevizD_Value(LocatieRegistriSetari, "Refresh Grid Fill Deviz"), False) Then RedesenareLiniiGridCorpDeviz()
     End Sub
 
     Private Sub mySetupEditor(ByVal ClonareSursa As Boolean)
@@ -533,9 +533,9 @@ Partial Public Class frmDeviz
     Private Sub setareComponenteDrepturiAcces()
         ' The menu item and the toolbar button both require edit permission for this editor type
         ' and SaveEnabled.
-        tsmiSalvare.Enabled = get_PermitEditareDeviz(_tipEditor) AndAlso SaveEnabled
+        tsmiSalvare.Enabled = PermitEditareDeviz(_tipEditor) AndAlso SaveEnabled
 
-        tsbtnSalvare.Enabled = get_PermitEditareDeviz(_tipEditor) AndAlso SaveEnabled
+        tsbtnSalvare.Enabled = PermitEditareDeviz(_tipEditor) AndAlso SaveEnabled
     End Sub
 
 #End Region

@@ -98,7 +98,7 @@ Partial Public Class frmDeviz
         End If
         ' Without pending changes or edit permission, the temporary copy is discarded without
         ' asking.
-        If Me.GetSaveRequired AndAlso get_PermitEditareDeviz(Me.tipEditor) Then
+        If Me.GetSaveRequired AndAlso PermitEditareDeviz(Me.tipEditor) Then
             Dim tipe As String = ""
             Select Case _tipEditor
                 Case enum_TipEditor.Antemasuratoare

@@ -5,8 +5,6 @@ Imports System.Data.SqlClient
 Partial Public Class frmDosarRaportare1
     Inherits System.Windows.Forms.Form
 
-    Private Property _dtRapoartePosibile As GarneTo.DataSourceComponents.DSDate.TreeViewSourceDataTable
-    Private Property SalvareEnabled As Boolean
 
     Private Sub fillRapoartePosibile(ByVal coduriSubStructuri As String)
 

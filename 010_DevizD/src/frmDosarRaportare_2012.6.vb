@@ -10,7 +10,6 @@ Imports GarneTo.DataSourceComponents.DSDate
 Partial Public Class frmDosarRaportare_2012
     Inherits System.Windows.Forms.Form
 
-    Private Property SalvareEnabled As Boolean
 
     Private Sub tsbTreeSelectInvestitie_Click(sender As Object, e As EventArgs) Handles tsbTreeSelectInvestitie.Click
         _incarcatDinCod = True

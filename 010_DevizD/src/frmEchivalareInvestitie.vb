@@ -273,7 +273,7 @@ Public Class frmEchivalareInvestitie
 
 
     Private Sub dgvInvestitii_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvInvestitii.MouseDown
-        Call DataGridViewClicDreapta(sender, e)
+        Call utilControale.DataGridViewClicDreapta(sender, e)
     End Sub
 
     Private Sub dgvInvestitii_RowPrePaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPrePaintEventArgs) Handles dgvInvestitii.RowPrePaint

@@ -25,6 +25,20 @@ Partial Public Class frmEditareResursaLista
     End Property
 
     ''' <summary>
+    ''' One editor belongs to one list window. The price tables the search grids show are made
+    ''' here, and the saved size and position are read on Load.
+    ''' </summary>
+    Private Sub New(ByVal lista As frmLista)
+        InitializeComponent()
+        _lista = lista
+        _tblOferte = New dsConsultaPret.PreturiDataTable
+        _tblFavorite = New dsConsultaPret.PreturiFavDataTable
+        _tblReferinta = New dsConsultaPret.PreturiRefDataTable
+        _tblFraht = New dsConsultaPret.FrahtDataTable
+        AddHandler Me.Load, AddressOf frmEditareResursaLista_Load
+    End Sub
+
+    ''' <summary>
     ''' Returns the editor already bound to this exact list instance, or creates one and registers
     ''' it. The ByRef argument is never reassigned.
     ''' </summary>

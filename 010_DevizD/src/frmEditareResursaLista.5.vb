@@ -414,6 +414,42 @@ Partial Public Class frmEditareResursaLista
         End Select
     End Sub
 
+    ''' <summary>
+    ''' A double click (or Enter, or "Seteaza ca pret la resursa") on a price grid sets the price of
+    ''' its current row as the pending price operation and applies it to the resource at once.
+    ''' </summary>
+    Private Sub dgvCautareTotMat_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvCautareTotMat.MouseDoubleClick
+        seteazaPretDinGrid(dgvCautareTotMat, OperatiePret.tipOperatie.Oferte, "codPret")
+    End Sub
+
+    Private Sub dgvCautareFav_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvCautareFav.MouseDoubleClick
+        seteazaPretDinGrid(dgvCautareFav, OperatiePret.tipOperatie.Favorite, "codPret")
+    End Sub
+
+    Private Sub dgvCautareRef_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvCautareRef.MouseDoubleClick
+        seteazaPretDinGrid(dgvCautareRef, OperatiePret.tipOperatie.Referinta, "IndexPretReferinta")
+    End Sub
+
+    Private Sub dgvCautareFraht_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvCautareFraht.MouseDoubleClick
+        seteazaPretDinGrid(dgvCautareFraht, OperatiePret.tipOperatie.Fraht, "codPretAuto")
+    End Sub
+
+    ''' <summary>
+    ''' The grids added on user tabs hold supplier offers, like dgvCautareTotMat.
+    ''' </summary>
+    Private Sub dgv_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        seteazaPretDinGrid(CType(sender, DataGridView), OperatiePret.tipOperatie.Oferte, "codPret")
+    End Sub
+
+    Private Sub seteazaPretDinGrid(ByVal dgv As DataGridView, ByVal operatie As OperatiePret.tipOperatie, ByVal coloanaCod As String)
+        If dgv.CurrentRow Is Nothing OrElse dgv.CurrentRow.DataBoundItem Is Nothing Then Exit Sub
+        Dim rand As DataRow = CType(dgv.CurrentRow.DataBoundItem, DataRowView).Row
+        _operatiePretCurenta = New OperatiePret(operatie, Optim.getLongValue(rand(coloanaCod)))
+        If apply() Then
+            btnApply.Enabled = False
+        End If
+    End Sub
+
 #End Region ' Tsmi: Seteaza ca pret la resursa
 
 #Region " TextChanged "

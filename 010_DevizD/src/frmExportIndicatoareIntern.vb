@@ -71,7 +71,7 @@ Partial Public Class frmExportIndicatoareIntern
         Dim _sqlCaleIerarhicaColSimbol As String
 
         ' A NULL Simbol is shown as a single space, so the concatenations below never become NULL.
-        Dim _sqlCaleIerarhicaDenumireInd As String = utilDB.get_getIIF_MSSQL("Simbol IS NULL", "' '", "Simbol")
+        Dim _sqlCaleIerarhicaDenumireInd As String = utilDB.getIIF_MSSQL("Simbol IS NULL", "' '", "Simbol")
         Dim _SimbolNu As String = _sqlCaleIerarhicaDenumireInd.Replace("Simbol", "Denumire")
         _sqlCaleIerarhicaNormaDenumire = "'' + " & _sqlCaleIerarhicaDenumireInd & " + ' ' + Denumire"
         _sqlCaleIerarhicaDenumire = "'' + " & _sqlCaleIerarhicaDenumireInd & " + ' ' + " & _SimbolNu & ""
@@ -80,7 +80,7 @@ Partial Public Class frmExportIndicatoareIntern
 
         _sqlCaleIerarhicaColSimbol = "'' + " & _sqlCaleIerarhicaDenumireInd & " + ' ' + '   ' + " & _SimbolNu & ""
 
-        sqlConditieUserCurent = utilDB.get_getConditieUserCurent(clsConstante.codUtilizatorConectat, , "'Red'", "'Blue'", "'Black'")
+        sqlConditieUserCurent = utilDB.getConditieUserCurent(clsConstante.codUtilizatorConectat, , "'Red'", "'Blue'", "'Black'")
 
         ' The root row comes from TOP 1 over ColectiiIndicatoare, so it exists only when at least
         ' one collection exists.

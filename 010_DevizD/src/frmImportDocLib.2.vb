@@ -9,6 +9,16 @@ Partial Public Class frmImportDocLib
 
     Private _dtStructuraDecontare As DataTable = New DataTable("Structura")
     Private arrDevize As ArrayList = New ArrayList()
+
+    ''' <summary>
+    ''' The estimates the last offer printout was split into, one dsImportDocLib each, in file order.
+    ''' frmImportWinDev reads its printouts through this form and takes them from here.
+    ''' </summary>
+    Friend ReadOnly Property DevizeCitite() As ArrayList
+        Get
+            Return arrDevize
+        End Get
+    End Property
     Private _raspunsErrImportDocLib As Boolean = False
 
     Private _matDinLista_confISDP As Boolean = True

@@ -179,7 +179,7 @@ Partial Public Class frmImportDocLib
 #Region "Procedee + Functii DocLib"
 
 
-    Private Function tipResursa(ByVal simbol As String, ByVal linia5 As String) As String
+    Friend Shared Function tipResursa(ByVal simbol As String, ByVal linia5 As String) As String
 
         Dim tipRes As String = _tipArticol
         ' simbol must not be empty, or taking its last character fails. The checks run in this

@@ -57,31 +57,6 @@ Partial Public Class frmImportDocLib
     'Tabla de resurse adaugate in manoperele din deviz
     'Utilizat la importul Doclib din C2004
 
-#Region "Variables for position of elements"
-    Private _index,
-            _simbol,
-            _um,
-            _cantitate,
-            _pu,
-            _material,
-            _manopera,
-            _utilaj,
-            _transport,
-            _total,
-            _denumire,
-            _simbolResReteta,
-            _denumireResReteta,
-            _puResReteta,
-            _consumResReteta,
-            _umResReteta,
-            _indexFisMat,
-            _simbolFisMat,
-            _denumireFisMat,
-            _consumFisMat,
-            _puFisMat,
-            _greutateFisMat As PozitieElement
-
-#End Region
 
 
     ''' <summary>

@@ -26,7 +26,7 @@ Partial Public Class frmImportWinDev
         If precFisier <> 0 Then
             'recalculez resursa
             '------------------
-            CalculareDevize(codDevizBD.ToString, cmd, False)
+            utilCalculDecontDeviz.CalculareDevize(codDevizBD.ToString, cmd, False)
 
             Dim str As String = "   SELECT ISNULL(PretUnitarMateriale,0)*(1+ISNULL(ProcentMaterialMarunt,0)/100)+ISNULL(PretUnitarManopera,0)+ISNULL(PretUnitarUtilaj,0)+ISNULL(PretUnitarTransport,0) AS Pret" & vbCrLf & _
                                 "   FROM GrupResursa" & vbCrLf & _

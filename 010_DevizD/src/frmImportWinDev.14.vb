@@ -410,6 +410,64 @@ Partial Public Class frmImportWinDev
         frmTest.Show()
     End Sub
 
+    ''' <summary>
+    ''' The offer (.o60) and materials (.mat) printouts are read by frmImportDocLib's readers, the
+    ''' one place that reads them.
+    ''' </summary>
+    Private _cititorDocLib As frmImportDocLib
+
+    Private Function cititorDocLib() As frmImportDocLib
+        If _cititorDocLib Is Nothing OrElse _cititorDocLib.IsDisposed Then
+            _cititorDocLib = New frmImportDocLib(_codStructura, frmImportDocLib.tipImportDoclib.oferte)
+        End If
+        Return _cititorDocLib
+    End Function
+
+    ''' <summary>
+    ''' The estimates the reader split the file into come over into this window's datasets, which
+    ''' then go through this window's own header and offer processing.
+    ''' </summary>
+    Private Sub citesteFisierOferte(ByVal caleFisier As String)
+        Dim cititor As frmImportDocLib = cititorDocLib()
+        cititor.citesteFisierOferte(caleFisier)
+        dsImportWD.Fisier.Clear()
+        arrDevize.Clear()
+        For Each dsDL As dsImportDocLib In cititor.DevizeCitite
+            Dim dsWD As New dsImportWinDev
+            dsWD.Merge(dsDL.Fisier, False, MissingSchemaAction.Ignore)
+            arrDevize.Add(dsWD)
+            dsImportWD.Fisier.Merge(dsDL.Fisier, False, MissingSchemaAction.Ignore)
+        Next
+        proceseazaHeader(arrDevize)
+        proceseazaHeaderReteta(arrDevize)
+        proceseazaDevizeOfertare()
+    End Sub
+
+    ''' <summary>
+    ''' The kind of resource a symbol stands for, by frmImportDocLib's rules; these files carry no
+    ''' description line to look at.
+    ''' </summary>
+    Private Function tipResursa(ByVal simbol As String) As String
+        Return frmImportDocLib.tipResursa(simbol, "")
+    End Function
+
+    Private Sub citesteFisierMateriale(ByVal caleFisier As String)
+        Dim cititor As frmImportDocLib = cititorDocLib()
+        cititor.citesteFisierMateriale(caleFisier)
+        DsStructImport.Materiale.Clear()
+        DsStructImport.Materiale.Merge(cititor.DsStructImport.Materiale, False, MissingSchemaAction.Ignore)
+    End Sub
+
+    Private Sub btnAfiseazaErori_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAfiseazaErori.Click
+        ' Only rows flagged with errors are shown. The filter sits on the table's default view.
+        Me.dsImportWD.Fisier.DefaultView.RowFilter = "Eroare=True"
+    End Sub
+
+    Private Sub btnAfiseazaTot_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAfiseazaTot.Click
+        ' An empty filter shows every row again.
+        Me.dsImportWD.Fisier.DefaultView.RowFilter = ""
+    End Sub
+
     Private Sub btnIncarcaFisiere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIncarcaFisiere.Click
         Me.dlgFisier.Filter = "Fisiere o60|*.o60"
         If Me.dlgFisier.ShowDialog() = DialogResult.OK Then

@@ -420,11 +420,11 @@ Partial Public Class frmIndicatoare
             Dim ColectieCurenta, ColectieSursa As String
 
 
-            Dim nodInd1 = Me.trvIndicatoare.getNod(get_codIndicatorInTree(sincronizator.codIndicatorCurent))
+            Dim nodInd1 = Me.trvIndicatoare.getNod(codIndicatorInTree(sincronizator.codIndicatorCurent))
             IndicatorCurent = nodInd1.Text
             ' The parent node's text is the collection name shown in the confirmation.
             ColectieCurenta = nodInd1.Parent.Text
-            Dim nodInd2 = Me.trvIndicatoare.getNod(get_codIndicatorInTree(sincronizator.codIndicatorSursa))
+            Dim nodInd2 = Me.trvIndicatoare.getNod(codIndicatorInTree(sincronizator.codIndicatorSursa))
 
             indicatorSursa = nodInd2.Text
             ColectieSursa = nodInd2.Parent.Text

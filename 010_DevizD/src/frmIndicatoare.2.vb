@@ -37,6 +37,8 @@ Partial Public Class frmIndicatoare
 
     Public WithEvents _dtList As GarneTo.DataSourceComponents.DSDate.TreeViewSourceDataTable
 
+    Private _controlSelectat As Control
+
     Private Property controlSelectat() As Control
         Get
             Return _controlSelectat

@@ -21,9 +21,9 @@ Partial Public Class frmIndicatoare
     Private _separatorSimbolDenumire As String = " "
     Private _coduriCopy As New List(Of Long)
     Private _qCoduriCopy As New Queue(Of Long)
-    Private _codVarianteArtCurent As New SortedList(Of Long, Long)
+    Friend _codVarianteArtCurent As New SortedList(Of Long, Long)
     Private _cancelFill As Boolean = False
-    Private umPredefinit As String = String.Empty
+    Friend umPredefinit As String = String.Empty
     Private raportRetetePdfIntern As Boolean = False
     Private xxxxxxxx As String = ""
     Private sincronizator As New clsSincronizareIndicatoare
@@ -515,7 +515,7 @@ Partial Public Class frmIndicatoare
 #End Region
 
 #Region "Salvare Indicatoare"
-    Private _codCapitolTree As Long
+    Friend _codCapitolTree As Long
 
 #End Region
 

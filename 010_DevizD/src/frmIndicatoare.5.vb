@@ -11,7 +11,6 @@ Imports System.IO
 Partial Public Class frmIndicatoare
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents controlSelectat As System.Windows.Forms.Control
 
 #Region "Proprietati si metode generale"
 #End Region

@@ -85,7 +85,7 @@ Partial Public Class frmIndicatoare
                 Dim codCopy As Long = trvIndicatoare.SelectedDataSourceNode.codNod
                 _coduriCopy.Add(codCopy)
 
-                Dim codCuplu As Long = get_codNodReal(codCopy)
+                Dim codCuplu As Long = codNodReal(codCopy)
                 With ClipboardComponents.getClipboard
                     .clearClipboard()
 

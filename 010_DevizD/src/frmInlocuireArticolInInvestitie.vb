@@ -89,7 +89,7 @@ Public Class frmInlocuireArticolInInvestitie
 
         _dtTree = New TreeViewSourceDataTable
 
-        Dim lSQL As String = getSQLSFillInvestitii(False, False, enum_TipFereastraInvestitii.Devize)
+        Dim lSQL As String = UtilInv.getSQLSFillInvestitii(False, False, enum_TipFereastraInvestitii.Devize)
         lSQL = "   SELECT * " & vbCrLf & _
         "   FROM (" & lSQL & ") AS xxx " & vbCrLf & _
         "   WHERE codNod IN(" & Me._coduriStructuri & ")" & vbCrLf & _
@@ -274,7 +274,7 @@ Public Class frmInlocuireArticolInInvestitie
                         If Not listacodStrInvestCalculata.Contains(codStructuraSuperioara) Then
                             listacodStrInvestCalculata.Add(codStructuraSuperioara)
                             If SetariFormatare.CalculAutomatInvestitie(SetariFormatare.Enum_CalculAutomatInvestitie.CalculareInvestitie) Then
-                                Dim coduriStructuri As String = getCoduriDeviz(codStructuraSuperioara & getCoduriSubStructuri(codStructuraSuperioara.ToString, conSQL, traSQL), conSQL, traSQL)
+                                Dim coduriStructuri As String = utilsRapoarte.getCoduriDeviz(codStructuraSuperioara & UtilInv.getCoduriSubStructuri(codStructuraSuperioara.ToString, conSQL, traSQL), conSQL, traSQL)
                                 utilCalculDecontDeviz.CalculareDevize(coduriStructuri, cmdSql, True)
                             Else
                                 lSqlUpdate = "       UPDATE Structura " & vbCrLf & _

@@ -192,7 +192,7 @@ Partial Public Class frmInvestitii_2011
 
     Private Sub Handler_bgwArhivare_DoWork(ByVal e As System.ComponentModel.DoWorkEventArgs)
         Dim param As E00_ParametriExportDevizISDP = CType(e.Argument, E00_ParametriExportDevizISDP)
-        ExportStructuraISAM(bgwArhivare, _tipFereastra, param.Calefisier, param.coduriStructuri, False)
+        frmImportExportNew2.ExportStructuraISAM(bgwArhivare, _tipFereastra, param.Calefisier, param.coduriStructuri, False)
     End Sub
 
     Private Sub Handler_bgwArhivare_ProgressChanged(ByVal e As System.ComponentModel.ProgressChangedEventArgs)

@@ -292,11 +292,11 @@ endEvent:
 					' BP columns when the row's cell carries the editable background colour.
 					If dgvRow.Cells(e.ColumnIndex).ReadOnly Then
 						If e.ColumnIndex = dgcolSetCoeficienti.Index AndAlso _
-							dgvRow.Cells(dgcolSetCoeficienti.Index).Style.BackColor = CuloareFundalTabeleEditabil Then
+							dgvRow.Cells(dgcolSetCoeficienti.Index).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil Then
 						ElseIf (e.ColumnIndex = dgcolcodRecapitulatie.Index Or e.ColumnIndex = dgcolDenumireRecapitulatie.Index) AndAlso _
-						   dgvRow.Cells(dgcolDenumireRecapitulatie.Index).Style.BackColor = CuloareFundalTabeleEditabil Then
+						   dgvRow.Cells(dgcolDenumireRecapitulatie.Index).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil Then
 						ElseIf (e.ColumnIndex = dgcolcodStructuraBP.Index Or e.ColumnIndex = dgcolDenumireBP.Index) AndAlso _
-						   dgvRow.Cells(dgcolDenumireBP.Index).Style.BackColor = CuloareFundalTabeleEditabil Then
+						   dgvRow.Cells(dgcolDenumireBP.Index).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil Then
 						Else
 							Continue For
 						End If
@@ -387,7 +387,7 @@ endEvent:
 		' editable. EndEdit then raises the value-changed handling that saves it.
 		If e.ColumnIndex >= 0 And e.RowIndex >= 0 AndAlso _
 			_dtGrupuriColoane.FindByDenumire(dgvInvestitiiStructura.Columns(e.ColumnIndex).Name).TipColoana.ToLower = "boolean" AndAlso _
-			dgvInvestitiiStructura.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = CuloareFundalTabeleEditabil Then
+			dgvInvestitiiStructura.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil Then
 
 			dgvInvestitiiStructura.BeginEdit(False)
 

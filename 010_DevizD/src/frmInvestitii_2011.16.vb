@@ -309,7 +309,7 @@ Partial Public Class frmInvestitii_2011
         _tipSursaCopiere = enum_TipFereastraInvestitii.Antemasuratori
         _tipDestinatieLipire = enum_TipFereastraInvestitii.Oferte
 
-        If Structura.get_AreElementeBlocateDeAltii(currentNode.codNod, False) Then
+        If Structura.AreElementeBlocateDeAltii(currentNode.codNod, False) Then
             MessageBox.Show("Structura contine elemente in care lucreaza alti utilizatori")
             Exit Sub
         End If
@@ -352,7 +352,7 @@ Partial Public Class frmInvestitii_2011
             _tipSursaCopiere = enum_TipFereastraInvestitii.Oferte
             _tipDestinatieLipire = enum_TipFereastraInvestitii.Contracte
 
-            If Structura.get_AreElementeBlocateDeAltii(currentNode.codNod, False) Then
+            If Structura.AreElementeBlocateDeAltii(currentNode.codNod, False) Then
                 MessageBox.Show("Structura contine elemente in care lucreaza alti utilizatori")
                 Exit Sub
             End If

@@ -463,7 +463,7 @@ Partial Class frmInvestitii_2011
     ''' <summary>
     ''' Forwards the row's structure and file codes to the general openRaport overload.
     ''' </summary>
-    Private Shared Sub openRaport(ByVal linieRaport As RapoarteSourceRow, ByVal tipFereastra As enum_TipFereastraInvestitii, ByVal raport As String, ByVal dtTree As TreeViewSourceDataTable)
+    Private Shared Sub openRaport(ByVal linieRaport As RapoarteSourceRow, ByVal tipFereastra As enum_TipFereastraInvestitii, ByVal raport As String, ByVal dtTree As DSDate.TreeViewSourceDataTable)
         openRaport(linieRaport.codStructura, linieRaport.codFisier, tipFereastra, raport, dtTree, False)
     End Sub
 

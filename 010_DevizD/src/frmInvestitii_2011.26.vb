@@ -48,7 +48,7 @@ Partial Public Class frmInvestitii_2011
             dgvConfigurareSP.AutoResizeColumnHeadersHeight()
 
             'salveaza coloana activa in registri
-            regKey_DevizD_Value(getCaleRegistriColoane(enum_TipFereastraInvestitii.ConfigurareSP), "GrupColoaneSelectat_ConfigurareSP") = _tsbApasat.Text
+            regKey_DevizD_Value(clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.ConfigurareSP), "GrupColoaneSelectat_ConfigurareSP") = _tsbApasat.Text
         End If
 
     End Sub
@@ -66,7 +66,7 @@ Partial Public Class frmInvestitii_2011
 
         'ia din registri ultima coloana selectata
         Dim _indexItemClick As Integer = 0
-        Dim _strSetareCurenta As String = "" & regKey_DevizD_Value(getCaleRegistriColoane(enum_TipFereastraInvestitii.ConfigurareSP), "GrupColoaneSelectat_ConfigurareSP").ToString
+        Dim _strSetareCurenta As String = "" & regKey_DevizD_Value(clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.ConfigurareSP), "GrupColoaneSelectat_ConfigurareSP").ToString
         Dim _itemCurent As ToolStripButton
         ' The last button whose Text matches wins. With no match, index 0 is kept, so the first
         ' button is selected. At least one button must exist for Items(0).
@@ -131,7 +131,7 @@ Partial Public Class frmInvestitii_2011
 
     Private Sub AdaugaButoaneColoane_Utilizator_ConfigurareSP()
         Dim _dtSetariColoane As New dsMeniuInvestitii.SetariUtilizatorDataTable
-        FilldtSetariColoaneUtilizator(enum_TipFereastraInvestitii.ConfigurareSP, _dtSetariColoane)
+        clsProiecte.FilldtSetariColoaneUtilizator(enum_TipFereastraInvestitii.ConfigurareSP, _dtSetariColoane)
         For Each _linieSetari As dsMeniuInvestitii.SetariUtilizatorRow In _dtSetariColoane.Select("", "Pozitie")
             Dim _numeButonColoane As String = (_PrefixDenumireButoaneColoane_Utilizator_ConfigurareSP & _linieSetari.NumeRegistru)
 
@@ -153,9 +153,9 @@ Partial Public Class frmInvestitii_2011
             Dim _valoareRegistru As String
             Dim _numeColoana As String
             Dim _pozitieColoana As Integer
-            For Each registryValueObj As ValoriRegistri_DevizD In GetValoriRegistri_DevizD(getCaleRegistriColoane(enum_TipFereastraInvestitii.ConfigurareSP) + "\" + _linieSetari.NumeRegistru)
+            For Each registryValueObj As ValoriRegistri_DevizD In GetValoriRegistri_DevizD(clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.ConfigurareSP) + "\" + _linieSetari.NumeRegistru)
                 _valoareRegistru = registryValueObj.Nume
-                _numeColoana = _valoareRegistru.Substring(getPrefixSetareColoana(0).Length)
+                _numeColoana = _valoareRegistru.Substring(clsProiecte.getPrefixSetareColoana(0).Length)
                 ' The first three characters of the value name are the position, e.g. "012..."
                 ' gives 12. A non-numeric prefix makes CInt throw.
                 _pozitieColoana = CInt(registryValueObj.Nume.Substring(0, 3))

@@ -162,7 +162,7 @@ Partial Public Class frmInvestitii_2011
             MessageBox.Show("Devizele sunt decontate complet. Nu se mai poate realiza", "Realizat Complet", MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Exit Sub
         Else
-            msg = New msgCnt(msgCnt.enum_motivDeschidereMsgCnt.calculInversDecont, "Pret", "Introduceti pretul la care doriti sa ajungeti" & vbNewLine & "Valoare actuala nerealizata: " & FormatareNumar((rest + realizatEstimat), NumarZecimalePretTotal), "lei")
+            msg = New msgCnt(msgCnt.enum_motivDeschidereMsgCnt.calculInversDecont, "Pret", "Introduceti pretul la care doriti sa ajungeti" & vbNewLine & "Valoare actuala nerealizata: " & SetariFormatare.FormatareNumar((rest + realizatEstimat), NumarZecimalePretTotal), "lei")
             ' The amount entered is limited to between 0 and the unsettled total, and it starts
             ' from the currently estimated completed amount.
             msg.SeteazaInterval(0, rest + realizatEstimat)

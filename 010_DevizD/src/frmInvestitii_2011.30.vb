@@ -103,7 +103,7 @@ Partial Public Class frmInvestitii_2011
                         coloana = dgColConfigurareSP_CursEuroDecont.Name Then
                     ' Retry keeps the cell in edit mode through e.Cancel. Any other answer drops
                     ' the edit and restores the old value.
-                    Select Case GarneTo.CommonControlsSharp.MessageBoxCheckReference.Show(ValoareNumericaGresita.bifat, ValoareNumericaGresita.rezultat, "NU ma mai avertiza in aceasta privinta", "Introducet o valoare numerica!", "Valoare nenumerica", MessageBoxButtons.RetryCancel)
+                    Select Case GarneTo.CommonControlsSharp.MessageBoxCheckReference.Show(SetAplVolatile.ValoareNumericaGresita.bifat, SetAplVolatile.ValoareNumericaGresita.rezultat, "NU ma mai avertiza in aceasta privinta", "Introducet o valoare numerica!", "Valoare nenumerica", MessageBoxButtons.RetryCancel)
                         Case Windows.Forms.DialogResult.Retry
                             e.Cancel = True
                         Case Else

@@ -457,22 +457,6 @@ Partial Public Class frmInvestitii_2011
 
 #Region "Eveniment cu eveniment"
 
-    ''' <summary>
-    ''' The formats and column groups are set up before the group selection is applied. _Initialized
-    ''' is set only after all steps finish.
-    ''' </summary>
-    Private Sub Init()
-        FormatDataGridView(dgvInvestitiiStructura)
-        SeteazaFormatNumereGrid()
-        SetVizibilitateColoane()
-
-        ColoanaAnHidden()
-
-        initComboEchipa()
-
-        _Initialized = True
-    End Sub
-
     Public ReadOnly Property TipFereastra() As enum_TipFereastraInvestitii
         Get
             Return _tipFereastra

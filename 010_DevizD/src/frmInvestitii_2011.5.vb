@@ -19,31 +19,31 @@ Partial Public Class frmInvestitii_2011
     Public Sub Init()
         Me.WindowState = Windows.Forms.FormWindowState.Maximized
 
-        frmCronometru_startCronometrare()
+        frmWinDocBase.frmCronometru_startCronometrare()
 
         ' The tree is detached before the table is cleared and refilled, and reattached only after
         ' the fill completes.
         trvInvestitii.DataSource = Nothing
-        frmCronometru_timpIntermediar("Tree: Eliminare datasource tree")
+        frmWinDocBase.frmCronometru_timpIntermediar("Tree: Eliminare datasource tree")
 
-        Dim sqlFillTree_total As String = getSQLSFillInvestitiiTree_2011(True, _tipFereastra, True, False, "", True, True, True, True)
+        Dim sqlFillTree_total As String = UtilInv_2011.getSQLSFillInvestitiiTree_2011(True, _tipFereastra, True, False, "", True, True, True, True)
 
         ' Levels 1009 and 1002 are filtered out of the loaded rows, so they never reach the tree.
         sqlFillTree_total = "SELECT * FROM (" & sqlFillTree_total &
            ") AS X WHERE x.Nivel<>" & 1009L & " AND X.Nivel <> " & 1002L
 
-        frmCronometru_timpIntermediar("Tree: get SQLS Fill Investitii")
+        frmWinDocBase.frmCronometru_timpIntermediar("Tree: get SQLS Fill Investitii")
 
         Dim adp_Tree As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter(sqlFillTree_total, dataBaseConnectionString)
 
         _dtTree.Clear()
-        frmCronometru_timpIntermediar("Tree: clear")
+        frmWinDocBase.frmCronometru_timpIntermediar("Tree: clear")
 
         adp_Tree.Fill(_dtTree)
-        frmCronometru_timpIntermediar("Tree: fill")
+        frmWinDocBase.frmCronometru_timpIntermediar("Tree: fill")
 
         trvInvestitii.DataSource = _dtTree
-        frmCronometru_stopCronometrare("Tree: set data source")
+        frmWinDocBase.frmCronometru_stopCronometrare("Tree: set data source")
 
         ' With no initial structure the first root node is selected, which needs at least one row
         ' in _dtTree.
@@ -316,7 +316,7 @@ Partial Public Class frmInvestitii_2011
                     nivelCurent = nivel
                     codNodCurent = -123456789
                 Else
-                    nivel = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, TreeViewSourceRow).Nivel
+                    nivel = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDate.TreeViewSourceRow).Nivel
 
                     ' Only archive and recycle rows are remapped here, and always to the non-root
                     ' levels. The collection type is taken from the node selected in the tree, not
@@ -331,8 +331,8 @@ Partial Public Class frmInvestitii_2011
 
                     ' nivelCurent keeps the row's real level even when nivel was remapped.
                     ' Conditional items are checked against this real level.
-                    nivelCurent = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, TreeViewSourceRow).Nivel
-                    codNodCurent = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, TreeViewSourceRow).codNod
+                    nivelCurent = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDate.TreeViewSourceRow).Nivel
+                    codNodCurent = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDate.TreeViewSourceRow).codNod
                 End If
 
                 SeteazaVizibilitateContextMeniu(cmsInvestitii.Items, nivel, nivelCurent, codNodCurent)

@@ -167,4 +167,24 @@ Partial Public Class frmInvestitii_2011
 
     Private _ConfigurareSP_modificareDinColumnChanged As Boolean
     Private _ConfigurareSP_schimbare_codRecap_dinAtasareDecont As Boolean
+
+    ''' <summary>
+    ''' One window per window type (see getInstance). The working tables are made here and the menu
+    ''' definitions are read from MeniuInvestitii.xml; when that file is of an older version the
+    ''' window asks for an exit, and the first timer tick closes it.
+    ''' </summary>
+    Public Sub New(ByVal tipFereastra As enum_TipFereastraInvestitii)
+        InitializeComponent()
+        _tipFereastra = tipFereastra
+        _dtTree = New GarneTo.DataSourceComponents.DSDate.TreeViewSourceDataTable
+        _dtGridStructura = New GarneTo.DataSourceComponents.DSDateGrid.TreeViewSourceDataTable
+        _dtGridRapoarte = New GarneTo.DataSourceComponents.DSDateGrid.RapoarteSourceDataTable
+        _dtCeluleSelectate = New dsMeniuInvestitii.CeluleSelectateDataTable
+        _dtConfigurareSP_DevizeSP = New dsMeniuInvestitii.DevizeSituatiiPlataDataTable
+        _lstColoane_dgvExplorer = New List(Of DataGridViewColumn)
+        AddHandler Me.Load, AddressOf frmInvestitii_2011_Load
+        If Not IncarcaXMLMeniu(False) Then
+            _ExitNecesarDinConstructor = True
+        End If
+    End Sub
 End Class

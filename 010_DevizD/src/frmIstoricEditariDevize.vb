@@ -12,21 +12,21 @@ Public Class frmIstoricEditariDevize
         InitializeComponent()
         _codDeviz = codDeviz
 
-        Me.BackColor = CuloareFundalFereastraAplicatie
-        FormateazaDataGridViewExport(DataGridView1)
+        Me.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
+        SetariFormatare.FormateazaDataGridViewExport(DataGridView1)
         ' Only the designer columns are shown, each bound by DataPropertyName, so the aliases in
         ' FillGrid must keep those names.
         DataGridView1.AutoGenerateColumns = False
-        dgcol_Cantitate.DefaultCellStyle.Format = getFormatNumere(NumarZecimaleCantitate)
-        dgcol_Materiale.DefaultCellStyle.Format = getFormatNumere(NumarZecimalePretUnitar)
-        dgcol_Manopera.DefaultCellStyle.Format = getFormatNumere(NumarZecimalePretUnitar)
-        dgcol_Utilaj.DefaultCellStyle.Format = getFormatNumere(NumarZecimalePretUnitar)
-        dgcol_Transport.DefaultCellStyle.Format = getFormatNumere(NumarZecimalePretUnitar)
+        dgcol_Cantitate.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimaleCantitate)
+        dgcol_Materiale.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimalePretUnitar)
+        dgcol_Manopera.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimalePretUnitar)
+        dgcol_Utilaj.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimalePretUnitar)
+        dgcol_Transport.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimalePretUnitar)
 
 
 
-        Me.trvSalvari.BackColor = CuloareFundalTabeleReadOnly
-        Me.trvSalvari.Font = FontTabele
+        Me.trvSalvari.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
+        Me.trvSalvari.Font = SetariFormatare.FontTabele
     End Sub
 
     ''' <summary>

@@ -49,14 +49,12 @@ Partial Public Class frmLista
             Dim dataPretManual As DateTime = selectedRow.Data
             Dim strUpdate As String
             If SetariFormatare.PretManual_ModificareDataPret Then
-                With SetariFormatare
-                    Select Case .PretManual_tipSetDataPret
-                        Case TipSetarePret.Azi : dataPretManual = Today
-                        Case TipSetarePret.DataDeviz : dataPretManual = getDateValue(executeScalar( _
-                                                    "SELECT MAX(Data) FROM Deviz WHERE codDeviz IN(" & sirCoduriDeviz & ")"))
-                        Case TipSetarePret.AfisareManuala : dataPretManual = .PretManual_DataPret
-                    End Select
-                End With
+                Select Case SetariFormatare.PretManual_tipSetDataPret
+                    Case TipSetarePret.Azi : dataPretManual = Today
+                    Case TipSetarePret.DataDeviz : dataPretManual = getDateValue(executeScalar( _
+                                                "SELECT MAX(Data) FROM Deviz WHERE codDeviz IN(" & sirCoduriDeviz & ")"))
+                    Case TipSetarePret.AfisareManuala : dataPretManual = SetariFormatare.PretManual_DataPret
+                End Select
             End If
             strUpdate = "   UPDATE " & _denumTabelResursaTMP & vbCrLf & _
                         "   SET   PretUnitar=" & VirgulaInPunctDec(getDecimalValue(selectedRow("PretUnitar"))) & vbCrLf & _

@@ -62,7 +62,7 @@ Partial Public Class frmLista
 
         Dim DevCons As SqlConnection
         Dim coduriDeviz As String
-        Dim cc As StructuraCursEuro
+        Dim cc As ClasaCursEuro
         Dim rowUtilaj As DataGridViewRow
         Dim rowDataView As DataRowView
         Dim rowUtilajRow As utilajRow

@@ -123,7 +123,7 @@ Partial Public Class frmLista
         If dgvListaPreturiTransport.CurrentRow IsNot Nothing Then prevCurrentRowIdx = CType(dgvListaPreturiTransport.CurrentRow.Cells(dgvtbcTransport_codResursa.Name).Value, Long)
 
         Dim strSQL, codDeviz As String
-        Dim currentSortedColumn As DataGridViewColumn, currentSortOrder As SortOrder
+        Dim currentSortedColumn As DataGridViewColumn, currentSortOrder As Windows.Forms.SortOrder
         Dim iRand As Integer
 
         ' Sort and selection are captured before DataSource is cleared, because rebinding to the
@@ -179,7 +179,7 @@ Partial Public Class frmLista
         ' view.
         If Not IsNothing(currentSortedColumn) Then _
             _dtTransport.DefaultView.Sort = currentSortedColumn.DataPropertyName & _
-            IIf(currentSortOrder = SortOrder.Descending, " DESC", " ASC").ToString
+            IIf(currentSortOrder = Windows.Forms.SortOrder.Descending, " DESC", " ASC").ToString
 
         dgvListaPreturiTransport.AutoGenerateColumns = False
         dgvListaPreturiTransport.DataSource = _dtTransport

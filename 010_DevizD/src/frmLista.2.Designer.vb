@@ -97,7 +97,7 @@ Partial Class frmLista
     Private WithEvents dgvtbcTransport_Pret449 As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcTransport_TipPret As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents tabFraht As System.Windows.Forms.TabPage
-    Private WithEvents dgvListaPreturiFraht As GarneTo.Utilitare.DataGridViewExport
+    Friend WithEvents dgvListaPreturiFraht As GarneTo.Utilitare.DataGridViewExport
     Private WithEvents DataGridViewTextBoxColumn139 As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents DataGridViewTextBoxColumn140 As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents DataGridViewTextBoxColumn141 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -114,7 +114,7 @@ Partial Class frmLista
     Private WithEvents dgvtbcFraht_Cantitate As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_GreutateTotala As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_stringCalculFraht As System.Windows.Forms.DataGridViewTextBoxColumn
-    Private WithEvents dgvtbcFraht_PretFraht As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvtbcFraht_PretFraht As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_MonedaFraht As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_MijlocTransport As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_TipFraht As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -127,7 +127,7 @@ Partial Class frmLista
     Private WithEvents dgvtbcFraht_PondereFraht As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_CoeficientRevizuireFraht As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_stringCalculFrahtdecontare As System.Windows.Forms.DataGridViewTextBoxColumn
-    Private WithEvents dgvtbcFraht_PretFrahtDecontare As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvtbcFraht_PretFrahtDecontare As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_MonedaFrahtDecontare As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_PretFrahtIndecontare As System.Windows.Forms.DataGridViewTextBoxColumn
     Private WithEvents dgvtbcFraht_ValoareFrahtInDecontare As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -388,7 +388,7 @@ Partial Public Class frmLista
                 MessageBox.Show("Baza de pret a fost deschisa in modul ReadOnly. Pentru a o modifica asigurati-va ca in investitie nu exista devize blocate de altcineva.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.tsbtnSalvare.Enabled = False
                 Exit Sub
-            Case frmDeviz.get_PermitEditarePreturi(_tipLista) = True
+            Case frmDeviz.PermitEditarePreturi(_tipLista) = True
                 tsbtnSalvare.Enabled = True
                 Exit Sub
             Case Else

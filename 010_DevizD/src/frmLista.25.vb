@@ -73,16 +73,16 @@ Partial Public Class frmLista
         ' their menu text before the list is reloaded in the new currency.
         tsmiCalculeazaInEuro.Checked = True
         tsmiCalculeazaInLei.Checked = False
-        clsFormatareCheckBox.set_regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInLei.Text, tsmiCalculeazaInLei.Checked)
-        clsFormatareCheckBox.set_regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInEuro.Text, tsmiCalculeazaInEuro.Checked)
+        clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInLei.Text) = tsmiCalculeazaInLei.Checked
+        clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInEuro.Text) = tsmiCalculeazaInEuro.Checked
         fillResurse()
     End Sub
 
     Private Sub tsmiCalculeazaInLei_Click(sender As Object, e As EventArgs) Handles tsmiCalculeazaInLei.Click
         tsmiCalculeazaInEuro.Checked = False
         tsmiCalculeazaInLei.Checked = True
-        clsFormatareCheckBox.set_regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInLei.Text, tsmiCalculeazaInLei.Checked)
-        clsFormatareCheckBox.set_regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInEuro.Text, tsmiCalculeazaInEuro.Checked)
+        clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInLei.Text) = tsmiCalculeazaInLei.Checked
+        clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Optiuni Calculare", tsmiCalculeazaInEuro.Text) = tsmiCalculeazaInEuro.Checked
         fillResurse()
     End Sub
 
@@ -226,7 +226,7 @@ Partial Public Class frmLista
         Dim TipPretReferintaAutomat As String = "Actual"
 
         Try
-            TipPretReferintaAutomat = clsFormatareCheckBox.get_regKey_DevizD_Value("", "tipPretReferintaAutomat").ToString
+            TipPretReferintaAutomat = clsFormatareCheckBox.regKey_DevizD_Value("", "tipPretReferintaAutomat").ToString
         Catch
             'Se foloseste valoare default
         End Try
@@ -434,7 +434,7 @@ Partial Public Class frmLista
         End If
 
         ' The tab's Tag must hold a number; it is stored as the tab to open first next time.
-        clsFormatareCheckBox.set_regKey_DevizD_Value("", "DeschidereInitialaListaResurse", CType(tcListaResurse.SelectedTab.Tag, Long))
+        clsFormatareCheckBox.regKey_DevizD_Value("", "DeschidereInitialaListaResurse") = CType(tcListaResurse.SelectedTab.Tag, Long)
         setNrZecimale()
 
         ' FRMCRONOMETRU, nu stergeti

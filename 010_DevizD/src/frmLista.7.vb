@@ -133,7 +133,7 @@ Partial Public Class frmLista
                                 Return
                             End If
                         End If
-                        Me.salvareModificariDacaNuReadOnly()
+                        Me.salvareModificariDacaNuReadOnly(False, Nothing)
                     End If
 
 
@@ -166,7 +166,7 @@ Partial Public Class frmLista
                             cnn.Close()
                         End Try
 
-                        Me.salvareModificariDacaNuReadOnly()
+                        Me.salvareModificariDacaNuReadOnly(False, Nothing)
                     End If
                 End If
             End If

@@ -669,4 +669,38 @@ Partial Class frmLista
         Me.InitializeComponentPart10()
     End Sub
 
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents tsmiPretulMeuPeSelectieUtilaj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPretulMeuCalculatUtilaj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiCaracteristiciUtilaj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents linie3Man As System.Windows.Forms.MenuItem
+    Friend WithEvents linie2Uti As System.Windows.Forms.MenuItem
+    Friend WithEvents DataGridTextBoxColumn14 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn1 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn2 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn3 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn4 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn5 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn8 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn11 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewComboBoxColumn6 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents tsmiMaterialGrupDenumire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMaterialGrupCantitate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMaterialGrupPret As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMaterialGrupCantitatiRealizate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMaterialGrupICPCAEN As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMaterialGrupPreturiDecontare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFrahtGrupFraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFrahtGrupDecontareFraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFrahtGrupGreutate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFrahtGrupDenumire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPretCalculatAuto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiSeteazaFiltruColFraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiEliminaFiltruColFraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiEliminaFiltruTotFraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCaracteristiciFraht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripComboBox5 As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents panRes As System.Windows.Forms.Panel
 End Class

@@ -387,7 +387,7 @@ Partial Public Class frmLista
             curent_cod = CType(dgvListaPreturiManopera.CurrentRow.Cells(dgvtbcManopera_codResursa.Name).Value, Long)
         End If
         Dim soc As DataGridViewColumn = Me.dgvListaPreturiManopera.SortedColumn
-        Dim sood As SortOrder = Me.dgvListaPreturiManopera.SortOrder
+        Dim sood As Windows.Forms.SortOrder = Me.dgvListaPreturiManopera.SortOrder
         Me.dgvListaPreturiManopera.DataSource = Nothing
         ' A new table is built on every load, so filters set on the previous table's view are not
         ' carried over.

@@ -28,7 +28,7 @@ Partial Public Class frmLista_2012
                 utilListePreturi_2012.StergereUtilajResursa(cmdStergere, _coduriDeviz, _coduriDecont, rowTransport, _tipLista, _tipActualizare)
                 ' Recomputed only inside the loop, so with no selection the save button keeps its
                 ' state.
-                Me.tsbtnSalvare_Enabled = frmDeviz.get_PermitEditarePreturi(_tipLista)
+                Me.tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
             Next
 
         End Using
@@ -67,7 +67,7 @@ Partial Public Class frmLista_2012
 
                     utilListePreturi_2012.InlocuireUtilajInDeviz(cmdStergere, _coduriDeviz, _coduriDecont, rowMaterial, _tipLista, _tipActualizare, rowResursa.codResursa)
 
-                    Me.tsbtnSalvare_Enabled = frmDeviz.get_PermitEditarePreturi(_tipLista)
+                    Me.tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
                 Next
             End Using
         End If
@@ -196,13 +196,13 @@ Partial Public Class frmLista_2012
 
         ' The first stored flag found true wins, in the order Maxim, Mediu, Minim. With none set,
         ' the type falls back to Actual. This method only ever sets Checked to true.
-        If Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "Maxim").ToString) Then
+        If Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "Maxim").ToString) Then
             Me.tsmi_Transport_Pret_Automat_Referinta_Maxim.Checked = True
             DirectCast(Me.tsmi_Transport_Pret_Automat_Referinta.Tag, parametriSetarePretAutomat)._tipPret = parametriSetarePretAutomat.tipPret.Maxim
-        ElseIf Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "Mediu").ToString) Then
+        ElseIf Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "Mediu").ToString) Then
             Me.tsmi_Transport_Pret_Automat_Referinta_Mediu.Checked = True
             DirectCast(Me.tsmi_Transport_Pret_Automat_Referinta.Tag, parametriSetarePretAutomat)._tipPret = parametriSetarePretAutomat.tipPret.Mediu
-        ElseIf Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "Minim").ToString) Then
+        ElseIf Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "Minim").ToString) Then
             Me.tsmi_Transport_Pret_Automat_Referinta_Minim.Checked = True
             DirectCast(Me.tsmi_Transport_Pret_Automat_Referinta.Tag, parametriSetarePretAutomat)._tipPret = parametriSetarePretAutomat.tipPret.Minim
         Else
@@ -210,10 +210,10 @@ Partial Public Class frmLista_2012
             DirectCast(Me.tsmi_Transport_Pret_Automat_Referinta.Tag, parametriSetarePretAutomat)._tipPret = parametriSetarePretAutomat.tipPret.Actual
         End If
 
-        If Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "Limitare data"), False) Then
+        If Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "Limitare data"), False) Then
             Me.tsmi_Transport_Pret_Automat_Referinta_LimitareData.Checked = True
-            Dim dataMin As DateTime = Optim.getDateValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "DataMin"))
-            Dim dataMax As DateTime = Optim.getDateValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "DataMax"))
+            Dim dataMin As DateTime = Optim.getDateValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "DataMin"))
+            Dim dataMax As DateTime = Optim.getDateValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Referinta Automat Transport", "DataMax"))
             DirectCast(Me.tsmi_Transport_Pret_Automat_Referinta.Tag, parametriSetarePretAutomat).setLimitare(parametriSetarePretAutomat.tipLimitare.Limitata, dataMin, dataMax)
         Else
             ' Without a date limit, the range is MinValue to MaxValue, so no price is excluded by
@@ -226,13 +226,13 @@ Partial Public Class frmLista_2012
         DirectCast(Me.tsmi_Transport_Pret_Automat_Favorit.Tag, parametriSetarePretAutomat).setTipSetarePret( _
                parametriSetarePretAutomat.tipLiniiGrid.Nesetat, parametriSetarePretAutomat.tipPret.Actual, parametriSetarePretAutomat.tipSursaPret.Favorit)
 
-        If Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "Maxim").ToString) Then
+        If Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "Maxim").ToString) Then
             Me.tsmi_Transport_Pret_Automat_Favorit_Maxim.Checked = True
             DirectCast(Me.tsmi_Transport_Pret_Automat_Favorit.Tag, parametriSetarePretAutomat)._tipPret = parametriSetarePretAutomat.tipPret.Maxim
-        ElseIf Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "Mediu").ToString) Then
+        ElseIf Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "Mediu").ToString) Then
             Me.tsmi_Transport_Pret_Automat_Favorit_Mediu.Checked = True
             DirectCast(Me.tsmi_Transport_Pret_Automat_Favorit.Tag, parametriSetarePretAutomat)._tipPret = parametriSetarePretAutomat.tipPret.Mediu
-        ElseIf Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "Minim").ToString) Then
+        ElseIf Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "Minim").ToString) Then
             Me.tsmi_Transport_Pret_Automat_Favorit_Minim.Checked = True
             DirectCast(Me.tsmi_Transport_Pret_Automat_Favorit.Tag, parametriSetarePretAutomat)._tipPret = parametriSetarePretAutomat.tipPret.Minim
         Else
@@ -240,10 +240,10 @@ Partial Public Class frmLista_2012
             DirectCast(Me.tsmi_Transport_Pret_Automat_Favorit.Tag, parametriSetarePretAutomat)._tipPret = parametriSetarePretAutomat.tipPret.Actual
         End If
 
-        If Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "Limitare data"), False) Then
+        If Optim.getBoolValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "Limitare data"), False) Then
             Me.tsmi_Transport_Pret_Automat_Favorit_LimitareData.Checked = True
-            Dim dataMin As DateTime = Optim.getDateValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "DataMin"))
-            Dim dataMax As DateTime = Optim.getDateValue(FormatareControale.clsFormatareCheckBox.get_regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "DataMax"))
+            Dim dataMin As DateTime = Optim.getDateValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "DataMin"))
+            Dim dataMax As DateTime = Optim.getDateValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(LocatieRegistriSetari & "\Pret Favorit Automat Transport", "DataMax"))
             DirectCast(Me.tsmi_Transport_Pret_Automat_Favorit.Tag, parametriSetarePretAutomat).setLimitare(parametriSetarePretAutomat.tipLimitare.Limitata, dataMin, dataMax)
         Else
             DirectCast(Me.tsmi_Transport_Pret_Automat_Favorit.Tag, parametriSetarePretAutomat).setLimitare(parametriSetarePretAutomat.tipLimitare.Nelimitata, DateTime.MinValue, DateTime.MaxValue)
@@ -300,7 +300,7 @@ Partial Public Class frmLista_2012
             ' Written as a single space, not an empty string, so it is not treated as any price
             ' source.
             rowRes.SursaPret = " "
-            Me.tsbtnSalvare_Enabled = frmDeviz.get_PermitEditarePreturi(_tipLista)
+            Me.tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         Next
     End Sub
 
@@ -313,7 +313,7 @@ Partial Public Class frmLista_2012
             For Each row As DataGridViewRow In Me.gridCurent.SelectedRows
                 Dim rowTransport As TransportRow = CType(CType(row.DataBoundItem, System.Data.DataRowView).Row, TransportRow)
                 utilListePreturi_2012.StergereTransportResursa(cmdStergere, _coduriDeviz, _coduriDecont, rowTransport, _tipLista, _tipActualizare)
-                Me.tsbtnSalvare_Enabled = frmDeviz.get_PermitEditarePreturi(_tipLista)
+                Me.tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
             Next
 
         End Using

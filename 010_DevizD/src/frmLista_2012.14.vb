@@ -58,7 +58,7 @@ Partial Public Class frmLista_2012
 
 #Region "CM Stergere, Bloc, Prestari - Macara"
     Private Sub dgv_Resursa_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgv_Material.MouseDown, dgv_Manopera.MouseDown, dgv_Utilaj.MouseDown, dgv_Transport.MouseDown, dgv_Fraht.MouseDown, dgv_Beneficiar.MouseDown
-        DataGridViewClicDreapta(sender, e)
+        utilControale.DataGridViewClicDreapta(sender, e)
     End Sub
 #End Region
 

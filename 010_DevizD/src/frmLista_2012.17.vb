@@ -287,7 +287,7 @@ Partial Public Class frmLista_2012
 
 
         ' SetVizibilitateColoane_BazaPret reads this value back to reselect the same group.
-        cm.set_regKey_DevizD_Value(frmLista_ConfigurareSeturiColoane.getCaleRegistriColoane(_tipLista, _tipActualizare, getTipGridCurent), "GrupColoaneSelectat_ConfigurareSP", btnClickedCoordonator.Text)
+        cm.regKey_DevizD_Value(frmLista_ConfigurareSeturiColoane.getCaleRegistriColoane(_tipLista, _tipActualizare, getTipGridCurent), "GrupColoaneSelectat_ConfigurareSP") = btnClickedCoordonator.Text
     End Sub
 
 
@@ -317,7 +317,7 @@ Partial Public Class frmLista_2012
         Dim idx As Integer = 0
         Dim grupsel As String
 
-        grupsel = cm.get_regKey_DevizD_Value(frmLista_ConfigurareSeturiColoane.getCaleRegistriColoane(_tipLista, _tipActualizare, getTipGridCurent), "GrupColoaneSelectat_ConfigurareSP").ToString
+        grupsel = cm.regKey_DevizD_Value(frmLista_ConfigurareSeturiColoane.getCaleRegistriColoane(_tipLista, _tipActualizare, getTipGridCurent), "GrupColoaneSelectat_ConfigurareSP").ToString
         ' "novalue" marks a missing registry value, and "Valori" is then the default group.
         If grupsel = "novalue" Then grupsel = "Valori"
 
@@ -393,7 +393,7 @@ Partial Public Class frmLista_2012
 
             Dim numeColoanaCurenta As String
             Dim ordineColoanaCurenta As Integer
-            For Each setareSeturiColoana As cm.ValoriRegistri_DevizD In cm.get_GetValoriRegistri_DevizD(frmLista_ConfigurareSeturiColoane.getCaleRegistriColoane(_tipLista, _tipActualizare, getTipGridCurent) & "\" & rowSeturiColoana.NumeRegistru)
+            For Each setareSeturiColoana As cm.ValoriRegistri_DevizD In cm.GetValoriRegistri_DevizD(frmLista_ConfigurareSeturiColoane.getCaleRegistriColoane(_tipLista, _tipActualizare, getTipGridCurent) & "\" & rowSeturiColoana.NumeRegistru)
                 ' The column name follows a prefix as long as getPrefixSetareColoana(0). The first
                 ' three characters of the value name hold the position.
                 numeColoanaCurenta = setareSeturiColoana.Nume.Substring(frmLista_ConfigurareSeturiColoane.getPrefixSetareColoana(0).Length)
@@ -448,7 +448,7 @@ Partial Public Class frmLista_2012
 
             ' Widths are stored per column name under the price-list location, separately for each
             ' grid type.
-            cm.set_regKey_DevizD_Value(locatieRegistriBazaPret & "\Coloane\" & getTipGridCurent.ToString, col.Name, col.Width)
+            cm.regKey_DevizD_Value(locatieRegistriBazaPret & "\Coloane\" & getTipGridCurent.ToString, col.Name) = col.Width
 
         Next
 

@@ -108,7 +108,7 @@ Partial Public Class frmLista_2012
                 If tippropagare = frmPreluareSalvarePreturiBP_2012.enum_tipPropagarePreturi.Preluare Then
                     ' After prices are taken, saving follows the editing permission for this list
                     ' type.
-                    tsbtnSalvare_Enabled = frmDeviz.get_PermitEditarePreturi(_tipLista)
+                    tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
                 End If
                 Reactivare_AlwaysOnTop_Caracteristici()
                 FillGrid()

@@ -108,7 +108,7 @@ Partial Public Class frmLista_2012
                 Dim cmm As New SqlCommand("", cnn, tran)
                 ' The command inherits the connection timeout.
                 cmm.CommandTimeout = cnn.ConnectionTimeout
-                utilListePreturi_2012.DuplicareStructura(cmm, _codInvestitieClonare, _dtEchivalenteCoduri, _tipLista, _clonareSalvare, Structura.enum_TipDuplicare.curent, Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString))
+                utilListePreturi_2012.DuplicareStructura(cmm, _codInvestitieClonare, _dtEchivalenteCoduri, _tipLista, _clonareSalvare, GarneTo.Utilitare.Structura.enum_TipDuplicare.curent, Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString))
 
                 ' Article sheets skip the quantity-with-allowance step.
                 If _tipLista <> enum_TipEditor.FisaArticol Then
@@ -211,7 +211,7 @@ Partial Public Class frmLista_2012
                             'Optim : salvare un singur cod
                             Dim codInvestitieClonata As Long = Optim.getLongValue(_dtEchivalenteCoduri.Select(_dtEchivalenteCoduri.codSursaColumn.ColumnName & " = " & _codInvestitieClonare)(0)(_dtEchivalenteCoduri.codDestinatieColumn.ColumnName))
 
-                            Call Sterg_Editat(cmm, _dtEchivalenteCoduri, _codInvestitieClonare, codInvestitieClonata, Structura.enum_TipDuplicare.curent)
+                            Call Sterg_Editat(cmm, _dtEchivalenteCoduri, _codInvestitieClonare, codInvestitieClonata, GarneTo.Utilitare.Structura.enum_TipDuplicare.curent)
                         Finally
                             Try
                                 tran.Rollback()
@@ -243,7 +243,7 @@ Partial Public Class frmLista_2012
 
                         If stergEditat Then
                             If cmm.CommandTimeout < 240 Then cmm.CommandTimeout = 240
-                            Call Sterg_Editat(cmm, _dtEchivalenteCoduri, _codInvestitieClonare, codInvestitieClonata, Structura.enum_TipDuplicare.curent)
+                            Call Sterg_Editat(cmm, _dtEchivalenteCoduri, _codInvestitieClonare, codInvestitieClonata, GarneTo.Utilitare.Structura.enum_TipDuplicare.curent)
                         End If
 
                         ' Runs inside the same transaction, so marking or recalculating the
@@ -289,7 +289,7 @@ Partial Public Class frmLista_2012
             Dim numeUtilizatorCurent As String = Utilizatori.decriptare(Optim.getStringValue(Utilizatori.InfoUser("User")))
             numeUtilizatorSalvare = "SELECT     numeUtilizator" & vbCrLf & _
             "FROM         EditariStructuri" & vbCrLf & _
-            "WHERE     (codStructura = " & _codInvestitieClonare & ") AND TipDuplicare = " & Structura.enum_TipDuplicare.curent
+            "WHERE     (codStructura = " & _codInvestitieClonare & ") AND TipDuplicare = " & GarneTo.Utilitare.Structura.enum_TipDuplicare.curent
             numeUtilizatorSalvare = Optim.getStringValue(utilDB.executeScalar(numeUtilizatorSalvare))
 
             ' Option Compare Text makes this comparison case-insensitive. Any mismatch, including

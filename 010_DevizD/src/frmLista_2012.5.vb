@@ -75,7 +75,7 @@ Partial Public Class frmLista_2012
             ' Both list types read visibility from the Decont_denominalizat registry location. An
             ' item is checked only when the stored value is False; if nothing is stored, the
             ' default True leaves it unchecked.
-            menuItem.Checked = Not Optim.getBoolValue(get_regKey_DevizD_Value(getLocatieRegistriTotaluri(enum_TipEditor.Decont_denominalizat) & "\Coloane", cl.HeaderText), True)
+            menuItem.Checked = Not Optim.getBoolValue(regKey_DevizD_Value(getLocatieRegistriTotaluri(enum_TipEditor.Decont_denominalizat) & "\Coloane", cl.HeaderText), True)
             Me.cms_Totaluri_Afiseaza_Coloane.Items.Add(menuItem)
             ' Tag is set before the handler is invoked so the handler receives the column together
             ' with the item.
@@ -91,7 +91,7 @@ Partial Public Class frmLista_2012
             ' the registry value name.
             dr(0) = dr(0).ToString.Replace("_", " ")
             Dim menuItem As New ToolStripMenuItem(dr(0).ToString)
-            menuItem.Checked = Not Optim.getBoolValue(get_regKey_DevizD_Value(getLocatieRegistriTotaluri(enum_TipEditor.Decont_denominalizat) & "\Linii", dr(0).ToString), True)
+            menuItem.Checked = Not Optim.getBoolValue(regKey_DevizD_Value(getLocatieRegistriTotaluri(enum_TipEditor.Decont_denominalizat) & "\Linii", dr(0).ToString), True)
             Me.cms_Totaluri_Afiseaza_Linii.Items.Add(menuItem)
             menuItem.Tag = dr
             Me.cmsTotaluriAfiseazaLinii_ItemClicked(Me.cms_Totaluri_Afiseaza_Linii, New System.Windows.Forms.ToolStripItemClickedEventArgs(menuItem))

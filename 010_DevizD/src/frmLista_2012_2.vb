@@ -42,7 +42,7 @@ Partial Public Class frmLista_2012
                     utilListePreturi_2012.InlocuireTransportInDeviz(cmd, _coduriDeviz, _coduriDecont, lin, _tipLista, _tipActualizare, selectedRow.codResursa)
                     ' The save button's state depends only on _tipLista, so every iteration gives
                     ' it the same value.
-                    tsbtnSalvare_Enabled = frmDeviz.get_PermitEditarePreturi(_tipLista)
+                    tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
                 Next
             Finally
                 conexiune.Close()

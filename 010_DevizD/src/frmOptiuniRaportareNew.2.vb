@@ -196,7 +196,6 @@ Partial Public Class frmOptiuniRaportareNew
     Private _ColumnChanging_modificareInterna As Boolean = False
 #End Region
 
-    Private Property componentaSelectata As Control
 
     Private Property coloanaSelectata As tipCelula
 

@@ -8,7 +8,6 @@ Imports GarneTo
 Partial Public Class frmOptiuniRaportareNew
     Inherits System.Windows.Forms.Form
 
-    Private Property componentaSelectata As Control
 
     Private Sub incarcaDenumireVizibilitateElementeAntet(ByVal codFisier As Int64)
         Try

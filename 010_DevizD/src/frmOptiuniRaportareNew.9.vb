@@ -13,7 +13,7 @@ Partial Public Class frmOptiuniRaportareNew
     ' TipOptiune is tested before TipOptiuneRelationat, so a row that qualifies on both is handled
     ' only through its own option.
     If CInt(selectedRow("TipOptiune")) = 1 Then
-      Select Case isDecimal(txtValoareNumerica.Text.ToString)
+      Select Case Validare.isDecimal(txtValoareNumerica.Text.ToString)
         Case Validare.RaspunsNumeric.Corect
           valida = True
         Case Validare.RaspunsNumeric.Necorect
@@ -55,7 +55,7 @@ Partial Public Class frmOptiuniRaportareNew
         buildGridPrototip()
       End If
     ElseIf CInt(selectedRow("TipOptiuneRelationat")) = 1 Then
-      Select Case isDecimal(txtValoareNumerica.Text.ToString)
+      Select Case Validare.isDecimal(txtValoareNumerica.Text.ToString)
         Case Validare.RaspunsNumeric.Corect
           valida = True
         Case Validare.RaspunsNumeric.Necorect

@@ -181,8 +181,8 @@ Partial Public Class frmPM
         m_instances.Add(Me)
 
         Me.BackColor = GarneTo.Utilitare.SetariFormatare.CuloareFundalFereastraAplicatie
-        FormateazaToolStrip(tsProiect)
-        FormateazaToolStrip(tsActivitate)
+        SetariFormatare.FormateazaToolStrip(tsProiect)
+        SetariFormatare.FormateazaToolStrip(tsActivitate)
     End Sub
 
 #End Region

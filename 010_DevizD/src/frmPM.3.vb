@@ -3,7 +3,6 @@ Imports CarlosAg.ExcelXmlWriter
 Partial Public Class frmPM
     Inherits System.Windows.Forms.Form
 
-    Private Const procentZoom As Integer = 10
 
 #Region "----proprietati generale"
 #End Region
@@ -19,8 +18,8 @@ Partial Public Class frmPM
 
         sql = "SELECT     codStructuraEditare" & vbCrLf & _
 "FROM         EditariStructuri" & vbCrLf & _
-"WHERE     (codStructura = " & _codInvestitieSursa & ") AND numeUtilizator='" & Replace(Utilizatori.get_decriptare(Utilizatori.InfoUser("User").ToString), "'", "''") & "'" & _
-" AND TipDuplicare = " & CInt(Structura.enum_TipDuplicare.Proiect_PM)
+"WHERE     (codStructura = " & _codInvestitieSursa & ") AND numeUtilizator='" & Replace(Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString), "'", "''") & "'" & _
+" AND TipDuplicare = " & CInt(GarneTo.Utilitare.Structura.enum_TipDuplicare.Proiect_PM)
         Dim o = utilDB.executeScalar(sql)
         ' An existing working copy is reused only when one is registered for this user and this
         ' duplication type, and the options window does not ask for a fresh clone. Otherwise any
@@ -44,7 +43,7 @@ Partial Public Class frmPM
                 If Optim.getLongValue(o) > 0 Then
                     StergereEditat(_codInvestitieSursa, Optim.getLongValue(o), _dtEchivalente, cmm)
                 End If
-                _codInvestitieClona = utilListePreturi_2012.DuplicareStructura(cmm, _codInvestitieSursa, _dtEchivalente, enum_TipEditor.ProiectPM, True, Structura.enum_TipDuplicare.Proiect_PM, Utilizatori.get_decriptare(Utilizatori.InfoUser("User").ToString))
+                _codInvestitieClona = utilListePreturi_2012.DuplicareStructura(cmm, _codInvestitieSursa, _dtEchivalente, enum_TipEditor.ProiectPM, True, GarneTo.Utilitare.Structura.enum_TipDuplicare.Proiect_PM, Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString))
                 cmm.Transaction.Commit()
             Finally
                 Try
@@ -388,7 +387,7 @@ vbTab & "UNION ALL" & vbCrLf & _
         SalvareSetariRegistri()
     End Sub
     Private Shared Sub StergereEditat(ByVal codInvestitieSursa As Long, ByVal codInvestitieClona As Long, ByVal dtEchivalente As dsLista_2012.EchivalenteCoduriDataTable, ByRef cmm As SqlClient.SqlCommand)
-        utilListePreturi_2012.Sterg_Editat(cmm, dtEchivalente, codInvestitieSursa, codInvestitieClona, Structura.enum_TipDuplicare.Proiect_PM)
+        utilListePreturi_2012.Sterg_Editat(cmm, dtEchivalente, codInvestitieSursa, codInvestitieClona, GarneTo.Utilitare.Structura.enum_TipDuplicare.Proiect_PM)
     End Sub
 
 #End Region

@@ -10,7 +10,6 @@ Partial Public Class frmPM
     Inherits System.Windows.Forms.Form
 
 #Region "proprietati"
-    Private Const procentZoom As Integer = 10
 #End Region
 
     Private Sub gantt1_OnTimeItem_StartValueResize(ByVal aGantt As PlexityHide.GTP.Gantt, ByVal e As PlexityHide.GTP.TimeItemEventArgs) Handles gantt1.OnTimeItem_StartValueResize

@@ -8,7 +8,6 @@ Imports GarneTo.Utilitare
 Partial Public Class frmPM
     Inherits System.Windows.Forms.Form
 
-    Private Const procentZoom As Integer = 10
 
 #Region "Comasare"
 

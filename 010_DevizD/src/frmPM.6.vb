@@ -7,7 +7,6 @@ Imports PlexityHide.GTP.Gantt
 Partial Public Class frmPM
     Inherits System.Windows.Forms.Form
 
-    Private Const procentZoom As Integer = 10
 #Region "Functii DB"
 
     ''' <summary>

@@ -10,18 +10,9 @@ Imports GarneTo.Utilitare.Optim
 Partial Public Class frmPM
     Inherits System.Windows.Forms.Form
 
-    Private dgColDurata As GridColumn
-    Private dgColCantitate As GridColumn
-    Private dgColUM As GridColumn
-    Private dgColOreManopera As GridColumn
-    Private dgColNumarMuncitori As GridColumn
-    Private dgColDataInceput As GridColumn
-    Private dgColDataSfarsit As GridColumn
-    Private dgColProcentRealizat As GridColumn
 
     Private WithEvents _dtAlocareOriginal As dsGantt.AlocareDataTable
 
-    Private Const procentZoom As Integer = 10
 
     Private Sub tsmiDurata_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiDurata.CheckedChanged
         dgColDurata.Hide = Not tsmiDurata.Checked

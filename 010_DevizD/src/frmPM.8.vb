@@ -13,12 +13,8 @@ Imports System.Math
 Partial Public Class frmPM
     Inherits System.Windows.Forms.Form
 
-    Private dgColSimbol As GridColumn
-    Private dgColDenumire As GridColumn
 
-    Const procentZoom As Integer = 10
 
-    Const cheieSetariPmColoane As String = "\PM2013\frmPM\Coloane"
 
 #Region " Codul formului "
 

@@ -7,7 +7,6 @@ Imports GarneTo
 Partial Public Class frmPM
     Inherits System.Windows.Forms.Form
 
-    Const procentZoom As Integer = 10
     Private Sub fillTabelGridAlocare(ByRef dtAlocareGrid As DataTable, ByVal integral As Boolean)
 
         filling = True 'pt a evita intrarea in evenimente pe masura ce se completeaza tabela cu date si se umplu proprietati

@@ -20,7 +20,6 @@ Partial Public Class frmPM
 
 
 
-    Private Const procentZoom As Integer = 10
 
     ''' <summary>
     ''' Retine posibile tipariri ale formularului in background.

@@ -89,10 +89,10 @@ Public Class frmPreluareSalvarePreturiBP_PA
 
     Private Sub FormateazaGrid()
         lblTitlu.BringToFront()
-        FormateazaDataGridViewExport(DataGridView1)
-        BackColor = CuloareFundalFereastraAplicatie
-        tpEfectuareTransfer.BackColor = CuloareFundalFereastraAplicatie
-        tpSelectareDevize.BackColor = CuloareFundalFereastraAplicatie
+        SetariFormatare.FormateazaDataGridViewExport(DataGridView1)
+        BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
+        tpEfectuareTransfer.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
+        tpSelectareDevize.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
 
         Select Case _tipPropagarePreturi
             Case enum_tipPropagarePreturi.Preluare

@@ -313,9 +313,9 @@ Public Class frmResursaBeneficiar
         Dim dgvcsAlcPret As DataGridViewCellStyle
         Dim dgvcsAlcPretTotal As DataGridViewCellStyle
 
-        Dim formatNumarCantitate As String = getFormatNumere(SetariFormatare.NumarZecimaleCantitate)
-        Dim formatNumarPretUnitar As String = getFormatNumere(SetariFormatare.NumarZecimalePretUnitar)
-        Dim formatNumarPretTotal As String = getFormatNumere(SetariFormatare.NumarZecimalePretTotal)
+        Dim formatNumarCantitate As String = SetariFormatare.getFormatNumere(SetariFormatare.NumarZecimaleCantitate)
+        Dim formatNumarPretUnitar As String = SetariFormatare.getFormatNumere(SetariFormatare.NumarZecimalePretUnitar)
+        Dim formatNumarPretTotal As String = SetariFormatare.getFormatNumere(SetariFormatare.NumarZecimalePretTotal)
 
         FormateazaDataGridViewExport(Me.dgvArticole)
         Me.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie

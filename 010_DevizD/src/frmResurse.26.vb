@@ -52,7 +52,7 @@ Partial Public Class frmResurse
         With tsbtnStergeOferte
             If ob._HASPprezent = True Then
                 Dim idHASP As String = ob.getID_HASP(Type.GetType("System.Int64")).ToString
-                If idHASP = "934504003" OrElse idHASP = "2020221449" OrElse eCalculatorulLuiMelrerix() Then
+                If idHASP = "934504003" OrElse idHASP = "2020221449" OrElse Utilizatori.eCalculatorulLuiMelrerix() Then
                     Dim vizibil As Boolean
                     ' Offer deletion is offered only for categories 11 and 12.
                     Select Case CategorieNodSelectat
@@ -76,7 +76,7 @@ Partial Public Class frmResurse
         With tsbtnSetarePreturi
             If ob._HASPprezent = True Then
                 Dim idHASP As String = ob.getID_HASP(Type.GetType("System.Int64")).ToString
-                If idHASP = "934504003" OrElse idHASP = "2020221449" OrElse eCalculatorulLuiMelrerix() Then
+                If idHASP = "934504003" OrElse idHASP = "2020221449" OrElse Utilizatori.eCalculatorulLuiMelrerix() Then
                     Dim vizibil As Boolean
                     ' Price setting and the Excel import are offered only for the TermenBirouri
                     ' category.
@@ -101,7 +101,7 @@ Partial Public Class frmResurse
         With tsbtnPreluareDateExcel
             If ob._HASPprezent = True Then
                 Dim idHASP As String = ob.getID_HASP(Type.GetType("System.Int64")).ToString
-                If idHASP = "934504003" OrElse idHASP = "2020221449" OrElse eCalculatorulLuiMelrerix() Then
+                If idHASP = "934504003" OrElse idHASP = "2020221449" OrElse Utilizatori.eCalculatorulLuiMelrerix() Then
                     Dim vizibil As Boolean
                     Select Case CategorieNodSelectat
                         Case enum_TipResursaSelectat.TermenBirouri

@@ -48,12 +48,12 @@ Partial Public Class frmResurse
                         ' updated.
                         Select Case DialogResult.Yes
                             Case GarneTo.CommonControlsSharp.MessageBoxCheckReference.Show( _
-                                        editarePretReferinta.bifat, editarePretReferinta.rezultat, _
+                                        SetAplVolatile.editarePretReferinta.bifat, SetAplVolatile.editarePretReferinta.rezultat, _
                                         "NU ma mai avertiza in aceasta privinta", _
                                         "Modificam si pretul de referinta?", "Intrebare", _
                                         MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 frmModificaPret.propagareModifPretReferinta(codMaterial, FormatareNumar(valMostenirePretNormat), _
-                                                                    Moneda:=valMostenireMoneda, IndexPretReferinta:=IndexPretReferinta)
+                                                                    Moneda:=valMostenireMoneda, indexReferinta:=IndexPretReferinta)
                             Case Else
                                 ' Replace doubles each single quote so the currency text stays
                                 ' inside its SQL string literal. The price passes through

@@ -245,7 +245,7 @@ Partial Public Class frmResurse
                     ' If the two formulas differ, expanding the county never finds its marker
                     ' and loads nothing. CInt is enough because county keys stay near
                     ' 210000000.
-                    rowTreeNou("codNod") = -1 * (get_codJudetEchipamentReal(CInt(rowEchipament("codNod"))) + 220000000L)
+                    rowTreeNou("codNod") = -1 * (codJudetEchipamentReal(CInt(rowEchipament("codNod"))) + 220000000L)
                     rowTreeNou("codParinte") = rowEchipament("codNod")
                     rowTreeNou("Denumire") = " "
                     rowTreeNou("ToolTip") = " "
@@ -265,7 +265,7 @@ Partial Public Class frmResurse
     End Sub
 
     Private Sub addTreeCopiiEchipamenteParteneri(ByVal codNodTree As Long)
-        Dim codJudet As Long = get_codJudetEchipamentReal(codNodTree)
+        Dim codJudet As Long = codJudetEchipamentReal(codNodTree)
         ' The marker is removed before querying, so a county's partners load once. A second
         ' expansion finds no marker and exits.
         If _tblTreeResurse.Select("codNod=" & (-1 * (codJudet + 220000000L))).GetUpperBound(0) = 0 Then

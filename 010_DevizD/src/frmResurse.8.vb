@@ -32,7 +32,7 @@ Partial Public Class frmResurse
     Private Sub incarcaCuvinteCheie()
         Dim cmdCuvinte As OleDbCommand
         Dim cmdUpdate As SqlCommand
-        Dim cnnCuvinte As New OleDbConnection(utilDBMSAccess.get_CnnString(System.Windows.Forms.Application.StartupPath & "\CuvinteCheie.mdb"))
+        Dim cnnCuvinte As New OleDbConnection(utilDBMSAccess.CnnString(System.Windows.Forms.Application.StartupPath & "\CuvinteCheie.mdb"))
         Dim cnnDB As New SqlConnection(utilDB.dataBaseConnectionString)
 
         cmdCuvinte = New OleDbCommand
@@ -163,7 +163,7 @@ Partial Public Class frmResurse
                     ' 520000000), parented to that node. For example, if get_codCORReal returns 7,
                     ' the marker is -520000007. addTreeCopiiManoperaCOR computes the same value to
                     ' find and remove it, so both formulas must stay identical.
-                    dtrn("codNod") = (-1L) * (get_codCORReal(CInt(dtr("codNod"))) + 520000000L)
+                    dtrn("codNod") = (-1L) * (codCORReal(CInt(dtr("codNod"))) + 520000000L)
                     dtrn("codParinte") = dtr("codNod")
                     dtrn("Denumire") = " "
                     dtrn("ToolTip") = " "
@@ -191,7 +191,7 @@ Partial Public Class frmResurse
     Private Sub addTreeCopiiManoperaCOR(ByVal codNodTree As Int64)
         Dim da As SqlDataAdapter
 
-        Dim codCOR As Int64 = get_codCORReal(codNodTree)
+        Dim codCOR As Int64 = codCORReal(codNodTree)
 
         Dim tblFolder() As DataRow
         tblFolder = _tblTreeResurse.Select("codNod=" & ((-1L) * (codCOR + 520000000L)))
@@ -392,14 +392,14 @@ Partial Public Class frmResurse
 
                 Select Case tipNod
                     Case TipNodTree.EchipamenteJudet
-                        codJudet = get_codJudetEchipamentReal(Me.treeResurse.SelectedDataSourceNode.codNod)
+                        codJudet = codJudetEchipamentReal(Me.treeResurse.SelectedDataSourceNode.codNod)
                     Case TipNodTree.EchipamenteParteneri
-                        codJudet = get_codJudetEchipamentReal(CType(Me.treeResurse.SelectedNode.Parent, GarneTo.DataSourceComponents.DataSourceTreeNode).codNod)
+                        codJudet = codJudetEchipamentReal(CType(Me.treeResurse.SelectedNode.Parent, GarneTo.DataSourceComponents.DataSourceTreeNode).codNod)
                 End Select
 
                 strFiltru = "codJudet=" & codJudet
                 If treeResurse.GetTipNod = TipNodTree.EchipamenteParteneri Then
-                    strFiltru &= " AND codPartener=" & get_codFurnizorEchipamentReal(CInt(codJudet), treeResurse.GetCodNod())
+                    strFiltru &= " AND codPartener=" & codFurnizorEchipamentReal(CInt(codJudet), treeResurse.GetCodNod())
                 End If
 
                 ' The table is reloaded when it does not exist yet, when no row matches the county

@@ -220,7 +220,6 @@ Partial Public Class frmRetetaArticol
 
 #Region "date lucru"
 
-    Private calculator As New Indicatoare
 #End Region
 
 End Class

@@ -14,7 +14,6 @@ Partial Public Class frmRetetaArticol
 #End Region
 
 #Region "Membri si proprietati private"
-    Private WithEvents _dtReteta, _dtVariante As DataTable
 #End Region
 
 #Region "Proprietati private reprezentand controale"

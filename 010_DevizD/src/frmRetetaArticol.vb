@@ -112,7 +112,7 @@ Partial Public Class frmRetetaArticol
     ''' WithEvents: handlers bound to this field follow whichever calculator is assigned. A new
     ''' instance is wired automatically and the old one is detached.
     ''' </summary>
-    Private WithEvents calculator As Indicatoare
+    Private WithEvents calculator As New Indicatoare
     Private InitialStanga As Integer
     ''' <summary>
     ''' WithEvents: the window assigned here gets this form's handlers. Assigning another window or

@@ -20,9 +20,9 @@ Public Class frmServerBrowser
         Me.txtServerParola.BackColor = GarneTo.Utilitare.SetariFormatare.CuloareFundalTabeleEditabil
         Me.lbArhivaServere.BackColor = GarneTo.Utilitare.SetariFormatare.CuloareFundalTabeleReadOnly
 
-        Me.txtServerCurent.Text = get_regKey_DevizD_Value("", "NumeServer").ToString()
+        Me.txtServerCurent.Text = regKey_DevizD_Value("", "NumeServer").ToString()
         If Me.txtServerCurent.Text = noValueString Or Me.txtServerCurent.Text = noRegistryString Then Me.txtServerCurent.Text = ""
-        Dim listaServereAnterioare As String = get_regKey_DevizD_Value("", "Lista anterioara servere").ToString()
+        Dim listaServereAnterioare As String = regKey_DevizD_Value("", "Lista anterioara servere").ToString()
         lbArhivaServere.Items.Clear()
         If listaServereAnterioare = noValueString Or listaServereAnterioare = noRegistryString Then
             lbArhivaServere.Items.Add(txtServerCurent.Text)
@@ -31,10 +31,10 @@ Public Class frmServerBrowser
                 lbArhivaServere.Items.Add(numeServer)
             Next
         End If
-        cmbTipAutentificare.SelectedIndex = CInt(getLongValue(get_regKey_DevizD_Value("", "ServerAuthenticationMode")))
-        txtServerUser.Text = get_regKey_DevizD_Value("", "ServerUserName").ToString()
+        cmbTipAutentificare.SelectedIndex = CInt(getLongValue(regKey_DevizD_Value("", "ServerAuthenticationMode")))
+        txtServerUser.Text = regKey_DevizD_Value("", "ServerUserName").ToString()
         If txtServerUser.Text = noValueString Or txtServerUser.Text = noRegistryString Then txtServerUser.Text = ""
-        txtServerParola.Text = get_regKey_DevizD_Value("", "ServerPassword").ToString()
+        txtServerParola.Text = regKey_DevizD_Value("", "ServerPassword").ToString()
         If txtServerParola.Text = noValueString Or txtServerParola.Text = noRegistryString Then txtServerParola.Text = ""
     End Sub
 
@@ -73,7 +73,7 @@ Public Class frmServerBrowser
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
-            Dim cons As String = get_serverConnectionStringTesting(Me.txtServerCurent.Text, 10, Me.cmbTipAutentificare.SelectedIndex, Me.txtServerUser.Text, Me.txtServerParola.Text)
+            Dim cons As String = serverConnectionStringTesting(Me.txtServerCurent.Text, 10, Me.cmbTipAutentificare.SelectedIndex, Me.txtServerUser.Text, Me.txtServerParola.Text)
             Dim conx As SqlConnection = New SqlConnection(cons)
             conx.Open()
             conx.Close()
@@ -89,12 +89,12 @@ Public Class frmServerBrowser
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
     Private Sub salvare()
-        set_regKey_DevizD_Value("", "NumeServer", Me.txtServerCurent.Text)
-        set_regKey_DevizD_Value("", "ServerAuthenticationMode", Me.cmbTipAutentificare.SelectedIndex)
-        set_regKey_DevizD_Value("", "ServerUserName", Me.txtServerUser.Text)
-        set_regKey_DevizD_Value("", "ServerPassword", Me.txtServerParola.Text)
+        regKey_DevizD_Value("", "NumeServer") = Me.txtServerCurent.Text
+        regKey_DevizD_Value("", "ServerAuthenticationMode") = Me.cmbTipAutentificare.SelectedIndex
+        regKey_DevizD_Value("", "ServerUserName") = Me.txtServerUser.Text
+        regKey_DevizD_Value("", "ServerPassword") = Me.txtServerParola.Text
         Dim serverLocal As Boolean = Me.txtServerCurent.Text.StartsWith(My.Computer.Name)
-        set_regKey_DevizD_Value("", "ServerLocal", serverLocal)
+        regKey_DevizD_Value("", "ServerLocal") = serverLocal
     End Sub
 
     Private Sub cmbTipAutentificare_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTipAutentificare.SelectedIndexChanged
@@ -119,7 +119,7 @@ Public Class frmServerBrowser
             If listaServere.Length > 0 Then listaServere = listaServere + ":"
             listaServere = listaServere + numeServer
         Next
-        set_regKey_DevizD_Value("", "Lista anterioara servere", listaServere)
+        regKey_DevizD_Value("", "Lista anterioara servere") = listaServere
     End Sub
 
     Private Sub lbArhivaServere_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbArhivaServere.SelectedIndexChanged

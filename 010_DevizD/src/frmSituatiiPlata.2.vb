@@ -24,12 +24,12 @@ Partial Public Class frmSituatiiPlata
     ''' Assigning another table here detaches the Handles handlers from the previous table and
     ''' attaches them to the new one.
     ''' </summary>
-    Private WithEvents _dtGridDeviz As dsDeviz.corpDevizDataTable
+    Private WithEvents _dtGridDeviz As New dsDeviz.corpDevizDataTable
     ''' <summary>
     ''' The same rebinding applies here: after reassignment, events from the old equipment table are
     ''' no longer handled.
     ''' </summary>
-    Private WithEvents _dtEchipamenteAtasate As dsEchipamente.EchipamenteAtasateDataTable
+    Private WithEvents _dtEchipamenteAtasate As New dsEchipamente.EchipamenteAtasateDataTable
 
 #End Region
 

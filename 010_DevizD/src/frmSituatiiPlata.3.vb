@@ -98,7 +98,7 @@ Partial Public Class frmSituatiiPlata
         Me.InitializeComponent()
 
         tsSituatiePlata.Visible = True
-        FormateazaToolStrip(tsSituatiePlata)
+        SetariFormatare.FormateazaToolStrip(tsSituatiePlata)
 
         _codStructura = codStructura
 
@@ -122,32 +122,32 @@ Partial Public Class frmSituatiiPlata
     End Sub
 
     Private Sub FormatareControl()
-        FormateazaDataGridViewExport(dgvCorpDeviz)
+        SetariFormatare.FormateazaDataGridViewExport(dgvCorpDeviz)
 
         'seteaza culoare fundal la tree-view  
-        splInvestitiiDeviz.BackColor = CuloareFundalFereastraAplicatie
-        trvInvestitiiDeviz.BackColor = CuloareFundalTabeleReadOnly
+        splInvestitiiDeviz.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
+        trvInvestitiiDeviz.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
 
-        splitterTotaluriDeviz.BackColor = CuloareFundalFereastraAplicatie
-        panTotaluriDeviz.BackColor = CuloareFundalFereastraAplicatie
+        splitterTotaluriDeviz.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
+        panTotaluriDeviz.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
 
         'seteaza culoare fundal totaluri
-        FormateazaDataGridViewExport(dgvTotaluriDeviz)
+        SetariFormatare.FormateazaDataGridViewExport(dgvTotaluriDeviz)
 
         'grid-ul echipamente
-        FormateazaDataGridViewExport(dgvEchipamenteAtasate)
+        SetariFormatare.FormateazaDataGridViewExport(dgvEchipamenteAtasate)
 
-        Splitter1.BackColor = CuloareFundalFereastraAplicatie
-        pnlSumare.BackColor = CuloareFundalFereastraAplicatie
+        Splitter1.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
+        pnlSumare.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
 
-        txtValoareLei.BackColor = CuloareFundalTabeleReadOnly
-        txtPieseLei.BackColor = CuloareFundalTabeleReadOnly
-        txtTransportLei.BackColor = CuloareFundalTabeleReadOnly
-        txtPretLei.BackColor = CuloareFundalTabeleReadOnly
-        txtPieseEuro.BackColor = CuloareFundalTabeleReadOnly
-        txtValoareEuro.BackColor = CuloareFundalTabeleReadOnly
-        txtTransportEuro.BackColor = CuloareFundalTabeleReadOnly
-        txtPretEuro.BackColor = CuloareFundalTabeleReadOnly
+        txtValoareLei.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
+        txtPieseLei.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
+        txtTransportLei.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
+        txtPretLei.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
+        txtPieseEuro.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
+        txtValoareEuro.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
+        txtTransportEuro.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
+        txtPretEuro.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
 
         lblValoareLei.Text = "Total ofertat"
         ' These labels are reused with captions for the decont quantities. Their names do not
@@ -274,7 +274,7 @@ Partial Public Class frmSituatiiPlata
 
         Dim strCodStrucData As String = ""
 
-        Dim strCoduri As String = getCoduriSubStructuri(txt, afiseazaFoldereLibere, includeRezDec, strCodStrucData)
+        Dim strCoduri As String = UtilInv.getCoduriSubStructuri(txt, afiseazaFoldereLibere, includeRezDec, strCodStrucData)
         If strCoduri.Length > 0 Then
             strCoduri = ", " & strCoduri
         End If
@@ -285,7 +285,7 @@ Partial Public Class frmSituatiiPlata
         ' Keeps the investment, the deviz level, the levels between Investitie and
         ' ObiectFunctionalDeviz, and only those decont nodes linked to this statement.
         Dim sqlCom As String = "   SELECT * " & vbCrLf & _
-                               "   FROM (" & getSQLSFillInvestitii(False, True, enum_TipFereastraInvestitii.OrganizareProiect, True, False, "", True, False) & ") AS XXX " & vbCrLf & _
+                               "   FROM (" & UtilInv.getSQLSFillInvestitii(False, True, enum_TipFereastraInvestitii.OrganizareProiect, True, False, "", True, False) & ") AS XXX " & vbCrLf & _
                                "   WHERE codNod IN(" & strCoduri & ") " & vbCrLf & _
                                "       AND (" & vbCrLf & _
                                "               Nivel=" & enum_NivelStructuri.Investitie & vbCrLf & _
@@ -340,7 +340,7 @@ Partial Public Class frmSituatiiPlata
         dvwCorpDecont.Table = Nothing
 
         dgvCD_col_Adaugat.DataPropertyName = "Adaugat"
-        resetExpressionsTabel(_dtGridDeviz)
+        utilEdDev.resetExpressionsTabel(_dtGridDeviz)
 
         Dim strCoduriDecont As String = ""
         Dim strCoduriDeviz As String = ""
@@ -349,7 +349,7 @@ Partial Public Class frmSituatiiPlata
         Console.WriteLine("coduriDecont : " & strCoduriDecont.ToString & " coduriDeviz : " & strCoduriDeviz.ToString)
 
         Dim _dAdapter As SqlClient.SqlDataAdapter
-        Dim strSQL As String = getSQLSCorpDeviz(strCoduriDeviz, strCoduriDecont, "NULL", "")
+        Dim strSQL As String = utilEdDev.getSQLSCorpDeviz(strCoduriDeviz, strCoduriDecont, "NULL", "")
 
         _dAdapter = New SqlClient.SqlDataAdapter("", dataBaseConnectionString)
 
@@ -371,9 +371,9 @@ Partial Public Class frmSituatiiPlata
         _dAdapter.Fill(_dtGridDeviz)
 
         'expression
-        Dim lstTCant As New List(Of tipCantitateCalculDecont)
-        lstTCant.Add(tipCantitateCalculDecont.Ofertat)
-        SetExpressionsCorpDeviz(True, _dtGridDeviz, "lei", 1, "NULL", False, False, True, lstTCant, False, False, True, 0, 0, 0)
+        Dim lstTCant As New List(Of utilCalculDecontDeviz.tipCantitateCalculDecont)
+        lstTCant.Add(utilCalculDecontDeviz.tipCantitateCalculDecont.Ofertat)
+        utilEdDev.SetExpressionsCorpDeviz(True, _dtGridDeviz, "lei", 1, "NULL", False, False, True, lstTCant, False, False, True, 0, 0, 0)
         ' This wraps the Pozitie expression set just above, so it must run after
         ' SetExpressionsCorpDeviz. The result looks like "[1.2.3] > " followed by the line
         ' position.
@@ -388,7 +388,7 @@ Partial Public Class frmSituatiiPlata
         Dim nivelMaxim As Long = CType(getDecimalValue(utilDB.executeScalar(strSQL)), Long)
 
         dvwCorpDecont.Table = _dtGridDeviz
-        dvwCorpDecont.Sort = getCorpDevizOrderByColumns("", nivelMaxim)
+        dvwCorpDecont.Sort = utilEdDev.getCorpDevizOrderByColumns("", nivelMaxim)
 
         setRowFilterDeviz()
     End Sub
@@ -457,7 +457,7 @@ Partial Public Class frmSituatiiPlata
         ' default.
         For Each dgvcol As DataGridViewColumn In dgvEchipamenteAtasate.Columns
             If Not dgvcol.ReadOnly Then
-                dgvcol.DefaultCellStyle.BackColor = CuloareFundalTabeleEditabil
+                dgvcol.DefaultCellStyle.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
             End If
         Next
 
@@ -473,9 +473,7 @@ Partial Public Class frmSituatiiPlata
 #End Region
 
     'Se ataseaza si se stabileste comportament valori in celule pe rowstate
-    Private _dtGridDeviz As New dsDeviz.corpDevizDataTable
 
-    Private _dtEchipamenteAtasate As New dsEchipamente.EchipamenteAtasateDataTable
     Private _modificareDinColumnChanged As Boolean = False
     Private _modificareAlteLiniiCorpDeviz As Boolean = False
     ''' <summary>

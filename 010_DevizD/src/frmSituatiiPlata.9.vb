@@ -33,7 +33,7 @@ Partial Public Class frmSituatiiPlata
         Dim MenuStripItem As ToolStripMenuItem = DirectCast(e.ClickedItem, ToolStripMenuItem)
         ' The check is toggled by hand and saved before the filter is rebuilt from all items.
         MenuStripItem.Checked = Not MenuStripItem.Checked
-        set_regKey_DevizD_Value(frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Decont) & "\Linii", MenuStripItem.Text, MenuStripItem.Checked)
+        regKey_DevizD_Value(frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Decont) & "\Linii", MenuStripItem.Text) = MenuStripItem.Checked
 
         ' The filter starts from FALSE so each checked line can be appended with OR. With lines A
         ' and B checked it reads FALSE OR <column>='A' OR <column>='B'; with none checked no rows
@@ -53,7 +53,7 @@ Partial Public Class frmSituatiiPlata
     Private Sub cmsTotaluriAfiseazaColoane_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsTotaluriAfiseazaColoane.ItemClicked
         Dim MenuStripItem As ToolStripMenuItem = DirectCast(e.ClickedItem, ToolStripMenuItem)
         MenuStripItem.Checked = Not MenuStripItem.Checked
-        set_regKey_DevizD_Value(frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Devize_Sumar) & "\Coloane", MenuStripItem.Text, MenuStripItem.Checked)
+        regKey_DevizD_Value(frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Devize_Sumar) & "\Coloane", MenuStripItem.Text) = MenuStripItem.Checked
         ' Each item's Tag must hold the column it controls.
         Dim col As DataGridViewColumn = CType(MenuStripItem.Tag, DataGridViewColumn)
         ' A disabled item keeps its column hidden even when checked.

@@ -59,8 +59,8 @@ Public Class frmTransportGrupeMateriale
         ' hidden.
         dgvTransport.AutoGenerateColumns = False
         Me.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
-        FormateazaDataGridViewExport(dgvTransport)
-        FormateazaTextBox(TextBox1)
+        SetariFormatare.FormateazaDataGridViewExport(dgvTransport)
+        SetariFormatare.FormateazaTextBox(TextBox1)
         ' Runs before binding so the removed Antemasuratoare columns never get entries in
         ' cmsCapTabel.
         IncarcaSetari()
@@ -336,10 +336,10 @@ Public Class frmTransportGrupeMateriale
         Me.Left = getIntegerValue(clsFormatareCheckBox.regKey_DevizD_Value(Me.LocatieRegistriSetari, "Fereastra locatie x"), Me.Left)
         Me.Top = getIntegerValue(clsFormatareCheckBox.regKey_DevizD_Value(Me.LocatieRegistriSetari, "Fereastra locatie y"), Me.Top)
 
-        dgcol_GreutateTotala.DefaultCellStyle.Format = getFormatNumere(NumarZecimaleCantitate)
-        dgcol_Distanta.DefaultCellStyle.Format = getFormatNumere(NumarZecimaleCantitate)
-        dgcol_Tarif.DefaultCellStyle.Format = getFormatNumere(NumarZecimalePretUnitar)
-        dgcol_Total.DefaultCellStyle.Format = getFormatNumere(NumarZecimalePretTotal)
+        dgcol_GreutateTotala.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimaleCantitate)
+        dgcol_Distanta.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimaleCantitate)
+        dgcol_Tarif.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimalePretUnitar)
+        dgcol_Total.DefaultCellStyle.Format = getFormatNumere(SetariFormatare.NumarZecimalePretTotal)
 
     End Sub
 
@@ -797,8 +797,8 @@ Public Class frmTransportGrupeMateriale
                         "		  " & codDeviz & vbCrLf & _
                         "		, '" & OptimizareStrForSql(dr.DenumireTransport, True) & "'" & vbCrLf & _
                         "		, '" & OptimizareStrForSql(dr.DenumireGrupaMateriale, True) & "'" & vbCrLf & _
-                        "		, CAST(" & -(dr.CreareTRA) & " AS BIT)" & vbCrLf & _
-                        "		, CAST(" & -(dr.CreareFraht) & " AS BIT)" & vbCrLf & _
+                        "		, CAST(" & -CInt(dr.CreareTRA) & " AS BIT)" & vbCrLf & _
+                        "		, CAST(" & -CInt(dr.CreareFraht) & " AS BIT)" & vbCrLf & _
                         "		, " & VirgulaInPunctDec(getDecimalValue(dr("Distanta"))) & vbCrLf & _
                         "		, " & VirgulaInPunctDec(getDecimalValue(dr("Tarif"))) & vbCrLf & _
                         "		, '" & OptimizareStrForSql(dr("Simbol").ToString, True) & "'" & vbCrLf & _

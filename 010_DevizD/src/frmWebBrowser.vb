@@ -43,7 +43,7 @@ Public Class frmWebBrowser
         cale = url
         Me.Text = Titlu
         ToolStrip1.Visible = True
-        FormateazaToolStrip(ToolStrip1)
+        SetariFormatare.FormateazaToolStrip(ToolStrip1)
 
     End Sub
     Dim cale As String

@@ -208,6 +208,16 @@ Partial Public Class frmWinDoc
 
 #End Region
 
+    ''' <summary>
+    ''' Set by the constructor when the start-up asks the program to end: the start then does not
+    ''' run the window.
+    ''' </summary>
+    Friend ReadOnly Property CloseApp() As Boolean
+        Get
+            Return _closeApp
+        End Get
+    End Property
+
 #Region "Properties"
 
     Public Shared ReadOnly Property InfoUser() As Hashtable
@@ -328,7 +338,7 @@ Partial Public Class frmWinDoc
                 ' their text and the rest stay as cleared above, so the clearing must come first.
                 Try
                     Dim cSql As New SqlConnection(utilDB.dataBaseConnectionString)
-                    Dim numeServer As String = utilDB.get_caleServer
+                    Dim numeServer As String = utilDB.caleServer(False)
                     ' Keeps the text before the last backslash, e.g. "SRV\SQLEXPRESS" becomes
                     ' "SRV". A name with no backslash is left whole.
                     If numeServer.LastIndexOf("\"c) > -1 Then

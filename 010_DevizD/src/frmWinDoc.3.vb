@@ -142,7 +142,7 @@ Partial Public Class frmWinDoc : Inherits GarneTo.Utilitare.frmWinDocBase
             Dim eServerLocal As Boolean = False
             Try
 
-                Dim caleServer As String = get_caleServer(False)
+                Dim caleServer As String = utilDB.caleServer(False)
                 frmCronometru_timpIntermediar("Conectare BD - obtinere cale server")
 
                 Dim denumireDB As String = denumireBazaDate
@@ -170,8 +170,8 @@ Partial Public Class frmWinDoc : Inherits GarneTo.Utilitare.frmWinDocBase
                         End If
 
                         numeServer = (My.Computer.Name & ss)
-                        set_caleServer(False, numeServer)
-                        caleServer = get_caleServer(False)
+                        utilDB.caleServer(False) = numeServer
+                        caleServer = utilDB.caleServer(False)
                         denumireDB = denumireBazaDate
                     End If
 
@@ -190,10 +190,10 @@ Partial Public Class frmWinDoc : Inherits GarneTo.Utilitare.frmWinDocBase
             splash.Refresh()
             'SPLASH SCREEN
 
-            Dim connectionStringServer As String = get_serverConnectionString(get_caleServer(False), 60)
+            Dim connectionStringServer As String = serverConnectionString(caleServer(False), 60)
             frmCronometru_timpIntermediar("Conectare BD - obtinere denumire server")
 
-            Dim connectionStringDB As String = get_dataBaseConnectionString(denumireBazaDate)
+            Dim connectionStringDB As String = dataBaseConnectionString(denumireBazaDate)
             frmCronometru_timpIntermediar("Conectare BD - obtinere denumire baza de date")
 
             ' demandareServer is always True at this point, so the warning is always shown before
@@ -223,7 +223,7 @@ Partial Public Class frmWinDoc : Inherits GarneTo.Utilitare.frmWinDocBase
                 End If
                 frmCronometru_timpIntermediar("Conectare BD - timp mort selectare baza de date din administrare DB")
 
-                connectionStringServer = get_serverConnectionString("", 60)
+                connectionStringServer = serverConnectionString("", 60)
                 frmCronometru_timpIntermediar("Conectare BD - obtinere denumire server")
 
                 connectionStringDB = dataBaseConnectionString
@@ -237,7 +237,7 @@ Partial Public Class frmWinDoc : Inherits GarneTo.Utilitare.frmWinDocBase
             ' code only when all three checks pass. The checks run in order, so a later one runs
             ' only if the earlier ones passed. The cloud check is skipped for the Windows user
             ' "Administrator".
-            If Not FrmSelectDB.get_TipBDCorect(connectionStringDB) Then
+            If Not FrmSelectDB.TipBDCorect(connectionStringDB) Then
             ElseIf Not frmDB.validareDataConstructLaConectare(connectionStringDB) Then
             ElseIf clsDrepturiAplicatie.tipAplicatie = clsDrepturiAplicatie.tipuriAplicatie.Cloud AndAlso Environment.UserName <> "Administrator" AndAlso Not frmDB.validareCloudLaConectare(connectionStringDB) Then
             Else
@@ -251,7 +251,7 @@ Partial Public Class frmWinDoc : Inherits GarneTo.Utilitare.frmWinDocBase
                 _closeApp = True
                 Exit Sub
             End If
-            connectionStringServer = get_serverConnectionString("", 60)
+            connectionStringServer = serverConnectionString("", 60)
             connectionStringDB = dataBaseConnectionString
 
 ' From here on, both connection strings point to the database in use, either validated above or
@@ -273,7 +273,7 @@ theEnd:
                     _closeApp = True
                     Exit Sub
                 Else
-                    connectionStringServer = get_serverConnectionString("", 60)
+                    connectionStringServer = serverConnectionString("", 60)
                     connectionStringDB = dataBaseConnectionString
                 End If
             End If
@@ -326,7 +326,7 @@ theEnd:
         ' With an empty database name only the server itself is tested.
         If isALive(myKey, "", userServer, passServer) Then
             ' merge pe ce ne-am ales in registru
-            set_caleServer(False, myKey)
+            caleServer(False) = myKey
 
             ' incercam conexiunea default
             Dim defBD As String = denumireBazaDate
@@ -344,7 +344,7 @@ theEnd:
 
             ' if DBNespecificat try reattach baza de date only if is Local
             If (denumireBazaDate = DBNespecificat OrElse denumireBazaDate = unableOpenDBCNN) AndAlso SvIsLocal(myKey) Then
-                AtaseazaBaze(get_serverConnectionString(myKey, 60))
+                AtaseazaBaze(serverConnectionString(myKey, 60))
             End If
 
 
@@ -367,12 +367,12 @@ theEnd:
                         ServerAuthenticationMode = 1
                         ServerUserName = "garneto"
                         ServerPassword = "<parola_server_sql>"
-                        set_caleServer(False, eachServer & "\" & eachInstantaServer)
+                        caleServer(False) = eachServer & "\" & eachInstantaServer
                         srvExit = True
                         Exit For
                     ElseIf isALive(eachServer & "\" & eachInstantaServer) Then
                         ServerAuthenticationMode = 0
-                        set_caleServer(False, eachServer & "\" & eachInstantaServer)
+                        caleServer(False) = eachServer & "\" & eachInstantaServer
                         srvExit = True
                         Exit For
                     End If
@@ -381,22 +381,22 @@ theEnd:
 
             ' Attaching happens only when some instance answered. Otherwise the server path stays
             ' serverNespecificat and nothing below runs.
-            If get_caleServer(False) <> serverNespecificat Then
-                AtaseazaBaze(get_serverConnectionString(get_caleServer(False), SetariFormatare.DbConnectionTimeout()))
+            If caleServer(False) <> serverNespecificat Then
+                AtaseazaBaze(serverConnectionString(caleServer(False), SetariFormatare.DbConnectionTimeout()))
             End If
 
         End If
 
-        If get_caleServer(False) <> serverNespecificat Then
+        If caleServer(False) <> serverNespecificat Then
             ' trying reconnect only if new Server is local.
-            If SvIsLocal(get_caleServer(False)) Then
+            If SvIsLocal(caleServer(False)) Then
                 ' A usable database name skips creation. Unusable means DBNespecificat,
                 ' unableOpenDBCNN or noValueString.
                 If denumireBazaDate <> DBNespecificat AndAlso denumireBazaDate <> unableOpenDBCNN AndAlso denumireBazaDate <> clsFormatareCheckBox.noValueString Then
                     GoTo theEnd
                 End If
                 'Creaza baza de date si atasez la server
-                createDBorModify(get_serverConnectionString(get_caleServer(False), SetariFormatare.DbConnectionTimeout()))
+                createDBorModify(serverConnectionString(caleServer(False), SetariFormatare.DbConnectionTimeout()))
             End If
 theEnd:
         End If
@@ -477,7 +477,7 @@ theEnd:
                         ' selected.
                         If f._HASPprezent = False Then
 
-                            Dim cnnToValidation As New SqlConnection(utilDB.get_dataBaseConnectionString(utilDB.denumireBazaDate))
+                            Dim cnnToValidation As New SqlConnection(utilDB.dataBaseConnectionString(utilDB.denumireBazaDate))
 
 
                             ' SQL execution 'UPDATE [ISUQID_NOSELXXXDATA] set Tip = 'G'
@@ -561,7 +561,7 @@ theEnd:
         tsmiProjectManager.Enabled = clsDrepturiAplicatie.drepturiAplicatie.ConstructPM
         tsmiProjectManager.Visible = tsmiProjectManager.Enabled
 
-        cpm_mnuRapoarte.Enabled = Not Utilizatori.get_Restrictionat(Utilizatori.enum_DrepturiAcces.AccesRapoarteProjectManager)
+        cpm_mnuRapoarte.Enabled = Not Utilizatori.Restrictionat(Utilizatori.enum_DrepturiAcces.AccesRapoarteProjectManager)
     End Sub
 
     Private Function verificareWindocOpen() As Boolean

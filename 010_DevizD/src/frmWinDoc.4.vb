@@ -328,7 +328,7 @@ Partial Public Class frmWinDoc
         frmIndicatoare.DistrugeInstanteSaveAsSelectVar()
 
         splash.TopMost = True
-        act = utilDB.get_dataBaseConnectionString(utilDB.denumireBazaDate)
+        act = utilDB.dataBaseConnectionString(utilDB.denumireBazaDate)
 
         ' An empty connection string means no database is available. The caller then closes
         ' the application.

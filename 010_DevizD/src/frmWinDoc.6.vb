@@ -552,7 +552,7 @@ Partial Public Class frmWinDoc
 
                 Case TypeOf frm Is frmDictionare
                     pozitie = NivelButoaneBara.Dictionare
-                Case TypeOf frm Is frmComparativ
+                Case TypeOf frm Is ComparativInvestitii.frmComparativ
                     pozitie = NivelButoaneBara.EstComparativInvestitie
                 Case TypeOf frm Is frmWebBrowser
                     pozitie = NivelButoaneBara.WebBrowser

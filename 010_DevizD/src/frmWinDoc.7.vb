@@ -51,8 +51,8 @@ Partial Public Class frmWinDoc
         ' Reached only for a list kind missing from the cases above.
         MessageBox.Show("Tip fereastra fara imagine: " & fereastra.GetType.ToString, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Return Nothing
-      ElseIf TypeOf (fereastra) Is GarneTo.Diagnoza.frmLista_2012 Then
-        Select Case DirectCast(fereastra, GarneTo.Diagnoza.frmLista_2012)._tipLista
+      ElseIf TypeOf (fereastra) Is frmLista_2012 Then
+        Select Case DirectCast(fereastra, frmLista_2012)._tipLista
           Case GarneTo.Utilitare.enum_TipEditor.deviz
             Return My.Resources.Diverse_Coin_Gray
           Case GarneTo.Utilitare.enum_TipEditor.decont
@@ -66,7 +66,7 @@ Partial Public Class frmWinDoc
         Return Nothing
       ElseIf TypeOf (fereastra) Is GarneTo.ConstructPM.frmConfigurareInvestitie2 Then
         Return My.Resources.Investitii_OptiuniRaportare
-      ElseIf TypeOf (fereastra) Is GarneTo.ConstructPM.frmAtasareEchipamente Then
+      ElseIf TypeOf (fereastra) Is frmAtasareEchipamente Then
         Return My.Resources.Investitii_Folder_ListeEchipamente
       ElseIf TypeOf (fereastra) Is frmAddArtNew Then
         Return My.Resources.EditorDeviz_Adaugare_ArticolSurse
@@ -148,7 +148,7 @@ Partial Public Class frmWinDoc
     If TypeOf f Is frmLista Then
       Return tipuriFerestreCopil.Lista
     End If
-    If TypeOf f Is GarneTo.Diagnoza.frmLista_2012 Then
+    If TypeOf f Is frmLista_2012 Then
       Return tipuriFerestreCopil.Lista_2012
     End If
     If TypeOf f Is frmEditareNormaCompusa Then
@@ -412,8 +412,8 @@ Partial Public Class frmWinDoc
       ElseIf tsmiNimic.Checked Then
         stpFunctie.Text = "Nimic:"
       End If
-    ElseIf TypeOf ActiveMdiChild Is GarneTo.Diagnoza.frmLista_2012 Then
-      Dim f As GarneTo.Diagnoza.frmLista_2012 = DirectCast(ActiveMdiChild, GarneTo.Diagnoza.frmLista_2012)
+    ElseIf TypeOf ActiveMdiChild Is frmLista_2012 Then
+      Dim f As frmLista_2012 = DirectCast(ActiveMdiChild, frmLista_2012)
       Dim decimaleColoane As Integer = GarneTo.Utilitare.SetariFormatare.NumarZecimalePretTotal
       If tsmiSuma.Checked Then
         stpFunctie.Text = "Suma:" & vbNewLine & GarneTo.Utilitare.Optim.getDecimalValue(f.calculeazaSuma()).ToString("N" & decimaleColoane)

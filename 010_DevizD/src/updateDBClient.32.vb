@@ -81,12 +81,12 @@ Partial Public Class updateDBClient
 
             Case "104.0013"
 
-                sesiunea_104_0013____104_0014_Claudiu_AdaugRestrictiiAcces()
+                sesiunea_104_0013____104_0014_Melrerix_AdaugRestrictiiAcces()
                 versiuneNoua = "104.0014"
 
             Case "104.0014"
 
-                sesiunea_104_0014____104_0015_Gaby_AdaugTabelParametriSablonDevizGeneral()
+                sesiunea_104_0014____104_0015_Dalrovio_AdaugTabelParametriSablonDevizGeneral()
                 versiuneNoua = "104.0015"
 
             Case "104.0015"
@@ -94,27 +94,27 @@ Partial Public Class updateDBClient
 
             Case "104.0016"
 
-                sesiunea_104_0016____104_0017_Gaby_AdaugTabelParametriDevizGeneralStructura()
+                sesiunea_104_0016____104_0017_Dalrovio_AdaugTabelParametriDevizGeneralStructura()
                 versiuneNoua = "104.0017"
 
             Case "104.0017"
 
-                sesiunea_104_0017____104_0018_Gaby_AdaugParametruCursLaSabloaneSiDGExistente()
+                sesiunea_104_0017____104_0018_Dalrovio_AdaugParametruCursLaSabloaneSiDGExistente()
                 versiuneNoua = "104.0018"
 
             Case "104.0018"
 
-                sesiunea_104_0018____104_0019_Gaby_stergereLinkEchStructuraDecont()
+                sesiunea_104_0018____104_0019_Dalrovio_stergereLinkEchStructuraDecont()
                 versiuneNoua = "104.0019"
 
             Case "104.0019"
 
-                sesiunea_104_0019____104_0020_Gaby_MutEchipamenteleDinInvObDevInSubFolderePeObiect()
+                sesiunea_104_0019____104_0020_Dalrovio_MutEchipamenteleDinInvObDevInSubFolderePeObiect()
                 versiuneNoua = "104.0020"
 
             Case "104.0020"
 
-                sesiunea_104_0020____104_0021_Gaby_MutDeconturileDinInvestitieInDevizSauListaEchipamente()
+                sesiunea_104_0020____104_0021_Dalrovio_MutDeconturileDinInvestitieInDevizSauListaEchipamente()
                 versiuneNoua = "104.0021"
 
             Case "104.0021"
@@ -124,37 +124,37 @@ Partial Public Class updateDBClient
 
             Case "104.0022"
 
-                sesiunea_104_0022____104_0023_Gaby_AdaugareFoldereRapoarteDecontDeviz()
+                sesiunea_104_0022____104_0023_Dalrovio_AdaugareFoldereRapoarteDecontDeviz()
                 versiuneNoua = "104.0023"
 
             Case "104.0023"
 
-                sesiunea_104_0023____104_0024_Gaby_AdaugareFoldereRapoarteDecontDeviz()
+                sesiunea_104_0023____104_0024_Dalrovio_AdaugareFoldereRapoarteDecontDeviz()
                 versiuneNoua = "104.0024"
 
             Case "104.0024"
 
-                sesiunea_104_0024____104_0025_Gaby_AdaugareFoldereRapoarteDecontEchipament()
+                sesiunea_104_0024____104_0025_Dalrovio_AdaugareFoldereRapoarteDecontEchipament()
                 versiuneNoua = "104.0025"
 
             Case "104.0025"
 
-                sesiunea_104_0025____104_0026_Gaby_AdaugareFisiereRapoarteDecontEchipament()
+                sesiunea_104_0025____104_0026_Dalrovio_AdaugareFisiereRapoarteDecontEchipament()
                 versiuneNoua = "104.0026"
 
             Case "104.0026"
 
-                sesiunea_104_0026____104_0027_Gaby_StergereProceduriStocateNeutilizate()
+                sesiunea_104_0026____104_0027_Dalrovio_StergereProceduriStocateNeutilizate()
                 versiuneNoua = "104.0027"
 
             Case "104.0027"
 
-                sesiunea_104_0027____104_0028_Mihai_CompletareOptiuniRaportare()
+                sesiunea_104_0027____104_0028_Garvaza_CompletareOptiuniRaportare()
                 versiuneNoua = "104.0028"
 
             Case "104.0028"
 
-                sesiunea_104_0028____104_0029_Claudiu_ModificareSPAdaugarePret()
+                sesiunea_104_0028____104_0029_Melrerix_ModificareSPAdaugarePret()
                 versiuneNoua = "104.0029"
 
             Case "104.0029"

@@ -695,7 +695,7 @@ Partial Public Class updateDBClient
         Dim versiuneNoua As String
         Select Case versiuneVeche
             Case "117"
-                sesiunea_117_0000____117_0001_dalrovio_AdaugOptiuneDeRaportare()
+                sesiunea_117_0000____117_0001_gaby_AdaugOptiuneDeRaportare()
                 versiuneNoua = "117.0001"
             Case "117.0001"
                 ' The new version is assigned before the step runs. An exception from the step

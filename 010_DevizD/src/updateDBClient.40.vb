@@ -293,7 +293,7 @@ Partial Public Class updateDBClient
 
 		For Each dr As DataRow In dt.Rows
 			sql = "UPDATE    Utilizatori" & vbNewLine & _
-				  "SET              [User] = '" & Utilizatori.get_criptare(dr("User").ToString) & "', Parola = '" & Utilizatori.get_criptare(dr("Parola").ToString) & "'" & vbNewLine & _
+				  "SET              [User] = '" & Utilizatori.criptare(dr("User").ToString) & "', Parola = '" & Utilizatori.criptare(dr("Parola").ToString) & "'" & vbNewLine & _
 				  "WHERE     (Id = " & dr("Id").ToString & ")"
 			executeNonQuery(sql)
 		Next

@@ -796,7 +796,7 @@ Partial Public Class updateDBClient
                 Return sesiunea_188____189("188.0002")
 
             Case "188.0002"
-                sesiunea_188_0002____188_0003_Garvaza_Update_ColectiiIndicatoare()
+                sesiunea_188_0002____188_0003_Mihai_Update_ColectiiIndicatoare()
                 Return sesiunea_188____189("188.0003")
 
             Case "188.0003"

@@ -549,16 +549,16 @@ Partial Public Class updateDBClient
                 sesiunea_236_0001____236_0002_Dalrovio_AdaugTabelCreareTransport()
                 versiuneNoua = "236.0002"
             Case "236.0002"
-                sesiunea_236_0002____236_0003_Garvaza_ModificTabelaGrupeMateriale()
+                sesiunea_236_0002____236_0003_Mihai_ModificTabelaGrupeMateriale()
                 versiuneNoua = "236.0003"
             Case "236.0003"
-                sesiunea_236_0003____236_0004_Garvaza_StergC4Rot_C5Rot()
+                sesiunea_236_0003____236_0004_Mihai_StergC4Rot_C5Rot()
                 versiuneNoua = "236.0004"
             Case "236.0004"
                 sesiunea_236_0004____236_0005_Ion_AddColoanaContorArticoleDevizAddFisierF4F5AM()
                 versiuneNoua = "236.0005"
             Case "236.0005"
-                sesiunea_236_0005____236_0006_Dalrovio_AdaugRapoarteDecontInvestitie()
+                sesiunea_236_0005____236_0006_Gaby_AdaugRapoarteDecontInvestitie()
                 versiuneNoua = "236.0006"
             Case "236.0006"
                 versiuneNoua = "237"

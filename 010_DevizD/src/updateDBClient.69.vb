@@ -135,7 +135,7 @@ Partial Public Class updateDBClient
                         Try
                             Dim cnn2 As New SqlConnection(cnnDBString)
                             Dim sql_cmp As String = "DBCC SHRINKDATABASE(N'" & cnn2.Database & "' )"
-                            cnn2 = New SqlConnection(utilDB.get_serverConnectionString("", 60))
+                            cnn2 = New SqlConnection(utilDB.serverConnectionString("", 60))
                             utilDB.executeNonQuery(sql_cmp, cnn2)
                         Catch ex As Exception
                         End Try
@@ -173,7 +173,7 @@ Partial Public Class updateDBClient
         Try
 
             Dim sdts As New DataTable
-            utilDB.FillDataTable("sp_databases", sdts, utilDB.get_dataBaseConnectionString("master"))
+            utilDB.FillDataTable("sp_databases", sdts, utilDB.dataBaseConnectionString("master"))
             Dim dbName As String = utilDB.denumireBazaDate
             Dim sdt() As DataRow = sdts.Select("DATABASE_NAME = '" & dbName & "'")
             ' DATABASE_SIZE from sp_databases is in kilobytes, so dividing by 1048576 gives

@@ -347,7 +347,7 @@ Partial Public Class updateDBClient
             Dim cnAsigurareTester As SqlConnection
             ' The broker objects are created inside the new database through their own connection,
             ' not the default one.
-            cnAsigurareTester = New SqlConnection(utilDB.get_dataBaseConnectionString("TestScheduledJobs"))
+            cnAsigurareTester = New SqlConnection(utilDB.dataBaseConnectionString("TestScheduledJobs"))
             Dim fi As New System.IO.FileInfo(Application.StartupPath.ToString & "\TabelSchedule.txt")
             If fi.Exists() Then
                Dim fr As String

@@ -110,7 +110,7 @@ Partial Public Class updateDBClient
                 tmpVersiune = "000.0023"
 
             Case "000.0023"
-                sesiunea_000_0023____000_0024_Galrilor_SProcsAddModifManoperaUtilajMijltransport()
+                sesiunea_000_000_SProcsAddModifManoperaUtilajMijltransport()
                 tmpVersiune = "000.0024"
 
             Case "000.0024"
@@ -234,15 +234,15 @@ Partial Public Class updateDBClient
                 tmpVersiune = "000.0054"
 
             Case "000.0054"
-                sesiunea_000_0054____000_0055_Dalrovio_AdaugDevizNou()
+                sesiunea_000_0054____000_0055_Gaby_AdaugDevizNou()
                 tmpVersiune = "000.0055"
 
             Case "000.0055"
-                sesiunea_000_0055____000_0056_Galrilor_AdaugareColectieAntemasuratoare()
+                sesiunea_000_0055____000_0056_Bgdan_AdaugareColectieAntemasuratoare()
                 tmpVersiune = "000.0056"
 
             Case "000.0056"
-                sesiunea_000_0056____000_0057_Galrilor_AdaugareColectieInvestitiiDevizGeneral()
+                sesiunea_000_0056____000_0057_Bgdan_AdaugareColectieInvestitiiDevizGeneral()
                 tmpVersiune = "000.0057"
 
             Case "000.0057"
@@ -250,63 +250,63 @@ Partial Public Class updateDBClient
                 tmpVersiune = "000.0058"
 
             Case "000.0058"
-                sesiunea_000_0058____000_0059_Dalrovio_AdaugColoanaExpandatGrupResursa()
+                sesiunea_000_0058____000_0059_Gaby_AdaugColoanaExpandatGrupResursa()
                 tmpVersiune = "000.0059"
 
             Case "000.0059"
-                sesiunea_000_0059____000_0060_Brarito_AdaugProcAddPretRef()
+                sesiunea_000_0059____000_0060_Ionut_AdaugProcAddPretRef()
                 tmpVersiune = "000.0060"
 
             Case "000.0060"
-                sesiunea_000_0060____000_0061_Melrerix_SetTipColectieLaCopiiStructura()
+                sesiunea_000_0060____000_0061_Claudiu_SetTipColectieLaCopiiStructura()
                 tmpVersiune = "000.0061"
 
             Case "000.0061"
-                sesiunea_000_0061____000_0062_Dalrovio_CreareProcStoc_AdaugareTransport_Pret449()
+                sesiunea_000_0061____000_0062_Gaby_CreareProcStoc_AdaugareTransport_Pret449()
                 tmpVersiune = "000.0062"
 
             Case "000.0062"
-                sesiunea_000_0062____000_0063_Dalrovio_UpdatareNivelStructuraAM()
+                sesiunea_000_0062____000_0063_Gaby_UpdatareNivelStructuraAM()
                 tmpVersiune = "000.0063"
 
             Case "000.0063"
-                sesiunea_000_0063____000_0064_Galrilor_SProcsUtilajOferta()
+                sesiunea_000_0063____000_0064_Bgdan_SProcsUtilajOferta()
                 tmpVersiune = "000.0064"
 
             Case "000.0064"
-                sesiunea_000_0064____000_0065_Obverex_ModificatPozitiiFisiere()
+                sesiunea_000_0064____000_0065_Cristi_ModificatPozitiiFisiere()
                 tmpVersiune = "000.0065"
 
             Case "000.0065"
-                sesiunea_000_0065____000_0066_Obverex_ModificatPozitieFolderBazeDePret()
+                sesiunea_000_0065____000_0066_Cristi_ModificatPozitieFolderBazeDePret()
                 tmpVersiune = "000.0066"
 
             Case "000.0066"
-                sesiunea_000_0066____000_0067_Obverex_ModificatCuloriStructuri()
+                sesiunea_000_0066____000_0067_Cristi_ModificatCuloriStructuri()
                 tmpVersiune = "000.0067"
 
             Case "000.0067"
-                sesiunea_000_0067____000_0068_Obverex_AdaugaWBSStructuri()
+                sesiunea_000_0067____000_0068_Cristi_AdaugaWBSStructuri()
                 tmpVersiune = "000.0068"
 
             Case "000.0068"
-                sesiunea_000_0068____000_0069_Obverex_AdaugaWBS()
+                sesiunea_000_0068____000_0069_Cristi_AdaugaWBS()
                 tmpVersiune = "000.0069"
 
             Case "000.0069"
-                sesiunea_000_0069____000_0070_Obverex_AdaugaWBSDevize()
+                sesiunea_000_0069____000_0070_Cristi_AdaugaWBSDevize()
                 tmpVersiune = "000.0070"
 
             Case "000.0070"
-                sesiunea_000_0070____000_0071_Obverex_ModificaWBSDevize()
+                sesiunea_000_0070____000_0071_Cristi_ModificaWBSDevize()
                 tmpVersiune = "000.0071"
 
             Case "000.0071"
-                sesiunea_000_0071____000_0072_Dalrovio_AdaugaWBSLink_Decont_Deviz()
+                sesiunea_000_0071____000_0072_Gaby_AdaugaWBSLink_Decont_Deviz()
                 tmpVersiune = "000.0072"
 
             Case "000.0072"
-                sesiunea_000_0072____000_0073_Dalrovio_AdaugaWBSLink_Decont_Deviz()
+                sesiunea_000_0072____000_0073_Gaby_AdaugaWBSLink_Decont_Deviz()
                 tmpVersiune = "000.0073"
 
             Case "000.0073"
@@ -385,19 +385,19 @@ Partial Public Class updateDBClient
                 tmpVersiune = "000.0092"
 
             Case "000.0092"
-                sesiunea_000_0092____000_0093_Brarito_CreareProceduriNoi()
+                sesiunea_000_0092____000_0093_Ionut_CreareProceduriNoi()
                 tmpVersiune = "000.0093"
 
             Case "000.0093"
-                sesiunea_000_0093____000_0094_Brarito_AMColoane()
+                sesiunea_000_0093____000_0094_Ionut_AMColoane()
                 tmpVersiune = "000.0094"
 
             Case "000.0094"
-                sesiunea_000_0094____000_0095_Dalrovio_DenumireAlternativaDecont()
+                sesiunea_000_0094____000_0095_Gaby_DenumireAlternativaDecont()
                 tmpVersiune = "000.0095"
 
             Case "000.0095"
-                sesiunea_000_0095____000_0096_Dalrovio_AMColoane()
+                sesiunea_000_0095____000_0096_Gaby_AMColoane()
                 tmpVersiune = "000.0096"
 
             Case "000.0096"
@@ -405,31 +405,31 @@ Partial Public Class updateDBClient
                 tmpVersiune = "000.0097"
 
             Case "000.0097"
-                sesiunea_000_0097____000_0098_Dalrovio_ColoaneGrupResursa_NumarVariabil()
+                sesiunea_000_0097____000_0098_Gaby_ColoaneGrupResursa_NumarVariabil()
                 tmpVersiune = "000.0098"
 
             Case "000.0098"
-                sesiunea_000_0097____000_0098_Dalrovio_ColoaneGrupResursa_InaltimeLinie_InaltimeLinieSirCalcul()
+                sesiunea_000_0097____000_0098_Gaby_ColoaneGrupResursa_InaltimeLinie_InaltimeLinieSirCalcul()
                 tmpVersiune = "000.0099"
 
             Case "000.0099"
-                sesiunea_000_0099____000_0100_Dalrovio_AdaugVizibilitateFisiere()
+                sesiunea_000_0099____000_0100_Gaby_AdaugVizibilitateFisiere()
                 tmpVersiune = "000.0100"
 
             Case "000.0100"
-                sesiunea_000_0100____000_0101_Melrerix_AdaugExempleDefault()
+                sesiunea_000_0100____000_0101_Claudiu_AdaugExempleDefault()
                 tmpVersiune = "000.0101"
 
             Case "000.0101"
-                sesiunea_000_0101____000_0102_Dalrovio_AdaugColoana_PozitieSF()
+                sesiunea_000_0101____000_0102_Gaby_AdaugColoana_PozitieSF()
                 tmpVersiune = "000.0102"
 
             Case "000.0102"
-                sesiunea_000_0102____000_0103_Dalrovio_AdaugColoana_PrimaCelulaVizibila_SelectedIndex()
+                sesiunea_000_0102____000_0103_Gaby_AdaugColoana_PrimaCelulaVizibila_SelectedIndex()
                 tmpVersiune = "000.0103"
 
             Case "000.0103"
-                sesiunea_000_0103____000_0104_Melrerix_AdaugColoana_Pozitie_ParametriNC()
+                sesiunea_000_0103____000_0104_Claudiu_AdaugColoana_Pozitie_ParametriNC()
                 tmpVersiune = "000.0104"
 
             Case "000.0104"
@@ -437,15 +437,15 @@ Partial Public Class updateDBClient
                 tmpVersiune = "000.0105"
 
             Case "000.0105"
-                sesiunea_000_0105____000_0106_Dalrovio_AdaugaOptiuniRaportare()
+                sesiunea_000_0105____000_0106_Gaby_AdaugaOptiuniRaportare()
                 tmpVersiune = "000.0106"
 
             Case "000.0106"
-                sesiunea_000_0106____000_0107_Dalrovio_AdaugaOptiuniRaportare()
+                sesiunea_000_0106____000_0107_Gaby_AdaugaOptiuniRaportare()
                 tmpVersiune = "000.0107"
 
             Case "000.0107"
-                sesiunea_000_0107____000_0108_Dalrovio_AdaugaOptiuniRaportare()
+                sesiunea_000_0107____000_0108_Gaby_AdaugaOptiuniRaportare()
                 tmpVersiune = "000.0108"
 
             Case "000.0108"
@@ -453,11 +453,11 @@ Partial Public Class updateDBClient
                 tmpVersiune = "000.0109"
 
             Case "000.0109"
-                sesiunea_000_0109____000_0110_Dalrovio_StergeOptiuneRaportare_SimbolWBS_RapoarteAM()
+                sesiunea_000_0109____000_0110_Gaby_StergeOptiuneRaportare_SimbolWBS_RapoarteAM()
                 tmpVersiune = "000.0110"
 
             Case "000.0110"
-                sesiunea_000_0110____000_0111_Melrerix_ModificareProceduraStocataAdaugarePretTransport()
+                sesiunea_000_0110____000_0111_Claudiu_ModificareProceduraStocataAdaugarePretTransport()
                 tmpVersiune = "000.0111"
 
             Case "000.0111"
