@@ -94,7 +94,7 @@ Partial Public Class frmEditareResursaLista
     ''' <summary>
     ''' Starts as Nothing, like the region above, until a table is assigned.
     ''' </summary>
-    Private _dtProprietati As dsListaPreturi.CaracteristiciDataTable
+    Private _dtProprietati As DataTable
 
     Private _tabDeschis As tabDeschidereExtern
     ''' <summary>

@@ -405,14 +405,14 @@ Partial Public Class frmPM
     End Sub
 
     Private Sub tsmiFluxuri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFluxuri.Click
-        generareRaportBugetFluxuri(enum_tipRaportBugetFluxuri.Fluxuri)
+        generareRaportBugetFluxuri(frmPrincipal.enum_tipRaportBugetFluxuri.Fluxuri)
     End Sub
 
     Private Sub tsmiBuget_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiBuget.Click
-        generareRaportBugetFluxuri(enum_tipRaportBugetFluxuri.Buget)
+        generareRaportBugetFluxuri(frmPrincipal.enum_tipRaportBugetFluxuri.Buget)
     End Sub
 
-    Private Sub generareRaportBugetFluxuri(ByVal tipRaport As enum_tipRaportBugetFluxuri)
+    Private Sub generareRaportBugetFluxuri(ByVal tipRaport As frmPrincipal.enum_tipRaportBugetFluxuri)
         'determinare task-uri ce contin unul sau mai multe sub-taskuri (au rol de ,,faze")
         Dim dataRows() As DataRow = DsGantt1.Task.Select()
         ' Collects every codParinte in use, so a code in this list belongs to a task that has at
@@ -433,9 +433,9 @@ Partial Public Class frmPM
         generare_rapoarte = New GenerareRapoarte(DsGantt1, _pr)
         _rpt = frmReportViewer.GetInstance
         Select Case tipRaport
-            Case enum_tipRaportBugetFluxuri.Fluxuri
+            Case frmPrincipal.enum_tipRaportBugetFluxuri.Fluxuri
                 _rpt.addReport(Demo, generare_rapoarte.GenerareRaportFluxuri(), "Fluxuri de numerar", -1, "")
-            Case enum_tipRaportBugetFluxuri.Buget
+            Case frmPrincipal.enum_tipRaportBugetFluxuri.Buget
                 _rpt.addReport(Demo, generare_rapoarte.GenerareRaportBuget(), "Buget", -1, "")
         End Select
     End Sub
