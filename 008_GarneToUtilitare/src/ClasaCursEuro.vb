@@ -7,6 +7,14 @@ Partial Public Class ClasaCursEuro
     Public curs As Decimal
     Public data As Date
 
+    Public Sub New()
+    End Sub
+
+    Public Sub New(ByVal curs As Decimal, ByVal data As Date)
+        Me.curs = curs
+        Me.data = data
+    End Sub
+
     ''' <summary>
     ''' Latest rate with no upper date limit: Date.MaxValue goes to the overload that takes a
     ''' command. The command timeout is set equal to the connection timeout.

@@ -894,6 +894,7 @@ Public Enum enum_TipEditor As Long
     TehnologieGigant = 137
     tip_Deviz_ValoricCheltuieli = 138
     Totaluri = 139
+    Centralizator = 140
 End Enum
 
 ''' <summary>

@@ -494,6 +494,14 @@ Public Class Optim
         End Try
     End Function
 
+    ' Reads a date typed as text (import files). An empty text is a date not given: data stays
+    ' Date.MinValue, which the callers replace (today / NULL) when they write it.
+    Public Shared Function dataValida(ByVal sursa As String, ByRef data As Date) As Boolean
+        data = Date.MinValue
+        If sursa Is Nothing OrElse sursa.Trim = "" Then Return True
+        Return Date.TryParse(sursa.Trim, data)
+    End Function
+
     Public Shared Function getLongValue(ByVal expression As Object) As Long
         Return getLongValue(expression, 0)
     End Function

@@ -14,7 +14,7 @@ Partial Public Class utilCalculDecontDeviz
     ''' <summary>
     ''' Recalculates the estimates listed in coduriDeviz using the caller's command.
     ''' </summary>
-    Public Shared Sub CalculareDevize(ByVal coduriDeviz As String, ByRef cmm As SqlClient.SqlCommand, ByVal updatareSumare As Boolean)
+    Public Shared Sub CalculareDevize(ByVal coduriDeviz As String, ByRef cmm As SqlClient.SqlCommand, Optional ByVal updatareSumare As Boolean = True)
 
         ' Both middle flags are always True; only the totals update comes from the caller.
         CalculareValoriOfertate(coduriDeviz, cmm, True, True, updatareSumare)

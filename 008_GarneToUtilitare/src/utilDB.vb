@@ -487,7 +487,7 @@ Public Class utilDB
         End Get
     End Property
 
-    Public Shared ReadOnly Property getConditieUserCurent(ByVal codUtilizatorCurent As Integer, ByVal denumireColoanaCodUtilizator As String, ByVal valoareBlocatUserCurent As String, ByVal valoareBlocatAltUser As String, ByVal valoareNeblocat As String) As String
+    Public Shared ReadOnly Property getConditieUserCurent(ByVal codUtilizatorCurent As Integer, Optional ByVal denumireColoanaCodUtilizator As String = "codUtilizator", Optional ByVal valoareBlocatUserCurent As String = "'Red'", Optional ByVal valoareBlocatAltUser As String = "'Blue'", Optional ByVal valoareNeblocat As String = "'Black'") As String
         Get
             Dim rez As String
             Dim partVerificareCodUtilizator As String
@@ -689,6 +689,10 @@ Public Class utilDB
         Else
             Return "NULL"
         End If
+    End Function
+
+    Public Shared Function formatareTip(ByVal valoare As Boolean) As String
+        Return formatareTip(valoare, enum_TipFormatare.bool)
     End Function
 #End Region
 

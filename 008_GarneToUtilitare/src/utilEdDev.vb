@@ -104,8 +104,8 @@ Partial Public Class utilEdDev
     '''   Adaugarea resursei in tabela resurse este necesara din cauza legaturii de cheie externa.
     ''' </summary>
     Public Shared Function AdaugareResursaInDeviz(ByRef cmm As SqlClient.SqlCommand, ByVal codDecont As Long _
-            , ByVal codDeviz As Long, ByVal codResursa As Long, ByVal tip As Long, ByVal codBazaPret As Long _
-            , ByRef resursaExistaDeja As Boolean) As Long
+            , ByVal codDeviz As Long, ByVal codResursa As Long, ByVal tip As Long, Optional ByVal codBazaPret As Long = 0 _
+            , Optional ByRef resursaExistaDeja As Boolean = False) As Long
 
         ' The stored code is codResursa + tip * IncrementCodResursaAdaugareInDeviz, so codResursa
         ' 42 with tip 3 gives 300000042. This keeps codes of different resource types apart only
@@ -171,7 +171,7 @@ Partial Public Class utilEdDev
             , ByVal codDecont As Long, ByVal codDeviz As Long, ByVal codGrupResursa As Long _
             , ByVal pozitieInDeviz As Long, ByVal codResursa As Long _
             , ByRef pozitieInArticol As Long, ByVal cantitate As Decimal, ByVal sursa As String _
-            , ByVal formulaCantitateNC As String, ByVal codLista As Long) As Long
+            , ByVal formulaCantitateNC As String, Optional ByVal codLista As Long = 0) As Long
 
         Dim campCantitate As String
         Dim tabelLink_GrupResursa_Resursa As String

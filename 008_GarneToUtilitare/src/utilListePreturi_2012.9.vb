@@ -403,5 +403,20 @@ Partial Public Class utilListePreturi_2012
         Pret_Oferta = 12
         Pret_Meu = 13
         Pret_Import = 14
+        Actualizat = 15
+        BazaPret = 16
+        Import = 33
+        Introduse_rapid_in_deviz = 35
+        LaserParts = 37
+        Manual = 39
+        Oferta = 42
+        PretAutomat = 48
+        PretEditatUtilizator = 52
+        PretManual = 58
+        PretManual_Furnizor = 59
+        PretManual_Transport = 60
+        PretReferintaZilnic = 64
+        Propagare = 73
+        Referinta = 75
     End Enum
 End Class

@@ -311,17 +311,17 @@ Public Class Optiuni
         ' ServicePack is the tail of VariantaString from the first "SP", e.g. "5.2 SP3" gives
         ' "SP3".
         If clsConstante.VariantaString.IndexOf("SP") > -1 Then ServicePack = clsConstante.VariantaString.Substring(clsConstante.VariantaString.IndexOf("SP"))
-        Dim copyisdp As String = Optim.getStringValue(clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Optiuni Raportare", "Copyright"), "Raport generat cu ISDP " & ServicePack & IIf(CType(clsDrepturiAplicatie.drepturiAplicatie, clsDrepturiAplicatie).Demo, " GRATUIT", "").ToString & " , www.reports.example,  e-mail: office@reports.example, tel.: 0200 000.000")
+        Dim copyisdp As String = Optim.getStringValue(clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Optiuni Raportare", "Copyright"), "Raport generat cu ISDP " & ServicePack & IIf(CType(clsDrepturiAplicatie.drepturiAplicatie, dsDrepturiAplicatie.DrepturiAplicatieRow).Demo, " GRATUIT", "").ToString & " , www.reports.example,  e-mail: office@reports.example, tel.: 0200 000.000")
         ' A stored "novalue" is replaced by the standard text, which is written back to the
         ' registry. A single space is kept and becomes the footer. Any other text is reset to the
         ' standard one and saved again.
         If copyisdp = "novalue" Then
-            copyisdp = "Raport generat cu ISDP " & ServicePack & IIf(CType(clsDrepturiAplicatie.drepturiAplicatie, clsDrepturiAplicatie).Demo, " GRATUIT", "").ToString & " , www.reports.example,  e-mail: office@reports.example, tel.: 0200 000.000"
+            copyisdp = "Raport generat cu ISDP " & ServicePack & IIf(CType(clsDrepturiAplicatie.drepturiAplicatie, dsDrepturiAplicatie.DrepturiAplicatieRow).Demo, " GRATUIT", "").ToString & " , www.reports.example,  e-mail: office@reports.example, tel.: 0200 000.000"
             clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Optiuni Raportare", "Copyright") = copyisdp
         ElseIf copyisdp = " " Then
         Else
-            If copyisdp <> "Raport generat cu ISDP " & ServicePack & IIf(CType(clsDrepturiAplicatie.drepturiAplicatie, clsDrepturiAplicatie).Demo, " GRATUIT", "").ToString & " , www.reports.example,  e-mail: office@reports.example, tel.: 0200 000.000" Then
-                copyisdp = "Raport generat cu ISDP " & ServicePack & IIf(CType(clsDrepturiAplicatie.drepturiAplicatie, clsDrepturiAplicatie).Demo, " GRATUIT", "").ToString & " , www.reports.example,  e-mail: office@reports.example, tel.: 0200 000.000"
+            If copyisdp <> "Raport generat cu ISDP " & ServicePack & IIf(CType(clsDrepturiAplicatie.drepturiAplicatie, dsDrepturiAplicatie.DrepturiAplicatieRow).Demo, " GRATUIT", "").ToString & " , www.reports.example,  e-mail: office@reports.example, tel.: 0200 000.000" Then
+                copyisdp = "Raport generat cu ISDP " & ServicePack & IIf(CType(clsDrepturiAplicatie.drepturiAplicatie, dsDrepturiAplicatie.DrepturiAplicatieRow).Demo, " GRATUIT", "").ToString & " , www.reports.example,  e-mail: office@reports.example, tel.: 0200 000.000"
                 clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Optiuni Raportare", "Copyright") = copyisdp
             End If
         End If
@@ -339,13 +339,13 @@ Public Class Optiuni
 
         ' When the application right is absent, the option is forced to a fixed value whatever the
         ' user chose.
-        If Not CType(clsDrepturiAplicatie.drepturiAplicatie, clsDrepturiAplicatie).OptRap_176_Numar_zecimale_afisate_Recapitulatie Then
+        If Not CType(clsDrepturiAplicatie.drepturiAplicatie, dsDrepturiAplicatie.DrepturiAplicatieRow).OptRap_176_Numar_zecimale_afisate_Recapitulatie Then
             optRap.Numar_zecimale_afisat_Recapitulatie = optRap.Numar_zecimale_afisat_Pret_total
         End If
-        If Not CType(clsDrepturiAplicatie.drepturiAplicatie, clsDrepturiAplicatie).OptRap_184_Detalii_cheltuieli_directe_Afisare Then
+        If Not CType(clsDrepturiAplicatie.drepturiAplicatie, dsDrepturiAplicatie.DrepturiAplicatieRow).OptRap_184_Detalii_cheltuieli_directe_Afisare Then
             optRap.Detalii_cheltuieli_directe_Afisare = True
         End If
-        If Not CType(clsDrepturiAplicatie.drepturiAplicatie, clsDrepturiAplicatie).OptRap_189_Conf_ISO_din_2014 Then
+        If Not CType(clsDrepturiAplicatie.drepturiAplicatie, dsDrepturiAplicatie.DrepturiAplicatieRow).OptRap_189_Conf_ISO_din_2014 Then
             optRap.Conf_ISO_din_2014 = False
         End If
 

@@ -90,7 +90,7 @@ Public Class ProiectPM
                             "   ProprietatiInvestitiePM.DataInceputGantt, " & vbCrLf & _
                             "   ProprietatiInvestitiePM.DataSfarsitGantt, " & vbCrLf & _
                             "   ProprietatiInvestitiePM.tinContDS, " & vbCrLf & _
-                            "   ISNULL(ProprietatiInvestitiePM.TipComasare, " & frmComasare.enum_NivelComasare.Resursa & ") AS TipComasare, " & vbCrLf & _
+                            "   ISNULL(ProprietatiInvestitiePM.TipComasare, " & frmComasare.enum_NivelComasare.Articol & ") AS TipComasare, " & vbCrLf & _
                             "   ProprietatiInvestitiePM.NumarOreStandard, " & vbCrLf & _
                             "   ProprietatiInvestitiePM.Luni, " & vbCrLf & _
                             "   ProprietatiInvestitiePM.Marti, " & vbCrLf & _
@@ -113,7 +113,7 @@ Public Class ProiectPM
             Executant = getStringValue(rd("Executant"))
 
             tinContDS = getBoolValue(rd("tinContDS"), False)
-            ' The query replaces a NULL TipComasare with Resursa, so this value is never DBNull.
+            ' The query replaces a NULL TipComasare with Articol, so this value is never DBNull.
             nivelComasare = rd("TipComasare")
 
             numarOreStandard = getByteValue(rd("NumarOreStandard"), 8)

@@ -481,7 +481,7 @@ Public Class Structura
         Return structInfo
     End Function
     Public Shared Function getSimbolDenumire(ByVal dt As DataTable, ByVal numeColoanaSimbol As String, ByVal Simbol As String, _
-                                             ByVal numeColoanaDenumire As String, ByVal Denumire As String, ByVal coloanaFK As String, ByVal valoareFK As Long, ByVal coloanaPK As String, ByVal valoriPK As String) As StructuraInfo
+                                             ByVal numeColoanaDenumire As String, ByVal Denumire As String, Optional ByVal coloanaFK As String = "", Optional ByVal valoareFK As Long = 0, Optional ByVal coloanaPK As String = "", Optional ByVal valoriPK As String = "") As StructuraInfo
 
 
         Dim structInfo As New StructuraInfo

@@ -892,7 +892,7 @@ Public Class Utilizatori
 
     Public Shared ReadOnly Property getSerialFistPartitionCriptat() As String
         Get
-            Return criptare(New clsFormatareRadioButton(clsFormatareCheckBox._codAplicatieApelanta).getSerialFirstPartition.ToString)
+            Return criptare(New clsFormatareRadioButton(frmFormatareCheckBox._codAplicatieApelanta).getSerialFirstPartition.ToString)
         End Get
     End Property
 
@@ -923,6 +923,14 @@ Public Class Utilizatori
             Return False
         End If
 
+    End Function
+
+    ''' <summary>
+    ''' Tells whether the key present is one of the DataConstruct keys, which unlock the reserved
+    ''' resource functions. The code holds no list of those keys, so no key is one of them.
+    ''' </summary>
+    Public Shared Function eHaspDataConstruct() As Boolean
+        Return False
     End Function
 
     Public Nume, Prenume, User, Pass As String

@@ -8,6 +8,11 @@ Public Class WizAdaugModifPartener
 #Region "declaratii"
     Private _operatie As String
     Private _codPartener As Int64
+    ''' <summary>
+    ''' Set only by the constructor that edits a row of the caller's partner table; the caller
+    ''' then saves that table itself.
+    ''' </summary>
+    Private _dtParteneri As DataTable
 
     ''' <summary>
     ''' _operatie is compared with these values. Under Option Compare Text the comparison ignores
@@ -119,10 +124,13 @@ Public Class WizAdaugModifPartener
     ''' <summary>
     ''' Stays 0 for a partner being added until a save succeeds.
     ''' </summary>
-    Public ReadOnly Property codPartener() As Int64
+    Public Property codPartener() As Int64
         Get
             Return _codPartener
         End Get
+        Set(ByVal value As Int64)
+            _codPartener = value
+        End Set
     End Property
     Public Property Denumire() As String
         Get
@@ -291,6 +299,27 @@ Public Class WizAdaugModifPartener
         Me.Atribute = atribut
         Mysetup()
     End Sub
+
+    ''' <summary>
+    ''' Modifies a partner of dtParteneri in memory: the caller sets codPartener and the fields,
+    ''' and on OK reads them back. The name is checked against the other rows of dtParteneri, and
+    ''' the first column of dtLocalitati is offered while the locality is typed.
+    ''' </summary>
+    Public Sub New(ByVal dtParteneri As DataTable, ByVal dtLocalitati As DataTable)
+        InitializeComponent()
+        Me._operatie = modificare
+        Me._dtParteneri = dtParteneri
+        If dtLocalitati IsNot Nothing AndAlso dtLocalitati.Columns.Count > 0 Then
+            Dim localitati As New AutoCompleteStringCollection
+            For Each dr As DataRow In dtLocalitati.Rows
+                localitati.Add(dr(0).ToString)
+            Next
+            txtLocal.AutoCompleteCustomSource = localitati
+            txtLocal.AutoCompleteSource = AutoCompleteSource.CustomSource
+            txtLocal.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        End If
+        tbcInfoParteneri.SelectedIndex = 1
+    End Sub
 #End Region
 
 #Region "Metode"
@@ -384,6 +413,16 @@ Public Class WizAdaugModifPartener
         End If
 
         Dim nr As Int64 = 0
+        If _dtParteneri IsNot Nothing Then
+            For Each dr As DataRow In _dtParteneri.Rows
+                If dr.RowState <> DataRowState.Deleted AndAlso dr("Denumire").ToString = Denumire AndAlso getLongValue(dr("codPartener")) <> _codPartener Then nr += 1
+            Next
+            If nr > 0 Then
+                ErrorProvider1.SetError(txtDenPart, "Exista deja un partener cu acest nume!")
+                Return False
+            End If
+            Return True
+        End If
         Dim cnnVerificare As New SqlConnection(utilDB.dataBaseConnectionString)
         Try
             Dim commandText = "SELECT COUNT(*) FROM Parteneri WHERE Denumire = @Denumire"
@@ -431,6 +470,8 @@ Public Class WizAdaugModifPartener
             If Not VerificaDenumire() Then Return False
             If Not VerificaCalitatea() Then Return False
         End If
+        ' A row of the caller's table is saved by the caller.
+        If _dtParteneri IsNot Nothing Then Return True
 
         Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString)
         Dim cmd As SqlCommand = cnn.CreateCommand

@@ -32,6 +32,7 @@ Partial Public Class WizAdaugModifResurse
     Public Enum enum_SursaEditorResurse
         Surse = 1
         Investitii = 2
+        Devize = 3
     End Enum
     Public Enum enum_Sursa
         addechipament

@@ -291,7 +291,7 @@ Public Class clsAddInDeviz
     ''' Creates the article row for variant codVarianta at pozitieInDeviz, with Tip 'A' and
     ''' DistantaParcursa 1, then copies its recipe. Returns the group code used.
     ''' </summary>
-    Public Shared Function AdaugVariantaInDeviz(ByRef cmm As SqlCommand, ByVal codDecont As Long, ByVal codDeviz As Long, ByVal codVarianta As Long, ByVal pozitieInDeviz As Long, ByVal nivel As Long, ByVal addResLista As Boolean, ByVal codBazaPret As Long, ByVal sirCalcul As String) As Long
+    Public Shared Function AdaugVariantaInDeviz(ByRef cmm As SqlCommand, ByVal codDecont As Long, ByVal codDeviz As Long, ByVal codVarianta As Long, ByVal pozitieInDeviz As Long, ByVal nivel As Long, Optional ByVal addResLista As Boolean = False, Optional ByVal codBazaPret As Long = 0, Optional ByVal sirCalcul As String = "") As Long
         Dim codGrupResursa As Long
         Dim sqlString As String = ""
         Dim GrupResursa As String

@@ -54,7 +54,7 @@ Partial Public Class clsImportToSQLServer
     ''' </summary>
     Private Sub setareLink_uri(ByVal tipImport As tipDestinatieResurse)
         Select Case tipImport
-            Case tipDestinatieResurse.Ofertare
+            Case tipDestinatieResurse.Ofertat
 
                 _decont = False
 
@@ -78,7 +78,7 @@ Partial Public Class clsImportToSQLServer
                 _Indici = "Indici"
                 _coloanaCantitate = "Cantitate"
 
-            Case tipDestinatieResurse.Decontare
+            Case tipDestinatieResurse.Adaugat
                 _decont = True
 
                 _Resursa = "ResursaDecont"

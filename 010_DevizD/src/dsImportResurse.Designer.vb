@@ -113,6 +113,15 @@ Partial Public Class dsImportResurse
             If (Not (ds.Tables("Link_Transport_GrupTransport")) Is Nothing) Then
                 MyBase.Tables.Add(New Link_Transport_GrupTransportDataTable(ds.Tables("Link_Transport_GrupTransport")))
             End If
+            If (Not (ds.Tables("Link_MaterialTehnologic_GrupeMateriale")) Is Nothing) Then
+                MyBase.Tables.Add(New Link_MaterialTehnologic_GrupeMaterialeDataTable(ds.Tables("Link_MaterialTehnologic_GrupeMateriale")))
+            End If
+            If (Not (ds.Tables("Manopera")) Is Nothing) Then
+                MyBase.Tables.Add(New ManoperaDataTable(ds.Tables("Manopera")))
+            End If
+            If (Not (ds.Tables("Link_ListaResurse_Manopera")) Is Nothing) Then
+                MyBase.Tables.Add(New Link_ListaResurse_ManoperaDataTable(ds.Tables("Link_ListaResurse_Manopera")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -379,6 +388,15 @@ Partial Public Class dsImportResurse
             If (Not (ds.Tables("Link_Transport_GrupTransport")) Is Nothing) Then
                 MyBase.Tables.Add(New Link_Transport_GrupTransportDataTable(ds.Tables("Link_Transport_GrupTransport")))
             End If
+            If (Not (ds.Tables("Link_MaterialTehnologic_GrupeMateriale")) Is Nothing) Then
+                MyBase.Tables.Add(New Link_MaterialTehnologic_GrupeMaterialeDataTable(ds.Tables("Link_MaterialTehnologic_GrupeMateriale")))
+            End If
+            If (Not (ds.Tables("Manopera")) Is Nothing) Then
+                MyBase.Tables.Add(New ManoperaDataTable(ds.Tables("Manopera")))
+            End If
+            If (Not (ds.Tables("Link_ListaResurse_Manopera")) Is Nothing) Then
+                MyBase.Tables.Add(New Link_ListaResurse_ManoperaDataTable(ds.Tables("Link_ListaResurse_Manopera")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -495,6 +513,24 @@ Partial Public Class dsImportResurse
                 Me.tableLink_Transport_GrupTransport.InitVars
             End If
         End If
+        Me.tableLink_MaterialTehnologic_GrupeMateriale = CType(MyBase.Tables("Link_MaterialTehnologic_GrupeMateriale"),Link_MaterialTehnologic_GrupeMaterialeDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableLink_MaterialTehnologic_GrupeMateriale) Is Nothing) Then
+                Me.tableLink_MaterialTehnologic_GrupeMateriale.InitVars
+            End If
+        End If
+        Me.tableManopera = CType(MyBase.Tables("Manopera"),ManoperaDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableManopera) Is Nothing) Then
+                Me.tableManopera.InitVars
+            End If
+        End If
+        Me.tableLink_ListaResurse_Manopera = CType(MyBase.Tables("Link_ListaResurse_Manopera"),Link_ListaResurse_ManoperaDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableLink_ListaResurse_Manopera) Is Nothing) Then
+                Me.tableLink_ListaResurse_Manopera.InitVars
+            End If
+        End If
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -533,6 +569,12 @@ Partial Public Class dsImportResurse
         MyBase.Tables.Add(Me.tableGrupTransport)
         Me.tableLink_Transport_GrupTransport = New Link_Transport_GrupTransportDataTable()
         MyBase.Tables.Add(Me.tableLink_Transport_GrupTransport)
+        Me.tableLink_MaterialTehnologic_GrupeMateriale = New Link_MaterialTehnologic_GrupeMaterialeDataTable()
+        MyBase.Tables.Add(Me.tableLink_MaterialTehnologic_GrupeMateriale)
+        Me.tableManopera = New ManoperaDataTable()
+        MyBase.Tables.Add(Me.tableManopera)
+        Me.tableLink_ListaResurse_Manopera = New Link_ListaResurse_ManoperaDataTable()
+        MyBase.Tables.Add(Me.tableLink_ListaResurse_Manopera)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -320,7 +320,7 @@ Partial Public Class frmAtasareEchipamente
 	End Sub
 
 	Private Sub adaugaEchipamentNou()
-		Dim form As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.Echipamente, "Adaugare echipament", Me)
+		Dim form As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addechipamentlistaechipatasata, "Adaugare echipament", Me)
 		form.btnAdauga.Enabled = True
 		form.btnAdauga.Visible = True
 

@@ -441,6 +441,8 @@ Partial Public Class frmCalculCantitate
         SUBT = 2
         MEMO = 3
         ParamNC = 4
+        NORMAL = 5
+        DATA = 6
     End Enum
 
 End Class

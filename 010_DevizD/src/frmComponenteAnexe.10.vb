@@ -370,7 +370,7 @@ Partial Public Class frmComponenteAnexe
                     Case Windows.Forms.DialogResult.No
                         ' No discards the edits and clears the flag before the new page is filled,
                         ' so the discarded changes are not offered again.
-                        Me(FereastraAnterioara).RejectChanges()
+                        DtGridSelectat(FereastraAnterioara).RejectChanges()
                         FereastraInTab(FereastraAnterioara).Modificat = False
                         FereastraAnterioara = FereastraSelectata
                         fillTab(CType(TabControl1.SelectedTab, TabPageFilled))

@@ -579,7 +579,7 @@ Partial Public Class frmComponenteAnexe
         Get
             ' Level 0 is the root, not a category, so it also gives -1.
             If Not IsNothing(trvIndiciRecapitulatie.SelectedNode) AndAlso trvIndiciRecapitulatie.SelectedNode.Level > 0 Then
-                Return CType(trvIndiciRecapitulatie.SelectedDataSourceNode, GarneTo.DataSourceComponents.DSDate.TreeViewSourceRow).codNod
+                Return CType(trvIndiciRecapitulatie.SelectedDataSourceNode.DataSource, GarneTo.DataSourceComponents.DSDate.TreeViewSourceRow).codNod
             Else
                 Return -1
             End If
@@ -600,8 +600,8 @@ Partial Public Class frmComponenteAnexe
         Get
             ' Nodes whose codNod is not positive are reported as -1, like having no selection.
             If Not IsNothing(trvIndiciRecapitulatie.SelectedNode) AndAlso _
-            CType(trvIndiciRecapitulatie.SelectedDataSourceNode, GarneTo.DataSourceComponents.DSDate.TreeViewSourceRow).codNod > 0 Then
-                Return CType(trvIndiciRecapitulatie.SelectedDataSourceNode, GarneTo.DataSourceComponents.DSDate.TreeViewSourceRow).codNod
+            CType(trvIndiciRecapitulatie.SelectedDataSourceNode.DataSource, GarneTo.DataSourceComponents.DSDate.TreeViewSourceRow).codNod > 0 Then
+                Return CType(trvIndiciRecapitulatie.SelectedDataSourceNode.DataSource, GarneTo.DataSourceComponents.DSDate.TreeViewSourceRow).codNod
             Else
                 Return -1
             End If

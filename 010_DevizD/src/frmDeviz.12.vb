@@ -420,13 +420,13 @@ Partial Public Class frmDeviz
         Dim lValoareCapTabel As String
 
         ' The filter is built in two steps around the early exit. The enum name becomes the quoted
-        ' value, e.g. "TipHeader='simplificat'". A SelectedIndex of -1 gives "-1", which matches
+        ' value, e.g. "TipHeader='Prescurtat'". A SelectedIndex of -1 gives "-1", which matches
         ' no rows.
         lFilterCapTabel = "TipHeader='" & CType(tscmbTipAfisareCapTabel.SelectedIndex, tipCapTabel).ToString
 
         Select Case CType(tscmbTipAfisareCapTabel.SelectedIndex, tipCapTabel)
-            Case tipCapTabel.simplificat
-                ' For simplificat during a grid mouse-down, return before any caption or tooltip
+            Case tipCapTabel.Prescurtat
+                ' For Prescurtat during a grid mouse-down, return before any caption or tooltip
                 ' is touched. Captions set earlier stay as they are.
                 If griddMouseDown Then Exit Sub
         End Select

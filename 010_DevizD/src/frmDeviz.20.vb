@@ -111,9 +111,9 @@ Partial Public Class frmDeviz
                             Select Case articolDeviz.sursa
                                 Case "A"    'articole
                                     poz += 1
-                                    Dim tipSalvareArticol As utilEdDev.tipSalvare = utilEdDev.tipSalvare.copiere
+                                    Dim tipSalvareArticol As utilEdDev.tipSalvare = utilEdDev.tipSalvare.salvare
                                     If cFrmModificareIndicator.rbtnAdaugare.Checked Then
-                                        tipSalvareArticol = utilEdDev.tipSalvare.adaugare
+                                        tipSalvareArticol = utilEdDev.tipSalvare.salvareCa
                                     End If
 
                                     'se verifica daca articolul exista in norma compusa
@@ -121,9 +121,9 @@ Partial Public Class frmDeviz
                                                 "WHERE codGrupResursa =" & articolDeviz.codGrupResursa & " AND codDeviz=" & articolDeviz.codDeviz & " AND PozitieInDeviz = " & articolDeviz.pozitieInDeviz
                                     Dim codNormaCompusaExistenta As Long = utilDB.executeScalar(sqlQuery, edConn)
                                     ' A line with no matching GrupResursa row is always saved as
-                                    ' adaugare, whatever the radio buttons say.
+                                    ' salvareCa (a new indicator), whatever the radio buttons say.
                                     If codNormaCompusaExistenta = 0 Then
-                                        tipSalvareArticol = utilEdDev.tipSalvare.adaugare
+                                        tipSalvareArticol = utilEdDev.tipSalvare.salvareCa
                                     End If
                                     'end verify
 
@@ -195,7 +195,7 @@ Partial Public Class frmDeviz
 
                                     ' The resource is copied into the catalogue and the returned
                                     ' code, not the estimate code, is linked to the norm.
-                                    Dim codResursaSalvata As Long = SalvareResursa(edConn, tip, _codDecont, _codDeviz, codResursa, utilEdDev.tipSalvare.copiere)
+                                    Dim codResursaSalvata As Long = SalvareResursa(edConn, tip, _codDecont, _codDeviz, codResursa, utilEdDev.tipSalvare.salvare)
 
                                     Dim cls As String = ""
                                     Dim codResursaSql As String = ""

@@ -292,7 +292,7 @@ Partial Public Class frmDeviz
                 If CType(CType(dgvRow.DataBoundItem, DataRowView).Row, GarneTo.Utilitare.dsDeviz.corpDevizRow).Sursa <> "SCC" Then
                     ' Non-SCC rows get two default heights minus one pixel. For example, a default
                     ' of 22 gives 43.
-                    dgvRow.Height = getDefaultRowHeight * 2 - 1
+                    dgvRow.Height = SetariFormatare.getDefaultRowHeightArtRes * 2 - 1
                 End If
             Next
         Finally
@@ -306,7 +306,7 @@ Partial Public Class frmDeviz
                 If CType(CType(dgvRow.DataBoundItem, DataRowView).Row, GarneTo.Utilitare.dsDeviz.corpDevizRow).Sursa = "SCC" Then
                     ' SCC rows get four default heights minus one pixel. For example, a default of
                     ' 22 gives 87.
-                    dgvRow.Height = getDefaultRowHeight * 4 - 1
+                    dgvRow.Height = SetariFormatare.getDefaultRowHeightArtRes * 4 - 1
                 End If
             Next
         Finally

@@ -264,7 +264,7 @@ Partial Public Class frmDeviz
                     Case "SF" ' Formateaza culoare si font SF
                         row.DefaultCellStyle.ForeColor = CuloriTipResursa.StadiuFizic
                         ' Example: a 9 pt grid font gives a 13.5 pt bold SF row.
-                        row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font.FontFamily, dgvCorpDeviz.DefaultCellStyle.Font.Size * 1.5, FontStyle.Bold)
+                        row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font.FontFamily, dgvCorpDeviz.DefaultCellStyle.Font.Size * 1.5F, FontStyle.Bold)
                         For Each cell As DataGridViewCell In row.Cells
                             Select Case cell.OwningColumn.Name
                                 Case dgvCD_col_DenumireAlternativa.Name

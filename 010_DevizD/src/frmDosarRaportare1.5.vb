@@ -29,6 +29,29 @@ Imports GarneTo.Utilitare.modificareGrid
 Partial Public Class frmDosarRaportare1
     Inherits System.Windows.Forms.Form
 
+#Region "Niveluri filtrate"
+    ' The structure levels filtrareTree sorts the tree rows by. fillTreeInvestitii loads these
+    ' levels, and frmDosarRaportare_2012 filters the same levels as plain numbers.
+    Private Const liviNivelNivel0Structura As Long = enum_NivelStructuri.Deviz
+    Private Const liviNivelNivel1Structura As Long = enum_NivelStructuri.ListaEchipamente
+    Private Const liviNivelNivel0ListaAchizitii As Long = enum_NivelStructuri.DecontDeviz
+    Private Const liviNivelNivel1ListaAchizitii As Long = enum_NivelStructuri.DecontEchipament
+    Private Const liviNivelSituatiiLunare As Long = enum_NivelStructuri.DecontInvestitie
+    ' Report folders under a settlement: they follow their parent's Checked state.
+    Private Const liviNivelFacturiBazaFurnizoriEE As Long = enum_NivelStructuri.DecontDeviz_Note_de_Comanda_Suplimentara
+    Private Const liviNivelFacturiBazaFurnizoriAA As Long = enum_NivelStructuri.DecontDeviz_Note_de_Renuntare
+    Private Const liviNivelFacturiBazaFurnizoriCDMPR As Long = enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate
+    Private Const liviNivelFacturiBazaFurnizoriIL As Long = enum_NivelStructuri.DecontDeviz_Rest_de_Realizat
+    Private Const liviNivelFacturiBazaFurnizoriII As Long = enum_NivelStructuri.DecontDeviz_Situatie_de_plata
+    Private Const liviNivelFacturiBazaBeneficiariEE As Long = enum_NivelStructuri.DecontEchipament_Note_de_Comanda_Suplimentara
+    Private Const liviNivelFacturiBazaBeneficiariAA As Long = enum_NivelStructuri.DecontEchipament_Note_de_Renuntare
+    Private Const liviNivelFacturiBazaBeneficiariCDMPR As Long = enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate
+    Private Const liviNivelFacturiBazaBeneficiariIL As Long = enum_NivelStructuri.DecontEchipament_Rest_de_Realizat
+    Private Const liviNivelFacturiBazaBeneficiariII As Long = enum_NivelStructuri.DecontEchipament_Situatie_de_plata
+    Private Const lNivelDateInvestitie As Long = enum_NivelStructuri.DecontInvestitie_SubFolder_Cumulat
+    Private Const lNivelNormeTransport As Long = enum_NivelStructuri.DecontInvestitie_SubFolder_Defalcat
+#End Region
+
 #Region "doar cele selectate in Tree"
 
     Private Sub filtrareTree()

@@ -171,6 +171,24 @@ Partial Public Class frmDosarRaportare1
     End Sub
 
     ''' <summary>
+    ''' Moves the selected reports one place up or down. A selection that already holds the
+    ''' first or the last position stays where it is.
+    ''' </summary>
+    Private Sub MutarePozitie(ByVal sens As enum_MutarePozitie)
+        Dim pozitiiSelectate As String = getPozitiiSelectate()
+        If pozitiiSelectate.Length = 0 Then Exit Sub
+
+        Select Case sens
+            Case enum_MutarePozitie.MutarePozitieJos
+                If _dtDosarRaportare.Select("Pozitia>" & Optim.getLongValue(_dtDosarRaportare.Compute("MAX(Pozitia)", "Pozitia IN(" & pozitiiSelectate & ")"))).Length = 0 Then Exit Sub
+                MutareRapoarteDosar(pozitiiSelectate, enum_MutarePozitie.SusJos)
+            Case enum_MutarePozitie.MutarePozitieSus
+                If _dtDosarRaportare.Select("Pozitia<" & Optim.getLongValue(_dtDosarRaportare.Compute("MIN(Pozitia)", "Pozitia IN(" & pozitiiSelectate & ")"))).Length = 0 Then Exit Sub
+                MutareRapoarteDosar(pozitiiSelectate, enum_MutarePozitie.JosSus)
+        End Select
+    End Sub
+
+    ''' <summary>
     ''' Swaps each selected row with its nearest neighbour in the direction of the move, then
     ''' reselects the moved rows and renumbers the pages.
     ''' </summary>

@@ -522,17 +522,17 @@ Partial Public Class frmDosarRaportare1
         Try
             Dim codDosarRaportareNou As Long = UtilInv.addDosarRaportareNou(_codStructuraInvestitie,
                                                                                numeDosrar, connectionDB,
-                                                                               SqlTransaction1, _nivel, True)
+                                                                               SqlTransaction1, _nivel, True, 0)
             SqlTransaction1.Commit()
 
             ' A result of -1 skips copying, saving and reloading, though the transaction has
             ' already been committed.
             If codDosarRaportareNou <> -1 Then
-                For Each drDosarRap As dsDosarRaportare.dtDosarRaportareRow In _dtDosarRaportare.Select(_dtDosarRaportare.codDosarRaportareColumn.ColumnName & " = " & _codDosarRaportare)
+                For Each drDosarRap As dsDosarRaportare.dtDosarRaportareRow In _dtDosarRaportare.Select("codDosarRaportare = " & _codDosarRaportare)
                     ' Only rows of the current dossier are moved to the new code.
                     ' _codDosarRaportare changes next, so SalveazaDosar writes them under the new
                     ' dossier, outside the transaction.
-                    drDosarRap.codDosarRaportare = codDosarRaportareNou
+                    drDosarRap("codDosarRaportare") = codDosarRaportareNou
                 Next
                 _codDosarRaportare = codDosarRaportareNou
 

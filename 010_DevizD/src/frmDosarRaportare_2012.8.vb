@@ -13,6 +13,26 @@ Partial Public Class frmDosarRaportare_2012
 
 
     ''' <summary>
+    ''' Moves the selected reports one place up (Sus) or down (Jos). A selection that already
+    ''' holds the first or the last position stays where it is.
+    ''' </summary>
+    Private Sub MutarePozitie(ByVal sens As enum_MutarePozitie)
+        Dim pozitiiSelectate As String = getPozitiiSelectate()
+        If pozitiiSelectate.Length = 0 Then Exit Sub
+
+        Dim filtruVecini As String = ""
+        Select Case sens
+            Case enum_MutarePozitie.Jos
+                filtruVecini = "Pozitia>" & getLongValue(_dtDosarRaportare.Compute("MAX(Pozitia)", "Pozitia IN(" & pozitiiSelectate & ")"))
+            Case enum_MutarePozitie.Sus
+                filtruVecini = "Pozitia<" & getLongValue(_dtDosarRaportare.Compute("MIN(Pozitia)", "Pozitia IN(" & pozitiiSelectate & ")"))
+        End Select
+        If _dtDosarRaportare.Select(filtruVecini).Length = 0 Then Exit Sub
+
+        MutareRapoarteDosar(pozitiiSelectate, sens)
+    End Sub
+
+    ''' <summary>
     ''' Swaps each selected report with its nearest neighbour in the move direction, then reselects
     ''' the moved rows and recomputes page starts. pozitiiSelectate serves as an IN list and also as
     ''' tokens that must each be padded by spaces, e.g. " 3 , 5 ".
@@ -210,11 +230,11 @@ Partial Public Class frmDosarRaportare_2012
 
             Select Case rowDosar.codFisier
                 Case 8001 'Cuprins
-                    Dim un As New utilsRapoarte(rowDosar.PaginaStart, rowDosar.codStructura, rowDosar.codStructura, 50)
-                    rezultat = un.getCuprins(_dtDosarRaportare, UtilInv.getDenumireInvestitie(rowDosar.codStructura))
+                    Dim un As New utilsRapoarte(rowDosar.PaginaStart, rowDosar.codStructura, rowDosar.codStructura, 50, False, "", -1, False, False)
+                    rezultat = un.getCuprins(_dtDosarRaportare, UtilInv.getDenumireInvestitie(rowDosar.codStructura, "Denumire"))
 
                 Case 5001 'Raport Imagini 
-                    Dim un As New utilsRapoarte(rowDosar.PaginaStart, 0, 0, 0, False, "", getNumarPaginiTotale())
+                    Dim un As New utilsRapoarte(rowDosar.PaginaStart, 0, 0, 0, False, "", getNumarPaginiTotale(), False, False)
                     rezultat = un.getRaportImagine(rowDosar.Descriere, rowDosar.Denumire)
 
                 Case 6001 'Anexa BCSP
@@ -230,7 +250,7 @@ Partial Public Class frmDosarRaportare_2012
 
                     ' Denumire must contain a hyphen. The trimmed text before the first one is
                     ' passed on, and without a hyphen Substring throws.
-                    rezultat = utilsRapoarte.getRaport(getLongValue(rowDosar("PaginaStart"), 1), codFisier, codStructura, codStructura, False, True, _demo, rowDosar.Denumire.Substring(0, rowDosar.Denumire.IndexOf("-")).Trim, getNumarPaginiTotale())
+                    rezultat = utilsRapoarte.getRaport(getLongValue(rowDosar("PaginaStart"), 1), codFisier, codStructura, codStructura, False, True, _demo, rowDosar.Denumire.Substring(0, rowDosar.Denumire.IndexOf("-")).Trim, getNumarPaginiTotale(), False, False)
 
 
             End Select

@@ -490,7 +490,7 @@ safr:
                         Dim dataMax As New Date
                         ' A NULL DataMax stays at the default Date, 1/1/0001.
                         If IsDBNull(dataReader!DataMax) = False Then dataMax = dataReader!DataMax
-                        _tblOferte.AddPreturiRow(dataReader!codEx.ToString, dataReader!Denumire.ToString, dataReader!UM.ToString, CType(dataReader!Pret, Decimal), dataReader!Moneda.ToString, CDate(dataReader!Data), dataMax, dataReader!Partener.ToString, dataReader!Judet.ToString, CType(dataReader!codPretMaterialOferta, Long), CType(dataReader!codMaterialOferta, Long), 0)
+                        _tblOferte.AddPreturiRow(dataReader!codEx.ToString, dataReader!Denumire.ToString, dataReader!UM.ToString, CType(dataReader!Pret, Decimal), dataReader!Moneda.ToString, CDate(dataReader!Data), dataMax, dataReader!Partener.ToString, dataReader!Judet.ToString, CType(dataReader!codPretMaterialOferta, Long), CType(dataReader!codMaterialOferta, Long), 0, 0)
                     End If
                 Finally
                     ' The reader is closed before the connection, even when reading throws.

@@ -117,7 +117,7 @@ Partial Public Class frmImportWinDev
 
         End If
 
-        If linie.TipResursa = Enums.TipResursa.NormaDeviz OrElse linie.TipResursa = Enums.TipResursa.NormaInterna OrElse
+        If linie.TipResursa = tipLinie.Articol OrElse linie.TipResursa = tipLinie.NormaCompusa OrElse
             linie.Sursa = "L" Then
             If Optim.getLongValue(utilDB.executeScalar("SELECT COUNT(codVarianta) FROM Variante WHERE codVarianta=" & linie.codSursa, cnn, tran)) > 0 Then
                 Dim cmdInsert As New SqlClient.SqlCommand("", cnn, tran)

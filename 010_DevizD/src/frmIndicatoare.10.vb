@@ -54,7 +54,7 @@ Partial Public Class frmIndicatoare
     Private Sub cmsDCGenerareCoduriHASP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsDCGenerareCoduriHASP.Click
         Dim val As ULong = 17000000000
         Dim u As New clsUpdateCodIndicatorExport( _
-                    Optim.getULongValue(Me.trvIndicatoare.SelectedDataSourceNode.codNod), _
+                    Optim.getULongValue(Me.trvIndicatoare.SelectedDataSourceNode.codNod, 0), _
                     val, True)
     End Sub
 
@@ -64,7 +64,7 @@ Partial Public Class frmIndicatoare
     Private Sub DCGenerareCoduriHASP50milToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DCGenerareCoduriHASP50milToolStripMenuItem.Click
         Dim val As ULong = 17000000000
         Dim u As New clsUpdateCodIndicatorExport( _
-                    Optim.getULongValue(Me.trvIndicatoare.SelectedDataSourceNode.codNod), _
+                    Optim.getULongValue(Me.trvIndicatoare.SelectedDataSourceNode.codNod, 0), _
                     val, False)
     End Sub
 

@@ -218,15 +218,15 @@ Partial Public Class frmIndicatoare
         Dim x As String
 
         Select Case _indexTip
-            Case enum_IndexStructura.tipColectie
+            Case enum_IndexStructura.IndexCol
                 x = IIf(denPtClient, "Colectii de indicatoare", "ColectiiIndicatoare")
-            Case enum_IndexStructura.tipIndicator
+            Case enum_IndexStructura.IndexInd
                 x = IIf(denPtClient, "Indicatoare", "Indicatoare")
-            Case enum_IndexStructura.tipCapitol
+            Case enum_IndexStructura.IndexCap
                 x = IIf(denPtClient, "Capitole", "Capitole")
-            Case enum_IndexStructura.tipVarianta
+            Case enum_IndexStructura.IndexVar
                 x = IIf(denPtClient, "Norme", "Variante")
-            Case enum_IndexStructura.tipNormaCompusa
+            Case enum_IndexStructura.IndexNorme
                 x = IIf(denPtClient, "Norma compusa", "NormaCompusa")
             Case Else
                 Throw New System.Exception("Indexul " & _indexTip & " nu a fost prevazut pentru o tabela")
@@ -239,31 +239,31 @@ Partial Public Class frmIndicatoare
         Get
             ' This is the inverse of codNodReal: the record code plus the type base gives the code
             ' used by the tree. The same holds for the four properties below.
-            Return codReal + enum_IndexStructura.tipColectie
+            Return codReal + enum_IndexStructura.IndexCol
         End Get
     End Property
 
     Private ReadOnly Property codIndicatorInTree(ByVal codReal As Long) As Long
         Get
-            Return codReal + enum_IndexStructura.tipIndicator
+            Return codReal + enum_IndexStructura.IndexInd
         End Get
     End Property
 
     Private ReadOnly Property codCapitolInTree(ByVal codReal As Long) As Long
         Get
-            Return codReal + enum_IndexStructura.tipCapitol
+            Return codReal + enum_IndexStructura.IndexCap
         End Get
     End Property
 
     Private ReadOnly Property codVariantaInTree(ByVal codReal As Long) As Long
         Get
-            Return codReal + enum_IndexStructura.tipVarianta
+            Return codReal + enum_IndexStructura.IndexVar
         End Get
     End Property
 
     Private ReadOnly Property codNormaCompusaInTree(ByVal codReal As Long) As Long
         Get
-            Return codReal + enum_IndexStructura.tipNormaCompusa
+            Return codReal + enum_IndexStructura.IndexNorme
         End Get
     End Property
 

@@ -239,7 +239,7 @@ ORDER BY RN.SimbolIndicator, RN.SimbolCapitol, RN.SimbolArticol,
                     ' of 2000000000000000 or more stays off.
                     codNodCont = -1
                 Else
-                    codNodCont = Me.Item(dgvExplorer.CurrentRow).codNod
+                    codNodCont = Me(dgvExplorer.CurrentRow).codNod
                 End If
                 codNodCh = trvIndicatoare.SelectedDataSourceNode.codNod
         End Select

@@ -390,7 +390,7 @@ Partial Public Class frmIndicatoare
             Case dgvExplorer.Name
 
                 If IsNothing(dgvExplorer.CurrentRow) Then Exit Sub
-                If Me(dgvExplorer.CurrentRow).ImageIndex = enum_ImageIndex.imgNorma Then
+                If Me(dgvExplorer.CurrentRow).ImageIndex = enum_ImageIndex.NormeCompuse Then
                     ds = Me(dgvExplorer.CurrentRow)
 
                     Dim frmENC As frmEditareNormaCompusa
@@ -451,13 +451,13 @@ Partial Public Class frmIndicatoare
             Dim dc As frmDictionare
 
             Select Case Me(dgvExplorer.CurrentRow).ImageIndex
-                Case enum_ImageIndex.imgArticol
+                Case enum_ImageIndex.Variante
                     dc = frmDictionare.getInstance(id, enum_TipResursaSelectat.Articol)
                     dc.MdiParent = MdiParent
                     dc.Show()
                     dc.BringToFront()
 
-                Case enum_ImageIndex.imgNorma
+                Case enum_ImageIndex.NormeCompuse
                     dc = frmDictionare.getInstance(id, enum_TipResursaSelectat.NormaCompusa)
                     dc.MdiParent = MdiParent
                     dc.Show()

@@ -47,7 +47,7 @@ Partial Public Class frmIndicatoare
                         Case enum_IndexStructura.IndexInd
                             filtru = _dtList.codNodColumn.ColumnName & " > " & enum_IndexStructura.IndexCap
                         Case enum_IndexStructura.IndexCap
-                            filtru = _dtList.codNodColumn.ColumnName & " > " & enum_IndexStructura.IndexRes
+                            filtru = _dtList.codNodColumn.ColumnName & " > " & enum_IndexStructura.IndexVar
                     End Select
                     Dim coduriParinti As String = _dtList.getCoduriParintiSubStructuri(codNod, True)
                     ' With no parent codes, an "IN ()" clause would not parse. The two
@@ -132,13 +132,13 @@ Partial Public Class frmIndicatoare
             Case enum_TipResursaSelectat.Norme
                 dtTab.AddTableInfoRow("Norme", "codNod", "codParinte", "", "Simbol", "Denumire", _
                                        "SELECT 'Norme' AS Tabela, " & vbCrLf & _
-                                       "codVarianta + " & enum_IndexStructura.IndexRes & " AS codNod, " & vbCrLf & _
+                                       "codVarianta + " & enum_IndexStructura.IndexVar & " AS codNod, " & vbCrLf & _
                                                "codCapitol + " & enum_IndexStructura.IndexCap & " AS codParinte, Variante.Simbol, Variante.Denumire " & vbCrLf & _
                                        "FROM Variante INNER JOIN Articole ON Variante.codArticol = Articole.codArticol")
             Case enum_TipResursaSelectat.NormeCompuse
                 dtTab.AddTableInfoRow("Norma compusa", "codNod", "codParinte", "", "Simbol", "Denumire", _
                                        "SELECT 'Norma compusa' AS Tabela, " & vbCrLf & _
-                                       "codNormaCompusa + " & enum_IndexStructura.IndexNormaCompusa & " AS codNod, " & vbCrLf & _
+                                       "codNormaCompusa + " & enum_IndexStructura.IndexNorme & " AS codNod, " & vbCrLf & _
                                                "codCapitol + " & enum_IndexStructura.IndexCap & " AS codParinte, NormaCompusa.Simbol, NormaCompusa.Denumire " & vbCrLf & _
                                        "FROM NormaCompusa INNER JOIN Articole ON NormaCompusa.codArticol = Articole.codArticol")
         End Select
@@ -230,7 +230,7 @@ Partial Public Class frmIndicatoare
 
         ' If the lookup returns no row, only the node itself is queued.
         Select Case index
-            Case enum_IndexStructura.IndexNormaCompusa
+            Case enum_IndexStructura.IndexNorme
                 sqlText = "SELECT     NormaCompusa.codArticol, Articole.codCapitol, Capitole.codIndicator" & vbCrLf & _
                           "FROM         NormaCompusa INNER JOIN" & vbCrLf & _
                           "                      Articole ON NormaCompusa.codArticol = Articole.codArticol INNER JOIN" & vbCrLf & _
@@ -241,7 +241,7 @@ Partial Public Class frmIndicatoare
                     coduri.Enqueue(CLng(dr("codIndicator")) + enum_IndexStructura.IndexInd)
                     coduri.Enqueue(CLng(dr("codCapitol")) + enum_IndexStructura.IndexCap)
                 Next
-            Case enum_IndexStructura.IndexRes
+            Case enum_IndexStructura.IndexVar
                 sqlText = "SELECT     Articole.codCapitol, Capitole.codIndicator, Variante.codArticol" & vbCrLf & _
                           "FROM         Articole INNER JOIN" & vbCrLf & _
                           "                      Capitole ON Articole.codCapitol = Capitole.codCapitol INNER JOIN" & vbCrLf & _

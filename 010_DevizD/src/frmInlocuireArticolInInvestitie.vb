@@ -274,7 +274,7 @@ Public Class frmInlocuireArticolInInvestitie
                         If Not listacodStrInvestCalculata.Contains(codStructuraSuperioara) Then
                             listacodStrInvestCalculata.Add(codStructuraSuperioara)
                             If SetariFormatare.CalculAutomatInvestitie(SetariFormatare.Enum_CalculAutomatInvestitie.CalculareInvestitie) Then
-                                Dim coduriStructuri As String = utilsRapoarte.getCoduriDeviz(codStructuraSuperioara & UtilInv.getCoduriSubStructuri(codStructuraSuperioara.ToString, conSQL, traSQL), conSQL, traSQL)
+                                Dim coduriStructuri As String = UtilInv.getCoduriDeviz(codStructuraSuperioara & UtilInv.getCoduriSubStructuri(codStructuraSuperioara.ToString, conSQL, traSQL, True), conSQL, traSQL)
                                 utilCalculDecontDeviz.CalculareDevize(coduriStructuri, cmdSql, True)
                             Else
                                 lSqlUpdate = "       UPDATE Structura " & vbCrLf & _

@@ -49,7 +49,7 @@ Public Class frmInterval
         Me.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
     End Sub
 
-    Public Shared Function getIntervalStructura(ByVal codStructura As Long, ByRef codInvestitie As Long) As ProprietatiInterval
+    Public Shared Function getIntervalStructura(ByVal codStructura As Long, Optional ByRef codInvestitie As Long = -1) As ProprietatiInterval
         Dim cms As SqlCommand
         Dim cnn As SqlConnection
 

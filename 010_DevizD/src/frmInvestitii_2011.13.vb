@@ -151,7 +151,7 @@ endEvent:
 				utilDB.executeNonQuery(sqlUpdateTreeAndOtherInvestments)
 
 				' Among the returned structure codes, only Nivel 1001 rows are touched.
-				Dim listOfInvestments As String = UtilInv.getCoduriStructuriDeviz(trvInvestitii.SelectedDataSourceNode.codNod, Nothing)
+				Dim listOfInvestments As String = UtilInv.getCoduriStructuriDeviz(trvInvestitii.SelectedDataSourceNode.codNod.ToString, cmm:=Nothing)
 				sqlUpdateTreeAndOtherInvestments = _
 				 "UPDATE Structura SET TIP_WBS = TIP_WBS " & _
 				 "WHERE codStructura IN (" & listOfInvestments & ") " & _

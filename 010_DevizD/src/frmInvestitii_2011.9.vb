@@ -341,7 +341,7 @@ Partial Public Class frmInvestitii_2011
         End If
 
         ' The Archive and Recycle Bin collections keep a fixed position.
-        If _tvsd.DataSource.TipColectie = enum_TipuriColectii.Arhive_CTc Or _tvsd.DataSource.TipColectie = enum_TipuriColectii.RecycleBin_Ctc Then
+        If _tvsd.DataSource.TipColectie = enum_TipuriColectii.arhiva Or _tvsd.DataSource.TipColectie = enum_TipuriColectii.recycle Then
             MessageBox.Show("Pozitia colectiilor 'Arhive' si 'Recycle Bin' nu poate fi modificata")
             Exit Sub
         End If

@@ -9,6 +9,7 @@ Partial Public Class frmLista
 
     'lucram cu codTopXXXX ca sa putem sa avem resursele identificate atunci cand lucram cu mai multe tipuri de liste respectiv toate resursele deviz
     Private _codTop As Long
+    Private _codParinteTop As Long
     ''' <summary>
     ''' Rebuilds the transport table's computed columns so prices show in the current Moneda, and
     ''' relabels the four currency-dependent headers. It must run again whenever Moneda, the euro

@@ -142,7 +142,7 @@ Partial Public Class frmLista
 
         sumaMaterialeDirectSIM = -Optim.getDecimalValue(utilDB.executeScalar(sql, conn))
 
-        ' The same as the query above, but for estimates marked Deviz. It is also negated.
+        ' The same as the query above, but for beneficiary material after the recapitulation. It is also negated.
         sql = "   SELECT SUM(" & resMatBen & " * " & eMatBenMat & ")" & _
               "    FROM " & _denumTabelResursaTMP & _
               "   WHERE " & _denumTabelResursaTMP & ".codDeviz IN (" & CoduriDeviz & ") AND " & _
@@ -153,7 +153,7 @@ Partial Public Class frmLista
                           "               SELECT codDeviz " & _
                           "               FROM Deviz " & _
                           "               WHERE codDeviz IN(" & CoduriDeviz & ")" & _
-                          "                    AND Deviz.TipMaterialBeneficiar=" & CInt(enum_TipMaterialBeneficiar.Deviz) & _
+                          "                    AND Deviz.TipMaterialBeneficiar=" & CInt(enum_TipMaterialBeneficiar.Dupa_recapitulatie_si_sporuri) & _
                           "           )"
 
         sumaMaterialeDirectSPM = -Optim.getDecimalValue(utilDB.executeScalar(sql, conn))

@@ -38,7 +38,7 @@ Partial Public Class frmLista
 		Dim sTxtH1 As String = ""
 		Dim sTxtH2 As String = ""
 
-		If (_tipLista = TipEditor_Decont) Then
+		If (_tipLista = enum_TipEditor.Decont) Then
 			sTxtH1 = " ofertare"
 			sTxtH2 = " decontare"
 		End If
@@ -159,12 +159,12 @@ Partial Public Class frmLista
 		Dim sCoduriDeviz As String = ""
 		Dim sCoduriNoduriSelectata As String
 		Select Case _tipLista
-			Case TipEditor_Deviz
+			Case enum_TipEditor.Deviz
 				Return _codStructuraSursa.ToString
-			Case TipEditor_Centralizator
+			Case enum_TipEditor.Centralizator
 				sCoduriNoduriSelectata = getCoduriSubNoduri(trvDevize.SelectedDataSourceNode)
 				sCoduriDeviz = UtilInv.getCoduriDeviz(sCoduriNoduriSelectata)
-			Case TipEditor_Decont
+			Case enum_TipEditor.Decont
 				' The level of the source structure node picks the branch. Any other level leaves
 				' the list empty, which then becomes "0".
 				Dim iNivel = Optim.getLongValue(utilDB.executeScalar("SELECT Nivel FROM Structura WHERE codStructura=" & _codStructuraSursa))
@@ -205,9 +205,9 @@ Partial Public Class frmLista
 		Dim ndChild As DataSourceTreeNode
 
 		Select Case _tipLista
-			Case TipEditor_Deviz
+			Case enum_TipEditor.Deviz
 				Return ""
-			Case TipEditor_Centralizator, TipEditor_Decont
+			Case enum_TipEditor.Centralizator, enum_TipEditor.Decont
 				For Each ndChild In Nod.Nodes
 					' The separator goes only between items, so the result never starts or ends
 					' with a comma.
@@ -237,7 +237,7 @@ Partial Public Class frmLista
 		Dim strInterogare As String = ""
 
 		Select Case _tipLista
-			Case TipEditor_Centralizator
+			Case enum_TipEditor.Centralizator
 				Dim codNodTop = getCodNodTop(_codStructura)
 				strCoduriStructuri = UtilInv.getCoduriSubStructuri(codNodTop.ToString, False, False, "")
 				strCoduriStructuri = strCoduriStructuri + ", " + codNodTop.ToString
@@ -246,7 +246,7 @@ Partial Public Class frmLista
 				' node.
 				strInterogare = "SELECT codParinte FROM Structura WHERE codStructura=" & codNodTop
 				_codTop = codNodTop
-			Case TipEditor_Decont
+			Case enum_TipEditor.Decont
 				Dim sCoduri = getCoduriDevizInitial()
 
 				Dim dmCodStructuri As SqlDataAdapter = New SqlDataAdapter("SELECT codStructura FROM Deviz WHERE codDeviz IN(" & sCoduri & ")", _frmListaConnectionString)
@@ -266,7 +266,7 @@ Partial Public Class frmLista
 				' _codParinteTop becomes the source node's grandparent in one round trip.
 				_codTop = CLng(utilDB.executeScalar(strInterogare))
 				strInterogare = "SELECT codParinte FROM Structura WHERE codStructura=(" & strInterogare & ")"
-			Case TipEditor_Deviz
+			Case enum_TipEditor.Deviz
 				Return ""
 			Case Else
 		End Select
@@ -286,7 +286,7 @@ Partial Public Class frmLista
 	Private Function getCoduriDevizInitial() As String
 		Dim sCoduriDeviz As String = ""
 		' setam Variabilele de Rapoarte pentru Decont sau Situatie plata
-		If _tipLista = TipEditor_Decont Then
+		If _tipLista = enum_TipEditor.Decont Then
 			Dim iNivel = Optim.getLongValue(utilDB.executeScalar("SELECT Nivel FROM Structura WHERE codStructura=" & _codStructura))
 
 			Select Case iNivel
@@ -334,7 +334,7 @@ Partial Public Class frmLista
 						sCoduriDeviz += ", " & rowDecont("codDeviz").ToString
 					Next
 			End Select
-		ElseIf _tipLista = TipEditor_Centralizator Then
+		ElseIf _tipLista = enum_TipEditor.Centralizator Then
 			Dim codNodTop = getCodNodTop(_codStructura)
 			Dim sCoduriNoduriSelectata = UtilInv.getCoduriSubStructuri(codNodTop.ToString, False, False, "")
 			' A comma is added only when sub-codes exist, so _codStructura is never preceded by a
@@ -344,7 +344,7 @@ Partial Public Class frmLista
 			End If
 			sCoduriNoduriSelectata &= _codStructura
 			sCoduriDeviz = UtilInv.getCoduriDeviz(sCoduriNoduriSelectata)
-		ElseIf _tipLista = TipEditor_Deviz Then
+		ElseIf _tipLista = enum_TipEditor.Deviz Then
 			Return _codStructuraSursa.ToString
 		End If
 
@@ -383,9 +383,9 @@ Partial Public Class frmLista
 		Dim iNivel As Integer
 
 		Select Case _tipLista
-			Case TipEditor_Deviz
+			Case enum_TipEditor.Deviz
 				sIJ = "                   WHERE 1=1 "
-			Case TipEditor_Centralizator
+			Case enum_TipEditor.Centralizator
 				strInterogare = "SELECT Nivel FROM Structura WHERE codStructura=" & trvDevize.SelectedDataSourceNode.codNod.ToString
 				iNivel = GarneTo.Utilitare.Optim.getIntegerValue(GarneTo.Utilitare.utilDB.executeScalar(strInterogare))
 				' Restricts resources to the distinct (codDeviz, codResursa) pairs that appear in
@@ -414,7 +414,7 @@ Partial Public Class frmLista
 					sIJ += "                       INNER JOIN Deviz D ON ALIASRESURSA.codDeviz=D.codDeviz " & vbCrLf & _
 							"                   WHERE D.codStructura=" & trvDevize.SelectedDataSourceNode.codNod.ToString
 				End If
-			Case TipEditor_Decont
+			Case enum_TipEditor.Decont
 				sIJ = ""
 			Case Else
 		End Select

@@ -121,7 +121,7 @@ Partial Public Class frmLista
                 Dim tipComasareResurse As frmTipUniformizare.enum_TipComasareResurse
                 ' The dialog returns both choices through the ByRef arguments.
                 deAcordUniformizare(tipUniformizarePreturi, tipComasareResurse)
-                If tipUniformizarePreturi <> frmTipUniformizare.enum_TipUniformizare.AnulareaOperatiei Then
+                If tipUniformizarePreturi <> frmTipUniformizare.enum_TipUniformizare.Nu Then
                     ' A weighted average price works from saved prices. Pending edits are saved
                     ' first, and declining the prompt cancels the whole operation.
                     If tipUniformizarePreturi = frmTipUniformizare.enum_TipUniformizare.PretMediuPonderat Then

@@ -192,9 +192,9 @@ Partial Class frmLista_2012
 
                         Dim whereIdentificareLinie As String = ""
                         Dim whereSelect As String = ""
-                        Dim extraTableInfo As Boolean = utilListePreturi_2012.get_Where_Transport_Identificare_In_Deviz(coduriDeviz, coduriDecont, drTransport _
+                        utilListePreturi_2012.get_Where_Transport_Identificare_In_Deviz(coduriDeviz, coduriDecont, drTransport _
                                                                                     , whereIdentificareLinie, whereSelect _
-                                                                                    , tipLista, tipActualizare)
+                                                                                    , tipLista, tipActualizare, utilListePreturi_2012.tipIdentificareSalvare.Implicit)
                         Call utilListePreturi_2012.SalvareValoareEditataInBazaDate(coduriDeviz, coduriDecont, "R", setarePret, whereIdentificareLinie)
                         ' Clears the transport markup on the linked LGRR rows, using the same
                         ' row-identifying condition as the price update.

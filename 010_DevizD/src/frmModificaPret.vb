@@ -190,7 +190,7 @@ Public Class frmModificaPret
             ' the latest CursEuro date. Moneda still passes "euro" into the derived table, but the
             ' calculation does not use that column.
             If Moneda.ToLower = "euro" Then
-                sqlQuery = "SELECT     CursEuro.CursEuro * " & utilDB.VirgulaInPunct(PretReal) & " AS PretRon" & vbCrLf & _
+                sqlQuery = "SELECT     CursEuro.CursEuro * " & utilDB.VirgulaInPunctDec(PretReal) & " AS PretRon" & vbCrLf & _
                                 "FROM         CursEuro INNER JOIN" & vbCrLf & _
                                 "                          (SELECT     MAX(Data) AS Data" & vbCrLf & _
                                 "                            FROM          CursEuro AS CursEuro_1) AS qMaxCursEuro ON CursEuro.Data = qMaxCursEuro.Data"
@@ -213,7 +213,7 @@ Public Class frmModificaPret
                             "                      IndiceCAEN ON Link_MaterialTehnologic_CPSA.codCAEN = IndiceCAEN.codCAEN INNER JOIN" & vbCrLf & _
                             "                      CAEN ON IndiceCAEN.codCAEN = CAEN.codCAEN INNER JOIN" & vbCrLf & _
                             "                          (SELECT     " & codMaterialTehnologic & " AS codMaterial, " & vbCrLf & _
-                            "					" & utilDB.VirgulaInPunct(PretReal) & " AS Pret, " & vbCrLf & _
+                            "					" & utilDB.VirgulaInPunctDec(PretReal) & " AS Pret, " & vbCrLf & _
                             "					'" & Moneda.Replace("'", "''") & "' AS Moneda, " & vbCrLf & _
                             "					" & indexReferinta & " AS IndexPretReferinta) AS qPretMaterialTehnologic ON " & vbCrLf & _
                             "                      MaterialTehnologic.codMaterial = qPretMaterialTehnologic.codMaterial AND IndiceCAEN.PrefixData = qPretMaterialTehnologic.IndexPretReferinta" & vbCrLf & _

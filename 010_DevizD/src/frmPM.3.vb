@@ -86,7 +86,7 @@ Partial Public Class frmPM
 "   ProprietatiInvestitiePM.DataInceputGantt, " & vbCrLf & _
 "   ProprietatiInvestitiePM.DataSfarsitGantt, " & vbCrLf & _
 "   ProprietatiInvestitiePM.tinContDS, " & vbCrLf & _
-"   ISNULL(ProprietatiInvestitiePM.TipComasare, " & CInt(frmComasare.enum_NivelComasare.ObiectDeviz) & ") AS TipComasare, " & vbCrLf & _
+"   ISNULL(ProprietatiInvestitiePM.TipComasare, " & CInt(frmComasare.enum_NivelComasare.Articol) & ") AS TipComasare, " & vbCrLf & _
 "   ProprietatiInvestitiePM.NumarOreStandard, " & vbCrLf & _
 "   ProprietatiInvestitiePM.Luni, " & vbCrLf & _
 "   ProprietatiInvestitiePM.Marti, " & vbCrLf & _
@@ -234,7 +234,7 @@ Partial Public Class frmPM
 "       ISNULL(Structura.DataFixa, 0) AS DataFixa, " & vbCrLf & _
 "       'S' AS TabelSursa, " & vbCrLf & _
 "       Structura.Pozitie, " & vbCrLf & _
-"       CASE WHEN Structura.Nivel = " & Structura.enumAfisare.Investitie & " THEN 'Inv' WHEN Structura.Nivel Between 101 AND " & Structura.enumAfisare.Deviz - 1 & " THEN 'Ob' WHEN Structura.Nivel = " & Structura.enumAfisare.Deviz & " THEN 'Dev' END AS Tip,                       " & vbCrLf & _
+"       CASE WHEN Structura.Nivel = " & enum_NivelStructuri.Investitie & " THEN 'Inv' WHEN Structura.Nivel Between 101 AND " & enum_NivelStructuri.Deviz - 1 & " THEN 'Ob' WHEN Structura.Nivel = " & enum_NivelStructuri.Deviz & " THEN 'Dev' END AS Tip,                       " & vbCrLf & _
 "       CAST(0 AS BIT) AS critica" & vbCrLf & _
 "FROM         Structura LEFT OUTER JOIN Deviz ON Structura.codStructura = Deviz.codStructura " & vbCrLf & _
 "WHERE     (Structura.codStructura IN (" & _coduriStructuri & "))"
@@ -242,7 +242,7 @@ Partial Public Class frmPM
             Case frmComasare.enum_NivelComasare.Obiect
                 ' Object level keeps only levels below Deviz - 1, so estimates and their articles
                 ' are left out.
-                sql &= " AND Nivel < " & (Structura.enumAfisare.Deviz - 1)
+                sql &= " AND Nivel < " & (enum_NivelStructuri.Deviz - 1)
             Case frmComasare.enum_NivelComasare.Articol
                 Dim denTaskBD As String
                 Select Case ProiectPM.elementeAfisare

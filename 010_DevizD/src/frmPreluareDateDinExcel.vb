@@ -564,6 +564,13 @@ Public Class frmPreluareDateDinExcel
         End If
         Return caleImportDateBP
     End Function
+    ''' <summary>
+    ''' A registry read of a subkey that was missing (noreg) reads as a missing value (novalue).
+    ''' </summary>
+    Private Shared Function getValueSubCheie(ByVal valoare As Object) As Object
+        If valoare IsNot Nothing AndAlso valoare.ToString = clsFormatareCheckBox.noRegistryString Then Return clsFormatareCheckBox.noValueString
+        Return valoare
+    End Function
     Private Sub afisareColoaneComune(ByVal arrColComune As ArrayList)
         ' A new file resets all three lists, so earlier choices cannot name columns the new file
         ' lacks.

@@ -19,7 +19,7 @@ Partial Public Class frmResurse
         With Me
             ' The price history is filled only for annex-list nodes. Other nodes leave dgvPreturi
             ' unchanged.
-            If Not ((.treeResurse.getTipNod = TipNodTree.ListaAnexaDoc_Resurse_Materiale) OrElse (.treeResurse.getTipNod = TipNodTree.ListaAnexaDeviz_Resurse_Materiale) OrElse (.treeResurse.getTipNod = TipNodTree.ListaAnexaDeviz) OrElse (.treeResurse.getTipNod = TipNodTree.ListaAnexaDoc)) Then
+            If Not ((.treeResurse.getTipNod = TipNodTree.ListaMateriale) OrElse (.treeResurse.getTipNod = TipNodTree.ListaUtilaje) OrElse (.treeResurse.getTipNod = TipNodTree.ListeAnexeUtilaje) OrElse (.treeResurse.getTipNod = TipNodTree.ListeAnexeMateriale)) Then
                 Exit Sub
             End If
             If .dgvResurse.CurrentRow IsNot Nothing Then
@@ -186,7 +186,7 @@ Partial Public Class frmResurse
 
         Dim StrSql As String = frmResurse.sqlsFillUtOferta
         StrSql &= vbCrLf & " WHERE Judete.codJudet = " & Me.codJudetUtOfertaReal
-        If Me.treeResurse.getTipNod = frmResurse.TipNodTree.UtilajOfertaPartener Then
+        If Me.treeResurse.getTipNod = frmResurse.TipNodTree.UtOfertaParteneri Then
             Dim codParinteSaved As Integer = CInt(Me.treeResurse.getCodParinte)
             Dim codNodSaved As Int64 = Me.treeResurse.getCodNod
 
@@ -357,14 +357,14 @@ Partial Public Class frmResurse
     End Sub
 
     Private Sub fillGridUtOfertaJudet()
-        If treeResurse.getTipNod <> TipNodTree.UtilajOfertaJudet AndAlso treeResurse.getTipNod <> TipNodTree.UtilajOfertaPartener Then Exit Sub
+        If treeResurse.getTipNod <> TipNodTree.UtOfertaJudet AndAlso treeResurse.getTipNod <> TipNodTree.UtOfertaParteneri Then Exit Sub
 
         Dim strFiltru As String = String.Empty
 
         ' Mirrors the WHERE in filltblUtOfertaJudet. A cached row matching this filter means this
         ' county/partner was already loaded.
         strFiltru = "codJudet=" & codJudetUtOfertaReal
-        If treeResurse.getTipNod = TipNodTree.UtilajOfertaPartener Then
+        If treeResurse.getTipNod = TipNodTree.UtOfertaParteneri Then
             strFiltru &= " AND codPartener=" & codFurnizorUtOfertaReal(treeResurse.getCodNod)
         End If
 
@@ -422,7 +422,7 @@ Partial Public Class frmResurse
     Private Sub fillGridMatOferta()
         ' Only the three material-offer node types use this grid. Other nodes leave dgvResurse as
         ' it is.
-        If treeResurse.getTipNod <> frmResurse.TipNodTree.MaterialOfertaCAEN AndAlso treeResurse.getTipNod <> frmResurse.TipNodTree.MaterialOfertaJudet AndAlso treeResurse.getTipNod <> frmResurse.TipNodTree.MaterialOfertaPartener Then Exit Sub
+        If treeResurse.getTipNod <> frmResurse.TipNodTree.MatOfertaCAEN AndAlso treeResurse.getTipNod <> frmResurse.TipNodTree.MatOfertaJudet AndAlso treeResurse.getTipNod <> frmResurse.TipNodTree.MatOfertaParteneri Then Exit Sub
 
         Dim strFiltru As String = String.Empty
 

@@ -101,22 +101,22 @@ Partial Public Class frmResurse
                         ' A parent code of -1 means the material has no CPSA level, so the CAEN
                         ' node itself is selected.
                         If codNodParinteReal = -1 Then
-                            treeResurse.selectNod(codMaterialeCAENTree(codNodFiuReal), False)
+                            treeResurse.selectNod(codCAENInTree(codNodFiuReal), False)
                         Else
-                            cntNoduri = CType(treeResurse.getNod(codMaterialeCAENTree(codNodParinteReal)), TreeNode).Nodes.Count
+                            cntNoduri = CType(treeResurse.getNod(codCAENInTree(codNodParinteReal)), TreeNode).Nodes.Count
                             If cntNoduri <= 1 Then
-                                addTreeCopiiMaterialeCAEN(codMaterialeCAENTree(codNodParinteReal))
+                                addTreeCopiiMaterialeCAEN(codCAENInTree(codNodParinteReal))
                             End If
                             treeResurse.selectNod(codCPSAInTree(codNodFiuReal, codNodParinteReal), False)
                         End If
 
                     Case TipNodTree.MaterialeCAEN
-                        cntNoduri = CType(treeResurse.getNod(codMaterialeCAENTree(codNodFiuReal)), TreeNode).Nodes.Count
+                        cntNoduri = CType(treeResurse.getNod(codCAENInTree(codNodFiuReal)), TreeNode).Nodes.Count
                         If cntNoduri <= 1 Then
-                            addTreeCopiiMaterialeCAEN(codMaterialeCAENTree(codNodFiuReal))
+                            addTreeCopiiMaterialeCAEN(codCAENInTree(codNodFiuReal))
                         End If
 
-                        treeResurse.selectNod(codMaterialeCAENTree(codNodFiuReal), False)
+                        treeResurse.selectNod(codCAENInTree(codNodFiuReal), False)
 
                 End Select
 

@@ -64,16 +64,16 @@ Partial Public Class frmResurse
 
     Private Sub adaugaUtilajLista()
         Dim codLista As Long
-        ' Materiale nodes use the material list code and every other node type uses the utilaj
-        ' list code. The code is only used when the node is Materiale or MaterialeContract.
-        If treeResurse.GetTipNod = TipNodTree.Materiale Then
+        ' ListaMateriale nodes use the material list code and every other node type uses the utilaj
+        ' list code. The code is only used when the node is ListaMateriale or ListaUtilaje.
+        If treeResurse.GetTipNod = TipNodTree.ListaMateriale Then
             codLista = codListaResurseMaterialReal
         Else
             codLista = codListaResurseUtilajReal
         End If
 
 
-        If treeResurse.GetTipNod = TipNodTree.Materiale OrElse treeResurse.GetTipNod = TipNodTree.MaterialeContract Then
+        If treeResurse.GetTipNod = TipNodTree.ListaMateriale OrElse treeResurse.GetTipNod = TipNodTree.ListaUtilaje Then
             Dim comanda As String = "SELECT Tip FROM ListaResurse WHERE codListaResurse=" & codLista
 
             Try
@@ -176,9 +176,9 @@ Partial Public Class frmResurse
     ''' True when the node is not a material node and nothing was added.
     ''' </summary>
     Private Function adaugaUtilajLista(ByVal codUtilaj As Int64) As Boolean
-        If treeResurse.GetTipNod = TipNodTree.Materiale OrElse treeResurse.GetTipNod = TipNodTree.MaterialeContract Then
+        If treeResurse.GetTipNod = TipNodTree.ListaMateriale OrElse treeResurse.GetTipNod = TipNodTree.ListaUtilaje Then
             Dim codLista As Long
-            If treeResurse.GetTipNod = TipNodTree.Materiale Then
+            If treeResurse.GetTipNod = TipNodTree.ListaMateriale Then
                 codLista = codListaResurseMaterialReal
             Else
                 codLista = codListaResurseUtilajReal
@@ -220,8 +220,8 @@ Partial Public Class frmResurse
     End Function
 
     Private Sub adaugareMijlocTransport()
-        If treeResurse.GetTipNod = TipNodTree.MijloaceTransportContract Then
-            Dim frm As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addmijloctransportcontract, Me)
+        If treeResurse.GetTipNod = TipNodTree.FrahtGrupa Then
+            Dim frm As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addmijloctransport, Me)
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 filltblMijloaceTransport()
                 If dgvResurse.Rows.Count = 0 Then
@@ -232,8 +232,8 @@ Partial Public Class frmResurse
     End Sub
 
     Private Sub adaugareTransport()
-        If treeResurse.GetTipNod = TipNodTree.TransportContract Then
-            Dim frm As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addtransportcontract, Me)
+        If treeResurse.GetTipNod = TipNodTree.TransportGrupa Then
+            Dim frm As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addtransport, Me)
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 filltblTransport()
                 If dgvResurse.Rows.Count = 0 Then
@@ -262,11 +262,11 @@ Partial Public Class frmResurse
     ''' </summary>
     Private Sub adaugareResursa()
         Dim tip As Long = treeResurse.GetTipNod
-        If tip = TipNodTree.Echipamente OrElse tip = TipNodTree.EchipamenteContract Then
+        If tip = TipNodTree.Echipamente OrElse tip = TipNodTree.EchipamenteParteneri Then
             adaugaEchipament()
-        ElseIf tip = TipNodTree.Materiale OrElse tip = TipNodTree.MaterialeContract Then
+        ElseIf tip = TipNodTree.ListaMateriale OrElse tip = TipNodTree.ListaUtilaje Then
             adaugaMaterialTehnologicLista()
-        ElseIf tip = TipNodTree.MaterialCAEN OrElse tip = TipNodTree.MaterialCPSA OrElse tip = TipNodTree.MaterialCAEN_CPSA Then
+        ElseIf tip = TipNodTree.MaterialeCAEN OrElse tip = TipNodTree.MaterialeCPSA OrElse tip = TipNodTree.Materiale Then
             adaugaMaterialTehnologicNou_CAEN_CPSA()
         ElseIf tip = TipNodTree.MatOferta OrElse tip = TipNodTree.MatOfertaCAEN OrElse tip = TipNodTree.MatOfertaCPSA OrElse tip = TipNodTree.MatOfertaJudet Then
             adaugaMaterialOfertaNou_CAEN_CPSA()
@@ -274,11 +274,11 @@ Partial Public Class frmResurse
             adaugaUtilajOfertaNou()
         ElseIf tip = TipNodTree.Manopera OrElse tip = TipNodTree.ManoperaCOR OrElse tip = TipNodTree.ManoperaCOR2 Then
             adaugaManopera_COR()
-        ElseIf tip = TipNodTree.Utilaj Then
+        ElseIf tip = TipNodTree.UtilajeGrupa Then
             adaugareUtilajNou()
-        ElseIf tip = TipNodTree.MijloaceTransportContract Then
+        ElseIf tip = TipNodTree.FrahtGrupa Then
             adaugareMijlocTransport()
-        ElseIf tip = TipNodTree.TransportContract Then
+        ElseIf tip = TipNodTree.TransportGrupa Then
             adaugareTransport()
         End If
     End Sub
@@ -286,14 +286,14 @@ Partial Public Class frmResurse
 
     Private Sub adaugareMaterialNouInLista()
         Dim tip As Long = treeResurse.GetTipNod
-        If tip = TipNodTree.Materiale OrElse tip = TipNodTree.MaterialeContract Then
+        If tip = TipNodTree.ListaMateriale OrElse tip = TipNodTree.ListaUtilaje Then
             adaugaMaterialTehnologicNouLista()
         End If
     End Sub
 
     Private Sub adaugareUtilajNou()
-        If treeResurse.GetTipNod = TipNodTree.Utilaj OrElse treeResurse.GetTipNod = 5 Then
-            Dim frm As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addleafutilaj, Me)
+        If treeResurse.GetTipNod = TipNodTree.UtilajeGrupa OrElse treeResurse.GetTipNod = 5 Then
+            Dim frm As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addutilaj, Me)
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 filltblUtilaje()
                 If dgvResurse.Rows.Count = 0 Then
@@ -311,7 +311,7 @@ Partial Public Class frmResurse
     Private Sub adaugaPretManopera_COR()
         If treeResurse.GetTipNod = TipNodTree.Manopera OrElse treeResurse.GetTipNod = TipNodTree.ManoperaCOR OrElse treeResurse.GetTipNod = TipNodTree.ManoperaCOR2 Then
             If (dgvResurse.CurrentRow IsNot Nothing) Then
-                Dim frmAdaugaPretManopera As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addpretmanopera, "Adaugare pret manopera", dgvResurse.CurrentRow.Cells("codManopera").Value)
+                Dim frmAdaugaPretManopera As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addpretmanopera, "Adaugare pret manopera", CLng(dgvResurse.CurrentRow.Cells("codManopera").Value))
                 If frmAdaugaPretManopera.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     fillPreturiManoperaCOR()
                 End If
@@ -320,7 +320,7 @@ Partial Public Class frmResurse
     End Sub
 
     Private Sub adaugarePretMaterial_CAEN_CPSA()
-        If treeResurse.GetTipNod = TipNodTree.MaterialCAEN OrElse treeResurse.GetTipNod = TipNodTree.MaterialCPSA OrElse treeResurse.GetTipNod = TipNodTree.MaterialCAEN_CPSA Then
+        If treeResurse.GetTipNod = TipNodTree.MaterialeCAEN OrElse treeResurse.GetTipNod = TipNodTree.MaterialeCPSA OrElse treeResurse.GetTipNod = TipNodTree.Materiale Then
             Dim frm As New frmEditMaterialOferta
             frm.tbDenMatOferta.Text = dgvResurse.CurrentRow.Cells("Denumire").Value.ToString
             frm.cbUmMatOferta.Text = dgvResurse.CurrentRow.Cells("UM").Value.ToString
@@ -501,7 +501,7 @@ Partial Public Class frmResurse
 
     Private Sub adaugaPretEchipament()
         If dgvResurse.CurrentRow IsNot Nothing Then
-            Dim frmAdaugaPretEchipament As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addpretechipament, "Adaugare pret echipament", dgvResurse.CurrentRow.Cells("codEchipament").Value)
+            Dim frmAdaugaPretEchipament As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addpretechipament, "Adaugare pret echipament", CLng(dgvResurse.CurrentRow.Cells("codEchipament").Value))
             If frmAdaugaPretEchipament.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 filltblPreturiEchipament()
             End If
@@ -523,9 +523,9 @@ Partial Public Class frmResurse
     End Sub
 
     Private Sub adaugarePretMijlocTransport()
-        If treeResurse.GetTipNod = TipNodTree.MijloaceTransportContract Then
+        If treeResurse.GetTipNod = TipNodTree.FrahtGrupa Then
             If (dgvResurse.CurrentRow IsNot Nothing) Then
-                Dim frmAdaugaPretMijlocTransport As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addpretmijloctransport, "Adaugare pret mijloc transport", dgvResurse.CurrentRow.Cells("codAuto").Value)
+                Dim frmAdaugaPretMijlocTransport As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addpretmijloctransport, "Adaugare pret mijloc transport", CLng(dgvResurse.CurrentRow.Cells("codAuto").Value))
                 If frmAdaugaPretMijlocTransport.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     fillPreturiMijloaceTransport()
                 End If
@@ -534,9 +534,9 @@ Partial Public Class frmResurse
     End Sub
 
     Private Sub adaugarePretTransport()
-        If treeResurse.GetTipNod = TipNodTree.TransportContract Then
+        If treeResurse.GetTipNod = TipNodTree.TransportGrupa Then
             If (dgvResurse.CurrentRow IsNot Nothing) Then
-                Dim frmAdaugaPretTransport As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addprettransport, "Adagare pret transport", dgvResurse.CurrentRow.Cells("codTransport").Value)
+                Dim frmAdaugaPretTransport As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addprettransport, "Adagare pret transport", CLng(dgvResurse.CurrentRow.Cells("codTransport").Value))
                 If frmAdaugaPretTransport.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     fillPreturiTransport()
                 End If
@@ -550,11 +550,11 @@ Partial Public Class frmResurse
     ''' </summary>
     Private Sub adaugarePret()
         Dim tip As Long = treeResurse.GetTipNod
-        If tip = TipNodTree.Materiale OrElse tip = TipNodTree.MaterialeContract Then
+        If tip = TipNodTree.ListaMateriale OrElse tip = TipNodTree.ListaUtilaje Then
             adaugaPretResursaLista()
-        ElseIf tip = TipNodTree.Echipamente OrElse tip = TipNodTree.EchipamenteContract Then
+        ElseIf tip = TipNodTree.Echipamente OrElse tip = TipNodTree.EchipamenteParteneri Then
             adaugaPretEchipament()
-        ElseIf tip = TipNodTree.MaterialCAEN OrElse tip = TipNodTree.MaterialCPSA OrElse tip = TipNodTree.MaterialCAEN_CPSA Then
+        ElseIf tip = TipNodTree.MaterialeCAEN OrElse tip = TipNodTree.MaterialeCPSA OrElse tip = TipNodTree.Materiale Then
             adaugarePretMaterial_CAEN_CPSA()
         ElseIf tip = TipNodTree.MatOferta OrElse tip = TipNodTree.MatOfertaCAEN OrElse tip = TipNodTree.MatOfertaCPSA OrElse tip = TipNodTree.MatOfertaJudet Then
             adaugarePretMatOferta_CAEN_CPSA()
@@ -562,11 +562,11 @@ Partial Public Class frmResurse
             adaugarePretUtOferta()
         ElseIf tip = TipNodTree.Manopera OrElse tip = TipNodTree.ManoperaCOR OrElse tip = TipNodTree.ManoperaCOR2 Then
             adaugaPretManopera_COR()
-        ElseIf tip = TipNodTree.Utilaj Then
+        ElseIf tip = TipNodTree.UtilajeGrupa Then
             adaugarePretUtilaj()
-        ElseIf tip = TipNodTree.MijloaceTransportContract Then
+        ElseIf tip = TipNodTree.FrahtGrupa Then
             adaugarePretMijlocTransport()
-        ElseIf tip = TipNodTree.TransportContract Then
+        ElseIf tip = TipNodTree.TransportGrupa Then
             adaugarePretTransport()
         End If
     End Sub

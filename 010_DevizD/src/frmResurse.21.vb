@@ -44,7 +44,7 @@ Partial Public Class frmResurse
             Dim tipListaCurenta As Long = CInt(utilDB.executeScalar(strSQL))
 
             ' Any list type other than Utilaj goes through the material path.
-            If tipListaCurenta <> TipLista.Utilaj Then 'Daca materialul este de tip material
+            If tipListaCurenta <> TipListaResurse.Utilaj Then 'Daca materialul este de tip material
 
                 'Aflarea denumirii materialului (editat)
                 strSQL = "SELECT Denumire FROM ListaResurse WHERE codListaResurse =" & codLista
@@ -518,10 +518,10 @@ Partial Public Class frmResurse
     ''' current row or outside equipment nodes.
     ''' </summary>
     Private Sub modificaEchipament()
-        If treeResurse.GetTipNod = TipNodTree.Echipamente OrElse treeResurse.GetTipNod = TipNodTree.EchipamenteGrupa Then
+        If treeResurse.GetTipNod = TipNodTree.Echipamente OrElse treeResurse.GetTipNod = TipNodTree.EchipamenteJudet Then
             If dgvResurse.CurrentRow IsNot Nothing Then
                 'Modificarea unui echipament
-                Dim ft As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.modifmaterialutilaj, Me)
+                Dim ft As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.modifechipament, Me)
                 ft.Modificare = True
                 ' The grid is refilled only when the wizard returns OK. A cancelled edit leaves
                 ' the grid as it was.
@@ -627,7 +627,7 @@ Partial Public Class frmResurse
         OrElse treeResurse.GetTipNod = TipNodTree.MaterialeCPSA OrElse treeResurse.GetTipNod = TipNodTree.ListaMateriale Then
             If dgvResurse.CurrentRow IsNot Nothing Then
                 'Modificarea unei resurse bazate pe baza de date
-                Dim ft As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.resursaBDRESURSE, Me)
+                Dim ft As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.modifmaterial, Me)
                 ft.Modificare = True
 
                 If ft.ShowDialog = DialogResult.OK Then

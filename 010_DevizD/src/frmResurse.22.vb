@@ -145,7 +145,7 @@ Partial Public Class frmResurse
     Private Sub modificareMijlocTransport()
         If treeResurse.GetTipNod = 71 Then
             If dgvResurse.CurrentRow IsNot Nothing Then
-                Dim wiz As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.modifautotransport, Me)
+                Dim wiz As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.modifmijloctransport, Me)
                 wiz.Modificare = True
                 If wiz.ShowDialog = Windows.Forms.DialogResult.OK Then
                     filltblMijloaceTransport()

@@ -9,7 +9,7 @@ Partial Public Class frmResurse
     ''' one stored-procedure call per row.
     ''' </summary>
     Private Sub stergeResursaListaAnexe()
-        If treeResurse.GetTipNod <> frmResurse.TipNodTree.ListeAnexeMaterial AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.ListeAnexeUtilaj Then Exit Sub
+        If treeResurse.GetTipNod <> frmResurse.TipNodTree.ListaMateriale AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.ListaUtilaje Then Exit Sub
         If dgvResurse.CurrentRow Is Nothing Then Exit Sub
         ' The type is read once from the current row and applied to every selected row. A mixed
         ' selection is therefore synced locally as if it were all one type.
@@ -19,7 +19,7 @@ Partial Public Class frmResurse
             Dim com As SqlClient.SqlCommand = utilDB.createSProcCommand("stergeResursaDinListaResurse")
             ' The annex list code depends on the node type, the material list or the equipment
             ' list, while the resource code comes from column 1 of each row.
-            If treeResurse.GetTipNod = frmResurse.TipNodTree.ListeAnexeMaterial Then
+            If treeResurse.GetTipNod = frmResurse.TipNodTree.ListaMateriale Then
                 com.Parameters.Add("@codListaResurse", SqlDbType.Int).Value = codListaResurseMaterialReal
             Else
                 com.Parameters.Add("@codListaResurse", SqlDbType.Int).Value = codListaResurseUtilajReal
@@ -58,8 +58,8 @@ Partial Public Class frmResurse
     ''' below.
     ''' </summary>
     Private Sub stergeMaterialTehnologic(ByVal coduriMaterial As String, ByVal intreb As Boolean)
-        If treeResurse.GetTipNod <> frmResurse.TipNodTree.CodMaterial AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.VarMaterial AndAlso _
-            treeResurse.GetTipNod <> frmResurse.TipNodTree.SubVarMaterial Then Exit Sub
+        If treeResurse.GetTipNod <> frmResurse.TipNodTree.Materiale AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.MaterialeCAEN AndAlso _
+            treeResurse.GetTipNod <> frmResurse.TipNodTree.MaterialeCPSA Then Exit Sub
         If dgvResurse.CurrentRow Is Nothing Then Exit Sub
         Try
             Dim sqltxt As String
@@ -180,8 +180,8 @@ Partial Public Class frmResurse
     End Sub
 
     Private Sub stergeUtilajOferta(ByVal coduriUtilajOferta As String, ByVal intreb As Boolean)
-        If treeResurse.GetTipNod <> frmResurse.TipNodTree.CodUtilaj AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.VarUtilaj AndAlso _
-            treeResurse.GetTipNod <> frmResurse.TipNodTree.SubVarUtilaj Then Exit Sub
+        If treeResurse.GetTipNod <> frmResurse.TipNodTree.UtOferta AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.UtOfertaJudet AndAlso _
+            treeResurse.GetTipNod <> frmResurse.TipNodTree.UtOfertaParteneri Then Exit Sub
         If dgvResurse.CurrentRow Is Nothing Then Exit Sub
         Try
             Dim sqltxt As String
@@ -241,8 +241,8 @@ Partial Public Class frmResurse
     ''' fourth tree level.
     ''' </summary>
     Private Sub stergeMaterialOferta(ByVal coduriMaterialOferta As String, ByVal intreb As Boolean)
-        If treeResurse.GetTipNod <> frmResurse.TipNodTree.CodMaterialOferta AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.VarMaterialOferta AndAlso _
-            treeResurse.GetTipNod <> frmResurse.TipNodTree.SubVarMaterialOferta AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.SubSubVarMaterialOferta _
+        If treeResurse.GetTipNod <> frmResurse.TipNodTree.MatOferta AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.MatOfertaCAEN AndAlso _
+            treeResurse.GetTipNod <> frmResurse.TipNodTree.MatOfertaCPSA AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.MatOfertaParteneri _
             Then Exit Sub
 
 
@@ -305,8 +305,8 @@ Partial Public Class frmResurse
 
 
     Private Sub stergeManopera_COR(ByVal coduriManopera As String, ByVal intreb As Boolean)
-        If treeResurse.GetTipNod <> frmResurse.TipNodTree.CodManopera AndAlso _
-            treeResurse.GetTipNod <> frmResurse.TipNodTree.VarManopera AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.SubVarManopera Then Exit Sub
+        If treeResurse.GetTipNod <> frmResurse.TipNodTree.Manopera AndAlso _
+            treeResurse.GetTipNod <> frmResurse.TipNodTree.ManoperaCOR AndAlso treeResurse.GetTipNod <> frmResurse.TipNodTree.ManoperaCOR2 Then Exit Sub
         If dgvResurse.CurrentRow Is Nothing Then Exit Sub
         Try
             Dim sqltxt As String

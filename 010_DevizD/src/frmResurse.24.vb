@@ -205,7 +205,7 @@ Partial Public Class frmResurse
             Dim tip As Long = CInt(dgvResurse.CurrentRow.Cells("Tip").Value)
             Dim sSql As String
             Select Case tip
-                Case TipResursa.Material
+                Case TipListaResurse.Material
                     ' A price row whose codPartener is 10 is treated as a reference price and is
                     ' never deleted here.
                     If CLng(dgvPreturi.CurrentRow.Cells("codPartener").Value) = 10 Then
@@ -220,7 +220,7 @@ Partial Public Class frmResurse
                         Catch ex As Exception
                         End Try
                     End If
-                Case TipResursa.Utilaj
+                Case TipListaResurse.Utilaj
                     ' For equipment, a nonzero IndexPretReferinta marks the reference price, which
                     ' cannot be deleted.
                     If CInt(dgvPreturi.CurrentRow.Cells("IndexPretReferinta").Value) <> 0 Then

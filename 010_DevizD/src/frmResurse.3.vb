@@ -20,15 +20,15 @@ Partial Public Class frmResurse
         ' values, so CodNod, CodParinte and TipNod are plain numbers in the SQL text. Only this
         ' root row has CodParinte 0 and Expanded -1. Every other folder starts with Expanded 0.
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & indexResurse.Resurse & " AS CodNod, " & "0 AS CodParinte, 'Resurse' AS Denumire,   " & vbCrLf & _
+        "SELECT " & indexResurse.Colectie & " AS CodNod, " & "0 AS CodParinte, 'Resurse' AS Denumire,   " & vbCrLf & _
         "	'Resurse' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-        "    -1 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder," & TipNodTree.Resurse & " AS TipNod	   " & vbCrLf
+        "    -1 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder," & TipNodTree.Top & " AS TipNod	   " & vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
        "UNION ALL " + vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & indexResurse.Materiale & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Materiale' AS Denumire,   " & vbCrLf & _
+        "SELECT " & indexResurse.Materiale & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Materiale' AS Denumire,   " & vbCrLf & _
         "	'Materiale' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
         "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.Materiale & " AS TipNod	 " & vbCrLf
 
@@ -36,7 +36,7 @@ Partial Public Class frmResurse
       "UNION ALL " + vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & indexResurse.ListeAnexeMateriale & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Liste anexe de materiale' AS Denumire,   " & vbCrLf & _
+        "SELECT " & indexResurse.ListeAnexeMateriale & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Liste anexe de materiale' AS Denumire,   " & vbCrLf & _
         "	'Liste anexe' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
         "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.ListeAnexeMateriale & " AS TipNod	  " & vbCrLf
 
@@ -49,19 +49,19 @@ Partial Public Class frmResurse
          "UNION ALL " + vbCrLf
 
             SqlString = SqlString & " " & vbCrLf & _
-            "SELECT " & indexResurse.OferteMateriale & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Oferte de materiale' AS Denumire,   " & vbCrLf & _
+            "SELECT " & indexResurse.MatOferta & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Oferte de materiale' AS Denumire,   " & vbCrLf & _
             "	'Oferte de materiale' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-            "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.OferteMateriale & " AS TipNod	 " & vbCrLf
+            "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.MatOferta & " AS TipNod	 " & vbCrLf
 
         End If
 
         SqlString = SqlString & " " & vbCrLf & _
          "UNION ALL " + vbCrLf
 
-        ' The Manopera folder uses antMHVehicule as its code. The blank child row built further
+        ' The Manopera folder uses indexResurse.Manopera as its code. The blank child row built further
         ' down names the same member as its parent, so change both together.
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & indexResurse.antMHVehicule & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Manopera' AS Denumire,   " & vbCrLf & _
+        "SELECT " & indexResurse.Manopera & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Manopera' AS Denumire,   " & vbCrLf & _
         "	'Manopera' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
         "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.Manopera & " AS TipNod " & vbCrLf
 
@@ -72,7 +72,7 @@ Partial Public Class frmResurse
         ' The Utilaje folder code is a literal, not an indexResurse member. Its blank child
         ' repeats 600000000 as CodParinte, so the two values must stay equal.
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & 600000000 & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Utilaje' AS Denumire,   " & vbCrLf & _
+        "SELECT " & 600000000 & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Utilaje' AS Denumire,   " & vbCrLf & _
         "	'Utilaje' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
         "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.Utilaje & " AS TipNod " & vbCrLf
 
@@ -80,7 +80,7 @@ Partial Public Class frmResurse
      "UNION ALL " + vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & indexResurse.ListeAnexeUtilaje & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Liste anexe de utilaje' AS Denumire,   " & vbCrLf & _
+        "SELECT " & indexResurse.ListeAnexeUtilaje & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Liste anexe de utilaje' AS Denumire,   " & vbCrLf & _
         "	'Liste anexe de utilaje' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
         "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.ListeAnexeUtilaje & " AS TipNod	  " & vbCrLf
 
@@ -93,9 +93,9 @@ Partial Public Class frmResurse
           "UNION ALL " + vbCrLf
 
             SqlString = SqlString & " " & vbCrLf & _
-            "SELECT " & indexResurse.OferteUtilaje & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Oferte de utilaje' AS Denumire,   " & vbCrLf & _
+            "SELECT " & indexResurse.UtOferta & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Oferte de utilaje' AS Denumire,   " & vbCrLf & _
             "	'Oferte de utilaje' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-            "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.OferteUtilaje & " AS TipNod	 " & vbCrLf
+            "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.UtOferta & " AS TipNod	 " & vbCrLf
 
         End If
 
@@ -105,7 +105,7 @@ Partial Public Class frmResurse
            "UNION ALL " + vbCrLf
 
             SqlString = SqlString & " " & vbCrLf & _
-            "SELECT " & indexResurse.Fraht & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Transport fraht' AS Denumire,   " & vbCrLf & _
+            "SELECT " & indexResurse.MijlocTransport & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Transport fraht' AS Denumire,   " & vbCrLf & _
             "	'Fraht' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
             "   0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.Fraht & " AS TipNod " & vbCrLf
         End If
@@ -114,7 +114,7 @@ Partial Public Class frmResurse
        "UNION ALL " + vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & indexResurse.Transport & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Transport' AS Denumire,   " & vbCrLf & _
+        "SELECT " & indexResurse.Transport & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Transport' AS Denumire,   " & vbCrLf & _
         "	'Transport' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
         "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.Transport & " AS TipNod " & vbCrLf
 
@@ -123,9 +123,9 @@ Partial Public Class frmResurse
       "UNION ALL " + vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & indexResurse.ListeAnexeArticole & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Liste anexe de articole' AS Denumire,   " & vbCrLf & _
+        "SELECT " & indexResurse.ListeAnexeArticole & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Liste anexe de articole' AS Denumire,   " & vbCrLf & _
         "	'Liste anexe' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-        "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.ListeAnexe_Articol & " AS TipNod	  " & vbCrLf
+        "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.ListeAnexeArticole & " AS TipNod	  " & vbCrLf
 
 
         'raport lemn
@@ -151,7 +151,7 @@ Partial Public Class frmResurse
 
 
             SqlString = SqlString & " " & vbCrLf & _
-        "SELECT " & indexResurse.Echipamente & " AS CodNod, " & indexResurse.Resurse & " AS CodParinte, 'Echipamente' AS Denumire,   " & vbCrLf & _
+        "SELECT " & indexResurse.Echipamente & " AS CodNod, " & indexResurse.Colectie & " AS CodParinte, 'Echipamente' AS Denumire,   " & vbCrLf & _
         "	'Echipamente' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
         "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.Echipamente & " AS TipNod	   " & vbCrLf
 
@@ -181,11 +181,11 @@ Partial Public Class frmResurse
 
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT distinct (-1)*" & indexResurse.MatMateriale & " AS CodNod, " & indexResurse.Materiale & " AS CodParinte,  " & vbCrLf & _
+        "SELECT distinct (-1)*" & indexResurse.MaterialeCAEN & " AS CodNod, " & indexResurse.Materiale & " AS CodParinte,  " & vbCrLf & _
         "	' ' AS Denumire,   " & vbCrLf & _
         "	' ' AS ToolTip, 'Black' AS CuloareFont,  " & vbCrLf & _
         "	-1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-        "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.MatMateriale & " AS TipNod " & vbCrLf
+        "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.MaterialeCAEN & " AS TipNod " & vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
      "UNION ALL " + vbCrLf
@@ -204,7 +204,7 @@ Partial Public Class frmResurse
         ' The blank row under material offers takes its code and type from the grouping chosen
         ' above. For example, the county grouping gives CodNod = -MatOfertaJudet.
         SqlString = SqlString & " " & vbCrLf & _
-         "SELECT distinct (-1)*" & Materiale & " AS CodNod, " & indexResurse.OferteMateriale & " AS CodParinte,  " & vbCrLf & _
+         "SELECT distinct (-1)*" & Materiale & " AS CodNod, " & indexResurse.MatOferta & " AS CodParinte,  " & vbCrLf & _
         "	' ' AS Denumire,   " & vbCrLf & _
         "	' ' AS ToolTip, 'Black' AS CuloareFont,  " & vbCrLf & _
         "	-1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
@@ -215,7 +215,7 @@ Partial Public Class frmResurse
 
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT distinct (-1)*" & 2100000000 & " AS CodNod, " & indexResurse.OferteUtilaje & " AS CodParinte,  " & vbCrLf & _
+        "SELECT distinct (-1)*" & 2100000000 & " AS CodNod, " & indexResurse.UtOferta & " AS CodParinte,  " & vbCrLf & _
         "	' ' AS Denumire,   " & vbCrLf & _
         "	' ' AS ToolTip, 'Black' AS CuloareFont,  " & vbCrLf & _
         "	-1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
@@ -225,27 +225,27 @@ Partial Public Class frmResurse
       "UNION ALL " + vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT distinct (-1)*" & indexResurse.antMateriale & " AS CodNod, " & indexResurse.antMHVehicule & " AS CodParinte,  " & vbCrLf & _
+        "SELECT distinct (-1)*" & indexResurse.ManoperaCOR & " AS CodNod, " & indexResurse.Manopera & " AS CodParinte,  " & vbCrLf & _
         "	' ' AS Denumire,   " & vbCrLf & _
         "	' ' AS ToolTip, 'Black' AS CuloareFont,  " & vbCrLf & _
         "	-1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-        "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.antMateriale & " AS TipNod " & vbCrLf
+        "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.ManoperaCOR & " AS TipNod " & vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
      "UNION ALL " + vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
-        "SELECT distinct (-1)*" & indexResurse.antMaterialeAux & " AS CodNod, " & indexResurse.Transport & " AS CodParinte, '' AS Denumire,   " & vbCrLf & _
+        "SELECT distinct (-1)*" & indexResurse.TransportGrupa & " AS CodNod, " & indexResurse.Transport & " AS CodParinte, '' AS Denumire,   " & vbCrLf & _
         "	' ' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-        "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.antMaterialeAux & " AS TipNod " & vbCrLf
+        "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.TransportGrupa & " AS TipNod " & vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
         "UNION ALL " + vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
-     "SELECT distinct (-1)*" & indexResurse.antFraht & " AS CodNod, " & indexResurse.Fraht & " AS CodParinte, '' AS Denumire,   " & vbCrLf & _
+     "SELECT distinct (-1)*" & indexResurse.MijlocTransportGrupa & " AS CodNod, " & indexResurse.MijlocTransport & " AS CodParinte, '' AS Denumire,   " & vbCrLf & _
      "	' ' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-     "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.antFraht & " AS TipNod " & vbCrLf
+     "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.FrahtGrupa & " AS TipNod " & vbCrLf
 
         SqlString = SqlString & " " & vbCrLf & _
     "UNION ALL " + vbCrLf

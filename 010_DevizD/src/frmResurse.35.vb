@@ -59,6 +59,16 @@ Partial Public Class frmResurse
         codListaArt
     End Enum
 
+    ''' <summary>
+    ''' ListaResurse.Tip and the Tip of a list's resource rows: 0 while the list has no
+    ''' resource yet, then the kind of resource it holds.
+    ''' </summary>
+    Private Enum TipListaResurse
+        Nu_Este_Lista = 0
+        Material = 1
+        Utilaj = 3
+    End Enum
+
 #Region "Enumerari Index"
 
     Public Enum indexResurse As Long

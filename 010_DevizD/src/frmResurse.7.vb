@@ -16,20 +16,20 @@ Partial Public Class frmResurse
     
     ''' <summary>
     ''' Loads the county nodes under the material-offer node the first time it is expanded. The
-    ''' placeholder keyed -Judet_IndOfferID is removed first, so later calls find no placeholder and
+    ''' placeholder keyed -indexResurse.MatOfertaJudet is removed first, so later calls find no placeholder and
     ''' add nothing again.
     ''' </summary>
     Private Sub addTreeCopiiMatOfertaJudet(ByVal s As SortareTree)
         ' The DataTable filter is built from a number, for example "codNod=-" followed by the
-        ' value of Judet_IndOfferID, so no quoting is needed.
-        If _tblTreeResurse.Select("codNod=" & -1 * Judet_IndOfferID).Length > 0 Then
-            _tblTreeResurse.Rows.Remove(_tblTreeResurse.Select("codNod=" & -1 * Judet_IndOfferID)(0))
+        ' value of indexResurse.MatOfertaJudet, so no quoting is needed.
+        If _tblTreeResurse.Select("codNod=" & -1 * indexResurse.MatOfertaJudet).Length > 0 Then
+            _tblTreeResurse.Rows.Remove(_tblTreeResurse.Select("codNod=" & -1 * indexResurse.MatOfertaJudet)(0))
             Me.Cursor = Cursors.WaitCursor
             'pun Materialele pentru oferta
-            Dim strSQL As String = "SELECT distinct " & Judet_IndOfferID & " + CodJudet AS CodNod, " & MatOfertaJudet_IndOfferID & " AS CodParinte,  " & vbCrLf & _
+            Dim strSQL As String = "SELECT distinct " & indexResurse.MatOfertaJudet & " + CodJudet AS CodNod, " & indexResurse.MatOferta & " AS CodParinte,  " & vbCrLf & _
                 "Judet AS Denumire,  Judet AS ToolTip, 'Black' AS CuloareFont,  " & vbCrLf & _
                 "	-1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-                "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.Judet & " AS TipNod " & vbCrLf & _
+                "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipNodTree.MatOfertaJudet & " AS TipNod " & vbCrLf & _
                 "FROM Judete " & vbCrLf & _
                 "INNER JOIN Parteneri ON Judete.Judet = Parteneri.Localitate " & vbCrLf & _
                 "INNER JOIN MaterialOferta ON Parteneri.codPartener = MaterialOferta.codPartener " & vbCrLf & _
@@ -109,10 +109,10 @@ Partial Public Class frmResurse
             Me.Cursor = Cursors.WaitCursor
             'pun Materialele pentru oferta
             Dim strSQL As String = "SELECT distinct " & 1400000000L & " + MaterialOferta.CodPartener  AS CodNod,    " & _
-                   Judet_IndOfferID & "+ CodJudet  AS CodParinte,  " & vbCrLf & _
+                   indexResurse.MatOfertaJudet & "+ CodJudet  AS CodParinte,  " & vbCrLf & _
                 "Parteneri.Denumire AS Denumire, Parteneri.Denumire as ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex,  " & vbCrLf & _
                 "	-1 AS SelectedImageIndex, 0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder,  " & vbCrLf & _
-                "	" & TipNodTree.MaterialeParteneri & " AS TipNod " & vbCrLf & _
+                "	" & TipNodTree.MatOfertaParteneri & " AS TipNod " & vbCrLf & _
                 "FROM Judete INNER JOIN Parteneri ON Judete.Judet = Parteneri.Localitate  " & vbCrLf & _
                 "	INNER JOIN MaterialOferta ON Parteneri.codPartener = MaterialOferta.codPartener  " & vbCrLf & _
                 " WHERE MaterialOferta.CodPartener <> 10  AND Parteneri.Atribute LIKE '%F%' AND CodJudet = " & codJudet & " ORDER BY Parteneri.Denumire"
@@ -169,7 +169,7 @@ Partial Public Class frmResurse
                    1100000000L & "+ CPSA.codCAEN  AS CodParinte,  " & vbCrLf & _
                 "	CAST(CPSA.codCPSA as varchar) + ' - ' + CPSA.Denumire AS Denumire, CPSA.Denumire AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex,  " & vbCrLf & _
                 "	-1 AS SelectedImageIndex, 0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder,  " & vbCrLf & _
-                "	" & TipNodTree.MatCPSA & " AS TipNod " & vbCrLf & _
+                "	" & TipNodTree.MatOfertaCPSA & " AS TipNod " & vbCrLf & _
                 "FROM CPSA  " & vbCrLf & _
                 "INNER JOIN Link_MaterialOferta_CPSA LMTC ON CPSA.codCAEN = LMTC.codCAEN AND CPSA.codCPSA = LMTC.codCPSA	 " & vbCrLf & _
                 "WHERE CPSA.codCAEN = " & codCAEN
@@ -240,7 +240,7 @@ Partial Public Class frmResurse
                    1100000000L & " + CPSA.codCAEN  + CPSA.codCPSA AS CodParinte,  " & vbCrLf & _
                 "	Parteneri.Denumire AS Denumire, Parteneri.Denumire AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex,  " & vbCrLf & _
                 "	-1 AS SelectedImageIndex, 0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder,  " & vbCrLf & _
-                "	" & TipNodTree.MaterialeParteneri & " AS TipNod " & vbCrLf & _
+                "	" & TipNodTree.MatOfertaParteneri & " AS TipNod " & vbCrLf & _
                 "FROM CPSA  " & vbCrLf & _
                 "INNER JOIN Link_MaterialOferta_CPSA AS LMTC ON CPSA.codCAEN = LMTC.codCAEN AND CPSA.codCPSA = LMTC.codCPSA INNER JOIN" & vbCrLf & _
                 "MaterialOferta ON LMTC.codMaterialOferta = MaterialOferta.codMaterialOferta INNER JOIN " & vbCrLf & _
@@ -286,7 +286,7 @@ Partial Public Class frmResurse
     End Sub
 
     ''' <summary>
-    ''' Loads the equipment suppliers of one county under the Utilaje_IndOfferID + CodJudet node,
+    ''' Loads the equipment suppliers of one county under the indexResurse.UtOfertaJudet + CodJudet node,
     ''' using the 2200000000 key range.
     ''' </summary>
     Private Sub addTreeCopiiUtOfertaParteneri(ByVal codNodTree As Long)
@@ -296,10 +296,10 @@ Partial Public Class frmResurse
             Me.Cursor = Cursors.WaitCursor
             'pun Materialele pentru oferta
             Dim strSQL As String = "SELECT distinct " & 2200000000L & " + UtilajOferta.CodPartener  AS CodNod,    " & _
-                   Utilaje_IndOfferID & "+ CodJudet  AS CodParinte,  " & vbCrLf & _
+                   indexResurse.UtOfertaJudet & "+ CodJudet  AS CodParinte,  " & vbCrLf & _
                 "Parteneri.Denumire AS Denumire, Parteneri.Denumire as ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex,  " & vbCrLf & _
                 "	-1 AS SelectedImageIndex, 0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder,  " & vbCrLf & _
-                "	" & TipNodTree.UtilajeParteneri & " AS TipNod " & vbCrLf & _
+                "	" & TipNodTree.UtOfertaParteneri & " AS TipNod " & vbCrLf & _
                 "FROM Judete INNER JOIN Parteneri ON Judete.Judet = Parteneri.Localitate  " & vbCrLf & _
                 "	INNER JOIN UtilajOferta ON Parteneri.codPartener = UtilajOferta.codPartener  " & vbCrLf & _
                 "WHERE UtilajOferta.CodPartener <> 10  AND Parteneri.Atribute LIKE '%F%' AND CodJudet = " & codJudet

@@ -261,7 +261,7 @@ Partial Public Class frmResurse
         ' root branches receive their current sort mode instead.
         Dim codNod As Int64 = CType(e.Node, GarneTo.DataSourceComponents.DataSourceTreeNode).codNod
         Select Case treeResurse.GetTipNod
-            Case TipNodTree.ListeAnexeMat
+            Case TipNodTree.ListeAnexeMateriale
                 addTreeCopiiListeAnexeMateriale(tipSortareListeMat)
             Case TipNodTree.Materiale
                 addTreeCopiiMateriale(tipSortareMateriale)
@@ -273,17 +273,17 @@ Partial Public Class frmResurse
                 addTreeCopiiManoperaCOR(codNod)
             Case TipNodTree.Utilaje
                 addTreeCopiiUtilaje(tipSortareUtilaj)
-            Case TipNodTree.ListeAnexeUti
+            Case TipNodTree.ListeAnexeUtilaje
                 addTreeCopiiListeAnexeUtilaje(tipSortareListeUti)
             Case TipNodTree.Transport
                 addTreeCopiiTransport()
-            Case TipNodTree.MijlocTransport
+            Case TipNodTree.Fraht
                 addTreeCopiiMijlocTransport()
             Case TipNodTree.Echipamente
                 addTreeCopiiEchipamente()
             Case TipNodTree.EchipamenteJudet
                 addTreeCopiiEchipamenteParteneri(codNod)
-            Case TipNodTree.OfertaMateriale
+            Case TipNodTree.MatOferta
                 Select Case modGrupareOferte
                     Case enum_grupareOferte.CAEN
                         addTreeCopiiMatOfertaCAEN(tipSortareMatOferta)
@@ -294,15 +294,15 @@ Partial Public Class frmResurse
                         ' throws when the offers branch is expanded.
                         Throw New NotImplementedException(modGrupareOferte.ToString())
                 End Select
-            Case TipNodTree.OfertaMaterialeFurnizor
+            Case TipNodTree.MatOfertaJudet
                 addTreeCopiiMatOfertaFurnizor(codNod)
-            Case TipNodTree.OfertaMaterialeParteneri
+            Case TipNodTree.MatOfertaCPSA
                 addTreeCopiiMatOfertaParteneri(codNod)
-            Case TipNodTree.OfertaUtilaje
+            Case TipNodTree.UtOferta
                 addTreeCopiiUtOferta(tipSortareUtOferta)
-            Case TipNodTree.OfertaUtilajeParteneri
+            Case TipNodTree.UtOfertaJudet
                 addTreeCopiiUtOfertaParteneri(codNod)
-            Case TipNodTree.ListeAnexeArt
+            Case TipNodTree.ListeAnexeArticole
                 addTreeCopiiListeAnexeArticole(tipSortareListeArt)
         End Select
     End Sub

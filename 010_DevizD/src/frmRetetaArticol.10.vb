@@ -233,6 +233,7 @@ Partial Public Class frmRetetaArticol
     End Class
 
     Private Enum PozitieTip As Integer
+        Nimic = 0
         ListaMat = 5
         Mat = 10
         Man = 20

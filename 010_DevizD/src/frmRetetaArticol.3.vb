@@ -210,6 +210,18 @@ Partial Public Class frmRetetaArticol
             Me.tsbShowNorme.Checked = value
         End Set
     End Property
+    ''' <summary>
+    ''' Shows or hides one variant: sets vizibil (-1 visible, 0 hidden) on its row of _dtVariante,
+    ''' and _dtVariante_ColumnChanged shows or hides its quantity column. A row that already has
+    ''' the value is left alone.
+    ''' </summary>
+    Private WriteOnly Property VizibilVar(ByVal codVarianta As String) As Boolean
+        Set(ByVal value As Boolean)
+            For Each dr As DataRow In _dtVariante.Select("codVarianta=" & codVarianta)
+                If CBool(dr("vizibil")) <> value Then dr("vizibil") = CInt(value)
+            Next
+        End Set
+    End Property
     Private Property VizibilGrafic() As Boolean
         Get
             Return Not Me.cpGrafic.Collapsed

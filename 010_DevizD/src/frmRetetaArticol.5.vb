@@ -386,6 +386,15 @@ Partial Public Class frmRetetaArticol
 
     End Function
 
+    ''' <summary>
+    ''' After an addition the recipe is marked modified for codVarianta (empty marks every variant,
+    ''' as in VariantaModificata) and the grid is redrawn.
+    ''' </summary>
+    Private Sub reImprospatareAdaugare(ByVal codVarianta As String)
+        VariantaModificata(codVarianta) = True
+        dgvReteta.Refresh()
+    End Sub
+
 
     ''' <summary>
     ''' Requires a current row. Double-click checks for one, and the menu item is disabled without

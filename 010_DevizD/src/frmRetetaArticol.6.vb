@@ -42,10 +42,10 @@ Partial Public Class frmRetetaArticol
                     Dim codVarianta As Long
                     For Each cod As String In coduriVariante.Split
                         codVarianta = CLng(cod)
-                        _resursaModificata(codVarianta.ToString) = True
+                        VariantaModificata(codVarianta.ToString) = True
                     Next
                 Case TipSursaEditorReteta.Deviz
-                    _resursaModificata(String.Empty) = True
+                    VariantaModificata(String.Empty) = True
                 Case Else
             End Select
 
@@ -213,7 +213,7 @@ Partial Public Class frmRetetaArticol
                             Try
                                 ' The variant code is taken from the column name, so every
                                 ' quantity column written here marks its own variant as modified.
-                                _resursaModificata(getCodVarianta(Cell.OwningColumn.Name)) = True
+                                VariantaModificata(getCodVarianta(Cell.OwningColumn.Name)) = True
                             Catch ex As Exception
                                 MessageBox.Show("Err")
                             End Try
@@ -263,7 +263,7 @@ Partial Public Class frmRetetaArticol
             ' Clearing the pending-save flag also clears the modified mark kept under the empty
             ' key used by the estimate path.
             If Not value Then
-                _resursaModificata(String.Empty) = False
+                VariantaModificata(String.Empty) = False
             End If
         End Set
     End Property
@@ -571,7 +571,7 @@ Partial Public Class frmRetetaArticol
                         End If
                     End If
                     salvareRetetaVarianta(codVar, cmd)
-                    _resursaModificata(codVar) = False
+                    VariantaModificata(codVar) = False
                     ' The flag stays set while any variant row is still modified, so saving one
                     ' variant does not hide pending changes in others.
                     AmCeSalva = randuriVarianteModificate.Count > 0

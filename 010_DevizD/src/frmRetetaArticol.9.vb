@@ -439,7 +439,7 @@ Partial Public Class frmRetetaArticol
                     End If
                 Next
 
-                Me(codVarianta) = False
+                VariantaModificata(codVarianta) = False
             Case TipSursaEditorReteta.Deviz
         End Select
     End Sub

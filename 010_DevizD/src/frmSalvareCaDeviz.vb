@@ -33,7 +33,7 @@ Public Class frmSalvareCaDeviz
                     End If
                     'returnez obiectul simbol-denumire alocat pentru codnodul respectiv
                     Dim sDenumire As String = Structura.getSimbolDenumire _
-                    ("Structura", "codParinte", codNodParinte, , , "Simbol", , "Denumire", Me.txtDenumire.Text.Trim, oCon, tranz).Denumire
+                    ("Structura", "codParinte", codNodParinte, "", "", "Simbol", "", "Denumire", Me.txtDenumire.Text.Trim, oCon, tranz).Denumire
 
                     ' The fifth argument is True only for the deviz level, False for
                     ' centralizator.

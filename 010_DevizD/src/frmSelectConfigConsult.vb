@@ -9,6 +9,10 @@ Public Class frmSelectConfigConsult
     Dim dsConf As New dsConfigurare()
     Public _codRecapitulatieAtasataDeja As Long
     Public _denumireRecapitulatieAtasataDeja As String
+    ''' <summary>The tipvaloare of New that opens the window on a group; 10 shows the recapitulation choice.</summary>
+    Public Enum PaginaInitiala As Integer
+        Recapitulatii = 10
+    End Enum
     Property Textul() As String
         Get
             Return _text

@@ -89,6 +89,18 @@ Partial Public Class frmSituatiiPlata
     End Sub
 
     ''' <summary>
+    ''' The codes, comma separated, of the nodes at nivelSubFolder that lie under the decont nodes at
+    ''' nivelFolder linked to statement codStructura. The search starts at the statement's parent,
+    ''' the investment. Empty when there is none.
+    ''' </summary>
+    Public Shared Function getCoduriSubFolderDecont(ByVal codStructura As Long, ByVal nivelFolder As enum_NivelStructuri, ByVal nivelSubFolder As enum_NivelStructuri) As String
+        Dim rezultat As String = ""
+        getCoduriCopii(rezultat, Structura.getCodParinte(codStructura), codStructura, nivelSubFolder, nivelFolder)
+        Optim.stergeVirgulaInitiala(rezultat)
+        Return rezultat
+    End Function
+
+    ''' <summary>
     ''' Private, so forms are created only through getInstance.
     ''' </summary>
     Private Sub New(ByVal codStructura As Long)

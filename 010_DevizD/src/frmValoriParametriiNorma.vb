@@ -838,7 +838,7 @@ Public Class frmValoriParametriiNorma
     ''' The same formula is evaluated in every set and the results are added. valid is passed ByVal,
     ''' so a failure is not reported to the caller.
     ''' </summary>
-    Public Shared Function calculFormulaCant(ByVal formula As String, ByVal hash As Dictionary(Of String, Dictionary(Of String, String)), ByVal valid As Boolean) As Decimal
+    Public Shared Function calculFormulaCant(ByVal formula As String, ByVal hash As Dictionary(Of String, Dictionary(Of String, String)), Optional ByVal valid As Boolean = True) As Decimal
         Dim valoare As Decimal = 0
 
         For Each nume As String In hash.Keys

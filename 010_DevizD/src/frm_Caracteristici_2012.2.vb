@@ -16,8 +16,8 @@ Partial Class frm_Caracteristici_2012
 
 #Region " Code "
     ''' <summary>
-    ''' Shared registry holding at most one window per list, matched by reference. Entries stay here
-    ''' after a window is closed; a disposed one is replaced only when getInstance is next called
+    ''' Shared registry holding at most one window per list, matched by reference. A window leaves
+    ''' it when it closes; a disposed one still found is replaced when getInstance is next called
     ''' for the same list.
     ''' </summary>
     Private Shared aaa As New List(Of frm_Caracteristici_2012)
@@ -41,9 +41,8 @@ Partial Class frm_Caracteristici_2012
     End Function
 
     ''' <summary>
-    ''' Reports only whether the registry holds an entry for the list. It returns True even when
-    ''' that window has been closed and disposed, because disposed entries are removed only by
-    ''' getInstance.
+    ''' Reports only whether the registry holds an entry for the list; a window leaves it when it
+    ''' closes.
     ''' </summary>
     Public Shared Function isInstanced(ByVal lista As frmLista_2012) As Boolean
         For Each frm_c_2012 As frm_Caracteristici_2012 In aaa

@@ -287,7 +287,7 @@ Partial Public Class frm_Caracteristici_2012
 
         ' The form is removed from the open-windows collection before the window list is rebuilt,
         ' so the list no longer shows it.
-        frm_Caracteristici.Remove(Me)
+        aaa.Remove(Me)
         frmWinDoc.getUniqueInstance.refreshWindowList()
     End Sub
 

@@ -33,7 +33,7 @@ Partial Public Class frm_Caracteristici_2012
             pstParametri = New utilListePreturi_2012.parametriSetarePretAutomat
             pstParametri._tipSursaPret = utilListePreturi_2012.parametriSetarePretAutomat.tipSursaPret.DinListePrincipale
 
-            selectStr = getSQLFillTransportDinSurse(Transport, pstParametri, , , NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, , .getPrefixColoanaPret)
+            selectStr = getSQLFillTransportDinSurse(Transport, pstParametri, 0, "", NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, "", .getPrefixColoanaPret)
 
             da = New SqlClient.SqlDataAdapter(selectStr, dataBaseConnectionString)
             dt = New DataTable
@@ -228,7 +228,7 @@ Partial Public Class frm_Caracteristici_2012
 
                 ' Only the material query gets the trailing True argument. The other resource
                 ' types call their query without it.
-                selectStr = getSQLFillMaterialTehnologicDinSurse(Material, pstParametri, , , NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, , _lista.getPrefixColoanaPret, True)
+                selectStr = getSQLFillMaterialTehnologicDinSurse(Material, pstParametri, 0, "", NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, "", _lista.getPrefixColoanaPret, True)
 
                 da = New SqlClient.SqlDataAdapter(selectStr, dataBaseConnectionString)
                 dt = New DataTable
@@ -246,7 +246,7 @@ Partial Public Class frm_Caracteristici_2012
                 pstParametri = New utilListePreturi_2012.parametriSetarePretAutomat
                 pstParametri._tipSursaPret = utilListePreturi_2012.parametriSetarePretAutomat.tipSursaPret.DupaNrContracte
 
-                selectStr = getSQLFillManoperaDinSurse(Manopera, pstParametri, , , NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, , _lista.getPrefixColoanaPret)
+                selectStr = getSQLFillManoperaDinSurse(Manopera, pstParametri, 0, "", NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, "", _lista.getPrefixColoanaPret)
 
                 da = New SqlClient.SqlDataAdapter(selectStr, dataBaseConnectionString)
                 dt = New DataTable
@@ -263,7 +263,7 @@ Partial Public Class frm_Caracteristici_2012
                 pstParametri = New utilListePreturi_2012.parametriSetarePretAutomat
                 pstParametri._tipSursaPret = utilListePreturi_2012.parametriSetarePretAutomat.tipSursaPret.DupaGreutateCamioanele
 
-                selectStr = getSQLFillUtilajTehnologicDinSurse(Utilaj, pstParametri, , , NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, , _lista.getPrefixColoanaPret)
+                selectStr = getSQLFillUtilajTehnologicDinSurse(Utilaj, pstParametri, 0, "", NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, "", _lista.getPrefixColoanaPret)
 
                 da = New SqlClient.SqlDataAdapter(selectStr, dataBaseConnectionString)
                 dt = New DataTable
@@ -279,7 +279,7 @@ Partial Public Class frm_Caracteristici_2012
                 pstParametri = New utilListePreturi_2012.parametriSetarePretAutomat
                 pstParametri._tipSursaPret = utilListePreturi_2012.parametriSetarePretAutomat.tipSursaPret.DinListePrincipale
 
-                selectStr = getSQLFillTransportDinSurse(Transport, pstParametri, , , NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, , _lista.getPrefixColoanaPret)
+                selectStr = getSQLFillTransportDinSurse(Transport, pstParametri, 0, "", NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, "", _lista.getPrefixColoanaPret)
 
                 da = New SqlClient.SqlDataAdapter(selectStr, dataBaseConnectionString)
                 dt = New DataTable

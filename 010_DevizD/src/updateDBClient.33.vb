@@ -471,7 +471,7 @@ Partial Public Class updateDBClient
         strSQL = "   INSERT INTO ParametriDevizGeneralStructura (codStructura, Simbol, Denumire, Valoare)" & vbCrLf & _
                 "   SELECT codStructura, 'curs' AS Simbol, 'Curs Euro' AS Denumire, cursEuro AS Valoare" & vbCrLf & _
                 "   FROM Structura " & vbCrLf & _
-                "   WHERE Nivel=" & Structura.enum_Nivel.Obiect
+                "   WHERE Nivel=" & enum_Nivel.Obiect
         _NrLiniiAfectate = executeNonQuery(strSQL)
 
         ' Inserez codul pentru afisarea cursului la toate SablonDG existente

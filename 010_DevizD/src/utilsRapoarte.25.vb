@@ -26,10 +26,10 @@ Partial Public Class utilsRapoarte
         Try
             'citesc cursul euro si data/ora cursului pe nodul parinte
             Dim culese As Boolean = False
-            cursEuro = GetValoare("curs", culese, codCentralizator, Nothing, cnSQL, trSQL)
+            cursEuro = UtilDG.GetValoare("curs", culese, codCentralizator, Nothing, cnSQL, trSQL)
             ' The rate date is kept as a whole OLE Automation day number, so any time of day
             ' is dropped.
-            dataCurs = GetValoare("datacurs", culese, codCentralizator, Nothing, cnSQL, trSQL)
+            dataCurs = UtilDG.GetValoare("datacurs", culese, codCentralizator, Nothing, cnSQL, trSQL)
             trSQL.Commit()
         Finally
             ' Once Commit has run, this Rollback throws and the empty Catch swallows it, so it

@@ -284,10 +284,10 @@ Partial Public Class utilsRapoarte
                 'calculăm Factorii k
 
                 For Each linieParamDecnt As DSRapoarte.ParametriDecontRow In _DSRap.ParametriDecont
-                    ' K factors are calculated only for deviz-type deconts. Other rows keep the
+                    ' K factors are calculated only for polynomially updated deconts. Other rows keep the
                     ' values they were filled with.
                     Select Case linieParamDecnt.tipDecont
-                        Case DSDecont.tipDecont.deviz
+                        Case enum_tipDecont.ActualizatPolinomial
                             Dim rezCalcul As New RezultatActualizareK
                             ' If the option text matches none of the three cases, the enum keeps
                             ' its zero value.

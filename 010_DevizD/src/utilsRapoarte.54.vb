@@ -68,4 +68,12 @@ Partial Public Class utilsRapoarte
         CL4
         CL5
     End Enum
+
+    ''' <summary>
+    ''' Passed to getRaport as the start page, like enum_Devize.Deviz_General: an estimate report
+    ''' starts on page 1, as the other callers pass.
+    ''' </summary>
+    Public Enum enum_categorieRaport
+        Devize = 1
+    End Enum
 End Class

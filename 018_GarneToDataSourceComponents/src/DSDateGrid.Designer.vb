@@ -311,6 +311,8 @@ Partial Public Class DSDateGrid
                 Private columnIsFolder As Global.System.Data.DataColumn
                 Private columnNivel As Global.System.Data.DataColumn
                 Private columnFinalizat As Global.System.Data.DataColumn
+                Private columnWBS_Obiect As Global.System.Data.DataColumn
+                Private columnWBS_Deviz As Global.System.Data.DataColumn
                 <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
@@ -419,6 +421,22 @@ Partial Public Class DSDateGrid
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property WBS_ObiectColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnWBS_Obiect
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property WBS_DevizColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnWBS_Deviz
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
@@ -495,6 +513,8 @@ Partial Public Class DSDateGrid
             Me.columnIsFolder = MyBase.Columns("IsFolder")
             Me.columnNivel = MyBase.Columns("Nivel")
             Me.columnFinalizat = MyBase.Columns("Finalizat")
+            Me.columnWBS_Obiect = MyBase.Columns("WBS_Obiect")
+            Me.columnWBS_Deviz = MyBase.Columns("WBS_Deviz")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -508,8 +528,6 @@ Partial Public Class DSDateGrid
             MyBase.Columns.Add(Me.columnDenumire)
             Me.columnCuloareFont = New Global.System.Data.DataColumn("CuloareFont", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCuloareFont)
-            Me.columnCursEuro = New Global.System.Data.DataColumn("CursEuro", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCursEuro)
             Me.columnPozitie = New Global.System.Data.DataColumn("Pozitie", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPozitie)
             Me.columnIsFolder = New Global.System.Data.DataColumn("IsFolder", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
@@ -518,6 +536,12 @@ Partial Public Class DSDateGrid
             MyBase.Columns.Add(Me.columnNivel)
             Me.columnFinalizat = New Global.System.Data.DataColumn("Finalizat", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnFinalizat)
+            Me.columnWBS_Obiect = New Global.System.Data.DataColumn("WBS_Obiect", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnWBS_Obiect)
+            Me.columnWBS_Deviz = New Global.System.Data.DataColumn("WBS_Deviz", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnWBS_Deviz)
+            Me.columnCursEuro = New Global.System.Data.DataColumn("CursEuro", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCursEuro)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodNod}, true))
             Me.columncodNod.AllowDBNull = false
             Me.columncodNod.Unique = true
@@ -1165,6 +1189,36 @@ Partial Public Class DSDateGrid
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property WBS_Obiect() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.WBS_ObiectColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'WBS_Obiect' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.WBS_ObiectColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property WBS_Deviz() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.WBS_DevizColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'WBS_Deviz' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.WBS_DevizColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IscodParinteNull() As Boolean
             Return Me.IsNull(Me.tableTreeViewSource.codParinteColumn)
         End Function
@@ -1257,6 +1311,30 @@ Partial Public Class DSDateGrid
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetFinalizatNull()
             Me(Me.tableTreeViewSource.FinalizatColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsWBS_ObiectNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.WBS_ObiectColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetWBS_ObiectNull()
+            Me(Me.tableTreeViewSource.WBS_ObiectColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsWBS_DevizNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.WBS_DevizColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetWBS_DevizNull()
+            Me(Me.tableTreeViewSource.WBS_DevizColumn) = Global.System.Convert.DBNull
         End Sub
             End Class
     

@@ -241,6 +241,13 @@ Public Class dataSourceTreeView
         Return valoareLong(nod.DataSource, "TipNod", -1)
     End Function
 
+    ''' <summary>The TipNod column of the row with this code, -1 when the tree does not show it.</summary>
+    Public Function GetTipNod(ByVal codNod As Long) As Long
+        Dim nod As DataSourceTreeNode = getNod(codNod)
+        If nod Is Nothing Then Return -1
+        Return valoareLong(nod.DataSource, "TipNod", -1)
+    End Function
+
     ''' <summary>The node of the row with this code, Nothing when the tree does not show it.</summary>
     Public Function getNod(ByVal codNod As Long) As DataSourceTreeNode
         Dim nod As DataSourceTreeNode = Nothing

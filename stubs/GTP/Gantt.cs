@@ -148,6 +148,9 @@ namespace PlexityHide.GTP
         public GridNode PreviousNode(GridNode n) { var v = VisibleNodes; int i = v.IndexOf(n); return i > 0 ? v[i - 1] : null; }
         public void ExpandAll() { void E(GridNodes ns) { foreach (GridNode n in ns) { n.Expanded = true; E(n.SubNodes); } } E(grid.RootNodes); grid.Invalidate(); }
         public void CollapseAll() { void C(GridNodes ns) { foreach (GridNode n in ns) { n.Expanded = false; C(n.SubNodes); } } C(grid.RootNodes); grid.Invalidate(); }
+        /// <summary>subNoduri false expands (collapses) only the root nodes; their sub nodes keep their state.</summary>
+        public void ExpandAll(bool subNoduri) { if (subNoduri) ExpandAll(); else { foreach (GridNode n in grid.RootNodes) n.Expanded = true; grid.Invalidate(); } }
+        public void CollapseAll(bool subNoduri) { if (subNoduri) CollapseAll(); else { foreach (GridNode n in grid.RootNodes) n.Expanded = false; grid.Invalidate(); } }
 
         public Cell CellFromXY(int x, int y)
         {
@@ -180,6 +183,7 @@ namespace PlexityHide.GTP
         public GridColumns Columns { get; } = new GridColumns();
         public CellLayouts CellLayouts { get; } = new CellLayouts();
         public GridStructure GridStructure { get; }
+        public Cell FocusedCell { get => GridStructure.FocusedCell; set => GridStructure.FocusedCell = value; }
         public bool HasHeader { get; set; } = true;
         public bool AllowRowResize { get; set; }
         public event BeforeEditEvent OnBeforeEditCell;

@@ -578,6 +578,14 @@ namespace PlexityHide.GTP
 
         public TimeSpan HiddenTimeInInterval(DateTime start, DateTime stop) => Hidden(start, stop, CalendarEntries);
 
+        /// <summary>The entries that block some time inside [start, stop).</summary>
+        public List<CalendarEntry> GetEntriesInInterval(DateTime start, DateTime stop)
+        {
+            var found = new List<CalendarEntry>();
+            foreach (var e in CalendarEntries) if (e.HiddenIn(start, stop) > TimeSpan.Zero) found.Add(e);
+            return found;
+        }
+
         private static TimeSpan Hidden(DateTime start, DateTime stop, IEnumerable<CalendarEntry> entries)
         {
             // Entries may overlap: walk the interval day by day so that each moment counts once.

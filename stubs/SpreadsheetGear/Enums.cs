@@ -25,6 +25,10 @@ namespace SpreadsheetGear.Drawing
 
         public static Color FromArgb(int argb) { return new Color(argb); }
 
+        public static Color FromArgb(int red, int green, int blue) { return new Color(unchecked((int)0xFF000000) | (red & 0xFF) << 16 | (green & 0xFF) << 8 | (blue & 0xFF)); }
+
+        public static implicit operator Color(System.Drawing.Color color) { return new Color(color.ToArgb()); }
+
         public int ToArgb() { return _argb; }
 
         public override string ToString() { return _argb.ToString(System.Globalization.CultureInfo.InvariantCulture); }

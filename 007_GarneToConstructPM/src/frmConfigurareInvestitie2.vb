@@ -1,0 +1,55 @@
+Imports GarneTo.Utilitare
+
+''' <summary>
+''' The configuration window of one investment, written from its callers in DevizD (no file of it
+''' came with the code): one window per structure and window kind, opened on the page named by
+''' tabPageInitial, and the month column names used for the monthly percentages of StructuraC1.
+''' </summary>
+Public Class frmConfigurareInvestitie2
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>The page the window opens on.</summary>
+    Public Enum tabPageInitial
+        OptiuniRaportare
+    End Enum
+
+    Private Shared ReadOnly _instante As New Dictionary(Of String, frmConfigurareInvestitie2)
+
+    Private _codStructura As Long
+    Private _codInvestitie As Long
+    Public _tipFereastra As enum_TipFereastraInvestitii
+    Private _paginaInitiala As tabPageInitial
+
+    Private Sub New(ByVal codStructura As Long, ByVal codInvestitie As Long, ByVal tipFereastra As enum_TipFereastraInvestitii, ByVal paginaInitiala As tabPageInitial)
+        _codStructura = codStructura
+        _codInvestitie = codInvestitie
+        _tipFereastra = tipFereastra
+        _paginaInitiala = paginaInitiala
+        Me.Text = "Configurare investitie"
+    End Sub
+
+    ''' <summary>
+    ''' The open window of this structure and window kind, or a new one when there is none or it
+    ''' was closed.
+    ''' </summary>
+    Public Shared Function getInstance(ByVal codStructura As Long, ByVal codInvestitie As Long, ByVal tipFereastra As enum_TipFereastraInvestitii, ByVal paginaInitiala As tabPageInitial) As frmConfigurareInvestitie2
+        Dim cheie As String = codStructura & "_" & CLng(tipFereastra)
+        Dim frm As frmConfigurareInvestitie2 = Nothing
+        If Not _instante.TryGetValue(cheie, frm) OrElse frm.IsDisposed Then
+            frm = New frmConfigurareInvestitie2(codStructura, codInvestitie, tipFereastra, paginaInitiala)
+            _instante(cheie) = frm
+        End If
+        frm._paginaInitiala = paginaInitiala
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' The name of the percentage column of month luna (1 to 12) in year an (from 1): "A" and the
+    ''' year and the month in two digits each, e.g. year 2, month 3 gives "A0203". The month is
+    ''' always characters 3 and 4, and names differ across years.
+    ''' </summary>
+    Public Shared Function getNumeColoanaLunaProcent(ByVal an As Integer, ByVal luna As Integer) As String
+        Return "A" & an.ToString("00") & luna.ToString("00")
+    End Function
+
+End Class
