@@ -1611,6 +1611,8 @@ Public Enum enum_TipColectie
     Deviz_Centralizator_NCS = 19
     Locatie = 3
     General = 5
+    ' Indicators keep their collections in ColectiiIndicatoare, not in Structura: no structure has this type.
+    Indicator = -1
 End Enum
 
 ''' <summary>

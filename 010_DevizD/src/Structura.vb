@@ -658,6 +658,23 @@ Public Class Structura
         Return text
     End Function
 
+    ''' <summary>
+    ''' Structura.Nivel of the node two levels above the estimates: the investment (100), whose
+    ''' children are the objects and whose grandchildren are the estimates.
+    ''' </summary>
+    Public Enum Niveluri As Long
+        Deviz = enum_NivelStructuri.Investitie
+    End Enum
+
+    ''' <summary>
+    ''' Structura.TipColectie of the collections that hold investments with a C1 schedule: offers
+    ''' (1) and contracts (4), the types the C1 file is made visible for at level 100.
+    ''' </summary>
+    Public Enum IntrariColectie As Long
+        Manuala = enum_tipuriColectii.oferte
+        Reevaluata = enum_tipuriColectii.contracte
+    End Enum
+
     Public Class StructuraInfo
         ''' <summary>
         ''' Shared, so a remembered choice applies to every later call in the process: 0 asks each

@@ -10,7 +10,12 @@ Partial Public Class frmResurse
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds the list of tables and queries the search panel uses for the grid's current module,
+    ''' The tree's node types of the four resource kinds, in the order of the name.
+    ''' </summary>
+    Private ReadOnly lstMaterialeManoperaUtilajeTransport As New List(Of TipNodTree)(New TipNodTree() {TipNodTree.Materiale, TipNodTree.Manopera, TipNodTree.Utilaje, TipNodTree.Transport})
+
+    ''' <summary>
+    ''' Builds the list of tables and queries the search panel uses for the selected node's type,
     ''' and hands it to ColapPanelCautare1.setTabele.
     ''' </summary>
     Private Sub getTabeleCautare()
@@ -21,10 +26,10 @@ Partial Public Class frmResurse
         Dim tmp As String
         Dim sql As String
 
-        ' The branch comes from the grid's NrModul, while cauta2 branches on the tree type of
-        ' codNod. Each case that passes an empty query here is the one where cauta2 hands
-        ' clsCautare an already loaded table instead.
-        Select Case CType(dgvResurse.NrModul, TipNodTree)
+        ' The branch comes from the selected node's type, by which fillGrid loads the grid, while
+        ' cauta2 branches on the tree type of codNod. Each case that passes an empty query here
+        ' is the one where cauta2 hands clsCautare an already loaded table instead.
+        Select Case CType(treeResurse.GetTipNod, TipNodTree)
 
             Case TipNodTree.Echipamente
                 numeTbl = "Echipamente"
@@ -54,7 +59,7 @@ Partial Public Class frmResurse
                 ' The list row has no parent columns. The Materiale or Utilaje row added next
                 ' links to it through codListaResurse.
                 tblTbls.AddTableInfoRow(numeTbl, "codListaResurse", "", "", "codEx", "Denumire", sql)
-                Select Case CType(dgvResurse.NrModul, TipNodTree)
+                Select Case CType(treeResurse.GetTipNod, TipNodTree)
                     Case TipNodTree.ListeAnexeMateriale
                         numeTbl = "Materiale"
                         ' Replace rewrites every "SELECT " in the shared query, not only the
@@ -70,7 +75,7 @@ Partial Public Class frmResurse
                 ' The node value minus the first entry of lstMaterialeManoperaUtilajeTransport is
                 ' read as enum_TipResursaSelectat. A node equal to that entry maps to 0 and each
                 ' later one to the next enum value. A result that matches no case adds no row.
-                Select Case CType(CType(dgvResurse.NrModul, TipNodTree) - lstMaterialeManoperaUtilajeTransport(0), enum_TipResursaSelectat)
+                Select Case CType(CType(treeResurse.GetTipNod, TipNodTree) - lstMaterialeManoperaUtilajeTransport(0), enum_TipResursaSelectat)
                     Case enum_TipResursaSelectat.Materiale
                         numeTbl = "Materiale"
                         tblTbls.AddTableInfoRow(numeTbl, "codMaterial", "codListaResurse", "", "codEx", "Denumire", "")
@@ -314,7 +319,7 @@ Partial Public Class frmResurse
                 tblTbls.AddTableInfoRow(numeTbl, "codAuto", "codGrupParcAuto", "", "", "Denumire", "")
 
         End Select
-        ' There is no Case Else, so a NrModul outside the listed types sends an empty table list
+        ' There is no Case Else, so a node type outside the listed types sends an empty table list
         ' to the panel.
         Me.ColapPanelCautare1.setTabele(tblTbls)
 
@@ -354,9 +359,9 @@ Partial Public Class frmResurse
                             Me._obCautare.mainCaut(False)
 
                         Case TipNodTree.ListaMateriale, TipNodTree.ListaUtilaje
-                            ' Like getTabeleCautare, this reads the grid's NrModul rather than the
-                            ' node type, and only the Materiale and Utilaje offsets pick a table.
-                            Select Case CType(CType(Me.dgvResurse.NrModul, TipNodTree) - lstMaterialeManoperaUtilajeTransport(0), enum_TipResursaSelectat)
+                            ' Like getTabeleCautare, this reads the selected node's type rather
+                            ' than codNod's, and only the Materiale and Utilaje offsets pick a table.
+                            Select Case CType(CType(Me.treeResurse.GetTipNod, TipNodTree) - lstMaterialeManoperaUtilajeTransport(0), enum_TipResursaSelectat)
                                 Case enum_TipResursaSelectat.Materiale
                                     Me._obCautare.NewFals(codNod, Me._tblMaterialeListeAnexe, Me.ColapPanelCautare1)
                                 Case enum_TipResursaSelectat.Utilaje

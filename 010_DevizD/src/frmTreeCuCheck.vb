@@ -111,11 +111,11 @@ Public Class frmTreeCuCheck
                     ' Select returns an array, so rows can be deleted while looping. Deleted rows
                     ' stay in the table until AcceptChanges below removes them, before the tree is
                     ' bound.
-                    For Each dr As DataRow In _dtTree.Select("TipColectie<>" & DB.enum_CategoriiCheltuieli.Indicator)
+                    For Each dr As DataRow In _dtTree.Select("TipColectie<>" & enum_TipColectie.Indicator)
                         dr.Delete()
                     Next
                 ElseIf _TipFereastraInvestitii = enum_TipFereastraInvestitii.Locatii Then
-                    For Each dr As DataRow In _dtTree.Select("TipColectie<>" & DB.enum_CategoriiCheltuieli.Locatie)
+                    For Each dr As DataRow In _dtTree.Select("TipColectie<>" & enum_TipColectie.Locatie)
                         dr.Delete()
                     Next
                 End If

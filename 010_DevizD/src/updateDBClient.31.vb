@@ -58,7 +58,7 @@ Partial Public Class updateDBClient
    	      codFisier
 	        , " & 100 & " AS NivelStructuraMaxim
 	        , " & 100 & " AS NivelStructuraMinim
-	        , " & TipColectie.Fisier_Deviz_Raportare & " AS TipColectie
+	        , " & enum_tipuriColectii.antemasuratoare & " AS TipColectie
 	        , CAST(1 AS bit) AS Vizibil
    FROM Fisier
    WHERE (codFisier IN (25, 26, 27, 28, 29))"
@@ -77,7 +77,7 @@ Partial Public Class updateDBClient
    	      codFisier
 	        , " & 100 & "+1 AS NivelStructuraMinim
 	        , " & 1000 & " AS NivelStructuraMaxim
-	        , " & TipColectie.Fisier_Deviz_Raportare & " AS TipColectie
+	        , " & enum_tipuriColectii.antemasuratoare & " AS TipColectie
 	        , CAST(1 AS bit) AS Vizibil
    FROM Fisier
    WHERE (codFisier IN (25, 26, 27, 28, 29))"
@@ -95,7 +95,7 @@ Partial Public Class updateDBClient
    	      codFisier
 	        , " & 1005 & " AS NivelStructuraMaxim
 	        , " & 1005 & " AS NivelStructuraMinim
-	        , " & TipColectie.Fisier_Deviz_Raportare & " AS TipColectie
+	        , " & enum_tipuriColectii.antemasuratoare & " AS TipColectie
 	        , CAST(1 AS bit) AS Vizibil
    FROM Fisier
    WHERE (codFisier IN (25, 26, 27, 28, 29))"
