@@ -1,10 +1,8 @@
-Imports GarneTo.Utilitare
-
 Partial Public Class clsConstante
 
-    ''' <summary>The structure version of the connected database, as Versiune keeps it ("493").</summary>
+    ''' <summary>The database structure version this program works with, as versDbCompatibil gives it.</summary>
     Public Shared Function VersiuneDB() As String
-        Return Optim.getStringValue(utilDB.executeScalar("SELECT VersiuneStructura FROM Versiune"))
+        Return versDbCompatibil
     End Function
 
 End Class
