@@ -429,7 +429,7 @@ Partial Public Class UtilInv
         ' This relies on the enum values from DecontDeviz_Operatiuni to DecontDeviz_Manual
         ' being consecutive and each one named. An unnamed value would give digits instead of
         ' a name, and Substring could throw.
-        Dim nivelStructura As Long = enum_NivelStructuri.DecontDeviz_Operatiuni
+        Dim nivelStructura As Long = enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate
         Do
             Dim denumireSubFolder As String = CType(nivelStructura, enum_NivelStructuri).ToString
             ' Dropping "DecontDeviz_" leaves the folder name, and any remaining underscores
@@ -439,14 +439,14 @@ Partial Public Class UtilInv
             AddStructuraNoua(codNod, nivelStructura, _
                              denumireSubFolder, False, cnn, tran, 4, cuCodUnic)
             nivelStructura = nivelStructura + 1
-        Loop Until nivelStructura > enum_NivelStructuri.DecontDeviz_Manual
+        Loop Until nivelStructura > enum_NivelStructuri.DecontDeviz_Rest_de_Realizat
     End Sub
 
     Private Shared Sub AddStructuriSubFoldereDecontEchipament(ByVal codNod As Long, ByRef cnn As SqlClient.SqlConnection, _
                                                              ByRef tran As SqlClient.SqlTransaction, ByVal cuCodUnic As Boolean)
         ' The enum values from DecontEchipament_MFM to DecontEchipament_Manual must be
         ' consecutive and named. Each name loses its "DecontEchipament_" prefix.
-        Dim nivelStructura As Long = enum_NivelStructuri.DecontEchipament_MFM
+        Dim nivelStructura As Long = enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate
         Do
             Dim denumireSubFolder As String = CType(nivelStructura, enum_NivelStructuri).ToString
             denumireSubFolder = denumireSubFolder.Substring(enum_NivelStructuri.DecontEchipament.ToString.Length + 1) _
@@ -454,7 +454,7 @@ Partial Public Class UtilInv
             AddStructuraNoua(codNod, nivelStructura, _
                              denumireSubFolder, False, cnn, tran, 4, cuCodUnic)
             nivelStructura = nivelStructura + 1
-        Loop Until nivelStructura > enum_NivelStructuri.DecontEchipament_Manual
+        Loop Until nivelStructura > enum_NivelStructuri.DecontEchipament_Rest_de_Realizat
     End Sub
 
     ''' <summary>
@@ -465,30 +465,30 @@ Partial Public Class UtilInv
                                                              ByRef tran As SqlClient.SqlTransaction, ByVal cuCodUnic As Boolean, _
                                                              ByVal DataSituatiePlata As Date)
         Dim codNodDefalcat As Long = _
-            AddStructuraNoua(codNod, enum_NivelStructuri.SituatiePlata_Defalcat, _
+            AddStructuraNoua(codNod, enum_NivelStructuri.DecontInvestitie_SubFolder_Defalcat, _
                              "Defalcat", False, cnn, tran, 4, cuCodUnic, DataSituatiePlata)
         ' The SituatiePlata_Defalcat_CI to SituatiePlata_Defalcat_UTI values must be
         ' consecutive.
-        Dim nivelStructura As Long = enum_NivelStructuri.SituatiePlata_Defalcat_CI
+        Dim nivelStructura As Long = enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Defalcat
         Do
             Dim denumireSubFolder As String = getDenumireSubFolder_SubFolder_SituatiePlata(nivelStructura)
             AddStructuraNoua(codNodDefalcat, nivelStructura, _
                              denumireSubFolder, False, cnn, tran, 4, cuCodUnic, DataSituatiePlata)
             nivelStructura = nivelStructura + 1
-        Loop Until nivelStructura > enum_NivelStructuri.SituatiePlata_Defalcat_UTI
+        Loop Until nivelStructura > enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Defalcat
 
         Dim codNodCumulat As Long = _
-            AddStructuraNoua(codNod, enum_NivelStructuri.SituatiePlata_Cumulat, _
+            AddStructuraNoua(codNod, enum_NivelStructuri.DecontInvestitie_SubFolder_Cumulat, _
                              "Cumulat", False, cnn, tran, 4, cuCodUnic, DataSituatiePlata)
         ' The SituatiePlata_Cumulat_CI to SituatiePlata_Cumulat_UTI values must be
         ' consecutive.
-        nivelStructura = enum_NivelStructuri.SituatiePlata_Cumulat_CI
+        nivelStructura = enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Cumulat
         Do
             Dim denumireSubFolder As String = getDenumireSubFolder_SubFolder_SituatiePlata(nivelStructura)
             AddStructuraNoua(codNodCumulat, nivelStructura, _
                              denumireSubFolder, False, cnn, tran, 4, cuCodUnic, DataSituatiePlata)
             nivelStructura = nivelStructura + 1
-        Loop Until nivelStructura > enum_NivelStructuri.SituatiePlata_Cumulat_UTI
+        Loop Until nivelStructura > enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Cumulat
     End Sub
 
     Public Shared Function getDenumireSubFolder_SubFolder_SituatiePlata(ByVal nivelActual As enum_NivelStructuri) As String

@@ -303,7 +303,7 @@ Partial Public Class utilCalculDecontDeviz
         sql &= "           ON S.codStructura=LSPD.codStructuraDecont" & vbCrLf
         ' Only Decont-level structures linked to the payment situations under the chosen node are
         ' recalculated.
-        sql &= "   WHERE LSPD.codStructuraSituatiePlata IN(" & sqlCoduri & ") AND S.Nivel=" & enum_NivelStructuri.Decont
+        sql &= "   WHERE LSPD.codStructuraSituatiePlata IN(" & sqlCoduri & ") AND S.Nivel=" & enum_NivelStructuri.DecontDeviz
         Dim da As New SqlClient.SqlDataAdapter(cmm)
         da.SelectCommand.CommandText = sql
 

@@ -1122,8 +1122,8 @@ Partial Public Class utilCalculDecontDeviz_0
                  "	WHERE   LDD.codDecont IN (" & coduriDecont & ")" & vbCrLf & _
                  "		AND SInv.Nivel = " & enum_NivelStructuri.investitie & vbCrLf & _
                  "		AND SDev.Nivel = " & enum_NivelStructuri.DevizLucrari & vbCrLf & _
-                 "		AND SDec.Nivel = " & enum_NivelStructuri.decont & vbCrLf & _
-                 "		AND  SSP.Nivel = " & enum_NivelStructuri.subproiect & vbCrLf & _
+                 "		AND SDec.Nivel = " & enum_NivelStructuri.DecontDeviz & vbCrLf & _
+                 "		AND  SSP.Nivel = " & enum_NivelStructuri.DecontInvestitie & vbCrLf & _
                  "	GROUP BY SSP.codStructura"
         sTmp = utilDB.executeNonQuery(strSQL, cmm)
 

@@ -398,11 +398,11 @@ Public Enum enum_reperDeplasare As Integer
     Sfarsit = 1
 End Enum
 
-''' <summary>Codes of the report options (OptiuniRap.codOptiune) that updateDBClient adds after code 82, in the order it adds them.</summary>
+''' <summary>Codes of the report options (OptiuniRap.codOptiune) that updateDBClient adds after the codes 83-87 of step 145.0004, in the order it adds them.</summary>
 Public Enum FormColoane As Long
-    RecapitulatieDetaliataPeSF = 83
-    Spatiu_pentru_stampila_la_sfarsitul_paginii = 84
-    Stampila_la_sfarsitul_paginii_din_imagine = 85
-    Stampila_la_sfarsitul_paginii_din_imagine_Cale = 86
-    Stampila_Semnaturi_Ultima_Pagina = 87
+    RecapitulatieDetaliataPeSF = 88
+    Spatiu_pentru_stampila_la_sfarsitul_paginii = 89
+    Stampila_la_sfarsitul_paginii_din_imagine = 90
+    Stampila_la_sfarsitul_paginii_din_imagine_Cale = 91
+    Stampila_Semnaturi_Ultima_Pagina = 92
 End Enum

@@ -104,7 +104,7 @@ Partial Public Class frmAtasareEchipamente
             Select Case nivelStructura
                 ' Only the Decont level switches the editor to Decontare, which collapses the left
                 ' panel further down.
-                Case enum_NivelStructuri.Decont
+                Case enum_NivelStructuri.DecontDeviz
                     ._tipEditor = enum_TipEditor.Decontare
 
                     'Nu se mai apeleaza niciodata de la decontari ceva ca decontari nu se mai fac

@@ -264,7 +264,7 @@ Partial Public Class frmDosarRaportare1
                                 "		AND (S_RSP.Nivel=" & enum_NivelStructuri.CumulatSituatiiPlata & ")" & vbCrLf & _
                                 "		AND (S_Inv.Nivel=" & enum_NivelStructuri.Investitie & ")" & vbCrLf & _
                                 "		AND (S_Dev.Nivel=" & enum_NivelStructuri.Deviz & " OR S_Dev.Nivel=" & enum_NivelStructuri.Ofertare & ")" & vbCrLf & _
-                                "		AND (S_Dec.Nivel=" & enum_NivelStructuri.Decont & " OR S_Dec.Nivel=" & enum_NivelStructuri.Inginerie & ")" & vbCrLf & _
+                                "		AND (S_Dec.Nivel=" & enum_NivelStructuri.DecontDeviz & " OR S_Dec.Nivel=" & enum_NivelStructuri.Inginerie & ")" & vbCrLf & _
                                 "		AND (S_Dos.Nivel=" & enum_NivelStructuri.DosarRaportare & ")" & vbCrLf & _
                                 "		AND (DR.codDosarRaportare=" & _codDosarRaportare & ")"
                 dtTmp = New DataTable
@@ -294,10 +294,10 @@ Partial Public Class frmDosarRaportare1
                                         "                   WHEN " & enum_NivelStructuri.Investitie & " THEN " & enuDRIcons.Investitie & vbCrLf & _
                                         "                   WHEN " & enum_NivelStructuri.Deviz & " THEN " & enuDRIcons.Deviz & vbCrLf & _
                                         "                   WHEN " & enum_NivelStructuri.Simulare & " THEN " & enuDRIcons.Simulare & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.Decont & " THEN " & enuDRIcons.Decont & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontDeviz & " THEN " & enuDRIcons.Decont & vbCrLf & _
                                         "                   WHEN " & enum_NivelStructuri.Inginerie & " THEN " & enuDRIcons.Decont & vbCrLf & _
                                         "                   WHEN " & enum_NivelStructuri.ListaEchipamente & " THEN " & enuDRIcons.ListaEchipamente & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.SituatiePlata & " THEN " & enuDRIcons.SituatiePlata & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie & " THEN " & enuDRIcons.SituatiePlata & vbCrLf & _
                                         "                   ELSE (CASE WHEN Nivel<" & enum_NivelStructuri.Investitie & " THEN " & enuDRIcons.nespecificat & " ELSE " & enuDRIcons.StructuraFolder & " END)" & vbCrLf & _
                                         "               END" & vbCrLf & _
                                         "               )"

@@ -284,8 +284,8 @@ Partial Public Class frmDosarRaportare1
             ' Lista_Echipamente through Utilaj_Cumulat_din_Centralizator is also included. Any
             ' code loaded by addDeconturi must be covered here.
             comEliminareDeconturi = "codFisier IN(4,5,6,7,8,9,33,44,45,47,58,59,10,11,34,35) AND " & vbCrLf & _
-            "((NivelStructura >= " & enum_NivelStructuri.DECONTURI_BASE & " AND NivelStructura <=" & enum_NivelStructuri.DECONTURI_BASE + 6 & ") OR " & vbCrLf & _
-            "(NivelStructura >= " & enum_NivelStructuri.DECONTURI_BASE_Temp & " AND NivelStructura <=" & enum_NivelStructuri.DECONTURI_BASE_Temp + 6 & ") OR " & vbCrLf & _
+            "((NivelStructura >= " & enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim & " AND NivelStructura <=" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim + 6 & ") OR " & vbCrLf & _
+            "(NivelStructura >= " & enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim & " AND NivelStructura <=" & enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim + 6 & ") OR " & vbCrLf & _
             "(NivelStructura >= " & enum_NivelStructuri.Lista_Echipamente & " AND NivelStructura <=" & enum_NivelStructuri.Utilaj_Cumulat_din_Centralizator & ")) "
             For Each dr In _dtFisiere.Select(comEliminareDeconturi)
                 dr.Delete()
@@ -305,8 +305,8 @@ Partial Public Class frmDosarRaportare1
         If _tipFereastra = Utilitare.enum_TipFereastraInvestitii.RapoarteDecontare Then
             ' Covers the levels from CSP_Extrase_Resurse to CSP_Centralizator, plus the literal
             ' level 1011.
-            Dim comEliminareCSP As String = "codFisier IN(4,5,6,7,8,9,33,49) AND ((NivelStructura >= " & enum_NivelStructuri.CSP_Extrase_Resurse & _
-                                            " AND NivelStructura <=" & enum_NivelStructuri.CSP_Centralizator & ") OR " & _
+            Dim comEliminareCSP As String = "codFisier IN(4,5,6,7,8,9,33,49) AND ((NivelStructura >= " & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Cumulat & _
+                                            " AND NivelStructura <=" & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMaxim_Cumulat & ") OR " & _
                                             "NivelStructura = " & 1011L & ")"
 
             Dim dr As DataRow

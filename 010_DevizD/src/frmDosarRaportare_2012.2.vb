@@ -301,11 +301,11 @@ Partial Public Class frmDosarRaportare_2012
                     "		INNER JOIN Link_SituatiiPlata_Decont " & vbCrLf & _
                     "			 ON Link_SituatiiPlata_Decont.codStructuraSituatiePlata = S_Sit.codStructura" & vbCrLf & _
                     "			AND Link_SituatiiPlata_Decont.codStructuraDecont        = S_Dec.codStructura " & vbCrLf & _
-                    "	WHERE   (S_Sit.Nivel=" & enum_NivelStructuri.SituatiaPlata & ")" & vbCrLf & _
+                    "	WHERE   (S_Sit.Nivel=" & enum_NivelStructuri.DecontInvestitie & ")" & vbCrLf & _
                     "		AND (S_RSP.Nivel=" & enum_NivelStructuri.RapoarteSituatiaPlata_2008 & ")" & vbCrLf & _
                     "		AND (S_Inv.Nivel=" & enum_NivelStructuri.Investitie & ")" & vbCrLf & _
                     "		AND (S_Dev.Nivel=" & enum_NivelStructuri.Deviz & " OR S_Dev.Nivel=" & enum_NivelStructuri.DevizAsociat & ")" & vbCrLf & _
-                    "		AND (S_Dec.Nivel=" & enum_NivelStructuri.Decont & " OR S_Dec.Nivel=" & enum_NivelStructuri.DecontAsociat & ")" & vbCrLf & _
+                    "		AND (S_Dec.Nivel=" & enum_NivelStructuri.DecontDeviz & " OR S_Dec.Nivel=" & enum_NivelStructuri.DecontAsociat & ")" & vbCrLf & _
                     "		AND (S_Dos.Nivel=" & enum_NivelStructuri.DosarRaportare & ")" & vbCrLf & _
                     "		AND (DR.codDosarRaportare=" & Me._codDosarRaportare & ")"
 
@@ -343,7 +343,7 @@ Partial Public Class frmDosarRaportare_2012
            "                   WHEN " & enum_NivelStructuri.Investitie & " THEN " & enum_TipImageIndexTree.Investitie & vbCrLf & _
            "                   WHEN " & enum_NivelStructuri.Deviz & " THEN " & enum_TipImageIndexTree.Deviz & vbCrLf & _
            "                   WHEN " & enum_NivelStructuri.RapoarteDeviz & " THEN " & enum_TipImageIndexTree.RapoarteDeviz & vbCrLf & _
-           "                   WHEN " & enum_NivelStructuri.Decont & " THEN " & enum_TipImageIndexTree.Decont & vbCrLf & _
+           "                   WHEN " & enum_NivelStructuri.DecontDeviz & " THEN " & enum_TipImageIndexTree.Decont & vbCrLf & _
            "                   WHEN " & enum_NivelStructuri.DecontAsociat & " THEN " & enum_TipImageIndexTree.Decont & vbCrLf & _
            "                   WHEN " & enum_NivelStructuri.RapoarteDecont_OLD & " THEN " & enum_TipImageIndexTree.RapoarteDecont_OLD & vbCrLf & _
            "                   WHEN " & enum_NivelStructuri.RapoarteDecont_NEW & " THEN " & enum_TipImageIndexTree.RapoarteDecont_NEW & vbCrLf & _

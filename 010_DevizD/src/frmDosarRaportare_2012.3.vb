@@ -32,9 +32,9 @@ Partial Public Class frmDosarRaportare_2012
                    "            OR Nivel=" & enum_NivelStructuri.centralizator_deviz & vbCrLf & _
                    "            OR Nivel=" & enum_NivelStructuri.centralizator_liste_echipamente & vbCrLf & _
                    "            OR Nivel=" & enum_NivelStructuri.liste_echipamente & vbCrLf & _
-                   "            OR (Nivel>" & (enum_NivelStructuri.note_realizare - 1) & " AND Nivel<" & (enum_NivelStructuri.note_renuntare + 1) & _
-                   ")             OR (Nivel>" & (enum_NivelStructuri.note_realizare_liste_echip - 1) & " AND Nivel<" & (enum_NivelStructuri.note_renuntare_lista_echip + 1) & _
-                   ")             OR (Nivel>" & (enum_NivelStructuri.note_realizare_decont - 1) & " AND Nivel<" & (enum_NivelStructuri.note_renuntare_decont + 1) & _
+                   "            OR (Nivel>" & (enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate - 1) & " AND Nivel<" & (enum_NivelStructuri.DecontDeviz_Rest_de_Realizat + 1) & _
+                   ")             OR (Nivel>" & (enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate - 1) & " AND Nivel<" & (enum_NivelStructuri.DecontEchipament_Rest_de_Realizat + 1) & _
+                   ")             OR (Nivel>" & (enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Cumulat - 1) & " AND Nivel<" & (enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Cumulat + 1) & _
                    ")        )"
 
         ' Status levels are kept only when their flag is set. Payment situations need Flag_NCS,
@@ -42,10 +42,10 @@ Partial Public Class frmDosarRaportare_2012
         ' reports need Flag_NCS or Flag_Realizat.
         sqlInit = vbCrLf & _
                   "           (" & vbCrLf & _
-                  "           (Nivel NOT IN (" & enum_NivelStructuri.situatie_plata & "," & enum_NivelStructuri.situatie_plata_liste_echip & ") OR Flag_NCS = 1) AND" & vbCrLf & _
-                  "           (Nivel NOT IN (" & enum_NivelStructuri.note_realizare & "," & enum_NivelStructuri.note_realizare_liste_echip & ") OR Flag_Realizat = 1) AND" & vbCrLf & _
-                  "           (Nivel NOT IN (" & enum_NivelStructuri.raport_contract & "," & enum_NivelStructuri.raport_contract_liste_echip & ") OR Flag_Renuntat = 1) AND" & vbCrLf & _
-                  "           (Nivel NOT IN (" & enum_NivelStructuri.raport_platit & "," & enum_NivelStructuri.raport_platit_liste_echip & ") OR Flag_NCS = 1 OR Flag_Realizat = 1)" & vbCrLf & _
+                  "           (Nivel NOT IN (" & enum_NivelStructuri.DecontDeviz_Note_de_Comanda_Suplimentara & "," & enum_NivelStructuri.DecontEchipament_Note_de_Comanda_Suplimentara & ") OR Flag_NCS = 1) AND" & vbCrLf & _
+                  "           (Nivel NOT IN (" & enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate & "," & enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate & ") OR Flag_Realizat = 1) AND" & vbCrLf & _
+                  "           (Nivel NOT IN (" & enum_NivelStructuri.DecontDeviz_Note_de_Renuntare & "," & enum_NivelStructuri.DecontEchipament_Note_de_Renuntare & ") OR Flag_Renuntat = 1) AND" & vbCrLf & _
+                  "           (Nivel NOT IN (" & enum_NivelStructuri.DecontDeviz_Situatie_de_plata & "," & enum_NivelStructuri.DecontEchipament_Situatie_de_plata & ") OR Flag_NCS = 1 OR Flag_Realizat = 1)" & vbCrLf & _
                   "           )"
 
         ' Every node starts with Checked = -1. For a capitol node codSituatiePlata is its own
@@ -130,26 +130,26 @@ Partial Public Class frmDosarRaportare_2012
                                        "                   WHEN " & enum_NivelStructuri.structura & " THEN 'cp'" & vbCrLf & _
                                        "                   WHEN " & enum_NivelStructuri.deviz & " THEN ''" & vbCrLf & _
                                        "                   WHEN " & enum_NivelStructuri.liste_echipamente & " THEN ''" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.situatie_plata & " THEN 'ncs'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.situatie_plata_liste_echip & " THEN 'ncs'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.situatie_plata_decont & " THEN 'ncs'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.situatie_plata_lista_ef_decont & " THEN 'ncs'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.raport_contract & " THEN 'nr'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.raport_contract_liste_echip & " THEN 'nr'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.raport_decont & " THEN 'nr'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.raport_decont_lista_ef & " THEN 'nr'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.note_realizare & " THEN 'r'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.note_realizare_liste_echip & " THEN 'r'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.note_realizare_decont & " THEN 'r'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.note_realizare_lista_ef & " THEN 'r'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.note_renuntare & " THEN 'rr'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.note_renuntare_lista_echip & " THEN 'rr'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.note_renuntare_decont & " THEN 'rr'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.note_renuntare_lista_ef & " THEN 'rr'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.raport_platit & " THEN 'sp'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.raport_platit_liste_echip & " THEN 'sp'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.raport_platit_decont & " THEN 'sp'" & vbCrLf & _
-                                       "                   WHEN " & enum_NivelStructuri.raport_platit_lista_ef & " THEN 'sp'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontDeviz_Note_de_Comanda_Suplimentara & " THEN 'ncs'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontEchipament_Note_de_Comanda_Suplimentara & " THEN 'ncs'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Comanda_Suplimentara_Cumulat & " THEN 'ncs'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Comanda_Suplimentara_Defalcat & " THEN 'ncs'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontDeviz_Note_de_Renuntare & " THEN 'nr'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontEchipament_Note_de_Renuntare & " THEN 'nr'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Renuntare_Cumulat & " THEN 'nr'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Renuntare_Defalcat & " THEN 'nr'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate & " THEN 'r'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate & " THEN 'r'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Cumulat & " THEN 'r'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Defalcat & " THEN 'r'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontDeviz_Rest_de_Realizat & " THEN 'rr'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontEchipament_Rest_de_Realizat & " THEN 'rr'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Cumulat & " THEN 'rr'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Defalcat & " THEN 'rr'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontDeviz_Situatie_de_plata & " THEN 'sp'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontEchipament_Situatie_de_plata & " THEN 'sp'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Situatie_de_plata_Cumulat & " THEN 'sp'" & vbCrLf & _
+                                       "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Situatie_de_plata_Defalcat & " THEN 'sp'" & vbCrLf & _
                                        "                   WHEN " & enum_NivelStructuri.simbol_capitol & " THEN ''" & vbCrLf & _
                                        "                   ELSE CASE WHEN Nivel BETWEEN " & enum_NivelStructuri.obiectiv_de_investitii & " AND " & enum_NivelStructuri.limita_obiecte & vbCrLf & _
                                        "                           THEN 'co' ELSE '' END" & vbCrLf & _
@@ -166,26 +166,26 @@ Partial Public Class frmDosarRaportare_2012
         ' fills the TipRaport column. The obiectiv range is tested before the
         ' deviz..centralizator_deviz range, so a level in both counts as 'CO'.
         sqlNivelStructura_Tip_Cumulat = "               CASE Nivel" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.situatie_plata & " THEN 'NCS'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.situatie_plata_liste_echip & " THEN 'NCS'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.situatie_plata_decont & " THEN 'NCS'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.situatie_plata_lista_ef_decont & " THEN 'NCS'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.raport_contract & " THEN 'NR'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.raport_contract_liste_echip & " THEN 'NR'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.raport_decont & " THEN 'NR'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.raport_decont_lista_ef & " THEN 'NR'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.note_realizare & " THEN 'R'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.note_realizare_liste_echip & " THEN 'R'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.note_realizare_decont & " THEN 'R'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.note_realizare_lista_ef & " THEN 'R'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.note_renuntare & " THEN 'RR'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.note_renuntare_lista_echip & " THEN 'RR'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.note_renuntare_decont & " THEN 'RR'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.note_renuntare_lista_ef & " THEN 'RR'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.raport_platit & " THEN 'SP'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.raport_platit_liste_echip & " THEN 'SP'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.raport_platit_decont & " THEN 'SP'" & vbCrLf & _
-                                        "                   WHEN " & enum_NivelStructuri.raport_platit_lista_ef & " THEN 'SP'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontDeviz_Note_de_Comanda_Suplimentara & " THEN 'NCS'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontEchipament_Note_de_Comanda_Suplimentara & " THEN 'NCS'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Comanda_Suplimentara_Cumulat & " THEN 'NCS'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Comanda_Suplimentara_Defalcat & " THEN 'NCS'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontDeviz_Note_de_Renuntare & " THEN 'NR'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontEchipament_Note_de_Renuntare & " THEN 'NR'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Renuntare_Cumulat & " THEN 'NR'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Renuntare_Defalcat & " THEN 'NR'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate & " THEN 'R'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate & " THEN 'R'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Cumulat & " THEN 'R'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Defalcat & " THEN 'R'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontDeviz_Rest_de_Realizat & " THEN 'RR'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontEchipament_Rest_de_Realizat & " THEN 'RR'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Cumulat & " THEN 'RR'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Defalcat & " THEN 'RR'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontDeviz_Situatie_de_plata & " THEN 'SP'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontEchipament_Situatie_de_plata & " THEN 'SP'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Situatie_de_plata_Cumulat & " THEN 'SP'" & vbCrLf & _
+                                        "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Situatie_de_plata_Defalcat & " THEN 'SP'" & vbCrLf & _
                                         "                   WHEN " & enum_NivelStructuri.structura & " THEN 'CP'" & vbCrLf & _
                                         "                   ELSE CASE WHEN Nivel BETWEEN " & enum_NivelStructuri.obiectiv_de_investitii & " AND " & enum_NivelStructuri.limita_obiecte & _
                                         " THEN 'CO' ELSE " & vbCrLf & _
@@ -196,16 +196,16 @@ Partial Public Class frmDosarRaportare_2012
         ' Centralizatoare. Levels not listed get 'Centralizatoare' only for the centraliser files,
         ' and '' otherwise.
         sqlNivelStructura_Tip_Categorie = "               CASE Nivel" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.situatie_plata_decont & " THEN 'Cumulat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.situatie_plata_lista_ef_decont & " THEN 'Defalcat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.raport_decont & " THEN 'Cumulat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.raport_decont_lista_ef & " THEN 'Defalcat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.note_realizare_decont & " THEN 'Cumulat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.note_realizare_lista_ef & " THEN 'Defalcat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.note_renuntare_decont & " THEN 'Cumulat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.note_renuntare_lista_ef & " THEN 'Defalcat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.raport_platit_decont & " THEN 'Cumulat'" & vbCrLf & _
-                                          "                   WHEN " & enum_NivelStructuri.raport_platit_lista_ef & " THEN 'Defalcat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Comanda_Suplimentara_Cumulat & " THEN 'Cumulat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Comanda_Suplimentara_Defalcat & " THEN 'Defalcat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Renuntare_Cumulat & " THEN 'Cumulat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Note_de_Renuntare_Defalcat & " THEN 'Defalcat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Cumulat & " THEN 'Cumulat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Defalcat & " THEN 'Defalcat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Cumulat & " THEN 'Cumulat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Defalcat & " THEN 'Defalcat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Situatie_de_plata_Cumulat & " THEN 'Cumulat'" & vbCrLf & _
+                                          "                   WHEN " & enum_NivelStructuri.DecontInvestitie_Situatie_de_plata_Defalcat & " THEN 'Defalcat'" & vbCrLf & _
                                           "                   ELSE CASE WHEN codFisier IN (2, 3, 12, 13, 31, 32) THEN 'Centralizatoare' ELSE '' END" & vbCrLf & _
                                           "               END"
 
@@ -296,26 +296,26 @@ Partial Public Class frmDosarRaportare_2012
     Private Function getSqlsFillRapoarteDecont() As String
         Dim sqlString As String = String.Empty
 
-        sqlString += getSqls("r", "", enum_NivelStructuri.note_realizare, inCoduriFisiereDecont)
+        sqlString += getSqls("r", "", enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("nr", "", enum_NivelStructuri.raport_contract, inCoduriFisiereDecont)
+        sqlString += getSqls("nr", "", enum_NivelStructuri.DecontDeviz_Note_de_Renuntare, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("ncs", "", enum_NivelStructuri.situatie_plata, inCoduriFisiereDecont)
+        sqlString += getSqls("ncs", "", enum_NivelStructuri.DecontDeviz_Note_de_Comanda_Suplimentara, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("sp", "", enum_NivelStructuri.raport_platit, inCoduriFisiereDecont)
+        sqlString += getSqls("sp", "", enum_NivelStructuri.DecontDeviz_Situatie_de_plata, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("rr", "", enum_NivelStructuri.note_renuntare, inCoduriFisiereDecont)
+        sqlString += getSqls("rr", "", enum_NivelStructuri.DecontDeviz_Rest_de_Realizat, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
 
-        sqlString += getSqls("r", "", enum_NivelStructuri.note_realizare_liste_echip, inCoduriFisiereListeEchipamente)
+        sqlString += getSqls("r", "", enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate, inCoduriFisiereListeEchipamente)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("nr", "", enum_NivelStructuri.raport_contract_liste_echip, inCoduriFisiereListeEchipamente)
+        sqlString += getSqls("nr", "", enum_NivelStructuri.DecontEchipament_Note_de_Renuntare, inCoduriFisiereListeEchipamente)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("ncs", "", enum_NivelStructuri.situatie_plata_liste_echip, inCoduriFisiereListeEchipamente)
+        sqlString += getSqls("ncs", "", enum_NivelStructuri.DecontEchipament_Note_de_Comanda_Suplimentara, inCoduriFisiereListeEchipamente)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("sp", "", enum_NivelStructuri.raport_platit_liste_echip, inCoduriFisiereListeEchipamente)
+        sqlString += getSqls("sp", "", enum_NivelStructuri.DecontEchipament_Situatie_de_plata, inCoduriFisiereListeEchipamente)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("rr", "", enum_NivelStructuri.note_renuntare_lista_echip, inCoduriFisiereListeEchipamente)
+        sqlString += getSqls("rr", "", enum_NivelStructuri.DecontEchipament_Rest_de_Realizat, inCoduriFisiereListeEchipamente)
 
         Return sqlString
     End Function
@@ -330,15 +330,15 @@ Partial Public Class frmDosarRaportare_2012
         sqlString += getSqls("", "", enum_NivelStructuri.capitol, "49")
 
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("r_csp", "", enum_NivelStructuri.note_realizare_decont, inCoduriFisiereDecont)
+        sqlString += getSqls("r_csp", "", enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Cumulat, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("nr_csp", "", enum_NivelStructuri.raport_decont, inCoduriFisiereDecont)
+        sqlString += getSqls("nr_csp", "", enum_NivelStructuri.DecontInvestitie_Note_de_Renuntare_Cumulat, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("ncs_csp", "", enum_NivelStructuri.situatie_plata_decont, inCoduriFisiereDecont)
+        sqlString += getSqls("ncs_csp", "", enum_NivelStructuri.DecontInvestitie_Note_de_Comanda_Suplimentara_Cumulat, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("sp_csp", "", enum_NivelStructuri.raport_platit_decont, inCoduriFisiereDecont)
+        sqlString += getSqls("sp_csp", "", enum_NivelStructuri.DecontInvestitie_Situatie_de_plata_Cumulat, inCoduriFisiereDecont)
         sqlString += vbCrLf & " UNION ALL " & vbCrLf
-        sqlString += getSqls("rr_csp", "", enum_NivelStructuri.note_renuntare_decont, inCoduriFisiereDecont)
+        sqlString += getSqls("rr_csp", "", enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Cumulat, inCoduriFisiereDecont)
 
         Return sqlString
     End Function

@@ -428,7 +428,7 @@ Partial Public Class frmDosarRaportare_2012
         ' Only Decont and Obiect parents are handled. A Decont lists itself, an Obiect lists its
         ' Decont children, and any other level throws.
         Select Case nivel
-            Case enum_NivelStructuri.Decont
+            Case enum_NivelStructuri.DecontDeviz
                 str = "SELECT     codStructura, Denumire, CAST('True' AS Bit) AS Checked" & vbCrLf & _
                           "FROM         Structura" & vbCrLf & _
                           "WHERE     (codStructura = " & _codStructuraParinte & ")"
@@ -436,7 +436,7 @@ Partial Public Class frmDosarRaportare_2012
                 str = "SELECT     codStructura, Denumire, CAST('True' AS Bit) AS Checked" & vbCrLf & _
                         "FROM         Structura" & vbCrLf & _
                         "WHERE     (codParinte = " & _codStructuraParinte & ") AND (Nivel = " & _
-                        enum_NivelStructuri.Decont & ")"
+                        enum_NivelStructuri.DecontDeviz & ")"
             Case Else
                 Throw New NotImplementedException("Caz necunoscut: " & nivel.ToString)
         End Select

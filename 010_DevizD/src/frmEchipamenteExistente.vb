@@ -40,7 +40,7 @@ Public Class frmEchipamenteExistente
         ' Only a DeviziePersonal structure switches the dialog to the Decont tables. Every other
         ' level leaves _tipEditor at its default.
         Select Case CType(Utilitare.utilDB.executeScalar("SELECT Nivel FROM Structura WHERE codStructura=" & _codSelectat), Utilitare.enum_NivelStructuri)
-            Case (Utilitare.enum_NivelStructuri.DeviziePersonal)
+            Case (Utilitare.enum_NivelStructuri.DecontEchipament)
                 _tipEditor = Utilitare.enum_TipEditor.Decont
 
                 _codDecont = Utilitare.Optim.getLongValue(Utilitare.utilDB.executeScalar("SELECT MAX(codDecont) FROM Decont WHERE codStructura=" & _codSelectat))

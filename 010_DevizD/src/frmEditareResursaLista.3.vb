@@ -30,12 +30,23 @@ Partial Public Class frmEditareResursaLista
     ''' </summary>
     Private Sub New(ByVal lista As frmLista)
         InitializeComponent()
+        ' Each button's Tag holds its tab page, which rbt_TabSelectat_CheckedChanged selects.
+        rbtProprietati.Tag = tbpagProprietati
+        rbtAliasuriMultipleSelection.Tag = tbpagAliasuriMultipleSelection
+        rbtAliasuriSingleSelection.Tag = tbpagAliasuriSingleSelection
+        rbtUtilizare.Tag = tbpagUtilizare
+        rbtFraht.Tag = tbpagFraht
+        rbtPreturiFavorite.Tag = tbpagPreturiFavorite
+        rbtPreturiFurnizori.Tag = tbpagPreturiFurnizori
+        rbtPreturiReferinta.Tag = tbpagPreturiReferinta
+        rbtPretCalculat.Tag = tppagPretCalculatUtilaj
         _lista = lista
         _tblOferte = New dsConsultaPret.PreturiDataTable
         _tblFavorite = New dsConsultaPret.PreturiFavDataTable
         _tblReferinta = New dsConsultaPret.PreturiRefDataTable
         _tblFraht = New dsConsultaPret.FrahtDataTable
         AddHandler Me.Load, AddressOf frmEditareResursaLista_Load
+        AddHandler Me.Activated, AddressOf frmEditareResursaLista_Activated
     End Sub
 
     ''' <summary>

@@ -67,7 +67,7 @@ Partial Public Class frmImportExportNew2
         Using cnn As New SqlConnection(utilDB.dataBaseConnectionString)
             Dim da As New SqlDataAdapter(sql, cnn)
             da.SelectCommand.Parameters.AddWithValue("@codStructura", codStructura)
-            da.SelectCommand.Parameters.AddWithValue("@Nivel", CLng(enum_NivelStructuri.Decont))
+            da.SelectCommand.Parameters.AddWithValue("@Nivel", CLng(enum_NivelStructuri.DecontDeviz))
             da.SelectCommand.Parameters.AddWithValue("@DataInceput", dataInceput.Date)
             da.SelectCommand.Parameters.AddWithValue("@DataSfarsit", dataSfarsit.Date.AddDays(1))
             da.Fill(dt)

@@ -149,7 +149,7 @@ Partial Public Class frmInvestitii_2011
                         ' validareSituatiePlata already rejects statements that mix update types,
                         ' so MAX is expected to return that single type. Types 3 and any unknown
                         ' value share the same mode.
-                        Dim TipDecont_ As Long = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(TipDecont) FROM Decont WHERE codStructura IN (" & frmSituatiiPlata.getCoduriSubFolderDecont(codInvestitieSelectata, enum_NivelStructuri.SituataPlata, enum_NivelStructuri.SubFolderDecont) & ")"))
+                        Dim TipDecont_ As Long = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(TipDecont) FROM Decont WHERE codStructura IN (" & frmSituatiiPlata.getCoduriSubFolderDecont(codInvestitieSelectata, enum_NivelStructuri.DecontInvestitie, enum_NivelStructuri.SubFolderDecont) & ")"))
                         Select Case TipDecont_
                             Case 2
                                 pornireInitiala = enum_pornireInitialaListeResurse.BazaPret_4_PreturiRealizatDecont

@@ -178,7 +178,7 @@ Partial Class frmInvestitii_2011
                 ' Levels 1002 and 1009 are split again through enum_NivelStructuri. Any level
                 ' other than CentralizatorAF or Decont opens nothing.
                 Select Case CType(nod.DataSource.Nivel, enum_NivelStructuri)
-                    Case enum_NivelStructuri.CentralizatorAF
+                    Case enum_NivelStructuri.DecontEchipament
                         ' The AF summary always opens with the AF type and editable, without any
                         ' lock check.
                         Dim window As frmAtasareEchipamente = frmAtasareEchipamente.getInstance(nod.codNod, enum_TipFereastraInvestitii.AF, False)
@@ -186,7 +186,7 @@ Partial Class frmInvestitii_2011
                         window.BringToFront()
                         window.Show()
                         Return window
-                    Case enum_NivelStructuri.Decont
+                    Case enum_NivelStructuri.DecontDeviz
 
                         Dim codDevizOrGen As Long = nod.codNod
                         Dim readOnly_ As Boolean = False

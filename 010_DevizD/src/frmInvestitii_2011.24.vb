@@ -112,7 +112,7 @@ Partial Public Class frmInvestitii_2011
                         ' The payment situations are the Decont-level children of codStructura,
                         ' sorted by Data. The time part of each date is dropped before passing it
                         ' on.
-                        For Each drRow As DSDate.TreeViewSourceRow In dtTree.Select("codParinte=" & codStructura & " AND Nivel=" & enum_NivelStructuri.Decont, "Data")
+                        For Each drRow As DSDate.TreeViewSourceRow In dtTree.Select("codParinte=" & codStructura & " AND Nivel=" & enum_NivelStructuri.DecontDeviz, "Data")
                             codSituatiiPlata.Add(New R03_Export_BCSP.ParametriExport_BCSP.codSP_DataSP(drRow.codNod, New DateTime(drRow.Data.Year, drRow.Data.Month, drRow.Data.Day)))
                         Next
                         Dim par As New R03_Export_BCSP.ParametriExport_BCSP(fis.DataInceput, fis.DataSfarsit, codStructura, caleFisier, codSituatiiPlata, codFisier)
@@ -211,7 +211,7 @@ Partial Public Class frmInvestitii_2011
         ' Leaving a Decont node while its save button is enabled means the payment situation has
         ' unsaved changes. Yes cancels this selection and remembers the target node for after the
         ' save. No lets the selection go ahead. Cancel is the default and keeps the current node.
-        If trvInvestitii.SelectedDataSourceNode IsNot Nothing AndAlso trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = enum_NivelStructuri.Decont AndAlso tsbtnConfigurareSP_Salvare.Enabled Then
+        If trvInvestitii.SelectedDataSourceNode IsNot Nothing AndAlso trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = enum_NivelStructuri.DecontDeviz AndAlso tsbtnConfigurareSP_Salvare.Enabled Then
             ' Cleared first so that a target kept from an earlier prompt is not reused after a No
             ' or Cancel answer.
             _codNodDeSelectatDupaSalvareDecont = 0
@@ -238,7 +238,7 @@ Partial Public Class frmInvestitii_2011
                 ' These levels are documents opened for editing. Other folder levels first move
                 ' the tree to the double-clicked row, and only a double-click on the already
                 ' selected node opens the folder.
-                Case enum_NivelStructuri.Deviz, enum_NivelStructuri.Investitie, enum_NivelStructuri.Oferta, enum_NivelStructuri.Decont, enum_NivelStructuri.Langa, enum_NivelStructuri.LangaTVA, enum_NivelStructuri.FisiereConstructie, enum_NivelStructuri.DevizGeneral
+                Case enum_NivelStructuri.Deviz, enum_NivelStructuri.Investitie, enum_NivelStructuri.Oferta, enum_NivelStructuri.DecontDeviz, enum_NivelStructuri.Langa, enum_NivelStructuri.LangaTVA, enum_NivelStructuri.FisiereConstructie, enum_NivelStructuri.DevizGeneral
                     Call Handler_tsmiEditare_Click()
                 Case Else
                     If trvInvestitii.SelectedDataSourceNode.codNod <> drSursa.codNod Then

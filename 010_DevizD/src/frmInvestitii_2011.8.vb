@@ -66,7 +66,7 @@ Partial Public Class frmInvestitii_2011
         ' A folder placed under a situatieLucrari node gets the dosarAntemasuratori level.
         ' Anywhere else it is a dosarRaportare.
         Dim nivelParinte As Long = _dtTree.FindBycodNod(codParinte).Nivel
-        If nivelParinte = enum_NivelStructuri.situatieLucrari Then
+        If nivelParinte = enum_NivelStructuri.DecontInvestitie Then
             nivel = enum_NivelStructuri.dosarAntemasuratori
         Else
             nivel = enum_NivelStructuri.dosarRaportare
@@ -224,14 +224,14 @@ Partial Public Class frmInvestitii_2011
         ' the structure's Data.
         Dim DataSPCurenta As Date = Today.AddDays(-1)
         Dim iDateAvailale As Integer = 0
-        If tipColectie = enum_tipuriColectii.decontare And nivel = enum_NivelStructuri.situatieLucrari Then
+        If tipColectie = enum_tipuriColectii.decontare And nivel = enum_NivelStructuri.DecontInvestitie Then
 
             Dim frmDateTimePicker As New frmDateTimePicker()
             frmDateTimePicker.Text = "Data situatie plata"
             frmDateTimePicker.lblExplicatii.Text = "Alegeti data situatiei de plata"
 
             Dim comandaSQL As String = "SELECT Data FROM Structura WHERE codParinte=" _
-                & codParinte & " AND Nivel=" & enum_NivelStructuri.situatieLucrari
+                & codParinte & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie
             Dim dt As New DataTable
             Dim cn As New SqlConnection(utilDB.dataBaseConnectionString)
             Dim cmm As New SqlCommand(comandaSQL, cn)
@@ -269,7 +269,7 @@ Partial Public Class frmInvestitii_2011
 
                 Dim comandaSQL_CautaSP As String = _
                    "   SELECT COUNT(codStructura)   FROM Structura    WHERE codParinte=" & codParinte & _
-                   "       AND Nivel=" & enum_NivelStructuri.situatieLucrari & _
+                   "       AND Nivel=" & enum_NivelStructuri.DecontInvestitie & _
                    "       AND Data = " & Optim.DataInString(DataSPCurenta)
 
                 ' An existing statement on the same date is only a warning. The user may still
@@ -299,7 +299,7 @@ Partial Public Class frmInvestitii_2011
             Dim DenumireAdaugare As String = prototipDenumire
             ' orice adaugare de situatie de plata poate sa se faca si pe zile anterioare inclusive 
             ' cele anterioare ultimei situatii de plata
-            If tipColectie = enum_tipuriColectii.decontare And nivel = enum_NivelStructuri.situatieLucrari Then
+            If tipColectie = enum_tipuriColectii.decontare And nivel = enum_NivelStructuri.DecontInvestitie Then
                 ' cauta in baza de date existenta situatiilor de plata la data aleasa
 
                 Do
@@ -315,7 +315,7 @@ Partial Public Class frmInvestitii_2011
 
                     Dim comandaSQL_CautaSP As String = _
                        "   SELECT COUNT(codStructura)   FROM Structura    WHERE codParinte=" & codParinte & _
-                       "       AND Nivel=" & enum_NivelStructuri.situatieLucrari & _
+                       "       AND Nivel=" & enum_NivelStructuri.DecontInvestitie & _
                        "       AND Data = " & Optim.DataInString(DataSPCurenta)
 
                     Dim iSPExistenta As Long = Optim.getLongValue(utilDB.executeScalar(comandaSQL_CautaSP))

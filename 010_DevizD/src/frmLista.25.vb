@@ -130,7 +130,7 @@ Partial Public Class frmLista
 
 #Region "Form Events..."
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' The timer is stopped first so MySetup runs only once.
         Timer1.Enabled = False
 

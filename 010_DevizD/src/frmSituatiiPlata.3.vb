@@ -27,15 +27,15 @@ Partial Public Class frmSituatiiPlata
             rezultat += ", " & codStructura
         Else
             Select Case nivelStructura
-                Case enum_NivelStructuri.DecontObiectFunctionalDeviz, enum_NivelStructuri.DecontObiectFunctionalEchipamente
+                Case enum_NivelStructuri.DecontDeviz, enum_NivelStructuri.DecontEchipament
 
                     Dim nivelDeviz As enum_NivelStructuri = enum_NivelStructuri.DevizLucrari
                     ' The deviz level to match follows the searched decont kind, so a works decont
                     ' is never matched through an equipment deviz, or the reverse.
                     Select Case nivelParinteCautat
-                        Case enum_NivelStructuri.DecontObiectFunctionalEchipamente
+                        Case enum_NivelStructuri.DecontEchipament
                             nivelDeviz = enum_NivelStructuri.DevizEchipamente
-                        Case enum_NivelStructuri.DecontObiectFunctionalDeviz
+                        Case enum_NivelStructuri.DecontDeviz
                             nivelDeviz = enum_NivelStructuri.DevizLucrari
                         Case Else
                             ' Any parent level other than the two decont levels is rejected here,
@@ -63,7 +63,7 @@ Partial Public Class frmSituatiiPlata
                                                                               "                    ) " & vbCrLf & _
                                                         "AND (SDec.Nivel = " & nivelParinteCautat & _
                                                                         "                  ) " & vbCrLf & _
-                                                        "AND ( SSP.Nivel = " & enum_NivelStructuri.SituatiePlata & ") " & vbCrLf & _
+                                                        "AND ( SSP.Nivel = " & enum_NivelStructuri.DecontInvestitie & ") " & vbCrLf & _
                                                  "       AND LSPD.codStructuraDecont=" & codStructura & vbCrLf & _
                                                  "       AND LSPD.codStructuraSituatiePlata=" & codStructuraSP))
                     ' A count above zero means the decont is linked to this statement. The joins
@@ -261,8 +261,8 @@ Partial Public Class frmSituatiiPlata
         ' The statement hangs directly under its investment, so its parent code is the investment.
         Dim codInvestitie As Long = getLongValue(utilDB.executeScalar("SELECT codParinte FROM Structura WHERE codStructura=" & _codStructura))
 
-        FillTree(_dtTreeDeviz, trvInvestitiiDeviz, _dataSP, codInvestitie, _codStructura, enum_NivelStructuri.DevizLucrari, enum_NivelStructuri.DecontObiectFunctionalDeviz)
-        FillTree(_dtTreeEchip, trvInvestitiiEchip, _dataSP, codInvestitie, _codStructura, enum_NivelStructuri.DevizEchipamente, enum_NivelStructuri.DecontObiectFunctionalEchipamente)
+        FillTree(_dtTreeDeviz, trvInvestitiiDeviz, _dataSP, codInvestitie, _codStructura, enum_NivelStructuri.DevizLucrari, enum_NivelStructuri.DecontDeviz)
+        FillTree(_dtTreeEchip, trvInvestitiiEchip, _dataSP, codInvestitie, _codStructura, enum_NivelStructuri.DevizEchipamente, enum_NivelStructuri.DecontEchipament)
         Me.Text = utilDB.executeScalar("SELECT Denumire FROM Structura WHERE codStructura=" & _codStructura).ToString
 
         frmWinDocBase.frmCronometru_timpIntermediar("setare alte proprietati formular")

@@ -528,7 +528,7 @@ Partial Public Class updateDBClient
 
         ' Levels 1201–1204 here. Level 1205 gets the same report list in the next step.
         For i As Long = 1201 To 1204
-            AdaugareSubFolderDecont(i, enum_NivelStructuri.Decont, listaCodTipRaport)
+            AdaugareSubFolderDecont(i, enum_NivelStructuri.DecontDeviz, listaCodTipRaport)
         Next
     End Sub
 
@@ -548,7 +548,7 @@ Partial Public Class updateDBClient
         listaCodTipRaport.Add(enum_TipRaport.ManoperaUtilaj)
 
         For i As Long = 1205 To 1205
-            AdaugareSubFolderDecont(i, enum_NivelStructuri.Decont, listaCodTipRaport)
+            AdaugareSubFolderDecont(i, enum_NivelStructuri.DecontDeviz, listaCodTipRaport)
         Next
 
     End Sub
@@ -566,7 +566,7 @@ Partial Public Class updateDBClient
         listaCodTipRaport.Add(enum_TipRaport.EchipamentManopera)
         ' All levels from 1301 to 1305, with the equipment report list.
         For i As Long = 1301 To 1305
-            AdaugareSubFolderDecont(i, enum_NivelStructuri.DecontEchipamente, listaCodTipRaport)
+            AdaugareSubFolderDecont(i, enum_NivelStructuri.DecontEchipament, listaCodTipRaport)
         Next
     End Sub
 

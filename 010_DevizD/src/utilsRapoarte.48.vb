@@ -54,17 +54,17 @@ Partial Public Class utilsRapoarte
         Dim r As String = ""
         Dim comanda As String = "SELECT Nivel FROM Structura WHERE codStructura=" & codStructura
         Dim nivel As Long = getLongValue(utilDB.executeScalar(comanda))
-        If nivel = enum_NivelStructuri.NivelSubDeviz_1002 Then
+        If nivel = enum_NivelStructuri.DecontDeviz Then
             comanda = "SELECT MAX(codDecont) FROM Decont WHERE codStructura=" & codStructura
             coduriDecont = utilDB.executeScalar(comanda).ToString
             r = getCoduriDevizDinDecont(coduriDecont)
-        ElseIf nivel = enum_NivelStructuri.CentralizatorMixt_1454 OrElse
-                nivel = enum_NivelStructuri.CentralizatorArhivat_1453 OrElse
-                nivel = enum_NivelStructuri.CentralizatorPeDeviz_1452 OrElse
-                nivel = enum_NivelStructuri.CentralizatorSimplu_1451 OrElse
-                nivel = enum_NivelStructuri.CentralizatorNumeDeviz_1455 Then
+        ElseIf nivel = enum_NivelStructuri.DecontInvestitie_Situatie_de_plata_Cumulat OrElse
+                nivel = enum_NivelStructuri.DecontInvestitie_Note_de_Comanda_Suplimentara_Cumulat OrElse
+                nivel = enum_NivelStructuri.DecontInvestitie_Note_de_Renuntare_Cumulat OrElse
+                nivel = enum_NivelStructuri.DecontInvestitie_Realizare_lucrari_contractate_Cumulat OrElse
+                nivel = enum_NivelStructuri.DecontInvestitie_Rest_de_Realizat_Cumulat Then
             ' When no subfolders are found, r stays empty and is turned into "0" at the end.
-            Dim coduriSubfoldereDecont As String = frmSituatiiPlata.getCoduriSubFolderDecont(codStructura, enum_NivelStructuri.FolderDecont_1200, enum_NivelStructuri.NivelSubDeviz_1002)
+            Dim coduriSubfoldereDecont As String = frmSituatiiPlata.getCoduriSubFolderDecont(codStructura, enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim, enum_NivelStructuri.DecontDeviz)
             If coduriSubfoldereDecont.Length > 0 Then
                 ' Decont rows belong to the parent of each subfolder, not to the subfolder itself.
                 Dim comanda3 As String = "SELECT codDecont FROM Decont WHERE codStructura IN (" _
@@ -85,28 +85,28 @@ Partial Public Class utilsRapoarte
                     r = "0" & getCoduriDevizDinDecont(coduriDecont)
                 End Using
             End If
-        ElseIf nivel = enum_NivelStructuri.CentralizatorMixt_1204 OrElse
-            nivel = enum_NivelStructuri.CentralizatorArhivat_1203 OrElse
-            nivel = enum_NivelStructuri.CentralizatorPeDeviz_1202 OrElse
-            nivel = enum_NivelStructuri.CentralizatorSimplu_1201 OrElse
-            nivel = enum_NivelStructuri.CentralizatorNumeDeviz_1205 Then
+        ElseIf nivel = enum_NivelStructuri.DecontDeviz_Situatie_de_plata OrElse
+            nivel = enum_NivelStructuri.DecontDeviz_Note_de_Comanda_Suplimentara OrElse
+            nivel = enum_NivelStructuri.DecontDeviz_Note_de_Renuntare OrElse
+            nivel = enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate OrElse
+            nivel = enum_NivelStructuri.DecontDeviz_Rest_de_Realizat Then
 
             comanda = "SELECT MAX(codDecont) FROM Decont WHERE codStructura=(SELECT codParinte FROM Structura " _
                       & "WHERE codStructura=" & codStructura & ")"
             coduriDecont = utilDB.executeScalar(comanda).ToString
             r = "0" & getCoduriDevizDinDecont(coduriDecont)
-        ElseIf nivel = enum_NivelStructuri.SituatieLucrari_1304 OrElse
-            nivel = enum_NivelStructuri.SituatieLucrari_ArhivatContract_1303 OrElse
-            nivel = enum_NivelStructuri.SituatieLucrari_ArhivatDeviz_1302 OrElse
-            nivel = enum_NivelStructuri.SituatieLucrari_SimplaLucrari_1301 OrElse
-            nivel = enum_NivelStructuri.CentralizatorNumeCategorieCheltuieli_1305 Then
+        ElseIf nivel = enum_NivelStructuri.DecontEchipament_Situatie_de_plata OrElse
+            nivel = enum_NivelStructuri.DecontEchipament_Note_de_Comanda_Suplimentara OrElse
+            nivel = enum_NivelStructuri.DecontEchipament_Note_de_Renuntare OrElse
+            nivel = enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate OrElse
+            nivel = enum_NivelStructuri.DecontEchipament_Rest_de_Realizat Then
 
             comanda = "SELECT MAX(codDecont) FROM Decont WHERE codStructura=(SELECT codParinte FROM Structura " _
                       & "WHERE codStructura=" & codStructura & ")"
             coduriDecont = utilDB.executeScalar(comanda).ToString
             ' For work statements only coduriDecont is filled, and the estimate list is just "0".
             r = "0"
-        ElseIf nivel = enum_NivelStructuri.NivelRaportPartial_1009 Then
+        ElseIf nivel = enum_NivelStructuri.DecontEchipament Then
             r = ""
         ElseIf nivel = enum_NivelStructuri.NivelCentralizatorParametrii_1003 Then
             comanda = "SELECT MAX(codRaportPartial) FROM RaportPartial WHERE codStructura=" & codStructura

@@ -82,17 +82,18 @@ namespace SqlServerStandIn
         public void Init()
         {
             const string userTables = "SELECT name FROM main.sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite%' AND name NOT LIKE '\\_\\_%' ESCAPE '\\'";
+            string columns =
+                "SELECT tsql_objid(m.name) AS object_id, m.name AS table_name, c.name AS name, c.cid + 1 AS column_id, c.type AS decl, CASE WHEN c.\"notnull\" = 1 OR c.pk > 0 THEN 0 ELSE 1 END AS is_nullable, " +
+                " c.dflt_value AS dflt, c.pk AS pk, CASE WHEN c.pk = 1 AND upper(c.type) = 'INTEGER' AND m.sql LIKE '%AUTOINCREMENT%' THEN 1 ELSE 0 END AS is_identity, m.type AS ttype " +
+                " FROM main.sqlite_master m JOIN pragma_table_info(m.name) c WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%' AND m.name NOT LIKE '\\_\\_%' ESCAPE '\\'";
             string objects =
                 "SELECT name, tsql_objid(name) AS object_id, 'U' AS type, 'USER_TABLE' AS type_desc, 0 AS parent_object_id, NULL AS definition FROM (" + userTables + ") " +
                 "UNION ALL SELECT name, tsql_objid(name), 'V', 'VIEW', 0, NULL FROM main.sqlite_master WHERE type = 'view' " +
                 "UNION ALL SELECT name, tsql_objid(name), type, CASE type WHEN 'P' THEN 'SQL_STORED_PROCEDURE' WHEN 'FN' THEN 'SQL_SCALAR_FUNCTION' WHEN 'IF' THEN 'SQL_INLINE_TABLE_VALUED_FUNCTION' WHEN 'TF' THEN 'SQL_TABLE_VALUED_FUNCTION' WHEN 'TR' THEN 'SQL_TRIGGER' ELSE type END, " +
                 "   CASE WHEN parent IS NULL THEN 0 ELSE tsql_objid(parent) END, definition FROM main.__modules WHERE type <> 'V' " +
                 "UNION ALL SELECT ifnull(p.name, 'PK_' || t.name), tsql_objid(ifnull(p.name, 'PK_' || t.name)), 'PK', 'PRIMARY_KEY_CONSTRAINT', tsql_objid(t.name), NULL " +
-                "   FROM (" + userTables + ") t LEFT JOIN main.__pknames p ON p.tbl = t.name WHERE EXISTS (SELECT 1 FROM pragma_table_info(t.name) WHERE pk > 0)";
-            string columns =
-                "SELECT tsql_objid(m.name) AS object_id, m.name AS table_name, c.name AS name, c.cid + 1 AS column_id, c.type AS decl, CASE WHEN c.\"notnull\" = 1 OR c.pk > 0 THEN 0 ELSE 1 END AS is_nullable, " +
-                " c.dflt_value AS dflt, c.pk AS pk, CASE WHEN c.pk = 1 AND upper(c.type) = 'INTEGER' AND m.sql LIKE '%AUTOINCREMENT%' THEN 1 ELSE 0 END AS is_identity, m.type AS ttype " +
-                " FROM main.sqlite_master m JOIN pragma_table_info(m.name) c WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%' AND m.name NOT LIKE '\\_\\_%' ESCAPE '\\'";
+                "   FROM (" + userTables + ") t LEFT JOIN main.__pknames p ON p.tbl = t.name WHERE EXISTS (SELECT 1 FROM pragma_table_info(t.name) WHERE pk > 0) " +
+                "UNION ALL SELECT 'DF_' || table_name || '_' || name, tsql_objid('DF_' || table_name || '_' || name), 'D', 'DEFAULT_CONSTRAINT', object_id, NULL FROM (" + columns + ") WHERE dflt IS NOT NULL";
             var views = new Dictionary<string, string>
             {
                 ["sys.objects"] = "SELECT name, object_id, 1 AS schema_id, parent_object_id, type, type_desc, '2000-01-01 00:00:00.000' AS create_date, '2000-01-01 00:00:00.000' AS modify_date, 0 AS is_ms_shipped FROM (" + objects + ")",
@@ -118,6 +119,7 @@ namespace SqlServerStandIn
                 ["sys.server_principals"] = "SELECT 'sa' AS name, 1 AS principal_id, 'S' AS type, 'SQL_LOGIN' AS type_desc, 0 AS is_disabled",
                 ["sys.sql_logins"] = "SELECT 'sa' AS name, 1 AS principal_id, 'S' AS type, 'SQL_LOGIN' AS type_desc, 0 AS is_disabled",
                 ["sys.default_constraints"] = "SELECT 'DF_' || table_name || '_' || name AS name, tsql_objid('DF_' || table_name || '_' || name) AS object_id, object_id AS parent_object_id, column_id AS parent_column_id, '(' || dflt || ')' AS definition FROM (" + columns + ") WHERE dflt IS NOT NULL",
+                ["sysconstraints"] = "SELECT object_id AS constid, parent_object_id AS id, parent_column_id AS colid, 0 AS spare1, 0 AS status, 0 AS actions, 0 AS error FROM \"sys.default_constraints\"",
                 ["sys.check_constraints"] = "SELECT NULL AS name, NULL AS object_id, NULL AS parent_object_id WHERE 0",
                 ["sys.sysprocesses"] = "SELECT 51 AS spid, 'dbo' AS loginame, 5 AS dbid",
                 ["INFORMATION_SCHEMA.TABLES"] = "SELECT '" + _s.Database.Replace("'", "''") + "' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'U' THEN 'BASE TABLE' ELSE 'VIEW' END AS TABLE_TYPE FROM (" + objects + ") WHERE type IN ('U','V')",

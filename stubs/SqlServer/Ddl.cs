@@ -180,7 +180,7 @@ namespace SqlServerStandIn
                             {
                                 var con = s.Catalog.Constraint(table, n);
                                 var col = con?.type == "D" ? cols.FirstOrDefault(x => x.Name.Equals(con?.col, StringComparison.OrdinalIgnoreCase))
-                                        : n.StartsWith("DF_", StringComparison.OrdinalIgnoreCase) ? cols.FirstOrDefault(x => n.EndsWith("_" + x.Name, StringComparison.OrdinalIgnoreCase)) : null;
+                                        : n.StartsWith("DF_", StringComparison.OrdinalIgnoreCase) ? cols.FirstOrDefault(x => n.Equals("DF_" + table + "_" + x.Name, StringComparison.OrdinalIgnoreCase)) ?? cols.FirstOrDefault(x => n.EndsWith("_" + x.Name, StringComparison.OrdinalIgnoreCase)) : null;
                                 bool index = IndexExists(s, table + "_" + n);
                                 if (con == null && !index && col?.Default == null)
                                     throw new SqlError(3728, "'" + n + "' is not a constraint. Could not drop constraint. See previous errors.");

@@ -673,13 +673,16 @@ namespace SqlServerStandIn
             return null;
         }
 
-        /// <summary>The type a CAST/CONVERT gives, or a CASE whose branches all give one type; else null.</summary>
+        static readonly HashSet<string> StringFunctions = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "SUBSTRING", "LEFT", "RIGHT", "REPLACE", "LTRIM", "RTRIM", "UPPER", "LOWER", "STUFF", "REPLICATE" };
+
+        /// <summary>The type a CAST/CONVERT or a string function gives, or a CASE whose branches all give one type; else null.</summary>
         SqlType CastHint(ScalarExpression e, QuerySpecification qs)
         {
             while (e is ParenthesisExpression p) e = p.Expression;
             if (e is ColumnReferenceExpression) return ColumnHint(e, qs);
             if (e is CastCall cc) return SqlType.FromName(Translator.TypeText(cc.DataType));
             if (e is ConvertCall cv) return SqlType.FromName(Translator.TypeText(cv.DataType));
+            if (e is FunctionCall fc && StringFunctions.Contains(fc.FunctionName.Value)) return new SqlType(SqlKind.NVarChar, -1);
             IEnumerable<ScalarExpression> branches = null; ScalarExpression other = null;
             if (e is SearchedCaseExpression sc) { branches = sc.WhenClauses.Select(w => w.ThenExpression); other = sc.ElseExpression; }
             else if (e is SimpleCaseExpression si) { branches = si.WhenClauses.Select(w => w.ThenExpression); other = si.ElseExpression; }
@@ -741,7 +744,7 @@ namespace SqlServerStandIn
                     list.AddRange(inner);
                     continue;
                 }
-                if (e is SearchedCaseExpression || e is SimpleCaseExpression) t = CastHint(e, qs);
+                if (e is SearchedCaseExpression || e is SimpleCaseExpression || (e is FunctionCall sf && StringFunctions.Contains(sf.FunctionName.Value))) t = CastHint(e, qs);
                 else if (e is CastCall cc) t = SqlType.FromName(Translator.TypeText(cc.DataType));
                 else if (e is ConvertCall cv) t = SqlType.FromName(Translator.TypeText(cv.DataType));
                 else if (e is FunctionCall fc && (fc.FunctionName.Value.Equals("GETDATE", StringComparison.OrdinalIgnoreCase) || fc.FunctionName.Value.Equals("DATEADD", StringComparison.OrdinalIgnoreCase))) t = new SqlType(SqlKind.DateTime);

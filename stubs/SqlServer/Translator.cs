@@ -62,6 +62,10 @@ namespace SqlServerStandIn
         }
 
         TSqlFragment _root;
+        // UPDATE ... FROM naming its target: the FROM name that the target's unqualified columns are read through
+        // (SQLite would find them both there and in the target itself).
+        string _ownerAlias;
+        Dictionary<string, SqlType> _ownerColumns;
 
         public string Translate(TSqlFragment root)
         {
@@ -210,6 +214,7 @@ namespace SqlServerStandIn
                         {
                             string v = ids[0].Value;
                             if (v.Equals("CURRENT_TIMESTAMP", StringComparison.OrdinalIgnoreCase)) return "tsql_now()";
+                            if (_ownerColumns != null && _ownerColumns.ContainsKey(v)) return Quote(_ownerAlias) + "." + Quote(v);
                         }
                         int keep = c.ColumnType == ColumnType.Wildcard ? 1 : 2;
                         if (k > keep && (ids[k - keep - 1].Value.Equals("sys", StringComparison.OrdinalIgnoreCase) || ids[k - keep - 1].Value.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase)))
@@ -229,7 +234,12 @@ namespace SqlServerStandIn
                     if (sv.AssignmentKind != AssignmentKind.Equals)
                         return BinaryOp(sv.AssignmentKind, Emit(sv.Variable), Emit(sv.Expression));
                     return Emit(sv.Expression);
-                case QuerySpecification q: return Query(q);
+                case QuerySpecification q:
+                    {
+                        var (oa, oc) = (_ownerAlias, _ownerColumns);
+                        _ownerAlias = null; _ownerColumns = null;
+                        try { return Query(q); } finally { (_ownerAlias, _ownerColumns) = (oa, oc); }
+                    }
                 case UpdateStatement u: return Update(u.UpdateSpecification);
                 case DeleteStatement d: return Delete(d.DeleteSpecification);
                 case InsertStatement ins: return Insert(ins.InsertSpecification);
@@ -637,8 +647,14 @@ namespace SqlServerStandIn
             string from = string.Join(", ", u.FromClause.TableReferences.Select(Emit));
             if (t == null)   // the target is not among the FROM tables: SQLite's UPDATE ... FROM means the same
                 return "UPDATE " + Emit(u.Target) + " SET " + SetClauses(u.SetClauses, realTarget) + " FROM " + from + (where != null ? " WHERE " + where : "");
-            return "UPDATE " + TableName(t.SchemaObject) + " AS \"__u\" SET " + SetClauses(u.SetClauses, realTarget) + " FROM " + from +
-                   " WHERE \"__u\".rowid = " + Quote(alias) + ".rowid" + (where != null ? " AND (" + where + ")" : "");
+            (_ownerAlias, _ownerColumns) = (alias, TypesOf(t));
+            try
+            {
+                where = u.WhereClause?.SearchCondition != null ? Emit(u.WhereClause.SearchCondition) : null;
+                return "UPDATE " + TableName(t.SchemaObject) + " AS \"__u\" SET " + SetClauses(u.SetClauses, realTarget) + " FROM " + from +
+                       " WHERE \"__u\".rowid = " + Quote(alias) + ".rowid" + (where != null ? " AND (" + where + ")" : "");
+            }
+            finally { (_ownerAlias, _ownerColumns) = (null, null); }
         }
 
         string Delete(DeleteSpecification d)

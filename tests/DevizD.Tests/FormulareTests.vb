@@ -43,7 +43,9 @@ Public Class FormulareTests
 
     <Fact>
     Public Sub EditareResursaLista_DubluClicPeGrilaFraht_AplicaPretulLinieiCurente()
-        ' A list window made without its constructor: the editor only keeps the reference here.
+        ' A list window made without its constructor: the editor only keeps the reference here. The
+        ' real one loads in a test, but its editor fills its pages and applies prices through the
+        ' main window (the list's MdiParent), which starts only behind the licence check.
         Dim lista As frmLista = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(frmLista)), frmLista)
         Dim frm As frmEditareResursaLista = frmEditareResursaLista.getInstance(lista)
         Dim grila As DataGridView = CType(membru(frm, "dgvCautareFraht"), DataGridView)

@@ -427,5 +427,35 @@ namespace SqlServer.Tests
                 Assert.Equal(new[] { "codStructura", "TIP_WBS", "PastreazaPozitia" }, dt.Columns.Cast<DataColumn>().Select(x => x.ColumnName).ToArray());
             }
         }
+
+        [Fact]
+        public void UpdateFromItsOwnTableReadsUnqualifiedColumnsOfTheTarget()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Structura (codStructura bigint PRIMARY KEY, codParinte bigint, Denumire varchar(255), Pozitie int) " +
+                        "INSERT INTO Structura VALUES (1, 0, ' A ', 0) INSERT INTO Structura VALUES (2, 0, 'B ', 0) " +
+                        "CREATE TABLE #T (codParinte bigint, Nr int) INSERT INTO #T VALUES (0, 5)");
+                // UtilInv_2011.RecalculeazaPozitiiStructura after the upgrade
+                Exec(c, "UPDATE Structura SET Denumire = LTRIM(RTRIM(Denumire)), Pozitie = 1 + codStructura - #T.Nr FROM Structura INNER JOIN #T ON Structura.codParinte = #T.codParinte WHERE Denumire <> ''");
+                Assert.Equal("A", Scalar(c, "SELECT Denumire FROM Structura WHERE codStructura = 1"));
+                Assert.Equal(-2, Convert.ToInt32(Scalar(c, "SELECT Pozitie FROM Structura WHERE codStructura = 2")));
+            }
+        }
+
+        [Fact]
+        public void StringFunctionsOfAnEmptyTableGiveTextColumns()
+        {
+            using (var c = Open())
+            {
+                Exec(c, "CREATE TABLE Utilaj (codUtilaj bigint PRIMARY KEY, Denumire varchar(255))");
+                // steps 000.0075 and 000.0082 fill the groups' table and then add 'Diverse' to it
+                var dt = new DataTable();
+                new SqlDataAdapter("select distinct case when charindex(' ', denumire) = 0 then denumire else substring(denumire, 1, charindex(' ', denumire)) end as Denumire, " +
+                                   "substring(Denumire, 0, charindex(' dis', Denumire)) as Grupa from Utilaj order by Denumire", c).Fill(dt);
+                Assert.Equal(typeof(string), dt.Columns["Denumire"].DataType);
+                Assert.Equal(typeof(string), dt.Columns["Grupa"].DataType);
+            }
+        }
     }
 }

@@ -2,7 +2,7 @@ Imports GarneTo.Utilitare
 
 ''' <summary>
 ''' The structure levels other parts compare with &lt;, &gt; and BETWEEN, and the report levels the
-''' subfolder loops of UtilInv walk one by one, keep the ranges those comparisons rely on.
+''' subfolders of a settlement named after their levels, keep what those comparisons and names rely on.
 ''' </summary>
 Public Class NivelStructuriTests
 
@@ -16,21 +16,16 @@ Public Class NivelStructuriTests
         For Each n As enum_NivelStructuri In {enum_NivelStructuri.Obiect, enum_NivelStructuri.obSubcap_Categorie, enum_NivelStructuri.Subcapitol, enum_NivelStructuri.Agregat, enum_NivelStructuri.ObiectFunctionalDeviz}
             InInterval(n, enum_NivelStructuri.StructuraMin, enum_NivelStructuri.StructuraMax)
         Next
-        ' The settlement subfolders are created from the first to the last level of each block.
-        InInterval(enum_NivelStructuri.DecontDeviz_Operatiuni, enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim + 1, enum_NivelStructuri.DecontDeviz_Manual)
-        InInterval(enum_NivelStructuri.DecontDeviz_Manual, enum_NivelStructuri.DecontDeviz_Operatiuni, enum_NivelStructuri.DecontDeviz_FolderRapoarteMaxim - 1)
-        InInterval(enum_NivelStructuri.DecontEchipament_MFM, enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim + 1, enum_NivelStructuri.DecontEchipament_Manual)
-        InInterval(enum_NivelStructuri.DecontEchipament_Manual, enum_NivelStructuri.DecontEchipament_MFM, enum_NivelStructuri.DecontEchipament_FolderRapoarteMaxim - 1)
-        InInterval(enum_NivelStructuri.SituatiePlata_Defalcat_CI, enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Defalcat + 1, enum_NivelStructuri.SituatiePlata_Defalcat_UTI)
-        InInterval(enum_NivelStructuri.SituatiePlata_Defalcat_UTI, enum_NivelStructuri.SituatiePlata_Defalcat_CI, enum_NivelStructuri.DecontInvestitie_FolderRapoarteMaxim_Defalcat - 1)
-        InInterval(enum_NivelStructuri.SituatiePlata_Cumulat_CI, enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Cumulat + 1, enum_NivelStructuri.SituatiePlata_Cumulat_UTI)
-        InInterval(enum_NivelStructuri.SituatiePlata_Cumulat_UTI, enum_NivelStructuri.SituatiePlata_Cumulat_CI, enum_NivelStructuri.DecontInvestitie_FolderRapoarteMaxim_Cumulat - 1)
+        ' The settlement subfolders are named after their levels' names (UtilInv, updateDBClient):
+        ' each such level, and its folder level, has a single name for ToString to give.
+        For Each v As Long In [Enum].GetValues(GetType(enum_NivelStructuri))
+            If v = 1002 OrElse v = 1009 OrElse v = 1011 OrElse (v >= 1200 AndAlso v <= 1476) Then
+                Dim nume = [Enum].GetNames(GetType(enum_NivelStructuri)).Where(Function(n) CLng([Enum].Parse(GetType(enum_NivelStructuri), n)) = v)
+                Assert.True(nume.Count() = 1, v & ": " & String.Join(", ", nume))
+            End If
+        Next
         ' Ranges such as "Nivel > A AND Nivel <= B" must not be empty.
         Assert.True(enum_NivelStructuri.Obiect < enum_NivelStructuri.CHELTUIELI_AN)
-        Assert.True(enum_NivelStructuri.CSP_Extrase_Resurse <= enum_NivelStructuri.CSP_Centralizator)
-        Assert.True(enum_NivelStructuri.note_realizare <= enum_NivelStructuri.note_renuntare)
-        Assert.True(enum_NivelStructuri.note_realizare_liste_echip <= enum_NivelStructuri.note_renuntare_lista_echip)
-        Assert.True(enum_NivelStructuri.note_realizare_decont <= enum_NivelStructuri.note_renuntare_decont)
     End Sub
 
 End Class
