@@ -17,7 +17,12 @@ passed=0; failed=0
 for proj in $(grep -oE 'tests\\[^"]+\.Tests\.(vb|cs)proj' GarneTo.sln | tr '\\' /); do
   name=$(basename "${proj%.*}")
   dll="$(dirname "$proj")/bin/Debug/$name.dll"
-  (cd "$(dirname "$dll")" && timeout 600 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
+  # Mono now and then hangs while unloading a test domain after the last test: such a run leaves
+  # no results and is run once more.
+  for try in 1 2; do
+    (cd "$(dirname "$dll")" && timeout 300 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
+    [ -s "$out/$name.xml" ] && break
+  done
   if [ -s "$out/$name.xml" ]; then
     read p f < <(python3 -c "import sys,xml.etree.ElementTree as E;a=E.parse(sys.argv[1]).getroot().find('assembly');print(a.get('passed'),int(a.get('failed'))+int(a.get('errors') or 0))" "$out/$name.xml")
   else
