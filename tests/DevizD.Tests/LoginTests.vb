@@ -16,54 +16,10 @@ Imports Xunit
 ''' before are put back at the end.
 ''' </summary>
 Public Class LoginFixture
-    Implements IDisposable
-
-    Private Const caleRegistru As String = "Software\GarneTo\ISDP\Optiuni de configurare"
-    Private ReadOnly _numeSetari() As String = {"NumeServer", "ServerAuthenticationMode", "ServerUserName", "ServerPassword", "NumeBazaDate", "User", "Parola", _
-                                                "Configurare Licenta\ModConectare", "Configurare Licenta\ModDeLucru"}
-    Private ReadOnly _setariVechi As New Dictionary(Of String, Object)
-    Private _proces As Process
-    Private _folderDate As String
-
-    Public ReadOnly Port As Integer
-    Public ReadOnly NumeBazaDate As String = "Login_" & Guid.NewGuid.ToString("N").Substring(0, 8)
+    Inherits BazaDateStandIn
 
     Public Sub New()
-        Dim env As String = Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT")
-        If Not String.IsNullOrEmpty(env) Then
-            Port = Integer.Parse(env)
-        Else
-            Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-            Dim dll As String = Path.Combine(radacina, "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll")
-            If Not File.Exists(dll) Then Throw New FileNotFoundException("Build the stand-in first: dotnet build stubs/SqlServer", dll)
-            Dim l As New TcpListener(IPAddress.Loopback, 0)
-            l.Start()
-            Port = CType(l.LocalEndpoint, IPEndPoint).Port
-            l.Stop()
-            _folderDate = Path.Combine(Path.GetTempPath(), "sqlstandin-login-" & Guid.NewGuid.ToString("N"))
-            Dim psi As New ProcessStartInfo("dotnet", """" & dll & """ " & Port & " """ & _folderDate & """")
-            psi.UseShellExecute = False
-            psi.RedirectStandardOutput = True
-            psi.RedirectStandardError = True
-            psi.CreateNoWindow = True
-            _proces = Process.Start(psi)
-            _proces.BeginOutputReadLine()
-            _proces.BeginErrorReadLine()
-            Dim pornit As Boolean = False
-            For i As Integer = 1 To 200
-                Try
-                    Using c As New TcpClient
-                        c.Connect(IPAddress.Loopback, Port)
-                    End Using
-                    pornit = True
-                    Exit For
-                Catch ex As SocketException
-                    Threading.Thread.Sleep(100)
-                End Try
-            Next
-            If Not pornit Then Throw New InvalidOperationException("The stand-in did not start on port " & Port)
-        End If
-
+        MyBase.New("Login")
         Try
             pregateste()
         Catch
@@ -73,10 +29,6 @@ Public Class LoginFixture
     End Sub
 
     Private Sub pregateste()
-        Using c As New SqlConnection(sirConectare("master"))
-            c.Open()
-            Call New SqlCommand("CREATE DATABASE [" & NumeBazaDate & "]", c).ExecuteNonQuery()
-        End Using
         ' utilDB takes a database as the program's once it has Versiune.
         Executa("CREATE TABLE Versiune (Versiune varchar(50) NULL)")
         ' The account tables after the upgrade steps (000.0074 creates them, 138.0002 codes the
@@ -102,69 +54,11 @@ Public Class LoginFixture
 
         ' The program's settings, as the start command writes them; the account is remote, so
         ' the log-in marks it with the Windows user rather than the disk's serial.
-        For Each nume As String In _numeSetari
-            Dim cheie As RegistryKey = Registry.CurrentUser.CreateSubKey(caleRegistru & subCheie(nume))
-            _setariVechi(nume) = cheie.GetValue(numeValoare(nume))
-            cheie.Close()
-        Next
-        clsFormatareCheckBox.regKey_DevizD_Value("", "NumeServer") = "127.0.0.1," & Port
-        clsFormatareCheckBox.regKey_DevizD_Value("", "ServerAuthenticationMode") = 1
-        clsFormatareCheckBox.regKey_DevizD_Value("", "ServerUserName") = "sa"
-        clsFormatareCheckBox.regKey_DevizD_Value("", "ServerPassword") = "x"
-        clsFormatareCheckBox.regKey_DevizD_Value("", "NumeBazaDate") = NumeBazaDate
-        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
-        utilDB.caleServer(False).ToString()
-        If utilDB.denumireBazaDate <> NumeBazaDate Then Throw New InvalidOperationException("utilDB does not reach " & NumeBazaDate)
-    End Sub
-
-    Private Shared Function subCheie(ByVal nume As String) As String
-        Return If(nume.Contains("\"), "\" & nume.Substring(0, nume.LastIndexOf("\"c)), String.Empty)
-    End Function
-
-    Private Shared Function numeValoare(ByVal nume As String) As String
-        Return nume.Substring(nume.LastIndexOf("\"c) + 1)
-    End Function
-
-    Private Function sirConectare(ByVal bazaDate As String) As String
-        Return "Data Source=127.0.0.1," & Port & ";Initial Catalog=" & bazaDate & ";User ID=sa;Password=x;Connection TimeOut=30;Pooling=False"
-    End Function
-
-    Public Sub Executa(ByVal sql As String)
-        Using c As New SqlConnection(sirConectare(NumeBazaDate))
-            c.Open()
-            Call New SqlCommand(sql, c).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Public Function Valoare(ByVal sql As String) As Object
-        Using c As New SqlConnection(sirConectare(NumeBazaDate))
-            c.Open()
-            Return New SqlCommand(sql, c).ExecuteScalar
-        End Using
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each nume As String In _setariVechi.Keys
-            Dim cheie As RegistryKey = Registry.CurrentUser.CreateSubKey(caleRegistru & subCheie(nume))
-            If _setariVechi(nume) Is Nothing Then
-                cheie.DeleteValue(numeValoare(nume), False)
-            Else
-                cheie.SetValue(numeValoare(nume), _setariVechi(nume))
-            End If
-            cheie.Close()
-        Next
-        If _proces IsNot Nothing Then
-            Try
-                If Not _proces.HasExited Then _proces.Kill()
-                _proces.WaitForExit(5000)
-            Catch
-            End Try
-            Try
-                Directory.Delete(_folderDate, True)
-            Catch
-            End Try
-        End If
+        Pastreaza("", "User")
+        Pastreaza("", "Parola")
+        Seteaza("\Configurare Licenta", "ModConectare", "server")
+        Seteaza("\Configurare Licenta", "ModDeLucru", "remote")
+        IndreaptaProgramulSpreBaza()
     End Sub
 
 End Class
