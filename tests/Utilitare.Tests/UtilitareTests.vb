@@ -90,46 +90,62 @@ Public Class SetariFormatareTests
 
     <Fact>
     Public Sub SalvareSiIncarcare_RefacSetarileDinRegistri()
-        Dim culoare As Color = Color.FromArgb(255, 10, 20, 30)
-        Dim data As New Date(2021, 3, 14)
-        SetariFormatare.CuloareFundalTabeleEditabil = culoare
-        SetariFormatare.NumarZecimalePretTotal = 4
-        SetariFormatare.PretManual_tipSetDataPret = SetariFormatare.TipSetarePret.DataSpecifica
-        SetariFormatare.PretManual_DataPret = data
-        SetariFormatare.PretManual_Furnizor = "Furnizor SRL"
-        SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.ShowSelectDBForm
-        SetariFormatare.AddArt_BufferPermanent = True
-        SetariFormatare.FontTabele = New Font("Arial", 11.0F, FontStyle.Bold)
-        SetariFormatare.numarZecimaleACAD = 3
-        SetariFormatare.dtCalculAutomatInvestitie.FindByActiuneEnum(SetariFormatare.Enum_CalculAutomatInvestitie.ListaEchipamente.ToString).CalculAutomat = False
-        SetariFormatare.SalveazaSetariFormatareInRegistri()
+        ' The user's own settings are put back at the end.
+        Dim cale As String = "Software\GarneTo\ISDP\Optiuni de configurare\OptiuniAplicatie"
+        Dim vechi As New Dictionary(Of String, Object)
+        Using k As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(cale)
+            For Each n As String In k.GetValueNames() : vechi(n) = k.GetValue(n) : Next
+        End Using
+        Try
+            Dim culoare As Color = Color.FromArgb(255, 10, 20, 30)
+            Dim data As New Date(2021, 3, 14)
+            SetariFormatare.CuloareFundalTabeleEditabil = culoare
+            SetariFormatare.NumarZecimalePretTotal = 4
+            SetariFormatare.PretManual_tipSetDataPret = SetariFormatare.TipSetarePret.DataSpecifica
+            SetariFormatare.PretManual_DataPret = data
+            SetariFormatare.PretManual_Furnizor = "Furnizor SRL"
+            SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.ShowSelectDBForm
+            SetariFormatare.AddArt_BufferPermanent = True
+            SetariFormatare.FontTabele = New Font("Arial", 11.0F, FontStyle.Bold)
+            SetariFormatare.numarZecimaleACAD = 3
+            SetariFormatare.dtCalculAutomatInvestitie.FindByActiuneEnum(SetariFormatare.Enum_CalculAutomatInvestitie.ListaEchipamente.ToString).CalculAutomat = False
+            SetariFormatare.SalveazaSetariFormatareInRegistri()
 
-        SetariFormatare.CuloareFundalTabeleEditabil = Color.Red
-        SetariFormatare.NumarZecimalePretTotal = 0
-        SetariFormatare.PretManual_tipSetDataPret = SetariFormatare.TipSetarePret.Azi
-        SetariFormatare.PretManual_DataPret = Today
-        SetariFormatare.PretManual_Furnizor = ""
-        SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
-        SetariFormatare.AddArt_BufferPermanent = False
-        SetariFormatare.FontTabele = New Font("Arial", 8.0F)
-        SetariFormatare.numarZecimaleACAD = 0
-        SetariFormatare.dtCalculAutomatInvestitie.FindByActiuneEnum(SetariFormatare.Enum_CalculAutomatInvestitie.ListaEchipamente.ToString).CalculAutomat = True
+            SetariFormatare.CuloareFundalTabeleEditabil = Color.Red
+            SetariFormatare.NumarZecimalePretTotal = 0
+            SetariFormatare.PretManual_tipSetDataPret = SetariFormatare.TipSetarePret.Azi
+            SetariFormatare.PretManual_DataPret = Today
+            SetariFormatare.PretManual_Furnizor = ""
+            SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
+            SetariFormatare.AddArt_BufferPermanent = False
+            SetariFormatare.FontTabele = New Font("Arial", 8.0F)
+            SetariFormatare.numarZecimaleACAD = 0
+            SetariFormatare.dtCalculAutomatInvestitie.FindByActiuneEnum(SetariFormatare.Enum_CalculAutomatInvestitie.ListaEchipamente.ToString).CalculAutomat = True
 
-        SetariFormatare.IncarcaSetariFormatareDinRegistri()
+            SetariFormatare.IncarcaSetariFormatareDinRegistri()
 
-        Assert.Equal(culoare.ToArgb, SetariFormatare.CuloareFundalTabeleEditabil.ToArgb)
-        Assert.Equal(4, SetariFormatare.NumarZecimalePretTotal)
-        Assert.Equal(SetariFormatare.TipSetarePret.DataSpecifica, SetariFormatare.PretManual_tipSetDataPret)
-        Assert.Equal(data, SetariFormatare.PretManual_DataPret)
-        Assert.Equal("Furnizor SRL", SetariFormatare.PretManual_Furnizor)
-        Assert.Equal(TipuriFerestreInitiale.ShowSelectDBForm, SetariFormatare.Fereastra_Initiala)
-        Assert.True(SetariFormatare.AddArt_BufferPermanent)
-        Assert.Equal(11.0F, SetariFormatare.FontTabele.Size)
-        Assert.True(SetariFormatare.FontTabele.Bold)
-        Assert.False(SetariFormatare.CalculAutomatInvestitie(SetariFormatare.Enum_CalculAutomatInvestitie.ListaEchipamente))
-        Assert.True(SetariFormatare.CalculAutomatInvestitie(SetariFormatare.Enum_CalculAutomatInvestitie.CalculareInvestitie))
-        ' The ACAD import of dalreNor reads this value itself, under its own name.
-        Assert.Equal(3, Optim.getIntegerValue(GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value("\OptiuniAplicatie", "cadNrZecimale")))
+            Assert.Equal(culoare.ToArgb, SetariFormatare.CuloareFundalTabeleEditabil.ToArgb)
+            Assert.Equal(4, SetariFormatare.NumarZecimalePretTotal)
+            Assert.Equal(SetariFormatare.TipSetarePret.DataSpecifica, SetariFormatare.PretManual_tipSetDataPret)
+            Assert.Equal(data, SetariFormatare.PretManual_DataPret)
+            Assert.Equal("Furnizor SRL", SetariFormatare.PretManual_Furnizor)
+            Assert.Equal(TipuriFerestreInitiale.ShowSelectDBForm, SetariFormatare.Fereastra_Initiala)
+            Assert.True(SetariFormatare.AddArt_BufferPermanent)
+            Assert.Equal(11.0F, SetariFormatare.FontTabele.Size)
+            Assert.True(SetariFormatare.FontTabele.Bold)
+            Assert.False(SetariFormatare.CalculAutomatInvestitie(SetariFormatare.Enum_CalculAutomatInvestitie.ListaEchipamente))
+            Assert.True(SetariFormatare.CalculAutomatInvestitie(SetariFormatare.Enum_CalculAutomatInvestitie.CalculareInvestitie))
+            ' The ACAD import of dalreNor reads this value itself, under its own name.
+            Assert.Equal(3, Optim.getIntegerValue(GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value("\OptiuniAplicatie", "cadNrZecimale")))
+        Finally
+            Using k As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(cale)
+                For Each n As String In k.GetValueNames()
+                    If Not vechi.ContainsKey(n) Then k.DeleteValue(n)
+                Next
+                For Each v As KeyValuePair(Of String, Object) In vechi : k.SetValue(v.Key, v.Value) : Next
+            End Using
+            SetariFormatare.IncarcaSetariFormatareDinRegistri()
+        End Try
     End Sub
 
     <Fact>
