@@ -1118,6 +1118,9 @@ namespace SqlServerStandIn
             var positional = args.Where(a => a.name == null).ToList();
             int pi = 0;
             var map = new Dictionary<string, int>(StringComparer.OrdinalIgnoreCase);
+            foreach (var a in args)
+                if (a.name != null && !cp.Parameters.Any(p => p.VariableName.Value.Equals(a.name, StringComparison.OrdinalIgnoreCase)))
+                    throw new SqlError(8145, a.name + " is not a parameter for procedure " + name + ".");
             for (int i = 0; i < cp.Parameters.Count; i++)
             {
                 var p = cp.Parameters[i];
