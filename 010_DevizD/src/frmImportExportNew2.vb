@@ -20,8 +20,8 @@ Public Class frmImportExportNew2
         ExportInvestitii = 6
     End Enum
 
-    ''' <summary>The archives of investments are kept with this password (hidden, as elsewhere).</summary>
-    Private Const parolaArhiva As String = "<archive-password>"
+    ''' <summary>The archives of investments are kept with the password of the program's XML archives.</summary>
+    Private Shared ReadOnly parolaArhiva As String = New clsArhP().arhivaXmlOf
 
     Private _tipImpExp As tipuriImpExp = tipuriImpExp.ImportDoclib
     Private _tipFereastra As enum_TipFereastraInvestitii = enum_TipFereastraInvestitii.Oferte
@@ -245,6 +245,8 @@ Public Class frmImportExportNew2
     Public Sub I00_ImportInvestitii(ByVal bgw As BackgroundWorker, ByVal e As DoWorkEventArgs, ByVal cnn As SqlConnection, ByVal tran As SqlTransaction, ByVal cuMesaje As Boolean)
         Dim tabele As New List(Of DataTable)
         For Each dt As DataTable In _dsImport.Tables
+            ' The archive's Versiune tells the version it was written by; the database keeps its own.
+            If String.Compare(dt.TableName, "Versiune", True) = 0 Then Continue For
             If String.Compare(dt.TableName, "Structura", True) = 0 Then tabele.Insert(0, dt) Else tabele.Add(dt)
         Next
 

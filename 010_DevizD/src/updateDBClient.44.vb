@@ -491,7 +491,7 @@ Partial Public Class updateDBClient
         ' lies outside the database transaction and stays even if a later step fails.
         System.Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.System) &
                                         "\regedt32.exe",
-                                        "/s """ & Application.StartupPath & "\resetDefaultColoane.reg""" & """")
+                                        "/s """ & Application.StartupPath & "\resetDefaultColoane.reg""")
 
     End Sub
 

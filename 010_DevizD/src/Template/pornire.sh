@@ -20,6 +20,10 @@ if ! (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; then
   for i in $(seq 1 100); do (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.1; done
 fi
 
+# Upgrade step 169.0027 starts "<System folder>\regedt32.exe"; Mono has no System folder (""), so the
+# program starts \regedt32.exe at the root of the file system: the stand-in (stubs/regedt32) goes there.
+[ "/regedt32.exe" -nt "$radacina/stubs/regedt32/regedt32.cs" ] || mcs -nologo -out:/regedt32.exe "$radacina/stubs/regedt32/regedt32.cs"
+
 mkdir -p "$instalare/Template"
 cp "$sablon/ISDP_Full.sql" "$instalare/Template/ISDP_Full.sql"
 unelte="$(mktemp -d)"
