@@ -7,85 +7,117 @@ Imports GarneTo.Utilitare
 Imports Xunit
 
 ''' <summary>
-''' The program's own upgrade of a new database: the template's schema (Template\ISDP_Full.sql, at
-''' version "000") in a database of its own on the stand-in of RapoarteFixture, connected to as
-''' FrmSelectDB does and raised by updateDBClient towards the version the program expects.
+''' A database as the program builds it: the template's schema and data (Template\ISDP_Full.sql, at
+''' version "000") in a new database on the stand-in, raised by the program's own upgrade as
+''' FrmSelectDB runs it when it connects (utilDB's connection from the registry's settings, then
+''' updateDBClient to "493"), with the install files beside the program and the regedt32 stand-in
+''' where step 169.0027 starts it. Every message the upgrade shows is confirmed and kept in Mesaje.
+''' Tests that need a database at 493 take it as IClassFixture(Of BazaDateActualizataFixture); the
+''' program's settings point at it (NumeBazaDate) until the fixture is disposed.
 ''' </summary>
-Public Class UpgradeTests
-    Implements IClassFixture(Of RapoarteFixture)
+Public Class BazaDateActualizataFixture
+    Inherits BazaDateStandIn
 
-    Private ReadOnly _db As RapoarteFixture
+    Public ReadOnly Mesaje As New List(Of String)
+    Public ReadOnly ActualizareReusita As Boolean
 
-    Public Sub New(ByVal db As RapoarteFixture)
-        _db = db
-    End Sub
-
-    <Fact>
-    Public Sub BazaNouaDinSablon_ActualizareaProgramuluiORidicaLaVersiune()
-        Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-        Dim nume As String = "Upg_" & Guid.NewGuid.ToString("N").Substring(0, 8)
-        Dim sirMaster As String = "Data Source=127.0.0.1," & _db.Port & ";Initial Catalog=master;User ID=sa;Password=x;Pooling=False"
-        Using c As New SqlConnection(sirMaster)
-            c.Open()
-            Call New SqlCommand("CREATE DATABASE [" & nume & "]", c).ExecuteNonQuery()
-            c.ChangeDatabase(nume)
+    Public Sub New()
+        MyBase.New("Upg")
+        Try
+            Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
             Dim script As String = File.ReadAllText(Path.Combine(radacina, "010_DevizD", "src", "Template", "ISDP_Full.sql"))
             For Each lot As String In Text.RegularExpressions.Regex.Split(script, "^GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
-                If lot.Trim.Length > 0 Then Call New SqlCommand(lot, c).ExecuteNonQuery()
+                If lot.Trim.Length > 0 Then Executa(lot)
             Next
+            ' The install folder's files that the steps read, beside the program (the test runner here).
+            For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "010_DevizD", "src", "Instalare"))
+                File.Copy(fisier, Path.Combine(Application.StartupPath, Path.GetFileName(fisier)), True)
+            Next
+            pozitioneazaRegedt32(radacina)
+            ' The column settings that resetDefaultColoane.reg removes are put back at the end.
+            For Each fereastra As String In New String() {"Oferte", "Contracte", "Antemasuratoare", "DevizGeneral"}
+                Pastreaza("\Proiecte\" & fereastra & "\Coloane", "GrupColoaneSelectat")
+            Next
+            Pastreaza("\Proiecte\ConfigurareSP\Coloane", "GrupColoaneSelectat_ConfigurareSP")
+            IndreaptaProgramulSpreBaza()
+            ActualizareReusita = actualizeaza()
+        Catch
+            Dispose()
+            Throw
+        End Try
+    End Sub
+
+    ''' <summary>As the start script does: the stand-in goes where the program starts regedt32.</summary>
+    Private Shared Sub pozitioneazaRegedt32(ByVal radacina As String)
+        Dim cale As String = (Environment.GetFolderPath(Environment.SpecialFolder.System) & "\regedt32.exe").Replace("\", "/")
+        Dim sursa As String = Path.Combine(radacina, "stubs", "regedt32", "regedt32.cs")
+        If File.Exists(cale) AndAlso File.GetLastWriteTimeUtc(cale) > File.GetLastWriteTimeUtc(sursa) Then Return
+        Using mcs As Process = Process.Start(New ProcessStartInfo("mcs", "-nologo -out:""" & cale & """ """ & sursa & """") With {.UseShellExecute = False})
+            mcs.WaitForExit()
+            If mcs.ExitCode <> 0 Then Throw New InvalidOperationException("mcs could not build " & cale)
         End Using
+    End Sub
 
-        ' The install folder's files that the steps read, beside the program (the test runner here).
-        For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "010_DevizD", "src", "Instalare"))
-            File.Copy(fisier, Path.Combine(Application.StartupPath, Path.GetFileName(fisier)), True)
-        Next
-
-        ' As FrmSelectDB connects to a database: utilDB's connection from the registry's server
-        ' settings, then the program's upgrade; each message it shows is confirmed and kept.
-        utilDB.denumireBazaDate = nume
-        Assert.Equal(nume, utilDB.denumireBazaDate)
-        Dim cnnDBstring As String = utilDB.dataBaseConnectionString(nume)
-        Dim mesaje As New List(Of String)
+    ''' <summary>As FrmSelectDB.conectareBazaDate: the connection from utilDB, then the upgrade.</summary>
+    Private Function actualizeaza() As Boolean
+        utilDB.denumireBazaDate = NumeBazaDate
+        Dim cnnDBstring As String = utilDB.dataBaseConnectionString(NumeBazaDate)
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                        If Not f.Visible OrElse Not f.Modal Then Continue For
                                        Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                       Mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
                                        For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
-                                           mesaje.Add(detalii.Text)
+                                           Mesaje.Add(detalii.Text)
                                        Next
                                        f.Close()
                                    Next
                                End Sub
         timer.Start()
-        Dim actualizare As updateDBClient
         Try
-            actualizare = New updateDBClient(cnnDBstring, "493", False)
+            Return New updateDBClient(cnnDBstring, "493", False).updateReusit
         Finally
             timer.Stop()
             timer.Dispose()
         End Try
+    End Function
 
-        ' The upgrade runs in one transaction (the first intermediate commit is at 300): a step that
-        ' fails undoes them all, and the message names the session it stopped in.
-        Dim versiune As String
-        Using c As New SqlConnection(cnnDBstring)
-            c.Open()
-            Assert.Equal(1, CInt(New SqlCommand("SELECT COUNT(*) FROM Versiune", c).ExecuteScalar()))
-            versiune = CStr(New SqlCommand("SELECT VersiuneStructura FROM Versiune", c).ExecuteScalar())
-        End Using
-        Dim atins As String = "493"
-        If Not actualizare.updateReusit Then
-            Dim esec As String = mesaje.FirstOrDefault(Function(m) m.StartsWith("UPDATE ESUAT LA PASUL "))
-            Assert.True(esec IsNot Nothing, String.Join(" | ", mesaje))
-            atins = esec.Substring("UPDATE ESUAT LA PASUL ".Length)
-            Assert.True(String.CompareOrdinal(versiune, atins) <= 0, versiune)
-        Else
-            Assert.Equal("493", versiune)
-        End If
-        ' As far as the upgrade gets here: the sessions before 110 all run (see README).
-        Assert.True(String.CompareOrdinal(atins, "110") >= 0, String.Join(" | ", mesaje))
+End Class
+
+''' <summary>The program's own upgrade of a new database, and what its steps leave in it.</summary>
+Public Class UpgradeTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    <Fact>
+    Public Sub BazaNouaDinSablon_ActualizareaProgramuluiORidicaLa493()
+        Dim mesaje As String = String.Join(" | ", _db.Mesaje)
+        Assert.True(_db.ActualizareReusita, mesaje)
+        Assert.DoesNotContain(_db.Mesaje, Function(m) m.StartsWith("UPDATE ESUAT"))
+        Assert.Contains(_db.Mesaje, Function(m) m.EndsWith("build 493"))
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Versiune")))
+        Assert.Equal("493", CStr(_db.Valoare("SELECT VersiuneStructura FROM Versiune")))
+        ' The sample project of both install archives: imported under -666 at 169, then at 226 the
+        ' one found by name, level and kind is removed and the archive imported again under -777.
+        Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=-666 AND Denumire='Casa exemplu'")))
+        Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=-777 AND Denumire='Casa exemplu' AND Nivel=100 AND TipColectie IN (" & enum_tipuriColectii.Deviz & ", " & enum_tipuriColectii.ProiectPreview & ")")))
+    End Sub
+
+    <Fact>
+    Public Sub FunctiileModificatePeDrum_RaspundCaInProgram()
+        ' 110.0008 adds the tens that the first version of the function left out (14 gave IV).
+        Assert.Equal(CifreRomane.ToRomanNumeral(14, True), CStr(_db.Valoare("SELECT dbo.ToRomanNumeral(14, 1)")))
+        Assert.Equal(CifreRomane.ToRomanNumeral(1994, False), CStr(_db.Valoare("SELECT dbo.ToRomanNumeral(1994, 0)")))
+        ' 119.0007: the month's index from IndexPretReferinta (step 490 starts July 2022 at 184);
+        ' a month without a row gives -100.
+        Assert.Equal(184L, CLng(_db.Valoare("SELECT dbo.getPrefixDataIndiceCAEN('2022-07-15')")))
+        Assert.Equal(-100L, CLng(_db.Valoare("SELECT dbo.getPrefixDataIndiceCAEN('2000-01-01')")))
     End Sub
 
 End Class
