@@ -1650,7 +1650,7 @@ Partial Public Class clsProceduriStocateStringuri
 "	@pretAlteChelt float = NULL," & vbCrLf &
 "	@pretManoperaMoneda varchar(255) = NULL," & vbCrLf &
 "	@pretManopera float = NULL," & vbCrLf &
-"	@codUtilajOferta bigint," & vbCrLf &
+"	@codUtilajOferta bigint OUTPUT," & vbCrLf &
 "	@codPretUtilajOferta bigint" & vbCrLf &
 "AS" & vbCrLf &
 "BEGIN	" & vbCrLf &
