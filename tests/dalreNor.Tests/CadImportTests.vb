@@ -21,8 +21,13 @@ Public Class CadImportTests
     Private ReadOnly _culturaVeche As CultureInfo = Thread.CurrentThread.CurrentCulture
     Private ReadOnly _ds As New DataSet()
     Private _frm As frmCadImport
+    ' The "last operator before the next value" option, which the form reads as it is made: the
+    ' tests take it on, as it is for a new user, and the user's own value is put back.
+    Private Const caleOptiuni As String = "Software\GarneTo\ISDP\Optiuni de configurare\OptiuniAplicatie"
+    Private ReadOnly _operatorVechi As Object = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(caleOptiuni).GetValue("cadInsertUltimOperator")
 
     Public Sub New()
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey(caleOptiuni).SetValue("cadInsertUltimOperator", "True")
         ' Values go into the text in the current culture's number format.
         Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
         Dim dt As DataTable = _ds.Tables.Add("dtSir")
@@ -36,6 +41,9 @@ Public Class CadImportTests
         If _frm IsNot Nothing Then _frm.Dispose()
         File.Delete(_fisier)
         Thread.CurrentThread.CurrentCulture = _culturaVeche
+        Using cheie As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(caleOptiuni)
+            If _operatorVechi Is Nothing Then cheie.DeleteValue("cadInsertUltimOperator", False) Else cheie.SetValue("cadInsertUltimOperator", _operatorVechi)
+        End Using
     End Sub
 
 #Region " The drawing "
