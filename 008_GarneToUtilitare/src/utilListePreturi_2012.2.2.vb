@@ -189,11 +189,11 @@ Partial Public Class utilListePreturi_2012
             Dim NumeColoana As String = ""
             '-- stabilim tipul de duplicare
             Select Case tipBazaPret
-                Case enum_TipEditor.Deviz, enum_TipEditor.Deviz_STAS, enum_TipEditor.Deviz_STAS_incadrare
+                Case enum_TipEditor.Deviz, enum_TipEditor.Deviz_STAS, enum_TipEditor.Deviz_STAS_incadrare, enum_TipEditor.BazaDePret
                     codDuplicat = tipCodDuplicat.Deviz
                     NumeTabela = "Deviz"
                     NumeColoana = "codDeviz"
-                Case enum_TipEditor.Oferta
+                Case enum_TipEditor.Decont
                     codDuplicat = tipCodDuplicat.Decont
                     NumeTabela = "Decont"
                     NumeColoana = "codDecont"

@@ -114,9 +114,7 @@ Partial Public Class WizAdaugModifResurse
         End If
 
         Select Case Validare.isUnic(txtDenMan.Text, "Manopera", conditie)
-            ' Exista is reported as a missing name, so an empty name ends up here. If no Case
-            ' matches, the function returns the default False.
-            Case Validare.RaspunsUnicitate.Exista
+            Case Validare.RaspunsUnicitate.Gol
                 ErrorProvider1.SetError(txtDenMan, "Trebuie sa introduceti o denumire!")
                 Return False
             Case Validare.RaspunsUnicitate.Existenta
@@ -178,9 +176,7 @@ Partial Public Class WizAdaugModifResurse
                 'Unic doar pentru resursa curenta
                 Dim conditie As String = "Pret=" & utilDB.VirgulaInPunctDec(CDec(Optim.FormatareNumar(txtPretMan.Text))) & " AND Moneda='" & cboMonedaMan.Text.Replace("'", "''") & "' AND codManopera= " & _codResursa
                 Select Case Validare.isUnic(txtPretMan.Text, "PretManopera", conditie)
-                    ' An Exista answer leaves this inner Select without a Return, so the function
-                    ' returns the default False and sets no error text.
-                    Case Validare.RaspunsUnicitate.Exista
+                    Case Validare.RaspunsUnicitate.Gol
                     Case Validare.RaspunsUnicitate.Unic
                         ErrorProvider1.SetError(txtPretMan, "")
                         Return True

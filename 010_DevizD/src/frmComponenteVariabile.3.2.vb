@@ -93,8 +93,8 @@ Partial Public Class frmComponenteVariabile
         Dim strColName As String = dgvPretCarburant.Columns(e.ColumnIndex).Name
         Select Case strColName
             Case dgcolPretCarburant.Name
-                ' Unlike the ITPC columns, the fuel price also rejects the NumarPozitiv and
-                ' NumarZero results. CancelEdit puts back the previous value.
+                ' Unlike the ITPC columns, the fuel price also rejects a number below or equal to
+                ' zero. CancelEdit puts back the previous value.
                 Select Case GarneTo.Utilitare.Validare.isDecimal(e.FormattedValue.ToString)
                     Case GarneTo.Utilitare.Validare.RaspunsNumeric.Ok
                     Case GarneTo.Utilitare.Validare.RaspunsNumeric.Zecimala

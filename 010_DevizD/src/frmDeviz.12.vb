@@ -38,8 +38,8 @@ Partial Public Class frmDeviz
         dgvCD_col_OreManopera.Visible = tsmi_Vizibilitate_OreManoperaTotal.Checked
 
         Dim lPentruDeviz As Boolean = _tipEditor = enum_TipEditor.EDITOR_DEVIZ
-        ' lPentruDecont is true for EDITOR_Baza_de_date and for no other mode. Every "lPentruDeviz
-        ' Or lPentruDecont" test below means deviz or Baza_de_date.
+        ' lPentruDecont is true in the pre-measurement editor (EDITOR_Baza_de_date). Every
+        ' "lPentruDeviz Or lPentruDecont" test below means deviz or pre-measurement.
         Dim lPentruDecont As Boolean = _tipEditor = enum_TipEditor.EDITOR_Baza_de_date
         Dim lPentruActualizare As Boolean = _tipEditor = enum_TipEditor.EDITOR_Actualizare_Deviz
 

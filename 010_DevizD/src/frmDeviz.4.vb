@@ -65,7 +65,7 @@ Partial Public Class frmDeviz
             Select Case tip
                 Case enum_TipEditor.Antemasuratoare
                     Return "\Totaluri Antemasuratoare"
-                Case enum_TipEditor.Ofertare
+                Case enum_TipEditor.Ofertare, enum_TipEditor.Deviz
                     Return "\Totaluri Ofertare"
                 Case enum_TipEditor.Decontare
                     Return "\Totaluri Decontare"

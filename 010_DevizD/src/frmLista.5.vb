@@ -159,7 +159,7 @@ Partial Public Class frmLista
 		Dim sCoduriDeviz As String = ""
 		Dim sCoduriNoduriSelectata As String
 		Select Case _tipLista
-			Case enum_TipEditor.Deviz
+			Case enum_TipEditor.Deviz, enum_TipEditor.BazaDePret
 				Return _codStructuraSursa.ToString
 			Case enum_TipEditor.Centralizator
 				sCoduriNoduriSelectata = getCoduriSubNoduri(trvDevize.SelectedDataSourceNode)
@@ -266,7 +266,7 @@ Partial Public Class frmLista
 				' _codParinteTop becomes the source node's grandparent in one round trip.
 				_codTop = CLng(utilDB.executeScalar(strInterogare))
 				strInterogare = "SELECT codParinte FROM Structura WHERE codStructura=(" & strInterogare & ")"
-			Case enum_TipEditor.Deviz
+			Case enum_TipEditor.Deviz, enum_TipEditor.BazaDePret
 				Return ""
 			Case Else
 		End Select

@@ -423,8 +423,8 @@ Partial Public Class frmRetetaArticol
                         rowExistaInVar = True
                     Next
 
-                    ' A resource missing from the editor is added only if its quantity is an
-                    ' integer. DBNull turns into an empty string here, so null quantities are
+                    ' A resource missing from the editor is added only if its quantity is a
+                    ' number. DBNull turns into an empty string here, so null quantities are
                     ' never added.
                     If Not rowExistaInVar AndAlso Validare.isDecimal(valoareCant.ToString) = Validare.RaspunsNumeric.DaIntreg Then
                         adaugareInReteta(CDec(valoareCant), CLng(dr("codResursa")), CLng(dr("Tip")))
