@@ -24,9 +24,9 @@ Public Class UtilInv_2011
         SimbolDenumireUM = 1
         SimbolUM = 2
         Simbol = 3
-        numeDeviz = 4
+        numeDeviz = SimbolDenumireUM
         Simbol_UM = SimbolUM
-        SimbolDenumire = 5
+        SimbolDenumire = SimbolDenumireUM
     End Enum
     ''' <summary>
     ''' Returns a SQL CASE that picks a colour name from Nivel. The argument is the table name or

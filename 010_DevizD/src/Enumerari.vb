@@ -248,11 +248,12 @@ Public Enum enum_NivelStructura As Long
     Echipamente = enum_NivelStructuri.ListaEchipamente
 End Enum
 
-''' <summary>Code offsets of the indicators tree's levels (frmIndicatoare.enum_IndexStructura).</summary>
+''' <summary>Code offsets of the indicators tree's levels (frmIndicatoare.enum_IndexStructura):
+''' nivel_Niv2 is the chapters' offset and nivel_Niv3 the compound norms' (frmIndicatoare.3.vb).</summary>
 Public Enum enum_MultiploNivelTree As Long
-    nivel_Niv0 = 1000000000000000L
-    nivel_Niv2 = 2 * nivel_Niv0
-    nivel_Niv3 = 3 * nivel_Niv0
+    nivel_Niv0 = frmIndicatoare.enum_IndexStructura.IndexCol
+    nivel_Niv2 = frmIndicatoare.enum_IndexStructura.IndexCap
+    nivel_Niv3 = frmIndicatoare.enum_IndexStructura.IndexNorme
 End Enum
 
 Public Enum enum_niveluriInvestitii As Long
