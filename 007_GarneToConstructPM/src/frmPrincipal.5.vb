@@ -408,18 +408,19 @@ Partial Public Class frmPrincipal
             report = New GenerareRapoarte(currentDS)
             rFormData = frmReportViewer.GetInstance
 
-            ' Dispatch is by control name, and there is no Case Else, so a renamed menu item
+            ' Dispatch is by control name (the main window's report items, forwarded by DevizD, keep
+            ' their names without cpm_), and there is no Case Else, so a renamed menu item
             ' silently produces no report.
             Select Case CType(sender, ToolStripMenuItem).Name
-                Case "cpm_tsmiListaMateriale", "cpm_tsmmiListaMateriale"
+                Case "cpm_tsmiListaMateriale", "cpm_tsmmiListaMateriale", "tsmiListaMateriale"
                     rFormData.addReport(demo, report.GenerareRaportListaResurse(TipResursa.Material, CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport), "Lista materiale   Filtru: " + CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport, -1, "")
-                Case "cpm_tsmiListaManopera", "cpm_tsmmiListaManopera"
+                Case "cpm_tsmiListaManopera", "cpm_tsmmiListaManopera", "tsmiListaManopera"
                     rFormData.addReport(demo, report.GenerareRaportListaResurse(TipResursa.Manopera, CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport), "Lista manopera   Filtru: " + CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport, -1, "")
-                Case "cpm_tsmiListaUtilaje", "cpm_tsmmiListaUtilaje"
+                Case "cpm_tsmiListaUtilaje", "cpm_tsmmiListaUtilaje", "tsmiListaUtilaje"
                     rFormData.addReport(demo, report.GenerareRaportListaResurse(TipResursa.Utilaj, CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport), "Lista utilaje   Filtru: " + CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport, -1, "")
-                Case "cpm_tsmiListaTransporturi", "cpm_tsmmiListaTransporturi"
+                Case "cpm_tsmiListaTransporturi", "cpm_tsmmiListaTransporturi", "tsmiListaTransporturi"
                     rFormData.addReport(demo, report.GenerareRaportListaResurse(TipResursa.Transport, CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport), "Lista transporturi   Filtru: " + CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport, -1, "")
-                Case "cpm_tsmiListaEchipamente", "cpm_tsmmiListaEchipamente"
+                Case "cpm_tsmiListaEchipamente", "cpm_tsmmiListaEchipamente", "tsmiListaEchipamente"
                     rFormData.addReport(demo, report.GenerareRaportListaResurse(TipResursa.Echipament, CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport), "Lista echipamente   Filtru: " + CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport, -1, "")
             End Select
         Else

@@ -198,14 +198,14 @@ Partial Public Class frmAtasareEchipamente
     ''' This unlocks the structure in _codStructura, which AfterSelect overwrites with the selected
     ''' node.
     ''' </summary>
-    Private Sub frmAtasareEchipamente_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmAtasareEchipamente_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Utilizatori.DeblocareDeviz(_codStructura.ToString)
 
         _listaInstante.Remove(Me)
     End Sub
 
 
-    Private Sub frmAtasareEchipamente_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmAtasareEchipamente_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' tsbSalvare.Enabled serves as the pending-changes flag.
         If tsbSalvare.Enabled Then
             If MessageBox.Show("Salvati modificarile?", "Salvare...", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
@@ -214,7 +214,7 @@ Partial Public Class frmAtasareEchipamente
         End If
     End Sub
 
-    Private Sub frmAtasareEchipamente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmAtasareEchipamente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
     End Sub
 #End Region

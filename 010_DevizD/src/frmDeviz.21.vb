@@ -304,7 +304,7 @@ Partial Public Class frmDeviz
 
 #Region "Functii diverse"
 
-    Private Sub frmDeviz_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmDeviz_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
         Dim projectDoc As frmWinDoc
         projectDoc = frmWinDoc.getUniqueInstance
         projectDoc.timMDIChildActivate.Enabled = True

@@ -526,7 +526,7 @@ Partial Public Class frmDeviz
         End If
     End Sub
 
-    Private Sub frmDeviz_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmDeviz_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 #Region "deblocare deviz"
 
         Dim codStructura As Long

@@ -19,7 +19,7 @@ Partial Public Class frmDeviz
     ''' Each editor type starts its own timer: supply notices share the estimate timer, and
     ''' settlements use the settlement timer.
     ''' </summary>
-    Private Sub frmDeviz_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmDeviz_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frmCronometru_timpIntermediar("Load: Inceput load")
 
         tstbModificPozitie_MouseLeave(sender, e)

@@ -14,7 +14,7 @@ Partial Public Class frmDeviz
     ''' paste option, helper windows, clipboard and instance list stay as they were. The list window
     ''' closed just below stays closed.
     ''' </summary>
-    Private Sub frmDeviz_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmDeviz_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim ob As frmLista_2012 = frmLista_2012.getInstanceIfExistsEditorDeviz(Me)
 
         If Not IsNothing(ob) Then

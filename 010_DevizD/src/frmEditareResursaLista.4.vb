@@ -387,7 +387,7 @@ safr:
         MySetup()
     End Sub
 
-    Private Sub frmEditareResursaLista_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmEditareResursaLista_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' These key names must match the ones read in the Load handler, or the settings are not
         ' restored.
         clsFormatareCheckBox.regKey_DevizD_Value(_lista.LocatieRegistriSetari & "\Caracteristici", "InaltimeFereastra") = Me.Height

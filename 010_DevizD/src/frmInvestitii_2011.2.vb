@@ -48,11 +48,7 @@ Partial Public Class frmInvestitii_2011
 
     End Sub
 
-    ''' <summary>
-    ''' This sub has no Handles clause, so it runs on FormClosing only if it is attached with
-    ''' AddHandler.
-    ''' </summary>
-    Private Sub frmInvestitii_2011_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmInvestitii_2011_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Handler_frmInvestitii_2011_FormClosing()
 
     End Sub

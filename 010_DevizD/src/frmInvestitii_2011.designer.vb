@@ -1811,6 +1811,7 @@ Partial Class frmInvestitii_2011
         '
         'tsmiConsulta
         '
+        Me.tsmiConsulta.DropDown = Me.cmsConsultaGrid
         Me.tsmiConsulta.Name = "tsmiConsulta"
         Me.tsmiConsulta.Text = "Consulta"
         '

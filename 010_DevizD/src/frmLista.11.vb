@@ -65,7 +65,7 @@ Partial Public Class frmLista
         atasarePretFurnizor()
     End Sub
 
-    Private Sub dgvListaPreturiMateriale_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub dgvListaPreturiMateriale_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvListaPreturiMateriale.CellContentClick
         Dim ColumnName = dgvListaPreturiMateriale.Columns(e.ColumnIndex).Name
         Select Case ColumnName
             Case dgvtbcMaterial_btnICPCAENDecontare.Name, dgvtbcMaterial_btnICPCAENOfertare.Name

@@ -336,7 +336,7 @@ Partial Public Class frmLista
         End If
     End Sub
 
-    Private Sub tsmiPreturiFavoriteFavoriteManopera_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiPreturiReferintaManopera.Click
+    Private Sub tsmiPreturiFavoriteFavoriteManopera_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiPreturiFavoriteManopera.Click
         If CType(sender, ToolStripMenuItem).Tag IsNot Nothing Then
             CallByName(Me, CType(CType(sender, ToolStripMenuItem).Tag, ToolStripMenuItem).Name & "_Click", CallType.Method, sender, e)
         End If

@@ -81,11 +81,11 @@ Partial Public Class frmLista
 
     End Sub
 
-    Private Sub tsmiPretulMeu_PeGrupaManopera_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiPretulMeu_PeGrupaManopera_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiPretulMeu_PeGrupaManopera.Click
         Me.PretulMeu_PeGrupaManopera()
     End Sub
 
-    Private Sub tsmiPretulMeu_PeToataManopera_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiPretulMeu_PeToataManopera_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiPretulMeu_PeToataManopera.Click
         Me.PretulMeu_PeToataManopera()
     End Sub
 

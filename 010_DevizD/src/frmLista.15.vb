@@ -36,7 +36,7 @@ Partial Public Class frmLista
 
 #Region "Manopera"
 
-    Private Sub dgvListaPreturiManopera_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvListaPreturiManopera_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvListaPreturiManopera.CellValueChanged
         If Not _dgvListaPreturiManopera_CellValueChanged_HandlerEnabled Then Exit Sub
         If e.ColumnIndex < 0 Or e.RowIndex < 0 Then Exit Sub
 

@@ -100,7 +100,7 @@ Partial Public Class frmLista
         pretMaximTransport()
     End Sub
 
-    Private Sub dgvListaPreturiManopera_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Private Sub dgvListaPreturiManopera_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles dgvListaPreturiManopera.CellValidating
 
     End Sub
 

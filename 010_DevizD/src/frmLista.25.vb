@@ -27,7 +27,7 @@ Partial Public Class frmLista
 
 #Region "Butoane top stripe"
 
-    Private Sub tsbtnComparativBP_Click(sender As Object, e As EventArgs)
+    Private Sub tsbtnComparativBP_Click(sender As Object, e As EventArgs) Handles tsbtnComparativBP.Click
         ' Any level other than 1001 gets a warning instead of a comparison.
         If trvDevize.SelectedDataSourceNode.DataSource.Nivel <> 1001 Then
             Dezactivare_AlwaysOnTop_Caracteristici()
@@ -119,7 +119,7 @@ Partial Public Class frmLista
         End If
     End Function
 
-    Private Sub tsbtnAfisare_Click(sender As Object, e As EventArgs)
+    Private Sub tsbtnAfisare_Click(sender As Object, e As EventArgs) Handles tsbtnAfisare.Click
         ' Tree and splitter are shown or hidden together with the button state.
         tsbtnAfisare.Checked = Not tsbtnAfisare.Checked
         trvDevize.Visible = tsbtnAfisare.Checked
@@ -278,11 +278,11 @@ Partial Public Class frmLista
         If Not bifat Then tsmiPretActualReferintaUtilaj.Checked = True
     End Sub
 
-    Private Sub tsbtnIesire_Click(sender As Object, e As EventArgs)
+    Private Sub tsbtnIesire_Click(sender As Object, e As EventArgs) Handles tsbtnIesire.Click
         Me.Close()
     End Sub
 
-    Private Sub trvDevize_AfterSelect(sender As Object, e As TreeViewEventArgs)
+    Private Sub trvDevize_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles trvDevize.AfterSelect
 
         frmWinDocBase.frmCronometru_startCronometrare()
 
@@ -421,7 +421,7 @@ Partial Public Class frmLista
         End If
     End Sub
 
-    Private Sub tcListaResurse_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub tcListaResurse_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tcListaResurse.SelectedIndexChanged
         frmWinDocBase.frmCronometru_startCronometrare()
 
         ' In Decontare_Live_Form the list is filled even with no tree node selected; elsewhere

@@ -24,10 +24,10 @@ Partial Public Class frmLista
     End Sub
 
     ' manopera
-    Private Sub dgvListaPreturiManopera_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dgvListaPreturiManopera_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvListaPreturiManopera.KeyUp
         populeazaCaracteristici(False, frmEditareResursaLista.tabDeschidereExtern._neschimbat)
     End Sub
-    Private Sub dgvListaPreturiManopera_RowHeaderMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub dgvListaPreturiManopera_RowHeaderMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvListaPreturiManopera.RowHeaderMouseDoubleClick
         populeazaCaracteristici(True, frmEditareResursaLista.tabDeschidereExtern._neschimbat)
     End Sub
     Private Sub tsmiCaracteristiciManopera_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiCaracteristiciManopera.Click
@@ -378,7 +378,7 @@ Partial Public Class frmLista
         UniformizarePreturi()
     End Sub
 
-    Private Sub tsbtnSalvare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbtnSalvare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnSalvare.Click
         ' The save runs on the background worker and is skipped when the list is read-only.
         salvareModificariDacaNuReadOnly(False, bgwSalvare)
     End Sub
@@ -407,7 +407,7 @@ Partial Public Class frmLista
         cel.Value = Not getBoolValue(cel.Value)
     End Sub
 
-    Private Sub dgvListaPreturiMateriale_CellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub dgvListaPreturiMateriale_CellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvListaPreturiMateriale.CellMouseDown
         If e.RowIndex = -1 Or e.ColumnIndex = -1 Then Exit Sub
         Dim dgv As DataGridView = CType(sender, DataGridView)
         Dim cel As DataGridViewCell = dgv.Rows(e.RowIndex).Cells(e.ColumnIndex)

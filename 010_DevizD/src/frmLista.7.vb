@@ -335,7 +335,7 @@ Partial Public Class frmLista
         Next
     End Sub
 
-    Private Sub dgvListaPreturiMateriale_RowPrePaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPrePaintEventArgs)
+    Private Sub dgvListaPreturiMateriale_RowPrePaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPrePaintEventArgs) Handles dgvListaPreturiMateriale.RowPrePaint
         Me.deseneazaLinie(sender, e.RowIndex, enum_TipResursaSelectat.Material)
     End Sub
 

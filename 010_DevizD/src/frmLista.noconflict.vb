@@ -346,7 +346,7 @@ Partial Public Class frmLista
 
 #Region " Aliase utilizate editare resursa "
 
-    Private Sub dgvListaPreturiMateriale_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvListaPreturiMateriale_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvListaPreturiMateriale.CellContentDoubleClick
         ' The supplier narrowing below applies only to a double-click on the alternative-name
         ' column while the editing window is open. Every other case falls to pretulMeu.
         If Me.dgvListaPreturiMateriale.Columns(e.ColumnIndex).Name = dgvtbcMaterial_DenumireAlternativa.Name AndAlso _
@@ -459,7 +459,7 @@ Partial Public Class frmLista
         Next nrRow
     End Sub
 
-    Private Sub dgvListaPreturiManopera_RowPrePaint(sender As Object, e As DataGridViewRowPrePaintEventArgs)
+    Private Sub dgvListaPreturiManopera_RowPrePaint(sender As Object, e As DataGridViewRowPrePaintEventArgs) Handles dgvListaPreturiManopera.RowPrePaint
         deseneazaLinie(sender, e.RowIndex, enum_TipResursaSelectat.manopera) ' pas obligatoriu for pentru existenta articolelor sterse180405
     End Sub
 #End Region

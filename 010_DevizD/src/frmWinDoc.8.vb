@@ -185,6 +185,39 @@ Partial Public Class frmWinDoc
     Private Sub cpm_DespreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cpm_DespreToolStripMenuItem.Click
         If Not princ Is Nothing Then princ.DespreToolStripMenuItem_Click(sender, e)
     End Sub
+    Private Sub tsmiListaActivitati_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiListaActivitati.Click
+        If Not princ Is Nothing Then princ.tsmiActivitatiBaza_Click(sender, e)
+    End Sub
+    Private Sub tsmiListaMateriale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiListaMateriale.Click
+        If Not princ Is Nothing Then princ.tsmiListaMateriale_Click(sender, e)
+    End Sub
+    Private Sub tsmiListaManopera_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiListaManopera.Click
+        If Not princ Is Nothing Then princ.tsmiListaMateriale_Click(sender, e)
+    End Sub
+    Private Sub tsmiListaUtilaje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiListaUtilaje.Click
+        If Not princ Is Nothing Then princ.tsmiListaMateriale_Click(sender, e)
+    End Sub
+    Private Sub tsmiListaTransporturi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiListaTransporturi.Click
+        If Not princ Is Nothing Then princ.tsmiListaMateriale_Click(sender, e)
+    End Sub
+    Private Sub tsmiListaEchipamente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiListaEchipamente.Click
+        If Not princ Is Nothing Then princ.tsmiListaMateriale_Click(sender, e)
+    End Sub
+    Private Sub tsmiFluxuri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFluxuri.Click
+        If Not princ Is Nothing Then princ.tsmiFluxuri_Click(sender, e)
+    End Sub
+    Private Sub tsmiBuget_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiBuget.Click
+        If Not princ Is Nothing Then princ.tsmiBuget_Click(sender, e)
+    End Sub
+    Private Sub tsmiBugetComparativ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiBugetComparativ.Click
+        If Not princ Is Nothing Then princ.tsmiBugetComparativ_Click(sender, e)
+    End Sub
+    Private Sub tsmiActitivatiDepasitBuget_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiActitivatiDepasitBuget.Click
+        If Not princ Is Nothing Then princ.tsmiActitivatiDepasitBuget_Click(sender, e)
+    End Sub
+    Private Sub tsmiResurseDepasitBuget_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiResurseDepasitBuget.Click
+        If Not princ Is Nothing Then princ.tsmiResurseDepasitBuget_Click(sender, e)
+    End Sub
 #End Region
 
 #Region "Comenzi Grila Activitati"

@@ -139,7 +139,7 @@ Partial Public Class frmWizardOferte
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub cboCAEN_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboCAEN_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCAEN.SelectionChangeCommitted
         ' The CPSA filter is applied before cboCPSA is read, so _codCPSA comes from the list
         ' already narrowed to the new CAEN.
         _tblCPSA.DefaultView.RowFilter = "codCAEN=" & CInt(cboCAEN.SelectedValue.ToString)
@@ -151,7 +151,7 @@ Partial Public Class frmWizardOferte
 
 #Region "furnizori"
 
-    Private Sub btnDetalii_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDetalii_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDetalii.Click
         ' With no supplier selected, the partner wizard opens in add mode with code 0. Otherwise
         ' it shows the selected supplier. The list is reloaded only on OK.
         If lstFurnizori.SelectedIndex = -1 Then
@@ -167,19 +167,19 @@ Partial Public Class frmWizardOferte
 
 #Region "navigare"
 
-    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         urmatoareaPagina()
     End Sub
 
-    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
         paginaAnterioara()
     End Sub
 
-    Private Sub rbtFurnExistent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbtFurnExistent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtFurnExistent.CheckedChanged
         lstFurnizori.Visible = rbtFurnExistent.Checked
     End Sub
 
-    Private Sub btnFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFinish.Click
         ' In "conexiuni" mode each link is written as soon as it is made, so Finish only closes
         ' the form.
         If _operatie <> "conexiuni" Then
@@ -189,7 +189,7 @@ Partial Public Class frmWizardOferte
         End If
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
@@ -200,11 +200,11 @@ Partial Public Class frmWizardOferte
         If Not IsNothing(lstFurnizori.SelectedValue) Then _codPartener = CLng(lstFurnizori.SelectedValue.ToString)
     End Sub
 
-    Private Sub cboCPSA_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboCPSA_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCPSA.SelectionChangeCommitted
         _codCPSA = CInt(cboCPSA.SelectedValue.ToString)
     End Sub
 
-    Private Sub txtDenMat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDenMat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDenMat.TextChanged
         Label10.Text = txtDenMat.Text
     End Sub
 
@@ -225,7 +225,7 @@ Partial Public Class frmWizardOferte
         End If
     End Sub
 
-    Private Sub btnUmNoua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUmNoua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUmNoua.Click
         Dim form As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.UM, False)
         ' Units are reloaded whatever the dialog returns, so units added there show up here.
         form.ShowDialog()
