@@ -47,6 +47,9 @@ Partial Public Class frmEditareResursaLista
         _tblFraht = New dsConsultaPret.FrahtDataTable
         AddHandler Me.Load, AddressOf frmEditareResursaLista_Load
         AddHandler Me.Activated, AddressOf frmEditareResursaLista_Activated
+        ' After InitializeComponent, whose Text assignments would reach them before _lista is set.
+        AddHandler txtConsumCarburant.TextChanged, AddressOf txtConsumCarburant_TextChanged
+        AddHandler txtCapacitateAuto.TextChanged, AddressOf txtCapacitateAuto_TextChanged
     End Sub
 
     ''' <summary>

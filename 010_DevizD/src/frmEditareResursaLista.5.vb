@@ -454,7 +454,7 @@ Partial Public Class frmEditareResursaLista
 
 #Region " TextChanged "
 
-    Private Sub txtConsumCarburant_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConsumCarburant.TextChanged
+    Private Sub txtConsumCarburant_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ' While _initializareDateTab is set, the fields are being filled by code and Apply stays
         ' disabled.
         If Not _initializareDateTab Then btnApply.Enabled = True
@@ -471,7 +471,7 @@ Partial Public Class frmEditareResursaLista
     ''' <summary>
     ''' The vehicle capacity only feeds the transport calculation.
     ''' </summary>
-    Private Sub txtCapacitateAuto_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCapacitateAuto.TextChanged
+    Private Sub txtCapacitateAuto_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If Not _initializareDateTab Then btnApply.Enabled = True
         CType(sender, NumericTextBox).Valoare = Optim.getDecimalValue(CType(sender, NumericTextBox).Text)
         calculValoareTRAcalculat()

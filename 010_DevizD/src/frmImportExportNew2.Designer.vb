@@ -29,6 +29,13 @@ Partial Class frmImportExportNew2
         Me.rbImportWinDev = New System.Windows.Forms.RadioButton()
         Me.rbImportSituatiiPlataWinDev = New System.Windows.Forms.RadioButton()
         Me.rbImportInvestitii = New System.Windows.Forms.RadioButton()
+        Me.rbExportInvestitii = New System.Windows.Forms.RadioButton()
+        Me.rbExportCPM = New System.Windows.Forms.RadioButton()
+        Me.rbExportDecontCPM = New System.Windows.Forms.RadioButton()
+        Me.rbExportPrimavera = New System.Windows.Forms.RadioButton()
+        Me.rbExportMSPM = New System.Windows.Forms.RadioButton()
+        Me.lblStructura = New System.Windows.Forms.Label()
+        Me.trvStructura = New GarneTo.DataSourceComponents.Investitii_DataSourceTreeview()
         Me.lblFisier = New System.Windows.Forms.Label()
         Me.tbFisier = New System.Windows.Forms.TextBox()
         Me.btnFisier = New System.Windows.Forms.Button()
@@ -42,7 +49,10 @@ Partial Class frmImportExportNew2
         Me.btnNext = New System.Windows.Forms.Button()
         Me.btnCancel = New System.Windows.Forms.Button()
         Me.ofdFisier = New System.Windows.Forms.OpenFileDialog()
+        Me.sfdFisier = New System.Windows.Forms.SaveFileDialog()
+        Me.fbdFolder = New System.Windows.Forms.FolderBrowserDialog()
         Me.bgwImport = New System.ComponentModel.BackgroundWorker()
+        Me.bgwExport = New System.ComponentModel.BackgroundWorker()
         Me.pnlOperatie.SuspendLayout()
         Me.pnlImport.SuspendLayout()
         Me.pnlImportator.SuspendLayout()
@@ -53,6 +63,13 @@ Partial Class frmImportExportNew2
         Me.pnlOperatie.Controls.Add(Me.btnFisier)
         Me.pnlOperatie.Controls.Add(Me.tbFisier)
         Me.pnlOperatie.Controls.Add(Me.lblFisier)
+        Me.pnlOperatie.Controls.Add(Me.trvStructura)
+        Me.pnlOperatie.Controls.Add(Me.lblStructura)
+        Me.pnlOperatie.Controls.Add(Me.rbExportMSPM)
+        Me.pnlOperatie.Controls.Add(Me.rbExportPrimavera)
+        Me.pnlOperatie.Controls.Add(Me.rbExportDecontCPM)
+        Me.pnlOperatie.Controls.Add(Me.rbExportCPM)
+        Me.pnlOperatie.Controls.Add(Me.rbExportInvestitii)
         Me.pnlOperatie.Controls.Add(Me.rbImportInvestitii)
         Me.pnlOperatie.Controls.Add(Me.rbImportSituatiiPlataWinDev)
         Me.pnlOperatie.Controls.Add(Me.rbImportWinDev)
@@ -61,7 +78,7 @@ Partial Class frmImportExportNew2
         Me.pnlOperatie.Controls.Add(Me.lblOperatie)
         Me.pnlOperatie.Location = New System.Drawing.Point(0, 0)
         Me.pnlOperatie.Name = "pnlOperatie"
-        Me.pnlOperatie.Size = New System.Drawing.Size(484, 320)
+        Me.pnlOperatie.Size = New System.Drawing.Size(784, 320)
         Me.pnlOperatie.TabIndex = 0
         '
         'lblOperatie
@@ -128,28 +145,100 @@ Partial Class frmImportExportNew2
         Me.rbImportInvestitii.Text = "Import investitii din arhiva (*.isam)"
         Me.rbImportInvestitii.UseVisualStyleBackColor = True
         '
+        'rbExportInvestitii
+        '
+        Me.rbExportInvestitii.AutoSize = True
+        Me.rbExportInvestitii.Name = "rbExportInvestitii"
+        Me.rbExportInvestitii.Location = New System.Drawing.Point(12, 151)
+        Me.rbExportInvestitii.Size = New System.Drawing.Size(250, 17)
+        Me.rbExportInvestitii.TabIndex = 6
+        Me.rbExportInvestitii.TabStop = True
+        Me.rbExportInvestitii.Text = "Export investitie in arhiva (*.isam)"
+        Me.rbExportInvestitii.UseVisualStyleBackColor = True
+        '
+        'rbExportCPM
+        '
+        Me.rbExportCPM.AutoSize = True
+        Me.rbExportCPM.Name = "rbExportCPM"
+        Me.rbExportCPM.Location = New System.Drawing.Point(12, 174)
+        Me.rbExportCPM.Size = New System.Drawing.Size(250, 17)
+        Me.rbExportCPM.TabIndex = 7
+        Me.rbExportCPM.TabStop = True
+        Me.rbExportCPM.Text = "Export catre CPM (*.mdb)"
+        Me.rbExportCPM.UseVisualStyleBackColor = True
+        '
+        'rbExportDecontCPM
+        '
+        Me.rbExportDecontCPM.AutoSize = True
+        Me.rbExportDecontCPM.Name = "rbExportDecontCPM"
+        Me.rbExportDecontCPM.Location = New System.Drawing.Point(12, 197)
+        Me.rbExportDecontCPM.Size = New System.Drawing.Size(250, 17)
+        Me.rbExportDecontCPM.TabIndex = 8
+        Me.rbExportDecontCPM.TabStop = True
+        Me.rbExportDecontCPM.Text = "Export deconturi catre CPM"
+        Me.rbExportDecontCPM.UseVisualStyleBackColor = True
+        '
+        'rbExportPrimavera
+        '
+        Me.rbExportPrimavera.AutoSize = True
+        Me.rbExportPrimavera.Name = "rbExportPrimavera"
+        Me.rbExportPrimavera.Location = New System.Drawing.Point(12, 220)
+        Me.rbExportPrimavera.Size = New System.Drawing.Size(250, 17)
+        Me.rbExportPrimavera.TabIndex = 9
+        Me.rbExportPrimavera.TabStop = True
+        Me.rbExportPrimavera.Text = "Export catre Primavera (*.dbf)"
+        Me.rbExportPrimavera.UseVisualStyleBackColor = True
+        '
+        'rbExportMSPM
+        '
+        Me.rbExportMSPM.AutoSize = True
+        Me.rbExportMSPM.Name = "rbExportMSPM"
+        Me.rbExportMSPM.Location = New System.Drawing.Point(12, 243)
+        Me.rbExportMSPM.Size = New System.Drawing.Size(250, 17)
+        Me.rbExportMSPM.TabIndex = 10
+        Me.rbExportMSPM.TabStop = True
+        Me.rbExportMSPM.Text = "Export catre MS Project (*.xls)"
+        Me.rbExportMSPM.UseVisualStyleBackColor = True
+        '
+        'lblStructura
+        '
+        Me.lblStructura.AutoSize = True
+        Me.lblStructura.Name = "lblStructura"
+        Me.lblStructura.Location = New System.Drawing.Point(490, 12)
+        Me.lblStructura.Size = New System.Drawing.Size(55, 13)
+        Me.lblStructura.TabIndex = 14
+        Me.lblStructura.Text = "Structura:"
+        '
+        'trvStructura
+        '
+        Me.trvStructura.HideSelection = False
+        Me.trvStructura.Location = New System.Drawing.Point(490, 36)
+        Me.trvStructura.Name = "trvStructura"
+        Me.trvStructura.Size = New System.Drawing.Size(282, 270)
+        Me.trvStructura.TabIndex = 15
+        '
         'lblFisier
         '
         Me.lblFisier.AutoSize = True
         Me.lblFisier.Name = "lblFisier"
-        Me.lblFisier.Location = New System.Drawing.Point(12, 165)
+        Me.lblFisier.Location = New System.Drawing.Point(12, 268)
         Me.lblFisier.Size = New System.Drawing.Size(37, 13)
-        Me.lblFisier.TabIndex = 6
+        Me.lblFisier.TabIndex = 11
         Me.lblFisier.Text = "Fisier:"
         '
         'tbFisier
         '
-        Me.tbFisier.Location = New System.Drawing.Point(12, 184)
+        Me.tbFisier.Location = New System.Drawing.Point(12, 287)
         Me.tbFisier.Name = "tbFisier"
         Me.tbFisier.Size = New System.Drawing.Size(420, 20)
-        Me.tbFisier.TabIndex = 7
+        Me.tbFisier.TabIndex = 12
         '
         'btnFisier
         '
-        Me.btnFisier.Location = New System.Drawing.Point(438, 182)
+        Me.btnFisier.Location = New System.Drawing.Point(438, 285)
         Me.btnFisier.Name = "btnFisier"
         Me.btnFisier.Size = New System.Drawing.Size(34, 23)
-        Me.btnFisier.TabIndex = 8
+        Me.btnFisier.TabIndex = 13
         Me.btnFisier.Text = "..."
         Me.btnFisier.UseVisualStyleBackColor = True
         '
@@ -162,7 +251,7 @@ Partial Class frmImportExportNew2
         Me.pnlImport.Controls.Add(Me.pnlImportator)
         Me.pnlImport.Location = New System.Drawing.Point(0, 0)
         Me.pnlImport.Name = "pnlImport"
-        Me.pnlImport.Size = New System.Drawing.Size(484, 320)
+        Me.pnlImport.Size = New System.Drawing.Size(784, 320)
         Me.pnlImport.TabIndex = 1
         Me.pnlImport.Visible = False
         '
@@ -170,7 +259,7 @@ Partial Class frmImportExportNew2
         '
         Me.pnlImportator.Location = New System.Drawing.Point(0, 0)
         Me.pnlImportator.Name = "pnlImportator"
-        Me.pnlImportator.Size = New System.Drawing.Size(484, 220)
+        Me.pnlImportator.Size = New System.Drawing.Size(784, 220)
         Me.pnlImportator.TabIndex = 0
         '
         'lblProgresAll
@@ -203,7 +292,7 @@ Partial Class frmImportExportNew2
         '
         'btnPrev
         '
-        Me.btnPrev.Location = New System.Drawing.Point(235, 330)
+        Me.btnPrev.Location = New System.Drawing.Point(535, 330)
         Me.btnPrev.Name = "btnPrev"
         Me.btnPrev.Size = New System.Drawing.Size(75, 23)
         Me.btnPrev.TabIndex = 2
@@ -212,7 +301,7 @@ Partial Class frmImportExportNew2
         '
         'btnNext
         '
-        Me.btnNext.Location = New System.Drawing.Point(316, 330)
+        Me.btnNext.Location = New System.Drawing.Point(616, 330)
         Me.btnNext.Name = "btnNext"
         Me.btnNext.Size = New System.Drawing.Size(75, 23)
         Me.btnNext.TabIndex = 3
@@ -221,7 +310,7 @@ Partial Class frmImportExportNew2
         '
         'btnCancel
         '
-        Me.btnCancel.Location = New System.Drawing.Point(397, 330)
+        Me.btnCancel.Location = New System.Drawing.Point(697, 330)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(75, 23)
         Me.btnCancel.TabIndex = 4
@@ -232,11 +321,15 @@ Partial Class frmImportExportNew2
         '
         Me.bgwImport.WorkerReportsProgress = True
         '
+        'bgwExport
+        '
+        Me.bgwExport.WorkerReportsProgress = True
+        '
         'frmImportExportNew2
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(484, 365)
+        Me.ClientSize = New System.Drawing.Size(784, 365)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnNext)
         Me.Controls.Add(Me.btnPrev)
@@ -264,6 +357,13 @@ Partial Class frmImportExportNew2
     Friend WithEvents rbImportWinDev As System.Windows.Forms.RadioButton
     Friend WithEvents rbImportSituatiiPlataWinDev As System.Windows.Forms.RadioButton
     Friend WithEvents rbImportInvestitii As System.Windows.Forms.RadioButton
+    Friend WithEvents rbExportInvestitii As System.Windows.Forms.RadioButton
+    Friend WithEvents rbExportCPM As System.Windows.Forms.RadioButton
+    Friend WithEvents rbExportDecontCPM As System.Windows.Forms.RadioButton
+    Friend WithEvents rbExportPrimavera As System.Windows.Forms.RadioButton
+    Friend WithEvents rbExportMSPM As System.Windows.Forms.RadioButton
+    Friend WithEvents lblStructura As System.Windows.Forms.Label
+    Friend WithEvents trvStructura As GarneTo.DataSourceComponents.Investitii_DataSourceTreeview
     Friend WithEvents lblFisier As System.Windows.Forms.Label
     Friend WithEvents tbFisier As System.Windows.Forms.TextBox
     Friend WithEvents btnFisier As System.Windows.Forms.Button
@@ -277,5 +377,8 @@ Partial Class frmImportExportNew2
     Friend WithEvents btnNext As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents ofdFisier As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents sfdFisier As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents fbdFolder As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents bgwImport As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwExport As System.ComponentModel.BackgroundWorker
 End Class

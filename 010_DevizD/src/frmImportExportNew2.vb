@@ -3,9 +3,10 @@ Imports System.Data.SqlClient
 Imports GarneTo.Utilitare
 
 ''' <summary>
-''' The import/export wizard: the first page chooses the operation and its file, the second shows
-''' the importer that reads the file (DocLib or WinDev estimates and payment situations) with the
-''' estimates to import, and the import reports its progress on the wizard's bars. It also holds
+''' The import/export wizard: the first page chooses the operation, its file and, in the tree of
+''' the window's structures, the structure to export or to import under; the second shows the
+''' importer that reads the file (DocLib or WinDev estimates and payment situations) with the
+''' estimates to import, and the import or export reports its progress on the wizard's bars. It also holds
 ''' the investment archive (.isam: the structure's tables as a DataSet, through Arhivare), and the
 ''' Excel importers and exporters that the other windows call (nested classes).
 ''' </summary>
@@ -18,6 +19,10 @@ Public Class frmImportExportNew2
         ImportWinDev = 4
         ImportSituatiiPlataWinDev = 5
         ExportInvestitii = 6
+        ExportCPM = 7
+        ExportDecontCPM = 8
+        ExportPrimavera = 9
+        ExportMSPM = 10
     End Enum
 
     ''' <summary>The archives of investments are kept with this password (hidden, as elsewhere).</summary>
@@ -26,6 +31,7 @@ Public Class frmImportExportNew2
     Private _tipImpExp As tipuriImpExp = tipuriImpExp.ImportDoclib
     Private _tipFereastra As enum_TipFereastraInvestitii = enum_TipFereastraInvestitii.Oferte
     Private _codStructura As Long = -1
+    Private _nivelStructura As Long
     Private _exportAM As Boolean
     Private _dsImport As DataSet
     Private _cmm As SqlCommand
@@ -81,6 +87,11 @@ Public Class frmImportExportNew2
             Case tipuriImpExp.ImportWinDev : rbImportWinDev.Checked = True
             Case tipuriImpExp.ImportSituatiiPlataWinDev : rbImportSituatiiPlataWinDev.Checked = True
             Case tipuriImpExp.ImportInvestitii : rbImportInvestitii.Checked = True
+            Case tipuriImpExp.ExportInvestitii : rbExportInvestitii.Checked = True
+            Case tipuriImpExp.ExportCPM : rbExportCPM.Checked = True
+            Case tipuriImpExp.ExportDecontCPM : rbExportDecontCPM.Checked = True
+            Case tipuriImpExp.ExportPrimavera : rbExportPrimavera.Checked = True
+            Case tipuriImpExp.ExportMSPM : rbExportMSPM.Checked = True
         End Select
     End Sub
 
@@ -89,25 +100,64 @@ Public Class frmImportExportNew2
         If rbImportWinDev.Checked Then Return tipuriImpExp.ImportWinDev
         If rbImportSituatiiPlataWinDev.Checked Then Return tipuriImpExp.ImportSituatiiPlataWinDev
         If rbImportInvestitii.Checked Then Return tipuriImpExp.ImportInvestitii
+        If rbExportInvestitii.Checked Then Return tipuriImpExp.ExportInvestitii
+        If rbExportCPM.Checked Then Return tipuriImpExp.ExportCPM
+        If rbExportDecontCPM.Checked Then Return tipuriImpExp.ExportDecontCPM
+        If rbExportPrimavera.Checked Then Return tipuriImpExp.ExportPrimavera
+        If rbExportMSPM.Checked Then Return tipuriImpExp.ExportMSPM
         Return tipuriImpExp.ImportDoclib
     End Function
+
+    Private Shared Function esteExport(ByVal tip As tipuriImpExp) As Boolean
+        Return tip >= tipuriImpExp.ExportInvestitii
+    End Function
+
+    ''' <summary>
+    ''' The tree of the window's structures, loaded as the investment window loads its own; the
+    ''' structure the caller gave is selected.
+    ''' </summary>
+    Private Sub frmImportExportNew2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Dim sql As String = "SELECT * FROM (" & UtilInv_2011.getSQLSFillInvestitiiTree_2011(True, _tipFereastra, True, False, "", True, True, True, True) & _
+                            ") AS X WHERE X.Nivel <> " & 1009L & " AND X.Nivel <> " & 1002L
+        Dim dtTree As New DSDate.TreeViewSourceDataTable
+        Dim da As New SqlDataAdapter(sql, utilDB.dataBaseConnectionString)
+        da.Fill(dtTree)
+        trvStructura.DataSource = dtTree
+        If dtTree.FindBycodNod(_codStructura) IsNot Nothing Then trvStructura.selectNod(_codStructura, True)
+    End Sub
 
     Private Sub arataPagina(ByVal pagina As Integer)
         _pagina = pagina
         pnlOperatie.Visible = (pagina = 0)
         pnlImport.Visible = (pagina = 1)
         btnPrev.Enabled = (pagina > 0)
-        btnNext.Text = CStr(IIf(pagina = 0, "Inainte >", "Import"))
+        btnNext.Text = CStr(IIf(pagina = 0, "Inainte >", IIf(esteExport(_tipImpExp), "Export", "Import")))
     End Sub
 
     Private Sub btnFisier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFisier.Click
         Select Case operatiaAleasa()
             Case tipuriImpExp.ImportInvestitii
                 ofdFisier.Filter = "Arhive investitii (*.isam)|*.isam|Toate fisierele (*.*)|*.*"
+            Case tipuriImpExp.ExportInvestitii
+                sfdFisier.Filter = "Arhive investitii (*.isam)|*.isam"
+            Case tipuriImpExp.ExportCPM
+                sfdFisier.Filter = "Baze de date CPM (*.mdb)|*.mdb"
+            Case tipuriImpExp.ExportDecontCPM
+                sfdFisier.Filter = "Deconturi CPM (*.xml)|*.xml"
+            Case tipuriImpExp.ExportMSPM
+                sfdFisier.Filter = "Fisiere Excel (*.xls)|*.xls"
+            Case tipuriImpExp.ExportPrimavera
+                ' Primavera's six tables are written into a folder.
+                If fbdFolder.ShowDialog = DialogResult.OK Then tbFisier.Text = fbdFolder.SelectedPath
+                Return
             Case Else
                 ofdFisier.Filter = "Toate fisierele (*.*)|*.*"
         End Select
-        If ofdFisier.ShowDialog = DialogResult.OK Then tbFisier.Text = ofdFisier.FileName
+        If esteExport(operatiaAleasa()) Then
+            If sfdFisier.ShowDialog = DialogResult.OK Then tbFisier.Text = sfdFisier.FileName
+        ElseIf ofdFisier.ShowDialog = DialogResult.OK Then
+            tbFisier.Text = ofdFisier.FileName
+        End If
     End Sub
 
     Private Sub btnPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
@@ -117,12 +167,29 @@ Public Class frmImportExportNew2
 
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         If _pagina = 0 Then
-            If Not IO.File.Exists(tbFisier.Text) Then
-                MessageBox.Show("Alegeti fisierul de importat!", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            _tipImpExp = operatiaAleasa()
+            If trvStructura.SelectedDataSourceNode IsNot Nothing Then
+                _codStructura = trvStructura.SelectedDataSourceNode.codNod
+                _nivelStructura = trvStructura.SelectedDataSourceNode.DataSource.Nivel
+            End If
+            If _codStructura = -1 Then
+                MessageBox.Show("Alegeti structura!", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return
             End If
-            _tipImpExp = operatiaAleasa()
-            deschideImportatorul()
+            If esteExport(_tipImpExp) Then
+                If tbFisier.Text.Trim = "" Then
+                    MessageBox.Show("Alegeti fisierul in care se exporta!", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Return
+                End If
+                inchideImportatorul()
+                lblProgresAll.Text = "Export '" & trvStructura.SelectedDataSourceNode.Text & "' in " & tbFisier.Text
+            Else
+                If Not IO.File.Exists(tbFisier.Text) Then
+                    MessageBox.Show("Alegeti fisierul de importat!", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Return
+                End If
+                deschideImportatorul()
+            End If
             arataPagina(1)
         Else
             Me.Enabled = False
@@ -137,6 +204,8 @@ Public Class frmImportExportNew2
                     _frmImportWinDev.ImportaDevizeSelectate(Me)
                 Case tipuriImpExp.ImportInvestitii
                     bgwImport.RunWorkerAsync()
+                Case Else
+                    bgwExport.RunWorkerAsync(tbFisier.Text)
             End Select
         End If
     End Sub
@@ -160,9 +229,11 @@ Public Class frmImportExportNew2
                 frm = _frmImportDocLib
             Case tipuriImpExp.ImportWinDev
                 _frmImportWinDev = New frmImportWinDev(_codStructura, frmImportWinDev.tipImportWinDev.oferte)
+                _frmImportWinDev.citesteFisierOferte(tbFisier.Text)
                 frm = _frmImportWinDev
             Case tipuriImpExp.ImportSituatiiPlataWinDev
                 _frmImportWinDev = New frmImportWinDev(_codStructura, frmImportWinDev.tipImportWinDev.situatiiplata)
+                _frmImportWinDev.citesteFisierOferte(tbFisier.Text)
                 frm = _frmImportWinDev
             Case tipuriImpExp.ImportInvestitii
                 SetupImportInvestitii(tbFisier.Text, Nothing)
@@ -201,14 +272,58 @@ Public Class frmImportExportNew2
         End Try
     End Sub
 
-    Private Sub bgwImport_ProgressChanged(ByVal sender As Object, ByVal e As ProgressChangedEventArgs) Handles bgwImport.ProgressChanged
-        Dim stare As Class_Param_Progress = CType(e.UserState, Class_Param_Progress)
+    ''' <summary>
+    ''' The export chosen, for the structure chosen in the tree, into the file (or, for Primavera,
+    ''' the folder) given as argument. Each exporter reports its own errors.
+    ''' </summary>
+    Private Sub bgwExport_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgwExport.DoWork
+        Dim cale As String = CStr(e.Argument)
+        Select Case _tipImpExp
+            Case tipuriImpExp.ExportInvestitii
+                ExportStructuraISAM(bgwExport, _tipFereastra, cale, _codStructura.ToString, False)
+            Case tipuriImpExp.ExportCPM
+                ' 0 the file, 2 the structure, 3 its level, 4 its sub-structures (1 is not read).
+                ExportCPM.Export(bgwExport, New ArrayList From {cale, Nothing, _codStructura, _nivelStructura, coduriCopii()})
+            Case tipuriImpExp.ExportDecontCPM
+                ' 3 the level chooses the project's kind as for CPM, 4 the settlements, 5 the year.
+                Dim exp As New ExportDecontCPM(bgwExport, New ArrayList From {cale, Nothing, _codStructura, _nivelStructura, coduriDeconturi(), Today.Year})
+            Case tipuriImpExp.ExportPrimavera
+                Dim exp As New ExportPrimavera(bgwExport, _codStructura, cale)
+            Case tipuriImpExp.ExportMSPM
+                Dim exp As New ExportMSPM(bgwExport, ExportCPM.DateExport(bgwExport, _nivelStructura, _codStructura, coduriCopii()), CInt(_codStructura), CInt(_nivelStructura), cale)
+        End Select
+    End Sub
+
+    ''' <summary>The structures under the chosen one; the structure itself when it has none (the exporters need a list).</summary>
+    Private Function coduriCopii() As String
+        Dim copii As String = UtilInv.getCoduriSubStructuri(_codStructura.ToString)
+        If copii.Trim = "" Then Return _codStructura.ToString
+        Return copii
+    End Function
+
+    ''' <summary>The settlements under the chosen structure, from the tree (their nodes are 3e15 + codDecont).</summary>
+    Private Function coduriDeconturi() As String
+        Dim coduri As New List(Of String)
+        Dim noduri As New Stack(Of TreeNode)
+        noduri.Push(trvStructura.getNod(_codStructura))
+        While noduri.Count > 0
+            For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In noduri.Pop.Nodes
+                If nod.codNod >= 3000000000000000L AndAlso nod.codNod < 4000000000000000L Then coduri.Add((nod.codNod - 3000000000000000L).ToString)
+                noduri.Push(nod)
+            Next
+        End While
+        Return String.Join(", ", coduri.ToArray)
+    End Function
+
+    Private Sub bgwImport_ProgressChanged(ByVal sender As Object, ByVal e As ProgressChangedEventArgs) Handles bgwImport.ProgressChanged, bgwExport.ProgressChanged
+        Dim stare As Class_Param_Progress = TryCast(e.UserState, Class_Param_Progress)
+        If stare Is Nothing Then Return
         prbTransferAll.Maximum = stare.valMax
         prbTransferAll.Value = Math.Min(stare.valPas, stare.valMax)
         lblProgresAll.Text = stare.mesaj
     End Sub
 
-    Private Sub bgwImport_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bgwImport.RunWorkerCompleted
+    Private Sub bgwImport_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bgwImport.RunWorkerCompleted, bgwExport.RunWorkerCompleted
         Me.Enabled = True
         btnNext.Enabled = True
         btnPrev.Enabled = True
@@ -239,8 +354,11 @@ Public Class frmImportExportNew2
 
     ''' <summary>
     ''' Writes the archive's tables into the database, each row into the table of the same name,
-    ''' with the columns both have; a structure whose parent is not in the archive goes under
-    ''' setCodStructura. Structura goes first, so that the rest find their structures.
+    ''' with the columns both have. The archive's structures, estimates and settlements get new
+    ''' codes (clsGetCod, as the program's other imports), carried into every column that holds
+    ''' them, so an archive imports again beside its own rows; a structure whose parent is not in
+    ''' the archive goes under setCodStructura. Structura goes first, so that the rest find their
+    ''' structures.
     ''' </summary>
     Public Sub I00_ImportInvestitii(ByVal bgw As BackgroundWorker, ByVal e As DoWorkEventArgs, ByVal cnn As SqlConnection, ByVal tran As SqlTransaction, ByVal cuMesaje As Boolean)
         Dim tabele As New List(Of DataTable)
@@ -248,12 +366,12 @@ Public Class frmImportExportNew2
             If String.Compare(dt.TableName, "Structura", True) = 0 Then tabele.Insert(0, dt) Else tabele.Add(dt)
         Next
 
-        Dim coduriArhiva As New HashSet(Of Long)
-        If _dsImport.Tables.Contains("Structura") Then
-            For Each dr As DataRow In _dsImport.Tables("Structura").Rows
-                coduriArhiva.Add(CLng(dr("codStructura")))
-            Next
-        End If
+        Dim coduriNoi As New Dictionary(Of String, Dictionary(Of Long, Long))(StringComparer.OrdinalIgnoreCase)
+        coduriNoi("codStructura") = coduriNoiTabel("Structura", "codStructura", cnn, tran)
+        coduriNoi("codInvestitie") = coduriNoi("codStructura")
+        coduriNoi("codObiect") = coduriNoi("codStructura")
+        coduriNoi("codDeviz") = coduriNoiTabel("Deviz", "codDeviz", cnn, tran)
+        coduriNoi("codDecont") = coduriNoiTabel("Decont", "codDecont", cnn, tran)
 
         Dim cmd As New SqlCommand("", cnn, tran)
         cmd.CommandTimeout = cnn.ConnectionTimeout
@@ -284,9 +402,14 @@ Public Class frmImportExportNew2
                 cmd.Parameters.Clear()
                 For i As Integer = 0 To coloane.Count - 1
                     Dim valoare As Object = dr(coloane(i))
-                    If esteStructura AndAlso String.Compare(coloane(i), "codParinte", True) = 0 AndAlso _
-                       (IsDBNull(valoare) OrElse Not coduriArhiva.Contains(CLng(valoare))) Then
-                        valoare = _codStructura
+                    If esteStructura AndAlso String.Compare(coloane(i), "codParinte", True) = 0 Then
+                        If IsDBNull(valoare) OrElse Not coduriNoi("codStructura").ContainsKey(CLng(valoare)) Then
+                            valoare = _codStructura
+                        Else
+                            valoare = coduriNoi("codStructura")(CLng(valoare))
+                        End If
+                    ElseIf coduriNoi.ContainsKey(coloane(i)) AndAlso Not IsDBNull(valoare) AndAlso coduriNoi(coloane(i)).ContainsKey(CLng(valoare)) Then
+                        valoare = coduriNoi(coloane(i))(CLng(valoare))
                     End If
                     cmd.Parameters.AddWithValue("@p" & i, valoare)
                 Next
@@ -295,6 +418,19 @@ Public Class frmImportExportNew2
         Next
         If cuMesaje AndAlso bgw IsNot Nothing Then bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Realizat"))
     End Sub
+
+    ''' <summary>The archive's codes of a table's key, each with the new code it takes, from the highest in use.</summary>
+    Private Function coduriNoiTabel(ByVal tabel As String, ByVal coloana As String, ByVal cnn As SqlConnection, ByVal tran As SqlTransaction) As Dictionary(Of Long, Long)
+        Dim coduri As New Dictionary(Of Long, Long)
+        If Not _dsImport.Tables.Contains(tabel) OrElse _dsImport.Tables(tabel).Rows.Count = 0 Then Return coduri
+        Dim cod As Long = New clsGetCod(tabel, coloana, cnn, tran).getCod - 1
+        For Each dr As DataRow In _dsImport.Tables(tabel).Rows
+            If IsDBNull(dr(coloana)) OrElse coduri.ContainsKey(CLng(dr(coloana))) Then Continue For
+            cod += 1
+            coduri.Add(CLng(dr(coloana)), cod)
+        Next
+        Return coduri
+    End Function
 
     Private Shared Function coloaneTabel(ByVal numeTabel As String, ByVal cmd As SqlCommand) As List(Of String)
         Dim coloane As New List(Of String)

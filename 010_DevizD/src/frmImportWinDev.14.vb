@@ -427,7 +427,7 @@ Partial Public Class frmImportWinDev
     ''' The estimates the reader split the file into come over into this window's datasets, which
     ''' then go through this window's own header and offer processing.
     ''' </summary>
-    Private Sub citesteFisierOferte(ByVal caleFisier As String)
+    Friend Sub citesteFisierOferte(ByVal caleFisier As String)
         Dim cititor As frmImportDocLib = cititorDocLib()
         cititor.citesteFisierOferte(caleFisier)
         dsImportWD.Fisier.Clear()

@@ -10,7 +10,7 @@ Imports GarneTo.Utilitare
 Public Class FereastraPrincipalaTests
 
     ''' <summary>Runs the action while a timer confirms each modal message and keeps its text.</summary>
-    Private Shared Function mesajeInTimp(ByVal actiune As Action) As List(Of String)
+    Friend Shared Function mesajeInTimp(ByVal actiune As Action) As List(Of String)
         Dim mesaje As New List(Of String)
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
