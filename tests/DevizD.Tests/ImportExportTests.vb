@@ -9,11 +9,11 @@ Imports GarneTo.Utilitare
 ''' kind), driven as a user does: the operation, the file and, in its tree, the structure.
 ''' </summary>
 Public Class ImportExportTests
-    Implements IClassFixture(Of RapoarteFixture)
+    Implements IClassFixture(Of BazaDateActualizataFixture)
 
-    Private ReadOnly _db As RapoarteFixture
+    Private ReadOnly _db As BazaDateActualizataFixture
 
-    Public Sub New(ByVal db As RapoarteFixture)
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
         _db = db
     End Sub
 
@@ -49,28 +49,34 @@ Public Class ImportExportTests
 
     <Fact>
     Public Sub ArhivaInvestitiei_SeImportaSubAltaStructura_CuCoduriNoi()
-        ' The offers window's collection, and a folder of it to import under.
-        _db.Executa("UPDATE Structura SET TipColectie = 1")
-        ' Columns the upgrade steps add, which the tree reads.
-        _db.Executa("ALTER TABLE Structura ADD Finalizat bit NULL, InvestitieCalculata int NULL, codUtilizator int NULL")
-        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie) VALUES (20, 0, 1, 2, 'Dosar', 'F', 1)")
+        ' An investment of the offers window (object 9011, estimate 9012 with two articles) and a
+        ' folder of the same window to import under.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9010, 0, 100, 1, 'Scoala', 'INV', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9011, 9010, 101, 1, 'Corp A', 'OB1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9012, 9011, 1001, 1, 'Fundatii', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie) VALUES (9020, 0, 1, 2, 'Dosar', 'F', 1)")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (9100, 9012, 'Fundatii', 5, 'lei', '2024-03-01')")
+        For Each g As Integer In New Integer() {501, 502}
+            _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, DenumireAlternativa, UM, Tip) VALUES (9100, " & g & ", " & (g - 500) & ", 1, 'CA0" & g & "', 'Beton', 'Beton', 'mc', 'A')")
+            _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (9100, " & g & ", " & (g - 500) & ", " & (g - 500) & ", 10)")
+        Next
         Dim arhiva As String = Path.Combine(Path.GetTempPath(), "inv_" & Guid.NewGuid.ToString("N") & ".isam")
         Try
-            ruleaza("rbExportInvestitii", arhiva, 10)
+            ruleaza("rbExportInvestitii", arhiva, 9010)
             Assert.True(File.Exists(arhiva))
 
             ' Into the same database, which holds the archive's codes: the rows take new ones.
-            ruleaza("rbImportInvestitii", arhiva, 20)
-            Dim investitie As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte = 20 AND Denumire = 'Scoala'"))
-            Assert.NotEqual(10L, investitie)
+            ruleaza("rbImportInvestitii", arhiva, 9020)
+            Dim investitie As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte = 9020 AND Denumire = 'Scoala'"))
+            Assert.NotEqual(9010L, investitie)
             Dim obiect As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte = " & investitie))
             Dim structuraDeviz As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte = " & obiect & " AND Denumire = 'Fundatii'"))
             Dim deviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura = " & structuraDeviz))
-            Assert.NotEqual(100L, deviz)
+            Assert.NotEqual(9100L, deviz)
             Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM GrupResursa WHERE codDeviz = " & deviz)))
-            Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_GrupResursa_Resursa WHERE codDeviz = " & deviz)))
+            Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Deviz_GrupResursa WHERE codDeviz = " & deviz)))
             ' The original stays as it was.
-            Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM GrupResursa WHERE codDeviz = 100")))
+            Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM GrupResursa WHERE codDeviz = 9100")))
         Finally
             File.Delete(arhiva)
         End Try

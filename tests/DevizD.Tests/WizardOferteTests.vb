@@ -3,16 +3,16 @@ Imports System.Windows.Forms
 Imports DevizD
 
 ''' <summary>
-''' The offers wizard as the price consultation opens it (frmWizardOferte "addofertaconsultarepret"),
-''' on a database with one supplier, one CAEN/CPSA pair and one unit: Next and Back move between
-''' the supplier, the offer and the price pages, each checking the page it leaves.
+''' The offers wizard as the price consultation opens it (frmWizardOferte "addofertaconsultarepret")
+''' on the program's database: Next and Back move between the supplier, the offer and the price
+''' pages, each checking the page it leaves, and Finish saves the offer with its price.
 ''' </summary>
 Public Class WizardOferteTests
-    Implements IClassFixture(Of RapoarteFixture)
+    Implements IClassFixture(Of BazaDateActualizataFixture)
 
-    Private ReadOnly _db As RapoarteFixture
+    Private ReadOnly _db As BazaDateActualizataFixture
 
-    Public Sub New(ByVal db As RapoarteFixture)
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
         _db = db
     End Sub
 
@@ -21,12 +21,12 @@ Public Class WizardOferteTests
     End Function
 
     <Fact>
-    Public Sub InainteSiInapoi_TrecPrinPagini_DoarCuPaginaCompletata()
-        _db.Executa("INSERT INTO CAEN (codCAEN, Denumire) VALUES (23, 'Fabricarea betonului')")
-        _db.Executa("INSERT INTO CPSA (codCAEN, codCPSA, Denumire) VALUES (23, 2361, 'Beton gata preparat')")
-        _db.Executa("INSERT INTO UM (codUM, Denumire, Simbol) VALUES (1, 'metru cub', 'mc')")
-        _db.Executa("INSERT INTO Judete (codJudet, Judet) VALUES (1, 'Cluj')")
-        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (5, 'F', 'Beton SRL')")
+    Public Sub DeLaFurnizorLaPret_InainteSiInapoi_FinishSalveazaOferta()
+        _db.Executa("INSERT INTO CAEN (codCAEN, Denumire) VALUES (99023, 'Fabricarea betonului de test')")
+        _db.Executa("INSERT INTO CPSA (codCAEN, codCPSA, Denumire) VALUES (99023, 9902361, 'Beton gata preparat de test')")
+        _db.Executa("INSERT INTO UM (codUM, Denumire, Simbol) VALUES (99001, 'metru cub', 'm3')")
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (99005, 'F', 'Beton Test SRL')")
+        Dim oferta As Long
 
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
             Sub()
@@ -38,22 +38,30 @@ Public Class WizardOferteTests
                     Assert.Equal(0, pagini.SelectedIndex)
 
                     ' The existing supplier: its name goes over to the next pages.
-                    membru(Of ListBox)(frm, "lstFurnizori").SelectedIndex = 0
+                    Dim furnizori As ListBox = membru(Of ListBox)(frm, "lstFurnizori")
+                    furnizori.SelectedIndex = furnizori.FindStringExact("Beton Test SRL")
                     btnNext.PerformClick()
                     Assert.Equal(1, pagini.SelectedIndex)
-                    Assert.Equal("Beton SRL", membru(Of Label)(frm, "lblFurnbox1").Text)
+                    Assert.Equal("Beton Test SRL", membru(Of Label)(frm, "lblFurnbox1").Text)
                     Assert.True(btnBack.Enabled)
 
-                    ' The offer page stays until it has a name.
+                    ' The offer page stays until it has a name; its CPSA list follows the CAEN chosen.
                     btnNext.PerformClick()
                     Assert.Equal(1, pagini.SelectedIndex)
                     membru(Of TextBox)(frm, "txtDenMat").Text = "Beton C20/25"
                     Assert.Equal("Beton C20/25", membru(Of Label)(frm, "Label10").Text)
+                    Dim caen As ComboBox = membru(Of ComboBox)(frm, "cboCAEN")
+                    caen.SelectedValue = 99023
+                    caen.GetType.GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(caen, New Object() {EventArgs.Empty})
+                    Dim cpsa As ComboBox = membru(Of ComboBox)(frm, "cboCPSA")
+                    Assert.Equal(1, cpsa.Items.Count)
+                    cpsa.SelectedIndex = 0
+                    Dim um As ComboBox = membru(Of ComboBox)(frm, "cmbUM")
+                    um.SelectedIndex = um.FindStringExact("m3")
                     btnNext.PerformClick()
                     Assert.Equal(2, pagini.SelectedIndex)
                     Assert.Equal("Beton C20/25", membru(Of Label)(frm, "lblMCbox2").Text)
                     Assert.False(btnNext.Enabled)
-                    Assert.True(membru(Of Button)(frm, "btnFinish").Enabled)
 
                     ' Back leaves the price page only with a price and a currency.
                     btnBack.PerformClick()
@@ -63,12 +71,16 @@ Public Class WizardOferteTests
                     btnBack.PerformClick()
                     Assert.Equal(1, pagini.SelectedIndex)
                     Assert.False(membru(Of Button)(frm, "btnFinish").Enabled)
+                    btnNext.PerformClick()
 
-                    membru(Of Button)(frm, "btnCancel").PerformClick()
-                    Assert.Equal(DialogResult.Cancel, frm.DialogResult)
+                    membru(Of Button)(frm, "btnFinish").PerformClick()
+                    Assert.Equal(DialogResult.OK, frm.DialogResult)
+                    oferta = frm.CodMaterialOferta
                 End Using
             End Sub)
         Assert.Empty(mesaje)
+        Assert.Equal("Beton C20/25", CStr(_db.Valoare("SELECT Denumire FROM MaterialOferta WHERE codPartener = 99005 AND codMaterialOferta = " & oferta)))
+        Assert.Equal(250D, CDec(_db.Valoare("SELECT Pret FROM PretMaterialOferta WHERE codMaterialOferta = " & oferta)))
     End Sub
 
 End Class
