@@ -3,7 +3,7 @@
 // Office aliases "Excel = Microsoft.Office.Interop.Excel"): ExcelReaderFactory, IExcelDataReader with
 // ExceptionMessage, IsFirstRowAsColumnNames, AsDataSet and Close, as DevizD's import windows call them.
 // The workbook is read by the NuGet ExcelDataReader 3.6.0; a file it can't open is reported through
-// ExceptionMessage, the way the 2.x readers did, instead of an exception.
+// ExceptionMessage, the way the 2.x readers did, instead of an exception, and its stream is closed.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -28,13 +28,13 @@ namespace GarneTo.Excel
         /// <summary>A reader for an Excel 97-2003 (.xls) workbook.</summary>
         public static IExcelDataReader CreateBinaryReader(Stream fileStream)
         {
-            return new ExcelReader(() => ExcelDataReader.ExcelReaderFactory.CreateBinaryReader(fileStream));
+            return new ExcelReader(fileStream, () => ExcelDataReader.ExcelReaderFactory.CreateBinaryReader(fileStream));
         }
 
         /// <summary>A reader for an Excel 2007 (.xlsx) workbook.</summary>
         public static IExcelDataReader CreateOpenXmlReader(Stream fileStream)
         {
-            return new ExcelReader(() => ExcelDataReader.ExcelReaderFactory.CreateOpenXmlReader(fileStream));
+            return new ExcelReader(fileStream, () => ExcelDataReader.ExcelReaderFactory.CreateOpenXmlReader(fileStream));
         }
     }
 
@@ -42,7 +42,7 @@ namespace GarneTo.Excel
     {
         private ExcelDataReader.IExcelDataReader _reader;
 
-        internal ExcelReader(Func<ExcelDataReader.IExcelDataReader> open)
+        internal ExcelReader(Stream fileStream, Func<ExcelDataReader.IExcelDataReader> open)
         {
             try
             {
@@ -51,6 +51,7 @@ namespace GarneTo.Excel
             catch (Exception ex)
             {
                 ExceptionMessage = ex.Message;
+                fileStream.Dispose();
             }
         }
 

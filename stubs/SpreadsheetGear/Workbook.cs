@@ -1,8 +1,8 @@
 // Stand-in for SpreadsheetGear: workbook, worksheets, ranges and named styles.
 // A plain spreadsheet: cells keep what is written to them (a formula is kept as its text and never
 // calculated; a text formula ="..." and a plain number also give the cell its value), styles are
-// named bags of font, fill, border and alignment settings. SaveAs writes the workbook to its own
-// XML format whatever FileFormat is asked; Factory.GetWorkbook reopens such files.
+// named bags of font, fill, border and alignment settings. SaveAs writes the workbook as SpreadsheetML
+// (Excel 2003 XML) whatever FileFormat is asked; Factory.GetWorkbook opens SpreadsheetML files.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -142,8 +142,8 @@ namespace SpreadsheetGear
 
         public static IWorkbook GetWorkbook() { return GetWorkbookSet().Workbooks.Add(); }
 
-        // An existing file must be one this stand-in saved; a missing file gives a new workbook
-        // that SaveAs/Save later writes under that name.
+        // The file must be a SpreadsheetML workbook; a missing file is refused with
+        // FileNotFoundException, as the library refuses it.
         public static IWorkbook GetWorkbook(string fileName) { return GetWorkbookSet().Workbooks.Open(fileName); }
     }
 
@@ -166,7 +166,8 @@ namespace SpreadsheetGear
         {
             Workbook wb = new Workbook();
             wb.FullName = Path.GetFullPath(fileName);
-            if (File.Exists(fileName)) wb.Load(fileName); else wb.AddSheet();
+            if (!File.Exists(fileName)) throw new FileNotFoundException("Could not find file '" + wb.FullName + "'.", wb.FullName);
+            wb.Load(fileName);
             _books.Add(wb);
             return wb;
         }
@@ -596,117 +597,224 @@ namespace SpreadsheetGear
             Save();
         }
 
+        // Writes the workbook as SpreadsheetML (Excel 2003 XML): styles, column widths, merges,
+        // frozen panes and cells; a formula is kept as written in ss:Formula.
         public void Save()
         {
             if (FullName.Length == 0) throw new InvalidOperationException("The workbook has no file name; use SaveAs.");
             XmlWriterSettings set = new XmlWriterSettings { Indent = true };
             using (XmlWriter w = XmlWriter.Create(FullName, set))
             {
-                w.WriteStartElement("workbook");
-                foreach (Style s in StylesObj.List)
+                w.WriteStartDocument();
+                w.WriteProcessingInstruction("mso-application", "progid=\"Excel.Sheet\"");
+                w.WriteStartElement("Workbook", Ss);
+                w.WriteAttributeString("xmlns", "ss", null, Ss);
+                w.WriteAttributeString("xmlns", "x", null, X);
+                w.WriteStartElement("Styles", Ss);
+                for (int i = 0; i < StylesObj.List.Count; i++)
                 {
-                    w.WriteStartElement("style");
-                    w.WriteAttributeString("name", s.Name);
-                    w.WriteAttributeString("font", s.FontObj.Name);
-                    w.WriteAttributeString("size", s.FontObj.Size.ToString(CultureInfo.InvariantCulture));
-                    w.WriteAttributeString("bold", s.FontObj.Bold ? "1" : "0");
-                    w.WriteAttributeString("italic", s.FontObj.Italic ? "1" : "0");
-                    w.WriteAttributeString("color", s.FontObj.Color.ToString());
-                    w.WriteAttributeString("fill", s.InteriorObj.Color.ToString());
-                    w.WriteAttributeString("format", s.NumberFormat ?? "");
-                    w.WriteAttributeString("halign", ((int)s.HorizontalAlignment).ToString(CultureInfo.InvariantCulture));
-                    w.WriteAttributeString("valign", ((int)s.VerticalAlignment).ToString(CultureInfo.InvariantCulture));
-                    w.WriteAttributeString("wrap", s.WrapText ? "1" : "0");
+                    Style s = StylesObj.List[i];
+                    w.WriteStartElement("Style", Ss);
+                    w.WriteAttributeString("ID", Ss, i == 0 ? "Default" : "s" + i);
+                    w.WriteAttributeString("Name", Ss, s.Name);
+                    w.WriteStartElement("Alignment", Ss);
+                    w.WriteAttributeString("Horizontal", Ss, s.HorizontalAlignment == HAlign.General ? "Automatic" : s.HorizontalAlignment.ToString());
+                    w.WriteAttributeString("Vertical", Ss, s.VerticalAlignment.ToString());
+                    if (s.WrapText) w.WriteAttributeString("WrapText", Ss, "1");
+                    w.WriteEndElement();
+                    w.WriteStartElement("Borders", Ss);
                     foreach (KeyValuePair<BordersIndex, Border> b in s.BorderMap)
                     {
-                        w.WriteStartElement("border");
-                        w.WriteAttributeString("edge", ((int)b.Key).ToString(CultureInfo.InvariantCulture));
-                        w.WriteAttributeString("line", ((int)b.Value.LineStyle).ToString(CultureInfo.InvariantCulture));
-                        w.WriteAttributeString("weight", ((int)b.Value.Weight).ToString(CultureInfo.InvariantCulture));
+                        w.WriteStartElement("Border", Ss);
+                        w.WriteAttributeString("Position", Ss, b.Key.ToString().Substring(4));
+                        w.WriteAttributeString("LineStyle", Ss, b.Value.LineStyle.ToString());
+                        w.WriteAttributeString("Weight", Ss, ((int)b.Value.Weight - 1).ToString(CultureInfo.InvariantCulture));
                         w.WriteEndElement();
                     }
                     w.WriteEndElement();
-                }
-                foreach (Worksheet ws in SheetList)
-                {
-                    w.WriteStartElement("sheet");
-                    w.WriteAttributeString("name", ws.Name);
-                    w.WriteAttributeString("freeze", ws.WindowInfo.FreezePanes ? "1" : "0");
-                    foreach (KeyValuePair<int, double> cw in ws.ColumnWidths)
-                    {
-                        w.WriteStartElement("col");
-                        w.WriteAttributeString("index", cw.Key.ToString(CultureInfo.InvariantCulture));
-                        w.WriteAttributeString("width", cw.Value.ToString(CultureInfo.InvariantCulture));
-                        w.WriteEndElement();
-                    }
-                    foreach (int[] m in ws.Merged)
-                    {
-                        w.WriteStartElement("merge");
-                        w.WriteAttributeString("ref", string.Join(",", Array.ConvertAll(m, x => x.ToString(CultureInfo.InvariantCulture))));
-                        w.WriteEndElement();
-                    }
-                    foreach (KeyValuePair<long, Cell> kv in ws.Cells_)
-                    {
-                        if (kv.Value.Value == null && kv.Value.Style == null) continue;
-                        w.WriteStartElement("cell");
-                        w.WriteAttributeString("ref", Range.ColumnName((int)(kv.Key & 0xFFFFF)) + ((kv.Key >> 20) + 1));
-                        if (kv.Value.Style != null) w.WriteAttributeString("style", kv.Value.Style.Name);
-                        if (kv.Value.Value is double || kv.Value.Value is bool || kv.Value.Formula != Convert.ToString(kv.Value.Value, CultureInfo.InvariantCulture))
-                            w.WriteAttributeString("formula", kv.Value.Formula);
-                        else if (kv.Value.Value != null)
-                            w.WriteAttributeString("text", kv.Value.Text);
-                        w.WriteEndElement();
-                    }
+                    w.WriteStartElement("Font", Ss);
+                    w.WriteAttributeString("FontName", Ss, s.FontObj.Name);
+                    w.WriteAttributeString("Size", Ss, s.FontObj.Size.ToString(CultureInfo.InvariantCulture));
+                    if (s.FontObj.Bold) w.WriteAttributeString("Bold", Ss, "1");
+                    if (s.FontObj.Italic) w.WriteAttributeString("Italic", Ss, "1");
+                    w.WriteAttributeString("Color", Ss, Hex(s.FontObj.Color));
+                    w.WriteEndElement();
+                    w.WriteStartElement("Interior", Ss);
+                    w.WriteAttributeString("Color", Ss, Hex(s.InteriorObj.Color));
+                    w.WriteAttributeString("Pattern", Ss, "Solid");
+                    w.WriteEndElement();
+                    w.WriteStartElement("NumberFormat", Ss);
+                    w.WriteAttributeString("Format", Ss, s.NumberFormat ?? "General");
+                    w.WriteEndElement();
                     w.WriteEndElement();
                 }
                 w.WriteEndElement();
+                foreach (Worksheet ws in SheetList)
+                {
+                    w.WriteStartElement("Worksheet", Ss);
+                    w.WriteAttributeString("Name", Ss, ws.Name);
+                    w.WriteStartElement("Table", Ss);
+                    List<int> cols = new List<int>(ws.ColumnWidths.Keys);
+                    cols.Sort();
+                    foreach (int c in cols)
+                    {
+                        w.WriteStartElement("Column", Ss);
+                        w.WriteAttributeString("Index", Ss, (c + 1).ToString(CultureInfo.InvariantCulture));
+                        w.WriteAttributeString("Width", Ss, (ws.ColumnWidths[c] * 5.25).ToString(CultureInfo.InvariantCulture));
+                        w.WriteEndElement();
+                    }
+                    SortedDictionary<int, SortedDictionary<int, Cell>> rows = new SortedDictionary<int, SortedDictionary<int, Cell>>();
+                    foreach (KeyValuePair<long, Cell> kv in ws.Cells_)
+                    {
+                        if (kv.Value.Value == null && kv.Value.Style == null) continue;
+                        int r = (int)(kv.Key >> 20);
+                        if (!rows.ContainsKey(r)) rows[r] = new SortedDictionary<int, Cell>();
+                        rows[r][(int)(kv.Key & 0xFFFFF)] = kv.Value;
+                    }
+                    foreach (int[] m in ws.Merged)
+                    {
+                        if (!rows.ContainsKey(m[0])) rows[m[0]] = new SortedDictionary<int, Cell>();
+                        if (!rows[m[0]].ContainsKey(m[1])) rows[m[0]][m[1]] = new Cell();
+                    }
+                    foreach (KeyValuePair<int, SortedDictionary<int, Cell>> row in rows)
+                    {
+                        w.WriteStartElement("Row", Ss);
+                        w.WriteAttributeString("Index", Ss, (row.Key + 1).ToString(CultureInfo.InvariantCulture));
+                        foreach (KeyValuePair<int, Cell> cell in row.Value)
+                        {
+                            Cell c = cell.Value;
+                            w.WriteStartElement("Cell", Ss);
+                            w.WriteAttributeString("Index", Ss, (cell.Key + 1).ToString(CultureInfo.InvariantCulture));
+                            foreach (int[] m in ws.Merged)
+                            {
+                                if (m[0] != row.Key || m[1] != cell.Key) continue;
+                                if (m[3] > m[1]) w.WriteAttributeString("MergeAcross", Ss, (m[3] - m[1]).ToString(CultureInfo.InvariantCulture));
+                                if (m[2] > m[0]) w.WriteAttributeString("MergeDown", Ss, (m[2] - m[0]).ToString(CultureInfo.InvariantCulture));
+                            }
+                            if (c.Style != null) w.WriteAttributeString("StyleID", Ss, c.Style == StylesObj.List[0] ? "Default" : "s" + StylesObj.List.IndexOf(c.Style));
+                            if (c.Formula.StartsWith("=")) w.WriteAttributeString("Formula", Ss, c.Formula);
+                            if (c.Value != null)
+                            {
+                                w.WriteStartElement("Data", Ss);
+                                if (c.Value is double) { w.WriteAttributeString("Type", Ss, "Number"); w.WriteString(c.Text); }
+                                else if (c.Value is bool) { w.WriteAttributeString("Type", Ss, "Boolean"); w.WriteString((bool)c.Value ? "1" : "0"); }
+                                else { w.WriteAttributeString("Type", Ss, "String"); w.WriteString(c.Text); }
+                                w.WriteEndElement();
+                            }
+                            w.WriteEndElement();
+                        }
+                        w.WriteEndElement();
+                    }
+                    w.WriteEndElement();
+                    w.WriteStartElement("WorksheetOptions", X);
+                    if (ws.WindowInfo.FreezePanes) w.WriteElementString("FreezePanes", X, "");
+                    w.WriteEndElement();
+                    w.WriteEndElement();
+                }
+                w.WriteEndElement();
+                w.WriteEndDocument();
             }
         }
 
+        private const string Ss = "urn:schemas-microsoft-com:office:spreadsheet";
+        private const string X = "urn:schemas-microsoft-com:office:excel";
+
+        private static string Hex(Drawing.Color c) { return "#" + (c.ToArgb() & 0xFFFFFF).ToString("X6", CultureInfo.InvariantCulture); }
+
+        private static Drawing.Color FromHex(string s, Drawing.Color dflt)
+        {
+            int v;
+            if (s.StartsWith("#") && int.TryParse(s.Substring(1), NumberStyles.HexNumber, CultureInfo.InvariantCulture, out v))
+                return Drawing.Color.FromArgb(unchecked((int)0xFF000000) | v);
+            return dflt;
+        }
+
+        private static string Attr(XmlElement e, string name) { return e == null ? "" : e.GetAttribute(name, Ss); }
+
+        private static int Index(XmlElement e, int next)
+        {
+            int i;
+            return int.TryParse(Attr(e, "Index"), NumberStyles.Integer, CultureInfo.InvariantCulture, out i) ? i - 1 : next;
+        }
+
+        // Reads a SpreadsheetML workbook. A file that is not one is refused with an IOException.
         internal void Load(string fileName)
         {
             XmlDocument doc = new XmlDocument();
             try { doc.Load(fileName); }
-            catch (XmlException ex) { throw new IOException("SpreadsheetGear stand-in: '" + fileName + "' is not a workbook saved by this stand-in.", ex); }
-            if (doc.DocumentElement == null || doc.DocumentElement.Name != "workbook")
-                throw new IOException("SpreadsheetGear stand-in: '" + fileName + "' is not a workbook saved by this stand-in.");
-            foreach (XmlElement e in doc.DocumentElement.SelectNodes("style"))
+            catch (XmlException ex) { throw new IOException("'" + fileName + "' is not a SpreadsheetML workbook.", ex); }
+            if (doc.DocumentElement == null || doc.DocumentElement.LocalName != "Workbook" || doc.DocumentElement.NamespaceURI != Ss)
+                throw new IOException("'" + fileName + "' is not a SpreadsheetML workbook.");
+            XmlNamespaceManager ns = new XmlNamespaceManager(doc.NameTable);
+            ns.AddNamespace("ss", Ss);
+            ns.AddNamespace("x", X);
+            Dictionary<string, Style> byId = new Dictionary<string, Style>();
+            foreach (XmlElement e in doc.SelectNodes("/ss:Workbook/ss:Styles/ss:Style", ns))
             {
-                Style s = (Style)(StylesObj[e.GetAttribute("name")] ?? StylesObj.Add(e.GetAttribute("name")));
-                s.FontObj.Name = e.GetAttribute("font");
-                s.FontObj.Size = double.Parse(e.GetAttribute("size"), CultureInfo.InvariantCulture);
-                s.FontObj.Bold = e.GetAttribute("bold") == "1";
-                s.FontObj.Italic = e.GetAttribute("italic") == "1";
-                s.FontObj.Color = Drawing.Color.FromArgb(int.Parse(e.GetAttribute("color"), CultureInfo.InvariantCulture));
-                s.InteriorObj.Color = Drawing.Color.FromArgb(int.Parse(e.GetAttribute("fill"), CultureInfo.InvariantCulture));
-                s.NumberFormat = e.GetAttribute("format");
-                s.HorizontalAlignment = (HAlign)int.Parse(e.GetAttribute("halign"), CultureInfo.InvariantCulture);
-                s.VerticalAlignment = (VAlign)int.Parse(e.GetAttribute("valign"), CultureInfo.InvariantCulture);
-                s.WrapText = e.GetAttribute("wrap") == "1";
-                foreach (XmlElement b in e.SelectNodes("border"))
+                string name = Attr(e, "Name").Length > 0 ? Attr(e, "Name") : Attr(e, "ID") == "Default" ? "Normal" : Attr(e, "ID");
+                Style s = (Style)(StylesObj[name] ?? StylesObj.Add(name));
+                byId[Attr(e, "ID")] = s;
+                XmlElement al = (XmlElement)e.SelectSingleNode("ss:Alignment", ns), f = (XmlElement)e.SelectSingleNode("ss:Font", ns);
+                HAlign h; VAlign v;
+                if (Enum.TryParse(Attr(al, "Horizontal"), out h)) s.HorizontalAlignment = h;
+                if (Enum.TryParse(Attr(al, "Vertical"), out v)) s.VerticalAlignment = v;
+                s.WrapText = Attr(al, "WrapText") == "1";
+                if (Attr(f, "FontName").Length > 0) s.FontObj.Name = Attr(f, "FontName");
+                double size;
+                if (double.TryParse(Attr(f, "Size"), NumberStyles.Float, CultureInfo.InvariantCulture, out size)) s.FontObj.Size = size;
+                s.FontObj.Bold = Attr(f, "Bold") == "1";
+                s.FontObj.Italic = Attr(f, "Italic") == "1";
+                s.FontObj.Color = FromHex(Attr(f, "Color"), s.FontObj.Color);
+                s.InteriorObj.Color = FromHex(Attr((XmlElement)e.SelectSingleNode("ss:Interior", ns), "Color"), s.InteriorObj.Color);
+                XmlElement nf = (XmlElement)e.SelectSingleNode("ss:NumberFormat", ns);
+                if (Attr(nf, "Format").Length > 0) s.NumberFormat = Attr(nf, "Format");
+                foreach (XmlElement b in e.SelectNodes("ss:Borders/ss:Border", ns))
                 {
-                    IBorder br = s.Borders((BordersIndex)int.Parse(b.GetAttribute("edge"), CultureInfo.InvariantCulture));
-                    br.LineStyle = (LineStyle)int.Parse(b.GetAttribute("line"), CultureInfo.InvariantCulture);
-                    br.Weight = (BorderWeight)int.Parse(b.GetAttribute("weight"), CultureInfo.InvariantCulture);
+                    BordersIndex edge; LineStyle line; int weight;
+                    if (!Enum.TryParse("Edge" + Attr(b, "Position"), out edge)) continue;
+                    IBorder br = s.Borders(edge);
+                    if (Enum.TryParse(Attr(b, "LineStyle"), out line)) br.LineStyle = line;
+                    if (int.TryParse(Attr(b, "Weight"), NumberStyles.Integer, CultureInfo.InvariantCulture, out weight)) br.Weight = (BorderWeight)(weight + 1);
                 }
             }
-            foreach (XmlElement e in doc.DocumentElement.SelectNodes("sheet"))
+            foreach (XmlElement e in doc.SelectNodes("/ss:Workbook/ss:Worksheet", ns))
             {
                 Worksheet ws = AddSheet();
-                ws.Name = e.GetAttribute("name");
-                ws.WindowInfo.FreezePanes = e.GetAttribute("freeze") == "1";
-                foreach (XmlElement c in e.SelectNodes("col"))
-                    ws.ColumnWidths[int.Parse(c.GetAttribute("index"), CultureInfo.InvariantCulture)] = double.Parse(c.GetAttribute("width"), CultureInfo.InvariantCulture);
-                foreach (XmlElement m in e.SelectNodes("merge"))
-                    ws.Merged.Add(Array.ConvertAll(m.GetAttribute("ref").Split(','), x => int.Parse(x, CultureInfo.InvariantCulture)));
-                foreach (XmlElement c in e.SelectNodes("cell"))
+                ws.Name = Attr(e, "Name");
+                ws.WindowInfo.FreezePanes = e.SelectSingleNode("x:WorksheetOptions/x:FreezePanes", ns) != null;
+                int col = 0, row = 0;
+                foreach (XmlElement c in e.SelectNodes("ss:Table/ss:Column", ns))
                 {
-                    int r, col;
-                    Range.ParseCell(c.GetAttribute("ref"), out r, out col);
-                    Cell cell = ws.GetCell(r, col, true);
-                    if (c.HasAttribute("formula")) cell.SetFormula(c.GetAttribute("formula"));
-                    else if (c.HasAttribute("text")) { cell.Formula = c.GetAttribute("text"); cell.Value = cell.Formula; }
-                    if (c.HasAttribute("style")) cell.Style = (Style)StylesObj[c.GetAttribute("style")];
+                    col = Index(c, col);
+                    double width;
+                    if (double.TryParse(Attr(c, "Width"), NumberStyles.Float, CultureInfo.InvariantCulture, out width)) ws.ColumnWidths[col] = width / 5.25;
+                    col++;
+                }
+                foreach (XmlElement r in e.SelectNodes("ss:Table/ss:Row", ns))
+                {
+                    row = Index(r, row);
+                    col = 0;
+                    foreach (XmlElement c in r.SelectNodes("ss:Cell", ns))
+                    {
+                        col = Index(c, col);
+                        int across, down;
+                        int.TryParse(Attr(c, "MergeAcross"), out across);
+                        int.TryParse(Attr(c, "MergeDown"), out down);
+                        if (across > 0 || down > 0) ws.Merged.Add(new[] { row, col, row + down, col + across });
+                        Cell cell = ws.GetCell(row, col, true);
+                        XmlElement data = (XmlElement)c.SelectSingleNode("ss:Data", ns);
+                        string type = Attr(data, "Type");
+                        if (type == "Number" || type == "Boolean")
+                            cell.SetFormula(type == "Boolean" ? (data.InnerText == "1" ? "TRUE" : "FALSE") : data.InnerText);
+                        else if (type == "DateTime")
+                            cell.SetValue(DateTime.Parse(data.InnerText, CultureInfo.InvariantCulture));
+                        else if (data != null) { cell.Formula = data.InnerText; cell.Value = data.InnerText; }
+                        if (Attr(c, "Formula").Length > 0) cell.Formula = Attr(c, "Formula");
+                        Style st;
+                        if (byId.TryGetValue(Attr(c, "StyleID"), out st)) cell.Style = st;
+                        col += across + 1;
+                    }
+                    row++;
                 }
             }
             if (SheetList.Count == 0) AddSheet();
