@@ -202,6 +202,13 @@ CREATE TABLE [COR] (
 )
 GO
 
+CREATE TABLE [COR2] (
+    [codCOR] int NULL,
+    [codCOR2] int NULL,
+    [Denumire] varchar(255) NULL
+)
+GO
+
 CREATE TABLE [CPSA] (
     [codCAEN] int NULL,
     [codCPSA] int NULL,
@@ -253,7 +260,6 @@ GO
 
 CREATE TABLE [Deviz] (
     [codDeviz] bigint NOT NULL,
-    [codDestinatie] bigint NULL,
     [codDictionar] bigint NULL,
     [codInvestitie] bigint NULL,
     [codObiect] int NULL,
@@ -320,7 +326,6 @@ CREATE TABLE [Deviz] (
     [StructuraDeviz] varchar(255) NULL,
     [StructuraObiect] varchar(255) NULL,
     [SursaPret] varchar(255) NULL,
-    [Tip] varchar(255) NULL,
     [TipColectie] bigint NULL,
     [Total] float NULL,
     [UM] varchar(255) NULL,
@@ -363,7 +368,10 @@ CREATE TABLE [DevizGeneralStructura] (
     [codSablonDevizGeneral] bigint NULL,
     [codStructura] bigint NULL,
     [Denumire] varchar(255) NULL,
-    [StrPozitie] varchar(255) NULL
+    [StrPozitie] varchar(255) NULL,
+    [codParinte] bigint NULL,
+    [Nivel] bigint NULL,
+    [PozitieInParinte] bigint NULL
 )
 GO
 
@@ -503,7 +511,10 @@ CREATE TABLE [GrupResursa] (
     [Simbol] nvarchar(max) NULL,
     [Tip] varchar(255) NULL,
     [ToneTransportate] float NULL,
-    [UM] varchar(255) NULL
+    [UM] varchar(255) NULL,
+    [NotaSubsol] nvarchar(max) NULL,
+    [PretUnitarUtilajElectric] float NULL,
+    [PretUnitarUtilajTermic] float NULL
 )
 GO
 
@@ -517,7 +528,16 @@ CREATE TABLE [GrupResursaDecont] (
     [PozitieInDeviz] bigint NULL,
     [ProcentMaterialMarunt] float NULL,
     [simbol] nvarchar(max) NULL,
-    [Tip] varchar(255) NULL
+    [Tip] varchar(255) NULL,
+    [NotaSubsol] nvarchar(max) NULL,
+    [PretUnitarUtilajElectric] float NULL,
+    [PretUnitarUtilajTermic] float NULL,
+    [PretUnitarManopera] float NULL,
+    [PretUnitarMateriale] float NULL,
+    [PretUnitarTransport] float NULL,
+    [PretUnitarUtilaj] float NULL,
+    [UM] varchar(255) NULL,
+    [codSursa] bigint NULL
 )
 GO
 
@@ -553,7 +573,9 @@ CREATE TABLE [GrupResursaParintiDecont] (
     [Realizat] float NULL,
     [RealizatAnterior] float NULL,
     [Renuntat] float NULL,
-    [RenuntatAnterior] float NULL
+    [RenuntatAnterior] float NULL,
+    [Explicitat] bit NULL,
+    [PozitieInParinte] bigint NULL
 )
 GO
 
@@ -567,16 +589,8 @@ CREATE TABLE [ImaginiInRapoarte] (
 GO
 
 CREATE TABLE [IndexReferinta] (
-    [codManopera] int NULL,
-    [codPretManopera] int NULL,
-    [Data] datetime NULL,
     [DataPretReferinta] datetime NULL,
-    [IndexPretReferinta] int NULL,
-    [Moneda] varchar(255) NULL,
-    [Pret] float NULL,
-    [PretManopera] float NULL,
-    [PretMaterialOferta] float NULL,
-    [PretMaterialTehnologic] float NULL
+    [IndexPretReferinta] int NULL
 )
 GO
 
@@ -606,7 +620,7 @@ CREATE TABLE [indiceCAEN] (
     [codIndice] int NULL,
     [Data] datetime NULL,
     [DataPretRef] datetime NULL,
-    [PrefixData] datetime NULL,
+    [PrefixData] bigint NULL,
     [PrefixPretRef] int NULL,
     [Valoare] float NULL,
     [Versiune] varchar(255) NULL
@@ -683,7 +697,9 @@ CREATE TABLE [IstoricInterogari] (
 GO
 
 CREATE TABLE [ISUQID_NOSELXXXDATA] (
-    [ID] int NULL
+    [ID] int NULL,
+    [ISUQCTRLDXK] varchar(max) NULL,
+    [SelectedForDelete] bit NULL
 )
 GO
 
@@ -751,7 +767,10 @@ CREATE TABLE [Link_Decont_Deviz] (
     [Valoare] float NULL,
     [ValoareIndiceTotal] float NULL,
     [ValoareIndiceTotalCarburant] float NULL,
-    [ValoareIndiceTotalEnergie] float NULL
+    [ValoareIndiceTotalEnergie] float NULL,
+    [CheltDirUtilajElectric] float NULL,
+    [CheltDirUtilajTermic] float NULL,
+    [DataCalcul] datetime NULL
 )
 GO
 
@@ -799,7 +818,9 @@ CREATE TABLE [Link_Decont_GrupResursaDecont] (
     [SporManopera] float NULL,
     [SporMaterial] float NULL,
     [SporTransport] float NULL,
-    [SporUtilaj] float NULL
+    [SporUtilaj] float NULL,
+    [Cantitate] float NULL,
+    [Explicitat] bit NULL
 )
 GO
 
@@ -912,7 +933,22 @@ CREATE TABLE [Link_GrupResursaDecont_ResursaDecont] (
     [SporManopera] float NULL,
     [SporMaterial] float NULL,
     [SporTransport] float NULL,
-    [SporUtilaj] float NULL
+    [SporUtilaj] float NULL,
+    [CantitateBeneficiar] float NULL,
+    [codLista] int NULL,
+    [DenumireLista] varchar(255) NULL,
+    [DistantaParcursa] float NULL,
+    [FiltruResurse] varchar(255) NULL,
+    [FiltruUM] varchar(255) NULL,
+    [FormulaCantitateNC] varchar(255) NULL,
+    [IndexManopera] float NULL,
+    [IndexMaterial] float NULL,
+    [IndexTransport] float NULL,
+    [IndexUtilaj] float NULL,
+    [PozitieImplicit] bigint NULL,
+    [Sursa] varchar(255) NULL,
+    [TipBeneficiar] bigint NULL,
+    [UMLista] varchar(255) NULL
 )
 GO
 
@@ -1375,6 +1411,7 @@ CREATE TABLE [Parteneri] (
     [Mobil] varchar(255) NULL,
     [RegCom] varchar(255) NULL,
     [Telefon] varchar(255) NULL,
+    [TreeJud] bit NULL,
     CONSTRAINT [PK_Parteneri] PRIMARY KEY ([codPartener])
 )
 GO
@@ -1628,7 +1665,16 @@ CREATE TABLE [Resursa] (
     [TipUtilaj] varchar(255) NULL,
     [UM] varchar(255) NULL,
     [UMOferta] varchar(255) NULL,
-    [VitezaAuto] float NULL
+    [VitezaAuto] float NULL,
+    [AlteCheltuieli] float NULL,
+    [CapacitateAuto] float NULL,
+    [MonedaAlteCheltuieli] varchar(255) NULL,
+    [MonedaPretManopera] varchar(255) NULL,
+    [PretAuto] float NULL,
+    [PretManopera] float NULL,
+    [Semnificativ] bit NULL,
+    [StringCalcul] varchar(max) NULL,
+    [TipAuto] varchar(255) NULL
 )
 GO
 
@@ -1637,20 +1683,112 @@ CREATE TABLE [ResursaDecont] (
     [codDeviz] bigint NULL,
     [codResursa] bigint NULL,
     [CantitateBeneficiar] float NULL,
-    [DecontarePret] varchar(255) NULL,
-    [DecontarePretAuto] varchar(255) NULL,
+    [DecontarePret] float NULL,
+    [DecontarePretAuto] float NULL,
     [denumire] nvarchar(max) NULL,
     [DenumireAlternativa] nvarchar(max) NULL,
     [Greutate] float NULL,
     [IndiceTotalDecont] float NULL,
     [IndiceTotalOferta] float NULL,
     [Moneda] varchar(255) NULL,
-    [OfertarePret] varchar(255) NULL,
-    [OfertarePretAuto] varchar(255) NULL,
+    [OfertarePret] float NULL,
+    [OfertarePretAuto] float NULL,
     [Pret] float NULL,
     [Simbol] nvarchar(max) NULL,
     [Tip] varchar(255) NULL,
-    [UM] varchar(255) NULL
+    [UM] varchar(255) NULL,
+    [AlteCheltuieli] float NULL,
+    [CapacitateAuto] float NULL,
+    [codGrup1] bigint NULL,
+    [codGrup1Oferta] bigint NULL,
+    [codGrup2] bigint NULL,
+    [codGrup2Oferta] bigint NULL,
+    [codPartener] int NULL,
+    [codPretSursa] bigint NULL,
+    [codSursa] bigint NULL,
+    [ConsumCarburant] float NULL,
+    [DataPret] datetime NULL,
+    [DataPretAuto] datetime NULL,
+    [DataSetarePret] datetime NULL,
+    [DenumireAuto] varchar(255) NULL,
+    [DenumireGrup1] varchar(255) NULL,
+    [DenumireGrup1Oferta] varchar(255) NULL,
+    [DenumireGrup2] varchar(255) NULL,
+    [DenumireGrup2Oferta] varchar(255) NULL,
+    [DenumireOferta] varchar(255) NULL,
+    [DenumirePartener] varchar(255) NULL,
+    [DistantaAuto] float NULL,
+    [IndexPretReferinta] int NULL,
+    [IndiceCAENOferta] float NULL,
+    [MonedaAlteCheltuieli] varchar(255) NULL,
+    [MonedaCarburant] varchar(255) NULL,
+    [MonedaPretAuto] varchar(255) NULL,
+    [MonedaPretManopera] varchar(255) NULL,
+    [NotaSubsol] nvarchar(max) NULL,
+    [Pret449] float NULL,
+    [PretAuto] float NULL,
+    [PretCarburant] float NULL,
+    [PretManopera] float NULL,
+    [ProprietateAuto] varchar(255) NULL,
+    [Semnificativ] bit NULL,
+    [SimbolOferta] varchar(255) NULL,
+    [StringCalcul] varchar(max) NULL,
+    [SursaPret] varchar(255) NULL,
+    [TipAuto] varchar(255) NULL,
+    [TipUtilaj] varchar(255) NULL,
+    [UMOferta] varchar(255) NULL,
+    [VitezaAuto] float NULL,
+    [OfertareCapacitateAuto] float NULL,
+    [OfertareConsumCarburant] float NULL,
+    [OfertareDataPret] datetime NULL,
+    [OfertareDataPretAuto] datetime NULL,
+    [OfertareDataSetarePret] datetime NULL,
+    [OfertareDenumireAuto] varchar(255) NULL,
+    [OfertareDenumireGrup1Oferta] varchar(255) NULL,
+    [OfertareDenumireGrup2Oferta] varchar(255) NULL,
+    [OfertareDenumireOferta] varchar(255) NULL,
+    [OfertareDenumirePartener] varchar(255) NULL,
+    [OfertareDistantaAuto] float NULL,
+    [OfertareMoneda] varchar(255) NULL,
+    [OfertareMonedaCarburant] varchar(255) NULL,
+    [OfertareMonedaPretAuto] varchar(255) NULL,
+    [OfertarePretCarburant] float NULL,
+    [OfertareProprietateAuto] varchar(255) NULL,
+    [OfertareSimbolOferta] varchar(255) NULL,
+    [OfertareStringCalcul] varchar(max) NULL,
+    [OfertareSursaPret] varchar(255) NULL,
+    [OfertareTipAuto] varchar(255) NULL,
+    [OfertareUMOferta] varchar(255) NULL,
+    [OfertareVitezaAuto] float NULL,
+    [OfertarecodGrup1Oferta] bigint NULL,
+    [OfertarecodGrup2Oferta] bigint NULL,
+    [OfertarecodPartener] int NULL,
+    [DecontareAlteCheltuieli] float NULL,
+    [DecontareConsumCarburant] float NULL,
+    [DecontareDataPret] datetime NULL,
+    [DecontareDataPretAuto] datetime NULL,
+    [DecontareDataSetarePret] datetime NULL,
+    [DecontareDenumireGrup1Oferta] varchar(255) NULL,
+    [DecontareDenumireGrup2Oferta] varchar(255) NULL,
+    [DecontareDenumireOferta] varchar(255) NULL,
+    [DecontareDenumirePartener] varchar(255) NULL,
+    [DecontareIndexPretReferinta] int NULL,
+    [DecontareMoneda] varchar(255) NULL,
+    [DecontareMonedaAlteCheltuieli] varchar(255) NULL,
+    [DecontareMonedaCarburant] varchar(255) NULL,
+    [DecontareMonedaPretAuto] varchar(255) NULL,
+    [DecontareMonedaPretManopera] varchar(255) NULL,
+    [DecontarePretCarburant] float NULL,
+    [DecontarePretManopera] float NULL,
+    [DecontareSimbolOferta] varchar(255) NULL,
+    [DecontareStringCalcul] varchar(max) NULL,
+    [DecontareSursaPret] varchar(255) NULL,
+    [DecontareUMOferta] varchar(255) NULL,
+    [DecontarecodGrup1Oferta] bigint NULL,
+    [DecontarecodGrup2Oferta] bigint NULL,
+    [DecontarecodPartener] int NULL,
+    [DecontarecodPretSursa] bigint NULL,
+    [IndiceCAENDecont] float NULL
 )
 GO
 
@@ -1693,7 +1831,6 @@ GO
 CREATE TABLE [Structura] (
     [codStructura] bigint NOT NULL,
     [codCaracteristica] int NULL,
-    [codDestinatie] bigint NULL,
     [codDictionar] bigint NULL,
     [codParinte] bigint NULL,
     [codPretInitial] bigint NULL,
@@ -1920,6 +2057,29 @@ CREATE TABLE [Utilizator] (
 )
 GO
 
+CREATE TABLE [Valori_ParametriNC] (
+    [codDeviz] bigint NOT NULL,
+    [codGrupResursa] bigint NOT NULL,
+    [codParametruNC] bigint NOT NULL,
+    [codValoareParametru] bigint NOT NULL,
+    [DenumireSet] varchar(255) NULL,
+    [PozitieInDeviz] bigint NOT NULL,
+    [Valoare] float NULL
+)
+GO
+
+CREATE TABLE [Valori_ParametriNC_Decont] (
+    [codDecont] bigint NOT NULL,
+    [codDeviz] bigint NOT NULL,
+    [codGrupResursa] bigint NOT NULL,
+    [codParametruNC] bigint NOT NULL,
+    [codValoareParametru] bigint NOT NULL,
+    [DenumireSet] varchar(255) NULL,
+    [PozitieInDeviz] bigint NOT NULL,
+    [Valoare] float NULL
+)
+GO
+
 CREATE TABLE [ValoriPosibile] (
     [codOptiune] bigint NULL,
     [Pozitie] int NULL,
@@ -1961,5 +2121,21 @@ GO
 
 INSERT INTO [Versiune] ([VersiuneStructura]) VALUES ('000')
 GO
-INSERT INTO [ISUQID_NOSELXXXDATA] ([ID]) VALUES (1)
+INSERT INTO [ISUQID_NOSELXXXDATA] ([ID], [ISUQCTRLDXK], [SelectedForDelete]) VALUES (1, 'ISUQCTRLDXKVALUE0CHK', 0)
+GO
+
+-- Starting rows. The norms catalogue's own collection 1 (the upgrade renames it, frmIndicatoare adds
+-- only to it); the contracts' root collection (TipColectie 4), from which the settlements tree
+-- starts; the units-of-measure category that roots the units page and the units that the
+-- resource wizards offer (labour and equipment in "ora").
+INSERT INTO [ColectiiIndicatoare] ([codColectie], [Denumire], [Pozitie]) VALUES (1, 'Norme proprii', 1)
+GO
+INSERT INTO [Structura] ([codStructura], [codParinte], [Pozitie], [Denumire], [Nivel], [TipColectie], [Expanded]) VALUES (4, 0, 1, 'Contracte', 1, 4, 1)
+GO
+INSERT INTO [CategoriiUM] ([codCategorie], [Denumire], [Selected]) VALUES (1, 'Generale', 0)
+GO
+INSERT INTO [UM] ([codUM], [codCategorie], [Denumire], [Simbol]) VALUES
+    (1, 1, 'bucata', 'buc'), (2, 1, 'metru', 'm'), (3, 1, 'metru patrat', 'mp'), (4, 1, 'metru cub', 'mc'),
+    (5, 1, 'kilogram', 'kg'), (6, 1, 'tona', 't'), (7, 1, 'litru', 'l'), (8, 1, 'kilometru', 'km'),
+    (9, 1, 'ora', 'ora'), (10, 1, 'procent', '%')
 GO
