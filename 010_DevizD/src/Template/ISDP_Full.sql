@@ -92,7 +92,7 @@ CREATE TABLE [CampuriDG] (
     [Editabil] bit NULL,
     [IndexCamp] float NULL,
     [Simbol] nvarchar(max) NULL,
-    [Tip] varchar(255) NULL,
+    [Tip] bigint NULL,
     [ValoareImplicita] float NULL,
     [VizibilRaport] bit NULL
 )
@@ -1329,7 +1329,7 @@ CREATE TABLE [OptiuniRap] (
     [Descriere] nvarchar(max) NULL,
     [Optiune] varchar(255) NULL,
     [Pozitie] int NULL,
-    [tip] varchar(255) NULL,
+    [tip] bigint NULL,
     CONSTRAINT [PK_OptiuniRap] PRIMARY KEY ([codOptiune])
 )
 GO
@@ -1917,7 +1917,7 @@ CREATE TABLE [StructuraSablonDevizGeneral] (
     [codDevizGeneral] bigint NULL,
     [codParinte] bigint NULL,
     [codSablonDevizGeneral] bigint NULL,
-    [CapitolCheltuieliSantier] varchar(255) NULL,
+    [CapitolCheltuieliSantier] bit NULL,
     [Denumire] varchar(255) NULL,
     [GrupStructuraDO] varchar(255) NULL,
     [Nivel] bigint NULL,
