@@ -266,6 +266,11 @@ namespace SqlServerStandIn
                             BooleanComparisonType.LessThanOrEqualTo => "<=", BooleanComparisonType.NotGreaterThan => "<=", BooleanComparisonType.NotLessThan => ">=", _ => null
                         };
                         if (op == null) return null;
+                        // a bit column = 'True'/'False': SQL Server converts the string to bit (1/0)
+                        if (op == "=" && bc.FirstExpression is ColumnReferenceExpression && bc.SecondExpression is StringLiteral sl &&
+                            (sl.Value.Equals("true", StringComparison.OrdinalIgnoreCase) || sl.Value.Equals("false", StringComparison.OrdinalIgnoreCase)))
+                            return "(" + Emit(bc.FirstExpression) + " IN (" + Lit(sl.Value) + ", " + Lit(sl.Value.ToLowerInvariant()) + ", " +
+                                   (sl.Value.Equals("true", StringComparison.OrdinalIgnoreCase) ? "1" : "0") + "))";
                         return Emit(bc.FirstExpression) + " " + op + " " + Emit(bc.SecondExpression);
                     }
                 case SelectStarExpression ss:

@@ -1125,7 +1125,7 @@ CREATE TABLE [Link_OptiuniRaportare_Structura] (
     [codFisier] bigint NULL,
     [codOptiune] bigint NULL,
     [codStructura] bigint NULL,
-    [Valoare] float NULL
+    [Valoare] varchar(max) NULL
 )
 GO
 
@@ -2083,7 +2083,7 @@ GO
 CREATE TABLE [ValoriPosibile] (
     [codOptiune] bigint NULL,
     [Pozitie] int NULL,
-    [Valoare] float NULL
+    [Valoare] varchar(max) NULL
 )
 GO
 
