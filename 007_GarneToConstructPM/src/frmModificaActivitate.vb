@@ -124,12 +124,12 @@ Partial Public Class frmModificaActivitate
     Private eUna As Boolean
     Private lsAct As List(Of Long)
     Private princ As frmActivitati
-    Private listaID As List(Of Long)
+    Private listaID As New List(Of Long)
     ''' <summary>
     ''' ArrayList holds Object, so each element must be cast back to its type when read. A wrong
     ''' cast fails only at run time.
     ''' </summary>
-    Private listaCELULE As ArrayList
+    Private listaCELULE As New ArrayList
     Private pozitieCurenta As Integer
     Private adaugare As Boolean
     Private actComp As PMClase.Activitate
@@ -157,7 +157,7 @@ Partial Public Class frmModificaActivitate
     ''' Keys compare case-sensitively by default. The indexer throws KeyNotFoundException for a
     ''' missing key, and Add throws ArgumentException for a duplicate one.
     ''' </summary>
-    Private dictionar As Dictionary(Of String, Object)
+    Private dictionar As New Dictionary(Of String, Object)
 
     ''' <summary>
     ''' Win32 GetFocus returns the handle of the window with keyboard focus for the calling thread.

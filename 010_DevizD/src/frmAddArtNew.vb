@@ -181,7 +181,7 @@ Partial Public Class frmAddArtNew
     ''' Proprietate ce tine evidenta tuturor butoanelor de filtrare (Articol, Ofertat, Material)
     ''' </summary>
     ''' <remarks></remarks>
-    Private _listaButoane As List(Of CheckBoxCheckedColor)
+    Private _listaButoane As New List(Of CheckBoxCheckedColor)
 
 
     Private _SuspendPrePaintBuffer As Boolean

@@ -123,6 +123,7 @@ Partial Public Class frmComponenteVariabile
                 If pagina IsNot selectedPage Then TabControl1.TabPages.Remove(pagina)
             Next
         End If
+        _tabAnteriorSelectat = CType(TabControl1.SelectedTab, TabPageFilled)
         fillIfEmpty(CType(TabControl1.SelectedTab, TabPageFilled))
 
     End Sub

@@ -158,8 +158,7 @@ Partial Public Class frmComponenteVariabile
         setup()
     End Sub
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
-        ' Saves the tab being left before switching. On the first switch nothing has been selected
-        ' before, so nothing is saved.
+        ' Saves the tab being left before switching; setup records the page the form opens on.
         If Not IsNothing(_tabAnteriorSelectat) Then
             Save(_tabAnteriorSelectat)
         End If

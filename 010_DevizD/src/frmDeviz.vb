@@ -256,15 +256,15 @@ Partial Public Class frmDeviz
     ''' </summary>
     Private _MomentUltimaApasareTasta As Date
 
-    Private _dtAdaugareExpert As GarneTo.Utilitare.dsDeviz.CautareResurseDataTable
-    Private _dtListeArticolAdaugareExpert As DataTable
+    Private _dtAdaugareExpert As New GarneTo.Utilitare.dsDeviz.CautareResurseDataTable
+    Private _dtListeArticolAdaugareExpert As New DataTable
     Private _tipFillAdaugareExpert As tipFillAdaugareExpert
-    Private _dtFiltreDisponibileAdaugareExpert As DataTable
+    Private _dtFiltreDisponibileAdaugareExpert As New DataTable
 
     ''' <summary>
     ''' Nothing until a list is created. The index below starts at 0 whether or not the list exists.
     ''' </summary>
-    Private _ListaActiuniUndo As List(Of GarneTo.Utilitare.clsUndoDevizPoint)
+    Private _ListaActiuniUndo As New List(Of GarneTo.Utilitare.clsUndoDevizPoint)
     Private _indexInTabelUndo As Integer
     Private _afiseazaMesajCaca As Boolean
 

@@ -50,7 +50,7 @@ Partial Public Class frmEditareResursaLista
     Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Private _dtFiltreDisponibile As System.Data.DataTable   ' contine informatiile tuturor filtrelor care se pot face. Este folosit pt a populaFe filtrele disponibile in ds
+    Private _dtFiltreDisponibile As New System.Data.DataTable   ' contine informatiile tuturor filtrelor care se pot face. Este folosit pt a populaFe filtrele disponibile in ds
     Private _lista As frmLista
 
     ''' <summary>
@@ -102,8 +102,8 @@ Partial Public Class frmEditareResursaLista
     ''' selection.
     ''' </summary>
     Private tmpIndexCmbFiltruResurse As Integer
-    Private _termeni As dsDictionare.TermeniDataTable
-    Private _dtSursa As System.Data.DataTable
+    Private _termeni As New dsDictionare.TermeniDataTable
+    Private _dtSursa As New System.Data.DataTable
 
     ''' <summary>
     ''' These column lists start as Nothing and are not created here. Each grid's list must be
@@ -115,7 +115,7 @@ Partial Public Class frmEditareResursaLista
     Private _lstColVizibileFraht As List(Of DataGridViewColumn)
 
     'coloanele care au fost ascunse in cel putin un tab nou
-    Private _lstToateColoaneleVizibile As List(Of DataGridViewColumn)
+    Private _lstToateColoaneleVizibile As New List(Of DataGridViewColumn)
 
     Private _inchideMeniu As Boolean
     ''' <summary>
@@ -123,10 +123,10 @@ Partial Public Class frmEditareResursaLista
     ''' though Option Compare Text makes the = operator in this file ignore case. A filter stored
     ''' under "Abc" is not found by "abc".
     ''' </summary>
-    Private _filtreConsultPrOferte As Dictionary(Of String, String)
-    Private _filtreConsulPrFavorite As Dictionary(Of String, String)
-    Private _filtreFraht As Dictionary(Of String, String)
-    Private _lstTextCombos As List(Of ComboBox)
+    Private _filtreConsultPrOferte As New Dictionary(Of String, String)
+    Private _filtreConsulPrFavorite As New Dictionary(Of String, String)
+    Private _filtreFraht As New Dictionary(Of String, String)
+    Private _lstTextCombos As New List(Of ComboBox)
 
     ''' <summary>
     ''' TabPage does not override Equals, so an entry is found only with the same page instance that

@@ -612,6 +612,8 @@ Partial Class frmInvestitii_2011
         Me.dgvInvestitiiStructura.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgvInvestitiiStructura.ContextMenuStrip = Me.cmsConsultaGrid
         Me.dgvInvestitiiStructura.AutoGenerateColumns = False
+        Me.dgvInvestitiiStructura.AllowUserToAddRows = False
+        Me.dgvInvestitiiStructura.DataSource = Me.dvwInvStructura
         Me.dgvInvestitiiStructura.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgcolcodStructura, Me.dgcolPozitie, Me.dgcolSimbol, Me.dgcolDenumire, Me.dgcolData, Me.dgcolBeneficiar, Me.dgcolExecutant, Me.dgcolProiectant, Me.dgcolSubcontractant, Me.dgcolChDirMaterial, Me.dgcolChDirManopera, Me.dgcolChDirUtilaj, Me.dgcolChDirTransport, Me.dgcolChDir, Me.dgcolPondere, Me.dgcolValoareRecapitulatie, Me.dgcolMaterialBeneficiar, Me.dgcolTotalValoareDevize, Me.dgcolTotalValoareEchipamente, Me.dgcolTotalValoare, Me.dgcolTotalGeneral, Me.dgcolTotalTotalOfertat, Me.dgcolTotalRenuntatAnterior, Me.dgcolTotalRenuntat, Me.dgcolTotalRealizatAnterior, Me.dgcolTotalRealizat, Me.dgcolTotalRest, Me.dgcolTotalTotalAdaugat, Me.dgcolValoareEstimata, Me.dgcolTotalGreutate, Me.dgcolOreManopera, Me.dgcolcodRecapitulatie, Me.dgcolDenumireRecapitulatie, Me.dgcolcodStructuraBP, Me.dgcolDenumireBP, Me.dgcolCursEuro, Me.dgcolDataCurs, Me.dgcolMaterialBeneficiarDupaRecSiSpor, Me.dgcolTva, Me.dgcolMoneda, Me.dgcolCalculRotunjit, Me.dgcolCalculRotunjitNC, Me.dgcolCalculRotunjitExtrase, Me.dgColP91, Me.dgcolSetCoeficienti, Me.dgcolSporPretMat, Me.dgcolSporPretMan, Me.dgcolSporPretUti, Me.dgcolSporPretTra, Me.dgcolSporConsumMat, Me.dgcolSporConsumMan, Me.dgcolSporConsumUti, Me.dgcolSporConsumTra, Me.dgcolSporMat, Me.dgcolSporMan, Me.dgcolSporUti, Me.dgcolSporTra, Me.dgcolNrArticoleDeviz, Me.dgcolNumarDevize, Me.dgcolSporPretTransportTRA, Me.dgcolSporPretTransportFraht, Me.dgcolSporPretTransportSantier, Me.dgcolCodCPV, Me.dgcolCPV, Me.dgcolCodCategorieLucrari, Me.dgcolCatagorieDeLucrari, Me.dgcolTitluProiect, Me.dgcolNrProiect, Me.dgcolTitluPlansa, Me.dgcolNrPlansa, Me.dgcolFaza, Me.dgcolCantitate, Me.dgcolUM, Me.dgcolValoarePunct, Me.dgcolPretUnitarTransportSantier, Me.dgcolCantitateDemultiplicatoare})
         Me.dgvInvestitiiStructura.Name = "dgvInvestitiiStructura"
         '
@@ -620,6 +622,7 @@ Partial Class frmInvestitii_2011
         Me.dgvConfigurareSP.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgvConfigurareSP.ContextMenuStrip = Me.cmsConfigurareSP_Optiuni
         Me.dgvConfigurareSP.AutoGenerateColumns = False
+        Me.dgvConfigurareSP.AllowUserToAddRows = False
         Me.dgvConfigurareSP.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgColConfigurareSP_DataCursDeviz, Me.dgColConfigurareSP_RecapitulatiaDecont, Me.dgColConfigurareSP_TVADecont, Me.dgColConfigurareSP_CursEuroDecont, Me.dgColConfigurareSP_DataCursDecont, Me.dgColConfigurareSP_TipActualizare, Me.dgColConfigurareSP_ParametriiDecont, Me.dgColConfigurareSP_Ofertat, Me.dgColConfigurareSP_RenuntatAnterior, Me.dgColConfigurareSP_Renuntat, Me.dgColConfigurareSP_RealizatAnterior, Me.dgColConfigurareSP_Realizat, Me.dgColConfigurareSP_Rest, Me.dgColConfigurareSP_Adaugat, Me.dgColConfigurareSP_ProcentRenuntatAnterior, Me.dgColConfigurareSP_ProcentRenuntat, Me.dgColConfigurareSP_ProcentRealizatAnterior, Me.dgColConfigurareSP_ProcentRealizat, Me.dgColConfigurareSP_ProcentRest, Me.dgColConfigurareSP_codStructura, Me.dgColConfigurareSP_codStructuraDecont, Me.dgColConfigurareSP_NrCrt, Me.dgColConfigurareSP_DevizeOfertate, Me.dgColConfigurareSP_AtasatDecont, Me.dgColConfigurareSP_RecapitulatiaDeviz, Me.dgColConfigurareSP_TVADeviz, Me.dgColConfigurareSP_CursEuroDeviz})
         Me.dgvConfigurareSP.Name = "dgvConfigurareSP"
         '
@@ -636,6 +639,8 @@ Partial Class frmInvestitii_2011
         Me.dgvInvestitiiRapoarte.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgvInvestitiiRapoarte.ContextMenuStrip = Me.cmsRapoarte
         Me.dgvInvestitiiRapoarte.AutoGenerateColumns = False
+        Me.dgvInvestitiiRapoarte.AllowUserToAddRows = False
+        Me.dgvInvestitiiRapoarte.DataSource = Me.dvwInvRapoarte
         Me.dgvInvestitiiRapoarte.ReadOnly = True
         Me.dgvInvestitiiRapoarte.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgcolGridRapSimbol, Me.dgcolGridRapDenumire})
         Me.dgvInvestitiiRapoarte.Name = "dgvInvestitiiRapoarte"

@@ -115,12 +115,12 @@ Partial Public Class frmInvestitii_2011
     ''' two entries. The field is Nothing until a list is assigned, and adding to it before then
     ''' raises NullReferenceException.
     ''' </summary>
-    Private _listaButoaneDejaAdaugateTipRaport As List(Of String)
+    Private _listaButoaneDejaAdaugateTipRaport As New List(Of String)
     ''' <summary>
     ''' The same rules apply as for the list above. The two lists are separate, so the same name can
     ''' be in both.
     ''' </summary>
-    Private _listaButoaneDejaAdaugateTipCumulat As List(Of String)
+    Private _listaButoaneDejaAdaugateTipCumulat As New List(Of String)
     ''' <summary>
     ''' Under Option Compare Text, an = comparison in this file against these labels ignores case,
     ''' so "retry" equals Retry. String.Equals, List.Contains and dictionary lookups do not follow

@@ -24,18 +24,18 @@ Partial Public Class frmLista_2012
     ''' Each table has a flag that gates its ColumnChanging save. Boolean fields start False, so no
     ''' edit is saved until the flag is set True.
     ''' </summary>
-    Private WithEvents _dtMaterial As MaterialDataTable
+    Private WithEvents _dtMaterial As New MaterialDataTable
 
 
-    Private WithEvents _dtManopera As ManoperaDataTable
+    Private WithEvents _dtManopera As New ManoperaDataTable
 
-    Private WithEvents _dtUtilaj As UtilajDataTable
+    Private WithEvents _dtUtilaj As New UtilajDataTable
 
-    Private WithEvents _dtTransport As TransportDataTable
+    Private WithEvents _dtTransport As New TransportDataTable
 
-    Private WithEvents _dtFraht As FrahtDataTable
+    Private WithEvents _dtFraht As New FrahtDataTable
 
-    Private WithEvents _dtBeneficiar As BeneficiarDataTable
+    Private WithEvents _dtBeneficiar As New BeneficiarDataTable
 
 #End Region
 

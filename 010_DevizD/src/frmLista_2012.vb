@@ -122,7 +122,7 @@ Partial Public Class frmLista_2012
     ''' </summary>
     Dim _moneda As String
 
-    Dim _dtEchivalenteCoduri As GarneTo.Utilitare.dsLista_2012.EchivalenteCoduriDataTable   'stocheaza echivalentele intre codurile materialelor importate in lista si codul (ID-ul) acestuia in baza de date (bytecod) 
+    Dim _dtEchivalenteCoduri As New GarneTo.Utilitare.dsLista_2012.EchivalenteCoduriDataTable   'stocheaza echivalentele intre codurile materialelor importate in lista si codul (ID-ul) acestuia in baza de date (bytecod) 
     Dim _tipIdentificare As GarneTo.Utilitare.utilListePreturi_2012.tipIdentificareSalvare  'este criteriul potrivit caruia vor fi identificate resursele pentru salvare
 
     Dim _doarInCitire As Boolean
@@ -172,12 +172,12 @@ Partial Public Class frmLista_2012
     ''' or the call throws NullReferenceException. Add with a key that is already present throws
     ''' ArgumentException, while assigning through the indexer replaces the stored value.
     ''' </summary>
-    Dim filtreMaterial As Dictionary(Of String, String)                             'dictionar pentru retinerea filtrelor
-    Dim filtreManopera As Dictionary(Of String, String)                             'dictionar pentru retinerea filtrelor
-    Dim filtreUtilaj As Dictionary(Of String, String)                               'dictionar pentru retinerea filtrelor
-    Dim filtreTransport As Dictionary(Of String, String)                            'dictionar pentru retinerea filtrelor
-    Dim filtreFraht As Dictionary(Of String, String)                                'dictionar pentru retinerea filtrelor
-    Dim filtreBeneficiar As Dictionary(Of String, String)                           'dictionar pentru retinerea filtrelor
+    Dim filtreMaterial As New Dictionary(Of String, String)                             'dictionar pentru retinerea filtrelor
+    Dim filtreManopera As New Dictionary(Of String, String)                             'dictionar pentru retinerea filtrelor
+    Dim filtreUtilaj As New Dictionary(Of String, String)                               'dictionar pentru retinerea filtrelor
+    Dim filtreTransport As New Dictionary(Of String, String)                            'dictionar pentru retinerea filtrelor
+    Dim filtreFraht As New Dictionary(Of String, String)                                'dictionar pentru retinerea filtrelor
+    Dim filtreBeneficiar As New Dictionary(Of String, String)                           'dictionar pentru retinerea filtrelor
 
     ''' <summary>
     ''' Until it is assigned, a Date field holds Date.MinValue, so a span measured from it before it
@@ -190,7 +190,7 @@ Partial Public Class frmLista_2012
     ''' starts at 0, which is also the index of a list's first element, so the index on its own does
     ''' not show whether the list holds any entries.
     ''' </summary>
-    Dim _ListaActiuniUndo As List(Of GarneTo.Utilitare.clsUndoListaPoint)         'contine modificarile facute in grila de materiale
+    Dim _ListaActiuniUndo As New List(Of GarneTo.Utilitare.clsUndoListaPoint)         'contine modificarile facute in grila de materiale
     Dim _indexInTabelUndo As Integer
     Dim _afiseazaMesajCaca As Boolean
 End Class

@@ -136,7 +136,7 @@ Partial Public Class frmPM
     End Sub
 
     Private WithEvents _dtAlocareCurent As dsGantt.AlocareDataTable
-    Private WithEvents _dtAlocareGrid As DataTable
+    Private WithEvents _dtAlocareGrid As New DataTable
 
     Private Sub gantt1_OnDateScalerDrawString(ByVal dateScaler As PlexityHide.GTP.DateScaler, ByVal e As PlexityHide.GTP.DateScalerDrawStringEventArgs) Handles gantt1.OnDateScalerDrawString
         Select Case e.Resolution
