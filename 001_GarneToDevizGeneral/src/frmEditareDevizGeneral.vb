@@ -1408,11 +1408,11 @@ Public Class frmEditareDevizGeneral
 
         frmSel = Nothing
         Select Case NivelNod
-            Case enum_NivelStructuri.Deviz, enum_NivelStructuri.indicator
+            Case enum_NivelStructuri.Deviz, enum_NivelStructuri.indicator, enum_NivelStructuri.DevizGeneral
 
                 frmSel = New frmSelectieDevEchip(selectie, _codStructura, codNOd, frmSelectieDevEchip.enum_SursaAfisare.DevizGeneral)
 
-            Case enum_NivelStructuri.raport
+            Case enum_NivelStructuri.raport, enum_NivelStructuri.DevizGeneralPrintare
 
                 frmSel = New frmSelectieDevEchip(selectie, _codStructura, codNOd, frmSelectieDevEchip.enum_SursaAfisare.Raport)
 
@@ -2665,22 +2665,21 @@ Public Class frmEditareDevizGeneral
             For Each col As DataColumn In listaColoaneVizibile
 
 
-                ' The value is read from the column named by the field's Simbol, so each Simbol
-                ' must also name a column of dtProprietati.
+                ' The value is read from the field's column (its Denumire); formulas name it by its Simbol.
                 Dim nume As String = dtCampuri.Select("Denumire='" & col.ColumnName & "'")(0)("Simbol").ToString
-                Dim val As String = drProprietati(getDenumireCampBaza(nume)).ToString
+                Dim val As String = drProprietati(getDenumireCampBaza(col.ColumnName)).ToString
 
 
                 Dim tipColoana As enum_TipCampDG = getTipColoana(col.ColumnName, dtCampuri)
 
 
                 'se verifica daca coloana are continut boolean pentru ca acestea sa fie tratate ca string-uri literale
-                If tipColoana = enum_TipCampDG.bool AndAlso Not IsDBNull(drProprietati.Item(nume)) Then
+                If tipColoana = enum_TipCampDG.bool AndAlso Not IsDBNull(drProprietati.Item(col.ColumnName)) Then
 
                     ' A checked boolean is passed to formulas as the literal "da". An unchecked
                     ' one is passed as "nu", or as the row's Valoare_CM when its Valoare formula
                     ' references [CM].
-                    If CBool(drProprietati.Item(nume)) Then
+                    If CBool(drProprietati.Item(col.ColumnName)) Then
 
                         val = "da"
 

@@ -513,7 +513,7 @@ Partial Public Class frmInvestitii_2011
         AdaugareStructuraNouaDB("Situatie de plata", _
                                 "situatii de plata", _
                                 codNodSel, _
-                                enum_NivelStructuri.DecontDeviz, _
+                                enum_NivelStructuri.DecontInvestitie, _
                                 getTipColectie(), _
                                 nr, _
                                 True, _
