@@ -50,6 +50,69 @@ namespace SqlServerStandIn
             return d.TryGetValue(name, out var f) ? f : null;
         }
 
+        // ------------------------------------------------------------------ registry values (xp_instance_regread/regwrite)
+
+        static string RegistryValuesFile(Server sv) => Path.Combine(sv.DataFolder, "registry.txt");
+
+        /// <summary>A key as one name: one backslash between parts (T-SQL strings keep the doubled ones the program writes).</summary>
+        static string RegistryKey(string root, string key) =>
+            (root ?? "") + "\\" + string.Join("\\", (key ?? "").Split('\\').Where(p => p.Length > 0));
+
+        static List<string[]> RegistryLines(Server sv) =>
+            File.Exists(RegistryValuesFile(sv)) ? File.ReadAllLines(RegistryValuesFile(sv)).Select(l => l.Split('\t')).Where(p => p.Length == 3).ToList() : new List<string[]>();
+
+        /// <summary>A value kept by SetRegistryValue: its type (REG_DWORD, REG_SZ ...) and data; null when none is kept.</summary>
+        public static (string type, string data)? RegistryValue(Server sv, string root, string key, string name)
+        {
+            lock (sv.CatalogLock)
+            {
+                var p = RegistryLines(sv).FirstOrDefault(x => x[0].Equals(RegistryKey(root, key) + "\\" + name, StringComparison.OrdinalIgnoreCase));
+                return p == null ? null : (p[1], p[2]);
+            }
+        }
+
+        public static void SetRegistryValue(Server sv, string root, string key, string name, string type, string data)
+        {
+            lock (sv.CatalogLock)
+            {
+                string id = RegistryKey(root, key) + "\\" + name;
+                var l = RegistryLines(sv).Where(x => !x[0].Equals(id, StringComparison.OrdinalIgnoreCase)).ToList();
+                l.Add(new[] { id, type, (data ?? "").Replace('\t', ' ').Replace('\n', ' ') });
+                File.WriteAllLines(RegistryValuesFile(sv), l.Select(x => string.Join("\t", x)));
+            }
+        }
+
+        // ------------------------------------------------------------------ logins
+
+        static string LoginsFile(Server sv) => Path.Combine(sv.DataFolder, "logins.txt");
+
+        /// <summary>The SQL logins made with CREATE LOGIN / sp_addlogin (sa always stands first).</summary>
+        public static List<string> Logins(Server sv)
+        {
+            lock (sv.CatalogLock)
+            {
+                var l = new List<string> { "sa" };
+                if (File.Exists(LoginsFile(sv))) l.AddRange(File.ReadAllLines(LoginsFile(sv)).Where(x => x.Length > 0));
+                return l;
+            }
+        }
+
+        /// <summary>Adds (or with <paramref name="add"/> false drops) a login; false when it is there (or not there) already.</summary>
+        public static bool ChangeLogin(Server sv, string name, bool add)
+        {
+            lock (sv.CatalogLock)
+            {
+                var l = Logins(sv);
+                bool has = l.Any(x => x.Equals(name, StringComparison.OrdinalIgnoreCase));
+                if (has == add || name.Equals("sa", StringComparison.OrdinalIgnoreCase)) return false;
+                if (add) l.Add(name); else l.RemoveAll(x => x.Equals(name, StringComparison.OrdinalIgnoreCase));
+                File.WriteAllLines(LoginsFile(sv), l.Skip(1));
+                return true;
+            }
+        }
+
+        public static bool HasLogin(Server sv, string name) => Logins(sv).Any(x => x.Equals(name, StringComparison.OrdinalIgnoreCase));
+
         public static string CanonicalName(Server sv, string name) => Databases(sv).Keys.FirstOrDefault(k => k.Equals(name, StringComparison.OrdinalIgnoreCase)) ?? name;
 
         /// <summary>A Windows path the program names, as a path here.</summary>
@@ -61,6 +124,53 @@ namespace SqlServerStandIn
             return p;
         }
 
+        // ------------------------------------------------------------------ database files
+
+        /// <summary>A file of a database as SQL Server lists it: logical name, the name the program gave it, 0 ROWS or 1 LOG.</summary>
+        public class DbFile { public string Name, Physical; public int Type; }
+
+        /// <summary>
+        /// The files of database <paramref name="db"/> kept in its SQLite file (table __files), or else its data
+        /// file and a log file beside it. The data is all in the SQLite file; the log file is an empty one.
+        /// </summary>
+        public static List<DbFile> Files(string file, string db)
+        {
+            var l = new List<DbFile>();
+            try
+            {
+                using var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file, Mode = SqliteOpenMode.ReadOnly, Pooling = false }.ToString());
+                c.Open();
+                using var cmd = c.CreateCommand();
+                cmd.CommandText = "SELECT name, physical_name, type FROM main.__files ORDER BY type";
+                using var r = cmd.ExecuteReader();
+                while (r.Read()) l.Add(new DbFile { Name = r.GetString(0), Physical = r.GetString(1), Type = r.GetInt32(2) });
+            }
+            catch (SqliteException) { }
+            if (!l.Any(x => x.Type == 0)) l.Insert(0, new DbFile { Name = db, Physical = file, Type = 0 });
+            if (!l.Any(x => x.Type == 1)) l.Add(new DbFile { Name = db + "_log", Physical = LogBeside(l[0].Physical, db), Type = 1 });
+            return l;
+        }
+
+        public static string LogBeside(string mdf, string db) => mdf.Substring(0, Math.Max(mdf.LastIndexOf('\\'), mdf.LastIndexOf('/')) + 1) + db + "_log.ldf";
+
+        /// <summary>Keeps the files' names in the database's SQLite file; a log file named is made empty where its folder is.</summary>
+        public static void SaveFiles(Server sv, string file, List<DbFile> files)
+        {
+            using (var c = Open(sv, file))
+                foreach (var f in files.Prepend(null))
+                {
+                    using var cmd = c.CreateCommand();
+                    cmd.CommandText = f == null ? "DELETE FROM main.__files" : "INSERT INTO main.__files VALUES (@i, @n, @p, @t)";
+                    if (f != null) { cmd.Parameters.AddWithValue("@i", f.Type + 1); cmd.Parameters.AddWithValue("@n", f.Name); cmd.Parameters.AddWithValue("@p", f.Physical); cmd.Parameters.AddWithValue("@t", f.Type); }
+                    cmd.ExecuteNonQuery();
+                }
+            foreach (var f in files.Where(x => x.Type == 1))
+            {
+                string log = LocalPath(f.Physical);
+                if (!File.Exists(log) && Directory.Exists(Path.GetDirectoryName(Path.GetFullPath(log)))) File.WriteAllBytes(log, new byte[0]);
+            }
+        }
+
         public static SqliteConnection Open(Server sv, string file)
         {
             var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file, Mode = SqliteOpenMode.ReadWriteCreate, Pooling = false }.ToString());
@@ -70,6 +180,7 @@ namespace SqlServerStandIn
             {
                 cmd.CommandText = "PRAGMA busy_timeout = 30000; PRAGMA journal_mode = WAL; PRAGMA foreign_keys = OFF; PRAGMA recursive_triggers = OFF; " +
                                   "CREATE TABLE IF NOT EXISTS main.__modules (name TEXT PRIMARY KEY COLLATE NOCASE, type TEXT, parent TEXT COLLATE NOCASE, definition TEXT, disabled INTEGER DEFAULT 0, created TEXT); " +
+                                  "CREATE TABLE IF NOT EXISTS main.__files (file_id INTEGER, name TEXT, physical_name TEXT, type INTEGER); " +
                                   "CREATE TABLE IF NOT EXISTS main.__pknames (tbl TEXT PRIMARY KEY COLLATE NOCASE, name TEXT); " +
                                   "CREATE TABLE IF NOT EXISTS main.__constraints (tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, type TEXT, col TEXT COLLATE NOCASE, PRIMARY KEY (tbl, name));";
                 cmd.ExecuteNonQuery();
@@ -116,8 +227,7 @@ namespace SqlServerStandIn
                 ["sys.key_constraints"] = "SELECT name, object_id, parent_object_id, 'PK' AS type FROM (" + objects + ") WHERE type = 'PK'",
                 ["sys.foreign_keys"] = "SELECT NULL AS name, NULL AS object_id, NULL AS parent_object_id, NULL AS referenced_object_id, NULL AS type, 0 AS is_disabled WHERE 0",
                 ["sys.foreign_key_columns"] = "SELECT NULL AS constraint_object_id, NULL AS parent_object_id, NULL AS parent_column_id, NULL AS referenced_object_id, NULL AS referenced_column_id WHERE 0",
-                ["sys.server_principals"] = "SELECT 'sa' AS name, 1 AS principal_id, 'S' AS type, 'SQL_LOGIN' AS type_desc, 0 AS is_disabled",
-                ["sys.sql_logins"] = "SELECT 'sa' AS name, 1 AS principal_id, 'S' AS type, 'SQL_LOGIN' AS type_desc, 0 AS is_disabled",
+                ["sys.sql_logins"] = "SELECT * FROM \"sys.server_principals\"",
                 ["sys.default_constraints"] = "SELECT 'DF_' || table_name || '_' || name AS name, tsql_objid('DF_' || table_name || '_' || name) AS object_id, object_id AS parent_object_id, column_id AS parent_column_id, '(' || dflt || ')' AS definition FROM (" + columns + ") WHERE dflt IS NOT NULL",
                 ["sysconstraints"] = "SELECT object_id AS constid, parent_object_id AS id, parent_column_id AS colid, 0 AS spare1, 0 AS status, 0 AS actions, 0 AS error FROM \"sys.default_constraints\"",
                 ["sys.check_constraints"] = "SELECT NULL AS name, NULL AS object_id, NULL AS parent_object_id WHERE 0",
@@ -133,9 +243,10 @@ namespace SqlServerStandIn
             };
             var sb = new System.Text.StringBuilder();
             foreach (var kv in views) sb.Append("CREATE TEMP VIEW IF NOT EXISTS ").Append(Translator.Quote(kv.Key)).Append(" AS ").Append(kv.Value).Append(";\n");
+            sb.Append("CREATE TEMP TABLE IF NOT EXISTS \"sys.server_principals\" (name nvarchar(128) COLLATE NOCASE, principal_id int, sid varbinary(85), type char(1), type_desc nvarchar(60), is_disabled bit, default_database_name nvarchar(128));\n");
             sb.Append("CREATE TEMP TABLE IF NOT EXISTS \"sys.databases\" (name TEXT COLLATE NOCASE, database_id INTEGER, state INTEGER, state_desc TEXT, create_date TEXT, compatibility_level INTEGER, physical_name TEXT);\n");
-            sb.Append("CREATE TEMP VIEW IF NOT EXISTS \"sys.master_files\" AS SELECT database_id, name, physical_name, 'ROWS' AS type_desc, 0 AS type FROM \"sys.databases\";\n");
-            sb.Append("CREATE TEMP VIEW IF NOT EXISTS \"sys.database_files\" AS SELECT 1 AS file_id, name, physical_name, 0 AS type, 'ROWS' AS type_desc FROM \"sys.databases\" WHERE name = '" + _s.Database.Replace("'", "''") + "';\n");
+            sb.Append("CREATE TEMP TABLE IF NOT EXISTS \"sys.master_files\" (database_id int, file_id int, name nvarchar(128), physical_name nvarchar(260), type tinyint, type_desc nvarchar(60));\n");
+            sb.Append("CREATE TEMP VIEW IF NOT EXISTS \"sys.database_files\" AS SELECT file_id, name, physical_name, type, type_desc FROM \"sys.master_files\" WHERE database_id = (SELECT database_id FROM \"sys.databases\" WHERE name = '" + _s.Database.Replace("'", "''") + "');\n");
             sb.Append("CREATE TEMP VIEW IF NOT EXISTS \"sys.sysdatabases\" AS SELECT name, database_id AS dbid, physical_name AS filename FROM \"sys.databases\";\n");
             _s.Exec(sb.ToString());
             foreach (var fn in Modules("FN")) RegisterFunction(fn);
@@ -144,16 +255,43 @@ namespace SqlServerStandIn
         /// <summary>Refreshes what a catalog view reads that is not in the database file.</summary>
         public void Prepare(string view)
         {
+            if (view.Equals("sys.server_principals", StringComparison.OrdinalIgnoreCase) || view.Equals("sys.sql_logins", StringComparison.OrdinalIgnoreCase))
+            {
+                _s.Exec("DELETE FROM temp.\"sys.server_principals\"");
+                int pid = 1;
+                foreach (var login in Logins(_s.Server))
+                {
+                    using var c = _s.Conn.CreateCommand();
+                    c.CommandText = "INSERT INTO temp.\"sys.server_principals\" VALUES (@n, @i, NULL, 'S', 'SQL_LOGIN', 0, 'master')";
+                    c.Parameters.AddWithValue("@n", login); c.Parameters.AddWithValue("@i", pid == 1 ? pid++ : 255 + pid++);
+                    c.ExecuteNonQuery();
+                }
+                return;
+            }
             if (!view.Equals("sys.databases", StringComparison.OrdinalIgnoreCase) && !view.Equals("sys.master_files", StringComparison.OrdinalIgnoreCase) &&
                 !view.Equals("sys.sysdatabases", StringComparison.OrdinalIgnoreCase) && !view.Equals("sys.database_files", StringComparison.OrdinalIgnoreCase)) return;
-            _s.Exec("DELETE FROM temp.\"sys.databases\"");
-            int id = 1;
+            _s.Exec("DELETE FROM temp.\"sys.databases\"; DELETE FROM temp.\"sys.master_files\"");
+            bool files = !view.Equals("sys.databases", StringComparison.OrdinalIgnoreCase) && !view.Equals("sys.sysdatabases", StringComparison.OrdinalIgnoreCase);
+            int id = 5;
             foreach (var kv in Databases(_s.Server))
             {
-                using var c = _s.Conn.CreateCommand();
-                c.CommandText = "INSERT INTO temp.\"sys.databases\" VALUES (@n, @i, 0, 'ONLINE', '2000-01-01 00:00:00.000', 150, @p)";
-                c.Parameters.AddWithValue("@n", kv.Key); c.Parameters.AddWithValue("@i", id++); c.Parameters.AddWithValue("@p", kv.Value);
-                c.ExecuteNonQuery();
+                // master 1, tempdb 2, the others from 5 as in SQL Server
+                int dbid = kv.Key.Equals("master", StringComparison.OrdinalIgnoreCase) ? 1 : kv.Key.Equals("tempdb", StringComparison.OrdinalIgnoreCase) ? 2 : id++;
+                using (var c = _s.Conn.CreateCommand())
+                {
+                    c.CommandText = "INSERT INTO temp.\"sys.databases\" VALUES (@n, @i, 0, 'ONLINE', '2000-01-01 00:00:00.000', 150, @p)";
+                    c.Parameters.AddWithValue("@n", kv.Key); c.Parameters.AddWithValue("@i", dbid); c.Parameters.AddWithValue("@p", kv.Value);
+                    c.ExecuteNonQuery();
+                }
+                if (files)
+                    foreach (var df in Files(kv.Value, kv.Key))
+                    {
+                        using var c = _s.Conn.CreateCommand();
+                        c.CommandText = "INSERT INTO temp.\"sys.master_files\" VALUES (@d, @i, @n, @p, @t, @y)";
+                        c.Parameters.AddWithValue("@d", dbid); c.Parameters.AddWithValue("@i", df.Type + 1); c.Parameters.AddWithValue("@n", df.Name);
+                        c.Parameters.AddWithValue("@p", df.Physical); c.Parameters.AddWithValue("@t", df.Type); c.Parameters.AddWithValue("@y", df.Type == 0 ? "ROWS" : "LOG");
+                        c.ExecuteNonQuery();
+                    }
             }
         }
 

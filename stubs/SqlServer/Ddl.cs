@@ -280,6 +280,8 @@ namespace SqlServerStandIn
                             throw new SqlError(3701, "Cannot drop the database '" + d.Value + "', because it does not exist or you do not have permission.", 11);
                         }
                         if (d.Value.Equals(s.Database, StringComparison.OrdinalIgnoreCase)) throw new SqlError(3702, "Cannot drop database \"" + d.Value + "\" because it is currently in use.");
+                        string log = Catalog.LocalPath(Catalog.Files(file, d.Value).Last().Physical);
+                        if (log.EndsWith(".ldf", StringComparison.OrdinalIgnoreCase)) try { File.Delete(log); } catch { }
                         dbs.Remove(d.Value);
                         Catalog.SaveDatabases(s.Server, dbs);
                         SqliteConnection.ClearAllPools();
@@ -310,30 +312,60 @@ namespace SqlServerStandIn
                     }
                 case RestoreStatement rs:
                     {
+                        string device = DeviceName(s, rs.Devices.FirstOrDefault(), f);
+                        string src = Catalog.LocalPath(device);
+                        if (!File.Exists(src)) throw new SqlError(3201, "Cannot open backup device '" + device + "'. Operating system error 2(The system cannot find the file specified.).");
+                        if (rs.Kind == RestoreStatementKind.FileListOnly)
+                        {
+                            // the backup's files as its database had them
+                            var fl = new ResultSet();
+                            foreach (var (cn, ct) in new[] { ("LogicalName", new SqlType(SqlKind.NVarChar, 128)), ("PhysicalName", new SqlType(SqlKind.NVarChar, 260)), ("Type", new SqlType(SqlKind.NVarChar, 1)),
+                                                             ("FileGroupName", new SqlType(SqlKind.NVarChar, 128)), ("Size", new SqlType(SqlKind.Decimal) { Precision = 20 }), ("FileId", new SqlType(SqlKind.BigInt)) })
+                                fl.Columns.Add(new Column { Name = cn, Type = ct });
+                            foreach (var df in Catalog.Files(src, Path.GetFileNameWithoutExtension(src)))
+                                fl.Rows.Add(new object[] { df.Name, df.Physical, df.Type == 0 ? "D" : "L", df.Type == 0 ? "PRIMARY" : null, df.Type == 0 ? new FileInfo(src).Length : 0m, (long)df.Type + 1 });
+                            s.Emit(fl);
+                            return;
+                        }
                         string db = rs.DatabaseName.Value;
-                        string src = Catalog.LocalPath(DeviceName(s, rs.Devices.FirstOrDefault(), f));
-                        if (!File.Exists(src)) throw new SqlError(3201, "Cannot open backup device '" + src + "'. Operating system error 2(The system cannot find the file specified.).");
                         var dbs = Catalog.Databases(s.Server);
                         string dest = null;
+                        var moves = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
                         foreach (var opt in rs.Options.OfType<MoveRestoreOption>())
                         {
-                            string p = Catalog.LocalPath(Values.ToText(s.Eval(opt.OSFileName, f)));
-                            if (p.EndsWith(".mdf", StringComparison.OrdinalIgnoreCase)) dest = p;
+                            string given = Values.ToText(s.Eval(opt.OSFileName, f));
+                            moves[Values.ToText(s.Eval(opt.LogicalFileName, f)) ?? ""] = given;
+                            if (given.EndsWith(".mdf", StringComparison.OrdinalIgnoreCase)) dest = Catalog.LocalPath(given);
                         }
-                        if (dest == null) dest = dbs.TryGetValue(db, out string cur) ? cur : s.Server.DatabaseFile(db);
+                        var before = dbs.TryGetValue(db, out string cur) ? Catalog.Files(cur, db) : null;
+                        if (dest == null) dest = cur ?? s.Server.DatabaseFile(db);
                         if (db.Equals(s.Database, StringComparison.OrdinalIgnoreCase)) throw new SqlError(3101, "Exclusive access could not be obtained because the database is in use.");
                         SqliteConnection.ClearAllPools();
                         Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(dest)));
                         // a new file, not the old one overwritten: sessions still holding the old one keep it whole
                         foreach (var x in new[] { dest, dest + "-wal", dest + "-shm" }) try { File.Delete(x); } catch { }
                         File.Copy(src, dest, true);
+                        // the backup's logical names; physical names MOVEd, else those of the database restored over (or the file here)
+                        var files = Catalog.Files(dest, db);
+                        foreach (var df in files)
+                            df.Physical = moves.TryGetValue(df.Name, out string m) ? m : before?.FirstOrDefault(x => x.Type == df.Type)?.Physical ?? (df.Type == 0 ? dest : Catalog.LogBeside(dest, db));
+                        Catalog.SaveFiles(s.Server, dest, files);
                         dbs[db] = dest;
                         Catalog.SaveDatabases(s.Server, dbs);
                         o.Info("RESTORE DATABASE successfully processed.");
                         return;
                     }
-                case GrantStatement _: case DenyStatement _: case RevokeStatement _: case CreateLoginStatement _: case CreateUserStatement _:
-                case AlterLoginStatement _: case CreateSchemaStatement _: case ReconfigureStatement _: case AlterUserStatement _: case DropUserStatement _:
+                case CreateLoginStatement cl:
+                    if (!Catalog.ChangeLogin(s.Server, cl.Name.Value, true)) throw new SqlError(15025, "The server principal '" + cl.Name.Value + "' already exists.");
+                    return;
+                case DropLoginStatement dl:
+                    if (!Catalog.ChangeLogin(s.Server, dl.Name.Value, false)) throw new SqlError(15151, "Cannot drop the login '" + dl.Name.Value + "', because it does not exist or you do not have permission.");
+                    return;
+                case AlterLoginStatement al:
+                    if (!Catalog.HasLogin(s.Server, al.Name.Value)) throw new SqlError(15151, "Cannot alter the login '" + al.Name.Value + "', because it does not exist or you do not have permission.");
+                    return;   // passwords are not checked here: nothing to keep
+                case GrantStatement _: case DenyStatement _: case RevokeStatement _: case CreateUserStatement _:
+                case CreateSchemaStatement _: case ReconfigureStatement _: case AlterUserStatement _: case DropUserStatement _:
                 case CreateStatisticsStatement _: case UpdateStatisticsStatement _: case AlterIndexStatement _: case ShutdownStatement _: case KillStatement _:
                     return;
             }
@@ -368,10 +400,16 @@ namespace SqlServerStandIn
             var dbs = Catalog.Databases(s.Server);
             if (dbs.ContainsKey(name)) throw new SqlError(1801, "Database '" + name + "' already exists. Choose a different database name.");
             string file = null;
-            var files = cd.FileGroups.SelectMany(g => g.FileDeclarations).Concat(cd.LogOn ?? (IEnumerable<FileDeclaration>)new FileDeclaration[0])
-                          .SelectMany(fd => fd.Options.OfType<FileNameFileDeclarationOption>()).Select(o => Catalog.LocalPath(o.OSFileName.Value)).ToList();
-            string mdf = files.FirstOrDefault(p => !p.EndsWith(".ldf", StringComparison.OrdinalIgnoreCase));
-            if (cd.AttachMode == AttachMode.Attach || cd.AttachMode == AttachMode.AttachRebuildLog)
+            // the files as the program names them: data files in the file groups, log files after LOG ON (to attach: by .ldf)
+            var decl = cd.FileGroups.SelectMany(g => g.FileDeclarations).Select(fd => (fd, log: false))
+                         .Concat((cd.LogOn ?? (IEnumerable<FileDeclaration>)new FileDeclaration[0]).Select(fd => (fd, log: true)))
+                         .Select(x => (logical: x.fd.Options.OfType<NameFileDeclarationOption>().FirstOrDefault()?.LogicalFileName?.Value,
+                                       given: x.fd.Options.OfType<FileNameFileDeclarationOption>().FirstOrDefault()?.OSFileName.Value, x.log))
+                         .Where(x => x.given != null).Select(x => (x.logical, x.given, log: x.log || x.given.EndsWith(".ldf", StringComparison.OrdinalIgnoreCase))).ToList();
+            var data = decl.FirstOrDefault(x => !x.log); var ldf = decl.FirstOrDefault(x => x.log);
+            string mdf = Catalog.LocalPath(data.given);
+            bool attach = cd.AttachMode == AttachMode.Attach || cd.AttachMode == AttachMode.AttachRebuildLog;
+            if (attach)
             {
                 if (mdf == null || !File.Exists(mdf))
                     throw new SqlError(5120, "Unable to open the physical file \"" + mdf + "\". Operating system error 2: \"2(The system cannot find the file specified.)\".");
@@ -384,6 +422,11 @@ namespace SqlServerStandIn
                 foreach (var x in new[] { file, file + "-wal", file + "-shm" }) if (File.Exists(x)) File.Delete(x);
             }
             using (var c = Catalog.Open(s.Server, file)) { }
+            // an attached file keeps its logical names; the physical ones are those given now
+            var had = attach ? Catalog.Files(file, name) : null;
+            var rows = new Catalog.DbFile { Type = 0, Name = data.logical ?? had?[0].Name ?? name, Physical = file == mdf ? data.given : file };
+            Catalog.SaveFiles(s.Server, file, new List<Catalog.DbFile> { rows,
+                new Catalog.DbFile { Type = 1, Name = ldf.logical ?? had?.Last().Name ?? name + "_log", Physical = ldf.given ?? Catalog.LogBeside(rows.Physical, name) } });
             dbs[name] = file;
             Catalog.SaveDatabases(s.Server, dbs);
         }
@@ -434,6 +477,10 @@ namespace SqlServerStandIn
                         if (!File.Exists(file)) throw new SqlError(5120, "Unable to open the physical file \"" + file + "\".");
                         var dbs = Catalog.Databases(s.Server);
                         if (dbs.ContainsKey(db)) throw new SqlError(1801, "Database '" + db + "' already exists.");
+                        var had = Catalog.Files(file, db);
+                        had[0].Physical = Values.ToText(Arg(1, name.ToLowerInvariant() == "sp_attach_db" ? "@filename1" : "@physname"));
+                        had[1].Physical = Values.ToText(Arg(2, "@filename2")) ?? Catalog.LogBeside(had[0].Physical, db);
+                        Catalog.SaveFiles(s.Server, file, had);
                         dbs[db] = file;
                         Catalog.SaveDatabases(s.Server, dbs);
                         return true;
@@ -473,9 +520,45 @@ namespace SqlServerStandIn
                         Emit(rs);
                         return true;
                     }
+                case "xp_instance_regread": case "xp_regread":
+                    {
+                        // the server's registry values, as xp_instance_regwrite keeps them in the data folder
+                        var v = Catalog.RegistryValue(s.Server, Values.ToText(Arg(0, "@rootkey")), Values.ToText(Arg(1, "@key")), Values.ToText(Arg(2, "@value_name")));
+                        object data = v == null ? null : v.Value.type == "REG_DWORD" ? (object)long.Parse(v.Value.data) : v.Value.data;
+                        if (args.Count > 3) { outs[args[3].name ?? "#3"] = data; return true; }
+                        var rs = new ResultSet();
+                        rs.Columns.Add(new Column { Name = "Value", Type = new SqlType(SqlKind.NVarChar, 128) });
+                        rs.Columns.Add(new Column { Name = "Data", Type = v?.type == "REG_DWORD" ? new SqlType(SqlKind.Int) : new SqlType(SqlKind.NVarChar, 4000) });
+                        if (v != null) rs.Rows.Add(new object[] { Values.ToText(Arg(2, "@value_name")), data });
+                        Emit(rs);
+                        return true;
+                    }
+                case "xp_instance_regwrite": case "xp_regwrite":
+                    {
+                        string type = (Values.ToText(Arg(3, "@type")) ?? "REG_SZ").ToUpperInvariant();
+                        if (type != "REG_DWORD" && type != "REG_SZ" && type != "REG_EXPAND_SZ" && type != "REG_MULTI_SZ")
+                            throw new SqlError(22002, "RegSetValueEx() returned error 87, 'The parameter is incorrect.'");
+                        object value = Arg(4, "@value");
+                        Catalog.SetRegistryValue(s.Server, Values.ToText(Arg(0, "@rootkey")), Values.ToText(Arg(1, "@key")), Values.ToText(Arg(2, "@value_name")), type,
+                                                 type == "REG_DWORD" ? Convert.ToInt64(Values.ToType(new SqlType(SqlKind.Int), value)).ToString() : Values.ToText(value));
+                        return true;
+                    }
+                case "sp_addlogin":
+                    {
+                        string login = Values.ToText(Arg(0, "@loginame"));
+                        if (!Catalog.ChangeLogin(s.Server, login, true)) throw new SqlError(15025, "The server principal '" + login + "' already exists.");
+                        return true;
+                    }
+                case "sp_addsrvrolemember":
+                    {
+                        // roles are not kept (no permission is checked): the login must exist
+                        string login = Values.ToText(Arg(0, "@loginame"));
+                        if (!Catalog.HasLogin(s.Server, login)) throw new SqlError(15007, "'" + login + "' is not a valid login or you do not have permission.");
+                        return true;
+                    }
                 case "sp_configure": case "sp_addextendedproperty": case "sp_dropextendedproperty": case "sp_updateextendedproperty":
-                case "sp_addlogin": case "sp_grantdbaccess": case "sp_addrolemember": case "sp_dboption": case "sp_changedbowner": case "sp_recompile":
-                case "sp_updatestats": case "sp_refreshview": case "sp_setapprole": case "sp_addsrvrolemember": case "sp_defaultdb": case "sp_password":
+                case "sp_grantdbaccess": case "sp_addrolemember": case "sp_dboption": case "sp_changedbowner": case "sp_recompile":
+                case "sp_updatestats": case "sp_refreshview": case "sp_setapprole": case "sp_defaultdb": case "sp_password":
                     return true;
                 case "sp_tablecollations_100": case "sp_tablecollations_90":
                     {

@@ -79,7 +79,7 @@ namespace SqlServerStandIn
 
         public void Dispose()
         {
-            try { if (TranCount > 0) Exec("ROLLBACK"); } catch { }
+            try { EndWrite("ROLLBACK"); } catch { }
             Conn?.Dispose(); Conn = null;
         }
 
@@ -87,7 +87,7 @@ namespace SqlServerStandIn
         public void Reset()
         {
             if (Conn == null) return;
-            try { if (TranCount > 0) Exec("ROLLBACK"); } catch { }
+            try { EndWrite("ROLLBACK"); } catch { }
             TranCount = 0; NoCount = false; FmtOnly = false;
             Database = null;
             UseDatabase(LoginDatabase ?? "master");   // as SQL Server: back to the login's database
@@ -97,7 +97,7 @@ namespace SqlServerStandIn
         {
             string file = Catalog.DatabaseFile(Server, name);
             if (file == null) throw new SqlError(911, "Database '" + name + "' does not exist. Make sure that the name is entered correctly.");
-            if (TranCount > 0) { Exec("ROLLBACK"); TranCount = 0; }
+            if (TranCount > 0) { EndWrite("ROLLBACK"); TranCount = 0; }
             Conn?.Dispose();
             Conn = Catalog.Open(Server, file);
             _attached.Clear();
@@ -209,7 +209,6 @@ namespace SqlServerStandIn
         {
             if (TranCount == 0)
             {
-                Exec("BEGIN IMMEDIATE");
                 _tranId = System.Threading.Interlocked.Increment(ref _nextTran);
                 o?.TranBegin(_tranId);
             }
@@ -220,15 +219,33 @@ namespace SqlServerStandIn
         {
             if (TranCount == 0) throw new SqlError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.");
             TranCount--;
-            if (TranCount == 0) { Exec("COMMIT"); o?.TranEnd(_tranId, true); }
+            if (TranCount == 0) { EndWrite("COMMIT"); o?.TranEnd(_tranId, true); }
         }
 
         public void RollbackTransaction(TdsConnection.Output o)
         {
             if (TranCount == 0) throw new SqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.");
             TranCount = 0;
-            Exec("ROLLBACK");
+            EndWrite("ROLLBACK");
             o?.TranEnd(_tranId, false);
+        }
+
+        bool _writing;
+
+        /// <summary>
+        /// Before a statement that writes: an open transaction takes SQLite's write lock at its first write, as
+        /// SQL Server locks what a transaction writes and not what it has only read.
+        /// </summary>
+        public void Write()
+        {
+            if (TranCount > 0 && !_writing) { Exec("BEGIN IMMEDIATE"); _writing = true; }
+        }
+
+        void EndWrite(string how)
+        {
+            if (!_writing) return;
+            _writing = false;
+            Exec(how);
         }
 
         // ------------------------------------------------------------------ SQLite access
@@ -272,6 +289,19 @@ namespace SqlServerStandIn
                 return new SqlError(2714, "There is already an object named '" + (am.Success ? am.Groups[1].Value : detail) + "' in the database.");
             }
             if (m.Contains("duplicate column name")) return new SqlError(2705, "Column names in each table must be unique. Column name '" + detail + "' is specified more than once.");
+            if (System.Text.RegularExpressions.Regex.IsMatch(m, @"has \d+ columns but \d+ values were supplied")) return new SqlError(213, "Column name or number of supplied values does not match table definition.");
+            var vc = System.Text.RegularExpressions.Regex.Match(m, @"(\d+) values for (\d+) columns");
+            if (vc.Success && sql.IndexOf("VALUES", StringComparison.OrdinalIgnoreCase) < 0)
+                return int.Parse(vc.Groups[1].Value) < int.Parse(vc.Groups[2].Value)
+                    ? new SqlError(120, "The select list for the INSERT statement contains fewer items than the insert list. The number of SELECT values must match the number of INSERT columns.", 15)
+                    : new SqlError(121, "The select list for the INSERT statement contains more items than the insert list. The number of SELECT values must match the number of INSERT columns.", 15);
+            if (vc.Success)
+                return int.Parse(vc.Groups[1].Value) < int.Parse(vc.Groups[2].Value)
+                    ? new SqlError(109, "There are more columns in the INSERT statement than values specified in the VALUES clause. The number of values in the VALUES clause must match the number of columns specified in the INSERT statement.", 15)
+                    : new SqlError(110, "There are fewer columns in the INSERT statement than values specified in the VALUES clause. The number of values in the VALUES clause must match the number of columns specified in the INSERT statement.", 15);
+            if (m.Contains("ambiguous column name")) return new SqlError(209, "Ambiguous column name '" + detail.Substring(detail.LastIndexOf('.') + 1) + "'.");
+            if (m.Contains("do not have the same number of result columns")) return new SqlError(205, "All queries combined using a UNION, INTERSECT or EXCEPT operator must have an equal number of expressions in their target lists.");
+            if (System.Text.RegularExpressions.Regex.IsMatch(m, @"sub-select returns \d+ columns - expected 1")) return new SqlError(116, "Only one expression can be specified in the select list when the subquery is not introduced with EXISTS.");
             if (m.Contains("no such function")) return new SqlError(195, "'" + detail + "' is not a recognized built-in function name.", 15);
             if (m.Contains("syntax error")) return new SqlError(102, "Incorrect syntax (" + m + ") in: " + sql, 15);
             if (m.Contains("database is locked") || m.Contains("busy")) return new SqlError(1222, "Lock request time out period exceeded.");
@@ -320,8 +350,10 @@ namespace SqlServerStandIn
                 string dt = null;
                 try { dt = r.GetDataTypeName(i); } catch { }
                 if (dt != null && SizedTypes.Contains(dt)) dt = FullDeclType(r, i, conn) ?? (dt.EndsWith("char", StringComparison.OrdinalIgnoreCase) || dt.EndsWith("binary", StringComparison.OrdinalIgnoreCase) ? dt + "(-1)" : dt);
-                decl[i] = hints != null && i < hints.Count && hints[i] != null ? hints[i] : DeclType(dt);
-                rs.Columns.Add(new Column { Name = r.GetName(i) });
+                var h = hints != null && i < hints.Count ? hints[i] : null;
+                // a soft hint (an expression's type) leaves the type to the values, and stands when there are none
+                decl[i] = h == null ? DeclType(dt) : h.Soft ? null : h;
+                rs.Columns.Add(new Column { Name = r.GetName(i), Type = h });
             }
             var raw = new List<object[]>();
             while (r.Read())
@@ -330,7 +362,7 @@ namespace SqlServerStandIn
                 for (int i = 0; i < n; i++) row[i] = r.IsDBNull(i) ? null : r.GetValue(i);
                 raw.Add(row);
             }
-            for (int i = 0; i < n; i++) rs.Columns[i].Type = decl[i] ?? Infer(raw, i);
+            for (int i = 0; i < n; i++) rs.Columns[i].Type = Fit(decl[i], raw, i) ?? Settle(rs.Columns[i].Type, Infer(raw, i), raw, i) ?? new SqlType(SqlKind.Int);
             if (Trace) Console.WriteLine("[types] " + string.Join(", ", rs.Columns.Select(c => c.Name + " " + c.Type)));
             foreach (var row in raw)
             {
@@ -346,10 +378,33 @@ namespace SqlServerStandIn
             if (string.IsNullOrEmpty(dt)) return null;
             switch (dt.ToUpperInvariant())
             {
-                case "INTEGER": return new SqlType(SqlKind.Int);
-                case "REAL": case "TEXT": case "BLOB": case "NUM": case "INT": case "NUMERIC": return null;
+                case "INTEGER": case "REAL": case "TEXT": case "BLOB": case "NUM": case "INT": case "NUMERIC": return null;
             }
             return SqlType.FromName(dt);
+        }
+
+        /// <summary>An integer type too small for a value goes out as bigint (SQL Server's column would be bigint or decimal).</summary>
+        static SqlType Fit(SqlType t, List<object[]> rows, int i)
+        {
+            if (t == null || (t.Kind != SqlKind.Int && t.Kind != SqlKind.SmallInt && t.Kind != SqlKind.TinyInt)) return t;
+            foreach (var row in rows)
+                if (row[i] is long l && (l > int.MaxValue || l < int.MinValue)) return new SqlType(SqlKind.BigInt);
+            return t;
+        }
+
+        /// <summary>An expression's type against the one its values show: the expression's where they fit it.</summary>
+        static SqlType Settle(SqlType soft, SqlType seen, List<object[]> rows, int i)
+        {
+            if (soft == null || seen == null) return seen ?? soft;
+            bool number = Array.IndexOf(Precedence, soft.Kind) > 0;   // not datetime
+            switch (seen.Kind)
+            {
+                case SqlKind.Int: case SqlKind.BigInt: return number ? Fit(Higher(soft, seen), rows, i) : seen;
+                case SqlKind.Float: return number && soft.Kind != SqlKind.Int && soft.Kind != SqlKind.BigInt && soft.Kind != SqlKind.SmallInt && soft.Kind != SqlKind.TinyInt && soft.Kind != SqlKind.Bit ? soft : seen;
+                case SqlKind.NVarChar: return seen;
+                case SqlKind.DateTime: return soft.Kind == SqlKind.NVarChar ? new SqlType(SqlKind.NVarChar, -1) : seen;
+            }
+            return seen;
         }
 
         static SqlType Infer(List<object[]> rows, int i)
@@ -365,7 +420,7 @@ namespace SqlServerStandIn
                 else if (v is string s) { allInt = false; allNum = false; if (!Values.LooksLikeDate(s)) allDate = false; if (!(s.Length == 36 && Guid.TryParse(s, out _))) allGuid = false; }
                 else if (v is byte[]) { bin = true; allInt = allNum = allDate = allGuid = false; }
             }
-            if (!any) return new SqlType(SqlKind.Int);
+            if (!any) return null;
             if (bin) return new SqlType(SqlKind.VarBinary, -1);
             if (allInt) return new SqlType(big ? SqlKind.BigInt : SqlKind.Int);
             if (allNum) return new SqlType(SqlKind.Float);
@@ -470,13 +525,13 @@ namespace SqlServerStandIn
                         _out.DatabaseChanged(old, Database);
                         return Flow.Next;
                     }
-                case SelectStatement s: Select(s, f); return Flow.Next;
-                case InsertStatement ins: Insert(ins, f); return Flow.Next;
+                case SelectStatement s: if (s.Into != null) Write(); Select(s, f); return Flow.Next;
+                case InsertStatement ins: Write(); Insert(ins, f); return Flow.Next;
                 case InsertBulkStatement ib:
                     _bulkTable = ib.To.BaseIdentifier.Value;
                     if (Catalog.ObjectId(_bulkTable, null) == null && !_bulkTable.StartsWith("#")) throw new SqlError(208, "Invalid object name '" + _bulkTable + "'.");
                     return Flow.Next;
-                case UpdateStatement _: case DeleteStatement _: Dml(st, f); return Flow.Next;
+                case UpdateStatement _: case DeleteStatement _: Write(); Dml(st, f); return Flow.Next;
                 case ExecuteStatement ex: Execute(ex, f); return Flow.Next;
                 case DeclareCursorStatement dc:
                     f.Cursors[dc.Name.Value] = new Cursor { Statement = dc.CursorDefinition.Select };
@@ -527,6 +582,7 @@ namespace SqlServerStandIn
                 case LabelStatement _: case WaitForStatement _: case CheckpointStatement _: case DbccStatement _:
                     return Flow.Next;
             }
+            Write();
             Ddl(st, f);
             return Flow.Next;
         }
@@ -722,11 +778,17 @@ namespace SqlServerStandIn
         }
 
         /// <summary>With full, null unless every column's position is known (no star left unexpanded).</summary>
-        List<SqlType> Hints(QueryExpression q, bool full = false)
+        List<SqlType> Hints(QueryExpression q, bool full = false, bool branch = false)
         {
             while (q is QueryParenthesisExpression qp) q = qp.QueryExpression;
-            // A UNION takes its column types from its first query.
-            if (q is BinaryQueryExpression bq) return Hints(bq.FirstQueryExpression, full);
+            if (q is BinaryQueryExpression bq)
+            {
+                // A UNION's column has the highest type of its queries' columns (SQL Server's precedence).
+                var a = Hints(bq.FirstQueryExpression, true, true);
+                var b = Hints(bq.SecondQueryExpression, true, true);
+                if (a == null || b == null || a.Count != b.Count) return branch ? null : Hints(bq.FirstQueryExpression, full);
+                return a.Select((t, i) => Higher(t, b[i], true)).ToList();
+            }
             if (!(q is QuerySpecification qs)) return null;
             var list = new List<SqlType>();
             foreach (var el in qs.SelectElements)
@@ -753,9 +815,96 @@ namespace SqlServerStandIn
                 else if (e is GlobalVariableExpression g && g.Name.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Decimal) { Precision = 38, Scale = 0 };
                 else if (el is SelectStarExpression) return full ? null : (list.Count == 0 ? null : list);
                 else if (e is FunctionCall) t = AggregateType(e, qs);
+                if (t == null && (branch || !(e is ColumnReferenceExpression))) t = ExprType(e, qs);
                 list.Add(t);
             }
             return list;
+        }
+
+        static readonly SqlKind[] Precedence = { SqlKind.DateTime, SqlKind.Float, SqlKind.Real, SqlKind.Decimal, SqlKind.Money, SqlKind.BigInt, SqlKind.Int, SqlKind.SmallInt, SqlKind.TinyInt, SqlKind.Bit };
+
+        /// <summary>The type of higher precedence of two; soft when either is soft or unknown (a union's branch: null is unknown).</summary>
+        static SqlType Higher(SqlType a, SqlType b, bool union = false)
+        {
+            if (a == null || b == null)
+            {
+                var k = a ?? b;
+                if (!union || k == null) return null;
+                return new SqlType(k.Kind, k.Length) { Precision = k.Precision, Scale = k.Scale, Soft = true };
+            }
+            bool soft = a.Soft || b.Soft;
+            if (a.Kind == SqlKind.NVarChar && b.Kind == SqlKind.NVarChar)
+                return new SqlType(SqlKind.NVarChar, a.Length < 0 || b.Length < 0 ? -1 : Math.Max(a.Length, b.Length)) { Soft = soft };
+            int ia = Array.IndexOf(Precedence, a.Kind), ib = Array.IndexOf(Precedence, b.Kind);
+            if (ia < 0 || ib < 0) return a.Kind == b.Kind ? new SqlType(a.Kind, a.Length) { Soft = soft } : new SqlType(a.Kind == SqlKind.NVarChar ? b.Kind : a.Kind) { Soft = true };
+            var t = ia <= ib ? a : b;
+            if (t.Kind != SqlKind.Decimal) return new SqlType(t.Kind) { Soft = soft };
+            // decimal(p, s): the larger integer part and the larger scale
+            int Digits(SqlType x) => x.Kind == SqlKind.Decimal ? x.Precision - x.Scale : x.Kind == SqlKind.BigInt ? 19 : x.Kind == SqlKind.Int ? 10 : 5;
+            byte scale = Math.Max(a.Kind == SqlKind.Decimal ? a.Scale : (byte)0, b.Kind == SqlKind.Decimal ? b.Scale : (byte)0);
+            return new SqlType(SqlKind.Decimal) { Precision = (byte)Math.Min(38, Math.Max(Digits(a), Digits(b)) + scale), Scale = scale, Soft = soft };
+        }
+
+        static readonly HashSet<string> IntFunctions = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "COUNT", "LEN", "CHARINDEX", "PATINDEX", "DATALENGTH", "DATEDIFF", "DATEPART", "YEAR", "MONTH", "DAY", "DB_ID" };
+
+        /// <summary>
+        /// The type SQL Server gives an expression of a select list, from its literals, the declared types of
+        /// its columns and its functions; null when it is not known. Numbers come back soft: the values decide.
+        /// </summary>
+        SqlType ExprType(ScalarExpression e, QuerySpecification qs)
+        {
+            SqlType Soft(SqlType t) { if (t != null) t.Soft = true; return t; }
+            switch (e)
+            {
+                case ParenthesisExpression p: return ExprType(p.Expression, qs);
+                case UnaryExpression u: return ExprType(u.Expression, qs);
+                case StringLiteral sl: return new SqlType(SqlKind.NVarChar, Math.Max(1, sl.Value.Length));
+                case IntegerLiteral il:
+                    return Soft(long.TryParse(il.Value, out long l) && l >= int.MinValue && l <= int.MaxValue ? new SqlType(SqlKind.Int)
+                                : new SqlType(SqlKind.Decimal) { Precision = (byte)Math.Min(38, il.Value.Length), Scale = 0 });
+                case NumericLiteral nl:
+                    {
+                        int dot = nl.Value.IndexOf('.');
+                        byte sc = (byte)(dot < 0 ? 0 : nl.Value.Length - dot - 1);
+                        return Soft(new SqlType(SqlKind.Decimal) { Precision = (byte)Math.Min(38, Math.Max(sc + 1, nl.Value.Length - (dot < 0 ? 0 : 1))), Scale = sc });
+                    }
+                case RealLiteral _: return Soft(new SqlType(SqlKind.Float));
+                case MoneyLiteral _: return Soft(new SqlType(SqlKind.Money));
+                case ColumnReferenceExpression _: return ColumnHint(e, qs);
+                case CastCall cc: return SqlType.FromName(Translator.TypeText(cc.DataType));
+                case ConvertCall cv: return SqlType.FromName(Translator.TypeText(cv.DataType));
+                case ScalarSubquery sq when sq.QueryExpression is QuerySpecification q2 && q2.SelectElements.Count == 1 && q2.SelectElements[0] is SelectScalarExpression s2:
+                    return Soft(ExprType(s2.Expression, q2));
+                case BinaryExpression b:
+                    {
+                        SqlType x = ExprType(b.FirstExpression, qs), y = ExprType(b.SecondExpression, qs);
+                        if (b.BinaryExpressionType == BinaryExpressionType.Add && (x?.Kind == SqlKind.NVarChar || y?.Kind == SqlKind.NVarChar))
+                            return new SqlType(SqlKind.NVarChar, -1);
+                        return Soft(Higher(x, y));
+                    }
+                case SearchedCaseExpression _: case SimpleCaseExpression _:
+                    {
+                        var t = CastHint(e, qs);
+                        if (t != null) return t;
+                        var branches = e is SearchedCaseExpression sc2 ? sc2.WhenClauses.Select(w => w.ThenExpression).Append(sc2.ElseExpression)
+                                                                        : ((SimpleCaseExpression)e).WhenClauses.Select(w => w.ThenExpression).Append(((SimpleCaseExpression)e).ElseExpression);
+                        foreach (var br in branches.Where(x => x != null && !(x is NullLiteral))) t = t == null ? ExprType(br, qs) : Higher(t, ExprType(br, qs));
+                        return Soft(t);
+                    }
+                case LeftFunctionCall _: case RightFunctionCall _: return new SqlType(SqlKind.NVarChar, -1);
+                case FunctionCall fc:
+                    {
+                        string fn = fc.FunctionName.Value.ToUpperInvariant();
+                        if (IntFunctions.Contains(fn)) return new SqlType(SqlKind.Int);
+                        if (fn == "ROW_NUMBER" || fn == "RANK" || fn == "DENSE_RANK" || fn == "COUNT_BIG") return new SqlType(SqlKind.BigInt);
+                        if (fn == "STR" || fn == "DATENAME" || fn == "QUOTENAME" || fn == "SPACE" || fn == "CHAR" || fn == "NCHAR" || fn == "DB_NAME" || fn == "OBJECT_NAME") return new SqlType(SqlKind.NVarChar, -1);
+                        if (fc.Parameters.Count == 0) return null;
+                        if (fn == "ISNULL" || fn == "ABS" || fn == "ROUND" || fn == "FLOOR" || fn == "CEILING" || fn == "MIN" || fn == "MAX" || fn == "SUM" || fn == "AVG")
+                            return Soft(ExprType(fc.Parameters[0], qs) ?? (fn == "ISNULL" && fc.Parameters.Count > 1 ? ExprType(fc.Parameters[1], qs) : null));
+                        return null;
+                    }
+            }
+            return null;
         }
 
         void Select(SelectStatement s, Frame f)
@@ -807,7 +956,12 @@ namespace SqlServerStandIn
             if (qs != null && !qs.SelectElements.Any(e => e is SelectStarExpression) && qs.SelectElements.Count == result.Columns.Count)
                 for (int i = 0; i < qs.SelectElements.Count; i++)
                     if (qs.SelectElements[i] is SelectScalarExpression se && se.ColumnName == null && !(se.Expression is ColumnReferenceExpression))
-                        result.Columns[i].Name = "";   // an expression without alias has no name
+                    {
+                        // an expression without alias has no name; a column in parentheses keeps its own
+                        var e = se.Expression;
+                        while (e is ParenthesisExpression pe) e = pe.Expression;
+                        result.Columns[i].Name = (e as ColumnReferenceExpression)?.MultiPartIdentifier?.Identifiers.Last().Value ?? "";
+                    }
             if (FmtOnly)
             {
                 result.Rows.Clear();
@@ -827,6 +981,9 @@ namespace SqlServerStandIn
 
         List<ResultSet> _capture;
 
+        /// <summary>A result of the statement running: to the client, or to INSERT ... EXEC.</summary>
+        public void Emit(ResultSet rs) { if (_capture != null) _capture.Add(rs); else _out.Result(rs); }
+
         /// <summary>Rows of a bulk load into the table named by the last INSERT BULK.</summary>
         public int BulkInsert(List<string> names, List<object[]> rows)
         {
@@ -837,7 +994,7 @@ namespace SqlServerStandIn
             var ps = names.Select((_, i) => c.Parameters.Add(new SqliteParameter("@p" + i, null))).ToList();
             int n = 0;
             bool own = TranCount == 0;
-            if (own) Exec("BEGIN IMMEDIATE");
+            if (own) Exec("BEGIN IMMEDIATE"); else Write();
             try
             {
                 foreach (var row in rows)
@@ -1067,6 +1224,7 @@ namespace SqlServerStandIn
                 { if (p.Variable == null) continue; v = DefaultMarker; }
                 else if (p.ParameterValue is ColumnReferenceExpression cr2 && cr2.MultiPartIdentifier?.Count == 1)
                     v = cr2.MultiPartIdentifier.Identifiers[0].Value;   // bare word argument: a name
+                else if (p.ParameterValue is IdentifierLiteral il) v = il.Value;   // REG_DWORD
                 else v = Eval(p.ParameterValue, f);
                 string outVar = p.IsOutput && p.ParameterValue is VariableReference vr ? vr.Name : null;
                 args.Add((p.Variable?.Name, v, p.IsOutput, outVar != null ? f.TypeOf(outVar) : null));

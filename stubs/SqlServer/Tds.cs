@@ -26,6 +26,8 @@ namespace SqlServerStandIn
         public SqlKind Kind;
         public int Length;      // characters for strings, bytes for binary; -1 = max
         public byte Precision = 18, Scale;
+        /// <summary>A result column's type worked out from an expression: used when no value tells otherwise.</summary>
+        public bool Soft;
 
         public SqlType(SqlKind k, int len = 0) { Kind = k; Length = len; }
 

@@ -190,8 +190,12 @@ namespace SqlServerStandIn
 
         // ---- special nodes ----
 
+        /// <summary>Nodes written in another form than their own (ORDER BY a select-list column).</summary>
+        readonly Dictionary<TSqlFragment, string> _instead = new Dictionary<TSqlFragment, string>();
+
         string Special(TSqlFragment n)
         {
+            if (_instead.TryGetValue(n, out string instead)) return instead;
             switch (n)
             {
                 case NamedTableReference t:
@@ -465,7 +469,7 @@ namespace SqlServerStandIn
                 case "DATEDIFF": return "tsql_datediff(" + PartName(f.Parameters[0]) + ", " + Emit(f.Parameters[1]) + ", " + Emit(f.Parameters[2]) + ")";
                 case "SCOPE_IDENTITY": case "IDENT_CURRENT": return _s.Identity(f.Parameters.Count > 0 ? Const(f.Parameters[0]) : null);
                 case "DB_NAME": return Lit(_s.Database);
-                case "DB_ID": _s.Catalog.Prepare("sys.databases"); return f.Parameters.Count == 0 ? "5" : "(SELECT database_id FROM \"sys.databases\" WHERE name = " + Emit(f.Parameters[0]) + ")";
+                case "DB_ID": _s.Catalog.Prepare("sys.databases"); return "(SELECT database_id FROM \"sys.databases\" WHERE name = " + (f.Parameters.Count == 0 ? Lit(_s.Database) : Emit(f.Parameters[0])) + ")";
                 case "USER_NAME": case "SUSER_SNAME": case "SUSER_NAME": case "CURRENT_USER": return Lit(_s.User);
                 case "HOST_NAME": return Lit(Environment.MachineName);
                 case "APP_NAME": return Lit(_s.App);
@@ -539,6 +543,18 @@ namespace SqlServerStandIn
                 for (int i = k; i <= SkipInto.LastTokenIndex; i++) _skip.Add(i);
             }
             if (q.ForClause != null) for (int i = q.ForClause.FirstTokenIndex; i <= q.ForClause.LastTokenIndex; i++) _skip.Add(i);
+            if (q.OrderByClause != null)
+                foreach (var o in q.OrderByClause.OrderByElements)
+                {
+                    // ORDER BY a name of the select list: SQL Server takes that column, also where a joined table has one of the name
+                    if (!(o.Expression is ColumnReferenceExpression oc) || oc.MultiPartIdentifier?.Count != 1) continue;
+                    string name = oc.MultiPartIdentifier.Identifiers[0].Value;
+                    var els = q.SelectElements.OfType<SelectScalarExpression>().ToList();
+                    if (els.Any(e => e.ColumnName?.Value != null && e.ColumnName.Value.Equals(name, StringComparison.OrdinalIgnoreCase))) continue;
+                    var col = els.Select(e => e.ColumnName == null ? e.Expression as ColumnReferenceExpression : null)
+                                 .FirstOrDefault(c => c?.MultiPartIdentifier?.Count > 1 && c.MultiPartIdentifier.Identifiers.Last().Value.Equals(name, StringComparison.OrdinalIgnoreCase));
+                    if (col != null) _instead[oc] = Special(col);
+                }
             var sb = new StringBuilder();
             int last = q.LastTokenIndex;
             EmitRange(q.FirstTokenIndex, last, q, sb);

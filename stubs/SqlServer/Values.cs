@@ -194,6 +194,7 @@ namespace SqlServerStandIn
                 case SqlKind.Bit: return Convert.ToInt64(ToType(t, v)) != 0;
                 case SqlKind.Decimal: case SqlKind.Money:
                     {
+                        if (v is long whole) return (decimal)whole;   // an integer keeps all its digits
                         object x = ToType(new SqlType(SqlKind.Float), v);
                         double d = Convert.ToDouble(x);
                         if (double.IsNaN(d) || double.IsInfinity(d)) return 0m;
