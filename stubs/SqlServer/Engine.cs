@@ -280,6 +280,8 @@ namespace SqlServerStandIn
             int i = m.IndexOf("'", StringComparison.Ordinal);
             string detail = m.Contains(": ") ? m.Substring(m.LastIndexOf(": ", StringComparison.Ordinal) + 2).Trim().TrimEnd('.', '\'') : m;
             if (m.Contains("no such table")) return new SqlError(208, "Invalid object name '" + detail + "'.");
+            var nc = System.Text.RegularExpressions.Regex.Match(m, "has no column named (\\S+)");
+            if (nc.Success) return new SqlError(207, "Invalid column name '" + nc.Groups[1].Value.TrimEnd('\'', '.') + "'.");
             if (m.Contains("no such column")) return new SqlError(207, "Invalid column name '" + detail.Substring(detail.LastIndexOf('.') + 1) + "'.");
             if (m.Contains("UNIQUE constraint failed")) return new SqlError(2627, "Violation of PRIMARY KEY or UNIQUE KEY constraint. Cannot insert duplicate key (" + detail + ").", 14);
             if (m.Contains("NOT NULL constraint failed")) return new SqlError(515, "Cannot insert the value NULL into column '" + detail + "'; column does not allow nulls. INSERT fails.");

@@ -172,11 +172,12 @@ namespace SqlServer.Tests
         }
 
         [Fact]
-        public void InsertWhoseValuesDoNotMatchTheColumnsGetsSqlServersNumber()
+        public void InsertAndSelectErrorsGetSqlServersNumbers()
         {
             utilDB.executeNonQuery("CREATE TABLE Utilizatori (cod int, nume varchar(50))");
             Assert.Equal(213, Assert.Throws<SqlException>(() => utilDB.executeNonQuery("INSERT INTO Utilizatori VALUES (1)")).Number);
             Assert.Equal(109, Assert.Throws<SqlException>(() => utilDB.executeNonQuery("INSERT INTO Utilizatori (cod, nume) VALUES (1)")).Number);
+            Assert.Equal(207, Assert.Throws<SqlException>(() => utilDB.executeNonQuery("INSERT INTO Utilizatori (cod, codParinte) VALUES (1, 0)")).Number);
             Assert.Equal(209, Assert.Throws<SqlException>(() => utilDB.executeScalar("SELECT cod FROM Utilizatori a JOIN Utilizatori b ON 1 = 1")).Number);
         }
     }
