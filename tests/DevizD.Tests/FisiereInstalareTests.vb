@@ -1,6 +1,8 @@
 Imports System.IO
+Imports System.Reflection
 Imports System.Windows.Forms
 Imports DevizD
+Imports GarneTo.FormatareControale
 Imports GarneTo.Utilitare
 Imports Xunit
 
@@ -14,19 +16,6 @@ Public Class FisiereInstalareTests
         Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
         For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "010_DevizD", "src", "Instalare"))
             File.Copy(fisier, Path.Combine(Application.StartupPath, Path.GetFileName(fisier)), True)
-        Next
-    End Sub
-
-    <Fact>
-    Public Sub Investitii_FiecareFereastra_IsiCitesteMeniulLaCreare()
-        ' The kinds the main window and getInstance open the tree for.
-        For Each tip As enum_TipFereastraInvestitii In New enum_TipFereastraInvestitii() {
-                enum_TipFereastraInvestitii.Oferte, enum_TipFereastraInvestitii.Contracte,
-                enum_TipFereastraInvestitii.Antemasuratoare, enum_TipFereastraInvestitii.DevizGeneral}
-            Using frm As New frmInvestitii_2011(tip)
-                Dim iesire As Reflection.FieldInfo = GetType(frmInvestitii_2011).GetField("_ExitNecesarDinConstructor", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                Assert.False(CBool(iesire.GetValue(frm)), tip.ToString)
-            End Using
         Next
     End Sub
 
@@ -55,6 +44,81 @@ Public Class FisiereInstalareTests
         Assert.Equal(150D, CDec(r("ValoareIn")))
         Assert.Equal(30D, CDec(r2("ValoareIn")))
         Assert.Equal(Math.Round(150D * 100 / 180, 4), Math.Round(CDec(r("Pondere")), 4))
+    End Sub
+
+End Class
+
+''' <summary>
+''' The windows that read the workbooks, opened as the program opens them on a database at 493.
+''' The tests begin behind the licence check: the rights are those of a full licence.
+''' </summary>
+Public Class FereastreCuFisiereInstalareTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    ''' <summary>Runs the window's events until the condition holds or ten seconds pass; the
+    ''' program's message boxes that open meanwhile are kept and closed.</summary>
+    Private Shared Sub asteapta(ByVal conditie As Func(Of Boolean), ByVal mesaje As List(Of String))
+        Dim t0 As DateTime = Now
+        While Not conditie() AndAlso (Now - t0).TotalSeconds < 10
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If f.Visible AndAlso f.Modal Then
+                    mesaje.Add(f.Text)
+                    f.Close()
+                End If
+            Next
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    <Fact>
+    Public Sub Investitii_FiecareFereastraDinMeniulPrincipal_ArboreleCuMeniulNivelului()
+        Dim licenta As clsDrepturiAplicatie.tipuriLicenta = clsDrepturiAplicatie.tipLicenta
+        clsDrepturiAplicatie.tipLicenta = clsDrepturiAplicatie.tipuriLicenta.full
+        Try
+            ' The kinds the main window opens the tree for, and the item each root adds.
+            For Each caz As Tuple(Of enum_TipFereastraInvestitii, String) In New Tuple(Of enum_TipFereastraInvestitii, String)() {
+                    Tuple.Create(enum_TipFereastraInvestitii.Oferte, "tsmiAdaugareNou_Proiect"),
+                    Tuple.Create(enum_TipFereastraInvestitii.Contracte, "tsmiAdaugareNou_Proiect"),
+                    Tuple.Create(enum_TipFereastraInvestitii.Antemasuratoare, "tsmiAdaugareNou_Proiect"),
+                    Tuple.Create(enum_TipFereastraInvestitii.Deviz_General, "tsmiAdaugareNou_SablonDG")}
+                Dim mesaje As New List(Of String)
+                Using frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(caz.Item1)
+                    frm.Show()
+                    Dim arbore As TreeView = CType(membru(frm, "trvInvestitii"), TreeView)
+                    asteapta(Function() arbore.Nodes.Count > 0, mesaje)
+                    Assert.True(arbore.Nodes.Count > 0, caz.Item1.ToString & ": " & String.Join(" | ", mesaje))
+
+                    ' A root collection chosen with the mouse: the tree's menu is set for its level.
+                    arbore.SelectedNode = arbore.Nodes(arbore.Nodes.Count - 1)
+                    asteapta(Function() False, mesaje)
+                    arbore.GetType.GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(arbore, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 10, 10, 0)})
+                    Dim meniu As ContextMenuStrip = CType(membru(frm, "cmsInvestitii"), ContextMenuStrip)
+                    Assert.Same(meniu, arbore.ContextMenuStrip)
+                    Dim adaugare As ToolStripMenuItem = CType(meniu.Items("tsmiAdaugareNou"), ToolStripMenuItem)
+                    Assert.True(adaugare.Available, caz.Item1.ToString)
+                    Assert.Equal("Adaugare nou", adaugare.Text)
+                    Assert.True(adaugare.DropDownItems(caz.Item2).Available, caz.Item1.ToString & " " & caz.Item2)
+                    Assert.False(meniu.Items("tsmiRestaurare").Available, caz.Item1.ToString)
+                    frm.Close()
+                End Using
+            Next
+        Finally
+            clsDrepturiAplicatie.tipLicenta = licenta
+        End Try
     End Sub
 
 End Class
