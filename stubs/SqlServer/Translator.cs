@@ -302,10 +302,10 @@ namespace SqlServerStandIn
                 case CoalesceExpression co: return "coalesce(" + string.Join(", ", co.Expressions.Select(Emit)) + (co.Expressions.Count == 1 ? ", NULL" : "") + ")";
                 case LeftFunctionCall lf: return "tsql_left(" + string.Join(", ", lf.Parameters.Select(Emit)) + ")";
                 case RightFunctionCall rf: return "tsql_right(" + string.Join(", ", rf.Parameters.Select(Emit)) + ")";
-                case ConvertCall cv: return "tsql_convert(" + Lit(TypeText(cv.DataType)) + ", " + Emit(cv.Parameter) + ", " + (cv.Style != null ? Emit(cv.Style) : "NULL") + ")";
-                case TryConvertCall tcv: return "tsql_convert(" + Lit(TypeText(tcv.DataType)) + ", " + Emit(tcv.Parameter) + ", " + (tcv.Style != null ? Emit(tcv.Style) : "NULL") + ")";
-                case CastCall cc: return "tsql_convert(" + Lit(TypeText(cc.DataType)) + ", " + Emit(cc.Parameter) + ", NULL)";
-                case TryCastCall tc: return "tsql_convert(" + Lit(TypeText(tc.DataType)) + ", " + Emit(tc.Parameter) + ", NULL)";
+                case ConvertCall cv: return "tsql_convert(" + Lit(CastTypeText(cv.DataType)) + ", " + Emit(cv.Parameter) + ", " + (cv.Style != null ? Emit(cv.Style) : "NULL") + ")";
+                case TryConvertCall tcv: return "tsql_convert(" + Lit(CastTypeText(tcv.DataType)) + ", " + Emit(tcv.Parameter) + ", " + (tcv.Style != null ? Emit(tcv.Style) : "NULL") + ")";
+                case CastCall cc: return "tsql_convert(" + Lit(CastTypeText(cc.DataType)) + ", " + Emit(cc.Parameter) + ", NULL)";
+                case TryCastCall tc: return "tsql_convert(" + Lit(CastTypeText(tc.DataType)) + ", " + Emit(tc.Parameter) + ", NULL)";
                 case ParameterlessCall pc:
                     switch (pc.ParameterlessCallType)
                     {
@@ -373,6 +373,12 @@ namespace SqlServerStandIn
             return true;
         }
 
+        /// <summary>A CAST/CONVERT target: (n)(var)char without a length is 30 long there (1 only in a declaration).</summary>
+        static string CastTypeText(DataTypeReference d)
+        {
+            string t = TypeText(d);
+            return d is SqlDataTypeReference sd && sd.Parameters.Count == 0 && t.IndexOf("char", StringComparison.OrdinalIgnoreCase) >= 0 ? t + "(30)" : t;
+        }
         static bool TypeIsString(DataTypeReference d) { var t = SqlType.FromName(TypeText(d)); return t != null && t.Kind == SqlKind.NVarChar; }
 
         bool IsNumber(ScalarExpression e)

@@ -57,6 +57,22 @@ Public Class SablonTests
     End Sub
 
     <Fact>
+    Public Sub IndiciiCAEN_UnSetNouPeLunaSeSalveazaCuPrefixulLunii()
+        Dim luna As New DateTime(2023, 3, 1)
+        Using frm As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.ICAEN, False)
+            frm.Show()
+            Application.DoEvents()
+            CType(membru(frm, "PanDateTimePicker1"), PanDateTimePicker).Value = luna
+            apeleaza(frm, "adaugareSetNouIndici")
+            apeleaza(frm, "saveICAEN")
+        End Using
+        Dim nrCAEN As Integer = CInt(_db.Valoare("SELECT COUNT(*) FROM CAEN"))
+        Assert.True(nrCAEN > 0)
+        Assert.Equal(nrCAEN, CInt(_db.Valoare("SELECT COUNT(*) FROM IndiceCAEN WHERE YEAR(Data) = 2023 AND MONTH(Data) = 3")))
+        Assert.Equal(CLng(_db.Valoare("SELECT dbo.getPrefixDataIndiceCAEN('2023-03-01')")), CLng(_db.Valoare("SELECT MAX(PrefixData) FROM IndiceCAEN WHERE YEAR(Data) = 2023 AND MONTH(Data) = 3")))
+    End Sub
+
+    <Fact>
     Public Sub DevizulGeneral_DinSablonulLivrat_SeAtaseazaLaInvestitie()
         Dim investitie As Long = CLng(_db.Valoare("SELECT MIN(codStructura) FROM Structura WHERE Nivel = 100"))
         Dim codSablon As Long = CLng(_db.Valoare("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire = 'Sablon HG 28.2008'"))

@@ -117,12 +117,9 @@ Public Class BazaDateFixture
             If lot.Trim.Length > 0 AndAlso lot.Contains("CREATE") Then Executa(lot)
         Next
         ' What the upgrade steps add for the general estimate: the parameters (updateDBClient
-        ' 104.0014, ValoareString later), and the template's chapter columns copied into an
-        ' investment's estimate (clsImportToSQLServer copies StructuraSablonDevizGeneral's columns
-        ' into DevizGeneralStructura).
+        ' 104.0014, ValoareString later).
         Executa("CREATE TABLE ParametriSablonDevizGeneral (codSablonDevizGeneral bigint NOT NULL, Simbol VARCHAR(255) NOT NULL, Denumire VARCHAR(MAX) NOT NULL, Valoare float, ValoareString varchar(max) NULL, PRIMARY KEY (codSablonDevizGeneral, Simbol))")
         Executa("CREATE TABLE ParametriDevizGeneralStructura (codStructura bigint NOT NULL, Simbol VARCHAR(255) NOT NULL, Denumire VARCHAR(MAX) NOT NULL, Valoare float, ValoareString varchar(max) NULL, PRIMARY KEY (codStructura, Simbol))")
-        Executa("ALTER TABLE DevizGeneralStructura ADD codParinte bigint NULL, PozitieInParinte bigint NULL, Nivel bigint NULL")
         Executa("INSERT INTO Versiune (Versiune) VALUES ('485')")
     End Sub
 
