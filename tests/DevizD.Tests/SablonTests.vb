@@ -72,6 +72,56 @@ Public Class SablonTests
         Assert.Equal(CLng(_db.Valoare("SELECT dbo.getPrefixDataIndiceCAEN('2023-03-01')")), CLng(_db.Valoare("SELECT MAX(PrefixData) FROM IndiceCAEN WHERE YEAR(Data) = 2023 AND MONTH(Data) = 3")))
     End Sub
 
+    ''' <summary>An estimate of one article: 10 m3 of concrete made of one material at 300.</summary>
+    Private Sub devizCuUnArticol(ByVal codDeviz As Long)
+        Dim s As Long = codDeviz * 10
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CursEuro, Data, Moneda) VALUES (" & s & ", 0, 100, 1, 'Scoala', 5, '2024-03-01', 'lei'), " & _
+                    "(" & s + 1 & ", " & s & ", 101, 1, 'Corp A', 5, '2024-03-01', 'lei'), (" & s + 2 & ", " & s + 1 & ", 1001, 1, 'Fundatii', 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (" & codDeviz & ", " & s + 2 & ", 'Fundatii', 5, 'lei', '2024-03-01')")
+        _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, UM, Tip, ProcentMaterialMarunt) VALUES (" & codDeviz & ", 501, 1, 1, 'CA01A1', 'Beton turnat', 'mc', 'A', 0)")
+        _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (" & codDeviz & ", 501, 1, 1, 10)")
+        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, Simbol, denumire, UM, pret, Moneda, tip, Greutate) VALUES (" & codDeviz & ", 9001, '2600001', 'Beton C16/20', 'mc', 300, 'lei', 1, 2400)")
+        _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, PozitieInDeviz, codResursa, PozitieInArticol, Cantitate, Sursa, R) VALUES (" & codDeviz & ", 501, 1, 9001, 1, 1, 'M', 'M')")
+    End Sub
+
+    <Fact>
+    Public Sub Devizul_CalcululCuCareSeDeschide_TreceDeTabeleleSale()
+        devizCuUnArticol(880100)
+        ' As frmDeviz.fillCorpDeviz computes the estimate when it opens.
+        Using cnn As New Data.SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
+            cnn.Open()
+            Dim cmd As New Data.SqlClient.SqlCommand("", cnn)
+            cmd.Transaction = cnn.BeginTransaction
+            utilCalculDecontDeviz.CalculareDevize("880100", cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+        Assert.Equal(300.0, CDbl(_db.Valoare("SELECT PretUnitarMateriale FROM GrupResursa WHERE codDeviz = 880100 AND codGrupResursa = 501")))
+        Assert.Equal(3000.0, CDbl(_db.Valoare("SELECT CheltDirMaterial FROM Deviz WHERE codDeviz = 880100")))
+    End Sub
+
+    <Fact>
+    Public Sub ListaDeResurseADevizului_SeIncarcaInTabelulDeLucru()
+        devizCuUnArticol(880200)
+        ' As frmLista.fillResursaTmp fills the list window's working table.
+        Dim tabel As String = FrmSelectDB.denumTabelResursaTMP
+        utilListePreturi.fillResursaTmp(tabel, enum_TipEditor.Deviz, "880200", "")
+        Assert.Equal("Beton C16/20", CStr(_db.Valoare("SELECT Denumire FROM [" & tabel & "] WHERE codResursa = 9001")))
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM [" & tabel & "]")))
+    End Sub
+
+    <Fact>
+    Public Sub ResurseleDevizului_CaInTabulComparativului_SeCitesc()
+        devizCuUnArticol(880300)
+        ' The estimate's body as the comparison's resources tab reads it (clsUtilitareComparativ).
+        Dim corp As New DataTable
+        Using da As New Data.SqlClient.SqlDataAdapter(utilEdDev.getSQLSCorpDeviz("880300", "", "0", ""), utilDB.dataBaseConnectionString)
+            da.Fill(corp)
+        End Using
+        Dim resursa As DataRow() = corp.Select("codResursa = 9001")
+        Assert.NotEmpty(resursa)
+        Assert.Equal("2600001", CStr(resursa(0)("Simbol")).Trim)
+    End Sub
+
     <Fact>
     Public Sub DevizulGeneral_DinSablonulLivrat_SeAtaseazaLaInvestitie()
         Dim investitie As Long = CLng(_db.Valoare("SELECT MIN(codStructura) FROM Structura WHERE Nivel = 100"))
