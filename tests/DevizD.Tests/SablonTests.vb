@@ -123,6 +123,24 @@ Public Class SablonTests
     End Sub
 
     <Fact>
+    Public Sub ProgramulInvestitiei_SeCloneazaCuDevizeleSale()
+        devizCuUnArticol(880400)
+        ' As frmPM.ClonareInvestitie makes the user's working copy of the investment.
+        Dim echivalente As New dsLista_2012.EchivalenteCoduriDataTable
+        Dim clona As Long
+        Using cnn As New Data.SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
+            cnn.Open()
+            Dim cmm As New Data.SqlClient.SqlCommand("", cnn)
+            cmm.Transaction = cnn.BeginTransaction
+            clona = utilListePreturi_2012.DuplicareStructura(cmm, 8804000, echivalente, enum_TipEditor.ProiectPM, True, GarneTo.Utilitare.Structura.enum_TipDuplicare.Proiect_PM, "test")
+            cmm.Transaction.Commit()
+        End Using
+        Assert.NotEqual(8804000L, clona)
+        Dim devizClona As Long = CLng(_db.Valoare("SELECT codDestinatie FROM EditariStructuriEchivalenteCoduri WHERE codStructura = 8804000 AND codSursa = 880400 AND Tip = " & CInt(utilListePreturi_2012.tipCodDuplicat.Deviz)))
+        Assert.Equal(10.0, CDbl(_db.Valoare("SELECT Cantitate FROM Link_Deviz_GrupResursa WHERE codDeviz = " & devizClona)))
+    End Sub
+
+    <Fact>
     Public Sub DevizulGeneral_DinSablonulLivrat_SeAtaseazaLaInvestitie()
         Dim investitie As Long = CLng(_db.Valoare("SELECT MIN(codStructura) FROM Structura WHERE Nivel = 100"))
         Dim codSablon As Long = CLng(_db.Valoare("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire = 'Sablon HG 28.2008'"))
