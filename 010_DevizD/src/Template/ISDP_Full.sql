@@ -93,7 +93,7 @@ CREATE TABLE [CampuriDG] (
     [IndexCamp] float NULL,
     [Simbol] nvarchar(max) NULL,
     [Tip] bigint NULL,
-    [ValoareImplicita] float NULL,
+    [ValoareImplicita] varchar(max) NULL,
     [VizibilRaport] bit NULL
 )
 GO
@@ -106,7 +106,7 @@ CREATE TABLE [CampuriDGStructura] (
     [IndexCamp] float NULL,
     [Simbol] nvarchar(max) NULL,
     [Tip] varchar(255) NULL,
-    [ValoareImplicita] float NULL
+    [ValoareImplicita] varchar(max) NULL
 )
 GO
 
@@ -1288,7 +1288,7 @@ CREATE TABLE [MaterialTehnologic] (
     [Pret_DC] float NULL,
     [PretulMeu_DC] float NULL,
     [Simbol] nvarchar(max) NULL,
-    [TipPret_DC] int NULL,
+    [TipPret_DC] varchar(255) NULL,
     [UM] varchar(255) NULL,
     [Validat_DC] bit NULL,
     [WebSite_DC] varchar(255) NULL,
