@@ -613,8 +613,8 @@ Partial Class frmInvestitii_2011
         Me.dgvInvestitiiStructura.ContextMenuStrip = Me.cmsConsultaGrid
         Me.dgvInvestitiiStructura.AutoGenerateColumns = False
         Me.dgvInvestitiiStructura.AllowUserToAddRows = False
-        Me.dgvInvestitiiStructura.DataSource = Me.dvwInvStructura
         Me.dgvInvestitiiStructura.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgcolcodStructura, Me.dgcolPozitie, Me.dgcolSimbol, Me.dgcolDenumire, Me.dgcolData, Me.dgcolBeneficiar, Me.dgcolExecutant, Me.dgcolProiectant, Me.dgcolSubcontractant, Me.dgcolChDirMaterial, Me.dgcolChDirManopera, Me.dgcolChDirUtilaj, Me.dgcolChDirTransport, Me.dgcolChDir, Me.dgcolPondere, Me.dgcolValoareRecapitulatie, Me.dgcolMaterialBeneficiar, Me.dgcolTotalValoareDevize, Me.dgcolTotalValoareEchipamente, Me.dgcolTotalValoare, Me.dgcolTotalGeneral, Me.dgcolTotalTotalOfertat, Me.dgcolTotalRenuntatAnterior, Me.dgcolTotalRenuntat, Me.dgcolTotalRealizatAnterior, Me.dgcolTotalRealizat, Me.dgcolTotalRest, Me.dgcolTotalTotalAdaugat, Me.dgcolValoareEstimata, Me.dgcolTotalGreutate, Me.dgcolOreManopera, Me.dgcolcodRecapitulatie, Me.dgcolDenumireRecapitulatie, Me.dgcolcodStructuraBP, Me.dgcolDenumireBP, Me.dgcolCursEuro, Me.dgcolDataCurs, Me.dgcolMaterialBeneficiarDupaRecSiSpor, Me.dgcolTva, Me.dgcolMoneda, Me.dgcolCalculRotunjit, Me.dgcolCalculRotunjitNC, Me.dgcolCalculRotunjitExtrase, Me.dgColP91, Me.dgcolSetCoeficienti, Me.dgcolSporPretMat, Me.dgcolSporPretMan, Me.dgcolSporPretUti, Me.dgcolSporPretTra, Me.dgcolSporConsumMat, Me.dgcolSporConsumMan, Me.dgcolSporConsumUti, Me.dgcolSporConsumTra, Me.dgcolSporMat, Me.dgcolSporMan, Me.dgcolSporUti, Me.dgcolSporTra, Me.dgcolNrArticoleDeviz, Me.dgcolNumarDevize, Me.dgcolSporPretTransportTRA, Me.dgcolSporPretTransportFraht, Me.dgcolSporPretTransportSantier, Me.dgcolCodCPV, Me.dgcolCPV, Me.dgcolCodCategorieLucrari, Me.dgcolCatagorieDeLucrari, Me.dgcolTitluProiect, Me.dgcolNrProiect, Me.dgcolTitluPlansa, Me.dgcolNrPlansa, Me.dgcolFaza, Me.dgcolCantitate, Me.dgcolUM, Me.dgcolValoarePunct, Me.dgcolPretUnitarTransportSantier, Me.dgcolCantitateDemultiplicatoare})
+        Me.dgvInvestitiiStructura.DataSource = Me.dvwInvStructura
         Me.dgvInvestitiiStructura.Name = "dgvInvestitiiStructura"
         '
         'dgvConfigurareSP
@@ -640,9 +640,9 @@ Partial Class frmInvestitii_2011
         Me.dgvInvestitiiRapoarte.ContextMenuStrip = Me.cmsRapoarte
         Me.dgvInvestitiiRapoarte.AutoGenerateColumns = False
         Me.dgvInvestitiiRapoarte.AllowUserToAddRows = False
-        Me.dgvInvestitiiRapoarte.DataSource = Me.dvwInvRapoarte
         Me.dgvInvestitiiRapoarte.ReadOnly = True
         Me.dgvInvestitiiRapoarte.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgcolGridRapSimbol, Me.dgcolGridRapDenumire})
+        Me.dgvInvestitiiRapoarte.DataSource = Me.dvwInvRapoarte
         Me.dgvInvestitiiRapoarte.Name = "dgvInvestitiiRapoarte"
         '
         'pbrConfigurareSP
