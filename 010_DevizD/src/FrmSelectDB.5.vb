@@ -103,7 +103,7 @@ Partial Public Class FrmSelectDB
                 ' structure de atasare 
                 If cale.ToLower = _
                     (GarneTo.FormatareControale.clsFormatareCombo.getFolderParinteBazeDeDate(GarneTo.FormatareControale.clsDrepturiAplicatie.drepturiAplicatie.Demo) & "GarneTo-Date\SQLServer\" & fi.Name.Replace(".mdf", String.Empty) & "\" & fi.Name).ToLower Then
-                    ' The extension is dropped because later code appends ".mdf" and "_log.LDF"
+                    ' The extension is dropped because later code appends ".mdf" and "_log.ldf"
                     ' itself.
                     cale = fi.FullName.Replace(".mdf", String.Empty)
                     denumireBD = fi.Name.Replace(".mdf", String.Empty)
@@ -137,7 +137,7 @@ Partial Public Class FrmSelectDB
 
         ' This runs for every type. The empty cale left by a failed choice or by Case Else also
         ' ends here.
-        If Not (IO.File.Exists(cale & ".mdf") AndAlso IO.File.Exists(cale & "_log.LDF")) Then
+        If Not (IO.File.Exists(cale & ".mdf") AndAlso IO.File.Exists(cale & "_log.ldf")) Then
             MessageBox.Show("Lipsesc fisierele model pentru baza de date. Adaugarea unei baze noi nu poate continua. Reinstalati aplicatia!", "Adaugare baza noua", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -201,7 +201,7 @@ Partial Public Class FrmSelectDB
                 calea = Me.selectCaleBD
                 numeBazaCale = calea & "\" & extensie
                 numeBazaMDF = numeBazaCale & "\" & extensie & numArh & ".mdf"
-                numeBazaLDF = numeBazaCale & "\" & extensie & numArh & "_log.LDF"
+                numeBazaLDF = numeBazaCale & "\" & extensie & numArh & "_log.ldf"
                 If Not atasatDeja And (IO.File.Exists(numeBazaMDF) OrElse IO.File.Exists(numeBazaLDF)) Then
                     i += 1
                 Else
@@ -217,7 +217,7 @@ Partial Public Class FrmSelectDB
                 ' overwrite, so an existing target throws.
                 If (cale & ".mdf").ToLower <> numeBazaMDF.ToLower Then
                     IO.File.Copy(cale & ".mdf", numeBazaMDF, False)
-                    IO.File.Copy(cale & "_log.LDF", numeBazaLDF, False)
+                    IO.File.Copy(cale & "_log.ldf", numeBazaLDF, False)
                 End If
 
                 Me.atasareBaza(cnn, extensie, numeBazaMDF, numeBazaLDF)

@@ -50,7 +50,7 @@ namespace Template.Tests
             Instalare = Path.Combine(Path.GetTempPath(), "template-tests-install-" + Guid.NewGuid().ToString("N"));
             Directory.CreateDirectory(Path.Combine(Instalare, "Template"));
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ISDP_Full.sql"), Path.Combine(Instalare, "Template", "ISDP_Full.sql"));
-            Sablon = PregatireStandIn.CreareSablon(Server, Path.Combine(Instalare, "Template", "ISDP_Full.sql"), Path.Combine(Instalare, "Template", "ISDP_Full"));
+            Sablon = PregatireStandIn.CreareSablon(Server, Path.Combine(Instalare, "Template", "ISDP_Full.sql"), Path.Combine(Instalare, "Template"), "ISDP_Full");
         }
 
         static void Asteapta(int port)
@@ -63,11 +63,11 @@ namespace Template.Tests
             throw new InvalidOperationException("The stand-in did not start on port " + port);
         }
 
-        /// <summary>A new database restored from the template, as the start gives the program.</summary>
+        /// <summary>A new database attached from a copy of the template, as the start gives the program.</summary>
         public string BazaNoua()
         {
             string nume = "ISDP_" + Guid.NewGuid().ToString("N").Substring(0, 8);
-            PregatireStandIn.AtasareBazaDate(Server, nume, Sablon);
+            PregatireStandIn.AtasareBazaDate(Server, nume, Sablon, Path.Combine(Instalare, "C") + ":");
             return nume;
         }
 

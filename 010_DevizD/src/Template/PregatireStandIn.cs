@@ -1,13 +1,19 @@
 // Start helper for the SQL Server stand-in (stubs/SqlServer); not part of the program.
 // It does what an installation does on Windows, here and through the stand-in:
-//  - builds the template database Template\ISDP_Full\ISDP_Full.mdf (+ ISDP_Full_log.LDF) in the
-//    install folder from ISDP_Full.sql, run batch by batch through the stand-in and written out
-//    with BACKUP DATABASE (a file the stand-in can attach);
-//  - gives the server a working database <database> restored from that template, unless it has it;
+//  - builds the template databases Template\ISDP_Full\ISDP_Full.mdf and Template\ISDP_Gratuit\
+//    ISDP_Gratuit.mdf (+ <name>_log.ldf) in the install folder from ISDP_Full.sql, run batch by
+//    batch through the stand-in and written out with BACKUP DATABASE (a file the stand-in can attach);
+//  - gives the server a working database <database> as FrmSelectDB adds one: the template's files
+//    copied to <drive>:\GarneTo-Date\SQLServer\<database>\ and attached, unless the server has it;
 //  - writes the settings utilDB reads under HKCU\Software\GarneTo\ISDP\Optiuni de configurare
-//    (Mono keeps them under ~/.mono/registry/CurrentUser/software/garneto/isdp/optiuni de configurare/).
+//    (Mono keeps them under ~/.mono/registry/CurrentUser/software/garneto/isdp/optiuni de configurare/):
+//    the server is this machine by its name (My.Computer.Name), as FrmSelectDB expects of a local
+//    server, with the port after a comma unless it is SQL Server's 1433; and the data-files folder
+//    "Locatie Folder Baze Date" under HKCU\Software\GarneTo as the program's partition dialog writes
+//    it, "<drive>:\". A drive here is a folder: <data-files folder> "/tmp/x/C" is the drive "/tmp/x/C:\",
+//    the folder /tmp/x/C: (Mono reads the backslashes of such a path as slashes, so does the stand-in).
 // Build and run (Mono): mcs -r:System.Data.dll PregatireStandIn.cs
-//                      mono PregatireStandIn.exe <port> <install folder> [<database>]
+//                      mono PregatireStandIn.exe <port> <install folder> [<database> [<data-files folder>]]
 using System;
 using System.Collections.Generic;
 using System.Data.SqlClient;
@@ -23,19 +29,22 @@ public static class PregatireStandIn
     {
         if (args.Length < 2)
         {
-            Console.Error.WriteLine("usage: mono PregatireStandIn.exe <port> <install folder> [<database>]");
+            Console.Error.WriteLine("usage: mono PregatireStandIn.exe <port> <install folder> [<database> [<data-files folder>]]");
             return 2;
         }
-        string server = "127.0.0.1," + args[0];
+        string server = args[0] == "1433" ? Environment.MachineName : Environment.MachineName + "," + args[0];
         string instalare = Path.GetFullPath(args[1]);
         string bazaDate = args.Length > 2 ? args[2] : "ISDP";
+        string unitate = Path.GetFullPath(args.Length > 3 ? args[3] : Path.Combine(instalare, "C")) + ":";
         string script = Path.Combine(instalare, "Template", "ISDP_Full.sql");
         if (!File.Exists(script))
             script = Path.Combine(Path.GetDirectoryName(typeof(PregatireStandIn).Assembly.Location), "ISDP_Full.sql");
-        string sablon = CreareSablon(server, script, Path.Combine(instalare, "Template", "ISDP_Full"));
-        AtasareBazaDate(server, bazaDate, sablon);
-        ScriereSetari(server, bazaDate);
-        Console.WriteLine("Template " + sablon + ", database " + bazaDate + " on " + server);
+        string sablon = CreareSablon(server, script, Path.Combine(instalare, "Template"), "ISDP_Full");
+        CreareSablon(server, script, Path.Combine(instalare, "Template"), "ISDP_Gratuit");
+        Directory.CreateDirectory(unitate);
+        AtasareBazaDate(server, bazaDate, sablon, unitate);
+        ScriereSetari(server, bazaDate, unitate + "\\");
+        Console.WriteLine("Templates in " + Path.GetDirectoryName(sablon) + ", database " + bazaDate + " on " + server + ", data files under " + unitate + "\\");
         return 0;
     }
 
@@ -62,11 +71,13 @@ public static class PregatireStandIn
         return loturi;
     }
 
-    /// <summary>Runs the schema script on a new database and writes it out as the template file.</summary>
-    public static string CreareSablon(string server, string script, string folder)
+    /// <summary>Runs the schema script on a new database and writes it out as the template
+    /// <paramref name="sablon"/> (Template\<sablon>\<sablon>.mdf).</summary>
+    public static string CreareSablon(string server, string script, string template, string sablon)
     {
-        string nume = "ISDP_Full_" + Guid.NewGuid().ToString("N").Substring(0, 8);
-        string mdf = Path.Combine(folder, "ISDP_Full.mdf");
+        string nume = sablon + "_" + Guid.NewGuid().ToString("N").Substring(0, 8);
+        string folder = Path.Combine(template, sablon);
+        string mdf = Path.Combine(folder, sablon + ".mdf");
         Directory.CreateDirectory(folder);
         using (var cnn = new SqlConnection(ConnectionString(server, "master")))
         {
@@ -87,12 +98,13 @@ public static class PregatireStandIn
             Executa(cnn, "DROP DATABASE [" + nume + "]");
         }
         // The program copies the log file with the data file; the stand-in keeps no log.
-        File.WriteAllBytes(Path.Combine(folder, "ISDP_Full_log.LDF"), new byte[0]);
+        File.WriteAllBytes(Path.Combine(folder, sablon + "_log.ldf"), new byte[0]);
         return mdf;
     }
 
-    /// <summary>Restores the template as database <paramref name="bazaDate"/> when the server lacks it.</summary>
-    public static void AtasareBazaDate(string server, string bazaDate, string sablon)
+    /// <summary>When the server lacks database <paramref name="bazaDate"/>, copies the template's files to
+    /// <unitate>\GarneTo-Date\SQLServer\<bazaDate>\ and attaches them, as FrmSelectDB.AdaugareBaza does.</summary>
+    public static void AtasareBazaDate(string server, string bazaDate, string sablon, string unitate)
     {
         using (var cnn = new SqlConnection(ConnectionString(server, "master")))
         {
@@ -100,13 +112,22 @@ public static class PregatireStandIn
             var cmd = new SqlCommand("SELECT COUNT(*) FROM sys.databases WHERE name = @nume", cnn);
             cmd.Parameters.AddWithValue("@nume", bazaDate);
             if (Convert.ToInt32(cmd.ExecuteScalar()) > 0) return;
-            Executa(cnn, "RESTORE DATABASE [" + bazaDate + "] FROM DISK = '" + sablon.Replace("'", "''") + "'");
+            string folder = Path.Combine(unitate, "GarneTo-Date", "SQLServer", bazaDate);
+            Directory.CreateDirectory(folder);
+            File.Copy(sablon, Path.Combine(folder, bazaDate + ".mdf"), true);
+            File.Copy(sablon.Substring(0, sablon.Length - 4) + "_log.ldf", Path.Combine(folder, bazaDate + "_log.ldf"), true);
+            string cale = unitate + "\\GarneTo-Date\\SQLServer\\" + bazaDate + "\\" + bazaDate;
+            Executa(cnn, "CREATE DATABASE [" + bazaDate + "] ON (FILENAME = N'" + cale.Replace("'", "''") + ".mdf'), (FILENAME = N'" +
+                         cale.Replace("'", "''") + "_log.ldf') FOR ATTACH");
         }
     }
 
-    /// <summary>The values utilDB reads to build its connection string (SQL login).</summary>
-    public static void ScriereSetari(string server, string bazaDate)
+    /// <summary>The values utilDB reads to build its connection string (SQL login), and the data-files folder.</summary>
+    public static void ScriereSetari(string server, string bazaDate, string folderBazeDate = null)
     {
+        if (folderBazeDate != null)
+            using (RegistryKey cheie = Registry.CurrentUser.CreateSubKey(@"Software\GarneTo"))
+                cheie.SetValue("Locatie Folder Baze Date", folderBazeDate);
         using (RegistryKey cheie = Registry.CurrentUser.CreateSubKey(CaleRegistru))
         {
             cheie.SetValue("NumeServer", server);
@@ -114,7 +135,7 @@ public static class PregatireStandIn
             cheie.SetValue("ServerAuthenticationMode", 1);
             cheie.SetValue("ServerUserName", "sa");
             cheie.SetValue("ServerPassword", "sa");
-            cheie.SetValue("ServerLocal", "False");
+            cheie.SetValue("ServerLocal", "True");
         }
     }
 

@@ -1,16 +1,21 @@
 #!/usr/bin/env bash
 # Start of the program here: starts the SQL Server stand-in (stubs/SqlServer) unless one listens on
-# the port, builds the template database and the working database from ISDP_Full.sql through it and
-# writes the settings utilDB reads into Mono's registry (PregatireStandIn.cs), then starts DevizD.exe.
-# Usage (from anywhere): bash 010_DevizD/src/Template/pornire.sh [port] [database] [--fara-program]
+# the port (SQL Server's 1433 by default, where SqlClient looks for a server named without a port),
+# builds the templates ISDP_Full and ISDP_Gratuit from ISDP_Full.sql through it, attaches the working
+# database from the data-files folder <data>/C:\GarneTo-Date\SQLServer\<database>\ and writes the
+# settings utilDB and FrmSelectDB read into Mono's registry: the server by this machine's name, the
+# data-files folder (PregatireStandIn.cs). Puts the service-command stand-ins (stubs/ServiceCommands:
+# net, sc) on PATH, then starts DevizD.exe with the arguments given after --.
+# Usage (from anywhere): bash 010_DevizD/src/Template/pornire.sh [port] [database] [--fara-program] [-- program arguments]
 set -eu
 radacina="$(cd "$(dirname "$0")/../../.." && pwd)"
-port="${1:-14330}"
+port="${1:-1433}"
 baza="${2:-ISDP}"
 date="${GARNETO_SQL_DATA:-$HOME/.garneto-sql}"
 instalare="$radacina/010_DevizD/src/bin/Debug"
 sablon="$radacina/010_DevizD/src/Template"
 export MONO_IOMAP=all
+export PATH="$radacina/stubs/ServiceCommands:$PATH"
 
 if ! (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; then
   [ -f "$radacina/stubs/SqlServer/bin/Debug/SqlServer.dll" ] || dotnet build "$radacina/stubs/SqlServer" -nologo -v q
@@ -28,9 +33,16 @@ mkdir -p "$instalare/Template"
 cp "$sablon/ISDP_Full.sql" "$instalare/Template/ISDP_Full.sql"
 unelte="$(mktemp -d)"
 mcs -nologo -r:System.Data.dll -out:"$unelte/PregatireStandIn.exe" "$sablon/PregatireStandIn.cs"
-mono "$unelte/PregatireStandIn.exe" "$port" "$instalare" "$baza"
+mono "$unelte/PregatireStandIn.exe" "$port" "$instalare" "$baza" "$date/C"
 rm -rf "$unelte"
 
-for a in "$@"; do [ "$a" = "--fara-program" ] && exit 0; done
+argumente=()
+while [ $# -gt 0 ]; do
+  case "$1" in
+    --fara-program) exit 0 ;;
+    --) shift; argumente=("$@"); break ;;
+  esac
+  shift
+done
 cd "$instalare"
-if [ -n "${DISPLAY:-}" ]; then exec mono DevizD.exe; else exec xvfb-run -a mono DevizD.exe; fi
+if [ -n "${DISPLAY:-}" ]; then exec mono DevizD.exe "${argumente[@]}"; else exec xvfb-run -a mono DevizD.exe "${argumente[@]}"; fi
