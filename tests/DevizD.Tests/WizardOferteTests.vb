@@ -1,0 +1,86 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevizD
+
+''' <summary>
+''' The offers wizard as the price consultation opens it (frmWizardOferte "addofertaconsultarepret")
+''' on the program's database: Next and Back move between the supplier, the offer and the price
+''' pages, each checking the page it leaves, and Finish saves the offer with its price.
+''' </summary>
+Public Class WizardOferteTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(Of T)(ByVal frm As Form, ByVal nume As String) As T
+        Return CType(frm.GetType.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm, Nothing), T)
+    End Function
+
+    <Fact>
+    Public Sub DeLaFurnizorLaPret_InainteSiInapoi_FinishSalveazaOferta()
+        _db.Executa("INSERT INTO CAEN (codCAEN, Denumire) VALUES (99023, 'Fabricarea betonului de test')")
+        _db.Executa("INSERT INTO CPSA (codCAEN, codCPSA, Denumire) VALUES (99023, 9902361, 'Beton gata preparat de test')")
+        _db.Executa("INSERT INTO UM (codUM, Denumire, Simbol) VALUES (99001, 'metru cub', 'm3')")
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (99005, 'F', 'Beton Test SRL')")
+        Dim oferta As Long
+
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Using frm As New frmWizardOferte("addofertaconsultarepret")
+                    frm.Show()
+                    Dim pagini As TabControl = membru(Of TabControl)(frm, "tbcAdaugOferta")
+                    Dim btnNext As Button = membru(Of Button)(frm, "btnNext")
+                    Dim btnBack As Button = membru(Of Button)(frm, "btnBack")
+                    Assert.Equal(0, pagini.SelectedIndex)
+
+                    ' The existing supplier: its name goes over to the next pages.
+                    Dim furnizori As ListBox = membru(Of ListBox)(frm, "lstFurnizori")
+                    furnizori.SelectedIndex = furnizori.FindStringExact("Beton Test SRL")
+                    btnNext.PerformClick()
+                    Assert.Equal(1, pagini.SelectedIndex)
+                    Assert.Equal("Beton Test SRL", membru(Of Label)(frm, "lblFurnbox1").Text)
+                    Assert.True(btnBack.Enabled)
+
+                    ' The offer page stays until it has a name; its CPSA list follows the CAEN chosen.
+                    btnNext.PerformClick()
+                    Assert.Equal(1, pagini.SelectedIndex)
+                    membru(Of TextBox)(frm, "txtDenMat").Text = "Beton C20/25"
+                    Assert.Equal("Beton C20/25", membru(Of Label)(frm, "Label10").Text)
+                    Dim caen As ComboBox = membru(Of ComboBox)(frm, "cboCAEN")
+                    caen.SelectedValue = 99023
+                    caen.GetType.GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(caen, New Object() {EventArgs.Empty})
+                    Dim cpsa As ComboBox = membru(Of ComboBox)(frm, "cboCPSA")
+                    Assert.Equal(1, cpsa.Items.Count)
+                    cpsa.SelectedIndex = 0
+                    Dim um As ComboBox = membru(Of ComboBox)(frm, "cmbUM")
+                    um.SelectedIndex = um.FindStringExact("m3")
+                    btnNext.PerformClick()
+                    Assert.Equal(2, pagini.SelectedIndex)
+                    Assert.Equal("Beton C20/25", membru(Of Label)(frm, "lblMCbox2").Text)
+                    Assert.False(btnNext.Enabled)
+
+                    ' Back leaves the price page only with a price and a currency.
+                    btnBack.PerformClick()
+                    Assert.Equal(2, pagini.SelectedIndex)
+                    membru(Of TextBox)(frm, "txtPret").Text = "250"
+                    membru(Of ComboBox)(frm, "txtMoneda").SelectedIndex = 0
+                    btnBack.PerformClick()
+                    Assert.Equal(1, pagini.SelectedIndex)
+                    Assert.False(membru(Of Button)(frm, "btnFinish").Enabled)
+                    btnNext.PerformClick()
+
+                    membru(Of Button)(frm, "btnFinish").PerformClick()
+                    Assert.Equal(DialogResult.OK, frm.DialogResult)
+                    oferta = frm.CodMaterialOferta
+                End Using
+            End Sub)
+        Assert.Empty(mesaje)
+        Assert.Equal("Beton C20/25", CStr(_db.Valoare("SELECT Denumire FROM MaterialOferta WHERE codPartener = 99005 AND codMaterialOferta = " & oferta)))
+        Assert.Equal(250D, CDec(_db.Valoare("SELECT Pret FROM PretMaterialOferta WHERE codMaterialOferta = " & oferta)))
+    End Sub
+
+End Class
