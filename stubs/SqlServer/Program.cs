@@ -1,5 +1,7 @@
-// Stand-in for SQL Server: entry point. Listens on 127.0.0.1:<port> and serves each client
-// connection on its own thread; databases are SQLite files in <data folder>.
+// Stand-in for SQL Server: entry point. Listens on <port> of every address of this machine, as SQL
+// Server does (a server named by the machine's name is reached, under Mono, at the machine's network
+// address, not 127.0.0.1), and serves each client connection on its own thread; databases are SQLite
+// files in <data folder>.
 // Usage: dotnet SqlServer.dll <port> <data folder>
 using System;
 using System.IO;
@@ -24,9 +26,9 @@ namespace SqlServerStandIn
             }
             var server = new Server { DataFolder = Path.GetFullPath(args[1]) };
             Directory.CreateDirectory(server.DataFolder);
-            var listener = new TcpListener(IPAddress.Loopback, port);
+            var listener = new TcpListener(IPAddress.Any, port);
             listener.Start();
-            Console.WriteLine("SQL Server stand-in listening on 127.0.0.1:" + port + ", data in " + server.DataFolder);
+            Console.WriteLine("SQL Server stand-in listening on port " + port + ", data in " + server.DataFolder);
             while (true)
             {
                 var client = listener.AcceptTcpClient();
