@@ -135,8 +135,10 @@ Partial Public Class FrmSelectDB
                 rowSalvare.CaleDB = ""
                 rowSalvare.Dimensiune = CDec(infoFisier.Length) / 1024 / 1024
                 rowSalvare.Pozitie = rowBaza.Pozitie + (numitor - contor) / numitor
-                rowSalvare.LocatieFisierMDF = infoFisier.FullName
-                rowSalvare.LocatieFisier_logLDF = infoFisier.FullName
+                ' The path as the program builds it: FullName answers it with the system's separator
+                ' (under Mono "/"), which ValidareBazeDeDate does not split.
+                rowSalvare.LocatieFisierMDF = caleFolder & "\" & fisier
+                rowSalvare.LocatieFisier_logLDF = caleFolder & "\" & fisier
                 _dsFM.BazeDate.AddBazeDateRow(rowSalvare)
             Next
         Next

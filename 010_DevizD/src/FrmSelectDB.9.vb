@@ -455,12 +455,13 @@ Partial Public Class FrmSelectDB
         ' Returns names only, not paths. .ismdf files must match S<number>-<date>, while .isbak
         ' files are taken by extension alone and all get 7 in the first column.
         For Each caleFisierSalvare In System.IO.Directory.GetFiles(locatieFolderBazeDate, "S*-*.*.*.ismdf")
-            numeFisierSalvare = caleFisierSalvare.Substring(caleFisierSalvare.LastIndexOf("\"c) + 1)
+            ' GetFileName: Mono joins the folder and the name with "/", not "\".
+            numeFisierSalvare = IO.Path.GetFileName(caleFisierSalvare)
             dtsalvari.AddBazeDateRow(getNumarSalvare(numeFisierSalvare), numeFisierSalvare, "", 0D, "", "", False, False, "", "", "", "", "", "", "", False, False, "", False, usernameOfServer, NumeOrganizatia)
         Next
         Dim numeFisierArhiva, caleFisierArhiva As String
         For Each caleFisierArhiva In System.IO.Directory.GetFiles(locatieFolderBazeDate, "*.isbak")
-            numeFisierArhiva = caleFisierArhiva.Substring(caleFisierArhiva.LastIndexOf("\"c) + 1)
+            numeFisierArhiva = IO.Path.GetFileName(caleFisierArhiva)
             dtsalvari.AddBazeDateRow(7D, numeFisierArhiva, "", 0D, "", "Salvare automata asincrona", False, False, "", "", "", "", "", "", "", False, False, "", False, usernameOfServer, NumeOrganizatia)
         Next
         Dim drFolders As System.Data.DataRow()

@@ -23,7 +23,8 @@ Public MustInherit Class BazaDateStandIn
     Public ReadOnly Port As Integer
     Public ReadOnly NumeBazaDate As String
 
-    Protected Sub New(ByVal prefix As String)
+    ''' <param name="portCerut">The port the stand-in must take (the one the program's settings imply); 0 for a free one.</param>
+    Protected Sub New(ByVal prefix As String, Optional ByVal portCerut As Integer = 0)
         NumeBazaDate = prefix & "_" & Guid.NewGuid.ToString("N").Substring(0, 8)
         Dim env As String = Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT")
         If Not String.IsNullOrEmpty(env) Then
@@ -32,7 +33,7 @@ Public MustInherit Class BazaDateStandIn
             Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
             Dim dll As String = Path.Combine(radacina, "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll")
             If Not File.Exists(dll) Then Throw New FileNotFoundException("Build the stand-in first: dotnet build stubs/SqlServer", dll)
-            Dim l As New TcpListener(IPAddress.Loopback, 0)
+            Dim l As New TcpListener(IPAddress.Loopback, portCerut)
             l.Start()
             Port = CType(l.LocalEndpoint, IPEndPoint).Port
             l.Stop()

@@ -48,7 +48,7 @@ Public Class BazaDateActualizataFixture
     End Sub
 
     ''' <summary>As the start script does: the stand-in goes where the program starts regedt32.</summary>
-    Private Shared Sub pozitioneazaRegedt32(ByVal radacina As String)
+    Friend Shared Sub pozitioneazaRegedt32(ByVal radacina As String)
         Dim cale As String = (Environment.GetFolderPath(Environment.SpecialFolder.System) & "\regedt32.exe").Replace("\", "/")
         Dim sursa As String = Path.Combine(radacina, "stubs", "regedt32", "regedt32.cs")
         If File.Exists(cale) AndAlso File.GetLastWriteTimeUtc(cale) > File.GetLastWriteTimeUtc(sursa) Then Return
