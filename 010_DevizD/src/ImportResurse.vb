@@ -1229,6 +1229,7 @@ Public Class ImportResurse
                 ' The new code is obtained on the same connection and transaction as the procedure
                 ' that uses it.
                 cm.Parameters.Add("@codPretManopera", SqlDbType.BigInt).Value = New clsGetCod("PretManopera", "codPretManopera", cn, tran).getCod
+                cm.Parameters.Add("@codPretManoperaFinal", SqlDbType.BigInt).Value = 0
                 cm.CommandText = "addPreturiReferintaManopera"
                 cm.ExecuteNonQuery()
 
@@ -1236,6 +1237,7 @@ Public Class ImportResurse
                 cm.Parameters.Clear()
                 cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = Format(dataCurenta, "dd/MM/yyyy")
                 cm.Parameters.Add("@codPretUtilaj", SqlDbType.BigInt).Value = New clsGetCod("PretUtilaj", "codPretUtilaj", cn, tran).getCod
+                cm.Parameters.Add("@codPretUtilajFinal", SqlDbType.BigInt).Value = 0
                 cm.CommandText = "addPreturiReferintaUtilaj"
                 cm.ExecuteNonQuery()
 
@@ -1243,6 +1245,7 @@ Public Class ImportResurse
                 cm.Parameters.Clear()
                 cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = Format(dataCurenta, "dd/MM/yyyy")
                 cm.Parameters.Add("@codPretTransport", SqlDbType.BigInt).Value = New clsGetCod("PretTransport", "codPretTransport", cn, tran).getCod
+                cm.Parameters.Add("@codPretTransportFinal", SqlDbType.BigInt).Value = 0
                 cm.CommandText = "addPreturiReferintaTransport"
                 cm.ExecuteNonQuery()
 

@@ -479,6 +479,7 @@ Public Class WizAdaugModifPartener
             Case adaugare
                 cmd.CommandText = "AdaugaPartener"
                 cmd.CommandType = CommandType.StoredProcedure
+                cmd.Parameters.Add("@codPartener", SqlDbType.BigInt).Value = New clsGetCod("Parteneri", "codPartener", cnn).getCod()
             Case modificare
                 cmd.CommandText = "ModificaPartener"
                 cmd.CommandType = CommandType.StoredProcedure
@@ -487,8 +488,6 @@ Public Class WizAdaugModifPartener
         End Select
         Dim par As SqlParameter = cmd.Parameters.Add("@denumire", SqlDbType.VarChar, 255)
         par.Value = Denumire
-        par = cmd.Parameters.Add("@codPartener", SqlDbType.BigInt)
-        par.Value = New clsGetCod("Parteneri", "codPartener", cnn).getCod()
         par = cmd.Parameters.Add("@Atribute", SqlDbType.VarChar, 255)
         par.Value = Atribute
         ' Optional fields are sent only when they are non-empty, so an empty field reaches the

@@ -201,7 +201,7 @@ namespace SqlServerStandIn
                 "SELECT name, tsql_objid(name) AS object_id, 'U' AS type, 'USER_TABLE' AS type_desc, 0 AS parent_object_id, NULL AS definition FROM (" + userTables + ") " +
                 "UNION ALL SELECT name, tsql_objid(name), 'V', 'VIEW', 0, NULL FROM main.sqlite_master WHERE type = 'view' " +
                 "UNION ALL SELECT name, tsql_objid(name), type, CASE type WHEN 'P' THEN 'SQL_STORED_PROCEDURE' WHEN 'FN' THEN 'SQL_SCALAR_FUNCTION' WHEN 'IF' THEN 'SQL_INLINE_TABLE_VALUED_FUNCTION' WHEN 'TF' THEN 'SQL_TABLE_VALUED_FUNCTION' WHEN 'TR' THEN 'SQL_TRIGGER' ELSE type END, " +
-                "   CASE WHEN parent IS NULL THEN 0 ELSE tsql_objid(parent) END, definition FROM main.__modules WHERE type <> 'V' " +
+                "   CASE WHEN parent IS NULL THEN 0 ELSE tsql_objid(parent) END, definition FROM main.__modules WHERE type NOT IN ('V', 'BC', 'BS') " +
                 "UNION ALL SELECT ifnull(p.name, 'PK_' || t.name), tsql_objid(ifnull(p.name, 'PK_' || t.name)), 'PK', 'PRIMARY_KEY_CONSTRAINT', tsql_objid(t.name), NULL " +
                 "   FROM (" + userTables + ") t LEFT JOIN main.__pknames p ON p.tbl = t.name WHERE EXISTS (SELECT 1 FROM pragma_table_info(t.name) WHERE pk > 0) " +
                 "UNION ALL SELECT 'DF_' || table_name || '_' || name, tsql_objid('DF_' || table_name || '_' || name), 'D', 'DEFAULT_CONSTRAINT', object_id, NULL FROM (" + columns + ") WHERE dflt IS NOT NULL";

@@ -355,6 +355,10 @@ namespace SqlServerStandIn
                         o.Info("RESTORE DATABASE successfully processed.");
                         return;
                     }
+                // Service Broker objects are kept in the catalog; no broker runs them (see Engine)
+                case CreateContractStatement bc: Module(s, st, bc.Name.Value, "BC", null, false, false); return;
+                case CreateQueueStatement sq: Module(s, st, Name(sq.Name), "SQ", null, false, false); return;
+                case CreateServiceStatement bs: Module(s, st, bs.Name.Value, "BS", null, false, false); return;
                 case CreateLoginStatement cl:
                     if (!Catalog.ChangeLogin(s.Server, cl.Name.Value, true)) throw new SqlError(15025, "The server principal '" + cl.Name.Value + "' already exists.");
                     return;

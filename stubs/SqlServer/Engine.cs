@@ -583,6 +583,9 @@ namespace SqlServerStandIn
                     }
                 case LabelStatement _: case WaitForStatement _: case CheckpointStatement _: case DbccStatement _:
                     return Flow.Next;
+                // Service Broker: a dialog gets its handle; no broker runs here, so no timer fires and no queue is read
+                case BeginDialogStatement bd: f.Set(bd.Handle.Name, Guid.NewGuid().ToString("D").ToUpperInvariant()); return Flow.Next;
+                case BeginConversationTimerStatement _: case EndConversationStatement _: return Flow.Next;
             }
             Write();
             Ddl(st, f);
@@ -738,8 +741,8 @@ namespace SqlServerStandIn
         {
             while (e is ParenthesisExpression p) e = p.Expression;
             if (e is ColumnReferenceExpression) return ColumnHint(e, qs);
-            if (e is CastCall cc) return SqlType.FromName(Translator.TypeText(cc.DataType));
-            if (e is ConvertCall cv) return SqlType.FromName(Translator.TypeText(cv.DataType));
+            if (e is CastCall cc) return SqlType.FromName(Translator.CastTypeText(cc.DataType));
+            if (e is ConvertCall cv) return SqlType.FromName(Translator.CastTypeText(cv.DataType));
             if (e is FunctionCall fc && StringFunctions.Contains(fc.FunctionName.Value)) return new SqlType(SqlKind.NVarChar, -1);
             IEnumerable<ScalarExpression> branches = null; ScalarExpression other = null;
             if (e is SearchedCaseExpression sc) { branches = sc.WhenClauses.Select(w => w.ThenExpression); other = sc.ElseExpression; }
@@ -809,8 +812,8 @@ namespace SqlServerStandIn
                     continue;
                 }
                 if (e is SearchedCaseExpression || e is SimpleCaseExpression || (e is FunctionCall sf && StringFunctions.Contains(sf.FunctionName.Value))) t = CastHint(e, qs);
-                else if (e is CastCall cc) t = SqlType.FromName(Translator.TypeText(cc.DataType));
-                else if (e is ConvertCall cv) t = SqlType.FromName(Translator.TypeText(cv.DataType));
+                else if (e is CastCall cc) t = SqlType.FromName(Translator.CastTypeText(cc.DataType));
+                else if (e is ConvertCall cv) t = SqlType.FromName(Translator.CastTypeText(cv.DataType));
                 else if (e is FunctionCall fc && (fc.FunctionName.Value.Equals("GETDATE", StringComparison.OrdinalIgnoreCase) || fc.FunctionName.Value.Equals("DATEADD", StringComparison.OrdinalIgnoreCase))) t = new SqlType(SqlKind.DateTime);
                 else if (e is FunctionCall fc2 && fc2.FunctionName.Value.Equals("NEWID", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Guid);
                 else if (e is FunctionCall fc3 && fc3.FunctionName.Value.Equals("SCOPE_IDENTITY", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Decimal) { Precision = 38, Scale = 0 };
@@ -873,8 +876,8 @@ namespace SqlServerStandIn
                 case RealLiteral _: return Soft(new SqlType(SqlKind.Float));
                 case MoneyLiteral _: return Soft(new SqlType(SqlKind.Money));
                 case ColumnReferenceExpression _: return ColumnHint(e, qs);
-                case CastCall cc: return SqlType.FromName(Translator.TypeText(cc.DataType));
-                case ConvertCall cv: return SqlType.FromName(Translator.TypeText(cv.DataType));
+                case CastCall cc: return SqlType.FromName(Translator.CastTypeText(cc.DataType));
+                case ConvertCall cv: return SqlType.FromName(Translator.CastTypeText(cv.DataType));
                 case ScalarSubquery sq when sq.QueryExpression is QuerySpecification q2 && q2.SelectElements.Count == 1 && q2.SelectElements[0] is SelectScalarExpression s2:
                     return Soft(ExprType(s2.Expression, q2));
                 case BinaryExpression b:
@@ -1278,6 +1281,8 @@ namespace SqlServerStandIn
             var positional = args.Where(a => a.name == null).ToList();
             int pi = 0;
             var map = new Dictionary<string, int>(StringComparer.OrdinalIgnoreCase);
+            foreach (var g in args.Where(a => a.name != null).GroupBy(a => a.name, StringComparer.OrdinalIgnoreCase))
+                if (g.Count() > 1) throw new SqlError(8143, "Parameter '" + g.Key + "' was supplied multiple times.");
             foreach (var a in args)
                 if (a.name != null && !cp.Parameters.Any(p => p.VariableName.Value.Equals(a.name, StringComparison.OrdinalIgnoreCase)))
                     throw new SqlError(8145, a.name + " is not a parameter for procedure " + name + ".");
@@ -1293,7 +1298,7 @@ namespace SqlServerStandIn
                 if (!given)
                 {
                     if (p.Value != null) v = Eval(p.Value, f);
-                    else if (p.Modifier != ParameterModifier.Output && named.name == null && !(pi > 0 && map.ContainsKey(pn)))
+                    else if (named.name == null && !map.ContainsKey(pn))
                         throw new SqlError(201, "Procedure or function '" + name + "' expects parameter '" + pn + "', which was not supplied.");
                     else v = null;
                 }

@@ -306,10 +306,10 @@ namespace SqlServerStandIn
                 case CoalesceExpression co: return "coalesce(" + string.Join(", ", co.Expressions.Select(Emit)) + (co.Expressions.Count == 1 ? ", NULL" : "") + ")";
                 case LeftFunctionCall lf: return "tsql_left(" + string.Join(", ", lf.Parameters.Select(Emit)) + ")";
                 case RightFunctionCall rf: return "tsql_right(" + string.Join(", ", rf.Parameters.Select(Emit)) + ")";
-                case ConvertCall cv: return "tsql_convert(" + Lit(TypeText(cv.DataType)) + ", " + Emit(cv.Parameter) + ", " + (cv.Style != null ? Emit(cv.Style) : "NULL") + ")";
-                case TryConvertCall tcv: return "tsql_convert(" + Lit(TypeText(tcv.DataType)) + ", " + Emit(tcv.Parameter) + ", " + (tcv.Style != null ? Emit(tcv.Style) : "NULL") + ")";
-                case CastCall cc: return "tsql_convert(" + Lit(TypeText(cc.DataType)) + ", " + Emit(cc.Parameter) + ", NULL)";
-                case TryCastCall tc: return "tsql_convert(" + Lit(TypeText(tc.DataType)) + ", " + Emit(tc.Parameter) + ", NULL)";
+                case ConvertCall cv: return "tsql_convert(" + Lit(CastTypeText(cv.DataType)) + ", " + Emit(cv.Parameter) + ", " + (cv.Style != null ? Emit(cv.Style) : "NULL") + ")";
+                case TryConvertCall tcv: return "tsql_convert(" + Lit(CastTypeText(tcv.DataType)) + ", " + Emit(tcv.Parameter) + ", " + (tcv.Style != null ? Emit(tcv.Style) : "NULL") + ")";
+                case CastCall cc: return "tsql_convert(" + Lit(CastTypeText(cc.DataType)) + ", " + Emit(cc.Parameter) + ", NULL)";
+                case TryCastCall tc: return "tsql_convert(" + Lit(CastTypeText(tc.DataType)) + ", " + Emit(tc.Parameter) + ", NULL)";
                 case ParameterlessCall pc:
                     switch (pc.ParameterlessCallType)
                     {
@@ -397,6 +397,13 @@ namespace SqlServerStandIn
                     return false;
             }
             return false;
+        }
+
+        /// <summary>The type of a CAST/CONVERT: a string type without length keeps 30 characters (a declared one keeps 1).</summary>
+        public static string CastTypeText(DataTypeReference d)
+        {
+            string t = TypeText(d);
+            return d is SqlDataTypeReference s && s.Parameters.Count == 0 && t.EndsWith("char") ? t + "(30)" : t;
         }
 
         public static string TypeText(DataTypeReference d)

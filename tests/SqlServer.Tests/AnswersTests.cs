@@ -179,6 +179,40 @@ namespace SqlServer.Tests
         }
 
         [Fact]
+        public void CastToVarcharWithoutLengthKeepsThirtyCharacters()
+        {
+            // the first day of the month, as addPreturiReferinta* and addIndiceCAEN work it out; a declared varchar keeps 1
+            utilDB.executeNonQuery("CREATE PROCEDURE primaZi @Data datetime AS\r\nBEGIN\r\n DECLARE @v varchar\r\n SET @v = 'abc'\r\n" +
+                                   " SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' + CAST(MONTH(@Data) as varchar) + '-01' as datetime)\r\n" +
+                                   " SELECT @Data AS Data, @v AS v, CONVERT(varchar, 123456789012) AS c\r\nEND");
+            var cmd = utilDB.createSProcCommand("primaZi");
+            cmd.Parameters.Add("@Data", SqlDbType.DateTime).Value = new DateTime(2020, 3, 17);
+            var dt = new DataTable();
+            utilDB.FillDataTable("primaZi", dt, cmd);
+            Assert.Equal(new object[] { new DateTime(2020, 3, 1), "a", "123456789012" }, dt.Rows[0].ItemArray);
+        }
+
+        [Fact]
+        public void ProcedureCallMissingOrRepeatingAParameterFails()
+        {
+            utilDB.executeNonQuery("CREATE PROCEDURE prefixNou @Data datetime, @cod bigint, @minim bigint = 5, @codFinal bigint output AS SET @codFinal = @cod + @minim");
+            var cmd = utilDB.createSProcCommand("prefixNou");
+            cmd.Parameters.Add("@Data", SqlDbType.DateTime).Value = DateTime.Today;
+            cmd.Parameters.Add("@cod", SqlDbType.BigInt).Value = 1;
+            cmd.Connection.Open();
+            // an OUTPUT parameter without default must be passed too (error 201), once (error 8143)
+            var e = Assert.Throws<SqlException>(() => cmd.ExecuteNonQuery());
+            Assert.Equal(201, e.Number);
+            Assert.Equal("Procedure or function 'prefixNou' expects parameter '@codFinal', which was not supplied.", e.Errors[0].Message);
+            cmd.Parameters.Add("@codFinal", SqlDbType.BigInt).Value = 0;
+            cmd.ExecuteNonQuery();
+            cmd.Parameters.Add("@Cod", SqlDbType.BigInt).Value = 2;
+            Assert.Equal(8143, Assert.Throws<SqlException>(() => cmd.ExecuteNonQuery()).Number);
+            cmd.Connection.Close();
+            Assert.Equal(201, Assert.Throws<SqlException>(() => utilDB.executeNonQuery("DECLARE @c bigint EXEC prefixNou '2020-01-01', @codFinal = @c OUTPUT")).Number);
+        }
+
+        [Fact]
         public void InsertAndSelectErrorsGetSqlServersNumbers()
         {
             utilDB.executeNonQuery("CREATE TABLE Utilizatori (cod int, nume varchar(50))");
