@@ -1,0 +1,65 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevizD
+
+''' <summary>
+''' The automatic backup settings window (frmConfigurareBackupAutomat, as FrmSelectDB opens it with
+''' its database list): it makes the TestScheduledJobs database from TabelSchedule.txt, saves a
+''' weekly backup job and shows it when opened again.
+''' </summary>
+Public Class BackupAutomatTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function randul(ByVal frm As frmConfigurareBackupAutomat, ByVal denumire As String) As DataRow
+        Dim dt As DataTable = CType(GetType(frmConfigurareBackupAutomat).GetProperty("dtBazeActiv", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm, Nothing), DataTable)
+        Return dt.Select("Denumire = '" & denumire & "'")(0)
+    End Function
+
+    <Fact>
+    Public Sub JobulDeSalvare_SeSalveazaSiSeRegasesteLaRedeschidere()
+        Dim baze As New dsFileManagementNew.BazeDateDataTable
+        Dim rand As dsFileManagementNew.BazeDateRow = baze.NewBazeDateRow()
+        rand.Denumire = _db.NumeBazaDate
+        rand.Pozitie = rand.codDB
+        baze.AddBazeDateRow(rand)
+
+        Dim activ As DataRow = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                ' Tuesday and Friday at 22:30, saved twice: the second Apply replaces the job.
+                Dim frm As New frmConfigurareBackupAutomat(baze)
+                frm.Show()
+                Dim r As DataRow = randul(frm, _db.NumeBazaDate)
+                r("Marti") = 1
+                r("Vineri") = 1
+                r("Activ") = 1
+                CType(frm.Controls.Find("pickOra", True)(0), DateTimePicker).Value = Today.AddHours(22).AddMinutes(30)
+                CType(frm.Controls.Find("btnApply", True)(0), Button).PerformClick()
+                CType(frm.Controls.Find("btnOk", True)(0), Button).PerformClick()
+                Dim frm2 As New frmConfigurareBackupAutomat(baze)
+                activ = randul(frm2, _db.NumeBazaDate)
+                frm2.Close()
+            End Sub)
+        Assert.True(mesaje.Count = 0, String.Join(" | ", mesaje))
+        Assert.Equal(New Object() {_db.NumeBazaDate, 1, 0, 1, 0, 0, 1, 0, 0}, activ.ItemArray)
+
+        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString("TestScheduledJobs"))
+        Dim sql As String = "SELECT COUNT(*) FROM ScheduledJobs WHERE JobName = '" & _db.NumeBazaDate & "'"
+        Assert.Equal(1, CInt(GarneTo.Utilitare.utilDB.executeScalar(sql, cnn)))
+        ' started: its next run is the next Tuesday or Friday at 22:30
+        sql = "SELECT NextRunOn FROM ScheduledJobs WHERE IsEnabled = 1 AND JobName = '" & _db.NumeBazaDate & "'"
+        Dim urmatoarea As Date = CDate(GarneTo.Utilitare.utilDB.executeScalar(sql, cnn))
+        Assert.Contains(urmatoarea.DayOfWeek, {DayOfWeek.Tuesday, DayOfWeek.Friday})
+        Assert.Equal(New TimeSpan(22, 30, 0), urmatoarea.TimeOfDay)
+        Assert.True(urmatoarea > Now AndAlso urmatoarea <= Now.AddDays(4))
+        sql = "SELECT COUNT(*) FROM ScheduledJobSteps p INNER JOIN ScheduledJobs j ON j.ID = p.ScheduledJobId WHERE j.JobName = '" & _db.NumeBazaDate & "'"
+        Assert.Equal(2, CInt(GarneTo.Utilitare.utilDB.executeScalar(sql, cnn)))
+    End Sub
+
+End Class
