@@ -3,11 +3,10 @@ Imports System.Windows.Forms
 Imports DevizD
 
 ''' <summary>
-''' The automatic backup settings window (frmConfigurareBackupAutomat, as FrmSelectDB opens it with
-''' its database list): it makes the TestScheduledJobs database from TabelSchedule.txt, saves a
-''' weekly backup job and shows it when opened again.
+''' Windows that save through stored procedures: the automatic backup settings window and the
+''' partner wizard.
 ''' </summary>
-Public Class BackupAutomatTests
+Public Class ProceduriFerestreTests
     Implements IClassFixture(Of BazaDateActualizataFixture)
 
     Private ReadOnly _db As BazaDateActualizataFixture
@@ -21,6 +20,11 @@ Public Class BackupAutomatTests
         Return dt.Select("Denumire = '" & denumire & "'")(0)
     End Function
 
+    ''' <summary>
+    ''' frmConfigurareBackupAutomat, as FrmSelectDB opens it with its database list: it makes the
+    ''' TestScheduledJobs database from TabelSchedule.txt, saves a weekly backup job and shows it
+    ''' when opened again.
+    ''' </summary>
     <Fact>
     Public Sub JobulDeSalvare_SeSalveazaSiSeRegasesteLaRedeschidere()
         Dim baze As New dsFileManagementNew.BazeDateDataTable
@@ -60,6 +64,28 @@ Public Class BackupAutomatTests
         Assert.True(urmatoarea > Now AndAlso urmatoarea <= Now.AddDays(4))
         sql = "SELECT COUNT(*) FROM ScheduledJobSteps p INNER JOIN ScheduledJobs j ON j.ID = p.ScheduledJobId WHERE j.JobName = '" & _db.NumeBazaDate & "'"
         Assert.Equal(2, CInt(GarneTo.Utilitare.utilDB.executeScalar(sql, cnn)))
+    End Sub
+
+    ''' <summary>
+    ''' A supplier shown by the partner wizard (as the offer window opens it) and edited: OK saves
+    ''' it through ModificaPartener.
+    ''' </summary>
+    <Fact>
+    Public Sub PartenerulModificat_SeSalveazaPrinModificaPartener()
+        _db.Executa("INSERT INTO Parteneri (codPartener, Denumire, Atribute, Localitate) VALUES (9101, 'Furnizor Vechi', 'F', 'Iasi')")
+        Dim rezultat As DialogResult
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Dim wiz As New WizAdaugModifPartener("detalii", "F", 9101)
+                wiz.Show()
+                ' an edit on the shown window turns the details into a modification
+                wiz.Denumire = "Furnizor Nou"
+                CType(wiz.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                rezultat = wiz.DialogResult
+            End Sub)
+        Assert.True(mesaje.Count = 0, String.Join(" | ", mesaje))
+        Assert.Equal(DialogResult.OK, rezultat)
+        Assert.Equal("Furnizor Nou", _db.Valoare("SELECT Denumire FROM Parteneri WHERE codPartener = 9101"))
     End Sub
 
 End Class
