@@ -405,6 +405,13 @@ namespace SqlServerStandIn
             return false;
         }
 
+        /// <summary>The type of a CAST/CONVERT: a string type without length keeps 30 characters (a declared one keeps 1).</summary>
+        public static string CastTypeText(DataTypeReference d)
+        {
+            string t = TypeText(d);
+            return d is SqlDataTypeReference s && s.Parameters.Count == 0 && t.EndsWith("char") ? t + "(30)" : t;
+        }
+
         public static string TypeText(DataTypeReference d)
         {
             if (d is SqlDataTypeReference s)
