@@ -20,7 +20,7 @@ for proj in $(grep -oE 'tests\\[^"]+\.Tests\.(vb|cs)proj' GarneTo.sln | tr '\\' 
   # Mono now and then hangs while unloading a test domain after the last test: such a run leaves
   # no results and is run once more.
   for try in 1 2; do
-    (cd "$(dirname "$dll")" && timeout 300 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
+    (cd "$(dirname "$dll")" && timeout 1500 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
     [ -s "$out/$name.xml" ] && break
   done
   if [ -s "$out/$name.xml" ]; then

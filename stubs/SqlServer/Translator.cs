@@ -377,12 +377,6 @@ namespace SqlServerStandIn
             return true;
         }
 
-        /// <summary>A CAST/CONVERT target: (n)(var)char without a length is 30 long there (1 only in a declaration).</summary>
-        static string CastTypeText(DataTypeReference d)
-        {
-            string t = TypeText(d);
-            return d is SqlDataTypeReference sd && sd.Parameters.Count == 0 && t.IndexOf("char", StringComparison.OrdinalIgnoreCase) >= 0 ? t + "(30)" : t;
-        }
         static bool TypeIsString(DataTypeReference d) { var t = SqlType.FromName(TypeText(d)); return t != null && t.Kind == SqlKind.NVarChar; }
 
         bool IsNumber(ScalarExpression e)
