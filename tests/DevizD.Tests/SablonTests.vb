@@ -110,6 +110,25 @@ Public Class SablonTests
     End Sub
 
     <Fact>
+    Public Sub ListaDeResurseADecontului_SeIncarcaCuPretulOfertatSiDecontat()
+        ' A settlement of an estimate's one article: the material offered at 300 and settled at 310.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire) VALUES (8805000, 4, 100, 1, 'Contract'), " & _
+                    "(8805001, 8805000, 101, 1, 'Obiect'), (8805002, 8805001, 1001, 1, 'Deviz'), (8805003, 8805002, 1002, 1, 'Decont 1')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire) VALUES (880500, 8805002, 'Deviz')")
+        _db.Executa("INSERT INTO Decont (codDecont, codStructura, Denumire) VALUES (88050, 8805003, 'Decont 1')")
+        _db.Executa("INSERT INTO Link_Decont_Deviz (codDecont, codDeviz) VALUES (88050, 880500)")
+        _db.Executa("INSERT INTO GrupResursaDecont (codDecont, codDeviz, codGrupResursa, PozitieInDeviz, Nivel, simbol, denumire, UM, Tip) VALUES (88050, 880500, 501, 1, 1, 'CA01A1', 'Beton', 'mc', 'A')")
+        _db.Executa("INSERT INTO Link_Decont_GrupResursaDecont (codDecont, codDeviz, codGrupResursa, PozitieInDeviz, Ofertat, Cantitate) VALUES (88050, 880500, 501, 1, 10, 10)")
+        _db.Executa("INSERT INTO ResursaDecont (codDecont, codDeviz, codResursa, Simbol, denumire, UM, Pret, OfertarePret, DecontarePret, Moneda, Tip) VALUES (88050, 880500, 9001, '2600001', 'Beton C16/20', 'mc', 300, 300, 310, 'lei', 1)")
+        _db.Executa("INSERT INTO Link_GrupResursaDecont_ResursaDecont (codDecont, codDeviz, codGrupResursa, PozitieInDeviz, codResursa, PozitieInArticol, Cantitate, Ofertat) VALUES (88050, 880500, 501, 1, 9001, 1, 1, 1)")
+        ' As frmLista.fillResursaTmp fills the settlement's list.
+        Dim tabel As String = FrmSelectDB.denumTabelResursaTMP
+        utilListePreturi.fillResursaTmp(tabel, enum_TipEditor.Decont, "880500", "88050")
+        Assert.Equal(300.0, CDbl(_db.Valoare("SELECT PretUnitar FROM [" & tabel & "] WHERE codDecont = 88050 AND codResursa = 9001")))
+        Assert.Equal(310.0, CDbl(_db.Valoare("SELECT PretUnitarDecontare FROM [" & tabel & "] WHERE codDecont = 88050 AND codResursa = 9001")))
+    End Sub
+
+    <Fact>
     Public Sub ResurseleDevizului_CaInTabulComparativului_SeCitesc()
         devizCuUnArticol(880300)
         ' The estimate's body as the comparison's resources tab reads it (clsUtilitareComparativ).

@@ -537,7 +537,10 @@ CREATE TABLE [GrupResursaDecont] (
     [PretUnitarTransport] float NULL,
     [PretUnitarUtilaj] float NULL,
     [UM] varchar(255) NULL,
-    [codSursa] bigint NULL
+    [codSursa] bigint NULL,
+    [DistantaParcursa] float NULL,
+    [ToneTransportate] float NULL,
+    [ValoarePunct] float NULL
 )
 GO
 
@@ -575,7 +578,16 @@ CREATE TABLE [GrupResursaParintiDecont] (
     [Renuntat] float NULL,
     [RenuntatAnterior] float NULL,
     [Explicitat] bit NULL,
-    [PozitieInParinte] bigint NULL
+    [PozitieInParinte] bigint NULL,
+    [FormulaCantitateNC] varchar(255) NULL,
+    [IndexManopera] float NULL,
+    [IndexMaterial] float NULL,
+    [IndexTransport] float NULL,
+    [IndexUtilaj] float NULL,
+    [SporManopera] float NULL,
+    [SporMaterial] float NULL,
+    [SporTransport] float NULL,
+    [SporUtilaj] float NULL
 )
 GO
 
@@ -820,7 +832,8 @@ CREATE TABLE [Link_Decont_GrupResursaDecont] (
     [SporTransport] float NULL,
     [SporUtilaj] float NULL,
     [Cantitate] float NULL,
-    [Explicitat] bit NULL
+    [Explicitat] bit NULL,
+    [FormulaCantitateNC] varchar(255) NULL
 )
 GO
 
