@@ -642,7 +642,7 @@ Public Enum enum_TipFereastraInvestitii
     Oferta = 86
     Ofertare = Oferte
     OfertareDecontare = Oferte
-    OrganizareProiect = 89
+    OrganizareProiect = AntemasuratoareOferteContracte
     oz_reviz = 90
     PlanuriImplementare = 91
     PreturiDinDeviz = 92
