@@ -595,7 +595,7 @@ Public Enum enum_TipFereastraInvestitii
     Deviz = 40
     Deviz_General = DevizGeneral
     DevizD = 41
-    Devize = 42
+    Devize = AntemasuratoareOferteContracte
     DevizeGeneraleObiectiveCorespondentaSF2011 = 43
     DG = DevizGeneral
     Echipamente = 45
