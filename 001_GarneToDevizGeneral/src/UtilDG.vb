@@ -897,9 +897,10 @@ Public Class UtilDG
                "FROM DevizGeneralStructura DGS" & vbCrLf & _
                "WHERE DGS.codStructura = " & codStructura.ToString & " AND DGS.codParinte <> " & codParinteInvizibil & vbCrLf & _
                "UNION ALL" & vbCrLf & _
-               "SELECT L.codNod, L.codDevizGeneral AS codParinte, L.Denumire, L.ToolTip, L.CuloareFont, L.ImageIndex, L.ImageIndex AS SelectedImageIndex, " & _
-               "0 AS Expanded, 0 AS Pozitie, L.Simbol, L.IsFolder, L.Nivel, '' AS StrPozitie, NULL AS WBS, L.codStructura_Deviz AS codStructura, L.ValoarePreluataDinDeviz AS Valoare" & vbCrLf & _
-               "FROM Link_DevizGeneralStructura_Structura L" & vbCrLf & _
+               "SELECT L.codStructura_Deviz AS codNod, L.codDevizGeneral AS codParinte, S.Denumire, S.Denumire AS ToolTip, 'Black' AS CuloareFont, 0 AS ImageIndex, 0 AS SelectedImageIndex, " & _
+               "0 AS Expanded, 0 AS Pozitie, S.Simbol, 0 AS IsFolder, CASE WHEN S.Nivel = " & CLng(enum_NivelStructuri.ListaEchipamente) & " THEN " & CLng(enum_NivelStructuri.CapitolVirtual) & " ELSE " & CLng(enum_NivelStructuri.categorieLucrari) & " END AS Nivel, " & _
+               "'' AS StrPozitie, NULL AS WBS, L.codStructura_Deviz AS codStructura, L.ValoarePreluataDinDeviz AS Valoare" & vbCrLf & _
+               "FROM Link_DevizGeneralStructura_Structura L INNER JOIN Structura S ON S.codStructura = L.codStructura_Deviz" & vbCrLf & _
                "WHERE L.codStructura = " & codStructura.ToString
     End Function
 
