@@ -127,4 +127,29 @@ Public Class CaleaInvestitiiTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ComponenteVariabile_CursurileAdaugatePePaginaDeDeschidere_SeSalveazaCandOParasesti()
+        Dim inainte As Integer = CInt(_db.Valoare("SELECT COUNT(*) FROM CursEuro"))
+        Using frm As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.CursEuro, False)
+            Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    asteapta(500)
+                    ' Two rates typed into the euro page the window opens on.
+                    Dim tabel As DataTable = CType(membru(frm, "_dtCursEuro"), DataTable)
+                    For Each zi As Integer In New Integer() {5, 6}
+                        Dim rand As DataRow = tabel.NewRow
+                        tabel.Rows.Add(rand)
+                        rand("Data") = New Date(2031, 1, zi)
+                        rand("CursEuro") = 5 + zi / 100
+                    Next
+                    ' Leaving the page saves it.
+                    Dim pagini As TabControl = CType(membru(frm, "TabControl1"), TabControl)
+                    pagini.SelectedTab = CType(membru(frm, "tpICAEN"), TabPage)
+                    asteapta(500)
+                End Sub)
+            Assert.True(inainte + 2 = CInt(_db.Valoare("SELECT COUNT(*) FROM CursEuro")), String.Join(" | ", mesaje))
+        End Using
+    End Sub
+
 End Class
