@@ -595,7 +595,7 @@ Public Enum enum_TipFereastraInvestitii
     Deviz = 40
     Deviz_General = DevizGeneral
     DevizD = 41
-    Devize = 42
+    Devize = AntemasuratoareOferteContracte
     DevizeGeneraleObiectiveCorespondentaSF2011 = 43
     DG = DevizGeneral
     Echipamente = 45
@@ -642,7 +642,7 @@ Public Enum enum_TipFereastraInvestitii
     Oferta = 86
     Ofertare = Oferte
     OfertareDecontare = Oferte
-    OrganizareProiect = 89
+    OrganizareProiect = AntemasuratoareOferteContracte
     oz_reviz = 90
     PlanuriImplementare = 91
     PreturiDinDeviz = 92
