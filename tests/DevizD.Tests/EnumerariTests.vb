@@ -1,0 +1,114 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.Utilitare
+
+''' <summary>
+''' Names added to the first commit's enums for their callers meet the names the called code
+''' tests: the tree's window kinds, the dialog kinds, the editor modes and Validare's answers.
+''' </summary>
+Public Class EnumerariTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function apel(ByVal obj As Object, ByVal metoda As String, ParamArray args() As Object) As Object
+        Return obj.GetType.GetMethod(metoda, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(obj, args)
+    End Function
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim p As PropertyInfo = obj.GetType.GetProperty(nume, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return obj.GetType.GetField(nume, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(obj)
+    End Function
+
+    <Fact>
+    Public Sub FereastraInvestitii_OferteSiContracte_DeschidFereastraCuMeniulEi()
+        ' As the main window's Offers and Contracts items ask for them (frmWinDoc.4.vb).
+        Dim oferte As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+        Dim contracte As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Try
+            Assert.NotNull(oferte)
+            Assert.NotNull(contracte)
+            Assert.NotSame(oferte, contracte)
+            Assert.Same(oferte, frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte))
+            Assert.True(frmInvestitii_2011.isInstanced(enum_TipFereastraInvestitii.Contracte))
+            ' Each kind finds its menu table, so its context menu is not hidden whole.
+            Assert.NotNull(apel(oferte, "getTabelCurentConfigurareMeniu"))
+            Assert.NotNull(apel(contracte, "getTabelCurentConfigurareMeniu"))
+            Assert.NotSame(apel(oferte, "getTabelCurentConfigurareMeniu"), apel(contracte, "getTabelCurentConfigurareMeniu"))
+        Finally
+            oferte?.Dispose()
+            contracte?.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DialogGeneral_DenumireDictionar_EsteAcceptata()
+        ' As frmDictionare asks for a dictionary's name: the duplicate check is the caller's.
+        Using dlg As New DialogGeneral(enum_tipuriDialog.editText)
+            CType(membru(dlg, "txtModificare"), TextBox).Text = "Dictionar nou"
+            Assert.True(CBool(apel(dlg, "Verifica")))
+        End Using
+        ' A position is checked against its limit.
+        Using dlg As New DialogGeneral(enum_tipuriDialog.MutarePozitie, 3)
+            CType(membru(dlg, "txtModificare"), TextBox).Text = "4"
+            Assert.False(CBool(apel(dlg, "Verifica")))
+            CType(membru(dlg, "txtModificare"), TextBox).Text = "3"
+            Assert.True(CBool(apel(dlg, "Verifica")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditorDeviz_ModurileApelantilorAjungLaCazurileLor()
+        ' The modes the tree opens an estimate and a settlement with have their totals' settings.
+        Assert.Equal("\Totaluri Ofertare", frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Deviz))
+        Assert.Equal("\Totaluri Decontare", frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Decont))
+        Assert.Equal("\Totaluri Antemasuratoare", frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.DevizS))
+        Assert.Equal("\Totaluri Decontare", frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.EditareDecont0_incarcare))
+    End Sub
+
+    <Fact>
+    Public Sub WizardResurse_DenumireGoala_EsteRefuzataCuSemnulEi_CeaNouaTrece()
+        ' The main menu's "Adaugare nou" items (frmWinDoc.5.vb), each page's name check.
+        Dim cazuri As String()() = {
+            New String() {"addmanopera", "txtDenMan", "verificaDenumireManopera"},
+            New String() {"addtransport", "txtDenumireTransport", "verificaDenumireTransport"},
+            New String() {"addutilaj", "txtDenUti", "verificaDenumireUtilaj"}}
+        For Each caz As String() In cazuri
+            Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    Using wiz As New WizAdaugModifResurse(CType([Enum].Parse(GetType(WizAdaugModifResurse.enum_Sursa), caz(0)), WizAdaugModifResurse.enum_Sursa), caz(0))
+                        Dim txt As TextBox = CType(membru(wiz, caz(1)), TextBox)
+                        Dim semn As ErrorProvider = CType(membru(wiz, "ErrorProvider1"), ErrorProvider)
+                        txt.Text = ""
+                        Assert.False(CBool(apel(wiz, caz(2))), caz(0))
+                        Assert.Equal("Trebuie sa introduceti o denumire!", semn.GetError(txt))
+                        txt.Text = "Denumire noua " & caz(0)
+                        Assert.True(CBool(apel(wiz, caz(2))), caz(0))
+                        Assert.Equal("", semn.GetError(txt))
+                    End Using
+                End Sub)
+            Assert.Empty(mesaje)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CursEuro_ValoareNenumerica_PrimesteMesajul()
+        ' As the estimate's "Curs euro" item opens it (frmDeviz.33.vb).
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Using frm As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.CursEuro, True)
+                    Dim grila As DataGridView = CType(membru(frm, "dgvCursEuro"), DataGridView)
+                    Dim coloana As DataGridViewColumn = CType(membru(frm, "dgcolCursEuro"), DataGridViewColumn)
+                    apel(frm, "dgvCursEuro_CellValidating", grila, Activator.CreateInstance(GetType(DataGridViewCellValidatingEventArgs), BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, New Object() {coloana.Index, 0, "abc"}, Nothing))
+                End Using
+            End Sub)
+        Assert.Equal(New String() {"Introduceti un numar in format corect"}, mesaje.ToArray)
+    End Sub
+
+End Class
