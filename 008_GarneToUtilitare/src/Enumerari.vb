@@ -1629,3 +1629,16 @@ Public Enum enum_nivele_simbol As Long
     DosarRaportare = 999998
     ComparativInvestitii = 999999
 End Enum
+
+''' <summary>
+''' Later names share the values of the first commit's members, so ToString may give any of them.
+''' Where a value's name is a column, a setting's path or a folder, the first declared one is meant.
+''' </summary>
+Public Module NumeEnumerari
+    Public Function NumeDeBaza(ByVal valoare As [Enum]) As String
+        For Each camp As Reflection.FieldInfo In valoare.GetType.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+            If camp.GetValue(Nothing).Equals(valoare) Then Return camp.Name
+        Next
+        Return valoare.ToString
+    End Function
+End Module

@@ -152,7 +152,7 @@ Public Class Utilizatori
                         Return True
                     End If
 
-                    MessageBox.Show("Drepturile dumneavoastra de acces nu va permit deschiderea rapoartelor din modulul " & tipFereastra.ToString & ".", "Nu aveti permisiune", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Drepturile dumneavoastra de acces nu va permit deschiderea rapoartelor din modulul " & NumeDeBaza(tipFereastra) & ".", "Nu aveti permisiune", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return False
                 Case Utilitare.enum_TipFereastraInvestitii.ProjectManager, _
                         Utilitare.enum_TipFereastraInvestitii.Oferta, _
@@ -160,7 +160,7 @@ Public Class Utilizatori
                         Utilitare.enum_TipFereastraInvestitii.ComparativInvestitii
                     Return True
                 Case Else
-                    MsgBox("caz neprevazut: " & tipFereastra.ToString & vbCrLf & Environment.StackTrace)
+                    MsgBox("caz neprevazut: " & NumeDeBaza(tipFereastra) & vbCrLf & Environment.StackTrace)
                     Return False
             End Select
         End Get

@@ -26,7 +26,7 @@ Public Class clsProiecte
   End Sub
 
   Public Shared Function getCaleRegSetari(ByVal tipFereastra As enum_TipFereastraInvestitii) As String
-    Return "\Proiecte\" & tipFereastra.ToString
+    Return "\Proiecte\" & NumeDeBaza(tipFereastra)
   End Function
 
   Public Shared Function getCaleRegistriColoane(ByVal tipFereastra As enum_TipFereastraInvestitii) As String

@@ -32,7 +32,7 @@ Partial Public Class frmAtasareEchipamente
             If tsmi.Enabled AndAlso Not IsNothing(tsmi.Tag) Then
                 ' Each window type keeps its own registry settings. A missing value counts as
                 ' checked.
-                tsmi.Checked = getBoolValue(clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & _tipFereastra.ToString & "\Coloane", tsmi.Tag.ToString & "_Bifat"), True)
+                tsmi.Checked = getBoolValue(clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & NumeDeBaza(_tipFereastra) & "\Coloane", tsmi.Tag.ToString & "_Bifat"), True)
                 If dgvEchipamenteAtasate.Columns.Contains(tsmi.Tag.ToString) Then
                     configurareColoaneDupaMeniu(tsmi, False)
                 End If
@@ -43,9 +43,9 @@ Partial Public Class frmAtasareEchipamente
 
         For Each col As DataGridViewColumn In dgvEchipamenteAtasate.Columns
             ' Widths are keyed by DataPropertyName. A missing value keeps the designer width.
-            col.Width = getLongValue(clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & _tipFereastra.ToString & "\Coloane", col.DataPropertyName & "_Latime"), col.Width)
+            col.Width = getLongValue(clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & NumeDeBaza(_tipFereastra) & "\Coloane", col.DataPropertyName & "_Latime"), col.Width)
         Next
-        dgvEchipamenteAtasate.ColumnHeadersHeight = getLongValue(clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & _tipFereastra.ToString & "\Coloane", "InaltimeCapTabel"), dgvEchipamenteAtasate.ColumnHeadersHeight)
+        dgvEchipamenteAtasate.ColumnHeadersHeight = getLongValue(clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & NumeDeBaza(_tipFereastra) & "\Coloane", "InaltimeCapTabel"), dgvEchipamenteAtasate.ColumnHeadersHeight)
     End Sub
 
     Private Sub SalvareSetariColoane()
@@ -54,7 +54,7 @@ Partial Public Class frmAtasareEchipamente
         For Each tsmi As ToolStripMenuItem In getTsmiItems()
             If tsmi.Enabled AndAlso Not IsNothing(tsmi.Tag) Then
                 ' Only enabled, tagged items are saved, the same filter that loading uses.
-                clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & _tipFereastra.ToString & "\Coloane", tsmi.Tag.ToString & "_Bifat") = tsmi.Checked
+                clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & NumeDeBaza(_tipFereastra) & "\Coloane", tsmi.Tag.ToString & "_Bifat") = tsmi.Checked
             End If
         Next
 
@@ -62,10 +62,10 @@ Partial Public Class frmAtasareEchipamente
             ' Only visible columns save their width, so a hidden column keeps its last stored
             ' width.
             If col.Visible Then
-                clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & _tipFereastra.ToString & "\Coloane", col.DataPropertyName & "_Latime") = col.Width
+                clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & NumeDeBaza(_tipFereastra) & "\Coloane", col.DataPropertyName & "_Latime") = col.Width
             End If
         Next
-        clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & _tipFereastra.ToString & "\Coloane", "InaltimeCapTabel") = dgvEchipamenteAtasate.ColumnHeadersHeight
+        clsFormatareCheckBox.regKey_DevizD_Value("\EditorListaEchipamente\" & NumeDeBaza(_tipFereastra) & "\Coloane", "InaltimeCapTabel") = dgvEchipamenteAtasate.ColumnHeadersHeight
     End Sub
 
     ''' <summary>

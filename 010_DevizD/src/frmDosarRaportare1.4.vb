@@ -478,7 +478,7 @@ Partial Public Class frmDosarRaportare1
                 setVizibilitateControale(False, True)
             Case Else
                 ' For any other window type an error is shown and all controls are left visible.
-                MessageBox.Show("Dosarul de raportare nu trebuie sa functioneze pentru tipul " & _tipFereastra.ToString, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Dosarul de raportare nu trebuie sa functioneze pentru tipul " & NumeDeBaza(_tipFereastra), "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 setVizibilitateControale(True, True)
         End Select
     End Sub

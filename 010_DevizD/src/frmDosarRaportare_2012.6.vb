@@ -287,7 +287,7 @@ Partial Public Class frmDosarRaportare_2012
                         MsgBox("Nivel necunoscut: " & _nivel.ToString() & vbCrLf & Environment.StackTrace)
                 End Select
             Case Else
-                MessageBox.Show("Dosarul de raportare nu trebuie sa functioneze pentru tipul " & _tipFereastra.ToString(), "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                MessageBox.Show("Dosarul de raportare nu trebuie sa functioneze pentru tipul " & NumeDeBaza(_tipFereastra), "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 setVizibilitateControale(True, True)
         End Select
     End Sub

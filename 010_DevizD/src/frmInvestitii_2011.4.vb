@@ -357,11 +357,11 @@ Partial Public Class frmInvestitii_2011
         ' Only rows that have a group and a code other than '-' in the column named after this
         ' window type are used, in Pozitie order. The code sets the column's state: "E" editable,
         ' "R" read-only.
-        For Each dr As DataRow In _dtGrupuriColoane.Select("NumeGrup<>'-' AND " & _tipFereastra.ToString & "<>'-'", "Pozitie")
+        For Each dr As DataRow In _dtGrupuriColoane.Select("NumeGrup<>'-' AND " & NumeDeBaza(_tipFereastra) & "<>'-'", "Pozitie")
             grupRow = dr
             dgCol = dgvInvestitiiStructura.Columns(grupRow.Denumire)
 
-            Select Case grupRow.Item(_tipFereastra.ToString).ToString
+            Select Case grupRow.Item(NumeDeBaza(_tipFereastra)).ToString
                 Case "-"
                     dgCol.Visible = False
                 Case "E"

@@ -25,7 +25,7 @@ Partial Public Class frmInvestitii_2011
             Dim str As String = ""
             ' The same filter is used here and when copying, so the selected columns and the grid
             ' cells match one for one.
-            For Each row As DataRow In _dtGrupuriColoane.Select("NumeGrup='" & numeGrup & "' AND (" & TipFereastra.ToString & "='E' OR TipPropagare LIKE '%_Recapitulatie_%')")
+            For Each row As DataRow In _dtGrupuriColoane.Select("NumeGrup='" & numeGrup & "' AND (" & NumeDeBaza(TipFereastra) & "='E' OR TipPropagare LIKE '%_Recapitulatie_%')")
                 str &= ", " & row("ColoanaStructuraDeviz").ToString
             Next
             ' Drops the leading ", ". Rows A and B give ", A, B", which becomes "A, B". At least
@@ -41,7 +41,7 @@ Partial Public Class frmInvestitii_2011
             ' Fill opens the closed connection itself and closes it again.
             da.Fill(dt)
 
-            For Each row As DataRow In _dtGrupuriColoane.Select("NumeGrup='" & numeGrup & "' AND (" & TipFereastra.ToString & "='E' OR TipPropagare LIKE '%_Recapitulatie_%')")
+            For Each row As DataRow In _dtGrupuriColoane.Select("NumeGrup='" & numeGrup & "' AND (" & NumeDeBaza(TipFereastra) & "='E' OR TipPropagare LIKE '%_Recapitulatie_%')")
                 ' Values of the propagating node go into the first grid row, in the column named
                 ' by Denumire.
                 dgvInvestitiiStructura.Rows(0).Cells(dgvInvestitiiStructura.Columns(row("Denumire").ToString).Index).Value = dt.Select()(0)(row("ColoanaStructuraDeviz").ToString)

@@ -51,13 +51,13 @@ Public Class frmInvestitii_ConfigurareSeturiColoane
 
         ' The window type's name is used as a column name. '-' in that column means the report
         ' column does not apply to this window type.
-        dvwSeturiColoaneStandard.RowFilter = _tipFereastra.ToString & "<>'-' AND VizibilConfigurareStandard"
+        dvwSeturiColoaneStandard.RowFilter = NumeDeBaza(_tipFereastra) & "<>'-' AND VizibilConfigurareStandard"
         dgvSeturiColoaneStandard.DataSource = dvwSeturiColoaneStandard
 
         cmbSeturiColoaneStandard.Items.Add("Toate coloanele")
         ' Group names are listed once each, in order of first appearance by Pozitie, after the
         ' "Toate coloanele" entry.
-        For Each dataRow As dsMeniuInvestitii.GrupuriColoaneRow In _dtGrupuriColoane.Select("NumeGrup<>'-' AND " & _tipFereastra.ToString & "<>'-'", "Pozitie")
+        For Each dataRow As dsMeniuInvestitii.GrupuriColoaneRow In _dtGrupuriColoane.Select("NumeGrup<>'-' AND " & NumeDeBaza(_tipFereastra) & "<>'-'", "Pozitie")
             drGrupColoane = dataRow
             If Not cmbSeturiColoaneStandard.Items.Contains(drGrupColoane.NumeGrup) Then
                 cmbSeturiColoaneStandard.Items.Add(drGrupColoane.NumeGrup)
@@ -68,7 +68,7 @@ Public Class frmInvestitii_ConfigurareSeturiColoane
         dgvSeturiColoaneUtilizator.AutoGenerateColumns = False
         dvwSeturiColoaneUtilizator.Table = _dtGrupuriColoane
         dvwSeturiColoaneUtilizator.Sort = "PozitieConfigurareUtilizator"
-        dvwSeturiColoaneUtilizator.RowFilter = _tipFereastra.ToString & "<>'-' AND VizibilConfigurareUtilizator"
+        dvwSeturiColoaneUtilizator.RowFilter = NumeDeBaza(_tipFereastra) & "<>'-' AND VizibilConfigurareUtilizator"
         dgvSeturiColoaneUtilizator.DataSource = dvwSeturiColoaneUtilizator
 
         'Fill cmbSeturiUtilizator
@@ -86,9 +86,9 @@ Public Class frmInvestitii_ConfigurareSeturiColoane
 
     Private Sub cmbSeturiColoaneStandard_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeturiColoaneStandard.SelectedIndexChanged
         If cmbSeturiColoaneStandard.SelectedItem.ToString = "Toate coloanele" Then
-            dvwSeturiColoaneStandard.RowFilter = _tipFereastra.ToString & "<>'-' AND VizibilConfigurareStandard AND NumeGrup<>'-'"
+            dvwSeturiColoaneStandard.RowFilter = NumeDeBaza(_tipFereastra) & "<>'-' AND VizibilConfigurareStandard AND NumeGrup<>'-'"
         Else
-            dvwSeturiColoaneStandard.RowFilter = _tipFereastra.ToString & "<>'-' AND VizibilConfigurareStandard AND NumeGrup<>'-' AND NumeGrup='" & cmbSeturiColoaneStandard.SelectedItem.ToString & "'"
+            dvwSeturiColoaneStandard.RowFilter = NumeDeBaza(_tipFereastra) & "<>'-' AND VizibilConfigurareStandard AND NumeGrup<>'-' AND NumeGrup='" & cmbSeturiColoaneStandard.SelectedItem.ToString & "'"
         End If
     End Sub
 
@@ -110,7 +110,7 @@ Public Class frmInvestitii_ConfigurareSeturiColoane
             Dim drSetare As dsMeniuInvestitii.SetariUtilizatorRow = _dtSetariUtilizator.FindByPozitie(CInt(cmbSeturiColoaneUtilizator.SelectedValue))
 
             Dim drGrupColoane As dsMeniuInvestitii.GrupuriColoaneRow
-            For Each dataRow As dsMeniuInvestitii.GrupuriColoaneRow In _dtGrupuriColoane.Select("NumeGrup<>'-' AND " & _tipFereastra.ToString & "<>'-'", "Pozitie")
+            For Each dataRow As dsMeniuInvestitii.GrupuriColoaneRow In _dtGrupuriColoane.Select("NumeGrup<>'-' AND " & NumeDeBaza(_tipFereastra) & "<>'-'", "Pozitie")
                 drGrupColoane = dataRow
                 ' With no set found, every column goes back to the available list.
                 If drSetare Is Nothing Then
@@ -169,7 +169,7 @@ Public Class frmInvestitii_ConfigurareSeturiColoane
             ' stored. Only visible columns are written back.
             GarneTo.FormatareControale.clsFormatareCheckBox.StergeSubCheieRegistru(clsProiecte.getCaleRegistriColoane(_tipFereastra), drSetare.NumeRegistru)
             Dim drGrupColoane As dsMeniuInvestitii.GrupuriColoaneRow
-            For Each dataRow As dsMeniuInvestitii.GrupuriColoaneRow In _dtGrupuriColoane.Select(("VizibilConfigurareUtilizator AND NumeGrup<>'-' AND " & _tipFereastra.ToString & "<>'-'"), "Pozitie")
+            For Each dataRow As dsMeniuInvestitii.GrupuriColoaneRow In _dtGrupuriColoane.Select(("VizibilConfigurareUtilizator AND NumeGrup<>'-' AND " & NumeDeBaza(_tipFereastra) & "<>'-'"), "Pozitie")
                 drGrupColoane = dataRow
                 'salveaza in registrii
                 clsProiecte.VizibilColoana(_tipFereastra, drSetare.NumeRegistru, drGrupColoane.Denumire, drGrupColoane.PozitieConfigurareUtilizator) = drGrupColoane.VizibilConfigurareUtilizator

@@ -41,6 +41,10 @@ Public Class EnumerariTests
             Assert.NotNull(apel(oferte, "getTabelCurentConfigurareMeniu"))
             Assert.NotNull(apel(contracte, "getTabelCurentConfigurareMeniu"))
             Assert.NotSame(apel(oferte, "getTabelCurentConfigurareMeniu"), apel(contracte, "getTabelCurentConfigurareMeniu"))
+            ' The window's column sets and settings stand under its first name.
+            apel(oferte, "AdaugaButoaneColoane_Standard")
+            apel(contracte, "AdaugaButoaneColoane_Standard")
+            Assert.Equal("\Proiecte\Contracte", clsProiecte.getCaleRegSetari(enum_TipFereastraInvestitii.Contracte))
         Finally
             oferte?.Dispose()
             contracte?.Dispose()
