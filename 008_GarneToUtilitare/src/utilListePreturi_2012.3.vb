@@ -166,7 +166,7 @@ Partial Public Class utilListePreturi_2012
         Dim rezultat As String
         Select Case tipBP
             Case enum_TipEditor.Decont
-                rezultat = tipActualizare.ToString
+                rezultat = NumeDeBaza(tipActualizare)
             Case enum_TipEditor.BazaPret
                 rezultat = "BP"
             Case Else

@@ -246,17 +246,17 @@ Partial Public Class utilListePreturi_2012
             Actual
 
             Imediat = 4
-            pretActual = 5
-            pretMax = 6
-            pretMaxim = 7
-            PretMaxOra = 8
-            pretMediu = 9
-            pretMin = 10
-            pretMinim = 11
-            PretMinOra = 12
+            pretActual = Actual
+            pretMax = Maxim
+            pretMaxim = Maxim
+            PretMaxOra = Maxim
+            pretMediu = Mediu
+            pretMin = Minim
+            pretMinim = Minim
+            PretMinOra = Minim
             Specific = 13
             ToString = 14
-            ultimulPret = 15
+            ultimulPret = Actual
         End Enum
         Public _tipPret As tipPret = tipPret.Actual
         Enum tipSursaPret
