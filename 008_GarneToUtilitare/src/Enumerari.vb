@@ -930,7 +930,7 @@ Public Enum enum_TipResursaSelectat As Long
     resursaTransport = Transport
     resursaUtilaj = Utilaj
     ResursDiverse = 72
-    RetetaVarianta = 73
+    RetetaVarianta = Articol
     Sarcina = 74
     Subcapitol = 75
     TastaCapitol = 76
@@ -1086,7 +1086,7 @@ Public Enum enum_tipuriColectii
     coleEchipamente = 25
     CosturiStructura = 26
     DB_server = 27
-    Decont = 28
+    Decont = contracte
     decontare = 29
     DECONTARI = 30
     Deviz = 31

@@ -102,6 +102,37 @@ Public Class EnumerariTests
     End Sub
 
     <Fact>
+    Public Sub ProiectNouDinArbore_StaLaNivelulInvestitiei()
+        ' A collection of the offers window, where its tree adds a new project (frmInvestitii_2011.7.vb).
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9110, 0, 1, 1, 'Colectie proiecte', 'C1', 1, 5, '2024-03-01', 'lei')")
+        Dim nivel As Object = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                Try
+                    frm.Show()
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    Dim limita As Date = Now.AddSeconds(60)
+                    Do While arbore.getNod(9110) Is Nothing AndAlso Now < limita
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(20)
+                    Loop
+                    Assert.True(arbore.selectNod(9110))
+                    Application.DoEvents()
+                    ' As the tree's "new project" item saves it (Adaugare_Proiect), without the step that
+                    ' then puts the grid's first row in edit mode.
+                    apel(frm, "AdaugareStructuraNouaDB", "Proiect", "proiecte", 9110L, CLng(enum_NivelStructuri.Proiect), apel(frm, "getTipColectie"), 1L, True, True, 0L, True)
+                    nivel = _db.Valoare("SELECT Nivel FROM Structura WHERE codParinte=9110 AND TipColectie=" & enum_tipuriColectii.oferte)
+                Finally
+                    frm.Close()
+                    frm.Dispose()
+                End Try
+            End Sub)
+        ' The comparison offers the investments at this level (frmComparativ).
+        Assert.True(CLng(nivel) = enum_NivelStructuri.Investitie, String.Join(" | ", mesaje))
+    End Sub
+
+    <Fact>
     Public Sub CursEuro_ValoareNenumerica_PrimesteMesajul()
         ' As the estimate's "Curs euro" item opens it (frmDeviz.33.vb).
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
