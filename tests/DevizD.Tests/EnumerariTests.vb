@@ -133,6 +133,30 @@ Public Class EnumerariTests
     End Sub
 
     <Fact>
+    Public Sub CopiaStructurii_BazaDePretSiProiectulPM_IsiCopiazaDevizele()
+        ' An investment with an object and its estimate.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9210, 0, 100, 1, 'Bloc', 'INV', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9211, 9210, 1001, 1, 'Deviz A', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire) VALUES (9310, 9211, 'Deviz A')")
+        Using cnn As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
+            cnn.Open()
+            Dim tran As SqlClient.SqlTransaction = cnn.BeginTransaction
+            Dim cmm As New SqlClient.SqlCommand("", cnn, tran)
+            ' The price list of a price base works on the structure as it is (frmLista_2012.4.vb).
+            Dim echivalente As New dsLista_2012.EchivalenteCoduriDataTable
+            Assert.Equal(9210L, utilListePreturi_2012.DuplicareStructura(cmm, 9210, echivalente, enum_TipEditor.BazaPret, False, GarneTo.Utilitare.Structura.enum_TipDuplicare.curent, "test"))
+            Assert.NotNull(echivalente.FindByTipcodSursa(utilListePreturi_2012.tipCodDuplicat.Deviz, 9310))
+            ' The schedule of a project is made on a copy (frmPM.3.vb).
+            echivalente = New dsLista_2012.EchivalenteCoduriDataTable
+            Dim clona As Long = utilListePreturi_2012.DuplicareStructura(cmm, 9210, echivalente, enum_TipEditor.ProiectPM, True, GarneTo.Utilitare.Structura.enum_TipDuplicare.Proiect_PM, "test")
+            Dim devizCopiat As Long = echivalente.FindByTipcodSursa(utilListePreturi_2012.tipCodDuplicat.Deviz, 9310).codDestinatie
+            Assert.NotEqual(9210L, clona)
+            Assert.Equal(1, CInt(New SqlClient.SqlCommand("SELECT COUNT(*) FROM Deviz D INNER JOIN Structura S ON D.codStructura=S.codStructura WHERE D.codDeviz=" & devizCopiat & " AND S.codParinte=" & clona, cnn, tran).ExecuteScalar))
+            tran.Rollback()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CursEuro_ValoareNenumerica_PrimesteMesajul()
         ' As the estimate's "Curs euro" item opens it (frmDeviz.33.vb).
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
