@@ -157,6 +157,32 @@ Public Class EnumerariTests
     End Sub
 
     <Fact>
+    Public Sub DosarRaportare_DinFereastraOfertelor_SeDeschideCuRapoarteleEi()
+        ' A report folder of an investment, opened from the offers window's tree (frmInvestitii_2011.23.vb).
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9510, 0, 100, 1, 'Hala', 'INV', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9511, 9510, 1001, 1, 'Deviz H', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9512, 9510, 1606, 999998, 'Dosar raportare', 'DR', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO DosarRaportare (codDosarRaportare, codStructura, Denumire) VALUES (9610, 9512, 'Dosar raportare')")
+        Dim rapoarte As Integer = -1
+        Dim drept As Boolean = False
+        ' A user logged in with no restricted right (as Utilizatori's login leaves them).
+        If Utilizatori.DrepturiAcces Is Nothing Then Utilizatori.DrepturiAcces = New Hashtable
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Using frm As frmDosarRaportare1 = frmDosarRaportare1.GetInstance(9610, enum_NivelStructuri.LucrareExecutata, enum_TipFereastraInvestitii.Oferte, False)
+                    drept = CBool(frm.GetType.GetProperty("AreDreptSaDeschidaRaport", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm, Nothing))
+                    frm.Show()
+                    Application.DoEvents()
+                    ' The reports the folder can hold, filtered later by the structures the user checks.
+                    rapoarte = CType(membru(frm, "_dtFisiere"), DataTable).Rows.Count
+                End Using
+            End Sub)
+        Assert.Empty(mesaje)
+        Assert.True(drept)
+        Assert.True(rapoarte > 0)
+    End Sub
+
+    <Fact>
     Public Sub CursEuro_ValoareNenumerica_PrimesteMesajul()
         ' As the estimate's "Curs euro" item opens it (frmDeviz.33.vb).
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
