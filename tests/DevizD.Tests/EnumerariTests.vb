@@ -183,6 +183,47 @@ Public Class EnumerariTests
     End Sub
 
     <Fact>
+    Public Sub Dictionar_SeAdauga_DuplicatulEsteRefuzatCuMesajulLui()
+        Dim mesaje As New List(Of String)
+        Dim dialoguri As Integer = 0
+        ' The dialogs answer as a user: the name twice, then Cancel once the duplicate is refused.
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If Not f.Visible OrElse Not f.Modal Then Continue For
+                                       If TypeOf f Is DialogGeneral Then
+                                           dialoguri += 1
+                                           If dialoguri <= 2 Then
+                                               CType(membru(f, "txtModificare"), TextBox).Text = "Dictionar test"
+                                               CType(membru(f, "btnOK"), Button).PerformClick()
+                                           Else
+                                               f.DialogResult = DialogResult.Cancel
+                                           End If
+                                       Else
+                                           Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                           If text IsNot Nothing Then mesaje.Add(CStr(text.GetValue(f)))
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            Dim frm As frmDictionare = frmDictionare.getInstance()
+            frm.Show()
+            Application.DoEvents()
+            Dim adaugare As ToolStripMenuItem = CType(membru(frm, "tsmiAdaugareDictionar"), ToolStripMenuItem)
+            adaugare.PerformClick()
+            adaugare.PerformClick()
+            frm.Close()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Dictionar WHERE Denumire='Dictionar test'")))
+        Assert.Equal(New String() {"Introduceti alte denumire! Exista deja un dictionar cu aceasta denumire."}, mesaje.ToArray)
+    End Sub
+
+    <Fact>
     Public Sub CursEuro_ValoareNenumerica_PrimesteMesajul()
         ' As the estimate's "Curs euro" item opens it (frmDeviz.33.vb).
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
