@@ -592,7 +592,7 @@ Public Enum enum_TipFereastraInvestitii
     Decontare = Contracte
     Decontari = Contracte
     DefinireCantitatiSituatiiPlata = 39
-    Deviz = 40
+    Deviz = Devize
     Deviz_General = DevizGeneral
     DevizD = 41
     Devize = AntemasuratoareOferteContracte
@@ -622,8 +622,8 @@ Public Enum enum_TipFereastraInvestitii
     Indicatori_Old = 66
     InfoInvestitie = 67
     Investitie = 68
-    Investitie_Antemasuratoare = 69
-    Investitie_Decontari = 70
+    Investitie_Antemasuratoare = Antemasuratoare
+    Investitie_Decontari = Contracte
     Investitii = 71
     investitii_Decont = 72
     Investitii_Devize_Decont_cerere_contract = 73
