@@ -386,30 +386,30 @@ Public Enum enum_actiuneDosarRaportare_ReportProgress As Long
     contor = 25
     stergeDinLista = 26
     eroareGenerata = 27
-    AdaugareSursaDestinatie = 28
-    AdaugareText = 29
-    creazaRaport = 30
-    Eroare = 31
-    eroare_Print_Calcul = 32
-    NuS = 33
-    p0_updateText = 34
-    p_updateProgress = 35
-    printError_calcNrPag = 36
-    SalvarePDF = 37
-    start = 38
-    stergeInceput = 39
-    StergereText = 40
+    AdaugareSursaDestinatie = setTextSursaDestinatie
+    AdaugareText = addText
+    creazaRaport = addText
+    Eroare = eroareGenerata
+    eroare_Print_Calcul = eroareGenerata
+    NuS = stergeDinLista
+    p0_updateText = setTextSursaDestinatie
+    p_updateProgress = contor
+    printError_calcNrPag = eroareGenerata
+    SalvarePDF = setTextSursaDestinatie
+    start = addText
+    stergeInceput = stergeDinLista
+    StergereText = stergeDinLista
 End Enum
 
 Public Enum enum_actiuneDosarRaportare_TipRaportare As Long
     tipareste = 11
     calculpag = 12
     export = 13
-    Calcul = 14
-    calculNrPagini = 15
-    exportDiverseFormate = 16
-    Printare = 17
-    tiparire = 18
+    Calcul = calculpag
+    calculNrPagini = calculpag
+    exportDiverseFormate = export
+    Printare = tipareste
+    tiparire = tipareste
 End Enum
 
 
@@ -592,7 +592,7 @@ Public Enum enum_TipFereastraInvestitii
     Decontare = Contracte
     Decontari = Contracte
     DefinireCantitatiSituatiiPlata = 39
-    Deviz = 40
+    Deviz = Devize
     Deviz_General = DevizGeneral
     DevizD = 41
     Devize = AntemasuratoareOferteContracte
@@ -622,8 +622,8 @@ Public Enum enum_TipFereastraInvestitii
     Indicatori_Old = 66
     InfoInvestitie = 67
     Investitie = 68
-    Investitie_Antemasuratoare = 69
-    Investitie_Decontari = 70
+    Investitie_Antemasuratoare = Antemasuratoare
+    Investitie_Decontari = Contracte
     Investitii = 71
     investitii_Decont = 72
     Investitii_Devize_Decont_cerere_contract = 73
@@ -930,7 +930,7 @@ Public Enum enum_TipResursaSelectat As Long
     resursaTransport = Transport
     resursaUtilaj = Utilaj
     ResursDiverse = 72
-    RetetaVarianta = 73
+    RetetaVarianta = Articol
     Sarcina = 74
     Subcapitol = 75
     TastaCapitol = 76
@@ -1086,7 +1086,7 @@ Public Enum enum_tipuriColectii
     coleEchipamente = 25
     CosturiStructura = 26
     DB_server = 27
-    Decont = 28
+    Decont = contracte
     decontare = 29
     DECONTARI = 30
     Deviz = 31
@@ -1388,39 +1388,39 @@ Public Enum enum_tipDecont As Long
     Neactualizat = 3
     Achizitii = 5
     Actualizare = 6
-    ActualizareCAEN = 7
-    ActualizareCursEuro = 8
-    ActualizarePolinomiala = 9
-    ActualizatCurs = 10
-    ActualizatHG = 11
-    ActualizatPretAchizitie = 12
-    caen = 13
+    ActualizareCAEN = ActualizatCAEN
+    ActualizareCursEuro = ActualizatEuro
+    ActualizarePolinomiala = ActualizatPolinomial
+    ActualizatCurs = ActualizatEuro
+    ActualizatHG = ActualizatCAEN
+    ActualizatPretAchizitie = ActualizatIndividual
+    caen = ActualizatCAEN
     CERERE_FURNIZARE_EURO_DIFERENTA_CURS = 14
     CERERE_FURNIZARE_POLINOM_AM = 15
     CERERE_FURNIZARE_POLINOM_CAEN = 16
     CERERE_FURNIZARE_REDISTRIBUIRI_IN_FRONT = 17
     CERERE_FURNIZARE_SUPLIMENTUL_DE_FRONT_pomp = 18
     Decontare = 19
-    decontEur = 20
+    decontEur = ActualizatEuro
     deviz_fara_oferta = 21
     deviz_oferta = 22
     deviz_oferta_capitol = 23
     deviz_oferta_finala = 24
     dInstalatii = 25
-    Euro = 26
+    Euro = ActualizatEuro
     Manopera = 27
     Manopera_Utilaj = 28
     Material = 29
     oferta = 30
-    polin = 31
-    Polinomial = 32
-    Polinomica = 33
+    polin = ActualizatPolinomial
+    Polinomial = ActualizatPolinomial
+    Polinomica = ActualizatPolinomial
     Prestari = 34
-    Pret_CAEN = 35
-    Pret_Euro = 36
-    Pret_fix = 37
-    Pret_Polinomial = 38
-    PretFerm = 39
+    Pret_CAEN = ActualizatCAEN
+    Pret_Euro = ActualizatEuro
+    Pret_fix = Neactualizat
+    Pret_Polinomial = ActualizatPolinomial
+    PretFerm = Neactualizat
     realizat = 40
     Receptii = 41
     Subcontractant_Mat = 42
@@ -1629,3 +1629,16 @@ Public Enum enum_nivele_simbol As Long
     DosarRaportare = 999998
     ComparativInvestitii = 999999
 End Enum
+
+''' <summary>
+''' Later names share the values of the first commit's members, so ToString may give any of them.
+''' Where a value's name is a column, a setting's path or a folder, the first declared one is meant.
+''' </summary>
+Public Module NumeEnumerari
+    Public Function NumeDeBaza(ByVal valoare As [Enum]) As String
+        For Each camp As Reflection.FieldInfo In valoare.GetType.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+            If camp.GetValue(Nothing).Equals(valoare) Then Return camp.Name
+        Next
+        Return valoare.ToString
+    End Function
+End Module
