@@ -17,7 +17,10 @@ Public Class FereastraPrincipalaTests
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                        If Not f.Visible OrElse Not f.Modal Then Continue For
                                        Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       If text IsNot Nothing Then mesaje.Add(CStr(text.GetValue(f)))
+                                       mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                       For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
+                                           mesaje.Add(detalii.Text)
+                                       Next
                                        f.Close()
                                    Next
                                End Sub
