@@ -431,6 +431,8 @@ Public Class frmImportExportNew2
             cod += 1
             coduri.Add(CLng(dr(coloana)), cod)
         Next
+        ' The last code taken, as the other imports keep it after a range of codes.
+        clsGetCod.SalvareCod(cod)
         Return coduri
     End Function
 
