@@ -1,0 +1,124 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+Imports Xunit
+
+''' <summary>
+''' The workbooks that the windows read from the program folder (010_DevizD\src\Instalare, copied
+''' beside the program: the test runner here), read by the windows' own code.
+''' </summary>
+Public Class FisiereInstalareTests
+
+    Shared Sub New()
+        Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+        For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "010_DevizD", "src", "Instalare"))
+            File.Copy(fisier, Path.Combine(Application.StartupPath, Path.GetFileName(fisier)), True)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub BazaDePret_Materiale_ColoaneSiValoriDinMeniuBazaPret()
+        ' As frmLista_2012 fills its materials page for a price base: the column sets, the grid's
+        ' columns, then the expressions over the rows the query brought.
+        Assert.True(utilListePreturi_2012.FillTabeleColoaneResurse(True))
+        Dim dt As New dsLista_2012.MaterialDataTable
+        Dim r As dsLista_2012.MaterialRow = dt.NewMaterialRow
+        r.Simbol = "M1" : r.CantitateFaraSpor = 2D : r.SporConsum = 50D : r.Pret = 10D : r.Moneda = "euro" : r.CursEuro = 5D
+        dt.AddMaterialRow(r)
+        Dim r2 As dsLista_2012.MaterialRow = dt.NewMaterialRow
+        r2.Simbol = "M2" : r2.CantitateFaraSpor = 1D : r2.Pret = 30D : r2.Moneda = "lei" : r2.CursEuro = 5D
+        dt.AddMaterialRow(r2)
+
+        Dim dgv As New DataGridViewExport With {.DataSource = dt}
+        utilListePreturi_2012.GenerareColoane(dgv, utilListePreturi_2012.tipTabel.Material, enum_TipEditor.BazaPret, enum_tipDecont.Neactualizat)
+        utilListePreturi_2012.SetareExpresiiMaterial(dt, "lei", enum_TipEditor.BazaPret, enum_tipDecont.Neactualizat)
+
+        Dim coloane = dgv.Columns.Cast(Of DataGridViewColumn)().ToDictionary(Function(c) c.DataPropertyName)
+        Assert.False(coloane("Pret").ReadOnly)
+        Assert.True(coloane("ValoareIn").ReadOnly)
+        Assert.False(coloane.ContainsKey("Decontare_Pret"))
+        ' 2 x (1 + 50%) = 3 at 10 euro = 50 lei: 150 lei; 1 at 30 lei: 30 lei; weights of 180.
+        Assert.Equal(150D, CDec(r("ValoareIn")))
+        Assert.Equal(30D, CDec(r2("ValoareIn")))
+        Assert.Equal(Math.Round(150D * 100 / 180, 4), Math.Round(CDec(r("Pondere")), 4))
+    End Sub
+
+End Class
+
+''' <summary>
+''' The windows that read the workbooks, opened as the program opens them on a database at 493.
+''' The tests begin behind the licence check: the rights are those of a full licence.
+''' </summary>
+Public Class FereastreCuFisiereInstalareTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    ''' <summary>Runs the window's events until the condition holds or ten seconds pass; the
+    ''' program's message boxes that open meanwhile are kept and closed.</summary>
+    Private Shared Sub asteapta(ByVal conditie As Func(Of Boolean), ByVal mesaje As List(Of String))
+        Dim t0 As DateTime = Now
+        While Not conditie() AndAlso (Now - t0).TotalSeconds < 10
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If f.Visible AndAlso f.Modal Then
+                    mesaje.Add(f.Text)
+                    f.Close()
+                End If
+            Next
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    <Fact>
+    Public Sub Investitii_FiecareFereastraDinMeniulPrincipal_ArboreleCuMeniulNivelului()
+        Dim licenta As clsDrepturiAplicatie.tipuriLicenta = clsDrepturiAplicatie.tipLicenta
+        clsDrepturiAplicatie.tipLicenta = clsDrepturiAplicatie.tipuriLicenta.full
+        Try
+            ' The kinds the main window opens the tree for, and the item each root adds.
+            For Each caz As Tuple(Of enum_TipFereastraInvestitii, String) In New Tuple(Of enum_TipFereastraInvestitii, String)() {
+                    Tuple.Create(enum_TipFereastraInvestitii.Oferte, "tsmiAdaugareNou_Proiect"),
+                    Tuple.Create(enum_TipFereastraInvestitii.Contracte, "tsmiAdaugareNou_Proiect"),
+                    Tuple.Create(enum_TipFereastraInvestitii.Antemasuratoare, "tsmiAdaugareNou_Proiect"),
+                    Tuple.Create(enum_TipFereastraInvestitii.Deviz_General, "tsmiAdaugareNou_SablonDG")}
+                Dim mesaje As New List(Of String)
+                Using frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(caz.Item1)
+                    frm.Show()
+                    Dim arbore As TreeView = CType(membru(frm, "trvInvestitii"), TreeView)
+                    asteapta(Function() arbore.Nodes.Count > 0, mesaje)
+                    Assert.True(arbore.Nodes.Count > 0, caz.Item1.ToString & ": " & String.Join(" | ", mesaje))
+
+                    ' A root collection chosen with the mouse: the tree's menu is set for its level.
+                    arbore.SelectedNode = arbore.Nodes(arbore.Nodes.Count - 1)
+                    asteapta(Function() False, mesaje)
+                    arbore.GetType.GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(arbore, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 10, 10, 0)})
+                    Dim meniu As ContextMenuStrip = CType(membru(frm, "cmsInvestitii"), ContextMenuStrip)
+                    Assert.Same(meniu, arbore.ContextMenuStrip)
+                    Dim adaugare As ToolStripMenuItem = CType(meniu.Items("tsmiAdaugareNou"), ToolStripMenuItem)
+                    Assert.True(adaugare.Available, caz.Item1.ToString)
+                    Assert.Equal("Adaugare nou", adaugare.Text)
+                    Assert.True(adaugare.DropDownItems(caz.Item2).Available, caz.Item1.ToString & " " & caz.Item2)
+                    Assert.False(meniu.Items("tsmiRestaurare").Available, caz.Item1.ToString)
+                    frm.Close()
+                End Using
+            Next
+        Finally
+            clsDrepturiAplicatie.tipLicenta = licenta
+        End Try
+    End Sub
+
+End Class
