@@ -385,7 +385,7 @@ Partial Public Class utilListePreturi_2012
         LP_Transport = 17
         LP_Utilaj = 18
         ManoperaPM = 19
-        Materiale = 20
+        Materiale = Material
         Norme_Resurse = 21
         NormeTransport = 22
         NormeUtilaj = 23

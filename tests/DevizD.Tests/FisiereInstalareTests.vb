@@ -75,7 +75,11 @@ Public Class FereastreCuFisiereInstalareTests
         While Not conditie() AndAlso (Now - t0).TotalSeconds < 10
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If f.Visible AndAlso f.Modal Then
-                    mesaje.Add(f.Text)
+                    Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                    For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
+                        mesaje.Add(detalii.Text)
+                    Next
                     f.Close()
                 End If
             Next
