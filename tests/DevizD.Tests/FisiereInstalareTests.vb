@@ -89,6 +89,17 @@ Public Class FereastreCuFisiereInstalareTests
     End Sub
 
     <Fact>
+    Public Sub ListaResurse_DeschisaDinArbore_MeniulColoanelorDinColoaneListaRes()
+        ' As the tree's "Baza de pret" opens the list of an offers investment.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9310, 0, 100, 1, 'Scoala', 'INV', 1, 5, '2024-03-01', 'lei')")
+        Using frm As frmLista = frmLista.getInstance(9310, 9310, Nothing, enum_TipEditor.Editabil, enum_pornireInitialaListeResurse.BazaPret_3_Preturi, utilDB.dataBaseConnectionString, False)
+            ' Each grid column's menu item is named from its row of the file.
+            Assert.Equal("Vagonabil", CType(membru(frm, "tsmiMaterial_ResursaTransportataSantier"), ToolStripMenuItem).Text)
+            Assert.Equal("Fraht (moneda/tona/km)", CType(membru(frm, "tsmiFraht_PretFraht"), ToolStripMenuItem).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Investitii_FiecareFereastraDinMeniulPrincipal_ArboreleCuMeniulNivelului()
         Dim licenta As clsDrepturiAplicatie.tipuriLicenta = clsDrepturiAplicatie.tipLicenta
         clsDrepturiAplicatie.tipLicenta = clsDrepturiAplicatie.tipuriLicenta.full
