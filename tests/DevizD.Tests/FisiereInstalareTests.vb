@@ -75,13 +75,28 @@ Public Class FereastreCuFisiereInstalareTests
         While Not conditie() AndAlso (Now - t0).TotalSeconds < 10
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If f.Visible AndAlso f.Modal Then
-                    mesaje.Add(f.Text)
+                    Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                    For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
+                        mesaje.Add(detalii.Text)
+                    Next
                     f.Close()
                 End If
             Next
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
+    End Sub
+
+    <Fact>
+    Public Sub ListaResurse_DeschisaDinArbore_MeniulColoanelorDinColoaneListaRes()
+        ' As the tree's "Baza de pret" opens the list of an offers investment.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9310, 0, 100, 1, 'Scoala', 'INV', 1, 5, '2024-03-01', 'lei')")
+        Using frm As frmLista = frmLista.getInstance(9310, 9310, Nothing, enum_TipEditor.Editabil, enum_pornireInitialaListeResurse.BazaPret_3_Preturi, utilDB.dataBaseConnectionString, False)
+            ' Each grid column's menu item is named from its row of the file.
+            Assert.Equal("Vagonabil", CType(membru(frm, "tsmiMaterial_ResursaTransportataSantier"), ToolStripMenuItem).Text)
+            Assert.Equal("Fraht (moneda/tona/km)", CType(membru(frm, "tsmiFraht_PretFraht"), ToolStripMenuItem).Text)
+        End Using
     End Sub
 
     <Fact>
