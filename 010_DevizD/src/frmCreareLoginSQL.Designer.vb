@@ -137,7 +137,6 @@ Partial Class frmCreareLoginSQL
         Me.dgvUseriSQL.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvUseriSQL.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvcolNume, Me.dgvcolTipParola})
         Me.dgvUseriSQL.ContextMenuStrip = Me.cmsUseriSQL
-        Me.dgvUseriSQL.DataSource = Me.DataView1
         Me.dgvUseriSQL.Location = New System.Drawing.Point(15, 88)
         Me.dgvUseriSQL.Name = "dgvUseriSQL"
         Me.dgvUseriSQL.PermiteEditareaMultipla = False

@@ -43,6 +43,8 @@ Public Class frmCreareLoginSQL
         da.Fill(_dt)
 
         DataView1.Table = _dt
+        ' The grid is bound once the view has the table's columns, so that its columns find them.
+        dgvUseriSQL.DataSource = DataView1
         ' Deleted rows are only hidden, not removed, so OK can still issue DROP LOGIN for them.
         DataView1.RowFilter = "NOT Sters"
 

@@ -3,10 +3,10 @@ Imports System.Windows.Forms
 Imports DevizD
 
 ''' <summary>
-''' Windows that save through stored procedures: the automatic backup settings window and the
-''' partner wizard.
+''' FrmSelectDB's windows and the partner wizard on the stand-in: the automatic backup settings,
+''' a partner's modification and the SQL logins list.
 ''' </summary>
-Public Class ProceduriFerestreTests
+Public Class FerestreBazaDateTests
     Implements IClassFixture(Of BazaDateActualizataFixture)
 
     Private ReadOnly _db As BazaDateActualizataFixture
@@ -86,6 +86,33 @@ Public Class ProceduriFerestreTests
         Assert.True(mesaje.Count = 0, String.Join(" | ", mesaje))
         Assert.Equal(DialogResult.OK, rezultat)
         Assert.Equal("Furnizor Nou", _db.Valoare("SELECT Denumire FROM Parteneri WHERE codPartener = 9101"))
+    End Sub
+
+    ''' <summary>The SQL logins window (FrmSelectDB's Utilizatori SQL) shows each login in its grid.</summary>
+    <Fact>
+    Public Sub UtilizatoriiSQL_SeVadInGrila()
+        Dim login As String = "u" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim server As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.serverConnectionString("", 60))
+        GarneTo.Utilitare.utilDB.executeNonQuery("CREATE LOGIN [" & login & "] WITH PASSWORD='p'", server)
+        Dim nume As New List(Of String)
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Dim frm As New frmCreareLoginSQL
+                Dim grila As DataGridView = CType(frm.Controls.Find("dgvUseriSQL", True)(0), DataGridView)
+                frm.Show()
+                Dim limita As Date = Now.AddSeconds(30)
+                Do While grila.Rows.Count = 0 AndAlso Now < limita
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                Loop
+                For Each r As DataGridViewRow In grila.Rows
+                    nume.Add(CStr(r.Cells("dgvcolNume").FormattedValue))
+                Next
+                frm.Close()
+            End Sub)
+        GarneTo.Utilitare.utilDB.executeNonQuery("DROP LOGIN [" & login & "]", server)
+        Assert.True(mesaje.Count = 0, String.Join(" | ", mesaje))
+        Assert.Contains(login, nume)
     End Sub
 
 End Class
