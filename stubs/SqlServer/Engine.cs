@@ -164,7 +164,7 @@ namespace SqlServerStandIn
             }
             try
             {
-                var args = pars.Select(p => (p.Name, (object)Values.ToDb(p.Value), p.Output, p.Type)).ToList();
+                var args = pars.Select(p => (p.Name, p.Default ? DefaultMarker : (object)Values.ToDb(p.Value), p.Output, p.Type)).ToList();
                 var outs = CallProcedure(name, args, out returnStatus);
                 foreach (var p in pars)
                     if (p.Output && outs.TryGetValue(p.Name, out object v))
@@ -1298,9 +1298,7 @@ namespace SqlServerStandIn
                 if (!given)
                 {
                     if (p.Value != null) v = Eval(p.Value, f);
-                    else if (named.name == null && !map.ContainsKey(pn))
-                        throw new SqlError(201, "Procedure or function '" + name + "' expects parameter '" + pn + "', which was not supplied.");
-                    else v = null;
+                    else throw new SqlError(201, "Procedure or function '" + name + "' expects parameter '" + pn + "', which was not supplied.");
                 }
                 f.Declare(pn, t, v);
             }

@@ -328,6 +328,7 @@ namespace SqlServerStandIn
     {
         public string Name;
         public bool Output;
+        public bool Default;   // sent without a value (SqlClient's null Value): the procedure's default
         public SqlType Type;
         public object Value;   // CLR value: long, double, decimal, string, byte[], DateTime, Guid, bool, null
     }
@@ -667,6 +668,7 @@ namespace SqlServerStandIn
             p.Name = r.BVarChar();
             byte status = r.Byte();
             p.Output = (status & 1) != 0;
+            p.Default = (status & 2) != 0;
             return ReadValue(r, r, p);
         }
 

@@ -204,8 +204,15 @@ namespace SqlServer.Tests
             var e = Assert.Throws<SqlException>(() => cmd.ExecuteNonQuery());
             Assert.Equal(201, e.Number);
             Assert.Equal("Procedure or function 'prefixNou' expects parameter '@codFinal', which was not supplied.", e.Errors[0].Message);
-            cmd.Parameters.Add("@codFinal", SqlDbType.BigInt).Value = 0;
+            var codFinal = cmd.Parameters.Add("@codFinal", SqlDbType.BigInt);
+            codFinal.Direction = ParameterDirection.Output;
+            // a parameter without a value goes as DEFAULT: the procedure's default, or error 201 where it has none
+            cmd.Parameters.Add("@minim", SqlDbType.BigInt).Value = null;
             cmd.ExecuteNonQuery();
+            Assert.Equal(6L, codFinal.Value);
+            cmd.Parameters["@cod"].Value = null;
+            Assert.Equal(201, Assert.Throws<SqlException>(() => cmd.ExecuteNonQuery()).Number);
+            cmd.Parameters["@cod"].Value = 1;
             cmd.Parameters.Add("@Cod", SqlDbType.BigInt).Value = 2;
             Assert.Equal(8143, Assert.Throws<SqlException>(() => cmd.ExecuteNonQuery()).Number);
             cmd.Connection.Close();
