@@ -1273,7 +1273,7 @@ namespace SqlServerStandIn
             returnStatus = 0;
             var outs = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
             name = Translator.Unquote(name.Split('.').Last());
-            if (SystemProcedures.Run(this, name, args, _out, _capture, outs)) return outs;
+            if (SystemProcedures.Run(this, name, args.Select(a => a.value == DefaultMarker ? (a.name, null, a.output, a.type) : a).ToList(), _out, _capture, outs)) return outs;
             var text = Catalog.Module(name, "P");
             if (text == null) throw new SqlError(2812, "Could not find stored procedure '" + name + "'.");
             var cp = ((TSqlScript)Parse(text)).Batches.SelectMany(b => b.Statements).OfType<ProcedureStatementBody>().FirstOrDefault();
