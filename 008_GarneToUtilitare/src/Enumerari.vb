@@ -1086,7 +1086,7 @@ Public Enum enum_tipuriColectii
     coleEchipamente = 25
     CosturiStructura = 26
     DB_server = 27
-    Decont = contracte
+    Decont = 28
     decontare = 29
     DECONTARI = 30
     Deviz = 31

@@ -419,8 +419,7 @@ Partial Public Class frmInvestitii_2011
 #End Region
 
     ''' <summary>
-    ''' Any window type not listed gives its own number: Oferte, Contracte, Antemasuratoare and
-    ''' DevizGeneral share theirs with the collection kinds.
+    ''' Any window type not listed maps to Colectia_de_obiecte.
     ''' </summary>
     Private Function getTipColectie() As enum_tipuriColectii
         Select Case _tipFereastra
@@ -431,7 +430,7 @@ Partial Public Class frmInvestitii_2011
             Case enum_TipFereastraInvestitii.PlanuriImplementare
                 Return enum_tipuriColectii.Planuri_de_implementare
             Case Else
-                Return CType(_tipFereastra, enum_tipuriColectii)
+                Return enum_tipuriColectii.Colectia_de_obiecte
         End Select
     End Function
 

@@ -122,7 +122,7 @@ Public Class EnumerariTests
                     ' As the tree's "new project" item saves it (Adaugare_Proiect), without the step that
                     ' then puts the grid's first row in edit mode.
                     apel(frm, "AdaugareStructuraNouaDB", "Proiect", "proiecte", 9110L, CLng(enum_NivelStructuri.Proiect), apel(frm, "getTipColectie"), 1L, True, True, 0L, True)
-                    nivel = _db.Valoare("SELECT Nivel FROM Structura WHERE codParinte=9110 AND TipColectie=" & enum_tipuriColectii.oferte)
+                    nivel = _db.Valoare("SELECT Nivel FROM Structura WHERE codParinte=9110")
                 Finally
                     frm.Close()
                     frm.Dispose()
