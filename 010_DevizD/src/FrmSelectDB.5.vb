@@ -47,7 +47,8 @@ Partial Public Class FrmSelectDB
                         IO.Directory.CreateDirectory(caleBazaDeVerificat)
                     End If
                     Dim numeBazaTempBak As String = ""
-                    Dim folderDestinatieComplet As String = IO.Path.GetFullPath(caleBazaDeVerificat).TrimEnd("\"c) & "\"
+                    ' Ended by the system's separator, the one GetFullPath joins the entries with (under Mono "/").
+                    Dim folderDestinatieComplet As String = IO.Path.GetFullPath(caleBazaDeVerificat).TrimEnd("\"c, IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
                     Using arhivaZip As ZipFile = ZipFile.Read(cale)
                         For Each entryISBAK As ZipEntry In arhivaZip
                             Dim caleDestinatieEntry As String = IO.Path.GetFullPath(IO.Path.Combine(caleBazaDeVerificat, entryISBAK.FileName))

@@ -33,10 +33,26 @@ Public MustInherit Class BazaDateStandIn
             Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
             Dim dll As String = Path.Combine(radacina, "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll")
             If Not File.Exists(dll) Then Throw New FileNotFoundException("Build the stand-in first: dotnet build stubs/SqlServer", dll)
-            Dim l As New TcpListener(IPAddress.Loopback, portCerut)
-            l.Start()
-            Port = CType(l.LocalEndpoint, IPEndPoint).Port
-            l.Stop()
+            If portCerut = 0 Then
+                Dim l As New TcpListener(IPAddress.Loopback, 0)
+                l.Start()
+                Port = CType(l.LocalEndpoint, IPEndPoint).Port
+                l.Stop()
+            Else
+                ' The port asked for may be held by another run's stand-in: it is awaited, up to ten minutes.
+                Port = portCerut
+                For i As Integer = 1 To 600
+                    Using c As New TcpClient
+                        Try
+                            c.Connect(IPAddress.Loopback, Port)
+                        Catch ex As SocketException
+                        End Try
+                        If Not c.Connected Then Exit For
+                    End Using
+                    If i = 600 Then Throw New InvalidOperationException("Another server listens on port " & Port)
+                    Threading.Thread.Sleep(1000)
+                Next
+            End If
             _folderDate = Path.Combine(Path.GetTempPath(), "sqlstandin-" & prefix.ToLower & "-" & Guid.NewGuid.ToString("N"))
             Dim psi As New ProcessStartInfo("dotnet", """" & dll & """ " & Port & " """ & _folderDate & """")
             psi.UseShellExecute = False

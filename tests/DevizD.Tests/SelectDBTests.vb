@@ -179,6 +179,9 @@ Public Class UtilizatorFereastra
     Public ReadOnly Mesaje As New List(Of String)
     Public ReadOnly Raspunsuri As New Queue(Of String)
     Public ReadOnly FerestreInchise As New List(Of String)
+    ''' <summary>What the user does in the other windows; Nothing: closes them.</summary>
+    Public Actiune As Action(Of Form)
+    Private ReadOnly _inLucru As New HashSet(Of Form)
     Private WithEvents _timer As New Timer With {.Interval = 150}
 
     Public Sub New()
@@ -216,6 +219,16 @@ Public Class UtilizatorFereastra
             ElseIf f.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm" Then
                 Controale(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Raspunsuri.Dequeue()
                 Controale(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save").PerformClick()
+            ElseIf Actiune IsNot Nothing Then
+                If Not _inLucru.Add(f) Then Continue For
+                Try
+                    Actiune(f)
+                Catch ex As Exception
+                    Mesaje.Add(ex.ToString)
+                    f.DialogResult = DialogResult.Cancel
+                Finally
+                    _inLucru.Remove(f)
+                End Try
             Else
                 FerestreInchise.Add(f.GetType().Name)
                 f.DialogResult = DialogResult.Cancel
@@ -239,6 +252,11 @@ Public Class SelectDBTests
         _fx = fx
         _fx.Utilizator.Mesaje.Clear()
         _fx.Utilizator.Raspunsuri.Clear()
+        _fx.Utilizator.Actiune = Nothing
+    End Sub
+
+    Private Shared Sub Apasa(ByVal f As Form, ByVal handler As String)
+        f.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Nothing, EventArgs.Empty})
     End Sub
 
     <Fact>
@@ -369,6 +387,54 @@ Public Class SelectDBTests
         Assert.True(File.Exists(salvari(0)))
         Assert.Empty(Directory.GetFiles(_fx.FolderBaza("Noua"), "*.bak"))
         File.Delete(salvari(0))
+    End Sub
+
+    <Fact>
+    Public Sub SalvareAutomata_FereastraSeDeschideSiSalveazaSetarea()
+        _fx.ValoareDin("Noua", "DELETE FROM SalvareAutomataBazaDate")
+        _fx.Selecteaza(FrmSelectDBFixture.BazaNoua)
+        Dim deschisa As Boolean = False
+        _fx.Utilizator.Actiune = Sub(f)
+                                     Select Case f.GetType().Name
+                                         Case "frmConfigurareBackupAutomatServiciu"
+                                             ' once the window has read the saved settings (its timer after Load); the
+                                             ' clicks run from the window's own queue, where its dialog can open
+                                             If deschisa OrElse f.GetType().GetField("_dtSalvari", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f) Is Nothing Then Return
+                                             deschisa = True
+                                             f.BeginInvoke(New Action(Sub()
+                                                                          Apasa(f, "tsmiAdaugareNou_Click")
+                                                                          Apasa(f, "btnOK_Click")
+                                                                      End Sub))
+                                         Case "frmAdaugareModificareBackupAutomat"
+                                             Apasa(f, "btnOK_Click")
+                                     End Select
+                                 End Sub
+        _fx.Apeleaza("tsbtnConfigurareSalvareAutomataServiciu_Click", Nothing, EventArgs.Empty)
+
+        Assert.Empty(_fx.Utilizator.Mesaje)
+        Assert.Equal(1, CInt(_fx.ValoareDin("Noua", "SELECT COUNT(*) FROM SalvareAutomataBazaDate")))
+    End Sub
+
+    <Fact>
+    Public Sub CautareSalvare_DevineBazaNouaInFolderulStandard()
+        _fx.Selecteaza(FrmSelectDBFixture.BazaNoua)
+        _fx.Apeleaza("tsbtnSalvare_Click", Nothing, EventArgs.Empty)
+        Dim salvare As String = Directory.GetFiles(_fx.FolderBaza("Noua"), "*.isbak").Single
+        Dim altundeva As String = Path.Combine(Path.GetTempPath(), "selectdb-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(altundeva)
+        Try
+            File.Move(salvare, Path.Combine(altundeva, "DinSalvare.isbak"))
+            _fx.Utilizator.Raspunsuri.Enqueue(Path.Combine(altundeva, "DinSalvare.isbak"))
+            _fx.Apeleaza("AdaugareBaza", _fx.Tip("aleasa"))
+
+            ' (Mono sets no access rights on the folders the window makes: createSubDirectories says so.)
+            Assert.Empty(_fx.Utilizator.Mesaje.Where(Function(m) Not m.StartsWith("Nu se pot seta drepturile")))
+            Assert.Contains("DinSalvare", _fx.BazeDePeServer())
+            Assert.True(_fx.Rand("DinSalvare").FolderValid)
+            Assert.Equal("493", CStr(_fx.ValoareDin("DinSalvare", "SELECT VersiuneStructura FROM Versiune")))
+        Finally
+            Directory.Delete(altundeva, True)
+        End Try
     End Sub
 
     <Fact>
