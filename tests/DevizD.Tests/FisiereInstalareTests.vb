@@ -68,21 +68,37 @@ Public Class FereastreCuFisiereInstalareTests
         Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
     End Function
 
-    ''' <summary>Runs the window's events until the condition holds or ten seconds pass; the
-    ''' program's message boxes that open meanwhile are kept and closed.</summary>
-    Private Shared Sub asteapta(ByVal conditie As Func(Of Boolean), ByVal mesaje As List(Of String))
+    ''' <summary>While it lives, the program's message boxes, in the windows' own loops too, are
+    ''' kept and closed, as a user reading them would.</summary>
+    Private NotInheritable Class MesajeInchise
+        Implements IDisposable
+        Public ReadOnly Mesaje As New List(Of String)
+        Private ReadOnly _timer As New Timer With {.Interval = 200}
+        Public Sub New()
+            AddHandler _timer.Tick, Sub()
+                                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                            If f.Visible AndAlso f.Modal Then
+                                                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                Mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                                For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
+                                                    Mesaje.Add(detalii.Text)
+                                                Next
+                                                f.Close()
+                                            End If
+                                        Next
+                                    End Sub
+            _timer.Start()
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            _timer.Stop()
+            _timer.Dispose()
+        End Sub
+    End Class
+
+    ''' <summary>Runs the window's events until the condition holds or ten seconds pass.</summary>
+    Private Shared Sub asteapta(ByVal conditie As Func(Of Boolean))
         Dim t0 As DateTime = Now
         While Not conditie() AndAlso (Now - t0).TotalSeconds < 10
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If f.Visible AndAlso f.Modal Then
-                    Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
-                    For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
-                        mesaje.Add(detalii.Text)
-                    Next
-                    f.Close()
-                End If
-            Next
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
@@ -92,7 +108,7 @@ Public Class FereastreCuFisiereInstalareTests
     Public Sub ListaResurse_DeschisaDinArbore_MeniulColoanelorDinColoaneListaRes()
         ' As the tree's "Baza de pret" opens the list of an offers investment.
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9310, 0, 100, 1, 'Scoala', 'INV', 1, 5, '2024-03-01', 'lei')")
-        Using frm As frmLista = frmLista.getInstance(9310, 9310, Nothing, enum_TipEditor.Editabil, enum_pornireInitialaListeResurse.BazaPret_3_Preturi, utilDB.dataBaseConnectionString, False)
+        Using mesaje As New MesajeInchise, frm As frmLista = frmLista.getInstance(9310, 9310, Nothing, enum_TipEditor.Editabil, enum_pornireInitialaListeResurse.BazaPret_3_Preturi, utilDB.dataBaseConnectionString, False)
             ' Each grid column's menu item is named from its row of the file.
             Assert.Equal("Vagonabil", CType(membru(frm, "tsmiMaterial_ResursaTransportataSantier"), ToolStripMenuItem).Text)
             Assert.Equal("Fraht (moneda/tona/km)", CType(membru(frm, "tsmiFraht_PretFraht"), ToolStripMenuItem).Text)
@@ -110,16 +126,15 @@ Public Class FereastreCuFisiereInstalareTests
                     Tuple.Create(enum_TipFereastraInvestitii.Contracte, "tsmiAdaugareNou_Proiect"),
                     Tuple.Create(enum_TipFereastraInvestitii.Antemasuratoare, "tsmiAdaugareNou_Proiect"),
                     Tuple.Create(enum_TipFereastraInvestitii.Deviz_General, "tsmiAdaugareNou_SablonDG")}
-                Dim mesaje As New List(Of String)
-                Using frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(caz.Item1)
+                Using mesaje As New MesajeInchise, frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(caz.Item1)
                     frm.Show()
                     Dim arbore As TreeView = CType(membru(frm, "trvInvestitii"), TreeView)
-                    asteapta(Function() arbore.Nodes.Count > 0, mesaje)
-                    Assert.True(arbore.Nodes.Count > 0, caz.Item1.ToString & ": " & String.Join(" | ", mesaje))
+                    asteapta(Function() arbore.Nodes.Count > 0)
+                    Assert.True(arbore.Nodes.Count > 0, caz.Item1.ToString & ": " & String.Join(" | ", mesaje.Mesaje))
 
                     ' A root collection chosen with the mouse: the tree's menu is set for its level.
                     arbore.SelectedNode = arbore.Nodes(arbore.Nodes.Count - 1)
-                    asteapta(Function() False, mesaje)
+                    asteapta(Function() False)
                     arbore.GetType.GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(arbore, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 10, 10, 0)})
                     Dim meniu As ContextMenuStrip = CType(membru(frm, "cmsInvestitii"), ContextMenuStrip)
                     Assert.Same(meniu, arbore.ContextMenuStrip)
