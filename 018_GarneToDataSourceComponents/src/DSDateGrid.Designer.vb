@@ -313,6 +313,32 @@ Partial Public Class DSDateGrid
                 Private columnFinalizat As Global.System.Data.DataColumn
                 Private columnWBS_Obiect As Global.System.Data.DataColumn
                 Private columnWBS_Deviz As Global.System.Data.DataColumn
+                Private columnDataInceput As Global.System.Data.DataColumn
+                Private columnDataSfarsit As Global.System.Data.DataColumn
+                Private columnPozitieGrid As Global.System.Data.DataColumn
+                Private columnPozitieConcatenat As Global.System.Data.DataColumn
+                Private columnCPV As Global.System.Data.DataColumn
+                Private columnDenumireBeneficiar As Global.System.Data.DataColumn
+                Private columnDenumireExecutant As Global.System.Data.DataColumn
+                Private columnDenumireProiectant As Global.System.Data.DataColumn
+                Private columnDenumireSubcontractant As Global.System.Data.DataColumn
+                Private columnDenumireRecapitulatie As Global.System.Data.DataColumn
+                Private columnValoareEstimata As Global.System.Data.DataColumn
+                Private columnValoareEstimataMaterial As Global.System.Data.DataColumn
+                Private columnValoareEstimataManopera As Global.System.Data.DataColumn
+                Private columnValoareEstimataUtilaj As Global.System.Data.DataColumn
+                Private columnValoareEstimataTransport As Global.System.Data.DataColumn
+                Private columnCheltDirMaterial As Global.System.Data.DataColumn
+                Private columnCheltDirManopera As Global.System.Data.DataColumn
+                Private columnCheltDirUtilaj As Global.System.Data.DataColumn
+                Private columnCheltDirTransport As Global.System.Data.DataColumn
+                Private columnCheltDir As Global.System.Data.DataColumn
+                Private columnRecapitulatie As Global.System.Data.DataColumn
+                Private columnValoareCalculataEchipamente As Global.System.Data.DataColumn
+                Private columnValoareCalculataDevize As Global.System.Data.DataColumn
+                Private columnValoareCalculata As Global.System.Data.DataColumn
+                Private columnMaterialBeneficiar As Global.System.Data.DataColumn
+                Private columnTotalGeneral As Global.System.Data.DataColumn
                 <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
@@ -515,6 +541,32 @@ Partial Public Class DSDateGrid
             Me.columnFinalizat = MyBase.Columns("Finalizat")
             Me.columnWBS_Obiect = MyBase.Columns("WBS_Obiect")
             Me.columnWBS_Deviz = MyBase.Columns("WBS_Deviz")
+            Me.columnDataInceput = MyBase.Columns("DataInceput")
+            Me.columnDataSfarsit = MyBase.Columns("DataSfarsit")
+            Me.columnPozitieGrid = MyBase.Columns("PozitieGrid")
+            Me.columnPozitieConcatenat = MyBase.Columns("PozitieConcatenat")
+            Me.columnCPV = MyBase.Columns("CPV")
+            Me.columnDenumireBeneficiar = MyBase.Columns("DenumireBeneficiar")
+            Me.columnDenumireExecutant = MyBase.Columns("DenumireExecutant")
+            Me.columnDenumireProiectant = MyBase.Columns("DenumireProiectant")
+            Me.columnDenumireSubcontractant = MyBase.Columns("DenumireSubcontractant")
+            Me.columnDenumireRecapitulatie = MyBase.Columns("DenumireRecapitulatie")
+            Me.columnValoareEstimata = MyBase.Columns("ValoareEstimata")
+            Me.columnValoareEstimataMaterial = MyBase.Columns("ValoareEstimataMaterial")
+            Me.columnValoareEstimataManopera = MyBase.Columns("ValoareEstimataManopera")
+            Me.columnValoareEstimataUtilaj = MyBase.Columns("ValoareEstimataUtilaj")
+            Me.columnValoareEstimataTransport = MyBase.Columns("ValoareEstimataTransport")
+            Me.columnCheltDirMaterial = MyBase.Columns("CheltDirMaterial")
+            Me.columnCheltDirManopera = MyBase.Columns("CheltDirManopera")
+            Me.columnCheltDirUtilaj = MyBase.Columns("CheltDirUtilaj")
+            Me.columnCheltDirTransport = MyBase.Columns("CheltDirTransport")
+            Me.columnCheltDir = MyBase.Columns("CheltDir")
+            Me.columnRecapitulatie = MyBase.Columns("Recapitulatie")
+            Me.columnValoareCalculataEchipamente = MyBase.Columns("ValoareCalculataEchipamente")
+            Me.columnValoareCalculataDevize = MyBase.Columns("ValoareCalculataDevize")
+            Me.columnValoareCalculata = MyBase.Columns("ValoareCalculata")
+            Me.columnMaterialBeneficiar = MyBase.Columns("MaterialBeneficiar")
+            Me.columnTotalGeneral = MyBase.Columns("TotalGeneral")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -542,6 +594,58 @@ Partial Public Class DSDateGrid
             MyBase.Columns.Add(Me.columnWBS_Deviz)
             Me.columnCursEuro = New Global.System.Data.DataColumn("CursEuro", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCursEuro)
+            Me.columnDataInceput = New Global.System.Data.DataColumn("DataInceput", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataInceput)
+            Me.columnDataSfarsit = New Global.System.Data.DataColumn("DataSfarsit", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataSfarsit)
+            Me.columnPozitieGrid = New Global.System.Data.DataColumn("PozitieGrid", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPozitieGrid)
+            Me.columnPozitieConcatenat = New Global.System.Data.DataColumn("PozitieConcatenat", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPozitieConcatenat)
+            Me.columnCPV = New Global.System.Data.DataColumn("CPV", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCPV)
+            Me.columnDenumireBeneficiar = New Global.System.Data.DataColumn("DenumireBeneficiar", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDenumireBeneficiar)
+            Me.columnDenumireExecutant = New Global.System.Data.DataColumn("DenumireExecutant", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDenumireExecutant)
+            Me.columnDenumireProiectant = New Global.System.Data.DataColumn("DenumireProiectant", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDenumireProiectant)
+            Me.columnDenumireSubcontractant = New Global.System.Data.DataColumn("DenumireSubcontractant", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDenumireSubcontractant)
+            Me.columnDenumireRecapitulatie = New Global.System.Data.DataColumn("DenumireRecapitulatie", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDenumireRecapitulatie)
+            Me.columnValoareEstimata = New Global.System.Data.DataColumn("ValoareEstimata", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoareEstimata)
+            Me.columnValoareEstimataMaterial = New Global.System.Data.DataColumn("ValoareEstimataMaterial", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoareEstimataMaterial)
+            Me.columnValoareEstimataManopera = New Global.System.Data.DataColumn("ValoareEstimataManopera", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoareEstimataManopera)
+            Me.columnValoareEstimataUtilaj = New Global.System.Data.DataColumn("ValoareEstimataUtilaj", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoareEstimataUtilaj)
+            Me.columnValoareEstimataTransport = New Global.System.Data.DataColumn("ValoareEstimataTransport", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoareEstimataTransport)
+            Me.columnCheltDirMaterial = New Global.System.Data.DataColumn("CheltDirMaterial", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCheltDirMaterial)
+            Me.columnCheltDirManopera = New Global.System.Data.DataColumn("CheltDirManopera", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCheltDirManopera)
+            Me.columnCheltDirUtilaj = New Global.System.Data.DataColumn("CheltDirUtilaj", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCheltDirUtilaj)
+            Me.columnCheltDirTransport = New Global.System.Data.DataColumn("CheltDirTransport", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCheltDirTransport)
+            Me.columnCheltDir = New Global.System.Data.DataColumn("CheltDir", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCheltDir)
+            Me.columnRecapitulatie = New Global.System.Data.DataColumn("Recapitulatie", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRecapitulatie)
+            Me.columnValoareCalculataEchipamente = New Global.System.Data.DataColumn("ValoareCalculataEchipamente", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoareCalculataEchipamente)
+            Me.columnValoareCalculataDevize = New Global.System.Data.DataColumn("ValoareCalculataDevize", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoareCalculataDevize)
+            Me.columnValoareCalculata = New Global.System.Data.DataColumn("ValoareCalculata", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValoareCalculata)
+            Me.columnMaterialBeneficiar = New Global.System.Data.DataColumn("MaterialBeneficiar", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMaterialBeneficiar)
+            Me.columnTotalGeneral = New Global.System.Data.DataColumn("TotalGeneral", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTotalGeneral)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodNod}, true))
             Me.columncodNod.AllowDBNull = false
             Me.columncodNod.Unique = true
