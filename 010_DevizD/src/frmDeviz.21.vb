@@ -432,6 +432,7 @@ Partial Public Class frmDeviz
             Case enum_TipEditor.Deviz
                 Dim codRecapitulatie As Long = 0
                 _coduriDeviz = _codDeviz.ToString
+                FillRecap(codRecapitulatie)
                 FillDateDeviz()
                 setRowFilter()
             Case enum_TipEditor.Oferta
