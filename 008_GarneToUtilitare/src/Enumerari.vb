@@ -1307,7 +1307,7 @@ Public Enum enum_TipAdaugareResursa
     Material = 59
     materiale = 60
     ModificareLista = 61
-    Neincarcat = 62
+    Neincarcat = AdaugareInDeviz
     Norma_compusa = 63
     OfertaPart = 64
     ouNC = 65

@@ -93,6 +93,21 @@ Public Class EditorDevizTests
             Dim ofertat As dsDeviz.TotaluriDecontRow = sumare.FindByTip(frmDeviz.tipuriSumare.Ofertat.ToString)
             Assert.NotNull(ofertat)
             Assert.Equal(0D, ofertat.Total)
+            ' The editor's add-article command opens its chooser for adding into the estimate, with the
+            ' article and resource kinds to pick from. The chooser's size as it stores it (Mono does not
+            ' hold a form of the stored default 1x1 to its minimum size, as Windows does).
+            clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
+            clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
+            Dim alege As frmAddArtNew = Nothing
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    CType(membru(editor, "tsbtnArticol"), ToolStripButton).PerformClick()
+                    asteapta(1500)
+                    alege = Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault()
+                End Sub))
+            Assert.NotNull(alege)
+            Assert.True(alege.Visible AndAlso CType(membru(alege, "rdbArticol"), CheckBox).Enabled AndAlso CType(membru(alege, "rdbMaterial"), CheckBox).Enabled, String.Join(" | ", mesaje))
+            If alege IsNot Nothing Then alege.Dispose()
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() editor.Dispose()))
         Finally
             If arb IsNot Nothing Then arb.Dispose()
