@@ -781,11 +781,11 @@ Public Enum enum_TipEditor As Long
     ListaAntemasuratoare = Antemasurator
     ListaBazaPret = BazaDePret
     ListaDecont = Decont
-    ListaDecont_2012 = 90
+    ListaDecont_2012 = Decont
     ListaDeconta = Decont
     ListaDeviz = Deviz
     ListaManopera_2012 = 93
-    ListaMateriale_2012 = 94
+    ListaMateriale_2012 = Deviz
     ListaMaterialeSiManoperaPentruDecont = 95
     listaPreturiOferta = 96
     listaPreturiOfertaCentralizator = 97
