@@ -93,6 +93,10 @@ Public Class EditorDevizTests
             Dim ofertat As dsDeviz.TotaluriDecontRow = sumare.FindByTip(frmDeviz.tipuriSumare.Ofertat.ToString)
             Assert.NotNull(ofertat)
             Assert.Equal(0D, ofertat.Total)
+            ' The grid's captions and tooltips come from Meniuri.xml as the editor loads: the price
+            ' column's full caption "Pret (moneda)" names the currency it calculates in.
+            Dim pret As DataGridViewColumn = CType(membru(editor, "dgvCorpDeviz"), DataGridView).Columns("dgvCD_col_Pret")
+            Assert.Contains(pret.ToolTipText, {"Pret (lei)", "Pret (euro)"})
             ' The editor's add-article command opens its chooser for adding into the estimate, with the
             ' article and resource kinds to pick from. The chooser's size as it stores it (Mono does not
             ' hold a form of the stored default 1x1 to its minimum size, as Windows does).
