@@ -62,25 +62,9 @@ Public Class BazaDateActualizataFixture
     Private Function actualizeaza() As Boolean
         utilDB.denumireBazaDate = NumeBazaDate
         Dim cnnDBstring As String = utilDB.dataBaseConnectionString(NumeBazaDate)
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If Not f.Visible OrElse Not f.Modal Then Continue For
-                                       Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       Mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
-                                       For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
-                                           Mesaje.Add(detalii.Text)
-                                       Next
-                                       f.Close()
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            Return New updateDBClient(cnnDBstring, "493", False).updateReusit
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
+        Dim reusit As Boolean
+        Mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() reusit = New updateDBClient(cnnDBstring, "493", False).updateReusit))
+        Return reusit
     End Function
 
 End Class
