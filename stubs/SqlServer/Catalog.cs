@@ -182,7 +182,8 @@ namespace SqlServerStandIn
                                   "CREATE TABLE IF NOT EXISTS main.__modules (name TEXT PRIMARY KEY COLLATE NOCASE, type TEXT, parent TEXT COLLATE NOCASE, definition TEXT, disabled INTEGER DEFAULT 0, created TEXT); " +
                                   "CREATE TABLE IF NOT EXISTS main.__files (file_id INTEGER, name TEXT, physical_name TEXT, type INTEGER); " +
                                   "CREATE TABLE IF NOT EXISTS main.__pknames (tbl TEXT PRIMARY KEY COLLATE NOCASE, name TEXT); " +
-                                  "CREATE TABLE IF NOT EXISTS main.__constraints (tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, type TEXT, col TEXT COLLATE NOCASE, PRIMARY KEY (tbl, name));";
+                                  "CREATE TABLE IF NOT EXISTS main.__constraints (tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, type TEXT, col TEXT COLLATE NOCASE, PRIMARY KEY (tbl, name)); " +
+                                  "CREATE TABLE IF NOT EXISTS main.__foreignkeys (tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, ord INTEGER, col TEXT COLLATE NOCASE, reftbl TEXT COLLATE NOCASE, refcol TEXT COLLATE NOCASE, upd INTEGER, del INTEGER);";
                 cmd.ExecuteNonQuery();
             }
             return c;
@@ -225,8 +226,10 @@ namespace SqlServerStandIn
                                   "UNION ALL SELECT tsql_objid(i.tbl_name), i.name, 2, 0, CASE WHEN i.sql LIKE 'CREATE UNIQUE%' THEN 1 ELSE 0 END, 'NONCLUSTERED' FROM main.sqlite_master i WHERE i.type = 'index' AND i.sql IS NOT NULL",
                 ["sysindexes"] = "SELECT object_id AS id, name, index_id AS indid FROM \"sys.indexes\"",
                 ["sys.key_constraints"] = "SELECT name, object_id, parent_object_id, 'PK' AS type FROM (" + objects + ") WHERE type = 'PK'",
-                ["sys.foreign_keys"] = "SELECT NULL AS name, NULL AS object_id, NULL AS parent_object_id, NULL AS referenced_object_id, NULL AS type, 0 AS is_disabled WHERE 0",
-                ["sys.foreign_key_columns"] = "SELECT NULL AS constraint_object_id, NULL AS parent_object_id, NULL AS parent_column_id, NULL AS referenced_object_id, NULL AS referenced_column_id WHERE 0",
+                ["sys.foreign_keys"] = "SELECT name, tsql_objid(name) AS object_id, 1 AS schema_id, tsql_objid(tbl) AS parent_object_id, tsql_objid(reftbl) AS referenced_object_id, 'F' AS type, 'FOREIGN_KEY_CONSTRAINT' AS type_desc, 0 AS is_disabled, 0 AS is_not_trusted, " +
+                                       "upd AS update_referential_action, " + ActionDesc("upd") + " AS update_referential_action_desc, del AS delete_referential_action, " + ActionDesc("del") + " AS delete_referential_action_desc FROM main.__foreignkeys WHERE ord = 1",
+                ["sys.foreign_key_columns"] = "SELECT tsql_objid(f.name) AS constraint_object_id, f.ord AS constraint_column_id, tsql_objid(f.tbl) AS parent_object_id, (SELECT c.cid + 1 FROM pragma_table_info(f.tbl) c WHERE c.name = f.col COLLATE NOCASE) AS parent_column_id, " +
+                                              "tsql_objid(f.reftbl) AS referenced_object_id, (SELECT c.cid + 1 FROM pragma_table_info(f.reftbl) c WHERE c.name = f.refcol COLLATE NOCASE) AS referenced_column_id FROM main.__foreignkeys f",
                 ["sys.sql_logins"] = "SELECT * FROM \"sys.server_principals\"",
                 ["sys.default_constraints"] = "SELECT 'DF_' || table_name || '_' || name AS name, tsql_objid('DF_' || table_name || '_' || name) AS object_id, object_id AS parent_object_id, column_id AS parent_column_id, '(' || dflt || ')' AS definition FROM (" + columns + ") WHERE dflt IS NOT NULL",
                 ["sysconstraints"] = "SELECT object_id AS constid, parent_object_id AS id, parent_column_id AS colid, 0 AS spare1, 0 AS status, 0 AS actions, 0 AS error FROM \"sys.default_constraints\"",
@@ -499,11 +502,31 @@ namespace SqlServerStandIn
             return (r.GetString(0), r.IsDBNull(1) ? null : r.GetString(1));
         }
 
+        static string ActionDesc(string col) => "CASE " + col + " WHEN 1 THEN 'CASCADE' WHEN 2 THEN 'SET_NULL' WHEN 3 THEN 'SET_DEFAULT' ELSE 'NO_ACTION' END";
+
+        /// <summary>Keeps a named foreign key's columns, referenced table and columns and its actions, which sys.foreign_keys and sys.foreign_key_columns answer.</summary>
+        void KeepForeignKey(string table, string name, ForeignKeyConstraintDefinition fk, string col)
+        {
+            int Action(DeleteUpdateAction a) => a == DeleteUpdateAction.Cascade ? 1 : a == DeleteUpdateAction.SetNull ? 2 : a == DeleteUpdateAction.SetDefault ? 3 : 0;
+            var cols = fk.Columns.Count > 0 ? fk.Columns.Select(x => x.Value).ToList() : new List<string> { col };
+            string reftbl = fk.ReferenceTableName.BaseIdentifier.Value;
+            var refcols = fk.ReferencedTableColumns.Count > 0 ? fk.ReferencedTableColumns.Select(x => x.Value).ToList() : Columns(reftbl).Where(x => x.Pk > 0).OrderBy(x => x.Pk).Select(x => x.Name).ToList();
+            for (int i = 0; i < cols.Count; i++)
+            {
+                using var c = _s.Conn.CreateCommand();
+                c.CommandText = (i == 0 ? "DELETE FROM main.__foreignkeys WHERE tbl = @t AND name = @n; " : "") + "INSERT INTO main.__foreignkeys VALUES (@t, @n, @o, @c, @rt, @rc, @u, @d)";
+                c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@n", name); c.Parameters.AddWithValue("@o", i + 1); c.Parameters.AddWithValue("@c", cols[i]);
+                c.Parameters.AddWithValue("@rt", reftbl); c.Parameters.AddWithValue("@rc", i < refcols.Count ? refcols[i] : (object)DBNull.Value);
+                c.Parameters.AddWithValue("@u", Action(fk.UpdateAction)); c.Parameters.AddWithValue("@d", Action(fk.DeleteAction));
+                c.ExecuteNonQuery();
+            }
+        }
+
         /// <summary>Forgets one named constraint of a table, or all of them when <paramref name="name"/> is null.</summary>
         public void DropConstraint(string table, string name)
         {
             using var c = _s.Conn.CreateCommand();
-            c.CommandText = "DELETE FROM main.__constraints WHERE tbl = @t" + (name != null ? " AND name = @n" : "");
+            c.CommandText = "DELETE FROM main.__foreignkeys WHERE tbl = @t" + (name != null ? " AND name = @n" : "") + "; DELETE FROM main.__constraints WHERE tbl = @t" + (name != null ? " AND name = @n" : "");
             c.Parameters.AddWithValue("@t", table); if (name != null) c.Parameters.AddWithValue("@n", name);
             c.ExecuteNonQuery();
         }
@@ -516,6 +539,7 @@ namespace SqlServerStandIn
                 if (con.ConstraintIdentifier == null || con is UniqueConstraintDefinition u && u.IsPrimaryKey) return;
                 string type = con is ForeignKeyConstraintDefinition ? "F" : con is CheckConstraintDefinition ? "C" : con is DefaultConstraintDefinition ? "D" : "UQ";
                 SetConstraint(table, con.ConstraintIdentifier.Value, type, (con as DefaultConstraintDefinition)?.Column?.Value ?? col);
+                if (con is ForeignKeyConstraintDefinition fk) KeepForeignKey(table, con.ConstraintIdentifier.Value, fk, col);
             }
             if (def == null) return;
             foreach (var c in def.ColumnDefinitions)

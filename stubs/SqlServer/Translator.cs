@@ -494,7 +494,8 @@ namespace SqlServerStandIn
                         return id == null ? "NULL" : id.ToString();
                     }
                 case "COL_NAME": return "(SELECT name FROM \"sys.columns\" WHERE object_id = " + Emit(f.Parameters[0]) + " AND column_id = " + Emit(f.Parameters[1]) + ")";
-                case "OBJECT_NAME": return "(SELECT name FROM \"sys.objects\" WHERE object_id = " + Emit(f.Parameters[0]) + ")";
+                // the inner query shows only name and its own id, so an unqualified parent_object_id in the argument is the outer query's
+                case "OBJECT_NAME": return "(SELECT name FROM (SELECT name, object_id AS __oid FROM \"sys.objects\") WHERE __oid = " + Emit(f.Parameters[0]) + ")";
                 case "COL_LENGTH":
                     {
                         var len = _s.Catalog.ColumnLength(Const(f.Parameters[0]), Const(f.Parameters[1]));
