@@ -662,7 +662,7 @@ Public Enum enum_TipFereastraInvestitii
     TaxeConectare = 106
     template = 107
     VectoriDeviz = Contracte
-    Vizualizare = 109
+    Vizualizare = AntemasuratoareOferteContracte
 End Enum
 
 Public Enum enum_TipLista As Long

@@ -448,7 +448,7 @@ theEnd:
                     End If
                     ' create the directory if not exists()
                     DBToAttach = _locationDB & "\" & ver & "\" & ver & ".mdf"
-                    DBLogToAttach = _locationDB & "\" & ver & "\" & ver & "_log.LDF"
+                    DBLogToAttach = _locationDB & "\" & ver & "\" & ver & "_log.ldf"
 
                     System.IO.Directory.CreateDirectory(_locationDB & "\" & ver & "")
 

@@ -194,13 +194,13 @@ Public Class UtilConstanteBackupAutomat
         End If
 
         ' For example, folder "D:\Data", a subfolder, and name "X" give "D:\Data\X\X.mdf" and
-        ' "D:\Data\X\X_Log.ldf".
+        ' "D:\Data\X\X_log.ldf".
         Dim newDBLogicalName As String = directorDestinatie + "\" + denumireBaza
         cmm.CommandText = "	RESTORE DATABASE [" + denumireBaza.Replace("]", "]]") + "]" + vbNewLine + _
                           "	FROM DISK='" + denumireBak.Replace("'", "''") + "' " + vbNewLine + _
                           "	WITH RECOVERY," + vbNewLine + _
                           "	MOVE '" + numeMDF.Replace("'", "''") + "' TO '" + newDBLogicalName.Replace("'", "''") + ".mdf', " + vbNewLine + _
-                          "	MOVE '" + numeLDF.Replace("'", "''") + "' TO '" + newDBLogicalName.Replace("'", "''") + "_Log.ldf'"
+                          "	MOVE '" + numeLDF.Replace("'", "''") + "' TO '" + newDBLogicalName.Replace("'", "''") + "_log.ldf'"
         cmm.ExecuteNonQuery()
 
         ' The backup is deleted only after the restore succeeds.
@@ -219,18 +219,20 @@ Public Class UtilConstanteBackupAutomat
     Public Shared Sub DuplicareBazaDate(ByRef cmm As SqlClient.SqlCommand, _
                                         ByVal fisierMDF As IO.FileInfo, ByVal fisierLDF As IO.FileInfo, _
                                          ByVal denumireBazaVeche As String, ByVal denumireBazaNoua As String)
+        ' The folder as the server names it (DirectoryName answers with the system's separator, under Mono "/").
+        Dim directorMDF As String = fisierMDF.ToString.Substring(0, fisierMDF.ToString.Length - fisierMDF.Name.Length - 1)
         ' This is True when the MDF already sits in a folder named after its own file name, as in
         ' "...\X\X.mdf".
-        Dim directorDestinatie As Boolean = fisierMDF.DirectoryName.EndsWith(fisierMDF.Name.Replace(fisierMDF.Extension, String.Empty))
+        Dim directorDestinatie As Boolean = directorMDF.EndsWith(fisierMDF.Name.Replace(fisierMDF.Extension, String.Empty))
 
-        Dim denumireBak As String = fisierMDF.DirectoryName + "\" + Guid.NewGuid().ToString + ".bak"
+        Dim denumireBak As String = directorMDF + "\" + Guid.NewGuid().ToString + ".bak"
         cmm.CommandTimeout = 1200
         CreareBakDinBaza(cmm, denumireBazaVeche, denumireBak)
 
-        Dim directorSQLServerSelectat As String = fisierMDF.DirectoryName
+        Dim directorSQLServerSelectat As String = directorMDF
         ' This drops the old database's own folder, so the copy is placed beside it.
         If directorSQLServerSelectat.EndsWith(denumireBazaVeche) Then
-            directorSQLServerSelectat = fisierMDF.Directory.Parent.FullName
+            directorSQLServerSelectat = directorMDF.Substring(0, directorMDF.Length - denumireBazaVeche.Length - 1)
         End If
         AdaugareBazaNouaDinBak(cmm, directorSQLServerSelectat, directorDestinatie, denumireBazaNoua, denumireBak)
     End Sub

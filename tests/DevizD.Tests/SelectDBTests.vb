@@ -3,6 +3,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports DevizD
+Imports GarneTo.DataSourceComponents
 Imports GarneTo.FormatareControale
 Imports GarneTo.Utilitare
 Imports Microsoft.Win32
@@ -71,6 +72,8 @@ Public Class FrmSelectDBFixture
             Seteaza("", "NumeBazaDate", "")
             Pastreaza("", "User")
             Pastreaza("", "Parola")
+            Pastreaza("\Configurare Licenta", "ModConectare")
+            Pastreaza("\Configurare Licenta", "ModDeLucru")
             utilDB.caleServer(False).ToString()
 
             Utilizator = New UtilizatorFereastra
@@ -435,6 +438,64 @@ Public Class SelectDBTests
         Finally
             Directory.Delete(altundeva, True)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Copiere_FaceADouaBazaCuProiectulAlesInFolderulStandard()
+        ' Two projects in the connected database, added as the investments window adds them.
+        Dim colectie As Long = CLng(_fx.ValoareDin("Noua", "SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND codStructura NOT IN (3, 5, 12, 13, 50, 51, 52)"))
+        Dim proiecte As New List(Of Long)
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString("Noua"))
+            cn.Open()
+            Dim tr As SqlTransaction = cn.BeginTransaction
+            For Each nume As String In {"Pastrat", "Lasat"}
+                proiecte.Add(UtilInv.AddStructuraNoua(colectie, enum_NivelStructuri.Investitie, nume, False, cn, tr, enum_tipuriColectii.Colectia_de_obiecte, True, Today))
+            Next
+            tr.Commit()
+        End Using
+        ' The copy is made from the connected database: the user connects, logging in with the account the upgrade makes,
+        ' then ticks the first project in the tree and names the copy.
+        _fx.Utilizator.Actiune = Sub(f)
+                                     Select Case f.GetType().Name
+                                         Case "frmLoginApp"
+                                             f.Controls.Find("tbUser", True)(0).Text = "admin"
+                                             f.Controls.Find("tbParola", True)(0).Text = "admin"
+                                             Apasa(f, "btnOK_Click")
+                                         Case "frmTreeCuCheck"
+                                             If CType(f, frmTreeCuCheck).DateTree.Rows.Count = 0 Then Return
+                                             Dim arbore As Investitii_DataSourceTreeview = CType(f.GetType().GetProperty("trvInvestitii", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f, Nothing), Investitii_DataSourceTreeview)
+                                             arbore.getNod(proiecte(0)).Checked = True
+                                             Apasa(f, "btnOk_Click")
+                                         Case "frmEditNod"
+                                             CType(f, frmEditNod).Denumire = "Copie"
+                                             Apasa(f, "btnOK_Click")
+                                     End Select
+                                 End Sub
+        ' (remote, as in LoginTests: a local log-in reads the disk's serial through kernel32)
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+        Dim conectare As PropertyInfo = GetType(FrmSelectDB).GetProperty("conectareBazaDate", BindingFlags.NonPublic Or BindingFlags.Instance)
+        conectare.SetValue(_fx.Fereastra, True, New Object() {FrmSelectDBFixture.BazaNoua, False})
+        Try
+            ' (Mono sets no access rights on the folders: fillDBFromServer's share says so.)
+            Assert.Equal({"Conectare cu succes"}, _fx.Utilizator.Mesaje.Where(Function(m) Not m.StartsWith("Nu se pot seta drepturile")))
+            _fx.Utilizator.Mesaje.Clear()
+            _fx.Selecteaza(FrmSelectDBFixture.BazaNoua)
+            _fx.Apeleaza("tsbCopiere_Click", Nothing, EventArgs.Empty)
+        Finally
+            conectare.SetValue(_fx.Fereastra, False, New Object() {FrmSelectDBFixture.BazaNoua, False})
+        End Try
+
+        Assert.Equal({"Copiere terminata cu succes"}, _fx.Utilizator.Mesaje.Where(Function(m) Not m.StartsWith("Nu se pot seta drepturile")))
+        Dim r As dsFileManagementNew.BazeDateRow = _fx.Rand("Copie")
+        Assert.NotNull(r)
+        Assert.Equal(_fx.Unitate & "GarneTo-Date\SQLServer\Copie\Copie.mdf", r.LocatieFisierMDF)
+        Assert.True(r.FolderValid)
+        ' The copy keeps the chosen project, not the other, and the source keeps both.
+        Dim ceProiecte As String = "SELECT MIN(Denumire) + '/' + CAST(COUNT(*) AS varchar) FROM Structura WHERE codStructura IN (" & String.Join(",", proiecte) & ")"
+        Assert.Equal("Pastrat/1", CStr(_fx.ValoareDin("Copie", ceProiecte)))
+        Assert.Equal("Lasat/2", CStr(_fx.ValoareDin("Noua", ceProiecte)))
+        Assert.Equal("493", CStr(_fx.ValoareDin("Copie", "SELECT VersiuneStructura FROM Versiune")))
     End Sub
 
     <Fact>

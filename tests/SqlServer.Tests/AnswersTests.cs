@@ -158,16 +158,16 @@ namespace SqlServer.Tests
                 master.Close();
                 var files = Fill("SELECT name, physical_name FROM sys.database_files ORDER BY file_id", Db(copy));
                 Assert.Equal(new[] { name, name + "_log" }, files.Rows.Cast<DataRow>().Select(r => (string)r["name"]));
-                Assert.Equal(new[] { copy + ".mdf", copy + "_Log.ldf" }, files.Rows.Cast<DataRow>().Select(r => Path.GetFileName((string)r["physical_name"])));
-                Assert.True(File.Exists(folder + "\\" + copy + "\\" + copy + "_Log.ldf"));
+                Assert.Equal(new[] { copy + ".mdf", copy + "_log.ldf" }, files.Rows.Cast<DataRow>().Select(r => Path.GetFileName((string)r["physical_name"])));
+                Assert.True(File.Exists(folder + "\\" + copy + "\\" + copy + "_log.ldf"));
                 Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM Deviz", new SqlConnection(Db(copy)))));
 
                 // detached and attached again under another name (FrmSelectDB's Cautare): the names given to the attach
                 SqlConnection.ClearAllPools();
                 Exec("sp_detach_db '" + copy + "'", new SqlConnection(Db("master")));
                 string fisier = folder + "\\" + copy + "\\" + copy;
-                Assert.True(utilDB.AtasarePropriuzisa(new SqlConnection(Server), copy, fisier + ".mdf", fisier + "_Log.ldf"));
-                Assert.Equal(fisier + "_Log.ldf", Scalar("SELECT physical_name FROM sys.database_files WHERE type_desc='LOG'", new SqlConnection(Db(copy))));
+                Assert.True(utilDB.AtasarePropriuzisa(new SqlConnection(Server), copy, fisier + ".mdf", fisier + "_log.ldf"));
+                Assert.Equal(fisier + "_log.ldf", Scalar("SELECT physical_name FROM sys.database_files WHERE type_desc='LOG'", new SqlConnection(Db(copy))));
             }
             finally
             {
