@@ -93,7 +93,7 @@ Partial Public Class frmInvestitii_2011
                     Dim row As DataGridViewRow = dgvInvestitiiStructura.Rows(e.RowIndex)
                     ' Any failure while copying the trimmed name to the tree node is swallowed.
                     ' The new name then stays only in the grid.
-                    Dim codNod As Long = CType(CType(row.DataBoundItem, DataRowView).Row, DSDate.TreeViewSourceRow).codNod
+                    Dim codNod As Long = CType(CType(row.DataBoundItem, DataRowView).Row, DSDateGrid.TreeViewSourceRow).codNod
                     _dtTree.FindBycodNod(codNod).Denumire = dgvInvestitiiStructura.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.Trim
                 Catch
                 End Try

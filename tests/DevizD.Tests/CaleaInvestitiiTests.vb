@@ -39,8 +39,13 @@ Public Class CaleaInvestitiiTests
         Return CLng(_db.Valoare(sql))
     End Function
 
-    <Fact>
-    Public Sub Arborele_ProiectObiectDevizSiSituatieDePlata_EditorulDevizului_CatalogulDeNorme()
+    ''' <summary>
+    ''' The user logged in (the account the upgrade creates, remembered as the log-in keeps it; remote,
+    ''' as in LoginTests), the main window made and the measurements window as it opens it; the steps
+    ''' get the window, a command (a right click on a tree node, then a click on a context-menu item)
+    ''' and the messages shown so far. The settings are put back after.
+    ''' </summary>
+    Private Sub inArbore(ByVal pasi As Action(Of frmInvestitii_2011, Action(Of Long, String), List(Of String)))
         Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
                                     New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
         Dim vechi As New List(Of Object)
@@ -48,7 +53,6 @@ Public Class CaleaInvestitiiTests
             vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
         Next
         Try
-            ' The account the upgrade creates, remembered as the log-in keeps it; remote, as in LoginTests.
             clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
             clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
             clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
@@ -58,7 +62,6 @@ Public Class CaleaInvestitiiTests
             SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
             SetariFormatare.SalveazaSetariFormatareInRegistri()
 
-            Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
             Dim principala As frmWinDoc = Nothing
             Dim frm As frmInvestitii_2011 = Nothing
             Dim mesaje As New List(Of String)
@@ -68,27 +71,84 @@ Public Class CaleaInvestitiiTests
                         principala = New frmWinDoc()
                         frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
                         frm.Show()
+                        asteapta(500)
                     End Sub))
                 Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
-                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
                 Dim comanda = Sub(nod As Long, item As String)
                                   mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                                       Sub()
-                                          arbore.SelectedNode = arbore.getNod(nod)
-                                          asteapta(200)
+                                          clicDreapta(arbore, nod)
                                           CType(membru(frm, item), ToolStripMenuItem).PerformClick()
                                           asteapta(200)
                                       End Sub))
                               End Sub
+                pasi(frm, comanda, mesaje)
+            Finally
+                If frm IsNot Nothing Then frm.Dispose()
+                If principala IsNot Nothing Then principala.Dispose()
+            End Try
+        Finally
+            For i As Integer = 0 To setari.Length - 1
+                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>A right click on the node, as the user opens the tree's context menu on it.</summary>
+    Private Shared Sub clicDreapta(ByVal arbore As Investitii_DataSourceTreeview, ByVal cod As Long)
+        Dim nod As TreeNode = arbore.getNod(cod)
+        arbore.SelectedNode = nod
+        nod.EnsureVisible()
+        asteapta(200)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic) _
+            .Invoke(arbore, New Object() {New MouseEventArgs(MouseButtons.Right, 1, nod.Bounds.X + 2, nod.Bounds.Y + nod.Bounds.Height \ 2, 0)})
+        asteapta(200)
+    End Sub
+
+    ''' <summary>As FereastraPrincipalaTests.mesajeInTimp, but a question is answered Yes.</summary>
+    Private Shared Function cuDa(ByVal actiune As Action) As List(Of String)
+        Dim mesaje As New List(Of String)
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If Not f.Visible OrElse Not f.Modal Then Continue For
+                                       Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                       Dim butoane As FieldInfo = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       If butoane IsNot Nothing AndAlso CType(butoane.GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo Then
+                                           f.DialogResult = DialogResult.Yes
+                                       Else
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            actiune()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return mesaje
+    End Function
+
+    <Fact>
+    Public Sub Arborele_ProiectObiectDevizSiSituatieDePlata_EditorulDevizului_CatalogulDeNorme()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
 
                 ' A project under the collection: its row is the grid's first, its name open for typing.
                 comanda(radacina, "tsmiAdaugareNou_Proiect_1")
-                Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
                 Assert.True(grila.IsCurrentCellInEditMode, String.Join(" | ", mesaje))
                 Assert.Equal(proiect, CType(CType(grila.CurrentRow.DataBoundItem, DataRowView).Row, DSDateGrid.TreeViewSourceRow).codNod)
                 grila.EditingControl.Text = "Scoala"
                 grila.EndEdit()
+                ' The name saved, and shown by the project's node in the tree.
                 Assert.Equal("Scoala", CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codStructura=" & proiect)))
+                Assert.Equal("Scoala", CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview).getNod(proiect).Text)
 
                 ' Its object, the object's estimate, and a settlement of the project (it hangs under it).
                 comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
@@ -116,15 +176,49 @@ Public Class CaleaInvestitiiTests
                 Using norme As frmIndicatoare = frmIndicatoare.getInstance()
                     Assert.NotNull(norme)
                 End Using
-            Finally
-                If frm IsNot Nothing Then frm.Dispose()
-                If principala IsNot Nothing Then principala.Dispose()
-            End Try
-        Finally
-            For i As Integer = 0 To setari.Length - 1
-                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
-            Next
-        End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Arborele_ObiectCopiatLipitPeAltProiectSiSters()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                Dim proiectNou = Function(nume As String) As Long
+                                     comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                                     grila.EditingControl.Text = nume
+                                     grila.EndEdit()
+                                     Return cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='" & nume & "'")
+                                 End Function
+                Dim sursa As Long = proiectNou("Pod")
+                comanda(sursa, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & sursa & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                Dim destinatie As Long = proiectNou("Podet")
+
+                ' The object copied and pasted onto the other project: a copy with its estimate, the source kept.
+                comanda(obiect, "tsmiCopy")
+                comanda(destinatie, "tsmiPaste")
+                Dim limita As Date = Now.AddSeconds(60)
+                Do While arbore.getNod(destinatie).Nodes.Count = 0 AndAlso Now < limita
+                    asteapta(200)
+                Loop
+                Dim copie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & destinatie & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)))
+                Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & obiect)))
+
+                ' The copy deleted: it leaves the project for the recycle bin, in the base and in the tree; the source stays.
+                mesaje.AddRange(cuDa(Sub()
+                                         clicDreapta(arbore, copie)
+                                         CType(membru(frm, "tsmiStergere"), ToolStripMenuItem).PerformClick()
+                                     End Sub))
+                Assert.True(0 = CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & destinatie)), String.Join(" | ", mesaje))
+                Assert.Equal(0, arbore.getNod(destinatie).Nodes.Count)
+                Assert.Equal(CLng(membru(frm, "codParinteRecycle")), arbore.getNod(copie).DataSource.codParinte)
+                Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & sursa)))
+            End Sub)
     End Sub
 
     <Fact>
