@@ -266,7 +266,9 @@ Partial Public Class frmImportDocLib
         Me._frmImpExp.lblProgresAll.Text = "Realizat"
         Me._frmImpExp.lblProgresIndividual.Text = "Realizat"
         Me._frmImpExp.btnCancel.Text = "Iesire"
-        Dim frmInv As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.searchingOnly)
+        ' The investments window the wizard works for shows the imported investments, when it is open.
+        If Not frmInvestitii_2011.isInstanced(Me._frmImpExp.TipFereastra) Then Return
+        Dim frmInv As frmInvestitii_2011 = frmInvestitii_2011.getInstance(Me._frmImpExp.TipFereastra)
         ' Each value in htblInvImportate is read as a Long structure code and added to the
         ' investments tree.
         For Each codStr As Long In htblInvImportate.Values

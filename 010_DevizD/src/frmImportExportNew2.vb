@@ -63,6 +63,13 @@ Public Class frmImportExportNew2
 
 #Region "Proprietati"
 
+    ''' <summary>The kind of investments window the wizard works for; its importers show what they add in it.</summary>
+    Friend ReadOnly Property TipFereastra() As enum_TipFereastraInvestitii
+        Get
+            Return _tipFereastra
+        End Get
+    End Property
+
     Public WriteOnly Property setCodStructura() As Long
         Set(ByVal value As Long)
             _codStructura = value

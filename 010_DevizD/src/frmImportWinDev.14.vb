@@ -184,10 +184,11 @@ Partial Public Class frmImportWinDev
         Me._frmImpExp.lblProgresAll.Text = "Realizat"
         Me._frmImpExp.lblProgresIndividual.Text = "Realizat"
 
-        Dim frmInvest As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz)
+        If Not frmInvestitii_2011.isInstanced(Me._frmImpExp.TipFereastra) Then Return
+        Dim frmInvest As frmInvestitii_2011 = frmInvestitii_2011.getInstance(Me._frmImpExp.TipFereastra)
 
         ' Each value is the id of an imported investment; each one gets a new structure node in
-        ' the investment window.
+        ' the investments window the wizard works for, when it is open.
         For Each idInv As Long In htblInvImportate.Values
             frmInvest.AddStructuraNouaTree(idInv, True)
         Next

@@ -105,7 +105,7 @@ Public Class CaleaInvestitiiTests
         asteapta(200)
     End Sub
 
-    ''' <summary>As FereastraPrincipalaTests.mesajeInTimp, but a question is answered Yes.</summary>
+    ''' <summary>As FereastraPrincipalaTests.mesajeInTimp, but a question is answered Yes and a dialog's OK pressed.</summary>
     Private Shared Function cuDa(ByVal actiune As Action) As List(Of String)
         Dim mesaje As New List(Of String)
         Dim timer As New Timer With {.Interval = 200}
@@ -115,8 +115,11 @@ Public Class CaleaInvestitiiTests
                                        Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                        mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
                                        Dim butoane As FieldInfo = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       Dim ok As Control() = f.Controls.Find("btnOK", True)
                                        If butoane IsNot Nothing AndAlso CType(butoane.GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo Then
                                            f.DialogResult = DialogResult.Yes
+                                       ElseIf ok.Length > 0 Then
+                                           CType(ok(0), Button).PerformClick()
                                        Else
                                            f.Close()
                                        End If
@@ -218,6 +221,86 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal(0, arbore.getNod(destinatie).Nodes.Count)
                 Assert.Equal(CLng(membru(frm, "codParinteRecycle")), arbore.getNod(copie).DataSource.codParinte)
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & sursa)))
+            End Sub)
+    End Sub
+
+    ''' <summary>A printed line: each text at its column, numbers right-aligned to the end of their field.</summary>
+    Private Shared Function linie(ByVal ParamArray parti As Object()) As String
+        Dim s As New Text.StringBuilder
+        For i As Integer = 0 To parti.Length - 1 Step 2
+            Dim coloana As Integer = CInt(parti(i))
+            If s.Length < coloana Then s.Append(" "c, coloana - s.Length)
+            s.Append(CStr(parti(i + 1)))
+        Next
+        Return s.ToString
+    End Function
+
+    <Fact>
+    Public Sub Arborele_DevizOfertaDocLibImportatSubColectie()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                ' An offer estimate (form C5) as frmImportDocLib reads it: the heading, then, after the
+                ' technical section's header, one labour resource on its four lines (index, symbol, unit,
+                ' quantity, unit price and material; name and labour; equipment; transport and total, in
+                ' the reader's default columns), then the footer with its indirect costs, profit and VAT.
+                Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "doclib_" & Guid.NewGuid.ToString("N") & ".txt")
+                IO.File.WriteAllLines(fisier, New String() {
+                    "Formularul C5",
+                    linie(0, "Obiectivul:", 40, "Scoala DocLib"),
+                    linie(0, "Obiectul:", 40, "Corp A"),
+                    linie(19, "Deviz oferta", 39, "Zidarie"),
+                    "Sectiunea tehnica",
+                    linie(0, "Nr. Capitol", 40, "CANTITATEA"),
+                    linie(8, "  1", 12, "10001", 29, "ora", 41, "10.000", 56, "20.00", 71, "0.00"),
+                    linie(8, "Zidar", 80, "200.00"),
+                    linie(8, "categoria III", 95, "0.00"),
+                    linie(8, "lucrari de zidarie", 107, "0.00", 120, "200.00"),
+                    New String("-"c, 60),
+                    linie(4, "Cheltuieli directe din articole:", 60, "200.00"),
+                    linie(4, "Alte cheltuieli directe:", 60, "0.00"),
+                    linie(4, "Total cheltuieli directe:", 60, "200.00"),
+                    linie(4, "Cheltuieli indirecte:"),
+                    linie(20, "200.00 * 0.10 = 20.00"),
+                    linie(4, "Profit:", 60, "11.00"),
+                    linie(20, "220.00 * 0.05 = 11.00"),
+                    linie(4, "T.V.A.", 20, "231.00 * 19 % = 43.89")})
+                Try
+                    ' The main menu's Import/Export with the tree's window active: the wizard for its kind.
+                    Using asistent As New frmImportExportNew2(frm.TipFereastra)
+                        Dim stare As String = ""
+                        mesaje.AddRange(cuDa(
+                            Sub()
+                                asistent.Show()
+                                CType(membru(asistent, "rbImportDoclib"), RadioButton).Checked = True
+                                CType(membru(asistent, "tbFisier"), TextBox).Text = fisier
+                                Assert.True(CType(membru(asistent, "trvStructura"), Investitii_DataSourceTreeview).selectNod(radacina, True))
+                                Dim inainte As Button = CType(membru(asistent, "btnNext"), Button)
+                                inainte.PerformClick()
+                                ' The estimates the file holds, in the importer's tree: the investment checked.
+                                Dim importator As Form = CType(membru(asistent, "pnlImportator"), Panel).Controls.OfType(Of Form)().Single()
+                                CType(membru(importator, "trvDevize"), TreeView).Nodes(0).Checked = True
+                                inainte.PerformClick()
+                                Dim eticheta As Label = CType(membru(asistent, "lblProgresAll"), Label)
+                                Dim limita As Date = Now.AddSeconds(90)
+                                Do While eticheta.Text <> "Realizat" AndAlso Now < limita
+                                    asteapta(100)
+                                Loop
+                                stare = eticheta.Text
+                            End Sub))
+                        Assert.True(stare = "Realizat", String.Join(" | ", mesaje))
+                    End Using
+                Finally
+                    IO.File.Delete(fisier)
+                End Try
+
+                ' The investment under the collection, its object and estimate, the labour resource in it; the tree shows them.
+                Dim investitie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala DocLib'")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & investitie & " AND Denumire='Corp A'")
+                Dim deviz As Long = cod("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & obiect & " AND S.Denumire='Zidarie'")
+                Assert.Equal("Zidar categoria III lucrari de zidarie", CStr(_db.Valoare("SELECT Denumire FROM GrupResursa WHERE codDeviz=" & deviz & " AND Simbol='10001'")))
+                Assert.Equal(10D, CDec(_db.Valoare("SELECT Cantitate FROM Link_Deviz_GrupResursa WHERE codDeviz=" & deviz)))
+                Assert.True(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview).getNod(investitie) IsNot Nothing, String.Join(" | ", mesaje))
             End Sub)
     End Sub
 
