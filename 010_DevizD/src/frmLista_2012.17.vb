@@ -301,8 +301,9 @@ Partial Public Class frmLista_2012
 #Region "Proceduri pentru formatarea dinamica a coloanei"
     Private Sub SetVizibilitateColoane_BazaPret()
         ' Items merged into tsColoane are returned first, so clearing and rebuilding
-        ' tsGrupuriColoane works on every item.
-        System.Windows.Forms.ToolStripManager.RevertMerge(tsColoane)
+        ' tsGrupuriColoane works on every item. The strip merged in is named: Mono's one-argument
+        ' form throws while nothing is merged yet, as at the first fill.
+        System.Windows.Forms.ToolStripManager.RevertMerge(tsColoane, tsGrupuriColoane)
 
         'Eliberarea datelor care se afla in tsGrupuriColoane
         tsGrupuriColoane.Items.Clear()

@@ -380,7 +380,8 @@ Partial Public Class frmLista_2012
         Dim coduri As String = codIntreprindereCuPret.ToString & utilInv.getCoduriSubStructuri(codIntreprindereCuPret.ToString, cmm)
         Dim coduriDevizCurente As String = utilInv.getCoduriDeviz(coduri, cmm.Connection, cmm.Transaction)
 
-        utilCalculDecontDeviz.SetareCantitateCuSpor(cmm, coduriDevizCurente)
+        ' A project without estimates has no quantities to set.
+        If coduriDevizCurente.Length > 0 Then utilCalculDecontDeviz.SetareCantitateCuSpor(cmm, coduriDevizCurente)
     End Sub
 
 #End Region

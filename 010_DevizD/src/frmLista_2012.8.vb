@@ -33,8 +33,9 @@ Partial Public Class frmLista_2012
                 '   obtin devizele incluse in structura selectata
                 s_codNodDeviz = UtilInv.getCoduriDeviz(sNPCStructuriSelectate)
 
-                ' actualizez variabila deviz
-                _coduriDeviz = s_codNodDeviz
+                ' actualizez variabila deviz; a structure without estimates gets "0", as the
+                ' settlement list below seeds its IN() list, so the fill finds no rows.
+                _coduriDeviz = If(s_codNodDeviz.Length > 0, s_codNodDeviz, "0")
                 ' Estimate lists use estimate codes only, so the settlement codes are emptied.
                 _coduriDecont = ""
 

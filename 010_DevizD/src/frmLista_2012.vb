@@ -133,25 +133,25 @@ Partial Public Class frmLista_2012
     ''' <summary>
     ''' A DataTable raises ColumnChanging before the new value is stored, for values set from code
     ''' as well as from a grid. Writing to a column of the same table from inside that handler
-    ''' therefore raises the event again. Both flags in each pair start as False, the default for a
-    ''' Boolean field, until code sets them.
+    ''' therefore raises the event again, so the handler switches its table's flag off while it
+    ''' saves; the flags start on, so that each edit is saved. Propagation starts off.
     ''' </summary>
-    Dim _dtMaterial_ColumnChanging_EventEnabled As Boolean
+    Dim _dtMaterial_ColumnChanging_EventEnabled As Boolean = True
     Dim _dtMaterial_ColumnChanging_PermitePropagareLaLiniiSimilare As Boolean
 
-    Dim _dtManopera_ColumnChanging_EventEnabled As Boolean
+    Dim _dtManopera_ColumnChanging_EventEnabled As Boolean = True
     Dim _dtManopera_ColumnChanging_PermitePropagareLaLiniiSimilare As Boolean
 
-    Dim _dtUtilaj_ColumnChanging_EventEnabled As Boolean
+    Dim _dtUtilaj_ColumnChanging_EventEnabled As Boolean = True
     Dim _dtUtilaj_ColumnChanging_PermitePropagareLaLiniiSimilare As Boolean
 
-    Dim _dtTransport_ColumnChanging_EventEnabled As Boolean
+    Dim _dtTransport_ColumnChanging_EventEnabled As Boolean = True
     Dim _dtTransport_ColumnChanging_PermitePropagareLaLiniiSimilare As Boolean
 
-    Dim _dtFraht_ColumnChanging_EventEnabled As Boolean
+    Dim _dtFraht_ColumnChanging_EventEnabled As Boolean = True
     Dim _dtFraht_ColumnChanging_PermitePropagareLaLiniiSimilare As Boolean
 
-    Dim _dtBeneficiar_ColumnChanging_EventEnabled As Boolean
+    Dim _dtBeneficiar_ColumnChanging_EventEnabled As Boolean = True
     Dim _dtBeneficiar_ColumnChanging_PermitePropagareLaLiniiSimilare As Boolean
 
     ''' <summary>
