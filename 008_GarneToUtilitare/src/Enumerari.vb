@@ -263,7 +263,7 @@ Public Enum enum_NivelStructuri As Long
     DevizLucrari = Deviz
     DevizOferta_Comparativ = 1748
     DevizOfertaSmart = 1749
-    dosarAntemasuratori = 1750
+    dosarAntemasuratori = DosarRaportareSituatiePlata
     DosarRaportare_Capitol = 1751
     DosarRaportare_Obiect = 1752
     ETAPA_CU_DEVIZ = Deviz
@@ -285,7 +285,7 @@ Public Enum enum_NivelStructuri As Long
     ListaEchipamenteFolder = ListaEchipamente
     ListaMateriale = 1767
     liste_echipamente = ListaEchipamente
-    LucrareExecutata = 1768
+    LucrareExecutata = DosarRaportare
     ManoperaGrup = 1769
     MaterialGrup = 1770
     NivelCentralizatorParametrii_1003 = 1003

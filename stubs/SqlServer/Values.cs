@@ -293,6 +293,7 @@ namespace SqlServerStandIn
                 if (a is string sa && b is string sb) return sa + sb;
                 if (a is byte[] ba && b is byte[] bb) { var r = new byte[ba.Length + bb.Length]; ba.CopyTo(r, 0); bb.CopyTo(r, ba.Length); return r; }
                 if (LooksLikeDate(a) && !(b is string)) return ParseDate(a, -1).Value.AddDays(Num(b).Value).ToString(DateFormat, Inv);
+                if (a is long la && b is long lb) return la + lb;   // exact beyond a double's 53 bits (packed keys)
                 return NumResult(Num(a).Value + Num(b).Value, a, b);
             }, true);
             c.CreateFunction("tsql_sub", (object a, object b) =>
@@ -300,6 +301,7 @@ namespace SqlServerStandIn
                 if (a == null || b == null) return null;
                 if (LooksLikeDate(a) && LooksLikeDate(b)) return (ParseDate(a, -1).Value - ParseDate(b, -1).Value).TotalDays;
                 if (LooksLikeDate(a)) return ParseDate(a, -1).Value.AddDays(-Num(b).Value).ToString(DateFormat, Inv);
+                if (a is long la && b is long lb) return la - lb;
                 return NumResult(Num(a).Value - Num(b).Value, a, b);
             }, true);
             c.CreateFunction("tsql_now", () => DateTime.Now.ToString(DateFormat, Inv), false);

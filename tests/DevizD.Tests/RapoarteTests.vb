@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
+Imports System.Windows.Forms
 Imports DevizD
 Imports GarneTo.FormatareControale
 Imports GarneTo.Utilitare
@@ -157,6 +158,92 @@ Public Class RapoarteTests
         Finally
             File.Delete(fisier)
         End Try
+    End Sub
+
+End Class
+
+''' <summary>
+''' The estimate's reports on the database the program's upgrade builds: a collection of the offers
+''' window, in which the tree makes a project, its object, the object's estimate and a report
+''' dossier under the project; the dossier opens as the tree's openFolder opens it.
+''' </summary>
+Public Class RapoarteDevizTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+    Private Shared _structuri As Long()
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As Reflection.PropertyInfo = t.GetProperty(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    ''' <summary>Project, estimate structure and the dossier's form, made once through the tree (its context menu).</summary>
+    Private Function structuri(ByVal mesaje As List(Of String)) As Long()
+        If _structuri IsNot Nothing Then Return _structuri
+        _structuri = New Long() {}
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9110, 0, 1, 1, 'Colectie proiecte', 'C1', 1, 5, '2024-03-01', 'lei')")
+        ' Logged in with the account the upgrade creates, as CaleaInvestitiiTests does.
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"}, New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim vechi As List(Of Object) = setari.Select(Function(x) clsFormatareCheckBox.regKey_DevizD_Value(x(0), x(1))).ToList
+        clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
+        clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+        Assert.True(frmLoginApp.TryLogin())
+        For i As Integer = 0 To setari.Length - 1
+            clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+        Next
+        Dim frm As frmInvestitii_2011 = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                frm.Show()
+                Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                Dim comanda = Function(nod As Long, item As String, nivel As Integer) As Long
+                                  Dim limita As Date = Now.AddSeconds(30)
+                                  Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
+                                      Application.DoEvents()
+                                      Threading.Thread.Sleep(20)
+                                  Loop
+                                  arbore.SelectedNode = arbore.getNod(nod)
+                                  Application.DoEvents()
+                                  CType(membru(frm, item), ToolStripMenuItem).PerformClick()
+                                  Application.DoEvents()
+                                  Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
+                              End Function
+                Dim proiect As Long = comanda(9110, "tsmiAdaugareNou_Proiect_1", 100)
+                Dim obiect As Long = comanda(proiect, "tsmiAdaugareNou_Obiecte_1", 101)
+                Dim deviz As Long = comanda(obiect, "tsmiAdaugareNou_Devize_1", 1001)
+                Dim dosar As Long = comanda(proiect, "tsmiAdaugareNou_DosarRaportare_1", 1606)
+                _structuri = New Long() {proiect, deviz, dosar}
+                CType(frm.GetType.GetMethod("openFolder", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, New Object() {arbore.getNod(dosar)}), Form).Hide()
+            End Sub))
+        frm.Close()
+        Return _structuri
+    End Function
+
+    Private Shared Function dosarDeschis() As frmDosarRaportare1
+        Return CType(GetType(frmDosarRaportare1).GetField("_mInstances", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), List(Of frmDosarRaportare1)).Last
+    End Function
+
+    <Fact>
+    Public Sub DosarRaportare_DeschisDinArbore_ListeazaRapoarteleDevizului()
+        Dim mesaje As New List(Of String)
+        Dim deviz As Long = structuri(mesaje)(1)
+        ' Each possible report of a structure is a node under it (file * 10^17 + structure).
+        Dim rapoarte As New List(Of String)
+        For Each r As DataRow In CType(membru(dosarDeschis(), "_dtRapoartePosibile"), DataTable).Select("codParinte=" & deviz)
+            Assert.Equal(deviz, CLng(r("codNod")) Mod 100000000000000000L)
+            rapoarte.Add(CStr(r("Denumire")).Split(" "c)(0))
+        Next
+        Assert.True(rapoarte.Contains("C5") AndAlso rapoarte.Contains("F3"), String.Join(" | ", mesaje) & " / " & String.Join(", ", rapoarte))
     End Sub
 
 End Class

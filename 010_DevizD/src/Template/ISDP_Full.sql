@@ -2152,3 +2152,17 @@ INSERT INTO [UM] ([codUM], [codCategorie], [Denumire], [Simbol]) VALUES
     (5, 1, 'kilogram', 'kg'), (6, 1, 'tona', 't'), (7, 1, 'litru', 'l'), (8, 1, 'kilometru', 'km'),
     (9, 1, 'ora', 'ora'), (10, 1, 'procent', '%')
 GO
+
+-- The report files that the upgrade describes and renames (steps 138.0004 and 217.0019, and the
+-- report positions) but never adds: the estimate's C1-C11, the object's and the general estimate's
+-- DO and DG, and the measurement lists (AM, C6-C9). Their visibility rows come from the upgrade.
+INSERT INTO [Fisier] ([codFisier], [Denumire], [Descriere], [Extensie]) VALUES
+    (1, 'C1', 'Grafic de executie', '.rpt'), (2, 'C2', 'Centralizatorul obiectelor', '.rpt'),
+    (3, 'C3', 'Centralizatorul categoriilor de lucrari', '.rpt'), (4, 'C4', 'Devizul sintetic', '.rpt'),
+    (5, 'C5', 'Devizul detaliat', '.rpt'), (6, 'C6', 'Lista de materiale', '.rpt'), (7, 'C7', 'Lista de manopera', '.rpt'),
+    (8, 'C8', 'Lista de utilaje', '.rpt'), (9, 'C9', 'Lista de transport', '.rpt'), (10, 'C10', 'Fisa Tehnica', '.rpt'),
+    (11, 'C11', 'Lista cuprinzand cantitatile de utilaje si echipamente tehnologice, inclusiv dotarile', '.rpt'),
+    (12, 'DO', 'Devizul Obiectului', '.rpt'), (13, 'DG', 'Devizul General', '.rpt'),
+    (25, 'AM', 'Antemasuratoare', '.rpt'), (26, 'C6', 'Lista de materiale', '.rpt'), (27, 'C7', 'Lista de manopera', '.rpt'),
+    (28, 'C8', 'Lista de utilaje', '.rpt'), (29, 'C9', 'Lista de transport', '.rpt')
+GO
