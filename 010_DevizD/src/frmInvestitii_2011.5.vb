@@ -41,6 +41,11 @@ Partial Public Class frmInvestitii_2011
 
         adp_Tree.Fill(_dtTree)
         frmWinDocBase.frmCronometru_timpIntermediar("Tree: fill")
+        ' The recycle bin is the root collection of its kind that the tree shows; deleted structures
+        ' move under it.
+        For Each rand As DataRow In _dtTree.Select("codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.recycle))
+            codParinteRecycle = CLng(rand("codNod"))
+        Next
 
         trvInvestitii.DataSource = _dtTree
         frmWinDocBase.frmCronometru_stopCronometrare("Tree: set data source")

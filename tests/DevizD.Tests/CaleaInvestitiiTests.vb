@@ -219,7 +219,9 @@ Public Class CaleaInvestitiiTests
                                      End Sub))
                 Assert.True(0 = CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & destinatie)), String.Join(" | ", mesaje))
                 Assert.Equal(0, arbore.getNod(destinatie).Nodes.Count)
-                Assert.Equal(CLng(membru(frm, "codParinteRecycle")), arbore.getNod(copie).DataSource.codParinte)
+                Dim cos As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.recycle))
+                Assert.Equal(cos, cod("SELECT codParinte FROM Structura WHERE codStructura=" & copie))
+                Assert.Same(arbore.getNod(cos), arbore.getNod(copie).Parent)
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & sursa)))
             End Sub)
     End Sub

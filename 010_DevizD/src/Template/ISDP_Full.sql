@@ -2139,11 +2139,15 @@ GO
 
 -- Starting rows. The norms catalogue's own collection 1 (the upgrade renames it, frmIndicatoare adds
 -- only to it); the contracts' root collection (TipColectie 4), from which the settlements tree
--- starts; the units-of-measure category that roots the units page and the units that the
--- resource wizards offer (labour and equipment in "ora").
+-- starts; the recycle bin (TipColectie 5, code 5 as the database window's cleaning reads it, named
+-- by the upgrade), which every investments tree shows and where a deleted structure goes; the
+-- units-of-measure category that roots the units page and the units that the resource wizards
+-- offer (labour and equipment in "ora").
 INSERT INTO [ColectiiIndicatoare] ([codColectie], [Denumire], [Pozitie]) VALUES (1, 'Norme proprii', 1)
 GO
 INSERT INTO [Structura] ([codStructura], [codParinte], [Pozitie], [Denumire], [Nivel], [TipColectie], [Expanded]) VALUES (4, 0, 1, 'Contracte', 1, 4, 1)
+GO
+INSERT INTO [Structura] ([codStructura], [codParinte], [Pozitie], [Denumire], [Nivel], [TipColectie], [Expanded]) VALUES (5, 0, 100, 'Recycle Bin', 1, 5, 0)
 GO
 INSERT INTO [CategoriiUM] ([codCategorie], [Denumire], [Selected]) VALUES (1, 'Generale', 0)
 GO
