@@ -625,7 +625,7 @@ Public Enum enum_TipFereastraInvestitii
     Investitie_Antemasuratoare = Antemasuratoare
     Investitie_Decontari = Contracte
     Investitii = 71
-    investitii_Decont = 72
+    investitii_Decont = Contracte
     Investitii_Devize_Decont_cerere_contract = 73
     InvestitiiContractateDV00 = 74
     invObDev = 75
