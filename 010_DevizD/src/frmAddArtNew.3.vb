@@ -280,7 +280,7 @@ Partial Public Class frmAddArtNew
                         Case enum_TipEditor.Decont
                             Me.Text &= " Decont"
                     End Select
-                Case enum_TipAdaugareResursa.AdaugareResursaNormaCompusa
+                Case enum_TipAdaugareResursa.AdaugareResursaNormaCompusa, enum_TipAdaugareResursa.AdaugareCuCautareRapidaReteta
                     afiseazaMaterial = True
                     afiseazaManopera = True
                     afiseazaUtilaj = True
@@ -289,7 +289,7 @@ Partial Public Class frmAddArtNew
                     afiseazaOfertaMat = True
                     afiseazaLista = True
                     Me.Text = "Adaugare resursa in reteta"
-                Case enum_TipAdaugareResursa.InlocuireResursaNormaCompusa
+                Case enum_TipAdaugareResursa.InlocuireResursaNormaCompusa, enum_TipAdaugareResursa.AdaugareRetetaInVariantaCompozitie
                     afiseazaMaterial = True
                     afiseazaManopera = True
                     afiseazaUtilaj = True

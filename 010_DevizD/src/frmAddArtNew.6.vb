@@ -305,6 +305,8 @@ Partial Public Class frmAddArtNew
     End Sub
 
     Private Sub Componenta_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles cmbCriteriuCautare.Enter, dtgvRezultatAdaugare.Enter, cmbFiltruResurse.Enter, cmbTipCautare.Enter, dtgvRezultatCautare.Enter, txtCautaInGrid.Enter
+        ' The control selected already: Mono raises Enter again from its Select() (a grid in the split container).
+        If sender Is _componentaSelectata Then Exit Sub
         _flashWindowComponentaSelectata = True
         componentaSelectata = CType(sender, Control)
     End Sub

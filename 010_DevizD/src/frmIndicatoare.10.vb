@@ -449,7 +449,8 @@ Partial Public Class frmIndicatoare
     Private Sub tmrSumare_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrSumare.Tick
         ' The timer is stopped here, so one burst of selection changes gives exactly one refresh.
         tmrSumare.Stop()
-        CType(Me.MdiParent, frmWinDoc).afiseazaFunctieStatus()
+        ' The main window's status, as Timer1_Tick reaches it: the SaveAs and SelectVar dialogs have no MdiParent.
+        frmWinDoc.getUniqueInstance().afiseazaFunctieStatus()
     End Sub
 
     Public ReadOnly Property TextTotalLinii() As String

@@ -1,0 +1,141 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.DataSourceComponents
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+
+''' <summary>
+''' The norms catalogue behind the licence, on the database the program's upgrade builds.
+''' </summary>
+Public Class CatalogNormeTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    Private Shared Function apel(ByVal obj As Object, ByVal nume As String, ParamArray args As Object()) As Object
+        Return obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(obj, args)
+    End Function
+
+    Private Shared Sub asteapta(ByVal ms As Integer)
+        Dim limita As Date = Now.AddMilliseconds(ms)
+        Do While Now < limita
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub Catalogul_IndicatorCapitolDouaArticole_RetetaPrimesteOResursa()
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
+                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim vechi As New List(Of Object)
+        For Each s As String() In setari
+            vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
+        Next
+        Dim mesaje As New List(Of String)
+        Dim norme As frmIndicatoare = Nothing
+        Dim principala As frmWinDoc = Nothing
+        Try
+            clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
+            clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
+            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+            Assert.True(frmLoginApp.TryLogin())
+
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    principala = New frmWinDoc()
+                    norme = frmIndicatoare.getInstance()
+                    norme.Show()
+                    asteapta(500)
+                End Sub))
+            Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
+            Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
+            Dim adauga = Sub(nod As Long)
+                             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                                 Sub()
+                                     arbore.selectNod(nod, True)
+                                     arbore.Focus()
+                                     asteapta(200)
+                                     apel(norme, "cmnAdd_Click", Nothing, EventArgs.Empty)
+                                     asteapta(200)
+                                 End Sub))
+                         End Sub
+            adauga(1000000000000001)
+            Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
+            adauga(2000000000000000 + indicator)
+            Dim capitol As Long = CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator))
+            adauga(3000000000000000 + capitol)
+            adauga(3000000000000000 + capitol)
+            Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol)))
+
+            ' A material with its price at the database's reference index, as addMaterialTehnologicNou stores it.
+            _db.Executa("UPDATE Versiune SET PrefixPretRef = (SELECT MAX(IndexPretReferinta) FROM IndexReferinta)")
+            _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, codEx) VALUES (9701, 'Ciment', 'kg', 'MT01')")
+            _db.Executa("INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Pret, Moneda) SELECT 9701, PrefixPretRef, 0.5, 'lei' FROM Versiune")
+            ' The chooser's size as it stores it (Mono holds no form of the stored default 1x1 to its minimum size).
+            clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
+            clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
+
+            ' The chapter's recipes, as its context menu opens them, and the recipe's chooser.
+            Dim reteta As frmRetetaArticol = Nothing
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    arbore.selectNod(3000000000000000 + capitol, True)
+                    asteapta(300)
+                    ' Both norms selected in the grid.
+                    grila.Focus()
+                    apel(norme, "dgvExplorer_Enter", grila, EventArgs.Empty)
+                    grila.CurrentCell = grila.Rows(0).Cells(grila.Columns("dgcolDenumire").Index)
+                    grila.SelectAll()
+
+                    apel(norme, "cmnReteta_Click", Nothing, EventArgs.Empty)
+                    asteapta(1000)
+                    reteta = Application.OpenForms.OfType(Of frmRetetaArticol)().FirstOrDefault()
+                End Sub))
+            Assert.NotNull(reteta)
+            Dim alege As frmAddArtNew = Nothing
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    apel(reteta, "tsmiAdaugare_Click", Nothing, EventArgs.Empty)
+                    asteapta(1000)
+                    alege = Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault()
+                    CType(membru(alege, "rdbMaterial"), CheckBox).Checked = True
+                    CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Ciment"
+                    CType(membru(alege, "btnCauta"), Button).PerformClick()
+                    asteapta(500)
+                    ' Its row double-clicked into the chooser's buffer, then "Adauga".
+                    Dim gasite As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
+                    apel(alege, "dtgvRezultatCautare_CellDoubleClick", gasite, New DataGridViewCellEventArgs(0, 0))
+                    asteapta(300)
+                    CType(membru(alege, "btnAdauga"), Button).PerformClick()
+                    asteapta(300)
+                End Sub))
+            ' The recipe holds the material the chooser found, in its materials' group.
+            Dim reteta0 As DataRow() = CType(membru(reteta, "_dtReteta"), DataTable).Select("CodResursa=9701")
+            Assert.True(reteta0.Length = 1, String.Join(" | ", mesaje))
+            Assert.Equal("Ciment", reteta0(0)("Denumire"))
+            alege.Dispose()
+            reteta.Dispose()
+        Finally
+            If norme IsNot Nothing Then norme.Dispose()
+            If principala IsNot Nothing Then principala.Dispose()
+            For i As Integer = 0 To setari.Length - 1
+                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+            Next
+        End Try
+    End Sub
+
+End Class
