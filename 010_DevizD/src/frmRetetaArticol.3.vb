@@ -272,9 +272,6 @@ Partial Public Class frmRetetaArticol
 
             _dtReteta = New DataTable
             dgvVarianteVizibile.AutoGenerateColumns = False
-            ' The empty table is bound first. Its columns come from the Fill, and FormatareGridd
-            ' then formats them.
-            dgvReteta.DataSource = _dtReteta
 
             Select Case _SursaEditorReteta
                 Case TipSursaEditorReteta.Indicatoare
@@ -289,6 +286,9 @@ Partial Public Class frmRetetaArticol
                     _dtReteta.DefaultView.RowFilter = "Sursa = 'R' OR Tip = " & valoareDefaultGreutateOre
             End Select
 
+            ' The table is bound once the Fill has given it its columns (Mono's grid takes no
+            ' columns added to a bound table), and FormatareGridd then formats them.
+            dgvReteta.DataSource = _dtReteta
             ' Positions are renumbered before FormatareGridd sorts the grid on Pozitie.
             populareCimpPozitie()
 

@@ -431,7 +431,8 @@ Public Class frmValoriParametriiNorma
 
         _dtParametrii.Columns.Add(denumireSet, GetType(String))
         ' This relies on the bound grid having generated the new column as soon as the table
-        ' column was added.
+        ' column was added; Mono's grid generates none, so the column is added as it would be.
+        If Not dgvParam.Columns.Contains(denumireSet) Then dgvParam.Columns.Add(New DataGridViewTextBoxColumn With {.Name = denumireSet, .DataPropertyName = denumireSet, .HeaderText = denumireSet})
         formatareDgCol(dgvParam.Columns(denumireSet))
 
         For Each dr As DataRow In _dtParametrii.Select()

@@ -36,8 +36,12 @@ Public Class CatalogNormeTests
         Loop
     End Sub
 
-    <Fact>
-    Public Sub Catalogul_IndicatorCapitolDouaArticole_RetetaPrimesteOResursa()
+    ''' <summary>
+    ''' Behind the licence as CaleaInvestitiiTests logs in: the main window made, the catalogue opened as
+    ''' its own getInstance gives it, an indicator under collection 1 and a chapter under it added by the
+    ''' tree's "Adaugare" (cmnAdd_Click); then the job, given the window, its chapter and the messages.
+    ''' </summary>
+    Private Sub inCatalog(ByVal job As Action(Of frmIndicatoare, Long, List(Of String)))
         Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
                                     New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
         Dim vechi As New List(Of Object)
@@ -53,7 +57,6 @@ Public Class CatalogNormeTests
             clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
             clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
             Assert.True(frmLoginApp.TryLogin())
-
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                 Sub()
                     principala = New frmWinDoc()
@@ -62,73 +65,10 @@ Public Class CatalogNormeTests
                     asteapta(500)
                 End Sub))
             Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
-            Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
-            Dim adauga = Sub(nod As Long)
-                             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                                 Sub()
-                                     arbore.selectNod(nod, True)
-                                     arbore.Focus()
-                                     asteapta(200)
-                                     apel(norme, "cmnAdd_Click", Nothing, EventArgs.Empty)
-                                     asteapta(200)
-                                 End Sub))
-                         End Sub
-            adauga(1000000000000001)
+            adauga(norme, 1000000000000001, "cmnAdd_Click", mesaje)
             Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
-            adauga(2000000000000000 + indicator)
-            Dim capitol As Long = CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator))
-            adauga(3000000000000000 + capitol)
-            adauga(3000000000000000 + capitol)
-            Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol)))
-
-            ' A material with its price at the database's reference index, as addMaterialTehnologicNou stores it.
-            _db.Executa("UPDATE Versiune SET PrefixPretRef = (SELECT MAX(IndexPretReferinta) FROM IndexReferinta)")
-            _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, codEx) VALUES (9701, 'Ciment', 'kg', 'MT01')")
-            _db.Executa("INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Pret, Moneda) SELECT 9701, PrefixPretRef, 0.5, 'lei' FROM Versiune")
-            ' The chooser's size as it stores it (Mono holds no form of the stored default 1x1 to its minimum size).
-            clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
-            clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
-
-            ' The chapter's recipes, as its context menu opens them, and the recipe's chooser.
-            Dim reteta As frmRetetaArticol = Nothing
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    arbore.selectNod(3000000000000000 + capitol, True)
-                    asteapta(300)
-                    ' Both norms selected in the grid.
-                    grila.Focus()
-                    apel(norme, "dgvExplorer_Enter", grila, EventArgs.Empty)
-                    grila.CurrentCell = grila.Rows(0).Cells(grila.Columns("dgcolDenumire").Index)
-                    grila.SelectAll()
-
-                    apel(norme, "cmnReteta_Click", Nothing, EventArgs.Empty)
-                    asteapta(1000)
-                    reteta = Application.OpenForms.OfType(Of frmRetetaArticol)().FirstOrDefault()
-                End Sub))
-            Assert.NotNull(reteta)
-            Dim alege As frmAddArtNew = Nothing
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    apel(reteta, "tsmiAdaugare_Click", Nothing, EventArgs.Empty)
-                    asteapta(1000)
-                    alege = Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault()
-                    CType(membru(alege, "rdbMaterial"), CheckBox).Checked = True
-                    CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Ciment"
-                    CType(membru(alege, "btnCauta"), Button).PerformClick()
-                    asteapta(500)
-                    ' Its row double-clicked into the chooser's buffer, then "Adauga".
-                    Dim gasite As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
-                    apel(alege, "dtgvRezultatCautare_CellDoubleClick", gasite, New DataGridViewCellEventArgs(0, 0))
-                    asteapta(300)
-                    CType(membru(alege, "btnAdauga"), Button).PerformClick()
-                    asteapta(300)
-                End Sub))
-            ' The recipe holds the material the chooser found, in its materials' group.
-            Dim reteta0 As DataRow() = CType(membru(reteta, "_dtReteta"), DataTable).Select("CodResursa=9701")
-            Assert.True(reteta0.Length = 1, String.Join(" | ", mesaje))
-            Assert.Equal("Ciment", reteta0(0)("Denumire"))
-            alege.Dispose()
-            reteta.Dispose()
+            adauga(norme, 2000000000000000 + indicator, "cmnAdd_Click", mesaje)
+            job(norme, CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator)), mesaje)
         Finally
             If norme IsNot Nothing Then norme.Dispose()
             If principala IsNot Nothing Then principala.Dispose()
@@ -136,6 +76,127 @@ Public Class CatalogNormeTests
                 clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
             Next
         End Try
+    End Sub
+
+    ''' <summary>The tree's node selected, then one of its context menu's commands under it.</summary>
+    Private Shared Sub adauga(ByVal norme As frmIndicatoare, ByVal nod As Long, ByVal comanda As String, ByVal mesaje As List(Of String))
+        Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                arbore.selectNod(nod, True)
+                arbore.Focus()
+                asteapta(200)
+                apel(norme, comanda, Nothing, EventArgs.Empty)
+                asteapta(200)
+            End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub Catalogul_IndicatorCapitolDouaArticole_RetetaPrimesteOResursa()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
+                Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
+                ' Two norms (Variante, under the chapter's article) added from the chapter.
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol)))
+                Assert.Equal(2, grila.Rows.Count)
+
+                ' A material with its price at the database's reference index, as addMaterialTehnologicNou stores it.
+                _db.Executa("UPDATE Versiune SET PrefixPretRef = (SELECT MAX(IndexPretReferinta) FROM IndexReferinta)")
+                _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, codEx) VALUES (9701, 'Ciment', 'kg', 'MT01')")
+                _db.Executa("INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Pret, Moneda) SELECT 9701, PrefixPretRef, 0.5, 'lei' FROM Versiune")
+                ' The chooser's size as it stores it (Mono holds no form of the stored default 1x1 to its minimum size).
+                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
+                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
+
+                ' The chapter's recipes, as its context menu opens them, and the recipe's chooser.
+                Dim reteta As frmRetetaArticol = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        arbore.selectNod(3000000000000000 + capitol, True)
+                        asteapta(300)
+                        ' Both norms selected in the grid.
+                        grila.Focus()
+                        apel(norme, "dgvExplorer_Enter", grila, EventArgs.Empty)
+                        grila.CurrentCell = grila.Rows(0).Cells(grila.Columns("dgcolDenumire").Index)
+                        grila.SelectAll()
+
+                        apel(norme, "cmnReteta_Click", Nothing, EventArgs.Empty)
+                        asteapta(1000)
+                        reteta = Application.OpenForms.OfType(Of frmRetetaArticol)().FirstOrDefault()
+                    End Sub))
+                Assert.NotNull(reteta)
+                Dim alege As frmAddArtNew = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        apel(reteta, "tsmiAdaugare_Click", Nothing, EventArgs.Empty)
+                        asteapta(1000)
+                        alege = Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault()
+                        CType(membru(alege, "rdbMaterial"), CheckBox).Checked = True
+                        CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Ciment"
+                        CType(membru(alege, "btnCauta"), Button).PerformClick()
+                        asteapta(500)
+                        ' Its row double-clicked into the chooser's buffer, then "Adauga".
+                        Dim gasite As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
+                        apel(alege, "dtgvRezultatCautare_CellDoubleClick", gasite, New DataGridViewCellEventArgs(0, 0))
+                        asteapta(300)
+                        CType(membru(alege, "btnAdauga"), Button).PerformClick()
+                        asteapta(300)
+                    End Sub))
+                ' The recipe holds the material the chooser found, in its materials' group.
+                Dim reteta0 As DataRow() = CType(membru(reteta, "_dtReteta"), DataTable).Select("CodResursa=9701")
+                Assert.True(reteta0.Length = 1, String.Join(" | ", mesaje))
+                Assert.Equal("Ciment", reteta0(0)("Denumire"))
+                alege.Dispose()
+                ' Its quantity typed in each norm's column of the recipe, then saved.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        Dim grilaReteta As DataGridView = CType(membru(reteta, "dgvReteta"), DataGridView)
+                                Dim rand As DataGridViewRow = grilaReteta.Rows.Cast(Of DataGridViewRow)().First(Function(r) CType(r.DataBoundItem, DataRowView)("CodResursa").ToString = "9701")
+                        For Each col As DataGridViewColumn In grilaReteta.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.DataPropertyName.StartsWith("Cantitate") AndAlso c.Visible).ToList()
+                            grilaReteta.CurrentCell = rand.Cells(col.Index)
+                            grilaReteta.BeginEdit(True)
+                            grilaReteta.EditingControl.Text = "2"
+                            grilaReteta.EndEdit()
+                        Next
+                        apel(reteta, "tsbSalvare_Click", Nothing, EventArgs.Empty)
+                        asteapta(300)
+                    End Sub))
+                ' Both norms' recipes hold it with its quantity.
+                Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Variante_Material WHERE codMaterial=9701 AND Cantitate=2")))
+                reteta.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RetetaNorma_DeschideParametriiNormeiCompuseAlese()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
+                ' A compound norm added from the chapter ("Adaugare norma compusa"), chosen in the grid.
+                adauga(norme, 3000000000000000 + capitol, "cmnAdaugareNorma_Click", mesaje)
+                Dim norma As Long = CLng(_db.Valoare("SELECT MAX(n.codNormaCompusa) FROM NormaCompusa n JOIN Articole a ON a.codArticol=n.codArticol WHERE a.codCapitol=" & capitol))
+                Dim editor As frmEditareNormaCompusa = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        grila.Focus()
+                        apel(norme, "dgvExplorer_Enter", grila, EventArgs.Empty)
+                        grila.CurrentCell = grila.Rows(0).Cells(grila.Columns("dgcolDenumire").Index)
+                        apel(norme, "cmnRetetaNorma_Click", Nothing, EventArgs.Empty)
+                        asteapta(500)
+                        editor = frmEditareNormaCompusa.getInstanceIfExists(norma)
+                    End Sub))
+                ' Its editor, with the parameters of that norm.
+                Assert.True(editor IsNot Nothing, String.Join(" | ", mesaje))
+                Assert.Equal(norma, CLng(membru(editor.frmValPar, "_codNormaCompusa")))
+                Dim denumire As String = CStr(_db.Valoare("SELECT Denumire FROM NormaCompusa WHERE codNormaCompusa=" & norma))
+                Assert.StartsWith(denumire, CType(membru(editor.frmValPar, "tbDenUnit"), TextBox).Text)
+                ' Its first set of values, a column of the parameters' grid named after the norm.
+                Assert.True(CType(membru(editor.frmValPar, "dgvParam"), DataGridView).Columns.Contains(denumire.Split()(0) & "1"), String.Join(" | ", mesaje))
+                editor.Dispose()
+            End Sub)
     End Sub
 
 End Class
