@@ -419,7 +419,8 @@ Partial Public Class frmInvestitii_2011
 #End Region
 
     ''' <summary>
-    ''' Any window type not listed maps to Colectia_de_obiecte.
+    ''' Any window type not listed gives its own number, the collection kind its tree lists: Oferte,
+    ''' Contracte, Antemasuratoare and DevizGeneral share theirs with the collection kinds.
     ''' </summary>
     Private Function getTipColectie() As enum_tipuriColectii
         Select Case _tipFereastra
@@ -430,7 +431,7 @@ Partial Public Class frmInvestitii_2011
             Case enum_TipFereastraInvestitii.PlanuriImplementare
                 Return enum_tipuriColectii.Planuri_de_implementare
             Case Else
-                Return enum_tipuriColectii.Colectia_de_obiecte
+                Return CType(_tipFereastra, enum_tipuriColectii)
         End Select
     End Function
 
