@@ -377,7 +377,7 @@ Partial Public Class frmIndicatoare
         ' it can be compared with a level constant.
         Dim val As Double = Fix(trvIndicatoare.SelectedDataSourceNode.codNod / enum_MultiploNivelTree.nivel_Niv0) * enum_MultiploNivelTree.nivel_Niv0
         Select Case val
-            Case enum_MultiploNivelTree.nivel_Niv3
+            Case enum_MultiploNivelTree.nivel_Niv2
                 If dgvExplorer.Rows.Count = 0 Then
                     MessageBox.Show("Capitolul nu are norme compuse.")
                     Exit Sub

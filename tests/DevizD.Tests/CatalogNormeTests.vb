@@ -175,6 +175,10 @@ Public Class CatalogNormeTests
         inCatalog(
             Sub(norme, capitol, mesaje)
                 Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
+                ' On the chapter while it has none, its message.
+                Dim inainte As Integer = mesaje.Count
+                adauga(norme, 3000000000000000 + capitol, "cmnRetetaNorma_Click", mesaje)
+                Assert.Equal({"Capitolul nu are norme compuse."}, mesaje.Skip(inainte))
                 ' A compound norm added from the chapter ("Adaugare norma compusa"), chosen in the grid.
                 adauga(norme, 3000000000000000 + capitol, "cmnAdaugareNorma_Click", mesaje)
                 Dim norma As Long = CLng(_db.Valoare("SELECT MAX(n.codNormaCompusa) FROM NormaCompusa n JOIN Articole a ON a.codArticol=n.codArticol WHERE a.codCapitol=" & capitol))
