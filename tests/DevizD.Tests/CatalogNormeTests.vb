@@ -64,7 +64,6 @@ Public Class CatalogNormeTests
                     norme.Show()
                     asteapta(500)
                 End Sub))
-            Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
             adauga(norme, 1000000000000001, "cmnAdd_Click", mesaje)
             Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
             adauga(norme, 2000000000000000 + indicator, "cmnAdd_Click", mesaje)
@@ -103,7 +102,8 @@ Public Class CatalogNormeTests
                 Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol)))
                 Assert.Equal(2, grila.Rows.Count)
 
-                ' A material with its price at the database's reference index, as addMaterialTehnologicNou stores it.
+                ' The reference price index that the main window's "Data referinta" stores (a new database
+                ' has none set), and a material priced at it as addMaterialTehnologicNou stores it.
                 _db.Executa("UPDATE Versiune SET PrefixPretRef = (SELECT MAX(IndexPretReferinta) FROM IndexReferinta)")
                 _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, codEx) VALUES (9701, 'Ciment', 'kg', 'MT01')")
                 _db.Executa("INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Pret, Moneda) SELECT 9701, PrefixPretRef, 0.5, 'lei' FROM Versiune")
@@ -154,7 +154,7 @@ Public Class CatalogNormeTests
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         Dim grilaReteta As DataGridView = CType(membru(reteta, "dgvReteta"), DataGridView)
-                                Dim rand As DataGridViewRow = grilaReteta.Rows.Cast(Of DataGridViewRow)().First(Function(r) CType(r.DataBoundItem, DataRowView)("CodResursa").ToString = "9701")
+                        Dim rand As DataGridViewRow = grilaReteta.Rows.Cast(Of DataGridViewRow)().First(Function(r) CType(r.DataBoundItem, DataRowView)("CodResursa").ToString = "9701")
                         For Each col As DataGridViewColumn In grilaReteta.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.DataPropertyName.StartsWith("Cantitate") AndAlso c.Visible).ToList()
                             grilaReteta.CurrentCell = rand.Cells(col.Index)
                             grilaReteta.BeginEdit(True)
