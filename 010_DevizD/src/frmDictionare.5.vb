@@ -120,7 +120,7 @@ Partial Public Class frmDictionare
                         ' exist in _dtDateResBifate, or FindBycodNod returns Nothing.
                         If _dtDateResBifate.FindBycodNod(rowDateBifate.codParinte).Checked = False Then
                             cmd.CommandText = "SELECT codEx, Denumire, " & enum_TipResursaSelectat.ListaResurse & " AS Tip " & vbCrLf & _
-                                                "FROM ListaResursa WHERE codListaResurse = @codListaResurse AND codEx IS NOT NULL AND codEx <> ''"
+                                                "FROM ListaResurse WHERE codListaResurse = @codListaResurse AND codEx IS NOT NULL AND codEx <> ''"
                             cmd.Parameters.AddWithValue("@codListaResurse", frmResurse.codListaResurseMaterialReal(rowDateBifate.codNod))
                             selectAdapter.Fill(dtOrdoneazaTermeniResurse)
                         End If

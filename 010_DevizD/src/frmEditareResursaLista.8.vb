@@ -54,8 +54,8 @@ Partial Public Class frmEditareResursaLista
                     Return
                 End If
             Case enum_tabDeschisListaResurse.ManoperaResursa
-                UM = utilDB.executeScalar("SELECT UM FROM ManoperaResursa WHERE codManopera=" & _codSursa, conn).ToString()
-                denReprezentativ = utilDB.executeScalar("SELECT Denumire FROM ManoperaResursa WHERE codManopera=" & _codSursa, conn).ToString()
+                UM = utilDB.executeScalar("SELECT UM FROM Manopera WHERE codManopera=" & _codSursa, conn).ToString()
+                denReprezentativ = utilDB.executeScalar("SELECT Denumire FROM Manopera WHERE codManopera=" & _codSursa, conn).ToString()
                 'verific ca nu se repeta oferta
                 Dim avemOfertainLink As Boolean = (utilDB.executeScalar("SELECT COUNT(*) FROM Link_Manopera_ManoperaOferta " & _
                                                                         "WHERE codManopera=" & _codSursa & " AND codManoperaOferta=" & rowPretOferta.codManoperaOferta) > 0)
