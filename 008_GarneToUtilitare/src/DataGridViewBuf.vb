@@ -35,6 +35,27 @@ Public Class DataGridViewBuf
         End Set
     End Property
 
+    ''' <summary>
+    ''' Mono keeps DataGridView.FirstDisplayedCell only as it is set and never works it out: where
+    ''' it holds no cell of this grid, the first shown cell of the first shown row, as Windows gives
+    ''' it for a grid not yet scrolled.
+    ''' </summary>
+    Public Shadows Property FirstDisplayedCell() As DataGridViewCell
+        Get
+            If MyBase.FirstDisplayedCell IsNot Nothing AndAlso MyBase.FirstDisplayedCell.DataGridView Is Me Then Return MyBase.FirstDisplayedCell
+            For Each rand As DataGridViewRow In Rows
+                If Not rand.Visible Then Continue For
+                For Each coloana As DataGridViewColumn In Columns.Cast(Of DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex)
+                    If coloana.Visible Then Return rand.Cells(coloana.Index)
+                Next
+            Next
+            Return Nothing
+        End Get
+        Set(ByVal value As DataGridViewCell)
+            MyBase.FirstDisplayedCell = value
+        End Set
+    End Property
+
 #End Region 'Public Properties
 
 #Region "Constructori"

@@ -305,6 +305,8 @@ Partial Public Class frmAddArtNew
     End Sub
 
     Private Sub Componenta_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles cmbCriteriuCautare.Enter, dtgvRezultatAdaugare.Enter, cmbFiltruResurse.Enter, cmbTipCautare.Enter, dtgvRezultatCautare.Enter, txtCautaInGrid.Enter
+        ' Mono enters the control again as componentaSelectata selects it: that one is already tracked.
+        If sender Is _componentaSelectata Then Return
         _flashWindowComponentaSelectata = True
         componentaSelectata = CType(sender, Control)
     End Sub

@@ -160,7 +160,7 @@ Partial Public Class frmAddArtNew
 
     Private _CelulaCurentaDupaApasareEnter As DataGridViewCell
 
-    Private _FillCorpDevizDacaENevoie As Boolean
+    Private _FillCorpDevizDacaENevoie As Boolean = True
 
 
     ''' <summary>
@@ -172,7 +172,7 @@ Partial Public Class frmAddArtNew
     Private _listaPozitiiAdaugate As List(Of Long)
 
 
-    Private _resetListaPozitiiAdaugate As Boolean
+    Private _resetListaPozitiiAdaugate As Boolean = True
 
 
     Private _codGrupResursaAdaugat As Long
