@@ -1,3 +1,4 @@
+Imports System.Data.SqlClient
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports DevizD
@@ -33,15 +34,18 @@ Public Class EditorDevizTests
         Loop
     End Sub
 
-    <Fact>
-    Public Sub Devizul_FacutInArbore_SeDeschideInEditorCuRecapitulatiaSiTotalul()
+    ''' <summary>
+    ''' Behind the licence as the log-in leaves it, the tree makes a project, an object and an
+    ''' estimate (the tree's own add commands) and the estimate opens in frmDeviz as openFolder
+    ''' opens it; the job runs, then the windows close and the settings are put back.
+    ''' </summary>
+    Private Sub cuDevizDeschis(ByVal mesaje As List(Of String), ByVal job As Action(Of frmDeviz, Long, Long))
         Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
                                     New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
         Dim vechi As New List(Of Object)
         For Each s As String() In setari
             vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
         Next
-        Dim mesaje As New List(Of String)
         Dim principala As frmWinDoc = Nothing
         Dim arb As frmInvestitii_2011 = Nothing
         Try
@@ -85,41 +89,146 @@ Public Class EditorDevizTests
                     editor.Show()
                     asteapta(2000)
                 End Sub))
-            ' The editor's timer has read the (empty) body and built the totals: the offered row's
-            ' total needs the recapitulation, which the estimate mode fills as it loads.
-            Dim corp As DataTable = CType(membru(editor, "_dtCorpDeviz"), DataTable)
-            Dim sumare As dsDeviz.TotaluriDecontDataTable = CType(membru(editor, "_dtSumare"), dsDeviz.TotaluriDecontDataTable)
-            Assert.True(corp IsNot Nothing AndAlso sumare IsNot Nothing, String.Join(" | ", mesaje))
-            Dim ofertat As dsDeviz.TotaluriDecontRow = sumare.FindByTip(frmDeviz.tipuriSumare.Ofertat.ToString)
-            Assert.NotNull(ofertat)
-            Assert.Equal(0D, ofertat.Total)
-            ' The grid's captions and tooltips come from Meniuri.xml as the editor loads: the price
-            ' column's full caption "Pret (moneda)" names the currency it calculates in.
-            Dim pret As DataGridViewColumn = CType(membru(editor, "dgvCorpDeviz"), DataGridView).Columns("dgvCD_col_Pret")
-            Assert.Contains(pret.ToolTipText, {"Pret (lei)", "Pret (euro)"})
-            ' The editor's add-article command opens its chooser for adding into the estimate, with the
-            ' article and resource kinds to pick from. The chooser's size as it stores it (Mono does not
-            ' hold a form of the stored default 1x1 to its minimum size, as Windows does).
-            clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
-            clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
-            Dim alege As frmAddArtNew = Nothing
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    CType(membru(editor, "tsbtnArticol"), ToolStripButton).PerformClick()
-                    asteapta(1500)
-                    alege = Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault()
-                End Sub))
-            Assert.NotNull(alege)
-            Assert.True(alege.Visible AndAlso CType(membru(alege, "rdbArticol"), CheckBox).Enabled AndAlso CType(membru(alege, "rdbMaterial"), CheckBox).Enabled, String.Join(" | ", mesaje))
-            If alege IsNot Nothing Then alege.Dispose()
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() editor.Dispose()))
+            job(editor, deviz, codDeviz)
         Finally
+            For Each f As Form In Application.OpenForms.OfType(Of Form).Where(Function(x) TypeOf x Is frmDeviz OrElse TypeOf x Is frmAddArtNew OrElse TypeOf x Is frmSituatiiPlata).ToList()
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose()))
+            Next
             If arb IsNot Nothing Then arb.Dispose()
             If principala IsNot Nothing Then principala.Dispose()
             For i As Integer = 0 To setari.Length - 1
                 clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
             Next
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Devizul_FacutInArbore_SeDeschideInEditorCuRecapitulatiaSiTotalul()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, deviz, codDeviz)
+                ' The editor's timer has read the (empty) body and built the totals: the offered row's
+                ' total needs the recapitulation, which the estimate mode fills as it loads.
+                Dim corp As DataTable = CType(membru(editor, "_dtCorpDeviz"), DataTable)
+                Dim sumare As dsDeviz.TotaluriDecontDataTable = CType(membru(editor, "_dtSumare"), dsDeviz.TotaluriDecontDataTable)
+                Assert.True(corp IsNot Nothing AndAlso sumare IsNot Nothing, String.Join(" | ", mesaje))
+                Dim ofertat As dsDeviz.TotaluriDecontRow = sumare.FindByTip(frmDeviz.tipuriSumare.Ofertat.ToString)
+                Assert.NotNull(ofertat)
+                Assert.Equal(0D, ofertat.Total)
+                ' The grid's captions and tooltips come from Meniuri.xml as the editor loads: the price
+                ' column's full caption "Pret (moneda)" names the currency it calculates in.
+                Dim pret As DataGridViewColumn = CType(membru(editor, "dgvCorpDeviz"), DataGridView).Columns("dgvCD_col_Pret")
+                Assert.Contains(pret.ToolTipText, {"Pret (lei)", "Pret (euro)"})
+                ' The editor's add-article command opens its chooser for adding into the estimate, with the
+                ' article and resource kinds to pick from.
+                Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+                Assert.NotNull(alege)
+                Assert.True(alege.Visible AndAlso CType(membru(alege, "rdbArticol"), CheckBox).Enabled AndAlso CType(membru(alege, "rdbMaterial"), CheckBox).Enabled, String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>The editor's add command, as the user clicks it: the chooser it opens.</summary>
+    Private Shared Function deschideAlegerea(ByVal editor As frmDeviz, ByVal mesaje As List(Of String)) As frmAddArtNew
+        ' The chooser's size as it stores it (Mono does not hold a form of the stored default 1x1 to
+        ' its minimum size, as Windows does).
+        clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
+        clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
+        Dim alege As frmAddArtNew = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                CType(membru(editor, "tsbtnArticol"), ToolStripButton).PerformClick()
+                asteapta(1500)
+                alege = Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault()
+            End Sub))
+        Return alege
+    End Function
+
+    ''' <summary>
+    ''' One material and its price in the catalogue. The template ships no resources and adding them
+    ''' to the catalogue is another job: parameterized INSERTs into the catalogue tables the upgrade
+    ''' made, the price at the reference index the upgrade made (IndexReferinta 0), which the
+    ''' settings row (Versiune.PrefixPretRef, NULL in a new database) names as the current one.
+    ''' </summary>
+    Private Sub adaugaMaterialInCatalog(ByVal cod As Long, ByVal simbol As String, ByVal denumire As String, ByVal pret As Decimal)
+        Using c As New SqlConnection(utilDB.dataBaseConnectionString)
+            c.Open()
+            Dim cmd As New SqlCommand("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM, Greutate) VALUES (@cod, @codEx, @den, 'kg', 1);" &
+                                      "INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Moneda, Pret) VALUES (@cod, 0, 'lei', @pret);" &
+                                      "UPDATE Versiune SET PrefixPretRef = 0", c)
+            cmd.Parameters.AddWithValue("@cod", cod)
+            cmd.Parameters.AddWithValue("@codEx", simbol)
+            cmd.Parameters.AddWithValue("@den", denumire)
+            cmd.Parameters.AddWithValue("@pret", pret)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The estimate's lines as the editor holds them (position, symbol, quantity) and the offered
+    ''' total of its totals panel.
+    ''' </summary>
+    Private Shared Function liniiSiTotal(ByVal ed As frmDeviz) As String
+        Dim linii As IEnumerable(Of String) = CType(membru(ed, "_dtCorpDeviz"), DataTable).Select("Tip=0", "Poz_0").Select(Function(r) r("Poz_0").ToString & ":" & r("Simbol").ToString.Trim & ":" & r("cntDB").ToString)
+        Return String.Join(" / ", linii) & " = " & CType(membru(ed, "_dtSumare"), dsDeviz.TotaluriDecontDataTable).FindByTip(frmDeviz.tipuriSumare.Ofertat.ToString).Total.ToString("0.00")
+    End Function
+
+    <Fact>
+    Public Sub Devizul_CuOResursaCopiataSiLipita_SeSalveazaSiSeRedeschideCuAceleasiLiniiSiTotaluri()
+        adaugaMaterialInCatalog(900001, "MAT001", "Ciment test", 12.5D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, deviz, codDeviz)
+                ' The material searched for by its name in the chooser the editor's add command opens;
+                ' a double click on the found line adds it to the estimate.
+                Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
+                            r.Checked = (r.Name = "rdbMaterial")
+                        Next
+                        CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Ciment test"
+                        CType(membru(alege, "btnCauta"), Button).PerformClick()
+                        asteapta(500)
+                        Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
+                        Assert.Equal(1, cautare.Rows.Count)
+                        GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
+                        asteapta(500)
+                    End Sub))
+                Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
+                Assert.True(grid.Rows.Count = 1, String.Join(" | ", mesaje))
+                ' The quantity typed in the line's quantity cell; the line copied, pasted after the last
+                ' one and the totals panel recalculated.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
+                        grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
+                        grid.ClearSelection()
+                        grid.Rows(0).Selected = True
+                        CType(membru(editor, "tsb___Copy"), ToolStripButton).PerformClick()
+                        CType(membru(editor, "tsmiPasteUltimaPozitie"), ToolStripMenuItem).PerformClick()
+                        asteapta(500)
+                        Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouTotaluri"), ToolStripMenuItem)
+                        If Not panou.Checked Then panou.PerformClick()
+                        CType(membru(editor, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                        asteapta(500)
+                    End Sub))
+                Dim inainte As String = liniiSiTotal(editor)
+                Assert.True(inainte = "1:MAT001:3 / 2:MAT001:3 = 75.00", inainte & " | " & String.Join(" | ", mesaje))
+                ' Saved, closed and opened again as the tree opens it: the same lines and total.
+                Dim redeschis As frmDeviz = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        asteapta(500)
+                        editor.Close()
+                        asteapta(500)
+                        redeschis = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
+                        redeschis.Show()
+                        asteapta(2000)
+                    End Sub))
+                Assert.False(editor.Visible)
+                Assert.Equal(inainte, liniiSiTotal(redeschis))
+            End Sub)
     End Sub
 
 End Class
