@@ -187,6 +187,9 @@ public class frmReportViewer : Form
 				GC.Collect(GC.GetGeneration(reportDocument));
 				GC.Collect();
 			}
+			// The focus leaves the page first: Mono moves a removed page's focus through the tab
+			// strip while the strip still selects the removed index (ArgumentOutOfRange).
+			ActiveControl = TabControlRapoarte;
 			TabControlRapoarte.TabPages.RemoveAt(selectedIndex);
 		}
 	}

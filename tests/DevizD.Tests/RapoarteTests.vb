@@ -219,6 +219,14 @@ Public Class RapoarteDevizTests
                                   Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
                               End Function
                 Dim proiect As Long = comanda(9110, "tsmiAdaugareNou_Proiect_1", 100)
+                ' A user's recapitulation (frmRecapitulatii's codes start at 50000001), chosen for the project in
+                ' the structure grid as the grid's "Consulta" menu sets it:
+                ' the object and estimate made under it take it (UtilInv.addFisierDeviz).
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                grila.CancelEdit()
+                _db.Executa("INSERT INTO Recapitulatii (CodRecapitulatie, Denumire, Tip) VALUES (50000001, 'Recapitulatie standard', 0)")
+                grila.CurrentRow.Cells("dgcolcodRecapitulatie").Value = 50000001L
+                grila.CurrentRow.Cells("dgcolDenumireRecapitulatie").Value = "Recapitulatie standard"
                 Dim obiect As Long = comanda(proiect, "tsmiAdaugareNou_Obiecte_1", 101)
                 Dim deviz As Long = comanda(obiect, "tsmiAdaugareNou_Devize_1", 1001)
                 Dim dosar As Long = comanda(proiect, "tsmiAdaugareNou_DosarRaportare_1", 1606)
@@ -244,6 +252,50 @@ Public Class RapoarteDevizTests
             rapoarte.Add(CStr(r("Denumire")).Split(" "c)(0))
         Next
         Assert.True(rapoarte.Contains("C5") AndAlso rapoarte.Contains("F3"), String.Join(" | ", mesaje) & " / " & String.Join(", ", rapoarte))
+    End Sub
+
+    <Fact>
+    Public Sub C5SiF3_DinArbore_SeGenereazaSeAfiseazaSiSeExporta()
+        Dim mesaje As New List(Of String)
+        Dim deviz As Long = structuri(mesaje)(1)
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
+        ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
+        ' then the totals as the estimate's save computes them (frmDeviz.7.vb).
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            For Each a As String() In {New String() {"1", "CA01A1", "Beton turnat", "mc", "10", "300"}, New String() {"2", "CZ01A1", "Armatura", "t", "4", "4000"}}
+                Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, CLng(a(0)), "A", a(2), a(1), a(3), CDec(a(4)), True)
+                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Material, a(2), "M" & a(1), a(3), 1000, CDec(a(5)), "lei", False)
+                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, CLng(a(0)), resursa, 1, 1, "R", "")
+            Next
+            utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+
+        ' C5 and F3 of the estimate as the tree's report grid opens them, each shown in the viewer and exported.
+        Dim viewer As GarneTo.ReportTools.frmReportViewer = GarneTo.ReportTools.frmReportViewer.GetInstance()
+        Try
+            For Each raportCerut As KeyValuePair(Of Long, String) In {New KeyValuePair(Of Long, String)(5, "C5"), New KeyValuePair(Of Long, String)(33, "F3")}
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub() frmInvestitii_2011.openRaport(deviz, raportCerut.Key, enum_TipFereastraInvestitii.Oferte, raportCerut.Value, Nothing, False)))
+                Dim pagina As Object = viewer.TabControlRapoarte.SelectedTab
+                Assert.True(pagina IsNot Nothing, raportCerut.Value & ": " & String.Join(" | ", mesaje))
+                Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                Assert.IsType(Of crr5)(raport)
+                Dim fisier As String = Path.Combine(Path.GetTempPath(), raportCerut.Value & "_" & Guid.NewGuid.ToString("N") & ".pdf")
+                Try
+                    raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+                    Dim text As String = File.ReadAllText(fisier)
+                    Assert.Contains("CA01A1", text)
+                    Assert.Contains("CZ01A1", text)
+                Finally
+                    File.Delete(fisier)
+                End Try
+            Next
+        Finally
+            viewer.Close()
+        End Try
     End Sub
 
 End Class
