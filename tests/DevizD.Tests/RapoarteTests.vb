@@ -219,14 +219,6 @@ Public Class RapoarteDevizTests
                                   Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
                               End Function
                 Dim proiect As Long = comanda(9110, "tsmiAdaugareNou_Proiect_1", 100)
-                ' A user's recapitulation (frmRecapitulatii's codes start at 50000001), chosen for the project in
-                ' the structure grid as the grid's "Consulta" menu sets it:
-                ' the object and estimate made under it take it (UtilInv.addFisierDeviz).
-                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
-                grila.CancelEdit()
-                _db.Executa("INSERT INTO Recapitulatii (CodRecapitulatie, Denumire, Tip) VALUES (50000001, 'Recapitulatie standard', 0)")
-                grila.CurrentRow.Cells("dgcolcodRecapitulatie").Value = 50000001L
-                grila.CurrentRow.Cells("dgcolDenumireRecapitulatie").Value = "Recapitulatie standard"
                 Dim obiect As Long = comanda(proiect, "tsmiAdaugareNou_Obiecte_1", 101)
                 Dim deviz As Long = comanda(obiect, "tsmiAdaugareNou_Devize_1", 1001)
                 Dim dosar As Long = comanda(proiect, "tsmiAdaugareNou_DosarRaportare_1", 1606)
@@ -273,14 +265,33 @@ Public Class RapoarteDevizTests
             cmd.Transaction.Commit()
         End Using
 
-        ' C5 and F3 of the estimate as the tree's report grid opens them, each shown in the viewer and exported.
-        Dim viewer As GarneTo.ReportTools.frmReportViewer = GarneTo.ReportTools.frmReportViewer.GetInstance()
+        ' The estimate's node chosen in the tree; its C5 and F3 opened from the reports grid's menu, shown in the viewer and exported.
+        Dim viewer As GarneTo.ReportTools.frmReportViewer = Nothing
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
         Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    For Each nod As Long In {CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)))), CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)), deviz}
+                        Dim limita As Date = Now.AddSeconds(30)
+                        Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(20)
+                        Loop
+                        arbore.SelectedNode = arbore.getNod(nod)
+                        arbore.SelectedNode.Expand()
+                        Application.DoEvents()
+                    Next
+                End Sub))
+            Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
             For Each raportCerut As KeyValuePair(Of Long, String) In {New KeyValuePair(Of Long, String)(5, "C5"), New KeyValuePair(Of Long, String)(33, "F3")}
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub() frmInvestitii_2011.openRaport(deviz, raportCerut.Key, enum_TipFereastraInvestitii.Oferte, raportCerut.Value, Nothing, False)))
+                Dim rand As DataGridViewRow = rapoarte.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(CType(r.DataBoundItem, DataRowView).Row, GarneTo.DataSourceComponents.DSDateGrid.RapoarteSourceRow).codFisier = raportCerut.Key)
+                rapoarte.CurrentCell = rand.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(frm, "tsmiDeschidereRaport"), ToolStripMenuItem).PerformClick()))
+                viewer = GarneTo.ReportTools.frmReportViewer.GetInstance()
                 Dim pagina As Object = viewer.TabControlRapoarte.SelectedTab
-                Assert.True(pagina IsNot Nothing, raportCerut.Value & ": " & String.Join(" | ", mesaje))
+                Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith(raportCerut.Value), raportCerut.Value & ": " & String.Join(" | ", mesaje))
                 Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
                 Assert.IsType(Of crr5)(raport)
                 Dim fisier As String = Path.Combine(Path.GetTempPath(), raportCerut.Value & "_" & Guid.NewGuid.ToString("N") & ".pdf")
@@ -294,7 +305,8 @@ Public Class RapoarteDevizTests
                 End Try
             Next
         Finally
-            viewer.Close()
+            If viewer IsNot Nothing Then viewer.Close()
+            frm.Close()
         End Try
     End Sub
 
