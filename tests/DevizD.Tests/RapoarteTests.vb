@@ -246,4 +246,68 @@ Public Class RapoarteDevizTests
         Assert.True(rapoarte.Contains("C5") AndAlso rapoarte.Contains("F3"), String.Join(" | ", mesaje) & " / " & String.Join(", ", rapoarte))
     End Sub
 
+    <Fact>
+    Public Sub C5SiF3_DinArbore_SeGenereazaSeAfiseazaSiSeExporta()
+        Dim mesaje As New List(Of String)
+        Dim deviz As Long = structuri(mesaje)(1)
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
+        ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
+        ' then the totals as the estimate's save computes them (frmDeviz.7.vb).
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            For Each a As String() In {New String() {"1", "CA01A1", "Beton turnat", "mc", "10", "300"}, New String() {"2", "CZ01A1", "Armatura", "t", "4", "4000"}}
+                Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, CLng(a(0)), "A", a(2), a(1), a(3), CDec(a(4)), True)
+                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Material, a(2), "M" & a(1), a(3), 1000, CDec(a(5)), "lei", False)
+                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, CLng(a(0)), resursa, 1, 1, "R", "")
+            Next
+            utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+
+        ' The estimate's node chosen in the tree; its C5 and F3 opened from the reports grid's menu, shown in the viewer and exported.
+        Dim viewer As GarneTo.ReportTools.frmReportViewer = Nothing
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    For Each nod As Long In {CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)))), CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)), deviz}
+                        Dim limita As Date = Now.AddSeconds(30)
+                        Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(20)
+                        Loop
+                        arbore.SelectedNode = arbore.getNod(nod)
+                        arbore.SelectedNode.Expand()
+                        Application.DoEvents()
+                    Next
+                End Sub))
+            Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
+            For Each raportCerut As KeyValuePair(Of Long, String) In {New KeyValuePair(Of Long, String)(5, "C5"), New KeyValuePair(Of Long, String)(33, "F3")}
+                Dim rand As DataGridViewRow = rapoarte.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(CType(r.DataBoundItem, DataRowView).Row, GarneTo.DataSourceComponents.DSDateGrid.RapoarteSourceRow).codFisier = raportCerut.Key)
+                rapoarte.CurrentCell = rand.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(frm, "tsmiDeschidereRaport"), ToolStripMenuItem).PerformClick()))
+                viewer = GarneTo.ReportTools.frmReportViewer.GetInstance()
+                Dim pagina As Object = viewer.TabControlRapoarte.SelectedTab
+                Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith(raportCerut.Value), raportCerut.Value & ": " & String.Join(" | ", mesaje))
+                Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                Assert.IsType(Of crr5)(raport)
+                Dim fisier As String = Path.Combine(Path.GetTempPath(), raportCerut.Value & "_" & Guid.NewGuid.ToString("N") & ".pdf")
+                Try
+                    raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+                    Dim text As String = File.ReadAllText(fisier)
+                    Assert.Contains("CA01A1", text)
+                    Assert.Contains("CZ01A1", text)
+                Finally
+                    File.Delete(fisier)
+                End Try
+            Next
+        Finally
+            If viewer IsNot Nothing Then viewer.Close()
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
