@@ -72,7 +72,7 @@ Public Class ProiectPM
     End Sub
 
     Public Sub New(ByVal codInvestitie As Long)
-        Dim coduriStructuri As String = codInvestitie.ToString + UtilInv.getCoduriSubStructuri(codInvestitie.ToString, True, True, "(Nivel BETWEEN " & enum_NivelStructuri.Deviz & " AND " & enum_NivelStructuri.Articol & ")")
+        Dim coduriStructuri As String = codInvestitie.ToString + UtilInv.getCoduriSubStructuri(codInvestitie.ToString, True, True, "(Nivel BETWEEN " & enum_NivelStructuri.Obiect & " AND " & enum_NivelStructuri.Articol & ")")
         Dim cmm As New SqlClient.SqlCommand
         cmm.Connection = New SqlClient.SqlConnection(dataBaseConnectionString)
         Init(codInvestitie, coduriStructuri, cmm)
@@ -436,7 +436,7 @@ Public Class ProiectPM
     ''' is placed verbatim inside SQL IN clauses.
     ''' </summary>
     Public Shared Function getCoduriToateStructurile(ByVal codInvestitie As Long) As String
-        Return codInvestitie.ToString + UtilInv.getCoduriSubStructuri(codInvestitie.ToString, True, True, "(Nivel BETWEEN " & enum_NivelStructuri.Deviz & " AND " & enum_NivelStructuri.Articol & ")")
+        Return codInvestitie.ToString + UtilInv.getCoduriSubStructuri(codInvestitie.ToString, True, True, "(Nivel BETWEEN " & enum_NivelStructuri.Obiect & " AND " & enum_NivelStructuri.Articol & ")")
     End Function
 
     ''' <summary>

@@ -171,15 +171,29 @@ namespace PlexityHide.GTP
         public void Clear() { list.Clear(); }
         public IEnumerator GetEnumerator() => list.GetEnumerator();
 
+        private IBindingList watched;
+        private string member;
+        private void OnListChanged(object sender, ListChangedEventArgs e)
+        {
+            if (e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.ItemDeleted || e.ListChangedType == ListChangedType.Reset)
+                Bind(NodeDataConnect.DataSource, member);
+        }
+
         /// <summary>Builds one node for each item of the list, as the grid does when a data source is set.</summary>
         internal void Bind(object dataSource, string dataMember)
         {
             list.Clear();
+            if (watched != null) watched.ListChanged -= OnListChanged;
+            watched = null;
             NodeDataConnect.DataSource = dataSource;
             NodeDataConnect.CurrencyManager = null;
             if (dataSource == null) return;
             var cm = (CurrencyManager)new BindingContext()[dataSource, dataMember ?? ""];
             NodeDataConnect.CurrencyManager = cm;
+            member = dataMember;
+            // The nodes follow the list: rows added to or removed from it (a fill after the source is set) rebuild them.
+            watched = cm.List as IBindingList;
+            if (watched != null) watched.ListChanged += OnListChanged;
             var props = cm.GetItemProperties();
             for (int i = 0; i < cm.List.Count; i++)
             {
@@ -265,6 +279,8 @@ namespace PlexityHide.GTP
             for (int i = 0; i < cols.Count; i++)
             {
                 var pd = props?.Find(cols[i].DataSourceColumn ?? "", true);
+                // A bound column takes its type from the list's column, as the grid reads it when bound.
+                if (pd != null && cols[i].DataSourceColumnType == null) cols[i].DataSourceColumnType = pd.PropertyType;
                 GetCell(i).Content.Value = pd == null ? "" : (pd.GetValue(ListItemWhenDataBound) ?? "");
                 if (GetCell(i).Layout == null) GetCell(i).Layout = Gantt.Grid.CellLayouts.GetFromName(cols[i].LayoutName);
             }

@@ -1,0 +1,266 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.DataSourceComponents
+Imports GarneTo.DevizGeneral
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+
+''' <summary>
+''' The general estimate and the investment's schedule as the investments tree opens them, behind
+''' the licence, on the database the program's upgrade builds: the dialogs the commands show are
+''' answered as the user would answer them.
+''' </summary>
+Public Class DevizGeneralProgramTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    Private Shared Sub asteapta(ByVal ms As Integer)
+        Dim limita As Date = Now.AddMilliseconds(ms)
+        Do While Now < limita
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Private Function cod(ByVal sql As String) As Long
+        Return CLng(_db.Valoare(sql))
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while a timer answers each modal dialog: a dialog of a type in raspunsuri is
+    ''' filled by its answer; any other (a message) is confirmed and its text kept.
+    ''' </summary>
+    Private Shared Function cuDialoguri(ByVal actiune As Action, ByVal raspunsuri As Dictionary(Of Type, Action(Of Form))) As List(Of String)
+        Dim mesaje As New List(Of String)
+        Dim timer As New Timer With {.Interval = 250}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If Not f.Visible OrElse Not f.Modal Then Continue For
+                                       If raspunsuri.ContainsKey(f.GetType) Then
+                                           raspunsuri(f.GetType)(f)
+                                           Continue For
+                                       End If
+                                       Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                       For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
+                                           mesaje.Add(detalii.Text)
+                                       Next
+                                       f.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            actiune()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return mesaje
+    End Function
+
+    ''' <summary>The user logged in (the account the upgrade creates), the main window made.</summary>
+    Private Sub inProgram(ByVal corp As Action(Of List(Of String)))
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
+                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim vechi As New List(Of Object)
+        For Each s As String() In setari
+            vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
+        Next
+        Dim principala As frmWinDoc = Nothing
+        Try
+            clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
+            clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
+            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+            Assert.True(frmLoginApp.TryLogin())
+            SetariFormatare.IncarcaSetariFormatareDinRegistri()
+            SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
+            SetariFormatare.SalveazaSetariFormatareInRegistri()
+            Dim mesaje As New List(Of String)
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+            corp(mesaje)
+        Finally
+            If principala IsNot Nothing Then principala.Dispose()
+            For i As Integer = 0 To setari.Length - 1
+                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>Clicks a command of the tree's context menu on a node, answering its dialogs.</summary>
+    Private Shared Sub comanda(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal item As String, ByVal mesaje As List(Of String),
+                               Optional ByVal raspunsuri As Dictionary(Of Type, Action(Of Form)) = Nothing)
+        Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+        mesaje.AddRange(cuDialoguri(Sub()
+                                        arbore.SelectedNode = arbore.getNod(nod)
+                                        asteapta(200)
+                                        CType(membru(frm, item), ToolStripMenuItem).PerformClick()
+                                        asteapta(300)
+                                    End Sub, If(raspunsuri, New Dictionary(Of Type, Action(Of Form)))))
+    End Sub
+
+    ''' <summary>A project, its object and the object's estimate made in the investments tree.</summary>
+    Private Function proiectCuDeviz(ByVal frm As frmInvestitii_2011, ByVal mesaje As List(Of String), ByRef deviz As Long) As Long
+        Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+        comanda(frm, radacina, "tsmiAdaugareNou_Proiect_1", mesaje)
+        Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+        If grila.IsCurrentCellInEditMode Then grila.EndEdit()
+        Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+        comanda(frm, proiect, "tsmiAdaugareNou_Obiecte_1", mesaje)
+        Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+        comanda(frm, obiect, "tsmiAdaugareNou_Devize_1", mesaje)
+        deviz = cod("SELECT codStructura FROM Structura WHERE codParinte=" & obiect & " AND Nivel=" & enum_NivelStructuri.Deviz)
+        Return proiect
+    End Function
+
+    <Fact>
+    Public Sub DevizGeneral_DinSablonCuDouaCapitole_CuDevizAtasat_CalculeazaCampulFormula()
+        inProgram(
+            Sub(mesaje)
+                ' The templates' tree: a template in the user's collection, made with its first chapter.
+                Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                          sabloane.Show()
+                                                                          asteapta(500)
+                                                                      End Sub))
+                Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
+                comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
+                Dim codSablon As Long = cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE codStructura=" &
+                                            "(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=1006)")
+
+                ' The template's window as openFolder makes it: a chapter under the first, a field computed from Valoare.
+                Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                          fereastraSablon.Show()
+                                                                          asteapta(800)
+                                                                      End Sub))
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
+                                                asteapta(300)
+                                                CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
+                                                asteapta(300)
+                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                {GetType(frmInformatii), Sub(f)
+                                                                             CType(membru(f, "txtDenumire"), TextBox).Text = "Fundatii"
+                                                                             CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                         End Sub},
+                                                {GetType(frmAddModifCampuriDG), Sub(f)
+                                                                                    CType(membru(f, "txtDenumire"), TextBox).Text = "Dublu"
+                                                                                    CType(membru(f, "txtSimbol"), TextBox).Text = "D"
+                                                                                    CType(membru(f, "rbtnNeeditabil"), RadioButton).Checked = True
+                                                                                    CType(membru(f, "txtFormula"), TextBox).Text = "[Val]*2"
+                                                                                    CType(membru(f, "btnOk"), Button).PerformClick()
+                                                                                End Sub}}))
+                fereastraSablon.Close()
+                Assert.True(2 = CInt(_db.Valoare("SELECT COUNT(*) FROM StructuraSablonDevizGeneral WHERE Denumire <> 'Cap invizibil' AND codSablonDevizGeneral=" & codSablon)), String.Join(" | ", mesaje))
+
+                ' An estimate of 1000 in a project of the investments tree; the project's general estimate made
+                ' from the template (as the tree's Adaugare deviz general does once its dialog picks it).
+                Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                Dim deviz As Long
+                Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz)
+                _db.Executa("UPDATE Structura SET Valoare = 1000 WHERE codStructura = " & deviz)
+                Dim codDG As Long = UtilDG.ataseazaSablonLaInvestitie(proiect, codSablon, "DG Scoala")
+
+                ' The general estimate as openFolder opens it; the estimate attached to the sub-chapter.
+                Dim dg As frmEditareDevizGeneral = frmEditareDevizGeneral.getInstance(codDG, False)
+                Dim grila As DataGridView = CType(membru(dg, "dgvProprietati"), DataGridView)
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                dg.Show()
+                                                dg.fillTree()
+                                                asteapta(1000)
+                                                Dim capitol As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Last
+                                                grila.CurrentCell = capitol.Cells("Denumire")
+                                                CType(membru(dg, "tsmiAtaseazaDevize"), ToolStripMenuItem).PerformClick()
+                                                asteapta(500)
+                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                {GetType(frmSelectieDevEchip), Sub(f)
+                                                                                   Dim nod As TreeNode = CType(membru(f, "trvSelectie"), Investitii_DataSourceTreeview).getNod(deviz)
+                                                                                   If nod Is Nothing Then Return
+                                                                                   nod.Checked = True
+                                                                                   CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                               End Sub}}))
+                Dim valori As DataTable = CType(membru(dg, "dtproprietati"), DataTable)
+                Dim fundatii As DataRow = valori.Select("Denumire LIKE '%Fundatii'").Single
+                Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_DevizGeneralStructura_Structura WHERE codStructura=" & codDG & " AND codStructura_Deviz=" & deviz)))
+                ' The chapter sums its estimate and computes its formula field from it.
+                Assert.True(2000D = CDec(fundatii("Dublu_Calculat")), String.Join(" | ", mesaje))
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                dg.Close()
+                                            End Sub, New Dictionary(Of Type, Action(Of Form))))
+                Assert.DoesNotContain(mesaje, Function(m) m.StartsWith("Salvati"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ProgramulInvestitiei_DinArbore_DouaActivitatiLegate()
+        inProgram(
+            Sub(mesaje)
+                ' The main window closes at the licence verdict; the windows it would hold get a plain MDI host.
+                Dim gazda As New Form With {.IsMdiContainer = True}
+                Try
+                    gazda.Show()
+                    Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                    investitii.MdiParent = gazda
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                    Dim deviz As Long
+                    Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz)
+                    Dim codDeviz As Long = cod("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz)
+                    ' Two articles in the object's estimate, as its editor saves them.
+                    For Each a As Integer In New Integer() {1, 2}
+                        _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, UM, Tip, ProcentMaterialMarunt) VALUES (" & codDeviz & ", " & 500 + a & ", " & a & ", 1, 'CA01A" & a & "', 'Beton " & a & "', 'mc', 'A', 0)")
+                        _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (" & codDeviz & ", " & 500 + a & ", " & a & ", " & a & ", 10)")
+                    Next
+
+                    ' The schedule as the tree's command opens it on the project: the first time, after the merge dialog.
+                    Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
+                    arbore.SelectedNode = arbore.getNod(proiect)
+                    mesaje.AddRange(cuDialoguri(Sub()
+                                                    investitii.DeschidereGantt()
+                                                    asteapta(1500)
+                                                End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                    {GetType(frmComasare), Sub(f)
+                                                                               Dim ok As Button = CType(membru(f, "btnOK"), Button)
+                                                                               If ok.Enabled Then ok.PerformClick()
+                                                                           End Sub}}))
+                    Dim pm As frmPM = Application.OpenForms.OfType(Of frmPM).Single
+                    Dim gantt As PlexityHide.GTP.Gantt = CType(membru(pm, "gantt1"), PlexityHide.GTP.Gantt)
+                    Dim activitati As List(Of String) = gantt.Grid.GridStructure.VisibleNodes.Select(Function(n) CStr(CType(n.ListItemWhenDataBound, DataRowView)("Tip"))).ToList
+                    ' The investment, its object, the estimate and its two articles.
+                    Assert.Equal(New String() {"Inv", "Ob", "Dev", "A", "A"}, activitati)
+
+                    ' The two articles selected in the grid and linked, finish to start.
+                    For Each n As PlexityHide.GTP.GridNode In gantt.Grid.GridStructure.VisibleNodes.Skip(3)
+                        gantt.Grid.GridStructure.SelectedCells.Add(n.GetCell(0))
+                    Next
+                    mesaje.AddRange(cuDialoguri(Sub()
+                                                    CType(membru(pm, "tsbtnLink"), ToolStripButton).PerformClick()
+                                                    asteapta(300)
+                                                End Sub, New Dictionary(Of Type, Action(Of Form))))
+                    Dim legatura As DataRow = CType(membru(pm, "DsGantt1"), DataSet).Tables("Link").Rows.Cast(Of DataRow).Single
+                    Assert.Equal("FS", CStr(legatura("tipPrecedenta")))
+                    ' Written to the working copy of the investment the window edits.
+                    Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM PrecedentaGrupResursa WHERE codGrupResursaPredecesor = 501 AND codGrupResursaSuccesor = 502")), String.Join(" | ", mesaje))
+                    Assert.True(CBool(membru(pm, "SalvareEnabled")))
+                Finally
+                    gazda.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
+End Class
