@@ -275,6 +275,11 @@ namespace SqlServerStandIn
                             (sl.Value.Equals("true", StringComparison.OrdinalIgnoreCase) || sl.Value.Equals("false", StringComparison.OrdinalIgnoreCase)))
                             return "(" + Emit(bc.FirstExpression) + " IN (" + Lit(sl.Value) + ", " + Lit(sl.Value.ToLowerInvariant()) + ", " +
                                    (sl.Value.Equals("true", StringComparison.OrdinalIgnoreCase) ? "1" : "0") + "))";
+                        // a column compared with a string: a datetime column takes the string as a date
+                        if (bc.FirstExpression is ColumnReferenceExpression && bc.SecondExpression is StringLiteral dl)
+                            return Emit(bc.FirstExpression) + " " + op + " tsql_asdate(" + Emit(bc.FirstExpression) + ", " + Lit(dl.Value) + ")";
+                        if (bc.SecondExpression is ColumnReferenceExpression && bc.FirstExpression is StringLiteral dr)
+                            return "tsql_asdate(" + Emit(bc.SecondExpression) + ", " + Lit(dr.Value) + ") " + op + " " + Emit(bc.SecondExpression);
                         return Emit(bc.FirstExpression) + " " + op + " " + Emit(bc.SecondExpression);
                     }
                 case SelectStarExpression ss:

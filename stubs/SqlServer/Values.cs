@@ -304,6 +304,12 @@ namespace SqlServerStandIn
                 if (a is long la && b is long lb) return la - lb;
                 return NumResult(Num(a).Value - Num(b).Value, a, b);
             }, true);
+            // a string compared with a kept datetime: SQL Server converts the string to datetime
+            c.CreateFunction("tsql_asdate", (object kept, string lit) =>
+            {
+                if (!(kept is string k) || !DateTime.TryParseExact(k, DateFormat, Inv, DateTimeStyles.None, out _)) return lit;
+                try { return ParseDate(lit, -1).Value.ToString(DateFormat, Inv); } catch (SqlError) { return lit; }
+            }, true);
             c.CreateFunction("tsql_now", () => DateTime.Now.ToString(DateFormat, Inv), false);
             c.CreateFunction("tsql_newid", () => Guid.NewGuid().ToString("D").ToUpperInvariant(), false);
             c.CreateFunction("tsql_convert", (string type, object v, object style) =>

@@ -57,6 +57,18 @@ namespace SqlServer.Tests
         }
 
         [Fact]
+        public void DatetimeColumnComparedWithStringTakesItAsDate()
+        {
+            utilDB.executeNonQuery("CREATE TABLE PretUtilajOferta (codPret bigint, Data datetime, Moneda varchar(10)) " +
+                                   "INSERT INTO PretUtilajOferta VALUES (1, '2024-01-01', '2024-01-01') INSERT INTO PretUtilajOferta VALUES (2, '2024-03-05 10:30', 'LEI')");
+            Assert.Equal(1L, Convert.ToInt64(utilDB.executeScalar("SELECT codPret FROM PretUtilajOferta WHERE Data = '2024-01-01'")));
+            Assert.Equal(2L, Convert.ToInt64(utilDB.executeScalar("SELECT codPret FROM PretUtilajOferta WHERE '20240102' <= Data")));
+            Assert.Equal(2, Fill("SELECT codPret FROM PretUtilajOferta WHERE Data >= '01/01/2024'").Rows.Count);
+            // a text column keeps comparing as text
+            Assert.Equal(1L, Convert.ToInt64(utilDB.executeScalar("SELECT codPret FROM PretUtilajOferta WHERE Moneda = '2024-01-01'")));
+        }
+
+        [Fact]
         public void EmptyResultsAndUnionsAreTypedAsSqlServerTypesThem()
         {
             utilDB.executeNonQuery("CREATE TABLE CAEN (codCAEN int, Denumire varchar(255)) CREATE TABLE Norme (codNorma bigint, codColectie bigint, Denumire varchar(255))");
