@@ -248,7 +248,7 @@ Partial Public Class frmAtasareEchipamente
             drEchipAtasat.codEchipament, "", "Oferte echipament", "Alegeti un pret")
         If findAddEchipamente.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim SqlGetPreturi As String = "SELECT Parteneri.codPartener, Denumire , Pret, Moneda, Data" & vbCrLf & _
-                                          "FROM PretEchipament INNER JOIN Parteneri ON PretEchipament.codPartener = Parteneri.codPartener " & vbCrLf & _
+                                          "FROM PretEchipament INNER JOIN Parteneri ON (SELECT codPartener FROM Echipamente WHERE Echipamente.codEchipament = PretEchipament.codEchipament) = Parteneri.codPartener " & vbCrLf & _
                                           "WHERE codPretEchipament = " & findAddEchipamente.CodPretResursa
 
             Dim dtPret As New DataTable

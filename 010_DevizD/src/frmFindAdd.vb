@@ -1392,7 +1392,7 @@ Public Class frmFindAdd
             panFind.Visible = False
             panBut.Visible = False
             Dim strSqlEch As String = "SELECT codPretEchipament, Denumire , Pret, Moneda, Data" & vbCrLf & _
-                "FROM PretEchipament INNER JOIN Parteneri ON PretEchipament.codPartener = Parteneri.codPartener " & vbCrLf & _
+                "FROM PretEchipament INNER JOIN Parteneri ON (SELECT codPartener FROM Echipamente WHERE Echipamente.codEchipament = PretEchipament.codEchipament) = Parteneri.codPartener " & vbCrLf & _
                 "WHERE codEchipament = " & _codResursa
             Me._tabFind = New DataTable
             Dim adapterOferta As New System.Data.SqlClient.SqlDataAdapter(strSqlEch, utilDB.dataBaseConnectionString)
