@@ -282,7 +282,12 @@ namespace SqlServerStandIn
             if (m.Contains("no such table")) return new SqlError(208, "Invalid object name '" + detail + "'.");
             var nc = System.Text.RegularExpressions.Regex.Match(m, "has no column named (\\S+)");
             if (nc.Success) return new SqlError(207, "Invalid column name '" + nc.Groups[1].Value.TrimEnd('\'', '.') + "'.");
-            if (m.Contains("no such column")) return new SqlError(207, "Invalid column name '" + detail.Substring(detail.LastIndexOf('.') + 1) + "'.");
+            if (m.Contains("no such column"))
+            {
+                // SQLite names a double-quoted name it did not find with a hint: SQL Server names it bare
+                string col = detail.Split(new[] { " - " }, 2, StringSplitOptions.None)[0];
+                return new SqlError(207, "Invalid column name '" + col.Substring(col.LastIndexOf('.') + 1).Trim('"') + "'.");
+            }
             if (m.Contains("UNIQUE constraint failed")) return new SqlError(2627, "Violation of PRIMARY KEY or UNIQUE KEY constraint. Cannot insert duplicate key (" + detail + ").", 14);
             if (m.Contains("NOT NULL constraint failed")) return new SqlError(515, "Cannot insert the value NULL into column '" + detail + "'; column does not allow nulls. INSERT fails.");
             if (m.Contains("already exists"))

@@ -239,6 +239,8 @@ namespace SqlServer.Tests
             Assert.Equal(109, Assert.Throws<SqlException>(() => utilDB.executeNonQuery("INSERT INTO Utilizatori (cod, nume) VALUES (1)")).Number);
             Assert.Equal(207, Assert.Throws<SqlException>(() => utilDB.executeNonQuery("INSERT INTO Utilizatori (cod, codParinte) VALUES (1, 0)")).Number);
             Assert.Equal(209, Assert.Throws<SqlException>(() => utilDB.executeScalar("SELECT cod FROM Utilizatori a JOIN Utilizatori b ON 1 = 1")).Number);
+            // clsExportPreturiActualeIntern's "Validat_DC = True": True is a name in T-SQL, not a literal
+            Assert.Equal("Invalid column name 'True'.", Assert.Throws<SqlException>(() => utilDB.executeScalar("SELECT cod FROM Utilizatori WHERE nume = True")).Errors[0].Message);
         }
     }
 }
