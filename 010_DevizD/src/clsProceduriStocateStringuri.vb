@@ -1659,7 +1659,8 @@ Partial Public Class clsProceduriStocateStringuri
 "    INSERT INTO UtilajOferta(codUtilajOferta, codEx, Denumire, codPartener, UM, Tip, ConsumCarburant, pretAlteCheltMoneda, pretAlteChelt, pretManoperaMoneda, pretManopera)" & vbCrLf &
 "	VALUES (@codUtilajOferta, @codEx, @Denumire, @codPartener, @UM, @Tip, @ConsumCarburant, @pretAlteCheltMoneda, @pretAlteChelt, @pretManoperaMoneda, @pretManopera)" & vbCrLf &
 "" & vbCrLf &
-"	EXEC dbo.AddPretUtilajOferta" & vbCrLf &
+"	DECLARE @pretNou TABLE (codPretUtilajOferta bigint)" & vbCrLf &
+"	INSERT INTO @pretNou EXEC dbo.AddPretUtilajOferta" & vbCrLf &
 "		@codUtilajOferta = @codUtilajOferta," & vbCrLf &
 "		@codPretUtilajOferta = @codPretUtilajOferta," & vbCrLf &
 "		@Pret = @Pret," & vbCrLf &

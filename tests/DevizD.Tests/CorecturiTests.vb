@@ -39,4 +39,42 @@ Public Class CorecturiTests
         Assert.Equal(9203L, CLng(tab.Rows(0)("codPretEchipament")))
     End Sub
 
+    <Fact>
+    Public Sub PreturileDeReferintaAleMaterialelor_LaImportulIndicilor()
+        ' a material priced in 1992 lei (Pret449) and its CAEN class's indices, all 100%
+        _db.Executa("INSERT INTO CAEN (codCAEN, Denumire, [90-92], [92-97], [97-2000], [00-05], [05-10], [10-15]) VALUES (9301, 'Clasa test', 100, 100, 100, 100, 100, 100)")
+        _db.Executa("INSERT INTO CPSA (codCAEN, codCPSA, Denumire) VALUES (9301, 930101, 'Grupa test')")
+        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, Pret449) VALUES (9302, 'Ciment test', 't', 250)")
+        _db.Executa("INSERT INTO Link_MaterialTehnologic_CPSA (codCAEN, codCPSA, codMaterial) VALUES (9301, 930101, 9302)")
+        _db.Executa("INSERT INTO IndiceCAEN (codCAEN, codIndice, Data, PrefixData, Valoare) VALUES (9301, 9303, '2031-05-01', 0, 100)")
+
+        ' the indices import's last steps: the reference prices of the month, materials first
+        Dim bgw As New ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True}
+        Using cnn As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
+            cnn.Open()
+            Dim cmd As SqlClient.SqlCommand = cnn.CreateCommand
+            cmd.CommandType = CommandType.StoredProcedure
+            GetType(ImportExportIndicatoare).GetMethod("adaugarePreturiReferinta", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing,
+                New Object() {60, 50, "Adaugare preturi referinta materiale...", "addPreturiReferintaMateriale", New Date(2031, 5, 20), "", "", "", "", cmd, bgw})
+        End Using
+        Assert.Equal(250.0, CDbl(_db.Valoare("SELECT Pret FROM PretMaterialTehnologic WHERE codMaterial = 9302")))
+    End Sub
+
+    <Fact>
+    Public Sub CopiaUneiOferteDeUtilaj_AreCodulUtilajului()
+        ' the user's codes start at 50000001: the copy's equipment code is 50000011, its price's 50000001
+        _db.Executa("INSERT INTO UtilajOferta (codUtilajOferta, Denumire, UM, Tip, codPartener) VALUES (50000010, 'Excavator', 'ora', 'termic', 1)")
+        _db.Executa("INSERT INTO PretUtilajOferta (codPretUtilajOferta, codUtilajOferta, Data, Moneda, Pret) VALUES (9401, 50000010, '2024-01-01', 'lei', 120)")
+
+        ' frmResurse's paste of a copied equipment offer makes its copy and selects it by the code it gets
+        Dim codNou As Long
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Dim frm As frmResurse = frmResurse.getInstance()
+                codNou = CLng(GetType(frmResurse).GetMethod("infoUtilajOferta", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {50000010, -1L}))
+                frm.Dispose()
+            End Sub)
+        Assert.True("Copie a Excavator".Equals(_db.Valoare("SELECT Denumire FROM UtilajOferta WHERE codUtilajOferta = " & codNou)), codNou & ": " & String.Join(" | ", mesaje))
+    End Sub
+
 End Class

@@ -79,7 +79,6 @@ CREATE TABLE [CAEN] (
     [CuvantCheie] varchar(255) NULL,
     [Denumire] varchar(255) NULL,
     [Manopera] float NULL,
-    [Pret449] float NULL,
     CONSTRAINT [PK_CAEN] PRIMARY KEY ([codCAEN])
 )
 GO
