@@ -275,6 +275,11 @@ namespace SqlServerStandIn
                             (sl.Value.Equals("true", StringComparison.OrdinalIgnoreCase) || sl.Value.Equals("false", StringComparison.OrdinalIgnoreCase)))
                             return "(" + Emit(bc.FirstExpression) + " IN (" + Lit(sl.Value) + ", " + Lit(sl.Value.ToLowerInvariant()) + ", " +
                                    (sl.Value.Equals("true", StringComparison.OrdinalIgnoreCase) ? "1" : "0") + "))";
+                        // a column compared with a string: a datetime column takes the string as a date
+                        if (bc.FirstExpression is ColumnReferenceExpression && bc.SecondExpression is StringLiteral dl)
+                            return Emit(bc.FirstExpression) + " " + op + " tsql_asdate(" + Emit(bc.FirstExpression) + ", " + Lit(dl.Value) + ")";
+                        if (bc.SecondExpression is ColumnReferenceExpression && bc.FirstExpression is StringLiteral dr)
+                            return "tsql_asdate(" + Emit(bc.SecondExpression) + ", " + Lit(dr.Value) + ") " + op + " " + Emit(bc.SecondExpression);
                         return Emit(bc.FirstExpression) + " " + op + " " + Emit(bc.SecondExpression);
                     }
                 case SelectStarExpression ss:
@@ -494,7 +499,8 @@ namespace SqlServerStandIn
                         return id == null ? "NULL" : id.ToString();
                     }
                 case "COL_NAME": return "(SELECT name FROM \"sys.columns\" WHERE object_id = " + Emit(f.Parameters[0]) + " AND column_id = " + Emit(f.Parameters[1]) + ")";
-                case "OBJECT_NAME": return "(SELECT name FROM \"sys.objects\" WHERE object_id = " + Emit(f.Parameters[0]) + ")";
+                // the inner query shows only name and its own id, so an unqualified parent_object_id in the argument is the outer query's
+                case "OBJECT_NAME": return "(SELECT name FROM (SELECT name, object_id AS __oid FROM \"sys.objects\") WHERE __oid = " + Emit(f.Parameters[0]) + ")";
                 case "COL_LENGTH":
                     {
                         var len = _s.Catalog.ColumnLength(Const(f.Parameters[0]), Const(f.Parameters[1]));

@@ -293,6 +293,7 @@ namespace SqlServerStandIn
                 if (a is string sa && b is string sb) return sa + sb;
                 if (a is byte[] ba && b is byte[] bb) { var r = new byte[ba.Length + bb.Length]; ba.CopyTo(r, 0); bb.CopyTo(r, ba.Length); return r; }
                 if (LooksLikeDate(a) && !(b is string)) return ParseDate(a, -1).Value.AddDays(Num(b).Value).ToString(DateFormat, Inv);
+                if (a is long la && b is long lb) return la + lb;   // exact beyond a double's 53 bits (packed keys)
                 return NumResult(Num(a).Value + Num(b).Value, a, b);
             }, true);
             c.CreateFunction("tsql_sub", (object a, object b) =>
@@ -300,7 +301,14 @@ namespace SqlServerStandIn
                 if (a == null || b == null) return null;
                 if (LooksLikeDate(a) && LooksLikeDate(b)) return (ParseDate(a, -1).Value - ParseDate(b, -1).Value).TotalDays;
                 if (LooksLikeDate(a)) return ParseDate(a, -1).Value.AddDays(-Num(b).Value).ToString(DateFormat, Inv);
+                if (a is long la && b is long lb) return la - lb;
                 return NumResult(Num(a).Value - Num(b).Value, a, b);
+            }, true);
+            // a string compared with a kept datetime: SQL Server converts the string to datetime
+            c.CreateFunction("tsql_asdate", (object kept, string lit) =>
+            {
+                if (!(kept is string k) || !DateTime.TryParseExact(k, DateFormat, Inv, DateTimeStyles.None, out _)) return lit;
+                try { return ParseDate(lit, -1).Value.ToString(DateFormat, Inv); } catch (SqlError) { return lit; }
             }, true);
             c.CreateFunction("tsql_now", () => DateTime.Now.ToString(DateFormat, Inv), false);
             c.CreateFunction("tsql_newid", () => Guid.NewGuid().ToString("D").ToUpperInvariant(), false);

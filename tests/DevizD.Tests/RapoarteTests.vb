@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
+Imports System.Windows.Forms
 Imports DevizD
 Imports GarneTo.FormatareControale
 Imports GarneTo.Utilitare
@@ -156,6 +157,156 @@ Public Class RapoarteTests
             Assert.Contains("CZ01A1", text)
         Finally
             File.Delete(fisier)
+        End Try
+    End Sub
+
+End Class
+
+''' <summary>
+''' The estimate's reports on the database the program's upgrade builds: a collection of the offers
+''' window, in which the tree makes a project, its object, the object's estimate and a report
+''' dossier under the project; the dossier opens as the tree's openFolder opens it.
+''' </summary>
+Public Class RapoarteDevizTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+    Private Shared _structuri As Long()
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As Reflection.PropertyInfo = t.GetProperty(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    ''' <summary>Project, estimate structure and the dossier's form, made once through the tree (its context menu).</summary>
+    Private Function structuri(ByVal mesaje As List(Of String)) As Long()
+        If _structuri IsNot Nothing Then Return _structuri
+        _structuri = New Long() {}
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9110, 0, 1, 1, 'Colectie proiecte', 'C1', 1, 5, '2024-03-01', 'lei')")
+        ' Logged in with the account the upgrade creates, as CaleaInvestitiiTests does.
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"}, New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim vechi As List(Of Object) = setari.Select(Function(x) clsFormatareCheckBox.regKey_DevizD_Value(x(0), x(1))).ToList
+        clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
+        clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+        Assert.True(frmLoginApp.TryLogin())
+        For i As Integer = 0 To setari.Length - 1
+            clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+        Next
+        Dim frm As frmInvestitii_2011 = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                frm.Show()
+                Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                Dim comanda = Function(nod As Long, item As String, nivel As Integer) As Long
+                                  Dim limita As Date = Now.AddSeconds(30)
+                                  Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
+                                      Application.DoEvents()
+                                      Threading.Thread.Sleep(20)
+                                  Loop
+                                  arbore.SelectedNode = arbore.getNod(nod)
+                                  Application.DoEvents()
+                                  CType(membru(frm, item), ToolStripMenuItem).PerformClick()
+                                  Application.DoEvents()
+                                  Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
+                              End Function
+                Dim proiect As Long = comanda(9110, "tsmiAdaugareNou_Proiect_1", 100)
+                Dim obiect As Long = comanda(proiect, "tsmiAdaugareNou_Obiecte_1", 101)
+                Dim deviz As Long = comanda(obiect, "tsmiAdaugareNou_Devize_1", 1001)
+                Dim dosar As Long = comanda(proiect, "tsmiAdaugareNou_DosarRaportare_1", 1606)
+                _structuri = New Long() {proiect, deviz, dosar}
+                CType(frm.GetType.GetMethod("openFolder", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, New Object() {arbore.getNod(dosar)}), Form).Hide()
+            End Sub))
+        frm.Close()
+        Return _structuri
+    End Function
+
+    Private Shared Function dosarDeschis() As frmDosarRaportare1
+        Return CType(GetType(frmDosarRaportare1).GetField("_mInstances", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), List(Of frmDosarRaportare1)).Last
+    End Function
+
+    <Fact>
+    Public Sub DosarRaportare_DeschisDinArbore_ListeazaRapoarteleDevizului()
+        Dim mesaje As New List(Of String)
+        Dim deviz As Long = structuri(mesaje)(1)
+        ' Each possible report of a structure is a node under it (file * 10^17 + structure).
+        Dim rapoarte As New List(Of String)
+        For Each r As DataRow In CType(membru(dosarDeschis(), "_dtRapoartePosibile"), DataTable).Select("codParinte=" & deviz)
+            Assert.Equal(deviz, CLng(r("codNod")) Mod 100000000000000000L)
+            rapoarte.Add(CStr(r("Denumire")).Split(" "c)(0))
+        Next
+        Assert.True(rapoarte.Contains("C5") AndAlso rapoarte.Contains("F3"), String.Join(" | ", mesaje) & " / " & String.Join(", ", rapoarte))
+    End Sub
+
+    <Fact>
+    Public Sub C5SiF3_DinArbore_SeGenereazaSeAfiseazaSiSeExporta()
+        Dim mesaje As New List(Of String)
+        Dim deviz As Long = structuri(mesaje)(1)
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
+        ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
+        ' then the totals as the estimate's save computes them (frmDeviz.7.vb).
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            For Each a As String() In {New String() {"1", "CA01A1", "Beton turnat", "mc", "10", "300"}, New String() {"2", "CZ01A1", "Armatura", "t", "4", "4000"}}
+                Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, CLng(a(0)), "A", a(2), a(1), a(3), CDec(a(4)), True)
+                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Material, a(2), "M" & a(1), a(3), 1000, CDec(a(5)), "lei", False)
+                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, CLng(a(0)), resursa, 1, 1, "R", "")
+            Next
+            utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+
+        ' The estimate's node chosen in the tree; its C5 and F3 opened from the reports grid's menu, shown in the viewer and exported.
+        Dim viewer As GarneTo.ReportTools.frmReportViewer = Nothing
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    For Each nod As Long In {CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)))), CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)), deviz}
+                        Dim limita As Date = Now.AddSeconds(30)
+                        Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(20)
+                        Loop
+                        arbore.SelectedNode = arbore.getNod(nod)
+                        arbore.SelectedNode.Expand()
+                        Application.DoEvents()
+                    Next
+                End Sub))
+            Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
+            For Each raportCerut As KeyValuePair(Of Long, String) In {New KeyValuePair(Of Long, String)(5, "C5"), New KeyValuePair(Of Long, String)(33, "F3")}
+                Dim rand As DataGridViewRow = rapoarte.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(CType(r.DataBoundItem, DataRowView).Row, GarneTo.DataSourceComponents.DSDateGrid.RapoarteSourceRow).codFisier = raportCerut.Key)
+                rapoarte.CurrentCell = rand.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(frm, "tsmiDeschidereRaport"), ToolStripMenuItem).PerformClick()))
+                viewer = GarneTo.ReportTools.frmReportViewer.GetInstance()
+                Dim pagina As Object = viewer.TabControlRapoarte.SelectedTab
+                Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith(raportCerut.Value), raportCerut.Value & ": " & String.Join(" | ", mesaje))
+                Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                Assert.IsType(Of crr5)(raport)
+                Dim fisier As String = Path.Combine(Path.GetTempPath(), raportCerut.Value & "_" & Guid.NewGuid.ToString("N") & ".pdf")
+                Try
+                    raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+                    Dim text As String = File.ReadAllText(fisier)
+                    Assert.Contains("CA01A1", text)
+                    Assert.Contains("CZ01A1", text)
+                Finally
+                    File.Delete(fisier)
+                End Try
+            Next
+        Finally
+            If viewer IsNot Nothing Then viewer.Close()
+            frm.Close()
         End Try
     End Sub
 

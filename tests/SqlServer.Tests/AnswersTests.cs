@@ -57,6 +57,18 @@ namespace SqlServer.Tests
         }
 
         [Fact]
+        public void DatetimeColumnComparedWithStringTakesItAsDate()
+        {
+            utilDB.executeNonQuery("CREATE TABLE PretUtilajOferta (codPret bigint, Data datetime, Moneda varchar(10)) " +
+                                   "INSERT INTO PretUtilajOferta VALUES (1, '2024-01-01', '2024-01-01') INSERT INTO PretUtilajOferta VALUES (2, '2024-03-05 10:30', 'LEI')");
+            Assert.Equal(1L, Convert.ToInt64(utilDB.executeScalar("SELECT codPret FROM PretUtilajOferta WHERE Data = '2024-01-01'")));
+            Assert.Equal(2L, Convert.ToInt64(utilDB.executeScalar("SELECT codPret FROM PretUtilajOferta WHERE '20240102' <= Data")));
+            Assert.Equal(2, Fill("SELECT codPret FROM PretUtilajOferta WHERE Data >= '01/01/2024'").Rows.Count);
+            // a text column keeps comparing as text
+            Assert.Equal(1L, Convert.ToInt64(utilDB.executeScalar("SELECT codPret FROM PretUtilajOferta WHERE Moneda = '2024-01-01'")));
+        }
+
+        [Fact]
         public void EmptyResultsAndUnionsAreTypedAsSqlServerTypesThem()
         {
             utilDB.executeNonQuery("CREATE TABLE CAEN (codCAEN int, Denumire varchar(255)) CREATE TABLE Norme (codNorma bigint, codColectie bigint, Denumire varchar(255))");
@@ -158,16 +170,16 @@ namespace SqlServer.Tests
                 master.Close();
                 var files = Fill("SELECT name, physical_name FROM sys.database_files ORDER BY file_id", Db(copy));
                 Assert.Equal(new[] { name, name + "_log" }, files.Rows.Cast<DataRow>().Select(r => (string)r["name"]));
-                Assert.Equal(new[] { copy + ".mdf", copy + "_Log.ldf" }, files.Rows.Cast<DataRow>().Select(r => Path.GetFileName((string)r["physical_name"])));
-                Assert.True(File.Exists(folder + "\\" + copy + "\\" + copy + "_Log.ldf"));
+                Assert.Equal(new[] { copy + ".mdf", copy + "_log.ldf" }, files.Rows.Cast<DataRow>().Select(r => Path.GetFileName((string)r["physical_name"])));
+                Assert.True(File.Exists(folder + "\\" + copy + "\\" + copy + "_log.ldf"));
                 Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM Deviz", new SqlConnection(Db(copy)))));
 
                 // detached and attached again under another name (FrmSelectDB's Cautare): the names given to the attach
                 SqlConnection.ClearAllPools();
                 Exec("sp_detach_db '" + copy + "'", new SqlConnection(Db("master")));
                 string fisier = folder + "\\" + copy + "\\" + copy;
-                Assert.True(utilDB.AtasarePropriuzisa(new SqlConnection(Server), copy, fisier + ".mdf", fisier + "_Log.ldf"));
-                Assert.Equal(fisier + "_Log.ldf", Scalar("SELECT physical_name FROM sys.database_files WHERE type_desc='LOG'", new SqlConnection(Db(copy))));
+                Assert.True(utilDB.AtasarePropriuzisa(new SqlConnection(Server), copy, fisier + ".mdf", fisier + "_log.ldf"));
+                Assert.Equal(fisier + "_log.ldf", Scalar("SELECT physical_name FROM sys.database_files WHERE type_desc='LOG'", new SqlConnection(Db(copy))));
             }
             finally
             {
@@ -227,6 +239,8 @@ namespace SqlServer.Tests
             Assert.Equal(109, Assert.Throws<SqlException>(() => utilDB.executeNonQuery("INSERT INTO Utilizatori (cod, nume) VALUES (1)")).Number);
             Assert.Equal(207, Assert.Throws<SqlException>(() => utilDB.executeNonQuery("INSERT INTO Utilizatori (cod, codParinte) VALUES (1, 0)")).Number);
             Assert.Equal(209, Assert.Throws<SqlException>(() => utilDB.executeScalar("SELECT cod FROM Utilizatori a JOIN Utilizatori b ON 1 = 1")).Number);
+            // clsExportPreturiActualeIntern's "Validat_DC = True": True is a name in T-SQL, not a literal
+            Assert.Equal("Invalid column name 'True'.", Assert.Throws<SqlException>(() => utilDB.executeScalar("SELECT cod FROM Utilizatori WHERE nume = True")).Errors[0].Message);
         }
     }
 }

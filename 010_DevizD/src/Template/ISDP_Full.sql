@@ -79,7 +79,6 @@ CREATE TABLE [CAEN] (
     [CuvantCheie] varchar(255) NULL,
     [Denumire] varchar(255) NULL,
     [Manopera] float NULL,
-    [Pret449] float NULL,
     CONSTRAINT [PK_CAEN] PRIMARY KEY ([codCAEN])
 )
 GO
@@ -2139,11 +2138,15 @@ GO
 
 -- Starting rows. The norms catalogue's own collection 1 (the upgrade renames it, frmIndicatoare adds
 -- only to it); the contracts' root collection (TipColectie 4), from which the settlements tree
--- starts; the units-of-measure category that roots the units page and the units that the
--- resource wizards offer (labour and equipment in "ora").
+-- starts; the recycle bin (TipColectie 5, code 5 as the database window's cleaning reads it, named
+-- by the upgrade), which every investments tree shows and where a deleted structure goes; the
+-- units-of-measure category that roots the units page and the units that the resource wizards
+-- offer (labour and equipment in "ora").
 INSERT INTO [ColectiiIndicatoare] ([codColectie], [Denumire], [Pozitie]) VALUES (1, 'Norme proprii', 1)
 GO
 INSERT INTO [Structura] ([codStructura], [codParinte], [Pozitie], [Denumire], [Nivel], [TipColectie], [Expanded]) VALUES (4, 0, 1, 'Contracte', 1, 4, 1)
+GO
+INSERT INTO [Structura] ([codStructura], [codParinte], [Pozitie], [Denumire], [Nivel], [TipColectie], [Expanded]) VALUES (5, 0, 100, 'Recycle Bin', 1, 5, 0)
 GO
 INSERT INTO [CategoriiUM] ([codCategorie], [Denumire], [Selected]) VALUES (1, 'Generale', 0)
 GO
@@ -2151,4 +2154,18 @@ INSERT INTO [UM] ([codUM], [codCategorie], [Denumire], [Simbol]) VALUES
     (1, 1, 'bucata', 'buc'), (2, 1, 'metru', 'm'), (3, 1, 'metru patrat', 'mp'), (4, 1, 'metru cub', 'mc'),
     (5, 1, 'kilogram', 'kg'), (6, 1, 'tona', 't'), (7, 1, 'litru', 'l'), (8, 1, 'kilometru', 'km'),
     (9, 1, 'ora', 'ora'), (10, 1, 'procent', '%')
+GO
+
+-- The report files that the upgrade describes and renames (steps 138.0004 and 217.0019, and the
+-- report positions) but never adds: the estimate's C1-C11, the object's and the general estimate's
+-- DO and DG, and the measurement lists (AM, C6-C9). Their visibility rows come from the upgrade.
+INSERT INTO [Fisier] ([codFisier], [Denumire], [Descriere], [Extensie]) VALUES
+    (1, 'C1', 'Grafic de executie', '.rpt'), (2, 'C2', 'Centralizatorul obiectelor', '.rpt'),
+    (3, 'C3', 'Centralizatorul categoriilor de lucrari', '.rpt'), (4, 'C4', 'Devizul sintetic', '.rpt'),
+    (5, 'C5', 'Devizul detaliat', '.rpt'), (6, 'C6', 'Lista de materiale', '.rpt'), (7, 'C7', 'Lista de manopera', '.rpt'),
+    (8, 'C8', 'Lista de utilaje', '.rpt'), (9, 'C9', 'Lista de transport', '.rpt'), (10, 'C10', 'Fisa Tehnica', '.rpt'),
+    (11, 'C11', 'Lista cuprinzand cantitatile de utilaje si echipamente tehnologice, inclusiv dotarile', '.rpt'),
+    (12, 'DO', 'Devizul Obiectului', '.rpt'), (13, 'DG', 'Devizul General', '.rpt'),
+    (25, 'AM', 'Antemasuratoare', '.rpt'), (26, 'C6', 'Lista de materiale', '.rpt'), (27, 'C7', 'Lista de manopera', '.rpt'),
+    (28, 'C8', 'Lista de utilaje', '.rpt'), (29, 'C9', 'Lista de transport', '.rpt')
 GO
