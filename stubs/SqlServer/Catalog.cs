@@ -182,7 +182,8 @@ namespace SqlServerStandIn
                                   "CREATE TABLE IF NOT EXISTS main.__modules (name TEXT PRIMARY KEY COLLATE NOCASE, type TEXT, parent TEXT COLLATE NOCASE, definition TEXT, disabled INTEGER DEFAULT 0, created TEXT); " +
                                   "CREATE TABLE IF NOT EXISTS main.__files (file_id INTEGER, name TEXT, physical_name TEXT, type INTEGER); " +
                                   "CREATE TABLE IF NOT EXISTS main.__pknames (tbl TEXT PRIMARY KEY COLLATE NOCASE, name TEXT); " +
-                                  "CREATE TABLE IF NOT EXISTS main.__constraints (tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, type TEXT, col TEXT COLLATE NOCASE, PRIMARY KEY (tbl, name));";
+                                  "CREATE TABLE IF NOT EXISTS main.__constraints (tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, type TEXT, col TEXT COLLATE NOCASE, PRIMARY KEY (tbl, name)); " +
+                                  "CREATE TABLE IF NOT EXISTS main.__foreignkeys (tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, ord INTEGER, col TEXT COLLATE NOCASE, reftbl TEXT COLLATE NOCASE, refcol TEXT COLLATE NOCASE, upd TEXT, del TEXT, PRIMARY KEY (tbl, name, ord));";
                 cmd.ExecuteNonQuery();
             }
             return c;
@@ -225,8 +226,10 @@ namespace SqlServerStandIn
                                   "UNION ALL SELECT tsql_objid(i.tbl_name), i.name, 2, 0, CASE WHEN i.sql LIKE 'CREATE UNIQUE%' THEN 1 ELSE 0 END, 'NONCLUSTERED' FROM main.sqlite_master i WHERE i.type = 'index' AND i.sql IS NOT NULL",
                 ["sysindexes"] = "SELECT object_id AS id, name, index_id AS indid FROM \"sys.indexes\"",
                 ["sys.key_constraints"] = "SELECT name, object_id, parent_object_id, 'PK' AS type FROM (" + objects + ") WHERE type = 'PK'",
-                ["sys.foreign_keys"] = "SELECT NULL AS name, NULL AS object_id, NULL AS parent_object_id, NULL AS referenced_object_id, NULL AS type, 0 AS is_disabled WHERE 0",
-                ["sys.foreign_key_columns"] = "SELECT NULL AS constraint_object_id, NULL AS parent_object_id, NULL AS parent_column_id, NULL AS referenced_object_id, NULL AS referenced_column_id WHERE 0",
+                ["sys.foreign_keys"] = "SELECT name, tsql_objid(name) AS object_id, 1 AS schema_id, tsql_objid(tbl) AS parent_object_id, tsql_objid(reftbl) AS referenced_object_id, 'F' AS type, 'FOREIGN_KEY_CONSTRAINT' AS type_desc, 0 AS is_disabled, " +
+                                       "upd AS update_referential_action_desc, del AS delete_referential_action_desc FROM main.__foreignkeys WHERE ord = 1",
+                ["sys.foreign_key_columns"] = "SELECT tsql_objid(f.name) AS constraint_object_id, f.ord AS constraint_column_id, tsql_objid(f.tbl) AS parent_object_id, c.column_id AS parent_column_id, tsql_objid(f.reftbl) AS referenced_object_id, r.column_id AS referenced_column_id " +
+                                              "FROM main.__foreignkeys f LEFT JOIN (" + columns + ") c ON c.table_name = f.tbl COLLATE NOCASE AND c.name = f.col COLLATE NOCASE LEFT JOIN (" + columns + ") r ON r.table_name = f.reftbl COLLATE NOCASE AND r.name = f.refcol COLLATE NOCASE",
                 ["sys.sql_logins"] = "SELECT * FROM \"sys.server_principals\"",
                 ["sys.default_constraints"] = "SELECT 'DF_' || table_name || '_' || name AS name, tsql_objid('DF_' || table_name || '_' || name) AS object_id, object_id AS parent_object_id, column_id AS parent_column_id, '(' || dflt || ')' AS definition FROM (" + columns + ") WHERE dflt IS NOT NULL",
                 ["sysconstraints"] = "SELECT object_id AS constid, parent_object_id AS id, parent_column_id AS colid, 0 AS spare1, 0 AS status, 0 AS actions, 0 AS error FROM \"sys.default_constraints\"",
@@ -503,9 +506,30 @@ namespace SqlServerStandIn
         public void DropConstraint(string table, string name)
         {
             using var c = _s.Conn.CreateCommand();
-            c.CommandText = "DELETE FROM main.__constraints WHERE tbl = @t" + (name != null ? " AND name = @n" : "");
+            c.CommandText = "DELETE FROM main.__constraints WHERE tbl = @t" + (name != null ? " AND name = @n" : "") + "; DELETE FROM main.__foreignkeys WHERE tbl = @t" + (name != null ? " AND name = @n" : "");
             c.Parameters.AddWithValue("@t", table); if (name != null) c.Parameters.AddWithValue("@n", name);
             c.ExecuteNonQuery();
+        }
+
+        /// <summary>
+        /// A named foreign key's column pairs and actions, which sys.foreign_keys and sys.foreign_key_columns serve
+        /// (the program reads the tables' relations from them). A column constraint names only the referenced column.
+        /// </summary>
+        private void KeepForeignKey(string table, string name, ForeignKeyConstraintDefinition fk, string col)
+        {
+            var cols = fk.Columns.Count > 0 ? fk.Columns.Select(x => x.Value).ToList() : new List<string> { col };
+            string Action(DeleteUpdateAction a) => a == DeleteUpdateAction.Cascade ? "CASCADE" : a == DeleteUpdateAction.SetNull ? "SET_NULL" : a == DeleteUpdateAction.SetDefault ? "SET_DEFAULT" : "NO_ACTION";
+            for (int i = 0; i < cols.Count; i++)
+            {
+                using var c = _s.Conn.CreateCommand();
+                c.CommandText = "INSERT OR REPLACE INTO main.__foreignkeys VALUES (@t, @n, @o, @c, @r, @rc, @u, @d)";
+                c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@n", name); c.Parameters.AddWithValue("@o", i + 1);
+                c.Parameters.AddWithValue("@c", (object)cols[i] ?? DBNull.Value);
+                c.Parameters.AddWithValue("@r", fk.ReferenceTableName.BaseIdentifier.Value);
+                c.Parameters.AddWithValue("@rc", i < fk.ReferencedTableColumns.Count ? fk.ReferencedTableColumns[i].Value : (object)DBNull.Value);
+                c.Parameters.AddWithValue("@u", Action(fk.UpdateAction)); c.Parameters.AddWithValue("@d", Action(fk.DeleteAction));
+                c.ExecuteNonQuery();
+            }
         }
 
         /// <summary>Keeps the names of the named constraints (other than the primary key) in a table definition.</summary>
@@ -516,6 +540,7 @@ namespace SqlServerStandIn
                 if (con.ConstraintIdentifier == null || con is UniqueConstraintDefinition u && u.IsPrimaryKey) return;
                 string type = con is ForeignKeyConstraintDefinition ? "F" : con is CheckConstraintDefinition ? "C" : con is DefaultConstraintDefinition ? "D" : "UQ";
                 SetConstraint(table, con.ConstraintIdentifier.Value, type, (con as DefaultConstraintDefinition)?.Column?.Value ?? col);
+                if (con is ForeignKeyConstraintDefinition fk) KeepForeignKey(table, con.ConstraintIdentifier.Value, fk, col);
             }
             if (def == null) return;
             foreach (var c in def.ColumnDefinitions)

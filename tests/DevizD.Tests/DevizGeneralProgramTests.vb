@@ -35,6 +35,11 @@ Public Class DevizGeneralProgramTests
         Loop
     End Sub
 
+    ''' <summary>A window's texts, its controls' included (a non-modal message's).</summary>
+    Private Shared Function texte(ByVal c As Control) As String
+        Return c.Text & String.Concat(c.Controls.Cast(Of Control).Select(Function(f) " " & texte(f)))
+    End Function
+
     Private Function cod(ByVal sql As String) As Long
         Return CLng(_db.Valoare(sql))
     End Function
@@ -208,7 +213,7 @@ Public Class DevizGeneralProgramTests
     End Sub
 
     <Fact>
-    Public Sub ProgramulInvestitiei_DinArbore_DouaActivitatiLegate()
+    Public Sub ProgramulInvestitiei_DinArbore_DouaActivitatiLegateSeSalveaza()
         inProgram(
             Sub(mesaje)
                 ' The main window closes at the licence verdict; the windows it would hold get a plain MDI host.
@@ -257,6 +262,12 @@ Public Class DevizGeneralProgramTests
                     ' Written to the working copy of the investment the window edits.
                     Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM PrecedentaGrupResursa WHERE codGrupResursaPredecesor = 501 AND codGrupResursaSuccesor = 502")), String.Join(" | ", mesaje))
                     Assert.True(CBool(membru(pm, "SalvareEnabled")))
+
+                    ' Saved: the working copy goes back to the investment, the link with it.
+                    CType(membru(pm, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                    Dim erori As String() = Application.OpenForms.OfType(Of MessageBoxNonModal).Select(Function(f) texte(f)).ToArray
+                    Assert.False(CBool(membru(pm, "SalvareEnabled")), String.Join(" | ", erori))
+                    Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM PrecedentaGrupResursa WHERE codDevizPredecesor = " & codDeviz & " AND codGrupResursaPredecesor = 501 AND codDevizSuccesor = " & codDeviz & " AND codGrupResursaSuccesor = 502")))
                 Finally
                     gazda.Dispose()
                 End Try
