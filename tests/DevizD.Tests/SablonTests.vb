@@ -165,10 +165,12 @@ Public Class SablonTests
         Dim codSablon As Long = CLng(_db.Valoare("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire = 'Sablon HG 28.2008'"))
         Dim codDG As Long = UtilDG.ataseazaSablonLaInvestitie(investitie, codSablon, "Deviz general")
         Assert.True(codDG > 0)
-        ' The hidden chapter and the six chapters, each with its field.
+        ' The hidden chapter and the six chapters, each with its two fields: Valoare and the Sumar that a
+        ' chapter's sum reads (frmEditareDevizGeneral.calculSumare) once an estimate hangs under it.
         Assert.Equal(7, CInt(_db.Valoare("SELECT COUNT(*) FROM DevizGeneralStructura WHERE codStructura = " & codDG)))
         Assert.Equal(6, CInt(_db.Valoare("SELECT COUNT(*) FROM DevizGeneralStructura WHERE codParinte = 0 AND Nivel = 1 AND codStructura = " & codDG)))
-        Assert.Equal(7, CInt(_db.Valoare("SELECT COUNT(*) FROM CampuriDGStructura WHERE codStructura = " & codDG)))
+        Assert.Equal(14, CInt(_db.Valoare("SELECT COUNT(*) FROM CampuriDGStructura WHERE codStructura = " & codDG)))
+        Assert.Equal(7, CInt(_db.Valoare("SELECT COUNT(*) FROM CampuriDGStructura WHERE Denumire = 'Sumar' AND codStructura = " & codDG)))
     End Sub
 
 End Class
