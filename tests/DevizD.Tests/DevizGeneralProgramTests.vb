@@ -76,7 +76,7 @@ Public Class DevizGeneralProgramTests
         Return mesaje
     End Function
 
-    ''' <summary>The user logged in (the account the upgrade creates), the main window made.</summary>
+    ''' <summary>The user logged in (the account the upgrade creates), the main window made up to its licence verdict.</summary>
     Private Sub inProgram(ByVal corp As Action(Of List(Of String)))
         Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
                                     New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
@@ -105,16 +105,15 @@ Public Class DevizGeneralProgramTests
         End Try
     End Sub
 
-    ''' <summary>Clicks a command of the tree's context menu on a node, answering its dialogs.</summary>
-    Private Shared Sub comanda(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal item As String, ByVal mesaje As List(Of String),
-                               Optional ByVal raspunsuri As Dictionary(Of Type, Action(Of Form)) = Nothing)
+    ''' <summary>Clicks a command of the tree's context menu on a node, confirming its messages.</summary>
+    Private Shared Sub comanda(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal item As String, ByVal mesaje As List(Of String))
         Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
         mesaje.AddRange(cuDialoguri(Sub()
                                         arbore.SelectedNode = arbore.getNod(nod)
                                         asteapta(200)
                                         CType(membru(frm, item), ToolStripMenuItem).PerformClick()
                                         asteapta(300)
-                                    End Sub, If(raspunsuri, New Dictionary(Of Type, Action(Of Form)))))
+                                    End Sub, New Dictionary(Of Type, Action(Of Form))))
     End Sub
 
     ''' <summary>A project, its object and the object's estimate made in the investments tree.</summary>
