@@ -35,6 +35,11 @@ Public Class DevizGeneralProgramTests
         Loop
     End Sub
 
+    ''' <summary>A window's texts, its controls' included (a non-modal message's).</summary>
+    Private Shared Function texte(ByVal c As Control) As String
+        Return c.Text & String.Concat(c.Controls.Cast(Of Control).Select(Function(f) " " & texte(f)))
+    End Function
+
     Private Function cod(ByVal sql As String) As Long
         Return CLng(_db.Valoare(sql))
     End Function
@@ -71,7 +76,7 @@ Public Class DevizGeneralProgramTests
         Return mesaje
     End Function
 
-    ''' <summary>The user logged in (the account the upgrade creates), the main window made.</summary>
+    ''' <summary>The user logged in (the account the upgrade creates), the main window made up to its licence verdict.</summary>
     Private Sub inProgram(ByVal corp As Action(Of List(Of String)))
         Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
                                     New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
@@ -100,16 +105,15 @@ Public Class DevizGeneralProgramTests
         End Try
     End Sub
 
-    ''' <summary>Clicks a command of the tree's context menu on a node, answering its dialogs.</summary>
-    Private Shared Sub comanda(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal item As String, ByVal mesaje As List(Of String),
-                               Optional ByVal raspunsuri As Dictionary(Of Type, Action(Of Form)) = Nothing)
+    ''' <summary>Clicks a command of the tree's context menu on a node, confirming its messages.</summary>
+    Private Shared Sub comanda(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal item As String, ByVal mesaje As List(Of String))
         Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
         mesaje.AddRange(cuDialoguri(Sub()
                                         arbore.SelectedNode = arbore.getNod(nod)
                                         asteapta(200)
                                         CType(membru(frm, item), ToolStripMenuItem).PerformClick()
                                         asteapta(300)
-                                    End Sub, If(raspunsuri, New Dictionary(Of Type, Action(Of Form)))))
+                                    End Sub, New Dictionary(Of Type, Action(Of Form))))
     End Sub
 
     ''' <summary>A project, its object and the object's estimate made in the investments tree.</summary>
@@ -208,7 +212,7 @@ Public Class DevizGeneralProgramTests
     End Sub
 
     <Fact>
-    Public Sub ProgramulInvestitiei_DinArbore_DouaActivitatiLegate()
+    Public Sub ProgramulInvestitiei_DinArbore_DouaActivitatiLegateSeSalveaza()
         inProgram(
             Sub(mesaje)
                 ' The main window closes at the licence verdict; the windows it would hold get a plain MDI host.
@@ -257,6 +261,12 @@ Public Class DevizGeneralProgramTests
                     ' Written to the working copy of the investment the window edits.
                     Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM PrecedentaGrupResursa WHERE codGrupResursaPredecesor = 501 AND codGrupResursaSuccesor = 502")), String.Join(" | ", mesaje))
                     Assert.True(CBool(membru(pm, "SalvareEnabled")))
+
+                    ' Saved: the working copy goes back to the investment, the link with it.
+                    CType(membru(pm, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                    Dim erori As String() = Application.OpenForms.OfType(Of MessageBoxNonModal).Select(Function(f) texte(f)).ToArray
+                    Assert.False(CBool(membru(pm, "SalvareEnabled")), String.Join(" | ", erori))
+                    Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM PrecedentaGrupResursa WHERE codDevizPredecesor = " & codDeviz & " AND codGrupResursaPredecesor = 501 AND codDevizSuccesor = " & codDeviz & " AND codGrupResursaSuccesor = 502")))
                 Finally
                     gazda.Dispose()
                 End Try
