@@ -596,7 +596,7 @@ Public Enum enum_TipFereastraInvestitii
     Deviz_General = DevizGeneral
     DevizD = 41
     Devize = AntemasuratoareOferteContracte
-    DevizeGeneraleObiectiveCorespondentaSF2011 = 43
+    DevizeGeneraleObiectiveCorespondentaSF2011 = Contracte
     DG = DevizGeneral
     Echipamente = 45
     Echipamente_Devize = 46
@@ -625,9 +625,9 @@ Public Enum enum_TipFereastraInvestitii
     Investitie_Antemasuratoare = Antemasuratoare
     Investitie_Decontari = Contracte
     Investitii = 71
-    investitii_Decont = 72
+    investitii_Decont = Contracte
     Investitii_Devize_Decont_cerere_contract = 73
-    InvestitiiContractateDV00 = 74
+    InvestitiiContractateDV00 = Contracte
     invObDev = 75
     Lista = 76
     ListeEchipamenteD = 77
@@ -686,9 +686,9 @@ Public Enum enum_TipFormatare
     dublu = 3
     sir = 4
     data = 5
-    DataPentruSql = 6
-    DB_Num = 7
-    formatDataSql = 8
+    DataPentruSql = data
+    DB_Num = [bool]
+    formatDataSql = data
 End Enum
 
 Public Enum enum_TipEditor As Long
@@ -887,12 +887,12 @@ Public Enum enum_TipResursaSelectat As Long
     Liste = ListaResurse
     ListeResurse = ListaResurse
     Man = Manopera
-    ManoperaCalificata = 44
+    ManoperaCalificata = Manopera
     ManoperaNorma = 45
     ManoperaPersonal = 46
     ManoperaProprie = 47
     ManoperaSpecifica = 48
-    ManoperaTehnologica = 49
+    ManoperaTehnologica = Manopera
     ManopereSelectat = 50
     materia_prima = 51
     MaterialCatalog = 52
@@ -902,7 +902,7 @@ Public Enum enum_TipResursaSelectat As Long
     MaterialeTehnologice = 55
     MaterialEx = 56
     MaterialOferta = OfertaMaterial
-    MaterialTehnologic = 57
+    MaterialTehnologic = Material
     NC = NormaCompusa
     NCCalculat = 58
     Neprecizat = 59
@@ -917,7 +917,7 @@ Public Enum enum_TipResursaSelectat As Long
     nuDM = 65
     nuDU = 66
     orar = 67
-    premateriale = 68
+    premateriale = Material
     prematerialeweb = 69
     Red = 70
     resursa_Manopera = Manopera
@@ -952,11 +952,11 @@ Public Enum enum_TipResursaSelectat As Long
     ToateResurseleSelectat = 92
     TotalManopera = 93
     TotalMateriale = 94
-    TR_Materiale = 95
-    TransportFrah = 96
+    TR_Materiale = Material
+    TransportFrah = Fraht
     TransportSelectat = 97
     Transporturi = Transport
-    TransportUtilaj = 98
+    TransportUtilaj = Transport
     TRS_ARTICOLGENERIC = ArticolGeneric
     TRS_MANOPERA = Manopera
     TRS_MATERIAL = Material
@@ -1253,18 +1253,18 @@ Public Enum enum_TipAdaugareResursa
 
     _None = 18
     AdaugareCuCautareRapida = 19
-    AdaugareCuCautareRapidaReteta = 20
+    AdaugareCuCautareRapidaReteta = AdaugareInReteta
     AdaugareDeviz = AdaugareInDeviz
     AdaugareFoto3D = 21
     AdaugareImagini = 22
-    AdaugareNew = 23
+    AdaugareNew = AdaugareInReteta
     AdaugareOferteResurse = 24
     AdaugareResursaDeviz = AdaugareInDeviz
     AdaugareResursaDictionar = AdaugareInDictionar
     AdaugareResursaInteroghetor = 25
     AdaugareResursaLista = AdaugareResursaDinLista
     AdaugareResursaNormaCompusa = AdaugareInNormaCompusa
-    AdaugareRetetaInVariantaCompozitie = 26
+    AdaugareRetetaInVariantaCompozitie = InlocuireInReteta
     AdaugareSimpla = 27
     Add_ArticolBP = AdaugareInBazaPret
     Add_ArticolDictionar = AdaugareInDictionar
@@ -1284,18 +1284,18 @@ Public Enum enum_TipAdaugareResursa
     Deviz = 39
     GestionareResurse = 40
     IESIRE = 41
-    Incadrare = 42
+    Incadrare = IncadrareArticolGeneric
     INCADRARE_ARTICOL_GENERIC_din_DicGenMat = 43
-    Incadrare_R = 44
-    Inlocuire = 45
-    Inlocuire_AM = 46
+    Incadrare_R = IncadrareArticolGeneric
+    Inlocuire = InlocuireInDeviz
+    Inlocuire_AM = InlocuireInDeviz
     InlocuireFoto3D = 47
     InlocuireInOferte = 48
     InlocuireManopera = 49
     InlocuireMaterial = 50
     InlocuireResursaDeviz = InlocuireInDeviz
     InlocuireResursaInteroghetor = 51
-    InlocuireResursaNew = 52
+    InlocuireResursaNew = InlocuireInReteta
     InlocuireResursaNormaCompusa = InlocuireInNormaCompusa
     InlocuireTransport = 53
     InlocuireUtilaj = 54
@@ -1331,8 +1331,8 @@ Public Enum enum_TipAdaugareResursa
     RETETA_UTILAJ = 76
     selectieArticol = 77
     SelectieImagini = 78
-    selectieIncadrare = 79
-    selectieInlocuire = 80
+    selectieIncadrare = IncadrareArticolGeneric
+    selectieInlocuire = InlocuireInDeviz
     selectieResursaCuCantitate = 81
     Transport = 82
     transporturi = 83

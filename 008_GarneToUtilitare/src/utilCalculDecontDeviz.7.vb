@@ -63,11 +63,9 @@ Partial Public Class utilCalculDecontDeviz
         Q_pv_incheiere = 33
         Q_SC = 34
         Ramas = 35
-        Realizat_Anterior = RealizatAnterior
         RealizatCurent = 36
         Realizate_Anterior = 37
         Realizate_Total = 38
-        Renuntat_Anterior = RenuntatAnterior
         Renuntate_Anterior = 39
         Renuntate_Total = 40
         Retea = 41
@@ -81,6 +79,9 @@ Partial Public Class utilCalculDecontDeviz
         ValoareMaterialeLM = 49
         ValoareMaterialeSSV = 50
         ValoareTotala = 51
+        ' The names are column names (ToString): the added names of a value stand after all first ones.
+        Realizat_Anterior = RealizatAnterior
+        Renuntat_Anterior = RenuntatAnterior
     End Enum
 
     Public Enum tipRecapitulatie
@@ -88,21 +89,21 @@ Partial Public Class utilCalculDecontDeviz
         inclusivCheltuieliDirecte = 1
         inclusivProfit = 2
         Categorii = 3
-        cheltDirecte = 4
-        Cu_Recapitulatie = 5
-        CuRecapitulatie = 6
-        CuRecapitulatieCapitole = 7
-        Directe = 8
-        Directe_plus_indirecte = 9
-        Directe_plus_indirecte_plus_profit = 10
-        Fara_Recapitulatie = 11
-        Recapitulatie_Normala = 12
-        Recapitulatie_zero = 13
+        cheltDirecte = fara
+        Cu_Recapitulatie = inclusivProfit
+        CuRecapitulatie = inclusivProfit
+        CuRecapitulatieCapitole = inclusivProfit
+        Directe = fara
+        Directe_plus_indirecte = inclusivCheltuieliDirecte
+        Directe_plus_indirecte_plus_profit = inclusivProfit
+        Fara_Recapitulatie = fara
+        Recapitulatie_Normala = inclusivProfit
+        Recapitulatie_zero = fara
         Siruri = 14
-        Standard = 15
+        Standard = fara
         Totale = 16
-        totalInclusivCD = 17
-        totalInclusivProfit = 18
+        totalInclusivCD = inclusivCheltuieliDirecte
+        totalInclusivProfit = inclusivProfit
     End Enum
 
     Public Enum tipPrefixPreturiCalculDecont

@@ -9,8 +9,8 @@ Public Class utilControale
         ColoaneReadWrite = 1
         ToateColoanele = 2
         FaraRaspandire = 3
-        Selectie = 4
-        ToateLunile = 5
+        Selectie = ToateColoanele
+        ToateLunile = ToateColoanele
     End Enum
 
 #Region "Mouse handling"

@@ -160,11 +160,11 @@ Partial Public Class utilEdDev
 		Varianta = 0
 		NormaCompusa = 1
 		FaraAdaugare = 2
-		articol = 3
+		articol = Varianta
 		ARTICOLE = 4
-		CaNormaNoua = 5
-		Copii = 6
-		NormeCompuse = 7
+		CaNormaNoua = Varianta
+		Copii = Varianta
+		NormeCompuse = NormaCompusa
 	End Enum
 
 	Public Enum tipProvenientaArticol As Long

@@ -231,12 +231,12 @@ Partial Public Class utilListePreturi_2012
         Enum tipLiniiGrid
             Selectie
             Tot
-            LiniileSelectate = 2
-            liniiselectate = 3
+            LiniileSelectate = Selectie
+            liniiselectate = Selectie
             materiale = 4
             Nesetat = 5
             tipLinieReper = 6
-            Toate = 7
+            Toate = Tot
         End Enum
         Public _tipLiniiGrid As tipLiniiGrid = tipLiniiGrid.Selectie
         Enum tipPret

@@ -132,8 +132,9 @@ Partial Public Class frmAddArtNew
                             Return True
                         Else
                             ' String.Contains is ordinal, so Option Compare Text does not make
-                            ' this check case-insensitive.
-                            If TipCautare.ToString.Contains("Inlocuire") Then
+                            ' this check case-insensitive. The mode's first name is read: the names
+                            ' added for callers share its value, and ToString may give any of them.
+                            If NumeDeBaza(TipCautare).Contains("Inlocuire") Then
 
                                 adaugareResurse()
                             Else
