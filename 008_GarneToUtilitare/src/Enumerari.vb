@@ -1406,7 +1406,7 @@ Public Enum enum_tipDecont As Long
     deviz_oferta = 22
     deviz_oferta_capitol = 23
     deviz_oferta_finala = 24
-    dInstalatii = 25
+    dInstalatii = Neactualizat
     Euro = ActualizatEuro
     Manopera = 27
     Manopera_Utilaj = 28
