@@ -1270,7 +1270,7 @@ Public Enum enum_TipAdaugareResursa
     Add_ArticolDictionar = AdaugareInDictionar
     Add_NormaCompusa_Resursa = AdaugareInNormaCompusa
     Add_Reteta_Resursa = AdaugareInReteta
-    Add_Reteta_Resursa_DraguInloc = 28
+    Add_Reteta_Resursa_DraguInloc = InlocuireInReteta
     Articol = 29
     cauta_produs_in_listaproduse = 30
     CautareResursa = 31
