@@ -8,18 +8,18 @@ Public Enum RezultatDialog
     No = 2
     Cancel = 3
     AnulareIesire = Cancel
-    Cancel1 = 4
-    Cancel2 = 5
-    Cancel3 = 6
-    Cancel4 = 7
-    Da = 8
+    Cancel1 = Save
+    Cancel2 = SaveAs
+    Cancel3 = No
+    Cancel4 = Cancel
+    Da = Save
     FaraSalvare = No
-    Inchide = 9
+    Inchide = No
     NuSalvare = No
     Salvare = Save
     SalvareCa = SaveAs
     SalvareInCuloareDiferita = 10
-    Tot = 11
+    Tot = SaveAs
 End Enum
 
 ''' <summary>

@@ -33,7 +33,7 @@ Public Class Validare
         IsNumeric = Eroare
         Less0 = SubZero
         LessEq0 = Zero
-        Literal = Eroare
+        Literal = Gol
         maimultovirguledezcimale = Eroare
         maimultsemnedezcimale = Eroare
         Necorect = Eroare
@@ -88,7 +88,7 @@ Public Class Validare
         ValoareZero = Zero
         Vid = Gol
         Void = Gol
-        Zecimala = 87
+        Zecimala = Eroare
         ZecimalFaraZero = Ok
     End Enum
 
