@@ -265,19 +265,19 @@ Partial Public Class utilListePreturi_2012
             BazaPret
             DenumireAlternativa
             ResursaSursa
-            Alias_ = 5
-            Deviz = 6
+            Alias_ = DenumireAlternativa
+            Deviz = DenumireAlternativa
             DinListePrincipale = 7
             DupaGreutateCamioanele = 8
             DupaNrContracte = 9
-            Favorit = 10
+            Favorit = OferteFavorite
             oferteMaterialFurnizori = 11
             PretImpachetat = 12
-            PretPrincipal = 13
-            Reper = 14
+            PretPrincipal = DenumireAlternativa
+            Reper = Referinta
             reprezentativ = 15
-            Resursa = 16
-            specific = 17
+            Resursa = DenumireAlternativa
+            specific = DenumireAlternativa
         End Enum
         Public _tipSursaPret As tipSursaPret = tipSursaPret.Referinta
         Enum tipLimitare
