@@ -283,14 +283,14 @@ Partial Public Class utilListePreturi_2012
         Enum tipLimitare
             Nelimitat
             LimitareData
-            Limitata = 2
-            maxim = 3
-            Nelimitata = 4
-            nemaxim = 5
-            Periodat = 6
-            selectata = 7
-            Tot = 8
-            totala = 9
+            Limitata = LimitareData
+            maxim = Nelimitat
+            Nelimitata = Nelimitat
+            nemaxim = LimitareData
+            Periodat = LimitareData
+            selectata = LimitareData
+            Tot = Nelimitat
+            totala = Nelimitat
         End Enum
         Public _tipLimitare As tipLimitare = tipLimitare.Nelimitat
         ''' <summary>
