@@ -8,18 +8,18 @@ Public Enum RezultatDialog
     No = 2
     Cancel = 3
     AnulareIesire = Cancel
-    Cancel1 = 4
-    Cancel2 = 5
-    Cancel3 = 6
-    Cancel4 = 7
-    Da = 8
+    Cancel1 = Save
+    Cancel2 = SaveAs
+    Cancel3 = No
+    Cancel4 = Cancel
+    Da = Save
     FaraSalvare = No
-    Inchide = 9
+    Inchide = No
     NuSalvare = No
     Salvare = Save
     SalvareCa = SaveAs
     SalvareInCuloareDiferita = 10
-    Tot = 11
+    Tot = SaveAs
 End Enum
 
 ''' <summary>
@@ -596,7 +596,7 @@ Public Enum enum_TipFereastraInvestitii
     Deviz_General = DevizGeneral
     DevizD = 41
     Devize = AntemasuratoareOferteContracte
-    DevizeGeneraleObiectiveCorespondentaSF2011 = 43
+    DevizeGeneraleObiectiveCorespondentaSF2011 = Contracte
     DG = DevizGeneral
     Echipamente = 45
     Echipamente_Devize = 46
@@ -625,9 +625,9 @@ Public Enum enum_TipFereastraInvestitii
     Investitie_Antemasuratoare = Antemasuratoare
     Investitie_Decontari = Contracte
     Investitii = 71
-    investitii_Decont = 72
+    investitii_Decont = Contracte
     Investitii_Devize_Decont_cerere_contract = 73
-    InvestitiiContractateDV00 = 74
+    InvestitiiContractateDV00 = Contracte
     invObDev = 75
     Lista = 76
     ListeEchipamenteD = 77
@@ -686,9 +686,9 @@ Public Enum enum_TipFormatare
     dublu = 3
     sir = 4
     data = 5
-    DataPentruSql = 6
-    DB_Num = 7
-    formatDataSql = 8
+    DataPentruSql = data
+    DB_Num = [bool]
+    formatDataSql = data
 End Enum
 
 Public Enum enum_TipEditor As Long
@@ -887,12 +887,12 @@ Public Enum enum_TipResursaSelectat As Long
     Liste = ListaResurse
     ListeResurse = ListaResurse
     Man = Manopera
-    ManoperaCalificata = 44
+    ManoperaCalificata = Manopera
     ManoperaNorma = 45
     ManoperaPersonal = 46
     ManoperaProprie = 47
     ManoperaSpecifica = 48
-    ManoperaTehnologica = 49
+    ManoperaTehnologica = Manopera
     ManopereSelectat = 50
     materia_prima = 51
     MaterialCatalog = 52
@@ -902,7 +902,7 @@ Public Enum enum_TipResursaSelectat As Long
     MaterialeTehnologice = 55
     MaterialEx = 56
     MaterialOferta = OfertaMaterial
-    MaterialTehnologic = 57
+    MaterialTehnologic = Material
     NC = NormaCompusa
     NCCalculat = 58
     Neprecizat = 59
@@ -917,7 +917,7 @@ Public Enum enum_TipResursaSelectat As Long
     nuDM = 65
     nuDU = 66
     orar = 67
-    premateriale = 68
+    premateriale = Material
     prematerialeweb = 69
     Red = 70
     resursa_Manopera = Manopera
@@ -952,11 +952,11 @@ Public Enum enum_TipResursaSelectat As Long
     ToateResurseleSelectat = 92
     TotalManopera = 93
     TotalMateriale = 94
-    TR_Materiale = 95
-    TransportFrah = 96
+    TR_Materiale = Material
+    TransportFrah = Fraht
     TransportSelectat = 97
     Transporturi = Transport
-    TransportUtilaj = 98
+    TransportUtilaj = Transport
     TRS_ARTICOLGENERIC = ArticolGeneric
     TRS_MANOPERA = Manopera
     TRS_MATERIAL = Material
@@ -1253,7 +1253,7 @@ Public Enum enum_TipAdaugareResursa
 
     _None = 18
     AdaugareCuCautareRapida = 19
-    AdaugareCuCautareRapidaReteta = 20
+    AdaugareCuCautareRapidaReteta = AdaugareInReteta
     AdaugareDeviz = AdaugareInDeviz
     AdaugareFoto3D = 21
     AdaugareImagini = 22
@@ -1264,13 +1264,13 @@ Public Enum enum_TipAdaugareResursa
     AdaugareResursaInteroghetor = 25
     AdaugareResursaLista = AdaugareResursaDinLista
     AdaugareResursaNormaCompusa = AdaugareInNormaCompusa
-    AdaugareRetetaInVariantaCompozitie = 26
+    AdaugareRetetaInVariantaCompozitie = InlocuireInReteta
     AdaugareSimpla = 27
     Add_ArticolBP = AdaugareInBazaPret
     Add_ArticolDictionar = AdaugareInDictionar
     Add_NormaCompusa_Resursa = AdaugareInNormaCompusa
     Add_Reteta_Resursa = AdaugareInReteta
-    Add_Reteta_Resursa_DraguInloc = 28
+    Add_Reteta_Resursa_DraguInloc = InlocuireInReteta
     Articol = 29
     cauta_produs_in_listaproduse = 30
     CautareResursa = 31
@@ -1284,11 +1284,11 @@ Public Enum enum_TipAdaugareResursa
     Deviz = 39
     GestionareResurse = 40
     IESIRE = 41
-    Incadrare = 42
+    Incadrare = IncadrareArticolGeneric
     INCADRARE_ARTICOL_GENERIC_din_DicGenMat = 43
-    Incadrare_R = 44
-    Inlocuire = 45
-    Inlocuire_AM = 46
+    Incadrare_R = IncadrareArticolGeneric
+    Inlocuire = InlocuireInDeviz
+    Inlocuire_AM = InlocuireInDeviz
     InlocuireFoto3D = 47
     InlocuireInOferte = 48
     InlocuireManopera = 49
@@ -1331,8 +1331,8 @@ Public Enum enum_TipAdaugareResursa
     RETETA_UTILAJ = 76
     selectieArticol = 77
     SelectieImagini = 78
-    selectieIncadrare = 79
-    selectieInlocuire = 80
+    selectieIncadrare = IncadrareArticolGeneric
+    selectieInlocuire = InlocuireInDeviz
     selectieResursaCuCantitate = 81
     Transport = 82
     transporturi = 83
@@ -1406,7 +1406,7 @@ Public Enum enum_tipDecont As Long
     deviz_oferta = 22
     deviz_oferta_capitol = 23
     deviz_oferta_finala = 24
-    dInstalatii = 25
+    dInstalatii = Neactualizat
     Euro = ActualizatEuro
     Manopera = 27
     Manopera_Utilaj = 28
