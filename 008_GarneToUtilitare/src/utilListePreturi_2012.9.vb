@@ -231,12 +231,12 @@ Partial Public Class utilListePreturi_2012
         Enum tipLiniiGrid
             Selectie
             Tot
-            LiniileSelectate = 2
-            liniiselectate = 3
+            LiniileSelectate = Selectie
+            liniiselectate = Selectie
             materiale = 4
             Nesetat = 5
             tipLinieReper = 6
-            Toate = 7
+            Toate = Tot
         End Enum
         Public _tipLiniiGrid As tipLiniiGrid = tipLiniiGrid.Selectie
         Enum tipPret
@@ -265,32 +265,32 @@ Partial Public Class utilListePreturi_2012
             BazaPret
             DenumireAlternativa
             ResursaSursa
-            Alias_ = 5
-            Deviz = 6
+            Alias_ = DenumireAlternativa
+            Deviz = DenumireAlternativa
             DinListePrincipale = 7
             DupaGreutateCamioanele = 8
             DupaNrContracte = 9
-            Favorit = 10
+            Favorit = OferteFavorite
             oferteMaterialFurnizori = 11
             PretImpachetat = 12
-            PretPrincipal = 13
-            Reper = 14
+            PretPrincipal = DenumireAlternativa
+            Reper = Referinta
             reprezentativ = 15
-            Resursa = 16
-            specific = 17
+            Resursa = DenumireAlternativa
+            specific = DenumireAlternativa
         End Enum
         Public _tipSursaPret As tipSursaPret = tipSursaPret.Referinta
         Enum tipLimitare
             Nelimitat
             LimitareData
-            Limitata = 2
-            maxim = 3
-            Nelimitata = 4
-            nemaxim = 5
-            Periodat = 6
-            selectata = 7
-            Tot = 8
-            totala = 9
+            Limitata = LimitareData
+            maxim = Nelimitat
+            Nelimitata = Nelimitat
+            nemaxim = LimitareData
+            Periodat = LimitareData
+            selectata = LimitareData
+            Tot = Nelimitat
+            totala = Nelimitat
         End Enum
         Public _tipLimitare As tipLimitare = tipLimitare.Nelimitat
         ''' <summary>
