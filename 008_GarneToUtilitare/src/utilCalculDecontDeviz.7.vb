@@ -63,11 +63,9 @@ Partial Public Class utilCalculDecontDeviz
         Q_pv_incheiere = 33
         Q_SC = 34
         Ramas = 35
-        Realizat_Anterior = RealizatAnterior
         RealizatCurent = 36
         Realizate_Anterior = 37
         Realizate_Total = 38
-        Renuntat_Anterior = RenuntatAnterior
         Renuntate_Anterior = 39
         Renuntate_Total = 40
         Retea = 41

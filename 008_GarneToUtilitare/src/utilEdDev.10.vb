@@ -167,16 +167,21 @@ Partial Public Class utilEdDev
 		NormeCompuse = 7
 	End Enum
 
+	''' <summary>
+	''' Where a settlement's line comes from. The estimate's lines, as the attach copies them and the
+	''' realized view shows them (Deviz, Realizat), are Ofertare; the lines added in the settlement,
+	''' as its supplementary view shows them (Suplimentar, Suplimentat), are Adaugare.
+	''' </summary>
 	Public Enum tipProvenientaArticol As Long
 		Ofertare = 0
 		Adaugare = 1
-		Deviz = 2
+		Deviz = Ofertare
 		DinExterior = 3
 		NedefinitInca = 4
-		Realizat = 5
+		Realizat = Ofertare
 		Resursa = 6
-		Suplimentar = 7
-		Suplimentat = 8
+		Suplimentar = Adaugare
+		Suplimentat = Adaugare
 	End Enum
 
 	''' <summary>

@@ -138,8 +138,8 @@ Partial Public Class frmLista_2012
             End If
 
             If Optim.getBoolValue(clsFormatareCheckBox.regKey_DevizD_Value(frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Decont) & "\Linii", r_Renuntat_Anterior.Tip.ToString), True) Then
-                preturi_Renuntat_Anterior = utilCalculDecontDeviz.getValoareTotalaDecont(conn, Nothing, codDecont, codDeviz, utilCalculDecontDeviz.tipCantitateCalculDecont.Renuntat_Anterior, False, utilCalculDecontDeviz.tipRecapitulatie.Recapitulatie_zero, 0D, _moneda, structuraCurs.curs)
-                preturi_Renuntat_Anterior_Recap = utilCalculDecontDeviz.getValoareTotalaDecont(conn, Nothing, codDecont, codDeviz, utilCalculDecontDeviz.tipCantitateCalculDecont.Renuntat_Anterior, True, utilCalculDecontDeviz.tipRecapitulatie.Recapitulatie_Normala, 0D, _moneda, structuraCurs.curs)
+                preturi_Renuntat_Anterior = utilCalculDecontDeviz.getValoareTotalaDecont(conn, Nothing, codDecont, codDeviz, utilCalculDecontDeviz.tipCantitateCalculDecont.RenuntatAnterior, False, utilCalculDecontDeviz.tipRecapitulatie.Recapitulatie_zero, 0D, _moneda, structuraCurs.curs)
+                preturi_Renuntat_Anterior_Recap = utilCalculDecontDeviz.getValoareTotalaDecont(conn, Nothing, codDecont, codDeviz, utilCalculDecontDeviz.tipCantitateCalculDecont.RenuntatAnterior, True, utilCalculDecontDeviz.tipRecapitulatie.Recapitulatie_Normala, 0D, _moneda, structuraCurs.curs)
             End If
 
             If Optim.getBoolValue(clsFormatareCheckBox.regKey_DevizD_Value(frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Decont) & "\Linii", r_Renuntat.Tip.ToString), True) Then
@@ -148,8 +148,8 @@ Partial Public Class frmLista_2012
             End If
 
             If Optim.getBoolValue(clsFormatareCheckBox.regKey_DevizD_Value(frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Decont) & "\Linii", r_Realizat_Anterior.Tip.ToString), True) Then
-                preturi_Realizat_Anterior = utilCalculDecontDeviz.getValoareTotalaDecont(conn, Nothing, codDecont, codDeviz, utilCalculDecontDeviz.tipCantitateCalculDecont.Realizat_Anterior, False, utilCalculDecontDeviz.tipRecapitulatie.Recapitulatie_zero, 0D, _moneda, structuraCurs.curs)
-                preturi_Realizat_Anterior_Recap = utilCalculDecontDeviz.getValoareTotalaDecont(conn, Nothing, codDecont, codDeviz, utilCalculDecontDeviz.tipCantitateCalculDecont.Realizat_Anterior, True, utilCalculDecontDeviz.tipRecapitulatie.Recapitulatie_Normala, 0D, _moneda, structuraCurs.curs)
+                preturi_Realizat_Anterior = utilCalculDecontDeviz.getValoareTotalaDecont(conn, Nothing, codDecont, codDeviz, utilCalculDecontDeviz.tipCantitateCalculDecont.RealizatAnterior, False, utilCalculDecontDeviz.tipRecapitulatie.Recapitulatie_zero, 0D, _moneda, structuraCurs.curs)
+                preturi_Realizat_Anterior_Recap = utilCalculDecontDeviz.getValoareTotalaDecont(conn, Nothing, codDecont, codDeviz, utilCalculDecontDeviz.tipCantitateCalculDecont.RealizatAnterior, True, utilCalculDecontDeviz.tipRecapitulatie.Recapitulatie_Normala, 0D, _moneda, structuraCurs.curs)
             End If
 
             If Optim.getBoolValue(clsFormatareCheckBox.regKey_DevizD_Value(frmDeviz.getLocatieRegistriTotaluri(enum_TipEditor.Decont) & "\Linii", r_Realizat.Tip.ToString), True) Then

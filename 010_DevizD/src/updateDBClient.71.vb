@@ -205,20 +205,20 @@ Partial Public Class updateDBClient
         Dim strCmd As String
         ' The column name is the enum member name with the argument appended, so the argument must
         ' start with the name suffix and carry the type. For example, "_An decimal(18,4)" adds
-        ' CantitateCentralizator_An decimal(18,4) and six more columns like it.
-        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.CantitateCentralizator.ToString & stringColoaneadaugare
+        ' TotalOfertat_An decimal(18,4) and one like it for each of the six other quantity kinds.
+        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.TotalOfertat.ToString & stringColoaneadaugare
         _NrLiniiAfectate = executeNonQuery(strCmd)
-        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.ValoareMaterialeLM.ToString & stringColoaneadaugare
+        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.RenuntatAnterior.ToString & stringColoaneadaugare
         _NrLiniiAfectate = executeNonQuery(strCmd)
-        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.ValoareMaterialeSSV.ToString & stringColoaneadaugare
+        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.Renuntat.ToString & stringColoaneadaugare
         _NrLiniiAfectate = executeNonQuery(strCmd)
-        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.ValoareFaraTVA.ToString & stringColoaneadaugare
+        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.RealizatAnterior.ToString & stringColoaneadaugare
         _NrLiniiAfectate = executeNonQuery(strCmd)
-        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.ValoareTotala.ToString & stringColoaneadaugare
+        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.Realizat.ToString & stringColoaneadaugare
         _NrLiniiAfectate = executeNonQuery(strCmd)
-        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.InstEE_Total.ToString & stringColoaneadaugare
+        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.Rest.ToString & stringColoaneadaugare
         _NrLiniiAfectate = executeNonQuery(strCmd)
-        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.Retea.ToString & stringColoaneadaugare
+        strCmd = "ALTER TABLE Link_Decont_Deviz ADD " & utilCalculDecontDeviz.tipCantitateCalculDecont.TotalAdaugat.ToString & stringColoaneadaugare
         _NrLiniiAfectate = executeNonQuery(strCmd)
     End Sub
     ''' <summary>

@@ -279,6 +279,8 @@ Public Class dataSourceTreeView
         Me.BeginUpdate()
         Try
             Me.Nodes.Clear()
+            ' Mono keeps a cleared node as the selected one, whose row the table may drop next.
+            Me.SelectedNode = Nothing
             _noduri.Clear()
             If _dataSource Is Nothing Then Return
 

@@ -782,6 +782,16 @@ namespace SqlServerStandIn
             return null;
         }
 
+        /// <summary>The derived table of the FROM clause (alone or in its joins) that the alias names.</summary>
+        static QueryDerivedTable DerivedByAlias(QuerySpecification qs, string alias)
+        {
+            QueryDerivedTable Walk(TableReference t) =>
+                t is QueryDerivedTable d && d.Alias != null && d.Alias.Value.Equals(alias, StringComparison.OrdinalIgnoreCase) ? d
+                : t is JoinTableReference j ? Walk(j.FirstTableReference) ?? Walk(j.SecondTableReference)
+                : t is JoinParenthesisTableReference jp ? Walk(jp.Join) : null;
+            return qs.FromClause.TableReferences.Select(Walk).FirstOrDefault(d => d != null);
+        }
+
         /// <summary>With full, null unless every column's position is known (no star left unexpanded).</summary>
         List<SqlType> Hints(QueryExpression q, bool full = false, bool branch = false)
         {
@@ -801,11 +811,10 @@ namespace SqlServerStandIn
                 SqlType t = null;
                 var e = (el as SelectScalarExpression)?.Expression;
                 while (e is ParenthesisExpression p) e = p.Expression;
-                if (el is SelectStarExpression star && star.Qualifier != null && qs.FromClause != null && qs.FromClause.TableReferences.Count == 1
-                    && qs.FromClause.TableReferences[0] is QueryDerivedTable dtab && dtab.Alias != null
-                    && dtab.Alias.Value.Equals(star.Qualifier.Identifiers[star.Qualifier.Identifiers.Count - 1].Value, StringComparison.OrdinalIgnoreCase))
+                if (el is SelectStarExpression star && star.Qualifier != null && qs.FromClause != null
+                    && DerivedByAlias(qs, star.Qualifier.Identifiers[star.Qualifier.Identifiers.Count - 1].Value) is QueryDerivedTable dtab)
                 {
-                    // alias.* over the one derived table: its columns keep the derived query's types
+                    // alias.* over a derived table, alone or joined: its columns keep the derived query's types
                     var inner = Hints(dtab.QueryExpression, true);
                     if (inner == null) return full ? null : (list.Count == 0 ? null : list);
                     list.AddRange(inner);

@@ -37,9 +37,10 @@ Public Class EditorDevizTests
     ''' <summary>
     ''' Behind the licence as the log-in leaves it, the tree makes a project, an object and an
     ''' estimate (the tree's own add commands) and the estimate opens in frmDeviz as openFolder
-    ''' opens it; the job runs, then the windows close and the settings are put back.
+    ''' opens it; the job runs with the editor, the tree and the codes of the project, the estimate's
+    ''' structure and the estimate, then the windows close and the settings are put back.
     ''' </summary>
-    Private Sub cuDevizDeschis(ByVal mesaje As List(Of String), ByVal job As Action(Of frmDeviz, Long, Long))
+    Private Sub cuDevizDeschis(ByVal mesaje As List(Of String), ByVal job As Action(Of frmDeviz, frmInvestitii_2011, Long()))
         Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
                                     New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
         Dim vechi As New List(Of Object)
@@ -89,7 +90,7 @@ Public Class EditorDevizTests
                     editor.Show()
                     asteapta(2000)
                 End Sub))
-            job(editor, deviz, codDeviz)
+            job(editor, arb, {proiect, deviz, codDeviz})
         Finally
             For Each f As Form In Application.OpenForms.OfType(Of Form).Where(Function(x) TypeOf x Is frmDeviz OrElse TypeOf x Is frmAddArtNew OrElse TypeOf x Is frmSituatiiPlata).ToList()
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose()))
@@ -106,7 +107,7 @@ Public Class EditorDevizTests
     Public Sub Devizul_FacutInArbore_SeDeschideInEditorCuRecapitulatiaSiTotalul()
         Dim mesaje As New List(Of String)
         cuDevizDeschis(mesaje,
-            Sub(editor, deviz, codDeviz)
+            Sub(editor, arb, coduri)
                 ' The editor's timer has read the (empty) body and built the totals: the offered row's
                 ' total needs the recapitulation, which the estimate mode fills as it loads.
                 Dim corp As DataTable = CType(membru(editor, "_dtCorpDeviz"), DataTable)
@@ -177,25 +178,8 @@ Public Class EditorDevizTests
         adaugaMaterialInCatalog(900001, "MAT001", "Ciment test", 12.5D)
         Dim mesaje As New List(Of String)
         cuDevizDeschis(mesaje,
-            Sub(editor, deviz, codDeviz)
-                ' The material searched for by its name in the chooser the editor's add command opens;
-                ' a double click on the found line adds it to the estimate.
-                Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
-                            r.Checked = (r.Name = "rdbMaterial")
-                        Next
-                        CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Ciment test"
-                        CType(membru(alege, "btnCauta"), Button).PerformClick()
-                        asteapta(500)
-                        Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
-                        Assert.Equal(1, cautare.Rows.Count)
-                        GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
-                        asteapta(500)
-                    End Sub))
-                Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
-                Assert.True(grid.Rows.Count = 1, String.Join(" | ", mesaje))
+            Sub(editor, arb, coduri)
+                Dim grid As DataGridView = adaugaMaterial(editor, "Ciment test", mesaje)
                 ' The quantity typed in the line's quantity cell; the line copied, pasted after the last
                 ' one and the totals panel recalculated.
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
@@ -222,12 +206,88 @@ Public Class EditorDevizTests
                         asteapta(500)
                         editor.Close()
                         asteapta(500)
-                        redeschis = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
+                        redeschis = frmDeviz.getInstance(coduri(2), enum_TipEditor.Deviz, False)
                         redeschis.Show()
                         asteapta(2000)
                     End Sub))
                 Assert.False(editor.Visible)
                 Assert.Equal(inainte, liniiSiTotal(redeschis))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The material searched for by its name in the chooser the editor's add command opens; a double
+    ''' click on the found line adds it to the estimate. The editor's grid, with the line.
+    ''' </summary>
+    Private Shared Function adaugaMaterial(ByVal editor As frmDeviz, ByVal denumire As String, ByVal mesaje As List(Of String)) As DataGridView
+        Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
+                    r.Checked = (r.Name = "rdbMaterial")
+                Next
+                CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = denumire
+                CType(membru(alege, "btnCauta"), Button).PerformClick()
+                asteapta(500)
+                Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
+                Assert.Equal(1, cautare.Rows.Count)
+                GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
+                asteapta(500)
+            End Sub))
+        Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
+        Assert.True(grid.Rows.Count = 1, String.Join(" | ", mesaje))
+        Return grid
+    End Function
+
+    <Fact>
+    Public Sub SituatiaDePlata_AUneiDevizCuLinii_SeDeschideInEditorCuLiniileSale()
+        adaugaMaterialInCatalog(900002, "MAT002", "Nisip test", 4D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                adaugaMaterial(editor, "Nisip test", mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        CType(membru(editor, "dgvCorpDeviz"), DataGridView).Rows(0).Cells("dgvCD_col_cntDB").Value = 5D
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        asteapta(500)
+                        editor.Close()
+                        asteapta(500)
+                    End Sub))
+                ' A payment statement made in the tree under the project and opened as openFolder opens
+                ' it (the editors' right that openFolder asks for stays off behind the licence); the
+                ' estimate attached there gets its settlement, which opens in the editor.
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        arbore.SelectedNode = arbore.getNod(coduri(0))
+                        asteapta(200)
+                        CType(membru(arb, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
+                        asteapta(200)
+                        Dim nod As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=" & coduri(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
+                        Dim situatie As frmSituatiiPlata = frmSituatiiPlata.getInstance(nod)
+                        situatie.Show()
+                        asteapta(1500)
+                        Dim devize As Investitii_DataSourceTreeview = CType(membru(situatie, "trvInvestitiiDeviz"), Investitii_DataSourceTreeview)
+                        devize.SelectedNode = devize.getNod(coduri(1))
+                        CType(membru(situatie, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
+                        Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(situatie, "bgwDevize"), System.ComponentModel.BackgroundWorker)
+                        Do
+                            asteapta(200)
+                        Loop While lucru.IsBusy
+                        asteapta(500)
+                        devize.SelectedNode = devize.getNod(coduri(1))
+                        CType(membru(situatie, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
+                        asteapta(3000)
+                    End Sub))
+                Dim decont As frmDeviz = Application.OpenForms.OfType(Of frmDeviz)().FirstOrDefault(Function(f) f.Visible)
+                Assert.True(decont IsNot Nothing, String.Join(" | ", mesaje))
+                Assert.Equal(enum_TipEditor.Decont, decont.tipEditor)
+                ' The estimate's line, with its offered quantity, as the settlement's realized view shows it.
+                Dim linii As DataRow() = CType(membru(decont, "_dtCorpDeviz"), DataTable).Select("Tip=0")
+                Assert.True(linii.Length = 1, String.Join(" | ", mesaje))
+                Assert.Equal("MAT002", linii(0)("Simbol").ToString.Trim)
+                Assert.Equal(5D, CDec(linii(0)("Ofertat")))
             End Sub)
     End Sub
 
