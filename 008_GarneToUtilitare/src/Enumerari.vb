@@ -969,7 +969,7 @@ Public Enum enum_TipResursaSelectat As Long
     UtilajEx = 102
     UtilajOferta = OfertaUtilaj
     Utl = 103
-    Varianta = 104
+    Varianta = Articol
     VariantaDeviz = 105
     VariantaGeneric = ArticolGeneric
     VariantaSubFirma = 107

@@ -239,6 +239,106 @@ Public Class EditorDevizTests
         Return grid
     End Function
 
+    ''' <summary>
+    ''' Two norms of the catalogue added by the editor's chooser (its article kind, TipResursa 0, which
+    ''' clsAddInDeviz.AdaugareInDeviz adds as a Varianta), quantities set, saved and reopened.
+    ''' </summary>
+    <Fact>
+    Public Sub Devizul_CuDouaArticoleDinCatalog_SeSalveazaSiSeRedeschideCuEleSiTotalul()
+        adaugaMaterialInCatalog(900003, "MAT003", "Otel test", 2D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                ' Two norms made in the norms catalogue by its tree's "Adaugare" (cmnAdd_Click) on
+                ' collection 1, its new indicator and chapter, as CatalogNormeTests makes them.
+                Dim norme As frmIndicatoare = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                         norme = frmIndicatoare.getInstance()
+                                                                         norme.Show()
+                                                                         asteapta(500)
+                                                                     End Sub))
+                Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
+                Dim adauga = Sub(nod As Long)
+                                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                                     Sub()
+                                         arbore.selectNod(nod, True)
+                                         arbore.Focus()
+                                         asteapta(200)
+                                         GetType(frmIndicatoare).GetMethod("cmnAdd_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(norme, {Nothing, EventArgs.Empty})
+                                         asteapta(200)
+                                     End Sub))
+                             End Sub
+                adauga(1000000000000001)
+                Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
+                adauga(2000000000000000 + indicator)
+                Dim capitol As Long = CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator))
+                adauga(3000000000000000 + capitol)
+                adauga(3000000000000000 + capitol)
+                norme.Dispose()
+                ' Their recipes: the material, 1 and 2 of it, as the recipe window stores them (CatalogNormeTests).
+                Using c As New SqlConnection(utilDB.dataBaseConnectionString)
+                    c.Open()
+                    For Each f As String In {"MIN", "MAX"}
+                        Dim cmd As New SqlCommand("INSERT INTO Link_Variante_Material (codMaterial, codVarianta, Cantitate, Pozitie) SELECT 900003, " & f & "(v.codVarianta), @cant, 1 FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=@cap", c)
+                        cmd.Parameters.AddWithValue("@cap", capitol)
+                        cmd.Parameters.AddWithValue("@cant", If(f = "MIN", 1, 2))
+                        cmd.ExecuteNonQuery()
+                    Next
+                End Using
+                ' Both found by the editor's chooser under their name ("Articol", as the catalogue names a
+                ' new norm) and added, each by a double click on its line.
+                For i As Integer = 0 To 1
+                    Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+                    Dim rand As Integer = i
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
+                                r.Checked = (r.Name = "rdbArticol")
+                            Next
+                            CType(membru(alege, "cmbTipCautare"), ComboBox).SelectedIndex = 0
+                            CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Articol"
+                            CType(membru(alege, "btnCauta"), Button).PerformClick()
+                            asteapta(500)
+                            Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
+                            Assert.Equal(2, cautare.Rows.Count)
+                            GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, rand)})
+                            asteapta(500)
+                        End Sub))
+                Next
+                ' Their quantities typed in the article lines' quantity cells, the totals recalculated.
+                Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        Dim articole As List(Of DataGridViewRow) = grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CType(r.DataBoundItem, DataRowView)("Tip").ToString = "0").ToList()
+                        Assert.Equal(2, articole.Count)
+                        For i As Integer = 0 To 1
+                            grid.CurrentCell = articole(i).Cells("dgvCD_col_cntDB")
+                            articole(i).Cells("dgvCD_col_cntDB").Value = 3D + i
+                        Next
+                        Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouTotaluri"), ToolStripMenuItem)
+                        If Not panou.Checked Then panou.PerformClick()
+                        CType(membru(editor, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                        asteapta(500)
+                    End Sub))
+                ' 3 x (1 x 2 lei) + 4 x (2 x 2 lei).
+                Dim inainte As String = liniiSiTotal(editor)
+                Assert.True(inainte = "1::3 / 2:[1]:4 = 22.00", inainte & " | " & String.Join(" | ", mesaje))
+                ' Saved, closed and opened again as the tree opens it: the same article lines and total.
+                Dim redeschis As frmDeviz = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        asteapta(500)
+                        editor.Close()
+                        asteapta(500)
+                        redeschis = frmDeviz.getInstance(coduri(2), enum_TipEditor.Deviz, False)
+                        redeschis.Show()
+                        asteapta(2000)
+                    End Sub))
+                Assert.Equal(inainte, liniiSiTotal(redeschis))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub SituatiaDePlata_AUneiDevizCuLinii_SeDeschideInEditorCuLiniileSale()
         adaugaMaterialInCatalog(900002, "MAT002", "Nisip test", 4D)
