@@ -249,6 +249,7 @@ Public Class RapoarteDevizTests
     <Fact>
     Public Sub C5SiF3_DinArbore_SeGenereazaSeAfiseazaSiSeExporta()
         Dim mesaje As New List(Of String)
+        Dim proiect As Long = structuri(mesaje)(0)
         Dim deviz As Long = structuri(mesaje)(1)
         Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
         ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
@@ -273,7 +274,7 @@ Public Class RapoarteDevizTests
                 Sub()
                     frm.Show()
                     Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
-                    For Each nod As Long In {CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)))), CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)), deviz}
+                    For Each nod As Long In {proiect, CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)), deviz}
                         Dim limita As Date = Now.AddSeconds(30)
                         Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
                             Application.DoEvents()
