@@ -239,10 +239,16 @@ Public Class RapoarteDevizTests
         Dim deviz As Long = structuri(mesaje)(1)
         ' Each possible report of a structure is a node under it (file * 10^17 + structure).
         Dim rapoarte As New List(Of String)
-        For Each r As DataRow In CType(membru(dosarDeschis(), "_dtRapoartePosibile"), DataTable).Select("codParinte=" & deviz)
-            Assert.Equal(deviz, CLng(r("codNod")) Mod 100000000000000000L)
-            rapoarte.Add(CStr(r("Denumire")).Split(" "c)(0))
-        Next
+        Dim dosar As frmDosarRaportare1 = dosarDeschis()
+        Try
+            For Each r As DataRow In CType(membru(dosar, "_dtRapoartePosibile"), DataTable).Select("codParinte=" & deviz)
+                Assert.Equal(deviz, CLng(r("codNod")) Mod 100000000000000000L)
+                rapoarte.Add(CStr(r("Denumire")).Split(" "c)(0))
+            Next
+        Finally
+            ' Closed, so that no later modal window disables it (its save button then shows a message no one closes).
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() dosar.Close()))
+        End Try
         Assert.True(rapoarte.Contains("C5") AndAlso rapoarte.Contains("F3"), String.Join(" | ", mesaje) & " / " & String.Join(", ", rapoarte))
     End Sub
 
