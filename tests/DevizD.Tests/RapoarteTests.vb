@@ -239,16 +239,23 @@ Public Class RapoarteDevizTests
         Dim deviz As Long = structuri(mesaje)(1)
         ' Each possible report of a structure is a node under it (file * 10^17 + structure).
         Dim rapoarte As New List(Of String)
-        For Each r As DataRow In CType(membru(dosarDeschis(), "_dtRapoartePosibile"), DataTable).Select("codParinte=" & deviz)
-            Assert.Equal(deviz, CLng(r("codNod")) Mod 100000000000000000L)
-            rapoarte.Add(CStr(r("Denumire")).Split(" "c)(0))
-        Next
+        Dim dosar As frmDosarRaportare1 = dosarDeschis()
+        Try
+            For Each r As DataRow In CType(membru(dosar, "_dtRapoartePosibile"), DataTable).Select("codParinte=" & deviz)
+                Assert.Equal(deviz, CLng(r("codNod")) Mod 100000000000000000L)
+                rapoarte.Add(CStr(r("Denumire")).Split(" "c)(0))
+            Next
+        Finally
+            ' Closed, so that no later modal window disables it (its save button then shows a message no one closes).
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() dosar.Close()))
+        End Try
         Assert.True(rapoarte.Contains("C5") AndAlso rapoarte.Contains("F3"), String.Join(" | ", mesaje) & " / " & String.Join(", ", rapoarte))
     End Sub
 
     <Fact>
     Public Sub C5SiF3_DinArbore_SeGenereazaSeAfiseazaSiSeExporta()
         Dim mesaje As New List(Of String)
+        Dim proiect As Long = structuri(mesaje)(0)
         Dim deviz As Long = structuri(mesaje)(1)
         Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
         ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
@@ -273,7 +280,7 @@ Public Class RapoarteDevizTests
                 Sub()
                     frm.Show()
                     Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
-                    For Each nod As Long In {CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)))), CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)), deviz}
+                    For Each nod As Long In {proiect, CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)), deviz}
                         Dim limita As Date = Now.AddSeconds(30)
                         Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
                             Application.DoEvents()
