@@ -142,6 +142,12 @@ Public Class CaleaInvestitiiTests
                 Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
                 Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
 
+                ' A collection at the tree's top takes the window's collection kind, so the tree lists it.
+                comanda(radacina, "tsmiAdaugareNou_ColectieAntemasuratori_1")
+                Dim colectie As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=" & enum_NivelStructuri.Colectii_de_obiecte)
+                Assert.NotEqual(radacina, colectie)
+                Assert.NotNull(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview).getNod(colectie))
+
                 ' A project under the collection: its row is the grid's first, its name open for typing.
                 comanda(radacina, "tsmiAdaugareNou_Proiect_1")
                 Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
