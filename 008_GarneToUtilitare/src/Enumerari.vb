@@ -1257,7 +1257,7 @@ Public Enum enum_TipAdaugareResursa
     AdaugareDeviz = AdaugareInDeviz
     AdaugareFoto3D = 21
     AdaugareImagini = 22
-    AdaugareNew = AdaugareCuCautareRapidaReteta
+    AdaugareNew = AdaugareInReteta
     AdaugareOferteResurse = 24
     AdaugareResursaDeviz = AdaugareInDeviz
     AdaugareResursaDictionar = AdaugareInDictionar
@@ -1295,7 +1295,7 @@ Public Enum enum_TipAdaugareResursa
     InlocuireMaterial = 50
     InlocuireResursaDeviz = InlocuireInDeviz
     InlocuireResursaInteroghetor = 51
-    InlocuireResursaNew = AdaugareRetetaInVariantaCompozitie
+    InlocuireResursaNew = InlocuireInReteta
     InlocuireResursaNormaCompusa = InlocuireInNormaCompusa
     InlocuireTransport = 53
     InlocuireUtilaj = 54

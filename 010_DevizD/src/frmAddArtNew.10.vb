@@ -204,9 +204,8 @@ Partial Public Class frmAddArtNew
             Me.SplitContainer1.SplitterDistance = Me.SplitContainer1.Height - 120
         End If
 
-        ' Selects and scrolls to the last buffer row, which keeps the current column (its index: Mono
-        ' gives FirstDisplayedCell only to a grid it has painted with rows).
-        Me.dtgvRezultatAdaugare.CurrentCell = Me.dtgvRezultatAdaugare.Rows(Me.dtgvRezultatAdaugare.Rows.Count - 1).Cells(Me.dtgvRezultatAdaugare.FirstDisplayedScrollingColumnIndex)
+        ' Selects and scrolls to the last buffer row, which keeps the current column.
+        Me.dtgvRezultatAdaugare.CurrentCell = Me.dtgvRezultatAdaugare.Rows(Me.dtgvRezultatAdaugare.Rows.Count - 1).Cells(Me.dtgvRezultatAdaugare.FirstDisplayedCell.ColumnIndex)
         Me.dtgvRezultatAdaugare.FirstDisplayedCell = Me.dtgvRezultatAdaugare.CurrentCell
 
         fillListeResurseArticol(rowNewDuplicat, False)
