@@ -1,14 +1,6 @@
 using System;
-using System.Collections.Generic;
-using System.Data.SqlClient;
-using System.Diagnostics;
-using System.IO;
-using System.Net;
-using System.Net.Sockets;
 using System.Threading;
-using GarneTo.FormatareControale;
-using GarneTo.Utilitare;
-using Microsoft.Win32;
+using ServerSqlStandIn;
 using Xunit;
 
 namespace ComparativInvestitii.Tests
@@ -21,108 +13,20 @@ namespace ComparativInvestitii.Tests
     /// own settings, which utilDB reads from the registry; the values that stood there before are
     /// put back at the end.
     /// </summary>
-    public class BazaDateFixture : IDisposable
+    public class BazaDateFixture : BazaDateStandIn
     {
-        const string caleRegistru = @"Software\GarneTo\ISDP\Optiuni de configurare";
-        readonly string[] _numeSetari = { "NumeServer", "ServerAuthenticationMode", "ServerUserName", "ServerPassword", "NumeBazaDate" };
-        readonly Dictionary<string, object> _setariVechi = new Dictionary<string, object>();
-        Process _proces;
-        string _folderDate;
-
-        public readonly int Port;
-        public readonly string NumeBazaDate = "CI_" + Guid.NewGuid().ToString("N").Substring(0, 8);
-
-        public BazaDateFixture()
+        public BazaDateFixture() : base("CI")
         {
-            string env = Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT");
-            if (!string.IsNullOrEmpty(env))
-            {
-                Port = int.Parse(env);
-            }
-            else
-            {
-                string radacina = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."));
-                string dll = Path.Combine(radacina, "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll");
-                if (!File.Exists(dll)) throw new FileNotFoundException("Build the stand-in first: dotnet build stubs/SqlServer", dll);
-                TcpListener l = new TcpListener(IPAddress.Loopback, 0);
-                l.Start();
-                Port = ((IPEndPoint)l.LocalEndpoint).Port;
-                l.Stop();
-                _folderDate = Path.Combine(Path.GetTempPath(), "sqlstandin-ci-" + Guid.NewGuid().ToString("N"));
-                ProcessStartInfo psi = new ProcessStartInfo("dotnet", "\"" + dll + "\" " + Port + " \"" + _folderDate + "\"");
-                psi.UseShellExecute = false;
-                psi.RedirectStandardOutput = true;
-                psi.RedirectStandardError = true;
-                psi.CreateNoWindow = true;
-                _proces = Process.Start(psi);
-                _proces.BeginOutputReadLine();
-                _proces.BeginErrorReadLine();
-                bool pornit = false;
-                for (int i = 0; i < 200 && !pornit; i++)
-                {
-                    try
-                    {
-                        using (TcpClient c = new TcpClient()) { c.Connect(IPAddress.Loopback, Port); }
-                        pornit = true;
-                    }
-                    catch (SocketException) { Thread.Sleep(100); }
-                }
-                if (!pornit) throw new InvalidOperationException("The stand-in did not start on port " + Port);
-            }
-
             try
             {
-                Pregateste();
+                CreeazaTabele();
+                AdaugaDate();
+                IndreaptaProgramulSpreBaza();
             }
             catch
             {
                 Dispose();
                 throw;
-            }
-        }
-
-        void Pregateste()
-        {
-            using (SqlConnection c = new SqlConnection(SirConectare("master")))
-            {
-                c.Open();
-                new SqlCommand("CREATE DATABASE [" + NumeBazaDate + "]", c).ExecuteNonQuery();
-            }
-            CreeazaTabele();
-            AdaugaDate();
-
-            RegistryKey cheie = Registry.CurrentUser.CreateSubKey(caleRegistru);
-            foreach (string nume in _numeSetari) _setariVechi[nume] = cheie.GetValue(nume);
-            cheie.Close();
-            clsFormatareCheckBox.set_regKey_DevizD_Value("", "NumeServer", "127.0.0.1," + Port);
-            clsFormatareCheckBox.set_regKey_DevizD_Value("", "ServerAuthenticationMode", 1);
-            clsFormatareCheckBox.set_regKey_DevizD_Value("", "ServerUserName", "sa");
-            clsFormatareCheckBox.set_regKey_DevizD_Value("", "ServerPassword", "x");
-            clsFormatareCheckBox.set_regKey_DevizD_Value("", "NumeBazaDate", NumeBazaDate);
-            utilDB.get_caleServer(false).ToString();
-            if (utilDB.denumireBazaDate != NumeBazaDate) throw new InvalidOperationException("utilDB does not reach " + NumeBazaDate);
-        }
-
-        string SirConectare(string bazaDate)
-        {
-            return "Data Source=127.0.0.1," + Port + ";Initial Catalog=" + bazaDate + ";User ID=sa;Password=x;Connection TimeOut=30;Pooling=False";
-        }
-
-        public void Executa(string sql)
-        {
-            using (SqlConnection c = new SqlConnection(SirConectare(NumeBazaDate)))
-            {
-                c.Open();
-                new SqlCommand(sql, c).ExecuteNonQuery();
-            }
-        }
-
-        public object Valoare(string sql)
-        {
-            using (SqlConnection c = new SqlConnection(SirConectare(NumeBazaDate)))
-            {
-                c.Open();
-                return new SqlCommand(sql, c).ExecuteScalar();
             }
         }
 
@@ -185,28 +89,6 @@ namespace ComparativInvestitii.Tests
             Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire) VALUES (" + (1000 + codComparativ) + ", 1, 1607, 5, 'Comparativ " + codComparativ + "')");
             Executa("INSERT INTO ComparativInvestitii (codComparativ, codStructura, Denumire, Descriere, Extensie) VALUES (" + codComparativ + ", " + (1000 + codComparativ) + ", 'Comparativ " + codComparativ + "', '', '.c')");
             return codComparativ;
-        }
-
-        public void Dispose()
-        {
-            RegistryKey cheie = Registry.CurrentUser.CreateSubKey(caleRegistru);
-            foreach (string nume in _setariVechi.Keys)
-            {
-                if (_setariVechi[nume] == null) cheie.DeleteValue(nume, false);
-                else cheie.SetValue(nume, _setariVechi[nume]);
-            }
-            cheie.Close();
-            if (_proces != null)
-            {
-                try
-                {
-                    if (!_proces.HasExited) _proces.Kill();
-                    _proces.WaitForExit(5000);
-                }
-                catch { }
-                try { Directory.Delete(_folderDate, true); }
-                catch { }
-            }
         }
     }
 }

@@ -17,24 +17,9 @@ Public Class CatalogNormeTests
         _db = db
     End Sub
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
     Private Shared Function apel(ByVal obj As Object, ByVal nume As String, ParamArray args As Object()) As Object
         Return obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(obj, args)
     End Function
-
-    Private Shared Sub asteapta(ByVal ms As Integer)
-        Dim limita As Date = Now.AddMilliseconds(ms)
-        Do While Now < limita
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
 
     ''' <summary>
     ''' Behind the licence as CaleaInvestitiiTests logs in: the main window made, the catalogue opened as
@@ -42,39 +27,28 @@ Public Class CatalogNormeTests
     ''' tree's "Adaugare" (cmnAdd_Click); then the job, given the window, its chapter and the messages.
     ''' </summary>
     Private Sub inCatalog(ByVal job As Action(Of frmIndicatoare, Long, List(Of String)))
-        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
-                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
-        Dim vechi As New List(Of Object)
-        For Each s As String() In setari
-            vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
-        Next
         Dim mesaje As New List(Of String)
         Dim norme As frmIndicatoare = Nothing
         Dim principala As frmWinDoc = Nothing
-        Try
-            clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
-            Assert.True(frmLoginApp.TryLogin())
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    principala = New frmWinDoc()
-                    norme = frmIndicatoare.getInstance()
-                    norme.Show()
-                    asteapta(500)
-                End Sub))
-            adauga(norme, 1000000000000001, "cmnAdd_Click", mesaje)
-            Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
-            adauga(norme, 2000000000000000 + indicator, "cmnAdd_Click", mesaje)
-            job(norme, CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator)), mesaje)
-        Finally
-            If norme IsNot Nothing Then norme.Dispose()
-            If principala IsNot Nothing Then principala.Dispose()
-            For i As Integer = 0 To setari.Length - 1
-                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
-            Next
-        End Try
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(
+            Sub()
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            principala = New frmWinDoc()
+                            norme = frmIndicatoare.getInstance()
+                            norme.Show()
+                            asteapta(500)
+                        End Sub))
+                    adauga(norme, 1000000000000001, "cmnAdd_Click", mesaje)
+                    Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
+                    adauga(norme, 2000000000000000 + indicator, "cmnAdd_Click", mesaje)
+                    job(norme, CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator)), mesaje)
+                Finally
+                    If norme IsNot Nothing Then norme.Dispose()
+                    If principala IsNot Nothing Then principala.Dispose()
+                End Try
+            End Sub)
     End Sub
 
     ''' <summary>The tree's node selected, then one of its context menu's commands under it.</summary>

@@ -20,21 +20,6 @@ Public Class DevizGeneralProgramTests
         _db = db
     End Sub
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
-    Private Shared Sub asteapta(ByVal ms As Integer)
-        Dim limita As Date = Now.AddMilliseconds(ms)
-        Do While Now < limita
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     ''' <summary>A window's texts, its controls' included (a non-modal message's).</summary>
     Private Shared Function texte(ByVal c As Control) As String
         Return c.Text & String.Concat(c.Controls.Cast(Of Control).Select(Function(f) " " & texte(f)))
@@ -44,65 +29,20 @@ Public Class DevizGeneralProgramTests
         Return CLng(_db.Valoare(sql))
     End Function
 
-    ''' <summary>
-    ''' Runs the action while a timer answers each modal dialog: a dialog of a type in raspunsuri is
-    ''' filled by its answer; any other (a message) is confirmed and its text kept.
-    ''' </summary>
-    Private Shared Function cuDialoguri(ByVal actiune As Action, ByVal raspunsuri As Dictionary(Of Type, Action(Of Form))) As List(Of String)
-        Dim mesaje As New List(Of String)
-        Dim timer As New Timer With {.Interval = 250}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If Not f.Visible OrElse Not f.Modal Then Continue For
-                                       If raspunsuri.ContainsKey(f.GetType) Then
-                                           raspunsuri(f.GetType)(f)
-                                           Continue For
-                                       End If
-                                       Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
-                                       For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
-                                           mesaje.Add(detalii.Text)
-                                       Next
-                                       f.Close()
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            actiune()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-        Return mesaje
-    End Function
-
     ''' <summary>The user logged in (the account the upgrade creates), the main window made up to its licence verdict.</summary>
     Private Sub inProgram(ByVal corp As Action(Of List(Of String)))
-        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
-                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
-        Dim vechi As New List(Of Object)
-        For Each s As String() In setari
-            vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
-        Next
         Dim principala As frmWinDoc = Nothing
-        Try
-            clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
-            Assert.True(frmLoginApp.TryLogin())
-            SetariFormatare.IncarcaSetariFormatareDinRegistri()
-            SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
-            SetariFormatare.SalveazaSetariFormatareInRegistri()
-            Dim mesaje As New List(Of String)
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
-            corp(mesaje)
-        Finally
-            If principala IsNot Nothing Then principala.Dispose()
-            For i As Integer = 0 To setari.Length - 1
-                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
-            Next
-        End Try
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(
+            Sub()
+                Try
+                    FereastraPrincipalaTests.faraFereastraInitiala()
+                    Dim mesaje As New List(Of String)
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+                    corp(mesaje)
+                Finally
+                    If principala IsNot Nothing Then principala.Dispose()
+                End Try
+            End Sub)
     End Sub
 
     ''' <summary>Clicks a command of the tree's context menu on a node, confirming its messages.</summary>

@@ -19,21 +19,6 @@ Public Class EditorDevizTests
         _db = db
     End Sub
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
-    Private Shared Sub asteapta(ByVal ms As Integer)
-        Dim limita As Date = Now.AddMilliseconds(ms)
-        Do While Now < limita
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     ''' <summary>
     ''' Behind the licence as the log-in leaves it, the tree makes a project, an object and an
     ''' estimate (the tree's own add commands) and the estimate opens in frmDeviz as openFolder
@@ -41,66 +26,53 @@ Public Class EditorDevizTests
     ''' structure and the estimate, then the windows close and the settings are put back.
     ''' </summary>
     Private Sub cuDevizDeschis(ByVal mesaje As List(Of String), ByVal job As Action(Of frmDeviz, frmInvestitii_2011, Long()))
-        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
-                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
-        Dim vechi As New List(Of Object)
-        For Each s As String() In setari
-            vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
-        Next
         Dim principala As frmWinDoc = Nothing
         Dim arb As frmInvestitii_2011 = Nothing
-        Try
-            clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
-            Assert.True(frmLoginApp.TryLogin())
-            SetariFormatare.IncarcaSetariFormatareDinRegistri()
-            SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
-            SetariFormatare.SalveazaSetariFormatareInRegistri()
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(
+            Sub()
+                Try
+                    FereastraPrincipalaTests.faraFereastraInitiala()
 
-            ' The estimate as the tree makes it: project, object, estimate.
-            Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'"))
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    principala = New frmWinDoc()
-                    arb = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
-                    arb.Show()
-                End Sub))
-            Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
-            Dim adauga = Function(nod As Long, item As String, nivel As Integer) As Long
-                             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                                 Sub()
-                                     arbore.SelectedNode = arbore.getNod(nod)
-                                     asteapta(200)
-                                     CType(membru(arb, item), ToolStripMenuItem).PerformClick()
-                                     asteapta(200)
-                                 End Sub))
-                             Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
-                         End Function
-            Dim proiect As Long = adauga(radacina, "tsmiAdaugareNou_Proiect_1", enum_NivelStructuri.Investitie)
-            Dim obiect As Long = adauga(proiect, "tsmiAdaugareNou_Obiecte_1", enum_NivelStructuri.Obiect)
-            Dim deviz As Long = adauga(obiect, "tsmiAdaugareNou_Devize_1", enum_NivelStructuri.Deviz)
-            Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
+                    ' The estimate as the tree makes it: project, object, estimate.
+                    Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'"))
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            principala = New frmWinDoc()
+                            arb = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                            arb.Show()
+                        End Sub))
+                    Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
+                    Dim adauga = Function(nod As Long, item As String, nivel As Integer) As Long
+                                     mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                                         Sub()
+                                             arbore.SelectedNode = arbore.getNod(nod)
+                                             asteapta(200)
+                                             CType(membru(arb, item), ToolStripMenuItem).PerformClick()
+                                             asteapta(200)
+                                         End Sub))
+                                     Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
+                                 End Function
+                    Dim proiect As Long = adauga(radacina, "tsmiAdaugareNou_Proiect_1", enum_NivelStructuri.Investitie)
+                    Dim obiect As Long = adauga(proiect, "tsmiAdaugareNou_Obiecte_1", enum_NivelStructuri.Obiect)
+                    Dim deviz As Long = adauga(obiect, "tsmiAdaugareNou_Devize_1", enum_NivelStructuri.Deviz)
+                    Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
 
-            Dim editor As frmDeviz = Nothing
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    editor = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
-                    editor.Show()
-                    asteapta(2000)
-                End Sub))
-            job(editor, arb, {proiect, deviz, codDeviz})
-        Finally
-            For Each f As Form In Application.OpenForms.OfType(Of Form).Where(Function(x) TypeOf x Is frmDeviz OrElse TypeOf x Is frmAddArtNew OrElse TypeOf x Is frmSituatiiPlata).ToList()
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose()))
-            Next
-            If arb IsNot Nothing Then arb.Dispose()
-            If principala IsNot Nothing Then principala.Dispose()
-            For i As Integer = 0 To setari.Length - 1
-                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
-            Next
-        End Try
+                    Dim editor As frmDeviz = Nothing
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            editor = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
+                            editor.Show()
+                            asteapta(2000)
+                        End Sub))
+                    job(editor, arb, {proiect, deviz, codDeviz})
+                Finally
+                    For Each f As Form In Application.OpenForms.OfType(Of Form).Where(Function(x) TypeOf x Is frmDeviz OrElse TypeOf x Is frmAddArtNew OrElse TypeOf x Is frmSituatiiPlata).ToList()
+                        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose()))
+                    Next
+                    If arb IsNot Nothing Then arb.Dispose()
+                    If principala IsNot Nothing Then principala.Dispose()
+                End Try
+            End Sub)
     End Sub
 
     <Fact>

@@ -20,12 +20,6 @@ Public Class EnumerariTests
         Return obj.GetType.GetMethod(metoda, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(obj, args)
     End Function
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim p As PropertyInfo = obj.GetType.GetProperty(nume, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return obj.GetType.GetField(nume, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(obj)
-    End Function
-
     <Fact>
     Public Sub FereastraInvestitii_OferteSiContracte_DeschidFereastraCuMeniulEi()
         ' As the main window's Offers and Contracts items ask for them (frmWinDoc.4.vb).

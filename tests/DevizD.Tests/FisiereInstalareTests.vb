@@ -61,13 +61,6 @@ Public Class FereastreCuFisiereInstalareTests
         _db = db
     End Sub
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
     ''' <summary>While it lives, the program's message boxes, in the windows' own loops too, are
     ''' kept and closed, as a user reading them would.</summary>
     Private NotInheritable Class MesajeInchise
@@ -77,14 +70,7 @@ Public Class FereastreCuFisiereInstalareTests
         Public Sub New()
             AddHandler _timer.Tick, Sub()
                                         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                            If f.Visible AndAlso f.Modal Then
-                                                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                                Mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
-                                                For Each detalii As RichTextBox In f.Controls.Find("RichTextBox1", True).OfType(Of RichTextBox)()
-                                                    Mesaje.Add(detalii.Text)
-                                                Next
-                                                f.Close()
-                                            End If
+                                            If f.Visible AndAlso f.Modal Then FereastraPrincipalaTests.confirmaMesajul(f, Mesaje)
                                         Next
                                     End Sub
             _timer.Start()
@@ -94,15 +80,6 @@ Public Class FereastreCuFisiereInstalareTests
             _timer.Dispose()
         End Sub
     End Class
-
-    ''' <summary>Runs the window's events until the condition holds or ten seconds pass.</summary>
-    Private Shared Sub asteapta(ByVal conditie As Func(Of Boolean))
-        Dim t0 As DateTime = Now
-        While Not conditie() AndAlso (Now - t0).TotalSeconds < 10
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-    End Sub
 
     <Fact>
     Public Sub ListaResurse_DeschisaDinArbore_MeniulColoanelorDinColoaneListaRes()

@@ -8,13 +8,6 @@ Imports DevizD
 ''' </summary>
 Public Class FormulareTests
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
     ''' <summary>Raises the control's event the way a click or double click of the user does.</summary>
     Private Shared Sub ridica(ByVal control As Control, ByVal metoda As String, ByVal e As EventArgs)
         control.GetType.GetMethod(metoda, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {e.GetType}, Nothing).Invoke(control, New Object() {e})

@@ -17,10 +17,6 @@ Public Class ImportExportTests
         _db = db
     End Sub
 
-    Private Shared Function membru(Of T)(ByVal frm As Form, ByVal nume As String) As T
-        Return CType(frm.GetType.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm, Nothing), T)
-    End Function
-
     ''' <summary>Chooses the operation, the file and the structure, then Next and the operation's button; waits for its end.</summary>
     Private Shared Function ruleaza(ByVal operatie As String, ByVal fisier As String, ByVal codStructura As Long) As List(Of String)
         Dim stare As String = ""

@@ -13,29 +13,11 @@ Public Class PornireTests
 
     <Fact>
     Public Sub FaraCheie_PornireaSeOpresteLaVerdictulLicentei()
-        SetariFormatare.IncarcaSetariFormatareDinRegistri()
-        SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
-        SetariFormatare.SalveazaSetariFormatareInRegistri()
+        FereastraPrincipalaTests.faraFereastraInitiala()
 
         ' The user cancels the licence window and confirms each message; their texts are kept.
-        Dim mesaje As New List(Of String)
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If Not f.Visible OrElse Not f.Modal Then Continue For
-                                       Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       If text IsNot Nothing Then mesaje.Add(CStr(text.GetValue(f)))
-                                       f.Close()
-                                   Next
-                               End Sub
-        timer.Start()
-        Dim frm As DevizD.frmWinDoc
-        Try
-            frm = New DevizD.frmWinDoc()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
+        Dim frm As DevizD.frmWinDoc = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() frm = New DevizD.frmWinDoc())
 
         Dim inchide As PropertyInfo = GetType(DevizD.frmWinDoc).GetProperty("CloseApp", BindingFlags.NonPublic Or BindingFlags.Instance)
         Assert.True(CBool(inchide.GetValue(frm)))

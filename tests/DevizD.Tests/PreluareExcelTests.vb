@@ -43,15 +43,6 @@ Public Class PreluareExcelTests
         End Using
     End Sub
 
-    ''' <summary>Runs the windows' events for the given time.</summary>
-    Private Shared Sub asteapta(ByVal ms As Integer)
-        Dim limita As Date = Now.AddMilliseconds(ms)
-        Do While Now < limita
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     <Fact>
     Public Sub PreluareDinExcel_XlsxSiXlsPotrivitePeCod_FisierulCareNuERegistruPrimesteMesajulProgramului()
         ' A project with an estimate that uses three materials, and the sample project, without estimates.
@@ -64,104 +55,92 @@ Public Class PreluareExcelTests
         Next
         Dim exemplu As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=-777 AND Nivel=100 AND TipColectie=" & CInt(enum_tipuriColectii.Deviz)))
 
-        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
-                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
-        Dim vechi As List(Of Object) = setari.Select(Function(s) clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1))).ToList()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "preluareExcel" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(folder)
         ' u works the import window; r, on its own timer, answers the windows that it opens.
         Using u As New UtilizatorFereastra, r As New UtilizatorFereastra With {.Actiune = Sub(f)
                                                                                         End Sub}
-            Try
-                ' The account the upgrade creates, logged in as the program does at its start.
-                clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
-                clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
-                clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-                clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
-                Assert.True(frmLoginApp.TryLogin())
-
-                ' The tree's "Baza de pret" of the sample project: it opens with its columns and no rows.
-                Dim gol As frmLista_2012 = frmLista_2012.getInstanceInvestitie(exemplu, False, False)
-                gol.Show()
-                asteapta(3000)
-                Dim dgvGol As DataGridView = Control(Of DataGridView)(gol, "dgv_Material")
-                Assert.True(dgvGol.Columns.Count > 0, String.Join(" | ", u.Mesaje.Concat(r.Mesaje)))
-                Assert.Equal(0, dgvGol.Rows.Count)
-                gol.Close()
-
-                ' The tree's "Baza de pret" of the project: its materials page lists the estimate's materials.
-                Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9710, False, False)
-                lista.Show()
-                Dim dgv As DataGridView = Control(Of DataGridView)(lista, "dgv_Material")
-                Try
+            ' The account the upgrade creates, logged in as the program does at its start.
+            FereastraPrincipalaTests.cuUtilizatorAutentificat(
+                Sub()
+                    ' The tree's "Baza de pret" of the sample project: it opens with its columns and no rows.
+                    Dim gol As frmLista_2012 = frmLista_2012.getInstanceInvestitie(exemplu, False, False)
+                    gol.Show()
                     asteapta(3000)
-                Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
-                    ' Mono: the start's third fill of the grid (its tree selects the estimate's node while
-                    ' hidden, Windows fills on that only when shown) stops in RevertMerge, which keeps the
-                    ' first merge's buttons; the grid is filled by then.
-                End Try
-                Assert.True(dgv.Rows.Count = 3, String.Join(" | ", u.Mesaje.Concat(r.Mesaje)))
-                ' The prices' group of columns shown, as the user picks it on the window's strip.
-                Dim bara As ToolStrip = Control(Of ToolStrip)(lista, "tsColoane")
-                lista.GetType.GetMethod("tsConfigurareSP_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lista, New Object() {bara, New ToolStripItemClickedEventArgs(bara.Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = "Preturi"))})
-                Dim coloana = Function(proprietate As String) dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = proprietate)
-                Dim pret As String = coloana("Pret").HeaderText
-                Dim furnizor As String = coloana("DenumirePartener").HeaderText
-                Dim antet As String() = {"Cod", "Denumire", "UM", pret, furnizor}
+                    Dim dgvGol As DataGridView = Control(Of DataGridView)(gol, "dgv_Material")
+                    Assert.True(dgvGol.Columns.Count > 0, String.Join(" | ", u.Mesaje.Concat(r.Mesaje)))
+                    Assert.Equal(0, dgvGol.Rows.Count)
+                    gol.Close()
 
-                Dim xlsx As String = Path.Combine(folder, "preturi.xlsx")
-                ScrieRegistru(xlsx, New NPOI.XSSF.UserModel.XSSFWorkbook(), antet, New List(Of Object()) From {
-                              New Object() {"M1", "a", "buc", 11.5D, "Depozit A"}, New Object() {"M2", "b", "buc", 22.25D, "Depozit A"}, New Object() {"M9", "c", "buc", 99D, "Depozit A"}})
-                Dim xls As String = Path.Combine(folder, "preturi.xls")
-                ScrieRegistru(xls, New NPOI.HSSF.UserModel.HSSFWorkbook(), antet, New List(Of Object()) From {
-                              New Object() {"M2", "b", "buc", 8.5D, "Depozit B"}, New Object() {"M3", "c", "buc", 7D, "Depozit B"}})
-                Dim text As String = Path.Combine(folder, "preturi.txt")
-                File.WriteAllText(text, "Cod;" & pret & vbLf & "M1;1")
+                    ' The tree's "Baza de pret" of the project: its materials page lists the estimate's materials.
+                    Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9710, False, False)
+                    lista.Show()
+                    Dim dgv As DataGridView = Control(Of DataGridView)(lista, "dgv_Material")
+                    Try
+                        asteapta(3000)
+                    Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
+                        ' Mono: the start's third fill of the grid (its tree selects the estimate's node while
+                        ' hidden, Windows fills on that only when shown) stops in RevertMerge, which keeps the
+                        ' first merge's buttons; the grid is filled by then.
+                    End Try
+                    Assert.True(dgv.Rows.Count = 3, String.Join(" | ", u.Mesaje.Concat(r.Mesaje)))
+                    ' The prices' group of columns shown, as the user picks it on the window's strip.
+                    Dim bara As ToolStrip = Control(Of ToolStrip)(lista, "tsColoane")
+                    lista.GetType.GetMethod("tsConfigurareSP_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lista, New Object() {bara, New ToolStripItemClickedEventArgs(bara.Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = "Preturi"))})
+                    Dim coloana = Function(proprietate As String) dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = proprietate)
+                    Dim pret As String = coloana("Pret").HeaderText
+                    Dim furnizor As String = coloana("DenumirePartener").HeaderText
+                    Dim antet As String() = {"Cod", "Denumire", "UM", pret, furnizor}
 
-                ' As a user does: the file, Cod to match on, the price and supplier to take, all rows, import.
-                Dim comune As New List(Of String)
-                u.Actiune = Sub(f)
-                                If TypeOf f Is frmPreluareDateDinExcel Then
-                                    For Each cale As String In New String() {xlsx, xls}
-                                        r.Raspunsuri.Enqueue(cale)
+                    Dim xlsx As String = Path.Combine(folder, "preturi.xlsx")
+                    ScrieRegistru(xlsx, New NPOI.XSSF.UserModel.XSSFWorkbook(), antet, New List(Of Object()) From {
+                                  New Object() {"M1", "a", "buc", 11.5D, "Depozit A"}, New Object() {"M2", "b", "buc", 22.25D, "Depozit A"}, New Object() {"M9", "c", "buc", 99D, "Depozit A"}})
+                    Dim xls As String = Path.Combine(folder, "preturi.xls")
+                    ScrieRegistru(xls, New NPOI.HSSF.UserModel.HSSFWorkbook(), antet, New List(Of Object()) From {
+                                  New Object() {"M2", "b", "buc", 8.5D, "Depozit B"}, New Object() {"M3", "c", "buc", 7D, "Depozit B"}})
+                    Dim text As String = Path.Combine(folder, "preturi.txt")
+                    File.WriteAllText(text, "Cod;" & pret & vbLf & "M1;1")
+
+                    ' As a user does: the file, Cod to match on, the price and supplier to take, all rows, import.
+                    Dim comune As New List(Of String)
+                    u.Actiune = Sub(f)
+                                    If TypeOf f Is frmPreluareDateDinExcel Then
+                                        For Each cale As String In New String() {xlsx, xls}
+                                            r.Raspunsuri.Enqueue(cale)
+                                            Apasa(f, "btnBrowse_Click")
+                                            Dim lst As ListBox = Control(Of ListBox)(f, "lstColoaneComune")
+                                            comune.Add(String.Join(",", lst.Items.Cast(Of Object)))
+                                            lst.SelectedItem = "[ Cod ]"
+                                            Apasa(f, "btnAddColWHERE_Click")
+                                            lst.ClearSelected()
+                                            lst.SelectedItems.Add("[ " & pret & " ]")
+                                            lst.SelectedItems.Add("[ " & furnizor & " ]")
+                                            Apasa(f, "btnAddColSET_Click")
+                                            Control(Of RadioButton)(f, "rbtToate").Checked = True
+                                            Apasa(f, "btnImport_Click")
+                                        Next
+                                        r.Raspunsuri.Enqueue(text)
                                         Apasa(f, "btnBrowse_Click")
-                                        Dim lst As ListBox = Control(Of ListBox)(f, "lstColoaneComune")
-                                        comune.Add(String.Join(",", lst.Items.Cast(Of Object)))
-                                        lst.SelectedItem = "[ Cod ]"
-                                        Apasa(f, "btnAddColWHERE_Click")
-                                        lst.ClearSelected()
-                                        lst.SelectedItems.Add("[ " & pret & " ]")
-                                        lst.SelectedItems.Add("[ " & furnizor & " ]")
-                                        Apasa(f, "btnAddColSET_Click")
-                                        Control(Of RadioButton)(f, "rbtToate").Checked = True
-                                        Apasa(f, "btnImport_Click")
-                                    Next
-                                    r.Raspunsuri.Enqueue(text)
-                                    Apasa(f, "btnBrowse_Click")
-                                End If
-                                f.DialogResult = DialogResult.Cancel
-                            End Sub
-                Apasa(lista, "tsbtnImportDinExcel_Click")
+                                    End If
+                                    f.DialogResult = DialogResult.Cancel
+                                End Sub
+                    Apasa(lista, "tsbtnImportDinExcel_Click")
 
-                ' Both workbooks are read and offer the editable columns they share with the page.
-                Dim oferite As String = String.Join(",", {"Cod", pret, furnizor}.Select(Function(c) "[ " & c & " ]"))
-                Assert.True(comune.SequenceEqual({oferite, oferite}), String.Join(" | ", comune.Concat(u.Mesaje).Concat(r.Mesaje)))
-                Assert.Equal(New String() {"Preluare date incheiata cu succes!", "Preluare date incheiata cu succes!", "Excelul nu contine coloane comune cu extrasul de resurse din BP!"}, u.Mesaje.Concat(r.Mesaje).ToArray)
-                ' Each resource took the price and supplier of its code's last row, in the grid and, as the
-                ' window saves each edit, in the estimate's resources; M9 is no resource of the base.
-                Dim randuri = dgv.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(x) CStr(x.Cells(coloana("Simbol").Index).Value))
-                For Each caz In {Tuple.Create("M1", 11.5D, "Depozit A"), Tuple.Create("M2", 8.5D, "Depozit B"), Tuple.Create("M3", 7D, "Depozit B")}
-                    Assert.Equal(caz.Item2, CDec(randuri(caz.Item1).Cells(coloana("Pret").Index).Value))
-                    Assert.Equal(caz.Item3, randuri(caz.Item1).Cells(coloana("DenumirePartener").Index).Value)
-                    Assert.Equal(caz.Item2, CDec(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz=9720 AND Simbol='" & caz.Item1 & "'")))
-                    Assert.Equal(caz.Item3, _db.Valoare("SELECT DenumirePartener FROM Resursa WHERE codDeviz=9720 AND Simbol='" & caz.Item1 & "'"))
-                Next
-                lista.Close()
-            Finally
-                For i As Integer = 0 To setari.Length - 1
-                    clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
-                Next
-            End Try
+                    ' Both workbooks are read and offer the editable columns they share with the page.
+                    Dim oferite As String = String.Join(",", {"Cod", pret, furnizor}.Select(Function(c) "[ " & c & " ]"))
+                    Assert.True(comune.SequenceEqual({oferite, oferite}), String.Join(" | ", comune.Concat(u.Mesaje).Concat(r.Mesaje)))
+                    Assert.Equal(New String() {"Preluare date incheiata cu succes!", "Preluare date incheiata cu succes!", "Excelul nu contine coloane comune cu extrasul de resurse din BP!"}, u.Mesaje.Concat(r.Mesaje).ToArray)
+                    ' Each resource took the price and supplier of its code's last row, in the grid and, as the
+                    ' window saves each edit, in the estimate's resources; M9 is no resource of the base.
+                    Dim randuri = dgv.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(x) CStr(x.Cells(coloana("Simbol").Index).Value))
+                    For Each caz In {Tuple.Create("M1", 11.5D, "Depozit A"), Tuple.Create("M2", 8.5D, "Depozit B"), Tuple.Create("M3", 7D, "Depozit B")}
+                        Assert.Equal(caz.Item2, CDec(randuri(caz.Item1).Cells(coloana("Pret").Index).Value))
+                        Assert.Equal(caz.Item3, randuri(caz.Item1).Cells(coloana("DenumirePartener").Index).Value)
+                        Assert.Equal(caz.Item2, CDec(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz=9720 AND Simbol='" & caz.Item1 & "'")))
+                        Assert.Equal(caz.Item3, _db.Valoare("SELECT DenumirePartener FROM Resursa WHERE codDeviz=9720 AND Simbol='" & caz.Item1 & "'"))
+                    Next
+                    lista.Close()
+                End Sub)
         End Using
         Directory.Delete(folder, True)
     End Sub

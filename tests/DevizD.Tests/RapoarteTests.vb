@@ -30,11 +30,7 @@ Public Class RapoarteFixture
     End Sub
 
     Private Sub pregateste()
-        Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-        Dim script As String = File.ReadAllText(Path.Combine(radacina, "010_DevizD", "src", "Template", "ISDP_Full.sql"))
-        For Each lot As String In Text.RegularExpressions.Regex.Split(script, "^GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
-            If lot.Trim.Length > 0 AndAlso lot.Contains("CREATE") Then Executa(lot)
-        Next
+        CreeazaSchema()
         Executa("INSERT INTO Versiune (Versiune) VALUES ('485')")
         ' Columns the upgrade steps add to the template's tables.
         Executa("ALTER TABLE Structura ADD CalculRotunjit bit, P91 bit, TVA float, WBS nvarchar(max), Beneficiar nvarchar(max), Faza nvarchar(max), nrPlansa nvarchar(max), nrProiect nvarchar(max), titluPlansa nvarchar(max), titluProiect nvarchar(max), TIP_WBS nvarchar(max), WBS_Obiect nvarchar(max), WBS_Deviz nvarchar(max), codCategorieLucrari bigint, CategorieLucrari nvarchar(max), codCPV bigint, CPV nvarchar(max)")
@@ -177,29 +173,14 @@ Public Class RapoarteDevizTests
         _db = db
     End Sub
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As Reflection.PropertyInfo = t.GetProperty(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
     ''' <summary>Project, estimate structure and the dossier's form, made once through the tree (its context menu).</summary>
     Private Function structuri(ByVal mesaje As List(Of String)) As Long()
         If _structuri IsNot Nothing Then Return _structuri
         _structuri = New Long() {}
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9110, 0, 1, 1, 'Colectie proiecte', 'C1', 1, 5, '2024-03-01', 'lei')")
-        ' Logged in with the account the upgrade creates, as CaleaInvestitiiTests does.
-        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"}, New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
-        Dim vechi As List(Of Object) = setari.Select(Function(x) clsFormatareCheckBox.regKey_DevizD_Value(x(0), x(1))).ToList
-        clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
-        clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
-        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
-        Assert.True(frmLoginApp.TryLogin())
-        For i As Integer = 0 To setari.Length - 1
-            clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
-        Next
+        ' Logged in with the account the upgrade creates, as CaleaInvestitiiTests does; the settings go back at once.
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(Sub()
+                                                          End Sub)
         Dim frm As frmInvestitii_2011 = Nothing
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()

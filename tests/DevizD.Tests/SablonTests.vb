@@ -18,13 +18,6 @@ Public Class SablonTests
         _db = db
     End Sub
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
     Private Shared Function apeleaza(ByVal obj As Object, ByVal metoda As String) As Object
         Return obj.GetType.GetMethod(metoda, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, Type.EmptyTypes, Nothing).Invoke(obj, Nothing)
     End Function

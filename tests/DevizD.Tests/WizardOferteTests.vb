@@ -16,10 +16,6 @@ Public Class WizardOferteTests
         _db = db
     End Sub
 
-    Private Shared Function membru(Of T)(ByVal frm As Form, ByVal nume As String) As T
-        Return CType(frm.GetType.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm, Nothing), T)
-    End Function
-
     <Fact>
     Public Sub DeLaFurnizorLaPret_InainteSiInapoi_FinishSalveazaOferta()
         _db.Executa("INSERT INTO CAEN (codCAEN, Denumire) VALUES (99023, 'Fabricarea betonului de test')")

@@ -1,64 +1,26 @@
-// Starts the SQL Server stand-in for the tests, or uses the one already listening on the port in
-// SQLSERVER_STANDIN_PORT. Started here: "dotnet stubs/SqlServer/bin/Debug/SqlServer.dll <free port>
-// <temp folder>", ended when the tests end. UtilDB points the program's settings at it.
+// The SQL Server stand-in for the tests (tests/ServerSqlStandIn starts it, or uses the one already
+// listening on the port in SQLSERVER_STANDIN_PORT), ended when the tests end. UtilDB points the
+// program's settings at it.
 using System;
 using System.Data.SqlClient;
-using System.Diagnostics;
-using System.IO;
 using System.Linq;
-using System.Net;
-using System.Net.Sockets;
-using System.Threading;
 using GarneTo.Utilitare;
 using Microsoft.Win32;
+using ServerSqlStandIn;
 using Xunit;
 
 namespace SqlServer.Tests
 {
     public class StandInFixture : IDisposable
     {
-        public int Port { get; }
-        Process _process;
-        string _data;
+        readonly ServerSql _server = new ServerSql("tests");
 
-        public StandInFixture()
-        {
-            string env = Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT");
-            if (!string.IsNullOrEmpty(env)) { Port = int.Parse(env); return; }
-            string dir = AppDomain.CurrentDomain.BaseDirectory;
-            string dll = Path.GetFullPath(Path.Combine(dir, "..", "..", "..", "..", "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll"));
-            if (!File.Exists(dll)) throw new FileNotFoundException("Build the stand-in first: dotnet build stubs/SqlServer", dll);
-            var l = new TcpListener(IPAddress.Loopback, 0);
-            l.Start(); Port = ((IPEndPoint)l.LocalEndpoint).Port; l.Stop();
-            _data = Path.Combine(Path.GetTempPath(), "sqlstandin-tests-" + Guid.NewGuid().ToString("N"));
-            var psi = new ProcessStartInfo("dotnet", "\"" + dll + "\" " + Port + " \"" + _data + "\"")
-            { UseShellExecute = false, RedirectStandardOutput = true, RedirectStandardError = true, CreateNoWindow = true };
-            _process = Process.Start(psi);
-            _process.OutputDataReceived += (s, e) => { };
-            _process.ErrorDataReceived += (s, e) => { };
-            _process.BeginOutputReadLine(); _process.BeginErrorReadLine();
-            for (int i = 0; i < 200; i++)
-            {
-                try { using (var c = new TcpClient()) { c.Connect(IPAddress.Loopback, Port); return; } }
-                catch (SocketException) { Thread.Sleep(100); }
-            }
-            throw new InvalidOperationException("The stand-in did not start on port " + Port);
-        }
+        public int Port => _server.Port;
 
-        public string ConnectionString(string database) =>
-            "Data Source=127.0.0.1," + Port + ";Initial Catalog=" + database + ";User ID=sa;Password=x;Connection TimeOut=30;Pooling=False";
+        public string ConnectionString(string database) => _server.SirConectare(database);
 
         /// <summary>A new empty database for one test class.</summary>
-        public string NewDatabase(string prefix)
-        {
-            string name = prefix + "_" + Guid.NewGuid().ToString("N").Substring(0, 8);
-            using (var c = new SqlConnection(ConnectionString("master")))
-            {
-                c.Open();
-                new SqlCommand("CREATE DATABASE [" + name + "]", c).ExecuteNonQuery();
-            }
-            return name;
-        }
+        public string NewDatabase(string prefix) => _server.BazaDateNoua(prefix);
 
         const string CaleRegistru = @"Software\GarneTo\ISDP\Optiuni de configurare";
         static readonly string[] Setari = { "NumeServer", "ServerAuthenticationMode", "ServerUserName", "ServerPassword", "NumeBazaDate" };
@@ -95,11 +57,7 @@ namespace SqlServer.Tests
                 using (var k = Registry.CurrentUser.CreateSubKey(CaleRegistru))
                     for (int i = 0; i < Setari.Length; i++)
                         if (_setariVechi[i] == null) k.DeleteValue(Setari[i], false); else k.SetValue(Setari[i], _setariVechi[i]);
-            if (_process != null)
-            {
-                try { if (!_process.HasExited) _process.Kill(); _process.WaitForExit(5000); } catch { }
-                try { Directory.Delete(_data, true); } catch { }
-            }
+            _server.Dispose();
         }
     }
 

@@ -10,57 +10,29 @@ using System.Net.Sockets;
 using System.Threading;
 using GarneTo.Utilitare;
 using Microsoft.Win32;
+using ServerSqlStandIn;
 using Xunit;
 
 namespace Template.Tests
 {
     /// <summary>
-    /// Starts the stand-in ("dotnet stubs/SqlServer/bin/Debug/SqlServer.dll &lt;port&gt; &lt;folder&gt;"),
-    /// or uses the one on SQLSERVER_STANDIN_PORT, and builds the template once.
+    /// The stand-in (started by tests/ServerSqlStandIn, or the one on SQLSERVER_STANDIN_PORT), with
+    /// the template built once.
     /// </summary>
     public class TemplateFixture : IDisposable
     {
         public string Server { get; }
         public string Instalare { get; }
         public string Sablon { get; }
-        Process _process;
-        string _data;
+        readonly ServerSql _server = new ServerSql("template");
 
         public TemplateFixture()
         {
-            int port;
-            string env = Environment.GetEnvironmentVariable("SQLSERVER_STANDIN_PORT");
-            if (!string.IsNullOrEmpty(env)) port = int.Parse(env);
-            else
-            {
-                string dll = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll"));
-                if (!File.Exists(dll)) throw new FileNotFoundException("Build the stand-in first: dotnet build stubs/SqlServer", dll);
-                var l = new TcpListener(IPAddress.Loopback, 0);
-                l.Start(); port = ((IPEndPoint)l.LocalEndpoint).Port; l.Stop();
-                _data = Path.Combine(Path.GetTempPath(), "template-tests-" + Guid.NewGuid().ToString("N"));
-                var psi = new ProcessStartInfo("dotnet", "\"" + dll + "\" " + port + " \"" + _data + "\"")
-                { UseShellExecute = false, RedirectStandardOutput = true, RedirectStandardError = true, CreateNoWindow = true };
-                _process = Process.Start(psi);
-                _process.OutputDataReceived += (s, e) => { };
-                _process.ErrorDataReceived += (s, e) => { };
-                _process.BeginOutputReadLine(); _process.BeginErrorReadLine();
-                Asteapta(port);
-            }
-            Server = "127.0.0.1," + port;
+            Server = "127.0.0.1," + _server.Port;
             Instalare = Path.Combine(Path.GetTempPath(), "template-tests-install-" + Guid.NewGuid().ToString("N"));
             Directory.CreateDirectory(Path.Combine(Instalare, "Template"));
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ISDP_Full.sql"), Path.Combine(Instalare, "Template", "ISDP_Full.sql"));
             Sablon = PregatireStandIn.CreareSablon(Server, Path.Combine(Instalare, "Template", "ISDP_Full.sql"), Path.Combine(Instalare, "Template"), "ISDP_Full");
-        }
-
-        static void Asteapta(int port)
-        {
-            for (int i = 0; i < 200; i++)
-            {
-                try { using (var c = new TcpClient()) { c.Connect(IPAddress.Loopback, port); return; } }
-                catch (SocketException) { Thread.Sleep(100); }
-            }
-            throw new InvalidOperationException("The stand-in did not start on port " + port);
         }
 
         /// <summary>A new database attached from a copy of the template, as the start gives the program.</summary>
@@ -74,11 +46,7 @@ namespace Template.Tests
         public void Dispose()
         {
             try { Directory.Delete(Instalare, true); } catch { }
-            if (_process != null)
-            {
-                try { if (!_process.HasExited) _process.Kill(); _process.WaitForExit(5000); } catch { }
-                try { Directory.Delete(_data, true); } catch { }
-            }
+            _server.Dispose();
         }
     }
 
