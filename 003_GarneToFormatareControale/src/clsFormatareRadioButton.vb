@@ -1039,13 +1039,18 @@ Public Class clsFormatareRadioButton
             End Try
         Next
 
-        If esteC Then
-            GetVolumeInformation("C:\", volname, 255, VolS, 0, 0, res, 255)
-        ElseIf num2 <> "" Then
-            GetVolumeInformation(num2.Split(" ")(0), volname, 255, VolS, 0, 0, res, 255)
-        Else
+        Try
+            If esteC Then
+                GetVolumeInformation("C:\", volname, 255, VolS, 0, 0, res, 255)
+            ElseIf num2 <> "" Then
+                GetVolumeInformation(num2.Split(" ")(0), volname, 255, VolS, 0, 0, res, 255)
+            Else
+                VolS = 0
+            End If
+        Catch ex As DllNotFoundException
+            ' No kernel32 (Mono): as with no drive.
             VolS = 0
-        End If
+        End Try
 
         VolS = Math.Abs(VolS)
         If VolS.ToString.Length > 10 Then VolS = CULng(VolS.ToString.Substring(VolS.ToString.Length - 10))

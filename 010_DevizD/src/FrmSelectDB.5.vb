@@ -102,8 +102,8 @@ Partial Public Class FrmSelectDB
                 End If
 
                 ' structure de atasare 
-                If cale.ToLower = _
-                    (GarneTo.FormatareControale.clsFormatareCombo.getFolderParinteBazeDeDate(GarneTo.FormatareControale.clsDrepturiAplicatie.drepturiAplicatie.Demo) & "GarneTo-Date\SQLServer\" & fi.Name.Replace(".mdf", String.Empty) & "\" & fi.Name).ToLower Then
+                If cale.Replace("/", "\").ToLower = _
+                    (GarneTo.FormatareControale.clsFormatareCombo.getFolderParinteBazeDeDate(GarneTo.FormatareControale.clsDrepturiAplicatie.drepturiAplicatie.Demo) & "GarneTo-Date\SQLServer\" & fi.Name.Replace(".mdf", String.Empty) & "\" & fi.Name).Replace("/", "\").ToLower Then
                     ' The extension is dropped because later code appends ".mdf" and "_log.ldf"
                     ' itself.
                     cale = fi.FullName.Replace(".mdf", String.Empty)
@@ -216,7 +216,7 @@ Partial Public Class FrmSelectDB
                 End If
                 ' No copy is made when source and target are the same file. Copy does not
                 ' overwrite, so an existing target throws.
-                If (cale & ".mdf").ToLower <> numeBazaMDF.ToLower Then
+                If (cale & ".mdf").Replace("/", "\").ToLower <> numeBazaMDF.Replace("/", "\").ToLower Then
                     IO.File.Copy(cale & ".mdf", numeBazaMDF, False)
                     IO.File.Copy(cale & "_log.ldf", numeBazaLDF, False)
                 End If

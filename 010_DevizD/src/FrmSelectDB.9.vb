@@ -13,9 +13,9 @@ Partial Public Class FrmSelectDB
 
         Dim serverNo As String
         Dim serverCompleto As String
-        ' Keeps only the machine part of an instance name: "PC1\SQLEXPRESS" gives "PC1", which is
-        ' then compared with this computer's name.
-        serverNo = ServerName.Split(CType("\", Char))(0)
+        ' Keeps only the machine part of an instance name or of a name with a port: "PC1\SQLEXPRESS"
+        ' or "PC1,14511" gives "PC1", which is then compared with this computer's name.
+        serverNo = ServerName.Split(CType("\", Char), ","c)(0)
         serverCompleto = "" 'pentru ca join-ul in dataset o sa adauge oricum '\'
 
         Dim drBD As dsFileManagementNew.BazeDateRow

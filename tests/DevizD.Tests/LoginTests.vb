@@ -52,12 +52,16 @@ Public Class LoginFixture
         Executa("INSERT INTO GrupuriSecuritateAtribuite VALUES (1, 1)")
         Executa("INSERT INTO GrupuriSecuritateAtribuite VALUES (2, 2)")
 
-        ' The program's settings, as the start command writes them; the account is remote, so
-        ' the log-in marks it with the Windows user rather than the disk's serial.
+        ' The program's settings, as the start command writes them; no licence mode is set, so the
+        ' log-in marks the account with the disk's serial, as a new user's does.
         Pastreaza("", "User")
         Pastreaza("", "Parola")
-        Seteaza("\Configurare Licenta", "ModConectare", "server")
-        Seteaza("\Configurare Licenta", "ModDeLucru", "remote")
+        Pastreaza("\Configurare Licenta", "ModConectare")
+        Pastreaza("\Configurare Licenta", "ModDeLucru")
+        Using cheie As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\GarneTo\ISDP\Optiuni de configurare\Configurare Licenta")
+            cheie.DeleteValue("ModConectare", False)
+            cheie.DeleteValue("ModDeLucru", False)
+        End Using
         IndreaptaProgramulSpreBaza()
     End Sub
 

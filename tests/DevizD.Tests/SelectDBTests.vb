@@ -30,7 +30,12 @@ Public Class FrmSelectDBFixture
     Private ReadOnly _pathVechi As String = Environment.GetEnvironmentVariable("PATH")
 
     Public Sub New()
-        MyBase.New("Sdb", 1433)
+        Me.New(1433)
+    End Sub
+
+    ''' <param name="portCerut">The stand-in's port (0: a free one); for another than 1433 the start writes the server as "machine,port".</param>
+    Protected Sub New(ByVal portCerut As Integer)
+        MyBase.New("Sdb", portCerut)
         Try
             Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
             Environment.SetEnvironmentVariable("PATH", Path.Combine(radacina, "stubs", "ServiceCommands") & ":" & _pathVechi)
@@ -308,6 +313,18 @@ Public Class SelectDBTests
     End Sub
 
     <Fact>
+    Public Sub Cautare_BazaDinFolderulStandardSeAtaseazaPeLoc()
+        Dim folder As String = _fx.BazaInFolder("Regasita")
+        ' As Mono's file window answers: the path with '/'.
+        _fx.Utilizator.Raspunsuri.Enqueue(Path.Combine(folder, "Regasita.mdf"))
+        _fx.Apeleaza("AdaugareBaza", _fx.Tip("aleasa"))
+
+        Assert.Contains("Regasita", _fx.BazeDePeServer())
+        Assert.False(File.Exists(Path.Combine(folder, "Regasita1.mdf")), "the file was copied instead of attached in place")
+        Assert.True(_fx.Rand("Regasita").FolderValid)
+    End Sub
+
+    <Fact>
     Public Sub Detasare_ScoateBazaDePeServerSiLasaFisierele()
         Dim folder As String = _fx.BazaInFolder("Detasata")
         _fx.Apeleaza("tsbRefresh_Click", Nothing, EventArgs.Empty)
@@ -393,10 +410,12 @@ Public Class SelectDBTests
     End Sub
 
     <Fact>
-    Public Sub SalvareAutomata_FereastraSeDeschideSiSalveazaSetarea()
+    Public Sub SalvareAutomata_FereastraArataControaleleSiPastreazaOSalvareSaptamanala()
         _fx.ValoareDin("Noua", "DELETE FROM SalvareAutomataBazaDate")
         _fx.Selecteaza(FrmSelectDBFixture.BazaNoua)
         Dim deschisa As Boolean = False
+        Dim texte As String = Nothing
+        Dim grila As Drawing.Rectangle, buton As Drawing.Rectangle
         _fx.Utilizator.Actiune = Sub(f)
                                      Select Case f.GetType().Name
                                          Case "frmConfigurareBackupAutomatServiciu"
@@ -404,18 +423,33 @@ Public Class SelectDBTests
                                              ' clicks run from the window's own queue, where its dialog can open
                                              If deschisa OrElse f.GetType().GetField("_dtSalvari", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f) Is Nothing Then Return
                                              deschisa = True
+                                             Dim dgv As Control = f.Controls.Find("dgvConfigurareBackup", True)(0)
+                                             texte = f.Text & "|" & f.Controls.Find("btnOK", True)(0).Text & "|" & f.Controls.Find("btnCancel", True)(0).Text & "|" & _
+                                                     String.Join("/", dgv.ContextMenuStrip.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
+                                             grila = dgv.Bounds
+                                             buton = f.Controls.Find("btnOK", True)(0).Bounds
                                              f.BeginInvoke(New Action(Sub()
                                                                           Apasa(f, "tsmiAdaugareNou_Click")
                                                                           Apasa(f, "btnOK_Click")
                                                                       End Sub))
                                          Case "frmAdaugareModificareBackupAutomat"
+                                             ' weekly, on Monday and Thursday
+                                             CType(f.Controls.Find("cmbTipSalvare", True)(0), ComboBox).SelectedIndex = 3
+                                             CType(f.Controls.Find("chkLuni", True)(0), CheckBox).Checked = True
+                                             CType(f.Controls.Find("chkJoi", True)(0), CheckBox).Checked = True
                                              Apasa(f, "btnOK_Click")
                                      End Select
                                  End Sub
         _fx.Apeleaza("tsbtnConfigurareSalvareAutomataServiciu_Click", Nothing, EventArgs.Empty)
 
         Assert.Empty(_fx.Utilizator.Mesaje)
+        Assert.Equal("Salvare automata|OK|Cancel|Adaugare/Editare/Stergere", texte)
+        ' The grid fills the top of the window and the buttons stand below it.
+        Assert.True(grila.Height > 200 AndAlso grila.Width > 400, grila.ToString)
+        Assert.True(buton.Top > grila.Bottom, buton.ToString)
         Assert.Equal(1, CInt(_fx.ValoareDin("Noua", "SELECT COUNT(*) FROM SalvareAutomataBazaDate")))
+        Assert.Equal(CLng(GarneTo.ConstanteBackupAutomat.tipSalvare.RegulatZilnic_SelectieLuniPanaDuminica), CLng(_fx.ValoareDin("Noua", "SELECT TipPornire FROM SalvareAutomataBazaDate")))
+        Assert.Equal("14", CStr(_fx.ValoareDin("Noua", "SELECT ZileSelectateSalvare FROM SalvareAutomataBazaDate")))
     End Sub
 
     <Fact>
@@ -518,4 +552,36 @@ Public Class SelectDBTests
         Assert.Equal(inainte, _fx.BazeDePeServer())
     End Sub
 
+End Class
+
+''' <summary>
+''' The database window when the start gives the stand-in another port than 1433: the server name
+''' is "machine,port", and the window still takes it for this machine.
+''' </summary>
+Public Class FrmSelectDBAltPortFixture
+    Inherits FrmSelectDBFixture
+
+    Public Sub New()
+        MyBase.New(0)
+    End Sub
+End Class
+
+Public Class SelectDBAltPortTests
+    Implements IClassFixture(Of FrmSelectDBAltPortFixture)
+
+    Private ReadOnly _fx As FrmSelectDBAltPortFixture
+
+    Public Sub New(ByVal fx As FrmSelectDBAltPortFixture)
+        _fx = fx
+    End Sub
+
+    <Fact>
+    Public Sub PeAltPort_ListaArataFolderulSiBazaNouaSeFace()
+        Assert.NotEqual(1433, _fx.Port)
+        Dim r As dsFileManagementNew.BazeDateRow = _fx.Rand(FrmSelectDBFixture.BazaNoua)
+        Assert.True(r IsNot Nothing, String.Join(" | ", _fx.MesajeBazaNoua))
+        Assert.True(r.FolderValid)
+        Assert.Equal(_fx.Unitate, r.CaleFolderDB)
+        Assert.Contains(_fx.Unitate & "GarneTo-Date", CType(GetType(FrmSelectDB).GetField("_lblFolderBazeDate", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_fx.Fereastra), Control).Text)
+    End Sub
 End Class
