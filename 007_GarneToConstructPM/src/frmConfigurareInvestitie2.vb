@@ -3,7 +3,8 @@ Imports GarneTo.Utilitare
 ''' <summary>
 ''' The configuration window of one investment, written from its callers in DevizD (no file of it
 ''' came with the code): one window per structure and window kind, opened on the page named by
-''' tabPageInitial, and the month column names used for the monthly percentages of StructuraC1.
+''' tabPageInitial (the reporting options window, "Aplica" saves its values), and the month column
+''' names used for the monthly percentages of StructuraC1.
 ''' </summary>
 Public Class frmConfigurareInvestitie2
     Inherits System.Windows.Forms.Form
@@ -14,6 +15,16 @@ Public Class frmConfigurareInvestitie2
     End Enum
 
     Private Shared ReadOnly _instante As New Dictionary(Of String, frmConfigurareInvestitie2)
+
+    ''' <summary>
+    ''' Gives the reporting options window of a structure and window kind (DevizD's
+    ''' frmOptiuniRaportareNew.getInstance, which this part can't name): DevizD's main window hands
+    ''' it over as it starts.
+    ''' </summary>
+    Public Shared fereastraOptiuniRaportare As Func(Of Long, enum_TipFereastraInvestitii, Form)
+
+    ''' <summary>The options window shown on the OptiuniRaportare page; its saveOptiuni writes the changed values.</summary>
+    Private _optiuniRaportare As Object
 
     Private _codStructura As Long
     Private _codInvestitie As Long
@@ -26,6 +37,24 @@ Public Class frmConfigurareInvestitie2
         _tipFereastra = tipFereastra
         _paginaInitiala = paginaInitiala
         Me.Text = "Configurare investitie"
+        Me.ClientSize = New Size(900, 600)
+
+        Dim pagini As New TabControl With {.Dock = DockStyle.Fill}
+        Dim pagina As New TabPage("Optiuni raportare") With {.Name = tabPageInitial.OptiuniRaportare.ToString}
+        pagini.TabPages.Add(pagina)
+        Dim btnAplica As New Button With {.Name = "btnAplica", .Text = "Aplica", .Dock = DockStyle.Bottom}
+        AddHandler btnAplica.Click, Sub() _optiuniRaportare.saveOptiuni()
+        Me.Controls.Add(pagini)
+        Me.Controls.Add(btnAplica)
+        Dim frm As Form = fereastraOptiuniRaportare(codStructura, tipFereastra)
+        If frm IsNot Nothing Then
+            frm.TopLevel = False
+            frm.FormBorderStyle = FormBorderStyle.None
+            frm.Dock = DockStyle.Fill
+            pagina.Controls.Add(frm)
+            frm.Show()
+            _optiuniRaportare = frm
+        End If
     End Sub
 
     ''' <summary>

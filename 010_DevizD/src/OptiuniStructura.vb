@@ -370,6 +370,118 @@ Director General,                ", -999, dtSablonOptiuni) 'denumireExecutant
 
         addDefaultValue(192, "totale", -999, dtSablonOptiuni) 'codCategorie
 
+        ' The options that OptiuniRaportare.xml ships above 192: flags shown, numbers and texts as the
+        ' ones above.
+        addDefaultValue(193, "True", -999, dtSablonOptiuni) 'Antet_Afisare
+        addDefaultValue(194, " ", -999, dtSablonOptiuni) 'Articolele_TRA_in_extrase_reprezentate_de
+        addDefaultValue(195, "True", -999, dtSablonOptiuni) 'Articolele_pt_care_s_au_decontat_doar_mat_din_lista_Afisare
+        addDefaultValue(196, "True", -999, dtSablonOptiuni) 'AscundeLiniiInvizibileRaport
+        addDefaultValue(197, "True", -999, dtSablonOptiuni) 'CPV_Afisare
+        addDefaultValue(198, " ", -999, dtSablonOptiuni) 'Cantitate_deviz_Tip
+        addDefaultValue(199, "True", -999, dtSablonOptiuni) 'Cantitati_zero_Afisare
+        addDefaultValue(200, "True", -999, dtSablonOptiuni) 'Capitole_valoare_zero_Afisare
+        addDefaultValue(201, "True", -999, dtSablonOptiuni) 'Capitolele_Principale_in_pagina_noua_Afisare
+        addDefaultValue(202, "True", -999, dtSablonOptiuni) 'Categorie_de_lucrari_Afisare
+        addDefaultValue(203, "True", -999, dtSablonOptiuni) 'Cheltuieli_diverse_si_neprevazute_Afisare
+        addDefaultValue(204, "True", -999, dtSablonOptiuni) 'Cod_raport_Afisare
+        addDefaultValue(205, "True", -999, dtSablonOptiuni) 'Coduri_afisare
+        addDefaultValue(206, "True", -999, dtSablonOptiuni) 'Coloana_NCS_Afisare
+        addDefaultValue(207, " ", -999, dtSablonOptiuni) 'Consumuri_reteta_norma
+        addDefaultValue(208, " ", -999, dtSablonOptiuni) 'Consumuri_reteta_norma_compusa
+        addDefaultValue(209, " ", -999, dtSablonOptiuni) 'Copyright_CursEuro_pozitionare_Tip
+        addDefaultValue(211, "True", -999, dtSablonOptiuni) 'Cumulare_articole_resurse_cu_pondere_mica_Afiseaza
+        addDefaultValue(212, "0", -999, dtSablonOptiuni) 'Cumulare_articole_resurse_cu_pondere_mica_Ponder
+        addDefaultValue(213, "True", -999, dtSablonOptiuni) 'Curs_euro_Afisare
+        addDefaultValue(214, "True", -999, dtSablonOptiuni) 'Curs_euro_centralizatoare_Afisare
+        addDefaultValue(215, "True", -999, dtSablonOptiuni) 'Data_Afisare
+        addDefaultValue(216, "True", -999, dtSablonOptiuni) 'Denumire_Baza_de_pret_Afisare
+        addDefaultValue(217, "True", -999, dtSablonOptiuni) 'Denumire_Recap_Afisare
+        addDefaultValue(218, " ", -999, dtSablonOptiuni) 'Denumire_articole_resurse_Tip
+        addDefaultValue(219, "True", -999, dtSablonOptiuni) 'Denumiri_din_oferta_Afisare
+        addDefaultValue(220, "True", -999, dtSablonOptiuni) 'Detalii_Norma_compusa_Afisare
+        addDefaultValue(221, "True", -999, dtSablonOptiuni) 'Detalii_Obiecte_Afisare
+        addDefaultValue(222, "True", -999, dtSablonOptiuni) 'Detalii_Reteta_articole_Afisare
+        addDefaultValue(223, "True", -999, dtSablonOptiuni) 'Detalii_cheltuieli_directe_Afisare
+        addDefaultValue(224, "True", -999, dtSablonOptiuni) 'Devizele_din_Cumulative_Pag_Noua
+        addDefaultValue(225, "True", -999, dtSablonOptiuni) 'Extras_fara_resurse_cu_antet_si_semnaturi_Afisare
+        addDefaultValue(226, " ", -999, dtSablonOptiuni) 'Factor_K_foloseste_in_formula_de_calcul_Tip
+        addDefaultValue(227, "True", -999, dtSablonOptiuni) 'Fise_tehnice_defalcate_Afisare
+        addDefaultValue(228, "True", -999, dtSablonOptiuni) 'Furnizor_Afisare
+        addDefaultValue(229, "True", -999, dtSablonOptiuni) 'Grafic_coloana_UM_Cantitate_Afisare
+        addDefaultValue(230, "True", -999, dtSablonOptiuni) 'Greutate_Afisare
+        addDefaultValue(231, "True", -999, dtSablonOptiuni) 'Greutate_Articol_Afisare
+        addDefaultValue(232, "True", -999, dtSablonOptiuni) 'Greutate_Deviz_Afisare
+        addDefaultValue(233, "True", -999, dtSablonOptiuni) 'Greutate_unitara_Afisare
+        addDefaultValue(234, "True", -999, dtSablonOptiuni) 'ID_Pagina_Afisare
+        addDefaultValue(235, "33", -999, dtSablonOptiuni) 'ID_Pagina_Dimensiune_1
+        addDefaultValue(236, "33", -999, dtSablonOptiuni) 'ID_Pagina_Dimensiune_2
+        addDefaultValue(237, "33", -999, dtSablonOptiuni) 'ID_Pagina_Dimensiune_3
+        addDefaultValue(238, "True", -999, dtSablonOptiuni) 'ID_Pagina_Nr_Pag_Total_Afisare
+        addDefaultValue(239, "True", -999, dtSablonOptiuni) 'Identificator_reteta_norma_Afisare
+        addDefaultValue(240, "True", -999, dtSablonOptiuni) 'Incheiere_Afisare
+        addDefaultValue(241, " ", -999, dtSablonOptiuni) 'Incheiere_Text
+        addDefaultValue(242, " ", -999, dtSablonOptiuni) 'Incheiere_pozitionare_Tip
+        addDefaultValue(243, " ", -999, dtSablonOptiuni) 'Km/Ore_functionare_transport_TRA
+        addDefaultValue(244, "True", -999, dtSablonOptiuni) 'Km_parcursi_Afisare
+        addDefaultValue(245, " ", -999, dtSablonOptiuni) 'Lista_echipamente_Text
+        addDefaultValue(246, " ", -999, dtSablonOptiuni) 'Manopera_cumulata_Tip
+        addDefaultValue(247, "True", -999, dtSablonOptiuni) 'Manopera_cumulata_pe_calificari_Afisare
+        addDefaultValue(248, "True", -999, dtSablonOptiuni) 'Manopera_cumulata_pe_categorii_Afisare
+        addDefaultValue(249, "True", -999, dtSablonOptiuni) 'Material_beneficiar_Afisare
+        addDefaultValue(250, "True", -999, dtSablonOptiuni) 'Material_beneficiar_Indexat
+        addDefaultValue(251, "True", -999, dtSablonOptiuni) 'Material_explicitat_Afisare
+        addDefaultValue(252, "True", -999, dtSablonOptiuni) 'Materiale_beneficiar_inclus_Afisare
+        addDefaultValue(253, "True", -999, dtSablonOptiuni) 'NumarPuncte_Articol_Afisare
+        addDefaultValue(254, "True", -999, dtSablonOptiuni) 'NumarPuncte_Deviz_Afisare
+        addDefaultValue(255, "2", -999, dtSablonOptiuni) 'Numar_zecimale_afisat_Recapitulatie
+        addDefaultValue(256, "True", -999, dtSablonOptiuni) 'Observatii_Afisare
+        addDefaultValue(257, "True", -999, dtSablonOptiuni) 'Preturi_Afisare
+        addDefaultValue(258, "True", -999, dtSablonOptiuni) 'Preturi_Valori_exprimate_in_moneda_unica
+        addDefaultValue(259, "True", -999, dtSablonOptiuni) 'Recapitulatia_afisata_in_pagina_noua_Afisare
+        addDefaultValue(260, " ", -999, dtSablonOptiuni) 'Recapitulatie_Tip
+        addDefaultValue(261, "True", -999, dtSablonOptiuni) 'Resursa_directa_afisata_ca_un_articol
+        addDefaultValue(262, "True", -999, dtSablonOptiuni) 'SP_Denumiri_articole_Afisare
+        addDefaultValue(263, "True", -999, dtSablonOptiuni) 'SP_Detalii_articole_Afisare
+        addDefaultValue(264, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_cantitativ_Afisare
+        addDefaultValue(265, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_ch_directe_Afisare
+        addDefaultValue(266, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_ch_indirecte_Afisare
+        addDefaultValue(267, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_manopera_Afisare
+        addDefaultValue(268, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_material_Afisare
+        addDefaultValue(269, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_profit_Afisare
+        addDefaultValue(270, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_transport_Afisare
+        addDefaultValue(271, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_utilaj_Afisare
+        addDefaultValue(272, "True", -999, dtSablonOptiuni) 'SP_Grup_coloane_valoric_Afisare
+        addDefaultValue(273, " ", -999, dtSablonOptiuni) 'SP_Recapitulatie
+        addDefaultValue(274, ".", -999, dtSablonOptiuni) 'SeparatorMii
+        addDefaultValue(275, ",", -999, dtSablonOptiuni) 'SeparatorZecimal
+        addDefaultValue(276, " ", -999, dtSablonOptiuni) 'Setare_elemente_antet
+        addDefaultValue(277, "True", -999, dtSablonOptiuni) 'Sigla_Afisare
+        addDefaultValue(278, "True", -999, dtSablonOptiuni) 'Simbol_Coduri_Afisare
+        addDefaultValue(279, "True", -999, dtSablonOptiuni) 'Simbol_Coduri_Tip
+        addDefaultValue(280, "True", -999, dtSablonOptiuni) 'Simbolul_Denumire_coloane_separate_Afisare
+        addDefaultValue(281, "True", -999, dtSablonOptiuni) 'Sir_calcul_cantitate_Afisare
+        addDefaultValue(282, "True", -999, dtSablonOptiuni) 'Spor_consum_Afisare
+        addDefaultValue(283, "True", -999, dtSablonOptiuni) 'Spor_consum_pret_valoare_zero_Afisare
+        addDefaultValue(284, "True", -999, dtSablonOptiuni) 'Spor_pret_Afisare
+        addDefaultValue(285, "True", -999, dtSablonOptiuni) 'Subtotal_Afisare
+        addDefaultValue(286, "True", -999, dtSablonOptiuni) 'TVA_si_Total_cu_TVA_pe_SF/devize_cu_recapitulatia_afisata_distinct
+        addDefaultValue(287, " ", -999, dtSablonOptiuni) 'Text_verticala_dreapta
+        addDefaultValue(288, "True", -999, dtSablonOptiuni) 'Text_verticala_dreapta_Afisare
+        addDefaultValue(289, "True", -999, dtSablonOptiuni) 'Total_Ore_Afisare
+        addDefaultValue(290, "True", -999, dtSablonOptiuni) 'Total_Ore_Articol_Afisare
+        addDefaultValue(291, "True", -999, dtSablonOptiuni) 'Total_Ore_Deviz_Afisare
+        addDefaultValue(292, "True", -999, dtSablonOptiuni) 'Total_detaliat_pe_tip_resursa_Afisare
+        addDefaultValue(293, "True", -999, dtSablonOptiuni) 'Total_ore_utilaj
+        addDefaultValue(294, "True", -999, dtSablonOptiuni) 'Transport_Detaliat_Afisare
+        addDefaultValue(295, "True", -999, dtSablonOptiuni) 'Transport_Detaliat_Recapitulatie_Afisare
+        addDefaultValue(296, "True", -999, dtSablonOptiuni) 'Transport_santier_Tip
+        addDefaultValue(297, "True", -999, dtSablonOptiuni) 'Transport_santier_tarif_Tip
+        addDefaultValue(298, "True", -999, dtSablonOptiuni) 'UM_Afisare
+        addDefaultValue(299, "True", -999, dtSablonOptiuni) 'UM_Cantitate_ValoareUnitara_Afisare
+        addDefaultValue(300, "True", -999, dtSablonOptiuni) 'Valoare_deconturi_anterioare_explicit
+        addDefaultValue(301, " ", -999, dtSablonOptiuni) 'Valoare_deviz_Tip
+        addDefaultValue(302, " ", -999, dtSablonOptiuni) 'Valori_afisate_Tip
+
     End Sub
 
     ''' <summary>
@@ -389,7 +501,7 @@ Director General,                ", -999, dtSablonOptiuni) 'denumireExecutant
     ''' <summary>
     ''' Adds one default row per file that the template pairs with this option. For example, if
     ''' option 16 is paired with files 3 and 40, two rows are added: (16, 3, structure, "2", -999)
-    ''' and (16, 40, structure, "2", -999). With about 186 calls, construction does about 18,600 key
+    ''' and (16, 40, structure, "2", -999). With about 295 calls, construction does about 29,500 key
     ''' lookups.
     ''' </summary>
     Private Sub addDefaultValue(ByVal codOptiune As Long, ByVal valoareDefault As String, ByVal pozitie As Long, ByVal tabelSablon As dsOptiuniRaportare.SablonOptiuniRaportareDataTable)

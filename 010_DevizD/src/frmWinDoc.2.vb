@@ -16,6 +16,7 @@ Partial Public Class frmWinDoc
 
     Sub New()
         MyBase.New()
+        GarneTo.ConstructPM.frmConfigurareInvestitie2.fereastraOptiuniRaportare = AddressOf frmOptiuniRaportareNew.getInstance
         ' Settings must be loaded from the registry first, because Fereastra_Initiala and the
         ' colours below are read from them.
         GarneTo.Utilitare.SetariFormatare.IncarcaSetariFormatareDinRegistri()

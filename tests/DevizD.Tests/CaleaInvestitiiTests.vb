@@ -337,4 +337,57 @@ Public Class CaleaInvestitiiTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OptiuniRaportare_DinArbore_ArataOptiunileSiPastreazaDouaSchimbate()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                grila.EditingControl.Text = "Spital"
+                grila.EndEdit()
+
+                ' "Optiuni raportare" on the project: the configuration window, the options on its page.
+                Dim configurare As Form = Nothing
+                Dim deschide = Function() As frmOptiuniRaportareNew
+                                   comanda(proiect, "tsmiConfigurareRapoarte")
+                                   configurare = Application.OpenForms.OfType(Of GarneTo.ConstructPM.frmConfigurareInvestitie2).Single(Function(f) f.Visible)
+                                   Return configurare.Controls.Find("OptiuniRaportare", True)(0).Controls.OfType(Of frmOptiuniRaportareNew).Single
+                               End Function
+                Dim optiuni As frmOptiuniRaportareNew = deschide()
+                Dim randuri = Function(f As frmOptiuniRaportareNew) CType(membru(f, "dgvPrototip"), DataGridView).Rows.Cast(Of DataGridViewRow).ToList
+                Dim valoare = Function(codOptiune As Long) CStr(_db.Valoare("SELECT MAX(Valoare) FROM Link_OptiuniRaportare_Structura WHERE codStructura=" & proiect & " AND codOptiune=" & codOptiune))
+                Dim bifabile = randuri(optiuni).Where(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codOptiune")) > -1 AndAlso
+                                                                 CInt(CType(r.DataBoundItem, DataRowView)("TipOptiune")) = TipOptiune.optiune_tip_check).Take(2).ToList
+                Assert.True(2 = bifabile.Count, String.Join(" | ", mesaje))
+                Dim coduri As Long() = bifabile.Select(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codOptiune"))).ToArray
+                Dim inainte As String() = coduri.Select(Function(c) valoare(c)).ToArray
+
+                ' Both ticked over, as the user clicks their check cells, then applied.
+                Dim dgv As DataGridView = CType(membru(optiuni, "dgvPrototip"), DataGridView)
+                For Each r As DataGridViewRow In bifabile
+                    optiuni.GetType.GetMethod("dgvPrototip_CellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic) _
+                        .Invoke(optiuni, New Object() {dgv, New DataGridViewCellEventArgs(dgv.Columns("colCheckBox").Index, r.Index)})
+                Next
+                CType(configurare.Controls.Find("btnAplica", True)(0), Button).PerformClick()
+                For i As Integer = 0 To 1
+                    Assert.NotEqual(inainte(i), valoare(coduri(i)))
+                Next
+                Dim dupa As String() = coduri.Select(Function(c) valoare(c)).ToArray
+                configurare.Close()
+                asteapta(200)
+
+                ' Reopened: a new window, whose options show the values kept.
+                Dim prima As frmOptiuniRaportareNew = optiuni
+                optiuni = deschide()
+                Assert.NotSame(prima, optiuni)
+                Dim link As dsOptiuniRaportare.Link_OptiuniRaportare_StructuraDataTable = CType(membru(optiuni, "DsRapoarte1"), dsOptiuniRaportare).Link_OptiuniRaportare_Structura
+                For i As Integer = 0 To 1
+                    Assert.Equal(dupa(i), link.Select("codOptiune=" & coduri(i)).First()("Valoare").ToString)
+                Next
+                configurare.Close()
+            End Sub)
+    End Sub
+
 End Class
