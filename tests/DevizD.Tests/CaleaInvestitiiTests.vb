@@ -356,6 +356,9 @@ Public Class CaleaInvestitiiTests
                                    Return configurare.Controls.Find("OptiuniRaportare", True)(0).Controls.OfType(Of frmOptiuniRaportareNew).Single
                                End Function
                 Dim optiuni As frmOptiuniRaportareNew = deschide()
+                ' Every option of the template stands in the window, each with its default value.
+                Assert.Equal(CType(membru(optiuni, "DsRapoarte1"), dsOptiuniRaportare).OptiuniRap.Count,
+                             CType(membru(optiuni, "_dtOptiuniPrototip"), DataTable).Select("codOptiune>-1 AND codFisier=-1").Length)
                 Dim randuri = Function(f As frmOptiuniRaportareNew) CType(membru(f, "dgvPrototip"), DataGridView).Rows.Cast(Of DataGridViewRow).ToList
                 Dim valoare = Function(codOptiune As Long) CStr(_db.Valoare("SELECT MAX(Valoare) FROM Link_OptiuniRaportare_Structura WHERE codStructura=" & proiect & " AND codOptiune=" & codOptiune))
                 Dim bifabile = randuri(optiuni).Where(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codOptiune")) > -1 AndAlso
