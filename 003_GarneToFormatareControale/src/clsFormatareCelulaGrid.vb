@@ -1666,8 +1666,8 @@ Public Class clsFormatareCelulaGrid
 
     ''' <summary>
     ''' Rebuilds a big-endian unsigned number from lung bytes starting at poz. For example, bytes 0,
-    ''' 175, 200 give 0·65536 + 175·256 + 200 = 45000. An array shorter than lung gives 0, so an
-    ''' empty or one-byte buffer reads as 0 for every wider field.
+    ''' 175, 200 give 0·65536 + 175·256 + 200 = 45000. A field that the array does not reach gives 0,
+    ''' so an empty or one-byte buffer (no key) reads as 0 for every field.
     ''' </summary>
     Private Function getDateHASP(ByVal HaspBytes() As Byte, ByVal poz As Integer, ByVal lung As Integer, _
                                  Optional ByVal returnChar As Boolean = False) As Object
@@ -1675,7 +1675,7 @@ Public Class clsFormatareCelulaGrid
         Dim obf() As Byte = New Byte(lung - 1) {}
         Dim ss As String = ""
 
-        If HaspBytes.Length < lung Then
+        If HaspBytes.Length < poz + lung Then
             Return 0
         End If
         For i As Integer = poz To poz + lung - 1
@@ -1875,6 +1875,8 @@ Public Class clsFormatareCelulaGrid
 
     Public Function getArrBytesMain() As Byte()
         Dim MainBytes() As Byte = readInfoCheieHARD(hasp, HaspFiles.Main)
+        ' As in getArrBytesLicense: no key gives an empty buffer, whose fields all read 0.
+        If MainBytes Is Nothing Then MainBytes = New Byte() {}
 
         Return MainBytes
     End Function
