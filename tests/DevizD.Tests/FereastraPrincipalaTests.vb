@@ -84,18 +84,14 @@ Public Class FereastraPrincipalaTests
 
     ''' <summary>
     ''' The user logged in behind the licence with the account the upgrade creates, remembered as the
-    ''' log-in keeps it (remote, as in LoginTests); the body runs, then the settings are put back.
+    ''' log-in keeps it; the body runs, then the settings are put back.
     ''' </summary>
     Friend Shared Sub cuUtilizatorAutentificat(ByVal corp As Action)
-        ' ModConectare and ModDeLucru: the licence settings the log-in still reads here.
-        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
-                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"}}
         Dim vechi As List(Of Object) = setari.Select(Function(s) clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1))).ToList()
         Try
             clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
             clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
             Assert.True(frmLoginApp.TryLogin())
             corp()
         Finally

@@ -77,8 +77,6 @@ Public Class FrmSelectDBFixture
             Seteaza("", "NumeBazaDate", "")
             Pastreaza("", "User")
             Pastreaza("", "Parola")
-            Pastreaza("\Configurare Licenta", "ModConectare")
-            Pastreaza("\Configurare Licenta", "ModDeLucru")
             utilDB.caleServer(False).ToString()
 
             Utilizator = New UtilizatorFereastra
@@ -505,9 +503,6 @@ Public Class SelectDBTests
                                              Apasa(f, "btnOK_Click")
                                      End Select
                                  End Sub
-        ' (remote, as in LoginTests: a local log-in reads the disk's serial through kernel32)
-        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
         Dim conectare As PropertyInfo = GetType(FrmSelectDB).GetProperty("conectareBazaDate", BindingFlags.NonPublic Or BindingFlags.Instance)
         conectare.SetValue(_fx.Fereastra, True, New Object() {FrmSelectDBFixture.BazaNoua, False})
         Try
