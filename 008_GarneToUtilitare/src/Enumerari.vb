@@ -1091,7 +1091,7 @@ Public Enum enum_tipuriColectii
     DECONTARI = 30
     Deviz = 31
     Devize = 32
-    DevizeSimple = 33
+    DevizeSimple = contracte
     enumColectieInvestitii = 34
     Investitie = 35
     Investitii = 36
@@ -1114,7 +1114,7 @@ Public Enum enum_tipuriColectii
     ProgramAsigurare = 53
     ProiectPreview = 54
     Propuneri = 55
-    RapoarteDeviz = 56
+    RapoarteDeviz = contracte
     Release = 57
     ReleaseOferta = 58
     SablonProiect_AnexaHG = 59

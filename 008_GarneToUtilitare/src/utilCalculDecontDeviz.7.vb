@@ -27,16 +27,30 @@ Partial Public Class utilCalculDecontDeviz
     ''' These member names are used as SQL column names by calculareListaEchipamenteDecontat.
     ''' </summary>
     Public Enum tipCantitateCalculDecont
+        ' The names are column names (ToString). A value's added names stand beside its first name, so
+        ' that the declared values stay in order and ToString's binary search over them meets the first
+        ' name (RapoarteContracteTests). The report columns (utilsRapoarte.getColoaneCantitati): the estimate's
+        ' offered quantity, the previous statements', and the current one, Cantitate, which is also the
+        ' estimate's own column (its C6 and C9 read CD.Cantitate) and the one Toate (ModificCantitateDecont) fills.
         TotalOfertat = 0
+        Renuntat_Anterior = RenuntatAnterior
         RenuntatAnterior = 1
         Renuntat = 2
+        Realizat_Anterior = RealizatAnterior
         RealizatAnterior = 3
+        Q_PC = RealizatAnterior
+        Q_pr_incheiere = RealizatAnterior
         Realizat = 4
         Rest = 5
         TotalAdaugat = 6
+        Q_deviz_curent = Cantitate
         Cantitate = 7
+        Q_pv_incheiere = Cantitate
+        Q_SC = Cantitate
+        Toate = Cantitate
         Adaugat = 8
         Ofertat = 9
+        Q_deviz = Ofertat
         Calculat = 10
         CantitateAdaugata = 11
         CantitateAdeviz = 12
@@ -56,12 +70,6 @@ Partial Public Class utilCalculDecontDeviz
         preturiActuale = 26
         PreturiCalculate = 27
         PreturiEstimateDiferenta = 28
-        Q_deviz = 29
-        Q_deviz_curent = 30
-        Q_PC = 31
-        Q_pr_incheiere = 32
-        Q_pv_incheiere = 33
-        Q_SC = 34
         Ramas = 35
         RealizatCurent = 36
         Realizate_Anterior = 37
@@ -72,16 +80,12 @@ Partial Public Class utilCalculDecontDeviz
         Suplimentara = 42
         Suplimentat = 43
         Suplimentate = 44
-        Toate = 45
         Total = 46
         TotalCalculMateriale = 47
         ValoareFaraTVA = 48
         ValoareMaterialeLM = 49
         ValoareMaterialeSSV = 50
         ValoareTotala = 51
-        ' The names are column names (ToString): the added names of a value stand after all first ones.
-        Realizat_Anterior = RealizatAnterior
-        Renuntat_Anterior = RenuntatAnterior
     End Enum
 
     Public Enum tipRecapitulatie

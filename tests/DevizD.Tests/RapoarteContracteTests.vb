@@ -1,0 +1,161 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+Imports Xunit
+
+''' <summary>
+''' The contracts window's estimate and its settlement on the database the program's upgrade builds:
+''' the tree (its context menu) makes a project under the window's root, its object and the object's
+''' estimate; the estimate gets two lines as the editor adds them; the reports are opened from the
+''' reports grid as the user opens them.
+''' </summary>
+Public Class RapoarteContracteTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+    Private Shared _structuri As Long()
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As Reflection.PropertyInfo = t.GetProperty(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    Private Shared Sub asteapta(ByVal ms As Integer)
+        Dim limita As Date = Now.AddMilliseconds(ms)
+        Do While Now < limita
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Private Shared Sub selecteaza(ByVal arbore As GarneTo.DataSourceComponents.dataSourceTreeView, ByVal nod As Long)
+        Dim limita As Date = Now.AddSeconds(30)
+        Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        arbore.SelectedNode = arbore.getNod(nod)
+        arbore.SelectedNode.Expand()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Project, object and estimate (with its two lines) made once, logged in with the account the upgrade creates.</summary>
+    Private Function structuri(ByVal mesaje As List(Of String)) As Long()
+        If _structuri IsNot Nothing Then Return _structuri
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"}, New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim vechi As List(Of Object) = setari.Select(Function(x) clsFormatareCheckBox.regKey_DevizD_Value(x(0), x(1))).ToList
+        clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
+        clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+        Assert.True(frmLoginApp.TryLogin())
+        For i As Integer = 0 To setari.Length - 1
+            clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+        Next
+        Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
+        Dim frm As frmInvestitii_2011 = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+                frm.Show()
+                Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                Dim comanda = Function(nod As Long, item As String, nivel As Integer) As Long
+                                  selecteaza(arbore, nod)
+                                  CType(membru(frm, item), ToolStripMenuItem).PerformClick()
+                                  Application.DoEvents()
+                                  Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
+                              End Function
+                Dim proiect As Long = comanda(radacina, "tsmiAdaugareNou_Proiect_1", 100)
+                Dim obiect As Long = comanda(proiect, "tsmiAdaugareNou_Obiecte_1", 101)
+                Dim deviz As Long = comanda(obiect, "tsmiAdaugareNou_Devize_1", 1001)
+                _structuri = New Long() {proiect, obiect, deviz}
+            End Sub))
+        frm.Close()
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & _structuri(2)))
+        ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
+        ' then the totals as the estimate's save computes them (frmDeviz.7.vb).
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            For Each a As String() In {New String() {"1", "CA01A1", "Beton turnat", "mc", "10", "300"}, New String() {"2", "CZ01A1", "Armatura", "t", "4", "4000"}}
+                Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, CLng(a(0)), "A", a(2), a(1), a(3), CDec(a(4)), True)
+                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Material, a(2), "M" & a(1), a(3), 1000, CDec(a(5)), "lei", False)
+                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, CLng(a(0)), resursa, 1, 1, "R", "")
+            Next
+            utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+        Return _structuri
+    End Function
+
+    <Fact>
+    Public Sub DevizContract_RapoarteleC5LaC9SiF3_ListateGenerateAfisateSiExportate()
+        Dim mesaje As New List(Of String)
+        Dim s As Long() = structuri(mesaje)
+        Dim viewer As GarneTo.ReportTools.frmReportViewer = Nothing
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    For Each nod As Long In s
+                        selecteaza(arbore, nod)
+                    Next
+                End Sub))
+            Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
+            Dim randuri As New Dictionary(Of Long, DataGridViewRow)
+            For Each r As DataGridViewRow In rapoarte.Rows
+                randuri(CType(CType(r.DataBoundItem, DataRowView).Row, GarneTo.DataSourceComponents.DSDateGrid.RapoarteSourceRow).codFisier) = r
+            Next
+            For Each raportCerut As KeyValuePair(Of Long, String) In {New KeyValuePair(Of Long, String)(5, "C5"), New KeyValuePair(Of Long, String)(6, "C6"), New KeyValuePair(Of Long, String)(7, "C7"),
+                                                                    New KeyValuePair(Of Long, String)(8, "C8"), New KeyValuePair(Of Long, String)(9, "C9"), New KeyValuePair(Of Long, String)(33, "F3")}
+                Assert.True(randuri.ContainsKey(raportCerut.Key), raportCerut.Value & " not listed: " & String.Join(", ", randuri.Keys) & " / " & String.Join(" | ", mesaje))
+                rapoarte.CurrentCell = randuri(raportCerut.Key).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                Dim inainte As Integer = mesaje.Count
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(frm, "tsmiDeschidereRaport"), ToolStripMenuItem).PerformClick()))
+                Assert.True(mesaje.Count = inainte, raportCerut.Value & ": " & String.Join(" | ", mesaje))
+                viewer = GarneTo.ReportTools.frmReportViewer.GetInstance()
+                Dim pagina As Object = viewer.TabControlRapoarte.SelectedTab
+                Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith(raportCerut.Value), raportCerut.Value & ": " & String.Join(" | ", mesaje))
+                Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                Dim fisier As String = Path.Combine(Path.GetTempPath(), raportCerut.Value & "_" & Guid.NewGuid.ToString("N") & ".pdf")
+                Try
+                    raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+                    Dim text As String = File.ReadAllText(fisier)
+                    If raportCerut.Value = "C6" Then
+                        Assert.Contains("Beton turnat", text)
+                    ElseIf raportCerut.Value = "C5" OrElse raportCerut.Value = "F3" Then
+                        Assert.Contains("CA01A1", text)
+                        Assert.Contains("CZ01A1", text)
+                    End If
+                Finally
+                    File.Delete(fisier)
+                End Try
+            Next
+        Finally
+            If viewer IsNot Nothing Then viewer.Close()
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CantitatileDecontului_NumeleDeColoanaSuntCeleDintai()
+        ' The quantity kinds are column names (ToString): each value gives its first name, whatever names stand beside it.
+        For Each nume As String In {"TotalOfertat", "RenuntatAnterior", "Renuntat", "RealizatAnterior", "Realizat", "Rest", "TotalAdaugat", "Cantitate", "Adaugat", "Ofertat"}
+            Assert.Equal(nume, [Enum].Parse(GetType(utilCalculDecontDeviz.tipCantitateCalculDecont), nume).ToString)
+        Next
+        Assert.Equal("Cantitate", utilCalculDecontDeviz.tipCantitateCalculDecont.Q_SC.ToString)
+        Assert.Equal("Cantitate", utilCalculDecontDeviz.tipCantitateCalculDecont.Toate.ToString)
+    End Sub
+
+End Class
