@@ -29,29 +29,39 @@ Partial Public Class utilCalculDecontDeviz
     Public Enum tipCantitateCalculDecont
         ' The names are column names (ToString). A value's added names stand beside its first name, so
         ' that the declared values stay in order and ToString's binary search over them meets the first
-        ' name (RapoarteContracteTests). The report columns (utilsRapoarte.getColoaneCantitati): the estimate's
-        ' offered quantity, the previous statements', and the current one, Cantitate, which is also the
-        ' estimate's own column (its C6 and C9 read CD.Cantitate) and the one Toate (ModificCantitateDecont) fills.
+        ' name (RapoarteContracteTests). The totals' kinds (Calculat ... Suplimentate) are the offered,
+        ' abandoned, realised and added quantities; the report columns (utilsRapoarte.getColoaneCantitati)
+        ' are the estimate's offered quantity, the previous statements', and the current one, Cantitate,
+        ' which is also the estimate's own column (its C6 and C9 read CD.Cantitate) and the one Toate
+        ' (ModificCantitateDecont) fills.
+        Calculat = TotalOfertat
+        Ofertata = TotalOfertat
         TotalOfertat = 0
         Renuntat_Anterior = RenuntatAnterior
+        Renuntate_Anterior = RenuntatAnterior
         RenuntatAnterior = 1
         Renuntat = 2
+        Renuntate_Total = Renuntat
         Realizat_Anterior = RealizatAnterior
-        RealizatAnterior = 3
         Q_PC = RealizatAnterior
         Q_pr_incheiere = RealizatAnterior
+        Realizate_Anterior = RealizatAnterior
+        RealizatAnterior = 3
         Realizat = 4
+        Realizate_Total = Realizat
         Rest = 5
+        Suplimentat = TotalAdaugat
+        Suplimentate = TotalAdaugat
+        Suplimentara = TotalAdaugat
         TotalAdaugat = 6
         Q_deviz_curent = Cantitate
-        Cantitate = 7
         Q_pv_incheiere = Cantitate
+        Cantitate = 7
         Q_SC = Cantitate
         Toate = Cantitate
         Adaugat = 8
         Ofertat = 9
         Q_deviz = Ofertat
-        Calculat = 10
         CantitateAdaugata = 11
         CantitateAdeviz = 12
         CantitateCentralizator = 13
@@ -65,21 +75,13 @@ Partial Public Class utilCalculDecontDeviz
         ContractatInitial = 21
         Decontat = 22
         InstEE_Total = 23
-        Ofertata = 24
         PretTotalMateriale = 25
         preturiActuale = 26
         PreturiCalculate = 27
         PreturiEstimateDiferenta = 28
         Ramas = 35
         RealizatCurent = 36
-        Realizate_Anterior = 37
-        Realizate_Total = 38
-        Renuntate_Anterior = 39
-        Renuntate_Total = 40
         Retea = 41
-        Suplimentara = 42
-        Suplimentat = 43
-        Suplimentate = 44
         Total = 46
         TotalCalculMateriale = 47
         ValoareFaraTVA = 48

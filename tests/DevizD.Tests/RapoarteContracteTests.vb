@@ -149,13 +149,84 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub SituatieDePlata_RealizatSalvatSiCalculat_TotaluriDinCantitatileDevizului()
+        Dim mesaje As New List(Of String)
+        Dim s As Long() = structuri(mesaje)
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2)))
+        ' The settlement made from the project's context menu, opened as openFolder opens it.
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Dim situatie As Long
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    selecteaza(CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView), s(0))
+                    CType(membru(frm, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
+                    Application.DoEvents()
+                End Sub))
+        Finally
+            frm.Close()
+        End Try
+        situatie = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
+        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    sp.Show()
+                    asteapta(1000)
+                    ' The project's estimates attached from the tree's menu, then the realised quantities typed in the grid.
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    arbore.SelectedNode = arbore.Nodes(0)
+                    CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
+                    Dim bgw As System.ComponentModel.BackgroundWorker = CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker)
+                    Dim limita As Date = Now.AddSeconds(60)
+                    Do While bgw.IsBusy AndAlso Now < limita
+                        asteapta(100)
+                    Loop
+                    asteapta(500)
+                    For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
+                        If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
+                    Next
+                    asteapta(500)
+                    Dim linii As dsDeviz.corpDevizDataTable = CType(membru(sp, "_dtGridDeviz"), dsDeviz.corpDevizDataTable)
+                    For Each r As dsDeviz.corpDevizRow In linii.Select("Sursa='A'")
+                        r("RzDB") = If(CStr(r("Simbol")) = "CA01A1", 6D, 2.5D)
+                    Next
+                    CType(membru(sp, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                    asteapta(500)
+                End Sub))
+            Dim totaluri As dsDeviz.TotaluriDecontDataTable = CType(membru(sp, "_dtSumareDeviz"), dsDeviz.TotaluriDecontDataTable)
+            Dim valoare = Function(tip As frmDeviz.tipuriSumare) CDec(totaluri.FindByTip(tip.ToString.Replace("_", " ")).Material)
+            Dim detalii As String = String.Join(", ", totaluri.Select().Select(Function(r) r("Tip").ToString & "=" & r("Material").ToString)) & " / " & String.Join(" | ", mesaje)
+            Assert.True(10D * 300D + 4D * 4000D = valoare(frmDeviz.tipuriSumare.Ofertat), detalii)
+            Assert.True(6D * 300D + 2.5D * 4000D = valoare(frmDeviz.tipuriSumare.Realizat), detalii)
+            Assert.True(0D = valoare(frmDeviz.tipuriSumare.Suplimentat), detalii)
+            Assert.True(valoare(frmDeviz.tipuriSumare.Realizat) = valoare(frmDeviz.tipuriSumare.Valoare_Actuala), detalii)
+        Finally
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+        End Try
+        ' One settlement of the estimate, kept under the settlement's structure.
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Decont_Deviz WHERE codDeviz=" & codDeviz)))
+        Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM Decont WHERE codStructura NOT IN (SELECT codStructura FROM Structura)")))
+    End Sub
+
+    Private Shared Iterator Function toate(ByVal nod As TreeNode) As IEnumerable(Of TreeNode)
+        Yield nod
+        For Each copil As TreeNode In nod.Nodes
+            For Each n As TreeNode In toate(copil)
+                Yield n
+            Next
+        Next
+    End Function
+
+    <Fact>
     Public Sub CantitatileDecontului_NumeleDeColoanaSuntCeleDintai()
         ' The quantity kinds are column names (ToString): each value gives its first name, whatever names stand beside it.
         For Each nume As String In {"TotalOfertat", "RenuntatAnterior", "Renuntat", "RealizatAnterior", "Realizat", "Rest", "TotalAdaugat", "Cantitate", "Adaugat", "Ofertat"}
             Assert.Equal(nume, [Enum].Parse(GetType(utilCalculDecontDeviz.tipCantitateCalculDecont), nume).ToString)
         Next
         Assert.Equal("Cantitate", utilCalculDecontDeviz.tipCantitateCalculDecont.Q_SC.ToString)
-        Assert.Equal("Cantitate", utilCalculDecontDeviz.tipCantitateCalculDecont.Toate.ToString)
+        Assert.Equal("TotalAdaugat", utilCalculDecontDeviz.tipCantitateCalculDecont.Suplimentate.ToString)
     End Sub
 
 End Class
