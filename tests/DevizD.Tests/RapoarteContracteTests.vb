@@ -44,6 +44,7 @@ Public Class RapoarteContracteTests
             Threading.Thread.Sleep(20)
         Loop
         arbore.SelectedNode = arbore.getNod(nod)
+        Assert.True(arbore.SelectedNode IsNot Nothing, "no node " & nod)
         arbore.SelectedNode.Expand()
         Application.DoEvents()
     End Sub
@@ -97,55 +98,65 @@ Public Class RapoarteContracteTests
         Return _structuri
     End Function
 
-    <Fact>
-    Public Sub DevizContract_RapoarteleC5LaC9SiF3_ListateGenerateAfisateSiExportate()
-        Dim mesaje As New List(Of String)
-        Dim s As Long() = structuri(mesaje)
-        Dim viewer As GarneTo.ReportTools.frmReportViewer = Nothing
+    ''' <summary>
+    ''' The nodes chosen in the contracts window's tree, then each report asked for opened from the reports grid's
+    ''' menu, shown in the viewer and exported; returns each export's text.
+    ''' </summary>
+    Private Function deschideRapoarte(ByVal noduri As Long(), ByVal rapoarteCerute As String(), ByVal mesaje As List(Of String)) As Dictionary(Of String, String)
+        Dim exporturi As New Dictionary(Of String, String)
         Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
         Try
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                 Sub()
                     frm.Show()
                     Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
-                    For Each nod As Long In s
+                    For Each nod As Long In noduri
                         selecteaza(arbore, nod)
                     Next
                 End Sub))
             Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
-            Dim randuri As New Dictionary(Of Long, DataGridViewRow)
+            Dim randuri As New Dictionary(Of String, DataGridViewRow)
             For Each r As DataGridViewRow In rapoarte.Rows
-                randuri(CType(CType(r.DataBoundItem, DataRowView).Row, GarneTo.DataSourceComponents.DSDateGrid.RapoarteSourceRow).codFisier) = r
+                randuri(CType(CType(r.DataBoundItem, DataRowView).Row, GarneTo.DataSourceComponents.DSDateGrid.RapoarteSourceRow).Simbol.Split("."c)(0)) = r
             Next
-            For Each raportCerut As KeyValuePair(Of Long, String) In {New KeyValuePair(Of Long, String)(5, "C5"), New KeyValuePair(Of Long, String)(6, "C6"), New KeyValuePair(Of Long, String)(7, "C7"),
-                                                                    New KeyValuePair(Of Long, String)(8, "C8"), New KeyValuePair(Of Long, String)(9, "C9"), New KeyValuePair(Of Long, String)(33, "F3")}
-                Assert.True(randuri.ContainsKey(raportCerut.Key), raportCerut.Value & " not listed: " & String.Join(", ", randuri.Keys) & " / " & String.Join(" | ", mesaje))
-                rapoarte.CurrentCell = randuri(raportCerut.Key).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            For Each raportCerut As String In rapoarteCerute
+                Assert.True(randuri.ContainsKey(raportCerut), raportCerut & " not listed: " & String.Join(", ", randuri.Keys) & " / " & String.Join(" | ", mesaje))
+                rapoarte.CurrentCell = randuri(raportCerut).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
                 Dim inainte As Integer = mesaje.Count
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(frm, "tsmiDeschidereRaport"), ToolStripMenuItem).PerformClick()))
-                Assert.True(mesaje.Count = inainte, raportCerut.Value & ": " & String.Join(" | ", mesaje))
-                viewer = GarneTo.ReportTools.frmReportViewer.GetInstance()
-                Dim pagina As Object = viewer.TabControlRapoarte.SelectedTab
-                Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith(raportCerut.Value), raportCerut.Value & ": " & String.Join(" | ", mesaje))
-                Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-                Dim fisier As String = Path.Combine(Path.GetTempPath(), raportCerut.Value & "_" & Guid.NewGuid.ToString("N") & ".pdf")
-                Try
-                    raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
-                    Dim text As String = File.ReadAllText(fisier)
-                    If raportCerut.Value = "C6" Then
-                        Assert.Contains("Beton turnat", text)
-                    ElseIf raportCerut.Value = "C5" OrElse raportCerut.Value = "F3" Then
-                        Assert.Contains("CA01A1", text)
-                        Assert.Contains("CZ01A1", text)
-                    End If
-                Finally
-                    File.Delete(fisier)
-                End Try
+                Assert.True(mesaje.Count = inainte, raportCerut & ": " & String.Join(" | ", mesaje))
+                exporturi(raportCerut) = exportPaginaDeschisa(raportCerut, mesaje)
             Next
         Finally
-            If viewer IsNot Nothing Then viewer.Close()
+            GarneTo.ReportTools.frmReportViewer.GetInstance().Close()
             frm.Close()
         End Try
+        Return exporturi
+    End Function
+
+    ''' <summary>The viewer's page the report opened in, then its export's text.</summary>
+    Private Shared Function exportPaginaDeschisa(ByVal raportCerut As String, ByVal mesaje As List(Of String)) As String
+        Dim pagina As Object = GarneTo.ReportTools.frmReportViewer.GetInstance().TabControlRapoarte.SelectedTab
+        Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith(raportCerut), raportCerut & ": " & String.Join(" | ", mesaje))
+        Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim fisier As String = Path.Combine(Path.GetTempPath(), raportCerut & "_" & Guid.NewGuid.ToString("N") & ".pdf")
+        Try
+            raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+            Return File.ReadAllText(fisier)
+        Finally
+            File.Delete(fisier)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub DevizContract_RapoarteleC5LaC9SiF3_ListateGenerateAfisateSiExportate()
+        Dim mesaje As New List(Of String)
+        Dim exporturi As Dictionary(Of String, String) = deschideRapoarte(structuri(mesaje), {"C5", "C6", "C7", "C8", "C9", "F3"}, mesaje)
+        For Each raport As String In {"C5", "F3"}
+            Assert.Contains("CA01A1", exporturi(raport))
+            Assert.Contains("CZ01A1", exporturi(raport))
+        Next
+        Assert.Contains("Beton turnat", exporturi("C6"))
     End Sub
 
     <Fact>
@@ -207,7 +218,7 @@ Public Class RapoarteContracteTests
         End Try
         ' One settlement of the estimate, kept under the settlement's structure.
         Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Decont_Deviz WHERE codDeviz=" & codDeviz)))
-        Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM Decont WHERE codStructura NOT IN (SELECT codStructura FROM Structura)")))
+        Assert.True(0 = CInt(_db.Valoare("SELECT COUNT(*) FROM Decont WHERE codStructura NOT IN (SELECT codStructura FROM Structura)")), String.Join(" | ", mesaje))
     End Sub
 
     Private Shared Iterator Function toate(ByVal nod As TreeNode) As IEnumerable(Of TreeNode)
