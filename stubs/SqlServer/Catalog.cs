@@ -437,7 +437,7 @@ namespace SqlServerStandIn
             var indexes = new List<string>();
             using (var c = _s.Conn.CreateCommand())
             {
-                c.CommandText = "SELECT sql FROM main.sqlite_master WHERE type = 'index' AND tbl_name = @t AND sql IS NOT NULL";
+                c.CommandText = "SELECT sql FROM main.sqlite_master WHERE type IN ('index', 'trigger') AND tbl_name = @t AND sql IS NOT NULL";
                 c.Parameters.AddWithValue("@t", table);
                 using var r = c.ExecuteReader();
                 while (r.Read()) indexes.Add(r.GetString(0));
@@ -520,11 +520,26 @@ namespace SqlServerStandIn
                 c.Parameters.AddWithValue("@u", Action(fk.UpdateAction)); c.Parameters.AddWithValue("@d", Action(fk.DeleteAction));
                 c.ExecuteNonQuery();
             }
+            // ON DELETE CASCADE: a referenced row's delete takes the rows that reference it (a native trigger, as
+            // PRAGMA foreign_keys stays off for the tables' own checks).
+            if (Action(fk.DeleteAction) == 1 && refcols.Count == cols.Count)
+                _s.Exec("DROP TRIGGER IF EXISTS main." + Translator.Quote("__fk_" + name) + "; CREATE TRIGGER main." + Translator.Quote("__fk_" + name) +
+                        " AFTER DELETE ON " + Translator.Quote(reftbl) + " BEGIN DELETE FROM " + Translator.Quote(table) + " WHERE " +
+                        string.Join(" AND ", cols.Select((x, i) => Translator.Quote(x) + " = OLD." + Translator.Quote(refcols[i]))) + "; END");
         }
 
         /// <summary>Forgets one named constraint of a table, or all of them when <paramref name="name"/> is null.</summary>
         public void DropConstraint(string table, string name)
         {
+            var cascades = new List<string>();
+            using (var q = _s.Conn.CreateCommand())
+            {
+                q.CommandText = "SELECT DISTINCT name FROM main.__foreignkeys WHERE tbl = @t" + (name != null ? " AND name = @n" : "");
+                q.Parameters.AddWithValue("@t", table); if (name != null) q.Parameters.AddWithValue("@n", name);
+                using var r = q.ExecuteReader();
+                while (r.Read()) cascades.Add(r.GetString(0));
+            }
+            foreach (var fk in cascades) _s.Exec("DROP TRIGGER IF EXISTS main." + Translator.Quote("__fk_" + fk));
             using var c = _s.Conn.CreateCommand();
             c.CommandText = "DELETE FROM main.__foreignkeys WHERE tbl = @t" + (name != null ? " AND name = @n" : "") + "; DELETE FROM main.__constraints WHERE tbl = @t" + (name != null ? " AND name = @n" : "");
             c.Parameters.AddWithValue("@t", table); if (name != null) c.Parameters.AddWithValue("@n", name);
