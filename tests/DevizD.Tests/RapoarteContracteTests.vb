@@ -216,6 +216,37 @@ Public Class RapoarteContracteTests
         Finally
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
         End Try
+        ' The settlement opened in its editor (an MDI child of the main window) from the statement's menu, saved and
+        ' closed, then opened again.
+        SetariFormatare.IncarcaSetariFormatareDinRegistri()
+        SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
+        SetariFormatare.SalveazaSetariFormatareInRegistri()
+        Dim principala As frmWinDoc = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+        For i As Integer = 1 To 2
+            Dim sp2 As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie)
+            Try
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        sp2.Show()
+                        asteapta(1000)
+                        Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp2, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                        For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
+                            If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
+                        Next
+                        CType(membru(sp2, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
+                        asteapta(3000)
+                        Dim editor As frmDeviz = Application.OpenForms.OfType(Of frmDeviz)().First()
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        asteapta(1000)
+                        editor.Close()
+                        asteapta(500)
+                    End Sub))
+            Finally
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp2.Close()))
+            End Try
+        Next
+        principala.Dispose()
         ' One settlement of the estimate, kept under the settlement's structure.
         Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Decont_Deviz WHERE codDeviz=" & codDeviz)))
         Assert.True(0 = CInt(_db.Valoare("SELECT COUNT(*) FROM Decont WHERE codStructura NOT IN (SELECT codStructura FROM Structura)")), String.Join(" | ", mesaje))

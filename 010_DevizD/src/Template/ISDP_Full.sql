@@ -235,7 +235,7 @@ CREATE TABLE [CursEuro] (
 GO
 
 CREATE TABLE [Decont] (
-    [codDecont] bigint NULL,
+    [codDecont] bigint NOT NULL,
     [codStructura] bigint NULL,
     [CursEuro] float NULL,
     [Data] datetime NULL,
@@ -253,7 +253,8 @@ CREATE TABLE [Decont] (
     [TipDecont] bigint NULL,
     [ValoareIndiceTotal] float NULL,
     [ValoareIndiceTotalCarburant] float NULL,
-    [ValoareIndiceTotalEnergie] float NULL
+    [ValoareIndiceTotalEnergie] float NULL,
+    CONSTRAINT [PK_Decont] PRIMARY KEY ([codDecont])
 )
 GO
 
@@ -759,8 +760,8 @@ CREATE TABLE [Link_BazaPret_Utilaj] (
 GO
 
 CREATE TABLE [Link_Decont_Deviz] (
-    [codDecont] bigint NULL,
-    [codDeviz] bigint NULL,
+    [codDecont] bigint NOT NULL,
+    [codDeviz] bigint NOT NULL,
     [CheltDirManopera] float NULL,
     [CheltDirMaterial] float NULL,
     [CheltDirTransport] float NULL,
@@ -857,7 +858,8 @@ CREATE TABLE [Link_Decont_Deviz] (
     [PozitieConcatenat] varchar(255) NULL,
     [PozitieDeviz] bigint NULL,
     [PozitieInvestitie] int NULL,
-    [PozitieObiect] bigint NULL
+    [PozitieObiect] bigint NULL,
+    CONSTRAINT [PK_Link_Decont_Deviz] PRIMARY KEY ([codDecont], [codDeviz])
 )
 GO
 
@@ -1796,9 +1798,9 @@ CREATE TABLE [Resursa] (
 GO
 
 CREATE TABLE [ResursaDecont] (
-    [codDecont] bigint NULL,
-    [codDeviz] bigint NULL,
-    [codResursa] bigint NULL,
+    [codDecont] bigint NOT NULL,
+    [codDeviz] bigint NOT NULL,
+    [codResursa] bigint NOT NULL,
     [CantitateBeneficiar] float NULL,
     [DecontarePret] float NULL,
     [DecontarePretAuto] float NULL,
@@ -1913,7 +1915,8 @@ CREATE TABLE [ResursaDecont] (
     [DecontarecodPretSursa] bigint NULL,
     [IndiceCAENDecont] float NULL,
     [NrDevize] int NULL,
-    [R] varchar(255) NULL
+    [R] varchar(255) NULL,
+    CONSTRAINT [PK_ResursaDecont] PRIMARY KEY ([codDeviz], [codDecont], [codResursa])
 )
 GO
 
@@ -2233,6 +2236,22 @@ CREATE TABLE [Versiune] (
     [Versiune] varchar(255) NULL,
     [VersiuneStructura] varchar(255) NULL
 )
+GO
+
+-- A settlement's rows go with it (the settlement editor deletes its working copy's Decont row, ResursaDecont and GrupResursaDecont, and the rest follows).
+ALTER TABLE [Link_Decont_Deviz] ADD CONSTRAINT [FK_Decont_Link_Decont_Deviz] FOREIGN KEY ([codDecont]) REFERENCES [Decont] ([codDecont]) ON DELETE CASCADE
+GO
+
+ALTER TABLE [Link_Decont_GrupResursaDecont] ADD CONSTRAINT [FK_Link_Decont_Deviz_Link_Decont_GrupResursaDecont] FOREIGN KEY ([codDecont], [codDeviz]) REFERENCES [Link_Decont_Deviz] ([codDecont], [codDeviz]) ON DELETE CASCADE
+GO
+
+ALTER TABLE [RecapitulatieDecont] ADD CONSTRAINT [FK_Link_Decont_Deviz_RecapitulatieDecont] FOREIGN KEY ([codDecont], [codDeviz]) REFERENCES [Link_Decont_Deviz] ([codDecont], [codDeviz]) ON DELETE CASCADE
+GO
+
+ALTER TABLE [ResursaDecont] ADD CONSTRAINT [FK_Link_Decont_Deviz_ResursaDecont] FOREIGN KEY ([codDecont], [codDeviz]) REFERENCES [Link_Decont_Deviz] ([codDecont], [codDeviz]) ON DELETE CASCADE
+GO
+
+ALTER TABLE [Link_GrupResursaDecont_ResursaDecont] ADD CONSTRAINT [FK_Link_GrupResursaDecont_ResursaDecont_ResursaDecont] FOREIGN KEY ([codDeviz], [codDecont], [codResursa]) REFERENCES [ResursaDecont] ([codDeviz], [codDecont], [codResursa]) ON DELETE CASCADE
 GO
 
 ALTER TABLE [IndiciDecont] ADD CONSTRAINT [FK____IndiciDecont____RecapitulatieDecont] FOREIGN KEY ([codDeviz], [codDecont], [codRecapitulatie]) REFERENCES [RecapitulatieDecont] ([codDeviz], [codDecont], [codRecapitulatie])
