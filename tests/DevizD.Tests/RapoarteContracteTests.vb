@@ -160,6 +160,16 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub ObiectCuDeviz_C6DinAntemasuratori_CuOptiunileFisieruluiSau()
+        ' Report 26 (the measurements window's C6) of the object, as the reports grid asks utilsRapoarte for it.
+        Dim mesaje As New List(Of String)
+        Dim obiect As Long = structuri(mesaje)(1)
+        Dim rezultat As utilsRapoarte.RezultatRaport = utilsRapoarte.getRaport(1, 26, obiect, obiect, True, False, False, "C6.rpt", 1, False, False)
+        Assert.IsType(Of crr6AM)(rezultat.Raport)
+        Assert.Contains(rezultat.DataSource.Tabel_C6.Select(), Function(r) CStr(r("DenumireTehnologic")) = "Beton turnat")
+    End Sub
+
+    <Fact>
     Public Sub SituatieDePlata_RealizatSalvatSiCalculat_TotaluriDinCantitatileDevizului()
         Dim mesaje As New List(Of String)
         Dim s As Long() = structuri(mesaje)
