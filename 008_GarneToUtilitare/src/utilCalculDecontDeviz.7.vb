@@ -27,17 +27,41 @@ Partial Public Class utilCalculDecontDeviz
     ''' These member names are used as SQL column names by calculareListaEchipamenteDecontat.
     ''' </summary>
     Public Enum tipCantitateCalculDecont
+        ' The names are column names (ToString). A value's added names stand beside its first name, so
+        ' that the declared values stay in order and ToString's binary search over them meets the first
+        ' name (RapoarteContracteTests). The totals' kinds (Calculat ... Suplimentate) are the offered,
+        ' abandoned, realised and added quantities; the report columns (utilsRapoarte.getColoaneCantitati)
+        ' are the estimate's offered quantity, the previous statements', and the current one, Cantitate,
+        ' which is also the estimate's own column (its C6 and C9 read CD.Cantitate) and the one Toate
+        ' (ModificCantitateDecont) fills.
+        Calculat = TotalOfertat
+        Ofertata = TotalOfertat
         TotalOfertat = 0
+        Renuntat_Anterior = RenuntatAnterior
+        Renuntate_Anterior = RenuntatAnterior
         RenuntatAnterior = 1
         Renuntat = 2
+        Renuntate_Total = Renuntat
+        Realizat_Anterior = RealizatAnterior
+        Q_PC = RealizatAnterior
+        Q_pr_incheiere = RealizatAnterior
+        Realizate_Anterior = RealizatAnterior
         RealizatAnterior = 3
         Realizat = 4
+        Realizate_Total = Realizat
         Rest = 5
+        Suplimentat = TotalAdaugat
+        Suplimentate = TotalAdaugat
+        Suplimentara = TotalAdaugat
         TotalAdaugat = 6
+        Q_deviz_curent = Cantitate
+        Q_pv_incheiere = Cantitate
         Cantitate = 7
+        Q_SC = Cantitate
+        Toate = Cantitate
         Adaugat = 8
         Ofertat = 9
-        Calculat = 10
+        Q_deviz = Ofertat
         CantitateAdaugata = 11
         CantitateAdeviz = 12
         CantitateCentralizator = 13
@@ -51,37 +75,19 @@ Partial Public Class utilCalculDecontDeviz
         ContractatInitial = 21
         Decontat = 22
         InstEE_Total = 23
-        Ofertata = 24
         PretTotalMateriale = 25
         preturiActuale = 26
         PreturiCalculate = 27
         PreturiEstimateDiferenta = 28
-        Q_deviz = 29
-        Q_deviz_curent = 30
-        Q_PC = 31
-        Q_pr_incheiere = 32
-        Q_pv_incheiere = 33
-        Q_SC = 34
         Ramas = 35
         RealizatCurent = 36
-        Realizate_Anterior = 37
-        Realizate_Total = 38
-        Renuntate_Anterior = 39
-        Renuntate_Total = 40
         Retea = 41
-        Suplimentara = 42
-        Suplimentat = 43
-        Suplimentate = 44
-        Toate = 45
         Total = 46
         TotalCalculMateriale = 47
         ValoareFaraTVA = 48
         ValoareMaterialeLM = 49
         ValoareMaterialeSSV = 50
         ValoareTotala = 51
-        ' The names are column names (ToString): the added names of a value stand after all first ones.
-        Realizat_Anterior = RealizatAnterior
-        Renuntat_Anterior = RenuntatAnterior
     End Enum
 
     Public Enum tipRecapitulatie

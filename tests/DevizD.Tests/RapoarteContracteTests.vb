@@ -1,0 +1,284 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+Imports Xunit
+
+''' <summary>
+''' The contracts window's estimate and its settlement on the database the program's upgrade builds:
+''' the tree (its context menu) makes a project under the window's root, its object and the object's
+''' estimate; the estimate gets two lines as the editor adds them; the reports are opened from the
+''' reports grid as the user opens them.
+''' </summary>
+Public Class RapoarteContracteTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+    Private Shared _structuri As Long()
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As Reflection.PropertyInfo = t.GetProperty(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    Private Shared Sub asteapta(ByVal ms As Integer)
+        Dim limita As Date = Now.AddMilliseconds(ms)
+        Do While Now < limita
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Private Shared Sub selecteaza(ByVal arbore As GarneTo.DataSourceComponents.dataSourceTreeView, ByVal nod As Long)
+        Dim limita As Date = Now.AddSeconds(30)
+        Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        arbore.SelectedNode = arbore.getNod(nod)
+        Assert.True(arbore.SelectedNode IsNot Nothing, "no node " & nod)
+        arbore.SelectedNode.Expand()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Project, object and estimate (with its two lines) made once, logged in with the account the upgrade creates.</summary>
+    Private Function structuri(ByVal mesaje As List(Of String)) As Long()
+        If _structuri IsNot Nothing Then Return _structuri
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"}, New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim vechi As List(Of Object) = setari.Select(Function(x) clsFormatareCheckBox.regKey_DevizD_Value(x(0), x(1))).ToList
+        clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
+        clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+        Assert.True(frmLoginApp.TryLogin())
+        For i As Integer = 0 To setari.Length - 1
+            clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+        Next
+        Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
+        Dim frm As frmInvestitii_2011 = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+                frm.Show()
+                Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                Dim comanda = Function(nod As Long, item As String, nivel As Integer) As Long
+                                  selecteaza(arbore, nod)
+                                  CType(membru(frm, item), ToolStripMenuItem).PerformClick()
+                                  Application.DoEvents()
+                                  Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
+                              End Function
+                Dim proiect As Long = comanda(radacina, "tsmiAdaugareNou_Proiect_1", 100)
+                Dim obiect As Long = comanda(proiect, "tsmiAdaugareNou_Obiecte_1", 101)
+                Dim deviz As Long = comanda(obiect, "tsmiAdaugareNou_Devize_1", 1001)
+                _structuri = New Long() {proiect, obiect, deviz}
+            End Sub))
+        frm.Close()
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & _structuri(2)))
+        ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
+        ' then the totals as the estimate's save computes them (frmDeviz.7.vb).
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            For Each a As String() In {New String() {"1", "CA01A1", "Beton turnat", "mc", "10", "300"}, New String() {"2", "CZ01A1", "Armatura", "t", "4", "4000"}}
+                Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, CLng(a(0)), "A", a(2), a(1), a(3), CDec(a(4)), True)
+                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Material, a(2), "M" & a(1), a(3), 1000, CDec(a(5)), "lei", False)
+                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, CLng(a(0)), resursa, 1, 1, "R", "")
+            Next
+            utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+        Return _structuri
+    End Function
+
+    ''' <summary>
+    ''' The nodes chosen in the contracts window's tree, then each report asked for opened from the reports grid's
+    ''' menu, shown in the viewer and exported; returns each export's text.
+    ''' </summary>
+    Private Function deschideRapoarte(ByVal noduri As Long(), ByVal rapoarteCerute As String(), ByVal mesaje As List(Of String)) As Dictionary(Of String, String)
+        Dim exporturi As New Dictionary(Of String, String)
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    For Each nod As Long In noduri
+                        selecteaza(arbore, nod)
+                    Next
+                End Sub))
+            Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
+            Dim randuri As New Dictionary(Of String, DataGridViewRow)
+            For Each r As DataGridViewRow In rapoarte.Rows
+                randuri(CType(CType(r.DataBoundItem, DataRowView).Row, GarneTo.DataSourceComponents.DSDateGrid.RapoarteSourceRow).Simbol.Split("."c)(0)) = r
+            Next
+            For Each raportCerut As String In rapoarteCerute
+                Assert.True(randuri.ContainsKey(raportCerut), raportCerut & " not listed: " & String.Join(", ", randuri.Keys) & " / " & String.Join(" | ", mesaje))
+                rapoarte.CurrentCell = randuri(raportCerut).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                Dim inainte As Integer = mesaje.Count
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(frm, "tsmiDeschidereRaport"), ToolStripMenuItem).PerformClick()))
+                Assert.True(mesaje.Count = inainte, raportCerut & ": " & String.Join(" | ", mesaje))
+                exporturi(raportCerut) = exportPaginaDeschisa(raportCerut, mesaje)
+            Next
+        Finally
+            GarneTo.ReportTools.frmReportViewer.GetInstance().Close()
+            frm.Close()
+        End Try
+        Return exporturi
+    End Function
+
+    ''' <summary>The viewer's page the report opened in, then its export's text.</summary>
+    Private Shared Function exportPaginaDeschisa(ByVal raportCerut As String, ByVal mesaje As List(Of String)) As String
+        Dim pagina As Object = GarneTo.ReportTools.frmReportViewer.GetInstance().TabControlRapoarte.SelectedTab
+        Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith(raportCerut), raportCerut & ": " & String.Join(" | ", mesaje))
+        Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim fisier As String = Path.Combine(Path.GetTempPath(), raportCerut & "_" & Guid.NewGuid.ToString("N") & ".pdf")
+        Try
+            raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+            Return File.ReadAllText(fisier)
+        Finally
+            File.Delete(fisier)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub DevizContract_RapoarteleC5LaC9SiF3_ListateGenerateAfisateSiExportate()
+        Dim mesaje As New List(Of String)
+        Dim exporturi As Dictionary(Of String, String) = deschideRapoarte(structuri(mesaje), {"C5", "C6", "C7", "C8", "C9", "F3"}, mesaje)
+        For Each raport As String In {"C5", "F3"}
+            Assert.Contains("CA01A1", exporturi(raport))
+            Assert.Contains("CZ01A1", exporturi(raport))
+        Next
+        Assert.Contains("Beton turnat", exporturi("C6"))
+    End Sub
+
+    <Fact>
+    Public Sub ObiectCuDeviz_C6DinAntemasuratori_CuOptiunileFisieruluiSau()
+        ' Report 26 (the measurements window's C6) of the object, as the reports grid asks utilsRapoarte for it.
+        Dim mesaje As New List(Of String)
+        Dim obiect As Long = structuri(mesaje)(1)
+        Dim rezultat As utilsRapoarte.RezultatRaport = utilsRapoarte.getRaport(1, 26, obiect, obiect, True, False, False, "C6.rpt", 1, False, False)
+        Assert.IsType(Of crr6AM)(rezultat.Raport)
+        Assert.Contains(rezultat.DataSource.Tabel_C6.Select(), Function(r) CStr(r("DenumireTehnologic")) = "Beton turnat")
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlata_RealizatSalvatSiCalculat_TotaluriDinCantitatileDevizului()
+        Dim mesaje As New List(Of String)
+        Dim s As Long() = structuri(mesaje)
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2)))
+        ' The settlement made from the project's context menu, opened as openFolder opens it.
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Dim situatie As Long
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    selecteaza(CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView), s(0))
+                    CType(membru(frm, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
+                    Application.DoEvents()
+                End Sub))
+        Finally
+            frm.Close()
+        End Try
+        situatie = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
+        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    sp.Show()
+                    asteapta(1000)
+                    ' The project's estimates attached from the tree's menu, then the realised quantities typed in the grid.
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    arbore.SelectedNode = arbore.Nodes(0)
+                    CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
+                    Dim bgw As System.ComponentModel.BackgroundWorker = CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker)
+                    Dim limita As Date = Now.AddSeconds(60)
+                    Do While bgw.IsBusy AndAlso Now < limita
+                        asteapta(100)
+                    Loop
+                    asteapta(500)
+                    For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
+                        If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
+                    Next
+                    asteapta(500)
+                    Dim linii As dsDeviz.corpDevizDataTable = CType(membru(sp, "_dtGridDeviz"), dsDeviz.corpDevizDataTable)
+                    For Each r As dsDeviz.corpDevizRow In linii.Select("Sursa='A'")
+                        r("RzDB") = If(CStr(r("Simbol")) = "CA01A1", 6D, 2.5D)
+                    Next
+                    CType(membru(sp, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                    asteapta(500)
+                End Sub))
+            Dim totaluri As dsDeviz.TotaluriDecontDataTable = CType(membru(sp, "_dtSumareDeviz"), dsDeviz.TotaluriDecontDataTable)
+            Dim valoare = Function(tip As frmDeviz.tipuriSumare) CDec(totaluri.FindByTip(tip.ToString.Replace("_", " ")).Material)
+            Dim detalii As String = String.Join(", ", totaluri.Select().Select(Function(r) r("Tip").ToString & "=" & r("Material").ToString)) & " / " & String.Join(" | ", mesaje)
+            Assert.True(10D * 300D + 4D * 4000D = valoare(frmDeviz.tipuriSumare.Ofertat), detalii)
+            Assert.True(6D * 300D + 2.5D * 4000D = valoare(frmDeviz.tipuriSumare.Realizat), detalii)
+            Assert.True(0D = valoare(frmDeviz.tipuriSumare.Suplimentat), detalii)
+            Assert.True(valoare(frmDeviz.tipuriSumare.Realizat) = valoare(frmDeviz.tipuriSumare.Valoare_Actuala), detalii)
+        Finally
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+        End Try
+        ' The settlement opened in its editor (an MDI child of the main window) from the statement's menu, saved and
+        ' closed, then opened again.
+        SetariFormatare.IncarcaSetariFormatareDinRegistri()
+        SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
+        SetariFormatare.SalveazaSetariFormatareInRegistri()
+        Dim principala As frmWinDoc = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+        For i As Integer = 1 To 2
+            Dim sp2 As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie)
+            Try
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        sp2.Show()
+                        asteapta(1000)
+                        Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp2, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                        For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
+                            If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
+                        Next
+                        CType(membru(sp2, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
+                        asteapta(3000)
+                        Dim editor As frmDeviz = Application.OpenForms.OfType(Of frmDeviz)().First()
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        asteapta(1000)
+                        editor.Close()
+                        asteapta(500)
+                    End Sub))
+            Finally
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp2.Close()))
+            End Try
+        Next
+        principala.Dispose()
+        ' One settlement of the estimate, kept under the settlement's structure.
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Decont_Deviz WHERE codDeviz=" & codDeviz)))
+        Assert.True(0 = CInt(_db.Valoare("SELECT COUNT(*) FROM Decont WHERE codStructura NOT IN (SELECT codStructura FROM Structura)")), String.Join(" | ", mesaje))
+    End Sub
+
+    Private Shared Iterator Function toate(ByVal nod As TreeNode) As IEnumerable(Of TreeNode)
+        Yield nod
+        For Each copil As TreeNode In nod.Nodes
+            For Each n As TreeNode In toate(copil)
+                Yield n
+            Next
+        Next
+    End Function
+
+    <Fact>
+    Public Sub CantitatileDecontului_NumeleDeColoanaSuntCeleDintai()
+        ' The quantity kinds are column names (ToString): each value gives its first name, whatever names stand beside it.
+        For Each nume As String In {"TotalOfertat", "RenuntatAnterior", "Renuntat", "RealizatAnterior", "Realizat", "Rest", "TotalAdaugat", "Cantitate", "Adaugat", "Ofertat"}
+            Assert.Equal(nume, [Enum].Parse(GetType(utilCalculDecontDeviz.tipCantitateCalculDecont), nume).ToString)
+        Next
+        Assert.Equal("Cantitate", utilCalculDecontDeviz.tipCantitateCalculDecont.Q_SC.ToString)
+        Assert.Equal("TotalAdaugat", utilCalculDecontDeviz.tipCantitateCalculDecont.Suplimentate.ToString)
+    End Sub
+
+End Class
