@@ -45,7 +45,8 @@ Public Class CaleaInvestitiiTests
     ''' get the window, a command (a right click on a tree node, then a click on a context-menu item)
     ''' and the messages shown so far. The settings are put back after.
     ''' </summary>
-    Private Sub inArbore(ByVal pasi As Action(Of frmInvestitii_2011, Action(Of Long, String), List(Of String)))
+    Private Sub inArbore(ByVal pasi As Action(Of frmInvestitii_2011, Action(Of Long, String), List(Of String)),
+                         Optional ByVal fereastra As enum_TipFereastraInvestitii = enum_TipFereastraInvestitii.Antemasuratoare)
         Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
                                     New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
         Dim vechi As New List(Of Object)
@@ -69,7 +70,7 @@ Public Class CaleaInvestitiiTests
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         principala = New frmWinDoc()
-                        frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                        frm = frmInvestitii_2011.getInstance(fereastra)
                         frm.Show()
                         asteapta(500)
                     End Sub))
@@ -186,6 +187,27 @@ Public Class CaleaInvestitiiTests
                     Assert.NotNull(norme)
                 End Using
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ArboreleOfertelor_PeOBazaNoua_PornesteDeLaColectiaRadacina()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' The offers' root collection of a new database stands at the tree's top.
+                Dim radacina As Long = cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                Assert.NotNull(arbore.getNod(radacina))
+
+                ' Its context menu's "Colectie oferte" adds a collection of offers beside it.
+                comanda(radacina, "tsmiAdaugareNou_ColectieOferte_1")
+                Dim colectie As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Assert.NotEqual(radacina, colectie)
+                Assert.NotNull(arbore.getNod(colectie))
+
+                ' And a project under it.
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                Assert.Equal(1L, cod("SELECT COUNT(*) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie))
+            End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
     <Fact>

@@ -2250,12 +2250,15 @@ INSERT INTO [ISUQID_NOSELXXXDATA] ([ID], [ISUQCTRLDXK], [SelectedForDelete]) VAL
 GO
 
 -- Starting rows. The norms catalogue's own collection 1 (the upgrade renames it, frmIndicatoare adds
--- only to it); the contracts' root collection (TipColectie 4), from which the settlements tree
--- starts; the recycle bin (TipColectie 5, code 5 as the database window's cleaning reads it, named
--- by the upgrade), which every investments tree shows and where a deleted structure goes; the
--- units-of-measure category that roots the units page and the units that the resource wizards
--- offer (labour and equipment in "ora").
+-- only to it); the offers' root collection (TipColectie 1), from which the offers tree starts and
+-- whose context menu adds the offer collections and projects; the contracts' root collection
+-- (TipColectie 4), from which the settlements tree starts; the recycle bin (TipColectie 5, code 5
+-- as the database window's cleaning reads it, named by the upgrade), which every investments tree
+-- shows and where a deleted structure goes; the units-of-measure category that roots the units page
+-- and the units that the resource wizards offer (labour and equipment in "ora").
 INSERT INTO [ColectiiIndicatoare] ([codColectie], [Denumire], [Pozitie]) VALUES (1, 'Norme proprii', 1)
+GO
+INSERT INTO [Structura] ([codStructura], [codParinte], [Pozitie], [Denumire], [Nivel], [TipColectie], [Expanded]) VALUES (1, 0, 1, 'Oferte', 1, 1, 1)
 GO
 INSERT INTO [Structura] ([codStructura], [codParinte], [Pozitie], [Denumire], [Nivel], [TipColectie], [Expanded]) VALUES (4, 0, 1, 'Contracte', 1, 4, 1)
 GO
