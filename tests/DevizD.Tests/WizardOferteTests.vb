@@ -5,7 +5,9 @@ Imports DevizD
 ''' <summary>
 ''' The offers wizard as the price consultation opens it (frmWizardOferte "addofertaconsultarepret")
 ''' on the program's database: Next and Back move between the supplier, the offer and the price
-''' pages, each checking the page it leaves, and Finish saves the offer with its price.
+''' pages, each checking the page it leaves, and Finish saves the offer with its price. The CAEN
+''' classes both wizards list are those of the install files that have CPSA rows on a new database;
+''' the estimate editor's add-material wizard saves a material with one of them.
 ''' </summary>
 Public Class WizardOferteTests
     Implements IClassFixture(Of BazaDateActualizataFixture)
@@ -22,10 +24,7 @@ Public Class WizardOferteTests
 
     <Fact>
     Public Sub DeLaFurnizorLaPret_InainteSiInapoi_FinishSalveazaOferta()
-        _db.Executa("INSERT INTO CAEN (codCAEN, Denumire) VALUES (99023, 'Fabricarea betonului de test')")
-        _db.Executa("INSERT INTO CPSA (codCAEN, codCPSA, Denumire) VALUES (99023, 9902361, 'Beton gata preparat de test')")
-        _db.Executa("INSERT INTO UM (codUM, Denumire, Simbol) VALUES (99001, 'metru cub', 'm3')")
-        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (99005, 'F', 'Beton Test SRL')")
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (99005, 'F', 'Electrica Test SRL')")
         Dim oferta As Long
 
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
@@ -39,28 +38,28 @@ Public Class WizardOferteTests
 
                     ' The existing supplier: its name goes over to the next pages.
                     Dim furnizori As ListBox = membru(Of ListBox)(frm, "lstFurnizori")
-                    furnizori.SelectedIndex = furnizori.FindStringExact("Beton Test SRL")
+                    furnizori.SelectedIndex = furnizori.FindStringExact("Electrica Test SRL")
                     btnNext.PerformClick()
                     Assert.Equal(1, pagini.SelectedIndex)
-                    Assert.Equal("Beton Test SRL", membru(Of Label)(frm, "lblFurnbox1").Text)
+                    Assert.Equal("Electrica Test SRL", membru(Of Label)(frm, "lblFurnbox1").Text)
                     Assert.True(btnBack.Enabled)
 
                     ' The offer page stays until it has a name; its CPSA list follows the CAEN chosen.
                     btnNext.PerformClick()
                     Assert.Equal(1, pagini.SelectedIndex)
-                    membru(Of TextBox)(frm, "txtDenMat").Text = "Beton C20/25"
-                    Assert.Equal("Beton C20/25", membru(Of Label)(frm, "Label10").Text)
+                    membru(Of TextBox)(frm, "txtDenMat").Text = "Cablu CYY 3x2,5"
+                    Assert.Equal("Cablu CYY 3x2,5", membru(Of Label)(frm, "Label10").Text)
                     Dim caen As ComboBox = membru(Of ComboBox)(frm, "cboCAEN")
-                    caen.SelectedValue = 99023
+                    caen.SelectedValue = 4321
                     caen.GetType.GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(caen, New Object() {EventArgs.Empty})
                     Dim cpsa As ComboBox = membru(Of ComboBox)(frm, "cboCPSA")
                     Assert.Equal(1, cpsa.Items.Count)
                     cpsa.SelectedIndex = 0
                     Dim um As ComboBox = membru(Of ComboBox)(frm, "cmbUM")
-                    um.SelectedIndex = um.FindStringExact("m3")
+                    um.SelectedIndex = um.FindStringExact("mc")
                     btnNext.PerformClick()
                     Assert.Equal(2, pagini.SelectedIndex)
-                    Assert.Equal("Beton C20/25", membru(Of Label)(frm, "lblMCbox2").Text)
+                    Assert.Equal("Cablu CYY 3x2,5", membru(Of Label)(frm, "lblMCbox2").Text)
                     Assert.False(btnNext.Enabled)
 
                     ' Back leaves the price page only with a price and a currency.
@@ -79,8 +78,31 @@ Public Class WizardOferteTests
                 End Using
             End Sub)
         Assert.Empty(mesaje)
-        Assert.Equal("Beton C20/25", CStr(_db.Valoare("SELECT Denumire FROM MaterialOferta WHERE codPartener = 99005 AND codMaterialOferta = " & oferta)))
+        Assert.Equal("Cablu CYY 3x2,5", CStr(_db.Valoare("SELECT Denumire FROM MaterialOferta WHERE codPartener = 99005 AND codMaterialOferta = " & oferta)))
         Assert.Equal(250D, CDec(_db.Valoare("SELECT Pret FROM PretMaterialOferta WHERE codMaterialOferta = " & oferta)))
+        Assert.Equal(4321, CInt(_db.Valoare("SELECT codCAEN FROM Link_MaterialOferta_CPSA WHERE codMaterialOferta = " & oferta)))
+    End Sub
+
+    <Fact>
+    Public Sub WizardulDeMaterial_DinEditorulDevizului_SalveazaMaterialulCuClasaCAEN()
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                ' As the estimate editor's "Nou > Resursa > Material" makes it.
+                Using frm As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.addmaterial, "Adaugare material nou")
+                    frm.Show()
+                    Application.DoEvents()
+                    membru(Of TextBox)(frm, "txtDenMatTeh").Text = "Tub PVC 110 de test"
+                    Dim um As ComboBox = membru(Of ComboBox)(frm, "cboUMMatTeh")
+                    um.SelectedIndex = um.FindStringExact("m")
+                    Dim caen As ComboBox = membru(Of ComboBox)(frm, "cboCAEN")
+                    caen.SelectedValue = 4322
+                    Assert.Equal(4322, CInt(caen.SelectedValue))
+                    membru(Of Button)(frm, "btnOKFinish").PerformClick()
+                    Assert.Equal(DialogResult.OK, frm.DialogResult)
+                End Using
+            End Sub)
+        Assert.Empty(mesaje)
+        Assert.Equal(4322, CInt(_db.Valoare("SELECT L.codCAEN FROM Link_MaterialTehnologic_CPSA L INNER JOIN MaterialTehnologic M ON M.codMaterial = L.codMaterial WHERE M.Denumire = 'Tub PVC 110 de test'")))
     End Sub
 
 End Class
