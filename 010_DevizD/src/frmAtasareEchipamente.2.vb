@@ -36,6 +36,9 @@ Partial Public Class frmAtasareEchipamente
     Private interziceModificareCelula As Boolean = False
     Private _externalCode As Boolean = False
     Private permitSchimbareEnabled As Boolean = False
+    ' The button's own state as SalvareEnabled last set it: under Mono a dialog disables and enables
+    ' the window, which raises tsbSalvare's EnabledChanged with the button's own state unchanged.
+    Private salvareEnabledSetat As Boolean = False
 
     Private Sub New(ByVal codStructura As Long, ByVal tipModul As enum_TipFereastraInvestitii, ByVal doarInCitire As Boolean)
         ' Permitem schimbarea content-ului combo-ului pentru Data requests

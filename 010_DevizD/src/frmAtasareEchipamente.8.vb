@@ -301,13 +301,15 @@ Partial Public Class frmAtasareEchipamente
             If value AndAlso _doarInCitire Then
             Else
                 tsbSalvare.Enabled = value
+                salvareEnabledSetat = value
             End If
             permitSchimbareEnabled = False
         End Set
     End Property
     Private Sub tsbSalvare_EnabledChanged(sender As Object, e As EventArgs) Handles tsbSalvare.EnabledChanged
-        ' Any change to Enabled made outside SalvareEnabled shows this programming-error message.
-        If Not permitSchimbareEnabled Then
+        ' Any change to Enabled made outside SalvareEnabled shows this programming-error message; a
+        ' change that comes from the window's Enabled (Mono's dialogs) leaves the button's own state.
+        If Not permitSchimbareEnabled AndAlso tsbSalvare.Owner.Enabled AndAlso tsbSalvare.Enabled <> salvareEnabledSetat Then
             MessageBox.Show("Starea Enabled a butonului trebuie modificata doar prin intermediu proprietatii SalvareEnabled", "Eroare de programare", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub

@@ -17,6 +17,10 @@ Public Class EchipamenteTests
         _db = db
     End Sub
 
+    Private Shared Function membru(Of T)(ByVal frm As Form, ByVal nume As String) As T
+        Return CType(frm.GetType.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm, Nothing), T)
+    End Function
+
     <Fact>
     Public Sub ListaDeEchipamente_SeUmpleLaDeschidere()
         ' An investment of the offers window, its object and the object's equipment list (level
@@ -42,6 +46,72 @@ Public Class EchipamenteTests
                 frm.Close()
             End Sub)
         Assert.True(randuri = 2, String.Join(" | ", mesaje))
+    End Sub
+
+    <Fact>
+    Public Sub AdaugareNou_DouaEchipamenteDinAsistent_IntraInListaSiSeSalveaza()
+        ' An object's empty equipment list and a supplier.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9020, 0, 100, 2, 'Gradinita', 'INV2', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9021, 9020, 101, 1, 'Corp B', 'OB2', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9023, 9021, 1008, 1, 'Echipamente', 'E2', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (99006, 'F', 'Utilaje Test SRL')")
+
+        ' Each "Adaugare nou ..." opens the wizard as a dialog; it is filled and finished as the user does.
+        Dim echipamente As String() = {"Pompa de caldura", "Centrala termica"}
+        Dim adaugate As Integer = 0
+        Dim mesaje As New List(Of String)
+        Dim frm As frmAtasareEchipamente = Nothing
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If Not f.Visible OrElse Not f.Modal Then Continue For
+                                       Dim asistent As WizAdaugModifResurse = TryCast(f, WizAdaugModifResurse)
+                                       If asistent IsNot Nothing AndAlso adaugate < echipamente.Length Then
+                                           membru(Of TextBox)(asistent, "txtDenEchip").Text = echipamente(adaugate)
+                                           Dim um As ComboBox = membru(Of ComboBox)(asistent, "cboUMechip")
+                                           um.SelectedIndex = um.FindStringExact("buc")
+                                           membru(Of TextBox)(asistent, "txtPretEchip").Text = CStr(1000 * (adaugate + 1))
+                                           Dim furnizor As ComboBox = membru(Of ComboBox)(asistent, "cboFurnizor")
+                                           furnizor.SelectedIndex = furnizor.FindStringExact("Utilaje Test SRL")
+                                           membru(Of TextBox)(asistent, "txtRetetaEchip").Text = "2"
+                                           adaugate += 1
+                                           asistent.BeginInvoke(New MethodInvoker(AddressOf membru(Of Button)(asistent, "btnOKFinish").PerformClick))
+                                       Else
+                                           Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                           mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                           ' A message that comes back after each close would never end: the window's guard is lifted.
+                                           If mesaje.Count > 10 Then GetType(frmAtasareEchipamente).GetField("permitSchimbareEnabled", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, True)
+                                           ' Closed after the tick (as the wizard's finish), so a message the close raises finds the timer free.
+                                           f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Dim randuri As Integer = -1
+        Try
+            frm = frmAtasareEchipamente.getInstance(9023, enum_TipFereastraInvestitii.Oferte, False)
+            frm.Show()
+            Dim limita As Date = Now.AddSeconds(5)
+            Do While Now < limita
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            For i As Integer = 1 To echipamente.Length
+                membru(Of ToolStripMenuItem)(frm, "AddEchipamentNouToolStripMenuItem").PerformClick()
+            Next
+            randuri = membru(Of DataGridView)(frm, "dgvEchipamenteAtasate").Rows.Count
+            membru(Of ToolStripButton)(frm, "tsbSalvare").PerformClick()
+            frm.Close()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Assert.Empty(mesaje)
+        Assert.Equal(2, randuri)
+        Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Echipament WHERE codStructura = 9023")))
+        ' With the automatic calculation after an equipment list (on by default) the save also values the
+        ' object: 2 x 1000 + 2 x 2000.
+        Assert.Equal(6000.0, CDbl(_db.Valoare("SELECT Valoare FROM Structura WHERE codStructura = 9021")))
     End Sub
 
 End Class
