@@ -459,6 +459,7 @@ Partial Public Class frmLista_2012
         If gridCurent.Rows.Count = 0 Then Exit Sub
 
         Dim suprascriere As Boolean = True
+        Dim gridCuFocus As Boolean = gridCurent.Focused
         Dezactivare_AlwaysOnTop_Caracteristici()
         If saveFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Reactivare_AlwaysOnTop_Caracteristici()
@@ -478,7 +479,9 @@ Partial Public Class frmLista_2012
             End If
 
             ' The export runs only while the grid has focus. Otherwise the dialogs close without
-            ' writing a file.
+            ' writing a file. Windows gives the focus back to the grid after the dialogs, Mono to no
+            ' control.
+            If gridCuFocus Then gridCurent.Focus()
             If gridCurent.Focused Then saveDGVToXLS(saveFile.FileName, gridCurent, suprascriere)
         End If
         ' Reached on both paths, so it also restores the state when the save dialog is cancelled.

@@ -166,4 +166,54 @@ Public Class PreluareExcelTests
         Directory.Delete(folder, True)
     End Sub
 
+    <Fact>
+    Public Sub ExportInExcel_DinBaraBazeiDePret_ScrieGrilaInFisierulAles()
+        ' A project with an estimate that uses two materials.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9740, 0, 100, 1, 'Spital', 'INV', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9741, 9740, 1001, 1, 'Deviz A', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9750, 9741, 'Deviz A', 5)")
+        For i As Integer = 1 To 2
+            _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (9750, " & i & ", 1, 'X" & i & "', 'Caramida " & i & "', 'buc', 1, 'lei')")
+            _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate) VALUES (9750, 1, " & i & ", 1, " & i & ", 2)")
+        Next
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
+                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim vechi As List(Of Object) = setari.Select(Function(s) clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1))).ToList()
+        Dim fisier As String = Path.Combine(Path.GetTempPath(), "exportBP" & Guid.NewGuid.ToString("N") & ".xls")
+        Using r As New UtilizatorFereastra
+            Try
+                clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
+                clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
+                clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+                clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+                Assert.True(frmLoginApp.TryLogin())
+
+                Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9740, False, False)
+                lista.Show()
+                Dim dgv As DataGridView = Control(Of DataGridView)(lista, "dgv_Material")
+                Try
+                    asteapta(3000)
+                Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
+                    ' Mono: see the import test above; the grid is filled by then.
+                End Try
+                Assert.True(dgv.Rows.Count = 2, String.Join(" | ", r.Mesaje))
+                ' The user works in the grid, then presses "Export in Excel" and names the file.
+                dgv.Focus()
+                Assert.True(dgv.Focused)
+                r.Raspunsuri.Enqueue(fisier)
+                Apasa(lista, "tsbtnExportToExcel_Click")
+                Assert.True(File.Exists(fisier), String.Join(" | ", r.Mesaje))
+                Dim continut As String = File.ReadAllText(fisier)
+                Assert.Contains("Caramida 1", continut)
+                Assert.Contains("Caramida 2", continut)
+                lista.Close()
+            Finally
+                For i As Integer = 0 To setari.Length - 1
+                    clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+                Next
+                File.Delete(fisier)
+            End Try
+        End Using
+    End Sub
+
 End Class
