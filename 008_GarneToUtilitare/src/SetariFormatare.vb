@@ -297,7 +297,8 @@ Public Class SetariFormatare
         tipFormatareACAD = citesteText("tipFormatareACAD", "Normal")
 
         For Each rand As dsDeviz.SelectareCalculAutomatRow In dtCalculAutomatInvestitie.Rows
-            rand.CalculAutomat = Optim.getBoolValue(citeste(_caleRegistruCalculAutomat, rand.ActiuneEnum), True)
+            ' A value never saved keeps the table's default (on): getBoolValue gives False for Nothing.
+            rand.CalculAutomat = Optim.getBoolValue(If(citeste(_caleRegistruCalculAutomat, rand.ActiuneEnum), True))
         Next
         dtCalculAutomatInvestitie.AcceptChanges()
     End Sub

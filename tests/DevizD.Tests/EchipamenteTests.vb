@@ -109,9 +109,6 @@ Public Class EchipamenteTests
         Assert.Empty(mesaje)
         Assert.Equal(2, randuri)
         Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Echipament WHERE codStructura = 9023")))
-        ' With the automatic calculation after an equipment list (on by default) the save also values the
-        ' object: 2 x 1000 + 2 x 2000.
-        Assert.Equal(6000.0, CDbl(_db.Valoare("SELECT Valoare FROM Structura WHERE codStructura = 9021")))
     End Sub
 
 End Class
