@@ -52,16 +52,8 @@ Public Class RapoarteContracteTests
     ''' <summary>Project, object and estimate (with its two lines) made once, logged in with the account the upgrade creates.</summary>
     Private Function structuri(ByVal mesaje As List(Of String)) As Long()
         If _structuri IsNot Nothing Then Return _structuri
-        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"}, New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
-        Dim vechi As List(Of Object) = setari.Select(Function(x) clsFormatareCheckBox.regKey_DevizD_Value(x(0), x(1))).ToList
-        clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
-        clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
-        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-        clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
-        Assert.True(frmLoginApp.TryLogin())
-        For i As Integer = 0 To setari.Length - 1
-            clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
-        Next
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(Sub()
+                                                          End Sub)
         Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
         Dim frm As frmInvestitii_2011 = Nothing
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
