@@ -107,11 +107,11 @@ namespace Garneto.ComparativInvestitii
                 Optim.getIntegerValue(utilDB.executeScalar(sql))
             ;
 
-            // The filter keeps levels strictly above OBIECT up to CHELTUIELI_AN, plus the BALANTA
-            // and ETAPA_CU_DEVIZ levels, whatever their numeric position. It is passed by ref, so
-            // the callee may change it.
+            // The filter keeps levels strictly above the investment's own (its objects and what
+            // lies under them) up to CHELTUIELI_AN, plus the BALANTA and ETAPA_CU_DEVIZ levels,
+            // whatever their numeric position. It is passed by ref, so the callee may change it.
             string filtruNivel =
-              " (Nivel>"  + Optim.getLongValue( enum_NivelStructuri.Obiect ) + "\n"
+              " (Nivel>"  + Optim.getLongValue( enum_NivelStructuri.Investitie ) + "\n"
             + "       AND Nivel<=" + Optim.getLongValue( enum_NivelStructuri.CHELTUIELI_AN ) + ")\n"
             + " OR Nivel IN(" + Optim.getLongValue( enum_NivelStructuri.BALANTA ) + ", " 
                               + Optim.getLongValue( enum_NivelStructuri.ETAPA_CU_DEVIZ ) + ")"

@@ -146,8 +146,8 @@ namespace ComparativInvestitii.Tests
 
         /// <summary>
         /// Folder 1 holds the comparison node 2 (comparison 1) and the investments 10 and 20;
-        /// each investment has one estimate stage (12 and 22, ETAPA_CU_DEVIZ: the structure query
-        /// lists that level) whose estimate (100 and 200) holds two articles.
+        /// each investment has one object (11 and 21, at the level the tree gives objects) with
+        /// one estimate (structures 12 and 22, estimates 100 and 200) of two articles.
         /// </summary>
         void AdaugaDate()
         {
@@ -155,9 +155,11 @@ namespace ComparativInvestitii.Tests
             Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire) VALUES (2, 1, 1607, 3, 'Comparativ Investitii')");
             Executa("INSERT INTO ComparativInvestitii (codComparativ, codStructura, Denumire, Descriere, Extensie) VALUES (1, 2, 'Comparativ Investitii', 'Comparativ Investitii', '.c')");
             Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Valoare) VALUES (10, 1, 100, 1, 'Scoala A', 1100)");
-            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CheltDirMaterial, Valoare) VALUES (12, 10, 1001, 1, 'Deviz A', 800, 1100)");
+            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Valoare) VALUES (11, 10, " + (long)enum_NivelStructuri.Obiect + ", 1, 'Corp A', 1100)");
+            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CheltDirMaterial, Valoare) VALUES (12, 11, 1001, 1, 'Deviz A', 800, 1100)");
             Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Valoare) VALUES (20, 1, 100, 2, 'Scoala B', 1500)");
-            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CheltDirMaterial, Valoare) VALUES (22, 20, 1001, 1, 'Deviz B', 900, 1500)");
+            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Valoare) VALUES (21, 20, " + (long)enum_NivelStructuri.Obiect + ", 1, 'Corp B', 1500)");
+            Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CheltDirMaterial, Valoare) VALUES (22, 21, 1001, 1, 'Deviz B', 900, 1500)");
             Executa("INSERT INTO Deviz (codDeviz, codStructura) VALUES (100, 12)");
             Executa("INSERT INTO Deviz (codDeviz, codStructura) VALUES (200, 22)");
             Articol(100, 1, 1001, "1", "CA01A", "Beton A", 10, 50, 0, 20);

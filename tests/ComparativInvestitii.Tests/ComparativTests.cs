@@ -93,9 +93,10 @@ namespace ComparativInvestitii.Tests
                 List<DataGridViewTabPage> taburi = Taburi(f);
                 Assert.Equal(2, taburi.Count);
 
-                // The structures tab: each investment, then its estimate stage, on one row.
+                // The structures tab: each investment, its object, then the object's estimate, on one row.
                 DataGridView structuri = taburi[0].Grid;
                 Assert.Equal("Scoala B", Celula(structuri, Rand(structuri, "Denumire_10", "Scoala A"), "Denumire_20"));
+                Assert.Equal("Corp B", Celula(structuri, Rand(structuri, "Denumire_10", "Corp A"), "Denumire_20"));
                 Assert.Equal("Deviz B", Celula(structuri, Rand(structuri, "Denumire_10", "Deviz A"), "Denumire_20"));
 
                 // The estimates' articles, matched in estimate order, with their prices and values.
