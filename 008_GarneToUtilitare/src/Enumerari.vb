@@ -294,7 +294,7 @@ Public Enum enum_NivelStructuri As Long
     NivelRaportPartial = RaportPartial
     NivelSituatii_Plata_1008 = 1008
     Obiect = StructuraMin
-    Obiect_Antemasuratori = 1780
+    Obiect_Antemasuratori = Deviz
     Obiect_Cheltuieli = 1781
     Obiect_Cheltuieli_Asoc = 1782
     Obiect_Cheltuieli_Asoc_Cumulat = 1783
@@ -1072,7 +1072,7 @@ Public Enum enum_tipuriColectii
     rapoartediverse = 11
     sabloanepredefiniteinvestitii = 12
     sabloanepredefiniteinvestitiiAM = 13
-    antemasuratori = sabloanepredefiniteinvestitiiAM
+    antemasuratori = antemasuratoare
     atasatSecundar = 15
     axRamase = bazepret
     BazaPret = bazepret

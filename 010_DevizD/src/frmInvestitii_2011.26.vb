@@ -56,7 +56,7 @@ Partial Public Class frmInvestitii_2011
     Private Sub SetVizibilitateColoane_ConfigurareSP()
         ' The merge is reverted before Clear so the buttons merged into tsConfigurareSP come back
         ' here and are removed. After the rebuild they are merged again.
-        ToolStripManager.RevertMerge(tsConfigurareSP)
+        ToolStripManager.RevertMerge(tsConfigurareSP, tsGrupuriColoaneConfigurareSP)
         'sterge itemurile din ToolStrip - GrupuriColoane
         tsGrupuriColoaneConfigurareSP.Items.Clear()
 

@@ -169,6 +169,10 @@ Public Class CaleaInvestitiiTests
                 Dim situatie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie)
                 Assert.StartsWith("Situatie de plata", CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codStructura=" & situatie)))
                 Assert.True(grila.Rows.Count >= 2, String.Join(" | ", mesaje))
+                ' The settlement chosen in the tree: its statement grid is set up, its column groups merged into its toolbar.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), situatie)))
+                Assert.DoesNotContain(mesaje, Function(m) m.Contains("sourceToolStrip"))
+                Assert.NotEqual(0, CType(membru(frm, "tsConfigurareSP"), ToolStrip).Items.Count)
 
                 ' The estimate in its editor, as openFolder makes it.
                 Dim editor As frmDeviz = Nothing
@@ -185,6 +189,15 @@ Public Class CaleaInvestitiiTests
                 Using norme As frmIndicatoare = frmIndicatoare.getInstance()
                     Assert.NotNull(norme)
                 End Using
+
+                ' The root's menu offers the collection: the menu SeteazaMeniuContextTree sets (behind the
+                ' licence's menu right) for the level setNivelCorectatTree gives the root of this collection kind.
+                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), radacina)
+                Dim nivelMeniu As Object() = {0L, False, Nothing}
+                frm.GetType.GetMethod("setNivelCorectatTree", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, nivelMeniu)
+                frm.GetType.GetMethod("SeteazaVizibilitateContextMeniu", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm,
+                    New Object() {CType(membru(frm, "cmsInvestitii"), ContextMenuStrip).Items, nivelMeniu(0), cod("SELECT Nivel FROM Structura WHERE codStructura=" & radacina), radacina})
+                Assert.True(CType(membru(frm, "tsmiAdaugareNou_ColectieAntemasuratori_1"), ToolStripMenuItem).Enabled, "nivel " & CStr(nivelMeniu(0)))
             End Sub)
     End Sub
 
@@ -217,6 +230,19 @@ Public Class CaleaInvestitiiTests
                 Dim copie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & destinatie & " AND Nivel=" & enum_NivelStructuri.Obiect)
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)))
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & obiect)))
+
+                ' The pasted estimate keeps the estimate's level, and opens in the editor openFolder gives that level.
+                Dim devizCopiat As Long = cod("SELECT S.codStructura FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)
+                Assert.Equal(CLng(enum_NivelStructuri.Deviz), cod("SELECT Nivel FROM Structura WHERE codStructura=" & devizCopiat))
+                Dim editor As frmDeviz = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        editor = frmDeviz.getInstance(cod("SELECT codDeviz FROM Deviz WHERE codStructura=" & devizCopiat), enum_TipEditor.Deviz, False)
+                        editor.Show()
+                        asteapta(1500)
+                    End Sub))
+                Assert.True(editor.Visible, String.Join(" | ", mesaje))
+                editor.Dispose()
 
                 ' The copy deleted: it leaves the project for the recycle bin, in the base and in the tree; the source stays.
                 mesaje.AddRange(cuDa(Sub()
