@@ -255,6 +255,39 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal(cos, cod("SELECT codParinte FROM Structura WHERE codStructura=" & copie))
                 Assert.Same(arbore.getNod(cos), arbore.getNod(copie).Parent)
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & sursa)))
+
+                ' Restored from the bin in one try: the destination chosen in the selection dialog the
+                ' object's level asks for, once its tree is filled; the object is back under it, in the base and in the tree.
+                Dim alegere As New Timer With {.Interval = 200}
+                Dim ales As Boolean = False
+                AddHandler alegere.Tick, Sub()
+                                             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                                 If Not f.Visible OrElse Not f.Modal Then Continue For
+                                                 If TypeOf f Is frmSelectieNod_2011 Then
+                                                     Dim arboreDialog As Investitii_DataSourceTreeview = CType(membru(f, "trvDevize"), Investitii_DataSourceTreeview)
+                                                     If ales OrElse arboreDialog.getNod(destinatie) Is Nothing Then Continue For
+                                                     ales = True
+                                                     arboreDialog.SelectedNode = arboreDialog.getNod(destinatie)
+                                                     CType(membru(f, "btnAccepta"), Button).PerformClick()
+                                                 Else
+                                                     Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                     mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                                     f.Close()
+                                                 End If
+                                             Next
+                                         End Sub
+                alegere.Start()
+                Try
+                    clicDreapta(arbore, copie)
+                    CType(membru(frm, "tsmiRestaurare"), ToolStripMenuItem).PerformClick()
+                    asteapta(500)
+                Finally
+                    alegere.Stop()
+                    alegere.Dispose()
+                End Try
+                Assert.True(ales, String.Join(" | ", mesaje))
+                Assert.Equal(destinatie, cod("SELECT codParinte FROM Structura WHERE codStructura=" & copie))
+                Assert.Same(arbore.getNod(destinatie), arbore.getNod(copie).Parent)
             End Sub)
     End Sub
 
