@@ -109,6 +109,10 @@ Public Class CaleaInvestitiiTests
                 Dim situatie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie)
                 Assert.StartsWith("Situatie de plata", CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codStructura=" & situatie)))
                 Assert.True(grila.Rows.Count >= 2, String.Join(" | ", mesaje))
+                ' The settlement chosen in the tree: its statement grid is set up, its column groups merged into its toolbar.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), situatie)))
+                Assert.DoesNotContain(mesaje, Function(m) m.Contains("sourceToolStrip"))
+                Assert.NotEqual(0, CType(membru(frm, "tsConfigurareSP"), ToolStrip).Items.Count)
 
                 ' The estimate in its editor, as openFolder makes it.
                 Dim editor As frmDeviz = Nothing
@@ -125,6 +129,15 @@ Public Class CaleaInvestitiiTests
                 Using norme As frmIndicatoare = frmIndicatoare.getInstance()
                     Assert.NotNull(norme)
                 End Using
+
+                ' The root's menu offers the collection: the menu SeteazaMeniuContextTree sets (behind the
+                ' licence's menu right) for the level setNivelCorectatTree gives the root of this collection kind.
+                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), radacina)
+                Dim nivelMeniu As Object() = {0L, False, Nothing}
+                frm.GetType.GetMethod("setNivelCorectatTree", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, nivelMeniu)
+                frm.GetType.GetMethod("SeteazaVizibilitateContextMeniu", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm,
+                    New Object() {CType(membru(frm, "cmsInvestitii"), ContextMenuStrip).Items, nivelMeniu(0), cod("SELECT Nivel FROM Structura WHERE codStructura=" & radacina), radacina})
+                Assert.True(CType(membru(frm, "tsmiAdaugareNou_ColectieAntemasuratori_1"), ToolStripMenuItem).Enabled, "nivel " & CStr(nivelMeniu(0)))
             End Sub)
     End Sub
 
@@ -179,6 +192,19 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)))
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & obiect)))
 
+                ' The pasted estimate keeps the estimate's level, and opens in the editor openFolder gives that level.
+                Dim devizCopiat As Long = cod("SELECT S.codStructura FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)
+                Assert.Equal(CLng(enum_NivelStructuri.Deviz), cod("SELECT Nivel FROM Structura WHERE codStructura=" & devizCopiat))
+                Dim editor As frmDeviz = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        editor = frmDeviz.getInstance(cod("SELECT codDeviz FROM Deviz WHERE codStructura=" & devizCopiat), enum_TipEditor.Deviz, False)
+                        editor.Show()
+                        asteapta(1500)
+                    End Sub))
+                Assert.True(editor.Visible, String.Join(" | ", mesaje))
+                editor.Dispose()
+
                 ' The copy deleted: it leaves the project for the recycle bin, in the base and in the tree; the source stays.
                 mesaje.AddRange(cuDa(Sub()
                                          clicDreapta(arbore, copie)
@@ -190,6 +216,39 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal(cos, cod("SELECT codParinte FROM Structura WHERE codStructura=" & copie))
                 Assert.Same(arbore.getNod(cos), arbore.getNod(copie).Parent)
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & sursa)))
+
+                ' Restored from the bin in one try: the destination chosen in the selection dialog the
+                ' object's level asks for, once its tree is filled; the object is back under it, in the base and in the tree.
+                Dim alegere As New Timer With {.Interval = 200}
+                Dim ales As Boolean = False
+                AddHandler alegere.Tick, Sub()
+                                             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                                 If Not f.Visible OrElse Not f.Modal Then Continue For
+                                                 If TypeOf f Is frmSelectieNod_2011 Then
+                                                     Dim arboreDialog As Investitii_DataSourceTreeview = CType(membru(f, "trvDevize"), Investitii_DataSourceTreeview)
+                                                     If ales OrElse arboreDialog.getNod(destinatie) Is Nothing Then Continue For
+                                                     ales = True
+                                                     arboreDialog.SelectedNode = arboreDialog.getNod(destinatie)
+                                                     CType(membru(f, "btnAccepta"), Button).PerformClick()
+                                                 Else
+                                                     Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                     mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                                     f.Close()
+                                                 End If
+                                             Next
+                                         End Sub
+                alegere.Start()
+                Try
+                    clicDreapta(arbore, copie)
+                    CType(membru(frm, "tsmiRestaurare"), ToolStripMenuItem).PerformClick()
+                    asteapta(500)
+                Finally
+                    alegere.Stop()
+                    alegere.Dispose()
+                End Try
+                Assert.True(ales, String.Join(" | ", mesaje))
+                Assert.Equal(destinatie, cod("SELECT codParinte FROM Structura WHERE codStructura=" & copie))
+                Assert.Same(arbore.getNod(destinatie), arbore.getNod(copie).Parent)
             End Sub)
     End Sub
 
