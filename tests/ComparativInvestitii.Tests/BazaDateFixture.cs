@@ -1,5 +1,6 @@
 using System;
 using System.Threading;
+using GarneTo.Utilitare;
 using ServerSqlStandIn;
 using Xunit;
 
