@@ -459,6 +459,25 @@ Partial Public Class frmImportWinDev
         DsStructImport.Materiale.Merge(cititor.DsStructImport.Materiale, False, MissingSchemaAction.Ignore)
     End Sub
 
+    ''' <summary>
+    ''' The grid shows the lines the reader filled (the error filter works on their view) and the
+    ''' tree the investments, objects and estimates it found, each estimate tagged with its code.
+    ''' </summary>
+    Private Sub frmImportWinDev_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.dgvWinDev.DataSource = Me.dsImportWD.Fisier
+        For Each investRow As dsImportWinDev.InvestitiiRow In Me.DsStructImport.Investitii
+            Dim treeNodeInvest As New TreeNode(investRow.Denumire)
+            For Each objectRow As dsImportWinDev.ObiecteRow In Me.DsStructImport.Obiecte.Select("codInvestitie=" & investRow.codInvestitie)
+                Dim treeNodeObiect As New TreeNode(objectRow.Denumire)
+                For Each devizRow As dsImportWinDev.DevizeRow In Me.DsStructImport.Devize.Select("codInvestitie=" & investRow.codInvestitie & " AND codObiect=" & objectRow.codObiect)
+                    treeNodeObiect.Nodes.Add(New TreeNode(devizRow.Denumire) With {.Tag = devizRow.codDeviz})
+                Next
+                treeNodeInvest.Nodes.Add(treeNodeObiect)
+            Next
+            Me.trvDevize.Nodes.Add(treeNodeInvest)
+        Next
+    End Sub
+
     Private Sub btnAfiseazaErori_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAfiseazaErori.Click
         ' Only rows flagged with errors are shown. The filter sits on the table's default view.
         Me.dsImportWD.Fisier.DefaultView.RowFilter = "Eroare=True"

@@ -374,6 +374,24 @@ namespace SqlServerStandIn
             return l;
         }
 
+        /// <summary>The named foreign keys that reference a table ON UPDATE CASCADE: the referencing table, its columns and the referenced ones, in order.</summary>
+        public List<(string table, List<string> cols, List<string> refcols)> UpdateCascades(string table)
+        {
+            var l = new List<(string table, List<string> cols, List<string> refcols)>();
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT tbl, name, col, refcol FROM main.__foreignkeys WHERE reftbl = @t AND upd = 1 AND refcol IS NOT NULL ORDER BY tbl, name, ord";
+            c.Parameters.AddWithValue("@t", table);
+            using var r = c.ExecuteReader();
+            string key = null;
+            while (r.Read())
+            {
+                string k = r.GetString(0) + "." + r.GetString(1);
+                if (k != key) { l.Add((r.GetString(0), new List<string>(), new List<string>())); key = k; }
+                l[l.Count - 1].cols.Add(r.GetString(2)); l[l.Count - 1].refcols.Add(r.GetString(3));
+            }
+            return l;
+        }
+
         public bool HasIdentity(string table)
         {
             using var c = _s.Conn.CreateCommand();

@@ -797,6 +797,29 @@ namespace SqlServerStandIn
             return qs.FromClause.TableReferences.Select(Walk).FirstOrDefault(d => d != null);
         }
 
+        /// <summary>The type a derived table of the FROM clause (named by the reference's qualifier, or the only table) gives the column; null when none does.</summary>
+        SqlType DerivedHint(ScalarExpression e, QuerySpecification qs)
+        {
+            if (!(e is ColumnReferenceExpression cr) || cr.MultiPartIdentifier == null || qs?.FromClause == null) return null;
+            var ids = cr.MultiPartIdentifier.Identifiers;
+            var dtab = ids.Count > 1 ? DerivedByAlias(qs, ids[ids.Count - 2].Value)
+                     : qs.FromClause.TableReferences.Count == 1 ? qs.FromClause.TableReferences[0] as QueryDerivedTable : null;
+            if (dtab == null) return null;
+            var q = dtab.QueryExpression;
+            while (q is QueryParenthesisExpression || q is BinaryQueryExpression) q = q is QueryParenthesisExpression qp ? qp.QueryExpression : ((BinaryQueryExpression)q).FirstQueryExpression;
+            var types = Hints(dtab.QueryExpression, true);
+            if (!(q is QuerySpecification inner) || types == null || types.Count != inner.SelectElements.Count) return null;
+            string col = ids[ids.Count - 1].Value;
+            for (int i = 0; i < types.Count; i++)
+            {
+                var se = inner.SelectElements[i] as SelectScalarExpression;
+                string name = dtab.Columns.Count > i ? dtab.Columns[i].Value
+                            : se?.ColumnName?.Value ?? (se?.Expression as ColumnReferenceExpression)?.MultiPartIdentifier?.Identifiers.Last().Value;
+                if (col.Equals(name, StringComparison.OrdinalIgnoreCase)) return types[i];
+            }
+            return null;
+        }
+
         /// <summary>With full, null unless every column's position is known (no star left unexpanded).</summary>
         List<SqlType> Hints(QueryExpression q, bool full = false, bool branch = false)
         {
@@ -834,6 +857,7 @@ namespace SqlServerStandIn
                 else if (e is GlobalVariableExpression g && g.Name.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase)) t = new SqlType(SqlKind.Decimal) { Precision = 38, Scale = 0 };
                 else if (el is SelectStarExpression) return full ? null : (list.Count == 0 ? null : list);
                 else if (e is FunctionCall) t = AggregateType(e, qs);
+                else if (e is ColumnReferenceExpression) t = DerivedHint(e, qs);
                 if (t == null && (branch || !(e is ColumnReferenceExpression))) t = ExprType(e, qs);
                 list.Add(t);
             }
@@ -1071,9 +1095,41 @@ namespace SqlServerStandIn
             var table = TargetTable(st);
             var trig = table != null ? Catalog.Triggers(table) : null;
             trig?.RemoveAll(t => _triggers.Contains(t.Item1));   // no recursion of a running trigger (RECURSIVE_TRIGGERS OFF)
-            if (trig != null && trig.Count > 0) { DmlWithTriggers(st, sql, tr, f, table, trig); return; }
-            int n = Exec(sql, tr.Variables, f);
-            Count(n, st is InsertStatement ? (ushort)0xC3 : st is DeleteStatement ? (ushort)0xC4 : (ushort)0xC5);
+            // the foreign keys that reference the table ON UPDATE CASCADE: its key values before, whose changes the referencing rows follow
+            var cascades = st is UpdateStatement && table != null && !table.StartsWith("#") ? Catalog.UpdateCascades(table) : null;
+            string before = null;
+            if (cascades?.Count > 0)
+            {
+                before = "__cascade_" + System.Threading.Interlocked.Increment(ref _nextTran);
+                Exec("CREATE TEMP TABLE " + Translator.Quote(before) + " AS SELECT rowid AS \"__rid\", " +
+                     string.Join(", ", cascades.SelectMany(c => c.refcols).Distinct(StringComparer.OrdinalIgnoreCase).Select(Translator.Quote)) + " FROM main." + Translator.Quote(table));
+            }
+            try
+            {
+                if (trig != null && trig.Count > 0) DmlWithTriggers(st, sql, tr, f, table, trig);
+                else
+                {
+                    int n = Exec(sql, tr.Variables, f);
+                    Count(n, st is InsertStatement ? (ushort)0xC3 : st is DeleteStatement ? (ushort)0xC4 : (ushort)0xC5);
+                }
+                if (before != null) Cascade(table, cascades, before);
+            }
+            finally { if (before != null) Exec("DROP TABLE IF EXISTS temp." + Translator.Quote(before)); }
+        }
+
+        /// <summary>ON UPDATE CASCADE: each referencing row takes the new key values of the row whose old values it held.</summary>
+        void Cascade(string table, List<(string table, List<string> cols, List<string> refcols)> cascades, string before)
+        {
+            string Q(string x) => Translator.Quote(x);
+            foreach (var (child, cols, refcols) in cascades)
+            {
+                Exec("DROP TABLE IF EXISTS temp.\"__keys\"");
+                Exec("CREATE TEMP TABLE \"__keys\" AS SELECT " + string.Join(", ", refcols.Select((c, i) => "b." + Q(c) + " AS o" + i + ", a." + Q(c) + " AS n" + i)) +
+                     " FROM temp." + Q(before) + " b JOIN main." + Q(table) + " a ON a.rowid = b.\"__rid\" WHERE " + string.Join(" OR ", refcols.Select(c => "a." + Q(c) + " IS NOT b." + Q(c))));
+                string match = " FROM temp.\"__keys\" k WHERE " + string.Join(" AND ", cols.Select((c, i) => "k.o" + i + " = " + Q(child) + "." + Q(c)));
+                Exec("UPDATE main." + Q(child) + " SET " + string.Join(", ", cols.Select((c, i) => Q(c) + " = (SELECT k.n" + i + match + ")")) + " WHERE EXISTS (SELECT 1" + match + ")");
+                Exec("DROP TABLE temp.\"__keys\"");
+            }
         }
 
         string TargetTable(TSqlStatement st)

@@ -1,5 +1,5 @@
 // SQL Server's answers to the program's own queries, through 008's utilDB and 016's UtilConstanteBackupAutomat:
-// names of the select list (ORDER BY, a column in parentheses), the types of empty results and of UNIONs, a
+// names of the select list (ORDER BY, a column in parentheses), the types of empty results, UNIONs and derived tables, a
 // transaction's write lock, logins and server settings (the SQL logins window), the database files (the
 // database window, copy and restore of a database) and SQL Server's error numbers.
 using System;
@@ -86,6 +86,14 @@ namespace SqlServer.Tests
             // and the resources tree: int in its first query, bigint in a later one
             dt = Fill("SELECT 100000000 AS CodNod, 'Resurse' AS Denumire UNION ALL SELECT 410000000 + codNorma * 10000000000, Denumire FROM Norme");
             Assert.Equal(70410000000L, Convert.ToInt64(dt.Rows[1]["CodNod"]));
+
+            // a derived table's column named by the outer query keeps its type: the estimate body's expand flags
+            // (utilEdDev), a CASE of CAST(0 AS bit) and a bit column, which the CPM export ANDs as booleans
+            utilDB.executeNonQuery("CREATE TABLE Link_Deviz_GrupResursa (codDeviz bigint, Expandat bit) " +
+                                   "INSERT INTO Link_Deviz_GrupResursa VALUES (1, 1) INSERT INTO Link_Deviz_GrupResursa VALUES (1, NULL)");
+            dt = Fill("SELECT X.Xpn_0 FROM (SELECT CASE WHEN L_D_GR.Expandat IS NULL THEN CAST(0 AS Bit) ELSE L_D_GR.Expandat END AS Xpn_0 FROM Link_Deviz_GrupResursa L_D_GR) X ORDER BY X.Xpn_0");
+            Assert.Equal(typeof(bool), dt.Columns["Xpn_0"].DataType);
+            Assert.Equal(new object[] { false, true }, dt.Rows.Cast<DataRow>().Select(r => r["Xpn_0"]));
         }
 
         [Fact]

@@ -2238,6 +2238,9 @@ GO
 ALTER TABLE [IndiciDecont] ADD CONSTRAINT [FK____IndiciDecont____RecapitulatieDecont] FOREIGN KEY ([codDeviz], [codDecont], [codRecapitulatie]) REFERENCES [RecapitulatieDecont] ([codDeviz], [codDecont], [codRecapitulatie])
 GO
 
+ALTER TABLE [Link_GrupResursa_Resursa] ADD CONSTRAINT [FK____Link_GrupResursa_Resursa____Resursa] FOREIGN KEY ([codDeviz], [codResursa]) REFERENCES [Resursa] ([codDeviz], [codResursa]) ON UPDATE CASCADE
+GO
+
 ALTER TABLE [Link_OptiuniRaportare_Structura] ADD CONSTRAINT [FK____Link_OptiuniRaportare_Structura____OptiuniRap] FOREIGN KEY ([codOptiune]) REFERENCES [OptiuniRap] ([codOptiune])
 GO
 

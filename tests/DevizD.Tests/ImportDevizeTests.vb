@@ -1,0 +1,283 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.DataSourceComponents
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+
+''' <summary>
+''' Estimates brought in and sent out behind the licence, on the database the program's upgrade
+''' builds: the user logged in, the main window and the measurements window made as in
+''' CaleaInvestitiiTests, the import/export wizard as the main menu opens it for that window, and
+''' the imported estimates opened in frmDeviz as openFolder opens them.
+''' </summary>
+Public Class ImportDevizeTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
+        Dim t As Type = obj.GetType
+        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
+    End Function
+
+    Private Shared Sub asteapta(ByVal ms As Integer)
+        Dim limita As Date = Now.AddMilliseconds(ms)
+        Do While Now < limita
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Private Function cod(ByVal sql As String) As Long
+        Return CLng(_db.Valoare(sql))
+    End Function
+
+    ''' <summary>
+    ''' The user logged in (the account the upgrade creates, remote), the main window and the
+    ''' measurements window made; the steps get that window and the messages shown so far. The
+    ''' settings are put back and the editors closed after.
+    ''' </summary>
+    Private Sub logat(ByVal pasi As Action(Of frmInvestitii_2011, List(Of String)))
+        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
+                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
+        Dim vechi As New List(Of Object)
+        For Each s As String() In setari
+            vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
+        Next
+        Dim principala As frmWinDoc = Nothing
+        Dim frm As frmInvestitii_2011 = Nothing
+        Dim mesaje As New List(Of String)
+        Try
+            clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
+            clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
+            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
+            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
+            Assert.True(frmLoginApp.TryLogin())
+            SetariFormatare.IncarcaSetariFormatareDinRegistri()
+            SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
+            SetariFormatare.SalveazaSetariFormatareInRegistri()
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    principala = New frmWinDoc()
+                    frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                    frm.Show()
+                    asteapta(500)
+                End Sub))
+            pasi(frm, mesaje)
+        Finally
+            For Each f As Form In Application.OpenForms.OfType(Of frmDeviz)().ToList()
+                FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose())
+            Next
+            If frm IsNot Nothing Then frm.Dispose()
+            If principala IsNot Nothing Then principala.Dispose()
+            For i As Integer = 0 To setari.Length - 1
+                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>As FereastraPrincipalaTests.mesajeInTimp, but a question is answered Yes and a dialog's OK pressed.</summary>
+    Private Shared Function cuDa(ByVal actiune As Action) As List(Of String)
+        Dim mesaje As New List(Of String)
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If Not f.Visible OrElse Not f.Modal Then Continue For
+                                       Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                                       Dim butoane As FieldInfo = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       Dim ok As Control() = f.Controls.Find("btnOK", True)
+                                       If butoane IsNot Nothing AndAlso CType(butoane.GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo Then
+                                           f.DialogResult = DialogResult.Yes
+                                       ElseIf ok.Length > 0 Then
+                                           CType(ok(0), Button).PerformClick()
+                                       Else
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            actiune()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return mesaje
+    End Function
+
+    ''' <summary>A printed line: each text at its column.</summary>
+    Private Shared Function linie(ByVal ParamArray parti As Object()) As String
+        Dim s As New Text.StringBuilder
+        For i As Integer = 0 To parti.Length - 1 Step 2
+            Dim coloana As Integer = CInt(parti(i))
+            If s.Length < coloana Then s.Append(" "c, coloana - s.Length)
+            s.Append(CStr(parti(i + 1)))
+        Next
+        Return s.ToString
+    End Function
+
+    ''' <summary>
+    ''' The wizard for the window's kind: the operation, the file and the structure to import under,
+    ''' Next (its importer reads the file and shows it; the check looks at the importer), the first
+    ''' investment of the importer's tree checked, Next again, and the import waited for.
+    ''' </summary>
+    Private Shared Sub importa(ByVal frm As frmInvestitii_2011, ByVal operatie As String, ByVal fisier As String, ByVal codStructura As Long,
+                               ByVal mesaje As List(Of String), ByVal verifica As Action(Of Form))
+        Using asistent As New frmImportExportNew2(frm.TipFereastra)
+            Dim stare As String = ""
+            mesaje.AddRange(cuDa(
+                Sub()
+                    asistent.Show()
+                    CType(membru(asistent, operatie), RadioButton).Checked = True
+                    CType(membru(asistent, "tbFisier"), TextBox).Text = fisier
+                    Assert.True(CType(membru(asistent, "trvStructura"), Investitii_DataSourceTreeview).selectNod(codStructura, True))
+                    Dim inainte As Button = CType(membru(asistent, "btnNext"), Button)
+                    inainte.PerformClick()
+                    Dim importator As Form = CType(membru(asistent, "pnlImportator"), Panel).Controls.OfType(Of Form)().Single()
+                    asteapta(200)
+                    verifica(importator)
+                    CType(membru(importator, "trvDevize"), TreeView).Nodes(0).Checked = True
+                    inainte.PerformClick()
+                    Dim eticheta As Label = CType(membru(asistent, "lblProgresAll"), Label)
+                    Dim limita As Date = Now.AddSeconds(90)
+                    Do While eticheta.Text <> "Realizat" AndAlso Now < limita
+                        asteapta(100)
+                    Loop
+                    stare = eticheta.Text
+                End Sub))
+            Assert.True(stare = "Realizat", String.Join(" | ", mesaje))
+        End Using
+    End Sub
+
+    ''' <summary>The estimate opened in frmDeviz as openFolder opens it; its lines (symbol:quantity) as the editor holds them.</summary>
+    Private Shared Function liniiInEditor(ByVal codDeviz As Long, ByVal mesaje As List(Of String)) As String
+        Dim editor As frmDeviz = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                editor = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
+                editor.Show()
+                asteapta(2000)
+            End Sub))
+        Dim corp As DataTable = CType(membru(editor, "_dtCorpDeviz"), DataTable)
+        Assert.True(corp IsNot Nothing, String.Join(" | ", mesaje))
+        Return String.Join(" / ", corp.Select("Tip=0", "Poz_0").Select(Function(r) r("Simbol").ToString.Trim & ":" & r("cntDB").ToString))
+    End Function
+
+    ''' <summary>
+    ''' One estimate of a WinDev offer printout as the reader takes it: the heading (the DocLib
+    ''' reader the window hands the file to splits it at the form's title and reads its investment,
+    ''' object and estimate lines; the window reads its own OBIECTIV, object and works category), the
+    ''' column captions under the currency line, the technical section with one direct resource on its
+    ''' five lines (index, symbol, unit, quantity, unit price and material; labour; equipment;
+    ''' transport; total), then the footer with its indirect costs, profit and VAT.
+    ''' </summary>
+    Private Shared Function devizWinDev(ByVal investitie As String, ByVal deviz As String, ByVal simbol As String, ByVal denumire As String,
+                                        ByVal material As String, ByVal manopera As String) As String()
+        Return {
+            "Formularul C5",
+            linie(0, "Obiectivul:", 40, investitie),
+            linie(0, "OBIECTIV:", 15, investitie),
+            linie(0, "Obiectul:", 40, "Corp A"),
+            linie(19, "Deviz oferta", 39, deviz),
+            linie(5, "Categoria de lucrari:", 27, deviz & " [ lei ]"),
+            linie(1, "Nr.cr", 7, "Capitolul", 25, "U. M.", 32, "Cantitatea", 45, "Pretul unitar", 64, "Materiale", 76, "Manopera", 86, "Utilaj", 94, "Transport", 104, "TOTAL"),
+            "Sectiunea tehnica",
+            "SECTIUNE TEHNICA",
+            linie(4, "1", 7, simbol, 22, If(material = "0.00", "ora", "mc"), 36, "10.000", 50, "20.00", 72, material),
+            linie(76, manopera),
+            linie(1, denumire, 86, "0.00"),
+            linie(94, "0.00"),
+            linie(98, "200.00"),
+            "    TOTAL A:",
+            linie(4, "Cheltuieli directe din articole:", 60, "200.00"),
+            linie(4, "Alte cheltuieli directe:", 60, "0.00"),
+            linie(4, "Total cheltuieli directe:", 60, "200.00"),
+            linie(4, "Cheltuieli indirecte:"),
+            linie(20, "200.00 * 0.10 = 20.00"),
+            linie(4, "Profit:", 60, "11.00"),
+            linie(20, "220.00 * 0.05 = 11.00"),
+            linie(4, "TVA", 20, "231.00 * 19 % = 43.89")}
+    End Function
+
+    <Fact>
+    Public Sub ImportWinDev_DouaDevize_SeArataInFereastraSeImportaSiSeDeschidCuLiniileLor()
+        logat(
+            Sub(frm, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "windev_" & Guid.NewGuid.ToString("N") & ".o60")
+                IO.File.WriteAllLines(fisier, devizWinDev("Scoala WinDev", "Zidarie", "100001", "Zidar categoria III", "0.00", "200.00") _
+                                      .Concat(devizWinDev("Scoala WinDev", "Betoane", "3400123", "Beton C12/15", "200.00", "0.00")).ToArray)
+                Try
+                    importa(frm, "rbImportWinDev", fisier, radacina, mesaje,
+                        Sub(importator)
+                            ' The window shows what the reader found: the investment, its object and the two
+                            ' estimates in the tree, the file's lines in the grid.
+                            Dim arbore As TreeView = CType(membru(importator, "trvDevize"), TreeView)
+                            Assert.True(arbore.Nodes.Count = 1, String.Join(" | ", mesaje))
+                            Assert.Equal("Scoala WinDev", arbore.Nodes(0).Text)
+                            Assert.Equal({"Zidarie", "Betoane"}, arbore.Nodes(0).Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
+                            Assert.True(CType(membru(importator, "dgvWinDev"), DataGridView).Rows.Count > 0)
+                        End Sub)
+                Finally
+                    IO.File.Delete(fisier)
+                End Try
+
+                ' The investment under the collection, its object and the two estimates, each opening with its line.
+                Dim investitie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala WinDev'")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & investitie & " AND Denumire='Corp A'")
+                For Each d As String() In {New String() {"Zidarie", "100001:10"}, New String() {"Betoane", "3400123:10"}}
+                    Dim deviz As Long = cod("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & obiect & " AND S.Denumire='" & d(0) & "'")
+                    Assert.Equal(d(1), liniiInEditor(deviz, mesaje))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImportDocLib_DevizulImportat_SeDeschideInEditorCuLiniaSa()
+        logat(
+            Sub(frm, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                ' An offer estimate (form C5) as frmImportDocLib reads it (as in CaleaInvestitiiTests): one
+                ' labour resource on its four lines. The import matches the resources to the catalogue and
+                ' renumbers those it finds none for; the estimate's lines follow them.
+                Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "doclib_" & Guid.NewGuid.ToString("N") & ".txt")
+                IO.File.WriteAllLines(fisier, New String() {
+                    "Formularul C5",
+                    linie(0, "Obiectivul:", 40, "Scoala DocLib deschisa"),
+                    linie(0, "Obiectul:", 40, "Corp A"),
+                    linie(19, "Deviz oferta", 39, "Zidarie"),
+                    "Sectiunea tehnica",
+                    linie(0, "Nr. Capitol", 40, "CANTITATEA"),
+                    linie(8, "  1", 12, "10001", 29, "ora", 41, "10.000", 56, "20.00", 71, "0.00"),
+                    linie(8, "Zidar", 80, "200.00"),
+                    linie(8, "categoria III", 95, "0.00"),
+                    linie(8, "lucrari de zidarie", 107, "0.00", 120, "200.00"),
+                    New String("-"c, 60),
+                    linie(4, "Cheltuieli directe din articole:", 60, "200.00"),
+                    linie(4, "Alte cheltuieli directe:", 60, "0.00"),
+                    linie(4, "Total cheltuieli directe:", 60, "200.00"),
+                    linie(4, "Cheltuieli indirecte:"),
+                    linie(20, "200.00 * 0.10 = 20.00"),
+                    linie(4, "Profit:", 60, "11.00"),
+                    linie(20, "220.00 * 0.05 = 11.00"),
+                    linie(4, "T.V.A.", 20, "231.00 * 19 % = 43.89")})
+                Try
+                    importa(frm, "rbImportDoclib", fisier, radacina, mesaje, Sub(importator) Return)
+                Finally
+                    IO.File.Delete(fisier)
+                End Try
+                Dim investitie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala DocLib deschisa'")
+                Dim deviz As Long = cod("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura INNER JOIN Structura O ON O.codStructura=S.codParinte WHERE O.codParinte=" & investitie)
+                Assert.Equal("10001:10", liniiInEditor(deviz, mesaje))
+            End Sub)
+    End Sub
+
+End Class
