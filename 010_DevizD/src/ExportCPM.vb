@@ -309,6 +309,8 @@ Public Class ExportCPM
         dtbCorpDeviz.Columns.Item("Pret3Indexat").ColumnName = "PretUnitarUtilajMonedaLucru"
         dtbCorpDeviz.Columns.Item("Pret4Indexat").ColumnName = "PretUnitarTransportMonedaLucru"
         dtbCorpDeviz.codResursaColumn.AllowDBNull = True
+        ' Each line's resource kind as the MS Project export reads it, the reports' TipCorectat: its Tip.
+        dtbCorpDeviz.Columns.Add("TipCorectat", dtbCorpDeviz.TipColumn.DataType, dtbCorpDeviz.TipColumn.ColumnName)
 
         bgw.ReportProgress(1, New Class_Param_Progress(12, 5, "Export DataSet..."))
         dsExportCPM.Tables.Add(dtbProiect)

@@ -805,19 +805,32 @@ namespace SqlServerStandIn
             var dtab = ids.Count > 1 ? DerivedByAlias(qs, ids[ids.Count - 2].Value)
                      : qs.FromClause.TableReferences.Count == 1 ? qs.FromClause.TableReferences[0] as QueryDerivedTable : null;
             if (dtab == null) return null;
-            var q = dtab.QueryExpression;
-            while (q is QueryParenthesisExpression || q is BinaryQueryExpression) q = q is QueryParenthesisExpression qp ? qp.QueryExpression : ((BinaryQueryExpression)q).FirstQueryExpression;
+            var names = dtab.Columns.Count > 0 ? dtab.Columns.Select(c => c.Value).ToList() : Names(dtab.QueryExpression);
             var types = Hints(dtab.QueryExpression, true);
-            if (!(q is QuerySpecification inner) || types == null || types.Count != inner.SelectElements.Count) return null;
-            string col = ids[ids.Count - 1].Value;
-            for (int i = 0; i < types.Count; i++)
+            if (names == null || types == null || names.Count != types.Count) return null;
+            int i = names.FindIndex(n => ids[ids.Count - 1].Value.Equals(n, StringComparison.OrdinalIgnoreCase));
+            return i < 0 ? null : types[i];
+        }
+
+        /// <summary>The names of a query's columns (alias.* over a derived table expanded), in order; null where one is not known.</summary>
+        static List<string> Names(QueryExpression q)
+        {
+            while (q is QueryParenthesisExpression || q is BinaryQueryExpression) q = q is QueryParenthesisExpression qp ? qp.QueryExpression : ((BinaryQueryExpression)q).FirstQueryExpression;
+            if (!(q is QuerySpecification qs)) return null;
+            var l = new List<string>();
+            foreach (var el in qs.SelectElements)
             {
-                var se = inner.SelectElements[i] as SelectScalarExpression;
-                string name = dtab.Columns.Count > i ? dtab.Columns[i].Value
-                            : se?.ColumnName?.Value ?? (se?.Expression as ColumnReferenceExpression)?.MultiPartIdentifier?.Identifiers.Last().Value;
-                if (col.Equals(name, StringComparison.OrdinalIgnoreCase)) return types[i];
+                if (el is SelectStarExpression star && star.Qualifier != null && qs.FromClause != null
+                    && DerivedByAlias(qs, star.Qualifier.Identifiers[star.Qualifier.Identifiers.Count - 1].Value) is QueryDerivedTable d)
+                {
+                    var inner = d.Columns.Count > 0 ? d.Columns.Select(c => c.Value).ToList() : Names(d.QueryExpression);
+                    if (inner == null) return null;
+                    l.AddRange(inner);
+                }
+                else if (el is SelectScalarExpression se) l.Add(se.ColumnName?.Value ?? (se.Expression as ColumnReferenceExpression)?.MultiPartIdentifier?.Identifiers.Last().Value);
+                else return null;
             }
-            return null;
+            return l;
         }
 
         /// <summary>With full, null unless every column's position is known (no star left unexpanded).</summary>

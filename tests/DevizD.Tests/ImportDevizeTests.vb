@@ -240,35 +240,43 @@ Public Class ImportDevizeTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' An offer estimate (form C5) as frmImportDocLib reads it (as in CaleaInvestitiiTests): one labour
+    ''' resource on its four lines, in a temporary file.
+    ''' </summary>
+    Private Shared Function fisierDocLib(ByVal investitie As String) As String
+        Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "doclib_" & Guid.NewGuid.ToString("N") & ".txt")
+        IO.File.WriteAllLines(fisier, New String() {
+            "Formularul C5",
+            linie(0, "Obiectivul:", 40, investitie),
+            linie(0, "Obiectul:", 40, "Corp A"),
+            linie(19, "Deviz oferta", 39, "Zidarie"),
+            "Sectiunea tehnica",
+            linie(0, "Nr. Capitol", 40, "CANTITATEA"),
+            linie(8, "  1", 12, "10001", 29, "ora", 41, "10.000", 56, "20.00", 71, "0.00"),
+            linie(8, "Zidar", 80, "200.00"),
+            linie(8, "categoria III", 95, "0.00"),
+            linie(8, "lucrari de zidarie", 107, "0.00", 120, "200.00"),
+            New String("-"c, 60),
+            linie(4, "Cheltuieli directe din articole:", 60, "200.00"),
+            linie(4, "Alte cheltuieli directe:", 60, "0.00"),
+            linie(4, "Total cheltuieli directe:", 60, "200.00"),
+            linie(4, "Cheltuieli indirecte:"),
+            linie(20, "200.00 * 0.10 = 20.00"),
+            linie(4, "Profit:", 60, "11.00"),
+            linie(20, "220.00 * 0.05 = 11.00"),
+            linie(4, "T.V.A.", 20, "231.00 * 19 % = 43.89")})
+        Return fisier
+    End Function
+
     <Fact>
     Public Sub ImportDocLib_DevizulImportat_SeDeschideInEditorCuLiniaSa()
         logat(
             Sub(frm, mesaje)
                 Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
-                ' An offer estimate (form C5) as frmImportDocLib reads it (as in CaleaInvestitiiTests): one
-                ' labour resource on its four lines. The import matches the resources to the catalogue and
-                ' renumbers those it finds none for; the estimate's lines follow them.
-                Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "doclib_" & Guid.NewGuid.ToString("N") & ".txt")
-                IO.File.WriteAllLines(fisier, New String() {
-                    "Formularul C5",
-                    linie(0, "Obiectivul:", 40, "Scoala DocLib deschisa"),
-                    linie(0, "Obiectul:", 40, "Corp A"),
-                    linie(19, "Deviz oferta", 39, "Zidarie"),
-                    "Sectiunea tehnica",
-                    linie(0, "Nr. Capitol", 40, "CANTITATEA"),
-                    linie(8, "  1", 12, "10001", 29, "ora", 41, "10.000", 56, "20.00", 71, "0.00"),
-                    linie(8, "Zidar", 80, "200.00"),
-                    linie(8, "categoria III", 95, "0.00"),
-                    linie(8, "lucrari de zidarie", 107, "0.00", 120, "200.00"),
-                    New String("-"c, 60),
-                    linie(4, "Cheltuieli directe din articole:", 60, "200.00"),
-                    linie(4, "Alte cheltuieli directe:", 60, "0.00"),
-                    linie(4, "Total cheltuieli directe:", 60, "200.00"),
-                    linie(4, "Cheltuieli indirecte:"),
-                    linie(20, "200.00 * 0.10 = 20.00"),
-                    linie(4, "Profit:", 60, "11.00"),
-                    linie(20, "220.00 * 0.05 = 11.00"),
-                    linie(4, "T.V.A.", 20, "231.00 * 19 % = 43.89")})
+                ' The import matches the resources to the catalogue and renumbers those it finds none for;
+                ' the estimate's lines follow them.
+                Dim fisier As String = fisierDocLib("Scoala DocLib deschisa")
                 Try
                     importa(frm, "rbImportDoclib", fisier, radacina, mesaje, Sub(importator) Return)
                 Finally
@@ -277,6 +285,50 @@ Public Class ImportDevizeTests
                 Dim investitie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala DocLib deschisa'")
                 Dim deviz As Long = cod("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura INNER JOIN Structura O ON O.codStructura=S.codParinte WHERE O.codParinte=" & investitie)
                 Assert.Equal("10001:10", liniiInEditor(deviz, mesaje))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportMSProject_DevizulImportat_FisierulTineLiniaSa()
+        logat(
+            Sub(frm, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim fisier As String = fisierDocLib("Scoala MS Project")
+                Try
+                    importa(frm, "rbImportDoclib", fisier, radacina, mesaje, Sub(importator) Return)
+                Finally
+                    IO.File.Delete(fisier)
+                End Try
+                Dim investitie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala MS Project'")
+                ' The wizard's MS Project export of the investment into an XML file.
+                Dim xml As String = IO.Path.Combine(IO.Path.GetTempPath(), "mspm_" & Guid.NewGuid.ToString("N") & ".xml")
+                Try
+                    Using asistent As New frmImportExportNew2(frm.TipFereastra)
+                        Dim stare As String = ""
+                        mesaje.AddRange(cuDa(
+                            Sub()
+                                asistent.Show()
+                                CType(membru(asistent, "rbExportMSPM"), RadioButton).Checked = True
+                                CType(membru(asistent, "tbFisier"), TextBox).Text = xml
+                                Assert.True(CType(membru(asistent, "trvStructura"), Investitii_DataSourceTreeview).selectNod(investitie, True))
+                                Dim inainte As Button = CType(membru(asistent, "btnNext"), Button)
+                                inainte.PerformClick()
+                                inainte.PerformClick()
+                                Dim eticheta As Label = CType(membru(asistent, "lblProgresAll"), Label)
+                                Dim limita As Date = Now.AddSeconds(90)
+                                Do While eticheta.Text <> "Realizat" AndAlso eticheta.Text <> "Intrerupt" AndAlso Now < limita
+                                    asteapta(100)
+                                Loop
+                                stare = eticheta.Text
+                            End Sub))
+                        Assert.True(stare = "Realizat", stare & " | " & String.Join(" | ", mesaje))
+                    End Using
+                    ' The project's tasks (the estimate) and its resource: the estimate's line.
+                    Dim text As String = IO.File.ReadAllText(xml)
+                    Assert.True(text.Contains("Zidarie") AndAlso text.Contains("Zidar categoria III lucrari de zidarie"), text & " | " & String.Join(" | ", mesaje))
+                Finally
+                    IO.File.Delete(xml)
+                End Try
             End Sub)
     End Sub
 

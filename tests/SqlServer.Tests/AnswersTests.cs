@@ -91,9 +91,12 @@ namespace SqlServer.Tests
             // (utilEdDev), a CASE of CAST(0 AS bit) and a bit column, which the CPM export ANDs as booleans
             utilDB.executeNonQuery("CREATE TABLE Link_Deviz_GrupResursa (codDeviz bigint, Expandat bit) " +
                                    "INSERT INTO Link_Deviz_GrupResursa VALUES (1, 1) INSERT INTO Link_Deviz_GrupResursa VALUES (1, NULL)");
-            dt = Fill("SELECT X.Xpn_0 FROM (SELECT CASE WHEN L_D_GR.Expandat IS NULL THEN CAST(0 AS Bit) ELSE L_D_GR.Expandat END AS Xpn_0 FROM Link_Deviz_GrupResursa L_D_GR) X ORDER BY X.Xpn_0");
+            // (UNION ALL of the lines' kinds, under a query that adds to its columns with CDNF.*)
+            dt = Fill("SELECT corpDeviz.Xpn_0 FROM (SELECT CDNF.*, CDNF.codDeviz * 2 AS Dublu FROM (" +
+                      "SELECT L_D_GR.codDeviz, CASE WHEN L_D_GR.Expandat IS NULL THEN CAST(0 AS Bit) ELSE L_D_GR.Expandat END AS Xpn_0 FROM Link_Deviz_GrupResursa L_D_GR " +
+                      "UNION ALL SELECT 2, CAST(0 AS Bit)) CDNF) AS corpDeviz ORDER BY corpDeviz.Xpn_0");
             Assert.Equal(typeof(bool), dt.Columns["Xpn_0"].DataType);
-            Assert.Equal(new object[] { false, true }, dt.Rows.Cast<DataRow>().Select(r => r["Xpn_0"]));
+            Assert.Equal(new object[] { false, false, true }, dt.Rows.Cast<DataRow>().Select(r => r["Xpn_0"]));
         }
 
         [Fact]
