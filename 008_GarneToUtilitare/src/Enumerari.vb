@@ -1078,7 +1078,8 @@ Public Enum enum_tipuriColectii
     BazaPret = bazepret
     BazeDePret = bazepret
     Bifate = 19
-    Capitol = 20
+    ''' <summary>The sample project's kind that the reporting options' preview looks for: the one the upgrade's removal of the earlier sample names Deviz.</summary>
+    Capitol = Deviz
     CentralizatorDeCosturi = 21
     Colectia_de_obiecte = 22
     ColectieResurse = 23
@@ -1124,7 +1125,8 @@ Public Enum enum_tipuriColectii
     snapshot = sabloanepredefiniteinvestitii
     Studiu = 64
     SubFolder = 65
-    TehnologieSablon = 66
+    ''' <summary>The template structures' sample project, as the upgrade's removal of the earlier sample names it.</summary>
+    TehnologieSablon = ProiectPreview
 End Enum
 
 ''' <summary>

@@ -332,4 +332,25 @@ Public Class ImportDevizeTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ArhiveleExemplu_ImportateLaActualizare_DauPrevizualizariiDevizulCuLiniileSale()
+        logat(
+            Sub(frm, mesaje)
+                ' The reporting options window's preview reports on the sample project that the upgrade
+                ' imported from PreviewOferte.isam and PreviewAntemasuratori.isam (steps 226.0000-226.0002),
+                ' and on its first estimate; the window looks both up as its preview does.
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim proiect, structuraDeviz As Long
+                Using optiuni As New frmOptiuniRaportareNew(radacina, enum_TipFereastraInvestitii.Antemasuratoare)
+                    Dim metoda = Function(nume As String) GetType(frmOptiuniRaportareNew).GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic)
+                    proiect = CLng(metoda("getCodProiectPreview").Invoke(optiuni, Nothing))
+                    structuraDeviz = CLng(metoda("getCodDevizPreview").Invoke(optiuni, New Object() {proiect}))
+                End Using
+                Assert.Equal("Casa exemplu", CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codStructura=" & proiect)))
+                Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=-777 AND Denumire='Casa exemplu'")))
+                ' The estimate opens with its two lines.
+                Assert.Equal("10001:10 / 3400123:2", liniiInEditor(cod("SELECT codDeviz FROM Deviz WHERE codStructura=" & structuraDeviz), mesaje))
+            End Sub)
+    End Sub
+
 End Class
