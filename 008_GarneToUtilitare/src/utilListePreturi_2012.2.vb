@@ -243,7 +243,7 @@ Partial Public Class utilListePreturi_2012
 
         ' Copies every Structura column except codStructura and codParinte from the clone row onto
         ' its original row, matched through EditariStructuriEchivalenteCoduri for this
-        ' source/clone pair. Structura rows are updated in place rather than deleted and
+        ' source/clone pair (its structure rows: the estimates' rows have codes of their own). Structura rows are updated in place rather than deleted and
         ' reinserted, so original codes stay. The parent is remapped from the clone parent code to
         ' its original code. When the clone parent has no mapping row, ISNULL keeps the current
         ' parent.
@@ -255,10 +255,10 @@ Partial Public Class utilListePreturi_2012
                     ", " & updateColoane & vbCrLf & _
                     "FROM         Structura INNER JOIN" & vbCrLf & _
                     "                      EditariStructuriEchivalenteCoduri AS EditariStructuriEchivalenteCoduri_Structura ON " & vbCrLf & _
-                    "                      Structura.codStructura = EditariStructuriEchivalenteCoduri_Structura.codSursa INNER JOIN" & vbCrLf & _
+                    "                      Structura.codStructura = EditariStructuriEchivalenteCoduri_Structura.codSursa AND EditariStructuriEchivalenteCoduri_Structura.Tip = " & CInt(tipCodDuplicat.Structura) & " INNER JOIN" & vbCrLf & _
                     "                      Structura AS StructuraClona ON EditariStructuriEchivalenteCoduri_Structura.codDestinatie = StructuraClona.codStructura LEFT OUTER JOIN" & vbCrLf & _
                     "                      EditariStructuriEchivalenteCoduri AS EditariStructuriEchivalenteCoduri_Parinte ON " & vbCrLf & _
-                    "                      StructuraClona.codParinte = EditariStructuriEchivalenteCoduri_Parinte.codDestinatie" & vbCrLf & _
+                    "                      StructuraClona.codParinte = EditariStructuriEchivalenteCoduri_Parinte.codDestinatie AND EditariStructuriEchivalenteCoduri_Parinte.Tip = " & CInt(tipCodDuplicat.Structura) & vbCrLf & _
                     "WHERE     (EditariStructuriEchivalenteCoduri_Structura.codStructura = " & codInvestitieSursa & ") AND " & vbCrLf & _
                     "                      (EditariStructuriEchivalenteCoduri_Structura.codStructuraEditare = " & codInvestitieClona & ")"
         obj = executeNonQuery(sqlString, cmm)

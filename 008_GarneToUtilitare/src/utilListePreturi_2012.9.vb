@@ -330,8 +330,8 @@ Partial Public Class utilListePreturi_2012
         Structura = 1
         Deviz = 2
         Decont = 3
-        tipDeviz = 4
-        tipStructura = 5
+        tipDeviz = Deviz
+        tipStructura = Structura
     End Enum
     'Selectie oferi cu coduri recoltate din denumirea resursei
     Enum tipFiltruSelectat
