@@ -54,7 +54,7 @@ Public Class PreluareExcelTests
 
     <Fact>
     Public Sub PreluareDinExcel_XlsxSiXlsPotrivitePeCod_FisierulCareNuERegistruPrimesteMesajulProgramului()
-        ' A project with an estimate that uses three materials, and the sample project, without estimates.
+        ' A project with an estimate that uses three materials, and a project without estimates.
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9710, 0, 100, 1, 'Scoala', 'INV', 1, 5, '2024-03-01', 'lei')")
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9711, 9710, 1001, 1, 'Deviz A', 'D1', 1, 5, '2024-03-01', 'lei')")
         _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9720, 9711, 'Deviz A', 5)")
@@ -62,7 +62,8 @@ Public Class PreluareExcelTests
             _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (9720, " & i & ", 1, 'M" & i & "', 'Material " & i & "', 'buc', 1, 'lei')")
             _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate) VALUES (9720, 1, " & i & ", 1, " & i & ", 2)")
         Next
-        Dim exemplu As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=-777 AND Nivel=100 AND TipColectie=" & CInt(enum_tipuriColectii.Deviz)))
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9700, 0, 100, 2, 'Gradinita', 'INV2', 1, 5, '2024-03-01', 'lei')")
+        Dim exemplu As Long = 9700
 
         Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
                                     New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
@@ -80,7 +81,7 @@ Public Class PreluareExcelTests
                 clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
                 Assert.True(frmLoginApp.TryLogin())
 
-                ' The tree's "Baza de pret" of the sample project: it opens with its columns and no rows.
+                ' The tree's "Baza de pret" of the project without estimates: it opens with its columns and no rows.
                 Dim gol As frmLista_2012 = frmLista_2012.getInstanceInvestitie(exemplu, False, False)
                 gol.Show()
                 asteapta(3000)
