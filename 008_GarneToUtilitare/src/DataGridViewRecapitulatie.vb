@@ -810,7 +810,11 @@ Public Class DataGridViewRecapitulatie
         End Select
     End Sub
 
+    ''' <summary>Mono raises CellValidated again while fillGridExemplu deletes the rows; .NET does not.</summary>
+    Private _inFillGridExemplu As Boolean
+
     Private Sub DataGridViewExempluRecapitulatie_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellValidated
+        If _inFillGridExemplu Then Return
 
         Dim row As DataGridViewRow
         Dim newRowAnteSave, oldRowAnteSave As dsIndiciRecapitulatii.IndiciCoeficientiRow
@@ -857,7 +861,12 @@ Public Class DataGridViewRecapitulatie
                 End Select
                 ' Runs after both tables hold the new value, since fillGridExemplu reads the
                 ' values from the copy.
-                fillGridExemplu()
+                _inFillGridExemplu = True
+                Try
+                    fillGridExemplu()
+                Finally
+                    _inFillGridExemplu = False
+                End Try
 
             Case dgcolDenumire.Name
                 row_exemplu = DirectCast(DirectCast(Rows(e.RowIndex).DataBoundItem, DataRowView).Row, dsIndiciRecapitulatii.ExempluRow)

@@ -184,7 +184,9 @@ Partial Public Class frmCalculCantitate
 
 
         'POZITIONARE PE COLOANA SIR PENTRU TOATE RANDURILE -> test daca randul contine articolul ca operand ( in acest caz se trece din editabil in needitabil)
-        For Each dr As DataGridViewRow In dgvSirFill.Rows
+        ' By index: under Mono the edit's handlers change the rows the grid enumerates.
+        For i As Integer = 0 To dgvSirFill.Rows.Count - 1
+            Dim dr As DataGridViewRow = dgvSirFill.Rows(i)
             If dr.Cells("Sir").Value IsNot Nothing Then
                 dgvSirFill.CurrentCell = dr.Cells("Sir")
                 dgvSirFill.BeginEdit(False)

@@ -357,8 +357,9 @@ Partial Public Class frmCalculCantitate
         ' One-shot redirect to row _indexRand, applied once that row exists.
         If Me._testEdit Then
             If DirectCast(sender, DataGridView).Rows.Count > Me._indexRand Then
-                DirectCast(sender, DataGridView).CurrentCell = DirectCast(sender, DataGridView).Rows(Me._indexRand).Cells("Sir")
+                ' Cleared first: Mono raises SelectionChanged again while CurrentCell is set.
                 _testEdit = False
+                DirectCast(sender, DataGridView).CurrentCell = DirectCast(sender, DataGridView).Rows(Me._indexRand).Cells("Sir")
             End If
         End If
         If Not IsNothing(frmCAD) Then

@@ -214,8 +214,8 @@ Handles dgvParteneri.DataError, dgvFiseTehnice.DataError, dgvDocumenteExterne.Da
     End Sub
 
     ''' <summary>
-    ''' A cell editor that writes its text back to DGCell when validated; setText must assign the
-    ''' cell before validation, or commit fails on Nothing.
+    ''' A cell editor that writes its text back to DGCell, the current note's cell (setText), when
+    ''' validated.
     ''' </summary>
     Class NoteRichTextBox
         Inherits RichTextBox
@@ -231,6 +231,9 @@ Handles dgvParteneri.DataError, dgvFiseTehnice.DataError, dgvDocumenteExterne.Da
         End Sub
 
         Private Sub NoteRichTextBox_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Validated
+            ' Mono validates every control of a closing form, also this one while the notes page was
+            ' never filled (no note current, DGCell unset); Windows only the focused one.
+            If DGCell Is Nothing Then Return
             commit()
         End Sub
     End Class

@@ -197,11 +197,14 @@ Partial Public Class frmComponenteAnexe
         ' it was opened on.
         If _returnValori Then
             Dim tab As GarneTo.Utilitare.TabPageFilled = TabSelectat
-            For Each tb As GarneTo.Utilitare.TabPageFilled In TabControl1.TabPages
+            ' Over a copy, and the page selected again after: Mono's collection enumerates the
+            ' pages as they are removed and its tab control drops the selection.
+            For Each tb As GarneTo.Utilitare.TabPageFilled In TabControl1.TabPages.Cast(Of TabPage).ToList()
                 If tb IsNot tab Then
                     TabControl1.TabPages.Remove(tb)
                 End If
             Next
+            TabControl1.SelectedTab = tab
         End If
 
         ' The add button appears only when _returnValori is set and only on these five pages. On

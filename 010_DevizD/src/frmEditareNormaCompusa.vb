@@ -182,6 +182,8 @@ Public Class frmEditareNormaCompusa
     End Function
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        ' The values typed in the parameters' grid, computed as the dialog's own OK computes them.
+        frmValPar.proceseazaParametrii()
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

@@ -329,6 +329,8 @@ Public Class frmValoriParametriiNorma
 
             Dim denumireSet As String = dr("DenumireSet").ToString
             _dtParametrii.Columns.Add(denumireSet, GetType(String))
+            ' Mono's bound grid generates no column for it (as in adaugaSetValori).
+            If Not dgvParam.Columns.Contains(denumireSet) Then dgvParam.Columns.Add(New DataGridViewTextBoxColumn With {.Name = denumireSet, .DataPropertyName = denumireSet, .HeaderText = denumireSet})
             Me.NumeSeturiValori.Add(denumireSet)
 
 
@@ -354,7 +356,7 @@ Public Class frmValoriParametriiNorma
         For Each dgvr As DataGridViewRow In dgvParam.Rows
             If (Not String.IsNullOrEmpty(dgvr.Cells("formula").Value.ToString())) Then
                 For Each dgvc As DataGridViewColumn In dgvParam.Columns
-                    If dgvc.Index > dgvParam.Columns("formula").Index Then
+                    If dgvc.Index > dgvParam.Columns("Formula").Index Then
                         dgvr.Cells(dgvc.Index).ReadOnly = True
                         dgvr.Cells(dgvc.Index).Style.BackColor = Color.LightGray
                     End If
@@ -1140,7 +1142,7 @@ Public Class frmValoriParametriiNorma
                             If Not String.IsNullOrEmpty(drGrid.Cells("formula").Value.ToString()) Then
 
                                 For Each dgc In dgvParam.Columns
-                                    If dgc.Index > dgvParam.Columns("formula").Index Then
+                                    If dgc.Index > dgvParam.Columns("Formula").Index Then
                                         drGrid.Cells(dgc.Index).ReadOnly = True
                                         drGrid.Cells(dgc.Index).Style.BackColor = Color.LightGray
                                     End If
@@ -1416,7 +1418,7 @@ Public Class frmValoriParametriiNorma
 
         Next
         For Each dr2 As dsNormeCompuse.Valori_ParametriNCRow In _dtSetValori.Select()
-            If _dtSetValori.Columns.Contains(dr2.DenumireSet) Then
+            If _dtParametrii.Columns.Contains(dr2.DenumireSet) Then
                 dr2.Valoare = Optim.getDecimalValue(_dtParametrii.Select("codParametruNC=" & dr2.codParametruNC)(0)(dr2.DenumireSet))
             End If
         Next
@@ -1476,7 +1478,7 @@ Public Class frmValoriParametriiNorma
             dr = dgvParam.Rows(e.RowIndex)
             If Not String.IsNullOrEmpty(dr.Cells("formula").Value.ToString()) Then
                 For Each dgc In dgvParam.Columns
-                    If dgc.Index > dgvParam.Columns("formula").Index Then
+                    If dgc.Index > dgvParam.Columns("Formula").Index Then
                         dr.Cells(dgc.Index).ReadOnly = True
                         dr.Cells(dgc.Index).Style.BackColor = Color.LightGray
                     End If

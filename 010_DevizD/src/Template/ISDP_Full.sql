@@ -1941,15 +1941,15 @@ GO
 
 CREATE TABLE [sirCalculCantitate] (
     [codArt] bigint NULL,
-    [codDeviz] bigint NULL,
-    [codGrupResursa] bigint NULL,
+    [codDeviz] bigint NOT NULL,
+    [codGrupResursa] bigint NOT NULL,
     [codSir] bigint NOT NULL,
     [denumire] varchar(255) NULL,
     [Pozitie] int NULL,
-    [PozitieInDeviz] bigint NULL,
+    [PozitieInDeviz] bigint NOT NULL,
     [sirul] varchar(max) NULL,
     [Tip] tinyint NULL,
-    CONSTRAINT [PK_sirCalculCantitate] PRIMARY KEY ([codSir])
+    CONSTRAINT [PK_sirCalculCantitate] PRIMARY KEY ([codDeviz], [codGrupResursa], [PozitieInDeviz], [codSir])
 )
 GO
 
