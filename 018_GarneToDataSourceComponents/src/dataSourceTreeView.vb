@@ -199,12 +199,23 @@ Public Class dataSourceTreeView
     <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
     Public Property SelectedDataSourceNode() As DataSourceTreeNode
         Get
-            Return TryCast(Me.SelectedNode, DataSourceTreeNode)
+            Return TryCast(If(Me.SelectedNode, If(Me.IsHandleCreated, Nothing, _nodSelectatLaDistrugere)), DataSourceTreeNode)
         End Get
         Set(ByVal value As DataSourceTreeNode)
             Me.SelectedNode = value
         End Set
     End Property
+
+    ''' <summary>
+    ''' Mono drops the selection with the handle (a modal dialog's, as its ShowDialog returns), where
+    ''' Windows keeps it for the caller that reads it then.
+    ''' </summary>
+    Private _nodSelectatLaDistrugere As TreeNode
+
+    Protected Overrides Sub OnHandleDestroyed(ByVal e As EventArgs)
+        _nodSelectatLaDistrugere = Me.SelectedNode
+        MyBase.OnHandleDestroyed(e)
+    End Sub
 
 #End Region
 
