@@ -1,0 +1,312 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.DataSourceComponents
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+
+''' <summary>
+''' The estimate editor's dialogs: a compound norm's parameters, the recapitulation and its
+''' indices, a quantity from a CAD drawing.
+''' </summary>
+Partial Public Class EditorDevizTests
+
+    Private Shared ReadOnly _dialoguriInLucru As New HashSet(Of Type)
+
+    ''' <summary>
+    ''' Runs the action while a timer hands the first visible modal T to the dialog's job, once, and
+    ''' another confirms each other modal message, keeping its text (as
+    ''' FereastraPrincipalaTests.mesajeInTimp); dialogs that an outer call handles are left to it.
+    ''' </summary>
+    Private Shared Function cuDialog(Of T As Form)(ByVal actiune As Action, ByVal dialog As Action(Of T)) As List(Of String)
+        Dim mesaje As New List(Of String)
+        Dim facut As Boolean = False
+        Dim inchide As New Timer With {.Interval = 200}
+        Dim lucru As New Timer With {.Interval = 200}
+        AddHandler inchide.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                         If Not f.Visible OrElse Not f.Modal OrElse _dialoguriInLucru.Contains(f.GetType) Then Continue For
+                                         Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                         mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))))
+                                         f.Close()
+                                     Next
+                                 End Sub
+        AddHandler lucru.Tick, Sub()
+                                   Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
+                                   If facut OrElse f Is Nothing Then Return
+                                   facut = True
+                                   lucru.Stop()
+                                   Try
+                                       dialog(f)
+                                   Catch ex As Exception
+                                       mesaje.Add(ex.ToString)
+                                       f.Close()
+                                   End Try
+                               End Sub
+        _dialoguriInLucru.Add(GetType(T))
+        inchide.Start()
+        lucru.Start()
+        Try
+            actiune()
+        Finally
+            _dialoguriInLucru.Remove(GetType(T))
+            inchide.Stop()
+            lucru.Stop()
+            inchide.Dispose()
+            lucru.Dispose()
+        End Try
+        If Not facut Then mesaje.Add("no " & GetType(T).Name)
+        Return mesaje
+    End Function
+
+    ''' <summary>A value typed in a cell of the grid, as the user edits it.</summary>
+    Private Shared Sub scrie(ByVal grid As DataGridView, ByVal rand As Integer, ByVal coloana As Integer, ByVal text As String)
+        grid.CurrentCell = grid.Rows(rand).Cells(coloana)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.EndEdit()
+    End Sub
+
+    ''' <summary>
+    ''' A compound norm with the parameters L, H and S = [L]*[H] and a material of [S]*50, added by
+    ''' the chooser with 4 and 2.5 typed in its parameters dialog; then L set to 6 from the line's
+    ''' "Setare parametrii norma compusa".
+    ''' </summary>
+    <Fact>
+    Public Sub NormaCompusaCuParametrii_AdaugataSiReparametrizata_LiniileUrmeazaFormulele()
+        adaugaMaterialInCatalog(900004, "MAT004", "Caramida test", 1D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                ' The norm made in the catalogue by its chapter's "Adaugare norma compusa".
+                Dim norme As frmIndicatoare = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                         norme = frmIndicatoare.getInstance()
+                                                                         norme.Show()
+                                                                         asteapta(500)
+                                                                     End Sub))
+                Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
+                Dim adauga = Sub(nod As Long, comanda As String)
+                                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                                     Sub()
+                                         arbore.selectNod(nod, True)
+                                         arbore.Focus()
+                                         asteapta(200)
+                                         GetType(frmIndicatoare).GetMethod(comanda, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(norme, {Nothing, EventArgs.Empty})
+                                         asteapta(200)
+                                     End Sub))
+                             End Sub
+                adauga(1000000000000001, "cmnAdd_Click")
+                Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
+                adauga(2000000000000000 + indicator, "cmnAdd_Click")
+                Dim capitol As Long = CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator))
+                adauga(3000000000000000 + capitol, "cmnAdaugareNorma_Click")
+                norme.Dispose()
+                Dim norma As Long = CLng(_db.Valoare("SELECT MAX(n.codNormaCompusa) FROM NormaCompusa n JOIN Articole a ON a.codArticol=n.codArticol WHERE a.codCapitol=" & capitol))
+                ' Its parameters and content as the norms import writes them (ParametriiNC, the
+                ' content's quantity a formula over them).
+                Using c As New SqlConnection(utilDB.dataBaseConnectionString)
+                    c.Open()
+                    Dim cmd As New SqlCommand("INSERT INTO ParametriiNC (codNormaCompusa, codParametruNC, Denumire, Simbol, UM, Formula, Pozitie) VALUES (@nc, 9801, 'Lungime', 'L', 'm', NULL, 1), (@nc, 9802, 'Inaltime', 'H', 'm', NULL, 2), (@nc, 9803, 'Suprafata', 'S', 'mp', '[L]*[H]', 3);" &
+                                              "INSERT INTO Link_NormaCompusa_Material (codNormaCompusa, codMaterial, Cantitate, Pozitie) VALUES (@nc, 900004, '[S]*50', 1)", c)
+                    cmd.Parameters.AddWithValue("@nc", norma)
+                    cmd.ExecuteNonQuery()
+                End Using
+
+                ' Found by the chooser's compound-norm kind and added by a double click; its
+                ' parameters dialog gets 4 and 2.5 typed in its set's column, then the outer OK.
+                Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+                mesaje.AddRange(cuDialog(Of frmEditareNormaCompusa)(
+                    Sub()
+                        For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
+                            r.Checked = (r.Name = "rdbNC")
+                        Next
+                        CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = CStr(_db.Valoare("SELECT Denumire FROM NormaCompusa WHERE codNormaCompusa=" & norma))
+                        CType(membru(alege, "btnCauta"), Button).PerformClick()
+                        asteapta(500)
+                        Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
+                        Assert.Equal(1, cautare.Rows.Count)
+                        GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
+                        asteapta(500)
+                    End Sub,
+                    Sub(dlg)
+                        Dim param As DataGridView = CType(membru(dlg.frmValPar, "dgvParam"), DataGridView)
+                        Dim set1 As Integer = param.Columns.Count - 1
+                        scrie(param, 0, set1, "4")
+                        scrie(param, 1, set1, "2.5")
+                        CType(membru(dlg, "btnOK"), Button).PerformClick()
+                    End Sub))
+                Dim valori = Function() String.Join(" ", CType(membru(editor, "_dtCorpDeviz"), DataTable).Select("TRIM(Simbol)='MAT004'").Select(Function(r) CDec(r("cntDB")).ToString("0.##", Globalization.CultureInfo.InvariantCulture))) & " / " &
+                                 String.Join(" ", Enumerable.Range(9801, 3).Select(Function(p) CDec(_db.Valoare("SELECT Valoare FROM Valori_ParametriNC WHERE codParametruNC=" & p)).ToString("0.##", Globalization.CultureInfo.InvariantCulture)))
+                ' Its material's line, 4 x 2.5 x 50, and the values as the estimate keeps them.
+                Assert.True(valori() = "500 / 4 2.5 10", valori() & " | " & String.Join(" | ", mesaje))
+
+                ' Changed from the norm's line: L to 6 in the estimate's parameters dialog, its OK.
+                Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
+                mesaje.AddRange(cuDialog(Of frmValoriParametriiNorma)(
+                    Sub()
+                        Dim nc As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CType(r.DataBoundItem, DataRowView)("Tip").ToString = "0")
+                        grid.ClearSelection()
+                        grid.CurrentCell = nc.Cells("dgvCD_col_cntDB")
+                        nc.Selected = True
+                        GetType(frmDeviz).GetMethod("tsmiSetareParametriiNormaCompusa_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(editor, {Nothing, EventArgs.Empty})
+                        asteapta(500)
+                    End Sub,
+                    Sub(dlg)
+                        asteapta(300)
+                        Dim param As DataGridView = CType(membru(dlg, "dgvParam"), DataGridView)
+                        scrie(param, 0, param.Columns.Count - 1, "6")
+                        CType(membru(dlg, "btnOK"), Button).PerformClick()
+                    End Sub))
+                Assert.True(valori() = "750 / 6 2.5 15", valori() & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The estimate's "Recapitulatii" button: a collection and a recapitulation made in its dialog's
+    ''' tree, the index picker opened and closed (behind the licence its indices page is off with the
+    ''' prices right), OK: both are stored and the estimate takes the recapitulation. With two
+    ''' indices on it (as the indices window and the dialog store them), chosen again from the
+    ''' dialog, the estimate's grid shows them with the total they give.
+    ''' </summary>
+    <Fact>
+    Public Sub Recapitulatia_FacutaInDialogulDevizului_SeSalveazaSiSeAtaseazaCuIndiciiSiTotalul()
+        adaugaMaterialInCatalog(900005, "MAT005", "Var test", 100D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim linii As DataGridView = adaugaMaterial(editor, "Var test", mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        linii.Rows(0).Cells("dgvCD_col_cntDB").Value = 1D
+                        Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouTotaluri"), ToolStripMenuItem)
+                        If Not panou.Checked Then panou.PerformClick()
+                        CType(membru(editor, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                        asteapta(500)
+                    End Sub))
+                Dim apel = Sub(obj As Object, nume As String) obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, {Nothing, If(nume.EndsWith("Opening"), New System.ComponentModel.CancelEventArgs, EventArgs.Empty)})
+                Dim recapitulatii = Function(dialog As Action(Of frmRecapitulatii)) cuDialog(Of frmRecapitulatii)(Sub() apel(editor, "btnRecapitulatii_Click"),
+                    Sub(rec)
+                        asteapta(500)
+                        dialog(rec)
+                        CType(membru(rec, "btnOK"), Button).PerformClick()
+                    End Sub)
+                Dim ataseata = Function() CType(membru(editor, "_dtRecapitulatie"), dsDeviz.RecapitulatiiDataTable).FindByAutoNr(CLng(CType(membru(editor, "cmbRecap"), ComboBox).SelectedValue)).codRecapitulatie
+                mesaje.AddRange(recapitulatii(
+                    Sub(rec)
+                        Dim arbore As dataSourceTreeView = CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView)
+                        ' The tree's "Adaugare colectie" on its root, then "Adaugare recapitulatie" on the collection.
+                        arbore.selectNod(0, True)
+                        For i As Integer = 0 To 1
+                            apel(rec, "cmsColectiiRecapitulatii_Opening")
+                            apel(rec, "tsmiAddTree_Click")
+                            asteapta(300)
+                        Next
+                        Dim exemplu As DataGridView = CType(membru(rec, "dgvExemplu"), DataGridView)
+                        exemplu.CurrentCell = exemplu.Rows(0).Cells(exemplu.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
+                        mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(Sub() apel(rec, "tsmiAdaugareIndici_Click"),
+                            Sub(anexe)
+                                asteapta(500)
+                                anexe.Close()
+                            End Sub))
+                        asteapta(300)
+                    End Sub))
+                Dim recap As Long = CLng(_db.Valoare("SELECT MAX(r.codRecapitulatie) FROM Recapitulatii r JOIN ColectiiRecapitulatii c ON c.codColectie=r.codColectie"))
+                Assert.True(ataseata() = recap, ataseata() & " | " & String.Join(" | ", mesaje))
+
+                ' Two indices on the materials of its level 2, 10% and 5%.
+                Using c As New SqlConnection(utilDB.dataBaseConnectionString)
+                    c.Open()
+                    Dim cmd As New SqlCommand("INSERT INTO IndiciRecapitulatii (CodIndice, Aplicat, Denumire, Tip) VALUES (9901, '1', 'Indice 0', 1), (9902, '1', 'Indice 1', 1);" &
+                                              "INSERT INTO Link_Recapitulatii_IndiciRecapitulatii (CodIndice, CodRecapitulatie, Pozitie, TipValoare, Valoare) VALUES (9901, @r, 201, '%', 10), (9902, @r, 202, '%', 5)", c)
+                    cmd.Parameters.AddWithValue("@r", recap)
+                    cmd.ExecuteNonQuery()
+                End Using
+                ' The dialog again: the recapitulation is there, chosen in its tree, OK.
+                mesaje.AddRange(recapitulatii(
+                    Sub(rec)
+                        CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView).selectNod(frmRecapitulatii.indexRecapitulatii + recap, True)
+                        asteapta(300)
+                    End Sub))
+                Assert.Equal(recap, ataseata())
+                Dim grila As DataGridView = CType(membru(editor, "DataGridViewExempluRecapitulatie1"), DataGridView)
+                Dim total As String = String.Join(" ", CType(membru(grila, "_dtExemplu"), DataTable).DefaultView.Cast(Of DataRowView).Select(Function(r) r("Denumire").ToString.Trim & "=" & r("Total").ToString))
+                ' 100 lei of material, 10% and 5% of it on level 2.
+                Assert.True(total.Contains("Total cheltuieli directe=100 Cheltuieli indirecte= Indice 0=10 Indice 1=5 Total cheltuieli indirecte=115"), total & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A line's quantity from a DXF drawing: the quantity calculation of the line (its context menu's
+    ''' "Calcul cantitate"), its ACAD tab with a drawing holding a dimension of 28, the layer's
+    ''' dimensions searched and added as a line, OK; the estimate saved and reopened keeps 28 and
+    ''' its calculation opens again with that line.
+    ''' </summary>
+    <Fact>
+    Public Sub CantitateaDinDesenDxf_SeSalveazaSiSeRedeschide()
+        adaugaMaterialInCatalog(900006, "MAT006", "Gresie test", 3D)
+        Dim dxf As String = Path.Combine(Path.GetTempPath(), "b37_" & Guid.NewGuid.ToString("N") & ".dxf")
+        File.WriteAllText(dxf, String.Join(vbLf, {"0", "SECTION", "2", "ENTITIES", "0", "DIMENSION", "8", "Cote", "10", "28", "20", "1", "11", "14", "21", "1", "70", "32", "1", "", "42", "28", "13", "0", "23", "0", "14", "28", "24", "0", "0", "ENDSEC", "0", "EOF", ""}))
+        Dim mesaje As New List(Of String)
+        Try
+            cuDevizDeschis(mesaje,
+                Sub(editor, arb, coduri)
+                    Dim grid As DataGridView = adaugaMaterial(editor, "Gresie test", mesaje)
+                    Dim calcul = Function(ed As frmDeviz, dialog As Action(Of frmCalculCantitate)) cuDialog(Of frmCalculCantitate)(
+                        Sub()
+                            Dim g As DataGridView = CType(membru(ed, "dgvCorpDeviz"), DataGridView)
+                            g.CurrentCell = g.Rows(0).Cells("dgvCD_col_cntDB")
+                            GetType(frmDeviz).GetMethod("tsmiCalculCantitate_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ed, {Nothing, EventArgs.Empty})
+                            asteapta(500)
+                        End Sub, dialog)
+                    mesaje.AddRange(calcul(editor,
+                        Sub(dlg)
+                            asteapta(500)
+                            Dim pagini As TabControl = CType(membru(dlg, "tbPagini"), TabControl)
+                            pagini.SelectedTab = CType(membru(dlg, "tbAcad"), TabPage)
+                            asteapta(300)
+                            Dim cad As dalreNor.frmCadImport = CType(membru(dlg, "frmCAD"), dalreNor.frmCadImport)
+                            cad.LoadFile(dxf)
+                            asteapta(300)
+                            Dim element = Function(nume As String) cad.Controls.Find("tsbbcontrol", True).Concat(cad.Controls.Find("tsbLinii", True)).Cast(Of ToolStrip).Select(Function(t) t.Items(nume)).First(Function(i) i IsNot Nothing)
+                            CType(element("cbLayere"), ToolStripComboBox).SelectedItem = "Cote"
+                            element("txtCauta").Text = "Cautare dupa simbolul dimensiunii"
+                            element("btnCauta").PerformClick()
+                            element("tsbAddLiniePlus").PerformClick()
+                            pagini.SelectedTab = CType(membru(dlg, "tbCalcul"), TabPage)
+                            asteapta(300)
+                            CType(membru(dlg, "btnOK"), Button).PerformClick()
+                        End Sub))
+                    asteapta(500)
+                    Dim cantitate = Function(ed As frmDeviz) CDec(CType(membru(ed, "_dtCorpDeviz"), DataTable).Select("TRIM(Simbol)='MAT006'")(0)("cntDB"))
+                    Assert.True(cantitate(editor) = 28D, cantitate(editor) & " | " & String.Join(" | ", mesaje))
+                    ' Saved, closed and opened again: 28, and its calculation opens with its line.
+                    Dim redeschis As frmDeviz = Nothing
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                            asteapta(500)
+                            editor.Close()
+                            asteapta(500)
+                            redeschis = frmDeviz.getInstance(coduri(2), enum_TipEditor.Deviz, False)
+                            redeschis.Show()
+                            asteapta(2000)
+                        End Sub))
+                    Assert.True(cantitate(redeschis) = 28D, cantitate(redeschis) & " | " & String.Join(" | ", mesaje))
+                    Dim sir As String = Nothing
+                    mesaje.AddRange(calcul(redeschis,
+                        Sub(dlg)
+                            asteapta(500)
+                            sir = String.Join(";", CType(membru(dlg, "dsSir"), DataSet).Tables("dtSir").Select().Select(Function(r) r("Sir").ToString))
+                            dlg.Close()
+                        End Sub))
+                    Assert.True(sir = "28", sir & " | " & String.Join(" | ", mesaje))
+                End Sub)
+        Finally
+            File.Delete(dxf)
+        End Try
+    End Sub
+
+End Class
