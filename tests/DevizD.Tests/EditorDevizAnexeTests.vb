@@ -309,4 +309,30 @@ Partial Public Class EditorDevizTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The main window's "Parteneri" opens the annexes window (frmComponenteAnexe, every page of it);
+    ''' closed again, it closes with no error from the note editor of its notes page, never opened.
+    ''' </summary>
+    <Fact>
+    Public Sub FereastraAnexelor_DeschisaSiInchisa_NuDaEroare()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim principala As frmWinDoc = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+                Dim inainte As Integer = mesaje.Count
+                Try
+                    mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(
+                        Sub() GetType(frmWinDoc).GetMethod("tsbParteneri_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principala, {Nothing, EventArgs.Empty}),
+                        Sub(anexe)
+                            asteapta(500)
+                            anexe.Close()
+                        End Sub))
+                Finally
+                    principala.Dispose()
+                End Try
+                Assert.Empty(mesaje.Skip(inainte))
+            End Sub)
+    End Sub
+
 End Class
