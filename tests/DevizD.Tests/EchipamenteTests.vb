@@ -17,10 +17,6 @@ Public Class EchipamenteTests
         _db = db
     End Sub
 
-    Private Shared Function membru(Of T)(ByVal frm As Form, ByVal nume As String) As T
-        Return CType(frm.GetType.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm, Nothing), T)
-    End Function
-
     <Fact>
     Public Sub ListaDeEchipamente_SeUmpleLaDeschidere()
         ' An investment of the offers window, its object and the object's equipment list (level

@@ -20,98 +20,40 @@ Public Class ImportDevizeTests
         _db = db
     End Sub
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As PropertyInfo = t.GetProperty(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
-    Private Shared Sub asteapta(ByVal ms As Integer)
-        Dim limita As Date = Now.AddMilliseconds(ms)
-        Do While Now < limita
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     Private Function cod(ByVal sql As String) As Long
         Return CLng(_db.Valoare(sql))
     End Function
 
     ''' <summary>
-    ''' The user logged in (the account the upgrade creates, remote), the main window and the
+    ''' The user logged in (the account the upgrade creates), the main window and the
     ''' measurements window made; the steps get that window and the messages shown so far. The
     ''' settings are put back and the editors closed after.
     ''' </summary>
     Private Sub logat(ByVal pasi As Action(Of frmInvestitii_2011, List(Of String)))
-        Dim setari As String()() = {New String() {"", "User"}, New String() {"", "Parola"},
-                                    New String() {"\Configurare Licenta", "ModConectare"}, New String() {"\Configurare Licenta", "ModDeLucru"}}
-        Dim vechi As New List(Of Object)
-        For Each s As String() In setari
-            vechi.Add(clsFormatareCheckBox.regKey_DevizD_Value(s(0), s(1)))
-        Next
-        Dim principala As frmWinDoc = Nothing
-        Dim frm As frmInvestitii_2011 = Nothing
-        Dim mesaje As New List(Of String)
-        Try
-            clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare("admin")
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModConectare") = "server"
-            clsFormatareCheckBox.regKey_DevizD_Value("\Configurare Licenta", "ModDeLucru") = "remote"
-            Assert.True(frmLoginApp.TryLogin())
-            SetariFormatare.IncarcaSetariFormatareDinRegistri()
-            SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
-            SetariFormatare.SalveazaSetariFormatareInRegistri()
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    principala = New frmWinDoc()
-                    frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
-                    frm.Show()
-                    asteapta(500)
-                End Sub))
-            pasi(frm, mesaje)
-        Finally
-            For Each f As Form In Application.OpenForms.OfType(Of frmDeviz)().ToList()
-                FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose())
-            Next
-            If frm IsNot Nothing Then frm.Dispose()
-            If principala IsNot Nothing Then principala.Dispose()
-            For i As Integer = 0 To setari.Length - 1
-                clsFormatareCheckBox.regKey_DevizD_Value(setari(i)(0), setari(i)(1)) = If(vechi(i), String.Empty)
-            Next
-        End Try
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(
+            Sub()
+                FereastraPrincipalaTests.faraFereastraInitiala()
+                Dim principala As frmWinDoc = Nothing
+                Dim frm As frmInvestitii_2011 = Nothing
+                Dim mesaje As New List(Of String)
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            principala = New frmWinDoc()
+                            frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                            frm.Show()
+                            asteapta(500)
+                        End Sub))
+                    pasi(frm, mesaje)
+                Finally
+                    For Each f As Form In Application.OpenForms.OfType(Of frmDeviz)().ToList()
+                        FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose())
+                    Next
+                    If frm IsNot Nothing Then frm.Dispose()
+                    If principala IsNot Nothing Then principala.Dispose()
+                End Try
+            End Sub)
     End Sub
-
-    ''' <summary>As FereastraPrincipalaTests.mesajeInTimp, but a question is answered Yes and a dialog's OK pressed.</summary>
-    Private Shared Function cuDa(ByVal actiune As Action) As List(Of String)
-        Dim mesaje As New List(Of String)
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If Not f.Visible OrElse Not f.Modal Then Continue For
-                                       Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       mesaje.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
-                                       Dim butoane As FieldInfo = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       Dim ok As Control() = f.Controls.Find("btnOK", True)
-                                       If butoane IsNot Nothing AndAlso CType(butoane.GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo Then
-                                           f.DialogResult = DialogResult.Yes
-                                       ElseIf ok.Length > 0 Then
-                                           CType(ok(0), Button).PerformClick()
-                                       Else
-                                           f.Close()
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            actiune()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-        Return mesaje
-    End Function
 
     ''' <summary>A printed line: each text at its column.</summary>
     Private Shared Function linie(ByVal ParamArray parti As Object()) As String

@@ -22,21 +22,6 @@ Public Class RapoarteContracteTests
         _db = db
     End Sub
 
-    Private Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
-        Dim t As Type = obj.GetType
-        Dim p As Reflection.PropertyInfo = t.GetProperty(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
-        If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-        Return t.GetField(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(obj)
-    End Function
-
-    Private Shared Sub asteapta(ByVal ms As Integer)
-        Dim limita As Date = Now.AddMilliseconds(ms)
-        Do While Now < limita
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     Private Shared Sub selecteaza(ByVal arbore As GarneTo.DataSourceComponents.dataSourceTreeView, ByVal nod As Long)
         Dim limita As Date = Now.AddSeconds(30)
         Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
