@@ -31,7 +31,7 @@ Public Class frmSelectieEditare
 
     Private Sub frmSelectieEditare_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim cmdText As String = "SELECT codSablonDevizGeneral AS cod, Denumire FROM SablonDevizGeneral " & vbCrLf & _
-                                "WHERE codParinte <> 0"
+                                "WHERE ISNULL(codParinte, -1) <> 0"
         If _doarEditabile Then cmdText &= " AND ISNULL(ReadOnly, 0) = 0"
         cmdText &= vbCrLf & "ORDER BY Denumire"
 

@@ -137,7 +137,7 @@ Public Class SetariFormatare
     Public Shared AfiseazaTextButonBara As Boolean = True
     Public Shared ActiveazaISDP2010 As Boolean = True
     Public Shared Activeaza_Baza_Pret_vechi As Boolean = False
-    Public Shared Activeaza_Alfa_Baza_Pret_2012 As Boolean = False
+    Public Shared Activeaza_Alfa_Baza_Pret_2012 As Boolean = True
     Public Shared AfisareMesajeTimpi As Boolean = False
 
     ''' <summary>
@@ -202,7 +202,9 @@ Public Class SetariFormatare
     End Function
 
     Private Shared Function citesteBool(ByVal nume As String, ByVal implicit As Boolean) As Boolean
-        Return Optim.getBoolValue(citeste(_caleRegistru, nume), implicit)
+        Dim valoare As Object = citeste(_caleRegistru, nume)
+        If valoare Is Nothing Then Return implicit
+        Return Optim.getBoolValue(valoare, implicit)
     End Function
 
     Private Shared Function citesteInt(ByVal nume As String, ByVal implicit As Integer) As Integer
@@ -287,7 +289,7 @@ Public Class SetariFormatare
         AfiseazaTextButonBara = citesteBool("AfiseazaTextButonBara", True)
         ActiveazaISDP2010 = citesteBool("ActiveazaISDP2010", True)
         Activeaza_Baza_Pret_vechi = citesteBool("Activeaza_Baza_Pret_vechi", False)
-        Activeaza_Alfa_Baza_Pret_2012 = citesteBool("Activeaza_Alfa_Baza_Pret_2012", False)
+        Activeaza_Alfa_Baza_Pret_2012 = citesteBool("Activeaza_Alfa_Baza_Pret_2012", True)
         AfisareMesajeTimpi = citesteBool("AfisareMesajeTimpi", False)
         _dbConnectionTimeout = citesteInt("DbConnectionTimeout", 15)
 

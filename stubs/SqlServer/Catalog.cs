@@ -522,6 +522,25 @@ namespace SqlServerStandIn
             }
         }
 
+        /// <summary>The named foreign keys with ON DELETE CASCADE that reference a table: the referencing table, its columns and the referenced columns.</summary>
+        public List<(string child, List<string> cols, List<string> refcols)> CascadeKeys(string table)
+        {
+            var d = new List<(string, List<string>, List<string>)>();
+            using var c = _s.Conn.CreateCommand();
+            c.CommandText = "SELECT tbl, name, col, refcol FROM main.__foreignkeys WHERE reftbl = @t AND del = 1 AND refcol IS NOT NULL ORDER BY tbl, name, ord";
+            c.Parameters.AddWithValue("@t", table);
+            using var r = c.ExecuteReader();
+            string last = null;
+            while (r.Read())
+            {
+                string key = r.GetString(0) + "." + r.GetString(1);
+                if (key != last) d.Add((r.GetString(0), new List<string>(), new List<string>()));
+                last = key;
+                d[d.Count - 1].Item2.Add(r.GetString(2)); d[d.Count - 1].Item3.Add(r.GetString(3));
+            }
+            return d;
+        }
+
         /// <summary>Forgets one named constraint of a table, or all of them when <paramref name="name"/> is null.</summary>
         public void DropConstraint(string table, string name)
         {

@@ -1066,9 +1066,38 @@ namespace SqlServerStandIn
 
         void Dml(TSqlStatement st, Frame f)
         {
+            var table = TargetTable(st);
+            if (!(st is DeleteStatement) || table == null || Catalog.CascadeKeys(table).Count == 0) { Dml(st, f, table); return; }
+            // ON DELETE CASCADE: the rows of the named foreign keys that point at the deleted rows go with them
+            string before = "__cascade_" + System.Threading.Interlocked.Increment(ref _nextTran);
+            Exec("CREATE TEMP TABLE " + Translator.Quote(before) + " AS SELECT rowid AS \"__rid\", * FROM main." + Translator.Quote(table));
+            try
+            {
+                Dml(st, f, table);
+                Exec("DELETE FROM temp." + Translator.Quote(before) + " WHERE \"__rid\" IN (SELECT rowid FROM main." + Translator.Quote(table) + ")");
+                CascadeDelete(table, before);
+            }
+            finally { Exec("DROP TABLE IF EXISTS temp." + Translator.Quote(before)); }
+        }
+
+        /// <summary>Deletes the rows whose cascading foreign keys point at the rows of <paramref name="deleted"/> (deleted from <paramref name="table"/>), and theirs in turn.</summary>
+        void CascadeDelete(string table, string deleted)
+        {
+            foreach (var (child, cols, refcols) in Catalog.CascadeKeys(table))
+            {
+                string where = "(" + string.Join(", ", cols.Select(Translator.Quote)) + ") IN (SELECT " + string.Join(", ", refcols.Select(Translator.Quote)) + " FROM temp." + Translator.Quote(deleted) + ")";
+                if (Catalog.CascadeKeys(child).Count == 0) { Exec("DELETE FROM main." + Translator.Quote(child) + " WHERE " + where); continue; }
+                string gone = "__cascade_" + System.Threading.Interlocked.Increment(ref _nextTran);
+                Exec("CREATE TEMP TABLE " + Translator.Quote(gone) + " AS SELECT * FROM main." + Translator.Quote(child) + " WHERE " + where);
+                try { Exec("DELETE FROM main." + Translator.Quote(child) + " WHERE " + where); CascadeDelete(child, gone); }
+                finally { Exec("DROP TABLE IF EXISTS temp." + Translator.Quote(gone)); }
+            }
+        }
+
+        void Dml(TSqlStatement st, Frame f, string table)
+        {
             var tr = new Translator(this, f);
             string sql = tr.Translate(st);
-            var table = TargetTable(st);
             var trig = table != null ? Catalog.Triggers(table) : null;
             trig?.RemoveAll(t => _triggers.Contains(t.Item1));   // no recursion of a running trigger (RECURSIVE_TRIGGERS OFF)
             if (trig != null && trig.Count > 0) { DmlWithTriggers(st, sql, tr, f, table, trig); return; }

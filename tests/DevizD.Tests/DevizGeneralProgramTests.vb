@@ -117,8 +117,8 @@ Public Class DevizGeneralProgramTests
     End Sub
 
     ''' <summary>A project, its object and the object's estimate made in the investments tree.</summary>
-    Private Function proiectCuDeviz(ByVal frm As frmInvestitii_2011, ByVal mesaje As List(Of String), ByRef deviz As Long) As Long
-        Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+    Private Function proiectCuDeviz(ByVal frm As frmInvestitii_2011, ByVal mesaje As List(Of String), ByRef deviz As Long, Optional ByVal radacina As Long = 0) As Long
+        If radacina = 0 Then radacina = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
         comanda(frm, radacina, "tsmiAdaugareNou_Proiect_1", mesaje)
         Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
         If grila.IsCurrentCellInEditMode Then grila.EndEdit()
@@ -269,6 +269,86 @@ Public Class DevizGeneralProgramTests
                     Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM PrecedentaGrupResursa WHERE codDevizPredecesor = " & codDeviz & " AND codGrupResursaPredecesor = 501 AND codDevizSuccesor = " & codDeviz & " AND codGrupResursaSuccesor = 502")))
                 Finally
                     gazda.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BazaDePret_DinArbore_DouaPreturiSchimbateSalvate_RamanLaRedeschidere()
+        inProgram(
+            Sub(mesaje)
+                ' No MDI host: the price base reads its host as the main window, which closes at the licence verdict.
+                Dim investitii As frmInvestitii_2011 = Nothing
+                Try
+                    ' The offers window, where the price base is edited; its root collection (issue 38, 7).
+                    _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9380, 0, 1, 1, 'Colectie oferte', 'C1', " & CInt(enum_TipFereastraInvestitii.Oferte) & ", 5, '2024-03-01', 'lei')")
+                    investitii = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                    Dim deviz As Long
+                    Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz, 9380)
+                    Dim codDeviz As Long = cod("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz)
+                    ' An article of three materials in the object's estimate, as its editor saves them.
+                    _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, UM, Tip, ProcentMaterialMarunt) VALUES (" & codDeviz & ", 1, 1, 1, 'CA01A', 'Beton', 'mc', 'A', 0)")
+                    _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (" & codDeviz & ", 1, 1, 1, 10)")
+                    For i As Integer = 1 To 3
+                        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (" & codDeviz & ", " & i & ", 1, 'M" & i & "', 'Material " & i & "', 'buc', 1, 'lei')")
+                        _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate) VALUES (" & codDeviz & ", 1, " & i & ", 1, " & i & ", 2)")
+                    Next
+
+                    ' The tree's "Baza de pret" on the project, twice: prices typed and saved, then the window reopened.
+                    For Each runda As Integer In New Integer() {1, 2}
+                        ' Mono keeps the first merge's column-group buttons, so the window's later fills stop in
+                        ' RevertMerge (README); the grid is filled by then.
+                        Dim faraRevertMerge = Sub(a As Action)
+                                                  Try
+                                                      a()
+                                                  Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
+                                                  End Try
+                                              End Sub
+                        mesaje.AddRange(cuDialoguri(Sub()
+                                                        Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
+                                                        arbore.SelectedNode = arbore.getNod(proiect)
+                                                        asteapta(200)
+                                                        CType(membru(investitii, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
+                                                        For i As Integer = 1 To 10
+                                                            faraRevertMerge(Sub() asteapta(300))
+                                                        Next
+                                                    End Sub, New Dictionary(Of Type, Action(Of Form))))
+                        Dim lista As frmLista_2012 = Application.OpenForms.OfType(Of frmLista_2012).SingleOrDefault
+                        Assert.True(lista IsNot Nothing, runda & String.Join(" | ", mesaje))
+                        Dim dgv As DataGridView = CType(lista.Controls.Find("dgv_Material", True)(0), DataGridView)
+                        Assert.True(dgv.Rows.Count = 3, runda & ": " & String.Join(" | ", mesaje))
+                        Dim bara As ToolStrip = CType(lista.Controls.Find("tsColoane", True)(0), ToolStrip)
+                        lista.GetType.GetMethod("tsConfigurareSP_ItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lista, New Object() {bara, New ToolStripItemClickedEventArgs(bara.Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = "Preturi"))})
+                        Dim pret As DataGridViewColumn = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "Pret")
+                        Dim randul = Function(simbol As String) dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Simbol")) = simbol)
+                        If runda = 1 Then
+                            For Each p As KeyValuePair(Of String, String) In New Dictionary(Of String, String) From {{"M1", "11.5"}, {"M2", "22.25"}}
+                                dgv.CurrentCell = randul(p.Key).Cells(pret.Index)
+                                dgv.BeginEdit(True)
+                                dgv.EditingControl.Text = p.Value
+                                dgv.EndEdit()
+                            Next
+                            mesaje.AddRange(cuDialoguri(Sub()
+                                                            CType(membru(lista, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                            asteapta(300)
+                                                        End Sub, New Dictionary(Of Type, Action(Of Form))))
+                            Assert.True(mesaje.Contains("Baza de pret a fost salvata."), String.Join(" | ", mesaje))
+                            Assert.Equal(11.5, CDbl(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz=" & codDeviz & " AND Simbol='M1'")))
+                        Else
+                            ' Reopened (a new working copy of the project): the saved prices shown.
+                            Assert.Equal(11.5, CDbl(CType(randul("M1").DataBoundItem, DataRowView)("Pret")))
+                            Assert.Equal(22.25, CDbl(CType(randul("M2").DataBoundItem, DataRowView)("Pret")))
+                            Assert.Equal(1.0, CDbl(CType(randul("M3").DataBoundItem, DataRowView)("Pret")))
+                        End If
+                        mesaje.AddRange(cuDialoguri(Sub()
+                                                        lista.Close()
+                                                        asteapta(300)
+                                                    End Sub, New Dictionary(Of Type, Action(Of Form))))
+                    Next
+                    Assert.Equal(22.25, CDbl(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz=" & codDeviz & " AND Simbol='M2'")))
+                Finally
+                    If investitii IsNot Nothing Then investitii.Dispose()
                 End Try
             End Sub)
     End Sub
