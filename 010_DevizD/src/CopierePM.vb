@@ -252,16 +252,15 @@ Public Class CopierePM
                 ' The clone context keeps its code map in EditariStructuriEchivalenteCoduri with
                 ' Tip 1, reversed: codSursa holds the new code and codDestinatie the existing one.
                 ' getExpresieTabelXXX swaps them back. A source code gets a mapping only when no
-                ' mapping row points at it, or when the joined row has another Tip. That join does
-                ' not filter on codStructura or codStructuraEditare.
+                ' mapping row of its Tip points at it (an estimate's clone may have the same code).
+                ' That join does not filter on codStructura or codStructuraEditare.
                 sqls = "INSERT INTO EditariStructuriEchivalenteCoduri" & vbNewLine & _
                       "                      (codStructura, codStructuraEditare, Tip, codSursa, codDestinatie, IncrementCod)" & vbNewLine & _
                     "SELECT     " & codStructuraParentDest & " AS codStructura, " & codValoareInvestitieEditare & " AS codStructuraEditare, " & 1 & " AS Tip, " & _
                       SqlstructuraCodNou & " AS codSursa, Structura.codStructura AS codDestinatie, 0 AS IncrementCod" & vbNewLine & _
                     "FROM         EditariStructuriEchivalenteCoduri AS EditariStructuriEchivalenteCoduri_1 RIGHT OUTER JOIN" & vbNewLine & _
-                    "                      Structura ON EditariStructuriEchivalenteCoduri_1.codDestinatie = Structura.codStructura" & vbNewLine & _
-                    "WHERE     (Structura.codStructura IN (" & listaCoduriStructura & ")) AND (EditariStructuriEchivalenteCoduri_1.codDestinatie IS NULL) OR" & vbNewLine & _
-                    "                      (Structura.codStructura IN (" & listaCoduriStructura & ")) AND (EditariStructuriEchivalenteCoduri_1.Tip <> " & 1 & ")" & vbNewLine & _
+                    "                      Structura ON EditariStructuriEchivalenteCoduri_1.codDestinatie = Structura.codStructura AND EditariStructuriEchivalenteCoduri_1.Tip = " & 1 & vbNewLine & _
+                    "WHERE     (Structura.codStructura IN (" & listaCoduriStructura & ")) AND (EditariStructuriEchivalenteCoduri_1.codDestinatie IS NULL)" & vbNewLine & _
                     "ORDER BY Structura.codStructura"
                 nR = executeNonQuery(sqls, cmm)
         End Select
@@ -290,9 +289,8 @@ Public Class CopierePM
                     "SELECT     " & codStructuraParentDest & " AS codStructura, " & codValoareInvestitieEditare & " AS codStructuraEditare, " & 2 & " AS Tip, " & _
                       SqlDevizCodNou & " AS codSursa, Deviz.codDeviz AS codDestinatie, 0 AS IncrementCod" & vbNewLine & _
                     "FROM         EditariStructuriEchivalenteCoduri AS EditariStructuriEchivalenteCoduri_1 RIGHT OUTER JOIN" & vbNewLine & _
-                    "                      Deviz ON EditariStructuriEchivalenteCoduri_1.codDestinatie = Deviz.codDeviz" & vbNewLine & _
-                    "WHERE     (EditariStructuriEchivalenteCoduri_1.codDestinatie IS NULL) AND (Deviz.codDeviz IN (" & listaCoduriDeviz & ")) OR" & vbNewLine & _
-                    "                      (Deviz.codDeviz IN (" & listaCoduriDeviz & ")) AND (EditariStructuriEchivalenteCoduri_1.Tip <> " & 2 & ")" & vbNewLine & _
+                    "                      Deviz ON EditariStructuriEchivalenteCoduri_1.codDestinatie = Deviz.codDeviz AND EditariStructuriEchivalenteCoduri_1.Tip = " & 2 & vbNewLine & _
+                    "WHERE     (EditariStructuriEchivalenteCoduri_1.codDestinatie IS NULL) AND (Deviz.codDeviz IN (" & listaCoduriDeviz & "))" & vbNewLine & _
                     "ORDER BY Deviz.codDeviz"
                 nR = executeNonQuery(sqls, cmm)
                 ' In the clone context the copied root takes the Pozitie of the destination

@@ -212,7 +212,7 @@ Public Class DevizGeneralProgramTests
     End Sub
 
     <Fact>
-    Public Sub ProgramulInvestitiei_DinArbore_DouaActivitatiLegateSeSalveaza()
+    Public Sub ProgramulInvestitiei_DinMeniulInvestitiei_DouaActivitatiLegateSalvate_RamanLaRedeschidere()
         inProgram(
             Sub(mesaje)
                 ' The main window closes at the licence verdict; the windows it would hold get a plain MDI host.
@@ -231,18 +231,25 @@ Public Class DevizGeneralProgramTests
                         _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (" & codDeviz & ", " & 500 + a & ", " & a & ", " & a & ", 10)")
                     Next
 
-                    ' The schedule as the tree's command opens it on the project: the first time, after the merge dialog.
+                    ' The schedule as the tree's "Planificare (PM)" opens it on the project: the first time, after the merge dialog.
                     Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
-                    arbore.SelectedNode = arbore.getNod(proiect)
-                    mesaje.AddRange(cuDialoguri(Sub()
-                                                    investitii.DeschidereGantt()
-                                                    asteapta(1500)
-                                                End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                    {GetType(frmComasare), Sub(f)
-                                                                               Dim ok As Button = CType(membru(f, "btnOK"), Button)
-                                                                               If ok.Enabled Then ok.PerformClick()
-                                                                           End Sub}}))
-                    Dim pm As frmPM = Application.OpenForms.OfType(Of frmPM).Single
+                    Dim deschide = Function() As frmPM
+                                       arbore.SelectedNode = arbore.getNod(proiect)
+                                       asteapta(200)
+                                       Dim item As ToolStripMenuItem = CType(membru(investitii, "tsmiPM"), ToolStripMenuItem)
+                                       Assert.True(item.Available AndAlso item.Enabled, "tsmiPM")
+                                       mesaje.AddRange(cuDialoguri(Sub()
+                                                                       item.PerformClick()
+                                                                       asteapta(1500)
+                                                                   End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                                       {GetType(frmComasare), Sub(f)
+                                                                                                  Dim ok As Button = CType(membru(f, "btnOK"), Button)
+                                                                                                  If ok.Enabled Then ok.PerformClick()
+                                                                                              End Sub}}))
+                                       Return Application.OpenForms.OfType(Of frmPM).SingleOrDefault
+                                   End Function
+                    Dim pm As frmPM = deschide()
+                    Assert.True(pm IsNot Nothing, String.Join(" | ", mesaje))
                     Dim gantt As PlexityHide.GTP.Gantt = CType(membru(pm, "gantt1"), PlexityHide.GTP.Gantt)
                     Dim activitati As List(Of String) = gantt.Grid.GridStructure.VisibleNodes.Select(Function(n) CStr(CType(n.ListItemWhenDataBound, DataRowView)("Tip"))).ToList
                     ' The investment, its object, the estimate and its two articles.
@@ -267,6 +274,17 @@ Public Class DevizGeneralProgramTests
                     Dim erori As String() = Application.OpenForms.OfType(Of MessageBoxNonModal).Select(Function(f) texte(f)).ToArray
                     Assert.False(CBool(membru(pm, "SalvareEnabled")), String.Join(" | ", erori))
                     Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM PrecedentaGrupResursa WHERE codDevizPredecesor = " & codDeviz & " AND codGrupResursaPredecesor = 501 AND codDevizSuccesor = " & codDeviz & " AND codGrupResursaSuccesor = 502")))
+
+                    ' Closed and opened again from the menu (a new working copy): the link is there.
+                    mesaje.AddRange(cuDialoguri(Sub()
+                                                    pm.Close()
+                                                    asteapta(300)
+                                                End Sub, New Dictionary(Of Type, Action(Of Form))))
+                    pm = deschide()
+                    Assert.True(pm IsNot Nothing, String.Join(" | ", mesaje.Concat(Application.OpenForms.OfType(Of MessageBoxNonModal).Select(Function(f) texte(f)))))
+                    legatura = CType(membru(pm, "DsGantt1"), DataSet).Tables("Link").Rows.Cast(Of DataRow).Single
+                    Assert.Equal("FS", CStr(legatura("tipPrecedenta")))
+                    pm.Close()
                 Finally
                     gazda.Dispose()
                 End Try
