@@ -178,7 +178,23 @@ Public Class DevizGeneralProgramTests
                 Dim deviz As Long
                 Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz)
                 _db.Executa("UPDATE Structura SET Valoare = 1000 WHERE codStructura = " & deviz)
-                Dim codDG As Long = UtilDG.ataseazaSablonLaInvestitie(proiect, codSablon, "DG Scoala")
+                ' The tree's "Adaugare deviz general" on the project (disabled behind the licence): the user's template chosen in its dialog.
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
+                arbore.SelectedNode = arbore.getNod(proiect)
+                asteapta(200)
+                Dim ales As Boolean = False
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                investitii.GetType.GetMethod("tsmiAdaugareNou_DevizGeneral_1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(investitii, New Object() {Nothing, EventArgs.Empty})
+                                                asteapta(300)
+                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                {GetType(frmSelectieEditare), Sub(f)
+                                                                                  Dim lst As ListBox = CType(membru(f, "lstSelectie"), ListBox)
+                                                                                  lst.SelectedValue = codSablon
+                                                                                  ales = CLng(lst.SelectedValue) = codSablon
+                                                                                  CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                              End Sub}}))
+                Assert.True(ales, String.Join(" | ", mesaje))
+                Dim codDG As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DevizGeneral)
 
                 ' The general estimate as openFolder opens it; the estimate attached to the sub-chapter.
                 Dim dg As frmEditareDevizGeneral = frmEditareDevizGeneral.getInstance(codDG, False)
