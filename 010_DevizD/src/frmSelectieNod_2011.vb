@@ -23,8 +23,6 @@ Public Class frmSelectieNod_2011
     Private _tipNodParinteArticulat As String = ""
     Private _cuRestrictie As Boolean = False
     Private _tipFereastraInvestitii As Utilitare.enum_TipFereastraInvestitii = Utilitare.enum_TipFereastraInvestitii.complet
-    ' The accepted node's code: Mono's TreeView loses its selection with its handle when the dialog closes.
-    Private _codNodAles As Int64 = -1
 #End Region
 
     ''' <summary>
@@ -72,7 +70,6 @@ Public Class frmSelectieNod_2011
         If Me.trvDevize.SelectedDataSourceNode.DataSource.Nivel >= _nivelNodMinim AndAlso _
         Me.trvDevize.SelectedDataSourceNode.DataSource.Nivel <= _nivelNodMaxim Then
             ' Setting DialogResult closes the modal dialog; a rejected node keeps it open.
-            _codNodAles = Me.trvDevize.SelectedDataSourceNode.codNod
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
             MessageBox.Show("Nu ati selectat nici un nod de tip """ + _tipNodParinte + """.", "Atentie!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -88,7 +85,7 @@ Public Class frmSelectieNod_2011
         Dim rez As Int64 = -1
         Dim dRez As DialogResult = frm.ShowDialog()
         If dRez = Windows.Forms.DialogResult.OK Then
-            rez = frm._codNodAles
+            rez = frm.trvDevize.SelectedDataSourceNode.codNod
         End If
         Return rez
     End Function

@@ -252,17 +252,6 @@ Public Class CaleaInvestitiiTests
             End Sub)
     End Sub
 
-    ''' <summary>A printed line: each text at its column, numbers right-aligned to the end of their field.</summary>
-    Private Shared Function linie(ByVal ParamArray parti As Object()) As String
-        Dim s As New Text.StringBuilder
-        For i As Integer = 0 To parti.Length - 1 Step 2
-            Dim coloana As Integer = CInt(parti(i))
-            If s.Length < coloana Then s.Append(" "c, coloana - s.Length)
-            s.Append(CStr(parti(i + 1)))
-        Next
-        Return s.ToString
-    End Function
-
     <Fact>
     Public Sub Arborele_DevizOfertaDocLibImportatSubColectie()
         inArbore(

@@ -108,6 +108,17 @@ Public Class FereastraPrincipalaTests
         SetariFormatare.SalveazaSetariFormatareInRegistri()
     End Sub
 
+    ''' <summary>A printed line: each text at its column.</summary>
+    Friend Shared Function linie(ByVal ParamArray parti As Object()) As String
+        Dim s As New Text.StringBuilder
+        For i As Integer = 0 To parti.Length - 1 Step 2
+            Dim coloana As Integer = CInt(parti(i))
+            If s.Length < coloana Then s.Append(" "c, coloana - s.Length)
+            s.Append(CStr(parti(i + 1)))
+        Next
+        Return s.ToString
+    End Function
+
     ''' <summary>A property's or a field's value, public or not.</summary>
     Friend Shared Function membru(ByVal obj As Object, ByVal nume As String) As Object
         Dim t As Type = obj.GetType

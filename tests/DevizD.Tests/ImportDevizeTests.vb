@@ -55,17 +55,6 @@ Public Class ImportDevizeTests
             End Sub)
     End Sub
 
-    ''' <summary>A printed line: each text at its column.</summary>
-    Private Shared Function linie(ByVal ParamArray parti As Object()) As String
-        Dim s As New Text.StringBuilder
-        For i As Integer = 0 To parti.Length - 1 Step 2
-            Dim coloana As Integer = CInt(parti(i))
-            If s.Length < coloana Then s.Append(" "c, coloana - s.Length)
-            s.Append(CStr(parti(i + 1)))
-        Next
-        Return s.ToString
-    End Function
-
     ''' <summary>
     ''' The wizard for the window's kind: the operation, the file and the structure to import under,
     ''' Next (its importer reads the file and shows it; the check looks at the importer), the first
