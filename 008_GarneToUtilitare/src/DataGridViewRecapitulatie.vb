@@ -815,6 +815,8 @@ Public Class DataGridViewRecapitulatie
 
     Private Sub DataGridViewExempluRecapitulatie_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellValidated
         If _inFillGridExemplu Then Return
+        ' Mono raises CellValidated from CommitEdit before it stores the typed value; .NET after.
+        If IsCurrentCellInEditMode AndAlso CurrentCellAddress = New Point(e.ColumnIndex, e.RowIndex) Then CurrentCell.Value = CurrentCell.ParseFormattedValue(EditingControl.Text, CurrentCell.InheritedStyle, Nothing, Nothing)
 
         Dim row As DataGridViewRow
         Dim newRowAnteSave, oldRowAnteSave As dsIndiciRecapitulatii.IndiciCoeficientiRow

@@ -235,6 +235,21 @@ Partial Public Class EditorDevizTests
                 Dim total As String = String.Join(" ", CType(membru(grila, "_dtExemplu"), DataTable).DefaultView.Cast(Of DataRowView).Select(Function(r) r("Denumire").ToString.Trim & "=" & r("Total").ToString))
                 ' 100 lei of material, 10% and 5% of it on level 2.
                 Assert.True(total.Contains("Total cheltuieli directe=100 Cheltuieli indirecte= Indice 0=10 Indice 1=5 Total cheltuieli indirecte=115"), total & " | " & String.Join(" | ", mesaje))
+
+                ' The user types 20 over the 10% of "Indice 0" in that grid and leaves the cell: the total follows.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("dgcolDenumire").Value.ToString.Trim = "Indice 0")
+                        grila.Focus()
+                        grila.CurrentCell = rand.Cells("dgcolValoare")
+                        grila.BeginEdit(True)
+                        grila.EditingControl.Text = "20"
+                        grila.EndEdit()
+                        grila.CurrentCell = grila.Rows(0).Cells("dgcolDenumire")
+                        asteapta(300)
+                    End Sub))
+                total = String.Join(" ", CType(membru(grila, "_dtExemplu"), DataTable).DefaultView.Cast(Of DataRowView).Select(Function(r) r("Denumire").ToString.Trim & "=" & r("Total").ToString))
+                Assert.True(total.Contains("Indice 0=20 Indice 1=5 Total cheltuieli indirecte=125"), total & " | " & String.Join(" | ", mesaje))
             End Sub)
     End Sub
 
