@@ -1608,9 +1608,10 @@ Public Class frmEditareDevizGeneral
 
         _calculSumare = True
 
-        If e.Column.ColumnName.EndsWith(sufixColoanaValoare) Then
+        ' A base-column edit recomputes the formulas on the table in hand; reloading it from the
+        ' database would drop the unsaved edit.
+        If Not e.Column.ColumnName.EndsWith(sufixColoanaValoare) Then
 
-            fillGridValoriCampuri()
             calculFormulaCelule()
 
         End If

@@ -168,6 +168,105 @@ Public Class DevizGeneralProgramTests
     End Sub
 
     <Fact>
+    Public Sub DevizGeneral_DinSablon_CantitateSiPretTastateLaCapitol_CalculeazaValoareaCuTVA()
+        inProgram(
+            Sub(mesaje)
+                ' A user's template with a chapter and the fields Cantitate, Pret unitar and Valoare cu TVA.
+                Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                          sabloane.Show()
+                                                                          asteapta(500)
+                                                                      End Sub))
+                Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
+                comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
+                Dim codSablon As Long = cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE codStructura=" &
+                                            "(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=1006)")
+                Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                          fereastraSablon.Show()
+                                                                          asteapta(800)
+                                                                      End Sub))
+                Dim campuri As New Queue(Of String())({New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""}, New String() {"Valoare cu TVA", "TVA", "[Val]*1.19"}})
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
+                                                asteapta(300)
+                                                For i As Integer = 1 To 3
+                                                    CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
+                                                    asteapta(300)
+                                                Next
+                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                {GetType(frmInformatii), Sub(f)
+                                                                             CType(membru(f, "txtDenumire"), TextBox).Text = "Fundatii"
+                                                                             CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                         End Sub},
+                                                {GetType(frmAddModifCampuriDG), Sub(f)
+                                                                                    Dim camp As String() = campuri.Dequeue
+                                                                                    CType(membru(f, "txtDenumire"), TextBox).Text = camp(0)
+                                                                                    CType(membru(f, "txtSimbol"), TextBox).Text = camp(1)
+                                                                                    CType(membru(f, If(camp(2) = "", "rbtnEditabil", "rbtnNeeditabil")), RadioButton).Checked = True
+                                                                                    CType(membru(f, "txtFormula"), TextBox).Text = camp(2)
+                                                                                    CType(membru(f, "btnOk"), Button).PerformClick()
+                                                                                End Sub}}))
+                fereastraSablon.Close()
+
+                ' A project's general estimate made from the template by the tree's "Adaugare deviz general".
+                Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                Dim deviz As Long
+                Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz)
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
+                arbore.SelectedNode = arbore.getNod(proiect)
+                asteapta(200)
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                investitii.GetType.GetMethod("tsmiAdaugareNou_DevizGeneral_1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(investitii, New Object() {Nothing, EventArgs.Empty})
+                                                asteapta(300)
+                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                {GetType(frmSelectieEditare), Sub(f)
+                                                                                  CType(membru(f, "lstSelectie"), ListBox).SelectedValue = codSablon
+                                                                                  CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                              End Sub}}))
+                Dim codDG As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DevizGeneral)
+
+                ' The chapter's quantity and price typed in the grid's value cells, as the user types them.
+                Dim deschide = Function() As DataRow
+                                   Dim f As frmEditareDevizGeneral = frmEditareDevizGeneral.getInstance(codDG, False)
+                                   mesaje.AddRange(cuDialoguri(Sub()
+                                                                   f.Show()
+                                                                   f.fillTree()
+                                                                   asteapta(1000)
+                                                               End Sub, New Dictionary(Of Type, Action(Of Form))))
+                                   Return CType(membru(f, "dtproprietati"), DataTable).Select("Denumire LIKE '%Fundatii'").Single
+                               End Function
+                Dim dg As frmEditareDevizGeneral = Nothing
+                Dim fundatii As DataRow = deschide()
+                dg = Application.OpenForms.OfType(Of frmEditareDevizGeneral).Single
+                Dim grila As DataGridView = CType(membru(dg, "dgvProprietati"), DataGridView)
+                Dim capitol As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Last
+                ' The chapter's Valoare formula typed in the formulas view, then its quantity and price in the values view.
+                Dim afisare As ToolStripComboBox = CType(membru(dg, "tscmbAfisare"), ToolStripComboBox)
+                For Each tastat In New String()() {New String() {"Formule", "Valoare", "[Q]*[PU]"}, New String() {"Valori", "Cantitate_Calculat", "12"}, New String() {"Valori", "Pret unitar_Calculat", "250"}}
+                    afisare.SelectedItem = tastat(0)
+                    grila.CurrentCell = capitol.Cells(tastat(1))
+                    grila.BeginEdit(True)
+                    grila.EditingControl.Text = tastat(2)
+                    grila.EndEdit()
+                    asteapta(200)
+                Next
+                mesaje.Add(String.Join(";", fundatii.ItemArray.Select(Function(o) o.ToString)))
+                Assert.True(3570D = Decimal.Round(CDec("0" & fundatii("Valoare cu TVA_Calculat").ToString), 2), String.Join(" | ", mesaje))
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                dg.Close()
+                                            End Sub, New Dictionary(Of Type, Action(Of Form))))
+
+                ' Kept on reopen.
+                fundatii = deschide()
+                Assert.True(3570D = Decimal.Round(CDec("0" & fundatii("Valoare cu TVA_Calculat").ToString), 2), String.Join(" | ", mesaje))
+                Application.OpenForms.OfType(Of frmEditareDevizGeneral).Single.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ProgramulInvestitiei_DinMeniulInvestitiei_DouaActivitatiLegateSalvate_RamanLaRedeschidere()
         inProgram(
             Sub(mesaje)
