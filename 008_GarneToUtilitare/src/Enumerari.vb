@@ -152,6 +152,7 @@ Public Enum enum_NivelStructuri As Long
     DecontDeviz_Note_de_Renuntare = 1202
     DecontDeviz_Note_de_Comanda_Suplimentara = 1203
     DecontDeviz_Situatie_de_plata = 1204
+    Capitol_Situatie_Plata = DecontDeviz_Situatie_de_plata
     DecontDeviz_Rest_de_Realizat = 1205
     DecontDeviz_FolderRapoarteMaxim = 1206
 
@@ -235,7 +236,6 @@ Public Enum enum_NivelStructuri As Long
     Capitol = 1709
     Capitol_Cheltuieli = 1710
     Capitol_Realizari_Echipamente = 1711
-    Capitol_Situatie_Plata = 1712
     Capitol_Utilaje = 1713
     Capitol_Utilaje_Asoc = 1714
     Capitol_Utilaje_Diverse = 1715
@@ -304,7 +304,6 @@ Public Enum enum_NivelStructuri As Long
     Obiect_Diverse = 1786
     Obiect_Investitii = 1787
     Obiect_Investitii_Asoc_Cumulat = 1788
-    Obiect_Investitii_Cumulat = 1789
     Obiect_Utilaje = 1790
     Obiect_Utilaje_Asoc_Cumulat = 1791
     Obiect_Utilaje_Cumulat = 1792
@@ -334,6 +333,7 @@ Public Enum enum_NivelStructuri As Long
     structura = Investitie
     StructuraInArbore = ListaEchipamente
     Subcapitol = StructuraMax
+    Obiect_Investitii_Cumulat = DecontInvestitie_Situatie_de_plata_Cumulat
     SubFolderDecont = 1835
     Subobiect = 1836
     Utilaj_Cumulat_din_Centralizator = 1837

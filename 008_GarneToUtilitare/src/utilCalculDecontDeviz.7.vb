@@ -27,12 +27,14 @@ Partial Public Class utilCalculDecontDeviz
     ''' These member names are used as SQL column names by calculareListaEchipamenteDecontat.
     ''' </summary>
     Public Enum tipCantitateCalculDecont
-        ' The names are column names (ToString). A value's added names stand beside its first name, so
-        ' that the declared values stay in order and ToString's binary search over them meets the first
-        ' name (RapoarteContracteTests). The totals' kinds (Calculat ... Suplimentate) are the offered,
-        ' abandoned, realised and added quantities; the report columns (utilsRapoarte.getColoaneCantitati)
-        ' are the estimate's offered quantity, the previous statements', and the current one, Cantitate,
-        ' which is also the estimate's own column (its C6 and C9 read CD.Cantitate) and the one Toate
+        ' The names are column names (ToString). The declared values stay in order, so Mono does not sort
+        ' them and ToString's binary search lands, in each value's run of names, where the first name
+        ' stands (RapoarteContracteTests). The totals' kinds (Calculat ... Suplimentate) are the
+        ' offered, abandoned, realised and added quantities. The report columns of
+        ' utilsRapoarte.getColoaneCantitati: on a settlement's "Situatie de plata" folders the realised
+        ' (Q_deviz) and renounced (Q_deviz_curent) quantities, which the reports read as prefixed price
+        ' columns and as CD columns; the previous statements' (Q_PC, Q_pr_incheiere); on any other level
+        ' Q_SC, the estimate's own Cantitate (its C6 and C9 read CD.Cantitate), the column Toate
         ' (ModificCantitateDecont) fills.
         Calculat = TotalOfertat
         Ofertata = TotalOfertat
@@ -40,28 +42,28 @@ Partial Public Class utilCalculDecontDeviz
         Renuntat_Anterior = RenuntatAnterior
         Renuntate_Anterior = RenuntatAnterior
         RenuntatAnterior = 1
-        Renuntat = 2
+        Q_deviz_curent = Renuntat
         Renuntate_Total = Renuntat
+        Renuntat = 2
         Realizat_Anterior = RealizatAnterior
         Q_PC = RealizatAnterior
         Q_pr_incheiere = RealizatAnterior
-        Realizate_Anterior = RealizatAnterior
         RealizatAnterior = 3
+        Realizate_Anterior = RealizatAnterior
+        Q_deviz = Realizat
         Realizat = 4
         Realizate_Total = Realizat
         Rest = 5
         Suplimentat = TotalAdaugat
+        TotalAdaugat = 6
         Suplimentate = TotalAdaugat
         Suplimentara = TotalAdaugat
-        TotalAdaugat = 6
-        Q_deviz_curent = Cantitate
-        Q_pv_incheiere = Cantitate
         Cantitate = 7
+        Q_pv_incheiere = Cantitate
         Q_SC = Cantitate
         Toate = Cantitate
         Adaugat = 8
         Ofertat = 9
-        Q_deviz = Ofertat
         CantitateAdaugata = 11
         CantitateAdeviz = 12
         CantitateCentralizator = 13

@@ -89,13 +89,36 @@ Partial Public Class frmSituatiiPlata
     End Sub
 
     ''' <summary>
-    ''' The codes, comma separated, of the nodes at nivelSubFolder that lie under the decont nodes at
-    ''' nivelFolder linked to statement codStructura. The search starts at the statement's parent,
-    ''' the investment. Empty when there is none.
+    ''' On a statement (DecontInvestitie): the codes, comma separated, of the decont nodes linked to it.
+    ''' On one of its report folders (Defalcat 1401-1405 or Cumulat 1451-1455, two levels under the
+    ''' statement): the report folder of the same kind under each decont linked to the statement, found
+    ''' by getCoduriCopii from the investment; of the equipment deconts when nivelFolder is the equipment
+    ''' level (DevizEchipamente or DecontEchipament_FolderRapoarteMinim), else of the works deconts.
+    ''' Empty when there is none.
     ''' </summary>
     Public Shared Function getCoduriSubFolderDecont(ByVal codStructura As Long, ByVal nivelFolder As enum_NivelStructuri, ByVal nivelSubFolder As enum_NivelStructuri) As String
         Dim rezultat As String = ""
-        getCoduriCopii(rezultat, Structura.getCodParinte(codStructura), codStructura, nivelSubFolder, nivelFolder)
+        Dim nivel As Long = getLongValue(executeScalar("SELECT Nivel FROM Structura WHERE codStructura=" & codStructura))
+        If nivel = enum_NivelStructuri.DecontInvestitie Then
+            Dim dtDeconturi As New DataTable
+            Using dataAdapter As New SqlClient.SqlDataAdapter("SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=@codStructura", dataBaseConnectionString)
+                dataAdapter.SelectCommand.Parameters.AddWithValue("@codStructura", codStructura)
+                dataAdapter.Fill(dtDeconturi)
+            End Using
+            For Each drDecont As DataRow In dtDeconturi.Rows
+                rezultat += ", " & getLongValue(drDecont("codStructuraDecont"))
+            Next
+        Else
+            ' 1 Realizare ... 5 Rest de realizat, in the same order under the statement and under a decont.
+            Dim tipRaport As Long = (nivel - enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Defalcat) Mod _
+                                    (enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Cumulat - enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Defalcat)
+            Dim codSituatiePlata As Long = Structura.getCodParinte(Structura.getCodParinte(codStructura))
+            If nivelFolder = enum_NivelStructuri.DevizEchipamente OrElse nivelFolder = enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim Then
+                getCoduriCopii(rezultat, Structura.getCodParinte(codSituatiePlata), codSituatiePlata, enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim + tipRaport, enum_NivelStructuri.DecontEchipament)
+            Else
+                getCoduriCopii(rezultat, Structura.getCodParinte(codSituatiePlata), codSituatiePlata, enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim + tipRaport, enum_NivelStructuri.DecontDeviz)
+            End If
+        End If
         Optim.stergeVirgulaInitiala(rezultat)
         Return rezultat
     End Function

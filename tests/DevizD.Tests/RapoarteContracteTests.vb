@@ -79,7 +79,7 @@ Public Class RapoarteContracteTests
     ''' The nodes chosen in the contracts window's tree, then each report asked for opened from the reports grid's
     ''' menu, shown in the viewer and exported; returns each export's text.
     ''' </summary>
-    Private Function deschideRapoarte(ByVal noduri As Long(), ByVal rapoarteCerute As String(), ByVal mesaje As List(Of String)) As Dictionary(Of String, String)
+    Private Function deschideRapoarte(ByVal noduri As Long(), ByVal rapoarteCerute As String(), ByVal mesaje As List(Of String), ByVal ParamArray butoaneFiltru As String()) As Dictionary(Of String, String)
         Dim exporturi As New Dictionary(Of String, String)
         Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
         Try
@@ -89,6 +89,12 @@ Public Class RapoarteContracteTests
                     Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
                     For Each nod As Long In noduri
                         selecteaza(arbore, nod)
+                    Next
+                    ' The reports grid's filter buttons pressed (Mono's PerformClick raises no ItemClicked: its handler is called).
+                    Dim filtru As ToolStrip = CType(membru(frm, "tsFiltruRapoarte"), ToolStrip)
+                    For Each buton As String In butoaneFiltru
+                        Dim apasat As ToolStripItem = filtru.Items.Cast(Of ToolStripItem).First(Function(b) b.Text = buton)
+                        GetType(frmInvestitii_2011).GetMethod("tsFiltruRapoarte_ItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {filtru, New ToolStripItemClickedEventArgs(apasat)})
                     Next
                 End Sub))
             Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
@@ -146,14 +152,20 @@ Public Class RapoarteContracteTests
         Assert.Contains(rezultat.DataSource.Tabel_C6.Select(), Function(r) CStr(r("DenumireTehnologic")) = "Beton turnat")
     End Sub
 
-    <Fact>
-    Public Sub SituatieDePlata_RealizatSalvatSiCalculat_TotaluriDinCantitatileDevizului()
-        Dim mesaje As New List(Of String)
+    Private Shared _situatie As Long
+    Private Shared _totaluri As dsDeviz.TotaluriDecontDataTable
+    Private Shared _mesajeSituatie As New List(Of String)
+
+    ''' <summary>
+    ''' The project's settlement, made once from the project's context menu: its estimate attached, realised 6 and 2.5
+    ''' typed, Calcul's totals kept; then opened twice in its editor from the statement's menu and saved.
+    ''' </summary>
+    Private Function situatie() As Long
+        If _situatie <> 0 Then Return _situatie
+        Dim mesaje As List(Of String) = _mesajeSituatie
         Dim s As Long() = structuri(mesaje)
-        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2)))
         ' The settlement made from the project's context menu, opened as openFolder opens it.
         Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
-        Dim situatie As Long
         Try
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                 Sub()
@@ -165,8 +177,8 @@ Public Class RapoarteContracteTests
         Finally
             frm.Close()
         End Try
-        situatie = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
-        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie)
+        _situatie = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
+        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(_situatie)
         Try
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                 Sub()
@@ -193,13 +205,7 @@ Public Class RapoarteContracteTests
                     CType(membru(sp, "tsbtnCalcul"), ToolStripButton).PerformClick()
                     asteapta(500)
                 End Sub))
-            Dim totaluri As dsDeviz.TotaluriDecontDataTable = CType(membru(sp, "_dtSumareDeviz"), dsDeviz.TotaluriDecontDataTable)
-            Dim valoare = Function(tip As frmDeviz.tipuriSumare) CDec(totaluri.FindByTip(tip.ToString.Replace("_", " ")).Material)
-            Dim detalii As String = String.Join(", ", totaluri.Select().Select(Function(r) r("Tip").ToString & "=" & r("Material").ToString)) & " / " & String.Join(" | ", mesaje)
-            Assert.True(10D * 300D + 4D * 4000D = valoare(frmDeviz.tipuriSumare.Ofertat), detalii)
-            Assert.True(6D * 300D + 2.5D * 4000D = valoare(frmDeviz.tipuriSumare.Realizat), detalii)
-            Assert.True(0D = valoare(frmDeviz.tipuriSumare.Suplimentat), detalii)
-            Assert.True(valoare(frmDeviz.tipuriSumare.Realizat) = valoare(frmDeviz.tipuriSumare.Valoare_Actuala), detalii)
+            _totaluri = CType(membru(sp, "_dtSumareDeviz"), dsDeviz.TotaluriDecontDataTable)
         Finally
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
         End Try
@@ -211,7 +217,7 @@ Public Class RapoarteContracteTests
         Dim principala As frmWinDoc = Nothing
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
         For i As Integer = 1 To 2
-            Dim sp2 As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie)
+            Dim sp2 As frmSituatiiPlata = frmSituatiiPlata.getInstance(_situatie)
             Try
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
@@ -234,9 +240,36 @@ Public Class RapoarteContracteTests
             End Try
         Next
         principala.Dispose()
+        Return _situatie
+    End Function
+
+    <Fact>
+    Public Sub SituatieDePlata_RealizatSalvatSiCalculat_TotaluriDinCantitatileDevizului()
+        situatie()
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & _structuri(2)))
+        Dim valoare = Function(tip As frmDeviz.tipuriSumare) CDec(_totaluri.FindByTip(tip.ToString.Replace("_", " ")).Material)
+        Dim detalii As String = String.Join(", ", _totaluri.Select().Select(Function(r) r("Tip").ToString & "=" & r("Material").ToString)) & " / " & String.Join(" | ", _mesajeSituatie)
+        Assert.True(10D * 300D + 4D * 4000D = valoare(frmDeviz.tipuriSumare.Ofertat), detalii)
+        Assert.True(6D * 300D + 2.5D * 4000D = valoare(frmDeviz.tipuriSumare.Realizat), detalii)
+        Assert.True(0D = valoare(frmDeviz.tipuriSumare.Suplimentat), detalii)
+        Assert.True(valoare(frmDeviz.tipuriSumare.Realizat) = valoare(frmDeviz.tipuriSumare.Valoare_Actuala), detalii)
         ' One settlement of the estimate, kept under the settlement's structure.
         Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Decont_Deviz WHERE codDeviz=" & codDeviz)))
-        Assert.True(0 = CInt(_db.Valoare("SELECT COUNT(*) FROM Decont WHERE codStructura NOT IN (SELECT codStructura FROM Structura)")), String.Join(" | ", mesaje))
+        Assert.True(0 = CInt(_db.Valoare("SELECT COUNT(*) FROM Decont WHERE codStructura NOT IN (SELECT codStructura FROM Structura)")), detalii)
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlata_C5SiC9_DinFolderelePlatiiDefalcatSiCumulat()
+        ' The settlement chosen in the contracts window's tree, its reports grid filtered to "SP", Defalcat then Cumulat:
+        ' C5 and C9 listed, generated, shown and exported (deschideRapoarte).
+        Dim mesaje As New List(Of String)
+        Dim sit As Long = situatie()
+        For Each folder As String In {"Defalcat", "Cumulat"}
+            Dim exporturi As Dictionary(Of String, String) = deschideRapoarte({_structuri(0), sit}, {"C5sp", "C9sp"}, mesaje, "SP", folder)
+            ' The realised 6 of CA01A1 at its price 300, not the offered 10.
+            Assert.Contains("CA01A1", exporturi("C5sp"))
+            Assert.Contains(vbTab & "1800" & vbTab, exporturi("C5sp"))
+        Next
     End Sub
 
     Private Shared Iterator Function toate(ByVal nod As TreeNode) As IEnumerable(Of TreeNode)
