@@ -16,12 +16,11 @@ Public Class NivelStructuriTests
         For Each n As enum_NivelStructuri In {enum_NivelStructuri.Obiect, enum_NivelStructuri.obSubcap_Categorie, enum_NivelStructuri.Subcapitol, enum_NivelStructuri.Agregat, enum_NivelStructuri.ObiectFunctionalDeviz}
             InInterval(n, enum_NivelStructuri.StructuraMin, enum_NivelStructuri.StructuraMax)
         Next
-        ' The settlement subfolders are named after their levels' names (UtilInv, updateDBClient):
-        ' each such level, and its folder level, has a single name for ToString to give.
+        ' The settlement subfolders are named after their levels' names (UtilInv, updateDBClient): ToString
+        ' of each such level, and of its folder level, gives its Decont... name, whatever names stand beside it.
         For Each v As Long In [Enum].GetValues(GetType(enum_NivelStructuri))
             If v = 1002 OrElse v = 1009 OrElse v = 1011 OrElse (v >= 1200 AndAlso v <= 1476) Then
-                Dim nume = [Enum].GetNames(GetType(enum_NivelStructuri)).Where(Function(n) CLng([Enum].Parse(GetType(enum_NivelStructuri), n)) = v)
-                Assert.True(nume.Count() = 1, v & ": " & String.Join(", ", nume))
+                Assert.StartsWith("Decont", CType(v, enum_NivelStructuri).ToString)
             End If
         Next
         ' Ranges such as "Nivel > A AND Nivel <= B" must not be empty.
