@@ -113,11 +113,13 @@ Partial Public Class frmSituatiiPlata
             Dim tipRaport As Long = (nivel - enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Defalcat) Mod _
                                     (enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Cumulat - enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Defalcat)
             Dim codSituatiePlata As Long = Structura.getCodParinte(Structura.getCodParinte(codStructura))
+            Dim nivelDecont As enum_NivelStructuri = enum_NivelStructuri.DecontDeviz
+            Dim nivelRapoarteMinim As enum_NivelStructuri = enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim
             If nivelFolder = enum_NivelStructuri.DevizEchipamente OrElse nivelFolder = enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim Then
-                getCoduriCopii(rezultat, Structura.getCodParinte(codSituatiePlata), codSituatiePlata, enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim + tipRaport, enum_NivelStructuri.DecontEchipament)
-            Else
-                getCoduriCopii(rezultat, Structura.getCodParinte(codSituatiePlata), codSituatiePlata, enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim + tipRaport, enum_NivelStructuri.DecontDeviz)
+                nivelDecont = enum_NivelStructuri.DecontEchipament
+                nivelRapoarteMinim = enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim
             End If
+            getCoduriCopii(rezultat, Structura.getCodParinte(codSituatiePlata), codSituatiePlata, nivelRapoarteMinim + tipRaport, nivelDecont)
         End If
         Optim.stergeVirgulaInitiala(rezultat)
         Return rezultat
