@@ -5,6 +5,10 @@
 set -u
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
+# Mono unloads the test domain after the last test; there the finalizers of WinForms controls reach a
+# closed X connection, or the aborted timer thread dies, and the runner writes no results. Not unloading
+# (the process ends anyway) keeps the results.
+export MONO_NO_UNLOAD=1
 if [ "${1:-}" != "--inner" ]; then
   # The services the tests use: MariaDB for the error upload.
   bash tests/ErrorReporting.Tests/start-mariadb.sh || echo "MariaDB could not be started"
@@ -17,8 +21,7 @@ passed=0; failed=0
 for proj in $(grep -oE 'tests\\[^"]+\.Tests\.(vb|cs)proj' GarneTo.sln | tr '\\' /); do
   name=$(basename "${proj%.*}")
   dll="$(dirname "$proj")/bin/Debug/$name.dll"
-  # Mono now and then hangs while unloading a test domain after the last test: such a run leaves
-  # no results and is run once more.
+  # A run that leaves no results (Mono ending the process early) is run once more.
   for try in 1 2; do
     (cd "$(dirname "$dll")" && timeout 1500 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
     [ -s "$out/$name.xml" ] && break
