@@ -426,7 +426,8 @@ Partial Public Class frmImportWinDev
 
     ''' <summary>
     ''' The estimates the reader split the file into come over into this window's datasets, which
-    ''' then go through this window's own header and offer processing.
+    ''' then go through this window's own header and offer processing and its checks; the grid
+    ''' shows their lines as checked.
     ''' </summary>
     Friend Sub citesteFisierOferte(ByVal caleFisier As String)
         Dim cititor As frmImportDocLib = cititorDocLib()
@@ -437,11 +438,38 @@ Partial Public Class frmImportWinDev
             Dim dsWD As New dsImportWinDev
             dsWD.Merge(dsDL.Fisier, False, MissingSchemaAction.Ignore)
             arrDevize.Add(dsWD)
-            dsImportWD.Fisier.Merge(dsDL.Fisier, False, MissingSchemaAction.Ignore)
         Next
         proceseazaHeader(arrDevize)
         proceseazaHeaderReteta(arrDevize)
         proceseazaDevizeOfertare()
+        verificaDevize()
+        For Each dsWD As dsImportWinDev In arrDevize
+            dsImportWD.Fisier.Merge(dsWD.Fisier, False, MissingSchemaAction.Ignore)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Each estimate's content lines checked as frmImportDocLib's verificaDevize checks its own:
+    ''' every direct resource (its five lines), and the resource lines of the Extras sections that
+    ''' follow an article, up to their TOTAL.
+    ''' </summary>
+    Private Sub verificaDevize()
+        For Each ds As dsImportWinDev In arrDevize
+            Dim inExtras As Boolean = False
+            Dim deviz As dsImportWinDev.DevizeRow = DsStructImport.Devize.Select("codDeviz=" & (arrDevize.IndexOf(ds) + 1))(0)
+            For Each rand As dsImportWinDev.FisierRow In ds.Fisier.Select("codLinie>=" & deviz.codLinieIncepContinut & " AND codLinie<=" & deviz.codLinieIncepFooter, "codLinie")
+                If eResursaDirecta(rand) Then
+                    inExtras = False
+                    verificaResursaDirecta(rand, New ArrayList)
+                ElseIf rand.Linie.IndexOf("Extras") = 5 Then
+                    inExtras = True
+                ElseIf rand.Linie.IndexOf("TOTAL") > -1 Then
+                    inExtras = False
+                ElseIf inExtras Then
+                    verificaResursaReteta(rand, ds.Fisier.Rows(ds.Fisier.Rows.IndexOf(rand) + 1))
+                End If
+            Next
+        Next
     End Sub
 
     ''' <summary>
