@@ -214,6 +214,12 @@ Public Class frmImportExportNew2
                 Case Else
                     bgwExport.RunWorkerAsync(tbFisier.Text)
             End Select
+            ' An import refused for its errors closes, as its message says ("Importul se va inchide");
+            ' Mono closes no disabled form.
+            If (_frmImportDocLib IsNot Nothing AndAlso _frmImportDocLib.raspunsErrImportDocLib) OrElse (_frmImportWinDev IsNot Nothing AndAlso _frmImportWinDev.raspunsErrImportWinDev) Then
+                Me.Enabled = True
+                Me.Close()
+            End If
         End If
     End Sub
 

@@ -58,10 +58,11 @@ Public Class ImportDevizeTests
     ''' <summary>
     ''' The wizard for the window's kind: the operation, the file and the structure to import under,
     ''' Next (its importer reads the file and shows it; the check looks at the importer), the first
-    ''' investment of the importer's tree checked, Next again, and the import waited for.
+    ''' investment of the importer's tree checked, Next again, and the import waited for: its end
+    ''' ("Realizat") or, for a refused one, the wizard closed ("Inchis").
     ''' </summary>
     Private Shared Sub importa(ByVal frm As frmInvestitii_2011, ByVal operatie As String, ByVal fisier As String, ByVal codStructura As Long,
-                               ByVal mesaje As List(Of String), ByVal verifica As Action(Of Form))
+                               ByVal mesaje As List(Of String), ByVal verifica As Action(Of Form), Optional ByVal sfarsit As String = "Realizat")
         Using asistent As New frmImportExportNew2(frm.TipFereastra)
             Dim stare As String = ""
             mesaje.AddRange(cuDa(
@@ -79,12 +80,12 @@ Public Class ImportDevizeTests
                     inainte.PerformClick()
                     Dim eticheta As Label = CType(membru(asistent, "lblProgresAll"), Label)
                     Dim limita As Date = Now.AddSeconds(90)
-                    Do While eticheta.Text <> "Realizat" AndAlso Now < limita
+                    Do While Not asistent.IsDisposed AndAlso eticheta.Text <> "Realizat" AndAlso Now < limita
                         asteapta(100)
                     Loop
-                    stare = eticheta.Text
+                    stare = If(asistent.IsDisposed, "Inchis", eticheta.Text)
                 End Sub))
-            Assert.True(stare = "Realizat", String.Join(" | ", mesaje))
+            Assert.True(stare = sfarsit, String.Join(" | ", mesaje))
         End Using
     End Sub
 
@@ -138,14 +139,20 @@ Public Class ImportDevizeTests
             linie(4, "TVA", 20, "231.00 * 19 % = 43.89")}
     End Function
 
+    ''' <summary>The lines in a temporary WinDev offer file (.o60).</summary>
+    Private Shared Function fisierWinDev(ByVal linii As IEnumerable(Of String)) As String
+        Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "windev_" & Guid.NewGuid.ToString("N") & ".o60")
+        IO.File.WriteAllLines(fisier, linii.ToArray)
+        Return fisier
+    End Function
+
     <Fact>
     Public Sub ImportWinDev_DouaDevize_SeArataInFereastraSeImportaSiSeDeschidCuLiniileLor()
         logat(
             Sub(frm, mesaje)
                 Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
-                Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "windev_" & Guid.NewGuid.ToString("N") & ".o60")
-                IO.File.WriteAllLines(fisier, devizWinDev("Scoala WinDev", "Zidarie", "100001", "Zidar categoria III", "0.00", "200.00") _
-                                      .Concat(devizWinDev("Scoala WinDev", "Betoane", "3400123", "Beton C12/15", "200.00", "0.00")).ToArray)
+                Dim fisier As String = fisierWinDev(devizWinDev("Scoala WinDev", "Zidarie", "100001", "Zidar categoria III", "0.00", "200.00") _
+                                                    .Concat(devizWinDev("Scoala WinDev", "Betoane", "3400123", "Beton C12/15", "200.00", "0.00")))
                 Try
                     importa(frm, "rbImportWinDev", fisier, radacina, mesaje,
                         Sub(importator)
@@ -168,6 +175,29 @@ Public Class ImportDevizeTests
                     Dim deviz As Long = cod("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & obiect & " AND S.Denumire='" & d(0) & "'")
                     Assert.Equal(d(1), liniiInEditor(deviz, mesaje))
                 Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImportWinDev_CantitateNevalida_LiniaSemnalataImportulRefuzatAsistentulSeInchide()
+        logat(
+            Sub(frm, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim fisier As String = fisierWinDev(devizWinDev("Scoala gresita", "Zidarie", "100001", "Zidar categoria III", "0.00", "200.00") _
+                                                    .Select(Function(l) l.Replace("10.000", "doi   ")))
+                Try
+                    ' The reader flags the line with its check's message, on the lines the window's errors filter shows;
+                    ' the import is refused as its message says, and the wizard closes with it.
+                    importa(frm, "rbImportWinDev", fisier, radacina, mesaje,
+                        Sub(importator)
+                            Dim erori As DataRow() = CType(membru(importator, "dsImportWD"), DataSet).Tables("Fisier").Select("Eroare=True")
+                            Assert.Equal({"Eroare : cantitatea nu este un numar valid!"}, erori.Select(Function(r) r.RowError).ToArray)
+                        End Sub, "Inchis")
+                Finally
+                    IO.File.Delete(fisier)
+                End Try
+                Assert.True(mesaje.Any(Function(m) m.StartsWith("Importul se va inchide")) AndAlso Not mesaje.Any(Function(m) m.StartsWith("Importul s-a realizat")), String.Join(" | ", mesaje))
+                Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE Denumire='Scoala gresita'")))
             End Sub)
     End Sub
 
