@@ -3,8 +3,9 @@ Imports GarneTo.Utilitare
 ''' <summary>
 ''' The configuration window of one investment, written from its callers in DevizD (no file of it
 ''' came with the code): one window per structure and window kind, opened on the page named by
-''' tabPageInitial (the reporting options window, "Aplica" saves its values), and the month column
-''' names used for the monthly percentages of StructuraC1.
+''' tabPageInitial (the reporting options window, "Aplica" saves its values; its toolbar shows a
+''' chosen report in the window's preview), and the month column names used for the monthly
+''' percentages of StructuraC1.
 ''' </summary>
 Public Class frmConfigurareInvestitie2
     Inherits System.Windows.Forms.Form
@@ -54,6 +55,26 @@ Public Class frmConfigurareInvestitie2
             pagina.Controls.Add(frm)
             frm.Show()
             _optiuniRaportare = frm
+            ' The window's reports (its adpFisier's files): the one chosen is shown on the sample
+            ' project with the options as they stand (PreviewRaport), again by "Previzualizare";
+            ' the buttons after it turn the preview's pages and zoom.
+            Dim rapoarte As New DataTable
+            Dim cmbRaport As New ToolStripComboBox("cmbRaport") With {.DropDownStyle = ComboBoxStyle.DropDownList}
+            AddHandler Me.Load, Sub()
+                                    _optiuniRaportare.adpFisier.Fill(rapoarte)
+                                    For Each r As DataRow In rapoarte.Rows : cmbRaport.Items.Add(r("Denumire").ToString) : Next
+                                End Sub
+            Dim previzualizare = Sub() If cmbRaport.SelectedIndex >= 0 Then _optiuniRaportare.PreviewRaport(CLng(rapoarte.Rows(cmbRaport.SelectedIndex)("codFisier")), cmbRaport.Text)
+            AddHandler cmbRaport.SelectedIndexChanged, Sub() previzualizare()
+            Dim bara As New ToolStrip(cmbRaport) With {.Name = "tsPrevizualizare"}
+            bara.Items.Add("Previzualizare", Nothing, Sub() previzualizare())
+            Dim metode As String() = {"gotoFirstPage", "previousPage", "nextPage", "gotoLastPage", "Zoom100", "Zoom75", "Zoom50", "Zoom25"}
+            Dim texte As String() = {"|<", "<", ">", ">|", "100%", "75%", "50%", "25%"}
+            For i As Integer = 0 To metode.Length - 1
+                Dim metoda As String = metode(i)
+                bara.Items.Add(texte(i), Nothing, Sub() CallByName(_optiuniRaportare, metoda, CallType.Method))
+            Next
+            Me.Controls.Add(bara)
         End If
     End Sub
 

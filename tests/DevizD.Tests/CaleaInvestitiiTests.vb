@@ -402,4 +402,41 @@ Public Class CaleaInvestitiiTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OptiuniRaportare_RaportulAles_SeVedePeProiectulExempluCuOptiunileSetate()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                CType(membru(frm, "dgvInvestitiiStructura"), DataGridView).EndEdit()
+                comanda(cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie), "tsmiConfigurareRapoarte")
+                Dim configurare As Form = Application.OpenForms.OfType(Of GarneTo.ConstructPM.frmConfigurareInvestitie2).Single(Function(f) f.Visible)
+                Dim optiuni As frmOptiuniRaportareNew = configurare.Controls.Find("OptiuniRaportare", True)(0).Controls.OfType(Of frmOptiuniRaportareNew).Single
+                Dim bara As ToolStrip = CType(configurare.Controls.Find("tsPrevizualizare", True)(0), ToolStrip)
+                ' The pages of the report in the preview panel, each a grid of one of its tables.
+                Dim pagini = Function() CType(CType(optiuni._fReportViewer.TabControlRapoarte.SelectedTab, Garneto.ReportTools.reportViewTabPage).ReportView _
+                                                  .Controls.OfType(Of CrystalDecisions.Windows.Forms.PageView).Single.Controls(0), TabControl)
+                Dim buton = Function(text As String) bara.Items.Cast(Of ToolStripItem).Single(Function(b) b.Text = text)
+                Dim rand = Function(tabel As String) CType(CType(pagini().TabPages.Cast(Of TabPage).Single(Function(p) p.Text = tabel).Controls(0), DataGridView).DataSource, DataTable).Rows(0)
+
+                ' C6 chosen: the materials of the sample project's estimate, under its name.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(bara.Items("cmbRaport"), ToolStripComboBox).SelectedItem = "C6"))
+                Assert.True(optiuni._fReportViewer IsNot Nothing AndAlso optiuni.Controls.Find("panPreview", True)(0).Contains(optiuni._fReportViewer), String.Join(" | ", mesaje))
+                Assert.Equal("Casa exemplu", rand("AntetRaport")("Investitie"))
+                Assert.Equal("3400123", rand("Tabel_C6")("Simbol").ToString)
+                Assert.Equal(True, rand("OptiuniRaportare")("Data_Afisare"))
+                buton(">|").PerformClick()
+                Assert.Equal(pagini().TabCount - 1, pagini().SelectedIndex)
+
+                ' "Data" ticked off in the options, then shown again: the report follows.
+                Dim dgv As DataGridView = CType(membru(optiuni, "dgvPrototip"), DataGridView)
+                Dim optiune As DataGridViewRow = dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codOptiune")) = 215 AndAlso CLng(CType(r.DataBoundItem, DataRowView)("codFisier")) = -1)
+                optiuni.GetType.GetMethod("dgvPrototip_CellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic) _
+                    .Invoke(optiuni, New Object() {dgv, New DataGridViewCellEventArgs(dgv.Columns("colCheckBox").Index, optiune.Index)})
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() buton("Previzualizare").PerformClick()))
+                Assert.Equal(False, rand("OptiuniRaportare")("Data_Afisare"))
+                configurare.Close()
+            End Sub)
+    End Sub
+
 End Class
