@@ -486,7 +486,8 @@ Public Class frmImportExportNew2
     ''' <summary>
     ''' Archives the structures (with their sub-structures) into caleFisier: every table with a
     ''' codStructura column, with their rows, every table with a codDeviz column with the rows of
-    ''' their estimates, and Versiune.
+    ''' their estimates, and Versiune; not the editors' sessions (Editari*), whose own keys the
+    ''' import does not renumber.
     ''' </summary>
     Public Shared Sub ExportStructuraISAM(ByVal bgw As BackgroundWorker, ByVal tipFereastra As enum_TipFereastraInvestitii, ByVal caleFisier As String, ByVal coduriStructuri As String, ByVal doarStructura As Boolean)
         Dim ds As New DataSet("Investitii")
@@ -500,7 +501,7 @@ Public Class frmImportExportNew2
                 Dim coduriDeviz As String = UtilInv.getCoduriDeviz(coduri, cnn, tran)
 
                 Dim tabele As New DataTable
-                cmd.CommandText = "SELECT TABLE_NAME, COLUMN_NAME FROM INFORMATION_SCHEMA.COLUMNS WHERE COLUMN_NAME IN ('codStructura', 'codDeviz') ORDER BY TABLE_NAME"
+                cmd.CommandText = "SELECT TABLE_NAME, COLUMN_NAME FROM INFORMATION_SCHEMA.COLUMNS WHERE COLUMN_NAME IN ('codStructura', 'codDeviz') AND TABLE_NAME NOT IN ('EditariDevize', 'IstoricEditariDevize', 'EditariStructuri', 'EditariStructuriEchivalenteCoduri') ORDER BY TABLE_NAME"
                 Dim da As New SqlDataAdapter(cmd)
                 da.Fill(tabele)
 

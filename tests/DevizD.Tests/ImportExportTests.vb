@@ -56,6 +56,19 @@ Public Class ImportExportTests
             _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, DenumireAlternativa, UM, Tip) VALUES (9100, " & g & ", " & (g - 500) & ", 1, 'CA0" & g & "', 'Beton', 'Beton', 'mc', 'A')")
             _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (9100, " & g & ", " & (g - 500) & ", " & (g - 500) & ", 10)")
         Next
+        ' The estimate opened in the editor, saved and closed: its editing session stays behind (IstoricEditariDevize).
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(Sub() FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                FereastraPrincipalaTests.faraFereastraInitiala()
+                Using principala As New frmWinDoc()
+                    Dim editor As frmDeviz = frmDeviz.getInstance(9100, enum_TipEditor.Deviz, False)
+                    editor.Show()
+                    asteapta(2000)
+                    membru(Of ToolStripButton)(editor, "tsbtnSalvare").PerformClick()
+                    editor.Close()
+                End Using
+            End Sub))
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM IstoricEditariDevize WHERE codDeviz = 9100")))
         Dim arhiva As String = Path.Combine(Path.GetTempPath(), "inv_" & Guid.NewGuid.ToString("N") & ".isam")
         Try
             ruleaza("rbExportInvestitii", arhiva, 9010)
