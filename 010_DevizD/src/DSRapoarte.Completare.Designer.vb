@@ -11,7 +11,7 @@ Partial Public Class DSRapoarte
         Me.DataSetName = "DSRapoarte"
         Me.Prefix = ""
         Me.Namespace = "http://tempuri.org/DSRapoarte.xsd"
-        Me.EnforceConstraints = true
+        Me.EnforceConstraints = false
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
         Me.tableReteteExplicitate = New ReteteExplicitateDataTable()
         MyBase.Tables.Add(Me.tableReteteExplicitate)

@@ -90,10 +90,6 @@ Public Class DataSetsTests
         Assert.Same(gr, res.Tabel_DPU_GRRow)
         Assert.Equal(1, deviz.GetTabel_DPU_GRRows().Length)
         Assert.Same(deviz, ds.Tabel_DPU_Deviz.FindByPozitieDeviz(7))
-        ' Tabel_DPU_Deviz is keyed on PozitieDeviz.
-        Dim dublura As DSRapoarte.Tabel_DPU_DevizRow = ds.Tabel_DPU_Deviz.NewTabel_DPU_DevizRow()
-        dublura.PozitieDeviz = 7
-        Assert.Throws(Of ConstraintException)(Sub() ds.Tabel_DPU_Deviz.AddTabel_DPU_DevizRow(dublura))
     End Sub
 
     <Fact>

@@ -233,6 +233,30 @@ Public Class RapoarteDevizTests
         Assert.True(rapoarte.Contains("C5") AndAlso rapoarte.Contains("F3"), String.Join(" | ", mesaje) & " / " & String.Join(", ", rapoarte))
     End Sub
 
+    ''' <summary>
+    ''' C5 of the sample estimate that the upgrade imports (PreviewOferte.isam, the estimate the reporting
+    ''' options' preview reports on), whose recapitulation has two indices: the report shows them.
+    ''' </summary>
+    <Fact>
+    Public Sub C5_DevizCuRecapitulatie_ArataIndicii()
+        Dim deviz As Long = CLng(_db.Valoare("SELECT MIN(d.codStructura) FROM Structura d JOIN Structura o ON d.codParinte = o.codStructura JOIN Structura p ON o.codParinte = p.codStructura WHERE p.codParinte = -777 AND p.Denumire = 'Casa exemplu'"))
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 5, deviz, deviz, True, False, False, "C5.rpt", 1, False, False))
+        Assert.True(rezultat IsNot Nothing AndAlso rezultat.Raport IsNot Nothing, String.Join(" | ", mesaje))
+        ' Its two indices: 10% of the 200 lei of labour, then 5% of the 220 that gives.
+        Dim indici As String = String.Join(" ", rezultat.DataSource.tmpJoinLinkRecapitulatiiIndici.Select("", "Nivel").Select(Function(r) r("Denumire").ToString & "=" & CDec(r("Valoare")) & r("TipValoare").ToString & ":" & CDec(r("ValoareRecapManopera"))))
+        Assert.Equal("Cheltuieli indirecte=10%:20 Profit=5%:11", indici)
+        Dim fisier As String = Path.Combine(Path.GetTempPath(), "C5_" & Guid.NewGuid.ToString("N") & ".pdf")
+        Try
+            rezultat.Raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+            Dim text As String = File.ReadAllText(fisier)
+            Assert.Contains("Cheltuieli indirecte", text)
+            Assert.Contains("Profit", text)
+        Finally
+            File.Delete(fisier)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub C5SiF3_DinArbore_SeGenereazaSeAfiseazaSiSeExporta()
         Dim mesaje As New List(Of String)
