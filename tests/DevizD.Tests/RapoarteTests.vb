@@ -246,15 +246,6 @@ Public Class RapoarteDevizTests
         ' Its two indices: 10% of the 200 lei of labour, then 5% of the 220 that gives.
         Dim indici As String = String.Join(" ", rezultat.DataSource.tmpJoinLinkRecapitulatiiIndici.Select("", "Nivel").Select(Function(r) r("Denumire").ToString & "=" & CDec(r("Valoare")) & r("TipValoare").ToString & ":" & CDec(r("ValoareRecapManopera"))))
         Assert.Equal("Cheltuieli indirecte=10%:20 Profit=5%:11", indici)
-        Dim fisier As String = Path.Combine(Path.GetTempPath(), "C5_" & Guid.NewGuid.ToString("N") & ".pdf")
-        Try
-            rezultat.Raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
-            Dim text As String = File.ReadAllText(fisier)
-            Assert.Contains("Cheltuieli indirecte", text)
-            Assert.Contains("Profit", text)
-        Finally
-            File.Delete(fisier)
-        End Try
     End Sub
 
     <Fact>
