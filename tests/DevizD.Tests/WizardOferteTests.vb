@@ -80,6 +80,39 @@ Public Class WizardOferteTests
     End Sub
 
     <Fact>
+    Public Sub FurnizorNou_CuJudetulAles_FinishIlSalveazaCuOferta()
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Using frm As New frmWizardOferte("addofertaconsultarepret")
+                    frm.Show()
+                    Dim btnNext As Button = membru(Of Button)(frm, "btnNext")
+                    ' A new supplier needs its county, from the counties the template gives.
+                    membru(Of RadioButton)(frm, "rbtFurnNou").Checked = True
+                    membru(Of TextBox)(frm, "txtDenFurn").Text = "Instal Nou SRL"
+                    Dim judete As ComboBox = membru(Of ComboBox)(frm, "cboJudete")
+                    judete.SelectedIndex = judete.FindStringExact("Cluj")
+                    btnNext.PerformClick()
+                    Assert.Equal(1, membru(Of TabControl)(frm, "tbcAdaugOferta").SelectedIndex)
+                    membru(Of TextBox)(frm, "txtDenMat").Text = "Teava PPR 20"
+                    Dim caen As ComboBox = membru(Of ComboBox)(frm, "cboCAEN")
+                    caen.SelectedValue = 4322
+                    caen.GetType.GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(caen, New Object() {EventArgs.Empty})
+                    membru(Of ComboBox)(frm, "cboCPSA").SelectedIndex = 0
+                    Dim um As ComboBox = membru(Of ComboBox)(frm, "cmbUM")
+                    um.SelectedIndex = um.FindStringExact("m")
+                    btnNext.PerformClick()
+                    membru(Of TextBox)(frm, "txtPret").Text = "12"
+                    membru(Of ComboBox)(frm, "txtMoneda").SelectedIndex = 0
+                    membru(Of Button)(frm, "btnFinish").PerformClick()
+                    Assert.Equal(DialogResult.OK, frm.DialogResult)
+                End Using
+            End Sub)
+        Assert.Empty(mesaje)
+        Assert.Equal("Cluj", CStr(_db.Valoare("SELECT Localitate FROM Parteneri WHERE Denumire = 'Instal Nou SRL'")))
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM MaterialOferta M INNER JOIN Parteneri P ON P.codPartener = M.codPartener WHERE P.Denumire = 'Instal Nou SRL' AND M.Denumire = 'Teava PPR 20'")))
+    End Sub
+
+    <Fact>
     Public Sub WizardulDeMaterial_DinEditorulDevizului_SalveazaMaterialulCuClasaCAEN()
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
             Sub()

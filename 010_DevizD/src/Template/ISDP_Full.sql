@@ -2277,7 +2277,8 @@ GO
 -- (TipColectie 4), from which the settlements tree starts; the recycle bin (TipColectie 5, code 5
 -- as the database window's cleaning reads it, named by the upgrade), which every investments tree
 -- shows and where a deleted structure goes; the units-of-measure category that roots the units page
--- and the units that the resource wizards offer (labour and equipment in "ora").
+-- and the units that the resource wizards offer (labour and equipment in "ora"); the counties and
+-- Bucharest, of which the offers wizard's new supplier takes one (its Localitate).
 INSERT INTO [ColectiiIndicatoare] ([codColectie], [Denumire], [Pozitie]) VALUES (1, 'Norme proprii', 1)
 GO
 INSERT INTO [Structura] ([codStructura], [codParinte], [Pozitie], [Denumire], [Nivel], [TipColectie], [Expanded]) VALUES (1, 0, 1, 'Oferte', 1, 1, 1)
@@ -2292,6 +2293,15 @@ INSERT INTO [UM] ([codUM], [codCategorie], [Denumire], [Simbol]) VALUES
     (1, 1, 'bucata', 'buc'), (2, 1, 'metru', 'm'), (3, 1, 'metru patrat', 'mp'), (4, 1, 'metru cub', 'mc'),
     (5, 1, 'kilogram', 'kg'), (6, 1, 'tona', 't'), (7, 1, 'litru', 'l'), (8, 1, 'kilometru', 'km'),
     (9, 1, 'ora', 'ora'), (10, 1, 'procent', '%')
+GO
+INSERT INTO [Judete] ([codJudet], [Judet]) VALUES
+    (1, 'Alba'), (2, 'Arad'), (3, 'Arges'), (4, 'Bacau'), (5, 'Bihor'), (6, 'Bistrita-Nasaud'), (7, 'Botosani'),
+    (8, 'Braila'), (9, 'Brasov'), (10, 'Bucuresti'), (11, 'Buzau'), (12, 'Calarasi'), (13, 'Caras-Severin'),
+    (14, 'Cluj'), (15, 'Constanta'), (16, 'Covasna'), (17, 'Dambovita'), (18, 'Dolj'), (19, 'Galati'),
+    (20, 'Giurgiu'), (21, 'Gorj'), (22, 'Harghita'), (23, 'Hunedoara'), (24, 'Ialomita'), (25, 'Iasi'),
+    (26, 'Ilfov'), (27, 'Maramures'), (28, 'Mehedinti'), (29, 'Mures'), (30, 'Neamt'), (31, 'Olt'),
+    (32, 'Prahova'), (33, 'Salaj'), (34, 'Satu Mare'), (35, 'Sibiu'), (36, 'Suceava'), (37, 'Teleorman'),
+    (38, 'Timis'), (39, 'Tulcea'), (40, 'Valcea'), (41, 'Vaslui'), (42, 'Vrancea')
 GO
 
 -- The report files that the upgrade describes and renames (steps 138.0004 and 217.0019, and the
