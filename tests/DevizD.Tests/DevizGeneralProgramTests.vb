@@ -167,6 +167,74 @@ Public Class DevizGeneralProgramTests
             End Sub)
     End Sub
 
+    ''' <summary>The project's general estimate made from a template by the tree's "Adaugare deviz general" (disabled behind the licence).</summary>
+    Private Function devizGeneralDinSablon(ByVal investitii As frmInvestitii_2011, ByVal proiect As Long, ByVal codSablon As Long, ByVal mesaje As List(Of String)) As Long
+        Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
+        arbore.SelectedNode = arbore.getNod(proiect)
+        asteapta(200)
+        mesaje.AddRange(cuDialoguri(Sub()
+                                        investitii.GetType.GetMethod("tsmiAdaugareNou_DevizGeneral_1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(investitii, New Object() {Nothing, EventArgs.Empty})
+                                        asteapta(300)
+                                    End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                        {GetType(frmSelectieEditare), Sub(f)
+                                                                          CType(membru(f, "lstSelectie"), ListBox).SelectedValue = codSablon
+                                                                          CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                      End Sub}}))
+        Return cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DevizGeneral)
+    End Function
+
+    ''' <summary>The general estimate's editor as openFolder opens it, with the grid row of a chapter current.</summary>
+    Private Shared Function editorDG(ByVal codDG As Long, ByVal capitol As String, ByVal mesaje As List(Of String)) As frmEditareDevizGeneral
+        Dim dg As frmEditareDevizGeneral = frmEditareDevizGeneral.getInstance(codDG, False)
+        Dim grila As DataGridView = CType(membru(dg, "dgvProprietati"), DataGridView)
+        mesaje.AddRange(cuDialoguri(Sub()
+                                        dg.Show()
+                                        dg.fillTree()
+                                        asteapta(1000)
+                                        grila.CurrentCell = grila.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Denumire").Value).EndsWith(capitol)).Cells("Denumire")
+                                    End Sub, New Dictionary(Of Type, Action(Of Form))))
+        Return dg
+    End Function
+
+    <Fact>
+    Public Sub DevizGeneral_DinSablonulHG907_DouaDevizeAtasateLaCapitol_SeInsumeaza()
+        inProgram(
+            Sub(mesaje)
+                ' A project whose object has two estimates, of 1000 and 500.
+                Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                Dim deviz1 As Long
+                Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz1)
+                Dim obiect As Long = cod("SELECT codParinte FROM Structura WHERE codStructura=" & deviz1)
+                comanda(investitii, obiect, "tsmiAdaugareNou_Devize_1", mesaje)
+                Dim deviz2 As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & obiect & " AND Nivel=" & enum_NivelStructuri.Deviz)
+                _db.Executa("UPDATE Structura SET Valoare = 1000 WHERE codStructura = " & deviz1)
+                _db.Executa("UPDATE Structura SET Valoare = 500 WHERE codStructura = " & deviz2)
+
+                ' Both estimates attached to the chapter of the base investment.
+                Dim codDG As Long = devizGeneralDinSablon(investitii, proiect, cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire='Sablon HG 907.2016'"), mesaje)
+                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "investitia de baza", mesaje)
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(dg, "tsmiAtaseazaDevize"), ToolStripMenuItem).PerformClick()
+                                                asteapta(500)
+                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                {GetType(frmSelectieDevEchip), Sub(f)
+                                                                                   Dim selectie As Investitii_DataSourceTreeview = CType(membru(f, "trvSelectie"), Investitii_DataSourceTreeview)
+                                                                                   If selectie.getNod(deviz1) Is Nothing OrElse selectie.getNod(deviz2) Is Nothing Then Return
+                                                                                   selectie.getNod(deviz1).Checked = True
+                                                                                   selectie.getNod(deviz2).Checked = True
+                                                                                   CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                               End Sub}}))
+                Assert.True(2 = CInt(_db.Valoare("SELECT COUNT(*) FROM Link_DevizGeneralStructura_Structura WHERE codStructura=" & codDG)), String.Join(" | ", mesaje))
+                Dim capitol As DataRow = CType(membru(dg, "dtproprietati"), DataTable).Select("Denumire LIKE '%investitia de baza'").Single
+                Assert.True(1500D = CDec(capitol("Valoare_Calculat")), String.Join(" | ", mesaje))
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                dg.Close()
+                                            End Sub, New Dictionary(Of Type, Action(Of Form))))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub DevizGeneral_DinSablon_CantitateSiPretTastateLaCapitol_CalculeazaValoareaCuTVA()
         inProgram(
