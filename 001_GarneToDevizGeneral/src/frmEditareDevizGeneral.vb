@@ -1609,10 +1609,11 @@ Public Class frmEditareDevizGeneral
         _calculSumare = True
 
         ' A base-column edit recomputes the formulas on the table in hand; reloading it from the
-        ' database would drop the unsaved edit.
+        ' database would drop the unsaved edit. The grid is still committing the cell here, so it
+        ' is not asked to end the edit again (under Mono that commits the text ColumnChanging refused).
         If Not e.Column.ColumnName.EndsWith(sufixColoanaValoare) Then
 
-            calculFormulaCelule()
+            calculFormulaCelule(False)
 
         End If
         ' Edits are tracked as separate row and column lists. Salvare writes every tracked column
@@ -2535,7 +2536,7 @@ Public Class frmEditareDevizGeneral
     ''' Calculele se fac in raport de calculul cu baza de date (vezi proceduri calcul in sql), acestea returneaza valori imprecise decimale.
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub calculFormulaCelule()
+    Private Sub calculFormulaCelule(Optional ByVal terminaEditarea As Boolean = True)
 
         If Not IsNothing(dtproprietati) Then
 
@@ -2545,7 +2546,7 @@ Public Class frmEditareDevizGeneral
             RemoveHandler dtproprietati.ColumnChanging, AddressOf dtproprietati_ColumnChanging
 
         End If
-        dgvProprietati.EndEdit()
+        If terminaEditarea Then dgvProprietati.EndEdit()
         calculFormulaCelule(_codStructura, _
                             dtproprietati, _
                             _dtCampuri, _

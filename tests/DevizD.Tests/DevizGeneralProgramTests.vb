@@ -236,64 +236,91 @@ Public Class DevizGeneralProgramTests
     End Sub
 
     <Fact>
+    Public Sub DevizGeneral_FormulaRefuzataInVedereaFormule_NuSeSalveazaSiSeRedeschide()
+        inProgram(
+            Sub(mesaje)
+                Dim codSablon As Long = sablonCantitatePret(mesaje)
+                Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                Dim deviz As Long
+                Dim codDG As Long = devizGeneralDinSablon(investitii, proiectCuDeviz(investitii, mesaje, deviz), codSablon, mesaje)
+
+                ' An incomplete formula typed as the chapter's price in the formulas view, then Save.
+                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "Fundatii", mesaje)
+                Dim grila As DataGridView = CType(membru(dg, "dgvProprietati"), DataGridView)
+                CType(membru(dg, "tscmbAfisare"), ToolStripComboBox).SelectedItem = "Formule"
+                Dim refuzat As List(Of String) = cuDialoguri(Sub()
+                                                                grila.CurrentCell = grila.CurrentRow.Cells("Pret unitar")
+                                                                grila.BeginEdit(True)
+                                                                grila.EditingControl.Text = "[Q]*("
+                                                                grila.EndEdit()
+                                                                asteapta(200)
+                                                                CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                                dg.Close()
+                                                            End Sub, New Dictionary(Of Type, Action(Of Form)))
+                Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM CampuriDGStructura WHERE Continut LIKE '%(%' AND codStructura=" & codDG)))
+                Assert.Equal(New String() {"Formula nu este valida!"}, refuzat.ToArray)
+
+                ' Reopened: its chapter shown.
+                dg = editorDG(codDG, "Fundatii", mesaje)
+                Assert.EndsWith("Fundatii", CStr(CType(membru(dg, "dgvProprietati"), DataGridView).CurrentRow.Cells("Denumire").Value))
+                dg.Close()
+            End Sub)
+    End Sub
+
+    ''' <summary>A user's template made in the templates' tree and window: a chapter, Fundatii, and the fields Cantitate (Q) and Pret unitar (PU), editable, and Valoare cu TVA.</summary>
+    Private Function sablonCantitatePret(ByVal mesaje As List(Of String)) As Long
+        Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                  sabloane.Show()
+                                                                  asteapta(500)
+                                                              End Sub))
+        Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
+        comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
+        Dim codSablon As Long = cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE codStructura=" &
+                                    "(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=1006)")
+        Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                  fereastraSablon.Show()
+                                                                  asteapta(800)
+                                                              End Sub))
+        Dim campuri As New Queue(Of String())({New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""}, New String() {"Valoare cu TVA", "TVA", "[Val]*1.19"}})
+        mesaje.AddRange(cuDialoguri(Sub()
+                                        CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
+                                        asteapta(300)
+                                        For i As Integer = 1 To 3
+                                            CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
+                                            asteapta(300)
+                                        Next
+                                    End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                        {GetType(frmInformatii), Sub(f)
+                                                                     CType(membru(f, "txtDenumire"), TextBox).Text = "Fundatii"
+                                                                     CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                 End Sub},
+                                        {GetType(frmAddModifCampuriDG), Sub(f)
+                                                                            Dim camp As String() = campuri.Dequeue
+                                                                            CType(membru(f, "txtDenumire"), TextBox).Text = camp(0)
+                                                                            CType(membru(f, "txtSimbol"), TextBox).Text = camp(1)
+                                                                            CType(membru(f, If(camp(2) = "", "rbtnEditabil", "rbtnNeeditabil")), RadioButton).Checked = True
+                                                                            CType(membru(f, "txtFormula"), TextBox).Text = camp(2)
+                                                                            CType(membru(f, "btnOk"), Button).PerformClick()
+                                                                        End Sub}}))
+        fereastraSablon.Close()
+        Return codSablon
+    End Function
+
+    <Fact>
     Public Sub DevizGeneral_DinSablon_CantitateSiPretTastateLaCapitol_CalculeazaValoareaCuTVA()
         inProgram(
             Sub(mesaje)
-                ' A user's template with a chapter and the fields Cantitate, Pret unitar and Valoare cu TVA.
-                Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                          sabloane.Show()
-                                                                          asteapta(500)
-                                                                      End Sub))
-                Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
-                comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
-                Dim codSablon As Long = cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE codStructura=" &
-                                            "(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=1006)")
-                Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                          fereastraSablon.Show()
-                                                                          asteapta(800)
-                                                                      End Sub))
-                Dim campuri As New Queue(Of String())({New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""}, New String() {"Valoare cu TVA", "TVA", "[Val]*1.19"}})
-                mesaje.AddRange(cuDialoguri(Sub()
-                                                CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
-                                                asteapta(300)
-                                                For i As Integer = 1 To 3
-                                                    CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
-                                                    asteapta(300)
-                                                Next
-                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                {GetType(frmInformatii), Sub(f)
-                                                                             CType(membru(f, "txtDenumire"), TextBox).Text = "Fundatii"
-                                                                             CType(membru(f, "btnOK"), Button).PerformClick()
-                                                                         End Sub},
-                                                {GetType(frmAddModifCampuriDG), Sub(f)
-                                                                                    Dim camp As String() = campuri.Dequeue
-                                                                                    CType(membru(f, "txtDenumire"), TextBox).Text = camp(0)
-                                                                                    CType(membru(f, "txtSimbol"), TextBox).Text = camp(1)
-                                                                                    CType(membru(f, If(camp(2) = "", "rbtnEditabil", "rbtnNeeditabil")), RadioButton).Checked = True
-                                                                                    CType(membru(f, "txtFormula"), TextBox).Text = camp(2)
-                                                                                    CType(membru(f, "btnOk"), Button).PerformClick()
-                                                                                End Sub}}))
-                fereastraSablon.Close()
+                Dim codSablon As Long = sablonCantitatePret(mesaje)
 
                 ' A project's general estimate made from the template by the tree's "Adaugare deviz general".
                 Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
                 Dim deviz As Long
                 Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz)
-                Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
-                arbore.SelectedNode = arbore.getNod(proiect)
-                asteapta(200)
-                mesaje.AddRange(cuDialoguri(Sub()
-                                                investitii.GetType.GetMethod("tsmiAdaugareNou_DevizGeneral_1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(investitii, New Object() {Nothing, EventArgs.Empty})
-                                                asteapta(300)
-                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                {GetType(frmSelectieEditare), Sub(f)
-                                                                                  CType(membru(f, "lstSelectie"), ListBox).SelectedValue = codSablon
-                                                                                  CType(membru(f, "btnOK"), Button).PerformClick()
-                                                                              End Sub}}))
-                Dim codDG As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DevizGeneral)
+                Dim codDG As Long = devizGeneralDinSablon(investitii, proiect, codSablon, mesaje)
 
                 ' The chapter's quantity and price typed in the grid's value cells, as the user types them.
                 Dim deschide = Function() As DataRow
