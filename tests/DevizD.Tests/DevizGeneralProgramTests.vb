@@ -74,41 +74,8 @@ Public Class DevizGeneralProgramTests
     Public Sub DevizGeneral_DinSablonCuDouaCapitole_CuDevizAtasat_CalculeazaCampulFormula()
         inProgram(
             Sub(mesaje)
-                ' The templates' tree: a template in the user's collection, made with its first chapter.
-                Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                          sabloane.Show()
-                                                                          asteapta(500)
-                                                                      End Sub))
-                Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
-                comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
-                Dim codSablon As Long = cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE codStructura=" &
-                                            "(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=1006)")
-
-                ' The template's window as openFolder makes it: a chapter under the first, a field computed from Valoare.
-                Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                          fereastraSablon.Show()
-                                                                          asteapta(800)
-                                                                      End Sub))
-                mesaje.AddRange(cuDialoguri(Sub()
-                                                CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
-                                                asteapta(300)
-                                                CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
-                                                asteapta(300)
-                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                {GetType(frmInformatii), Sub(f)
-                                                                             CType(membru(f, "txtDenumire"), TextBox).Text = "Fundatii"
-                                                                             CType(membru(f, "btnOK"), Button).PerformClick()
-                                                                         End Sub},
-                                                {GetType(frmAddModifCampuriDG), Sub(f)
-                                                                                    CType(membru(f, "txtDenumire"), TextBox).Text = "Dublu"
-                                                                                    CType(membru(f, "txtSimbol"), TextBox).Text = "D"
-                                                                                    CType(membru(f, "rbtnNeeditabil"), RadioButton).Checked = True
-                                                                                    CType(membru(f, "txtFormula"), TextBox).Text = "[Val]*2"
-                                                                                    CType(membru(f, "btnOk"), Button).PerformClick()
-                                                                                End Sub}}))
-                fereastraSablon.Close()
+                ' A user's template: a chapter under the first, a field computed from Valoare.
+                Dim codSablon As Long = sablonUtilizator(mesaje, New String() {"Dublu", "D", "[Val]*2"})
                 Assert.True(2 = CInt(_db.Valoare("SELECT COUNT(*) FROM StructuraSablonDevizGeneral WHERE Denumire <> 'Cap invizibil' AND codSablonDevizGeneral=" & codSablon)), String.Join(" | ", mesaje))
 
                 ' An estimate of 1000 in a project of the investments tree; the project's general estimate made
@@ -137,14 +104,8 @@ Public Class DevizGeneralProgramTests
                 Dim codDG As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DevizGeneral)
 
                 ' The general estimate as openFolder opens it; the estimate attached to the sub-chapter.
-                Dim dg As frmEditareDevizGeneral = frmEditareDevizGeneral.getInstance(codDG, False)
-                Dim grila As DataGridView = CType(membru(dg, "dgvProprietati"), DataGridView)
+                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "Fundatii", mesaje)
                 mesaje.AddRange(cuDialoguri(Sub()
-                                                dg.Show()
-                                                dg.fillTree()
-                                                asteapta(1000)
-                                                Dim capitol As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Last
-                                                grila.CurrentCell = capitol.Cells("Denumire")
                                                 CType(membru(dg, "tsmiAtaseazaDevize"), ToolStripMenuItem).PerformClick()
                                                 asteapta(500)
                                             End Sub, New Dictionary(Of Type, Action(Of Form)) From {
@@ -239,7 +200,7 @@ Public Class DevizGeneralProgramTests
     Public Sub DevizGeneral_FormulaRefuzataInVedereaFormule_NuSeSalveazaSiSeRedeschide()
         inProgram(
             Sub(mesaje)
-                Dim codSablon As Long = sablonCantitatePret(mesaje)
+                Dim codSablon As Long = sablonUtilizator(mesaje, New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""})
                 Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
                 Dim deviz As Long
@@ -268,8 +229,11 @@ Public Class DevizGeneralProgramTests
             End Sub)
     End Sub
 
-    ''' <summary>A user's template made in the templates' tree and window: a chapter, Fundatii, and the fields Cantitate (Q) and Pret unitar (PU), editable, and Valoare cu TVA.</summary>
-    Private Function sablonCantitatePret(ByVal mesaje As List(Of String)) As Long
+    ''' <summary>
+    ''' A user's template made in the templates' tree and window as openFolder makes it: a chapter, Fundatii,
+    ''' and the fields given (name, symbol, formula; editable where the formula is empty).
+    ''' </summary>
+    Private Function sablonUtilizator(ByVal mesaje As List(Of String), ByVal ParamArray campuri As String()()) As Long
         Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
                                                                   sabloane.Show()
@@ -284,11 +248,11 @@ Public Class DevizGeneralProgramTests
                                                                   fereastraSablon.Show()
                                                                   asteapta(800)
                                                               End Sub))
-        Dim campuri As New Queue(Of String())({New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""}, New String() {"Valoare cu TVA", "TVA", "[Val]*1.19"}})
+        Dim deAdaugat As New Queue(Of String())(campuri)
         mesaje.AddRange(cuDialoguri(Sub()
                                         CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
                                         asteapta(300)
-                                        For i As Integer = 1 To 3
+                                        For i As Integer = 1 To campuri.Length
                                             CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
                                             asteapta(300)
                                         Next
@@ -298,7 +262,7 @@ Public Class DevizGeneralProgramTests
                                                                      CType(membru(f, "btnOK"), Button).PerformClick()
                                                                  End Sub},
                                         {GetType(frmAddModifCampuriDG), Sub(f)
-                                                                            Dim camp As String() = campuri.Dequeue
+                                                                            Dim camp As String() = deAdaugat.Dequeue
                                                                             CType(membru(f, "txtDenumire"), TextBox).Text = camp(0)
                                                                             CType(membru(f, "txtSimbol"), TextBox).Text = camp(1)
                                                                             CType(membru(f, If(camp(2) = "", "rbtnEditabil", "rbtnNeeditabil")), RadioButton).Checked = True
@@ -313,7 +277,7 @@ Public Class DevizGeneralProgramTests
     Public Sub DevizGeneral_DinSablon_CantitateSiPretTastateLaCapitol_CalculeazaValoareaCuTVA()
         inProgram(
             Sub(mesaje)
-                Dim codSablon As Long = sablonCantitatePret(mesaje)
+                Dim codSablon As Long = sablonUtilizator(mesaje, New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""}, New String() {"Valoare cu TVA", "TVA", "[Val]*1.19"})
 
                 ' A project's general estimate made from the template by the tree's "Adaugare deviz general".
                 Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
