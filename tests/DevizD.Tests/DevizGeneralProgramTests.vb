@@ -74,41 +74,8 @@ Public Class DevizGeneralProgramTests
     Public Sub DevizGeneral_DinSablonCuDouaCapitole_CuDevizAtasat_CalculeazaCampulFormula()
         inProgram(
             Sub(mesaje)
-                ' The templates' tree: a template in the user's collection, made with its first chapter.
-                Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                          sabloane.Show()
-                                                                          asteapta(500)
-                                                                      End Sub))
-                Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
-                comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
-                Dim codSablon As Long = cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE codStructura=" &
-                                            "(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=1006)")
-
-                ' The template's window as openFolder makes it: a chapter under the first, a field computed from Valoare.
-                Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                          fereastraSablon.Show()
-                                                                          asteapta(800)
-                                                                      End Sub))
-                mesaje.AddRange(cuDialoguri(Sub()
-                                                CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
-                                                asteapta(300)
-                                                CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
-                                                asteapta(300)
-                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                {GetType(frmInformatii), Sub(f)
-                                                                             CType(membru(f, "txtDenumire"), TextBox).Text = "Fundatii"
-                                                                             CType(membru(f, "btnOK"), Button).PerformClick()
-                                                                         End Sub},
-                                                {GetType(frmAddModifCampuriDG), Sub(f)
-                                                                                    CType(membru(f, "txtDenumire"), TextBox).Text = "Dublu"
-                                                                                    CType(membru(f, "txtSimbol"), TextBox).Text = "D"
-                                                                                    CType(membru(f, "rbtnNeeditabil"), RadioButton).Checked = True
-                                                                                    CType(membru(f, "txtFormula"), TextBox).Text = "[Val]*2"
-                                                                                    CType(membru(f, "btnOk"), Button).PerformClick()
-                                                                                End Sub}}))
-                fereastraSablon.Close()
+                ' A user's template: a chapter under the first, a field computed from Valoare.
+                Dim codSablon As Long = sablonUtilizator(mesaje, New String() {"Dublu", "D", "[Val]*2"})
                 Assert.True(2 = CInt(_db.Valoare("SELECT COUNT(*) FROM StructuraSablonDevizGeneral WHERE Denumire <> 'Cap invizibil' AND codSablonDevizGeneral=" & codSablon)), String.Join(" | ", mesaje))
 
                 ' An estimate of 1000 in a project of the investments tree; the project's general estimate made
@@ -137,14 +104,8 @@ Public Class DevizGeneralProgramTests
                 Dim codDG As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DevizGeneral)
 
                 ' The general estimate as openFolder opens it; the estimate attached to the sub-chapter.
-                Dim dg As frmEditareDevizGeneral = frmEditareDevizGeneral.getInstance(codDG, False)
-                Dim grila As DataGridView = CType(membru(dg, "dgvProprietati"), DataGridView)
+                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "Fundatii", mesaje)
                 mesaje.AddRange(cuDialoguri(Sub()
-                                                dg.Show()
-                                                dg.fillTree()
-                                                asteapta(1000)
-                                                Dim capitol As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Last
-                                                grila.CurrentCell = capitol.Cells("Denumire")
                                                 CType(membru(dg, "tsmiAtaseazaDevize"), ToolStripMenuItem).PerformClick()
                                                 asteapta(500)
                                             End Sub, New Dictionary(Of Type, Action(Of Form)) From {
@@ -167,65 +128,163 @@ Public Class DevizGeneralProgramTests
             End Sub)
     End Sub
 
+    ''' <summary>The project's general estimate made from a template by the tree's "Adaugare deviz general" (disabled behind the licence).</summary>
+    Private Function devizGeneralDinSablon(ByVal investitii As frmInvestitii_2011, ByVal proiect As Long, ByVal codSablon As Long, ByVal mesaje As List(Of String)) As Long
+        Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
+        arbore.SelectedNode = arbore.getNod(proiect)
+        asteapta(200)
+        mesaje.AddRange(cuDialoguri(Sub()
+                                        investitii.GetType.GetMethod("tsmiAdaugareNou_DevizGeneral_1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(investitii, New Object() {Nothing, EventArgs.Empty})
+                                        asteapta(300)
+                                    End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                        {GetType(frmSelectieEditare), Sub(f)
+                                                                          CType(membru(f, "lstSelectie"), ListBox).SelectedValue = codSablon
+                                                                          CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                      End Sub}}))
+        Return cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DevizGeneral)
+    End Function
+
+    ''' <summary>The general estimate's editor as openFolder opens it, with the grid row of a chapter current.</summary>
+    Private Shared Function editorDG(ByVal codDG As Long, ByVal capitol As String, ByVal mesaje As List(Of String)) As frmEditareDevizGeneral
+        Dim dg As frmEditareDevizGeneral = frmEditareDevizGeneral.getInstance(codDG, False)
+        Dim grila As DataGridView = CType(membru(dg, "dgvProprietati"), DataGridView)
+        mesaje.AddRange(cuDialoguri(Sub()
+                                        dg.Show()
+                                        dg.fillTree()
+                                        asteapta(1000)
+                                        grila.CurrentCell = grila.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Denumire").Value).EndsWith(capitol)).Cells("Denumire")
+                                    End Sub, New Dictionary(Of Type, Action(Of Form))))
+        Return dg
+    End Function
+
+    <Fact>
+    Public Sub DevizGeneral_DinSablonulHG907_DouaDevizeAtasateLaCapitol_SeInsumeaza()
+        inProgram(
+            Sub(mesaje)
+                ' A project whose object has two estimates, of 1000 and 500.
+                Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                Dim deviz1 As Long
+                Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz1)
+                Dim obiect As Long = cod("SELECT codParinte FROM Structura WHERE codStructura=" & deviz1)
+                comanda(investitii, obiect, "tsmiAdaugareNou_Devize_1", mesaje)
+                Dim deviz2 As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & obiect & " AND Nivel=" & enum_NivelStructuri.Deviz)
+                _db.Executa("UPDATE Structura SET Valoare = 1000 WHERE codStructura = " & deviz1)
+                _db.Executa("UPDATE Structura SET Valoare = 500 WHERE codStructura = " & deviz2)
+
+                ' Both estimates attached to the chapter of the base investment.
+                Dim codDG As Long = devizGeneralDinSablon(investitii, proiect, cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire='Sablon HG 907.2016'"), mesaje)
+                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "investitia de baza", mesaje)
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(dg, "tsmiAtaseazaDevize"), ToolStripMenuItem).PerformClick()
+                                                asteapta(500)
+                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                {GetType(frmSelectieDevEchip), Sub(f)
+                                                                                   Dim selectie As Investitii_DataSourceTreeview = CType(membru(f, "trvSelectie"), Investitii_DataSourceTreeview)
+                                                                                   If selectie.getNod(deviz1) Is Nothing OrElse selectie.getNod(deviz2) Is Nothing Then Return
+                                                                                   selectie.getNod(deviz1).Checked = True
+                                                                                   selectie.getNod(deviz2).Checked = True
+                                                                                   CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                               End Sub}}))
+                Assert.True(2 = CInt(_db.Valoare("SELECT COUNT(*) FROM Link_DevizGeneralStructura_Structura WHERE codStructura=" & codDG)), String.Join(" | ", mesaje))
+                Dim capitol As DataRow = CType(membru(dg, "dtproprietati"), DataTable).Select("Denumire LIKE '%investitia de baza'").Single
+                Assert.True(1500D = CDec(capitol("Valoare_Calculat")), String.Join(" | ", mesaje))
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                dg.Close()
+                                            End Sub, New Dictionary(Of Type, Action(Of Form))))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DevizGeneral_FormulaRefuzataInVedereaFormule_NuSeSalveazaSiSeRedeschide()
+        inProgram(
+            Sub(mesaje)
+                Dim codSablon As Long = sablonUtilizator(mesaje, New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""})
+                Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                Dim deviz As Long
+                Dim codDG As Long = devizGeneralDinSablon(investitii, proiectCuDeviz(investitii, mesaje, deviz), codSablon, mesaje)
+
+                ' An incomplete formula typed as the chapter's price in the formulas view, then Save.
+                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "Fundatii", mesaje)
+                Dim grila As DataGridView = CType(membru(dg, "dgvProprietati"), DataGridView)
+                CType(membru(dg, "tscmbAfisare"), ToolStripComboBox).SelectedItem = "Formule"
+                Dim refuzat As List(Of String) = cuDialoguri(Sub()
+                                                                grila.CurrentCell = grila.CurrentRow.Cells("Pret unitar")
+                                                                grila.BeginEdit(True)
+                                                                grila.EditingControl.Text = "[Q]*("
+                                                                grila.EndEdit()
+                                                                asteapta(200)
+                                                                CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                                dg.Close()
+                                                            End Sub, New Dictionary(Of Type, Action(Of Form)))
+                Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM CampuriDGStructura WHERE Continut LIKE '%(%' AND codStructura=" & codDG)))
+                Assert.Equal(New String() {"Formula nu este valida!"}, refuzat.ToArray)
+
+                ' Reopened: its chapter shown.
+                dg = editorDG(codDG, "Fundatii", mesaje)
+                Assert.EndsWith("Fundatii", CStr(CType(membru(dg, "dgvProprietati"), DataGridView).CurrentRow.Cells("Denumire").Value))
+                dg.Close()
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A user's template made in the templates' tree and window as openFolder makes it: a chapter, Fundatii,
+    ''' and the fields given (name, symbol, formula; editable where the formula is empty).
+    ''' </summary>
+    Private Function sablonUtilizator(ByVal mesaje As List(Of String), ByVal ParamArray campuri As String()()) As Long
+        Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                  sabloane.Show()
+                                                                  asteapta(500)
+                                                              End Sub))
+        Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
+        comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
+        Dim codSablon As Long = cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE codStructura=" &
+                                    "(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=1006)")
+        Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                  fereastraSablon.Show()
+                                                                  asteapta(800)
+                                                              End Sub))
+        Dim deAdaugat As New Queue(Of String())(campuri)
+        mesaje.AddRange(cuDialoguri(Sub()
+                                        CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
+                                        asteapta(300)
+                                        For i As Integer = 1 To campuri.Length
+                                            CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
+                                            asteapta(300)
+                                        Next
+                                    End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                        {GetType(frmInformatii), Sub(f)
+                                                                     CType(membru(f, "txtDenumire"), TextBox).Text = "Fundatii"
+                                                                     CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                 End Sub},
+                                        {GetType(frmAddModifCampuriDG), Sub(f)
+                                                                            Dim camp As String() = deAdaugat.Dequeue
+                                                                            CType(membru(f, "txtDenumire"), TextBox).Text = camp(0)
+                                                                            CType(membru(f, "txtSimbol"), TextBox).Text = camp(1)
+                                                                            CType(membru(f, If(camp(2) = "", "rbtnEditabil", "rbtnNeeditabil")), RadioButton).Checked = True
+                                                                            CType(membru(f, "txtFormula"), TextBox).Text = camp(2)
+                                                                            CType(membru(f, "btnOk"), Button).PerformClick()
+                                                                        End Sub}}))
+        fereastraSablon.Close()
+        Return codSablon
+    End Function
+
     <Fact>
     Public Sub DevizGeneral_DinSablon_CantitateSiPretTastateLaCapitol_CalculeazaValoareaCuTVA()
         inProgram(
             Sub(mesaje)
-                ' A user's template with a chapter and the fields Cantitate, Pret unitar and Valoare cu TVA.
-                Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                          sabloane.Show()
-                                                                          asteapta(500)
-                                                                      End Sub))
-                Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
-                comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
-                Dim codSablon As Long = cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE codStructura=" &
-                                            "(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=1006)")
-                Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                          fereastraSablon.Show()
-                                                                          asteapta(800)
-                                                                      End Sub))
-                Dim campuri As New Queue(Of String())({New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""}, New String() {"Valoare cu TVA", "TVA", "[Val]*1.19"}})
-                mesaje.AddRange(cuDialoguri(Sub()
-                                                CType(membru(fereastraSablon, "tsmiAdaugaCapitol"), ToolStripMenuItem).PerformClick()
-                                                asteapta(300)
-                                                For i As Integer = 1 To 3
-                                                    CType(membru(fereastraSablon, "tsmiCampNou"), ToolStripMenuItem).PerformClick()
-                                                    asteapta(300)
-                                                Next
-                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                {GetType(frmInformatii), Sub(f)
-                                                                             CType(membru(f, "txtDenumire"), TextBox).Text = "Fundatii"
-                                                                             CType(membru(f, "btnOK"), Button).PerformClick()
-                                                                         End Sub},
-                                                {GetType(frmAddModifCampuriDG), Sub(f)
-                                                                                    Dim camp As String() = campuri.Dequeue
-                                                                                    CType(membru(f, "txtDenumire"), TextBox).Text = camp(0)
-                                                                                    CType(membru(f, "txtSimbol"), TextBox).Text = camp(1)
-                                                                                    CType(membru(f, If(camp(2) = "", "rbtnEditabil", "rbtnNeeditabil")), RadioButton).Checked = True
-                                                                                    CType(membru(f, "txtFormula"), TextBox).Text = camp(2)
-                                                                                    CType(membru(f, "btnOk"), Button).PerformClick()
-                                                                                End Sub}}))
-                fereastraSablon.Close()
+                Dim codSablon As Long = sablonUtilizator(mesaje, New String() {"Cantitate", "Q", ""}, New String() {"Pret unitar", "PU", ""}, New String() {"Valoare cu TVA", "TVA", "[Val]*1.19"})
 
                 ' A project's general estimate made from the template by the tree's "Adaugare deviz general".
                 Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
                 Dim deviz As Long
                 Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz)
-                Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
-                arbore.SelectedNode = arbore.getNod(proiect)
-                asteapta(200)
-                mesaje.AddRange(cuDialoguri(Sub()
-                                                investitii.GetType.GetMethod("tsmiAdaugareNou_DevizGeneral_1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(investitii, New Object() {Nothing, EventArgs.Empty})
-                                                asteapta(300)
-                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                {GetType(frmSelectieEditare), Sub(f)
-                                                                                  CType(membru(f, "lstSelectie"), ListBox).SelectedValue = codSablon
-                                                                                  CType(membru(f, "btnOK"), Button).PerformClick()
-                                                                              End Sub}}))
-                Dim codDG As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DevizGeneral)
+                Dim codDG As Long = devizGeneralDinSablon(investitii, proiect, codSablon, mesaje)
 
                 ' The chapter's quantity and price typed in the grid's value cells, as the user types them.
                 Dim deschide = Function() As DataRow
