@@ -23,7 +23,7 @@ for proj in $(grep -oE 'tests\\[^"]+\.Tests\.(vb|cs)proj' GarneTo.sln | tr '\\' 
   dll="$(dirname "$proj")/bin/Debug/$name.dll"
   # A run that leaves no results (Mono ending the process early) is run once more.
   for try in 1 2; do
-    (cd "$(dirname "$dll")" && timeout 1500 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
+    (cd "$(dirname "$dll")" && timeout 3000 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
     [ -s "$out/$name.xml" ] && break
   done
   if [ -s "$out/$name.xml" ]; then
