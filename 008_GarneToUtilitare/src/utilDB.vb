@@ -251,7 +251,7 @@ Public Class utilDB
 
                             powerServer = Optim.getStringValue(clsFormatareCheckBox.regKey_DevizD_Value("", tipParametruRegistry))
                             Dim identificata As String = ""
-                            If powerServer.IndexOf("\") > -1 Then identificata = powerServer.Substring(powerServer.IndexOf("\"))
+                            If powerServer.IndexOfAny("\,".ToCharArray) > -1 Then identificata = powerServer.Substring(powerServer.IndexOfAny("\,".ToCharArray))
                             Dim serverAfisat As String = My.Computer.Name & identificata
                             utilDB.caleServer(False) = serverAfisat
                             cnn = New SqlClient.SqlConnection(dataBaseConnectionString(denumireAceasta, 30))

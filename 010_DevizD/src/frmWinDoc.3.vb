@@ -155,9 +155,10 @@ Partial Public Class frmWinDoc : Inherits GarneTo.Utilitare.frmWinDocBase
 
 
                 ' The server name is rebuilt only when the database cannot be opened and
-                ' ServerLocal is true. It keeps the instance part of the registry name and puts
+                ' ServerLocal is true. It keeps the instance or port part of the registry name and puts
                 ' this computer's name in front. For example, "OLDPC\GARNETO" on computer "NEWPC"
-                ' gives "NEWPC\GARNETO", and a name without "\" gives just the computer name.
+                ' gives "NEWPC\GARNETO", "OLDPC,14511" gives "NEWPC,14511", and a name with neither
+                ' gives just the computer name.
                 If denumireDB = unableOpenDBCNN Then
 
                     If Optim.getBoolValue(clsFormatareCheckBox.regKey_DevizD_Value("", "ServerLocal"), False) Then
@@ -165,8 +166,8 @@ Partial Public Class frmWinDoc : Inherits GarneTo.Utilitare.frmWinDocBase
                         Dim valNumeServerInRegistry As String = Optim.getStringValue(clsFormatareCheckBox.regKey_DevizD_Value("", "NumeServer"))
                         Dim numeServer As String
                         Dim ss As String = ""
-                        If valNumeServerInRegistry.IndexOf("\") > -1 Then
-                            ss = valNumeServerInRegistry.Substring(valNumeServerInRegistry.IndexOf("\"))
+                        If valNumeServerInRegistry.IndexOfAny("\,".ToCharArray) > -1 Then
+                            ss = valNumeServerInRegistry.Substring(valNumeServerInRegistry.IndexOfAny("\,".ToCharArray))
                         End If
 
                         numeServer = (My.Computer.Name & ss)

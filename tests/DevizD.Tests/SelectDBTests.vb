@@ -66,7 +66,8 @@ Public Class FrmSelectDBFixture
                 Call New SqlCommand("DROP DATABASE [" & NumeBazaDate & "]", c).ExecuteNonQuery()
             End Using
             _folderTemp = Path.Combine(Path.GetTempPath(), "selectdb-" & Guid.NewGuid.ToString("N"))
-            Directory.CreateDirectory(Path.Combine(_folderTemp, "C:"))
+            ' With its GarneTo-Date folder, as the start makes it: a GarneTo-Date elsewhere (at "/") is then not taken instead.
+            Directory.CreateDirectory(Path.Combine(_folderTemp, "C:", "GarneTo-Date"))
             Unitate = Path.Combine(_folderTemp, "C") & ":\"
             _locatieVeche = clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date")
             clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date") = Unitate
@@ -74,6 +75,7 @@ Public Class FrmSelectDBFixture
             Seteaza("", "ServerAuthenticationMode", 1)
             Seteaza("", "ServerUserName", "sa")
             Seteaza("", "ServerPassword", "sa")
+            Seteaza("", "ServerLocal", "True")
             Seteaza("", "NumeBazaDate", "")
             Pastreaza("", "User")
             Pastreaza("", "Parola")
@@ -578,5 +580,21 @@ Public Class SelectDBAltPortTests
         Assert.True(r.FolderValid)
         Assert.Equal(_fx.Unitate, r.CaleFolderDB)
         Assert.Contains(_fx.Unitate & "GarneTo-Date", CType(GetType(FrmSelectDB).GetField("_lblFolderBazeDate", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_fx.Fereastra), Control).Text)
+    End Sub
+
+    <Fact>
+    Public Sub PeAltPort_BazaConectataStearsa_PornireaUrmatoareListeazaBazeleServerului()
+        Dim server As String = utilDB.caleServer(False)
+        _fx.BazaInFolder("Conectata")
+        _fx.Apeleaza("tsbRefresh_Click", Nothing, EventArgs.Empty)
+        utilDB.denumireBazaDate = "Conectata"
+        _fx.Selecteaza("Conectata")
+        _fx.Apeleaza("tsbStergereDB_Click", Nothing, EventArgs.Empty)
+
+        ' The next start asks for the database first: it is gone, and the server keeps its port.
+        Assert.Equal(utilDB.unableOpenDBCNN, utilDB.denumireBazaDate)
+        Assert.Equal(server, utilDB.caleServer(False))
+        _fx.Apeleaza("tsbRefresh_Click", Nothing, EventArgs.Empty)
+        Assert.NotNull(_fx.Rand(FrmSelectDBFixture.BazaNoua))
     End Sub
 End Class
