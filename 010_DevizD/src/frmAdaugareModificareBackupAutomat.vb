@@ -184,6 +184,15 @@ Public Class frmAdaugareModificareBackupAutomat
         Return drwSalvatCorect
     End Function
 
+    ''' <summary>
+    ''' Mono's AutoSize layout sizes the form from its Top-docked panels alone, which give it no width,
+    ''' and does not hold it to its MinimumSize as Windows does: the width it was laid out at stays.
+    ''' </summary>
+    Protected Overrides Sub SetBoundsCore(ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer, ByVal specified As BoundsSpecified)
+        If AutoSize AndAlso specified = BoundsSpecified.None Then width = Me.Width
+        MyBase.SetBoundsCore(x, y, width, height, specified)
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         DialogResult = DialogResult.Cancel
     End Sub

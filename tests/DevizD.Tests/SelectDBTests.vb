@@ -415,7 +415,7 @@ Public Class SelectDBTests
         _fx.Selecteaza(FrmSelectDBFixture.BazaNoua)
         Dim deschisa As Boolean = False
         Dim texte As String = Nothing
-        Dim grila As Drawing.Rectangle, buton As Drawing.Rectangle
+        Dim grila As Drawing.Rectangle, buton As Drawing.Rectangle, dialog As Drawing.Size
         _fx.Utilizator.Actiune = Sub(f)
                                      Select Case f.GetType().Name
                                          Case "frmConfigurareBackupAutomatServiciu"
@@ -434,6 +434,7 @@ Public Class SelectDBTests
                                                                       End Sub))
                                          Case "frmAdaugareModificareBackupAutomat"
                                              ' weekly, on Monday and Thursday
+                                             dialog = f.Size
                                              CType(f.Controls.Find("cmbTipSalvare", True)(0), ComboBox).SelectedIndex = 3
                                              CType(f.Controls.Find("chkLuni", True)(0), CheckBox).Checked = True
                                              CType(f.Controls.Find("chkJoi", True)(0), CheckBox).Checked = True
@@ -447,6 +448,8 @@ Public Class SelectDBTests
         ' The grid fills the top of the window and the buttons stand below it.
         Assert.True(grila.Height > 200 AndAlso grila.Width > 400, grila.ToString)
         Assert.True(buton.Top > grila.Bottom, buton.ToString)
+        ' The schedule dialog opens at its size (at least its MinimumSize, 500 wide).
+        Assert.True(dialog.Width >= 500, dialog.ToString)
         Assert.Equal(1, CInt(_fx.ValoareDin("Noua", "SELECT COUNT(*) FROM SalvareAutomataBazaDate")))
         Assert.Equal(CLng(GarneTo.ConstanteBackupAutomat.tipSalvare.RegulatZilnic_SelectieLuniPanaDuminica), CLng(_fx.ValoareDin("Noua", "SELECT TipPornire FROM SalvareAutomataBazaDate")))
         Assert.Equal("14", CStr(_fx.ValoareDin("Noua", "SELECT ZileSelectateSalvare FROM SalvareAutomataBazaDate")))
