@@ -1320,6 +1320,7 @@ Public Class frmValoriParametriiNorma
         ' Commas are read as decimal points. Strings rejected as numbers cancel the edit silently,
         ' and an empty string cancels it with a message.
         If Not dgvParam.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly Then
+            Dim inEditare As Boolean = dgvParam.IsCurrentCellInEditMode
             Dim answ As RaspunsNumeric = isDecimal(e.FormattedValue.ToString.Replace(",", "."))
             Select Case answ
                 Case RaspunsNumeric.NumarNatural, RaspunsNumeric.NumarZecimal, RaspunsNumeric.ZecimalFaraZero
@@ -1330,6 +1331,9 @@ Public Class frmValoriParametriiNorma
                     dgvParam.CancelEdit()
                     MessageBox.Show("Sunt acceptate doar valori numerice.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Select
+            ' Mono's CancelEdit ends the edit without putting the old value back, and its commit then
+            ' stores the refused text: the commit is cancelled, the cell keeping its value.
+            If inEditare AndAlso Not dgvParam.IsCurrentCellInEditMode Then e.Cancel = True
         End If
     End Sub
 

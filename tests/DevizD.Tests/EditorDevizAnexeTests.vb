@@ -143,8 +143,10 @@ Partial Public Class EditorDevizTests
                 ' Its material's line, 4 x 2.5 x 50, and the values as the estimate keeps them.
                 Assert.True(valori() = "500 / 4 2.5 10", valori() & " | " & String.Join(" | ", mesaje))
 
-                ' Changed from the norm's line: L to 6 in the estimate's parameters dialog, its OK.
+                ' Changed from the norm's line: L to 6 in the estimate's parameters dialog, its OK, after
+                ' a value that is no number and an empty one, both refused with L kept.
                 Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
+                Dim refuzat As Object = Nothing
                 mesaje.AddRange(cuDialog(Of frmValoriParametriiNorma)(
                     Sub()
                         Dim nc As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CType(r.DataBoundItem, DataRowView)("Tip").ToString = "0")
@@ -157,10 +159,15 @@ Partial Public Class EditorDevizTests
                     Sub(dlg)
                         asteapta(300)
                         Dim param As DataGridView = CType(membru(dlg, "dgvParam"), DataGridView)
+                        scrie(param, 0, param.Columns.Count - 1, "abc")
+                        scrie(param, 0, param.Columns.Count - 1, "")
+                        refuzat = param.Rows(0).Cells(param.Columns.Count - 1).Value
                         scrie(param, 0, param.Columns.Count - 1, "6")
                         CType(membru(dlg, "btnOK"), Button).PerformClick()
                     End Sub))
                 Assert.True(valori() = "750 / 6 2.5 15", valori() & " | " & String.Join(" | ", mesaje))
+                Assert.Equal("4", refuzat)
+                Assert.Equal(1, mesaje.Where(Function(m) m = "Sunt acceptate doar valori numerice.").Count)
             End Sub)
     End Sub
 
