@@ -37,6 +37,9 @@ Partial Public Class FrmSelectDB
         If clsFormatareCheckBox.regKey_DevizD_Value("", "caca").ToString() <> "maca" Then
             tsbtnConfigurareSalvareAutomataServiciu.Visible = True
             tsbtnConfigurareSalvareAutomataSQLServer.Visible = False
+            ' Under Mono the buttons merged into ToolStrip2 keep ToolStrip1 as their owner, whose
+            ' layout a Visible change asks for: ToolStrip2 places them.
+            ToolStrip2.PerformLayout()
         End If
 
         Dim numitor As Integer

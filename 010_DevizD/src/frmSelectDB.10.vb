@@ -304,10 +304,10 @@ Partial Public Class FrmSelectDB
                 ctrl.Enabled = value
                 Dim numeServer As String = clsFormatareCheckBox.regKey_DevizD_Value("", "NumeServer").ToString
 
-                ' A server name in the form HOST\INSTANCE is compared by its host part. Tools that
-                ' act on the server machine stay on only when that host is this computer.
-                If numeServer.IndexOf("\") > -1 Then
-                    If Not numeServer.Substring(0, numeServer.IndexOf("\")).ToString = System.Environment.MachineName Then
+                ' A server name in the form HOST\INSTANCE or HOST,PORT is compared by its host part. Tools
+                ' that act on the server machine stay on only when that host is this computer.
+                If numeServer.IndexOfAny("\,".ToCharArray) > -1 Then
+                    If Not numeServer.Substring(0, numeServer.IndexOfAny("\,".ToCharArray)).ToString = System.Environment.MachineName Then
                         tsbtnUtilizatoriSQL.Enabled = False
                         tsbtnConfigurareSalvareAutomataSQLServer.Enabled = False
 

@@ -441,7 +441,10 @@ Public Class SelectDBTests
                                              Apasa(f, "btnOK_Click")
                                      End Select
                                  End Sub
-        _fx.Apeleaza("tsbtnConfigurareSalvareAutomataServiciu_Click", Nothing, EventArgs.Empty)
+        ' Its "Salvare Automata" button stands in the window's toolbar and is pressed.
+        Dim salvareAutomata As ToolStripItem = membru(Of ToolStripItem)(_fx.Fereastra, "tsbtnConfigurareSalvareAutomataServiciu")
+        Assert.Equal(ToolStripItemPlacement.Main, salvareAutomata.Placement)
+        salvareAutomata.PerformClick()
 
         Assert.Empty(_fx.Utilizator.Mesaje)
         Assert.Equal("Salvare automata|OK|Cancel|Adaugare/Editare/Stergere", texte)
@@ -597,7 +600,8 @@ Public Class SelectDBAltPortTests
         ' The next start asks for the database first: it is gone, and the server keeps its port.
         Assert.Equal(utilDB.unableOpenDBCNN, utilDB.denumireBazaDate)
         Assert.Equal(server, utilDB.caleServer(False))
-        _fx.Apeleaza("tsbRefresh_Click", Nothing, EventArgs.Empty)
+        ' The window's start (its timer) lists the server's databases.
+        _fx.Apeleaza("Timer1_Tick", Nothing, EventArgs.Empty)
         Assert.NotNull(_fx.Rand(FrmSelectDBFixture.BazaNoua))
     End Sub
 End Class
