@@ -66,7 +66,8 @@ Public Class FrmSelectDBFixture
                 Call New SqlCommand("DROP DATABASE [" & NumeBazaDate & "]", c).ExecuteNonQuery()
             End Using
             _folderTemp = Path.Combine(Path.GetTempPath(), "selectdb-" & Guid.NewGuid.ToString("N"))
-            Directory.CreateDirectory(Path.Combine(_folderTemp, "C:"))
+            ' With its GarneTo-Date folder, as the start makes it: a GarneTo-Date elsewhere (at "/") is then not taken instead.
+            Directory.CreateDirectory(Path.Combine(_folderTemp, "C:", "GarneTo-Date"))
             Unitate = Path.Combine(_folderTemp, "C") & ":\"
             _locatieVeche = clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date")
             clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date") = Unitate
@@ -74,6 +75,7 @@ Public Class FrmSelectDBFixture
             Seteaza("", "ServerAuthenticationMode", 1)
             Seteaza("", "ServerUserName", "sa")
             Seteaza("", "ServerPassword", "sa")
+            Seteaza("", "ServerLocal", "True")
             Seteaza("", "NumeBazaDate", "")
             Pastreaza("", "User")
             Pastreaza("", "Parola")
@@ -413,7 +415,7 @@ Public Class SelectDBTests
         _fx.Selecteaza(FrmSelectDBFixture.BazaNoua)
         Dim deschisa As Boolean = False
         Dim texte As String = Nothing
-        Dim grila As Drawing.Rectangle, buton As Drawing.Rectangle
+        Dim grila As Drawing.Rectangle, buton As Drawing.Rectangle, dialog As Drawing.Size
         _fx.Utilizator.Actiune = Sub(f)
                                      Select Case f.GetType().Name
                                          Case "frmConfigurareBackupAutomatServiciu"
@@ -432,19 +434,25 @@ Public Class SelectDBTests
                                                                       End Sub))
                                          Case "frmAdaugareModificareBackupAutomat"
                                              ' weekly, on Monday and Thursday
+                                             dialog = f.Size
                                              CType(f.Controls.Find("cmbTipSalvare", True)(0), ComboBox).SelectedIndex = 3
                                              CType(f.Controls.Find("chkLuni", True)(0), CheckBox).Checked = True
                                              CType(f.Controls.Find("chkJoi", True)(0), CheckBox).Checked = True
                                              Apasa(f, "btnOK_Click")
                                      End Select
                                  End Sub
-        _fx.Apeleaza("tsbtnConfigurareSalvareAutomataServiciu_Click", Nothing, EventArgs.Empty)
+        ' Its "Salvare Automata" button stands in the window's toolbar and is pressed.
+        Dim salvareAutomata As ToolStripItem = membru(Of ToolStripItem)(_fx.Fereastra, "tsbtnConfigurareSalvareAutomataServiciu")
+        Assert.Equal(ToolStripItemPlacement.Main, salvareAutomata.Placement)
+        salvareAutomata.PerformClick()
 
         Assert.Empty(_fx.Utilizator.Mesaje)
         Assert.Equal("Salvare automata|OK|Cancel|Adaugare/Editare/Stergere", texte)
         ' The grid fills the top of the window and the buttons stand below it.
         Assert.True(grila.Height > 200 AndAlso grila.Width > 400, grila.ToString)
         Assert.True(buton.Top > grila.Bottom, buton.ToString)
+        ' The schedule dialog opens at its size (at least its MinimumSize, 500 wide).
+        Assert.True(dialog.Width >= 500, dialog.ToString)
         Assert.Equal(1, CInt(_fx.ValoareDin("Noua", "SELECT COUNT(*) FROM SalvareAutomataBazaDate")))
         Assert.Equal(CLng(GarneTo.ConstanteBackupAutomat.tipSalvare.RegulatZilnic_SelectieLuniPanaDuminica), CLng(_fx.ValoareDin("Noua", "SELECT TipPornire FROM SalvareAutomataBazaDate")))
         Assert.Equal("14", CStr(_fx.ValoareDin("Noua", "SELECT ZileSelectateSalvare FROM SalvareAutomataBazaDate")))
@@ -578,5 +586,22 @@ Public Class SelectDBAltPortTests
         Assert.True(r.FolderValid)
         Assert.Equal(_fx.Unitate, r.CaleFolderDB)
         Assert.Contains(_fx.Unitate & "GarneTo-Date", CType(GetType(FrmSelectDB).GetField("_lblFolderBazeDate", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_fx.Fereastra), Control).Text)
+    End Sub
+
+    <Fact>
+    Public Sub PeAltPort_BazaConectataStearsa_PornireaUrmatoareListeazaBazeleServerului()
+        Dim server As String = utilDB.caleServer(False)
+        _fx.BazaInFolder("Conectata")
+        _fx.Apeleaza("tsbRefresh_Click", Nothing, EventArgs.Empty)
+        utilDB.denumireBazaDate = "Conectata"
+        _fx.Selecteaza("Conectata")
+        _fx.Apeleaza("tsbStergereDB_Click", Nothing, EventArgs.Empty)
+
+        ' The next start asks for the database first: it is gone, and the server keeps its port.
+        Assert.Equal(utilDB.unableOpenDBCNN, utilDB.denumireBazaDate)
+        Assert.Equal(server, utilDB.caleServer(False))
+        ' The window's start (its timer) lists the server's databases.
+        _fx.Apeleaza("Timer1_Tick", Nothing, EventArgs.Empty)
+        Assert.NotNull(_fx.Rand(FrmSelectDBFixture.BazaNoua))
     End Sub
 End Class
