@@ -1087,7 +1087,7 @@ Public Enum enum_tipuriColectii
     coleEchipamente = 25
     CosturiStructura = 26
     DB_server = 27
-    Decont = 28
+    Decont = contracte
     decontare = 29
     DECONTARI = 30
     Deviz = 31

@@ -174,11 +174,11 @@ Public Enum enum_Nivel As Long
     Obiect = enum_NivelStructuri.StructuraMin
     deviz = enum_NivelStructuri.Deviz
     deviz_DevizDecontC4 = enum_NivelStructuri.DecontDeviz
-    AnexaDeviz = 1
+    AnexaDeviz = enum_NivelStructuri.DecontDeviz
     InformatieInAnexaDeviz = 2
-    PozitieNestructurata = 3
+    PozitieNestructurata = enum_NivelStructuri.DecontInvestitie
     CapitolCheltuieli_SituatiaDeDecontare = 4
-    DecontBlocat = 5
+    DecontBlocat = enum_NivelStructuri.DecontDeviz
 End Enum
 
 Public Enum TipuriNod As Integer

@@ -92,10 +92,11 @@ Partial Public Class frmLista_2012
 
         Dim cresCodStructuraParinte As Boolean = False
         Select Case _tipLista
-            Case enum_TipEditor.ListeMultiview, enum_TipEditor.FisaArticol, enum_TipEditor.ListeSingleView, enum_TipEditor.SablonResurse
-                ' The parent is used only when the source structure sits at Deviz level.
+            Case enum_TipEditor.ListeMultiview, enum_TipEditor.FisaArticol, enum_TipEditor.ListeSingleView, enum_TipEditor.SablonResurse, enum_TipEditor.Decont
+                ' The parent is used only when the source structure sits at Deviz level, or is a
+                ' settlement, whose deconts hang under the investment's estimates.
                 Select Case Optim.getLongValue(utilDB.executeScalar("SELECT Nivel FROM Structura WHERE codStructura=" & _codStructuraSursaClonare))
-                    Case enum_NivelStructuri.Deviz
+                    Case enum_NivelStructuri.Deviz, enum_NivelStructuri.DecontInvestitie
                         _codInvestitieClonare = Optim.getLongValue(utilDB.executeScalar("SELECT codParinte FROM Structura WHERE codStructura=" & _codStructuraSursaClonare))
                         cresCodStructuraParinte = True
                 End Select

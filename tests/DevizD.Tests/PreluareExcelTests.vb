@@ -51,7 +51,7 @@ Public Class PreluareExcelTests
         _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9720, 9711, 'Deviz A', 5)")
         For i As Integer = 1 To 3
             _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (9720, " & i & ", 1, 'M" & i & "', 'Material " & i & "', 'buc', 1, 'lei')")
-            _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate) VALUES (9720, 1, " & i & ", 1, " & i & ", 2)")
+            _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate, CantitateFaraSpor) VALUES (9720, 1, " & i & ", 1, " & i & ", 2, 2)")
         Next
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9700, 0, 100, 2, 'Gradinita', 'INV2', 1, 5, '2024-03-01', 'lei')")
         Dim exemplu As Long = 9700
@@ -154,7 +154,7 @@ Public Class PreluareExcelTests
         _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9750, 9741, 'Deviz A', 5)")
         For i As Integer = 1 To 2
             _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (9750, " & i & ", 1, 'X" & i & "', 'Caramida " & i & "', 'buc', 1, 'lei')")
-            _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate) VALUES (9750, 1, " & i & ", 1, " & i & ", 2)")
+            _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate, CantitateFaraSpor) VALUES (9750, 1, " & i & ", 1, " & i & ", 2, 2)")
         Next
         Dim fisier As String = Path.Combine(Path.GetTempPath(), "exportBP" & Guid.NewGuid.ToString("N") & ".xls")
         Using r As New UtilizatorFereastra

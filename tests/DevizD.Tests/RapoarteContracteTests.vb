@@ -272,6 +272,74 @@ Public Class RapoarteContracteTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The settlement's price base opened from an entry (deschide gives the window it is opened from): its two
+    ''' materials listed, their settled prices typed and saved, then shown again by a new opening and kept in the
+    ''' settlement's resources.
+    ''' </summary>
+    Private Sub bazaDePretSituatie(ByVal deschide As Func(Of Long, Form), ByVal preturi As Decimal())
+        Dim sit As Long = situatie()
+        Dim mesaje As New List(Of String)
+        Dim simboluri As String() = {"MCA01A1", "MCZ01A1"}
+        For Each redeschisa As Boolean In {False, True}
+            Dim intrare As Form = Nothing
+            Try
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        intrare = deschide(sit)
+                        asteapta(3000)
+                        Dim lista As frmLista_2012 = Application.OpenForms.OfType(Of frmLista_2012)().Single()
+                        Dim dgv As DataGridView = CType(membru(lista, "dgv_Material"), DataGridView)
+                        Dim pret As Integer = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "Decontare_Pret").Index
+                        Dim randuri = dgv.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells("dgvcMaterial_Simbol").Value))
+                        Assert.True(simboluri.All(AddressOf randuri.ContainsKey), String.Join(", ", randuri.Keys) & " / " & String.Join(" | ", mesaje))
+                        For i As Integer = 0 To 1
+                            If redeschisa Then
+                                Assert.Equal(preturi(i), CDec(randuri(simboluri(i)).Cells(pret).Value))
+                            Else
+                                randuri(simboluri(i)).Cells(pret).Value = preturi(i)
+                                CType(randuri(simboluri(i)).DataBoundItem, Data.DataRowView).EndEdit()
+                            End If
+                        Next
+                        If Not redeschisa Then CType(membru(lista, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        lista.Close()
+                        asteapta(500)
+                    End Sub))
+            Finally
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() intrare?.Close()))
+            End Try
+        Next
+        For i As Integer = 0 To 1
+            Assert.Equal(preturi(i), CDec(_db.Valoare("SELECT MAX(DecontarePret) FROM ResursaDecont WHERE Simbol='" & simboluri(i) & "'")))
+        Next
+        Assert.Equal("Baza de pret a fost salvata.", String.Join(" | ", mesaje))
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Decont_Deviz WHERE codDeviz IN (SELECT codDeviz FROM Deviz WHERE codStructura=" & _structuri(2) & ")")))
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlata_BazaDePretDinArboreleContractelor_PreturiSalvateSiRedeschise()
+        bazaDePretSituatie(Function(sit)
+                               Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+                               frm.Show()
+                               Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                               selecteaza(arbore, _structuri(0))
+                               selecteaza(arbore, sit)
+                               CType(membru(frm, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
+                               Return frm
+                           End Function, {310D, 4100D})
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlata_BazaPretDinFereastraSituatiei_PreturiSalvateSiRedeschise()
+        bazaDePretSituatie(Function(sit)
+                               Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(sit)
+                               sp.Show()
+                               asteapta(1000)
+                               CType(membru(sp, "tsbtnListaResurse"), ToolStripButton).PerformClick()
+                               Return sp
+                           End Function, {320D, 4200D})
+    End Sub
+
     Private Shared Iterator Function toate(ByVal nod As TreeNode) As IEnumerable(Of TreeNode)
         Yield nod
         For Each copil As TreeNode In nod.Nodes
