@@ -402,8 +402,9 @@ Public Class frmProiecte
     End Function
 
     Public Sub IncarcaColectii()
-        Dim dDir As New DirectoryInfo(cale)
-        clsFormatareCombo.createPmDirectories(dDir.Root.Name)
+        ' The folders go under the drive that holds GarneTo-Date\PM: the folder before GarneTo-Date
+        ' (its root on Windows; here a folder stands for the drive, and the root is "/").
+        clsFormatareCombo.createPmDirectories(cale.Remove(cale.LastIndexOf(clsFormatareCombo._NumeFolderGarnetoDate)))
         cmbColectii.Items.Clear()
 
         ' Se afiseaza doar directoarele de colectii si nu cele

@@ -1,4 +1,5 @@
 Imports GarneTo.ConstructPM
+Imports GarneTo.FormatareControale
 Imports GarneTo.Utilitare
 
 ''' <summary>
@@ -32,6 +33,26 @@ Public Class GazdaTests
         Assert.False(gazda.cpm_tlsbSalvare.Enabled)
         Assert.False(gazda.cpm_tlsbGrafic.Enabled)
         Assert.True(Directory.Exists(Path.Combine(Application.StartupPath, "Temp")))
+    End Sub
+
+    <Fact>
+    Public Sub Deschide_CuDateleInFolderulCeTineLocDeUnitate_DeschideAlegereaProiectului()
+        ' The data folder as the start sets it (a folder that stands for drive C, read when the chooser
+        ' is first made), with the GarneTo-Date folder the start makes for the databases.
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "pm-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Path.Combine(folder, "C:", "GarneTo-Date", "SQLServer"))
+        Dim locatieVeche As Object = clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date")
+        clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date") = Path.Combine(folder, "C") & ":"
+        Try
+            Using ferestre As New FerestreModale()
+                ActivitatiHost.Principal().DeschidePM()
+                Assert.Empty(ferestre.Mesaje)
+            End Using
+            Assert.True(Directory.Exists(Path.Combine(folder, "C:", "GarneTo-Date", "PM", "Main")))
+        Finally
+            clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date") = If(TypeOf locatieVeche Is String AndAlso CStr(locatieVeche) <> clsFormatareCheckBox.noValueString AndAlso CStr(locatieVeche) <> clsFormatareCheckBox.noRegistryString, locatieVeche, "")
+            Directory.Delete(folder, True)
+        End Try
     End Sub
 
 End Class
