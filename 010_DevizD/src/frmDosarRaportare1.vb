@@ -77,6 +77,9 @@ Partial Class frmDosarRaportare1
     Dim _nivel As enum_NivelStructuri
 
     Private _permitSchimbareEnabled As Boolean
+    ' The button's own state as SalvareEnabled last set it (the designer leaves it enabled): under
+    ' Mono a dialog disables and enables the window, which raises btnSalvare's EnabledChanged.
+    Private _salvareEnabledSetat As Boolean = True
 
     ''' <summary>
     ''' None of these codes appears in the deviz lists, so each code falls in only one of the two

@@ -494,15 +494,16 @@ Partial Public Class frmDosarRaportare1
             ' The flag is raised around the change so btnSalvare_EnabledChanged does not report
             ' it. Disabling is always applied; enabling only happens when _doarInCitire is False.
             _permitSchimbareEnabled = True
-            If value = False OrElse _doarInCitire = False Then btnSalvare.Enabled = value
+            If value = False OrElse _doarInCitire = False Then btnSalvare.Enabled = value : _salvareEnabledSetat = value
 
             _permitSchimbareEnabled = False
         End Set
     End Property
 
     Private Sub btnSalvare_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalvare.EnabledChanged
-        ' Any Enabled change made outside SalvareEnabled shows this error.
-        If _permitSchimbareEnabled = False Then
+        ' Any Enabled change made outside SalvareEnabled shows this error; a change that comes from
+        ' the window's Enabled (Mono's dialogs) leaves the button's own state.
+        If _permitSchimbareEnabled = False AndAlso btnSalvare.Owner.Enabled AndAlso btnSalvare.Enabled <> _salvareEnabledSetat Then
             MessageBox.Show("Schimbarea proprietatii Enabled se poate face numai prin proprietatea speciala", _
                             "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If

@@ -47,7 +47,7 @@ Public Class FereastraPrincipalaTests
                 mesaje.Add(textMesaj(f))
                 Dim butoane As FieldInfo = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Dim ok As Control() = f.Controls.Find("btnOK", True)
-                If butoane IsNot Nothing AndAlso CType(butoane.GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo Then
+                If butoane IsNot Nothing AndAlso {MessageBoxButtons.YesNo, MessageBoxButtons.YesNoCancel}.Contains(CType(butoane.GetValue(f), MessageBoxButtons)) Then
                     f.DialogResult = DialogResult.Yes
                 ElseIf ok.Length > 0 Then
                     CType(ok(0), Button).PerformClick()

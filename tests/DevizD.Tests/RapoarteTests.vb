@@ -298,4 +298,28 @@ Public Class RapoarteDevizTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DosarRaportare_ModificatSiInchis_SeSalveazaLaDaSiSeInchide()
+        Dim mesaje As New List(Of String)
+        Dim proiect As Long = structuri(mesaje)(0)
+        ' A dossier of its own under the project, made as "Salvare ca" makes one, opened for editing
+        ' as the tree opens it for a user with the editors' right (frmInvestitii_2011.23.vb).
+        Dim cod As Long
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim tran As SqlTransaction = cn.BeginTransaction
+            cod = UtilInv.addDosarRaportareNou(proiect, "Dosar de salvat", cn, tran, enum_NivelStructuri.DosarRaportare, True, 0)
+            tran.Commit()
+        End Using
+        Dim dosar As frmDosarRaportare1 = frmDosarRaportare1.GetInstance(cod, enum_NivelStructuri.DosarRaportare, enum_TipFereastraInvestitii.Oferte, clsDrepturiAplicatie.drepturiAplicatie.Demo, False)
+        dosar.Show()
+        Application.DoEvents()
+        ' A blank page added, then the window closed and its question answered Yes.
+        CType(membru(dosar, "tsbAdaugarePaginaAlbaUltimaPoz"), ToolStripButton).PerformClick()
+        mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() dosar.Close()))
+        Assert.Equal({"Salvati dosarul de raportare"}, mesaje)
+        Assert.True(dosar.IsDisposed)
+        Assert.Equal(7001, CInt(_db.Valoare("SELECT codFisier FROM Link_DosarRaportare_Structura WHERE codDosarRaportare=" & cod)))
+    End Sub
+
 End Class
