@@ -30,7 +30,7 @@ Public Class CaleaInvestitiiTests
     ''' get the window, a command (a right click on a tree node, then a click on a context-menu item)
     ''' and the messages shown so far. The settings are put back after.
     ''' </summary>
-    Private Sub inArbore(ByVal pasi As Action(Of frmInvestitii_2011, Action(Of Long, String), List(Of String)),
+    Friend Shared Sub inArbore(ByVal pasi As Action(Of frmInvestitii_2011, Action(Of Long, String), List(Of String)),
                          Optional ByVal fereastra As enum_TipFereastraInvestitii = enum_TipFereastraInvestitii.Antemasuratoare)
         FereastraPrincipalaTests.cuUtilizatorAutentificat(
             Sub()
@@ -257,31 +257,8 @@ Public Class CaleaInvestitiiTests
         inArbore(
             Sub(frm, comanda, mesaje)
                 Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
-                ' An offer estimate (form C5) as frmImportDocLib reads it: the heading, then, after the
-                ' technical section's header, one labour resource on its four lines (index, symbol, unit,
-                ' quantity, unit price and material; name and labour; equipment; transport and total, in
-                ' the reader's default columns), then the footer with its indirect costs, profit and VAT.
-                Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "doclib_" & Guid.NewGuid.ToString("N") & ".txt")
-                IO.File.WriteAllLines(fisier, New String() {
-                    "Formularul C5",
-                    linie(0, "Obiectivul:", 40, "Scoala DocLib"),
-                    linie(0, "Obiectul:", 40, "Corp A"),
-                    linie(19, "Deviz oferta", 39, "Zidarie"),
-                    "Sectiunea tehnica",
-                    linie(0, "Nr. Capitol", 40, "CANTITATEA"),
-                    linie(8, "  1", 12, "10001", 29, "ora", 41, "10.000", 56, "20.00", 71, "0.00"),
-                    linie(8, "Zidar", 80, "200.00"),
-                    linie(8, "categoria III", 95, "0.00"),
-                    linie(8, "lucrari de zidarie", 107, "0.00", 120, "200.00"),
-                    New String("-"c, 60),
-                    linie(4, "Cheltuieli directe din articole:", 60, "200.00"),
-                    linie(4, "Alte cheltuieli directe:", 60, "0.00"),
-                    linie(4, "Total cheltuieli directe:", 60, "200.00"),
-                    linie(4, "Cheltuieli indirecte:"),
-                    linie(20, "200.00 * 0.10 = 20.00"),
-                    linie(4, "Profit:", 60, "11.00"),
-                    linie(20, "220.00 * 0.05 = 11.00"),
-                    linie(4, "T.V.A.", 20, "231.00 * 19 % = 43.89")})
+                ' An offer estimate (form C5) as frmImportDocLib reads it, in a temporary file.
+                Dim fisier As String = ImportDevizeTests.fisierDocLib("Scoala DocLib")
                 Try
                     ' The main menu's Import/Export with the tree's window active: the wizard for its kind.
                     Using asistent As New frmImportExportNew2(frm.TipFereastra)

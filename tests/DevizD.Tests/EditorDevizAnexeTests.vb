@@ -81,23 +81,8 @@ Partial Public Class EditorDevizTests
         cuDevizDeschis(mesaje,
             Sub(editor, arb, coduri)
                 ' The norm made in the catalogue by its chapter's "Adaugare norma compusa".
-                Dim norme As frmIndicatoare = Nothing
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                         norme = frmIndicatoare.getInstance()
-                                                                         norme.Show()
-                                                                         asteapta(500)
-                                                                     End Sub))
-                Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
-                Dim adauga = Sub(nod As Long, comanda As String)
-                                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                                     Sub()
-                                         arbore.selectNod(nod, True)
-                                         arbore.Focus()
-                                         asteapta(200)
-                                         GetType(frmIndicatoare).GetMethod(comanda, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(norme, {Nothing, EventArgs.Empty})
-                                         asteapta(200)
-                                     End Sub))
-                             End Sub
+                Dim norme As frmIndicatoare = catalogNorme(mesaje)
+                Dim adauga = Sub(nod As Long, comanda As String) comandaInCatalog(norme, nod, comanda, mesaje)
                 adauga(1000000000000001, "cmnAdd_Click")
                 Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
                 adauga(2000000000000000 + indicator, "cmnAdd_Click")
@@ -188,10 +173,7 @@ Partial Public Class EditorDevizTests
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         linii.Rows(0).Cells("dgvCD_col_cntDB").Value = 1D
-                        Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouTotaluri"), ToolStripMenuItem)
-                        If Not panou.Checked Then panou.PerformClick()
-                        CType(membru(editor, "tsbtnCalcul"), ToolStripButton).PerformClick()
-                        asteapta(500)
+                        calculeaza(editor)
                     End Sub))
                 Dim apel = Sub(obj As Object, nume As String) obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, {Nothing, If(nume.EndsWith("Opening"), New System.ComponentModel.CancelEventArgs, EventArgs.Empty)})
                 Dim recapitulatii = Function(dialog As Action(Of frmRecapitulatii)) cuDialog(Of frmRecapitulatii)(Sub() apel(editor, "btnRecapitulatii_Click"),
@@ -305,17 +287,7 @@ Partial Public Class EditorDevizTests
                     Dim cantitate = Function(ed As frmDeviz) CDec(CType(membru(ed, "_dtCorpDeviz"), DataTable).Select("TRIM(Simbol)='MAT006'")(0)("cntDB"))
                     Assert.True(cantitate(editor) = 28D, cantitate(editor) & " | " & String.Join(" | ", mesaje))
                     ' Saved, closed and opened again: 28, and its calculation opens with its line.
-                    Dim redeschis As frmDeviz = Nothing
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                        Sub()
-                            CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
-                            asteapta(500)
-                            editor.Close()
-                            asteapta(500)
-                            redeschis = frmDeviz.getInstance(coduri(2), enum_TipEditor.Deviz, False)
-                            redeschis.Show()
-                            asteapta(2000)
-                        End Sub))
+                    Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(2), mesaje)
                     Assert.True(cantitate(redeschis) = 28D, cantitate(redeschis) & " | " & String.Join(" | ", mesaje))
                     Dim sir As String = Nothing
                     mesaje.AddRange(calcul(redeschis,

@@ -57,14 +57,7 @@ Public Class EditorDevizTests
                     Dim deviz As Long = adauga(obiect, "tsmiAdaugareNou_Devize_1", enum_NivelStructuri.Deviz)
                     Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
 
-                    Dim editor As frmDeviz = Nothing
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                        Sub()
-                            editor = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
-                            editor.Show()
-                            asteapta(2000)
-                        End Sub))
-                    job(editor, arb, {proiect, deviz, codDeviz})
+                    job(deschisInEditor(codDeviz, mesaje), arb, {proiect, deviz, codDeviz})
                 Finally
                     For Each f As Form In Application.OpenForms.OfType(Of Form).Where(Function(x) TypeOf x Is frmDeviz OrElse TypeOf x Is frmAddArtNew OrElse TypeOf x Is frmSituatiiPlata).ToList()
                         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose()))
@@ -116,6 +109,62 @@ Public Class EditorDevizTests
         Return alege
     End Function
 
+    ''' <summary>The estimate opened in frmDeviz as openFolder opens it.</summary>
+    Friend Shared Function deschisInEditor(ByVal codDeviz As Long, ByVal mesaje As List(Of String)) As frmDeviz
+        Dim editor As frmDeviz = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                editor = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
+                editor.Show()
+                asteapta(2000)
+            End Sub))
+        Return editor
+    End Function
+
+    ''' <summary>The estimate saved and its editor closed, then opened again as the tree opens it.</summary>
+    Private Shared Function salvatSiRedeschis(ByVal editor As frmDeviz, ByVal codDeviz As Long, ByVal mesaje As List(Of String)) As frmDeviz
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                asteapta(500)
+                editor.Close()
+                asteapta(500)
+            End Sub))
+        Return deschisInEditor(codDeviz, mesaje)
+    End Function
+
+    ''' <summary>The totals panel shown and the estimate calculated, as the user clicks them.</summary>
+    Private Shared Sub calculeaza(ByVal editor As frmDeviz)
+        Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouTotaluri"), ToolStripMenuItem)
+        If Not panou.Checked Then panou.PerformClick()
+        CType(membru(editor, "tsbtnCalcul"), ToolStripButton).PerformClick()
+        asteapta(500)
+    End Sub
+
+    ''' <summary>The norms catalogue as the main window opens it.</summary>
+    Private Shared Function catalogNorme(ByVal mesaje As List(Of String)) As frmIndicatoare
+        Dim norme As frmIndicatoare = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                 norme = frmIndicatoare.getInstance()
+                                                                 norme.Show()
+                                                                 asteapta(500)
+                                                             End Sub))
+        Return norme
+    End Function
+
+    ''' <summary>A command of the catalogue tree's menu (its handler, as cmnAdd_Click) on a node chosen in the tree.</summary>
+    Private Shared Sub comandaInCatalog(ByVal norme As frmIndicatoare, ByVal nod As Long, ByVal comanda As String, ByVal mesaje As List(Of String))
+        Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                arbore.selectNod(nod, True)
+                arbore.Focus()
+                asteapta(200)
+                GetType(frmIndicatoare).GetMethod(comanda, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(norme, {Nothing, EventArgs.Empty})
+                asteapta(200)
+            End Sub))
+    End Sub
+
     ''' <summary>
     ''' One material and its price in the catalogue. The template ships no resources and adding them
     ''' to the catalogue is another job: parameterized INSERTs into the catalogue tables the upgrade
@@ -163,25 +212,12 @@ Public Class EditorDevizTests
                         CType(membru(editor, "tsb___Copy"), ToolStripButton).PerformClick()
                         CType(membru(editor, "tsmiPasteUltimaPozitie"), ToolStripMenuItem).PerformClick()
                         asteapta(500)
-                        Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouTotaluri"), ToolStripMenuItem)
-                        If Not panou.Checked Then panou.PerformClick()
-                        CType(membru(editor, "tsbtnCalcul"), ToolStripButton).PerformClick()
-                        asteapta(500)
+                        calculeaza(editor)
                     End Sub))
                 Dim inainte As String = liniiSiTotal(editor)
                 Assert.True(inainte = "1:MAT001:3 / 2:MAT001:3 = 75.00", inainte & " | " & String.Join(" | ", mesaje))
                 ' Saved, closed and opened again as the tree opens it: the same lines and total.
-                Dim redeschis As frmDeviz = Nothing
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
-                        asteapta(500)
-                        editor.Close()
-                        asteapta(500)
-                        redeschis = frmDeviz.getInstance(coduri(2), enum_TipEditor.Deviz, False)
-                        redeschis.Show()
-                        asteapta(2000)
-                    End Sub))
+                Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(2), mesaje)
                 Assert.False(editor.Visible)
                 Assert.Equal(inainte, liniiSiTotal(redeschis))
             End Sub)
@@ -223,23 +259,8 @@ Public Class EditorDevizTests
             Sub(editor, arb, coduri)
                 ' Two norms made in the norms catalogue by its tree's "Adaugare" (cmnAdd_Click) on
                 ' collection 1, its new indicator and chapter, as CatalogNormeTests makes them.
-                Dim norme As frmIndicatoare = Nothing
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
-                                                                         norme = frmIndicatoare.getInstance()
-                                                                         norme.Show()
-                                                                         asteapta(500)
-                                                                     End Sub))
-                Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
-                Dim adauga = Sub(nod As Long)
-                                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                                     Sub()
-                                         arbore.selectNod(nod, True)
-                                         arbore.Focus()
-                                         asteapta(200)
-                                         GetType(frmIndicatoare).GetMethod("cmnAdd_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(norme, {Nothing, EventArgs.Empty})
-                                         asteapta(200)
-                                     End Sub))
-                             End Sub
+                Dim norme As frmIndicatoare = catalogNorme(mesaje)
+                Dim adauga = Sub(nod As Long) comandaInCatalog(norme, nod, "cmnAdd_Click", mesaje)
                 adauga(1000000000000001)
                 Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
                 adauga(2000000000000000 + indicator)
@@ -287,26 +308,13 @@ Public Class EditorDevizTests
                             grid.CurrentCell = articole(i).Cells("dgvCD_col_cntDB")
                             articole(i).Cells("dgvCD_col_cntDB").Value = 3D + i
                         Next
-                        Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouTotaluri"), ToolStripMenuItem)
-                        If Not panou.Checked Then panou.PerformClick()
-                        CType(membru(editor, "tsbtnCalcul"), ToolStripButton).PerformClick()
-                        asteapta(500)
+                        calculeaza(editor)
                     End Sub))
                 ' 3 x (1 x 2 lei) + 4 x (2 x 2 lei).
                 Dim inainte As String = liniiSiTotal(editor)
                 Assert.True(inainte = "1::3 / 2:[1]:4 = 22.00", inainte & " | " & String.Join(" | ", mesaje))
                 ' Saved, closed and opened again as the tree opens it: the same article lines and total.
-                Dim redeschis As frmDeviz = Nothing
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
-                        asteapta(500)
-                        editor.Close()
-                        asteapta(500)
-                        redeschis = frmDeviz.getInstance(coduri(2), enum_TipEditor.Deviz, False)
-                        redeschis.Show()
-                        asteapta(2000)
-                    End Sub))
+                Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(2), mesaje)
                 Assert.Equal(inainte, liniiSiTotal(redeschis))
             End Sub)
     End Sub

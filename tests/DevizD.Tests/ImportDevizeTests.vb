@@ -26,31 +26,18 @@ Public Class ImportDevizeTests
 
     ''' <summary>
     ''' The user logged in (the account the upgrade creates), the main window and the
-    ''' measurements window made; the steps get that window and the messages shown so far. The
-    ''' settings are put back and the editors closed after.
+    ''' measurements window made, as CaleaInvestitiiTests.inArbore makes them; the steps get that
+    ''' window and the messages shown so far. The editors are closed after.
     ''' </summary>
     Private Sub logat(ByVal pasi As Action(Of frmInvestitii_2011, List(Of String)))
-        FereastraPrincipalaTests.cuUtilizatorAutentificat(
-            Sub()
-                FereastraPrincipalaTests.faraFereastraInitiala()
-                Dim principala As frmWinDoc = Nothing
-                Dim frm As frmInvestitii_2011 = Nothing
-                Dim mesaje As New List(Of String)
+        CaleaInvestitiiTests.inArbore(
+            Sub(frm, comanda, mesaje)
                 Try
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                        Sub()
-                            principala = New frmWinDoc()
-                            frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
-                            frm.Show()
-                            asteapta(500)
-                        End Sub))
                     pasi(frm, mesaje)
                 Finally
                     For Each f As Form In Application.OpenForms.OfType(Of frmDeviz)().ToList()
                         FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose())
                     Next
-                    If frm IsNot Nothing Then frm.Dispose()
-                    If principala IsNot Nothing Then principala.Dispose()
                 End Try
             End Sub)
     End Sub
@@ -91,14 +78,7 @@ Public Class ImportDevizeTests
 
     ''' <summary>The estimate opened in frmDeviz as openFolder opens it; its lines (symbol:quantity) as the editor holds them.</summary>
     Private Shared Function liniiInEditor(ByVal codDeviz As Long, ByVal mesaje As List(Of String)) As String
-        Dim editor As frmDeviz = Nothing
-        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-            Sub()
-                editor = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
-                editor.Show()
-                asteapta(2000)
-            End Sub))
-        Dim corp As DataTable = CType(membru(editor, "_dtCorpDeviz"), DataTable)
+        Dim corp As DataTable = CType(membru(EditorDevizTests.deschisInEditor(codDeviz, mesaje), "_dtCorpDeviz"), DataTable)
         Assert.True(corp IsNot Nothing, String.Join(" | ", mesaje))
         Return String.Join(" / ", corp.Select("Tip=0", "Poz_0").Select(Function(r) r("Simbol").ToString.Trim & ":" & r("cntDB").ToString))
     End Function
@@ -202,10 +182,12 @@ Public Class ImportDevizeTests
     End Sub
 
     ''' <summary>
-    ''' An offer estimate (form C5) as frmImportDocLib reads it (as in CaleaInvestitiiTests): one labour
-    ''' resource on its four lines, in a temporary file.
+    ''' An offer estimate (form C5) as frmImportDocLib reads it, in a temporary file: the heading, then,
+    ''' after the technical section's header, one labour resource on its four lines (index, symbol, unit,
+    ''' quantity, unit price and material; name and labour; equipment; transport and total, in the
+    ''' reader's default columns), then the footer with its indirect costs, profit and VAT.
     ''' </summary>
-    Private Shared Function fisierDocLib(ByVal investitie As String) As String
+    Friend Shared Function fisierDocLib(ByVal investitie As String) As String
         Dim fisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "doclib_" & Guid.NewGuid.ToString("N") & ".txt")
         IO.File.WriteAllLines(fisier, New String() {
             "Formularul C5",

@@ -22,7 +22,8 @@ Public Class RapoarteContracteTests
         _db = db
     End Sub
 
-    Private Shared Sub selecteaza(ByVal arbore As GarneTo.DataSourceComponents.dataSourceTreeView, ByVal nod As Long)
+    ''' <summary>The node chosen in the tree once the tree shows it, and opened.</summary>
+    Friend Shared Sub selecteaza(ByVal arbore As GarneTo.DataSourceComponents.dataSourceTreeView, ByVal nod As Long)
         Dim limita As Date = Now.AddSeconds(30)
         Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
             Application.DoEvents()
@@ -32,6 +33,24 @@ Public Class RapoarteContracteTests
         Assert.True(arbore.SelectedNode IsNot Nothing, "no node " & nod)
         arbore.SelectedNode.Expand()
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Two articles of one material each in the estimate, as the editor adds new ones (clsAddInDeviz,
+    ''' utilEdDev), then the totals as the estimate's save computes them (frmDeviz.7.vb).
+    ''' </summary>
+    Friend Shared Sub douaArticole(ByVal codDeviz As Long)
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            For Each a As String() In {New String() {"1", "CA01A1", "Beton turnat", "mc", "10", "300"}, New String() {"2", "CZ01A1", "Armatura", "t", "4", "4000"}}
+                Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, CLng(a(0)), "A", a(2), a(1), a(3), CDec(a(4)), True)
+                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Material, a(2), "M" & a(1), a(3), 1000, CDec(a(5)), "lei", False)
+                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, CLng(a(0)), resursa, 1, 1, "R", "")
+            Next
+            utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
+            cmd.Transaction.Commit()
+        End Using
     End Sub
 
     ''' <summary>Project, object and estimate (with its two lines) made once, logged in with the account the upgrade creates.</summary>
@@ -59,19 +78,7 @@ Public Class RapoarteContracteTests
             End Sub))
         frm.Close()
         Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & _structuri(2)))
-        ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
-        ' then the totals as the estimate's save computes them (frmDeviz.7.vb).
-        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
-            cn.Open()
-            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
-            For Each a As String() In {New String() {"1", "CA01A1", "Beton turnat", "mc", "10", "300"}, New String() {"2", "CZ01A1", "Armatura", "t", "4", "4000"}}
-                Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, CLng(a(0)), "A", a(2), a(1), a(3), CDec(a(4)), True)
-                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Material, a(2), "M" & a(1), a(3), 1000, CDec(a(5)), "lei", False)
-                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, CLng(a(0)), resursa, 1, 1, "R", "")
-            Next
-            utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
-            cmd.Transaction.Commit()
-        End Using
+        douaArticole(codDeviz)
         Return _structuri
     End Function
 

@@ -254,19 +254,7 @@ Public Class RapoarteDevizTests
         Dim proiect As Long = structuri(mesaje)(0)
         Dim deviz As Long = structuri(mesaje)(1)
         Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz))
-        ' Two articles of one material each, as the editor adds new ones (clsAddInDeviz, utilEdDev),
-        ' then the totals as the estimate's save computes them (frmDeviz.7.vb).
-        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
-            cn.Open()
-            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
-            For Each a As String() In {New String() {"1", "CA01A1", "Beton turnat", "mc", "10", "300"}, New String() {"2", "CZ01A1", "Armatura", "t", "4", "4000"}}
-                Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, CLng(a(0)), "A", a(2), a(1), a(3), CDec(a(4)), True)
-                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Material, a(2), "M" & a(1), a(3), 1000, CDec(a(5)), "lei", False)
-                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, CLng(a(0)), resursa, 1, 1, "R", "")
-            Next
-            utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
-            cmd.Transaction.Commit()
-        End Using
+        RapoarteContracteTests.douaArticole(codDeviz)
 
         ' The estimate's node chosen in the tree; its C5 and F3 opened from the reports grid's menu, shown in the viewer and exported.
         Dim viewer As GarneTo.ReportTools.frmReportViewer = Nothing
@@ -277,14 +265,7 @@ Public Class RapoarteDevizTests
                     frm.Show()
                     Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
                     For Each nod As Long In {proiect, CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & deviz)), deviz}
-                        Dim limita As Date = Now.AddSeconds(30)
-                        Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
-                            Application.DoEvents()
-                            Threading.Thread.Sleep(20)
-                        Loop
-                        arbore.SelectedNode = arbore.getNod(nod)
-                        arbore.SelectedNode.Expand()
-                        Application.DoEvents()
+                        RapoarteContracteTests.selecteaza(arbore, nod)
                     Next
                 End Sub))
             Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
