@@ -52,7 +52,7 @@ Public Class CatalogNormeTests
     End Sub
 
     ''' <summary>The tree's node selected, then one of its context menu's commands under it.</summary>
-    Private Shared Sub adauga(ByVal norme As frmIndicatoare, ByVal nod As Long, ByVal comanda As String, ByVal mesaje As List(Of String))
+    Friend Shared Sub adauga(ByVal norme As frmIndicatoare, ByVal nod As Long, ByVal comanda As String, ByVal mesaje As List(Of String))
         Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()

@@ -82,7 +82,7 @@ Partial Public Class EditorDevizTests
             Sub(editor, arb, coduri)
                 ' The norm made in the catalogue by its chapter's "Adaugare norma compusa".
                 Dim norme As frmIndicatoare = catalogNorme(mesaje)
-                Dim adauga = Sub(nod As Long, comanda As String) comandaInCatalog(norme, nod, comanda, mesaje)
+                Dim adauga = Sub(nod As Long, comanda As String) CatalogNormeTests.adauga(norme, nod, comanda, mesaje)
                 adauga(1000000000000001, "cmnAdd_Click")
                 Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
                 adauga(2000000000000000 + indicator, "cmnAdd_Click")

@@ -152,19 +152,6 @@ Public Class EditorDevizTests
         Return norme
     End Function
 
-    ''' <summary>A command of the catalogue tree's menu (its handler, as cmnAdd_Click) on a node chosen in the tree.</summary>
-    Private Shared Sub comandaInCatalog(ByVal norme As frmIndicatoare, ByVal nod As Long, ByVal comanda As String, ByVal mesaje As List(Of String))
-        Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
-        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-            Sub()
-                arbore.selectNod(nod, True)
-                arbore.Focus()
-                asteapta(200)
-                GetType(frmIndicatoare).GetMethod(comanda, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(norme, {Nothing, EventArgs.Empty})
-                asteapta(200)
-            End Sub))
-    End Sub
-
     ''' <summary>
     ''' One material and its price in the catalogue. The template ships no resources and adding them
     ''' to the catalogue is another job: parameterized INSERTs into the catalogue tables the upgrade
@@ -260,7 +247,7 @@ Public Class EditorDevizTests
                 ' Two norms made in the norms catalogue by its tree's "Adaugare" (cmnAdd_Click) on
                 ' collection 1, its new indicator and chapter, as CatalogNormeTests makes them.
                 Dim norme As frmIndicatoare = catalogNorme(mesaje)
-                Dim adauga = Sub(nod As Long) comandaInCatalog(norme, nod, "cmnAdd_Click", mesaje)
+                Dim adauga = Sub(nod As Long) CatalogNormeTests.adauga(norme, nod, "cmnAdd_Click", mesaje)
                 adauga(1000000000000001)
                 Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
                 adauga(2000000000000000 + indicator)
