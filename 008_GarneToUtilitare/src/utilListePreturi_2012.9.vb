@@ -267,15 +267,15 @@ Partial Public Class utilListePreturi_2012
             ResursaSursa
             Alias_ = DenumireAlternativa
             Deviz = DenumireAlternativa
-            DinListePrincipale = 7
-            DupaGreutateCamioanele = 8
-            DupaNrContracte = 9
+            DinListePrincipale = ResursaSursa
+            DupaGreutateCamioanele = ResursaSursa
+            DupaNrContracte = ResursaSursa
             Favorit = OferteFavorite
-            oferteMaterialFurnizori = 11
-            PretImpachetat = 12
+            oferteMaterialFurnizori = OferteFavorite
+            PretImpachetat = Referinta
             PretPrincipal = DenumireAlternativa
             Reper = Referinta
-            reprezentativ = 15
+            reprezentativ = OferteFavorite
             Resursa = DenumireAlternativa
             specific = DenumireAlternativa
         End Enum

@@ -31,7 +31,7 @@ Partial Public Class frm_Caracteristici_2012
 
             Dim pstParametri As utilListePreturi_2012.parametriSetarePretAutomat
             pstParametri = New utilListePreturi_2012.parametriSetarePretAutomat
-            pstParametri._tipSursaPret = utilListePreturi_2012.parametriSetarePretAutomat.tipSursaPret.DinListePrincipale
+            pstParametri._tipSursaPret = utilListePreturi_2012.parametriSetarePretAutomat.tipSursaPret.Alias_
 
             selectStr = getSQLFillTransportDinSurse(Transport, pstParametri, 0, "", NumarLiniiLimitareFill, chk_Furnizor_OferteInValabilitate.Checked, "", .getPrefixColoanaPret)
 
