@@ -552,7 +552,7 @@ Partial Public Class frmWinDoc
 
                 Case TypeOf frm Is frmDictionare
                     pozitie = NivelButoaneBara.Dictionare
-                Case TypeOf frm Is ComparativInvestitii.frmComparativ
+                Case TypeOf frm Is ComparativInvestitii.frmComparativ, TypeOf frm Is ComparativInvestitii.frmRaportComparativ
                     pozitie = NivelButoaneBara.EstComparativInvestitie
                 Case TypeOf frm Is frmWebBrowser
                     pozitie = NivelButoaneBara.WebBrowser

@@ -416,4 +416,55 @@ Public Class CaleaInvestitiiTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Comparativ_NotaAdaugataInFereastraPrincipala_SeDeschideFaraMesajSiSeSalveaza()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' A collection of offers of its own, with a project.
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EditingControl.Text = "Scoala"
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala'")
+                ' A comparison beside it, as its "Adaugare nou" item's handler adds it (the item is enabled by the licence's comparison right).
+                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), radacina)
+                frm.GetType.GetMethod("tsmiAdaugareNou_ComparativInvestitii_1_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {Nothing, EventArgs.Empty})
+                Dim codComparativ As Long = cod("SELECT CI.codComparativ FROM ComparativInvestitii CI INNER JOIN Structura S ON S.codStructura=CI.codStructura WHERE S.codParinte=" & radacina)
+
+                ' The comparison in the main window, as openFolder makes it; the project ticked, "Adauga nota" on its line.
+                Dim principala As frmWinDoc = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+                Dim comparativ As Garneto.ComparativInvestitii.frmComparativ = Garneto.ComparativInvestitii.frmComparativ.getInstance(codComparativ, False)
+                Dim mesajeNota As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        comparativ.MdiParent = principala
+                        comparativ.Show()
+                        asteapta(500)
+                        CType(membru(comparativ, "tsddbInvestitii"), ToolStripDropDownButton).DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Scoala").PerformClick()
+                        Dim investitii As DataGridView = CType(membru(CType(membru(comparativ, "tcComparativ"), TabControl).SelectedTab, "Grid"), DataGridView)
+                        investitii.CurrentCell = investitii.Rows(0).Cells("Denumire_" & proiect)
+                        CType(membru(comparativ, "tsmiAdaugaNota"), ToolStripMenuItem).PerformClick()
+                        ' The main window lists its windows on its bar as a child activates (its MdiChildActivate timer).
+                        principala.refreshWindowList()
+                        asteapta(500)
+                    End Sub)
+                ' The notes window, in the main window with no message; its button follows its comparison's.
+                Dim note As Garneto.ComparativInvestitii.frmRaportComparativ = Garneto.ComparativInvestitii.frmRaportComparativ.getInstance(codComparativ, proiect)
+                Assert.Same(principala, note.MdiParent)
+                Assert.Empty(mesajeNota)
+                Dim bara As List(Of Form) = principala.tsFerestreActive.Items.Cast(Of ToolStripItem).Select(Function(b) CType(b.Tag, frmWinDoc.tsFerestreActiveTag).Formular).ToList
+                Assert.Equal(bara.IndexOf(comparativ) + 1, bara.IndexOf(note))
+
+                ' The note written and saved.
+                CType(membru(note, "_dsRaportComparativ"), DataSet).Tables("ComparativInvestitiiRaport").Rows(0)("Observatie") = "pret mai mic"
+                CType(membru(note, "tsbSalvare"), ToolStripButton).PerformClick()
+                Assert.Equal("pret mai mic", CStr(_db.Valoare("SELECT Observatie FROM ComparativInvestitiiRaport WHERE codComparativ=" & codComparativ & " AND codInvestitie=" & proiect)))
+                note.Close()
+                comparativ.Close()
+                principala.Dispose()
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
 End Class
