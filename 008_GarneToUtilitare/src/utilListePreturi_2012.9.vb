@@ -233,9 +233,9 @@ Partial Public Class utilListePreturi_2012
             Tot
             LiniileSelectate = Selectie
             liniiselectate = Selectie
-            materiale = 4
-            Nesetat = 5
-            tipLinieReper = 6
+            materiale = Selectie
+            Nesetat = Selectie
+            tipLinieReper = Selectie
             Toate = Tot
         End Enum
         Public _tipLiniiGrid As tipLiniiGrid = tipLiniiGrid.Selectie
@@ -245,7 +245,7 @@ Partial Public Class utilListePreturi_2012
             Maxim
             Actual
 
-            Imediat = 4
+            Imediat = Actual
             pretActual = Actual
             pretMax = Maxim
             pretMaxim = Maxim
@@ -254,8 +254,7 @@ Partial Public Class utilListePreturi_2012
             pretMin = Minim
             pretMinim = Minim
             PretMinOra = Minim
-            Specific = 13
-            ToString = 14
+            Specific = Actual
             ultimulPret = Actual
         End Enum
         Public _tipPret As tipPret = tipPret.Actual

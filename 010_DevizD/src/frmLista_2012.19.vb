@@ -155,7 +155,7 @@ Partial Public Class frmLista_2012
                                 denumire = rAux("Furnizor").ToString
 
                             Case utilListePreturi_2012.parametriSetarePretAutomat.tipPret.pretMinim
-                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit DESC")(0)
+                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit ASC")(0)
 
                                 pretUnitar = Optim.getDecimalValue(rAux("Pret"))
                                 moneda = rAux("Moneda").ToString
@@ -172,7 +172,7 @@ Partial Public Class frmLista_2012
                                 denumire = "Pret mediu"
 
                             Case utilListePreturi_2012.parametriSetarePretAutomat.tipPret.pretMaxim
-                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit ASC")(0)
+                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit DESC")(0)
 
                                 pretUnitar = Optim.getDecimalValue(rAux("Pret"))
                                 moneda = rAux("Moneda").ToString
@@ -370,7 +370,7 @@ Partial Public Class frmLista_2012
                                 dataPret = Optim.getDateValue(rAux("Data"))
 
                             Case utilListePreturi_2012.parametriSetarePretAutomat.tipPret.pretMinim
-                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit DESC")(0)
+                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit ASC")(0)
 
                                 pretUnitar = Optim.getDecimalValue(rAux("Pret"))
                                 moneda = rAux("Moneda").ToString
@@ -385,7 +385,7 @@ Partial Public Class frmLista_2012
                                 dataPret = Now
 
                             Case utilListePreturi_2012.parametriSetarePretAutomat.tipPret.pretMaxim
-                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit ASC")(0)
+                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit DESC")(0)
 
                                 pretUnitar = Optim.getDecimalValue(rAux("Pret"))
                                 moneda = rAux("Moneda").ToString
@@ -454,7 +454,7 @@ Partial Public Class frmLista_2012
                                 denumire = rAux("Furnizor").ToString
 
                             Case utilListePreturi_2012.parametriSetarePretAutomat.tipPret.pretMinim
-                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit DESC")(0)
+                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit ASC")(0)
 
                                 pretUnitar = Optim.getDecimalValue(rAux("Pret"))
                                 moneda = rAux("Moneda").ToString
@@ -468,7 +468,7 @@ Partial Public Class frmLista_2012
                                 denumire = "Pret mediu"
 
                             Case utilListePreturi_2012.parametriSetarePretAutomat.tipPret.pretMaxim
-                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit ASC")(0)
+                                Dim rAux As DataRow = tabelPreturi.Select("", "PretConvertit DESC")(0)
 
                                 pretUnitar = Optim.getDecimalValue(rAux("Pret"))
                                 moneda = rAux("Moneda").ToString

@@ -118,9 +118,9 @@ Partial Public Class frmLista_2012
     Dim _tipActualizare As GarneTo.Utilitare.enum_tipDecont                       'este tipul articolelor decontate (suplimentare, lucrari simple, lucrari complexe)
 
     ''' <summary>
-    ''' Starts as Nothing until it is assigned, with the same rules as the code strings below.
+    ''' Starts as "lei", the currency whose "Calculeaza in lei" item the window shows checked.
     ''' </summary>
-    Dim _moneda As String
+    Dim _moneda As String = "lei"
 
     Dim _dtEchivalenteCoduri As New GarneTo.Utilitare.dsLista_2012.EchivalenteCoduriDataTable   'stocheaza echivalentele intre codurile materialelor importate in lista si codul (ID-ul) acestuia in baza de date (bytecod) 
     Dim _tipIdentificare As GarneTo.Utilitare.utilListePreturi_2012.tipIdentificareSalvare  'este criteriul potrivit caruia vor fi identificate resursele pentru salvare

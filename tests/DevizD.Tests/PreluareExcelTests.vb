@@ -6,7 +6,8 @@ Imports NPOI.SS.UserModel
 
 ''' <summary>
 ''' Prices taken from a workbook into the price-base window's grid through frmPreluareDateDinExcel,
-''' opened from the window's own button on a database at 493; the workbooks are written here.
+''' opened from the window's own button on a database at 493; the workbooks are written here. The
+''' grid's automatic prices from the catalogue's reference prices and representative offers.
 ''' </summary>
 Public Class PreluareExcelTests
     Implements IClassFixture(Of BazaDateActualizataFixture)
@@ -144,6 +145,73 @@ Public Class PreluareExcelTests
                 End Sub)
         End Using
         Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub PretAutomat_DinReferintaSiOferteReprezentative_FiecareFelDaPretulLuiMaterialuluiSiUtilajului()
+        ' A project with an estimate that uses a material and a machine.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9760, 0, 100, 1, 'Hala', 'INV', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9761, 9760, 1001, 1, 'Deviz A', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9770, 9761, 'Deviz A', 5)")
+        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (9770, 1, 1, 'PA-M1', 'Nisip', 'mc', 1, 'lei')")
+        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (9770, 2, 3, 'PA-U1', 'Buldozer', 'ora', 1, 'lei')")
+        For i As Integer = 1 To 2
+            _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate, CantitateFaraSpor) VALUES (9770, 1, " & i & ", 1, " & i & ", 2, 2)")
+        Next
+        ' Both in the catalogue, each with two reference prices (the newer the higher) and two offers of
+        ' two suppliers linked to it (the newer the lower).
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (9781, 'F', 'Furnizor A')")
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (9782, 'F', 'Furnizor B')")
+        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM) VALUES (9783, 'PA-M1', 'Nisip', 'mc')")
+        _db.Executa("INSERT INTO Utilaj (codUtilaj, codEx, Denumire, UM) VALUES (9784, 'PA-U1', 'Buldozer', 'ora')")
+        For Each p In {Tuple.Create(1, "2021-01-01", 40, 90, 170), Tuple.Create(2, "2022-01-01", 60, 70, 150)}
+            _db.Executa("INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Moneda, Pret) SELECT 9783, IndexPretReferinta, 'lei', " & p.Item3 & " FROM IndexPretReferinta WHERE Data = '" & p.Item2 & "'")
+            _db.Executa("INSERT INTO PretUtilaj (codPretUtilaj, codUtilaj, IndexPretReferinta, Moneda, Pret) SELECT 979" & p.Item1 & ", 9784, IndexPretReferinta, 'lei', " & (p.Item3 * 2) & " FROM IndexPretReferinta WHERE Data = '" & p.Item2 & "'")
+            _db.Executa("INSERT INTO MaterialOferta (codMaterialOferta, codPartener, codEx, Denumire, UM) VALUES (978" & p.Item1 & ", 978" & p.Item1 & ", 'N" & p.Item1 & "', 'Nisip', 'mc')")
+            _db.Executa("INSERT INTO Link_MaterialTehnologic_MaterialOferta (codMaterial, codMaterialOferta) VALUES (9783, 978" & p.Item1 & ")")
+            _db.Executa("INSERT INTO PretMaterialOferta (codPretMaterialOferta, codMaterialOferta, Data, DataMax, Moneda, Pret) VALUES (978" & p.Item1 & ", 978" & p.Item1 & ", '" & p.Item2 & "', '2030-01-01', 'lei', " & p.Item4 & ")")
+            _db.Executa("INSERT INTO UtilajOferta (codUtilajOferta, codPartener, codEx, Denumire, UM) VALUES (979" & p.Item1 & ", 978" & p.Item1 & ", 'B" & p.Item1 & "', 'Buldozer', 'ora')")
+            _db.Executa("INSERT INTO Link_Utilaj_UtilajOferta (codUtilaj, codUtilajOferta) VALUES (9784, 979" & p.Item1 & ")")
+            _db.Executa("INSERT INTO PretUtilajOferta (codPretUtilajOferta, codUtilajOferta, Data, Moneda, Pret) VALUES (979" & p.Item1 & ", 979" & p.Item1 & ", '" & p.Item2 & "', 'lei', " & p.Item5 & ")")
+        Next
+
+        Using r As New UtilizatorFereastra
+            FereastraPrincipalaTests.cuUtilizatorAutentificat(
+                Sub()
+                    Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9760, False, False)
+                    lista.Show()
+                    Try
+                        asteapta(3000)
+                    Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
+                        ' Mono: see the import test above; the grid is filled by then.
+                    End Try
+                    ' On each page, its line selected and, from its context menu's "Preluare automata ...", each source
+                    ' as it stands (the window's start sets "Actual"), then each of its kinds.
+                    For Each pagina In {Tuple.Create("rbtMateriale", "Material", "60 40 60 50 60 70 70 90 80 70"),
+                                        Tuple.Create("rbtUtilaj", "Utilaj", "120 80 120 100 120 150 150 170 160 150")}
+                        Try
+                            membru(Of ToolStripButton)(lista, pagina.Item1).PerformClick()
+                        Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
+                            ' Mono: a page switch's fill ends in RevertMerge as above, the page filled.
+                        End Try
+                        Dim dgv As DataGridView = lista.gridCurent
+                        Assert.True(dgv.Rows.Count = 1, String.Join(" | ", r.Mesaje))
+                        dgv.Rows(0).Selected = True
+                        Dim linie As DataRow = CType(dgv.Rows(0).DataBoundItem, DataRowView).Row
+                        Dim preturi As New List(Of String)
+                        For Each sursa As String In {"Referinta", "Favorit"}
+                            For Each tip As String In {"", "_Minim", "_Maxim", "_Mediu", "_Actual"}
+                                linie("Pret") = 0D
+                                membru(Of ToolStripMenuItem)(lista, "tsmi_" & pagina.Item2 & "_Pret_Automat_" & sursa & tip).PerformClick()
+                                preturi.Add(CDec(linie("Pret")).ToString("0.##"))
+                            Next
+                        Next
+                        Assert.Equal(pagina.Item3, String.Join(" ", preturi))
+                    Next
+                    Assert.Empty(r.Mesaje)
+                    lista.Close()
+                End Sub)
+        End Using
     End Sub
 
     <Fact>
