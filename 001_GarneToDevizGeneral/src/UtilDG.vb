@@ -1015,8 +1015,8 @@ Public Class UtilDG
     ''' Gives the investment node codParinte the general estimate of template codSablon, named
     ''' denumire: its chapters (DevizGeneralStructura, the hidden one as "Sablon (invizibil)"), their
     ''' fields with their contents (CampuriDGStructura) and the template's parameters. A general
-    ''' estimate already under codParinte is replaced; otherwise a new node is added. Returns the
-    ''' estimate's codStructura.
+    ''' estimate already under codParinte is replaced, its chapters' links to the attached estimates
+    ''' with them; otherwise a new node is added. Returns the estimate's codStructura.
     ''' </summary>
     Public Shared Function ataseazaSablonLaInvestitie(ByVal codParinte As Long, ByVal codSablon As Long, ByVal denumire As String) As Long
 
@@ -1038,7 +1038,7 @@ Public Class UtilDG
 
             cmd.CommandText = "UPDATE Structura SET Denumire = @denumire WHERE codStructura = @codStructura"
             cmd.ExecuteNonQuery()
-            For Each tabel As String In New String() {"CampuriDGStructura", "ParametriDevizGeneralStructura", "DevizGeneralStructura"}
+            For Each tabel As String In New String() {"Link_DevizGeneralStructura_Structura", "CampuriDGStructura", "ParametriDevizGeneralStructura", "DevizGeneralStructura"}
                 cmd.CommandText = "DELETE FROM " & tabel & " WHERE codStructura = @codStructura"
                 cmd.ExecuteNonQuery()
             Next

@@ -157,38 +157,79 @@ Public Class DevizGeneralProgramTests
         Return dg
     End Function
 
+    ''' <summary>A project whose object has two estimates, of 1000 and 500.</summary>
+    Private Function proiectCuDouaDevize(ByVal investitii As frmInvestitii_2011, ByVal mesaje As List(Of String), ByRef deviz1 As Long, ByRef deviz2 As Long) As Long
+        Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz1)
+        Dim obiect As Long = cod("SELECT codParinte FROM Structura WHERE codStructura=" & deviz1)
+        comanda(investitii, obiect, "tsmiAdaugareNou_Devize_1", mesaje)
+        deviz2 = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & obiect & " AND Nivel=" & enum_NivelStructuri.Deviz)
+        _db.Executa("UPDATE Structura SET Valoare = 1000 WHERE codStructura = " & deviz1)
+        _db.Executa("UPDATE Structura SET Valoare = 500 WHERE codStructura = " & deviz2)
+        Return proiect
+    End Function
+
+    ''' <summary>The editor's "Ataseaza devize" on its current chapter: the estimates checked in its dialog, or Cancel when it does not list them all.</summary>
+    Private Shared Sub ataseazaDevize(ByVal dg As frmEditareDevizGeneral, ByVal mesaje As List(Of String), ByVal ParamArray devize As Long())
+        mesaje.AddRange(cuDialoguri(Sub()
+                                        CType(membru(dg, "tsmiAtaseazaDevize"), ToolStripMenuItem).PerformClick()
+                                        asteapta(500)
+                                    End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                        {GetType(frmSelectieDevEchip), Sub(f)
+                                                                           Dim selectie As Investitii_DataSourceTreeview = CType(membru(f, "trvSelectie"), Investitii_DataSourceTreeview)
+                                                                           Dim listate As Boolean = devize.All(Function(d) selectie.getNod(d) IsNot Nothing)
+                                                                           If Not listate Then mesaje.Add("Ataseaza devize: nelistate")
+                                                                           For Each d As Long In If(listate, devize, New Long() {})
+                                                                               selectie.getNod(d).Checked = True
+                                                                           Next
+                                                                           CType(membru(f, If(listate, "btnOK", "btnCancel")), Button).PerformClick()
+                                                                       End Sub}}))
+    End Sub
+
     <Fact>
     Public Sub DevizGeneral_DinSablonulHG907_DouaDevizeAtasateLaCapitol_SeInsumeaza()
         inProgram(
             Sub(mesaje)
-                ' A project whose object has two estimates, of 1000 and 500.
                 Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
-                Dim deviz1 As Long
-                Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz1)
-                Dim obiect As Long = cod("SELECT codParinte FROM Structura WHERE codStructura=" & deviz1)
-                comanda(investitii, obiect, "tsmiAdaugareNou_Devize_1", mesaje)
-                Dim deviz2 As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & obiect & " AND Nivel=" & enum_NivelStructuri.Deviz)
-                _db.Executa("UPDATE Structura SET Valoare = 1000 WHERE codStructura = " & deviz1)
-                _db.Executa("UPDATE Structura SET Valoare = 500 WHERE codStructura = " & deviz2)
+                Dim deviz1, deviz2 As Long
+                Dim proiect As Long = proiectCuDouaDevize(investitii, mesaje, deviz1, deviz2)
 
                 ' Both estimates attached to the chapter of the base investment.
                 Dim codDG As Long = devizGeneralDinSablon(investitii, proiect, cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire='Sablon HG 907.2016'"), mesaje)
                 Dim dg As frmEditareDevizGeneral = editorDG(codDG, "investitia de baza", mesaje)
-                mesaje.AddRange(cuDialoguri(Sub()
-                                                CType(membru(dg, "tsmiAtaseazaDevize"), ToolStripMenuItem).PerformClick()
-                                                asteapta(500)
-                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                {GetType(frmSelectieDevEchip), Sub(f)
-                                                                                   Dim selectie As Investitii_DataSourceTreeview = CType(membru(f, "trvSelectie"), Investitii_DataSourceTreeview)
-                                                                                   If selectie.getNod(deviz1) Is Nothing OrElse selectie.getNod(deviz2) Is Nothing Then Return
-                                                                                   selectie.getNod(deviz1).Checked = True
-                                                                                   selectie.getNod(deviz2).Checked = True
-                                                                                   CType(membru(f, "btnOK"), Button).PerformClick()
-                                                                               End Sub}}))
+                ataseazaDevize(dg, mesaje, deviz1, deviz2)
                 Assert.True(2 = CInt(_db.Valoare("SELECT COUNT(*) FROM Link_DevizGeneralStructura_Structura WHERE codStructura=" & codDG)), String.Join(" | ", mesaje))
                 Dim capitol As DataRow = CType(membru(dg, "dtproprietati"), DataTable).Select("Denumire LIKE '%investitia de baza'").Single
                 Assert.True(1500D = CDec(capitol("Valoare_Calculat")), String.Join(" | ", mesaje))
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                dg.Close()
+                                            End Sub, New Dictionary(Of Type, Action(Of Form))))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DevizGeneral_DinSablonulHG907CuDouaDevize_DatSablonulHG1179_DevizeleSeAtaseazaDinNou()
+        inProgram(
+            Sub(mesaje)
+                Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                Dim deviz1, deviz2 As Long
+                Dim proiect As Long = proiectCuDouaDevize(investitii, mesaje, deviz1, deviz2)
+                Dim codDG As Long = devizGeneralDinSablon(investitii, proiect, cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire='Sablon HG 907.2016'"), mesaje)
+                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "investitia de baza", mesaje)
+                ataseazaDevize(dg, mesaje, deviz1, deviz2)
+                mesaje.AddRange(cuDialoguri(Sub()
+                                                CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                                                dg.Close()
+                                            End Sub, New Dictionary(Of Type, Action(Of Form))))
+
+                ' "Adaugare deviz general" again on the project: the same general estimate, from HG 1179; both estimates attached again.
+                Assert.Equal(codDG, devizGeneralDinSablon(investitii, proiect, cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire='Sablon HG 1179.2002'"), mesaje))
+                dg = editorDG(codDG, "investitia de baza", mesaje)
+                ataseazaDevize(dg, mesaje, deviz1, deviz2)
+                Dim capitol As DataRow = CType(membru(dg, "dtproprietati"), DataTable).Select("Denumire LIKE '%investitia de baza'").Single
+                Assert.True(1500D = CDec("0" & capitol("Valoare_Calculat").ToString), String.Join(" | ", mesaje))
                 mesaje.AddRange(cuDialoguri(Sub()
                                                 CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
                                                 dg.Close()
