@@ -714,9 +714,9 @@ Public Class clsPasteStructura
     Public Enum tipPaste As Long
         Complet = 0
         FaraContinut_Devize_ListeEchipamente_DevizGeneral_Parteneri_DosarRaportare = 12345
-        Copy = 12346
-        Creare = 12347
-        paste = 12348
-        SIMPLU = 12349
+        Copy = Complet
+        Creare = Complet
+        paste = FaraContinut_Devize_ListeEchipamente_DevizGeneral_Parteneri_DosarRaportare
+        SIMPLU = Complet
     End Enum
 End Class

@@ -118,7 +118,9 @@ Partial Public Class frmInvestitii_2011
                 Exit Sub
             End If
             _coduri_Copy.Add(trvInvestitii.GetCodNod)
-            _nivelParintePaste = CType(trvInvestitii.getNod(trvInvestitii.GetCodParinte).DataSource.Nivel, Utilitare.enum_NivelStructuri)
+            ' A collection at the top stands under the tree's top (codParinteTop), which has no node:
+            ' it is pasted into a collection, as a collection's own parent is one.
+            _nivelParintePaste = CType(If(trvInvestitii.getNod(trvInvestitii.GetCodParinte), trvInvestitii.SelectedDataSourceNode).DataSource.Nivel, Utilitare.enum_NivelStructuri)
         ElseIf dgvInvestitiiStructura.Name = _controlSelectat.Name Then 'tip fereastra grid
             Dim dr As DataRow = Nothing
             ' A selected 1012 node turns on base-price copying. Level 2001 rows are then kept by

@@ -109,8 +109,9 @@ Partial Public Class frmInvestitii_2011
                     executeNonQuery(sqlUpdate)
 
                     ' Structures are retyped only through their join to Deviz, so a structure with
-                    ' no deviz keeps its old TipColectie and Nivel. Measurements use
-                    ' Obiect_Antemasuratori as the level, while offers and contracts use Obiect.
+                    ' no deviz keeps its old TipColectie and Nivel. The structure joined to Deviz is the
+                    ' estimate's own node: it keeps the estimate's level (Obiect_Antemasuratori here,
+                    ' Deviz in offers and contracts).
                     sqlUpdate = _
                         "   UPDATE Structura " & vbCrLf & _
                         "   SET TipColectie = " & enum_TipFereastraInvestitii.Antemasuratori & vbCrLf & _
@@ -152,7 +153,7 @@ Partial Public Class frmInvestitii_2011
                         "   UPDATE Structura " & vbCrLf & _
                         "   SET TipColectie = " & _
                         enum_TipFereastraInvestitii.Oferte & vbCrLf & _
-                        "       , Nivel = " & enum_NivelStructuri.Obiect & vbCrLf & _
+                        "       , Nivel = " & enum_NivelStructuri.Deviz & vbCrLf & _
                         "   FROM Structura INNER JOIN Deviz ON Structura.codStructura = Deviz.codStructura " & vbCrLf & _
                         "   WHERE Deviz.codDeviz IN (" + strCoduri & ")"
                     ' Offers and contracts clear sirCalcul for every deviz of the new structure.
@@ -194,7 +195,7 @@ Partial Public Class frmInvestitii_2011
                         "   UPDATE Structura " & vbCrLf & _
                         "   SET TipColectie = " & _
                         enum_TipFereastraInvestitii.Contracte & vbCrLf & _
-                        "       , Nivel = " & enum_NivelStructuri.Obiect & vbCrLf & _
+                        "       , Nivel = " & enum_NivelStructuri.Deviz & vbCrLf & _
                         "   FROM Structura INNER JOIN Deviz ON Structura.codStructura = Deviz.codStructura " & vbCrLf & _
                         "   WHERE Deviz.codDeviz IN (" + strCoduri & ")"
                     executeNonQuery(sqlUpdate)

@@ -253,6 +253,35 @@ Public Class CaleaInvestitiiTests
     End Sub
 
     <Fact>
+    Public Sub ArboreleContractelor_ColectieCuProiectCopiataSiLipita()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte))
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                ' A collection at the tree's top, beside the root collection, with a project.
+                comanda(radacina, "tsmiAdaugareNou_ColectieContracte_1")
+                Dim colectie As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte))
+                comanda(colectie, "tsmiAdaugareNou_Proiect_1")
+                grila.EditingControl.Text = "Hala"
+                grila.EndEdit()
+
+                ' Copied, then pasted into the root collection: a copy of the collection with its project.
+                comanda(colectie, "tsmiCopy")
+                comanda(radacina, "tsmiPaste")
+                Dim lipire As System.ComponentModel.BackgroundWorker = CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker)
+                Dim limita As Date = Now.AddSeconds(60)
+                Do While lipire.IsBusy AndAlso Now < limita
+                    asteapta(200)
+                Loop
+                asteapta(500)
+                Dim copie As Long = cod("SELECT ISNULL(MAX(codStructura), 0) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Colectie)
+                Assert.True(copie <> 0, String.Join(" | ", mesaje))
+                Assert.Equal("Hala", CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codParinte=" & copie & " AND Nivel=" & enum_NivelStructuri.Investitie)))
+                Assert.NotNull(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview).getNod(copie))
+            End Sub, enum_TipFereastraInvestitii.Contracte)
+    End Sub
+
+    <Fact>
     Public Sub Arborele_DevizOfertaDocLibImportatSubColectie()
         inArbore(
             Sub(frm, comanda, mesaje)

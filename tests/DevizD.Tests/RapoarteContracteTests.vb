@@ -366,4 +366,52 @@ Public Class RapoarteContracteTests
         Assert.Equal("TotalAdaugat", utilCalculDecontDeviz.tipCantitateCalculDecont.Suplimentate.ToString)
     End Sub
 
+
+    ''' <summary>
+    ''' An object copied and pasted onto its project in the contracts window's tree (tsmiCopy, tsmiPaste): one whose
+    ''' estimate has two lines is pasted with its estimate at the estimate's level, which opens with its lines; the
+    ''' project's object, whose estimate is in the settlement (situatie) that the paste does not take, is not pasted.
+    ''' </summary>
+    <Fact>
+    Public Sub ObiectLipitInContracte_DevizulLaNivelulSauCuLiniile_CelDinSituatieNu()
+        Dim s As Long() = structuri(New List(Of String))
+        situatie()
+        CaleaInvestitiiTests.inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim lipire As System.ComponentModel.BackgroundWorker = CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker)
+                Dim obiecte = Function() CLng(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.Obiect))
+                Dim lipeste = Sub(sursa As Long)
+                                  comanda(sursa, "tsmiCopy")
+                                  comanda(s(0), "tsmiPaste")
+                                  Dim limita As Date = Now.AddSeconds(120)
+                                  Do While lipire.IsBusy AndAlso Now < limita
+                                      asteapta(200)
+                                  Loop
+                                  asteapta(500)
+                              End Sub
+                comanda(s(0), "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.Obiect))
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                douaArticole(CLng(_db.Valoare("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & obiect)))
+
+                lipeste(obiect)
+                Dim copie As Long = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.Obiect))
+                Assert.True(copie <> obiect, String.Join(" | ", mesaje))
+                Dim devizCopiat As Long = CLng(_db.Valoare("SELECT S.codStructura FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie))
+                Assert.Equal(CLng(enum_NivelStructuri.Deviz), CLng(_db.Valoare("SELECT Nivel FROM Structura WHERE codStructura=" & devizCopiat)))
+                Dim editor As frmDeviz = EditorDevizTests.deschisInEditor(CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & devizCopiat)), mesaje)
+                Try
+                    Dim simboluri As String() = CType(membru(editor, "_dtCorpDeviz"), DataTable).Select("Tip=0", "Poz_0").Select(Function(r) r("Simbol").ToString.Trim).ToArray()
+                    Assert.Equal({"CA01A1", "CZ01A1"}, simboluri)
+                Finally
+                    editor.Dispose()
+                End Try
+
+                ' The object whose estimate is in the settlement: the paste is rolled back whole.
+                Dim inainte As Long = obiecte()
+                lipeste(s(1))
+                Assert.Equal(inainte, obiecte())
+            End Sub, enum_TipFereastraInvestitii.Contracte)
+    End Sub
+
 End Class
