@@ -92,6 +92,7 @@ Partial Public Class frmComponenteAnexe
                 If Not IsDBNull(dgvParteneri.Rows(e.RowIndex).Cells(dgcolcodPartener.Index).Value) Then
                     sqlwhere &= " AND codPartener <> " & dgvParteneri.Rows(e.RowIndex).Cells(dgcolcodPartener.Index).Value.ToString
                 End If
+                Dim inEditare As Boolean = dgvParteneri.IsCurrentCellInEditMode
                 Select Case Validare.isUnic(e.FormattedValue.ToString, "Parteneri", sqlwhere)
                     Case Validare.RaspunsUnicitate.Unic 'Valoarea cautata apare o singura data sau este null
                     Case Validare.RaspunsUnicitate.MaiMult
@@ -104,6 +105,9 @@ Partial Public Class frmComponenteAnexe
                     Case Validare.RaspunsUnicitate.GolSauNul  'Denumirea trebuie sa fie completate
                         dgvParteneri.CancelEdit()
                 End Select
+                ' Mono's CancelEdit ends the edit without putting the old value back, and its commit then
+                ' stores the refused name: the commit is cancelled, the cell keeping its value.
+                If inEditare AndAlso Not dgvParteneri.IsCurrentCellInEditMode Then e.Cancel = True
         End Select
     End Sub
 

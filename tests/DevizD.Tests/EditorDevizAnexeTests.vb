@@ -329,4 +329,53 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The partners dictionary from the main window's "Parteneri": a supplier added in its grid and
+    ''' applied; a second one typed with its name is refused and keeps none, then given another name;
+    ''' applied, each name is stored once.
+    ''' </summary>
+    <Fact>
+    Public Sub PartenerCuNumeExistent_EsteRefuzatSiNuSeSalveaza()
+        Dim mesaje As New List(Of String)
+        Dim refuzat As Object = Nothing
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(
+            Sub()
+                FereastraPrincipalaTests.faraFereastraInitiala()
+                Dim principala As frmWinDoc = Nothing
+                FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc())
+                Try
+                    mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(
+                        Sub() GetType(frmWinDoc).GetMethod("tsbParteneri_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principala, {Nothing, EventArgs.Empty}),
+                        Sub(anexe)
+                            asteapta(500)
+                            Dim arbore As dataSourceTreeView = CType(membru(anexe, "trvParteneri"), dataSourceTreeView)
+                            arbore.SelectedNode = arbore.Nodes(0).Nodes(0)
+                            asteapta(200)
+                            Dim grid As DataGridView = CType(membru(anexe, "dgvParteneri"), DataGridView)
+                            Dim coloana As Integer = CType(membru(anexe, "dgcolDenumirePartener"), DataGridViewColumn).Index
+                            Dim adauga = Sub(nume As String)
+                                             CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
+                                             asteapta(200)
+                                             scrie(grid, grid.CurrentCell.RowIndex, coloana, nume)
+                                             asteapta(300)
+                                         End Sub
+                            adauga("Furnizor Dublura")
+                            CType(membru(anexe, "btnApply"), Button).PerformClick()
+                            adauga("Furnizor Dublura")
+                            refuzat = grid.CurrentRow.Cells(coloana).Value
+                            scrie(grid, grid.CurrentCell.RowIndex, coloana, "Furnizor Unic")
+                            asteapta(300)
+                            CType(membru(anexe, "btnApply"), Button).PerformClick()
+                            anexe.Close()
+                        End Sub))
+                Finally
+                    principala.Dispose()
+                End Try
+            End Sub)
+        Assert.True(CInt(_db.Valoare("SELECT COUNT(*) FROM Parteneri WHERE Denumire = 'Furnizor Dublura'")) = 1, String.Join(" | ", mesaje))
+        Assert.True(IsDBNull(refuzat) OrElse CStr(refuzat) = "", refuzat.ToString & " | " & String.Join(" | ", mesaje))
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Parteneri WHERE Denumire = 'Furnizor Unic'")))
+        Assert.Equal({"Denumirea exista deja pentru alt furnizor"}, mesaje)
+    End Sub
+
 End Class
