@@ -407,6 +407,7 @@ Partial Public Class frmComponenteAnexe
 
 
 	Private Sub dgvUM_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles dgvUM.CellValidating
+		Dim inEditare As Boolean = dgvUM.IsCurrentCellInEditMode
 		Select Case e.ColumnIndex
 			Case dgcolSimbolUM.Index
 				' Symbols are checked against the local dtUM, so unsaved rows in the grid also
@@ -454,6 +455,8 @@ Partial Public Class frmComponenteAnexe
 						End If
 				End Select
 		End Select
+		' Mono's CancelEdit keeps the refused value, as in the partner grid: its commit is cancelled.
+		If inEditare AndAlso Not dgvUM.IsCurrentCellInEditMode Then e.Cancel = True
 	End Sub
 
 End Class

@@ -191,6 +191,7 @@ Partial Public Class frmComponenteAnexe
                 If Not IsDBNull(dgvNoteSubsol.Rows(e.RowIndex).Cells(dgcolcodNota.Index).Value) AndAlso Not IsNothing(dgvNoteSubsol.Rows(e.RowIndex).Cells(dgcolcodNota.Index).Value) Then
                     sqlwhere &= " AND codNota <> " & dgvNoteSubsol.Rows(e.RowIndex).Cells(dgcolcodNota.Index).Value.ToString
                 End If
+                Dim inEditare As Boolean = dgvNoteSubsol.IsCurrentCellInEditMode
                 ' Unlike the other grids, this one passes the loaded dtNoteSubsol instead of a
                 ' table name.
                 Select Case Validare.isUnic(e.FormattedValue.ToString, dtNoteSubsol, sqlwhere)
@@ -203,6 +204,8 @@ Partial Public Class frmComponenteAnexe
                     Case Validare.RaspunsUnicitate.GolSauNul  'Denumirea trebuie sa fie completate
                         dgvNoteSubsol.CancelEdit()
                 End Select
+                ' Mono's CancelEdit keeps the refused name, as in the partner grid: its commit is cancelled.
+                If inEditare AndAlso Not dgvNoteSubsol.IsCurrentCellInEditMode Then e.Cancel = True
         End Select
     End Sub
 
@@ -213,6 +216,7 @@ Partial Public Class frmComponenteAnexe
                 ' DataRowView. DirectCast requires the row to be bound to a DataRowView when this
                 ' runs.
                 Dim sqlWhere As String = "DescriereAlternativa = '" & utilDB.OptimizareStrForSql(e.FormattedValue.ToString, True) & "' AND codFisier <> " & DirectCast(dgvRapoarte.Rows(e.RowIndex).DataBoundItem, DataRowView).Row("codFisier").ToString
+                Dim inEditare As Boolean = dgvRapoarte.IsCurrentCellInEditMode
                 Select Case Validare.isUnic(e.FormattedValue.ToString, dtRapoarte, sqlWhere)
                     Case Validare.RaspunsUnicitate.Unic ' Valoarea cautata apare o singura data sau este null.
                     Case Validare.RaspunsUnicitate.GolSauNul 'Daca descrierea raportului este goala sau nula, se afiseaza un mesaj.
@@ -238,6 +242,8 @@ Partial Public Class frmComponenteAnexe
                                 e.Cancel = True
                         End Select
                 End Select
+                ' Mono's CancelEdit keeps the refused text, as in the partner grid: its commit is cancelled.
+                If inEditare AndAlso Not dgvRapoarte.IsCurrentCellInEditMode Then e.Cancel = True
         End Select
     End Sub
 
