@@ -302,11 +302,13 @@ Partial Public Class frmLista_2012
     Private Sub SetVizibilitateColoane_BazaPret()
         ' Items merged into tsColoane are returned first, so clearing and rebuilding
         ' tsGrupuriColoane works on every item. The strip merged in is named: Mono's one-argument
-        ' form throws while nothing is merged yet, as at the first fill.
+        ' form throws while nothing is merged yet, as at the first fill. Mono's ToolStrip reverts
+        ' only the items of its first merge (others throw), so each fill's buttons go on a new strip.
         System.Windows.Forms.ToolStripManager.RevertMerge(tsColoane, tsGrupuriColoane)
 
         'Eliberarea datelor care se afla in tsGrupuriColoane
         tsGrupuriColoane.Items.Clear()
+        tsGrupuriColoane = New ToolStrip
 
         'Se ataseaza coloanele standard
         AdaugaButoaneColoane_Standard_BazaPret()

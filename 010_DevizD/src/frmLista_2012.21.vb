@@ -160,7 +160,7 @@ Partial Public Class frmLista_2012
     Private Sub Handler_dgv_Material_CellPainting(ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
         ' Column index -1 is the row header, and Columns(-1) would throw.
         If e.ColumnIndex = -1 Then Exit Sub
-        If filtreMaterial.ContainsKey(gridCurent.Columns(e.ColumnIndex).HeaderText) Then
+        If filtreMaterial.ContainsKey(dgv_Material.Columns(e.ColumnIndex).HeaderText) Then
             ' Every cell of a filtered column is tinted, so the user can see which columns carry a
             ' filter.
             e.CellStyle.BackColor = Color.LightGreen
@@ -169,28 +169,28 @@ Partial Public Class frmLista_2012
 
     Private Sub Handler_dgv_Manopera_CellPainting(ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
         If e.ColumnIndex = -1 Then Exit Sub
-        If filtreManopera.ContainsKey(gridCurent.Columns(e.ColumnIndex).HeaderText) Then
+        If filtreManopera.ContainsKey(dgv_Manopera.Columns(e.ColumnIndex).HeaderText) Then
             e.CellStyle.BackColor = Color.LightGreen
         End If
     End Sub
 
     Private Sub Handler_dgv_Utilaj_CellPainting(ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
         If e.ColumnIndex = -1 Then Exit Sub
-        If filtreUtilaj.ContainsKey(gridCurent.Columns(e.ColumnIndex).HeaderText) Then
+        If filtreUtilaj.ContainsKey(dgv_Utilaj.Columns(e.ColumnIndex).HeaderText) Then
             e.CellStyle.BackColor = Color.LightGreen
         End If
     End Sub
 
     Private Sub Handler_dgv_Transport_CellPainting(ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
         If e.ColumnIndex = -1 Then Exit Sub
-        If filtreTransport.ContainsKey(gridCurent.Columns(e.ColumnIndex).HeaderText) Then
+        If filtreTransport.ContainsKey(dgv_Transport.Columns(e.ColumnIndex).HeaderText) Then
             e.CellStyle.BackColor = Color.LightGreen
         End If
     End Sub
 
     Private Sub Handler_dgv_Fraht_CellPainting(ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
         If e.ColumnIndex = -1 Then Exit Sub
-        If filtreFraht.ContainsKey(gridCurent.Columns(e.ColumnIndex).HeaderText) Then
+        If filtreFraht.ContainsKey(dgv_Fraht.Columns(e.ColumnIndex).HeaderText) Then
             e.CellStyle.BackColor = Color.LightGreen
         End If
     End Sub
@@ -198,16 +198,16 @@ Partial Public Class frmLista_2012
 
     Private Sub Handler_dgv_Beneficiar_CellPainting(ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
         If e.ColumnIndex = -1 Then Exit Sub
-        If filtreBeneficiar.ContainsKey(gridCurent.Columns(e.ColumnIndex).HeaderText) Then
+        If filtreBeneficiar.ContainsKey(dgv_Beneficiar.Columns(e.ColumnIndex).HeaderText) Then
             e.CellStyle.BackColor = Color.LightGreen
         End If
 
         'Daca cantitatea  (beneficiar)  > Cantitate totala => eroare;
         If e.RowIndex >= 0 Then
-            If gridCurent.Columns.Item(e.ColumnIndex).DataPropertyName = _dtBeneficiar.CantitateBeneficiarColumn.ColumnName Then
+            If dgv_Beneficiar.Columns.Item(e.ColumnIndex).DataPropertyName = _dtBeneficiar.CantitateBeneficiarColumn.ColumnName Then
                 Dim rw As dsLista_2012.BeneficiarRow
                 Dim dvr As DataGridViewRow
-                dvr = gridCurent.Rows(e.RowIndex)
+                dvr = dgv_Beneficiar.Rows(e.RowIndex)
                 rw = CType(CType(dvr.DataBoundItem, DataRowView).Row, dsLista_2012.BeneficiarRow)
 
                 ' The error is cleared explicitly, because ErrorText stays on the cell until it is

@@ -37,11 +37,7 @@ Public Class CaracteristiciResursaTests
                     FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc())
                     Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(codStructura, False, False)
                     lista.Show()
-                    Try
-                        asteapta(3000)
-                    Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
-                        ' Mono: see PreluareExcelTests; the grid is filled by then.
-                    End Try
+                    asteapta(3000)
                     pasi(lista)
                 Finally
                     If principala IsNot Nothing Then principala.Dispose()

@@ -429,22 +429,12 @@ Public Class DevizGeneralProgramTests
 
                     ' The tree's "Baza de pret" on the project, twice: prices typed and saved, then the window reopened.
                     For Each runda As Integer In New Integer() {1, 2}
-                        ' Mono keeps the first merge's column-group buttons, so the window's later fills stop in
-                        ' RevertMerge (README); the grid is filled by then.
-                        Dim faraRevertMerge = Sub(a As Action)
-                                                  Try
-                                                      a()
-                                                  Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
-                                                  End Try
-                                              End Sub
                         mesaje.AddRange(cuDialoguri(Sub()
                                                         Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
                                                         arbore.SelectedNode = arbore.getNod(proiect)
                                                         asteapta(200)
                                                         CType(membru(investitii, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
-                                                        For i As Integer = 1 To 10
-                                                            faraRevertMerge(Sub() asteapta(300))
-                                                        Next
+                                                        asteapta(3000)
                                                     End Sub, New Dictionary(Of Type, Action(Of Form))))
                         Dim lista As frmLista_2012 = Application.OpenForms.OfType(Of frmLista_2012).SingleOrDefault
                         Assert.True(lista IsNot Nothing, runda & String.Join(" | ", mesaje))

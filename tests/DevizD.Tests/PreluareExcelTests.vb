@@ -78,13 +78,7 @@ Public Class PreluareExcelTests
                     Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9710, False, False)
                     lista.Show()
                     Dim dgv As DataGridView = Control(Of DataGridView)(lista, "dgv_Material")
-                    Try
-                        asteapta(3000)
-                    Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
-                        ' Mono: the start's third fill of the grid (its tree selects the estimate's node while
-                        ' hidden, Windows fills on that only when shown) stops in RevertMerge, which keeps the
-                        ' first merge's buttons; the grid is filled by then.
-                    End Try
+                    asteapta(3000)
                     Assert.True(dgv.Rows.Count = 3, String.Join(" | ", u.Mesaje.Concat(r.Mesaje)))
                     ' The prices' group of columns shown, as the user picks it on the window's strip.
                     Dim bara As ToolStrip = Control(Of ToolStrip)(lista, "tsColoane")
@@ -180,20 +174,12 @@ Public Class PreluareExcelTests
                 Sub()
                     Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9760, False, False)
                     lista.Show()
-                    Try
-                        asteapta(3000)
-                    Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
-                        ' Mono: see the import test above; the grid is filled by then.
-                    End Try
+                    asteapta(3000)
                     ' On each page, its line selected and, from its context menu's "Preluare automata ...", each source
                     ' as it stands (the window's start sets "Actual"), then each of its kinds.
                     For Each pagina In {Tuple.Create("rbtMateriale", "Material", "60 40 60 50 60 70 70 90 80 70"),
                                         Tuple.Create("rbtUtilaj", "Utilaj", "120 80 120 100 120 150 150 170 160 150")}
-                        Try
-                            membru(Of ToolStripButton)(lista, pagina.Item1).PerformClick()
-                        Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
-                            ' Mono: a page switch's fill ends in RevertMerge as above, the page filled.
-                        End Try
+                        membru(Of ToolStripButton)(lista, pagina.Item1).PerformClick()
                         Dim dgv As DataGridView = lista.gridCurent
                         Assert.True(dgv.Rows.Count = 1, String.Join(" | ", r.Mesaje))
                         dgv.Rows(0).Selected = True
@@ -207,6 +193,36 @@ Public Class PreluareExcelTests
                             Next
                         Next
                         Assert.Equal(pagina.Item3, String.Join(" ", preturi))
+                    Next
+                    Assert.Empty(r.Mesaje)
+                    lista.Close()
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaginaUtilaje_ApasataInFereastra_ArataUtilajeleSiInapoiMaterialele()
+        ' A project with an estimate that uses a material and two machines.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9730, 0, 100, 1, 'Pod', 'INV', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9731, 9730, 1001, 1, 'Deviz A', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9735, 9731, 'Deviz A', 5)")
+        For i As Integer = 1 To 3
+            _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (9735, " & i & ", " & If(i = 1, 1, 3) & ", 'R" & i & "', 'Resursa " & i & "', 'ora', 1, 'lei')")
+            _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate, CantitateFaraSpor) VALUES (9735, 1, " & i & ", 1, " & i & ", 2, 2)")
+        Next
+        Using r As New UtilizatorFereastra
+            FereastraPrincipalaTests.cuUtilizatorAutentificat(
+                Sub()
+                    Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9730, False, False)
+                    lista.Show()
+                    asteapta(3000)
+                    ' As a user does: the machines' page button, then the materials' again, the window at work.
+                    For Each pagina In {Tuple.Create("rbtUtilaj", "dgv_Utilaj", 2), Tuple.Create("rbtMateriale", "dgv_Material", 1)}
+                        membru(Of ToolStripButton)(lista, pagina.Item1).PerformClick()
+                        asteapta(1000)
+                        Assert.False(lista.IsDisposed)
+                        Assert.Same(Control(Of DataGridView)(lista, pagina.Item2), lista.gridCurent)
+                        Assert.True(lista.gridCurent.Rows.Count = pagina.Item3, String.Join(" | ", r.Mesaje))
                     Next
                     Assert.Empty(r.Mesaje)
                     lista.Close()
@@ -232,11 +248,7 @@ Public Class PreluareExcelTests
                         Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9740, False, False)
                         lista.Show()
                         Dim dgv As DataGridView = Control(Of DataGridView)(lista, "dgv_Material")
-                        Try
-                            asteapta(3000)
-                        Catch ex As ArgumentOutOfRangeException When ex.StackTrace.Contains("ToolStripManager.RevertMerge")
-                            ' Mono: see the import test above; the grid is filled by then.
-                        End Try
+                        asteapta(3000)
                         Assert.True(dgv.Rows.Count = 2, String.Join(" | ", r.Mesaje))
                         ' The user works in the grid, then presses "Export in Excel" and names the file.
                         dgv.Focus()
