@@ -415,8 +415,8 @@ Public Class frmProiecte
             ' themselves.
             If Not (s.EndsWith("Rapoarte executie") Or _
                     s.EndsWith("Salvari")) Then
-                ' Keeps only the folder name: "D:\Date\PM\Main" becomes "Main".
-                cmbColectii.Items.Add(s.Substring(s.LastIndexOf("\") + 1)) ' aici e comanda care
+                ' Keeps only the folder name: "D:\Date\PM\Main" becomes "Main" (Mono lists it as ".../PM/Main").
+                cmbColectii.Items.Add(Path.GetFileName(s)) ' aici e comanda care
                 ' da numai numele fara cale
             End If
         Next
@@ -466,7 +466,7 @@ Public Class frmProiecte
             ' Hides the nameTMP.mdb working copies made by the upgrade in btnOpen_Click.
             If Not strFisier.Contains("TMP.mdb") Then
                 Dim subi(2) As String
-                Dim deli As String = strFisier.Substring(strFisier.LastIndexOf("\") + 1)
+                Dim deli As String = Path.GetFileName(strFisier)
                 ' Strips the extension: "Proiect1.mdb" becomes "Proiect1". The item text is later
                 ' used to rebuild the file path.
                 subi(0) = deli.Substring(0, deli.LastIndexOf(".mdb"))
@@ -651,7 +651,7 @@ Public Class frmProiecte
 
                 Dim d As String
                 For Each d In My.Computer.FileSystem.GetDirectories(cale)
-                    cmbColectii.Items.Add(d.Substring(d.LastIndexOf("\") + 1)) ' aici e comanda care
+                    cmbColectii.Items.Add(Path.GetFileName(d)) ' aici e comanda care
                     ' da numai numele fara cale
                 Next
                 ' Selecting the new collection raises SelectedIndexChanged and reloads the list.

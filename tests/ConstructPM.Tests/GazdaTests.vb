@@ -36,16 +36,26 @@ Public Class GazdaTests
     End Sub
 
     <Fact>
-    Public Sub Deschide_CuDateleInFolderulCeTineLocDeUnitate_DeschideAlegereaProiectului()
+    Public Sub Deschide_CuDateleInFolderulCeTineLocDeUnitate_ColectiaAleasaIsiListeazaProiectele()
         ' The data folder as the start sets it (a folder that stands for drive C, read when the chooser
-        ' is first made), with the GarneTo-Date folder the start makes for the databases.
+        ' is first made), with the GarneTo-Date folder the start makes for the databases, and a
+        ' collection a project file was copied into.
         Dim folder As String = Path.Combine(Path.GetTempPath(), "pm-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Path.Combine(folder, "C:", "GarneTo-Date", "SQLServer"))
+        Directory.CreateDirectory(Path.Combine(folder, "C:", "GarneTo-Date", "PM", "Santier"))
+        File.WriteAllBytes(Path.Combine(folder, "C:", "GarneTo-Date", "PM", "Santier", "Bloc A.mdb"), New Byte(1023) {})
         Dim locatieVeche As Object = clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date")
         clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date") = Path.Combine(folder, "C") & ":"
         Try
-            Using ferestre As New FerestreModale()
-                ActivitatiHost.Principal().DeschidePM()
+            ' DeschidePM's chooser, shown modeless so that the test can choose in it.
+            Using ferestre As New FerestreModale(), alegere As New frmProiecte(ActivitatiHost.Principal())
+                alegere.Show()
+                Dim colectii As ComboBox = CType(alegere.Controls.Find("cmbColectii", True)(0), ComboBox)
+                Assert.Equal({"Main", "Santier"}, colectii.Items.Cast(Of String)().OrderBy(Function(c) c))
+                Assert.Equal("Main", colectii.Text)
+                colectii.SelectedItem = "Santier"
+                Dim proiect As ListViewItem = Assert.Single(CType(alegere.Controls.Find("lvwProiecte", True)(0), ListView).Items.Cast(Of ListViewItem)())
+                Assert.Equal({"Bloc A", "1 KB"}, proiect.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(2).Select(Function(c) c.Text))
                 Assert.Empty(ferestre.Mesaje)
             End Using
             Assert.True(Directory.Exists(Path.Combine(folder, "C:", "GarneTo-Date", "PM", "Main")))
