@@ -812,6 +812,19 @@ namespace SqlServerStandIn
             return i < 0 ? null : types[i];
         }
 
+        /// <summary>The type ExprType gives the select item of a derived table (one query of named items) that a column reference of an expression names; null when not known.</summary>
+        SqlType DerivedExprType(ScalarExpression e, QuerySpecification qs)
+        {
+            if (!(e is ColumnReferenceExpression cr) || cr.MultiPartIdentifier == null || qs?.FromClause == null) return null;
+            var ids = cr.MultiPartIdentifier.Identifiers;
+            var dtab = ids.Count > 1 ? DerivedByAlias(qs, ids[ids.Count - 2].Value)
+                     : qs.FromClause.TableReferences.Count == 1 ? qs.FromClause.TableReferences[0] as QueryDerivedTable : null;
+            if (dtab == null || dtab.Columns.Count > 0 || !(dtab.QueryExpression is QuerySpecification inner)) return null;
+            var item = inner.SelectElements.OfType<SelectScalarExpression>().FirstOrDefault(se => ids[ids.Count - 1].Value.Equals(
+                se.ColumnName?.Value ?? (se.Expression as ColumnReferenceExpression)?.MultiPartIdentifier?.Identifiers.Last().Value, StringComparison.OrdinalIgnoreCase));
+            return item == null ? null : ExprType(item.Expression, inner);
+        }
+
         /// <summary>The names of a query's columns (alias.* over a derived table expanded), in order; null where one is not known.</summary>
         static List<string> Names(QueryExpression q)
         {
@@ -926,7 +939,7 @@ namespace SqlServerStandIn
                     }
                 case RealLiteral _: return Soft(new SqlType(SqlKind.Float));
                 case MoneyLiteral _: return Soft(new SqlType(SqlKind.Money));
-                case ColumnReferenceExpression _: return ColumnHint(e, qs);
+                case ColumnReferenceExpression _: return ColumnHint(e, qs) ?? DerivedExprType(e, qs);
                 case CastCall cc: return SqlType.FromName(Translator.CastTypeText(cc.DataType));
                 case ConvertCall cv: return SqlType.FromName(Translator.CastTypeText(cv.DataType));
                 case ScalarSubquery sq when sq.QueryExpression is QuerySpecification q2 && q2.SelectElements.Count == 1 && q2.SelectElements[0] is SelectScalarExpression s2:

@@ -58,28 +58,32 @@ Public Class RapoarteContracteTests
         If _structuri IsNot Nothing Then Return _structuri
         FereastraPrincipalaTests.cuUtilizatorAutentificat(Sub()
                                                           End Sub)
-        Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
         Dim frm As frmInvestitii_2011 = Nothing
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
                 frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
                 frm.Show()
-                Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
-                Dim comanda = Function(nod As Long, item As String, nivel As Integer) As Long
-                                  selecteaza(arbore, nod)
-                                  CType(membru(frm, item), ToolStripMenuItem).PerformClick()
-                                  Application.DoEvents()
-                                  Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
-                              End Function
-                Dim proiect As Long = comanda(radacina, "tsmiAdaugareNou_Proiect_1", 100)
-                Dim obiect As Long = comanda(proiect, "tsmiAdaugareNou_Obiecte_1", 101)
-                Dim deviz As Long = comanda(obiect, "tsmiAdaugareNou_Devize_1", 1001)
-                _structuri = New Long() {proiect, obiect, deviz}
+                _structuri = proiectCuDeviz(frm)
             End Sub))
         frm.Close()
         Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & _structuri(2)))
         douaArticole(codDeviz)
         Return _structuri
+    End Function
+
+    ''' <summary>A project under the window's root, its object and the object's estimate, each made from its parent's context menu in the shown window.</summary>
+    Private Function proiectCuDeviz(ByVal frm As frmInvestitii_2011) As Long()
+        Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
+        Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+        Dim comanda = Function(nod As Long, item As String, nivel As Integer) As Long
+                          selecteaza(arbore, nod)
+                          CType(membru(frm, item), ToolStripMenuItem).PerformClick()
+                          Application.DoEvents()
+                          Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
+                      End Function
+        Dim proiect As Long = comanda(radacina, "tsmiAdaugareNou_Proiect_1", 100)
+        Dim obiect As Long = comanda(proiect, "tsmiAdaugareNou_Obiecte_1", 101)
+        Return New Long() {proiect, obiect, comanda(obiect, "tsmiAdaugareNou_Devize_1", 1001)}
     End Function
 
     ''' <summary>
@@ -345,6 +349,45 @@ Public Class RapoarteContracteTests
                                CType(membru(sp, "tsbtnListaResurse"), ToolStripButton).PerformClick()
                                Return sp
                            End Function, {320D, 4200D})
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlataFaraDeviz_DevizAtasatInConfigurare_ConfigurareaReafisataCuDevizulAtasat()
+        ' A new project's settlement chosen in the contracts window's tree: its configuration lists the estimate, not
+        ' attached. The estimate attached from the grid's menu and saved: the settlement's configuration is shown again.
+        Dim mesaje As New List(Of String)
+        structuri(mesaje)
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Dim s As Long() = Nothing, sit As Long
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    s = proiectCuDeviz(frm)
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    selecteaza(arbore, s(0))
+                    CType(membru(frm, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
+                    Application.DoEvents()
+                    sit = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
+                    selecteaza(arbore, sit)
+                    asteapta(1000)
+                    Dim grila As DataGridView = CType(membru(frm, "dgvConfigurareSP"), DataGridView)
+                    Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(CType(r.DataBoundItem, Data.DataRowView)("codStructura")) = s(2))
+                    Assert.False(CBool(CType(rand.DataBoundItem, Data.DataRowView)("AtasatDecont")))
+                    grila.ClearSelection()
+                    rand.Cells("dgColConfigurareSP_AtasatDecont").Selected = True
+                    CType(membru(frm, "tsmiConfigurareSP_AtaseazaDeviz"), ToolStripMenuItem).PerformClick()
+                    CType(membru(frm, "tsbtnConfigurareSP_Salvare"), ToolStripButton).PerformClick()
+                    asteapta(Function() Not CType(membru(frm, "bgwConfigurareSP"), System.ComponentModel.BackgroundWorker).IsBusy)
+                    asteapta(1000)
+                End Sub))
+            Dim linie As Data.DataRow = CType(membru(frm, "_dtConfigurareSP_DevizeSP"), Data.DataTable).Select("codStructura=" & s(2)).SingleOrDefault()
+            Assert.True(linie IsNot Nothing AndAlso CBool(linie("AtasatDecont")), String.Join(" | ", mesaje))
+            Assert.Equal(_db.Valoare("SELECT Data FROM Structura WHERE codStructura=" & sit), linie("Data"))
+            Assert.Empty(mesaje)
+        Finally
+            frm.Close()
+        End Try
     End Sub
 
     Private Shared Iterator Function toate(ByVal nod As TreeNode) As IEnumerable(Of TreeNode)
