@@ -55,10 +55,12 @@ Partial Public Class frmInvestitii_2011
 
     Private Sub SetVizibilitateColoane_ConfigurareSP()
         ' The merge is reverted before Clear so the buttons merged into tsConfigurareSP come back
-        ' here and are removed. After the rebuild they are merged again.
+        ' here and are removed. After the rebuild they are merged again. Mono's ToolStrip reverts
+        ' only the items of its first merge (others throw), so each set-up's buttons go on a new strip.
         ToolStripManager.RevertMerge(tsConfigurareSP, tsGrupuriColoaneConfigurareSP)
         'sterge itemurile din ToolStrip - GrupuriColoane
         tsGrupuriColoaneConfigurareSP.Items.Clear()
+        tsGrupuriColoaneConfigurareSP = New ToolStrip
 
         'reitializare itemuri in ToolStrips   
         AdaugaButoaneColoane_Standard_ConfigurareSP()

@@ -354,7 +354,8 @@ Public Class RapoarteContracteTests
     <Fact>
     Public Sub SituatieDePlataFaraDeviz_DevizAtasatInConfigurare_ConfigurareaReafisataCuDevizulAtasat()
         ' A new project's settlement chosen in the contracts window's tree: its configuration lists the estimate, not
-        ' attached. The estimate attached from the grid's menu and saved: the settlement's configuration is shown again.
+        ' attached. The estimate attached from the grid's menu and saved: the settlement's configuration is shown again,
+        ' and once more when the settlement is chosen again.
         Dim mesaje As New List(Of String)
         structuri(mesaje)
         Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
@@ -379,6 +380,10 @@ Public Class RapoarteContracteTests
                     CType(membru(frm, "tsmiConfigurareSP_AtaseazaDeviz"), ToolStripMenuItem).PerformClick()
                     CType(membru(frm, "tsbtnConfigurareSP_Salvare"), ToolStripButton).PerformClick()
                     asteapta(Function() Not CType(membru(frm, "bgwConfigurareSP"), System.ComponentModel.BackgroundWorker).IsBusy)
+                    asteapta(1000)
+                    ' Its third set-up in the window: the project chosen, then the settlement again.
+                    selecteaza(arbore, s(0))
+                    selecteaza(arbore, sit)
                     asteapta(1000)
                 End Sub))
             Dim linie As Data.DataRow = CType(membru(frm, "_dtConfigurareSP_DevizeSP"), Data.DataTable).Select("codStructura=" & s(2)).SingleOrDefault()
