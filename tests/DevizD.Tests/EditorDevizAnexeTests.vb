@@ -175,51 +175,7 @@ Partial Public Class EditorDevizTests
                         linii.Rows(0).Cells("dgvCD_col_cntDB").Value = 1D
                         calculeaza(editor)
                     End Sub))
-                Dim apel = Sub(obj As Object, nume As String) obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, {Nothing, If(nume.EndsWith("Opening"), New System.ComponentModel.CancelEventArgs, EventArgs.Empty)})
-                Dim recapitulatii = Function(dialog As Action(Of frmRecapitulatii)) cuDialog(Of frmRecapitulatii)(Sub() apel(editor, "btnRecapitulatii_Click"),
-                    Sub(rec)
-                        asteapta(500)
-                        dialog(rec)
-                        CType(membru(rec, "btnOK"), Button).PerformClick()
-                    End Sub)
-                Dim ataseata = Function() CType(membru(editor, "_dtRecapitulatie"), dsDeviz.RecapitulatiiDataTable).FindByAutoNr(CLng(CType(membru(editor, "cmbRecap"), ComboBox).SelectedValue)).codRecapitulatie
-                mesaje.AddRange(recapitulatii(
-                    Sub(rec)
-                        Dim arbore As dataSourceTreeView = CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView)
-                        ' The tree's "Adaugare colectie" on its root, then "Adaugare recapitulatie" on the collection.
-                        arbore.selectNod(0, True)
-                        For i As Integer = 0 To 1
-                            apel(rec, "cmsColectiiRecapitulatii_Opening")
-                            apel(rec, "tsmiAddTree_Click")
-                            asteapta(300)
-                        Next
-                        Dim exemplu As DataGridView = CType(membru(rec, "dgvExemplu"), DataGridView)
-                        exemplu.CurrentCell = exemplu.Rows(0).Cells(exemplu.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
-                        mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(Sub() apel(rec, "tsmiAdaugareIndici_Click"),
-                            Sub(anexe)
-                                asteapta(500)
-                                anexe.Close()
-                            End Sub))
-                        asteapta(300)
-                    End Sub))
-                Dim recap As Long = CLng(_db.Valoare("SELECT MAX(r.codRecapitulatie) FROM Recapitulatii r JOIN ColectiiRecapitulatii c ON c.codColectie=r.codColectie"))
-                Assert.True(ataseata() = recap, ataseata() & " | " & String.Join(" | ", mesaje))
-
-                ' Two indices on the materials of its level 2, 10% and 5%.
-                Using c As New SqlConnection(utilDB.dataBaseConnectionString)
-                    c.Open()
-                    Dim cmd As New SqlCommand("INSERT INTO IndiciRecapitulatii (CodIndice, Aplicat, Denumire, Tip) VALUES (9901, '1', 'Indice 0', 1), (9902, '1', 'Indice 1', 1);" &
-                                              "INSERT INTO Link_Recapitulatii_IndiciRecapitulatii (CodIndice, CodRecapitulatie, Pozitie, TipValoare, Valoare) VALUES (9901, @r, 201, '%', 10), (9902, @r, 202, '%', 5)", c)
-                    cmd.Parameters.AddWithValue("@r", recap)
-                    cmd.ExecuteNonQuery()
-                End Using
-                ' The dialog again: the recapitulation is there, chosen in its tree, OK.
-                mesaje.AddRange(recapitulatii(
-                    Sub(rec)
-                        CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView).selectNod(frmRecapitulatii.indexRecapitulatii + recap, True)
-                        asteapta(300)
-                    End Sub))
-                Assert.Equal(recap, ataseata())
+                recapitulatieCuDouaIndici(editor, mesaje)
                 Dim grila As DataGridView = CType(membru(editor, "DataGridViewExempluRecapitulatie1"), DataGridView)
                 Dim total As String = String.Join(" ", CType(membru(grila, "_dtExemplu"), DataTable).DefaultView.Cast(Of DataRowView).Select(Function(r) r("Denumire").ToString.Trim & "=" & r("Total").ToString))
                 ' 100 lei of material, 10% and 5% of it on level 2.
@@ -240,6 +196,80 @@ Partial Public Class EditorDevizTests
                 total = String.Join(" ", CType(membru(grila, "_dtExemplu"), DataTable).DefaultView.Cast(Of DataRowView).Select(Function(r) r("Denumire").ToString.Trim & "=" & r("Total").ToString))
                 Assert.True(total.Contains("Indice 0=20 Indice 1=5 Total cheltuieli indirecte=125"), total & " | " & String.Join(" | ", mesaje))
             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The estimate's "Recapitulatii" button: a collection and a recapitulation made in its dialog's
+    ''' tree, the index picker opened and closed, OK; two indices put on it, 10% and 5% on the
+    ''' materials of its level 2, and the recapitulation chosen again from the dialog.
+    ''' </summary>
+    Private Sub recapitulatieCuDouaIndici(ByVal editor As frmDeviz, ByVal mesaje As List(Of String))
+        Dim apel = Sub(obj As Object, nume As String) obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, {Nothing, If(nume.EndsWith("Opening"), New System.ComponentModel.CancelEventArgs, EventArgs.Empty)})
+        Dim recapitulatii = Function(dialog As Action(Of frmRecapitulatii)) cuDialog(Of frmRecapitulatii)(Sub() apel(editor, "btnRecapitulatii_Click"),
+            Sub(rec)
+                asteapta(500)
+                dialog(rec)
+                CType(membru(rec, "btnOK"), Button).PerformClick()
+            End Sub)
+        Dim ataseata = Function() CType(membru(editor, "_dtRecapitulatie"), dsDeviz.RecapitulatiiDataTable).FindByAutoNr(CLng(CType(membru(editor, "cmbRecap"), ComboBox).SelectedValue)).codRecapitulatie
+        mesaje.AddRange(recapitulatii(
+            Sub(rec)
+                Dim arbore As dataSourceTreeView = CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView)
+                ' The tree's "Adaugare colectie" on its root, then "Adaugare recapitulatie" on the collection.
+                arbore.selectNod(0, True)
+                For i As Integer = 0 To 1
+                    apel(rec, "cmsColectiiRecapitulatii_Opening")
+                    apel(rec, "tsmiAddTree_Click")
+                    asteapta(300)
+                Next
+                Dim exemplu As DataGridView = CType(membru(rec, "dgvExemplu"), DataGridView)
+                exemplu.CurrentCell = exemplu.Rows(0).Cells(exemplu.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
+                mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(Sub() apel(rec, "tsmiAdaugareIndici_Click"),
+                    Sub(anexe)
+                        asteapta(500)
+                        anexe.Close()
+                    End Sub))
+                asteapta(300)
+            End Sub))
+        Dim recap As Long = CLng(_db.Valoare("SELECT MAX(r.codRecapitulatie) FROM Recapitulatii r JOIN ColectiiRecapitulatii c ON c.codColectie=r.codColectie"))
+        Assert.True(ataseata() = recap, ataseata() & " | " & String.Join(" | ", mesaje))
+
+        ' Two indices on the materials of its level 2, 10% and 5%.
+        Using c As New SqlConnection(utilDB.dataBaseConnectionString)
+            c.Open()
+            Dim cmd As New SqlCommand("INSERT INTO IndiciRecapitulatii (CodIndice, Aplicat, Denumire, Tip) VALUES (@i, '1', 'Indice 0', 1), (@i + 1, '1', 'Indice 1', 1);" &
+                                      "INSERT INTO Link_Recapitulatii_IndiciRecapitulatii (CodIndice, CodRecapitulatie, Pozitie, TipValoare, Valoare) VALUES (@i, @r, 201, '%', 10), (@i + 1, @r, 202, '%', 5)", c)
+            cmd.Parameters.AddWithValue("@r", recap)
+            cmd.Parameters.AddWithValue("@i", 9901 + CLng(_db.Valoare("SELECT COUNT(*) FROM IndiciRecapitulatii WHERE CodIndice > 9900")))
+            cmd.ExecuteNonQuery()
+        End Using
+        ' The dialog again: the recapitulation is there, chosen in its tree, OK.
+        mesaje.AddRange(recapitulatii(
+            Sub(rec)
+                CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView).selectNod(frmRecapitulatii.indexRecapitulatii + recap, True)
+                asteapta(300)
+            End Sub))
+        Assert.Equal(recap, ataseata())
+    End Sub
+
+    ''' <summary>
+    ''' An estimate whose recapitulation of two indices is attached in the editor, saved and reopened:
+    ''' its C5 shows both indices with their values.
+    ''' </summary>
+    <Fact>
+    Public Sub Recapitulatia_CuDouaIndiciSalvataSiRedeschisa_C5ArataIndicii()
+        adaugaMaterialInCatalog(900007, "MAT007", "Pietris test", 100D)
+        Dim mesaje As New List(Of String)
+        Dim deviz As Long
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                deviz = coduri(1)
+                adaugaMaterial(editor, "Pietris test", mesaje).Rows(0).Cells("dgvCD_col_cntDB").Value = 1D
+                recapitulatieCuDouaIndici(editor, mesaje)
+                salvatSiRedeschis(editor, coduri(2), mesaje)
+            End Sub)
+        ' 10% and 5% of the 100 lei of material.
+        Assert.Equal("Indice 0=10%:10 Indice 1=5%:5", RapoarteDevizTests.indiciC5(deviz, "ValoareRecapMateriale"))
     End Sub
 
     ''' <summary>

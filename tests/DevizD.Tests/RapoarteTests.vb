@@ -240,13 +240,17 @@ Public Class RapoarteDevizTests
     <Fact>
     Public Sub C5_DevizCuRecapitulatie_ArataIndicii()
         Dim deviz As Long = CLng(_db.Valoare("SELECT MIN(d.codStructura) FROM Structura d JOIN Structura o ON d.codParinte = o.codStructura JOIN Structura p ON o.codParinte = p.codStructura WHERE p.codParinte = -777 AND p.Denumire = 'Casa exemplu'"))
+        ' Its two indices: 10% of the 200 lei of labour, then 5% of the 220 that gives.
+        Assert.Equal("Cheltuieli indirecte=10%:20 Profit=5%:11", indiciC5(deviz))
+    End Sub
+
+    ''' <summary>C5 of an estimate's structure: its recapitulation's indices, as name=value:its value on labour (or the column given).</summary>
+    Friend Shared Function indiciC5(ByVal deviz As Long, Optional ByVal coloana As String = "ValoareRecapManopera") As String
         Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 5, deviz, deviz, True, False, False, "C5.rpt", 1, False, False))
         Assert.True(rezultat IsNot Nothing AndAlso rezultat.Raport IsNot Nothing, String.Join(" | ", mesaje))
-        ' Its two indices: 10% of the 200 lei of labour, then 5% of the 220 that gives.
-        Dim indici As String = String.Join(" ", rezultat.DataSource.tmpJoinLinkRecapitulatiiIndici.Select("", "Nivel").Select(Function(r) r("Denumire").ToString & "=" & CDec(r("Valoare")) & r("TipValoare").ToString & ":" & CDec(r("ValoareRecapManopera"))))
-        Assert.Equal("Cheltuieli indirecte=10%:20 Profit=5%:11", indici)
-    End Sub
+        Return String.Join(" ", rezultat.DataSource.tmpJoinLinkRecapitulatiiIndici.Select("", "Nivel").Select(Function(r) r("Denumire").ToString & "=" & CDec(r("Valoare")) & r("TipValoare").ToString & ":" & CDec(r(coloana))))
+    End Function
 
     <Fact>
     Public Sub C5SiF3_DinArbore_SeGenereazaSeAfiseazaSiSeExporta()

@@ -1666,8 +1666,8 @@ CREATE TABLE [RaportPartial] (
 GO
 
 CREATE TABLE [Recapitulatie] (
-    [codDeviz] bigint NULL,
-    [codRecapitulatie] bigint NULL,
+    [codDeviz] bigint NOT NULL,
+    [codRecapitulatie] bigint NOT NULL,
     [Denumire] varchar(255) NULL,
     [TotalIndiciGreutateMaterial_0] float NULL,
     [TotalIndiciGreutateMaterial_1] float NULL,
@@ -1692,7 +1692,8 @@ CREATE TABLE [Recapitulatie] (
     [TotalIndiciUtilaj_0] float NULL,
     [TotalIndiciUtilaj_1] float NULL,
     [TotalIndiciUtilaj_2] float NULL,
-    [TotalIndiciUtilaj_3] float NULL
+    [TotalIndiciUtilaj_3] float NULL,
+    CONSTRAINT [PK_Recapitulatie] PRIMARY KEY ([codRecapitulatie], [codDeviz])
 )
 GO
 
@@ -2252,6 +2253,10 @@ ALTER TABLE [ResursaDecont] ADD CONSTRAINT [FK_Link_Decont_Deviz_ResursaDecont] 
 GO
 
 ALTER TABLE [Link_GrupResursaDecont_ResursaDecont] ADD CONSTRAINT [FK_Link_GrupResursaDecont_ResursaDecont_ResursaDecont] FOREIGN KEY ([codDeviz], [codDecont], [codResursa]) REFERENCES [ResursaDecont] ([codDeviz], [codDecont], [codResursa]) ON DELETE CASCADE
+GO
+
+-- An estimate's indices follow its recapitulation's code, which the editor's save negates (frmDeviz.Salvare), and go with it.
+ALTER TABLE [Indici] ADD CONSTRAINT [FK_Indici_Recapitulatie] FOREIGN KEY ([codRecapitulatie], [codDeviz]) REFERENCES [Recapitulatie] ([codRecapitulatie], [codDeviz]) ON UPDATE CASCADE ON DELETE CASCADE
 GO
 
 ALTER TABLE [IndiciDecont] ADD CONSTRAINT [FK____IndiciDecont____RecapitulatieDecont] FOREIGN KEY ([codDeviz], [codDecont], [codRecapitulatie]) REFERENCES [RecapitulatieDecont] ([codDeviz], [codDecont], [codRecapitulatie])
