@@ -406,7 +406,11 @@ Partial Public Class frmComponenteAnexe
 	End Function
 
 
+	' Mono's EndEdit raises CellValidating again for the cell it is committing, still too long.
+	Private _inEndEditUM As Boolean
+
 	Private Sub dgvUM_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles dgvUM.CellValidating
+		If _inEndEditUM Then Return
 		Dim inEditare As Boolean = dgvUM.IsCurrentCellInEditMode
 		Select Case e.ColumnIndex
 			Case dgcolSimbolUM.Index
@@ -430,7 +434,9 @@ Partial Public Class frmComponenteAnexe
 							' EndEdit commits the typed text first, so the truncated value written
 							' next is the one that remains. For example, 25 characters become the
 							' first 20.
+							_inEndEditUM = True
 							dgvUM.EndEdit()
+							_inEndEditUM = False
 							dgvUM.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = e.FormattedValue.ToString.Substring(0, 20) ' MaxCharSimbol
 							MessageBox.Show("Simbolul trebuie sa aiba maxim 20 de caractere", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 

@@ -378,4 +378,49 @@ Partial Public Class EditorDevizTests
         Assert.Equal({"Denumirea exista deja pentru alt furnizor"}, mesaje)
     End Sub
 
+    ''' <summary>
+    ''' The main window's units of measure (the annexes window's "UM" page): a 25-character symbol
+    ''' typed in a new unit's row is cut to its first 20 with one message; applied, the unit keeps them.
+    ''' </summary>
+    <Fact>
+    Public Sub SimbolUMPreaLung_SePastreazaPrimele20Caractere()
+        Const simbol As String = "ABCDEFGHIJKLMNOPQRSTUVWXY"
+        Dim mesaje As New List(Of String)
+        Dim inCelula As Object = Nothing
+        ' A hang (the message coming back without end) ends the run with this test named instead of
+        ' blocking it (an abort is caught by the grid's commit and the message loop).
+        Using paza As New Threading.Timer(Sub(x) Environment.FailFast("SimbolUMPreaLung_SePastreazaPrimele20Caractere: no end after 90 s"), Nothing, 90000, Threading.Timeout.Infinite)
+            FereastraPrincipalaTests.cuUtilizatorAutentificat(
+                Sub()
+                    FereastraPrincipalaTests.faraFereastraInitiala()
+                    Dim principala As frmWinDoc = Nothing
+                    FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc())
+                    Try
+                        mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(
+                            Sub() GetType(frmWinDoc).GetMethod("mnuUM_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principala, {Nothing, EventArgs.Empty}),
+                            Sub(anexe)
+                                asteapta(500)
+                                Dim arbore As dataSourceTreeView = CType(membru(anexe, "trvUM"), dataSourceTreeView)
+                                arbore.SelectedNode = arbore.Nodes(0).Nodes(0)
+                                asteapta(200)
+                                Dim grid As DataGridView = CType(membru(anexe, "dgvUM"), DataGridView)
+                                Dim coloana As Integer = CType(membru(anexe, "dgcolSimbolUM"), DataGridViewColumn).Index
+                                CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
+                                asteapta(200)
+                                scrie(grid, grid.CurrentCell.RowIndex, coloana, simbol)
+                                asteapta(300)
+                                inCelula = grid.CurrentRow.Cells(coloana).Value
+                                CType(membru(anexe, "btnApply"), Button).PerformClick()
+                                anexe.Close()
+                            End Sub))
+                    Finally
+                        principala.Dispose()
+                    End Try
+                End Sub)
+        End Using
+        Assert.Equal({"Simbolul trebuie sa aiba maxim 20 de caractere"}, mesaje)
+        Assert.Equal(simbol.Substring(0, 20), CStr(inCelula))
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM UM WHERE Simbol = '" & simbol.Substring(0, 20) & "'")))
+    End Sub
+
 End Class
