@@ -29,6 +29,7 @@ Public Class frmEditareNormaCompusa
     Private _codGrupResursa As Long
     Private _pozitieInDeviz As Long
     Private _nivel As Long
+    Public _formularDeviz As Form
 
     Private Sub New()
         ' This call is required by the Windows Form Designer.
@@ -74,6 +75,7 @@ Public Class frmEditareNormaCompusa
         frm._codGrupResursa = codGrupResursa
         frm._pozitieInDeviz = pozitieInDeviz
         frm._nivel = drwCD.Nivel
+        frm._formularDeviz = frmDeviz
         frm.frmValPar = New frmValoriParametriiNorma(drwCD.codDeviz, codGrupResursa, pozitieInDeviz)
         If frmDeviz IsNot Nothing Then frm.MdiParent = frmDeviz.MdiParent
         frm.pregateste(False)

@@ -457,6 +457,11 @@ Partial Public Class frmWinDoc
                     If Not IsNothing(frmAddArtNew._EditorDevizAdaugare) Then
                         pozitie = getPozitieButon(frmAddArtNew._EditorDevizAdaugare, copilDeviz)
                     End If
+                Case TypeOf frm Is frmEditareNormaCompusa
+                    Dim frmNorma As frmEditareNormaCompusa = CType(frm, frmEditareNormaCompusa)
+                    If Not IsNothing(frmNorma._formularDeviz) Then
+                        pozitie = getPozitieButon(frmNorma._formularDeviz, copilDeviz)
+                    End If
                 Case TypeOf frm Is frmLista
                     Dim frmLista As frmLista = CType(frm, frmLista)
                     If Not IsNothing(frmLista._formularDeviz) Then

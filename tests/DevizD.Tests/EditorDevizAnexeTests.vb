@@ -72,7 +72,7 @@ Partial Public Class EditorDevizTests
     ''' <summary>
     ''' A compound norm with the parameters L, H and S = [L]*[H] and a material of [S]*50, added by
     ''' the chooser with 4 and 2.5 typed in its parameters dialog; then L set to 6 from the line's
-    ''' "Setare parametrii norma compusa".
+    ''' "Setare parametrii norma compusa", and its editor opened in the main window.
     ''' </summary>
     <Fact>
     Public Sub NormaCompusaCuParametrii_AdaugataSiReparametrizata_LiniileUrmeazaFormulele()
@@ -153,6 +153,28 @@ Partial Public Class EditorDevizTests
                 Assert.True(valori() = "750 / 6 2.5 15", valori() & " | " & String.Join(" | ", mesaje))
                 Assert.Equal("4", refuzat)
                 Assert.Equal(1, mesaje.Where(Function(m) m = "Sunt acceptate doar valori numerice.").Count)
+
+                ' The estimate in the main window (as the tree opens it), the norm's line opened in its
+                ' editor ("Editare reteta"): the main window's bar places it after the estimate and its chooser, with no message.
+                Dim principala As frmWinDoc = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+                Dim mesajeBara As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        editor.MdiParent = principala
+                        Dim nc As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CType(r.DataBoundItem, DataRowView)("Tip").ToString = "0")
+                        grid.ClearSelection()
+                        grid.CurrentCell = nc.Cells("dgvCD_col_cntDB")
+                        nc.Selected = True
+                        GetType(frmDeviz).GetMethod("tsmiEditareReteta_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(editor, {Nothing, EventArgs.Empty})
+                        principala.refreshWindowList()
+                        asteapta(500)
+                    End Sub)
+                Dim normaInDeviz As frmEditareNormaCompusa = principala.MdiChildren.OfType(Of frmEditareNormaCompusa)().Single()
+                Dim bara As List(Of Form) = principala.tsFerestreActive.Items.Cast(Of ToolStripItem).Select(Function(b) CType(b.Tag, frmWinDoc.tsFerestreActiveTag).Formular).ToList
+                normaInDeviz.Close()
+                principala.Dispose()
+                Assert.Empty(mesajeBara)
+                Assert.Equal(New Form() {editor, alege, normaInDeviz}, bara)
             End Sub)
     End Sub
 
