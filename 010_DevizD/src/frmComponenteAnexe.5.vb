@@ -455,7 +455,9 @@ Partial Public Class frmComponenteAnexe
 					Case Validare.RaspunsUnicitate.Unic
 						If e.FormattedValue.ToString.Length > 255 Then
 							dgvUM.CurrentCell = dgvUM.Rows(e.RowIndex).Cells(e.ColumnIndex)
+							_inEndEditUM = True
 							dgvUM.EndEdit()
+							_inEndEditUM = False
 							dgvUM.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = e.FormattedValue.ToString.Substring(0, 255) ' MaxCharDenumire
 							MessageBox.Show("Denumirea trebuie sa aiba maxim 255 de caractere", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 						End If

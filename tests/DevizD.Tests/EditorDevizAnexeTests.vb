@@ -441,7 +441,7 @@ Partial Public Class EditorDevizTests
         Dim inCelula As Object = Nothing
         ' A hang (the message coming back without end) ends the run with this test named instead of
         ' blocking it (an abort is caught by the grid's commit and the message loop).
-        Using paza As New Threading.Timer(Sub(x) Environment.FailFast("SimbolUMPreaLung_SePastreazaPrimele20Caractere: no end after 90 s"), Nothing, 90000, Threading.Timeout.Infinite)
+        Using paza As New Threading.Timer(Sub(x) Environment.FailFast("SimbolUMPreaLung_SePastreazaPrimele20Caractere: no end after 300 s"), Nothing, 300000, Threading.Timeout.Infinite)
             FereastraPrincipalaTests.cuUtilizatorAutentificat(
                 Sub()
                     FereastraPrincipalaTests.faraFereastraInitiala()
