@@ -185,19 +185,26 @@ Public Class DevizGeneralProgramTests
                                                                        End Sub}}))
     End Sub
 
+    ''' <summary>
+    ''' The investments window shown, a project of two estimates (proiectCuDouaDevize) given its general
+    ''' estimate from "Sablon HG 907.2016", whose editor has both estimates attached to the base investment's chapter.
+    ''' </summary>
+    Private Function editorDevizGeneralHG907CuDouaDevize(ByVal investitii As frmInvestitii_2011, ByVal mesaje As List(Of String), ByRef codDG As Long, ByRef proiect As Long, ByRef deviz1 As Long, ByRef deviz2 As Long) As frmEditareDevizGeneral
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+        proiect = proiectCuDouaDevize(investitii, mesaje, deviz1, deviz2)
+        codDG = devizGeneralDinSablon(investitii, proiect, cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire='Sablon HG 907.2016'"), mesaje)
+        Dim dg As frmEditareDevizGeneral = editorDG(codDG, "investitia de baza", mesaje)
+        ataseazaDevize(dg, mesaje, deviz1, deviz2)
+        Return dg
+    End Function
+
     <Fact>
     Public Sub DevizGeneral_DinSablonulHG907_DouaDevizeAtasateLaCapitol_SeInsumeaza()
         inProgram(
             Sub(mesaje)
-                Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
-                Dim deviz1, deviz2 As Long
-                Dim proiect As Long = proiectCuDouaDevize(investitii, mesaje, deviz1, deviz2)
-
+                Dim codDG, proiect, deviz1, deviz2 As Long
                 ' Both estimates attached to the chapter of the base investment.
-                Dim codDG As Long = devizGeneralDinSablon(investitii, proiect, cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire='Sablon HG 907.2016'"), mesaje)
-                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "investitia de baza", mesaje)
-                ataseazaDevize(dg, mesaje, deviz1, deviz2)
+                Dim dg As frmEditareDevizGeneral = editorDevizGeneralHG907CuDouaDevize(frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare), mesaje, codDG, proiect, deviz1, deviz2)
                 Assert.True(2 = CInt(_db.Valoare("SELECT COUNT(*) FROM Link_DevizGeneralStructura_Structura WHERE codStructura=" & codDG)), String.Join(" | ", mesaje))
                 Dim capitol As DataRow = CType(membru(dg, "dtproprietati"), DataTable).Select("Denumire LIKE '%investitia de baza'").Single
                 Assert.True(1500D = CDec(capitol("Valoare_Calculat")), String.Join(" | ", mesaje))
@@ -213,12 +220,8 @@ Public Class DevizGeneralProgramTests
         inProgram(
             Sub(mesaje)
                 Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
-                Dim deviz1, deviz2 As Long
-                Dim proiect As Long = proiectCuDouaDevize(investitii, mesaje, deviz1, deviz2)
-                Dim codDG As Long = devizGeneralDinSablon(investitii, proiect, cod("SELECT codSablonDevizGeneral FROM SablonDevizGeneral WHERE Denumire='Sablon HG 907.2016'"), mesaje)
-                Dim dg As frmEditareDevizGeneral = editorDG(codDG, "investitia de baza", mesaje)
-                ataseazaDevize(dg, mesaje, deviz1, deviz2)
+                Dim codDG, proiect, deviz1, deviz2 As Long
+                Dim dg As frmEditareDevizGeneral = editorDevizGeneralHG907CuDouaDevize(investitii, mesaje, codDG, proiect, deviz1, deviz2)
                 mesaje.AddRange(cuDialoguri(Sub()
                                                 CType(membru(dg, "tsbtnSalvare"), ToolStripButton).PerformClick()
                                                 dg.Close()

@@ -382,14 +382,12 @@ Partial Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
-    ''' The partners dictionary from the main window's "Parteneri": a supplier added in its grid and
-    ''' applied; a second one typed with its name is refused and keeps none, then given another name;
-    ''' applied, each name is stored once.
+    ''' The annexes window (frmComponenteAnexe) as a handler of a new main window opens it, the user
+    ''' logged in: the first node of a page's tree picked, the job done on the page's grid and column,
+    ''' then Apply and the window closed; the messages it showed.
     ''' </summary>
-    <Fact>
-    Public Sub PartenerCuNumeExistent_EsteRefuzatSiNuSeSalveaza()
+    Private Shared Function cuPaginaAnexelor(ByVal handler As String, ByVal numeArbore As String, ByVal numeGrid As String, ByVal numeColoana As String, ByVal lucru As Action(Of frmComponenteAnexe, DataGridView, Integer)) As List(Of String)
         Dim mesaje As New List(Of String)
-        Dim refuzat As Object = Nothing
         FereastraPrincipalaTests.cuUtilizatorAutentificat(
             Sub()
                 FereastraPrincipalaTests.faraFereastraInitiala()
@@ -397,32 +395,45 @@ Partial Public Class EditorDevizTests
                 FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc())
                 Try
                     mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(
-                        Sub() GetType(frmWinDoc).GetMethod("tsbParteneri_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principala, {Nothing, EventArgs.Empty}),
+                        Sub() GetType(frmWinDoc).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principala, {Nothing, EventArgs.Empty}),
                         Sub(anexe)
                             asteapta(500)
-                            Dim arbore As dataSourceTreeView = CType(membru(anexe, "trvParteneri"), dataSourceTreeView)
+                            Dim arbore As dataSourceTreeView = CType(membru(anexe, numeArbore), dataSourceTreeView)
                             arbore.SelectedNode = arbore.Nodes(0).Nodes(0)
                             asteapta(200)
-                            Dim grid As DataGridView = CType(membru(anexe, "dgvParteneri"), DataGridView)
-                            Dim coloana As Integer = CType(membru(anexe, "dgcolDenumirePartener"), DataGridViewColumn).Index
-                            Dim adauga = Sub(nume As String)
-                                             CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
-                                             asteapta(200)
-                                             scrie(grid, grid.CurrentCell.RowIndex, coloana, nume)
-                                             asteapta(300)
-                                         End Sub
-                            adauga("Furnizor Dublura")
-                            CType(membru(anexe, "btnApply"), Button).PerformClick()
-                            adauga("Furnizor Dublura")
-                            refuzat = grid.CurrentRow.Cells(coloana).Value
-                            scrie(grid, grid.CurrentCell.RowIndex, coloana, "Furnizor Unic")
-                            asteapta(300)
+                            lucru(anexe, CType(membru(anexe, numeGrid), DataGridView), CType(membru(anexe, numeColoana), DataGridViewColumn).Index)
                             CType(membru(anexe, "btnApply"), Button).PerformClick()
                             anexe.Close()
                         End Sub))
                 Finally
                     principala.Dispose()
                 End Try
+            End Sub)
+        Return mesaje
+    End Function
+
+    ''' <summary>
+    ''' The partners dictionary from the main window's "Parteneri": a supplier added in its grid and
+    ''' applied; a second one typed with its name is refused and keeps none, then given another name;
+    ''' applied, each name is stored once.
+    ''' </summary>
+    <Fact>
+    Public Sub PartenerCuNumeExistent_EsteRefuzatSiNuSeSalveaza()
+        Dim refuzat As Object = Nothing
+        Dim mesaje As List(Of String) = cuPaginaAnexelor("tsbParteneri_Click", "trvParteneri", "dgvParteneri", "dgcolDenumirePartener",
+            Sub(anexe, grid, coloana)
+                Dim adauga = Sub(nume As String)
+                                 CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
+                                 asteapta(200)
+                                 scrie(grid, grid.CurrentCell.RowIndex, coloana, nume)
+                                 asteapta(300)
+                             End Sub
+                adauga("Furnizor Dublura")
+                CType(membru(anexe, "btnApply"), Button).PerformClick()
+                adauga("Furnizor Dublura")
+                refuzat = grid.CurrentRow.Cells(coloana).Value
+                scrie(grid, grid.CurrentCell.RowIndex, coloana, "Furnizor Unic")
+                asteapta(300)
             End Sub)
         Assert.True(CInt(_db.Valoare("SELECT COUNT(*) FROM Parteneri WHERE Denumire = 'Furnizor Dublura'")) = 1, String.Join(" | ", mesaje))
         Assert.True(IsDBNull(refuzat) OrElse CStr(refuzat) = "", refuzat.ToString & " | " & String.Join(" | ", mesaje))
@@ -437,37 +448,18 @@ Partial Public Class EditorDevizTests
     <Fact>
     Public Sub SimbolUMPreaLung_SePastreazaPrimele20Caractere()
         Const simbol As String = "ABCDEFGHIJKLMNOPQRSTUVWXY"
-        Dim mesaje As New List(Of String)
+        Dim mesaje As List(Of String)
         Dim inCelula As Object = Nothing
         ' A hang (the message coming back without end) ends the run with this test named instead of
         ' blocking it (an abort is caught by the grid's commit and the message loop).
         Using paza As New Threading.Timer(Sub(x) Environment.FailFast("SimbolUMPreaLung_SePastreazaPrimele20Caractere: no end after 300 s"), Nothing, 300000, Threading.Timeout.Infinite)
-            FereastraPrincipalaTests.cuUtilizatorAutentificat(
-                Sub()
-                    FereastraPrincipalaTests.faraFereastraInitiala()
-                    Dim principala As frmWinDoc = Nothing
-                    FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc())
-                    Try
-                        mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(
-                            Sub() GetType(frmWinDoc).GetMethod("mnuUM_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principala, {Nothing, EventArgs.Empty}),
-                            Sub(anexe)
-                                asteapta(500)
-                                Dim arbore As dataSourceTreeView = CType(membru(anexe, "trvUM"), dataSourceTreeView)
-                                arbore.SelectedNode = arbore.Nodes(0).Nodes(0)
-                                asteapta(200)
-                                Dim grid As DataGridView = CType(membru(anexe, "dgvUM"), DataGridView)
-                                Dim coloana As Integer = CType(membru(anexe, "dgcolSimbolUM"), DataGridViewColumn).Index
-                                CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
-                                asteapta(200)
-                                scrie(grid, grid.CurrentCell.RowIndex, coloana, simbol)
-                                asteapta(300)
-                                inCelula = grid.CurrentRow.Cells(coloana).Value
-                                CType(membru(anexe, "btnApply"), Button).PerformClick()
-                                anexe.Close()
-                            End Sub))
-                    Finally
-                        principala.Dispose()
-                    End Try
+            mesaje = cuPaginaAnexelor("mnuUM_Click", "trvUM", "dgvUM", "dgcolSimbolUM",
+                Sub(anexe, grid, coloana)
+                    CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
+                    asteapta(200)
+                    scrie(grid, grid.CurrentCell.RowIndex, coloana, simbol)
+                    asteapta(300)
+                    inCelula = grid.CurrentRow.Cells(coloana).Value
                 End Sub)
         End Using
         Assert.Equal({"Simbolul trebuie sa aiba maxim 20 de caractere"}, mesaje)
