@@ -797,13 +797,20 @@ namespace SqlServerStandIn
             return qs.FromClause.TableReferences.Select(Walk).FirstOrDefault(d => d != null);
         }
 
+        /// <summary>The derived table of the FROM clause that a column reference names (by its qualifier, or the only table), with the reference's parts; null when none.</summary>
+        static QueryDerivedTable DerivedNamedBy(ScalarExpression e, QuerySpecification qs, out IList<Identifier> ids)
+        {
+            ids = null;
+            if (!(e is ColumnReferenceExpression cr) || cr.MultiPartIdentifier == null || qs?.FromClause == null) return null;
+            ids = cr.MultiPartIdentifier.Identifiers;
+            return ids.Count > 1 ? DerivedByAlias(qs, ids[ids.Count - 2].Value)
+                 : qs.FromClause.TableReferences.Count == 1 ? qs.FromClause.TableReferences[0] as QueryDerivedTable : null;
+        }
+
         /// <summary>The type a derived table of the FROM clause (named by the reference's qualifier, or the only table) gives the column; null when none does.</summary>
         SqlType DerivedHint(ScalarExpression e, QuerySpecification qs)
         {
-            if (!(e is ColumnReferenceExpression cr) || cr.MultiPartIdentifier == null || qs?.FromClause == null) return null;
-            var ids = cr.MultiPartIdentifier.Identifiers;
-            var dtab = ids.Count > 1 ? DerivedByAlias(qs, ids[ids.Count - 2].Value)
-                     : qs.FromClause.TableReferences.Count == 1 ? qs.FromClause.TableReferences[0] as QueryDerivedTable : null;
+            var dtab = DerivedNamedBy(e, qs, out var ids);
             if (dtab == null) return null;
             var names = dtab.Columns.Count > 0 ? dtab.Columns.Select(c => c.Value).ToList() : Names(dtab.QueryExpression);
             var types = Hints(dtab.QueryExpression, true);
@@ -815,10 +822,7 @@ namespace SqlServerStandIn
         /// <summary>The type ExprType gives the select item of a derived table (one query of named items) that a column reference of an expression names; null when not known.</summary>
         SqlType DerivedExprType(ScalarExpression e, QuerySpecification qs)
         {
-            if (!(e is ColumnReferenceExpression cr) || cr.MultiPartIdentifier == null || qs?.FromClause == null) return null;
-            var ids = cr.MultiPartIdentifier.Identifiers;
-            var dtab = ids.Count > 1 ? DerivedByAlias(qs, ids[ids.Count - 2].Value)
-                     : qs.FromClause.TableReferences.Count == 1 ? qs.FromClause.TableReferences[0] as QueryDerivedTable : null;
+            var dtab = DerivedNamedBy(e, qs, out var ids);
             if (dtab == null || dtab.Columns.Count > 0 || !(dtab.QueryExpression is QuerySpecification inner)) return null;
             var item = inner.SelectElements.OfType<SelectScalarExpression>().FirstOrDefault(se => ids[ids.Count - 1].Value.Equals(
                 se.ColumnName?.Value ?? (se.Expression as ColumnReferenceExpression)?.MultiPartIdentifier?.Identifiers.Last().Value, StringComparison.OrdinalIgnoreCase));
