@@ -243,7 +243,10 @@ Partial Public Class frmComponenteAnexe
             FereastraAnterioara = Value
             ' Clearing the selection first means the assignment below always changes the selected
             ' tab. Selection handlers therefore run even when the requested page was already
-            ' selected.
+            ' selected. Mono hides the page left only when another is selected, not when the
+            ' selection is cleared, so that page is hidden first (Control.Hide: Mono's
+            ' TabPage.Visible does nothing); it shows again if it is the one selected below.
+            If TabControl1.SelectedTab IsNot Nothing Then TabControl1.SelectedTab.Hide()
             TabControl1.SelectedTab = Nothing
 
             Select Case Value

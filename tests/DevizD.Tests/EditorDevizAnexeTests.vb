@@ -383,7 +383,7 @@ Partial Public Class EditorDevizTests
 
     ''' <summary>
     ''' The annexes window (frmComponenteAnexe) as a handler of a new main window opens it, the user
-    ''' logged in: the first node of a page's tree picked, the job done on the page's grid and column,
+    ''' logged in: the first node of a page's tree clicked, the job done on the page's grid and column,
     ''' then Apply and the window closed; the messages it showed.
     ''' </summary>
     Private Shared Function cuPaginaAnexelor(ByVal handler As String, ByVal numeArbore As String, ByVal numeGrid As String, ByVal numeColoana As String, ByVal lucru As Action(Of frmComponenteAnexe, DataGridView, Integer)) As List(Of String)
@@ -399,7 +399,8 @@ Partial Public Class EditorDevizTests
                         Sub(anexe)
                             asteapta(500)
                             Dim arbore As dataSourceTreeView = CType(membru(anexe, numeArbore), dataSourceTreeView)
-                            arbore.SelectedNode = arbore.Nodes(0).Nodes(0)
+                            Dim nod As Drawing.Rectangle = arbore.Nodes(0).Nodes(0).Bounds
+                            clic(anexe, arbore.PointToScreen(New Drawing.Point(nod.X + nod.Width \ 2, nod.Y + nod.Height \ 2)))
                             asteapta(200)
                             lucru(anexe, CType(membru(anexe, numeGrid), DataGridView), CType(membru(anexe, numeColoana), DataGridViewColumn).Index)
                             CType(membru(anexe, "btnApply"), Button).PerformClick()
@@ -411,6 +412,65 @@ Partial Public Class EditorDevizTests
             End Sub)
         Return mesaje
     End Function
+
+    ''' <summary>
+    ''' A left click at a point of the screen, given to the control the window shows there (the first
+    ''' visible one in z-order at each level).
+    ''' </summary>
+    Private Shared Sub clic(ByVal fereastra As Form, ByVal ecran As Drawing.Point)
+        Dim c As Control = fereastra
+        Do While c.GetChildAtPoint(c.PointToClient(ecran), GetChildAtPointSkip.Invisible) IsNot Nothing
+            c = c.GetChildAtPoint(c.PointToClient(ecran), GetChildAtPointSkip.Invisible)
+        Loop
+        Dim p As Drawing.Point = c.PointToClient(ecran)
+        For Each metoda As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(metoda, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The annexes window from the main window's "Parteneri" shows its partners page alone, the first
+    ''' click on the page's tree picks its first collection, and a partner added there is stored.
+    ''' </summary>
+    <Fact>
+    Public Sub Parteneri_DinMeniu_PaginaSinguraRaspundeLaClicSiSalveazaPartenerul()
+        Dim pagini As String = Nothing, ales As Object = Nothing
+        Dim mesaje As List(Of String) = cuPaginaAnexelor("tsbParteneri_Click", "trvParteneri", "dgvParteneri", "dgcolDenumirePartener",
+            Sub(anexe, grid, coloana)
+                pagini = String.Join(",", CType(membru(anexe, "TabControl1"), TabControl).TabPages.Cast(Of TabPage).Where(Function(p) p.Visible).Select(Function(p) p.Name))
+                ales = CType(membru(anexe, "trvParteneri"), TreeView).SelectedNode?.Level
+                CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
+                asteapta(200)
+                scrie(grid, grid.CurrentCell.RowIndex, coloana, "Partener Din Meniu")
+                asteapta(300)
+            End Sub)
+        Assert.Equal("tpParteneri", pagini)
+        Assert.Equal(1, ales)
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Parteneri WHERE Denumire = 'Partener Din Meniu'")))
+        Assert.Empty(mesaje)
+    End Sub
+
+    ''' <summary>
+    ''' The annexes window from the main window's "Note de subsol" shows its footnotes page alone, the
+    ''' first click on the page's tree picks its first collection, and a footnote added there is stored.
+    ''' </summary>
+    <Fact>
+    Public Sub NoteSubsol_DinMeniu_PaginaSinguraRaspundeLaClicSiSalveazaNota()
+        Dim pagini As String = Nothing, ales As Object = Nothing
+        Dim mesaje As List(Of String) = cuPaginaAnexelor("ToolStripMenuItem5_Click", "trvNoteSubsol", "dgvNoteSubsol", "dgcolDenumireNota",
+            Sub(anexe, grid, coloana)
+                pagini = String.Join(",", CType(membru(anexe, "TabControl1"), TabControl).TabPages.Cast(Of TabPage).Where(Function(p) p.Visible).Select(Function(p) p.Name))
+                ales = CType(membru(anexe, "trvNoteSubsol"), TreeView).SelectedNode?.Level
+                CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
+                asteapta(200)
+                scrie(grid, grid.CurrentCell.RowIndex, coloana, "Nota Din Meniu")
+                asteapta(300)
+            End Sub)
+        Assert.Equal("tpNoteSubsol", pagini)
+        Assert.Equal(1, ales)
+        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM NotaSubsol WHERE Denumire = 'Nota Din Meniu'")))
+        Assert.Empty(mesaje)
+    End Sub
 
     ''' <summary>
     ''' The partners dictionary from the main window's "Parteneri": a supplier added in its grid and
