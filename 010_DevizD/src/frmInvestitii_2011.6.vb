@@ -37,7 +37,9 @@ Partial Public Class frmInvestitii_2011
                         item.Enabled = False 'nu am intra in achest caz
                     End If
                 Else 'tip copy normal 
-                    item.Enabled = (nivel = _nivelParintePaste)
+                    ' The copied node's parent's stored level is matched with this node's stored level, not
+                    ' with its menu level (9011 for a collection of the measurements window).
+                    item.Enabled = (nivelBazaDate = _nivelParintePaste)
                 End If
             Case tsmiCopy.Name
                 ' This branch only ever enables Copy and never disables it. On other levels the

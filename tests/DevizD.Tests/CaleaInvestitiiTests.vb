@@ -75,6 +75,20 @@ Public Class CaleaInvestitiiTests
         asteapta(200)
     End Sub
 
+    ''' <summary>
+    ''' A right click on the node, its context menu then set as SeteazaMeniuContextTree sets it behind the
+    ''' licence's menu right (off here): for the level setNivelCorectatTree gives the node, which is returned.
+    ''' </summary>
+    Private Shared Function meniulNodului(ByVal frm As frmInvestitii_2011, ByVal cod As Long) As Long
+        Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+        clicDreapta(arbore, cod)
+        Dim nivelMeniu As Object() = {0L, False, Nothing}
+        frm.GetType.GetMethod("setNivelCorectatTree", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, nivelMeniu)
+        frm.GetType.GetMethod("SeteazaVizibilitateContextMeniu", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm,
+            New Object() {CType(membru(frm, "cmsInvestitii"), ContextMenuStrip).Items, nivelMeniu(0), arbore.SelectedDataSourceNode.DataSource.Nivel, cod})
+        Return CLng(nivelMeniu(0))
+    End Function
+
     <Fact>
     Public Sub Arborele_ProiectObiectDevizSiSituatieDePlata_EditorulDevizului_CatalogulDeNorme()
         inArbore(
@@ -130,14 +144,9 @@ Public Class CaleaInvestitiiTests
                     Assert.NotNull(norme)
                 End Using
 
-                ' The root's menu offers the collection: the menu SeteazaMeniuContextTree sets (behind the
-                ' licence's menu right) for the level setNivelCorectatTree gives the root of this collection kind.
-                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), radacina)
-                Dim nivelMeniu As Object() = {0L, False, Nothing}
-                frm.GetType.GetMethod("setNivelCorectatTree", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, nivelMeniu)
-                frm.GetType.GetMethod("SeteazaVizibilitateContextMeniu", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm,
-                    New Object() {CType(membru(frm, "cmsInvestitii"), ContextMenuStrip).Items, nivelMeniu(0), cod("SELECT Nivel FROM Structura WHERE codStructura=" & radacina), radacina})
-                Assert.True(CType(membru(frm, "tsmiAdaugareNou_ColectieAntemasuratori_1"), ToolStripMenuItem).Enabled, "nivel " & CStr(nivelMeniu(0)))
+                ' The root's menu offers the collection, for the level setNivelCorectatTree gives the root of this collection kind.
+                Dim nivelMeniu As Long = meniulNodului(frm, radacina)
+                Assert.True(CType(membru(frm, "tsmiAdaugareNou_ColectieAntemasuratori_1"), ToolStripMenuItem).Enabled, "nivel " & nivelMeniu)
             End Sub)
     End Sub
 
@@ -279,6 +288,51 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal("Hala", CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codParinte=" & copie & " AND Nivel=" & enum_NivelStructuri.Investitie)))
                 Assert.NotNull(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview).getNod(copie))
             End Sub, enum_TipFereastraInvestitii.Contracte)
+    End Sub
+
+    <Fact>
+    Public Sub Arborele_ProiectCopiatInAltaColectie_ColectiaCopiataCuProiectul()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                ' A second collection at the tree's top; a project of the root, with an object and its estimate.
+                comanda(radacina, "tsmiAdaugareNou_ColectieAntemasuratori_1")
+                Dim colectie As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=" & enum_NivelStructuri.Colectie)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EditingControl.Text = "Baraj"
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Baraj'")
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                comanda(cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect), "tsmiAdaugareNou_Devize_1")
+                ' Copied, then pasted from the target's menu; the paste's worker let finish.
+                Dim lipeste = Sub(sursa As Long, tinta As Long)
+                                  comanda(sursa, "tsmiCopy")
+                                  meniulNodului(frm, tinta)
+                                  comanda(tinta, "tsmiPaste")
+                                  Dim limita As Date = Now.AddSeconds(60)
+                                  Do While CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker).IsBusy AndAlso Now < limita
+                                      asteapta(200)
+                                  Loop
+                                  asteapta(500)
+                              End Sub
+                ' The estimate under a project's object (0 if none), in the base.
+                Dim devizul = Function(p As Long) cod("SELECT ISNULL(MAX(S.codStructura), 0) FROM Structura O INNER JOIN Structura S ON S.codParinte=O.codStructura " &
+                                                      "INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE O.codParinte=" & p)
+
+                ' The project into the other collection: its copy with the object and the estimate, in the base and in the tree.
+                lipeste(proiect, colectie)
+                Dim copie As Long = cod("SELECT ISNULL(MAX(codStructura), 0) FROM Structura WHERE codParinte=" & colectie & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                Assert.True(copie <> 0, String.Join(" | ", mesaje))
+                Assert.NotNull(arbore.getNod(devizul(copie)))
+
+                ' That collection into the root: its copy with the project, its object and estimate.
+                lipeste(colectie, radacina)
+                Dim copieColectie As Long = cod("SELECT ISNULL(MAX(codStructura), 0) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Colectie)
+                Assert.True(copieColectie <> 0, String.Join(" | ", mesaje))
+                Assert.NotNull(arbore.getNod(devizul(cod("SELECT codStructura FROM Structura WHERE codParinte=" & copieColectie & " AND Denumire='Baraj'"))))
+            End Sub)
     End Sub
 
     <Fact>
