@@ -30,6 +30,8 @@ Public Class frmConfigurareInvestitie2
     Private _codStructura As Long
     Private _codInvestitie As Long
     Public _tipFereastra As enum_TipFereastraInvestitii
+    ''' <summary>The estimate's or settlement's editor that last opened the window, whose place it takes on the main window's bar.</summary>
+    Public _formularDeviz As Form
     Private _paginaInitiala As tabPageInitial
 
     Private Sub New(ByVal codStructura As Long, ByVal codInvestitie As Long, ByVal tipFereastra As enum_TipFereastraInvestitii, ByVal paginaInitiala As tabPageInitial)

@@ -236,6 +236,7 @@ Partial Public Class frmDeviz
         ' it as Investitii.
         Dim frmConfigInvestitii As frmConfigurareInvestitie2 = frmConfigurareInvestitie2.getInstance(codInvestitie, codInvestitie, _
                                                 IIf(_tipEditor = enum_TipEditor.edDecont, enum_TipFereastraInvestitii.edCorect, enum_TipFereastraInvestitii.Investitii), frmConfigurareInvestitie2.tabPageInitial.OptiuniRaportare)
+        frmConfigInvestitii._formularDeviz = Me
         frmConfigInvestitii.MdiParent = Me.MdiParent
         frmConfigInvestitii.Show()
         frmConfigInvestitii.BringToFront()

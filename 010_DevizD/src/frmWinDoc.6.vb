@@ -430,6 +430,11 @@ Partial Public Class frmWinDoc
                             pozitie = NivelButoaneBara.EstConfigurare
                         Case enum_TipFereastraInvestitii.Decont
                             pozitie = NivelButoaneBara.DecConfigurare
+                        Case enum_TipFereastraInvestitii.Investitii, enum_TipFereastraInvestitii.edCorect
+                            ' Opened from an estimate's or a settlement's editor: that editor's level.
+                            If Not IsNothing(frmConfig._formularDeviz) Then
+                                pozitie = getPozitieButon(frmConfig._formularDeviz, copilDeviz)
+                            End If
                     End Select
                 Case TypeOf frm Is frmDeviz
                     Dim frmDV As frmDeviz = CType(frm, frmDeviz)

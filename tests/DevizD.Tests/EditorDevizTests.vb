@@ -306,6 +306,102 @@ Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A payment statement made in the tree under the project and opened as openFolder opens it (the
+    ''' editors' right that openFolder asks for stays off behind the licence); the estimate attached
+    ''' there gets its settlement, which opens in the editor: that editor.
+    ''' </summary>
+    Private Function situatiaInEditor(ByVal arb As frmInvestitii_2011, ByVal coduri As Long(), ByVal mesaje As List(Of String)) As frmDeviz
+        Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                arbore.SelectedNode = arbore.getNod(coduri(0))
+                asteapta(200)
+                CType(membru(arb, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
+                asteapta(200)
+                Dim nod As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=" & coduri(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
+                Dim situatie As frmSituatiiPlata = frmSituatiiPlata.getInstance(nod)
+                situatie.Show()
+                asteapta(1500)
+                Dim devize As Investitii_DataSourceTreeview = CType(membru(situatie, "trvInvestitiiDeviz"), Investitii_DataSourceTreeview)
+                devize.SelectedNode = devize.getNod(coduri(1))
+                CType(membru(situatie, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
+                Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(situatie, "bgwDevize"), System.ComponentModel.BackgroundWorker)
+                Do
+                    asteapta(200)
+                Loop While lucru.IsBusy
+                asteapta(500)
+                devize.SelectedNode = devize.getNod(coduri(1))
+                CType(membru(situatie, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
+                asteapta(3000)
+            End Sub))
+        Return Application.OpenForms.OfType(Of frmDeviz)().FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    ''' <summary>
+    ''' "Optiuni raportare" clicked in the estimate's editor, then in its settlement's: each opens the
+    ''' configuration window, which the main window's bar lists after its editor with no message; an
+    ''' option ticked over in the estimate's and applied is stored.
+    ''' </summary>
+    <Fact>
+    Public Sub OptiuniRaportare_DinEditorulDevizuluiSiAlSituatiei_PeBaraDupaEditorFaraMesaj()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim principala As frmWinDoc = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+                Dim configurare As GarneTo.ConstructPM.frmConfigurareInvestitie2 = Nothing
+                ' The editor's command clicked (the window shows on the desktop, as the main window stays
+                ' unshown behind the licence), then both in the main window, whose bar is refreshed.
+                Dim deschide = Function(ed As frmDeviz) As List(Of String)
+                                   Dim mesajeClic As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                                       Sub()
+                                           CType(membru(ed, "MenuItem11"), ToolStripMenuItem).PerformClick()
+                                           asteapta(500)
+                                       End Sub)
+                                   configurare = Application.OpenForms.OfType(Of GarneTo.ConstructPM.frmConfigurareInvestitie2).Single(Function(f) f.Visible)
+                                   Return mesajeClic
+                               End Function
+                Dim peBara = Sub(ed As frmDeviz)
+                                 Dim bara As New List(Of Form)
+                                 Dim mesajeBara As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                                     Sub()
+                                         ed.MdiParent = principala
+                                         configurare.MdiParent = principala
+                                         principala.refreshWindowList()
+                                         asteapta(500)
+                                         bara = principala.tsFerestreActive.Items.Cast(Of ToolStripItem).Select(Function(b) CType(b.Tag, frmWinDoc.tsFerestreActiveTag).Formular).ToList
+                                     End Sub)
+                                 Assert.Empty(mesajeBara)
+                                 Assert.Equal(bara.IndexOf(ed) + 1, bara.IndexOf(configurare))
+                             End Sub
+                Try
+                    Assert.Empty(deschide(editor))
+                    Dim optiuni As frmOptiuniRaportareNew = configurare.Controls.Find("OptiuniRaportare", True)(0).Controls.OfType(Of frmOptiuniRaportareNew).Single
+                    Dim dgv As DataGridView = CType(membru(optiuni, "dgvPrototip"), DataGridView)
+                    Dim optiune As DataGridViewRow = dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codOptiune")) > -1 AndAlso
+                                                                                                   CInt(CType(r.DataBoundItem, DataRowView)("TipOptiune")) = TipOptiune.optiune_tip_check)
+                    Dim valoare = Function() _db.Valoare("SELECT MAX(Valoare) FROM Link_OptiuniRaportare_Structura WHERE codStructura=" & coduri(0) & " AND codOptiune=" & CLng(CType(optiune.DataBoundItem, DataRowView)("codOptiune")))
+                    Dim inainte As Object = valoare()
+                    optiuni.GetType.GetMethod("dgvPrototip_CellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic) _
+                        .Invoke(optiuni, New Object() {dgv, New DataGridViewCellEventArgs(dgv.Columns("colCheckBox").Index, optiune.Index)})
+                    CType(configurare.Controls.Find("btnAplica", True)(0), Button).PerformClick()
+                    Assert.NotEqual(inainte, valoare())
+                    peBara(editor)
+                    configurare.Close()
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() editor.Close()))
+
+                    ' The settlement's editor: its own window, after it too.
+                    Dim decont As frmDeviz = situatiaInEditor(arb, coduri, mesaje)
+                    Assert.Empty(deschide(decont))
+                    peBara(decont)
+                    configurare.Close()
+                Finally
+                    principala.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub SituatiaDePlata_AUneiDevizCuLinii_SeDeschideInEditorCuLiniileSale()
         adaugaMaterialInCatalog(900002, "MAT002", "Nisip test", 4D)
@@ -321,33 +417,7 @@ Public Class EditorDevizTests
                         editor.Close()
                         asteapta(500)
                     End Sub))
-                ' A payment statement made in the tree under the project and opened as openFolder opens
-                ' it (the editors' right that openFolder asks for stays off behind the licence); the
-                ' estimate attached there gets its settlement, which opens in the editor.
-                Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        arbore.SelectedNode = arbore.getNod(coduri(0))
-                        asteapta(200)
-                        CType(membru(arb, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
-                        asteapta(200)
-                        Dim nod As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=" & coduri(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
-                        Dim situatie As frmSituatiiPlata = frmSituatiiPlata.getInstance(nod)
-                        situatie.Show()
-                        asteapta(1500)
-                        Dim devize As Investitii_DataSourceTreeview = CType(membru(situatie, "trvInvestitiiDeviz"), Investitii_DataSourceTreeview)
-                        devize.SelectedNode = devize.getNod(coduri(1))
-                        CType(membru(situatie, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
-                        Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(situatie, "bgwDevize"), System.ComponentModel.BackgroundWorker)
-                        Do
-                            asteapta(200)
-                        Loop While lucru.IsBusy
-                        asteapta(500)
-                        devize.SelectedNode = devize.getNod(coduri(1))
-                        CType(membru(situatie, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
-                        asteapta(3000)
-                    End Sub))
-                Dim decont As frmDeviz = Application.OpenForms.OfType(Of frmDeviz)().FirstOrDefault(Function(f) f.Visible)
+                Dim decont As frmDeviz = situatiaInEditor(arb, coduri, mesaje)
                 Assert.True(decont IsNot Nothing, String.Join(" | ", mesaje))
                 Assert.Equal(enum_TipEditor.Decont, decont.tipEditor)
                 ' The estimate's line, with its offered quantity, as the settlement's realized view shows it.
