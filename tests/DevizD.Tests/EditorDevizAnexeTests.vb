@@ -429,28 +429,6 @@ Partial Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
-    ''' The annexes window from the main window's "Parteneri" shows its partners page alone, the first
-    ''' click on the page's tree picks its first collection, and a partner added there is stored.
-    ''' </summary>
-    <Fact>
-    Public Sub Parteneri_DinMeniu_PaginaSinguraRaspundeLaClicSiSalveazaPartenerul()
-        Dim pagini As String = Nothing, ales As Object = Nothing
-        Dim mesaje As List(Of String) = cuPaginaAnexelor("tsbParteneri_Click", "trvParteneri", "dgvParteneri", "dgcolDenumirePartener",
-            Sub(anexe, grid, coloana)
-                pagini = String.Join(",", CType(membru(anexe, "TabControl1"), TabControl).TabPages.Cast(Of TabPage).Where(Function(p) p.Visible).Select(Function(p) p.Name))
-                ales = CType(membru(anexe, "trvParteneri"), TreeView).SelectedNode?.Level
-                CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
-                asteapta(200)
-                scrie(grid, grid.CurrentCell.RowIndex, coloana, "Partener Din Meniu")
-                asteapta(300)
-            End Sub)
-        Assert.Equal("tpParteneri", pagini)
-        Assert.Equal(1, ales)
-        Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Parteneri WHERE Denumire = 'Partener Din Meniu'")))
-        Assert.Empty(mesaje)
-    End Sub
-
-    ''' <summary>
     ''' The annexes window from the main window's "Note de subsol" shows its footnotes page alone, the
     ''' first click on the page's tree picks its first collection, and a footnote added there is stored.
     ''' </summary>
@@ -473,15 +451,18 @@ Partial Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
-    ''' The partners dictionary from the main window's "Parteneri": a supplier added in its grid and
-    ''' applied; a second one typed with its name is refused and keeps none, then given another name;
-    ''' applied, each name is stored once.
+    ''' The partners dictionary from the main window's "Parteneri", its page shown alone and the first
+    ''' click on its tree picking its first collection: a supplier added in its grid and applied; a
+    ''' second one typed with its name is refused and keeps none, then given another name; applied,
+    ''' each name is stored once.
     ''' </summary>
     <Fact>
     Public Sub PartenerCuNumeExistent_EsteRefuzatSiNuSeSalveaza()
-        Dim refuzat As Object = Nothing
+        Dim refuzat As Object = Nothing, pagini As String = Nothing, ales As Object = Nothing
         Dim mesaje As List(Of String) = cuPaginaAnexelor("tsbParteneri_Click", "trvParteneri", "dgvParteneri", "dgcolDenumirePartener",
             Sub(anexe, grid, coloana)
+                pagini = String.Join(",", CType(membru(anexe, "TabControl1"), TabControl).TabPages.Cast(Of TabPage).Where(Function(p) p.Visible).Select(Function(p) p.Name))
+                ales = CType(membru(anexe, "trvParteneri"), TreeView).SelectedNode?.Level
                 Dim adauga = Sub(nume As String)
                                  CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
                                  asteapta(200)
@@ -498,6 +479,8 @@ Partial Public Class EditorDevizTests
         Assert.True(CInt(_db.Valoare("SELECT COUNT(*) FROM Parteneri WHERE Denumire = 'Furnizor Dublura'")) = 1, String.Join(" | ", mesaje))
         Assert.True(IsDBNull(refuzat) OrElse CStr(refuzat) = "", refuzat.ToString & " | " & String.Join(" | ", mesaje))
         Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Parteneri WHERE Denumire = 'Furnizor Unic'")))
+        Assert.Equal("tpParteneri", pagini)
+        Assert.Equal(1, ales)
         Assert.Equal({"Denumirea exista deja pentru alt furnizor"}, mesaje)
     End Sub
 
