@@ -537,7 +537,7 @@ Public Class CaleaInvestitiiTests
                 Dim note As Garneto.ComparativInvestitii.frmRaportComparativ = Garneto.ComparativInvestitii.frmRaportComparativ.getInstance(codComparativ, proiect)
                 Assert.Same(principala, note.MdiParent)
                 Assert.Empty(mesajeNota)
-                Dim bara As List(Of Form) = principala.tsFerestreActive.Items.Cast(Of ToolStripItem).Select(Function(b) CType(b.Tag, frmWinDoc.tsFerestreActiveTag).Formular).ToList
+                Dim bara As List(Of Form) = ferestrePeBara(principala)
                 Assert.Equal(bara.IndexOf(comparativ) + 1, bara.IndexOf(note))
 
                 ' The note written and saved.

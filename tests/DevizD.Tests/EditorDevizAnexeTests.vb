@@ -170,7 +170,7 @@ Partial Public Class EditorDevizTests
                         asteapta(500)
                     End Sub)
                 Dim normaInDeviz As frmEditareNormaCompusa = principala.MdiChildren.OfType(Of frmEditareNormaCompusa)().Single()
-                Dim bara As List(Of Form) = principala.tsFerestreActive.Items.Cast(Of ToolStripItem).Select(Function(b) CType(b.Tag, frmWinDoc.tsFerestreActiveTag).Formular).ToList
+                Dim bara As List(Of Form) = ferestrePeBara(principala)
                 normaInDeviz.Close()
                 principala.Dispose()
                 Assert.Empty(mesajeBara)
@@ -428,6 +428,11 @@ Partial Public Class EditorDevizTests
         Next
     End Sub
 
+    ''' <summary>The names of the annexes window's pages that show, in their order.</summary>
+    Private Shared Function paginiVizibile(ByVal anexe As frmComponenteAnexe) As String
+        Return String.Join(",", CType(membru(anexe, "TabControl1"), TabControl).TabPages.Cast(Of TabPage).Where(Function(p) p.Visible).Select(Function(p) p.Name))
+    End Function
+
     ''' <summary>
     ''' The annexes window from the main window's "Note de subsol" shows its footnotes page alone, the
     ''' first click on the page's tree picks its first collection, and a footnote added there is stored.
@@ -437,7 +442,7 @@ Partial Public Class EditorDevizTests
         Dim pagini As String = Nothing, ales As Object = Nothing
         Dim mesaje As List(Of String) = cuPaginaAnexelor("ToolStripMenuItem5_Click", "trvNoteSubsol", "dgvNoteSubsol", "dgcolDenumireNota",
             Sub(anexe, grid, coloana)
-                pagini = String.Join(",", CType(membru(anexe, "TabControl1"), TabControl).TabPages.Cast(Of TabPage).Where(Function(p) p.Visible).Select(Function(p) p.Name))
+                pagini = paginiVizibile(anexe)
                 ales = CType(membru(anexe, "trvNoteSubsol"), TreeView).SelectedNode?.Level
                 CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
                 asteapta(200)
@@ -461,7 +466,7 @@ Partial Public Class EditorDevizTests
         Dim refuzat As Object = Nothing, pagini As String = Nothing, ales As Object = Nothing
         Dim mesaje As List(Of String) = cuPaginaAnexelor("tsbParteneri_Click", "trvParteneri", "dgvParteneri", "dgcolDenumirePartener",
             Sub(anexe, grid, coloana)
-                pagini = String.Join(",", CType(membru(anexe, "TabControl1"), TabControl).TabPages.Cast(Of TabPage).Where(Function(p) p.Visible).Select(Function(p) p.Name))
+                pagini = paginiVizibile(anexe)
                 ales = CType(membru(anexe, "trvParteneri"), TreeView).SelectedNode?.Level
                 Dim adauga = Sub(nume As String)
                                  CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()

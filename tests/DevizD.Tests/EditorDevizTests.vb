@@ -370,7 +370,7 @@ Public Class EditorDevizTests
                                          configurare.MdiParent = principala
                                          principala.refreshWindowList()
                                          asteapta(500)
-                                         bara = principala.tsFerestreActive.Items.Cast(Of ToolStripItem).Select(Function(b) CType(b.Tag, frmWinDoc.tsFerestreActiveTag).Formular).ToList
+                                         bara = ferestrePeBara(principala)
                                      End Sub)
                                  Assert.Empty(mesajeBara)
                                  Assert.Equal(bara.IndexOf(ed) + 1, bara.IndexOf(configurare))

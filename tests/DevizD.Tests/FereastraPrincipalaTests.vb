@@ -127,6 +127,11 @@ Public Class FereastraPrincipalaTests
         Return t.GetField(nume, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(obj)
     End Function
 
+    ''' <summary>The windows the main window's bar lists, in the order of its buttons.</summary>
+    Friend Shared Function ferestrePeBara(ByVal principala As frmWinDoc) As List(Of Form)
+        Return principala.tsFerestreActive.Items.Cast(Of ToolStripItem).Select(Function(b) CType(b.Tag, frmWinDoc.tsFerestreActiveTag).Formular).ToList
+    End Function
+
     ''' <summary>As membru, taken as a T.</summary>
     Friend Shared Function membru(Of T)(ByVal obj As Object, ByVal nume As String) As T
         Return CType(membru(obj, nume), T)
