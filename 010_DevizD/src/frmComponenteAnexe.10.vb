@@ -351,8 +351,9 @@ Partial Public Class frmComponenteAnexe
             End If
 
             ' FereastraAnterioara is the page being left, so the prompt and the save concern that
-            ' page, not the newly selected one.
-            If FereastraInTab(FereastraAnterioara).Modificat Then
+            ' page, not the newly selected one. The page left selected again (Cancel, a failed
+            ' validation) is no page left: it asks nothing and keeps its edits.
+            If FereastraAnterioara <> FereastraSelectata AndAlso FereastraInTab(FereastraAnterioara).Modificat Then
                 Dim retinereRaspunsSalvareTabele As Boolean = Optim.getBoolValue(clsFormatareCheckBox.regKey_DevizD_Value(caleRegistru, numeRegistru), False)
 
                 Select Case GarneTo.CommonControlsSharp.MessageBoxCheckReference.Show(retinereRaspunsSalvareTabele, Windows.Forms.DialogResult.Yes, "Nu ma mai deranja, salveaza la toate.", "Salvati modificarile in tabelul " & FereastraAnterioara.ToString() & "?", "Intrebare", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)

@@ -515,4 +515,49 @@ Partial Public Class EditorDevizTests
         Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM UM WHERE Simbol = '" & simbol.Substring(0, 20) & "'")))
     End Sub
 
+    ''' <summary>
+    ''' The annexes window from the main window's "UM", a unit typed on its page, then its "Parteneri"
+    ''' tab clicked: "Anulare" on the save question keeps the page shown with the unit, unsaved, asked
+    ''' once; the tab clicked again and "Da": the unit is stored and Parteneri shows.
+    ''' </summary>
+    <Fact>
+    Public Sub AnulareLaSchimbareaPaginii_PastreazaModificarileIarDaLaUrmatoareaLeSalveaza()
+        Dim intrebari As New List(Of Integer), pagini As New List(Of String), stocate As New List(Of Integer), inGrid As Object = Nothing
+        Dim mesaje As List(Of String) = cuPaginaAnexelor("mnuUM_Click", "trvUM", "dgvUM", "dgcolSimbolUM",
+            Sub(anexe, grid, coloana)
+                CType(membru(anexe, "tsmiAdaugareGrid"), ToolStripMenuItem).PerformClick()
+                asteapta(200)
+                scrie(grid, grid.CurrentCell.RowIndex, coloana, "UMANUL")
+                asteapta(300)
+                Dim tab As TabControl = CType(membru(anexe, "TabControl1"), TabControl)
+                Dim antet As Drawing.Rectangle = tab.GetTabRect(tab.TabPages.IndexOf(CType(membru(anexe, "tpParteneri"), TabPage)))
+                ' Each question counted and answered as given, Yes from the third, so one coming back ends.
+                _dialoguriInLucru.Add(GetType(GarneTo.CommonControlsSharp.MessageBoxCheckReference))
+                For Each raspuns As DialogResult In {DialogResult.Cancel, DialogResult.Yes}
+                    Dim n As Integer = 0
+                    Using t As New Timer With {.Interval = 200}
+                        AddHandler t.Tick, Sub()
+                                               For Each q As Form In Application.OpenForms.OfType(Of GarneTo.CommonControlsSharp.MessageBoxCheckReference)().Where(Function(f) f.Visible AndAlso f.DialogResult = DialogResult.None).ToList()
+                                                   n += 1
+                                                   q.DialogResult = If(n < 3, raspuns, DialogResult.Yes)
+                                               Next
+                                           End Sub
+                        t.Start()
+                        clic(anexe, tab.PointToScreen(New Drawing.Point(antet.X + antet.Width \ 2, antet.Y + antet.Height \ 2)))
+                        asteapta(300)
+                    End Using
+                    intrebari.Add(n)
+                    pagini.Add(paginiVizibile(anexe))
+                    stocate.Add(CInt(_db.Valoare("SELECT COUNT(*) FROM UM WHERE Simbol = 'UMANUL'")))
+                    If raspuns = DialogResult.Cancel Then inGrid = grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) "UMANUL".Equals(r.Cells(coloana).Value))
+                Next
+                _dialoguriInLucru.Remove(GetType(GarneTo.CommonControlsSharp.MessageBoxCheckReference))
+            End Sub)
+        Assert.Equal({1, 1}, intrebari)
+        Assert.Equal({"tpUM", "tpParteneri"}, pagini)
+        Assert.Equal({0, 1}, stocate)
+        Assert.Equal(1, inGrid)
+        Assert.Empty(mesaje)
+    End Sub
+
 End Class
