@@ -217,8 +217,9 @@ Partial Public Class frmDeviz
 
     Private Sub cmsOptiuniRaportare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsOptiuniRaportareAM.Click, MenuItem11.Click
         ' This follows the same three-level Deviz to Structura chain as the quantity sheet, but in
-        ' three separate queries. Each query gets a new SqlConnection built from
-        ' utilDB.dataBaseConnectionString.
+        ' three separate queries, and ends on the estimate's project: the last stays on the
+        ' estimate's parent when that is the project itself (an estimate made directly under it).
+        ' Each query gets a new SqlConnection built from utilDB.dataBaseConnectionString.
         Dim cmdDevParent As String = "SELECT codStructura FROM Deviz WHERE codDeviz=" & _codDevizSursa
         Dim cn As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
 
@@ -227,7 +228,7 @@ Partial Public Class frmDeviz
         cn = New SqlConnection(utilDB.dataBaseConnectionString)
 
         Dim codLinieInv As Long = getLongValue(utilDB.executeScalar(cmdObiectParent, cn))
-        Dim cmdInvestitieParent As String = "SELECT codParinte FROM Structura WHERE codStructura=" & codLinieInv
+        Dim cmdInvestitieParent As String = "SELECT CASE WHEN Nivel=" & enum_NivelStructuri.Investitie & " THEN codStructura ELSE codParinte END FROM Structura WHERE codStructura=" & codLinieInv
         cn = New SqlConnection(utilDB.dataBaseConnectionString)
 
         Dim codInvestitie As Long = getLongValue(utilDB.executeScalar(cmdInvestitieParent, cn))

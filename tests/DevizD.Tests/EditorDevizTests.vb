@@ -402,6 +402,45 @@ Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' An estimate made in the tree directly under the project (offered there as under an object):
+    ''' "Optiuni raportare" in its editor opens on that project, in the same window as from the
+    ''' estimate under the object, its options titled with the project's name.
+    ''' </summary>
+    <Fact>
+    Public Sub OptiuniRaportare_DinEditorulDevizuluiDeSubProiect_PeProiect()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
+                Dim deschide = Function(ed As frmDeviz) As GarneTo.ConstructPM.frmConfigurareInvestitie2
+                                   mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                                       Sub()
+                                           CType(membru(ed, "MenuItem11"), ToolStripMenuItem).PerformClick()
+                                           asteapta(500)
+                                       End Sub))
+                                   Return Application.OpenForms.OfType(Of GarneTo.ConstructPM.frmConfigurareInvestitie2).Single(Function(f) f._formularDeviz Is ed)
+                               End Function
+                Dim dinObiect As GarneTo.ConstructPM.frmConfigurareInvestitie2 = deschide(editor)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        arbore.SelectedNode = arbore.getNod(coduri(0))
+                        asteapta(200)
+                        CType(membru(arb, "tsmiAdaugareNou_Devize_1"), ToolStripMenuItem).PerformClick()
+                        asteapta(200)
+                    End Sub))
+                Dim deviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & coduri(0) & " AND Nivel=" & enum_NivelStructuri.Deviz & ")"))
+                Dim configurare As GarneTo.ConstructPM.frmConfigurareInvestitie2 = deschide(deschisInEditor(deviz, mesaje))
+                Try
+                    Dim optiuni As frmOptiuniRaportareNew = configurare.Controls.Find("OptiuniRaportare", True)(0).Controls.OfType(Of frmOptiuniRaportareNew).Single
+                    Assert.Equal("Setari Rapoarte - " & CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codStructura=" & coduri(0))), optiuni.Text)
+                    Assert.Same(dinObiect, configurare)
+                Finally
+                    For Each f As Form In Application.OpenForms.OfType(Of GarneTo.ConstructPM.frmConfigurareInvestitie2).ToList() : f.Close() : Next
+                End Try
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub SituatiaDePlata_AUneiDevizCuLinii_SeDeschideInEditorCuLiniileSale()
         adaugaMaterialInCatalog(900002, "MAT002", "Nisip test", 4D)
