@@ -294,7 +294,7 @@ Public Enum enum_NivelStructuri As Long
     NivelRaportPartial = RaportPartial
     NivelSituatii_Plata_1008 = 1008
     Obiect = StructuraMin
-    Obiect_Antemasuratori = Deviz
+    Obiect_Antemasuratori = Antemasurator
     Obiect_Cheltuieli = 1781
     Obiect_Cheltuieli_Asoc = 1782
     Obiect_Cheltuieli_Asoc_Cumulat = 1783

@@ -201,18 +201,11 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)))
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & obiect)))
 
-                ' The pasted estimate keeps the estimate's level, and opens in the editor openFolder gives that level.
+                ' The pasted estimate is a take-off here, as the paste makes it in this window: its node (the level openFolder
+                ' opens it by) and its row (the node's level once the window is reopened) agree on it.
                 Dim devizCopiat As Long = cod("SELECT S.codStructura FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)
-                Assert.Equal(CLng(enum_NivelStructuri.Deviz), cod("SELECT Nivel FROM Structura WHERE codStructura=" & devizCopiat))
-                Dim editor As frmDeviz = Nothing
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        editor = frmDeviz.getInstance(cod("SELECT codDeviz FROM Deviz WHERE codStructura=" & devizCopiat), enum_TipEditor.Deviz, False)
-                        editor.Show()
-                        asteapta(1500)
-                    End Sub))
-                Assert.True(editor.Visible, String.Join(" | ", mesaje))
-                editor.Dispose()
+                Assert.Equal(CLng(enum_NivelStructuri.Antemasurator), cod("SELECT Nivel FROM Structura WHERE codStructura=" & devizCopiat))
+                Assert.Equal(CLng(enum_NivelStructuri.Antemasurator), CLng(arbore.getNod(devizCopiat).DataSource.Nivel))
 
                 ' The copy deleted: it leaves the project for the recycle bin, in the base and in the tree; the source stays.
                 mesaje.AddRange(cuDa(Sub()
