@@ -32,7 +32,7 @@ Partial Public Class frmDeviz
         Select Case _tipEditor
             Case -1
 
-            Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.CheltuialaSablonDeviz, GarneTo.Utilitare.enum_TipEditor.lucrariObligatoriiDeviz
+            Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.CheltuialaSablonDeviz, GarneTo.Utilitare.enum_TipEditor.lucrariObligatoriiDeviz, GarneTo.Utilitare.enum_TipEditor.Antemasuratoare
                 ' codDeviz holds the working copy and codDecont the source record, for estimates
                 ' as well as settlements. The statements below write to the source.
                 codDeviz = _codDeviz
@@ -270,7 +270,7 @@ Partial Public Class frmDeviz
         End If
         Dim cn As New SqlClient.SqlConnection(_EdDevizDataBaseConnectionString)
         Select Case _tipEditor
-            Case GarneTo.Utilitare.enum_TipEditor.Deviz
+            Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.Antemasuratoare
                 cmdString = "   UPDATE " & nTabel & " SET " & vbNewLine & _
                             "         codPretInitial=" & pretInitialCurent.ToString & vbNewLine & _
                             "       , PrimaCelulaVizibila=" & codCrtDGV & vbNewLine & _
@@ -345,7 +345,7 @@ Partial Public Class frmDeviz
             Try
                 Dim numeTabel As String = "", numeCampPK As String = "", codVechi As Long
                 Select Case _tipEditor
-                    Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.CheltuialaSablonDeviz, GarneTo.Utilitare.enum_TipEditor.lucrariObligatoriiDeviz
+                    Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.CheltuialaSablonDeviz, GarneTo.Utilitare.enum_TipEditor.lucrariObligatoriiDeviz, GarneTo.Utilitare.enum_TipEditor.Antemasuratoare
                         numeTabel = "deviz"
                         numeCampPK = "codDeviz"
                         codVechi = _codDevizSursa
@@ -380,7 +380,7 @@ Partial Public Class frmDeviz
                 cmdString = "INSERT INTO " & numeTabel & " (" & numeCampPK & ", codStructura) VALUES (" & CodDevizClone & ", " & codStructura & ")"
                 utilDB.executeNonQuery(cmdString, cn, tr)
                 Select Case _tipEditor
-                    Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.CheltuialaSablonDeviz, GarneTo.Utilitare.enum_TipEditor.lucrariObligatoriiDeviz
+                    Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.CheltuialaSablonDeviz, GarneTo.Utilitare.enum_TipEditor.lucrariObligatoriiDeviz, GarneTo.Utilitare.enum_TipEditor.Antemasuratoare
                         ' These fields are set before commit. A retry overwrites them with the
                         ' next clone's code.
                         _codDeviz = CodDevizClone
@@ -391,7 +391,7 @@ Partial Public Class frmDeviz
                 End Select
                 copyInfo(cn, tr, codVechi, CodDevizClone)
                 Select Case _tipEditor
-                    Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.CheltuialaSablonDeviz, GarneTo.Utilitare.enum_TipEditor.lucrariObligatoriiDeviz
+                    Case GarneTo.Utilitare.enum_TipEditor.Deviz, GarneTo.Utilitare.enum_TipEditor.CheltuialaSablonDeviz, GarneTo.Utilitare.enum_TipEditor.lucrariObligatoriiDeviz, GarneTo.Utilitare.enum_TipEditor.Antemasuratoare
                         cmdString = "   SELECT COUNT(codDeviz) " & vbNewLine & _
                                     vbTab & "FROM EditariDevize " & vbNewLine & _
                                     vbTab & "WHERE codDeviz=" & _codDevizSursa & " AND numeUtilizator=@numeUtilizator"

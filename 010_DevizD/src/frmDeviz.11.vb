@@ -41,9 +41,9 @@ Partial Public Class frmDeviz
         Dim numeTabelTipPredecesor As String = ""
         Dim numeColoanaPredecesor As String = ""
         Dim numeColoanaSuccesor As String = ""
-        ' Editor types other than these three leave every table and column name empty.
+        ' Editor types other than these leave every table and column name empty.
         Select Case _tipEditor
-            Case enum_TipEditor.Deviz, enum_TipEditor.RetetarPrestatie
+            Case enum_TipEditor.Deviz, enum_TipEditor.RetetarPrestatie, enum_TipEditor.Antemasuratoare
                 numeTabelPrinciapal = "deviz"
                 numeColoanaOperare = "codDeviz"
                 numeTabelTipPredecesor = "PrecedentaGrupResursa"

@@ -112,7 +112,7 @@ Partial Public Class frmDeviz
 
         Dim tableToBeSearchedFor = ""
         Select Case Me._tipEditor
-            Case enum_TipEditor.Deviz_Oferta, enum_TipEditor.Deviz_Executie, enum_TipEditor.Deviz_Fundamentare, enum_TipEditor.GeneratorAutomatDevize
+            Case enum_TipEditor.Deviz_Oferta, enum_TipEditor.Deviz_Executie, enum_TipEditor.Deviz_Fundamentare, enum_TipEditor.GeneratorAutomatDevize, enum_TipEditor.Antemasuratoare
                 tableToBeSearchedFor = "Deviz"
 
             Case enum_TipEditor.DecontN2N, enum_TipEditor.DecontFinal

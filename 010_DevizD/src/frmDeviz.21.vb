@@ -429,7 +429,7 @@ Partial Public Class frmDeviz
 
     Private Sub trvInvestitii_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Select Case _tipEditor
-            Case enum_TipEditor.Deviz
+            Case enum_TipEditor.Deviz, enum_TipEditor.Antemasuratoare
                 Dim codRecapitulatie As Long = 0
                 _coduriDeviz = _codDeviz.ToString
                 FillRecap(codRecapitulatie)
@@ -497,14 +497,14 @@ Partial Public Class frmDeviz
         Select Case _tipEditor
             ' Expanding and collapsing the recipe only apply in Deviz and Oferta mode. In decont
             ' mode the click does nothing.
-            Case enum_TipEditor.Deviz, enum_TipEditor.Oferta
+            Case enum_TipEditor.Deviz, enum_TipEditor.Oferta, enum_TipEditor.Antemasuratoare
                 tsmiExpandareReteta_Click(sender, e)
         End Select
     End Sub
 
     Private Sub tsbColapse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiRestrangeReteta.Click, tsb___Colapse.Click
         Select Case _tipEditor
-            Case enum_TipEditor.Deviz, enum_TipEditor.Oferta
+            Case enum_TipEditor.Deviz, enum_TipEditor.Oferta, enum_TipEditor.Antemasuratoare
                 tsmiRestrangereReteta_Click(sender, e)
         End Select
 

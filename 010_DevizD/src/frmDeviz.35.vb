@@ -265,7 +265,7 @@ Partial Public Class frmDeviz
         Dim lst As New List(Of String)
 
         Select Case _tipEditor
-            Case enum_TipEditor.DE, enum_TipEditor.FdM
+            Case enum_TipEditor.DE, enum_TipEditor.FdM, enum_TipEditor.Antemasuratoare
                 lst.Add("Deviz")
                 lst.Add("GrupResursa")
                 lst.Add("Resursa")

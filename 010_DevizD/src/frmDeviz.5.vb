@@ -333,9 +333,9 @@ Partial Public Class frmDeviz
                     tsbtnActivareAdaugareExpert.Visible = False
 
                 Case enum_TipEditor.AntemasuratoareNoua
-                    ' Removing the drop-down leaves ctmCalcul as a single recalculation action
-                    ' in take-off mode.
-                    ctmCalcul.DropDown = Nothing
+                    ' An empty drop-down (Mono's setter takes no Nothing) leaves ctmCalcul as a
+                    ' single recalculation action in take-off mode.
+                    ctmCalcul.DropDown = New ToolStripDropDownMenu
                     tsbtnOptiuniCalculare.Visible = False
 
                     _locatieRegistriSetari = "\Editor Antemasuratoare"

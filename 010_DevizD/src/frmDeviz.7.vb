@@ -16,8 +16,8 @@ Partial Public Class frmDeviz
 #Region "Form default event handlers"
 
     ''' <summary>
-    ''' Each editor type starts its own timer: supply notices share the estimate timer, and
-    ''' settlements use the settlement timer.
+    ''' Each editor type starts its own timer: supply notices and take-offs share the estimate
+    ''' timer, and settlements use the settlement timer.
     ''' </summary>
     Private Sub frmDeviz_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frmCronometru_timpIntermediar("Load: Inceput load")
@@ -27,7 +27,7 @@ Partial Public Class frmDeviz
         frmCronometru_timpIntermediar("Load: Modific Pozitie")
 
         Select Case _tipEditor
-            Case enum_TipEditor.EditareDevizGeneral, enum_TipEditor.EditareAvizAprov
+            Case enum_TipEditor.EditareDevizGeneral, enum_TipEditor.EditareAvizAprov, enum_TipEditor.Antemasuratoare
                 TimerEditorDeviz.Enabled = True
             Case enum_TipEditor.EditareDecont
                 TimerEditorDecont.Enabled = True
@@ -157,7 +157,7 @@ Partial Public Class frmDeviz
 
         Dim cnCorpDeviz As New SqlConnection(_EdDevizDataBaseConnectionString)
         Select Case _tipEditor
-            Case enum_TipEditor.EditareDevizGeneral, enum_TipEditor.EditareAvizAprov
+            Case enum_TipEditor.EditareDevizGeneral, enum_TipEditor.EditareAvizAprov, enum_TipEditor.Antemasuratoare
                 If CalculareAutomata Then
                     cnCorpDeviz.Open()
                     Dim cmdCalcul As New SqlCommand("", cnCorpDeviz)

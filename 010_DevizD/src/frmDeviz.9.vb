@@ -22,7 +22,7 @@ Partial Public Class frmDeviz
         Dim tableNameIndici, tableNameRecap, tableNameLink As String
 
         Select Case Me._tipEditor
-            Case enum_TipEditor.Deviz, enum_TipEditor.DevizDeAplicat
+            Case enum_TipEditor.Deviz, enum_TipEditor.DevizDeAplicat, enum_TipEditor.Antemasuratoare
                 tableNameIndici = "Indici"
                 tableNameRecap = "Recapitulatie"
                 tableNameLink = "Deviz"

@@ -110,11 +110,11 @@ Public Class EditorDevizTests
     End Function
 
     ''' <summary>The estimate opened in frmDeviz as openFolder opens it.</summary>
-    Friend Shared Function deschisInEditor(ByVal codDeviz As Long, ByVal mesaje As List(Of String)) As frmDeviz
+    Friend Shared Function deschisInEditor(ByVal codDeviz As Long, ByVal mesaje As List(Of String), Optional ByVal tip As enum_TipEditor = enum_TipEditor.Deviz) As frmDeviz
         Dim editor As frmDeviz = Nothing
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
-                editor = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
+                editor = frmDeviz.getInstance(codDeviz, tip, False)
                 editor.Show()
                 asteapta(2000)
             End Sub))
@@ -122,7 +122,7 @@ Public Class EditorDevizTests
     End Function
 
     ''' <summary>The estimate saved and its editor closed, then opened again as the tree opens it.</summary>
-    Private Shared Function salvatSiRedeschis(ByVal editor As frmDeviz, ByVal codDeviz As Long, ByVal mesaje As List(Of String)) As frmDeviz
+    Private Shared Function salvatSiRedeschis(ByVal editor As frmDeviz, ByVal codDeviz As Long, ByVal mesaje As List(Of String), Optional ByVal tip As enum_TipEditor = enum_TipEditor.Deviz) As frmDeviz
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
                 CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
@@ -130,7 +130,7 @@ Public Class EditorDevizTests
                 editor.Close()
                 asteapta(500)
             End Sub))
-        Return deschisInEditor(codDeviz, mesaje)
+        Return deschisInEditor(codDeviz, mesaje, tip)
     End Function
 
     ''' <summary>The totals panel shown and the estimate calculated, as the user clicks them.</summary>
@@ -425,6 +425,72 @@ Public Class EditorDevizTests
                 Assert.True(linii.Length = 1, String.Join(" | ", mesaje))
                 Assert.Equal("MAT002", linii(0)("Simbol").ToString.Trim)
                 Assert.Equal(5D, CDec(linii(0)("Ofertat")))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A take-off made by the measurements window's "Adaugare nou" -> "Antemasuratoare" under the
+    ''' project and one under the object, each opened with no message as openFolder opens its level
+    ''' (DevizS): a material's line with its quantity typed, copied and pasted, the copy's quantity from
+    ''' its calculation details ("+" and a formula); saved and reopened it keeps both, and its AM report
+    ''' lists them.
+    ''' </summary>
+    <Fact>
+    Public Sub Antemasuratoarea_SubProiectSiSubObiect_DouaLiniiSalvateSiInRaportulAM()
+        adaugaMaterialInCatalog(900008, "MAT008", "Caramida", 1D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() editor.Close()))
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
+                For Each parinte As Long In {coduri(0), CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & coduri(1)))}
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            arbore.SelectedNode = arbore.getNod(parinte)
+                            asteapta(200)
+                            CType(membru(arb, "tsmiAdaugareNou_Antemasuratoare_1"), ToolStripMenuItem).PerformClick()
+                            asteapta(200)
+                        End Sub))
+                    Dim codDeviz As Long = CLng(_db.Valoare("SELECT D.codDeviz FROM Deviz D JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & parinte & " AND S.Nivel=" & enum_NivelStructuri.Antemasurator))
+                    Dim mesajeDeschidere As New List(Of String)
+                    Dim am As frmDeviz = deschisInEditor(codDeviz, mesajeDeschidere, enum_TipEditor.DevizS)
+                    Assert.Empty(mesajeDeschidere)
+                    ' The material added, its quantity typed, the line copied and pasted after it.
+                    Dim grid As DataGridView = adaugaMaterial(am, "Caramida", mesaje)
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
+                            grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
+                            grid.ClearSelection()
+                            grid.Rows(0).Selected = True
+                            CType(membru(am, "tsb___Copy"), ToolStripButton).PerformClick()
+                            CType(membru(am, "tsmiPasteUltimaPozitie"), ToolStripMenuItem).PerformClick()
+                            asteapta(500)
+                        End Sub))
+                    mesaje.AddRange(cuDialog(Of frmCalculCantitate)(
+                        Sub()
+                            grid.CurrentCell = grid.Rows(1).Cells("dgvCD_col_cntDB")
+                            GetType(frmDeviz).GetMethod("tsmiCalculCantitate_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(am, {Nothing, EventArgs.Empty})
+                            asteapta(500)
+                        End Sub,
+                        Sub(dlg)
+                            asteapta(500)
+                            CType(membru(dlg, "btnSum"), RadioButton).PerformClick()
+                            Dim sir As DataGridView = CType(membru(dlg, "dgvSir"), DataGridView)
+                            sir.BeginEdit(True)
+                            sir.EditingControl.Text = "2*5"
+                            sir.EndEdit()
+                            CType(membru(dlg, "btnOK"), Button).PerformClick()
+                        End Sub))
+                    Dim redeschis As frmDeviz = salvatSiRedeschis(am, codDeviz, mesaje, enum_TipEditor.DevizS)
+                    Dim linii As String = String.Join(" / ", CType(membru(redeschis, "_dtCorpDeviz"), DataTable).Select("Tip=0", "Poz_0").Select(Function(r) r("Poz_0").ToString & ":" & r("Simbol").ToString.Trim & ":" & r("cntDB").ToString))
+                    Assert.True(linii = "1:MAT008:3 / 2:MAT008:10", linii & " | " & String.Join(" | ", mesaje))
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(redeschis, "cmsC5AM"), ToolStripMenuItem).PerformClick()))
+                    Dim raport As String = RapoarteContracteTests.exportPaginaDeschisa("AM", mesaje)
+                    GarneTo.ReportTools.frmReportViewer.GetInstance().Close()
+                    Assert.Contains("MAT008", raport)
+                    Assert.Contains("2*5", raport)
+                Next
             End Sub)
     End Sub
 

@@ -129,7 +129,7 @@ Public Class RapoarteContracteTests
     End Function
 
     ''' <summary>The viewer's page the report opened in, then its export's text.</summary>
-    Private Shared Function exportPaginaDeschisa(ByVal raportCerut As String, ByVal mesaje As List(Of String)) As String
+    Friend Shared Function exportPaginaDeschisa(ByVal raportCerut As String, ByVal mesaje As List(Of String)) As String
         Dim pagina As Object = GarneTo.ReportTools.frmReportViewer.GetInstance().TabControlRapoarte.SelectedTab
         Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith(raportCerut), raportCerut & ": " & String.Join(" | ", mesaje))
         Dim raport As CrystalDecisions.CrystalReports.Engine.ReportDocument = CType(CType(membru(pagina, "ReportView"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
