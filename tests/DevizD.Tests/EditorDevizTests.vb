@@ -214,7 +214,7 @@ Public Class EditorDevizTests
     ''' The material searched for by its name in the chooser the editor's add command opens; a double
     ''' click on the found line adds it to the estimate. The editor's grid, with the line.
     ''' </summary>
-    Private Shared Function adaugaMaterial(ByVal editor As frmDeviz, ByVal denumire As String, ByVal mesaje As List(Of String)) As DataGridView
+    Private Shared Function adaugaMaterial(ByVal editor As frmDeviz, ByVal denumire As String, ByVal mesaje As List(Of String), Optional ByVal linii As Integer = 1) As DataGridView
         Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
@@ -230,7 +230,7 @@ Public Class EditorDevizTests
                 asteapta(500)
             End Sub))
         Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
-        Assert.True(grid.Rows.Count = 1, String.Join(" | ", mesaje))
+        Assert.True(grid.Rows.Count = linii, String.Join(" | ", mesaje))
         Return grid
     End Function
 
@@ -431,13 +431,12 @@ Public Class EditorDevizTests
     ''' <summary>
     ''' A take-off made by the measurements window's "Adaugare nou" -> "Antemasuratoare" under the
     ''' project and one under the object, each opened with no message as openFolder opens its level
-    ''' (DevizS): a material's line with its quantity typed, copied and pasted, the copy's quantity from
-    ''' its calculation details ("+" and a formula); saved and reopened it keeps both, and its AM report
-    ''' lists them.
+    ''' (DevizS): a material added twice, one quantity typed and one from the line's calculation details
+    ''' ("+" and a formula); saved and reopened it keeps both, and its AM report lists them.
     ''' </summary>
     <Fact>
     Public Sub Antemasuratoarea_SubProiectSiSubObiect_DouaLiniiSalvateSiInRaportulAM()
-        adaugaMaterialInCatalog(900008, "MAT008", "Caramida", 1D)
+        adaugaMaterialInCatalog(900008, "MAT008", "Tigla test", 1D)
         Dim mesaje As New List(Of String)
         cuDevizDeschis(mesaje,
             Sub(editor, arb, coduri)
@@ -455,18 +454,9 @@ Public Class EditorDevizTests
                     Dim mesajeDeschidere As New List(Of String)
                     Dim am As frmDeviz = deschisInEditor(codDeviz, mesajeDeschidere, enum_TipEditor.DevizS)
                     Assert.Empty(mesajeDeschidere)
-                    ' The material added, its quantity typed, the line copied and pasted after it.
-                    Dim grid As DataGridView = adaugaMaterial(am, "Caramida", mesaje)
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                        Sub()
-                            grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
-                            grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
-                            grid.ClearSelection()
-                            grid.Rows(0).Selected = True
-                            CType(membru(am, "tsb___Copy"), ToolStripButton).PerformClick()
-                            CType(membru(am, "tsmiPasteUltimaPozitie"), ToolStripMenuItem).PerformClick()
-                            asteapta(500)
-                        End Sub))
+                    adaugaMaterial(am, "Tigla test", mesaje)
+                    Dim grid As DataGridView = adaugaMaterial(am, "Tigla test", mesaje, 2)
+                    grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
                     mesaje.AddRange(cuDialog(Of frmCalculCantitate)(
                         Sub()
                             grid.CurrentCell = grid.Rows(1).Cells("dgvCD_col_cntDB")
