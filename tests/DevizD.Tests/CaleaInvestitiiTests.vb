@@ -206,6 +206,11 @@ Public Class CaleaInvestitiiTests
                 Dim devizCopiat As Long = cod("SELECT S.codStructura FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)
                 Assert.Equal(CLng(enum_NivelStructuri.Antemasurator), cod("SELECT Nivel FROM Structura WHERE codStructura=" & devizCopiat))
                 Assert.Equal(CLng(enum_NivelStructuri.Antemasurator), CLng(arbore.getNod(devizCopiat).DataSource.Nivel))
+                ' Opened right after the paste as openFolder opens that level: the take-off's editor, with no message.
+                Dim mesajeEditor As New List(Of String)
+                Dim editor As frmDeviz = EditorDevizTests.deschisInEditor(cod("SELECT codDeviz FROM Deviz WHERE codStructura=" & devizCopiat), mesajeEditor, enum_TipEditor.DevizS)
+                Assert.True(editor.Visible AndAlso mesajeEditor.Count = 0, String.Join(" | ", mesajeEditor))
+                editor.Dispose()
 
                 ' The copy deleted: it leaves the project for the recycle bin, in the base and in the tree; the source stays.
                 mesaje.AddRange(cuDa(Sub()

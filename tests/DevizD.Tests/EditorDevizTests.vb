@@ -41,15 +41,8 @@ Public Class EditorDevizTests
                             arb = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
                             arb.Show()
                         End Sub))
-                    Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
                     Dim adauga = Function(nod As Long, item As String, nivel As Integer) As Long
-                                     mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                                         Sub()
-                                             arbore.SelectedNode = arbore.getNod(nod)
-                                             asteapta(200)
-                                             CType(membru(arb, item), ToolStripMenuItem).PerformClick()
-                                             asteapta(200)
-                                         End Sub))
+                                     adaugaNou(arb, nod, item, mesaje)
                                      Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & nivel))
                                  End Function
                     Dim proiect As Long = adauga(radacina, "tsmiAdaugareNou_Proiect_1", enum_NivelStructuri.Investitie)
@@ -306,19 +299,27 @@ Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>The investments tree's "Adaugare nou" item (its name) clicked on a node, as the user does.</summary>
+    Private Shared Sub adaugaNou(ByVal arb As frmInvestitii_2011, ByVal parinte As Long, ByVal meniu As String, ByVal mesaje As List(Of String))
+        Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                arbore.SelectedNode = arbore.getNod(parinte)
+                asteapta(200)
+                CType(membru(arb, meniu), ToolStripMenuItem).PerformClick()
+                asteapta(200)
+            End Sub))
+    End Sub
+
     ''' <summary>
     ''' A payment statement made in the tree under the project and opened as openFolder opens it (the
     ''' editors' right that openFolder asks for stays off behind the licence); the estimate attached
     ''' there gets its settlement, which opens in the editor: that editor.
     ''' </summary>
     Private Function situatiaInEditor(ByVal arb As frmInvestitii_2011, ByVal coduri As Long(), ByVal mesaje As List(Of String)) As frmDeviz
-        Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
+        adaugaNou(arb, coduri(0), "tsmiAdaugareNou_DecontInvestitie_1", mesaje)
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
-                arbore.SelectedNode = arbore.getNod(coduri(0))
-                asteapta(200)
-                CType(membru(arb, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
-                asteapta(200)
                 Dim nod As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=" & coduri(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
                 Dim situatie As frmSituatiiPlata = frmSituatiiPlata.getInstance(nod)
                 situatie.Show()
@@ -412,7 +413,6 @@ Public Class EditorDevizTests
         Dim mesaje As New List(Of String)
         cuDevizDeschis(mesaje,
             Sub(editor, arb, coduri)
-                Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
                 Dim deschide = Function(ed As frmDeviz) As GarneTo.ConstructPM.frmConfigurareInvestitie2
                                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                                        Sub()
@@ -422,13 +422,7 @@ Public Class EditorDevizTests
                                    Return Application.OpenForms.OfType(Of GarneTo.ConstructPM.frmConfigurareInvestitie2).Single(Function(f) f._formularDeviz Is ed)
                                End Function
                 Dim dinObiect As GarneTo.ConstructPM.frmConfigurareInvestitie2 = deschide(editor)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        arbore.SelectedNode = arbore.getNod(coduri(0))
-                        asteapta(200)
-                        CType(membru(arb, "tsmiAdaugareNou_Devize_1"), ToolStripMenuItem).PerformClick()
-                        asteapta(200)
-                    End Sub))
+                adaugaNou(arb, coduri(0), "tsmiAdaugareNou_Devize_1", mesaje)
                 Dim deviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & coduri(0) & " AND Nivel=" & enum_NivelStructuri.Deviz & ")"))
                 Dim configurare As GarneTo.ConstructPM.frmConfigurareInvestitie2 = deschide(deschisInEditor(deviz, mesaje))
                 Try
@@ -480,15 +474,8 @@ Public Class EditorDevizTests
         cuDevizDeschis(mesaje,
             Sub(editor, arb, coduri)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() editor.Close()))
-                Dim arbore As Investitii_DataSourceTreeview = CType(membru(arb, "trvInvestitii"), Investitii_DataSourceTreeview)
                 For Each parinte As Long In {coduri(0), CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & coduri(1)))}
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                        Sub()
-                            arbore.SelectedNode = arbore.getNod(parinte)
-                            asteapta(200)
-                            CType(membru(arb, "tsmiAdaugareNou_Antemasuratoare_1"), ToolStripMenuItem).PerformClick()
-                            asteapta(200)
-                        End Sub))
+                    adaugaNou(arb, parinte, "tsmiAdaugareNou_Antemasuratoare_1", mesaje)
                     Dim codDeviz As Long = CLng(_db.Valoare("SELECT D.codDeviz FROM Deviz D JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & parinte & " AND S.Nivel=" & enum_NivelStructuri.Antemasurator))
                     Dim mesajeDeschidere As New List(Of String)
                     Dim am As frmDeviz = deschisInEditor(codDeviz, mesajeDeschidere, enum_TipEditor.DevizS)
