@@ -294,6 +294,17 @@ Partial Public Class EditorDevizTests
         Assert.Equal("Indice 0=10%:10 Indice 1=5%:5", RapoarteDevizTests.indiciC5(deviz, "ValoareRecapMateriale"))
     End Sub
 
+    ''' <summary>The quantity calculation of the editor's line (its "Calcul cantitate"), the dialog handed to its job as cuDialog does.</summary>
+    Private Shared Function calculCantitate(ByVal ed As frmDeviz, ByVal rand As Integer, ByVal dialog As Action(Of frmCalculCantitate)) As List(Of String)
+        Return cuDialog(Of frmCalculCantitate)(
+            Sub()
+                Dim g As DataGridView = CType(membru(ed, "dgvCorpDeviz"), DataGridView)
+                g.CurrentCell = g.Rows(rand).Cells("dgvCD_col_cntDB")
+                GetType(frmDeviz).GetMethod("tsmiCalculCantitate_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ed, {Nothing, EventArgs.Empty})
+                asteapta(500)
+            End Sub, dialog)
+    End Function
+
     ''' <summary>
     ''' A line's quantity from a DXF drawing: the quantity calculation of the line (its context menu's
     ''' "Calcul cantitate"), its ACAD tab with a drawing holding a dimension of 28, the layer's
@@ -310,14 +321,7 @@ Partial Public Class EditorDevizTests
             cuDevizDeschis(mesaje,
                 Sub(editor, arb, coduri)
                     Dim grid As DataGridView = adaugaMaterial(editor, "Gresie test", mesaje)
-                    Dim calcul = Function(ed As frmDeviz, dialog As Action(Of frmCalculCantitate)) cuDialog(Of frmCalculCantitate)(
-                        Sub()
-                            Dim g As DataGridView = CType(membru(ed, "dgvCorpDeviz"), DataGridView)
-                            g.CurrentCell = g.Rows(0).Cells("dgvCD_col_cntDB")
-                            GetType(frmDeviz).GetMethod("tsmiCalculCantitate_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ed, {Nothing, EventArgs.Empty})
-                            asteapta(500)
-                        End Sub, dialog)
-                    mesaje.AddRange(calcul(editor,
+                    mesaje.AddRange(calculCantitate(editor, 0,
                         Sub(dlg)
                             asteapta(500)
                             Dim pagini As TabControl = CType(membru(dlg, "tbPagini"), TabControl)
@@ -342,7 +346,7 @@ Partial Public Class EditorDevizTests
                     Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(2), mesaje)
                     Assert.True(cantitate(redeschis) = 28D, cantitate(redeschis) & " | " & String.Join(" | ", mesaje))
                     Dim sir As String = Nothing
-                    mesaje.AddRange(calcul(redeschis,
+                    mesaje.AddRange(calculCantitate(redeschis, 0,
                         Sub(dlg)
                             asteapta(500)
                             sir = String.Join(";", CType(membru(dlg, "dsSir"), DataSet).Tables("dtSir").Select().Select(Function(r) r("Sir").ToString))

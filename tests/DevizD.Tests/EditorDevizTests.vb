@@ -483,12 +483,7 @@ Public Class EditorDevizTests
                     adaugaMaterial(am, "Tigla test", mesaje)
                     Dim grid As DataGridView = adaugaMaterial(am, "Tigla test", mesaje, 2)
                     grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
-                    mesaje.AddRange(cuDialog(Of frmCalculCantitate)(
-                        Sub()
-                            grid.CurrentCell = grid.Rows(1).Cells("dgvCD_col_cntDB")
-                            GetType(frmDeviz).GetMethod("tsmiCalculCantitate_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(am, {Nothing, EventArgs.Empty})
-                            asteapta(500)
-                        End Sub,
+                    mesaje.AddRange(calculCantitate(am, 1,
                         Sub(dlg)
                             asteapta(500)
                             CType(membru(dlg, "btnSum"), RadioButton).PerformClick()
