@@ -13,7 +13,10 @@ Imports Xunit
 ''' updateDBClient to "493"), with the install files beside the program and the regedt32 stand-in
 ''' where step 169.0027 starts it. Every message the upgrade shows is confirmed and kept in Mesaje.
 ''' Tests that need a database at 493 take it as IClassFixture(Of BazaDateActualizataFixture); the
-''' program's settings point at it (NumeBazaDate) until the fixture is disposed.
+''' program's settings point at it (NumeBazaDate) until the fixture is disposed. The first fixture of
+''' the test process builds and upgrades it and keeps a copy (BACKUP DATABASE, in a folder of this
+''' process); each later one gets a new database restored from that copy, with the first one's
+''' messages and result, and what the upgrade leaves outside the database done again.
 ''' </summary>
 Public Class BazaDateActualizataFixture
     Inherits BazaDateStandIn
@@ -21,14 +24,23 @@ Public Class BazaDateActualizataFixture
     Public ReadOnly Mesaje As New List(Of String)
     Public ReadOnly ActualizareReusita As Boolean
 
+    ' The first fixture's upgraded database (its BACKUP file), messages and result.
+    Private Shared _copie As String
+    Private Shared _mesajeCopie As List(Of String)
+    Private Shared _reusitaCopie As Boolean
+
     Public Sub New()
         MyBase.New("Upg")
         Try
             Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-            Dim script As String = File.ReadAllText(Path.Combine(radacina, "010_DevizD", "src", "Template", "ISDP_Full.sql"))
-            For Each lot As String In Text.RegularExpressions.Regex.Split(script, "^GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
-                If lot.Trim.Length > 0 Then Executa(lot)
-            Next
+            If _copie IsNot Nothing Then
+                copie("RESTORE DATABASE [" & NumeBazaDate & "] FROM DISK = @cale WITH REPLACE", _copie)
+            Else
+                Dim script As String = File.ReadAllText(Path.Combine(radacina, "010_DevizD", "src", "Template", "ISDP_Full.sql"))
+                For Each lot As String In Text.RegularExpressions.Regex.Split(script, "^GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
+                    If lot.Trim.Length > 0 Then Executa(lot)
+                Next
+            End If
             ' The install folder's files that the steps read, beside the program (the test runner here).
             For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "010_DevizD", "src", "Instalare"))
                 File.Copy(fisier, Path.Combine(Application.StartupPath, Path.GetFileName(fisier)), True)
@@ -40,7 +52,22 @@ Public Class BazaDateActualizataFixture
             Next
             Pastreaza("\Proiecte\ConfigurareSP\Coloane", "GrupColoaneSelectat_ConfigurareSP")
             IndreaptaProgramulSpreBaza()
-            ActualizareReusita = actualizeaza()
+            If _copie IsNot Nothing Then
+                Mesaje.AddRange(_mesajeCopie)
+                ActualizareReusita = _reusitaCopie
+                ' What step 169.0027 leaves outside the database: the column settings that regedt32 removes.
+                Using regedt32 As Process = Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\regedt32.exe", "/s """ & Application.StartupPath & "\resetDefaultColoane.reg""")
+                    regedt32.WaitForExit()
+                End Using
+            Else
+                ActualizareReusita = actualizeaza()
+                Dim folder As String = Path.Combine(Path.GetTempPath(), "upg-copie-" & Guid.NewGuid.ToString("N"))
+                copie("BACKUP DATABASE [" & NumeBazaDate & "] TO DISK = @cale", Path.Combine(folder, "Upg493.bak"))
+                AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Directory.Delete(folder, True)
+                _mesajeCopie = Mesaje
+                _reusitaCopie = ActualizareReusita
+                _copie = Path.Combine(folder, "Upg493.bak")
+            End If
         Catch
             Dispose()
             Throw
@@ -55,6 +82,16 @@ Public Class BazaDateActualizataFixture
         Using mcs As Process = Process.Start(New ProcessStartInfo("mcs", "-nologo -out:""" & cale & """ """ & sursa & """") With {.UseShellExecute = False})
             mcs.WaitForExit()
             If mcs.ExitCode <> 0 Then Throw New InvalidOperationException("mcs could not build " & cale)
+        End Using
+    End Sub
+
+    ''' <summary>A BACKUP or RESTORE of the database on its server, the copy's file given as @cale.</summary>
+    Private Sub copie(ByVal sql As String, ByVal cale As String)
+        Using c As New SqlConnection("Data Source=127.0.0.1," & Port & ";User ID=sa;Password=x;Pooling=False")
+            c.Open()
+            Dim cmd As New SqlCommand(sql, c) With {.CommandTimeout = 600}
+            cmd.Parameters.AddWithValue("@cale", cale)
+            cmd.ExecuteNonQuery()
         End Using
     End Sub
 
