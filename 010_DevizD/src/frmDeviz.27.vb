@@ -394,7 +394,7 @@ Partial Public Class frmDeviz
         Select Case tipEditor
             Case Utilitare.enum_TipEditor.decont
                 Return "'GrupResursaDecont', 'GrupResursaParintiDecont', 'Link_Decont_GrupResursaDecont', 'Link_GrupResursaDecont_ResursaDecont', 'ParametriiNC_GrupResursaDecont', 'Valori_ParametriNC_Decont'"
-            Case Utilitare.enum_TipEditor.deviz_indicatori, Utilitare.enum_TipEditor.deviz
+            Case Utilitare.enum_TipEditor.deviz_indicatori, Utilitare.enum_TipEditor.deviz, Utilitare.enum_TipEditor.Antemasuratoare
                 Return "'GrupResursa', 'GrupResursaParinti', 'Link_Deviz_GrupResursa', 'Link_GrupResursa_Resursa', 'sirCalculCantitate', 'ParametriiNC_GrupResursa', 'Valori_ParametriNC'"
         End Select
 

@@ -180,20 +180,10 @@ Public Class EditorDevizTests
         Dim mesaje As New List(Of String)
         cuDevizDeschis(mesaje,
             Sub(editor, arb, coduri)
-                Dim grid As DataGridView = adaugaMaterial(editor, "Ciment test", mesaje)
-                ' The quantity typed in the line's quantity cell; the line copied, pasted after the last
-                ' one and the totals panel recalculated.
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
-                        grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
-                        grid.ClearSelection()
-                        grid.Rows(0).Selected = True
-                        CType(membru(editor, "tsb___Copy"), ToolStripButton).PerformClick()
-                        CType(membru(editor, "tsmiPasteUltimaPozitie"), ToolStripMenuItem).PerformClick()
-                        asteapta(500)
-                        calculeaza(editor)
-                    End Sub))
+                adaugaMaterial(editor, "Ciment test", mesaje)
+                ' The line copied, pasted after the last one and the totals panel recalculated.
+                mesaje.AddRange(primaLinieCopiataSiLipita(editor, "tsmiPasteUltimaPozitie"))
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() calculeaza(editor)))
                 Dim inainte As String = liniiSiTotal(editor)
                 Assert.True(inainte = "1:MAT001:3 / 2:MAT001:3 = 75.00", inainte & " | " & String.Join(" | ", mesaje))
                 ' Saved, closed and opened again as the tree opens it: the same lines and total.
@@ -202,6 +192,28 @@ Public Class EditorDevizTests
                 Assert.Equal(inainte, liniiSiTotal(redeschis))
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' The editor's first line, 3 typed in its quantity cell, copied by the toolbar and pasted by the
+    ''' paste command named; the paste's worker waited for to its end (a limit only against a hang).
+    ''' </summary>
+    Private Shared Function primaLinieCopiataSiLipita(ByVal ed As frmDeviz, ByVal lipire As String) As List(Of String)
+        Dim grid As DataGridView = CType(membru(ed, "dgvCorpDeviz"), DataGridView)
+        Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(ed, "bgwPaste"), System.ComponentModel.BackgroundWorker)
+        Return FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
+                grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
+                grid.ClearSelection()
+                grid.Rows(0).Selected = True
+                CType(membru(ed, "tsb___Copy"), ToolStripButton).PerformClick()
+                CType(membru(ed, lipire), ToolStripItem).PerformClick()
+                Dim limita As Date = Now.AddMinutes(10)
+                Do
+                    asteapta(200)
+                Loop While lucru.IsBusy AndAlso Now < limita
+            End Sub)
+    End Function
 
     ''' <summary>
     ''' The material searched for by its name in the chooser the editor's add command opens; a double
@@ -462,6 +474,21 @@ Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
+    ''' A take-off made under the node by the measurements window's "Adaugare nou" -> "Antemasuratoare",
+    ''' opened with no message as openFolder opens its level (DevizS), the material added twice: its code.
+    ''' </summary>
+    Private Function antemasuratoareCuDouaLinii(ByVal arb As frmInvestitii_2011, ByVal parinte As Long, ByVal denumire As String, ByVal mesaje As List(Of String), ByRef am As frmDeviz) As Long
+        adaugaNou(arb, parinte, "tsmiAdaugareNou_Antemasuratoare_1", mesaje)
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT D.codDeviz FROM Deviz D JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & parinte & " AND S.Nivel=" & enum_NivelStructuri.Antemasurator))
+        Dim mesajeDeschidere As New List(Of String)
+        am = deschisInEditor(codDeviz, mesajeDeschidere, enum_TipEditor.DevizS)
+        Assert.Empty(mesajeDeschidere)
+        adaugaMaterial(am, denumire, mesaje)
+        adaugaMaterial(am, denumire, mesaje, 2)
+        Return codDeviz
+    End Function
+
+    ''' <summary>
     ''' A take-off made by the measurements window's "Adaugare nou" -> "Antemasuratoare" under the
     ''' project and one under the object, each opened with no message as openFolder opens its level
     ''' (DevizS): a material added twice, one quantity typed and one from the line's calculation details
@@ -475,14 +502,9 @@ Public Class EditorDevizTests
             Sub(editor, arb, coduri)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() editor.Close()))
                 For Each parinte As Long In {coduri(0), CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & coduri(1)))}
-                    adaugaNou(arb, parinte, "tsmiAdaugareNou_Antemasuratoare_1", mesaje)
-                    Dim codDeviz As Long = CLng(_db.Valoare("SELECT D.codDeviz FROM Deviz D JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & parinte & " AND S.Nivel=" & enum_NivelStructuri.Antemasurator))
-                    Dim mesajeDeschidere As New List(Of String)
-                    Dim am As frmDeviz = deschisInEditor(codDeviz, mesajeDeschidere, enum_TipEditor.DevizS)
-                    Assert.Empty(mesajeDeschidere)
-                    adaugaMaterial(am, "Tigla test", mesaje)
-                    Dim grid As DataGridView = adaugaMaterial(am, "Tigla test", mesaje, 2)
-                    grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
+                    Dim am As frmDeviz = Nothing
+                    Dim codDeviz As Long = antemasuratoareCuDouaLinii(arb, parinte, "Tigla test", mesaje, am)
+                    CType(membru(am, "dgvCorpDeviz"), DataGridView).Rows(0).Cells("dgvCD_col_cntDB").Value = 3D
                     mesaje.AddRange(calculCantitate(am, 1,
                         Sub(dlg)
                             asteapta(500)
@@ -502,6 +524,26 @@ Public Class EditorDevizTests
                     Assert.Contains("MAT008", raport)
                     Assert.Contains("2*5", raport)
                 Next
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A take-off under the object with two lines: the first copied and pasted by the toolbar, with no
+    ''' message, is stored as a third line with its quantity, which Save keeps.
+    ''' </summary>
+    <Fact>
+    Public Sub Antemasuratoarea_OLinieCopiataSiLipita_SeSalveazaCaLinieNoua()
+        adaugaMaterialInCatalog(900009, "MAT009", "Parchet test", 1D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() editor.Close()))
+                Dim am As frmDeviz = Nothing
+                Dim codDeviz As Long = antemasuratoareCuDouaLinii(arb, CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & coduri(1))), "Parchet test", mesaje, am)
+                Assert.Empty(primaLinieCopiataSiLipita(am, "tsb___Paste"))
+                salvatSiRedeschis(am, codDeviz, mesaje, enum_TipEditor.DevizS)
+                Assert.True(CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Deviz_GrupResursa WHERE codDeviz=" & codDeviz)) = 3, String.Join(" | ", mesaje))
+                Assert.Equal(3D, CDec(_db.Valoare("SELECT Cantitate FROM Link_Deviz_GrupResursa WHERE codDeviz=" & codDeviz & " AND PozitieInDeviz=3")))
             End Sub)
     End Sub
 
