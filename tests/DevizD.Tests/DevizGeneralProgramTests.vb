@@ -49,6 +49,7 @@ Public Class DevizGeneralProgramTests
     Private Shared Sub comanda(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal item As String, ByVal mesaje As List(Of String))
         Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
         mesaje.AddRange(cuDialoguri(Sub()
+                                        RapoarteContracteTests.panaLaSfarsit(Function() arbore.getNod(nod) IsNot Nothing)
                                         arbore.SelectedNode = arbore.getNod(nod)
                                         asteapta(200)
                                         CType(membru(frm, item), ToolStripMenuItem).PerformClick()
@@ -105,16 +106,7 @@ Public Class DevizGeneralProgramTests
 
                 ' The general estimate as openFolder opens it; the estimate attached to the sub-chapter.
                 Dim dg As frmEditareDevizGeneral = editorDG(codDG, "Fundatii", mesaje)
-                mesaje.AddRange(cuDialoguri(Sub()
-                                                CType(membru(dg, "tsmiAtaseazaDevize"), ToolStripMenuItem).PerformClick()
-                                                asteapta(500)
-                                            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
-                                                {GetType(frmSelectieDevEchip), Sub(f)
-                                                                                   Dim nod As TreeNode = CType(membru(f, "trvSelectie"), Investitii_DataSourceTreeview).getNod(deviz)
-                                                                                   If nod Is Nothing Then Return
-                                                                                   nod.Checked = True
-                                                                                   CType(membru(f, "btnOK"), Button).PerformClick()
-                                                                               End Sub}}))
+                ataseazaDevize(dg, mesaje, deviz)
                 Dim valori As DataTable = CType(membru(dg, "dtproprietati"), DataTable)
                 Dim fundatii As DataRow = valori.Select("Denumire LIKE '%Fundatii'").Single
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_DevizGeneralStructura_Structura WHERE codStructura=" & codDG & " AND codStructura_Deviz=" & deviz)))
@@ -151,7 +143,7 @@ Public Class DevizGeneralProgramTests
         mesaje.AddRange(cuDialoguri(Sub()
                                         dg.Show()
                                         dg.fillTree()
-                                        asteapta(1000)
+                                        RapoarteContracteTests.incarcata(dg)
                                         grila.CurrentCell = grila.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Denumire").Value).EndsWith(capitol)).Cells("Denumire")
                                     End Sub, New Dictionary(Of Type, Action(Of Form))))
         Return dg
@@ -175,6 +167,8 @@ Public Class DevizGeneralProgramTests
                                         asteapta(500)
                                     End Sub, New Dictionary(Of Type, Action(Of Form)) From {
                                         {GetType(frmSelectieDevEchip), Sub(f)
+                                                                           ' Answered once the dialog's timer has filled its tree.
+                                                                           If membru(Of Timer)(f, "Timer1").Enabled Then Return
                                                                            Dim selectie As Investitii_DataSourceTreeview = CType(membru(f, "trvSelectie"), Investitii_DataSourceTreeview)
                                                                            Dim listate As Boolean = devize.All(Function(d) selectie.getNod(d) IsNot Nothing)
                                                                            If Not listate Then mesaje.Add("Ataseaza devize: nelistate")
@@ -281,7 +275,7 @@ Public Class DevizGeneralProgramTests
         Dim sabloane As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Deviz_General)
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
                                                                   sabloane.Show()
-                                                                  asteapta(500)
+                                                                  RapoarteContracteTests.incarcata(sabloane, "TimerStart")
                                                               End Sub))
         Dim colectie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG utilizator'")
         comanda(sabloane, colectie, "tsmiAdaugareNou_SablonDG", mesaje)
@@ -290,7 +284,7 @@ Public Class DevizGeneralProgramTests
         Dim fereastraSablon As frmSabloaneDevizGeneral = frmSabloaneDevizGeneral.getInstance(codSablon)
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
                                                                   fereastraSablon.Show()
-                                                                  asteapta(800)
+                                                                  RapoarteContracteTests.incarcata(fereastraSablon)
                                                               End Sub))
         Dim deAdaugat As New Queue(Of String())(campuri)
         mesaje.AddRange(cuDialoguri(Sub()
@@ -336,7 +330,7 @@ Public Class DevizGeneralProgramTests
                                    mesaje.AddRange(cuDialoguri(Sub()
                                                                    f.Show()
                                                                    f.fillTree()
-                                                                   asteapta(1000)
+                                                                   RapoarteContracteTests.incarcata(f)
                                                                End Sub, New Dictionary(Of Type, Action(Of Form))))
                                    Return CType(membru(f, "dtproprietati"), DataTable).Select("Denumire LIKE '%Fundatii'").Single
                                End Function
@@ -398,7 +392,8 @@ Public Class DevizGeneralProgramTests
                                        Assert.True(item.Available AndAlso item.Enabled, "tsmiPM")
                                        mesaje.AddRange(cuDialoguri(Sub()
                                                                        item.PerformClick()
-                                                                       asteapta(1500)
+                                                                       ' Its set-up, on the timer Shown starts, ends by hiding the loading label.
+                                                                       RapoarteContracteTests.panaLaSfarsit(Function() Application.OpenForms.OfType(Of frmPM).Any(Function(f) f.Visible AndAlso Not membru(Of Control)(f, "lgLoad").Visible))
                                                                    End Sub, New Dictionary(Of Type, Action(Of Form)) From {
                                                                        {GetType(frmComasare), Sub(f)
                                                                                                   Dim ok As Button = CType(membru(f, "btnOK"), Button)
@@ -478,7 +473,7 @@ Public Class DevizGeneralProgramTests
                                                         arbore.SelectedNode = arbore.getNod(proiect)
                                                         asteapta(200)
                                                         CType(membru(investitii, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
-                                                        asteapta(3000)
+                                                        RapoarteContracteTests.panaLaSfarsit(Function() Application.OpenForms.OfType(Of frmLista_2012).Any(Function(l) Not membru(Of Timer)(l, "TimerStart").Enabled))
                                                     End Sub, New Dictionary(Of Type, Action(Of Form))))
                         Dim lista As frmLista_2012 = Application.OpenForms.OfType(Of frmLista_2012).SingleOrDefault
                         Assert.True(lista IsNot Nothing, runda & String.Join(" | ", mesaje))

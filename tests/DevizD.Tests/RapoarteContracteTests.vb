@@ -22,13 +22,27 @@ Public Class RapoarteContracteTests
         _db = db
     End Sub
 
-    ''' <summary>The node chosen in the tree once the tree shows it, and opened.</summary>
-    Friend Shared Sub selecteaza(ByVal arbore As GarneTo.DataSourceComponents.dataSourceTreeView, ByVal nod As Long)
-        Dim limita As Date = Now.AddSeconds(30)
-        Do While arbore.getNod(nod) Is Nothing AndAlso Now < limita
+    ''' <summary>
+    ''' Runs the windows' events until the condition holds, the state that the end of a worker, a paste or a
+    ''' fill leaves, however slow the machine; the limit is only against a hang.
+    ''' </summary>
+    Friend Shared Sub panaLaSfarsit(ByVal conditie As Func(Of Boolean))
+        Dim limita As Date = Now.AddMinutes(5)
+        Do While Not conditie() AndAlso Now < limita
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
+    End Sub
+
+    ''' <summary>The window once the fill that its timer runs (started by its Load, or by a settlement chosen) has ended: the tick stops the timer first.</summary>
+    Friend Shared Function incarcata(Of T As Form)(ByVal frm As T, Optional ByVal timer As String = "Timer1") As T
+        panaLaSfarsit(Function() Not membru(Of Timer)(frm, timer).Enabled)
+        Return frm
+    End Function
+
+    ''' <summary>The node chosen in the tree once the tree shows it, and opened.</summary>
+    Friend Shared Sub selecteaza(ByVal arbore As GarneTo.DataSourceComponents.dataSourceTreeView, ByVal nod As Long)
+        panaLaSfarsit(Function() arbore.getNod(nod) IsNot Nothing)
         arbore.SelectedNode = arbore.getNod(nod)
         Assert.True(arbore.SelectedNode IsNot Nothing, "no node " & nod)
         arbore.SelectedNode.Expand()
@@ -194,16 +208,13 @@ Public Class RapoarteContracteTests
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                 Sub()
                     sp.Show()
-                    asteapta(1000)
+                    incarcata(sp)
                     ' The project's estimates attached from the tree's menu, then the realised quantities typed in the grid.
                     Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
                     arbore.SelectedNode = arbore.Nodes(0)
                     CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
                     Dim bgw As System.ComponentModel.BackgroundWorker = CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker)
-                    Dim limita As Date = Now.AddSeconds(60)
-                    Do While bgw.IsBusy AndAlso Now < limita
-                        asteapta(100)
-                    Loop
+                    panaLaSfarsit(Function() Not bgw.IsBusy)
                     asteapta(500)
                     For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
                         If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
@@ -233,14 +244,13 @@ Public Class RapoarteContracteTests
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         sp2.Show()
-                        asteapta(1000)
+                        incarcata(sp2)
                         Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp2, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
                         For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
                             If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
                         Next
                         CType(membru(sp2, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
-                        asteapta(3000)
-                        Dim editor As frmDeviz = Application.OpenForms.OfType(Of frmDeviz)().First()
+                        Dim editor As frmDeviz = incarcata(Application.OpenForms.OfType(Of frmDeviz)().First(), "TimerEditorDecont")
                         CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
                         asteapta(1000)
                         editor.Close()
@@ -298,8 +308,7 @@ Public Class RapoarteContracteTests
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         intrare = deschide(sit)
-                        asteapta(3000)
-                        Dim lista As frmLista_2012 = Application.OpenForms.OfType(Of frmLista_2012)().Single()
+                        Dim lista As frmLista_2012 = incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
                         Dim dgv As DataGridView = CType(membru(lista, "dgv_Material"), DataGridView)
                         Dim pret As Integer = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "Decontare_Pret").Index
                         Dim randuri = dgv.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells("dgvcMaterial_Simbol").Value))
@@ -345,7 +354,7 @@ Public Class RapoarteContracteTests
         bazaDePretSituatie(Function(sit)
                                Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(sit)
                                sp.Show()
-                               asteapta(1000)
+                               incarcata(sp)
                                CType(membru(sp, "tsbtnListaResurse"), ToolStripButton).PerformClick()
                                Return sp
                            End Function, {320D, 4200D})
@@ -371,7 +380,7 @@ Public Class RapoarteContracteTests
                     Application.DoEvents()
                     sit = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
                     selecteaza(arbore, sit)
-                    asteapta(1000)
+                    incarcata(frm, "TimerConfigurareSP")
                     Dim grila As DataGridView = CType(membru(frm, "dgvConfigurareSP"), DataGridView)
                     Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(CType(r.DataBoundItem, Data.DataRowView)("codStructura")) = s(2))
                     Assert.False(CBool(CType(rand.DataBoundItem, Data.DataRowView)("AtasatDecont")))
@@ -379,12 +388,12 @@ Public Class RapoarteContracteTests
                     rand.Cells("dgColConfigurareSP_AtasatDecont").Selected = True
                     CType(membru(frm, "tsmiConfigurareSP_AtaseazaDeviz"), ToolStripMenuItem).PerformClick()
                     CType(membru(frm, "tsbtnConfigurareSP_Salvare"), ToolStripButton).PerformClick()
-                    asteapta(Function() Not CType(membru(frm, "bgwConfigurareSP"), System.ComponentModel.BackgroundWorker).IsBusy)
-                    asteapta(1000)
+                    panaLaSfarsit(Function() Not CType(membru(frm, "bgwConfigurareSP"), System.ComponentModel.BackgroundWorker).IsBusy)
+                    incarcata(frm, "TimerConfigurareSP")
                     ' Its third set-up in the window: the project chosen, then the settlement again.
                     selecteaza(arbore, s(0))
                     selecteaza(arbore, sit)
-                    asteapta(1000)
+                    incarcata(frm, "TimerConfigurareSP")
                 End Sub))
             Dim linie As Data.DataRow = CType(membru(frm, "_dtConfigurareSP_DevizeSP"), Data.DataTable).Select("codStructura=" & s(2)).SingleOrDefault()
             Assert.True(linie IsNot Nothing AndAlso CBool(linie("AtasatDecont")), String.Join(" | ", mesaje))
@@ -431,10 +440,7 @@ Public Class RapoarteContracteTests
                 Dim lipeste = Sub(sursa As Long)
                                   comanda(sursa, "tsmiCopy")
                                   comanda(s(0), "tsmiPaste")
-                                  Dim limita As Date = Now.AddSeconds(120)
-                                  Do While lipire.IsBusy AndAlso Now < limita
-                                      asteapta(200)
-                                  Loop
+                                  panaLaSfarsit(Function() Not lipire.IsBusy)
                                   asteapta(500)
                               End Sub
                 comanda(s(0), "tsmiAdaugareNou_Obiecte_1")
