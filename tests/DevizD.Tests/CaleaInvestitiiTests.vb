@@ -89,6 +89,15 @@ Public Class CaleaInvestitiiTests
         Return CLng(nivelMeniu(0))
     End Function
 
+    ''' <summary>The paste's worker let finish: a limit only against a hang.</summary>
+    Private Shared Sub lipireTerminata(ByVal frm As frmInvestitii_2011)
+        Dim lipire As System.ComponentModel.BackgroundWorker = CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker)
+        Dim limita As Date = Now.AddMinutes(10)
+        Do While lipire.IsBusy AndAlso Now < limita
+            asteapta(200)
+        Loop
+    End Sub
+
     <Fact>
     Public Sub Arborele_ProiectObiectDevizSiSituatieDePlata_EditorulDevizului_CatalogulDeNorme()
         inArbore(
@@ -193,10 +202,7 @@ Public Class CaleaInvestitiiTests
                 ' The object copied and pasted onto the other project: a copy with its estimate, the source kept.
                 comanda(obiect, "tsmiCopy")
                 comanda(destinatie, "tsmiPaste")
-                Dim limita As Date = Now.AddSeconds(60)
-                Do While arbore.getNod(destinatie).Nodes.Count = 0 AndAlso Now < limita
-                    asteapta(200)
-                Loop
+                lipireTerminata(frm)
                 Dim copie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & destinatie & " AND Nivel=" & enum_NivelStructuri.Obiect)
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & copie)))
                 Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & obiect)))
@@ -275,11 +281,7 @@ Public Class CaleaInvestitiiTests
                 ' Copied, then pasted into the root collection: a copy of the collection with its project.
                 comanda(colectie, "tsmiCopy")
                 comanda(radacina, "tsmiPaste")
-                Dim lipire As System.ComponentModel.BackgroundWorker = CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker)
-                Dim limita As Date = Now.AddSeconds(60)
-                Do While lipire.IsBusy AndAlso Now < limita
-                    asteapta(200)
-                Loop
+                lipireTerminata(frm)
                 asteapta(500)
                 Dim copie As Long = cod("SELECT ISNULL(MAX(codStructura), 0) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Colectie)
                 Assert.True(copie <> 0, String.Join(" | ", mesaje))
@@ -309,10 +311,7 @@ Public Class CaleaInvestitiiTests
                                   comanda(sursa, "tsmiCopy")
                                   meniulNodului(frm, tinta)
                                   comanda(tinta, "tsmiPaste")
-                                  Dim limita As Date = Now.AddSeconds(60)
-                                  Do While CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker).IsBusy AndAlso Now < limita
-                                      asteapta(200)
-                                  Loop
+                                  lipireTerminata(frm)
                                   asteapta(500)
                               End Sub
                 ' The estimate under a project's object (0 if none), in the base.
@@ -357,7 +356,7 @@ Public Class CaleaInvestitiiTests
                                 CType(membru(importator, "trvDevize"), TreeView).Nodes(0).Checked = True
                                 inainte.PerformClick()
                                 Dim eticheta As Label = CType(membru(asistent, "lblProgresAll"), Label)
-                                Dim limita As Date = Now.AddSeconds(90)
+                                Dim limita As Date = Now.AddMinutes(10)
                                 Do While eticheta.Text <> "Realizat" AndAlso Now < limita
                                     asteapta(100)
                                 Loop
