@@ -91,11 +91,7 @@ Public Class CaleaInvestitiiTests
 
     ''' <summary>The paste's worker let finish: a limit only against a hang.</summary>
     Private Shared Sub lipireTerminata(ByVal frm As frmInvestitii_2011)
-        Dim lipire As System.ComponentModel.BackgroundWorker = CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker)
-        Dim limita As Date = Now.AddMinutes(10)
-        Do While lipire.IsBusy AndAlso Now < limita
-            asteapta(200)
-        Loop
+        panaLaSfarsit(Function() Not CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker).IsBusy)
     End Sub
 
     <Fact>
@@ -356,10 +352,7 @@ Public Class CaleaInvestitiiTests
                                 CType(membru(importator, "trvDevize"), TreeView).Nodes(0).Checked = True
                                 inainte.PerformClick()
                                 Dim eticheta As Label = CType(membru(asistent, "lblProgresAll"), Label)
-                                Dim limita As Date = Now.AddMinutes(10)
-                                Do While eticheta.Text <> "Realizat" AndAlso Now < limita
-                                    asteapta(100)
-                                Loop
+                                panaLaSfarsit(Function() eticheta.Text = "Realizat")
                                 stare = eticheta.Text
                             End Sub))
                         Assert.True(stare = "Realizat", String.Join(" | ", mesaje))

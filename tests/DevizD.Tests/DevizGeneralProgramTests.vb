@@ -49,7 +49,7 @@ Public Class DevizGeneralProgramTests
     Private Shared Sub comanda(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal item As String, ByVal mesaje As List(Of String))
         Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
         mesaje.AddRange(cuDialoguri(Sub()
-                                        RapoarteContracteTests.panaLaSfarsit(Function() arbore.getNod(nod) IsNot Nothing)
+                                        panaLaSfarsit(Function() arbore.getNod(nod) IsNot Nothing)
                                         arbore.SelectedNode = arbore.getNod(nod)
                                         asteapta(200)
                                         CType(membru(frm, item), ToolStripMenuItem).PerformClick()
@@ -393,7 +393,7 @@ Public Class DevizGeneralProgramTests
                                        mesaje.AddRange(cuDialoguri(Sub()
                                                                        item.PerformClick()
                                                                        ' Its set-up, on the timer Shown starts, ends by hiding the loading label.
-                                                                       RapoarteContracteTests.panaLaSfarsit(Function() Application.OpenForms.OfType(Of frmPM).Any(Function(f) f.Visible AndAlso Not membru(Of Control)(f, "lgLoad").Visible))
+                                                                       panaLaSfarsit(Function() Application.OpenForms.OfType(Of frmPM).Any(Function(f) f.Visible AndAlso Not membru(Of Control)(f, "lgLoad").Visible))
                                                                    End Sub, New Dictionary(Of Type, Action(Of Form)) From {
                                                                        {GetType(frmComasare), Sub(f)
                                                                                                   Dim ok As Button = CType(membru(f, "btnOK"), Button)
@@ -473,7 +473,7 @@ Public Class DevizGeneralProgramTests
                                                         arbore.SelectedNode = arbore.getNod(proiect)
                                                         asteapta(200)
                                                         CType(membru(investitii, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
-                                                        RapoarteContracteTests.panaLaSfarsit(Function() Application.OpenForms.OfType(Of frmLista_2012).Any(Function(l) Not membru(Of Timer)(l, "TimerStart").Enabled))
+                                                        panaLaSfarsit(Function() Application.OpenForms.OfType(Of frmLista_2012).Any(Function(l) Not membru(Of Timer)(l, "TimerStart").Enabled))
                                                     End Sub, New Dictionary(Of Type, Action(Of Form))))
                         Dim lista As frmLista_2012 = Application.OpenForms.OfType(Of frmLista_2012).SingleOrDefault
                         Assert.True(lista IsNot Nothing, runda & String.Join(" | ", mesaje))

@@ -208,10 +208,7 @@ Public Class EditorDevizTests
                 grid.Rows(0).Selected = True
                 CType(membru(ed, "tsb___Copy"), ToolStripButton).PerformClick()
                 CType(membru(ed, lipire), ToolStripItem).PerformClick()
-                Dim limita As Date = Now.AddMinutes(10)
-                Do
-                    asteapta(200)
-                Loop While lucru.IsBusy AndAlso Now < limita
+                panaLaSfarsit(Function() Not lucru.IsBusy)
             End Sub)
     End Function
 

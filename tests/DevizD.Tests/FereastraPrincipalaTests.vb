@@ -146,6 +146,18 @@ Public Class FereastraPrincipalaTests
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Runs the windows' events until the condition holds, the state that the end of a worker, a paste or a
+    ''' fill leaves, however slow the machine; the limit is only against a hang.
+    ''' </summary>
+    Friend Shared Sub panaLaSfarsit(ByVal conditie As Func(Of Boolean))
+        Dim limita As Date = Now.AddMinutes(5)
+        Do While Not conditie() AndAlso Now < limita
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     ''' <summary>Runs the windows' events until the condition holds or ten seconds pass.</summary>
     Friend Shared Sub asteapta(ByVal conditie As Func(Of Boolean))
         Dim t0 As DateTime = Now

@@ -66,10 +66,7 @@ Public Class ImportDevizeTests
                     CType(membru(importator, "trvDevize"), TreeView).Nodes(0).Checked = True
                     inainte.PerformClick()
                     Dim eticheta As Label = CType(membru(asistent, "lblProgresAll"), Label)
-                    Dim limita As Date = Now.AddSeconds(90)
-                    Do While Not asistent.IsDisposed AndAlso eticheta.Text <> "Realizat" AndAlso Now < limita
-                        asteapta(100)
-                    Loop
+                    panaLaSfarsit(Function() asistent.IsDisposed OrElse eticheta.Text = "Realizat")
                     stare = If(asistent.IsDisposed, "Inchis", eticheta.Text)
                 End Sub))
             Assert.True(stare = sfarsit, String.Join(" | ", mesaje))
@@ -258,10 +255,7 @@ Public Class ImportDevizeTests
                                 inainte.PerformClick()
                                 inainte.PerformClick()
                                 Dim eticheta As Label = CType(membru(asistent, "lblProgresAll"), Label)
-                                Dim limita As Date = Now.AddSeconds(90)
-                                Do While eticheta.Text <> "Realizat" AndAlso eticheta.Text <> "Intrerupt" AndAlso Now < limita
-                                    asteapta(100)
-                                Loop
+                                panaLaSfarsit(Function() eticheta.Text = "Realizat" OrElse eticheta.Text = "Intrerupt")
                                 stare = eticheta.Text
                             End Sub))
                         Assert.True(stare = "Realizat", stare & " | " & String.Join(" | ", mesaje))

@@ -31,11 +31,7 @@ Public Class ImportExportTests
                     btnNext.PerformClick()
                     btnNext.PerformClick()
                     Dim lbl As Label = membru(Of Label)(frm, "lblProgresAll")
-                    Dim limita As Date = Now.AddMinutes(2)
-                    Do While lbl.Text <> "Realizat" AndAlso lbl.Text <> "Intrerupt" AndAlso Now < limita
-                        Application.DoEvents()
-                        Threading.Thread.Sleep(20)
-                    Loop
+                    panaLaSfarsit(Function() lbl.Text = "Realizat" OrElse lbl.Text = "Intrerupt")
                     stare = lbl.Text
                 End Using
             End Sub)

@@ -22,18 +22,6 @@ Public Class RapoarteContracteTests
         _db = db
     End Sub
 
-    ''' <summary>
-    ''' Runs the windows' events until the condition holds, the state that the end of a worker, a paste or a
-    ''' fill leaves, however slow the machine; the limit is only against a hang.
-    ''' </summary>
-    Friend Shared Sub panaLaSfarsit(ByVal conditie As Func(Of Boolean))
-        Dim limita As Date = Now.AddMinutes(5)
-        Do While Not conditie() AndAlso Now < limita
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     ''' <summary>The window once the fill that its timer runs (started by its Load, or by a settlement chosen) has ended: the tick stops the timer first.</summary>
     Friend Shared Function incarcata(Of T As Form)(ByVal frm As T, Optional ByVal timer As String = "Timer1") As T
         panaLaSfarsit(Function() Not membru(Of Timer)(frm, timer).Enabled)
