@@ -329,11 +329,12 @@ namespace SqlServerStandIn
         }
 
         /// <summary>The declared type with its (precision, scale), which the reader's type name leaves out.</summary>
-        static string FullDeclType(SqliteDataReader r, int i, SqliteConnection conn)
+        static string FullDeclType(SqliteDataReader r, int i, SqliteConnection conn, ref System.Data.DataTable schema)
         {
             try
             {
-                var schema = r.GetSchemaTable();
+                // the reader's schema, read once for all its columns
+                schema ??= r.GetSchemaTable();
                 var row = schema.Rows[i];
                 string table = row["BaseTableName"] as string, col = row["BaseColumnName"] as string;
                 if (string.IsNullOrEmpty(table) || string.IsNullOrEmpty(col)) return null;
@@ -352,11 +353,12 @@ namespace SqlServerStandIn
             var rs = new ResultSet();
             int n = r.FieldCount;
             var decl = new SqlType[n];
+            System.Data.DataTable schema = null;
             for (int i = 0; i < n; i++)
             {
                 string dt = null;
                 try { dt = r.GetDataTypeName(i); } catch { }
-                if (dt != null && SizedTypes.Contains(dt)) dt = FullDeclType(r, i, conn) ?? (dt.EndsWith("char", StringComparison.OrdinalIgnoreCase) || dt.EndsWith("binary", StringComparison.OrdinalIgnoreCase) ? dt + "(-1)" : dt);
+                if (dt != null && SizedTypes.Contains(dt)) dt = FullDeclType(r, i, conn, ref schema) ?? (dt.EndsWith("char", StringComparison.OrdinalIgnoreCase) || dt.EndsWith("binary", StringComparison.OrdinalIgnoreCase) ? dt + "(-1)" : dt);
                 var h = hints != null && i < hints.Count ? hints[i] : null;
                 // a soft hint (an expression's type) leaves the type to the values, and stands when there are none
                 decl[i] = h == null ? DeclType(dt) : h.Soft ? null : h;
