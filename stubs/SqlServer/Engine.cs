@@ -59,6 +59,7 @@ namespace SqlServerStandIn
         public string Database { get; private set; }
         public string LoginDatabase;
         public SqliteConnection Conn;
+        string _file;
         public Catalog Catalog;
         public bool NoCount;
         public bool FmtOnly;
@@ -89,8 +90,23 @@ namespace SqlServerStandIn
             if (Conn == null) return;
             try { EndWrite("ROLLBACK"); } catch { }
             TranCount = 0; NoCount = false; FmtOnly = false;
+            string db = LoginDatabase ?? "master";
+            // still on the login's database, its file the one now registered, nothing attached: the
+            // connection is kept and its #tables dropped, rather than opened and its catalog made again
+            if (_attached.Count == 0 && Database != null && Database.Equals(Catalog.CanonicalName(Server, db), StringComparison.OrdinalIgnoreCase) && _file == Catalog.DatabaseFile(Server, db))
+            {
+                var temp = new List<string>();
+                using (var c = Conn.CreateCommand())
+                {
+                    c.CommandText = "SELECT name FROM temp.sqlite_master WHERE type = 'table' AND name LIKE '#%'";
+                    using var r = c.ExecuteReader();
+                    while (r.Read()) temp.Add(r.GetString(0));
+                }
+                foreach (var t in temp) Exec("DROP TABLE temp." + Translator.Quote(t));
+                return;
+            }
             Database = null;
-            UseDatabase(LoginDatabase ?? "master");   // as SQL Server: back to the login's database
+            UseDatabase(db);   // as SQL Server: back to the login's database
         }
 
         public void UseDatabase(string name)
@@ -100,6 +116,7 @@ namespace SqlServerStandIn
             if (TranCount > 0) { EndWrite("ROLLBACK"); TranCount = 0; }
             Conn?.Dispose();
             Conn = Catalog.Open(Server, file);
+            _file = file;
             _attached.Clear();
             Database = Catalog.CanonicalName(Server, name);
             Catalog = new Catalog(this);
