@@ -38,10 +38,16 @@ namespace SqlServerStandIn
             return d;
         }
 
+        /// <summary>Counts the changes of the database registry (a database made, restored, attached, dropped ...).</summary>
+        public static long Generation;
+
         public static void SaveDatabases(Server sv, Dictionary<string, string> d)
         {
             lock (sv.CatalogLock)
+            {
                 File.WriteAllLines(RegistryFile(sv), d.Select(kv => kv.Key + "\t" + kv.Value));
+                Generation++;
+            }
         }
 
         public static string DatabaseFile(Server sv, string name)

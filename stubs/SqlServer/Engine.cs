@@ -60,6 +60,7 @@ namespace SqlServerStandIn
         public string LoginDatabase;
         public SqliteConnection Conn;
         string _file;
+        long _generation;
         public Catalog Catalog;
         public bool NoCount;
         public bool FmtOnly;
@@ -91,9 +92,9 @@ namespace SqlServerStandIn
             try { EndWrite("ROLLBACK"); } catch { }
             TranCount = 0; NoCount = false; FmtOnly = false;
             string db = LoginDatabase ?? "master";
-            // still on the login's database, its file the one now registered, nothing attached: the
+            // still on the login's database, no database made, restored or attached since it was opened: the
             // connection is kept and its #tables dropped, rather than opened and its catalog made again
-            if (_attached.Count == 0 && Database != null && Database.Equals(Catalog.CanonicalName(Server, db), StringComparison.OrdinalIgnoreCase) && _file == Catalog.DatabaseFile(Server, db))
+            if (_attached.Count == 0 && _generation == Catalog.Generation && Database != null && Database.Equals(Catalog.CanonicalName(Server, db), StringComparison.OrdinalIgnoreCase) && _file == Catalog.DatabaseFile(Server, db))
             {
                 var temp = new List<string>();
                 using (var c = Conn.CreateCommand())
@@ -117,6 +118,7 @@ namespace SqlServerStandIn
             Conn?.Dispose();
             Conn = Catalog.Open(Server, file);
             _file = file;
+            _generation = Catalog.Generation;
             _attached.Clear();
             Database = Catalog.CanonicalName(Server, name);
             Catalog = new Catalog(this);
