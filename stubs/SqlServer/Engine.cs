@@ -59,7 +59,6 @@ namespace SqlServerStandIn
         public string Database { get; private set; }
         public string LoginDatabase;
         public SqliteConnection Conn;
-        string _file;
         long _generation;
         public Catalog Catalog;
         public bool NoCount;
@@ -94,7 +93,7 @@ namespace SqlServerStandIn
             string db = LoginDatabase ?? "master";
             // still on the login's database, no database made, restored or attached since it was opened: the
             // connection is kept and its #tables dropped, rather than opened and its catalog made again
-            if (_attached.Count == 0 && _generation == Catalog.Generation && Database != null && Database.Equals(Catalog.CanonicalName(Server, db), StringComparison.OrdinalIgnoreCase) && _file == Catalog.DatabaseFile(Server, db))
+            if (_attached.Count == 0 && _generation == Catalog.Generation && db.Equals(Database, StringComparison.OrdinalIgnoreCase))
             {
                 var temp = new List<string>();
                 using (var c = Conn.CreateCommand())
@@ -117,7 +116,6 @@ namespace SqlServerStandIn
             if (TranCount > 0) { EndWrite("ROLLBACK"); TranCount = 0; }
             Conn?.Dispose();
             Conn = Catalog.Open(Server, file);
-            _file = file;
             _generation = Catalog.Generation;
             _attached.Clear();
             Database = Catalog.CanonicalName(Server, name);
