@@ -406,17 +406,56 @@ namespace SqlServerStandIn
             return (c.ExecuteScalar() as string)?.Contains("AUTOINCREMENT") == true;
         }
 
+        /// <summary>
+        /// Each table's declared columns as read, and the full declared types of each query's sized result
+        /// columns (by its text), kept while the database's schema version stays (another connection changed
+        /// no table) and until this connection runs a statement that may change one.
+        /// </summary>
+        readonly Dictionary<string, List<(string name, string type)>> _declared = new Dictionary<string, List<(string name, string type)>>(StringComparer.OrdinalIgnoreCase);
+        readonly Dictionary<string, string[]> _sized = new Dictionary<string, string[]>();
+        SqliteCommand _schemaVersion;
+        long _declaredAt = -1;
+
+        public void ForgetColumnTypes() { _declared.Clear(); _sized.Clear(); }
+
+        void CheckSchemaVersion()
+        {
+            if (_schemaVersion == null) { _schemaVersion = _s.Conn.CreateCommand(); _schemaVersion.CommandText = "PRAGMA main.schema_version"; }
+            long v = Convert.ToInt64(_schemaVersion.ExecuteScalar());
+            if (v != _declaredAt) { ForgetColumnTypes(); _declaredAt = v; }
+        }
+
+        List<(string name, string type)> Declared(string table)
+        {
+            CheckSchemaVersion();
+            if (!_declared.TryGetValue(table, out var cols))
+            {
+                cols = new List<(string name, string type)>();
+                using var c = _s.Conn.CreateCommand();
+                c.CommandText = "SELECT name, type FROM pragma_table_info(@t)";
+                c.Parameters.AddWithValue("@t", table);
+                using var r = c.ExecuteReader();
+                while (r.Read()) cols.Add((r.GetString(0), r.GetString(1)));
+                if (cols.Count > 0) _declared[table] = cols;   // a table not found yet may be attached later
+            }
+            return cols;
+        }
+
         /// <summary>Declared column types of a table (temp tables too).</summary>
         public Dictionary<string, SqlType> ColumnTypes(string table)
         {
             var d = new Dictionary<string, SqlType>(StringComparer.OrdinalIgnoreCase);
-            using var c = _s.Conn.CreateCommand();
-            c.CommandText = "SELECT name, type FROM pragma_table_info(@t)";
-            c.Parameters.AddWithValue("@t", table);
-            using var r = c.ExecuteReader();
-            while (r.Read()) { var t = SqlType.FromName(r.GetString(1)); if (t != null) d[r.GetString(0)] = t; }
+            foreach (var (name, type) in Declared(table)) { var t = SqlType.FromName(type); if (t != null) d[name] = t; }
             return d;
         }
+
+        /// <summary>A table column's declared type as written; null when there is no such column.</summary>
+        public string DeclaredType(string table, string column) => Declared(table).FirstOrDefault(c => c.name == column).type;
+
+        /// <summary>The full declared types of a query's sized result columns as Read worked them out before; null when not kept.</summary>
+        public string[] SizedColumns(string sql) { CheckSchemaVersion(); return _sized.TryGetValue(sql, out var a) ? a : null; }
+
+        public void KeepSizedColumns(string sql, string[] types) => _sized[sql] = types;
 
         public List<string> ColumnNames(string table)
         {

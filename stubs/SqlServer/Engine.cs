@@ -103,6 +103,7 @@ namespace SqlServerStandIn
                     while (r.Read()) temp.Add(r.GetString(0));
                 }
                 foreach (var t in temp) Exec("DROP TABLE temp." + Translator.Quote(t));
+                Catalog.ForgetColumnTypes();
                 return;
             }
             Database = null;
@@ -339,14 +340,14 @@ namespace SqlServerStandIn
             try
             {
                 using var r = c.ExecuteReader();
-                return Read(r, hints, Conn);
+                return Read(r, hints, sql);
             }
             catch (SqliteException e) { throw Map(e, sql); }
             catch (Exception e) when (e.InnerException is SqlError se) { throw se; }
         }
 
         /// <summary>The declared type with its (precision, scale), which the reader's type name leaves out.</summary>
-        static string FullDeclType(SqliteDataReader r, int i, SqliteConnection conn, ref System.Data.DataTable schema)
+        string FullDeclType(SqliteDataReader r, int i, ref System.Data.DataTable schema)
         {
             try
             {
@@ -355,32 +356,33 @@ namespace SqlServerStandIn
                 var row = schema.Rows[i];
                 string table = row["BaseTableName"] as string, col = row["BaseColumnName"] as string;
                 if (string.IsNullOrEmpty(table) || string.IsNullOrEmpty(col)) return null;
-                using var c = conn.CreateCommand();
-                c.CommandText = "SELECT type FROM pragma_table_info(@t) WHERE name = @c";
-                c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@c", col);
-                return c.ExecuteScalar() as string;
+                return Catalog.DeclaredType(table, col);
             }
             catch { return null; }
         }
 
         static readonly HashSet<string> SizedTypes = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "decimal", "numeric", "char", "varchar", "nchar", "nvarchar", "binary", "varbinary" };
 
-        static ResultSet Read(SqliteDataReader r, List<SqlType> hints, SqliteConnection conn)
+        ResultSet Read(SqliteDataReader r, List<SqlType> hints, string sql)
         {
             var rs = new ResultSet();
             int n = r.FieldCount;
             var decl = new SqlType[n];
             System.Data.DataTable schema = null;
+            // the sized columns' full types, worked out once for the query's text (the reader's schema costs a query a column)
+            var known = Catalog.SizedColumns(sql);
+            var sized = known?.Length == n ? known : new string[n];
             for (int i = 0; i < n; i++)
             {
                 string dt = null;
                 try { dt = r.GetDataTypeName(i); } catch { }
-                if (dt != null && SizedTypes.Contains(dt)) dt = FullDeclType(r, i, conn, ref schema) ?? (dt.EndsWith("char", StringComparison.OrdinalIgnoreCase) || dt.EndsWith("binary", StringComparison.OrdinalIgnoreCase) ? dt + "(-1)" : dt);
+                if (dt != null && SizedTypes.Contains(dt)) dt = sized[i] ??= FullDeclType(r, i, ref schema) ?? (dt.EndsWith("char", StringComparison.OrdinalIgnoreCase) || dt.EndsWith("binary", StringComparison.OrdinalIgnoreCase) ? dt + "(-1)" : dt);
                 var h = hints != null && i < hints.Count ? hints[i] : null;
                 // a soft hint (an expression's type) leaves the type to the values, and stands when there are none
                 decl[i] = h == null ? DeclType(dt) : h.Soft ? null : h;
                 rs.Columns.Add(new Column { Name = r.GetName(i), Type = h });
             }
+            if (sized != known) Catalog.KeepSizedColumns(sql, sized);
             var raw = new List<object[]>();
             while (r.Read())
             {
@@ -482,6 +484,10 @@ namespace SqlServerStandIn
 
         Flow Run(TSqlStatement st, Frame f)
         {
+            // a statement that may change a table's columns (any but these) forgets the columns read before it
+            if (!(st is SelectStatement { Into: null } || st is InsertStatement || st is UpdateStatement || st is DeleteStatement || st is IfStatement
+                  || st is BeginEndBlockStatement || st is DeclareVariableStatement || st is SetVariableStatement || st is PredicateSetStatement))
+                Catalog?.ForgetColumnTypes();
             switch (st)
             {
                 case BeginEndBlockStatement b: return RunList(b.StatementList.Statements, f);
