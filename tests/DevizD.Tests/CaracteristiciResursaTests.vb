@@ -37,7 +37,7 @@ Public Class CaracteristiciResursaTests
                     FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc())
                     Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(codStructura, False, False)
                     lista.Show()
-                    asteapta(3000)
+                    RapoarteContracteTests.incarcata(lista, "TimerStart")
                     pasi(lista)
                 Finally
                     If principala IsNot Nothing Then principala.Dispose()

@@ -98,16 +98,15 @@ Public Class CatalogNormeTests
                         grila.SelectAll()
 
                         apel(norme, "cmnReteta_Click", Nothing, EventArgs.Empty)
-                        asteapta(1000)
                         reteta = Application.OpenForms.OfType(Of frmRetetaArticol)().FirstOrDefault()
+                        If reteta IsNot Nothing Then RapoarteContracteTests.incarcata(reteta)
                     End Sub))
                 Assert.NotNull(reteta)
                 Dim alege As frmAddArtNew = Nothing
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         apel(reteta, "tsmiAdaugare_Click", Nothing, EventArgs.Empty)
-                        asteapta(1000)
-                        alege = Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault()
+                        alege = RapoarteContracteTests.incarcata(Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault())
                         CType(membru(alege, "rdbMaterial"), CheckBox).Checked = True
                         CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Ciment"
                         CType(membru(alege, "btnCauta"), Button).PerformClick()

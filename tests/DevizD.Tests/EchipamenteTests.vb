@@ -87,11 +87,7 @@ Public Class EchipamenteTests
         Try
             frm = frmAtasareEchipamente.getInstance(9023, enum_TipFereastraInvestitii.Oferte, False)
             frm.Show()
-            Dim limita As Date = Now.AddSeconds(5)
-            Do While Now < limita
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            RapoarteContracteTests.incarcata(frm)
             For i As Integer = 1 To echipamente.Length
                 membru(Of ToolStripMenuItem)(frm, "AddEchipamentNouToolStripMenuItem").PerformClick()
             Next

@@ -112,7 +112,6 @@ Public Class FereastreCuFisiereInstalareTests
                     ' A root collection chosen with the mouse (the last but the recycle bin, which has a menu of
                     ' its own): the tree's menu is set for its level.
                     arbore.SelectedNode = arbore.Nodes.Cast(Of GarneTo.DataSourceComponents.DataSourceTreeNode)().Last(Function(n) n.DataSource.TipColectie <> enum_tipuriColectii.recycle)
-                    asteapta(Function() False)
                     arbore.GetType.GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(arbore, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 10, 10, 0)})
                     Dim meniu As ContextMenuStrip = CType(membru(frm, "cmsInvestitii"), ContextMenuStrip)
                     Assert.Same(meniu, arbore.ContextMenuStrip)

@@ -59,7 +59,7 @@ Public Class ImportExportTests
                 Using principala As New frmWinDoc()
                     Dim editor As frmDeviz = frmDeviz.getInstance(9100, enum_TipEditor.Deviz, False)
                     editor.Show()
-                    asteapta(2000)
+                    RapoarteContracteTests.incarcata(editor, "TimerEditorDeviz")
                     membru(Of ToolStripButton)(editor, "tsbtnSalvare").PerformClick()
                     editor.Close()
                 End Using

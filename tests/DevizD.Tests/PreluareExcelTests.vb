@@ -68,7 +68,7 @@ Public Class PreluareExcelTests
                     ' The tree's "Baza de pret" of the project without estimates: it opens with its columns and no rows.
                     Dim gol As frmLista_2012 = frmLista_2012.getInstanceInvestitie(exemplu, False, False)
                     gol.Show()
-                    asteapta(3000)
+                    RapoarteContracteTests.incarcata(gol, "TimerStart")
                     Dim dgvGol As DataGridView = Control(Of DataGridView)(gol, "dgv_Material")
                     Assert.True(dgvGol.Columns.Count > 0, String.Join(" | ", u.Mesaje.Concat(r.Mesaje)))
                     Assert.Equal(0, dgvGol.Rows.Count)
@@ -78,7 +78,7 @@ Public Class PreluareExcelTests
                     Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9710, False, False)
                     lista.Show()
                     Dim dgv As DataGridView = Control(Of DataGridView)(lista, "dgv_Material")
-                    asteapta(3000)
+                    RapoarteContracteTests.incarcata(lista, "TimerStart")
                     Assert.True(dgv.Rows.Count = 3, String.Join(" | ", u.Mesaje.Concat(r.Mesaje)))
                     ' The prices' group of columns shown, as the user picks it on the window's strip.
                     Dim bara As ToolStrip = Control(Of ToolStrip)(lista, "tsColoane")
@@ -174,7 +174,7 @@ Public Class PreluareExcelTests
                 Sub()
                     Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9760, False, False)
                     lista.Show()
-                    asteapta(3000)
+                    RapoarteContracteTests.incarcata(lista, "TimerStart")
                     ' On each page, its line selected and, from its context menu's "Preluare automata ...", each source
                     ' as it stands (the window's start sets "Actual"), then each of its kinds.
                     For Each pagina In {Tuple.Create("rbtMateriale", "Material", "60 40 60 50 60 70 70 90 80 70"),
@@ -215,11 +215,11 @@ Public Class PreluareExcelTests
                 Sub()
                     Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9730, False, False)
                     lista.Show()
-                    asteapta(3000)
+                    RapoarteContracteTests.incarcata(lista, "TimerStart")
                     ' As a user does: the machines' page button, then the materials' again, the window at work.
                     For Each pagina In {Tuple.Create("rbtUtilaj", "dgv_Utilaj", 2), Tuple.Create("rbtMateriale", "dgv_Material", 1)}
                         membru(Of ToolStripButton)(lista, pagina.Item1).PerformClick()
-                        asteapta(1000)
+                        Application.DoEvents()
                         Assert.False(lista.IsDisposed)
                         Assert.Same(Control(Of DataGridView)(lista, pagina.Item2), lista.gridCurent)
                         Assert.True(lista.gridCurent.Rows.Count = pagina.Item3, String.Join(" | ", r.Mesaje))
@@ -248,7 +248,7 @@ Public Class PreluareExcelTests
                         Dim lista As frmLista_2012 = frmLista_2012.getInstanceInvestitie(9740, False, False)
                         lista.Show()
                         Dim dgv As DataGridView = Control(Of DataGridView)(lista, "dgv_Material")
-                        asteapta(3000)
+                        RapoarteContracteTests.incarcata(lista, "TimerStart")
                         Assert.True(dgv.Rows.Count = 2, String.Join(" | ", r.Mesaje))
                         ' The user works in the grid, then presses "Export in Excel" and names the file.
                         dgv.Focus()
