@@ -1152,6 +1152,9 @@ namespace SqlServerStandIn
             trig?.RemoveAll(t => _triggers.Contains(t.Item1));   // no recursion of a running trigger (RECURSIVE_TRIGGERS OFF)
             // the foreign keys that reference the table ON UPDATE CASCADE: its key values before, whose changes the referencing rows follow
             var cascades = st is UpdateStatement && table != null && !table.StartsWith("#") ? Catalog.UpdateCascades(table) : null;
+            // as SQL Server, only a key the statement sets cascades (a set clause other than a column's counts as setting any)
+            var set = (st as UpdateStatement)?.UpdateSpecification.SetClauses.Select(s => s is AssignmentSetClause a ? a.Column?.MultiPartIdentifier.Identifiers.Last().Value ?? "" : null).ToList();
+            cascades?.RemoveAll(c => !set.Any(s => s == null || c.refcols.Contains(s, StringComparer.OrdinalIgnoreCase)));
             string before = null;
             if (cascades?.Count > 0)
             {
