@@ -139,7 +139,7 @@ Public Class CaleaInvestitiiTests
                     Sub()
                         editor = frmDeviz.getInstance(codDeviz, enum_TipEditor.Deviz, False)
                         editor.Show()
-                        asteapta(1500)
+                        RapoarteContracteTests.incarcata(editor, "TimerEditorDeviz")
                     End Sub))
                 Assert.True(editor.Visible, String.Join(" | ", mesaje))
                 editor.Dispose()

@@ -114,7 +114,6 @@ Partial Public Class EditorDevizTests
                         Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
                         Assert.Equal(1, cautare.Rows.Count)
                         GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
-                        asteapta(500)
                     End Sub,
                     Sub(dlg)
                         Dim param As DataGridView = CType(membru(dlg.frmValPar, "dgvParam"), DataGridView)
@@ -139,10 +138,8 @@ Partial Public Class EditorDevizTests
                         grid.CurrentCell = nc.Cells("dgvCD_col_cntDB")
                         nc.Selected = True
                         GetType(frmDeviz).GetMethod("tsmiSetareParametriiNormaCompusa_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(editor, {Nothing, EventArgs.Empty})
-                        asteapta(500)
                     End Sub,
                     Sub(dlg)
-                        asteapta(300)
                         Dim param As DataGridView = CType(membru(dlg, "dgvParam"), DataGridView)
                         scrie(param, 0, param.Columns.Count - 1, "abc")
                         scrie(param, 0, param.Columns.Count - 1, "")
@@ -229,7 +226,6 @@ Partial Public Class EditorDevizTests
         Dim apel = Sub(obj As Object, nume As String) obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, {Nothing, If(nume.EndsWith("Opening"), New System.ComponentModel.CancelEventArgs, EventArgs.Empty)})
         Dim recapitulatii = Function(dialog As Action(Of frmRecapitulatii)) cuDialog(Of frmRecapitulatii)(Sub() apel(editor, "btnRecapitulatii_Click"),
             Sub(rec)
-                asteapta(500)
                 dialog(rec)
                 CType(membru(rec, "btnOK"), Button).PerformClick()
             End Sub)
@@ -248,10 +244,8 @@ Partial Public Class EditorDevizTests
                 exemplu.CurrentCell = exemplu.Rows(0).Cells(exemplu.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
                 mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(Sub() apel(rec, "tsmiAdaugareIndici_Click"),
                     Sub(anexe)
-                        asteapta(500)
                         anexe.Close()
                     End Sub))
-                asteapta(300)
             End Sub))
         Dim recap As Long = CLng(_db.Valoare("SELECT MAX(r.codRecapitulatie) FROM Recapitulatii r JOIN ColectiiRecapitulatii c ON c.codColectie=r.codColectie"))
         Assert.True(ataseata() = recap, ataseata() & " | " & String.Join(" | ", mesaje))
@@ -301,7 +295,6 @@ Partial Public Class EditorDevizTests
                 Dim g As DataGridView = CType(membru(ed, "dgvCorpDeviz"), DataGridView)
                 g.CurrentCell = g.Rows(rand).Cells("dgvCD_col_cntDB")
                 GetType(frmDeviz).GetMethod("tsmiCalculCantitate_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ed, {Nothing, EventArgs.Empty})
-                asteapta(500)
             End Sub, dialog)
     End Function
 
@@ -323,7 +316,6 @@ Partial Public Class EditorDevizTests
                     Dim grid As DataGridView = adaugaMaterial(editor, "Gresie test", mesaje)
                     mesaje.AddRange(calculCantitate(editor, 0,
                         Sub(dlg)
-                            asteapta(500)
                             Dim pagini As TabControl = CType(membru(dlg, "tbPagini"), TabControl)
                             pagini.SelectedTab = CType(membru(dlg, "tbAcad"), TabPage)
                             asteapta(300)
@@ -339,7 +331,6 @@ Partial Public Class EditorDevizTests
                             asteapta(300)
                             CType(membru(dlg, "btnOK"), Button).PerformClick()
                         End Sub))
-                    asteapta(500)
                     Dim cantitate = Function(ed As frmDeviz) CDec(CType(membru(ed, "_dtCorpDeviz"), DataTable).Select("TRIM(Simbol)='MAT006'")(0)("cntDB"))
                     Assert.True(cantitate(editor) = 28D, cantitate(editor) & " | " & String.Join(" | ", mesaje))
                     ' Saved, closed and opened again: 28, and its calculation opens with its line.
@@ -348,7 +339,6 @@ Partial Public Class EditorDevizTests
                     Dim sir As String = Nothing
                     mesaje.AddRange(calculCantitate(redeschis, 0,
                         Sub(dlg)
-                            asteapta(500)
                             sir = String.Join(";", CType(membru(dlg, "dsSir"), DataSet).Tables("dtSir").Select().Select(Function(r) r("Sir").ToString))
                             dlg.Close()
                         End Sub))
@@ -375,7 +365,6 @@ Partial Public Class EditorDevizTests
                     mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(
                         Sub() GetType(frmWinDoc).GetMethod("tsbParteneri_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principala, {Nothing, EventArgs.Empty}),
                         Sub(anexe)
-                            asteapta(500)
                             anexe.Close()
                         End Sub))
                 Finally
@@ -401,7 +390,6 @@ Partial Public Class EditorDevizTests
                     mesaje.AddRange(cuDialog(Of frmComponenteAnexe)(
                         Sub() GetType(frmWinDoc).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principala, {Nothing, EventArgs.Empty}),
                         Sub(anexe)
-                            asteapta(500)
                             Dim arbore As dataSourceTreeView = CType(membru(anexe, numeArbore), dataSourceTreeView)
                             Dim nod As Drawing.Rectangle = arbore.Nodes(0).Nodes(0).Bounds
                             clic(anexe, arbore.PointToScreen(New Drawing.Point(nod.X + nod.Width \ 2, nod.Y + nod.Height \ 2)))

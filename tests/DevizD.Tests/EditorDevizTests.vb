@@ -96,8 +96,8 @@ Public Class EditorDevizTests
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
                 CType(membru(editor, "tsbtnArticol"), ToolStripButton).PerformClick()
-                asteapta(1500)
                 alege = Application.OpenForms.OfType(Of frmAddArtNew)().FirstOrDefault()
+                If alege IsNot Nothing Then RapoarteContracteTests.incarcata(alege)
             End Sub))
         Return alege
     End Function
@@ -109,7 +109,7 @@ Public Class EditorDevizTests
             Sub()
                 editor = frmDeviz.getInstance(codDeviz, tip, False)
                 editor.Show()
-                asteapta(2000)
+                RapoarteContracteTests.incarcata(editor, "TimerEditorDeviz")
             End Sub))
         Return editor
     End Function
@@ -119,7 +119,6 @@ Public Class EditorDevizTests
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
                 CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
-                asteapta(500)
                 editor.Close()
                 asteapta(500)
             End Sub))
@@ -225,7 +224,6 @@ Public Class EditorDevizTests
                 Next
                 CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = denumire
                 CType(membru(alege, "btnCauta"), Button).PerformClick()
-                asteapta(500)
                 Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
                 Assert.Equal(1, cautare.Rows.Count)
                 GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
@@ -332,7 +330,7 @@ Public Class EditorDevizTests
                 Dim nod As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=" & coduri(0) & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
                 Dim situatie As frmSituatiiPlata = frmSituatiiPlata.getInstance(nod)
                 situatie.Show()
-                asteapta(1500)
+                RapoarteContracteTests.incarcata(situatie)
                 Dim devize As Investitii_DataSourceTreeview = CType(membru(situatie, "trvInvestitiiDeviz"), Investitii_DataSourceTreeview)
                 devize.SelectedNode = devize.getNod(coduri(1))
                 CType(membru(situatie, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
@@ -343,7 +341,9 @@ Public Class EditorDevizTests
                 asteapta(500)
                 devize.SelectedNode = devize.getNod(coduri(1))
                 CType(membru(situatie, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
-                asteapta(3000)
+                For Each ed As frmDeviz In Application.OpenForms.OfType(Of frmDeviz)().ToList()
+                    RapoarteContracteTests.incarcata(ed, "TimerEditorDecont")
+                Next
             End Sub))
         Return Application.OpenForms.OfType(Of frmDeviz)().FirstOrDefault(Function(f) f.Visible)
     End Function

@@ -240,7 +240,6 @@ Public Class RapoarteContracteTests
                         CType(membru(sp2, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
                         Dim editor As frmDeviz = incarcata(Application.OpenForms.OfType(Of frmDeviz)().First(), "TimerEditorDecont")
                         CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
-                        asteapta(1000)
                         editor.Close()
                         asteapta(500)
                     End Sub))
