@@ -335,9 +335,7 @@ Public Class EditorDevizTests
                 devize.SelectedNode = devize.getNod(coduri(1))
                 CType(membru(situatie, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
                 Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(situatie, "bgwDevize"), System.ComponentModel.BackgroundWorker)
-                Do
-                    asteapta(200)
-                Loop While lucru.IsBusy
+                panaLaSfarsit(Function() Not lucru.IsBusy)
                 asteapta(500)
                 devize.SelectedNode = devize.getNod(coduri(1))
                 CType(membru(situatie, "tsmiEditareDecontDeviz"), ToolStripMenuItem).PerformClick()
