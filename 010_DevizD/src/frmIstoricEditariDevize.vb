@@ -7,6 +7,7 @@ Imports System.Data
 Public Class frmIstoricEditariDevize
 
     Private _codDeviz As Long
+    Private _codEditareAles As Long
 
     Private Sub New(ByVal codDeviz As Long)
         InitializeComponent()
@@ -41,7 +42,7 @@ Public Class frmIstoricEditariDevize
 
         Dim frm As New frmIstoricEditariDevize(codDeviz)
         If frm.ShowDialog = Windows.Forms.DialogResult.Retry Then
-            Return frm.getCodEditare
+            Return frm._codEditareAles
         End If
         Return 0
     End Function
@@ -122,8 +123,9 @@ Public Class frmIstoricEditariDevize
         If Me.trvSalvari.SelectedNode Is Nothing Then
             MessageBox.Show("Selectati o salvare pentru a putea reveni la aceasta")
         Else
-            ' Setting DialogResult closes the modal form, and Afiseaza reads the selection after
-            ' ShowDialog returns.
+            ' Setting DialogResult closes the modal form. The chosen save is kept first: Mono's
+            ' TreeView drops its selected node as ShowDialog returns, before Afiseaza reads it.
+            _codEditareAles = getCodEditare
             Me.DialogResult = Windows.Forms.DialogResult.Retry
         End If
     End Sub
