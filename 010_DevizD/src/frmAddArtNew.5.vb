@@ -547,10 +547,11 @@ Partial Public Class frmAddArtNew
 
                 End Using
 
-            ' Simple adds reuse the estimate branch. The mode is switched for one recursive call,
-            ' with no grid refill and no reset of the added positions, then restored. The form
-            ' closes with OK once the remaining quantity is used up.
-            Case enum_TipAdaugareResursa.AdaugareSimpla, enum_TipAdaugareResursa.AdaugareCuCautareRapida
+            ' Simple adds, and the estimate editor's replace and framing (frmDeviz.Inlocuire_Incadrare,
+            ' which then removes the old line), reuse the estimate branch. The mode is switched for one
+            ' recursive call, with no grid refill and no reset of the added positions, then restored.
+            ' The form closes with OK once the remaining quantity is used up.
+            Case enum_TipAdaugareResursa.AdaugareSimpla, enum_TipAdaugareResursa.AdaugareCuCautareRapida, enum_TipAdaugareResursa.Inlocuire, enum_TipAdaugareResursa.Incadrare
 
                 Dim tipCautareAnterior As enum_TipAdaugareResursa = _tipCautare
                 _tipCautare = enum_TipAdaugareResursa.AdaugareDeviz

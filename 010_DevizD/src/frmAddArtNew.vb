@@ -135,10 +135,10 @@ Partial Public Class frmAddArtNew
     Private _LinieGridDevizResursaSelectat As dsDeviz.corpDevizRow
 
     ''' <summary>
-    ''' There is no New in the declaration, so the list is Nothing until an instance is assigned.
-    ''' Adding to it before that throws NullReferenceException.
+    ''' The resources the last add put in the estimate; empty until then, so a caller that reads it
+    ''' after a Cancel (frmDeviz.Inlocuire_Incadrare) finds none.
     ''' </summary>
-    Private _ArticoleAdaugateInDeviz As List(Of ResurseSelectate)
+    Private _ArticoleAdaugateInDeviz As New List(Of ResurseSelectate)
 
     ''' <summary>
     ''' Proprietatea care tine evidenta pentru flashight (eclipsa albastra) ce tine evidenta
@@ -169,7 +169,7 @@ Partial Public Class frmAddArtNew
     ''' Tine evidenta tuturor resurselor care au intrat in Buffer
     ''' </summary>
     ''' <remarks></remarks>
-    Private _listaPozitiiAdaugate As List(Of Long)
+    Private _listaPozitiiAdaugate As New List(Of Long)
 
 
     Private _resetListaPozitiiAdaugate As Boolean = True

@@ -203,6 +203,8 @@ Partial Public Class frmDeviz
                         End If
 
                         frmAddArtDeviz.cantitateResursaSelectat = Optim.getDecimalValue(corpDevizRow.Item("CntDB"))
+                        ' A resource picked with no quantity of its own takes the old line's.
+                        frmAddArtDeviz.CantitateDefault = frmAddArtDeviz.cantitateResursaSelectat
 
                         Select Case tipInlocuire_Incadrare
                             Case enum_TipAdaugareResursa.Inlocuire
