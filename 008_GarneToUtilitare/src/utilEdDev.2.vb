@@ -322,7 +322,8 @@ Partial Public Class utilEdDev
         result += utilDB.executeNonQuery(sqlNonQuery, cmm)
 
         ' The group row is deleted only after the quantities of its component resources are
-        ' zeroed. This method issues no delete for link or resource rows.
+        ' zeroed. An estimate line's link, recipe, parent and parameter rows go with it by the
+        ' database's keys (ON DELETE CASCADE); the resource rows stay.
         sqlNonQuery = "" & _
             "   DELETE FROM " & tabelGR & vbCrLf & _
             "   WHERE codGrupResursa = " & codGrupResursa & vbCrLf & _

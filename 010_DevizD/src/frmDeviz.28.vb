@@ -70,14 +70,6 @@ Partial Public Class frmDeviz
       Dim cmd As New SqlCommand("", cnn, tran)
       cmd.CommandTimeout = cnn.ConnectionTimeout
       utilEdDev.StergereGrupResursaDinDeviz(cmd, _codDecont, _codDeviz, clipboardItem.pozitieInDeviz, clipboardItem.codGrupResursa)
-      ' Its links go with the group (no key of the template deletes them): the undo points' keys
-      ' (dsUndoDeviz) take no link without its group, after the paste and when the estimate reopens.
-      cmd.CommandText = "DELETE FROM Link_Deviz_GrupResursa WHERE codDeviz=@codDeviz AND PozitieInDeviz=@poz AND codGrupResursa=@cod" & vbCrLf & _
-                        "DELETE FROM Link_GrupResursa_Resursa WHERE codDeviz=@codDeviz AND PozitieInDeviz=@poz AND codGrupResursa=@cod"
-      cmd.Parameters.AddWithValue("@codDeviz", _codDeviz)
-      cmd.Parameters.AddWithValue("@poz", clipboardItem.pozitieInDeviz)
-      cmd.Parameters.AddWithValue("@cod", clipboardItem.codGrupResursa)
-      cmd.ExecuteNonQuery()
       SetSaveRequired = True
 
       If (_codDecont <> codDecontApelant AndAlso _codDeviz <> codDevizApelant) Then

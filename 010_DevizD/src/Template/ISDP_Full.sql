@@ -491,8 +491,8 @@ CREATE TABLE [FisierVizivbilitate] (
 GO
 
 CREATE TABLE [GrupResursa] (
-    [codDeviz] bigint NULL,
-    [codGrupResursa] bigint NULL,
+    [codDeviz] bigint NOT NULL,
+    [codGrupResursa] bigint NOT NULL,
     [codSursa] bigint NULL,
     [Denumire] nvarchar(max) NULL,
     [DenumireAlternativa] nvarchar(max) NULL,
@@ -502,7 +502,7 @@ CREATE TABLE [GrupResursa] (
     [Nivel] bigint NULL,
     [OreManopera] float NULL,
     [OreUtilaj] float NULL,
-    [PozitieInDeviz] bigint NULL,
+    [PozitieInDeviz] bigint NOT NULL,
     [PretUnitarManopera] float NULL,
     [PretUnitarMateriale] float NULL,
     [PretUnitarTransport] float NULL,
@@ -514,7 +514,8 @@ CREATE TABLE [GrupResursa] (
     [UM] varchar(255) NULL,
     [NotaSubsol] nvarchar(max) NULL,
     [PretUnitarUtilajElectric] float NULL,
-    [PretUnitarUtilajTermic] float NULL
+    [PretUnitarUtilajTermic] float NULL,
+    CONSTRAINT [PK_GrupResursa] PRIMARY KEY ([codDeviz], [codGrupResursa], [PozitieInDeviz])
 )
 GO
 
@@ -2253,6 +2254,19 @@ ALTER TABLE [ResursaDecont] ADD CONSTRAINT [FK_Link_Decont_Deviz_ResursaDecont] 
 GO
 
 ALTER TABLE [Link_GrupResursaDecont_ResursaDecont] ADD CONSTRAINT [FK_Link_GrupResursaDecont_ResursaDecont_ResursaDecont] FOREIGN KEY ([codDeviz], [codDecont], [codResursa]) REFERENCES [ResursaDecont] ([codDeviz], [codDecont], [codResursa]) ON DELETE CASCADE
+GO
+
+-- An estimate line's link, recipe, parent and parameter rows follow its GrupResursa row: they go with it (the editor deletes a line by its group row, utilEdDev.StergereGrupResursaDinDeviz) and follow its position when it moves (UPDATE GrupResursa SET PozitieInDeviz).
+ALTER TABLE [Link_Deviz_GrupResursa] ADD CONSTRAINT [FK_Link_Deviz_GrupResursa_GrupResursa] FOREIGN KEY ([codDeviz], [codGrupResursa], [PozitieInDeviz]) REFERENCES [GrupResursa] ([codDeviz], [codGrupResursa], [PozitieInDeviz]) ON UPDATE CASCADE ON DELETE CASCADE
+GO
+
+ALTER TABLE [Link_GrupResursa_Resursa] ADD CONSTRAINT [FK_GrupResursa_Link_GrupResursa_Resursa] FOREIGN KEY ([codDeviz], [codGrupResursa], [PozitieInDeviz]) REFERENCES [GrupResursa] ([codDeviz], [codGrupResursa], [PozitieInDeviz]) ON UPDATE CASCADE ON DELETE CASCADE
+GO
+
+ALTER TABLE [GrupResursaParinti] ADD CONSTRAINT [FK_GrupResursa_GrupResursaParinti] FOREIGN KEY ([codDeviz], [codGrupResursa], [PozitieInDeviz]) REFERENCES [GrupResursa] ([codDeviz], [codGrupResursa], [PozitieInDeviz]) ON UPDATE CASCADE ON DELETE CASCADE
+GO
+
+ALTER TABLE [ParametriiNC_GrupResursa] ADD CONSTRAINT [FK_GrupResursa_ParametriiNC_GrupResursa] FOREIGN KEY ([codDeviz], [codGrupResursa], [PozitieInDeviz]) REFERENCES [GrupResursa] ([codDeviz], [codGrupResursa], [PozitieInDeviz]) ON UPDATE CASCADE ON DELETE CASCADE
 GO
 
 -- An estimate's indices follow its recapitulation's code, which the editor's save negates (frmDeviz.Salvare), and go with it.
