@@ -1167,12 +1167,41 @@ namespace SqlServerStandIn
                 if (trig != null && trig.Count > 0) DmlWithTriggers(st, sql, tr, f, table, trig);
                 else
                 {
-                    int n = Exec(sql, tr.Variables, f);
+                    int n;
+                    try { n = Exec(sql, tr.Variables, f); }
+                    catch (SqlError e) when (e.Number == 2627 && st is UpdateStatement && table != null && !table.StartsWith("#")) { n = UpdateAsOne(sql, tr.Variables, f, table, e); }
                     Count(n, st is InsertStatement ? (ushort)0xC3 : st is DeleteStatement ? (ushort)0xC4 : (ushort)0xC5);
                 }
                 if (before != null) Cascade(table, cascades, before);
             }
             finally { if (before != null) Exec("DROP TABLE IF EXISTS temp." + Translator.Quote(before)); }
+        }
+
+        /// <summary>
+        /// An UPDATE whose rows SQLite's row-by-row key check refuses (SET PozitieInDeviz = PozitieInDeviz + 1 over adjacent
+        /// keys) checked once the statement is done, as SQL Server checks it: the statement runs on a copy of the table (its
+        /// unqualified name is the copy's), the changed rows park their first key column on a value of their own and then take
+        /// their new values; a key still doubled then is refused as before.
+        /// </summary>
+        int UpdateAsOne(string sql, IEnumerable<string> vars, Frame f, string table, SqlError refused)
+        {
+            string Q(string x) => Translator.Quote(x);
+            var cols = Catalog.Columns(table);
+            var pk = cols.FirstOrDefault(c => c.Pk == 1);
+            if (pk == null) throw refused;
+            Exec("SAVEPOINT \"__one\"; CREATE TEMP TABLE " + Q(table) + " AS SELECT rowid AS \"__rid\", * FROM main." + Q(table));
+            try
+            {
+                int n = Exec(sql, vars, f);
+                Exec("CREATE TEMP TABLE \"__changed\" AS SELECT t.\"__rid\" FROM temp." + Q(table) + " t JOIN main." + Q(table) + " m ON m.rowid = t.\"__rid\" WHERE " +
+                     string.Join(" OR ", cols.Select(c => "m." + Q(c.Name) + " IS NOT t." + Q(c.Name))));
+                string changed = " WHERE rowid IN (SELECT \"__rid\" FROM temp.\"__changed\")";
+                Exec("UPDATE main." + Q(table) + " SET " + Q(pk.Name) + " = -4611686018427387904 + rowid" + changed);
+                Exec("UPDATE main." + Q(table) + " SET " + string.Join(", ", cols.Select(c => Q(c.Name) + " = (SELECT t." + Q(c.Name) + " FROM temp." + Q(table) + " t WHERE t.\"__rid\" = main." + Q(table) + ".rowid)")) + changed);
+                Exec("DROP TABLE temp." + Q(table) + "; DROP TABLE temp.\"__changed\"; RELEASE \"__one\"");
+                return n;
+            }
+            catch { Exec("ROLLBACK TO \"__one\"; RELEASE \"__one\""); throw; }
         }
 
         /// <summary>ON UPDATE CASCADE: each referencing row takes the new key values of the row whose old values it held.</summary>

@@ -1,5 +1,6 @@
 Imports System.Windows.Forms
 Imports DevizD
+Imports GarneTo.Utilitare
 
 ''' <summary>
 ''' The editor's line commands on an estimate of three lines: a line's link rows follow its
@@ -120,6 +121,28 @@ Partial Public Class EditorDevizTests
                 Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(2), faraMesaj)
                 calculeaza(redeschis)
                 Assert.True(liniiSiTotal(redeschis) = degrupat AndAlso faraMesaj.Count = 0, liniiSiTotal(redeschis) & " | " & String.Join(" | ", faraMesaj))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A take-off with the same material on two lines (one GrupResursa code at two positions): the physical stage
+    ''' added by the toolbar takes the first position and moves both lines down by one, which Save keeps.
+    ''' </summary>
+    <Fact>
+    Public Sub Antemasuratoarea_StadiuFizicAdaugat_MutaLiniileSubEl()
+        adaugaMaterialInCatalog(900431, "LSF", "Linii stadiu", 1D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() editor.Close()))
+                Dim am As frmDeviz = Nothing
+                Dim codDeviz As Long = antemasuratoareCuDouaLinii(arb, CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & coduri(1))), "Linii stadiu", mesaje, am)
+                Dim faraMesaj As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(am, "tsbtnAdaugareSF"), ToolStripItem).PerformClick())
+                Dim linii = Function(ed As frmDeviz) String.Join(" / ", CType(membru(ed, "_dtCorpDeviz"), DataTable).Select("Tip=0", "Poz_0").Select(Function(r) r("Poz_0").ToString & ":" & r("Sursa").ToString.Trim & ":" & r("Simbol").ToString.Trim))
+                Dim cuStadiu As String = linii(am)
+                Assert.True(cuStadiu = "2:D:LSF / 3:D:LSF" AndAlso faraMesaj.Count = 0, cuStadiu & " | " & String.Join(" | ", faraMesaj))
+                Dim redeschis As frmDeviz = salvatSiRedeschis(am, codDeviz, faraMesaj, enum_TipEditor.DevizS)
+                Assert.True(linii(redeschis) = cuStadiu AndAlso faraMesaj.Count = 0, linii(redeschis) & " | " & String.Join(" | ", faraMesaj))
             End Sub)
     End Sub
 
