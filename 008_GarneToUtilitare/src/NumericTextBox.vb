@@ -1,8 +1,8 @@
 ''' <summary>
 ''' A text box for a number. Valoare reads the text as a Decimal of the current culture (0 when
 ''' it is empty or not a number) and writes it back formatted with NumberFormat.
-''' ValoareInModificare is raised while the user types, ValoareModificata when the edited value
-''' is left changed.
+''' ValoareInModificare is raised while the user types and by what its handlers set,
+''' ValoareModificata when the edited value is left changed.
 ''' </summary>
 Public Class NumericTextBox
     Inherits TextBox
@@ -55,9 +55,26 @@ Public Class NumericTextBox
         MyBase.OnEnter(e)
     End Sub
 
+    ''' <summary>
+    ''' A value typed raises ValoareInModificare, and so does a value that a handler of it sets in
+    ''' another box (the handlers chain a percent to its values and totals); a box does not raise
+    ''' it again from within its own raise, so two boxes that set each other do not loop.
+    ''' </summary>
+    Private Shared _inModificare As Integer
+    Private _seRidica As Boolean
+
     Protected Overrides Sub OnTextChanged(ByVal e As System.EventArgs)
         MyBase.OnTextChanged(e)
-        If Me.Focused Then RaiseEvent ValoareInModificare(Me, e)
+        If (Me.Focused OrElse _inModificare > 0) AndAlso Not _seRidica Then
+            _seRidica = True
+            _inModificare += 1
+            Try
+                RaiseEvent ValoareInModificare(Me, e)
+            Finally
+                _inModificare -= 1
+                _seRidica = False
+            End Try
+        End If
     End Sub
 
     Protected Overrides Sub OnLeave(ByVal e As System.EventArgs)

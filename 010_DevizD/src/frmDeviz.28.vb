@@ -126,15 +126,13 @@ Partial Public Class frmDeviz
          Dim readerConnection As New SqlConnection(utilDB.dataBaseConnectionString)
          _codStructura = Optim.getLongValue(utilDB.executeScalar(cmdText, readerConnection))
 
-         Dim _FormType As enum_TipFereastraInvestitii
-         ' This Select needs no Case Else, because other editor types have already left at the
-         ' first Select.
-         Select Case _tipEditor
-            Case enum_TipEditor.ET_Antemasuratoare
-               _FormType = enum_TipFereastraInvestitii.ANTEMASURATOARE
-            Case enum_TipEditor.ET_Deviz
-               _FormType = enum_TipFereastraInvestitii.DEVIZE
-         End Select
+         ' The investments window that holds the copy: the kind is its TipColectie (offers,
+         ' contracts or take-offs), whether it is an estimate or a take-off.
+         Dim cmdTip As New SqlCommand("SELECT TipColectie FROM Structura WHERE codStructura=@cod", readerConnection)
+         cmdTip.Parameters.AddWithValue("@cod", _codStructura)
+         readerConnection.Open()
+         Dim _FormType As enum_TipFereastraInvestitii = CType(Optim.getLongValue(cmdTip.ExecuteScalar()), enum_TipFereastraInvestitii)
+         readerConnection.Close()
 
          Dim frmParinteTmp As frmInvestitii_2011 = frmInvestitii_2011.getInstance(_FormType)
          ' Adds the new structure to the tree of the matching investments window.

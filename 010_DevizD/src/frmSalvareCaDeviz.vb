@@ -100,12 +100,16 @@ Public Class frmSalvareCaDeviz
         Dim tipFereastraInv As enum_TipFereastraInvestitii = CType(utilDB.executeScalar("SELECT TipColectie  FROM Deviz WHERE codDeviz=" & _codDevizIntitial), enum_TipFereastraInvestitii)
         '_nivelStructuraDeviz determina nodul parinte pt care sunt selectate fisele de deviz
         _nivelStructuraDeviz = enum_NivelStructuri.deviz
+        ' Estimates and take-offs stand in the offers, contracts and take-offs windows, whose kind
+        ' is their TipColectie; the copy takes the level of the one copied (a take-off stays one).
         ' Other collection types keep the deviz level set above; setup goes on after the message.
         Select Case tipFereastraInv
-            Case enum_TipFereastraInvestitii.frmCentralizatorGeneral
-                _nivelStructuraDeviz = enum_NivelStructuri.centralizator
-            Case enum_TipFereastraInvestitii.FrmDeviz
-                _nivelStructuraDeviz = enum_NivelStructuri.deviz
+            Case enum_TipFereastraInvestitii.Oferte, enum_TipFereastraInvestitii.Contracte, enum_TipFereastraInvestitii.Antemasuratoare
+                Dim cmdNivel As New SqlClient.SqlCommand("SELECT Nivel FROM Structura WHERE codStructura=@cod", New SqlClient.SqlConnection(dataBaseConnectionString))
+                cmdNivel.Parameters.AddWithValue("@cod", codDevizIntitial)
+                cmdNivel.Connection.Open()
+                _nivelStructuraDeviz = CType(Optim.getLongValue(cmdNivel.ExecuteScalar()), enum_NivelStructuri)
+                cmdNivel.Connection.Close()
             Case Else
                 MessageBox.Show("Se pot salva ca doar devizele si antemasuratorile!!!")
         End Select
