@@ -2271,7 +2271,7 @@ GO
 ALTER TABLE [Link_OptiuniRaportare_Structura] ADD CONSTRAINT [FK____Link_OptiuniRaportare_Structura____SablonOptiuniRaportare] FOREIGN KEY ([codOptiune], [codFisier]) REFERENCES [SablonOptiuniRaportare] ([codOptiune], [codFisier])
 GO
 
-INSERT INTO [Versiune] ([VersiuneStructura]) VALUES ('000')
+INSERT INTO [Versiune] ([VersiuneStructura], [DataPretRef], [PrefixPretRef]) VALUES ('000', '20260101', 226)
 GO
 INSERT INTO [ISUQID_NOSELXXXDATA] ([ID], [ISUQCTRLDXK], [SelectedForDelete]) VALUES (1, 'ISUQCTRLDXKVALUE0CHK', 0)
 GO
@@ -2307,6 +2307,29 @@ INSERT INTO [Judete] ([codJudet], [Judet]) VALUES
     (26, 'Ilfov'), (27, 'Maramures'), (28, 'Mehedinti'), (29, 'Mures'), (30, 'Neamt'), (31, 'Olt'),
     (32, 'Prahova'), (33, 'Salaj'), (34, 'Satu Mare'), (35, 'Sibiu'), (36, 'Suceava'), (37, 'Teleorman'),
     (38, 'Timis'), (39, 'Tulcea'), (40, 'Valcea'), (41, 'Vaslui'), (42, 'Vrancea')
+GO
+
+-- The reference prices that new resources read (the editor's new machine, material, labour and
+-- transport): the settings row above names January 2026 as the reference month, under the index
+-- that the upgrade's calendar (IndexPretReferinta) gives that month (226, as the main window's
+-- reference-date menu and scrieDataPrefixPretReferintaInVersiune take it); that month's reference
+-- row and, at 100, the index of each class the add procedures read by code: 0 "Diverse" (transport,
+-- and the class the upgrade copies to the installation classes and to 91-95 and 99), 2 labour,
+-- 3 and 4 the thermal and electric machines ('Utilaj ' + their type), 6024 transport's reference
+-- prices. The classes themselves, with their period indices at 100, come from the CAEN files that
+-- the upgrade loads. Class 0's "Diverse" group, which a new material takes (its CPSA 0), and the
+-- "Diverse" labour classification (COR, COR2) that the labour wizard offers first.
+INSERT INTO [IndexReferinta] ([DataPretReferinta], [IndexPretReferinta]) VALUES ('20260101', 226)
+GO
+INSERT INTO [indiceCAEN] ([codCAEN], [codIndice], [Data], [PrefixData], [Valoare]) VALUES
+    (0, 1, '20260101', 226, 100), (2, 2, '20260101', 226, 100), (3, 3, '20260101', 226, 100),
+    (4, 4, '20260101', 226, 100), (6024, 5, '20260101', 226, 100)
+GO
+INSERT INTO [CPSA] ([codCAEN], [codCPSA], [Denumire]) VALUES (0, 0, 'Diverse')
+GO
+INSERT INTO [COR] ([codCOR], [Denumire]) VALUES (0, 'Diverse')
+GO
+INSERT INTO [COR2] ([codCOR], [codCOR2], [Denumire]) VALUES (0, 0, 'Diverse')
 GO
 
 -- The report files that the upgrade describes and renames (steps 138.0004 and 217.0019, and the
