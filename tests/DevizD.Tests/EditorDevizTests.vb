@@ -147,15 +147,14 @@ Public Class EditorDevizTests
     ''' <summary>
     ''' One material and its price in the catalogue. The template ships no resources and adding them
     ''' to the catalogue is another job: parameterized INSERTs into the catalogue tables the upgrade
-    ''' made, the price at the reference index the upgrade made (IndexReferinta 0), which the
-    ''' settings row (Versiune.PrefixPretRef, NULL in a new database) names as the current one.
+    ''' made, the price at the reference index that the settings row (Versiune.PrefixPretRef) names
+    ''' as the current one.
     ''' </summary>
     Private Sub adaugaMaterialInCatalog(ByVal cod As Long, ByVal simbol As String, ByVal denumire As String, ByVal pret As Decimal)
         Using c As New SqlConnection(utilDB.dataBaseConnectionString)
             c.Open()
             Dim cmd As New SqlCommand("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM, Greutate) VALUES (@cod, @codEx, @den, 'kg', 1);" &
-                                      "INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Moneda, Pret) VALUES (@cod, 0, 'lei', @pret);" &
-                                      "UPDATE Versiune SET PrefixPretRef = 0", c)
+                                      "INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Moneda, Pret) SELECT @cod, PrefixPretRef, 'lei', @pret FROM Versiune", c)
             cmd.Parameters.AddWithValue("@cod", cod)
             cmd.Parameters.AddWithValue("@codEx", simbol)
             cmd.Parameters.AddWithValue("@den", denumire)
