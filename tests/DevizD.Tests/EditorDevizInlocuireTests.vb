@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports DevizD
 Imports GarneTo.CommonControlsSharp
@@ -73,13 +72,7 @@ Partial Public Class EditorDevizTests
         Try
             RapoarteContracteTests.incarcata(alege)
             If denumire Is Nothing Then Return
-            For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
-                r.Checked = (r.Name = "rdbMaterial")
-            Next
-            CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = denumire
-            CType(membru(alege, "btnCauta"), Button).PerformClick()
-            Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
-            GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
+            alesInAlegere(CType(alege, frmAddArtNew), "rdbMaterial", denumire)
         Finally
             ' A dialog that the pick left open is left by its Cancel, as the user leaves it.
             If alege.DialogResult = DialogResult.None Then CType(membru(alege, "btnCancel"), Button).PerformClick()

@@ -102,6 +102,18 @@ Public Class EditorDevizTests
         Return alege
     End Function
 
+    ''' <summary>In the chooser, as the user: the resource kind checked, the name searched for and the one line found double-clicked.</summary>
+    Private Shared Sub alesInAlegere(ByVal alege As frmAddArtNew, ByVal tip As String, ByVal denumire As String)
+        For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
+            r.Checked = (r.Name = tip)
+        Next
+        CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = denumire
+        CType(membru(alege, "btnCauta"), Button).PerformClick()
+        Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
+        Assert.Equal(1, cautare.Rows.Count)
+        GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
+    End Sub
+
     ''' <summary>The estimate opened in frmDeviz as openFolder opens it.</summary>
     Friend Shared Function deschisInEditor(ByVal codDeviz As Long, ByVal mesaje As List(Of String), Optional ByVal tip As enum_TipEditor = enum_TipEditor.Deviz) As frmDeviz
         Dim editor As frmDeviz = Nothing
@@ -218,14 +230,7 @@ Public Class EditorDevizTests
         Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
-                For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
-                    r.Checked = (r.Name = "rdbMaterial")
-                Next
-                CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = denumire
-                CType(membru(alege, "btnCauta"), Button).PerformClick()
-                Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
-                Assert.Equal(1, cautare.Rows.Count)
-                GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
+                alesInAlegere(alege, "rdbMaterial", denumire)
                 asteapta(500)
             End Sub))
         Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports DevizD
 
@@ -94,14 +93,7 @@ Partial Public Class EditorDevizTests
         Dim linii As Integer = CType(membru(editor, "_dtCorpDeviz"), DataTable).Select("Tip > 0").Length
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
-                For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
-                    r.Checked = (r.Name = tip)
-                Next
-                CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = denumire
-                CType(membru(alege, "btnCauta"), Button).PerformClick()
-                Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)
-                Assert.Equal(1, cautare.Rows.Count)
-                GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {cautare, New DataGridViewCellEventArgs(0, 0)})
+                alesInAlegere(alege, tip, denumire)
                 panaLaSfarsit(Function() CType(membru(editor, "_dtCorpDeviz"), DataTable).Select("Tip > 0").Length > linii)
                 alege.Close()
             End Sub))
