@@ -909,7 +909,7 @@ Public Enum enum_TipResursaSelectat As Long
     none = [Nothing]
     Norma = 61
     NORMA_COMPUSA = NormaCompusa
-    Normativ = 62
+    Normativ = Articol
     Norme = 63
     norme_compuse = NormaCompusa
     NormeCompuse = NormaCompusa
@@ -972,7 +972,7 @@ Public Enum enum_TipResursaSelectat As Long
     Varianta = Articol
     VariantaDeviz = 105
     VariantaGeneric = ArticolGeneric
-    VariantaSubFirma = 107
+    VariantaSubFirma = StafiuFizicAM
     Variante = 108
     VarianteBUF = 109
     [Nothing] = -1
@@ -1273,7 +1273,7 @@ Public Enum enum_TipAdaugareResursa
     Add_NormaCompusa_Resursa = AdaugareInNormaCompusa
     Add_Reteta_Resursa = AdaugareInReteta
     Add_Reteta_Resursa_DraguInloc = InlocuireInReteta
-    Articol = 29
+    Articol = AdaugareInBazaPret
     cauta_produs_in_listaproduse = 30
     CautareResursa = 31
     ComparativDeviz = 32
@@ -1293,32 +1293,32 @@ Public Enum enum_TipAdaugareResursa
     Inlocuire_AM = InlocuireInDeviz
     InlocuireFoto3D = 47
     InlocuireInOferte = 48
-    InlocuireManopera = 49
-    InlocuireMaterial = 50
+    InlocuireManopera = InlocuireManoperaInListaPreturi
+    InlocuireMaterial = InlocuireMaterialInListaPreturi
     InlocuireResursaDeviz = InlocuireInDeviz
     InlocuireResursaInteroghetor = 51
     InlocuireResursaNew = InlocuireInReteta
     InlocuireResursaNormaCompusa = InlocuireInNormaCompusa
-    InlocuireTransport = 53
-    InlocuireUtilaj = 54
+    InlocuireTransport = InlocuireTransportInListaPreturi
+    InlocuireUtilaj = InlocuireUtilajInListaPreturi
     Inserare_in_NormaCompusa = InserareInNormaCompusa
     InserareResursaInteroghetor = 55
     ListaResurse = 56
     Liste = 57
-    manopera = 58
-    Material = 59
-    materiale = 60
+    manopera = InlocuireUtilajInListaPreturi
+    Material = InlocuireMaterialInListaPreturi
+    materiale = InlocuireManoperaInListaPreturi
     ModificareLista = 61
     Neincarcat = AdaugareInDeviz
-    Norma_compusa = 63
+    Norma_compusa = InlocuireMaterialInListaPreturi
     OfertaPart = 64
-    ouNC = 65
+    ouNC = InlocuireArticolDinInvestitie
     PONTAJ_LUCRARI = 66
     PRET_MANOPERA = 67
     PRETMATERIAL = 68
     PRETTRANSPORT = 69
-    ReinlocuireManopera = 70
-    ReinlocuireMaterial = 71
+    ReinlocuireManopera = InlocuireManoperaInListaPreturi
+    ReinlocuireMaterial = InlocuireMaterialInListaPreturi
     Replace_Articol_RezumatInvestitie = InlocuireArticolDinInvestitie
     Replace_Deviz_Resursa = InlocuireInDeviz
     Replace_NormaCompusa_Resursa = InlocuireInNormaCompusa
@@ -1326,7 +1326,7 @@ Public Enum enum_TipAdaugareResursa
     Replace_ResursaMaterialListaPreturi = InlocuireMaterialInListaPreturi
     Replace_ResursaTransportListaPreturi = InlocuireTransportInListaPreturi
     Replace_ResursaUtilajListaPreturi = InlocuireUtilajInListaPreturi
-    resursa = 72
+    resursa = AdaugareInDictionar
     RESURSA_UTILIZATA_IN_MANOPERA = 73
     RETETA = 74
     RETETA_LUCRARE_FAVORITA = 75
@@ -1336,13 +1336,13 @@ Public Enum enum_TipAdaugareResursa
     selectieIncadrare = IncadrareArticolGeneric
     selectieInlocuire = InlocuireInDeviz
     selectieResursaCuCantitate = 81
-    Transport = 82
-    transporturi = 83
+    Transport = InlocuireTransportInListaPreturi
+    transporturi = IncadrareArticolGeneric
     TUTURORORESURSELOR = 84
-    Utilaj = 85
+    Utilaj = InlocuireUtilajInListaPreturi
     UTILAJ_MANOPERA_PONTAJ_ECHIPE = 86
     UTILAJ_MANOPERA_PONTAJ_LUCRARI = 87
-    utilaje = 88
+    utilaje = InlocuireTransportInListaPreturi
 End Enum
 
 Public Enum enum_domeniuBD

@@ -334,7 +334,6 @@ End Enum
 
 Public Enum enum_TipArticol As Integer
     Material = 1
-    Manopera = 2
 End Enum
 
 Public Enum enum_Devize As Integer

@@ -78,7 +78,7 @@ Partial Public Class frmDeviz
                             If IsNumeric(corpDevizRow.Simbol) Then
                                 retArt = "SELECT codMaterial AS codResursa, " + CStr(enum_TipArticol.Material) + " AS Tip FROM MaterialTehnologic WHERE codEx=@Simbol"
                             Else
-                                retArt = "SELECT codVarianta AS codResursa, " + CStr(enum_TipArticol.Manopera) + " AS Tip FROM Variante WHERE Simbol=@Simbol"
+                                retArt = "SELECT codVarianta AS codResursa, " + CStr(enum_TipResursaSelectat.Articol) + " AS Tip FROM Variante WHERE Simbol=@Simbol"
                             End If
 
                             sql_DA.SelectCommand.CommandText = retArt

@@ -124,7 +124,7 @@ Public Class frmInlocuireArticolInInvestitie
 #End Region
 
     Private Sub btnCautaArticol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCautaArticol.Click
-        Dim frm As frmAddArtNew = frmAddArtNew.getInstance(enum_TipAdaugareResursa.Articol, 0, True, False)
+        Dim frm As frmAddArtNew = frmAddArtNew.getInstance(enum_TipAdaugareResursa.InlocuireArticolDinInvestitie, 0, True, False)
 
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             _resursa = frm.getResurseSelectate

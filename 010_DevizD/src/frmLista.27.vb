@@ -258,7 +258,7 @@ Partial Public Class frmLista
 
         Dim coduriDevize As String = getCoduriDeviz()
 
-        Dim frm As frmAddArtNew = frmAddArtNew.getInstance(enum_TipAdaugareResursa.Manopera, 0, True, True)
+        Dim frm As frmAddArtNew = frmAddArtNew.getInstance(enum_TipAdaugareResursa.InlocuireManoperaInListaPreturi, 0, True, True)
         Dezactivare_AlwaysOnTop_Caracteristici()
         If (frm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Reactivare_AlwaysOnTop_Caracteristici()

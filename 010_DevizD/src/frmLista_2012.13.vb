@@ -350,7 +350,7 @@ Partial Public Class frmLista_2012
         ' result is used directly, so that row must exist.
         Dim tipCodSursa As Long = _dtEchivalenteCoduri.FindByTipcodSursa(2, _codStructuraSursaClonare).codDestinatie 'Codul
 
-        Dim frmAddArt As frmAddArtNew = frmAddArtNew.getInstance(enum_TipAdaugareResursa.AdaugareResursaDeviz, tipCodSursa, True, True)
+        Dim frmAddArt As frmAddArtNew = frmAddArtNew.getInstance(enum_TipAdaugareResursa.AdaugareInBazaPret, tipCodSursa, True, True)
 
 
         Dezactivare_AlwaysOnTop_Caracteristici()
