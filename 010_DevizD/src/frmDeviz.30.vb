@@ -178,7 +178,7 @@ Partial Public Class frmDeviz
                                 Case enum_TipResursaSelectat.Manopera
                                     frmAddArtDeviz.initialPreviuosButton = frmAddArtDeviz.rdbListeResurse
                                 Case enum_TipResursaSelectat.Normativ
-                                    frmAddArtDeviz.initialPreviuosButton = frmAddArtDeviz.rdbArticol
+                                    frmAddArtDeviz.initialPreviuosButton = frmAddArtDeviz.rdbListeResurse
                                 Case enum_TipResursaSelectat.NC
                                     frmAddArtDeviz.initialPreviuosButton = frmAddArtDeviz.rdbNC
                                 Case enum_TipResursaSelectat.Material
