@@ -60,8 +60,10 @@ Partial Public Class EditorDevizTests
                 Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(2), mesaje)
                 calculeaza(redeschis)
                 Assert.Equal(incadrat, liniiIncadrate(redeschis))
-                Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Deviz_GrupResursa L WHERE L.codDeviz=" & coduri(2) &
-                                                 " AND NOT EXISTS (SELECT 1 FROM GrupResursa G WHERE G.codDeviz=L.codDeviz AND G.codGrupResursa=L.codGrupResursa AND G.PozitieInDeviz=L.PozitieInDeviz)")))
+                For Each legatura As String In {"Link_Deviz_GrupResursa", "Link_GrupResursa_Resursa"}
+                    Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM " & legatura & " L WHERE L.codDeviz=" & coduri(2) &
+                                                     " AND NOT EXISTS (SELECT 1 FROM GrupResursa G WHERE G.codDeviz=L.codDeviz AND G.codGrupResursa=L.codGrupResursa AND G.PozitieInDeviz=L.PozitieInDeviz)")))
+                Next
             End Sub)
     End Sub
 
