@@ -14,10 +14,6 @@ Partial Public Class frmDeviz
         Dim rgCurent As Integer
         Dim rgJumpTo As Integer
 
-        ' Captured before the grid is refilled so the current row and scroll position can be
-        ' restored afterwards.
-        rgCurent = dgvCorpDeviz.CurrentCell.RowIndex
-        rgJumpTo = dgvCorpDeviz.FirstDisplayedCell.RowIndex
         For Each r As DataGridViewRow In getSelectedCorpDevizGridRows(False)
             drwcd = DirectCast(r.DataBoundItem, DataRowView).Row
             ' Only generic rows with non-blank symbol, alternative name and UM are converted.
@@ -31,6 +27,10 @@ Partial Public Class frmDeviz
             MessageBox.Show("Selectati cel putin un articol generic", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
+        ' Captured before the grid is refilled so the current row and scroll position can be
+        ' restored afterwards.
+        rgCurent = dgvCorpDeviz.CurrentCell.RowIndex
+        rgJumpTo = dgvCorpDeviz.FirstDisplayedCell.RowIndex
         Dim frmTrRG As New frmTransformareResurseGenerice
         Dim cmm As SqlCommand
         Dim codGrupaMaterialeDefault As Long
