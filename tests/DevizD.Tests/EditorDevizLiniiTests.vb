@@ -126,7 +126,8 @@ Partial Public Class EditorDevizTests
 
     ''' <summary>
     ''' A take-off with the same material on two lines (one GrupResursa code at two positions): the physical stage
-    ''' added by the toolbar takes the first position and moves both lines down by one, which Save keeps.
+    ''' added by the toolbar stands last, selected, and one named "Stadiu Fizic" takes the first position, moving
+    ''' both lines down by one, which Save keeps.
     ''' </summary>
     <Fact>
     Public Sub Antemasuratoarea_StadiuFizicAdaugat_MutaLiniileSubEl()
@@ -138,11 +139,10 @@ Partial Public Class EditorDevizTests
                 Dim am As frmDeviz = Nothing
                 Dim codDeviz As Long = antemasuratoareCuDouaLinii(arb, CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & coduri(1))), "Linii stadiu", mesaje, am)
                 Dim faraMesaj As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(am, "tsbtnAdaugareSF"), ToolStripItem).PerformClick())
-                Dim linii = Function(ed As frmDeviz) String.Join(" / ", CType(membru(ed, "_dtCorpDeviz"), DataTable).Select("Tip=0", "Poz_0").Select(Function(r) r("Poz_0").ToString & ":" & r("Sursa").ToString.Trim & ":" & r("Simbol").ToString.Trim))
-                Dim cuStadiu As String = linii(am)
-                Assert.True(cuStadiu = "2:D:LSF / 3:D:LSF" AndAlso faraMesaj.Count = 0, cuStadiu & " | " & String.Join(" | ", faraMesaj))
+                Dim cuStadiu As String = liniiCuStadii(am)
+                Assert.True(cuStadiu = "1:SF:Stadiu Fizic / 2:D:Linii stadiu / 3:D:Linii stadiu / 4:SF:" AndAlso selectate(am) = "4" AndAlso faraMesaj.Count = 0, cuStadiu & " [" & selectate(am) & "] | " & String.Join(" | ", faraMesaj))
                 Dim redeschis As frmDeviz = salvatSiRedeschis(am, codDeviz, faraMesaj, enum_TipEditor.DevizS)
-                Assert.True(linii(redeschis) = cuStadiu AndAlso faraMesaj.Count = 0, linii(redeschis) & " | " & String.Join(" | ", faraMesaj))
+                Assert.True(liniiCuStadii(redeschis) = cuStadiu AndAlso faraMesaj.Count = 0, liniiCuStadii(redeschis) & " | " & String.Join(" | ", faraMesaj))
             End Sub)
     End Sub
 
