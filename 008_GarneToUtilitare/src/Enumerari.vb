@@ -1275,7 +1275,7 @@ Public Enum enum_TipAdaugareResursa
     Add_Reteta_Resursa_DraguInloc = InlocuireInReteta
     Articol = AdaugareInBazaPret
     cauta_produs_in_listaproduse = 30
-    CautareResursa = 31
+    CautareResursa = AdaugareInDictionar
     ComparativDeviz = 32
     ComparativInvest = 33
     containerIncadDeviz = 34
@@ -1292,7 +1292,7 @@ Public Enum enum_TipAdaugareResursa
     Inlocuire = InlocuireInDeviz
     Inlocuire_AM = InlocuireInDeviz
     InlocuireFoto3D = 47
-    InlocuireInOferte = 48
+    InlocuireInOferte = InlocuireArticolDinInvestitie
     InlocuireManopera = InlocuireManoperaInListaPreturi
     InlocuireMaterial = InlocuireMaterialInListaPreturi
     InlocuireResursaDeviz = InlocuireInDeviz

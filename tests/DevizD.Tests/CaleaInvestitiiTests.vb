@@ -65,7 +65,7 @@ Public Class CaleaInvestitiiTests
     End Sub
 
     ''' <summary>A right click on the node, as the user opens the tree's context menu on it.</summary>
-    Private Shared Sub clicDreapta(ByVal arbore As Investitii_DataSourceTreeview, ByVal cod As Long)
+    Friend Shared Sub clicDreapta(ByVal arbore As Investitii_DataSourceTreeview, ByVal cod As Long)
         Dim nod As TreeNode = arbore.getNod(cod)
         arbore.SelectedNode = nod
         nod.EnsureVisible()

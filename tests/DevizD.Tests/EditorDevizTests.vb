@@ -103,7 +103,7 @@ Public Class EditorDevizTests
     End Function
 
     ''' <summary>In the chooser, as the user: the resource kind checked, the name searched for and the one line found double-clicked.</summary>
-    Private Shared Sub alesInAlegere(ByVal alege As frmAddArtNew, ByVal tip As String, ByVal denumire As String)
+    Friend Shared Sub alesInAlegere(ByVal alege As frmAddArtNew, ByVal tip As String, ByVal denumire As String)
         For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
             r.Checked = (r.Name = tip)
         Next
@@ -138,7 +138,7 @@ Public Class EditorDevizTests
     End Function
 
     ''' <summary>The totals panel shown and the estimate calculated, as the user clicks them.</summary>
-    Private Shared Sub calculeaza(ByVal editor As frmDeviz)
+    Friend Shared Sub calculeaza(ByVal editor As frmDeviz)
         Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouTotaluri"), ToolStripMenuItem)
         If Not panou.Checked Then panou.PerformClick()
         CType(membru(editor, "tsbtnCalcul"), ToolStripButton).PerformClick()
@@ -146,7 +146,7 @@ Public Class EditorDevizTests
     End Sub
 
     ''' <summary>The norms catalogue as the main window opens it.</summary>
-    Private Shared Function catalogNorme(ByVal mesaje As List(Of String)) As frmIndicatoare
+    Friend Shared Function catalogNorme(ByVal mesaje As List(Of String)) As frmIndicatoare
         Dim norme As frmIndicatoare = Nothing
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
                                                                  norme = frmIndicatoare.getInstance()
@@ -162,7 +162,7 @@ Public Class EditorDevizTests
     ''' made, the price at the reference index that the settings row (Versiune.PrefixPretRef) names
     ''' as the current one.
     ''' </summary>
-    Private Sub adaugaMaterialInCatalog(ByVal cod As Long, ByVal simbol As String, ByVal denumire As String, ByVal pret As Decimal)
+    Friend Shared Sub adaugaMaterialInCatalog(ByVal cod As Long, ByVal simbol As String, ByVal denumire As String, ByVal pret As Decimal)
         Using c As New SqlConnection(utilDB.dataBaseConnectionString)
             c.Open()
             Dim cmd As New SqlCommand("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM, Greutate) VALUES (@cod, @codEx, @den, 'kg', 1);" &
@@ -179,7 +179,7 @@ Public Class EditorDevizTests
     ''' The estimate's lines as the editor holds them (position, symbol, quantity) and the offered
     ''' total of its totals panel.
     ''' </summary>
-    Private Shared Function liniiSiTotal(ByVal ed As frmDeviz) As String
+    Friend Shared Function liniiSiTotal(ByVal ed As frmDeviz) As String
         Dim linii As IEnumerable(Of String) = CType(membru(ed, "_dtCorpDeviz"), DataTable).Select("Tip=0", "Poz_0").Select(Function(r) r("Poz_0").ToString & ":" & r("Simbol").ToString.Trim & ":" & r("cntDB").ToString)
         Return String.Join(" / ", linii) & " = " & CType(membru(ed, "_dtSumare"), dsDeviz.TotaluriDecontDataTable).FindByTip(frmDeviz.tipuriSumare.Ofertat.ToString).Total.ToString("0.00")
     End Function

@@ -1,0 +1,124 @@
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
+
+''' <summary>
+''' The dictionaries window behind the licence, on the database the program's upgrade builds, as the
+''' main menu opens it.
+''' </summary>
+Public Class DictionareTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    ''' <summary>
+    ''' The main menu's "Dictionare": a dictionary added by its tree's "Adaugare dictionar"; on it, then
+    ''' on its "Norme" node, "Adaugare termen" opens the chooser, where a catalogue material, then a norm,
+    ''' searched for and double-clicked, becomes a term of that dictionary, stored and listed under it.
+    ''' </summary>
+    <Fact>
+    Public Sub Dictionarul_TermenNouAlesInAlegere_MaterialApoiNorma_SeStocheazaSiSeListeaza()
+        EditorDevizTests.adaugaMaterialInCatalog(900071, "MAT071", "Gresie test", 1D)
+        Dim mesaje As New List(Of String)
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(
+            Sub()
+                FereastraPrincipalaTests.faraFereastraInitiala()
+                ' The chooser's size as it stores it (Mono holds no form of the stored default 1x1 to its minimum size).
+                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
+                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
+                Dim principala As frmWinDoc = Nothing
+                Dim dictionare As frmDictionare = Nothing
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            principala = New frmWinDoc()
+                            normeInCatalog(_db, 1, mesaje)
+                            ' As the main menu's "Dictionare" opens it (its item stays hidden behind the licence).
+                            dictionare = frmDictionare.getInstance()
+                            dictionare.Show()
+                            RapoarteContracteTests.incarcata(dictionare)
+                        End Sub))
+                    Dim arbore As TreeView = CType(membru(dictionare, "trvDictionare"), TreeView)
+                    Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
+                    raspunsuri(GetType(DialogGeneral)) = Sub(f)
+                                                             CType(membru(f, "txtModificare"), TextBox).Text = "Dictionar test"
+                                                             CType(membru(f, "btnOK"), Button).PerformClick()
+                                                         End Sub
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                        Sub()
+                            arbore.SelectedNode = arbore.Nodes(0)
+                            CType(membru(dictionare, "tsmiAdaugareDictionar"), ToolStripMenuItem).PerformClick()
+                        End Sub, raspunsuri))
+                    Dim codDictionar As Long = CLng(_db.Valoare("SELECT codDictionar FROM Dictionar WHERE Denumire='Dictionar test'"))
+                    Dim dictionar As TreeNode = arbore.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Dictionar test")
+
+                    ' The term's command on the node, its chooser answered as the user does.
+                    Dim termenNou = Sub(nod As TreeNode, tip As String, denumire As String)
+                                        Dim tratat As Boolean = False
+                                        Dim alese As New Dictionary(Of Type, Action(Of Form))
+                                        alese(GetType(frmAddArtNew)) = Sub(alege)
+                                                                           If tratat Then Return
+                                                                           tratat = True
+                                                                           alege.BeginInvoke(New MethodInvoker(Sub() alesSauRenuntat(CType(alege, frmAddArtNew), tip, denumire)))
+                                                                       End Sub
+                                        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                                            Sub()
+                                                arbore.SelectedNode = nod
+                                                asteapta(200)
+                                                CType(membru(dictionare, "tsmiAdaugatermen"), ToolStripMenuItem).PerformClick()
+                                                asteapta(200)
+                                            End Sub, alese))
+                                    End Sub
+                    termenNou(dictionar, "rdbMaterial", "Gresie test")
+                    termenNou(dictionar.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Norme"), "rdbArticol", "Articol")
+
+                    ' Stored in the dictionary chosen: the material by its code, the norm by its symbol.
+                    Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniMaterial WHERE codDictionar=" & codDictionar & " AND codExMaterial='MAT071' AND Denumire='Gresie test'")), String.Join(" | ", mesaje))
+                    Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniVariante WHERE codDictionar=" & codDictionar & " AND SimbolVarianta=(SELECT Simbol FROM Variante) AND Denumire='Articol'")))
+                    ' And listed under the dictionary.
+                    arbore.SelectedNode = dictionar
+                    asteapta(200)
+                    Dim lista As IEnumerable(Of String) = CType(membru(dictionare, "dgvAliasuri"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView)("Denumire").ToString)
+                    Assert.Equal("Articol / Gresie test", String.Join(" / ", lista.OrderBy(Function(d) d)))
+                Finally
+                    If dictionare IsNot Nothing Then dictionare.Dispose()
+                    If principala IsNot Nothing Then principala.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Norms made in the norms catalogue by its tree's "Adaugare" on collection 1, its new indicator and
+    ''' chapter, as the two norms' test makes them (the first named "Articol", the next "Articol [1]"):
+    ''' the chapter's code.
+    ''' </summary>
+    Friend Shared Function normeInCatalog(ByVal db As BazaDateActualizataFixture, ByVal numar As Integer, ByVal mesaje As List(Of String)) As Long
+        Dim norme As frmIndicatoare = EditorDevizTests.catalogNorme(mesaje)
+        Dim adauga = Sub(nod As Long) CatalogNormeTests.adauga(norme, nod, "cmnAdd_Click", mesaje)
+        adauga(1000000000000001)
+        Dim indicator As Long = CLng(db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
+        adauga(2000000000000000 + indicator)
+        Dim capitol As Long = CLng(db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator))
+        For i As Integer = 1 To numar
+            adauga(3000000000000000 + capitol)
+        Next
+        norme.Dispose()
+        Return capitol
+    End Function
+
+    ''' <summary>In the chooser, as the user: the kind checked, the name searched for and its line double-clicked; one still open is left by its Cancel.</summary>
+    Friend Shared Sub alesSauRenuntat(ByVal alege As frmAddArtNew, ByVal tip As String, ByVal denumire As String)
+        Try
+            RapoarteContracteTests.incarcata(alege)
+            EditorDevizTests.alesInAlegere(alege, tip, denumire)
+        Finally
+            If alege.Visible AndAlso alege.DialogResult = DialogResult.None Then CType(membru(alege, "btnCancel"), Button).PerformClick()
+        End Try
+    End Sub
+
+End Class
