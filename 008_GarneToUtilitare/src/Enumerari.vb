@@ -1284,7 +1284,7 @@ Public Enum enum_TipAdaugareResursa
     DevAntArt = 37
     DevAntPam = 38
     Deviz = 39
-    GestionareResurse = 40
+    GestionareResurse = AdaugareInBazaPret
     IESIRE = 41
     Incadrare = IncadrareArticolGeneric
     INCADRARE_ARTICOL_GENERIC_din_DicGenMat = 43

@@ -1,0 +1,124 @@
+Imports System.Windows.Forms
+Imports DevizD
+Imports GarneTo.Utilitare
+
+''' <summary>
+''' The resource list of an estimate of the offers window (frmLista_2012, opened by the editor's
+''' tsbtnListaResurse): its replace and its add, through the resource chooser they open.
+''' </summary>
+Partial Public Class EditorDevizTests
+
+    <Fact>
+    Public Sub ListaResurse_MaterialInlocuit_DevizulIlPoartaCuPretulLui()
+        adaugaMaterialInCatalog(900701, "MTL01", "Caramida lista", 0.5D)
+        adaugaMaterialInCatalog(900702, "MTL02", "Mortar lista", 40D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                Dim grid As DataGridView = adaugaMaterial(editor, "Mortar lista", mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
+                        grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 10D
+                    End Sub))
+                ' MTL02's row of the list, replaced by the material the chooser finds; the list saved as it closes.
+                Dim lista As frmLista_2012 = listaResurse(editor, mesaje)
+                Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
+                Dim titlu As String = prinAlegere(mesaje, "Caramida lista",
+                    Sub()
+                        dgv.CurrentCell = dgv.Rows(0).Cells("dgvcMaterial_Simbol")
+                        dgv.Rows(0).Selected = True
+                        membru(Of ToolStripMenuItem)(lista, "tsmi_Material_Inlocuire").PerformClick()
+                    End Sub)
+                Assert.True(titlu = "Inlocuire material in Lista Preturi:rdbMaterial", titlu & " | " & String.Join(" | ", mesaje))
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() calculeaza(editor)))
+                Assert.True(pretLinie(editor, "Caramida lista") = "0.5" AndAlso pretLinie(editor, "Mortar lista") = "", String.Join(" | ", mesaje))
+                Assert.EndsWith("= 5.00", liniiSiTotal(editor))
+                Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(1), mesaje)
+                calculeaza(redeschis)
+                Assert.True(pretLinie(redeschis, "Caramida lista") = "0.5" AndAlso liniiSiTotal(redeschis).EndsWith("= 5.00"), liniiSiTotal(redeschis) & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ListaResurse_Adaugare_ResursaAleasaIntraInDevizCuPretulEi()
+        adaugaMaterialInCatalog(900703, "MTL03", "Gresie lista", 40D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                Dim lista As frmLista_2012 = listaResurse(editor, mesaje)
+                Dim titlu As String = prinAlegere(mesaje, "Gresie lista", Sub() membru(Of ToolStripButton)(lista, "tsbtnAdaugare").PerformClick())
+                Assert.True(titlu = "Adaugare resursa in Baza de Pret:rdbMaterial,rdbManopera,rdbUtilaj,rdbTransport,rdbListeResurse", titlu & " | " & String.Join(" | ", mesaje))
+                ' The list saved as it closes (the editor's save), the estimate saved and reopened.
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                salvatSiRedeschis(editor, coduri(1), mesaje)
+                Assert.True(CDec(_db.Valoare("SELECT MAX(Pret) FROM Resursa WHERE Simbol='MTL03' AND codDeviz=" & coduri(1))) = 40D, String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' An estimate of the offers window, made by its tree's add commands (project, object, estimate)
+    ''' behind the licence, opened in the editor; the job runs with the editor and the codes of the
+    ''' estimate's structure and of the estimate.
+    ''' </summary>
+    Private Sub cuDevizOfertaDeschis(ByVal mesaje As List(Of String), ByVal job As Action(Of frmDeviz, Long()))
+        cuDevizDeschis(mesaje,
+            Sub(editorAM, arbAM, coduriAM)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() editorAM.Close()))
+                Dim arb As frmInvestitii_2011 = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        arb = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                        arb.Show()
+                    End Sub))
+                Try
+                    Dim nod As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)))
+                    For Each n As KeyValuePair(Of String, enum_NivelStructuri) In {New KeyValuePair(Of String, enum_NivelStructuri)("tsmiAdaugareNou_Proiect_1", enum_NivelStructuri.Investitie), New KeyValuePair(Of String, enum_NivelStructuri)("tsmiAdaugareNou_Obiecte_1", enum_NivelStructuri.Obiect), New KeyValuePair(Of String, enum_NivelStructuri)("tsmiAdaugareNou_Devize_1", enum_NivelStructuri.Deviz)}
+                        adaugaNou(arb, nod, n.Key, mesaje)
+                        nod = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & nod & " AND Nivel=" & n.Value))
+                    Next
+                    Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & nod))
+                    job(deschisInEditor(codDeviz, mesaje), {nod, codDeviz})
+                Finally
+                    For Each f As Form In Application.OpenForms.OfType(Of frmLista_2012).ToList()
+                        mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() f.Dispose()))
+                    Next
+                    arb.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>The editor's resource-list button clicked: the list, once its start has filled it.</summary>
+    Private Shared Function listaResurse(ByVal editor As frmDeviz, ByVal mesaje As List(Of String)) As frmLista_2012
+        Dim lista As frmLista_2012 = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                membru(Of ToolStripButton)(editor, "tsbtnListaResurse").PerformClick()
+                lista = RapoarteContracteTests.incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
+            End Sub))
+        Return lista
+    End Function
+
+    ''' <summary>
+    ''' The list's command run; in the chooser it opens, the material searched for by its name and
+    ''' double-clicked, and a chooser shown again (or left open) left by its Cancel. The chooser's
+    ''' title and the kinds it offered.
+    ''' </summary>
+    Private Shared Function prinAlegere(ByVal mesaje As List(Of String), ByVal denumire As String, ByVal comanda As Action) As String
+        Dim titlu As String = Nothing
+        Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
+        raspunsuri(GetType(frmAddArtNew)) =
+            Sub(alege)
+                If titlu IsNot Nothing Then
+                    CType(membru(alege, "btnCancel"), Button).PerformClick()
+                    Return
+                End If
+                titlu = alege.Text & ":" & String.Join(",", {"rdbArticol", "rdbNC", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbListeResurse"}.Where(Function(n) CType(membru(alege, n), CheckBox).Enabled))
+                alege.BeginInvoke(New MethodInvoker(Sub() aleasaSauRenuntata(alege, denumire)))
+            End Sub
+        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(comanda, raspunsuri))
+        Return titlu
+    End Function
+
+End Class
