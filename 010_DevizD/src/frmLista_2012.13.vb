@@ -348,7 +348,7 @@ Partial Public Class frmLista_2012
     Private Sub tsmi_Resursa_Adaugare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnAdaugare.Click, tsmi_Material_Adaugare.Click, tsmi_Manopera_Adaugare.Click, tsmi_Utilaj_Adaugare.Click, tsmi_Transport_Adaugare.Click
         ' The destination code comes from the equivalence row for _codStructuraSursaClonare. The
         ' result is used directly, so that row must exist.
-        Dim tipCodSursa As Long = _dtEchivalenteCoduri.FindByTipcodSursa(2, _codStructuraSursaClonare).codDestinatie 'Codul
+        Dim tipCodSursa As Long = _dtEchivalenteCoduri.FindByTipcodSursa(enum_tipAsociere.Clonare, _codStructuraSursaClonare).codDestinatie 'Codul
 
         Dim frmAddArt As frmAddArtNew = frmAddArtNew.getInstance(enum_TipAdaugareResursa.AdaugareInBazaPret, tipCodSursa, True, True)
 
