@@ -67,12 +67,12 @@ Partial Public Class EditorDevizTests
             End Sub, raspunsuri)
     End Function
 
-    ''' <summary>In the dialog, as the user: the material searched for by its name and double-clicked.</summary>
-    Private Shared Sub aleasaSauRenuntata(ByVal alege As Form, ByVal denumire As String)
+    ''' <summary>In the dialog, as the user: the material (or the kind given) searched for by its name and double-clicked.</summary>
+    Private Shared Sub aleasaSauRenuntata(ByVal alege As Form, ByVal denumire As String, Optional ByVal tip As String = "rdbMaterial")
         Try
             RapoarteContracteTests.incarcata(alege)
             If denumire Is Nothing Then Return
-            alesInAlegere(CType(alege, frmAddArtNew), "rdbMaterial", denumire)
+            alesInAlegere(CType(alege, frmAddArtNew), tip, denumire)
         Finally
             ' A dialog that the pick left open is left by its Cancel, as the user leaves it.
             If alege.DialogResult = DialogResult.None Then CType(membru(alege, "btnCancel"), Button).PerformClick()

@@ -41,6 +41,49 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The machine's replace: its handler takes the rows of the grid shown (the list's machine button
+    ''' clicked) and its chooser Case is named manopera, one name with the callers' Manopera.
+    ''' </summary>
+    <Fact>
+    Public Sub ListaResurse_UtilajInlocuit_DevizulIlPoartaCuPretulLui()
+        adaugaUtilajInCatalog(900712, "UTL02", "Macara lista", 50D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                resursaNouaDinMeniu(editor, "tsmiNouResursaUtilaj", mesaje,
+                    Sub(f)
+                        membru(Of TextBox)(f, "txtDenUti").Text = "Betoniera lista"
+                        membru(Of TextBox)(f, "txtUMUti").Text = "ora"
+                        membru(Of TextBox)(f, "txtPretUti").Text = "30"
+                        membru(Of ComboBox)(f, "cboCateg").SelectedIndex = 0
+                    End Sub)
+                Dim grid As DataGridView = membru(Of DataGridView)(editor, "dgvCorpDeviz")
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
+                        grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 10D
+                    End Sub))
+                Dim lista As frmLista_2012 = listaResurse(editor, mesaje)
+                Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Utilaj")
+                Dim titlu As String = prinAlegere(mesaje, "Macara lista",
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "rbtUtilaj").PerformClick()
+                        dgv.CurrentCell = dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                        dgv.Rows(0).Selected = True
+                        membru(Of ToolStripMenuItem)(lista, "tsmi_Utilaj_Inlocuire").PerformClick()
+                    End Sub, "rdbUtilaj")
+                Assert.True(titlu = "Inlocuire utilaj in Lista Preturi:rdbUtilaj", titlu & " | " & String.Join(" | ", mesaje))
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() calculeaza(editor)))
+                ' 10 x 50.
+                Assert.True(pretLinie(editor, "Macara lista") = "50" AndAlso pretLinie(editor, "Betoniera lista") = "" AndAlso liniiSiTotal(editor).EndsWith("= 500.00"), liniiSiTotal(editor) & " | " & String.Join(" | ", mesaje))
+                Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(1), mesaje)
+                calculeaza(redeschis)
+                Assert.True(pretLinie(redeschis, "Macara lista") = "50" AndAlso liniiSiTotal(redeschis).EndsWith("= 500.00"), liniiSiTotal(redeschis) & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ListaResurse_Adaugare_ResursaAleasaIntraInDevizCuPretulEi()
         adaugaMaterialInCatalog(900703, "MTL03", "Gresie lista", 40D)
@@ -101,11 +144,11 @@ Partial Public Class EditorDevizTests
     End Function
 
     ''' <summary>
-    ''' The list's command run; in the chooser it opens, the material searched for by its name and
-    ''' double-clicked, and a chooser shown again (or left open) left by its Cancel. The chooser's
-    ''' title and the kinds it offered.
+    ''' The list's command run; in the chooser it opens, the material (or the kind given) searched for
+    ''' by its name and double-clicked, and a chooser shown again (or left open) left by its Cancel.
+    ''' The chooser's title and the kinds it offered.
     ''' </summary>
-    Private Shared Function prinAlegere(ByVal mesaje As List(Of String), ByVal denumire As String, ByVal comanda As Action) As String
+    Private Shared Function prinAlegere(ByVal mesaje As List(Of String), ByVal denumire As String, ByVal comanda As Action, Optional ByVal tip As String = "rdbMaterial") As String
         Dim titlu As String = Nothing
         Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
         raspunsuri(GetType(frmAddArtNew)) =
@@ -115,7 +158,7 @@ Partial Public Class EditorDevizTests
                     Return
                 End If
                 titlu = alege.Text & ":" & String.Join(",", {"rdbArticol", "rdbNC", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbListeResurse"}.Where(Function(n) CType(membru(alege, n), CheckBox).Enabled))
-                alege.BeginInvoke(New MethodInvoker(Sub() aleasaSauRenuntata(alege, denumire)))
+                alege.BeginInvoke(New MethodInvoker(Sub() aleasaSauRenuntata(alege, denumire, tip)))
             End Sub
         mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(comanda, raspunsuri))
         Return titlu
