@@ -65,7 +65,12 @@ Public Class InlocuireArticolInvestitieTests
                     End Sub
                 raspunsuri(GetType(frmAddArtNew)) =
                     Sub(f)
-                        If tratate.Add(f.GetType) Then f.BeginInvoke(New MethodInvoker(Sub() DictionareTests.alesSauRenuntat(CType(f, frmAddArtNew), "rdbArticol", "Articol")))
+                        If tratate.Add(f.GetType) Then f.BeginInvoke(New MethodInvoker(
+                            Sub()
+                                ' "se termina cu ...", the chooser's default, over the search type it remembers from its last use.
+                                CType(membru(f, "cmbTipCautare"), ComboBox).SelectedIndex = 3
+                                DictionareTests.alesSauRenuntat(CType(f, frmAddArtNew), "rdbArticol", "Articol")
+                            End Sub))
                     End Sub
                 raspunsuri(GetType(MessageBox).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")) =
                     Sub(f)
