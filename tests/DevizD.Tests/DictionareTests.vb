@@ -64,7 +64,7 @@ Public Class DictionareTests
                                         alese(GetType(frmAddArtNew)) = Sub(alege)
                                                                            If tratat Then Return
                                                                            tratat = True
-                                                                           alege.BeginInvoke(New MethodInvoker(Sub() alesSauRenuntat(CType(alege, frmAddArtNew), tip, denumire)))
+                                                                           alege.BeginInvoke(New MethodInvoker(Sub() EditorDevizTests.aleasaSauRenuntata(alege, denumire, tip)))
                                                                        End Sub
                                         mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
                                             Sub()
@@ -110,15 +110,5 @@ Public Class DictionareTests
         norme.Dispose()
         Return capitol
     End Function
-
-    ''' <summary>In the chooser, as the user: the kind checked, the name searched for and its line double-clicked; one still open is left by its Cancel.</summary>
-    Friend Shared Sub alesSauRenuntat(ByVal alege As frmAddArtNew, ByVal tip As String, ByVal denumire As String)
-        Try
-            RapoarteContracteTests.incarcata(alege)
-            EditorDevizTests.alesInAlegere(alege, tip, denumire)
-        Finally
-            If alege.Visible AndAlso alege.DialogResult = DialogResult.None Then CType(membru(alege, "btnCancel"), Button).PerformClick()
-        End Try
-    End Sub
 
 End Class

@@ -125,16 +125,7 @@ Partial Public Class EditorDevizTests
     ''' window stores it.
     ''' </summary>
     Private Sub normeCuSimbol(ByVal mesaje As List(Of String), ByVal simboluri As String(), ByVal denumiri As String(), ByVal retete As String())
-        Dim norme As frmIndicatoare = catalogNorme(mesaje)
-        Dim adauga = Sub(nod As Long) CatalogNormeTests.adauga(norme, nod, "cmnAdd_Click", mesaje)
-        adauga(1000000000000001)
-        Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
-        adauga(2000000000000000 + indicator)
-        Dim capitol As Long = CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator))
-        For i As Integer = 0 To simboluri.Length - 1
-            adauga(3000000000000000 + capitol)
-        Next
-        norme.Dispose()
+        Dim capitol As Long = DictionareTests.normeInCatalog(_db, simboluri.Length, mesaje)
         Using c As New SqlConnection(utilDB.dataBaseConnectionString)
             c.Open()
             Dim variante As New List(Of Long)

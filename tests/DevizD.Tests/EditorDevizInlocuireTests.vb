@@ -68,7 +68,7 @@ Partial Public Class EditorDevizTests
     End Function
 
     ''' <summary>In the dialog, as the user: the material (or the kind given) searched for by its name and double-clicked.</summary>
-    Private Shared Sub aleasaSauRenuntata(ByVal alege As Form, ByVal denumire As String, Optional ByVal tip As String = "rdbMaterial")
+    Friend Shared Sub aleasaSauRenuntata(ByVal alege As Form, ByVal denumire As String, Optional ByVal tip As String = "rdbMaterial")
         Try
             RapoarteContracteTests.incarcata(alege)
             If denumire Is Nothing Then Return

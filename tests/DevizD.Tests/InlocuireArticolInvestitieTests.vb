@@ -69,7 +69,7 @@ Public Class InlocuireArticolInvestitieTests
                             Sub()
                                 ' "se termina cu ...", the chooser's default, over the search type it remembers from its last use.
                                 CType(membru(f, "cmbTipCautare"), ComboBox).SelectedIndex = 3
-                                DictionareTests.alesSauRenuntat(CType(f, frmAddArtNew), "rdbArticol", "Articol")
+                                EditorDevizTests.aleasaSauRenuntata(f, "Articol", "rdbArticol")
                             End Sub))
                     End Sub
                 raspunsuri(GetType(MessageBox).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")) =
