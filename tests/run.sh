@@ -21,9 +21,17 @@ passed=0; failed=0
 for proj in $(grep -oE 'tests\\[^"]+\.Tests\.(vb|cs)proj' GarneTo.sln | tr '\\' /); do
   name=$(basename "${proj%.*}")
   dll="$(dirname "$proj")/bin/Debug/$name.dll"
-  # A run that leaves no results (Mono ending the process early) is run once more.
-  for try in 1 2; do
-    (cd "$(dirname "$dll")" && timeout 3000 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml")
+  # A run that leaves no results (Mono ending the process early) is run again. A native crash in libgdiplus
+  # (a double free in GdipDeleteFont) leaves Mono's crash report hanging: such a run is ended at once.
+  for try in 1 2 3; do
+    (cd "$(dirname "$dll")" && exec timeout 3000 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml") >"$out/$name.log" 2>&1 &
+    pid=$!
+    tail -n +1 -f --pid=$pid "$out/$name.log" &
+    while kill -0 $pid 2>/dev/null; do
+      if grep -q "Native Crash Reporting" "$out/$name.log"; then sleep 10; pkill -KILL -P $pid; fi
+      sleep 5
+    done
+    wait
     [ -s "$out/$name.xml" ] && break
   done
   if [ -s "$out/$name.xml" ]; then
