@@ -107,6 +107,8 @@ Public Class EditorDevizTests
         For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
             r.Checked = (r.Name = tip)
         Next
+        ' "se termina cu ...", the chooser's default, over the search type it remembers from its last use.
+        CType(membru(alege, "cmbTipCautare"), ComboBox).SelectedIndex = 3
         CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = denumire
         CType(membru(alege, "btnCauta"), Button).PerformClick()
         Dim cautare As DataGridView = CType(membru(alege, "dtgvRezultatCautare"), DataGridView)

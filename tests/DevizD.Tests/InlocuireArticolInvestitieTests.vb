@@ -65,12 +65,7 @@ Public Class InlocuireArticolInvestitieTests
                     End Sub
                 raspunsuri(GetType(frmAddArtNew)) =
                     Sub(f)
-                        If tratate.Add(f.GetType) Then f.BeginInvoke(New MethodInvoker(
-                            Sub()
-                                ' "se termina cu ...", the chooser's default, over the search type it remembers from its last use.
-                                CType(membru(f, "cmbTipCautare"), ComboBox).SelectedIndex = 3
-                                EditorDevizTests.aleasaSauRenuntata(f, "Articol", "rdbArticol")
-                            End Sub))
+                        If tratate.Add(f.GetType) Then f.BeginInvoke(New MethodInvoker(Sub() EditorDevizTests.aleasaSauRenuntata(f, "Articol", "rdbArticol")))
                     End Sub
                 raspunsuri(GetType(MessageBox).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")) =
                     Sub(f)
