@@ -150,15 +150,19 @@ Partial Public Class EditorDevizTests
     ''' </summary>
     Private Shared Function prinAlegere(ByVal mesaje As List(Of String), ByVal denumire As String, ByVal comanda As Action, Optional ByVal tip As String = "rdbMaterial") As String
         Dim titlu As String = Nothing
+        Dim ales As Boolean = False
         Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
         raspunsuri(GetType(frmAddArtNew)) =
             Sub(alege)
-                If titlu IsNot Nothing Then
-                    CType(membru(alege, "btnCancel"), Button).PerformClick()
-                    Return
-                End If
+                ' The timer's turns while the pick runs leave it alone; a chooser shown after it is left.
+                If ales Then CType(membru(alege, "btnCancel"), Button).PerformClick()
+                If titlu IsNot Nothing Then Return
                 titlu = alege.Text & ":" & String.Join(",", {"rdbArticol", "rdbNC", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbListeResurse"}.Where(Function(n) CType(membru(alege, n), CheckBox).Enabled))
-                alege.BeginInvoke(New MethodInvoker(Sub() aleasaSauRenuntata(alege, denumire, tip)))
+                alege.BeginInvoke(New MethodInvoker(
+                    Sub()
+                        aleasaSauRenuntata(alege, denumire, tip)
+                        ales = True
+                    End Sub))
             End Sub
         mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(comanda, raspunsuri))
         Return titlu
