@@ -21,10 +21,12 @@ passed=0; failed=0
 for proj in $(grep -oE 'tests\\[^"]+\.Tests\.(vb|cs)proj' GarneTo.sln | tr '\\' /); do
   name=$(basename "${proj%.*}")
   dll="$(dirname "$proj")/bin/Debug/$name.dll"
-  # A run that leaves no results (Mono ending the process early) is run again. A native crash in libgdiplus
-  # (a double free in GdipDeleteFont) leaves Mono's crash report hanging: such a run is ended at once.
+  # A run that leaves no results (Mono ending the process early) is run again, without the tests it ended
+  # (-verbose shows them), which count as they ended. A native crash in libgdiplus (a double free in
+  # GdipDeleteFont) leaves Mono's crash report hanging: such a run is ended at once.
+  p=0; f=0; ended=()
   for try in 1 2 3; do
-    (cd "$(dirname "$dll")" && exec timeout 3000 mono "$runner" "$(basename "$dll")" -nologo -noshadow -xml "$out/$name.xml") >"$out/$name.log" 2>&1 &
+    (cd "$(dirname "$dll")" && exec timeout 3000 mono "$runner" "$(basename "$dll")" -nologo -noshadow -verbose -xml "$out/$name.xml" "${ended[@]}") >"$out/$name.log" 2>&1 &
     pid=$!
     tail -n +1 -f --pid=$pid "$out/$name.log" &
     while kill -0 $pid 2>/dev/null; do
@@ -33,11 +35,14 @@ for proj in $(grep -oE 'tests\\[^"]+\.Tests\.(vb|cs)proj' GarneTo.sln | tr '\\' 
     done
     wait
     [ -s "$out/$name.xml" ] && break
+    for t in $(sed -n 's/^ *\([^ ]*\) \[FINISHED\].*/\1/p' "$out/$name.log"); do ended+=(-nomethod "$t"); p=$((p+1)); done
+    n=$(grep -c '\[FAIL\]' "$out/$name.log"); p=$((p-n)); f=$((f+n))
   done
   if [ -s "$out/$name.xml" ]; then
-    read p f < <(python3 -c "import sys,xml.etree.ElementTree as E;a=E.parse(sys.argv[1]).getroot().find('assembly');print(a.get('passed'),int(a.get('failed'))+int(a.get('errors') or 0))" "$out/$name.xml")
+    read p2 f2 < <(python3 -c "import sys,xml.etree.ElementTree as E;a=E.parse(sys.argv[1]).getroot().find('assembly');print(a.get('passed'),int(a.get('failed'))+int(a.get('errors') or 0))" "$out/$name.xml")
+    p=$((p+p2)); f=$((f+f2))
   else
-    p=0; f=1; echo "$name: no results"
+    f=$((f+1)); echo "$name: no results"
   fi
   passed=$((passed+p)); failed=$((failed+f))
 done
