@@ -907,7 +907,7 @@ Public Enum enum_TipResursaSelectat As Long
     NCCalculat = 58
     Neprecizat = 59
     none = [Nothing]
-    Norma = 61
+    Norma = Articol
     NORMA_COMPUSA = NormaCompusa
     Normativ = Articol
     Norme = 63
@@ -973,7 +973,7 @@ Public Enum enum_TipResursaSelectat As Long
     VariantaDeviz = 105
     VariantaGeneric = ArticolGeneric
     VariantaSubFirma = StafiuFizicAM
-    Variante = 108
+    Variante = Articol
     VarianteBUF = 109
     [Nothing] = -1
 End Enum

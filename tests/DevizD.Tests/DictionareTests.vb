@@ -17,28 +17,22 @@ Public Class DictionareTests
     End Sub
 
     ''' <summary>
-    ''' The main menu's "Dictionare": a dictionary added by its tree's "Adaugare dictionar"; on it, then
-    ''' on its "Norme" node, "Adaugare termen" opens the chooser, where a catalogue material, then a norm,
-    ''' searched for and double-clicked, becomes a term of that dictionary, stored and listed under it.
+    ''' Behind the licence as the log-in leaves it: the main window, the norms its job makes first, the
+    ''' dictionaries window as the main menu opens it (its item stays hidden behind the licence) and a
+    ''' dictionary of the name given added by its tree's "Adaugare dictionar"; then the job, given the
+    ''' window, the dictionary's node and its code. Every dictionaries window the job leaves open is closed after.
     ''' </summary>
-    <Fact>
-    Public Sub Dictionarul_TermenNouAlesInAlegere_MaterialApoiNorma_SeStocheazaSiSeListeaza()
-        EditorDevizTests.adaugaMaterialInCatalog(900071, "MAT071", "Gresie test", 1D)
-        Dim mesaje As New List(Of String)
+    Private Sub inDictionarNou(ByVal denumire As String, ByVal mesaje As List(Of String), ByVal norme As Action, ByVal job As Action(Of frmDictionare, TreeNode, Long))
         FereastraPrincipalaTests.cuUtilizatorAutentificat(
             Sub()
                 FereastraPrincipalaTests.faraFereastraInitiala()
-                ' The chooser's size as it stores it (Mono holds no form of the stored default 1x1 to its minimum size).
-                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
-                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
                 Dim principala As frmWinDoc = Nothing
-                Dim dictionare As frmDictionare = Nothing
                 Try
+                    Dim dictionare As frmDictionare = Nothing
                     mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                         Sub()
                             principala = New frmWinDoc()
-                            normeInCatalog(_db, 1, mesaje)
-                            ' As the main menu's "Dictionare" opens it (its item stays hidden behind the licence).
+                            norme()
                             dictionare = frmDictionare.getInstance()
                             dictionare.Show()
                             RapoarteContracteTests.incarcata(dictionare)
@@ -46,7 +40,7 @@ Public Class DictionareTests
                     Dim arbore As TreeView = CType(membru(dictionare, "trvDictionare"), TreeView)
                     Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
                     raspunsuri(GetType(DialogGeneral)) = Sub(f)
-                                                             CType(membru(f, "txtModificare"), TextBox).Text = "Dictionar test"
+                                                             CType(membru(f, "txtModificare"), TextBox).Text = denumire
                                                              CType(membru(f, "btnOK"), Button).PerformClick()
                                                          End Sub
                     mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
@@ -54,41 +48,84 @@ Public Class DictionareTests
                             arbore.SelectedNode = arbore.Nodes(0)
                             CType(membru(dictionare, "tsmiAdaugareDictionar"), ToolStripMenuItem).PerformClick()
                         End Sub, raspunsuri))
-                    Dim codDictionar As Long = CLng(_db.Valoare("SELECT codDictionar FROM Dictionar WHERE Denumire='Dictionar test'"))
-                    Dim dictionar As TreeNode = arbore.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Dictionar test")
-
-                    ' The term's command on the node, its chooser answered as the user does.
-                    Dim termenNou = Sub(nod As TreeNode, tip As String, denumire As String)
-                                        Dim tratat As Boolean = False
-                                        Dim alese As New Dictionary(Of Type, Action(Of Form))
-                                        alese(GetType(frmAddArtNew)) = Sub(alege)
-                                                                           If tratat Then Return
-                                                                           tratat = True
-                                                                           alege.BeginInvoke(New MethodInvoker(Sub() EditorDevizTests.aleasaSauRenuntata(alege, denumire, tip)))
-                                                                       End Sub
-                                        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
-                                            Sub()
-                                                arbore.SelectedNode = nod
-                                                asteapta(200)
-                                                CType(membru(dictionare, "tsmiAdaugatermen"), ToolStripMenuItem).PerformClick()
-                                                asteapta(200)
-                                            End Sub, alese))
-                                    End Sub
-                    termenNou(dictionar, "rdbMaterial", "Gresie test")
-                    termenNou(dictionar.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Norme"), "rdbArticol", "Articol")
-
-                    ' Stored in the dictionary chosen: the material by its code, the norm by its symbol.
-                    Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniMaterial WHERE codDictionar=" & codDictionar & " AND codExMaterial='MAT071' AND Denumire='Gresie test'")), String.Join(" | ", mesaje))
-                    Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniVariante WHERE codDictionar=" & codDictionar & " AND SimbolVarianta=(SELECT Simbol FROM Variante) AND Denumire='Articol'")))
-                    ' And listed under the dictionary.
-                    arbore.SelectedNode = dictionar
-                    asteapta(200)
-                    Dim lista As IEnumerable(Of String) = CType(membru(dictionare, "dgvAliasuri"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView)("Denumire").ToString)
-                    Assert.Equal("Articol / Gresie test", String.Join(" / ", lista.OrderBy(Function(d) d)))
+                    Dim codDictionar As Long = CLng(_db.Valoare("SELECT codDictionar FROM Dictionar WHERE Denumire='" & denumire & "'"))
+                    job(dictionare, arbore.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = denumire), codDictionar)
                 Finally
-                    If dictionare IsNot Nothing Then dictionare.Dispose()
+                    For Each f As frmDictionare In Application.OpenForms.OfType(Of frmDictionare)().ToList()
+                        f.Dispose()
+                    Next
                     If principala IsNot Nothing Then principala.Dispose()
                 End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The names of the terms that the window lists for the node chosen in its tree: the dictionary named,
+    ''' or its child of the name given; in order.
+    ''' </summary>
+    Private Shared Function termeniListati(ByVal dictionare As frmDictionare, ByVal denumire As String, Optional ByVal nod As String = Nothing) As String
+        Dim arbore As TreeView = CType(membru(dictionare, "trvDictionare"), TreeView)
+        Dim dictionar As TreeNode = arbore.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = denumire)
+        arbore.SelectedNode = If(nod Is Nothing, dictionar, dictionar.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = nod))
+        asteapta(200)
+        Dim lista As IEnumerable(Of String) = CType(membru(dictionare, "dgvAliasuri"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView)("Denumire").ToString)
+        Return String.Join(" / ", lista.OrderBy(Function(d) d))
+    End Function
+
+    ''' <summary>
+    ''' The main menu's "Dictionare": on a dictionary added by its tree's "Adaugare dictionar", then on its
+    ''' "Norme" node, "Adaugare termen" opens the chooser, where a catalogue material, then a norm, searched
+    ''' for and double-clicked, becomes a term of that dictionary, stored and listed under it; its "Norme"
+    ''' node lists the norm and its "Material" node the material, and so again once the window is closed
+    ''' and opened again.
+    ''' </summary>
+    <Fact>
+    Public Sub Dictionarul_TermenNouAlesInAlegere_MaterialApoiNorma_SeStocheazaSiSeListeaza()
+        EditorDevizTests.adaugaMaterialInCatalog(900071, "MAT071", "Gresie test", 1D)
+        Dim mesaje As New List(Of String)
+        inDictionarNou("Dictionar test", mesaje, Sub() normeInCatalog(_db, 1, mesaje),
+            Sub(dictionare, dictionar, codDictionar)
+                ' The chooser's size as it stores it (Mono holds no form of the stored default 1x1 to its minimum size).
+                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
+                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
+                Dim arbore As TreeView = CType(membru(dictionare, "trvDictionare"), TreeView)
+                ' The term's command on the node, its chooser answered as the user does.
+                Dim termenNou = Sub(nod As TreeNode, tip As String, denumire As String)
+                                    Dim tratat As Boolean = False
+                                    Dim alese As New Dictionary(Of Type, Action(Of Form))
+                                    alese(GetType(frmAddArtNew)) = Sub(alege)
+                                                                       If tratat Then Return
+                                                                       tratat = True
+                                                                       alege.BeginInvoke(New MethodInvoker(Sub() EditorDevizTests.aleasaSauRenuntata(alege, denumire, tip)))
+                                                                   End Sub
+                                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                                        Sub()
+                                            arbore.SelectedNode = nod
+                                            asteapta(200)
+                                            CType(membru(dictionare, "tsmiAdaugatermen"), ToolStripMenuItem).PerformClick()
+                                            asteapta(200)
+                                        End Sub, alese))
+                                End Sub
+                termenNou(dictionar, "rdbMaterial", "Gresie test")
+                termenNou(dictionar.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Norme"), "rdbArticol", "Articol")
+
+                ' Stored in the dictionary chosen: the material by its code, the norm by its symbol.
+                Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniMaterial WHERE codDictionar=" & codDictionar & " AND codExMaterial='MAT071' AND Denumire='Gresie test'")), String.Join(" | ", mesaje))
+                Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniVariante WHERE codDictionar=" & codDictionar & " AND SimbolVarianta=(SELECT Simbol FROM Variante WHERE Denumire='Articol') AND Denumire='Articol'")))
+                ' And listed under the dictionary, the norm under its "Norme" node, the material under "Material".
+                Assert.Equal("Articol / Gresie test", termeniListati(dictionare, "Dictionar test"))
+                Assert.Equal("Articol", termeniListati(dictionare, "Dictionar test", "Norme"))
+                Assert.Equal("Gresie test", termeniListati(dictionare, "Dictionar test", "Material"))
+                ' The window closed, then opened again as the main menu opens it: its tree read from the stored dictionaries.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        dictionare.Close()
+                        dictionare = frmDictionare.getInstance()
+                        dictionare.Show()
+                        RapoarteContracteTests.incarcata(dictionare)
+                    End Sub))
+                Assert.Equal("Articol", termeniListati(dictionare, "Dictionar test", "Norme"))
+                Assert.Equal("Gresie test", termeniListati(dictionare, "Dictionar test", "Material"))
             End Sub)
     End Sub
 

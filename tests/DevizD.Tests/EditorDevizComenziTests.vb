@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 Imports DevizD
 
 ''' <summary>
-''' The editor's physical stage inserted by its context command, and its transform of generic articles on an
-''' estimate with no lines.
+''' The editor's physical stage inserted by its context command, its transform of generic articles on an
+''' estimate with no lines, and its automatic alias.
 ''' </summary>
 Partial Public Class EditorDevizTests
 
@@ -49,6 +49,53 @@ Partial Public Class EditorDevizTests
             Sub(editor, arb, coduri)
                 Dim mesaj As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(editor, "tsmiTransformareAGInResurse"), ToolStripItem).PerformClick())
                 Assert.Equal({"Selectati cel putin un articol generic"}, mesaj)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' "Alias" > "Preluare automata" on all lines: the line of a catalogue norm that was given an alias by
+    ''' "Alias" > "Consulta Alias" > "Adauga" takes the alias as its name, kept after Save and reopening.
+    ''' </summary>
+    <Fact>
+    Public Sub Devizul_PreluareAutomataAlias_LiniaNormeiIaAliasulEi()
+        adaugaMaterialInCatalog(900451, "ALS01", "Material alias", 1D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                normeCuSimbol(_db, mesaje, {"NAL01"}, {"Norma alias"}, {"900451:1"})
+                Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        alesInAlegere(alege, "rdbArticol", "Norma alias")
+                        asteapta(500)
+                    End Sub))
+                Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
+                Assert.True(liniiCuStadii(editor) = "1:A:Norma alias", liniiCuStadii(editor) & " | " & String.Join(" | ", mesaje))
+                ' The norm's line current, "Consulta Alias", and in its window "Adauga", answered with the alias.
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
+                raspunsuri(GetType(ImputDenumire)) = Sub(f)
+                                                         CType(membru(f, "txtInput"), TextBox).Text = "Alias norma"
+                                                         CType(membru(f, "btnOK"), Button).PerformClick()
+                                                     End Sub
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, DataRowView)("Tip").ToString = "0").Cells("dgvCD_col_cntDB")
+                        CType(membru(editor, "tsmiPreluareAlias"), ToolStripItem).PerformClick()
+                        Dim aliasuri As frmSelectViewAlias = Application.OpenForms.OfType(Of frmSelectViewAlias)().Single()
+                        CType(membru(aliasuri, "AdaugaAliasToolStripMenuItem"), ToolStripItem).PerformClick()
+                        asteapta(200)
+                        aliasuri.Close()
+                    End Sub, raspunsuri))
+                Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM AliasVariante WHERE Alias='Alias norma' AND codVarianta=(SELECT codVarianta FROM Variante WHERE Simbol='NAL01')")), String.Join(" | ", mesaje))
+                ' Every line selected, "Preluare automata".
+                Dim faraMesaj As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        grid.SelectAll()
+                        CType(membru(editor, "tsmiPreluareAutomataAlias"), ToolStripItem).PerformClick()
+                    End Sub)
+                Assert.True(liniiCuStadii(editor) = "1:A:Alias norma" AndAlso faraMesaj.Count = 0, liniiCuStadii(editor) & " | " & String.Join(" | ", faraMesaj))
+                Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(2), faraMesaj)
+                Assert.True(liniiCuStadii(redeschis) = "1:A:Alias norma" AndAlso faraMesaj.Count = 0, liniiCuStadii(redeschis) & " | " & String.Join(" | ", faraMesaj))
             End Sub)
     End Sub
 

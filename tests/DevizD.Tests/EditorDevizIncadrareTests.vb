@@ -27,7 +27,7 @@ Partial Public Class EditorDevizTests
         Dim mesaje As New List(Of String)
         cuDevizDeschis(mesaje,
             Sub(editor, arb, coduri)
-                normeCuSimbol(mesaje, {"ART01", "ART02"}, {"Zidarie", "Tencuiala"}, {"900681:2,900682:0.05", "900681:1"})
+                normeCuSimbol(_db, mesaje, {"ART01", "ART02"}, {"Zidarie", "Tencuiala"}, {"900681:2,900682:0.05", "900681:1"})
                 Dim meniu As ToolStripMenuItem = CType(membru(editor, "tsmiIncadrare"), ToolStripMenuItem)
                 Assert.Equal({"Selectati o linie din antemasuratoare pentru a o putea incadra"}, FereastraPrincipalaTests.mesajeInTimp(Sub() meniu.PerformClick()))
                 liniiGenericeScrise(editor, {New Object() {"ART01", "Zidarie", "mc", 4D}, New Object() {"XYZ9", "Tencuiala", "mp", 6D}}, mesaje)
@@ -122,10 +122,10 @@ Partial Public Class EditorDevizTests
     ''' <summary>
     ''' Norms made in the norms catalogue (as CatalogNormeTests makes them), each with its symbol and
     ''' name as the catalogue's edit stores them and its recipe ("codMaterial:quantity,...") as the recipe
-    ''' window stores it.
+    ''' window stores it: their chapter's code.
     ''' </summary>
-    Private Sub normeCuSimbol(ByVal mesaje As List(Of String), ByVal simboluri As String(), ByVal denumiri As String(), ByVal retete As String())
-        Dim capitol As Long = DictionareTests.normeInCatalog(_db, simboluri.Length, mesaje)
+    Friend Shared Function normeCuSimbol(ByVal db As BazaDateActualizataFixture, ByVal mesaje As List(Of String), ByVal simboluri As String(), ByVal denumiri As String(), ByVal retete As String()) As Long
+        Dim capitol As Long = DictionareTests.normeInCatalog(db, simboluri.Length, mesaje)
         Using c As New SqlConnection(utilDB.dataBaseConnectionString)
             c.Open()
             Dim variante As New List(Of Long)
@@ -148,6 +148,7 @@ Partial Public Class EditorDevizTests
                 Next
             Next
         End Using
-    End Sub
+        Return capitol
+    End Function
 
 End Class
