@@ -899,7 +899,7 @@ Public Enum enum_TipResursaSelectat As Long
     Materiale = Material
     Materiale_ListaMateriale = 53
     MaterialeSelectat = 54
-    MaterialeTehnologice = 55
+    MaterialeTehnologice = Material
     MaterialEx = 56
     MaterialOferta = OfertaMaterial
     MaterialTehnologic = Material
@@ -929,7 +929,7 @@ Public Enum enum_TipResursaSelectat As Long
     ResursaOferta = 71
     resursaTransport = Transport
     resursaUtilaj = Utilaj
-    ResursDiverse = 72
+    ResursDiverse = ListaResurse
     RetetaVarianta = Articol
     Sarcina = 74
     Subcapitol = 75

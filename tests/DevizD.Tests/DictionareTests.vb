@@ -130,6 +130,51 @@ Public Class DictionareTests
     End Sub
 
     ''' <summary>
+    ''' "Preia termeni > Indicatoare" on a new dictionary's node: in the tree it opens, the chapter of two
+    ''' catalogue norms ticked, with "Inclusiv resurse", then OK; once its transfer ends, the norms (by their
+    ''' symbols) and their recipes' materials (by their codes) are the dictionary's terms, listed under its
+    ''' "Norme" and "Material" nodes.
+    ''' </summary>
+    <Fact>
+    Public Sub Dictionarul_TermeniPreluatiDinIndicatoareCuResurse_NormeleCapitoluluiSiMaterialeleLor()
+        EditorDevizTests.adaugaMaterialInCatalog(900072, "MAT072", "Faianta test", 1D)
+        EditorDevizTests.adaugaMaterialInCatalog(900073, "MAT073", "Adeziv test", 1D)
+        Dim mesaje As New List(Of String)
+        Dim capitol As Long
+        inDictionarNou("Dictionar indicatoare", mesaje, Sub() capitol = EditorDevizTests.normeCuSimbol(_db, mesaje, {"DIC01", "DIC02"}, {"Placare faianta", "Lipire"}, {"900072:1,900073:0.5", "900073:1"}),
+            Sub(dictionare, dictionar, codDictionar)
+                Dim arbore As TreeView = CType(membru(dictionare, "trvDictionare"), TreeView)
+                Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(dictionare, "bkwAduTermeniIndicatoare"), System.ComponentModel.BackgroundWorker)
+                ' In the dialog, once its tree shows it, the chapter ticked, "Inclusiv resurse" ticked, OK.
+                Dim bifat As Boolean = False
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
+                raspunsuri(GetType(frmTreeCuCheck)) = Sub(f)
+                                                          Dim nod As TreeNode = CType(membru(f, "trvIndicatoare"), GarneTo.DataSourceComponents.dataSourceTreeView).getNod(3000000000000000 + capitol)
+                                                          If bifat OrElse nod Is Nothing Then Return
+                                                          bifat = True
+                                                          nod.Checked = True
+                                                          CType(membru(f, "chkCuResurse"), CheckBox).Checked = True
+                                                          CType(membru(f, "btnOk"), Button).PerformClick()
+                                                      End Sub
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        arbore.SelectedNode = dictionar
+                        asteapta(200)
+                        CType(membru(dictionare, "tsmiPreiaTermeniIndicatoareTree"), ToolStripMenuItem).PerformClick()
+                        panaLaSfarsit(Function() Not lucru.IsBusy)
+                        asteapta(500)
+                    End Sub, raspunsuri))
+                Assert.True(bifat AndAlso mesaje.Contains("transfer terminat!"), String.Join(" | ", mesaje))
+                ' Stored: the two norms by their symbols, the two materials by their codes.
+                Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniVariante WHERE codDictionar=" & codDictionar & " AND (SimbolVarianta='DIC01' AND Denumire='Placare faianta' OR SimbolVarianta='DIC02' AND Denumire='Lipire')")))
+                Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniMaterial WHERE codDictionar=" & codDictionar & " AND (codExMaterial='MAT072' AND Denumire='Faianta test' OR codExMaterial='MAT073' AND Denumire='Adeziv test')")))
+                ' Listed under their nodes.
+                Assert.Equal("Lipire / Placare faianta", termeniListati(dictionare, "Dictionar indicatoare", "Norme"))
+                Assert.Equal("Adeziv test / Faianta test", termeniListati(dictionare, "Dictionar indicatoare", "Material"))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Norms made in the norms catalogue by its tree's "Adaugare" on collection 1, its new indicator and
     ''' chapter, as the two norms' test makes them (the first named "Articol", the next "Articol [1]"):
     ''' the chapter's code.
