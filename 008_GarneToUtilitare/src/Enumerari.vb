@@ -1090,7 +1090,8 @@ Public Enum enum_tipuriColectii
     Decont = contracte
     decontare = 29
     DECONTARI = 30
-    Deviz = 31
+    ''' <summary>The estimates' kind in Structura.TipColectie, one with enum_TipColectie.Deviz: the centralised estimates' 7 of UtilInv's collection filter.</summary>
+    Deviz = centralizatoare
     Devize = 32
     DevizeSimple = contracte
     enumColectieInvestitii = 34
@@ -1542,7 +1543,7 @@ Public Enum enum_TipColectie
     Recycle = enum_tipuriColectii.recycle
     Antemasuratoare = enum_tipuriColectii.antemasuratoare
     Deviz_General_Recapitulatie = enum_tipuriColectii.devizgeneral
-    Deviz = 14
+    Deviz = enum_tipuriColectii.centralizatoare
     Lista = 15
     Oferta_Deviz = 16
     Arhiva_Oferte = 17

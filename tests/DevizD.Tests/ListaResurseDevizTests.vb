@@ -101,6 +101,34 @@ Partial Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
+    ''' A node added in the offers tree while the estimate's editor is open: the tree's corrections give
+    ''' the editor's working copy (codParinte -10000) the estimate's kind, which the list reads again.
+    ''' </summary>
+    <Fact>
+    Public Sub ListaResurse_DupaUnNodAdaugatInArbore_SeRedeschideCuResurseleDevizului()
+        adaugaMaterialInCatalog(900704, "MTL04", "Var lista", 7D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                Dim grid As DataGridView = adaugaMaterial(editor, "Var lista", mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
+                        grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 10D
+                    End Sub))
+                Dim materiale = Function(l As frmLista_2012) String.Join(",", membru(Of DataGridView)(l, "dgv_Material").Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("dgvcMaterial_Simbol").Value.ToString))
+                Dim lista As frmLista_2012 = listaResurse(editor, mesaje)
+                Assert.True(materiale(lista) = "MTL04", lista.Text & " | " & String.Join(" | ", mesaje))
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                ' "Adaugare nou > Obiecte" on the estimate's project, the editor still open.
+                Dim proiect As Long = CLng(_db.Valoare("SELECT o.codParinte FROM Structura o JOIN Structura d ON d.codParinte=o.codStructura WHERE d.codStructura=" & coduri(0)))
+                adaugaNou(frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte), proiect, "tsmiAdaugareNou_Obiecte_1", mesaje)
+                lista = listaResurse(editor, mesaje)
+                Assert.True(materiale(lista) = "MTL04", lista.Text & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' An estimate of the offers window, made by its tree's add commands (project, object, estimate)
     ''' behind the licence, opened in the editor; the job runs with the editor and the codes of the
     ''' estimate's structure and of the estimate.
