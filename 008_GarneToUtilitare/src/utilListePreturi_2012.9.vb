@@ -368,6 +368,8 @@ Partial Public Class utilListePreturi_2012
         Manopera
         Utilaj
         Transport
+        ' The transport page's name in getProcentActuailzarePreturi; declared next to Transport, so that Mono's ToString of 3 (column settings, button names) stays Transport.
+        TRA = Transport
         Fraht
         Beneficiar
         Alias_ = 6
@@ -392,7 +394,6 @@ Partial Public Class utilListePreturi_2012
         Preturi = 25
         Resurse = 26
         ResurseSubCapitol = 27
-        TRA = 28
     End Enum
 
     Enum SursaPret

@@ -129,6 +129,57 @@ Partial Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
+    ''' "Calcul invers de pret" on the transport page: the percent computed from the value typed in the
+    ''' dialog moves the selected transport's price, as on the material page.
+    ''' </summary>
+    <Fact>
+    Public Sub ListaResurse_CalculInversPretTransport_PretulCresteCuProcentulCalculat()
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                resursaNouaDinMeniu(editor, "tsmiNouResursaTransport", mesaje,
+                    Sub(f)
+                        membru(Of TextBox)(f, "txtDenumireTransport").Text = "Camion lista"
+                        membru(Of ComboBox)(f, "cmbUMTransport").Text = "t"
+                        membru(Of TextBox)(f, "txtPretTransport").Text = "10"
+                        membru(Of ComboBox)(f, "cboCategTra").SelectedIndex = 0
+                    End Sub)
+                Dim grid As DataGridView = membru(Of DataGridView)(editor, "dgvCorpDeviz")
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
+                        grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 2D
+                    End Sub))
+                Dim lista As frmLista_2012 = listaResurse(editor, mesaje)
+                Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Transport")
+                Dim procent As Decimal = 0
+                ' The transport's value raised by a fifth in the dialog's transport box, its percent computed from it.
+                mesaje.AddRange(cuDialog(Of frmCalculSporuri)(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "rbtTransport").PerformClick()
+                        dgv.CurrentCell = dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                        dgv.Rows(0).Selected = True
+                        membru(Of ToolStripMenuItem)(lista, "tsmi_Transport_CalculInversPret").PerformClick()
+                    End Sub,
+                    Sub(d)
+                        RapoarteContracteTests.incarcata(d)
+                        Dim sporita As NumericTextBox = membru(Of NumericTextBox)(d, "txtValSporitaDirTransport")
+                        sporita.Focus()
+                        sporita.Text = (membru(Of NumericTextBox)(d, "txtValIniDirTransport").Valoare * 1.2D).ToString()
+                        membru(Of Button)(d, "btnCalculeazaSporuriDinPret").PerformClick()
+                        procent = membru(Of NumericTextBox)(d, "txtSporTransport_TRA").Valoare
+                        membru(Of Button)(d, "btnOK").PerformClick()
+                    End Sub))
+                Assert.True(procent = 20D, procent & " | " & String.Join(" | ", mesaje))
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() calculeaza(editor)))
+                Assert.True(pretLinie(editor, "Camion lista") = "12", pretLinie(editor, "Camion lista") & " | " & String.Join(" | ", mesaje))
+                Dim redeschis As frmDeviz = salvatSiRedeschis(editor, coduri(1), mesaje)
+                Assert.True(pretLinie(redeschis, "Camion lista") = "12", pretLinie(redeschis, "Camion lista") & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' An estimate of the offers window, made by its tree's add commands (project, object, estimate)
     ''' behind the licence, opened in the editor; the job runs with the editor and the codes of the
     ''' estimate's structure and of the estimate.
