@@ -888,7 +888,7 @@ Public Enum enum_TipResursaSelectat As Long
     ListeResurse = ListaResurse
     Man = Manopera
     ManoperaCalificata = Manopera
-    ManoperaNorma = 45
+    ManoperaNorma = Articol
     ManoperaPersonal = 46
     ManoperaProprie = 47
     ManoperaSpecifica = 48
@@ -974,7 +974,7 @@ Public Enum enum_TipResursaSelectat As Long
     VariantaGeneric = ArticolGeneric
     VariantaSubFirma = StafiuFizicAM
     Variante = 108
-    VarianteBUF = 109
+    VarianteBUF = Articol
     [Nothing] = -1
 End Enum
 

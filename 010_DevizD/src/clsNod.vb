@@ -2,8 +2,8 @@
 Public Class clsNod
 
     Public Enum enumTipNod As Integer
-        Varianta = 4
-        Norma = 5
+        Varianta = 5
+        Norma = 4
     End Enum
 
 End Class

@@ -176,4 +176,140 @@ Public Class CatalogNormeTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' In the catalogue (inCatalog), a norm and a composite norm added from the chapter ("Adaugare",
+    ''' "Adaugare norma compusa"), the composite holding the norm as the catalogue's save of estimate
+    ''' lines links them (Link_NormaCompusa_Variante); then the job, given also their codes. The norm
+    ''' goes afterwards: the recipe editor's save checks a norm's name against every norm's.
+    ''' </summary>
+    Private Sub cuNormaSiNormaCompusa(ByVal job As Action(Of frmIndicatoare, Long, List(Of String), Long()))
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdaugareNorma_Click", mesaje)
+                Dim varianta As Long = CLng(_db.Valoare("SELECT MAX(v.codVarianta) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol))
+                Dim compusa As Long = CLng(_db.Valoare("SELECT MAX(n.codNormaCompusa) FROM NormaCompusa n JOIN Articole a ON a.codArticol=n.codArticol WHERE a.codCapitol=" & capitol))
+                _db.Executa("INSERT INTO Link_NormaCompusa_Variante (Cantitate, codNormaCompusa, codVarianta, Pozitie) VALUES (2, " & compusa & ", " & varianta & ", 1)")
+                Try
+                    job(norme, capitol, mesaje, {varianta, compusa})
+                Finally
+                    _db.Executa("DELETE FROM Link_NormaCompusa_Variante WHERE codVarianta=" & varianta)
+                    _db.Executa("DELETE FROM Variante WHERE codVarianta=" & varianta)
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The chapter's grid row of the given image index (4 a norm, 5 a composite norm) right-clicked: the
+    ''' grid made the control in use and the row current, then its context menu opened; the menu.
+    ''' </summary>
+    Private Function meniuPeRand(ByVal norme As frmIndicatoare, ByVal capitol As Long, ByVal imagine As Integer, ByVal mesaje As List(Of String)) As ContextMenuStrip
+        Dim arbore As dataSourceTreeView = CType(membru(norme, "trvIndicatoare"), dataSourceTreeView)
+        Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
+        Dim meniu As ContextMenuStrip = CType(membru(norme, "cmnTrvInd"), ContextMenuStrip)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                arbore.selectNod(3000000000000000 + capitol, True)
+                asteapta(300)
+                grila.Focus()
+                apel(norme, "dgvExplorer_Enter", grila, EventArgs.Empty)
+                Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(CType(r.DataBoundItem, DataRowView)("ImageIndex")) = imagine)
+                ' Its row header clicked: the row current and selected.
+                grila.CurrentCell = rand.Cells(grila.Columns("dgcolDenumire").Index)
+                grila.ClearSelection()
+                rand.Selected = True
+                meniu.Show(grila, New Drawing.Point(40, 40))
+                asteapta(300)
+                meniu.Close()
+                asteapta(100)
+            End Sub))
+        Return meniu
+    End Function
+
+    <Fact>
+    Public Sub EditareNorma_PeRandulNormei_DeschideRetetaEi()
+        cuNormaSiNormaCompusa(
+            Sub(norme, capitol, mesaje, coduri)
+                Dim meniu As ContextMenuStrip = meniuPeRand(norme, capitol, 4, mesaje)
+                Dim editare As ToolStripItem = meniu.Items("cmnReteta")
+                ' "Editare norma" offered on the norm, "Editare norma compusa" not.
+                Assert.True(editare.Available AndAlso editare.Enabled, String.Join(" | ", mesaje))
+                Assert.False(meniu.Items("cmnRetetaNorma").Available)
+                Dim reteta As frmRetetaArticol = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        editare.PerformClick()
+                        reteta = Application.OpenForms.OfType(Of frmRetetaArticol)().FirstOrDefault()
+                        If reteta IsNot Nothing Then RapoarteContracteTests.incarcata(reteta)
+                    End Sub))
+                ' The recipe editor of that norm.
+                Assert.True(reteta IsNot Nothing, String.Join(" | ", mesaje))
+                Assert.Equal(coduri(0).ToString, reteta.coduriVariante)
+                reteta.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Utilizare_PeRandulNormei_ListeazaNormaCompusaCareOFoloseste()
+        cuNormaSiNormaCompusa(
+            Sub(norme, capitol, mesaje, coduri)
+                Dim meniu As ContextMenuStrip = meniuPeRand(norme, capitol, 4, mesaje)
+                Dim utilizare As ToolStripItem = meniu.Items("tsmiUtilizare")
+                Assert.True(utilizare.Available AndAlso utilizare.Enabled, String.Join(" | ", mesaje))
+                Dim fereastra As frmUtilizareResurse = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        utilizare.PerformClick()
+                        asteapta(300)
+                        fereastra = Application.OpenForms.OfType(Of frmUtilizareResurse)().FirstOrDefault()
+                    End Sub))
+                ' The usage window lists the composite norm holding it, with its quantity there.
+                Assert.True(fereastra IsNot Nothing, String.Join(" | ", mesaje))
+                Dim randuri As DataTable = CType(membru(fereastra, "_dtResurse"), DataTable)
+                Assert.True(randuri.Rows.Count = 1, String.Join(" | ", mesaje))
+                Assert.Equal(coduri(1), CLng(randuri.Rows(0)("codParinte")))
+                Assert.Equal(CStr(_db.Valoare("SELECT Denumire FROM NormaCompusa WHERE codNormaCompusa=" & coduri(1))), CStr(randuri.Rows(0)("Denumire")))
+                Assert.Equal(2.0, CDbl(randuri.Rows(0)("Cantitate")))
+                fereastra.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditareNormaCompusa_PeRandulNormeiCompuse_DeschideEditorulEi()
+        cuNormaSiNormaCompusa(
+            Sub(norme, capitol, mesaje, coduri)
+                Dim meniu As ContextMenuStrip = meniuPeRand(norme, capitol, 5, mesaje)
+                Dim editare As ToolStripItem = meniu.Items("cmnRetetaNorma")
+                ' "Editare norma compusa" offered on the composite norm, "Editare norma" not.
+                Assert.True(editare.Available AndAlso editare.Enabled, String.Join(" | ", mesaje))
+                Assert.False(meniu.Items("cmnReteta").Available)
+                Dim editor As frmEditareNormaCompusa = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        editare.PerformClick()
+                        asteapta(500)
+                        editor = frmEditareNormaCompusa.getInstanceIfExists(coduri(1))
+                    End Sub))
+                Assert.True(editor IsNot Nothing, String.Join(" | ", mesaje))
+                editor.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Cut_PeNormaSiPeNormaCompusa_IntreabaDeFelulRandului()
+        cuNormaSiNormaCompusa(
+            Sub(norme, capitol, mesaje, coduri)
+                Try
+                    For Each caz As KeyValuePair(Of Integer, String) In {New KeyValuePair(Of Integer, String)(4, "norme"), New KeyValuePair(Of Integer, String)(5, "norme compuse")}
+                        Dim meniu As ContextMenuStrip = meniuPeRand(norme, capitol, caz.Key, mesaje)
+                        Dim intrebari As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() meniu.Items("cmnCut").PerformClick())
+                        Assert.Equal({"Sunteti sigur ca doriti stergerea a 1 " & caz.Value & "?"}, intrebari)
+                    Next
+                Finally
+                    ' Paste is the catalogue's shared flag: off again for the next window.
+                    clsCopyPaste.disableAllPaste()
+                End Try
+            End Sub)
+    End Sub
+
 End Class
