@@ -312,4 +312,23 @@ Public Class CatalogNormeTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TiparireReteta_PeCapitol_ListeazaReteteleNormeiSiNormeiCompuse()
+        cuNormaSiNormaCompusa(
+            Sub(norme, capitol, mesaje, coduri)
+                ' The norm's recipe holds a material, as the recipe editor's save links it.
+                _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, codEx) VALUES (9702, 'Nisip', 'mc', 'MT02')")
+                _db.Executa("INSERT INTO Link_Variante_Material (codMaterial, codVarianta, Cantitate, Pozitie) VALUES (9702, " & coduri(0) & ", 3, 1)")
+                Try
+                    ' "Tiparire reteta" on the chapter's node: the viewer's recipes hold the norm's material and the composite norm's norm.
+                    adauga(norme, 3000000000000000 + capitol, "cmnPrintRetete_Click", mesaje)
+                    Dim text As String = RapoarteContracteTests.exportPaginaDeschisa("Retete", mesaje)
+                    Assert.Contains("Nisip", text)
+                    Assert.Contains(CStr(_db.Valoare("SELECT Denumire FROM NormaCompusa WHERE codNormaCompusa=" & coduri(1))), text)
+                Finally
+                    GarneTo.ReportTools.frmReportViewer.GetInstance().Close()
+                End Try
+            End Sub)
+    End Sub
+
 End Class
