@@ -83,18 +83,23 @@ Public Enum enumNivelePaletaObiecte As Long
     ComparativInvestitii = enum_NivelStructuri.ComparativInvestitii
 End Enum
 
-''' <summary>Kinds of report options (how frmOptiuniRaportareNew edits their values).</summary>
+''' <summary>
+''' Kinds of report options (how frmOptiuniRaportareNew edits their values), at the stored kinds
+''' (OptiuniRap.tip) that their branches of the window's summary merge handle: Bool the Da/Nu
+''' check (3), Lista the combo box (5), CharFormatare_5 and DoarAccesibile the numbers (1, 0),
+''' CuloareFont the font (10).
+''' </summary>
 Public Enum enOptiuneTip As Integer
-    Bool = 1
+    Bool = 3
     text = 2
-    Lista = 3
+    Lista = 5
     doubleLista = 4
     double_Lista = 5
     Lista_Cu_Valoare = 6
-    CuloareFont = 7
+    CuloareFont = 10
     DarkStyle = 8
-    CharFormatare_5 = 9
-    DoarAccesibile = 10
+    CharFormatare_5 = 1
+    DoarAccesibile = 0
     AliniereParagraf_9 = 11
     Border = 12
     Spatiere = 13

@@ -489,6 +489,71 @@ Public Class CaleaInvestitiiTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The reporting options of a new measurements project, as "Optiuni raportare" on it opens them; the
+    ''' steps get the options window, its configuration window (closed after them if still open), a click
+    ''' on a cell of a row of the grid, as the user clicks it, the rows of an option (its own row, then its
+    ''' files' rows when opened) and the messages shown.
+    ''' </summary>
+    Private Sub inOptiuniRaportare(ByVal pasi As Action(Of frmOptiuniRaportareNew, Form, Action(Of DataGridViewRow, String), Func(Of Long, List(Of DataGridViewRow)), List(Of String)))
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                CType(membru(frm, "dgvInvestitiiStructura"), DataGridView).EndEdit()
+                comanda(cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie), "tsmiConfigurareRapoarte")
+                Dim configurare As Form = Application.OpenForms.OfType(Of GarneTo.ConstructPM.frmConfigurareInvestitie2).Single(Function(f) f.Visible)
+                Try
+                    Dim optiuni As frmOptiuniRaportareNew = configurare.Controls.Find("OptiuniRaportare", True)(0).Controls.OfType(Of frmOptiuniRaportareNew).Single
+                    Dim dgv As DataGridView = CType(membru(optiuni, "dgvPrototip"), DataGridView)
+                    Dim clic = Sub(r As DataGridViewRow, coloana As String)
+                                   dgv.CurrentCell = r.Cells(coloana)
+                                   optiuni.GetType.GetMethod("dgvPrototip_CellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic) _
+                                       .Invoke(optiuni, New Object() {dgv, New DataGridViewCellEventArgs(dgv.Columns(coloana).Index, r.Index)})
+                                   asteapta(200)
+                               End Sub
+                    Dim randuri = Function(codOptiune As Long) dgv.Rows.Cast(Of DataGridViewRow) _
+                                      .Where(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codOptiune")) = codOptiune) _
+                                      .OrderBy(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codFisier")) > -1).ThenBy(Function(r) r.Index).ToList
+                    pasi(optiuni, configurare, clic, randuri, mesaje)
+                Finally
+                    configurare.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OptiuniRaportare_OptiuneDaNuDiferitaIntreFisiere_ArataNedefinitSiBifataLeSeteazaPeToate()
+        inOptiuniRaportare(
+            Sub(optiuni, configurare, clic, randuri, mesaje)
+                ' "Simbol investitie(WBS)" (Da/Nu), opened on its files and ticked over in the first of them only:
+                ' its own row shows the three-state box's "Nedefinit".
+                clic(randuri(10)(0), "colExtinsRestrans")
+                Assert.True(randuri(10).Count > 2)
+                clic(randuri(10)(1), "colCheckBox")
+                Assert.Equal("Nedefinit", randuri(10)(0).Cells("colCheckBox").Value)
+                ' Its own row ticked: every file ticked, and so stored by "Aplica".
+                clic(randuri(10)(0), "colCheckBox")
+                CType(configurare.Controls.Find("btnAplica", True)(0), Button).PerformClick()
+                Assert.All(randuri(10), Sub(r) Assert.Equal(True, r.Cells("colCheckBox").Value))
+                Assert.Equal("True True", CStr(_db.Valoare("SELECT MIN(Valoare) + ' ' + MAX(Valoare) FROM Link_OptiuniRaportare_Structura WHERE codOptiune=10 AND codStructura=" & CLng(membru(optiuni, "_codStructura")))))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OptiuniRaportare_OptiuneNumerica_ArataNumarulSiFereastraSeInchide()
+        inOptiuniRaportare(
+            Sub(optiuni, configurare, clic, randuri, mesaje)
+                ' "Cumulare articole resurse cu pondere mica" (a number, 0 in every file): its value clicked, the
+                ' number box shows it.
+                clic(randuri(212)(0), "colValoare")
+                Assert.Equal("0", CType(membru(optiuni, "txtValoareNumerica"), TextBox).Text)
+                ' The window closed with that row current: no message, closed.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() configurare.Close()))
+                Assert.True(configurare.IsDisposed, String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub Comparativ_NotaAdaugataInFereastraPrincipala_SeDeschideFaraMesajSiSeSalveaza()
         inArbore(
