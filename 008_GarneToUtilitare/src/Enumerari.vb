@@ -1088,7 +1088,7 @@ Public Enum enum_tipuriColectii
     CosturiStructura = 26
     DB_server = 27
     Decont = contracte
-    decontare = 29
+    decontare = contracte
     DECONTARI = 30
     Deviz = 31
     Devize = 32

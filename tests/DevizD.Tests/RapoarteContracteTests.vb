@@ -180,13 +180,13 @@ Public Class RapoarteContracteTests
         ' The settlement made from the project's context menu, opened as openFolder opens it.
         Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
         Try
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
                 Sub()
                     frm.Show()
                     selecteaza(CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView), s(0))
                     CType(membru(frm, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
                     Application.DoEvents()
-                End Sub))
+                End Sub, laData(New List(Of String))))
         Finally
             frm.Close()
         End Try
@@ -357,7 +357,7 @@ Public Class RapoarteContracteTests
         Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
         Dim s As Long() = Nothing, sit As Long
         Try
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
                 Sub()
                     frm.Show()
                     s = proiectCuDeviz(frm)
@@ -381,11 +381,77 @@ Public Class RapoarteContracteTests
                     selecteaza(arbore, s(0))
                     selecteaza(arbore, sit)
                     incarcata(frm, "TimerConfigurareSP")
-                End Sub))
+                End Sub, laData(New List(Of String))))
             Dim linie As Data.DataRow = CType(membru(frm, "_dtConfigurareSP_DevizeSP"), Data.DataTable).Select("codStructura=" & s(2)).SingleOrDefault()
             Assert.True(linie IsNot Nothing AndAlso CBool(linie("AtasatDecont")), String.Join(" | ", mesaje))
             Assert.Equal(_db.Valoare("SELECT Data FROM Structura WHERE codStructura=" & sit), linie("Data"))
             Assert.Empty(mesaje)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The answers to a new payment statement's date dialog ("Data situatie plata"): its title and the date it
+    ''' proposes kept, the given date (or the proposed one) chosen and OK pressed; the warning of a date already
+    ''' taken kept and answered OK.
+    ''' </summary>
+    Private Shared Function laData(ByVal cerute As List(Of String), Optional ByVal data As Date? = Nothing) As Dictionary(Of Type, Action(Of Form))
+        Return New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(frmDateTimePicker), Sub(f)
+                                             Dim alegere As DateTimePicker = membru(Of DateTimePicker)(f, "dtpData")
+                                             cerute.Add(f.Text & " " & alegere.Value.ToString("yyyy-MM-dd"))
+                                             If data.HasValue Then alegere.Value = data.Value
+                                             membru(Of Button)(f, "btnOK").PerformClick()
+                                         End Sub},
+            {GetType(MessageBox).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm"), Sub(f)
+                                                                                                         cerute.Add(CStr(membru(f, "msgbox_text")))
+                                                                                                         f.DialogResult = DialogResult.OK
+                                                                                                     End Sub}}
+    End Function
+
+    ''' <summary>"Adaugare nou > Decont investitie" on the project in the contracts window's tree, the dialogs answered: the new statement.</summary>
+    Private Function situatieNoua(ByVal frm As frmInvestitii_2011, ByVal proiect As Long, ByVal raspunsuri As Dictionary(Of Type, Action(Of Form)), ByVal mesaje As List(Of String)) As Long
+        Dim ultima = Function() CLng(_db.Valoare("SELECT COALESCE(MAX(codStructura), 0) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie))
+        Dim inainte As Long = ultima()
+        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                selecteaza(CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView), proiect)
+                CType(membru(frm, "tsmiAdaugareNou_DecontInvestitie_1"), ToolStripMenuItem).PerformClick()
+                Application.DoEvents()
+            End Sub, raspunsuri))
+        Return If(ultima() = inainte, 0L, ultima())
+    End Function
+
+    <Fact>
+    Public Sub SituatieDePlata_DataCerutaLaAdaugare_SalvataCuEa_ADouaPeAceeasiDataDupaAvertisment()
+        ' "Adaugare nou > Decont investitie" on a new project in the contracts window: the date dialog proposes
+        ' today (no statement yet), the date chosen is stored; a second statement proposes the day after it, the
+        ' same date chosen again: the warning asks, and answered OK the second statement is stored on it too.
+        Dim mesaje As New List(Of String)
+        structuri(mesaje)
+        Dim data As Date = Today.AddDays(20)
+        Dim cerute As New List(Of String)
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Try
+            Dim proiect As Long
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    proiect = proiectCuDeviz(frm)(0)
+                End Sub))
+            Dim prima As Long = situatieNoua(frm, proiect, laData(cerute, data), mesaje)
+            Dim aDoua As Long = situatieNoua(frm, proiect, laData(cerute, data), mesaje)
+            Dim detalii As String = String.Join(" | ", cerute) & " / " & String.Join(" | ", mesaje)
+            Assert.True(cerute.Count = 3, detalii)
+            Assert.Equal("Data situatie plata " & Today.ToString("yyyy-MM-dd"), cerute(0))
+            Assert.Equal("Data situatie plata " & data.AddDays(1).ToString("yyyy-MM-dd"), cerute(1))
+            Assert.StartsWith("Exista deja o situatie de plata la data selectata.", cerute(2))
+            For Each situatie As Long In {prima, aDoua}
+                Assert.True(situatie <> 0, detalii)
+                Assert.Equal(data, CDate(_db.Valoare("SELECT Data FROM Structura WHERE codStructura=" & situatie)))
+            Next
+            Assert.True(prima <> aDoua, detalii)
         Finally
             frm.Close()
         End Try
