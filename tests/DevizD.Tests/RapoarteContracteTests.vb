@@ -457,6 +457,247 @@ Public Class RapoarteContracteTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The rates' window (frmComponenteVariabile) as the estimate's "Moneda calcul" opens it: all its dates
+    ''' shown, a rate of the given value typed on a new row and that row double-clicked, which chooses it.
+    ''' </summary>
+    Private Shared Sub alegeCursEuro(ByVal f As Form, ByVal curs As Decimal)
+        Dim arbore As TreeView = membru(Of TreeView)(f, "trvCursEuro")
+        If arbore.Nodes.Count > 0 Then arbore.SelectedNode = arbore.Nodes(0)
+        Dim tabel As DataTable = membru(Of DataTable)(f, "_dtCursEuro")
+        Dim rand As DataRow = tabel.NewRow
+        tabel.Rows.Add(rand)
+        rand("Data") = New Date(2026, 1, 15)
+        rand("CursEuro") = curs
+        Dim grila As DataGridView = membru(Of DataGridView)(f, "dgvCursEuro")
+        grila.CurrentCell = grila.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, DataRowView).Row Is rand).Cells("dgcolCursEuro")
+        f.GetType.GetMethod("dgvCursEuro_DoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {grila, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' A new project in the contracts window with its estimate (douaArticole) at the offer euro rate 4.8, chosen in
+    ''' the estimate's editor ("Moneda calcul") and saved; its payment statement ("Adaugare nou > Decont investitie",
+    ''' the proposed date taken) with the estimate attached and realised 6 and 2.5 typed and calculated in the
+    ''' statement's window; the settlement's material prices typed in its price base (preturiDecont, if given); then
+    ''' in the statement's configuration the update method chosen in "Seteaza tip actualizare" (its option metoda)
+    ''' and the settlement rate 5.1 typed, saved. Returns the project, the estimate's structure and the statement.
+    ''' </summary>
+    Private Function situatieActualizata(ByVal frm As frmInvestitii_2011, ByVal metoda As String, ByVal preturiDecont As Decimal(), ByVal mesaje As List(Of String)) As Long()
+        Dim s As Long() = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                frm.Show()
+                s = proiectCuDeviz(frm)
+            End Sub))
+        Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2)))
+        douaArticole(codDeviz)
+        Dim editor As frmDeviz = EditorDevizTests.deschisInEditor(codDeviz, mesaje)
+        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                CType(membru(editor, "tsbtnMonedaCalcul"), ToolStripButton).PerformClick()
+                asteapta(500)
+            End Sub, New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmComponenteVariabile), Sub(f) alegeCursEuro(f, 4.8D)}}))
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                editor.Dispose()
+                asteapta(500)
+            End Sub))
+
+        Dim sit As Long = situatieNoua(frm, s(0), laData(New List(Of String)), mesaje)
+        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(sit)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    sp.Show()
+                    incarcata(sp)
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    arbore.SelectedNode = arbore.Nodes(0)
+                    CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
+                    Dim bgw As System.ComponentModel.BackgroundWorker = CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker)
+                    panaLaSfarsit(Function() Not bgw.IsBusy)
+                    asteapta(500)
+                    For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
+                        If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
+                    Next
+                    asteapta(500)
+                    For Each r As dsDeviz.corpDevizRow In CType(membru(sp, "_dtGridDeviz"), dsDeviz.corpDevizDataTable).Select("Sursa='A'")
+                        r("RzDB") = If(CStr(r("Simbol")) = "CA01A1", 6D, 2.5D)
+                    Next
+                    CType(membru(sp, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                    asteapta(500)
+                End Sub))
+        Finally
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+        End Try
+
+        Dim arb As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+        If preturiDecont IsNot Nothing Then
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    selecteaza(arb, sit)
+                    CType(membru(frm, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
+                    Dim lista As frmLista_2012 = incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
+                    Dim dgv As DataGridView = CType(membru(lista, "dgv_Material"), DataGridView)
+                    Dim pret As Integer = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "Decontare_Pret").Index
+                    For Each r As DataGridViewRow In dgv.Rows
+                        r.Cells(pret).Value = preturiDecont(If(CStr(r.Cells("dgvcMaterial_Simbol").Value) = "MCA01A1", 0, 1))
+                        CType(r.DataBoundItem, DataRowView).EndEdit()
+                    Next
+                    CType(membru(lista, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                    lista.Close()
+                    asteapta(500)
+                End Sub))
+        End If
+
+        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                selecteaza(arb, sit)
+                incarcata(frm, "TimerConfigurareSP")
+                Dim grila As DataGridView = CType(membru(frm, "dgvConfigurareSP"), DataGridView)
+                Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codStructura")) = s(2))
+                ' The settlement's columns shown by their group's button on the configuration's toolbar (Mono's PerformClick
+                ' raises no ItemClicked: its handler is called).
+                Dim bara As ToolStrip = CType(membru(frm, "tsConfigurareSP"), ToolStrip)
+                Dim grup As ToolStripItem = bara.Items.OfType(Of ToolStripButton).First(Function(b) TypeOf b.Tag Is List(Of DataGridViewColumn) AndAlso CType(b.Tag, List(Of DataGridViewColumn)).Any(Function(c) c.Name = "dgColConfigurareSP_TipActualizare"))
+                GetType(frmInvestitii_2011).GetMethod("tsConfigurareSP_ItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {bara, New ToolStripItemClickedEventArgs(grup)})
+                grila.ClearSelection()
+                grila.CurrentCell = rand.Cells("dgColConfigurareSP_TipActualizare")
+                rand.Cells("dgColConfigurareSP_TipActualizare").Selected = True
+                CType(membru(frm, "tsmiConfigurareSP_SeteazaTipActualizare"), ToolStripMenuItem).PerformClick()
+                grila.CurrentCell = rand.Cells("dgColConfigurareSP_CursEuroDecont")
+                rand.Cells("dgColConfigurareSP_CursEuroDecont").Value = 5.1D
+                CType(rand.DataBoundItem, DataRowView).EndEdit()
+                CType(membru(frm, "tsbtnConfigurareSP_Salvare"), ToolStripButton).PerformClick()
+                panaLaSfarsit(Function() Not CType(membru(frm, "bgwConfigurareSP"), System.ComponentModel.BackgroundWorker).IsBusy)
+                incarcata(frm, "TimerConfigurareSP")
+            End Sub, New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmTipDecont), Sub(f)
+                                                                                                membru(Of RadioButton)(f, metoda).Checked = True
+                                                                                                membru(Of Button)(f, "btnOK").PerformClick()
+                                                                                            End Sub}}))
+        Return New Long() {s(0), s(2), sit}
+    End Function
+
+    ''' <summary>
+    ''' The settlement of the estimate opened from the statement's configuration ("Editare avansata" on its row,
+    ''' the row chosen by its header), loaded, its update panel shown.
+    ''' </summary>
+    Private Shared Function editareAvansata(ByVal frm As frmInvestitii_2011, ByVal devizStructura As Long, ByVal mesaje As List(Of String)) As frmDeviz
+        Dim editor As frmDeviz = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Dim grila As DataGridView = CType(membru(frm, "dgvConfigurareSP"), DataGridView)
+                Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codStructura")) = devizStructura)
+                grila.ClearSelection()
+                rand.Selected = True
+                CType(membru(frm, "tsmiConfigurareSP_EditareAvansata"), ToolStripMenuItem).PerformClick()
+                editor = incarcata(Application.OpenForms.OfType(Of frmDeviz)().Single(Function(f) f.Visible), "TimerEditorDecont")
+                Dim panou As ToolStripMenuItem = CType(membru(editor, "tsmiPanouActualizariDecontare"), ToolStripMenuItem)
+                If Not panou.Checked Then panou.PerformClick()
+                asteapta(500)
+            End Sub))
+        Return editor
+    End Function
+
+    ''' <summary>A box of the editor's update panel: its value.</summary>
+    Private Shared Function caseta(ByVal editor As frmDeviz, ByVal nume As String) As String
+        Return numar(CType(membru(editor, nume), NumericTextBox).Valoare)
+    End Function
+
+    ''' <summary>The index and the updated total of the settlement's "Valoare Actuala" row.</summary>
+    Private Shared Function actualizarea(ByVal editor As frmDeviz) As String
+        Dim actuala As dsDeviz.TotaluriDecontRow = CType(membru(editor, "_dtSumare"), dsDeviz.TotaluriDecontDataTable).FindByTip(frmDeviz.tipuriSumare.Valoare_Actuala.ToString.Replace("_", " "))
+        Return "indice " & numar(Optim.getDecimalValue(actuala("Indice_Actualizare"))) & ", total " & numar(CDec(actuala("Total"))) & " -> " & numar(CDec(actuala("Total_Actual")))
+    End Function
+
+    ''' <summary>A number as the tests write it: at most four decimals, no trailing zeros.</summary>
+    Private Shared Function numar(ByVal valoare As Decimal) As String
+        Return valoare.ToString("0.####", Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>
+    ''' The main window made (the editors tell it of their title) and the contracts window as it opens it, given to
+    ''' the body; the editors and both windows closed after.
+    ''' </summary>
+    Private Sub inContracte(ByVal mesaje As List(Of String), ByVal corp As Action(Of frmInvestitii_2011))
+        structuri(mesaje)
+        FereastraPrincipalaTests.faraFereastraInitiala()
+        Dim principala As frmWinDoc = Nothing
+        Dim frm As frmInvestitii_2011 = Nothing
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    principala = New frmWinDoc()
+                    frm = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+                End Sub))
+            corp(frm)
+        Finally
+            For Each f As Form In Application.OpenForms.OfType(Of frmDeviz).ToList()
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() f.Dispose()))
+            Next
+            If frm IsNot Nothing Then frm.Close()
+            If principala IsNot Nothing Then principala.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Decont_MetodaCursEuro_IndiceDinCursuri_PastratDupaSalvare()
+        ' A settlement updated by "Metoda curs euro", offer rate 4.8 (the estimate's) and settlement rate 5.1 (set in
+        ' the statement's configuration): "Editare avansata" opens it with both rates; "Calcul" gives the index
+        ' (5.1 / 4.8 - 1) x 100 = 6.25 on the realised value 6 x 300 + 2.5 x 4000 = 11800, updated to 12537.5. Saved,
+        ' closed and opened again: the same rates, and the same after "Calcul".
+        Dim mesaje As New List(Of String)
+        inContracte(mesaje,
+            Sub(frm)
+                Dim s As Long() = situatieActualizata(frm, "rbtActCurs", Nothing, mesaje)
+                For Each redeschis As Boolean In {False, True}
+                    Dim editor As frmDeviz = editareAvansata(frm, s(1), mesaje)
+                    Try
+                        Dim cursuri As String = "curs " & caseta(editor, "txtActualizareEuroCursOferta") & " / " & caseta(editor, "txtActualizareEuroCursDecont")
+                        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() EditorDevizTests.calculeaza(editor)))
+                        Assert.Equal("curs 4.8 / 5.1; indice 6.25, total 11800 -> 12537.5", cursuri & "; " & actualizarea(editor))
+                        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()))
+                    Finally
+                        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                            Sub()
+                                editor.Close()
+                                asteapta(500)
+                            End Sub))
+                    End Try
+                    Assert.Equal(5.1D, CDec(_db.Valoare("SELECT CursEuro FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & s(2) & ")")))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Decont_MetodaPolinomiala_IndiceDinCoeficienti()
+        ' A settlement updated by "Metoda polinomiala", its materials settled at 330 and 4400 over the offer's 300 and
+        ' 4000: "Editare avansata" opens it with its coefficients, and "Calcul" gives them again: materials only
+        ' (a1 = 1) at k1 = 12980 / 11800 = 1.1 (realised 6 and 2.5 at the settlement's prices over the offer's). A
+        ' coefficient typed (the labour index k2, of no weight here) gives the index from them,
+        ' (a1 k1 + a2 k2 + a3 k3 + a4 k4 - 1) x 100 = 10: the realised 11800 updated to 12980.
+        Dim mesaje As New List(Of String)
+        inContracte(mesaje,
+            Sub(frm)
+                Dim s As Long() = situatieActualizata(frm, "rbtActPolinomial", {330D, 4400D}, mesaje)
+                Dim editor As frmDeviz = editareAvansata(frm, s(1), mesaje)
+                Dim coeficienti = Function() String.Join(" ", {"A1", "A2", "A3", "A4", "K1"}.Select(Function(c) c & "=" & caseta(editor, "txtActualizarePolin" & c)))
+                Dim laDeschidere As String = coeficienti()
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() EditorDevizTests.calculeaza(editor)))
+                Assert.True(laDeschidere = "A1=1 A2=0 A3=0 A4=0 K1=1.1", laDeschidere & " / " & String.Join(" | ", mesaje))
+                Assert.Equal(laDeschidere, coeficienti())
+                Dim k2 As NumericTextBox = CType(membru(editor, "txtActualizarePolinK2"), NumericTextBox)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        editor.Activate()
+                        k2.Focus()
+                        asteapta(200)
+                        k2.Text = "1.05"
+                    End Sub))
+                Assert.Equal("indice 10, total 11800 -> 12980", actualizarea(editor) & If(k2.Focused, "", " (k2 not focused)"))
+            End Sub)
+    End Sub
+
     Private Shared Iterator Function toate(ByVal nod As TreeNode) As IEnumerable(Of TreeNode)
         Yield nod
         For Each copil As TreeNode In nod.Nodes
