@@ -638,7 +638,7 @@ Public Enum enum_TipFereastraInvestitii
     Nimic = 82
     Normal = 83
     Obiecte = 84
-    Obiectiv = 85
+    Obiectiv = Oferte
     Oferta = 86
     Ofertare = Oferte
     OfertareDecontare = Oferte
@@ -824,7 +824,7 @@ Public Enum enum_TipEditor As Long
     situatii_plata_proiect = Decont
     Situratie = Decont
     Stoc = 132
-    StructuraDevizeSeparate = 133
+    StructuraDevizeSeparate = Deviz
     structuri = 134
     structuriDeviz = 135
     StucturaLista = 136
@@ -889,7 +889,7 @@ Public Enum enum_TipResursaSelectat As Long
     Man = Manopera
     ManoperaCalificata = Manopera
     ManoperaNorma = 45
-    ManoperaPersonal = 46
+    ManoperaPersonal = Manopera
     ManoperaProprie = 47
     ManoperaSpecifica = 48
     ManoperaTehnologica = Manopera
@@ -1542,12 +1542,12 @@ Public Enum enum_TipColectie
     Recycle = enum_tipuriColectii.recycle
     Antemasuratoare = enum_tipuriColectii.antemasuratoare
     Deviz_General_Recapitulatie = enum_tipuriColectii.devizgeneral
-    Deviz = 14
-    Lista = 15
-    Oferta_Deviz = 16
-    Arhiva_Oferte = 17
-    Arhiva_Antemasuratoare = 18
-    Deviz_Centralizator_NCS = 19
+    Deviz = enum_tipuriColectii.centralizatoare
+    Lista = enum_tipuriColectii.sabloanedevizgeneral
+    Oferta_Deviz = enum_tipuriColectii.bazepret
+    Arhiva_Oferte = enum_tipuriColectii.sabloanepredefiniteinvestitii
+    Arhiva_Antemasuratoare = enum_tipuriColectii.sabloanepredefiniteinvestitiiAM
+    Deviz_Centralizator_NCS = enum_tipuriColectii.rapoartediverse
     Locatie = 3
     General = 5
     ' Indicators keep their collections in ColectiiIndicatoare, not in Structura: no structure has this type.

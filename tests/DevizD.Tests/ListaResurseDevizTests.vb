@@ -101,6 +101,127 @@ Partial Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
+    ''' The list's "Salvare preturi in baza de pret" into a price base made in the offers window ("Baze
+    ''' De Pret" > "Adaugare nou > Baza de pret"): the estimate's material stored there at the price
+    ''' typed in the list; then another estimate's list takes it back ("Preluare din BP").
+    ''' </summary>
+    <Fact>
+    Public Sub ListaResurse_SalvareInBazaDePret_PretulDevizuluiSePastreazaSiSePreiaInAltDeviz()
+        adaugaMaterialInCatalog(900721, "MTL21", "Ciment baza pret", 12.5D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                ' Another estimate of the object and a price base, made in the offers window; the estimate saved and opened again after them.
+                Dim arb As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                Dim obiect As Long = CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & coduri(0)))
+                adaugaNou(arb, obiect, "tsmiAdaugareNou_Devize_1", mesaje)
+                Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & obiect & ")"))
+                Dim bazaPret As Long = bazaDePretNoua(mesaje)
+                Dim codBazaPret As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & bazaPret))
+                Dim lista As frmLista_2012 = listaCuMaterial(salvatSiRedeschis(editor, coduri(1), mesaje), "Ciment baza pret", mesaje)
+                ' The price typed in the list's materials page (15 over the catalogue's 12.5).
+                Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
+                Dim pret As DataGridViewColumn = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "Pret")
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        dgv.CurrentCell = dgv.Rows(0).Cells(pret.Index)
+                        dgv.Rows(0).Cells(pret.Index).Value = 15D
+                        CType(dgv.Rows(0).DataBoundItem, DataRowView).EndEdit()
+                    End Sub))
+                mesaje.AddRange(prinTransfer(lista, "tsbtnSalvarePreturiInBP", bazaPret))
+                Dim inBaza As String = _db.Valoare("SELECT COUNT(*) FROM Resursa WHERE Simbol='MTL21' AND codDeviz=" & codBazaPret).ToString & ":" & _db.Valoare("SELECT MAX(Pret) FROM Resursa WHERE Simbol='MTL21' AND codDeviz=" & codBazaPret).ToString
+                Assert.True(inBaza = "1:15", inBaza & " | " & String.Join(" | ", mesaje))
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                ' The other estimate, with the material at the catalogue's price (the first estimate's chooser closed): its list takes the base's.
+                For Each f As Form In Application.OpenForms.OfType(Of frmAddArtNew).ToList()
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() f.Close()))
+                Next
+                Dim altul As frmDeviz = deschisInEditor(codDeviz, mesaje)
+                lista = listaCuMaterial(altul, "Ciment baza pret", mesaje)
+                mesaje.AddRange(prinTransfer(lista, "tsbtnPreluarePretDinBazaPret", bazaPret))
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                salvatSiRedeschis(altul, codDeviz, mesaje)
+                Assert.True(CDec(_db.Valoare("SELECT MAX(Pret) FROM Resursa WHERE Simbol='MTL21' AND codDeviz=" & codDeviz)) = 15D, String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The labour page's "Salvare preturi in baza de pret": the dialog takes the page the list passes
+    ''' (Manopera) and stores the estimate's labour in the price base at its price.
+    ''' </summary>
+    <Fact>
+    Public Sub ListaResurse_SalvareManoperaInBazaDePret_ManoperaDevizuluiIntraInBaza()
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                Dim bazaPret As Long = bazaDePretNoua(mesaje)
+                Dim deviz As frmDeviz = salvatSiRedeschis(editor, coduri(1), mesaje)
+                resursaNouaDinMeniu(deviz, "tsmiNouResursaManopera", mesaje,
+                    Sub(f)
+                        membru(Of TextBox)(f, "txtDenMan").Text = "Zidar baza pret"
+                        membru(Of TextBox)(f, "txtUMMan").Text = "ora"
+                        membru(Of ComboBox)(f, "cboCOR1").SelectedIndex = 0
+                        membru(Of ComboBox)(f, "cboCOR2").SelectedIndex = 0
+                        membru(Of TabControl)(f, "tabResurse").SelectedIndex = 1
+                        membru(Of TextBox)(f, "txtPretMan").Text = "20"
+                    End Sub)
+                Dim lista As frmLista_2012 = listaResurse(deviz, mesaje)
+                mesaje.AddRange(prinTransfer(lista, "tsbtnSalvarePreturiInBP", bazaPret, "rbtManopera"))
+                Dim codBazaPret As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & bazaPret))
+                Dim inBaza As String = _db.Valoare("SELECT COUNT(*) FROM Resursa WHERE Tip=2 AND codDeviz=" & codBazaPret).ToString & ":" & Convert.ToString(_db.Valoare("SELECT MAX(Pret) FROM Resursa WHERE Tip=2 AND DenumireAlternativa='Zidar baza pret' AND codDeviz=" & codBazaPret))
+                Assert.True(inBaza = "1:20", inBaza & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>A price base made by the offers window's tree ("Baze De Pret" > "Adaugare nou > Baza de pret"): its structure's code.</summary>
+    Private Function bazaDePretNoua(ByVal mesaje As List(Of String)) As Long
+        Dim baze As Long = CLng(_db.Valoare("SELECT MIN(codStructura) FROM Structura WHERE Nivel=" & enum_NivelStructuri.ColectieBP))
+        adaugaNou(frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte), baze, "tsmiAdaugareNou_BazaDePret_1", mesaje)
+        Return CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & baze & " AND Nivel=" & enum_NivelStructuri.BazaDePret))
+    End Function
+
+    ''' <summary>The material added to the estimate by the editor's chooser, 10 of it typed, and the editor's resource list.</summary>
+    Private Shared Function listaCuMaterial(ByVal editor As frmDeviz, ByVal denumire As String, ByVal mesaje As List(Of String)) As frmLista_2012
+        Dim grid As DataGridView = adaugaMaterial(editor, denumire, mesaje)
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
+                grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 10D
+            End Sub))
+        Return listaResurse(editor, mesaje)
+    End Function
+
+    ''' <summary>
+    ''' The list's transfer command (its button) run; in the dialog it opens, the price base's node
+    ''' clicked (to save into it) or ticked (to take from it) and OK pressed, the transfer waited for
+    ''' as the dialog closes at its end. The messages shown.
+    ''' </summary>
+    Private Shared Function prinTransfer(ByVal lista As frmLista_2012, ByVal buton As String, ByVal bazaPret As Long, Optional ByVal pagina As String = "rbtMateriale") As List(Of String)
+        Dim ales As Boolean = False
+        Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
+        raspunsuri(GetType(frmPreluareSalvarePreturiBP_2012)) =
+            Sub(dialog)
+                If ales Then Return
+                ales = True
+                Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = membru(Of GarneTo.DataSourceComponents.dataSourceTreeView)(dialog, "trvInvestitii")
+                Dim nod As TreeNode = arbore.getNod(bazaPret)
+                If nod IsNot Nothing AndAlso arbore.CheckBoxes Then
+                    nod.Checked = True
+                ElseIf nod IsNot Nothing Then
+                    GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(arbore, {New TreeNodeMouseClickEventArgs(nod, MouseButtons.Left, 1, 0, 0)})
+                End If
+                ' A dialog with no such node or no OK is left by its Cancel.
+                Dim ok As Button = membru(Of Button)(dialog, "btnOK")
+                membru(Of Button)(dialog, If(nod IsNot Nothing AndAlso ok.Visible AndAlso ok.Enabled, "btnOK", "btnCancel")).PerformClick()
+            End Sub
+        Return FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                membru(Of ToolStripButton)(lista, pagina).PerformClick()
+                membru(Of ToolStripButton)(lista, buton).PerformClick()
+            End Sub, raspunsuri)
+    End Function
+
+    ''' <summary>
     ''' An estimate of the offers window, made by its tree's add commands (project, object, estimate)
     ''' behind the licence, opened in the editor; the job runs with the editor and the codes of the
     ''' estimate's structure and of the estimate.
