@@ -15,14 +15,8 @@ Partial Public Class EditorDevizTests
         Dim mesaje As New List(Of String)
         cuDevizOfertaDeschis(mesaje,
             Sub(editor, coduri)
-                Dim grid As DataGridView = adaugaMaterial(editor, "Mortar lista", mesaje)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
-                        grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 10D
-                    End Sub))
                 ' MTL02's row of the list, replaced by the material the chooser finds; the list saved as it closes.
-                Dim lista As frmLista_2012 = listaResurse(editor, mesaje)
+                Dim lista As frmLista_2012 = listaCuMaterial(editor, "Mortar lista", mesaje)
                 Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
                 Dim titlu As String = prinAlegere(mesaje, "Caramida lista",
                     Sub()
@@ -110,14 +104,8 @@ Partial Public Class EditorDevizTests
         Dim mesaje As New List(Of String)
         cuDevizOfertaDeschis(mesaje,
             Sub(editor, coduri)
-                Dim grid As DataGridView = adaugaMaterial(editor, "Var lista", mesaje)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                    Sub()
-                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_cntDB")
-                        grid.Rows(0).Cells("dgvCD_col_cntDB").Value = 10D
-                    End Sub))
                 Dim materiale = Function(l As frmLista_2012) String.Join(",", membru(Of DataGridView)(l, "dgv_Material").Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("dgvcMaterial_Simbol").Value.ToString))
-                Dim lista As frmLista_2012 = listaResurse(editor, mesaje)
+                Dim lista As frmLista_2012 = listaCuMaterial(editor, "Var lista", mesaje)
                 Assert.True(materiale(lista) = "MTL04", lista.Text & " | " & String.Join(" | ", mesaje))
                 mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
                 ' "Adaugare nou > Obiecte" on the estimate's project, the editor still open.
