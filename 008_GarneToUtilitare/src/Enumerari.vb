@@ -264,8 +264,8 @@ Public Enum enum_NivelStructuri As Long
     DevizOferta_Comparativ = 1748
     DevizOfertaSmart = 1749
     dosarAntemasuratori = DosarRaportareSituatiePlata
-    DosarRaportare_Capitol = 1751
-    DosarRaportare_Obiect = 1752
+    DosarRaportare_Capitol = Investitie
+    DosarRaportare_Obiect = StructuraMin
     ETAPA_CU_DEVIZ = Deviz
     Executie_Deviz = Deviz
     FACTURA = 1755
@@ -367,7 +367,7 @@ Public Enum enum_NivelFisier As Long
     SeparatorSaltInPagina = 6001
     PaginaAlba = 7001
     Cuprins = 8001
-    CSP = 8002
+    CSP = 49
     CSP_echipamente = 8003
     NivelDecont = 8004
     NivelDeviz = 8005
@@ -591,7 +591,7 @@ Public Enum enum_TipFereastraInvestitii
     Decont = Contracte
     Decontare = Contracte
     Decontari = Contracte
-    DefinireCantitatiSituatiiPlata = 39
+    DefinireCantitatiSituatiiPlata = RapoarteDecontare
     Deviz = Devize
     Deviz_General = DevizGeneral
     DevizD = 41

@@ -238,10 +238,10 @@ End Enum
 
 ''' <summary>Codes of the report dossier's special files.</summary>
 Public Enum enum_SimbolFisier As Long
-    SaltInPagina = -1
-    PaginaAlba = -2
-    Cuprins = -3
-    ImportImagine = -4
+    SaltInPagina = enum_NivelFisier.SeparatorSaltInPagina
+    PaginaAlba = enum_NivelFisier.PaginaAlba
+    Cuprins = enum_NivelFisier.Cuprins
+    ImportImagine = enum_NivelFisier.ImaginiDosarRaportare
 End Enum
 
 Public Enum enum_NivelStructura As Long

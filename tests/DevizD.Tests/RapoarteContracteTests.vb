@@ -280,6 +280,26 @@ Public Class RapoarteContracteTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub DosarRaportare_ButonulCSP_AdaugaRaportulCSP()
+        ' A dossier under the project whose payment statement has the estimate attached, opened from the contracts window.
+        situatie()
+        Dim mesaje As New List(Of String)
+        Dim dosar As frmDosarRaportare1 = RapoarteDevizTests.dosarNou(_structuri(0), enum_TipFereastraInvestitii.Contracte)
+        Try
+            Dim csp As ToolStripMenuItem = CType(membru(dosar, "btnCSP"), ToolStripMenuItem)
+            Assert.True(csp.Available)
+            ' The statement ticked in the dossier's tree, then "CSP".
+            Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(dosar, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+            panaLaSfarsit(Function() arbore.getNod(_situatie) IsNot Nothing)
+            arbore.getNod(_situatie).Checked = True
+            csp.PerformClick()
+            Assert.Contains("CSP", RapoarteDevizTests.fisiereListate(dosar))
+        Finally
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() dosar.Close()))
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The settlement's price base opened from an entry (deschide gives the window it is opened from): its two
     ''' materials listed, their settled prices typed and saved, then shown again by a new opening and kept in the

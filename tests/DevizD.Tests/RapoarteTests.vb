@@ -322,4 +322,77 @@ Public Class RapoarteDevizTests
         Assert.Equal(7001, CInt(_db.Valoare("SELECT codFisier FROM Link_DosarRaportare_Structura WHERE codDosarRaportare=" & cod)))
     End Sub
 
+    ''' <summary>A new dossier under the structure, made as "Salvare ca" makes one, opened for editing as the tree opens it (frmInvestitii_2011.23.vb) in the window kind given.</summary>
+    Friend Shared Function dosarNou(ByVal parinte As Long, ByVal tipFereastra As enum_TipFereastraInvestitii) As frmDosarRaportare1
+        Dim cod As Long
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim tran As SqlTransaction = cn.BeginTransaction
+            cod = UtilInv.addDosarRaportareNou(parinte, "Dosar " & Guid.NewGuid.ToString("N"), cn, tran, enum_NivelStructuri.DosarRaportare, True, 0)
+            tran.Commit()
+        End Using
+        Dim dosar As frmDosarRaportare1 = frmDosarRaportare1.GetInstance(cod, enum_NivelStructuri.DosarRaportare, tipFereastra, clsDrepturiAplicatie.drepturiAplicatie.Demo, False)
+        dosar.Show()
+        Application.DoEvents()
+        Return dosar
+    End Function
+
+    ''' <summary>The reports the dossier's file grid lists (its view's rows), by name.</summary>
+    Friend Shared Function fisiereListate(ByVal dosar As frmDosarRaportare1) As List(Of String)
+        Return CType(membru(dosar, "dvwFisiere"), DataView).Cast(Of DataRowView).Select(Function(r) CStr(r("Denumire"))).ToList
+    End Function
+
+    <Fact>
+    Public Sub DosarRaportare_CumulatProiectSiObiect_ListateSiScoaseLaDebifare()
+        Dim mesaje As New List(Of String)
+        Dim dosar As frmDosarRaportare1 = dosarNou(structuri(mesaje)(0), enum_TipFereastraInvestitii.Oferte)
+        Try
+            ' The whole tree ticked ("Selecteaza tot"), then "CP", "CO" and back to the estimates' reports.
+            CType(membru(dosar, "tsbSelectAllCheck"), ToolStripButton).PerformClick()
+            CType(membru(dosar, "btnCP"), ToolStripMenuItem).PerformClick()
+            Assert.Contains("C5cp", fisiereListate(dosar))
+            CType(membru(dosar, "btnCO"), ToolStripMenuItem).PerformClick()
+            Assert.Contains("C5co", fisiereListate(dosar))
+            Assert.DoesNotContain("C5cp", fisiereListate(dosar))
+            CType(membru(dosar, "btnNo"), ToolStripMenuItem).PerformClick()
+            Assert.DoesNotContain("C5co", fisiereListate(dosar))
+            Assert.Empty(CType(membru(dosar, "_dtFisiere"), DataTable).Select("Denumire IN ('C5cp', 'C5co')"))
+        Finally
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() dosar.Close()))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DosarRaportare_Cuprins_SeDeschideSiIsiPastreazaPaginileLaCalcul()
+        Dim mesaje As New List(Of String)
+        Dim dosar As frmDosarRaportare1 = dosarNou(structuri(mesaje)(0), enum_TipFereastraInvestitii.Oferte)
+        Dim viewer As GarneTo.ReportTools.frmReportViewer = Nothing
+        Try
+            ' A blank page ("Inserare pagina alba") and "Adaugare cuprins", then the contents' row chosen and "Deschide Raport".
+            CType(membru(dosar, "tsbAdaugarePaginaAlbaUltimaPoz"), ToolStripButton).PerformClick()
+            CType(membru(dosar, "tsbAdaugareCuprins"), ToolStripButton).PerformClick()
+            Dim grid As DataGridView = CType(membru(dosar, "dgvDosarRaportare"), DataGridView)
+            Dim rand As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Denumire")) = "Cuprins")
+            grid.CurrentCell = rand.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            rand.Selected = True
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(dosar, "tsmiDeschidRaport"), ToolStripMenuItem).PerformClick()))
+            viewer = GarneTo.ReportTools.frmReportViewer.GetInstance()
+            Dim pagina As Object = viewer.TabControlRapoarte.SelectedTab
+            Assert.True(pagina IsNot Nothing AndAlso CStr(membru(pagina, "Text")).StartsWith("Cuprins"), String.Join(" | ", mesaje))
+            ' "Calcul pagini", all rows: the contents keeps its pages and stays printed.
+            Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(dosar, "bgwDosarRaportare"), System.ComponentModel.BackgroundWorker)
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    CType(membru(dosar, "btnCalculPagini"), ToolStripButton).PerformClick()
+                    panaLaSfarsit(Function() Not lucru.IsBusy)
+                    asteapta(500)
+                End Sub))
+            Dim cuprins As DataRow = CType(membru(dosar, "_dtDosarRaportare"), DataTable).Select("Denumire='Cuprins'").Single
+            Assert.True(CInt(cuprins("NrPaginiRaport")) > 0 AndAlso CBool(cuprins("Tipareste")), cuprins("NrPaginiRaport").ToString & " / " & String.Join(" | ", mesaje))
+        Finally
+            If viewer IsNot Nothing Then viewer.Close()
+            FereastraPrincipalaTests.cuDa(Sub() dosar.Close())
+        End Try
+    End Sub
+
 End Class
