@@ -20,7 +20,7 @@ Partial Public Class EditorDevizTests
                 Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
                 Dim titlu As String = prinAlegere(mesaje, "Caramida lista",
                     Sub()
-                        dgv.CurrentCell = dgv.Rows(0).Cells("dgvcMaterial_Simbol")
+                        dgv.CurrentCell = dgv.Rows(0).Cells("dgcol_Material_Simbol")
                         dgv.Rows(0).Selected = True
                         membru(Of ToolStripMenuItem)(lista, "tsmi_Material_Inlocuire").PerformClick()
                     End Sub)
@@ -104,7 +104,7 @@ Partial Public Class EditorDevizTests
         Dim mesaje As New List(Of String)
         cuDevizOfertaDeschis(mesaje,
             Sub(editor, coduri)
-                Dim materiale = Function(l As frmLista_2012) String.Join(",", membru(Of DataGridView)(l, "dgv_Material").Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("dgvcMaterial_Simbol").Value.ToString))
+                Dim materiale = Function(l As frmLista_2012) String.Join(",", membru(Of DataGridView)(l, "dgv_Material").Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("dgcol_Material_Simbol").Value.ToString))
                 Dim lista As frmLista_2012 = listaCuMaterial(editor, "Var lista", mesaje)
                 Assert.True(materiale(lista) = "MTL04", lista.Text & " | " & String.Join(" | ", mesaje))
                 mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))

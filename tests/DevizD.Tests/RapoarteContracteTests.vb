@@ -298,7 +298,7 @@ Public Class RapoarteContracteTests
                         Dim lista As frmLista_2012 = incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
                         Dim dgv As DataGridView = CType(membru(lista, "dgv_Material"), DataGridView)
                         Dim pret As Integer = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "Decontare_Pret").Index
-                        Dim randuri = dgv.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells("dgvcMaterial_Simbol").Value))
+                        Dim randuri = dgv.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells("dgcol_Material_Simbol").Value))
                         Assert.True(simboluri.All(AddressOf randuri.ContainsKey), String.Join(", ", randuri.Keys) & " / " & String.Join(" | ", mesaje))
                         For i As Integer = 0 To 1
                             If redeschisa Then
@@ -345,6 +345,89 @@ Public Class RapoarteContracteTests
                                CType(membru(sp, "tsbtnListaResurse"), ToolStripButton).PerformClick()
                                Return sp
                            End Function, {320D, 4200D})
+    End Sub
+
+    ''' <summary>
+    ''' The settlement's list opened from the statement window's "Baza pret", given to the body; closed after, its
+    ''' changes not saved (the question answered No), then the statement window.
+    ''' </summary>
+    Private Sub inListaSituatiei(ByVal mesaje As List(Of String), ByVal corp As Action(Of frmLista_2012))
+        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie())
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    sp.Show()
+                    incarcata(sp)
+                    CType(membru(sp, "tsbtnListaResurse"), ToolStripButton).PerformClick()
+                End Sub))
+            corp(incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart"))
+        Finally
+            Dim nu As New Dictionary(Of Type, Action(Of Form)) From {{GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic), Sub(f) f.DialogResult = DialogResult.No}}
+            For Each f As Form In Application.OpenForms.OfType(Of frmLista_2012).ToList()
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() f.Close(), nu))
+            Next
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+        End Try
+    End Sub
+
+    ''' <summary>The rows of the list's page shown, all selected.</summary>
+    Private Shared Function toateAlese(ByVal lista As frmLista_2012) As DataGridView
+        For Each r As DataGridViewRow In lista.gridCurent.Rows
+            r.Selected = True
+        Next
+        Return lista.gridCurent
+    End Function
+
+    <Fact>
+    Public Sub SituatieDePlata_ListaResurse_PreturiDeReferintaPeRandurileAlese()
+        ' Both materials in the catalogue with a reference price; in the settlement's list both rows selected and
+        ' "Preluare automata ... > Preturi de referinta > Actual": their settled prices are the reference ones.
+        For Each m In {Tuple.Create(9861, "MCA01A1", "mc", 250), Tuple.Create(9862, "MCZ01A1", "t", 3900)}
+            _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM) VALUES (" & m.Item1 & ", '" & m.Item2 & "', '" & m.Item2 & "', '" & m.Item3 & "')")
+            _db.Executa("INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Moneda, Pret) SELECT " & m.Item1 & ", MAX(IndexPretReferinta), 'lei', " & m.Item4 & " FROM IndexPretReferinta")
+        Next
+        Dim mesaje As New List(Of String)
+        Dim preturi As String = Nothing
+        inListaSituatiei(mesaje,
+            Sub(lista)
+                Dim dgv As DataGridView = toateAlese(lista)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(lista, "tsmi_Material_Pret_Automat_Referinta_Actual"), ToolStripMenuItem).PerformClick()))
+                preturi = String.Join(" ", dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView).Row).OrderBy(Function(r) CStr(r("Simbol"))).Select(Function(r) r("Simbol").ToString & "=" & numar(CDec(r("Decontare_Pret")))))
+            End Sub)
+        Assert.True(preturi = "MCA01A1=250 MCZ01A1=3900", preturi & " / " & String.Join(" | ", mesaje))
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlata_ListaResurse_SalvarePreturiInBazaDePret_DialogulCuRandurileAlese()
+        ' In the settlement's list both rows selected and "Salvare preturi intr-o baza de pret": its dialog opens with
+        ' the two resources (left by its Cancel).
+        Dim mesaje As New List(Of String)
+        Dim resurse As String = Nothing
+        inListaSituatiei(mesaje,
+            Sub(lista)
+                toateAlese(lista)
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                    Sub() CType(membru(lista, "tsmi_Material_SalveazaInBP"), ToolStripMenuItem).PerformClick(),
+                    New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmPreluareSalvarePreturiBP_2012),
+                        Sub(d)
+                            resurse = String.Join(" ", membru(Of List(Of frmPreluareSalvarePreturiBP_2012.resurseSelectate))(d, "_liniiResurseSelectate").Select(Function(r) r.simbol).OrderBy(Function(x) x))
+                            membru(Of Button)(d, "btnCancel").PerformClick()
+                        End Sub}}))
+            End Sub)
+        Assert.True(resurse = "MCA01A1 MCZ01A1", resurse & " / " & String.Join(" | ", mesaje))
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlata_ListaResurse_PaginaFraht()
+        ' The settlement's list, its "Fraht" page pressed: its two materials shown, no message.
+        Dim mesaje As New List(Of String)
+        Dim randuri As Integer = 0
+        inListaSituatiei(mesaje,
+            Sub(lista)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(lista, "rbtFraht"), ToolStripButton).PerformClick()))
+                randuri = lista.gridCurent.Rows.Count
+            End Sub)
+        Assert.True(randuri = 2 AndAlso mesaje.Count = 0, randuri & " / " & String.Join(" | ", mesaje))
     End Sub
 
     <Fact>
@@ -541,7 +624,7 @@ Public Class RapoarteContracteTests
                     Dim dgv As DataGridView = CType(membru(lista, "dgv_Material"), DataGridView)
                     Dim pret As Integer = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "Decontare_Pret").Index
                     For Each r As DataGridViewRow In dgv.Rows
-                        r.Cells(pret).Value = preturiDecont(If(CStr(r.Cells("dgvcMaterial_Simbol").Value) = "MCA01A1", 0, 1))
+                        r.Cells(pret).Value = preturiDecont(If(CStr(r.Cells("dgcol_Material_Simbol").Value) = "MCA01A1", 0, 1))
                         CType(r.DataBoundItem, DataRowView).EndEdit()
                     Next
                     CType(membru(lista, "tsbtnSalvare"), ToolStripButton).PerformClick()
