@@ -331,7 +331,7 @@ Partial Public Class utilEdDev
                                         "CONVERT(CONVERT(CONVERT(" & campValoare & "*1E" & nrZecimale & ",'System.Decimal'), 'System.Int64')/1E" & nrZecimale & ", 'System.Decimal')" & _
                                         "= CONVERT(CONVERT(CONVERT((" & campValoare & "+0.00000000001)" & "*1E" & nrZecimale & ",'System.Decimal'), 'System.Int64')/1E" & nrZecimale & ", 'System.Decimal')," & _
                                         "CONVERT(CONVERT(CONVERT((" & campValoare & ")" & "*1E" & nrZecimale & ",'System.Decimal'), 'System.Int64')/1E" & nrZecimale & ", 'System.Decimal')," & _
-                                        "CONVERT(CONVERT(CONVERT((" & campValoare & "+0.00000000001)" & "*1E" & nrZecimale & ",'System.Decimal'), 'System.Int64')/1E" & nrZecimale & ", 'System.Decimal')" & "))," & campValoare & ")"
+                                        "CONVERT(CONVERT(CONVERT((" & campValoare & "+0.00000000001)" & "*1E" & nrZecimale & ",'System.Decimal'), 'System.Int64')/1E" & nrZecimale & ", 'System.Decimal')" & ")," & campValoare & ")"
 
         Return oValoareRotunjita
 

@@ -308,7 +308,7 @@ Public Enum enumImageIndexSTDTreeIndicatoare As Integer
 End Enum
 
 Public Enum enuTipOptiuneRaportare As Integer
-    [boolean] = 1
+    [boolean] = 3
     imagine = 2
 End Enum
 
@@ -324,7 +324,7 @@ End Enum
 
 Public Enum EcranRaport As Integer
     Deviz = 0
-    DevizeRotunjit = 1
+    DevizeRotunjit = 5
 End Enum
 
 Public Enum enum_TipStructura As Long

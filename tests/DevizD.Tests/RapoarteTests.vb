@@ -323,3 +323,79 @@ Public Class RapoarteDevizTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The reports' options as OptiuniRaportare.xml gives them, on the database the program's upgrade builds: the
+''' header elements and file 11's options of C11, a Yes/No option, the rounded calculation's options (file 5).
+''' </summary>
+Public Class RapoarteOptiuniTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+    End Sub
+
+    ''' <summary>A project of the offers window with an object (codes cod, cod+1), as the tree makes them.</summary>
+    Private Sub proiectCuObiect(ByVal cod As Long)
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & cod & ", 0, 100, 1, 'Bloc C1', 'INV', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & cod + 1 & ", " & cod & ", 101, 1, 'Obiect', 'OB1', 1, 5, '2024-03-01', 'lei')")
+    End Sub
+
+    ''' <summary>C11 of an object's equipment list with two pieces: both, under its header (file 11's options).</summary>
+    <Fact>
+    Public Sub C11_ListaDeEchipamente_EchipamenteleCuAntetul()
+        proiectCuObiect(9130)
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9133, 9131, 1008, 2, 'Echipamente', 'E1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Echipament (codEchipament, codStructura, Pozitie, Simbol, Denumire, Cantitate, UM, Pret, Moneda) VALUES (9131, 9133, 1, 'P1', 'Pompa K', 2, 'buc', 1500, 'lei')")
+        _db.Executa("INSERT INTO Echipament (codEchipament, codStructura, Pozitie, Simbol, Denumire, Cantitate, UM, Pret, Moneda) VALUES (9132, 9133, 2, 'C1', 'Centrala K', 1, 'buc', 9000, 'lei')")
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 11, 9133, 9133, True, False, False, "C11.rpt", 1, False, False))
+        Dim fisier As String = Path.Combine(Path.GetTempPath(), "C11_" & Guid.NewGuid.ToString("N") & ".pdf")
+        Try
+            rezultat.Raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+            Dim text As String = File.ReadAllText(fisier)
+            For Each cerut As String In {"Pompa K", "Centrala K", "OBIECTIV:", "Bloc C1", "OBIECTUL:"}
+                Assert.True(text.Contains(cerut), cerut & ": " & String.Join(" | ", mesaje))
+            Next
+        Finally
+            File.Delete(fisier)
+        End Try
+    End Sub
+
+    ''' <summary>A Yes/No option set on the sample estimate, as the options window saves it, reads True in its C5.</summary>
+    <Fact>
+    Public Sub C5_OptiuneDaNuSetata_CititaAdevarat()
+        Dim deviz As Long = CLng(_db.Valoare("SELECT MIN(d.codStructura) FROM Structura d JOIN Structura o ON d.codParinte = o.codStructura JOIN Structura p ON o.codParinte = p.codStructura WHERE p.codParinte = -777 AND p.Denumire = 'Casa exemplu'"))
+        _db.Executa("INSERT INTO Link_OptiuniRaportare_Structura (codFisier, codOptiune, codStructura, Valoare, Pozitie) VALUES (5, 92, " & deviz & ", 'True', 110)")
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 5, deviz, deviz, True, False, False, "C5.rpt", 1, False, False))
+        Assert.True(CType(rezultat.DataSource.OptiuniRaportare.Rows(0), DSRapoarte.OptiuniRaportareRow).Stampila_Semnaturi_Ultima_Pagina_Afisare, String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
+    ''' "Recalculeaza valoarea devizelor" on a project with "Calcul rotunjit" (frmInvestitii_2011.17.vb): the
+    ''' estimate's value from the quantity and price rounded at C5's decimals (3.333 x 0.5), not 1.6665.
+    ''' </summary>
+    <Fact>
+    Public Sub RecalculareRotunjita_ValoareaDevizuluiRotunjita()
+        proiectCuObiect(9140)
+        _db.Executa("UPDATE Structura SET CalculRotunjit = 1 WHERE codStructura = 9140")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9142, 9141, 1001, 1, 'Deviz', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (91420, 9142, 'Deviz', 5, 'lei', '2024-03-01')")
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, 91420, 1, "A", "Sapatura", "TSA01", "mc", 3.333D, True)
+            Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, 91420, enum_TipResursaSelectat.Material, "Nisip", "MTB01", "mc", 1000, 0.5D, "lei", False)
+            utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, 91420, articol, 1, resursa, 1, 1, "R", "")
+            utilCalculDecontDeviz.CalculareDevize("91420", cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() Call New utilCalculDecontDevizRotunjit().CalculareDeconturiDevizeRotunjit(9140, "91420", "", New SqlConnection(utilDB.dataBaseConnectionString), Nothing))
+        Dim valoare As Object = _db.Valoare("SELECT Valoare FROM Deviz WHERE codDeviz = 91420")
+        Assert.True(CDec(valoare) = 1.67D, valoare.ToString & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+End Class
