@@ -346,6 +346,10 @@ namespace SqlServerStandIn
             catch (Exception e) when (e.InnerException is SqlError se) { throw se; }
         }
 
+        /// <summary>A sized column's type in full: its table's declared type, else a string or binary one of any length.</summary>
+        string SizedDeclType(SqliteDataReader r, int i, string dt, ref System.Data.DataTable schema) =>
+            FullDeclType(r, i, ref schema) ?? (dt.EndsWith("char", StringComparison.OrdinalIgnoreCase) || dt.EndsWith("binary", StringComparison.OrdinalIgnoreCase) ? dt + "(-1)" : dt);
+
         /// <summary>The declared type with its (precision, scale), which the reader's type name leaves out.</summary>
         string FullDeclType(SqliteDataReader r, int i, ref System.Data.DataTable schema)
         {
@@ -376,7 +380,7 @@ namespace SqlServerStandIn
             {
                 string dt = null;
                 try { dt = r.GetDataTypeName(i); } catch { }
-                if (dt != null && SizedTypes.Contains(dt)) dt = sized[i] ??= FullDeclType(r, i, ref schema) ?? (dt.EndsWith("char", StringComparison.OrdinalIgnoreCase) || dt.EndsWith("binary", StringComparison.OrdinalIgnoreCase) ? dt + "(-1)" : dt);
+                if (dt != null && SizedTypes.Contains(dt)) dt = sized[i] ??= SizedDeclType(r, i, dt, ref schema);
                 var h = hints != null && i < hints.Count ? hints[i] : null;
                 // a soft hint (an expression's type) leaves the type to the values, and stands when there are none
                 decl[i] = h == null ? DeclType(dt) : h.Soft ? null : h;
@@ -1025,10 +1029,13 @@ namespace SqlServerStandIn
                 try { rdr = Command("SELECT * FROM (" + sql + ") LIMIT 0", vars, f).ExecuteReader(); }
                 catch (SqliteException e) { throw Map(e, sql); }
                 var cols = new List<string>();
+                System.Data.DataTable schema = null;
                 for (int i = 0; i < rdr.FieldCount; i++)
                 {
                     string dt = null; try { dt = rdr.GetDataTypeName(i); } catch { }
                     if (dt == "INTEGER" || dt == "TEXT" || dt == "REAL" || dt == "BLOB") dt = null;
+                    // a sized type keeps its length, as Read gives it
+                    if (dt != null && SizedTypes.Contains(dt)) dt = SizedDeclType(rdr, i, dt, ref schema);
                     cols.Add(Translator.Quote(rdr.GetName(i)) + " " + (dt ?? "") + (dt != null && SqlType.FromName(dt)?.Kind == SqlKind.NVarChar ? " COLLATE NOCASE" : ""));
                 }
                 rdr.Close();

@@ -254,6 +254,23 @@ namespace SqlServer.Tests
         }
 
         [Fact]
+        public void SelectIntoKeepsTheColumnsLength()
+        {
+            using (var c = Open())
+            {
+                // as the resources import stages its rows: an empty copy of the table, filled by a bulk copy
+                Exec(c, "CREATE TABLE Manopera (codManopera bigint NOT NULL, Denumire nvarchar(255) NULL)");
+                Exec(c, "SELECT * INTO xxxManopera FROM Manopera WHERE codManopera=-1");
+                var dt = new DataTable();
+                dt.Columns.Add("codManopera", typeof(long)); dt.Columns.Add("Denumire", typeof(string));
+                dt.Rows.Add(7L, "Zidar categoria a III-a");
+                using (var bulk = new SqlBulkCopy(c) { DestinationTableName = "xxxManopera" })
+                    bulk.WriteToServer(dt);
+                Assert.Equal("Zidar categoria a III-a", Scalar(c, "SELECT Denumire FROM xxxManopera WHERE codManopera = 7"));
+            }
+        }
+
+        [Fact]
         public void UpdateAndDeleteWithJoinedFrom()
         {
             using (var c = Open())
