@@ -476,7 +476,7 @@ Public Enum enum_tipResursaImportata
     resurse_utilaj = 2
     resurse_transport = 3
     resurse_liste = 4
-    eListeSalarii = 5
+    eListeSalarii = resurse_liste
     eManopera = resurse_manopera
     eMateriale = resurse_Materiale
     eTransport = resurse_transport
@@ -511,7 +511,7 @@ Public Enum enum_tratareDateImportFisier
     suprascriere = 0
     intrebare = 1
     completare = 2
-    Actualizare = 3
+    Actualizare = suprascriere
     AdaugaCuCodeNoi = completare
     intrebaFiecare = intrebare
     SuprascrieInBD = suprascriere

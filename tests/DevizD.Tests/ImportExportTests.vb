@@ -87,4 +87,76 @@ Public Class ImportExportTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ResurseExportateDinDCIntern_ImportActualizari_RevinSiRaspunsulDaLeActualizeaza()
+        ' Two materials, a labour, a machine, a transport and two lists, one with both materials and the labour.
+        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM, Pret449) VALUES (9601, 'MTB01', 'Ciment B test', 'kg', 0.5)")
+        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM, Pret449) VALUES (9602, 'MTB02', 'Nisip B test', 'mc', 40)")
+        _db.Executa("INSERT INTO Manopera (codManopera, codEx, Denumire, UM, Pret449) VALUES (9611, 'MNB01', 'Zidar B test', 'ora', 20)")
+        _db.Executa("INSERT INTO Utilaj (codUtilaj, codEx, Denumire, UM, Pret449, ConsumCarburant, Tip) VALUES (9621, 'UTB01', 'Buldozer B test', 'ora', 150, 12, '1')")
+        _db.Executa("INSERT INTO Transport (codTransport, codEx, Denumire, UM, Pret449) VALUES (9631, 'TRB01', 'Autobasculanta B test', 'tkm', 3)")
+        _db.Executa("INSERT INTO ListaResurse (codListaResurse, codEx, Denumire, UM, Tip) VALUES (9641, 'LRB01', 'Zidarie B test', 'mc', 1)")
+        _db.Executa("INSERT INTO ListaResurse (codListaResurse, codEx, Denumire, UM, Tip) VALUES (9642, 'LRB02', 'Tencuiala B test', 'mp', 1)")
+        _db.Executa("INSERT INTO Link_ListaResurse_Material (codListaResurse, codMaterial, Pozitie, Raport, Tip) VALUES (9641, 9601, 1, 1, 1)")
+        _db.Executa("INSERT INTO Link_ListaResurse_Material (codListaResurse, codMaterial, Pozitie, Raport, Tip) VALUES (9641, 9602, 2, 0.5, 1)")
+        _db.Executa("INSERT INTO Link_ListaResurse_Manopera (codListaResurse, codManopera, Pozitie, Raport, Tip) VALUES (9641, 9611, 3, 2, 2)")
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "dc_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder)
+        Try
+            ' "DC Intern > Export": the folder and the version typed, every resource ticked.
+            FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    Using frm As New frmExportIntern()
+                        frm.Show()
+                        membru(Of TextBox)(frm, "txtCale").Text = folder
+                        membru(Of TextBox)(frm, "txtVersiune").Text = "12"
+                        membru(Of Button)(frm, "btnExportResurse").PerformClick()
+                        Dim bara As ProgressBar = membru(Of ProgressBar)(frm, "baraprogres")
+                        panaLaSfarsit(Function() Not bara.Visible)
+                    End Using
+                End Sub)
+            Dim pachete As List(Of String) = Directory.GetFiles(folder).ToList()
+            Assert.Equal({".isls", ".ismn", ".ismt", ".istr", ".isut"}, pachete.Select(Function(f) Path.GetExtension(f)).OrderBy(Function(x) x).ToArray())
+
+            _db.Executa("UPDATE MaterialTehnologic SET Denumire = 'Ciment schimbat', UM = 't', Pret449 = 9 WHERE codMaterial = 9601")
+            _db.Executa("DELETE FROM MaterialTehnologic WHERE codMaterial = 9602")
+            _db.Executa("UPDATE Manopera SET Pret449 = 99 WHERE codManopera = 9611")
+            _db.Executa("UPDATE Utilaj SET Denumire = 'Utilaj schimbat', ConsumCarburant = 1 WHERE codUtilaj = 9621")
+            _db.Executa("DELETE FROM Transport WHERE codTransport = 9631")
+            _db.Executa("DELETE FROM ListaResurse WHERE codListaResurse = 9641")
+            _db.Executa("DELETE FROM Link_ListaResurse_Material WHERE codListaResurse = 9641")
+            _db.Executa("DELETE FROM Link_ListaResurse_Manopera WHERE codListaResurse = 9641")
+            _db.Executa("UPDATE ListaResurse SET Denumire = 'Lista schimbata' WHERE codListaResurse = 9642")
+
+            ' "DataConstruct > Import Actualizari": the window's constructor ends at its licence verdict;
+            ' behind it, the order's tables its setup makes there and the packages the chosen archive
+            ' holds, then "Start import", its question answered Yes.
+            Dim mesaje As List(Of String) = FereastraPrincipalaTests.cuDa(
+                Sub()
+                    Dim frm As New frmImportExportNewMain()
+                    Dim comanda As DataSet = membru(Of DataSet)(frm, "datasetComanda")
+                    comanda.Tables.Add("Oferte").Columns.Add("Denumire", GetType(String))
+                    comanda.Tables.Add("HASP").Columns.Add("idHasp", GetType(String))
+                    frm.lista.AddRange(pachete)
+                    frm.lista.Sort()
+                    GetType(frmImportExportNewMain).GetMethod("btnImporta_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, {Nothing, EventArgs.Empty})
+                End Sub)
+            Assert.Contains("Importul Data construct este disponibil doar in prezenta Licentei USB", mesaje)
+            Assert.Contains("Transfer resurse terminat cu succes!", mesaje)
+
+            ' The changed rows take the packages' values, the deleted ones are back.
+            Assert.Equal("Ciment B test|kg|0.5", CStr(_db.Valoare("SELECT Denumire + '|' + UM + '|' + CAST(Pret449 AS varchar(20)) FROM MaterialTehnologic WHERE codMaterial = 9601")))
+            Assert.Equal("Nisip B test", CStr(_db.Valoare("SELECT Denumire FROM MaterialTehnologic WHERE codMaterial = 9602")))
+            Assert.Equal(20.0, CDbl(_db.Valoare("SELECT Pret449 FROM Manopera WHERE codManopera = 9611")))
+            Assert.Equal("Buldozer B test|12", CStr(_db.Valoare("SELECT Denumire + '|' + CAST(ConsumCarburant AS varchar(20)) FROM Utilaj WHERE codUtilaj = 9621")))
+            Assert.Equal("Autobasculanta B test|tkm|3", CStr(_db.Valoare("SELECT Denumire + '|' + UM + '|' + CAST(Pret449 AS varchar(20)) FROM Transport WHERE codTransport = 9631")))
+            Assert.Equal("Zidarie B test", CStr(_db.Valoare("SELECT Denumire FROM ListaResurse WHERE codListaResurse = 9641")))
+            Assert.Equal("Tencuiala B test", CStr(_db.Valoare("SELECT Denumire FROM ListaResurse WHERE codListaResurse = 9642")))
+            Assert.Equal(2, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_ListaResurse_Material WHERE codListaResurse = 9641 AND codMaterial IN (9601, 9602)")))
+            Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_ListaResurse_Manopera WHERE codListaResurse = 9641 AND codManopera = 9611")))
+        Finally
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
 End Class

@@ -1064,9 +1064,12 @@ CREATE TABLE [Link_ListaResurse_Manopera] (
 GO
 
 CREATE TABLE [Link_ListaResurse_Material] (
-    [codCPSA] int NULL,
     [codListaResurse] bigint NULL,
     [codMaterial] bigint NULL,
+    [Pozitie] bigint NULL,
+    [Raport] float NULL,
+    [Tip] bigint NULL,
+    [codCPSA] int NULL,
     [codMaterialOferta] int NULL,
     [codPretMaterialOferta] int NULL,
     [Data] datetime NULL,
@@ -1074,11 +1077,8 @@ CREATE TABLE [Link_ListaResurse_Material] (
     [IndexPretReferinta] int NULL,
     [MaterialeReferinta] varchar(255) NULL,
     [Moneda] varchar(255) NULL,
-    [Pozitie] bigint NULL,
     [prefixPretRef] int NULL,
     [Pret] float NULL,
-    [Raport] float NULL,
-    [Tip] bigint NULL,
     [Versiune] varchar(255) NULL
 )
 GO
@@ -1317,17 +1317,17 @@ CREATE TABLE [Link_Variante_Utilaj] (
 GO
 
 CREATE TABLE [ListaResurse] (
-    [codListaResurse] bigint NOT NULL,
     [codEx] varchar(255) NULL,
+    [codListaResurse] bigint NOT NULL,
+    [Denumire] varchar(255) NULL,
+    [Tip] varchar(255) NULL,
+    [UM] varchar(255) NULL,
     [codManopera] int NULL,
     [codMaterial] int NULL,
     [codTransport] int NULL,
     [codUtilaj] int NULL,
-    [Denumire] varchar(255) NULL,
     [Greutate] float NULL,
     [ResursaNoua] int NULL,
-    [Tip] varchar(255) NULL,
-    [UM] varchar(255) NULL,
     CONSTRAINT [PK_ListaResurse] PRIMARY KEY ([codListaResurse])
 )
 GO
@@ -2134,10 +2134,9 @@ CREATE TABLE [TipAuto] (
 GO
 
 CREATE TABLE [Transport] (
-    [codTransport] bigint NOT NULL,
     [codEx] varchar(255) NULL,
+    [codTransport] bigint NOT NULL,
     [Denumire] varchar(255) NULL,
-    [Greutate] float NULL,
     [Pret449] float NULL,
     [UM] varchar(255) NULL,
     CONSTRAINT [PK_Transport] PRIMARY KEY ([codTransport])
@@ -2154,11 +2153,10 @@ CREATE TABLE [UM] (
 GO
 
 CREATE TABLE [Utilaj] (
-    [codUtilaj] int NOT NULL,
     [codEx] varchar(255) NULL,
+    [codUtilaj] int NOT NULL,
     [ConsumCarburant] float NULL,
     [Denumire] varchar(255) NULL,
-    [Greutate] float NULL,
     [Pret449] float NULL,
     [pretAlteChelt] float NULL,
     [pretManopera] float NULL,
