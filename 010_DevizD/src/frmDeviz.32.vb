@@ -510,7 +510,7 @@ Partial Public Class frmDeviz
             ' Only Euro settlements copy the rate and its date back and recalculate.
             Case enum_tipDecont.Euro
                 Me.txtActualizareEuroCursDecont.Valoare = frmProprietatiDecont.txtCursDecont.Valoare
-                Me.dtpActualizareEuroDataCursOferta.Value = frmProprietatiDecont.dtpCursDecont.Value
+                Me.dtpActualizareEuroDataCursDecont.Value = frmProprietatiDecont.dtpCursDecont.Value
                 txtActualizareEuro_ValoareModificata(sender, e)
         End Select
 

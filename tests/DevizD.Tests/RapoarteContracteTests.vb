@@ -645,14 +645,28 @@ Public Class RapoarteContracteTests
         ' A settlement updated by "Metoda curs euro", offer rate 4.8 (the estimate's) and settlement rate 5.1 (set in
         ' the statement's configuration): "Editare avansata" opens it with both rates; "Calcul" gives the index
         ' (5.1 / 4.8 - 1) x 100 = 6.25 on the realised value 6 x 300 + 2.5 x 4000 = 11800, updated to 12537.5. Saved,
-        ' closed and opened again: the same rates, and the same after "Calcul".
+        ' closed and opened again: the same rates, and the same after "Calcul". The rate's date set in the panel's
+        ' "Actualizare parametri decont" (its settlement date, applied) is the settlement's after the Save and reopening.
         Dim mesaje As New List(Of String)
+        Dim dataCurs As New Date(2026, 2, 10)
         inContracte(mesaje,
             Sub(frm)
                 Dim s As Long() = situatieActualizata(frm, "rbtActCurs", Nothing, mesaje)
                 For Each redeschis As Boolean In {False, True}
                     Dim editor As frmDeviz = editareAvansata(frm, s(1), mesaje)
                     Try
+                        If redeschis Then
+                            Assert.Equal(dataCurs, membru(Of DateTimePicker)(editor, "dtpActualizareEuroDataCursDecont").Value.Date)
+                        Else
+                            mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                                Sub() CType(membru(editor, "btnActualizareParametriDecont"), Button).PerformClick(),
+                                New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmProprietatiDecont), Sub(f)
+                                                                                                                   incarcata(f)
+                                                                                                                   membru(Of DateTimePicker)(f, "dtpCursDecont").Value = dataCurs
+                                                                                                                   membru(Of Button)(f, "btnApply").PerformClick()
+                                                                                                                   membru(Of Button)(f, "btnOK").PerformClick()
+                                                                                                               End Sub}}))
+                        End If
                         Dim cursuri As String = "curs " & caseta(editor, "txtActualizareEuroCursOferta") & " / " & caseta(editor, "txtActualizareEuroCursDecont")
                         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() EditorDevizTests.calculeaza(editor)))
                         Assert.Equal("curs 4.8 / 5.1; indice 6.25, total 11800 -> 12537.5", cursuri & "; " & actualizarea(editor))
