@@ -9,10 +9,10 @@ Partial Public Class utilCalculDecontDeviz
         Ofertare = 1
         Decontare = 2
         Actuale = 3
-        Decont = 4
+        Decont = Decontare
         FaraTVA = 5
         FaraVariante = 6
-        Oferta = 7
+        Oferta = Ofertare
         Ofertate = 8
         Preturi_Oferta = 9
         PreturiContractate = 10

@@ -687,9 +687,9 @@ Public Class RapoarteContracteTests
     Public Sub Decont_MetodaPolinomiala_IndiceDinCoeficienti()
         ' A settlement updated by "Metoda polinomiala", its materials settled at 330 and 4400 over the offer's 300 and
         ' 4000: "Editare avansata" opens it with its coefficients, and "Calcul" gives them again: materials only
-        ' (a1 = 1) at k1 = 12980 / 11800 = 1.1 (realised 6 and 2.5 at the settlement's prices over the offer's). A
-        ' coefficient typed (the labour index k2, of no weight here) gives the index from them,
-        ' (a1 k1 + a2 k2 + a3 k3 + a4 k4 - 1) x 100 = 10: the realised 11800 updated to 12980.
+        ' (a1 = 1) at k1 = 12980 / 11800 = 1.1 (realised 6 and 2.5 at the settlement's prices over the offer's), and
+        ' the index from them, (a1 k1 + a2 k2 + a3 k3 + a4 k4 - 1) x 100 = 10: the realised 11800 updated to 12980,
+        ' in "Valoare decont" too. A coefficient typed (k1 1.2) gives the index 20; the panel's "Calcul" the 10 again.
         Dim mesaje As New List(Of String)
         inContracte(mesaje,
             Sub(frm)
@@ -700,15 +700,40 @@ Public Class RapoarteContracteTests
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() EditorDevizTests.calculeaza(editor)))
                 Assert.True(laDeschidere = "A1=1 A2=0 A3=0 A4=0 K1=1.1", laDeschidere & " / " & String.Join(" | ", mesaje))
                 Assert.Equal(laDeschidere, coeficienti())
-                Dim k2 As NumericTextBox = CType(membru(editor, "txtActualizarePolinK2"), NumericTextBox)
+                Dim decont = Function() actualizarea(editor) & "; decont " & caseta(editor, "txtActualizareValoareDecont")
+                Assert.Equal("indice 10, total 11800 -> 12980; decont 12980", decont())
+                Dim k1 As NumericTextBox = CType(membru(editor, "txtActualizarePolinK1"), NumericTextBox)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         editor.Activate()
-                        k2.Focus()
+                        k1.Focus()
                         asteapta(200)
-                        k2.Text = "1.05"
+                        k1.Text = "1.2"
                     End Sub))
-                Assert.Equal("indice 10, total 11800 -> 12980", actualizarea(editor) & If(k2.Focused, "", " (k2 not focused)"))
+                Assert.Equal("indice 20, total 11800 -> 14160", actualizarea(editor) & If(k1.Focused, "", " (k1 not focused)"))
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(editor, "btnCalculPolin"), Button).PerformClick()))
+                Assert.Equal("indice 10, total 11800 -> 12980; decont 12980", decont())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Decont_MetodaCAEN_CalculDinIndiciiCAEN()
+        ' A settlement updated by "Metoda HG 411/05.05.2005", its materials' CAEN indices 100 at the offer and 102 at the
+        ' settlement: the panel's "Calcul" gives the settlement's materials 19000 x 1.02 = 19380 over the offer's 19000
+        ' (10 x 300 + 4 x 4000), 2 % on them and on the total; the editor's "Calcul" gives the index, the realised 11800
+        ' updated to 12036, in "Valoare decont" too. (The settled prices it stores, 306 and 4080, stay under the price
+        ' base tests' maximum.)
+        Dim mesaje As New List(Of String)
+        inContracte(mesaje,
+            Sub(frm)
+                Dim s As Long() = situatieActualizata(frm, "rbActCAEN", Nothing, mesaje)
+                _db.Executa("UPDATE ResursaDecont SET IndiceCAENOferta=100, IndiceCAENDecont=102 WHERE Tip=1 AND codDecont IN (SELECT codDecont FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & s(2) & "))")
+                Dim editor As frmDeviz = editareAvansata(frm, s(1), mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(editor, "btnCalculCAEN"), Button).PerformClick()))
+                Dim material As String = "material " & caseta(editor, "txtActualizareCAENMaterialOferta") & " -> " & caseta(editor, "txtActualizareCAENMaterialDecont") & " " & caseta(editor, "txtActualizareCAENDiferentaMaterial") & " %, total " & caseta(editor, "txtActualizareCAENDiferentaTotal") & " %"
+                Assert.True(material = "material 19000 -> 19380 2 %, total 2 %", material & " / " & String.Join(" | ", mesaje))
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() EditorDevizTests.calculeaza(editor)))
+                Assert.Equal("indice 2, total 11800 -> 12036; decont 12036", actualizarea(editor) & "; decont " & caseta(editor, "txtActualizareValoareDecont"))
             End Sub)
     End Sub
 
