@@ -245,7 +245,6 @@ Public Enum enum_NivelStructuri As Long
     centralizator_deviz = 1719
     centralizator_liste_echipamente = 1720
     CHELTUIELI = 1722
-    CHELTUIELI_AN = 1723
     Colectie = 1
     Colectii_de_obiecte = Colectie
     comparativeInvestitii = ComparativInvestitii
@@ -337,6 +336,7 @@ Public Enum enum_NivelStructuri As Long
     SubFolderDecont = 1835
     Subobiect = 1836
     Utilaj_Cumulat_din_Centralizator = 1837
+    CHELTUIELI_AN = StructuraMax
 End Enum
 
 
@@ -1598,18 +1598,18 @@ End Enum
 Public Enum colSrcCtor As Long
     cnmInvestitieNeactualizata = enum_NivelStructuri.Investitie
     cnmSablon = enum_tipuriColectii.sabloanepredefiniteinvestitii
-    cnmCapitolReferinta = 1860
-    cnmSubcapitolReferinta = 1861
-    cnmSubDeviz = 1862
-    cnmSubObiect = 1863
-    cnmLinieBugetara = 1864
-    cnmLucrareArt = 1865
-    cnmLucrareLucr = 1866
-    cnmDeviz_Cap7 = 1867
-    cnmDeviz_Cap8 = 1868
+    cnmCapitolReferinta = enum_NivelStructuri.Deviz
+    cnmSubcapitolReferinta = enum_NivelStructuri.DecontDeviz
+    cnmSubDeviz = enum_NivelStructuri.DecontEchipament
+    cnmSubObiect = enum_NivelStructuri.DecontInvestitie
+    cnmLinieBugetara = enum_NivelStructuri.DevizGeneral
+    cnmLucrareArt = enum_NivelStructuri.DevizGeneralPrintare
+    cnmLucrareLucr = enum_NivelStructuri.Antemasurator
+    cnmDeviz_Cap7 = enum_NivelStructuri.ListaEchipamente
+    cnmDeviz_Cap8 = enum_NivelStructuri.DosarRaportare
     cnmDeviz_Cap9 = 1869
-    cnmCarteTehnica = 1870
-    cnmScenariu = 1871
+    cnmCarteTehnica = enum_NivelStructuri.ComparativInvestitii
+    cnmScenariu = enum_NivelStructuri.RaportPartial
 End Enum
 
 ''' <summary>

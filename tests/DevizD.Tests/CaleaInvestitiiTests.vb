@@ -128,6 +128,11 @@ Public Class CaleaInvestitiiTests
                 Dim situatie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie)
                 Assert.StartsWith("Situatie de plata", CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codStructura=" & situatie)))
                 Assert.True(grila.Rows.Count >= 2, String.Join(" | ", mesaje))
+                ' A take-off beside the estimate; each node shows its kind's icon (the settlement's, not calculated).
+                comanda(obiect, "tsmiAdaugareNou_Antemasuratoare_1")
+                Dim antemasuratoare As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & obiect & " AND Nivel=" & enum_NivelStructuri.Antemasurator)
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                Assert.Equal({24, 23, 27}, {arbore.getNod(deviz).ImageIndex, arbore.getNod(antemasuratoare).ImageIndex, arbore.getNod(situatie).ImageIndex})
                 ' The settlement chosen in the tree: its statement grid is set up, its column groups merged into its toolbar.
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), situatie)))
                 Assert.DoesNotContain(mesaje, Function(m) m.Contains("sourceToolStrip"))
@@ -566,6 +571,12 @@ Public Class CaleaInvestitiiTests
                 grila.EditingControl.Text = "Scoala"
                 grila.EndEdit()
                 Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala'")
+                ' Its object with an estimate, and a report folder.
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                comanda(proiect, "tsmiAdaugareNou_DosarRaportare_1")
+                Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DosarRaportare)))
                 ' A comparison beside it, as its "Adaugare nou" item's handler adds it (the item is enabled by the licence's comparison right).
                 clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), radacina)
                 frm.GetType.GetMethod("tsmiAdaugareNou_ComparativInvestitii_1_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {Nothing, EventArgs.Empty})
@@ -575,6 +586,7 @@ Public Class CaleaInvestitiiTests
                 Dim principala As frmWinDoc = Nothing
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
                 Dim comparativ As Garneto.ComparativInvestitii.frmComparativ = Garneto.ComparativInvestitii.frmComparativ.getInstance(codComparativ, False)
+                Dim randuri As String() = Nothing
                 Dim mesajeNota As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         comparativ.MdiParent = principala
@@ -582,6 +594,7 @@ Public Class CaleaInvestitiiTests
                         asteapta(500)
                         CType(membru(comparativ, "tsddbInvestitii"), ToolStripDropDownButton).DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Scoala").PerformClick()
                         Dim investitii As DataGridView = CType(membru(CType(membru(comparativ, "tcComparativ"), TabControl).SelectedTab, "Grid"), DataGridView)
+                        randuri = investitii.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("Denumire_" & proiect).Value)).OrderBy(Function(n) n).ToArray
                         investitii.CurrentCell = investitii.Rows(0).Cells("Denumire_" & proiect)
                         CType(membru(comparativ, "tsmiAdaugaNota"), ToolStripMenuItem).PerformClick()
                         ' The main window lists its windows on its bar as a child activates (its MdiChildActivate timer).
@@ -592,6 +605,9 @@ Public Class CaleaInvestitiiTests
                 Dim note As Garneto.ComparativInvestitii.frmRaportComparativ = Garneto.ComparativInvestitii.frmRaportComparativ.getInstance(codComparativ, proiect)
                 Assert.Same(principala, note.MdiParent)
                 Assert.Empty(mesajeNota)
+                ' Its "Investitii" tab listed the project, its object and estimate, not the folder.
+                Dim nume = Function(sql As String) CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE " & sql))
+                Assert.Equal({"Scoala", nume("codStructura=" & obiect), nume("codParinte=" & obiect)}.OrderBy(Function(n) n), randuri)
                 Dim bara As List(Of Form) = ferestrePeBara(principala)
                 Assert.Equal(bara.IndexOf(comparativ) + 1, bara.IndexOf(note))
 
