@@ -405,6 +405,7 @@ endEvent:
 		If e.RowIndex >= 0 AndAlso e.ColumnIndex = 3 AndAlso Not _fillGridProprietati Then
 			dgvInvestitiiStructura.BeginEdit(True)
 			dgvInvestitiiStructura.CurrentRow.Cells(dgvProprietati.Rows(e.RowIndex).Cells(dgvtbcNumeColoanaGrid.Name).Value.ToString).Value = dgvProprietati.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+			dgvInvestitiiStructura.RefreshEdit()
 			dgvInvestitiiStructura.EndEdit()
 		End If
 	End Sub

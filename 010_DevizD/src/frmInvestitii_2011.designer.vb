@@ -2258,7 +2258,7 @@ Partial Class frmInvestitii_2011
         '
         'dgcolSetCoeficienti
         '
-        Me.dgcolSetCoeficienti.DataPropertyName = "SetCoeficienti"
+        Me.dgcolSetCoeficienti.DataPropertyName = "DenumireSetCoeficienti"
         Me.dgcolSetCoeficienti.HeaderText = "SetCoeficienti"
         Me.dgcolSetCoeficienti.Name = "dgcolSetCoeficienti"
         '
@@ -2348,13 +2348,13 @@ Partial Class frmInvestitii_2011
         '
         'dgcolSporPretTransportTRA
         '
-        Me.dgcolSporPretTransportTRA.DataPropertyName = "SporPretTransportTRA"
+        Me.dgcolSporPretTransportTRA.DataPropertyName = "SporPretTRAart"
         Me.dgcolSporPretTransportTRA.HeaderText = "SporPretTransportTRA"
         Me.dgcolSporPretTransportTRA.Name = "dgcolSporPretTransportTRA"
         '
         'dgcolSporPretTransportFraht
         '
-        Me.dgcolSporPretTransportFraht.DataPropertyName = "SporPretTransportFraht"
+        Me.dgcolSporPretTransportFraht.DataPropertyName = "SporPretFraht"
         Me.dgcolSporPretTransportFraht.HeaderText = "SporPretTransportFraht"
         Me.dgcolSporPretTransportFraht.Name = "dgcolSporPretTransportFraht"
         '

@@ -621,4 +621,55 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
+    <Fact>
+    Public Sub RandulProiectului_DenumireDinProprietati_CoeficientTastat_SetDeCoeficienti_SeSalveaza()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' A collection of offers of its own, with a project.
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                Dim valoare = Function(coloana As String) _db.Valoare("SELECT " & coloana & " FROM Structura WHERE codStructura=" & proiect)
+
+                ' The name typed in the properties panel, shown by its button: stored, and the node shows it.
+                Dim butonProprietati As ToolStripButton = CType(membru(frm, "tsbtnHideProperties"), ToolStripButton)
+                If Not butonProprietati.Checked Then butonProprietati.PerformClick()
+                grila.CurrentCell = grila.CurrentRow.Cells("dgcolDenumire")
+                Dim proprietati As DataGridView = CType(membru(frm, "dgvProprietati"), DataGridView)
+                Dim randDenumire = Function() proprietati.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) CStr(r.Cells(0).Value) = "dgcolDenumire")
+                asteapta(Function() randDenumire() IsNot Nothing)
+                proprietati.CurrentCell = randDenumire().Cells(3)
+                proprietati.BeginEdit(True)
+                proprietati.EditingControl.Text = "Bloc C1"
+                proprietati.EndEdit()
+                Assert.Equal("Bloc C1", CStr(valoare("Denumire")))
+                Assert.Equal("Bloc C1", CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview).getNod(proiect).Text)
+
+                ' A material price coefficient typed in the project's row.
+                grila.CurrentCell = grila.CurrentRow.Cells("dgcolSporPretMat")
+                grila.BeginEdit(True)
+                grila.EditingControl.Text = "1.07"
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() grila.EndEdit()))
+                Assert.True(1.07 = CDbl(valoare("IndexMaterialArticol")), String.Join(" | ", mesaje))
+
+                ' A set chosen through "Seturi de coeficienti" (the Consulta menu set as it opens on the set's cell): its name and values stored.
+                _db.Executa("INSERT INTO SetCoeficienti (codSetCoeficienti, Data, Denumire, SporMaterial, SporManopera, SporUtilaj, SporTRA, SporFraht, SporSantier) " &
+                            "VALUES (9001, '2026-01-01', 'Set test', 1.11, 1.12, 1.13, 1.14, 1.15, 1.16)")
+                grila.CurrentCell = grila.CurrentRow.Cells("dgcolSetCoeficienti")
+                frm.GetType.GetMethod("SeteazaMeniuConsulta", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+                Dim alege As New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmComponenteVariabile),
+                    Sub(f)
+                        Dim seturi As DataGridView = CType(membru(f, "dgvSetCoeficienti"), DataGridView)
+                        seturi.CurrentCell = seturi.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("dgcolDenumireSetCoef").Value) = "Set test").Cells("dgcolDenumireSetCoef")
+                        f.GetType.GetMethod("dgvSetCoeficienti_DoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {seturi, EventArgs.Empty})
+                    End Sub}}
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(frm, "tsmiConsultaSeturiDeCoeficienti"), ToolStripMenuItem).PerformClick(), alege))
+                Assert.True("Set test" = CStr(valoare("DenumireSetCoeficienti")), String.Join(" | ", mesaje))
+                Assert.Equal({1.11, 1.15, 1.16}, {CDbl(valoare("IndexMaterialArticol")), CDbl(valoare("SporPretFraht")), CDbl(valoare("SporPretSantier"))})
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
 End Class
