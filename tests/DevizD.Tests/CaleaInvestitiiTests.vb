@@ -128,6 +128,11 @@ Public Class CaleaInvestitiiTests
                 Dim situatie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DecontInvestitie)
                 Assert.StartsWith("Situatie de plata", CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codStructura=" & situatie)))
                 Assert.True(grila.Rows.Count >= 2, String.Join(" | ", mesaje))
+                ' A take-off beside the estimate; each node shows its kind's icon (the settlement's, not calculated).
+                comanda(obiect, "tsmiAdaugareNou_Antemasuratoare_1")
+                Dim antemasuratoare As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & obiect & " AND Nivel=" & enum_NivelStructuri.Antemasurator)
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                Assert.Equal({24, 23, 27}, {arbore.getNod(deviz).ImageIndex, arbore.getNod(antemasuratoare).ImageIndex, arbore.getNod(situatie).ImageIndex})
                 ' The settlement chosen in the tree: its statement grid is set up, its column groups merged into its toolbar.
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), situatie)))
                 Assert.DoesNotContain(mesaje, Function(m) m.Contains("sourceToolStrip"))
@@ -566,6 +571,12 @@ Public Class CaleaInvestitiiTests
                 grila.EditingControl.Text = "Scoala"
                 grila.EndEdit()
                 Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala'")
+                ' Its object with an estimate, and a report folder.
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                comanda(proiect, "tsmiAdaugareNou_DosarRaportare_1")
+                Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.DosarRaportare)))
                 ' A comparison beside it, as its "Adaugare nou" item's handler adds it (the item is enabled by the licence's comparison right).
                 clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), radacina)
                 frm.GetType.GetMethod("tsmiAdaugareNou_ComparativInvestitii_1_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {Nothing, EventArgs.Empty})
@@ -575,6 +586,7 @@ Public Class CaleaInvestitiiTests
                 Dim principala As frmWinDoc = Nothing
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
                 Dim comparativ As Garneto.ComparativInvestitii.frmComparativ = Garneto.ComparativInvestitii.frmComparativ.getInstance(codComparativ, False)
+                Dim randuri As String() = Nothing
                 Dim mesajeNota As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         comparativ.MdiParent = principala
@@ -582,6 +594,7 @@ Public Class CaleaInvestitiiTests
                         asteapta(500)
                         CType(membru(comparativ, "tsddbInvestitii"), ToolStripDropDownButton).DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Scoala").PerformClick()
                         Dim investitii As DataGridView = CType(membru(CType(membru(comparativ, "tcComparativ"), TabControl).SelectedTab, "Grid"), DataGridView)
+                        randuri = investitii.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("Denumire_" & proiect).Value)).OrderBy(Function(n) n).ToArray
                         investitii.CurrentCell = investitii.Rows(0).Cells("Denumire_" & proiect)
                         CType(membru(comparativ, "tsmiAdaugaNota"), ToolStripMenuItem).PerformClick()
                         ' The main window lists its windows on its bar as a child activates (its MdiChildActivate timer).
@@ -592,6 +605,9 @@ Public Class CaleaInvestitiiTests
                 Dim note As Garneto.ComparativInvestitii.frmRaportComparativ = Garneto.ComparativInvestitii.frmRaportComparativ.getInstance(codComparativ, proiect)
                 Assert.Same(principala, note.MdiParent)
                 Assert.Empty(mesajeNota)
+                ' Its "Investitii" tab listed the project, its object and estimate, not the folder.
+                Dim nume = Function(sql As String) CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE " & sql))
+                Assert.Equal({"Scoala", nume("codStructura=" & obiect), nume("codParinte=" & obiect)}.OrderBy(Function(n) n), randuri)
                 Dim bara As List(Of Form) = ferestrePeBara(principala)
                 Assert.Equal(bara.IndexOf(comparativ) + 1, bara.IndexOf(note))
 
@@ -602,6 +618,57 @@ Public Class CaleaInvestitiiTests
                 note.Close()
                 comparativ.Close()
                 principala.Dispose()
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
+    <Fact>
+    Public Sub RandulProiectului_DenumireDinProprietati_CoeficientTastat_SetDeCoeficienti_SeSalveaza()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' A collection of offers of its own, with a project.
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                Dim valoare = Function(coloana As String) _db.Valoare("SELECT " & coloana & " FROM Structura WHERE codStructura=" & proiect)
+
+                ' The name typed in the properties panel, shown by its button: stored, and the node shows it.
+                Dim butonProprietati As ToolStripButton = CType(membru(frm, "tsbtnHideProperties"), ToolStripButton)
+                If Not butonProprietati.Checked Then butonProprietati.PerformClick()
+                grila.CurrentCell = grila.CurrentRow.Cells("dgcolDenumire")
+                Dim proprietati As DataGridView = CType(membru(frm, "dgvProprietati"), DataGridView)
+                Dim randDenumire = Function() proprietati.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) CStr(r.Cells(0).Value) = "dgcolDenumire")
+                asteapta(Function() randDenumire() IsNot Nothing)
+                proprietati.CurrentCell = randDenumire().Cells(3)
+                proprietati.BeginEdit(True)
+                proprietati.EditingControl.Text = "Bloc C1"
+                proprietati.EndEdit()
+                Assert.Equal("Bloc C1", CStr(valoare("Denumire")))
+                Assert.Equal("Bloc C1", CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview).getNod(proiect).Text)
+
+                ' A material price coefficient typed in the project's row.
+                grila.CurrentCell = grila.CurrentRow.Cells("dgcolSporPretMat")
+                grila.BeginEdit(True)
+                grila.EditingControl.Text = "1.07"
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() grila.EndEdit()))
+                Assert.True(1.07 = CDbl(valoare("IndexMaterialArticol")), String.Join(" | ", mesaje))
+
+                ' A set chosen through "Seturi de coeficienti" (the Consulta menu set as it opens on the set's cell): its name and values stored.
+                _db.Executa("INSERT INTO SetCoeficienti (codSetCoeficienti, Data, Denumire, SporMaterial, SporManopera, SporUtilaj, SporTRA, SporFraht, SporSantier) " &
+                            "VALUES (9001, '2026-01-01', 'Set test', 1.11, 1.12, 1.13, 1.14, 1.15, 1.16)")
+                grila.CurrentCell = grila.CurrentRow.Cells("dgcolSetCoeficienti")
+                frm.GetType.GetMethod("SeteazaMeniuConsulta", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+                Dim alege As New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmComponenteVariabile),
+                    Sub(f)
+                        Dim seturi As DataGridView = CType(membru(f, "dgvSetCoeficienti"), DataGridView)
+                        seturi.CurrentCell = seturi.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("dgcolDenumireSetCoef").Value) = "Set test").Cells("dgcolDenumireSetCoef")
+                        f.GetType.GetMethod("dgvSetCoeficienti_DoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {seturi, EventArgs.Empty})
+                    End Sub}}
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(frm, "tsmiConsultaSeturiDeCoeficienti"), ToolStripMenuItem).PerformClick(), alege))
+                Assert.True("Set test" = CStr(valoare("DenumireSetCoeficienti")), String.Join(" | ", mesaje))
+                Assert.Equal({1.11, 1.15, 1.16}, {CDbl(valoare("IndexMaterialArticol")), CDbl(valoare("SporPretFraht")), CDbl(valoare("SporPretSantier"))})
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
