@@ -98,7 +98,7 @@ Public Enum enum_tipIncrenentare
     Decrementare = DOWN
     inainte = UP
     inapoi = DOWN
-    Inceput = 2
+    Inceput = DOWN
     Incrementare = UP
     IncrementNegative = DOWN
     IncrementPozitive = UP
@@ -108,7 +108,7 @@ Public Enum enum_tipIncrenentare
     ScadeDinUn = DOWN
     ScadePoz = DOWN
     Scadere = DOWN
-    Sfarsit = 3
+    Sfarsit = UP
     urmat = UP
     Urmatoareal = UP
     Urmator = UP

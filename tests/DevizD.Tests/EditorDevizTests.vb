@@ -548,4 +548,50 @@ Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The chooser's bottom grid (the application options' permanent buffer) with four materials
+    ''' double-clicked into it: "Muta In Sus" on the second moves it above the first, "Muta In Jos" on
+    ''' the third below the fourth.
+    ''' </summary>
+    <Fact>
+    Public Sub Alegerea_MutaInSusSiInJos_ReordoneazaLiniileDeJos()
+        For i As Integer = 0 To 3
+            adaugaMaterialInCatalog(900021 + i, "MUT00" & i, "Mutare " & "ABCD"(i) & " test", 1D)
+        Next
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+                Dim jos As DataGridView = CType(membru(alege, "dtgvRezultatAdaugare"), DataGridView)
+                Dim muta = Sub(simbol As String, comanda As String)
+                               jos.ClearSelection()
+                               jos.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, DataRowView)("Simbol").ToString.Trim = simbol).Selected = True
+                               GetType(frmAddArtNew).GetMethod(comanda, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {Nothing, EventArgs.Empty})
+                           End Sub
+                Dim permanent As Boolean = SetariFormatare.AddArt_BufferPermanent
+                SetariFormatare.AddArt_BufferPermanent = True
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
+                                r.Checked = (r.Name = "rdbMaterial")
+                            Next
+                            CType(membru(alege, "cmbTipCautare"), ComboBox).SelectedIndex = 0
+                            CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Mutare"
+                            CType(membru(alege, "btnCauta"), Button).PerformClick()
+                            asteapta(500)
+                            For rand As Integer = 0 To 3
+                                GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {membru(alege, "dtgvRezultatCautare"), New DataGridViewCellEventArgs(0, rand)})
+                            Next
+                            muta("MUT001", "tsmi_Bottom_MutaInSus_Click")
+                            muta("MUT002", "tsmi_Bottom_MutaInJos_Click")
+                        End Sub))
+                Finally
+                    SetariFormatare.AddArt_BufferPermanent = permanent
+                End Try
+                Dim ordine As String = String.Join(" ", CType(membru(alege, "_dsSursaAdaugare"), dsDeviz).CautareResurse.Select("", "Pozitie").Select(Function(r) r("Simbol").ToString.Trim))
+                Assert.True(ordine = "MUT001 MUT000 MUT003 MUT002", ordine & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
 End Class
