@@ -29,9 +29,9 @@ Public Class DataGridViewRecapitulatie
         AntetNivel = 1
         Coeficient = 2
         Total = 3
-        Denumire = 4
-        IndiceCoeficirent = 5
-        TotalDenumire = 6
+        Denumire = AntetNivel
+        IndiceCoeficirent = Coeficient
+        TotalDenumire = Total
     End Enum
 
     ''' <summary>

@@ -288,6 +288,57 @@ Partial Public Class EditorDevizTests
         Assert.Equal("Indice 0=10%:10 Indice 1=5%:5", RapoarteDevizTests.indiciC5(deviz, "ValoareRecapMateriale"))
     End Sub
 
+    ''' <summary>
+    ''' The main menu's "Recapitulatii" on a recapitulation with an index on its level 2: "Stergere" on
+    ''' the index's row deletes it, and OK saves the recapitulation without it.
+    ''' </summary>
+    <Fact>
+    Public Sub Recapitulatii_StergerePeRandulIndicelui_IlSterge()
+        Dim mesaje As New List(Of String)
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(
+            Sub()
+                FereastraPrincipalaTests.faraFereastraInitiala()
+                Dim principala As frmWinDoc = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+                Dim apel = Sub(obj As Object, nume As String) obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, {Nothing, If(nume.EndsWith("Opening"), New System.ComponentModel.CancelEventArgs, EventArgs.Empty)})
+                Dim recapitulatii = Function(dialog As Action(Of frmRecapitulatii)) cuDialog(Of frmRecapitulatii)(Sub() apel(principala, "mnuRecapitulatii_Click"),
+                    Sub(rec)
+                        dialog(rec)
+                        CType(membru(rec, "btnOK"), Button).PerformClick()
+                    End Sub)
+                Dim recap, indice As Long
+                Try
+                    ' A collection and a recapitulation made by the tree's "Adaugare", then an index on its level 2.
+                    mesaje.AddRange(recapitulatii(
+                        Sub(rec)
+                            CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView).selectNod(0, True)
+                            For i As Integer = 0 To 1
+                                apel(rec, "cmsColectiiRecapitulatii_Opening")
+                                apel(rec, "tsmiAddTree_Click")
+                                asteapta(300)
+                            Next
+                        End Sub))
+                    recap = CLng(_db.Valoare("SELECT MAX(codRecapitulatie) FROM Recapitulatii"))
+                    indice = 9951 + CLng(_db.Valoare("SELECT COUNT(*) FROM IndiciRecapitulatii WHERE CodIndice > 9950"))
+                    _db.Executa("INSERT INTO IndiciRecapitulatii (CodIndice, Aplicat, Denumire, Tip) VALUES (" & indice & ", '1', 'Indice sters', 1)")
+                    _db.Executa("INSERT INTO Link_Recapitulatii_IndiciRecapitulatii (CodIndice, CodRecapitulatie, Pozitie, TipValoare, Valoare) VALUES (" & indice & ", " & recap & ", 201, '%', 10)")
+
+                    mesaje.AddRange(recapitulatii(
+                        Sub(rec)
+                            CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView).selectNod(frmRecapitulatii.indexRecapitulatii + recap, True)
+                            asteapta(300)
+                            Dim exemplu As DataGridView = CType(membru(rec, "dgvExemplu"), DataGridView)
+                            exemplu.CurrentCell = exemplu.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("dgcolDenumire").Value.ToString.Trim = "Indice sters").Cells("dgcolDenumire")
+                            apel(rec, "tsmiStergere_Click")
+                            Assert.DoesNotContain("Indice sters", exemplu.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("dgcolDenumire").Value.ToString.Trim))
+                        End Sub))
+                Finally
+                    principala.Dispose()
+                End Try
+                Assert.True(CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Recapitulatii_IndiciRecapitulatii WHERE CodRecapitulatie=" & recap)) = 0, String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
     ''' <summary>The quantity calculation of the editor's line (its "Calcul cantitate"), the dialog handed to its job as cuDialog does.</summary>
     Private Shared Function calculCantitate(ByVal ed As frmDeviz, ByVal rand As Integer, ByVal dialog As Action(Of frmCalculCantitate)) As List(Of String)
         Return cuDialog(Of frmCalculCantitate)(
