@@ -671,11 +671,11 @@ Public Enum enum_TipLista As Long
     enum_TipLista_Materiale = Materiale
     enum_TipLista_Utilaje = Utilaje
     ListaMateriale = Materiale
-    ListaResurse = 4
+    ListaResurse = Materiale
     ListaUtilaje = Utilaje
     LM = Materiale
     LU = Utilaje
-    Nedefinit = 5
+    Nedefinit = 0
 End Enum
 
 Public Enum enum_TipFormatare

@@ -594,4 +594,78 @@ Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A norm's recipe given a list by its "Lista materiale" (named in its dialog) holding a material,
+    ''' as the resources window links one: the list is a materials list, and the chooser's double click
+    ''' on the norm adds the norm with the list's material.
+    ''' </summary>
+    <Fact>
+    Public Sub RetetaCuListaMateriale_AlegereaAdaugaNormaCuMaterialulListei()
+        adaugaMaterialInCatalog(900031, "LST001", "Lista test", 2D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim norme As frmIndicatoare = catalogNorme(mesaje)
+                Dim adauga = Sub(nod As Long) CatalogNormeTests.adauga(norme, nod, "cmnAdd_Click", mesaje)
+                adauga(1000000000000001)
+                Dim indicator As Long = CLng(_db.Valoare("SELECT MAX(codIndicator) FROM Indicatoare WHERE codColectie=1"))
+                adauga(2000000000000000 + indicator)
+                Dim capitol As Long = CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator))
+                adauga(3000000000000000 + capitol)
+                ' The norm's recipe as the chapter's context menu opens it; its "Lista materiale", 2 of it, saved.
+                Dim reteta As frmRetetaArticol = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        CType(membru(norme, "trvIndicatoare"), dataSourceTreeView).selectNod(3000000000000000 + capitol, True)
+                        asteapta(300)
+                        Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
+                        grila.Focus()
+                        GetType(frmIndicatoare).GetMethod("dgvExplorer_Enter", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(norme, {grila, EventArgs.Empty})
+                        grila.CurrentCell = grila.Rows(0).Cells(grila.Columns("dgcolDenumire").Index)
+                        GetType(frmIndicatoare).GetMethod("cmnReteta_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(norme, {Nothing, EventArgs.Empty})
+                        reteta = Application.OpenForms.OfType(Of frmRetetaArticol)().FirstOrDefault()
+                        If reteta IsNot Nothing Then RapoarteContracteTests.incarcata(reteta)
+                    End Sub))
+                Assert.True(reteta IsNot Nothing, String.Join(" | ", mesaje))
+                mesaje.AddRange(cuDialog(Of frmAddDenLista)(Sub() GetType(frmRetetaArticol).GetMethod("tsmiNouListaResurse_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(reteta, {Nothing, EventArgs.Empty}),
+                    Sub(dlg)
+                        dlg.DenumireLista = "Lista test"
+                        dlg.CodExLista = "LT1"
+                        CType(membru(dlg, "btnOK"), Button).PerformClick()
+                    End Sub))
+                Dim lista As Long = CLng(_db.Valoare("SELECT MAX(codListaResurse) FROM ListaResurse"))
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        Dim grilaReteta As DataGridView = CType(membru(reteta, "dgvReteta"), DataGridView)
+                        Dim rand As DataGridViewRow = grilaReteta.Rows.Cast(Of DataGridViewRow)().First(Function(r) CType(r.DataBoundItem, DataRowView)("CodResursa").ToString = lista.ToString)
+                        For Each col As DataGridViewColumn In grilaReteta.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.DataPropertyName.StartsWith("Cantitate") AndAlso c.Visible).ToList()
+                            scrie(grilaReteta, rand.Index, col.Index, "2")
+                        Next
+                        GetType(frmRetetaArticol).GetMethod("tsbSalvare_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(reteta, {Nothing, EventArgs.Empty})
+                        asteapta(300)
+                    End Sub))
+                reteta.Dispose()
+                norme.Dispose()
+                Assert.Equal(CLng(enum_TipLista.Materiale), CLng(_db.Valoare("SELECT Tip FROM ListaResurse WHERE codListaResurse=" & lista)))
+                _db.Executa("INSERT INTO Link_ListaResurse_Material (codListaResurse, codMaterial, Pozitie, Raport) VALUES (" & lista & ", 900031, 1, 1)")
+
+                ' The norm found by the editor's chooser and double-clicked: the norm, its list and the list's material.
+                Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        For Each r As CheckBox In {"rdbArticol", "rdbMaterial", "rdbManopera", "rdbUtilaj", "rdbTransport", "rdbNC", "rdbListeResurse", "rdbOferta", "rdbOfertaUt"}.Select(Function(n) CType(membru(alege, n), CheckBox))
+                            r.Checked = (r.Name = "rdbArticol")
+                        Next
+                        CType(membru(alege, "cmbTipCautare"), ComboBox).SelectedIndex = 0
+                        CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Articol"
+                        CType(membru(alege, "btnCauta"), Button).PerformClick()
+                        asteapta(500)
+                        GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {membru(alege, "dtgvRezultatCautare"), New DataGridViewCellEventArgs(0, 0)})
+                        asteapta(300)
+                    End Sub))
+                Dim jos As dsDeviz.CautareResurseDataTable = CType(membru(alege, "_dsSursaAdaugare"), dsDeviz).CautareResurse
+                Assert.True(jos.Select("codResursaDinLista=900031").Length = 1, String.Join(" ", jos.Select().Select(Function(r) r("Simbol").ToString.Trim)) & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
 End Class
