@@ -1361,8 +1361,8 @@ Public Enum enum_tabDeschisListaResurse As Long
     frat = fraht
     ManoperaResursa = manopera
     Materiale = material
-    MaterialeFavorite = 6
-    TarifeUtilaj = 7
+    MaterialeFavorite = material
+    TarifeUtilaj = utilaj
     Transporturi = transport
     Utilaje = utilaj
 End Enum

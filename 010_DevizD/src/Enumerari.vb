@@ -139,9 +139,9 @@ Public Enum enuDRIcons As Integer
 End Enum
 
 Public Enum eTipNod As Integer
-    Utilaj = 3
-    Transport = 4
-    GrupaParcAuto = 6
+    Utilaj = frmResurse.TipNodTree.UtilajeGrupa
+    Transport = frmResurse.TipNodTree.TransportGrupa
+    GrupaParcAuto = frmResurse.TipNodTree.FrahtGrupa
 End Enum
 
 Public Enum databaseNodeLevel As Long
@@ -187,12 +187,12 @@ Public Enum enum_Nivel As Long
 End Enum
 
 Public Enum TipuriNod As Integer
-    ListaResurse = 0
-    Capitol = 1
-    materialTehno = 2
-    Manopera = 3
-    CodManopera = 4
-    ListaUti = 5
+    ListaResurse = frmResurse.TipNodTree.ListaMateriale
+    Capitol = frmResurse.TipNodTree.MaterialeCAEN
+    materialTehno = frmResurse.TipNodTree.MaterialeCPSA
+    Manopera = frmResurse.TipNodTree.ManoperaCOR
+    CodManopera = frmResurse.TipNodTree.ManoperaCOR2
+    ListaUti = frmResurse.TipNodTree.ListaUtilaje
 End Enum
 
 Public Enum Ierarhie As Long
