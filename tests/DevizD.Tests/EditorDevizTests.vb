@@ -612,6 +612,8 @@ Public Class EditorDevizTests
                 adauga(2000000000000000 + indicator)
                 Dim capitol As Long = CLng(_db.Valoare("SELECT MAX(codCapitol) FROM Capitole WHERE codIndicator=" & indicator))
                 adauga(3000000000000000 + capitol)
+                ' Named apart from the other tests' norms ("Articol", as the catalogue names a new one).
+                _db.Executa("UPDATE Variante SET Denumire='Norma cu lista' WHERE codVarianta=(SELECT MAX(v.codVarianta) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol & ")")
                 ' The norm's recipe as the chapter's context menu opens it; its "Lista materiale", 2 of it, saved.
                 Dim reteta As frmRetetaArticol = Nothing
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
@@ -657,7 +659,7 @@ Public Class EditorDevizTests
                             r.Checked = (r.Name = "rdbArticol")
                         Next
                         CType(membru(alege, "cmbTipCautare"), ComboBox).SelectedIndex = 0
-                        CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Articol"
+                        CType(membru(alege, "cmbCriteriuCautare"), ComboBox).Text = "Norma cu lista"
                         CType(membru(alege, "btnCauta"), Button).PerformClick()
                         asteapta(500)
                         GetType(frmAddArtNew).GetMethod("dtgvRezultatCautare_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(alege, {membru(alege, "dtgvRezultatCautare"), New DataGridViewCellEventArgs(0, 0)})
