@@ -98,7 +98,7 @@ Public Enum enum_tipIncrenentare
     Decrementare = DOWN
     inainte = UP
     inapoi = DOWN
-    Inceput = 2
+    Inceput = DOWN
     Incrementare = UP
     IncrementNegative = DOWN
     IncrementPozitive = UP
@@ -108,7 +108,7 @@ Public Enum enum_tipIncrenentare
     ScadeDinUn = DOWN
     ScadePoz = DOWN
     Scadere = DOWN
-    Sfarsit = 3
+    Sfarsit = UP
     urmat = UP
     Urmatoareal = UP
     Urmator = UP
@@ -671,11 +671,11 @@ Public Enum enum_TipLista As Long
     enum_TipLista_Materiale = Materiale
     enum_TipLista_Utilaje = Utilaje
     ListaMateriale = Materiale
-    ListaResurse = 4
+    ListaResurse = Materiale
     ListaUtilaje = Utilaje
     LM = Materiale
     LU = Utilaje
-    Nedefinit = 5
+    Nedefinit = 0
 End Enum
 
 Public Enum enum_TipFormatare
@@ -1361,8 +1361,8 @@ Public Enum enum_tabDeschisListaResurse As Long
     frat = fraht
     ManoperaResursa = manopera
     Materiale = material
-    MaterialeFavorite = 6
-    TarifeUtilaj = 7
+    MaterialeFavorite = material
+    TarifeUtilaj = utilaj
     Transporturi = transport
     Utilaje = utilaj
 End Enum
