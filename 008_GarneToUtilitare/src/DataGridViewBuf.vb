@@ -56,6 +56,28 @@ Public Class DataGridViewBuf
         End Set
     End Property
 
+    ''' <summary>
+    ''' Mono's grid does not follow a field of its list renamed (a DataTable's column), where
+    ''' Windows' grid makes its generated column anew under the new name: a generated column (named
+    ''' after its field) bound to a field the list no longer has takes the name of the field that no
+    ''' column shows.
+    ''' </summary>
+    Private WithEvents _legatura As CurrencyManager
+
+    Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
+        _legatura = If(DataSource Is Nothing OrElse BindingContext Is Nothing, Nothing, TryCast(BindingContext(DataSource, DataMember), CurrencyManager))
+        MyBase.OnDataSourceChanged(e)
+    End Sub
+
+    Private Sub _legatura_MetaDataChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _legatura.MetaDataChanged
+        Dim campuri As PropertyDescriptorCollection = _legatura.GetItemProperties()
+        For Each coloana As DataGridViewColumn In Columns
+            If coloana.DataPropertyName.Length = 0 OrElse coloana.Name <> coloana.DataPropertyName OrElse campuri.Find(coloana.DataPropertyName, False) IsNot Nothing Then Continue For
+            Dim camp As PropertyDescriptor = campuri.Cast(Of PropertyDescriptor).FirstOrDefault(Function(c) Not Columns.Cast(Of DataGridViewColumn).Any(Function(x) x.DataPropertyName = c.Name))
+            If camp IsNot Nothing Then coloana.Name = camp.Name : coloana.DataPropertyName = camp.Name
+        Next
+    End Sub
+
 #End Region 'Public Properties
 
 #Region "Constructori"

@@ -120,7 +120,7 @@ Public Enum enum_tipCalculPret
     Mediu = 2
     Actual = 3
     maximum = Maxim
-    normal = 4
+    normal = Actual
 End Enum
 
 ''' <summary>

@@ -164,7 +164,7 @@ Public Enum tpNod As Integer
     Indicator = 1
     Capitol = 2
     Articol = 3
-    Norma = 4
+    Norma = Articol
 End Enum
 
 ''' <summary>Structure levels of an investment's objects and estimates: objects up to ObiectAntemetal.</summary>

@@ -235,11 +235,14 @@ Public Class dataSourceTreeView
         Return valoareLong(nod.DataSource, "codParinte", -1)
     End Function
 
-    ''' <summary>Nivel of the selected node, -1 when none is selected.</summary>
+    ''' <summary>
+    ''' Nivel of the selected node, its depth in the tree where its row has no Nivel (the norms
+    ''' catalogue's tree); -1 when none is selected.
+    ''' </summary>
     Public Function GetNivel() As Long
         Dim nod As DataSourceTreeNode = Me.SelectedDataSourceNode
         If nod Is Nothing Then Return -1
-        Return valoareLong(nod.DataSource, "Nivel", -1)
+        Return valoareLong(nod.DataSource, "Nivel", nod.Level)
     End Function
 
     ''' <summary>

@@ -331,4 +331,158 @@ Public Class CatalogNormeTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Once the catalogue's dialog has loaded (its Timer1), the tree's nodes on the path clicked in turn, as
+    ''' the user opens them (a node's children load as it is selected).
+    ''' </summary>
+    Private Shared Sub alesInArbore(ByVal f As Form, ByVal cale As Long())
+        asteapta(Function() Not CType(membru(f, "Timer1"), Timer).Enabled)
+        Dim arbore As dataSourceTreeView = CType(membru(f, "trvIndicatoare"), dataSourceTreeView)
+        For Each nod As Long In cale
+            Assert.True(arbore.selectNod(nod, True), nod.ToString)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The save's options (OK) and the catalogue's save dialog (frmIndicatoare in SaveAs mode) answered:
+    ''' the node chosen in its tree, the norm's symbol and name typed, OK.
+    ''' </summary>
+    Private Shared Function salvareIn(ByVal cale As Long(), Optional ByVal simbol As String = Nothing) As Dictionary(Of Type, Action(Of Form))
+        Dim ales As Boolean = False
+        Return New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(frmConfigurareSalvare), Sub(f) CType(membru(f, "btnOK"), Button).PerformClick()},
+            {GetType(frmIndicatoare), Sub(f)
+                                          If ales Then Return
+                                          ales = True
+                                          alesInArbore(f, cale)
+                                          If simbol IsNot Nothing Then CType(membru(f, "txtSimbol"), TextBox).Text = simbol : CType(membru(f, "txtDenumire"), TextBox).Text = "Norma " & simbol
+                                          CType(membru(f, "btnOKTree"), Button).PerformClick()
+                                          If f.Visible Then f.Close()
+                                      End Sub}}
+    End Function
+
+    ''' <summary>The chapter's first norm chosen in its grid and its recipe opened ("Editare norma", cmnReteta_Click).</summary>
+    Private Shared Function retetaDeschisa(ByVal norme As frmIndicatoare, ByVal capitol As Long, ByVal mesaje As List(Of String)) As frmRetetaArticol
+        Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
+        Dim reteta As frmRetetaArticol = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                CType(membru(norme, "trvIndicatoare"), dataSourceTreeView).selectNod(3000000000000000 + capitol, True)
+                asteapta(300)
+                grila.Focus()
+                apel(norme, "dgvExplorer_Enter", grila, EventArgs.Empty)
+                grila.CurrentCell = grila.Rows(0).Cells(grila.Columns("dgcolDenumire").Index)
+                apel(norme, "cmnReteta_Click", Nothing, EventArgs.Empty)
+                reteta = Application.OpenForms.OfType(Of frmRetetaArticol)().FirstOrDefault()
+                If reteta IsNot Nothing Then RapoarteContracteTests.incarcata(reteta)
+            End Sub))
+        Assert.True(reteta IsNot Nothing, String.Join(" | ", mesaje))
+        Return reteta
+    End Function
+
+    ''' <summary>
+    ''' The investments tree's "Preluare articole din deviz" (clsSalvatorArticoleDeviz) on an estimate of one
+    ''' article, as its editor saves it (SablonTests): saved into the chapter chosen, then, its symbol
+    ''' changed, into the indicator, which gets a new chapter for it.
+    ''' </summary>
+    <Fact>
+    Public Sub PreluareArticoleDinDeviz_InCapitolulAlesSiInCapitolNouSubIndicator()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CursEuro, Data, Moneda) VALUES (881000, 0, 100, 1, 'Scoala', 5, '2024-03-01', 'lei'), (881001, 881000, 101, 1, 'Corp A', 5, '2024-03-01', 'lei'), (881002, 881001, 1001, 1, 'Fundatii', 5, '2024-03-01', 'lei')")
+                _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (88100, 881002, 'Fundatii', 5, 'lei', '2024-03-01')")
+                _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, codSursa, Simbol, Denumire, DenumireAlternativa, UM, Tip, ProcentMaterialMarunt) VALUES (88100, 501, 1, 1, 88101, 'CA01A1', 'Beton turnat', 'Beton turnat', 'mc', 'A', 0)")
+                _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (88100, 501, 1, 1, 10)")
+                _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, Simbol, denumire, UM, pret, Moneda, tip, Greutate) VALUES (88100, 9001, '2600001', 'Beton C16/20', 'mc', 300, 'lei', 1, 2400)")
+                _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, PozitieInDeviz, codResursa, PozitieInArticol, Cantitate, Sursa, R) VALUES (88100, 501, 1, 9001, 1, 1, 'M', 'M')")
+                Dim indicator As Long = CLng(_db.Valoare("SELECT codIndicator FROM Capitole WHERE codCapitol=" & capitol))
+                Dim capitolNorma = Function(simbol As String) CLng(_db.Valoare("SELECT a.codCapitol FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE v.Simbol='" & simbol & "'"))
+
+                Dim salvate As List(Of String) = FereastraPrincipalaTests.cuDialoguri(Sub() clsSalvatorArticoleDeviz.salveaza(881002), salvareIn({1000000000000001, 2000000000000000 + indicator, 3000000000000000 + capitol}))
+                Assert.True(salvate.SequenceEqual({"Articolele s-au salvat cu succes!"}), String.Join(" | ", salvate))
+                Assert.Equal(capitol, capitolNorma("CA01A1"))
+
+                _db.Executa("UPDATE GrupResursa SET Simbol='CA01A2', codSursa=88102 WHERE codDeviz=88100")
+                salvate = FereastraPrincipalaTests.cuDialoguri(Sub() clsSalvatorArticoleDeviz.salveaza(881002), salvareIn({1000000000000001, 2000000000000000 + indicator}))
+                Assert.True(salvate.SequenceEqual({"Articolele s-au salvat cu succes!"}), String.Join(" | ", salvate))
+                Dim capitolNou As Long = capitolNorma("CA01A2")
+                Assert.NotEqual(capitol, capitolNou)
+                Assert.Equal(indicator, CLng(_db.Valoare("SELECT codIndicator FROM Capitole WHERE codCapitol=" & capitolNou)))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The recipe editor of a norm (ART01, mc) with a material (2 of it), "Salvare ca" into its chapter
+    ''' under a new symbol and name: the chapter holds the new norm with the recipe.
+    ''' </summary>
+    <Fact>
+    Public Sub RetetaSalvareCa_InCapitol_StocheazaNormaNouaCuReteta()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                _db.Executa("UPDATE Variante SET Simbol='ART01', Um='mc' WHERE codArticol IN (SELECT codArticol FROM Articole WHERE codCapitol=" & capitol & ")")
+                _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, codEx) VALUES (9703, 'Var', 'kg', 'MT03')")
+                _db.Executa("INSERT INTO Link_Variante_Material (codMaterial, codVarianta, Cantitate, Pozitie) SELECT 9703, v.codVarianta, 2, 1 FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol)
+                Dim indicator As Long = CLng(_db.Valoare("SELECT codIndicator FROM Capitole WHERE codCapitol=" & capitol))
+                Dim reteta As frmRetetaArticol = retetaDeschisa(norme, capitol, mesaje)
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() apel(reteta, "tsbSalvareCa_Click", Nothing, EventArgs.Empty), salvareIn({1000000000000001, 2000000000000000 + indicator, 3000000000000000 + capitol}, "ART01N1")))
+                    Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol JOIN Link_Variante_Material l ON l.codVarianta=v.codVarianta WHERE v.Simbol='ART01N1' AND l.codMaterial=9703 AND l.Cantitate=2 AND a.codCapitol=" & capitol)), String.Join(" | ", mesaje))
+                Finally
+                    reteta.Dispose()
+                    ' The norms go afterwards: the recipe editor's save checks a norm's name against every norm's.
+                    _db.Executa("DELETE FROM Link_Variante_Material WHERE codMaterial=9703")
+                    _db.Executa("DELETE FROM Variante WHERE codArticol IN (SELECT codArticol FROM Articole WHERE codCapitol=" & capitol & ")")
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The recipe editor's "Adaugare norma la editor": in the catalogue's chooser the chapter and its second
+    ''' norm chosen, OK under the grid: the editor holds that norm too.
+    ''' </summary>
+    <Fact>
+    Public Sub AdaugareNormaLaEditor_OKPeNormaAleasa_EditorulOPrimeste()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                Dim a2 As Long = CLng(_db.Valoare("SELECT MAX(v.codVarianta) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol))
+                Dim indicator As Long = CLng(_db.Valoare("SELECT codIndicator FROM Capitole WHERE codCapitol=" & capitol))
+                Dim reteta As frmRetetaArticol = retetaDeschisa(norme, capitol, mesaje)
+                Dim ales As Boolean = False
+                Dim alegere As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmIndicatoare), Sub(f)
+                                                  If ales Then Return
+                                                  ales = True
+                                                  alesInArbore(f, {1000000000000001, 2000000000000000 + indicator, 3000000000000000 + capitol})
+                                                  Dim grila As DataGridView = CType(membru(f, "dgvExplorer"), DataGridView)
+                                                  Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codNod")) = 4000000000000000 + a2)
+                                                  grila.CurrentCell = rand.Cells(grila.Columns("dgcolDenumire").Index)
+                                                  grila.ClearSelection()
+                                                  rand.Selected = True
+                                                  CType(membru(f, "btnOKGrid"), Button).PerformClick()
+                                                  If f.Visible Then f.Close()
+                                              End Sub}}
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() apel(reteta, "tsmiAdaugareNorme_Click", Nothing, EventArgs.Empty), alegere))
+                    Assert.True(reteta.coduriVariante.Split(","c).Select(Function(c) CLng(c)).Contains(a2), reteta.coduriVariante & " | " & String.Join(" | ", mesaje))
+                Finally
+                    reteta.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>A chapter chosen (with a norm): its grid shows the price column, headed by the stored kind, Actual by default.</summary>
+    <Fact>
+    Public Sub Capitolul_ColoanaPretului_SeVedeCuAntetulPretActual()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                Dim pret As DataGridViewColumn = CType(membru(norme, "dgcolValoareEstimata"), DataGridViewColumn)
+                Assert.True(pret.Visible)
+                Assert.Equal("Pret actual", pret.HeaderText)
+            End Sub)
+    End Sub
+
 End Class
