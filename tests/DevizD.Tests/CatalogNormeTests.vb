@@ -356,8 +356,11 @@ Public Class CatalogNormeTests
                                           ales = True
                                           alesInArbore(f, cale)
                                           If simbol IsNot Nothing Then CType(membru(f, "txtSimbol"), TextBox).Text = simbol : CType(membru(f, "txtDenumire"), TextBox).Text = "Norma " & simbol
-                                          CType(membru(f, "btnOKTree"), Button).PerformClick()
-                                          If f.Visible Then f.Close()
+                                          ' Clicked once this tick has ended, so that the timer confirms the messages it may show.
+                                          f.BeginInvoke(New MethodInvoker(Sub()
+                                                                              CType(membru(f, "btnOKTree"), Button).PerformClick()
+                                                                              If f.Visible Then f.Close()
+                                                                          End Sub))
                                       End Sub}}
     End Function
 
@@ -461,8 +464,10 @@ Public Class CatalogNormeTests
                                                   grila.CurrentCell = rand.Cells(grila.Columns("dgcolDenumire").Index)
                                                   grila.ClearSelection()
                                                   rand.Selected = True
-                                                  CType(membru(f, "btnOKGrid"), Button).PerformClick()
-                                                  If f.Visible Then f.Close()
+                                                  f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                      CType(membru(f, "btnOKGrid"), Button).PerformClick()
+                                                                                      If f.Visible Then f.Close()
+                                                                                  End Sub))
                                               End Sub}}
                 Try
                     mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() apel(reteta, "tsmiAdaugareNorme_Click", Nothing, EventArgs.Empty), alegere))
