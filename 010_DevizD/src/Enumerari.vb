@@ -87,14 +87,14 @@ End Enum
 ''' Kinds of report options (how frmOptiuniRaportareNew edits their values), at the stored kinds
 ''' (OptiuniRap.tip) that their branches of the window's summary merge handle: Bool the Da/Nu
 ''' check (3), Lista the combo box (5), CharFormatare_5 and DoarAccesibile the numbers (1, 0),
-''' CuloareFont the font (10).
+''' CuloareFont the font (10), double_Lista the texts edited in full, such as the header's (7).
 ''' </summary>
 Public Enum enOptiuneTip As Integer
     Bool = 3
     text = 2
     Lista = 5
     doubleLista = 4
-    double_Lista = 5
+    double_Lista = 7
     Lista_Cu_Valoare = 6
     CuloareFont = 10
     DarkStyle = 8

@@ -362,6 +362,48 @@ Public Class RapoarteDevizTests
         End Try
     End Sub
 
+    ''' <summary>A folder with C5, a blank page and F3 of the estimate, exported as PDF ("Exporta rapoarte"): all three written.</summary>
+    <Fact>
+    Public Sub DosarRaportare_PaginaAlbaIntreDouaRapoarte_ExportulLeScriePeToate()
+        Dim mesaje As New List(Of String)
+        Dim deviz As Long = structuri(mesaje)(1)
+        Dim dosar As frmDosarRaportare1 = dosarNou(structuri(mesaje)(0), enum_TipFereastraInvestitii.Oferte)
+        Dim cale As String = Path.Combine(Path.GetTempPath(), "dosar" & Guid.NewGuid.ToString("N").Substring(0, 8))
+        Try
+            ' The estimate ticked in the folder's tree; C5 ticked in its reports grid, a blank page, then F3.
+            Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(dosar, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+            panaLaSfarsit(Function() arbore.getNod(deviz) IsNot Nothing)
+            arbore.getNod(deviz).Checked = True
+            Dim fisiere As DataGridView = CType(membru(dosar, "dgvFisiere"), DataGridView)
+            Dim bifeaza = Sub(raport As String) dosar.GetType.GetMethod("dgvFisiere_CellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dosar, New Object() {fisiere,
+                              New DataGridViewCellEventArgs(0, fisiere.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Denumire")) = raport).Index)})
+            bifeaza("C5")
+            CType(membru(dosar, "tsbAdaugarePaginaAlbaUltimaPoz"), ToolStripButton).PerformClick()
+            Try
+                bifeaza("F3")
+            Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is NullReferenceException
+                ' Under Mono the folder's grid throws here, its second row's start page unset; the report's row is added.
+            End Try
+            ' "Exporta rapoarte" as PDF into a new folder, the export's worker waited for.
+            Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(dosar, "bgwDosarRaportare"), System.ComponentModel.BackgroundWorker)
+            Dim pdf = Sub(f As Form)
+                          CType(membru(f, "txtCaleExport"), TextBox).Text = cale
+                          CType(membru(f, "chkPortableDocFormat"), CheckBox).Checked = True
+                          CType(membru(f, "btnExporta"), Button).PerformClick()
+                      End Sub
+            mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                Sub()
+                    CType(membru(dosar, "btnExport"), ToolStripButton).PerformClick()
+                    panaLaSfarsit(Function() Not lucru.IsBusy)
+                End Sub, New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmExportRaport), pdf}}))
+            Dim scrise As String() = Directory.GetFiles(cale, "*.pdf", SearchOption.AllDirectories).Select(Function(f) Path.GetFileName(f)).ToArray
+            Assert.True(scrise.Length = 3 AndAlso scrise.Any(Function(f) f.Contains("F3")), String.Join(", ", scrise) & " / " & String.Join(" | ", mesaje))
+        Finally
+            FereastraPrincipalaTests.cuDa(Sub() dosar.Close())
+            If Directory.Exists(cale) Then Directory.Delete(cale, True)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DosarRaportare_Cuprins_SeDeschideSiIsiPastreazaPaginileLaCalcul()
         Dim mesaje As New List(Of String)
@@ -445,6 +487,35 @@ Public Class RapoarteOptiuniTests
         Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 5, deviz, deviz, True, False, False, "C5.rpt", 1, False, False))
         Assert.True(CType(rezultat.DataSource.OptiuniRaportare.Rows(0), DSRapoarte.OptiuniRaportareRow).Stampila_Semnaturi_Ultima_Pagina_Afisare, String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
+    ''' "Optiuni raportare" on a project, its header page ("Setare elemente antet") opened from its summary row: the
+    ''' files' common texts; a text changed there, its grid left and applied, is stored for every file, the others kept.
+    ''' </summary>
+    <Fact>
+    Public Sub ElementeAntet_DinRandulCumulat_TexteleComuneSiCelSchimbatPentruToateFisierele()
+        proiectCuObiect(9150)
+        Using optiuni As frmOptiuniRaportareNew = frmOptiuniRaportareNew.getInstance(9150, enum_TipFereastraInvestitii.Oferte)
+            Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() optiuni.Show())
+            Dim dgv As DataGridView = CType(membru(optiuni, "dgvPrototip"), DataGridView)
+            Dim rand As DataGridViewRow = dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(CType(r.DataBoundItem, DataRowView)("TipOptiune")) = 11 AndAlso CLng(CType(r.DataBoundItem, DataRowView)("codFisier")) = -1)
+            optiuni.GetType.GetMethod("dgvPrototip_CellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+                .Invoke(optiuni, New Object() {dgv, New DataGridViewCellEventArgs(dgv.Columns("colButon").Index, rand.Index)})
+            Dim antet As DataGridView = CType(membru(optiuni, "dgvOptiuniAntet"), DataGridView)
+            Dim element = Function(cod As Long) antet.Rows.Cast(Of DataGridViewRow).Single(Function(r) Optim.getLongValue(CType(r.DataBoundItem, DataRowView)("codOptiuneDenumireElement")) = cod).Cells("dgcolDenumireElement")
+            Assert.True("OBIECTUL:" = CStr(element(165).Value), CStr(element(165).Value) & " / " & String.Join(" | ", mesaje))
+            ' "OBIECTUL:" typed over in the page's grid, the grid left, then "Aplica".
+            antet.CurrentCell = element(165)
+            antet.BeginEdit(True)
+            antet.EditingControl.Text = "OBIECTUL X:"
+            antet.EndEdit()
+            optiuni.GetType.GetMethod("dgvOptiuniAntet_Leave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(optiuni, New Object() {antet, EventArgs.Empty})
+            optiuni.saveOptiuni()
+        End Using
+        Dim texte = Function(cod As Long) CStr(_db.Valoare("SELECT MIN(Valoare) + '|' + MAX(Valoare) + '|' + CAST(COUNT(*) AS varchar(10)) FROM Link_OptiuniRaportare_Structura WHERE codStructura=9150 AND codOptiune=" & cod))
+        Assert.Matches("^OBIECTUL X:\|OBIECTUL X:\|([2-9]|\d\d)$", texte(165))
+        Assert.Matches("^OBIECTIV:\|OBIECTIV:\|", texte(164))
     End Sub
 
     ''' <summary>
