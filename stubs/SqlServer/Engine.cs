@@ -990,7 +990,8 @@ namespace SqlServerStandIn
                         if (t != null) return t;
                         var branches = e is SearchedCaseExpression sc2 ? sc2.WhenClauses.Select(w => w.ThenExpression).Append(sc2.ElseExpression)
                                                                         : ((SimpleCaseExpression)e).WhenClauses.Select(w => w.ThenExpression).Append(((SimpleCaseExpression)e).ElseExpression);
-                        foreach (var br in branches.Where(x => x != null && !(x is NullLiteral))) t = t == null ? ExprType(br, qs) : Higher(t, ExprType(br, qs));
+                        // a branch whose type is not worked out (a bare NULL, also a derived table's or view's column that is only one) yields to the others
+                        foreach (var bt in branches.Where(x => x != null).Select(x => ExprType(x, qs)).Where(x => x != null)) t = t == null ? bt : Higher(t, bt);
                         return Soft(t);
                     }
                 case LeftFunctionCall _: case RightFunctionCall _: return new SqlType(SqlKind.NVarChar, -1);

@@ -102,13 +102,13 @@ namespace SqlServer.Tests
         [Fact]
         public void CaseOfNullsTakesTheTypeOfItsBranches()
         {
-            // the contracts window's settlement (ConfigurareSP_Init): a CASE of the derived tables' dates, NULL
-            // while no estimate is attached, read again into the same table once one is
+            // the contracts window's settlement (ConfigurareSP_Init): a CASE of a derived table's date and another's
+            // bare NULL, NULL while no estimate is attached, read again into the same table once one is
             utilDB.executeNonQuery("CREATE TABLE Structura (codStructura bigint, codParinte bigint, Nivel int, Data datetime) " +
                                    "INSERT INTO Structura VALUES (1, 0, 1001, NULL)");
             string sql = "SELECT SP.codStructura, CASE SP.Nivel WHEN 1001 THEN SD.Data WHEN 1008 THEN SE.Data ELSE NULL END AS Data FROM Structura AS SP " +
                          "LEFT JOIN (SELECT S.codParinte, S.Data FROM Structura S WHERE S.Nivel IN(1002)) AS SD ON SP.codStructura = SD.codParinte " +
-                         "LEFT JOIN (SELECT S.codParinte, S.Data FROM Structura S WHERE S.Nivel IN(1009)) AS SE ON SP.codStructura = SE.codParinte " +
+                         "LEFT JOIN (SELECT S.codParinte, NULL AS Data FROM Structura S WHERE S.Nivel IN(1009)) AS SE ON SP.codStructura = SE.codParinte " +
                          "WHERE SP.Nivel=1001";
             var dt = new DataTable();
             utilDB.FillDataTable(sql, dt);
