@@ -18,7 +18,7 @@ Partial Public Class frmDeviz
         ' they were.
         If rez = Windows.Forms.DialogResult.Retry Then
             txtActualizareEuroCursDecont.Valoare = frm.ValoareCursEuro
-            dtpActualizareEuroDataCursOferta.Value = frm.DataCursEuro
+            dtpActualizareEuroDataCursDecont.Value = frm.DataCursEuro
             ' Called directly so the difference and the undo point follow the rate that was just
             ' copied in.
             txtActualizareEuro_ValoareModificata(sender, e)

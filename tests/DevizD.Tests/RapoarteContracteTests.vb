@@ -337,7 +337,7 @@ Public Class RapoarteContracteTests
             End Try
         Next
         For i As Integer = 0 To 1
-            Assert.Equal(preturi(i), CDec(_db.Valoare("SELECT MAX(DecontarePret) FROM ResursaDecont WHERE Simbol='" & simboluri(i) & "'")))
+            Assert.Equal(preturi(i), CDec(_db.Valoare("SELECT MAX(DecontarePret) FROM ResursaDecont WHERE Simbol='" & simboluri(i) & "' AND codDecont IN (SELECT codDecont FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & sit & "))")))
         Next
         Assert.Equal("Baza de pret a fost salvata.", String.Join(" | ", mesaje))
         Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Link_Decont_Deviz WHERE codDeviz IN (SELECT codDeviz FROM Deviz WHERE codStructura=" & _structuri(2) & ")")))
@@ -562,15 +562,15 @@ Public Class RapoarteContracteTests
 
     ''' <summary>
     ''' The rates' window (frmComponenteVariabile) as the estimate's "Moneda calcul" opens it: all its dates
-    ''' shown, a rate of the given value typed on a new row and that row double-clicked, which chooses it.
+    ''' shown, a rate of the given value and date typed on a new row and that row double-clicked, which chooses it.
     ''' </summary>
-    Private Shared Sub alegeCursEuro(ByVal f As Form, ByVal curs As Decimal)
+    Private Shared Sub alegeCursEuro(ByVal f As Form, ByVal curs As Decimal, Optional ByVal data As Date = #1/15/2026#)
         Dim arbore As TreeView = membru(Of TreeView)(f, "trvCursEuro")
         If arbore.Nodes.Count > 0 Then arbore.SelectedNode = arbore.Nodes(0)
         Dim tabel As DataTable = membru(Of DataTable)(f, "_dtCursEuro")
         Dim rand As DataRow = tabel.NewRow
         tabel.Rows.Add(rand)
-        rand("Data") = New Date(2026, 1, 15)
+        rand("Data") = data
         rand("CursEuro") = curs
         Dim grila As DataGridView = membru(Of DataGridView)(f, "dgvCursEuro")
         grila.CurrentCell = grila.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, DataRowView).Row Is rand).Cells("dgcolCursEuro")
@@ -635,23 +635,7 @@ Public Class RapoarteContracteTests
         End Try
 
         Dim arb As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
-        If preturiDecont IsNot Nothing Then
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    selecteaza(arb, sit)
-                    CType(membru(frm, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
-                    Dim lista As frmLista_2012 = incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
-                    Dim dgv As DataGridView = CType(membru(lista, "dgv_Material"), DataGridView)
-                    Dim pret As Integer = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "Decontare_Pret").Index
-                    For Each r As DataGridViewRow In dgv.Rows
-                        r.Cells(pret).Value = preturiDecont(If(CStr(r.Cells("dgcol_Material_Simbol").Value) = "MCA01A1", 0, 1))
-                        CType(r.DataBoundItem, DataRowView).EndEdit()
-                    Next
-                    CType(membru(lista, "tsbtnSalvare"), ToolStripButton).PerformClick()
-                    lista.Close()
-                    asteapta(500)
-                End Sub))
-        End If
+        If preturiDecont IsNot Nothing Then listaSalvata(frm, sit, {"Decontare_Pret"}, Function(simbol, camp) preturiDecont(If(simbol = "MCA01A1", 0, 1)), mesaje)
 
         mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
             Sub()
@@ -680,6 +664,29 @@ Public Class RapoarteContracteTests
                                                                                             End Sub}}))
         Return New Long() {s(0), s(2), sit}
     End Function
+
+    ''' <summary>
+    ''' The statement's list opened from the contracts tree's "Baza de pret": in each material row the cells of the
+    ''' fields given typed (valoare of the row's code and the field), then saved and closed.
+    ''' </summary>
+    Private Shared Sub listaSalvata(ByVal frm As frmInvestitii_2011, ByVal sit As Long, ByVal campuri As String(), ByVal valoare As Func(Of String, String, Decimal), ByVal mesaje As List(Of String))
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                selecteaza(CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView), sit)
+                CType(membru(frm, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
+                Dim lista As frmLista_2012 = incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
+                Dim dgv As DataGridView = CType(membru(lista, "dgv_Material"), DataGridView)
+                For Each r As DataGridViewRow In dgv.Rows
+                    For Each camp As String In campuri
+                        r.Cells(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = camp).Index).Value = valoare(CStr(r.Cells("dgcol_Material_Simbol").Value), camp)
+                        CType(r.DataBoundItem, DataRowView).EndEdit()
+                    Next
+                Next
+                CType(membru(lista, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                lista.Close()
+                asteapta(500)
+            End Sub))
+    End Sub
 
     ''' <summary>
     ''' The settlement of the estimate opened from the statement's configuration ("Editare avansata" on its row,
@@ -749,9 +756,11 @@ Public Class RapoarteContracteTests
         ' the statement's configuration): "Editare avansata" opens it with both rates; "Calcul" gives the index
         ' (5.1 / 4.8 - 1) x 100 = 6.25 on the realised value 6 x 300 + 2.5 x 4000 = 11800, updated to 12537.5. Saved,
         ' closed and opened again: the same rates, and the same after "Calcul". The rate's date set in the panel's
-        ' "Actualizare parametri decont" (its settlement date, applied) is the settlement's after the Save and reopening.
+        ' "Actualizare parametri decont" (its settlement date, applied) is the settlement's after the Save and reopening;
+        ' the rate 5.1 of 2026-10-31 then chosen through the panel's chooser is stored with its date after the Save.
         Dim mesaje As New List(Of String)
         Dim dataCurs As New Date(2026, 2, 10)
+        Dim dataAleasa As New Date(2026, 10, 31)
         inContracte(mesaje,
             Sub(frm)
                 Dim s As Long() = situatieActualizata(frm, "rbtActCurs", Nothing, mesaje)
@@ -760,6 +769,9 @@ Public Class RapoarteContracteTests
                     Try
                         If redeschis Then
                             Assert.Equal(dataCurs, membru(Of DateTimePicker)(editor, "dtpActualizareEuroDataCursDecont").Value.Date)
+                            mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                                Sub() CType(membru(editor, "btnActualizareCursSelCursDecont"), Button).PerformClick(),
+                                New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmComponenteVariabile), Sub(f) alegeCursEuro(f, 5.1D, dataAleasa)}}))
                         Else
                             mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
                                 Sub() CType(membru(editor, "btnActualizareParametriDecont"), Button).PerformClick(),
@@ -783,6 +795,7 @@ Public Class RapoarteContracteTests
                     End Try
                     Assert.Equal(5.1D, CDec(_db.Valoare("SELECT CursEuro FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & s(2) & ")")))
                 Next
+                Assert.Equal(dataAleasa, CDate(_db.Valoare("SELECT DataCurs FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & s(2) & ")")))
             End Sub)
     End Sub
 
@@ -821,22 +834,23 @@ Public Class RapoarteContracteTests
 
     <Fact>
     Public Sub Decont_MetodaCAEN_CalculDinIndiciiCAEN()
-        ' A settlement updated by "Metoda HG 411/05.05.2005", its materials' CAEN indices 100 at the offer and 102 at the
-        ' settlement: the panel's "Calcul" gives the settlement's materials 19000 x 1.02 = 19380 over the offer's 19000
-        ' (10 x 300 + 4 x 4000), 2 % on them and on the total; the editor's "Calcul" gives the index, the realised 11800
-        ' updated to 12036, in "Valoare decont" too. (The settled prices it stores, 306 and 4080, stay under the price
-        ' base tests' maximum.)
+        ' A settlement updated by "Metoda HG 411/05.05.2005", its materials' CAEN indices 100 at the offer and 110 at the
+        ' settlement typed in the statement's list (its Material page, from the contracts tree's "Baza de pret") and
+        ' saved: both materials' indices stored; the panel's "Calcul" gives the settlement's materials 19000 x 1.1 =
+        ' 20900 over the offer's 19000 (10 x 300 + 4 x 4000), 10 % on them and on the total; the editor's "Calcul" gives
+        ' the index, the realised 11800 updated to 12980, in "Valoare decont" too.
         Dim mesaje As New List(Of String)
         inContracte(mesaje,
             Sub(frm)
                 Dim s As Long() = situatieActualizata(frm, "rbActCAEN", Nothing, mesaje)
-                _db.Executa("UPDATE ResursaDecont SET IndiceCAENOferta=100, IndiceCAENDecont=102 WHERE Tip=1 AND codDecont IN (SELECT codDecont FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & s(2) & "))")
+                listaSalvata(frm, s(2), {"Decontare_IndiceCAENOferta", "Decontare_IndiceCAENDecont"}, Function(simbol, camp) If(camp.EndsWith("Oferta"), 100D, 110D), mesaje)
+                Assert.True(2 = CInt(_db.Valoare("SELECT COUNT(*) FROM ResursaDecont WHERE Tip=1 AND IndiceCAENOferta=100 AND IndiceCAENDecont=110 AND codDecont IN (SELECT codDecont FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & s(2) & "))")), String.Join(" | ", mesaje))
                 Dim editor As frmDeviz = editareAvansata(frm, s(1), mesaje)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(editor, "btnCalculCAEN"), Button).PerformClick()))
                 Dim material As String = "material " & caseta(editor, "txtActualizareCAENMaterialOferta") & " -> " & caseta(editor, "txtActualizareCAENMaterialDecont") & " " & caseta(editor, "txtActualizareCAENDiferentaMaterial") & " %, total " & caseta(editor, "txtActualizareCAENDiferentaTotal") & " %"
-                Assert.True(material = "material 19000 -> 19380 2 %, total 2 %", material & " / " & String.Join(" | ", mesaje))
+                Assert.True(material = "material 19000 -> 20900 10 %, total 10 %", material & " / " & String.Join(" | ", mesaje))
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() EditorDevizTests.calculeaza(editor)))
-                Assert.Equal("indice 2, total 11800 -> 12036; decont 12036", actualizarea(editor) & "; decont " & caseta(editor, "txtActualizareValoareDecont"))
+                Assert.Equal("indice 10, total 11800 -> 12980; decont 12980", actualizarea(editor) & "; decont " & caseta(editor, "txtActualizareValoareDecont"))
             End Sub)
     End Sub
 
