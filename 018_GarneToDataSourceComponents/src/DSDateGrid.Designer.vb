@@ -339,6 +339,27 @@ Partial Public Class DSDateGrid
                 Private columnValoareCalculata As Global.System.Data.DataColumn
                 Private columnMaterialBeneficiar As Global.System.Data.DataColumn
                 Private columnTotalGeneral As Global.System.Data.DataColumn
+                Private columnCS_2 As Global.System.Data.DataColumn
+                Private columnCS_3 As Global.System.Data.DataColumn
+                Private columnPoz_4 As Global.System.Data.DataColumn
+                Private columncodInvestitie As Global.System.Data.DataColumn
+                Private columnPondere As Global.System.Data.DataColumn
+                Private columnGreutateMateriale As Global.System.Data.DataColumn
+                Private columnOreManopera As Global.System.Data.DataColumn
+                Private columncodCPV As Global.System.Data.DataColumn
+                Private columncodCategorieLucrari As Global.System.Data.DataColumn
+                Private columnCategorieLucrari As Global.System.Data.DataColumn
+                Private columncodRecapitulatie As Global.System.Data.DataColumn
+                Private columncodStructuraBP As Global.System.Data.DataColumn
+                Private columnDenumireBP As Global.System.Data.DataColumn
+                Private columnSporConsumMat As Global.System.Data.DataColumn
+                Private columnSporConsumMan As Global.System.Data.DataColumn
+                Private columnSporConsumUti As Global.System.Data.DataColumn
+                Private columnSporConsumTra As Global.System.Data.DataColumn
+                Private columnSporPretMat As Global.System.Data.DataColumn
+                Private columnSporPretMan As Global.System.Data.DataColumn
+                Private columnSporPretUti As Global.System.Data.DataColumn
+                Private columnSporPretTra As Global.System.Data.DataColumn
                 <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
@@ -463,6 +484,174 @@ Partial Public Class DSDateGrid
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property CS_2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCS_2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property CS_3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCS_3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Poz_4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPoz_4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property codInvestitieColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncodInvestitie
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property PondereColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPondere
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property GreutateMaterialeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGreutateMateriale
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property OreManoperaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOreManopera
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property codCPVColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncodCPV
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property codCategorieLucrariColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncodCategorieLucrari
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property CategorieLucrariColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCategorieLucrari
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property codRecapitulatieColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncodRecapitulatie
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property codStructuraBPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncodStructuraBP
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property DenumireBPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDenumireBP
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SporConsumMatColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSporConsumMat
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SporConsumManColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSporConsumMan
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SporConsumUtiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSporConsumUti
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SporConsumTraColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSporConsumTra
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SporPretMatColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSporPretMat
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SporPretManColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSporPretMan
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SporPretUtiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSporPretUti
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SporPretTraColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSporPretTra
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
@@ -567,6 +756,27 @@ Partial Public Class DSDateGrid
             Me.columnValoareCalculata = MyBase.Columns("ValoareCalculata")
             Me.columnMaterialBeneficiar = MyBase.Columns("MaterialBeneficiar")
             Me.columnTotalGeneral = MyBase.Columns("TotalGeneral")
+            Me.columnCS_2 = MyBase.Columns("CS_2")
+            Me.columnCS_3 = MyBase.Columns("CS_3")
+            Me.columnPoz_4 = MyBase.Columns("Poz_4")
+            Me.columncodInvestitie = MyBase.Columns("codInvestitie")
+            Me.columnPondere = MyBase.Columns("Pondere")
+            Me.columnGreutateMateriale = MyBase.Columns("GreutateMateriale")
+            Me.columnOreManopera = MyBase.Columns("OreManopera")
+            Me.columncodCPV = MyBase.Columns("codCPV")
+            Me.columncodCategorieLucrari = MyBase.Columns("codCategorieLucrari")
+            Me.columnCategorieLucrari = MyBase.Columns("CategorieLucrari")
+            Me.columncodRecapitulatie = MyBase.Columns("codRecapitulatie")
+            Me.columncodStructuraBP = MyBase.Columns("codStructuraBP")
+            Me.columnDenumireBP = MyBase.Columns("DenumireBP")
+            Me.columnSporConsumMat = MyBase.Columns("SporConsumMat")
+            Me.columnSporConsumMan = MyBase.Columns("SporConsumMan")
+            Me.columnSporConsumUti = MyBase.Columns("SporConsumUti")
+            Me.columnSporConsumTra = MyBase.Columns("SporConsumTra")
+            Me.columnSporPretMat = MyBase.Columns("SporPretMat")
+            Me.columnSporPretMan = MyBase.Columns("SporPretMan")
+            Me.columnSporPretUti = MyBase.Columns("SporPretUti")
+            Me.columnSporPretTra = MyBase.Columns("SporPretTra")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -646,6 +856,48 @@ Partial Public Class DSDateGrid
             MyBase.Columns.Add(Me.columnMaterialBeneficiar)
             Me.columnTotalGeneral = New Global.System.Data.DataColumn("TotalGeneral", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTotalGeneral)
+            Me.columnCS_2 = New Global.System.Data.DataColumn("CS_2", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCS_2)
+            Me.columnCS_3 = New Global.System.Data.DataColumn("CS_3", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCS_3)
+            Me.columnPoz_4 = New Global.System.Data.DataColumn("Poz_4", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPoz_4)
+            Me.columncodInvestitie = New Global.System.Data.DataColumn("codInvestitie", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncodInvestitie)
+            Me.columnPondere = New Global.System.Data.DataColumn("Pondere", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPondere)
+            Me.columnGreutateMateriale = New Global.System.Data.DataColumn("GreutateMateriale", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGreutateMateriale)
+            Me.columnOreManopera = New Global.System.Data.DataColumn("OreManopera", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOreManopera)
+            Me.columncodCPV = New Global.System.Data.DataColumn("codCPV", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncodCPV)
+            Me.columncodCategorieLucrari = New Global.System.Data.DataColumn("codCategorieLucrari", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncodCategorieLucrari)
+            Me.columnCategorieLucrari = New Global.System.Data.DataColumn("CategorieLucrari", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCategorieLucrari)
+            Me.columncodRecapitulatie = New Global.System.Data.DataColumn("codRecapitulatie", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncodRecapitulatie)
+            Me.columncodStructuraBP = New Global.System.Data.DataColumn("codStructuraBP", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncodStructuraBP)
+            Me.columnDenumireBP = New Global.System.Data.DataColumn("DenumireBP", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDenumireBP)
+            Me.columnSporConsumMat = New Global.System.Data.DataColumn("SporConsumMat", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporConsumMat)
+            Me.columnSporConsumMan = New Global.System.Data.DataColumn("SporConsumMan", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporConsumMan)
+            Me.columnSporConsumUti = New Global.System.Data.DataColumn("SporConsumUti", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporConsumUti)
+            Me.columnSporConsumTra = New Global.System.Data.DataColumn("SporConsumTra", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporConsumTra)
+            Me.columnSporPretMat = New Global.System.Data.DataColumn("SporPretMat", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporPretMat)
+            Me.columnSporPretMan = New Global.System.Data.DataColumn("SporPretMan", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporPretMan)
+            Me.columnSporPretUti = New Global.System.Data.DataColumn("SporPretUti", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporPretUti)
+            Me.columnSporPretTra = New Global.System.Data.DataColumn("SporPretTra", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSporPretTra)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodNod}, true))
             Me.columncodNod.AllowDBNull = false
             Me.columncodNod.Unique = true
@@ -1323,6 +1575,321 @@ Partial Public Class DSDateGrid
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CS_2() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.CS_2Column),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CS_2' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.CS_2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CS_3() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.CS_3Column),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CS_3' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.CS_3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Poz_4() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.Poz_4Column),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Poz_4' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.Poz_4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property codInvestitie() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.codInvestitieColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'codInvestitie' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.codInvestitieColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Pondere() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.PondereColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Pondere' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.PondereColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property GreutateMateriale() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.GreutateMaterialeColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'GreutateMateriale' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.GreutateMaterialeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property OreManopera() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.OreManoperaColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'OreManopera' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.OreManoperaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property codCPV() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.codCPVColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'codCPV' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.codCPVColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property codCategorieLucrari() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.codCategorieLucrariColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'codCategorieLucrari' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.codCategorieLucrariColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CategorieLucrari() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.CategorieLucrariColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CategorieLucrari' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.CategorieLucrariColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property codRecapitulatie() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.codRecapitulatieColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'codRecapitulatie' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.codRecapitulatieColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property codStructuraBP() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.codStructuraBPColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'codStructuraBP' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.codStructuraBPColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DenumireBP() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.DenumireBPColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DenumireBP' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.DenumireBPColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SporConsumMat() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.SporConsumMatColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SporConsumMat' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.SporConsumMatColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SporConsumMan() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.SporConsumManColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SporConsumMan' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.SporConsumManColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SporConsumUti() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.SporConsumUtiColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SporConsumUti' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.SporConsumUtiColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SporConsumTra() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.SporConsumTraColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SporConsumTra' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.SporConsumTraColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SporPretMat() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.SporPretMatColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SporPretMat' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.SporPretMatColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SporPretMan() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.SporPretManColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SporPretMan' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.SporPretManColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SporPretUti() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.SporPretUtiColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SporPretUti' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.SporPretUtiColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SporPretTra() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableTreeViewSource.SporPretTraColumn),Double)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'SporPretTra' in table 'TreeViewSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTreeViewSource.SporPretTraColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IscodParinteNull() As Boolean
             Return Me.IsNull(Me.tableTreeViewSource.codParinteColumn)
         End Function
@@ -1439,6 +2006,258 @@ Partial Public Class DSDateGrid
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetWBS_DevizNull()
             Me(Me.tableTreeViewSource.WBS_DevizColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsCS_2Null() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.CS_2Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetCS_2Null()
+            Me(Me.tableTreeViewSource.CS_2Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsCS_3Null() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.CS_3Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetCS_3Null()
+            Me(Me.tableTreeViewSource.CS_3Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsPoz_4Null() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.Poz_4Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetPoz_4Null()
+            Me(Me.tableTreeViewSource.Poz_4Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IscodInvestitieNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.codInvestitieColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetcodInvestitieNull()
+            Me(Me.tableTreeViewSource.codInvestitieColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsPondereNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.PondereColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetPondereNull()
+            Me(Me.tableTreeViewSource.PondereColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsGreutateMaterialeNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.GreutateMaterialeColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetGreutateMaterialeNull()
+            Me(Me.tableTreeViewSource.GreutateMaterialeColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOreManoperaNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.OreManoperaColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOreManoperaNull()
+            Me(Me.tableTreeViewSource.OreManoperaColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IscodCPVNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.codCPVColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetcodCPVNull()
+            Me(Me.tableTreeViewSource.codCPVColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IscodCategorieLucrariNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.codCategorieLucrariColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetcodCategorieLucrariNull()
+            Me(Me.tableTreeViewSource.codCategorieLucrariColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsCategorieLucrariNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.CategorieLucrariColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetCategorieLucrariNull()
+            Me(Me.tableTreeViewSource.CategorieLucrariColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IscodRecapitulatieNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.codRecapitulatieColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetcodRecapitulatieNull()
+            Me(Me.tableTreeViewSource.codRecapitulatieColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IscodStructuraBPNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.codStructuraBPColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetcodStructuraBPNull()
+            Me(Me.tableTreeViewSource.codStructuraBPColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsDenumireBPNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.DenumireBPColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetDenumireBPNull()
+            Me(Me.tableTreeViewSource.DenumireBPColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSporConsumMatNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.SporConsumMatColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSporConsumMatNull()
+            Me(Me.tableTreeViewSource.SporConsumMatColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSporConsumManNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.SporConsumManColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSporConsumManNull()
+            Me(Me.tableTreeViewSource.SporConsumManColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSporConsumUtiNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.SporConsumUtiColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSporConsumUtiNull()
+            Me(Me.tableTreeViewSource.SporConsumUtiColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSporConsumTraNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.SporConsumTraColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSporConsumTraNull()
+            Me(Me.tableTreeViewSource.SporConsumTraColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSporPretMatNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.SporPretMatColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSporPretMatNull()
+            Me(Me.tableTreeViewSource.SporPretMatColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSporPretManNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.SporPretManColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSporPretManNull()
+            Me(Me.tableTreeViewSource.SporPretManColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSporPretUtiNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.SporPretUtiColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSporPretUtiNull()
+            Me(Me.tableTreeViewSource.SporPretUtiColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSporPretTraNull() As Boolean
+            Return Me.IsNull(Me.tableTreeViewSource.SporPretTraColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSporPretTraNull()
+            Me(Me.tableTreeViewSource.SporPretTraColumn) = Global.System.Convert.DBNull
         End Sub
             End Class
     

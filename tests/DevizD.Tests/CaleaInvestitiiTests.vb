@@ -672,4 +672,47 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
+    <Fact>
+    Public Sub RandulProiectului_CodCPVSiCoeficientTastate_SeRecitescDupaRedeschidereaFerestrei()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' A collection of offers of its own, with a project.
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+
+                ' A CPV code and a material price coefficient typed in the project's row.
+                Dim tasteaza = Sub(coloana As String, text As String)
+                                   grila.CurrentCell = grila.CurrentRow.Cells(coloana)
+                                   grila.BeginEdit(True)
+                                   grila.EditingControl.Text = text
+                                   mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() grila.EndEdit()))
+                               End Sub
+                tasteaza("dgcolCodCPV", "45000000-7")
+                tasteaza("dgcolSporPretMat", "1.11")
+
+                ' The window closed and opened again, the project selected: its row in the grid's table.
+                frm.Close()
+                Dim redeschisa As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                Dim randuri As DataRow()
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            redeschisa.Show()
+                            asteapta(500)
+                            clicDreapta(CType(membru(redeschisa, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
+                        End Sub))
+                    randuri = CType(membru(redeschisa, "_dtGridStructura"), DataTable).Select("codNod=" & proiect)
+                Finally
+                    redeschisa.Dispose()
+                End Try
+                Assert.True(randuri.Length = 1, String.Join(" | ", mesaje))
+                Assert.Equal("45000000-7", CStr(randuri(0)("codCPV")))
+                Assert.Equal(1.11, CDbl(randuri(0)("SporPretMat")))
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
 End Class
