@@ -170,7 +170,9 @@ Partial Public Class frmAddArtNew
 
     Private Sub dtgvRezultatAdaugare_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles dtgvRezultatCautare.CurrentCellChanged, dtgvRezultatAdaugare.CurrentCellChanged
-        If DirectCast(sender, DataGridView).CurrentRow Is Nothing Then Exit Sub
+        ' Mono moves the current cell to the next row before it removes a deleted row, when that index
+        ' has no bound item left (.NET moves it after the removal).
+        If DirectCast(sender, DataGridView).CurrentRow Is Nothing OrElse DirectCast(sender, DataGridView).CurrentRow.DataBoundItem Is Nothing Then Exit Sub
         ' Both grids must be bound to CautareResurseRow rows through a DataRowView, or this cast
         ' throws.
         Dim rwCurenta As dsDeviz.CautareResurseRow = CType(DirectCast(DirectCast(sender, DataGridView).CurrentRow.DataBoundItem, DataRowView).Row, dsDeviz.CautareResurseRow)

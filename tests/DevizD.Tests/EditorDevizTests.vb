@@ -595,6 +595,47 @@ Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
+    ''' The chooser's bottom grid (its "Buffer" on) with three materials double-clicked into it:
+    ''' "Stergere" from its context menu on the second, the current row, leaves the other two, which
+    ''' OK ("Adauga") adds to the estimate.
+    ''' </summary>
+    <Fact>
+    Public Sub Alegerea_StergerePeRandulCurent_LasaCelelalteDouaSiOKLeAdauga()
+        For i As Integer = 1 To 3
+            adaugaMaterialInCatalog(900050 + i, "MTB0" & i, "Stergere " & "ABC"(i - 1) & " test", 1D)
+        Next
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
+                Dim jos As DataGridView = CType(membru(alege, "dtgvRezultatAdaugare"), DataGridView)
+                Dim buffer As CheckBox = CType(membru(alege, "rdbBuffer"), CheckBox)
+                Dim permanent As Boolean = buffer.Checked
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            buffer.Checked = True
+                            For Each denumire As String In {"Stergere A test", "Stergere B test", "Stergere C test"}
+                                alesInAlegere(alege, "rdbMaterial", denumire)
+                            Next
+                            ' Row 2 clicked at its header: the current and the selected row.
+                            jos.CurrentCell = jos.Rows(1).Cells(jos.CurrentCell.ColumnIndex)
+                            jos.Rows(1).Selected = True
+                            CType(membru(alege, "tsmi_Bottom_Stergere"), ToolStripMenuItem).PerformClick()
+                            asteapta(300)
+                            Assert.Equal(2, jos.Rows.Count)
+                            CType(membru(alege, "btnAdauga"), Button).PerformClick()
+                            asteapta(500)
+                        End Sub))
+                Finally
+                    buffer.Checked = permanent
+                End Try
+                Dim linii As String = String.Join(" ", CType(membru(editor, "_dtCorpDeviz"), DataTable).Select("Tip=0", "Poz_0").Select(Function(r) r("Simbol").ToString.Trim))
+                Assert.True(linii = "MTB01 MTB03", linii & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' A norm's recipe given a list by its "Lista materiale" (named in its dialog) holding a material,
     ''' as the resources window links one: the list is a materials list, and the chooser's double click
     ''' on the norm adds the norm with the list's material.
