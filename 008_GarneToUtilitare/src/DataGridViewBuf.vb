@@ -57,10 +57,12 @@ Public Class DataGridViewBuf
     End Property
 
     ''' <summary>
-    ''' Mono's grid does not follow a field of its list renamed (a DataTable's column), where
-    ''' Windows' grid makes its generated column anew under the new name: a generated column (named
-    ''' after its field) bound to a field the list no longer has takes the name of the field that no
-    ''' column shows.
+    ''' Mono's grid links its columns to the fields of its list only as its DataSource is set, where
+    ''' Windows' grid follows a field of its list renamed or removed (a DataTable's column): a
+    ''' generated column (named after its field) bound to a field the list no longer has takes the
+    ''' name of the field that no column shows, or goes with its field where none is left, and in a
+    ''' grid that generates its columns each column is linked again to its field by name (Mono's
+    ''' internal DataColumnIndex, which Windows' grid has not).
     ''' </summary>
     Private WithEvents _legatura As CurrencyManager
 
@@ -71,10 +73,15 @@ Public Class DataGridViewBuf
 
     Private Sub _legatura_MetaDataChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _legatura.MetaDataChanged
         Dim campuri As PropertyDescriptorCollection = _legatura.GetItemProperties()
-        For Each coloana As DataGridViewColumn In Columns
+        For Each coloana As DataGridViewColumn In Columns.Cast(Of DataGridViewColumn).ToList()
             If coloana.DataPropertyName.Length = 0 OrElse coloana.Name <> coloana.DataPropertyName OrElse campuri.Find(coloana.DataPropertyName, False) IsNot Nothing Then Continue For
             Dim camp As PropertyDescriptor = campuri.Cast(Of PropertyDescriptor).FirstOrDefault(Function(c) Not Columns.Cast(Of DataGridViewColumn).Any(Function(x) x.DataPropertyName = c.Name))
-            If camp IsNot Nothing Then coloana.Name = camp.Name : coloana.DataPropertyName = camp.Name
+            If camp IsNot Nothing Then coloana.Name = camp.Name : coloana.DataPropertyName = camp.Name Else If AutoGenerateColumns Then Columns.Remove(coloana)
+        Next
+        Dim indice As Reflection.PropertyInfo = GetType(DataGridViewColumn).GetProperty("DataColumnIndex", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If indice Is Nothing OrElse Not AutoGenerateColumns Then Return
+        For Each coloana As DataGridViewColumn In Columns
+            indice.SetValue(coloana, campuri.IndexOf(campuri.Find(coloana.DataPropertyName, True)))
         Next
     End Sub
 

@@ -364,8 +364,8 @@ Public Class CatalogNormeTests
                                       End Sub}}
     End Function
 
-    ''' <summary>The chapter's first norm chosen in its grid and its recipe opened ("Editare norma", cmnReteta_Click).</summary>
-    Private Shared Function retetaDeschisa(ByVal norme As frmIndicatoare, ByVal capitol As Long, ByVal mesaje As List(Of String)) As frmRetetaArticol
+    ''' <summary>The chapter's first norm (or all its norms) chosen in its grid and its recipe opened ("Editare norma", cmnReteta_Click).</summary>
+    Private Shared Function retetaDeschisa(ByVal norme As frmIndicatoare, ByVal capitol As Long, ByVal mesaje As List(Of String), Optional ByVal toate As Boolean = False) As frmRetetaArticol
         Dim grila As DataGridView = CType(membru(norme, "dgvExplorer"), DataGridView)
         Dim reteta As frmRetetaArticol = Nothing
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
@@ -375,6 +375,7 @@ Public Class CatalogNormeTests
                 grila.Focus()
                 apel(norme, "dgvExplorer_Enter", grila, EventArgs.Empty)
                 grila.CurrentCell = grila.Rows(0).Cells(grila.Columns("dgcolDenumire").Index)
+                If toate Then grila.SelectAll()
                 apel(norme, "cmnReteta_Click", Nothing, EventArgs.Empty)
                 reteta = Application.OpenForms.OfType(Of frmRetetaArticol)().FirstOrDefault()
                 If reteta IsNot Nothing Then RapoarteContracteTests.incarcata(reteta)
@@ -474,6 +475,38 @@ Public Class CatalogNormeTests
                     Assert.True(reteta.coduriVariante.Split(","c).Select(Function(c) CLng(c)).Contains(a2), reteta.coduriVariante & " | " & String.Join(" | ", mesaje))
                 Finally
                     reteta.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The recipe editor on the chapter's two norms (both rows chosen), the first with 2 of a material and the
+    ''' second with 3, "Eliminare norma" on the first: the second's column shows its quantity.
+    ''' </summary>
+    <Fact>
+    Public Sub EliminareNorma_InEditor_ColoanaCeleilalteNormeIsiArataCantitatile()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                Dim varianta = Function(f As String) CLng(_db.Valoare("SELECT " & f & "(v.codVarianta) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol))
+                Dim a1 As Long = varianta("MIN"), a2 As Long = varianta("MAX")
+                _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, codEx) VALUES (9704, 'Nisip', 'mc', 'MT04')")
+                _db.Executa("INSERT INTO Link_Variante_Material (codMaterial, codVarianta, Cantitate, Pozitie) VALUES (9704, " & a1 & ", 2, 1), (9704, " & a2 & ", 3, 1)")
+                Dim reteta As frmRetetaArticol = retetaDeschisa(norme, capitol, mesaje, True)
+                Try
+                    Dim variante As DataGridView = CType(membru(reteta, "dgvVarianteVizibile"), DataGridView)
+                    Dim rand As DataGridViewRow = variante.Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codVarianta")) = a1)
+                    variante.CurrentCell = rand.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                    rand.Selected = True
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() apel(reteta, "tsmiEliminareNorma_Click", Nothing, EventArgs.Empty)))
+                    Dim grila As DataGridView = CType(membru(reteta, "dgvReteta"), DataGridView)
+                    Dim cantitati As List(Of String) = grila.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("Cantitate" & a2).Value)).ToList
+                    Assert.True(grila.Columns("Cantitate" & a1) Is Nothing AndAlso cantitati.Select(Function(c) Val(c)).Contains(3), String.Join(", ", cantitati) & " / " & String.Join(" | ", mesaje))
+                Finally
+                    reteta.Dispose()
+                    _db.Executa("DELETE FROM Link_Variante_Material WHERE codMaterial=9704")
+                    _db.Executa("DELETE FROM Variante WHERE codArticol IN (SELECT codArticol FROM Articole WHERE codCapitol=" & capitol & ")")
                 End Try
             End Sub)
     End Sub
