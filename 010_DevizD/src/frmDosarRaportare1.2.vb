@@ -326,6 +326,8 @@ Partial Public Class frmDosarRaportare1
         ' The dossier's order is given by Pozitia, not by the order in which the query returns
         ' rows.
         dvwDosarRaportare.Sort = "Pozitia"
+        ' Set anew: Mono links the grid's columns to the view's fields only as its DataSource is set.
+        dgvDosarRaportare.DataSource = Nothing
         dgvDosarRaportare.DataSource = dvwDosarRaportare
 
     End Sub

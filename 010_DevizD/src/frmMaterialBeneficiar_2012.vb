@@ -291,6 +291,9 @@ Public Class frmMaterialBeneficiar_2012
         ' separator is always present.
         _dtMatBen.PozitieInInvestitieColumn.Expression = "IIF(PozitieDeviz IS NULL, '', PozitieDeviz) + ' >> ' + IIF(PozitieArticol IS NULL, '', PozitieArticol)"
         dvwMaterialBeneficiar.Table = _dtMatBen
+        ' Set anew: Mono links the grid's columns to the view's fields only as its DataSource is set.
+        dgv_ArticoleProvenienta.DataSource = Nothing
+        dgv_ArticoleProvenienta.DataSource = dvwMaterialBeneficiar
     End Sub
 
     ''' <summary>

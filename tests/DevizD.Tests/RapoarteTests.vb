@@ -437,6 +437,44 @@ Public Class RapoarteDevizTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DosarRaportare_SelecteazaToateRapoartele_ListeazaFiecareRaportBifat()
+        Dim mesaje As New List(Of String)
+        Dim dosar As frmDosarRaportare1 = dosarNou(structuri(mesaje)(0), enum_TipFereastraInvestitii.Oferte)
+        Try
+            ' The whole tree ticked ("Selecteaza tot"), then "Selecteaza toate rapoartele": a dossier row for each report ticked.
+            CType(membru(dosar, "tsbSelectAllCheck"), ToolStripButton).PerformClick()
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(dosar, "tsbtnSelToateRapoartele"), ToolStripButton).PerformClick()))
+            Dim bifate As Integer = CType(membru(dosar, "_dtRapoartePosibile"), DataTable).Select("Selected = True").Length
+            Assert.True(bifate > 1 AndAlso bifate = CType(membru(dosar, "_dtDosarRaportare"), DataTable).Rows.Count, bifate & " / " & String.Join(" | ", mesaje))
+        Finally
+            FereastraPrincipalaTests.cuDa(Sub() dosar.Close())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DosarRaportare_SaltInPaginaDinMeniu_SeInsereazaInainteaRanduluiAles()
+        Dim mesaje As New List(Of String)
+        Dim dosar As frmDosarRaportare1 = dosarNou(structuri(mesaje)(0), enum_TipFereastraInvestitii.Oferte)
+        Try
+            ' Two blank pages, the second row chosen, then the grid's "Salt in pagina", 1 page typed and its dialog's OK.
+            CType(membru(dosar, "tsbAdaugarePaginaAlbaUltimaPoz"), ToolStripButton).PerformClick()
+            CType(membru(dosar, "tsbAdaugarePaginaAlbaUltimaPoz"), ToolStripButton).PerformClick()
+            Dim grid As DataGridView = CType(membru(dosar, "dgvDosarRaportare"), DataGridView)
+            grid.CurrentCell = grid.Rows(1).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(dosar, "mnuAdaugaSaltPagina"), ToolStripMenuItem).PerformClick(),
+                New Dictionary(Of Type, Action(Of Form)) From {{GetType(msgSaltPagina),
+                    Sub(f)
+                        CType(f, msgSaltPagina).numarPagini = 1
+                        CType(membru(f, "btnOK"), Button).PerformClick()
+                    End Sub}}))
+            Dim randuri As DataRow() = CType(membru(dosar, "_dtDosarRaportare"), DataTable).Select("", "Pozitia")
+            Assert.True(randuri.Select(Function(r) CStr(r("Denumire"))).SequenceEqual({"Pagina alba", "Salt in pagina", "Pagina alba"}), String.Join(", ", randuri.Select(Function(r) r("Pozitia").ToString & " " & CStr(r("Denumire")))) & " / " & String.Join(" | ", mesaje))
+        Finally
+            FereastraPrincipalaTests.cuDa(Sub() dosar.Close())
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
