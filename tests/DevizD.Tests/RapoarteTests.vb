@@ -379,11 +379,7 @@ Public Class RapoarteDevizTests
                               New DataGridViewCellEventArgs(0, fisiere.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Denumire")) = raport).Index)})
             bifeaza("C5")
             CType(membru(dosar, "tsbAdaugarePaginaAlbaUltimaPoz"), ToolStripButton).PerformClick()
-            Try
-                bifeaza("F3")
-            Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is NullReferenceException
-                ' Under Mono the folder's grid throws here, its second row's start page unset; the report's row is added.
-            End Try
+            bifeaza("F3")
             ' "Exporta rapoarte" as PDF into a new folder, the export's worker waited for.
             Dim lucru As System.ComponentModel.BackgroundWorker = CType(membru(dosar, "bgwDosarRaportare"), System.ComponentModel.BackgroundWorker)
             Dim pdf = Sub(f As Form)
