@@ -321,7 +321,7 @@ Partial Public Class frmInvestitii_2011
                     nivelCurent = nivel
                     codNodCurent = -123456789
                 Else
-                    nivel = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDate.TreeViewSourceRow).Nivel
+                    nivel = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDateGrid.TreeViewSourceRow).Nivel
 
                     ' Only archive and recycle rows are remapped here, and always to the non-root
                     ' levels. The collection type is taken from the node selected in the tree, not
@@ -336,8 +336,8 @@ Partial Public Class frmInvestitii_2011
 
                     ' nivelCurent keeps the row's real level even when nivel was remapped.
                     ' Conditional items are checked against this real level.
-                    nivelCurent = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDate.TreeViewSourceRow).Nivel
-                    codNodCurent = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDate.TreeViewSourceRow).codNod
+                    nivelCurent = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDateGrid.TreeViewSourceRow).Nivel
+                    codNodCurent = CType(CType(dgvInvestitiiStructura.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, DSDateGrid.TreeViewSourceRow).codNod
                 End If
 
                 SeteazaVizibilitateContextMeniu(cmsInvestitii.Items, nivel, nivelCurent, codNodCurent)
