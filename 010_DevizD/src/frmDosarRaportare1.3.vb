@@ -142,6 +142,8 @@ Partial Public Class frmDosarRaportare1
         ' Every row loads with NumarFisiere 0, so the view stays empty until filterRes writes the
         ' counts.
         dvwFisiere.RowFilter = "NumarFisiere>0"
+        ' Set anew: Mono links the grid's columns to the view's fields only as its DataSource is set.
+        dgvFisiere.DataSource = Nothing
         dgvFisiere.DataSource = dvwFisiere
 
         Call filterRes()

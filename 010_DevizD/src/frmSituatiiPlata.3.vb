@@ -426,6 +426,9 @@ Partial Public Class frmSituatiiPlata
 
         dvwCorpDecont.Table = _dtGridDeviz
         dvwCorpDecont.Sort = utilEdDev.getCorpDevizOrderByColumns("", nivelMaxim)
+        ' Set anew: Mono links the grid's columns to the view's fields only as its DataSource is set.
+        dgvCorpDeviz.DataSource = Nothing
+        dgvCorpDeviz.DataSource = dvwCorpDecont
 
         setRowFilterDeviz()
     End Sub
@@ -481,6 +484,9 @@ Partial Public Class frmSituatiiPlata
         dvwEchipamenteDecont.Table = _dtEchipamenteAtasate
 
         dvwEchipamenteDecont.Sort = "PozInv, PozOb, PozDev, Pozitie, Denumire"
+        ' Set anew: Mono links the grid's columns to the view's fields only as its DataSource is set.
+        dgvEchipamenteAtasate.DataSource = Nothing
+        dgvEchipamenteAtasate.DataSource = dvwEchipamenteDecont
 
         ' Rest is Ofertat minus RealizatAnterior, Realizat, RenuntatAnterior and Renuntat, with
         ' NULL counted as 0. For example 10 - 4 - 3 - 0 - 3 = 0 shows blank, while 10 - 4 = 6

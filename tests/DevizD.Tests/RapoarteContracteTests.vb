@@ -267,6 +267,29 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub SituatieDePlata_Editare_GrilaCorpuluiArataSimbolulSiCantitatile()
+        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie())
+        Dim mesaje As New List(Of String)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    sp.Show()
+                    incarcata(sp)
+                    ' The statement's estimate chosen in its tree: the body grid shows its lines.
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
+                        If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
+                    Next
+                    asteapta(500)
+                End Sub))
+            Dim randuri As String() = membru(Of DataGridView)(sp, "dgvCorpDeviz").Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", {"dgvCD_col_Simbol", "dgvCD_col_Ofertat", "dgvCD_col_RzDB"}.Select(Function(c) If(TypeOf r.Cells(c).Value Is Decimal, CDec(r.Cells(c).Value).ToString("0.##"), CStr(r.Cells(c).Value))))).ToArray
+            Assert.True(randuri.Contains("CA01A1 10 6"), String.Join(", ", randuri) & " / " & String.Join(" | ", mesaje))
+        Finally
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SituatieDePlata_C5SiC9_DinFolderelePlatiiDefalcatSiCumulat()
         ' The settlement chosen in the contracts window's tree, its reports grid filtered to "SP", Defalcat then Cumulat:
         ' C5 and C9 listed, generated, shown and exported (deschideRapoarte).

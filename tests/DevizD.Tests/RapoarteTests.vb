@@ -434,6 +434,20 @@ Public Class RapoarteDevizTests
     End Sub
 
     <Fact>
+    Public Sub DosarRaportare_ListaRapoartelor_ArataDenumireaFiecaruiaInCelule()
+        Dim mesaje As New List(Of String)
+        Dim dosar As frmDosarRaportare1 = dosarNou(structuri(mesaje)(0), enum_TipFereastraInvestitii.Oferte)
+        Try
+            ' The whole tree ticked ("Selecteaza tot"): the reports grid's name cells give the reports it lists.
+            CType(membru(dosar, "tsbSelectAllCheck"), ToolStripButton).PerformClick()
+            Dim celule As List(Of String) = CType(membru(dosar, "dgvFisiere"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("dgcolDenumire").Value)).ToList
+            Assert.True(celule.Contains("C5") AndAlso celule.SequenceEqual(fisiereListate(dosar)), String.Join(", ", celule) & " / " & String.Join(", ", fisiereListate(dosar)))
+        Finally
+            FereastraPrincipalaTests.cuDa(Sub() dosar.Close())
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DosarRaportare_SelecteazaToateRapoartele_ListeazaFiecareRaportBifat()
         Dim mesaje As New List(Of String)
         Dim dosar As frmDosarRaportare1 = dosarNou(structuri(mesaje)(0), enum_TipFereastraInvestitii.Oferte)
