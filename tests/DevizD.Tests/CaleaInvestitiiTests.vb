@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports DevizD
@@ -713,6 +714,85 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal("45000000-7", CStr(randuri(0)("codCPV")))
                 Assert.Equal(1.11, CDbl(randuri(0)("SporPretMat")))
             End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
+    <Fact>
+    Public Sub GrilaStructurii_ClicDreaptaPeProiect_DeschideMeniulCuAdaugareNou()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' The grid's menu is a right of the full licence (the read-only one the main window leaves here has none), as FisiereInstalareTests sets it.
+                Dim licenta As clsDrepturiAplicatie.tipuriLicenta = clsDrepturiAplicatie.tipLicenta
+                clsDrepturiAplicatie.tipLicenta = clsDrepturiAplicatie.tipuriLicenta.full
+                Try
+                    Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                    Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                    comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                    grila.EndEdit()
+                    ' A right press on the project's name, the menu shown at its release: "Adaugare nou" in it, no message.
+                    Dim celula As Rectangle = grila.GetCellDisplayRectangle(grila.Columns("dgcolDenumire").Index, 0, False)
+                    Dim meniu As ContextMenuStrip = CType(membru(frm, "cmsInvestitii"), ContextMenuStrip)
+                    Dim mesajeClic As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic) _
+                                .Invoke(grila, New Object() {New MouseEventArgs(MouseButtons.Right, 1, celula.X + 5, celula.Y + 5, 0)})
+                            If grila.ContextMenuStrip IsNot Nothing Then grila.ContextMenuStrip.Show(grila, celula.Location)
+                            asteapta(200)
+                        End Sub)
+                    Assert.True(meniu.Visible AndAlso mesajeClic.Count = 0, String.Join(" | ", mesajeClic))
+                    Assert.True(meniu.Items("tsmiAdaugareNou").Available)
+                    meniu.Close()
+                Finally
+                    clsDrepturiAplicatie.tipLicenta = licenta
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RandulProiectului_CodCategorieLucrariTastat_SeSalveazaCaText()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                ' "CL07" typed in the project's work category code cell: stored as typed.
+                grila.CurrentCell = grila.CurrentRow.Cells("dgcolCodCategorieLucrari")
+                grila.BeginEdit(True)
+                grila.EditingControl.Text = "CL07"
+                grila.EndEdit()
+                Assert.Equal("CL07", Convert.ToString(_db.Valoare("SELECT CodCategorieLucrari FROM Structura WHERE codStructura=" & proiect)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurareGrupuriColoane_DeTreiOri_GrupulAlesIsiArataColoanele()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' A click on a toolbar's button, as the mouse gives it.
+                Dim clic = Sub(strip As ToolStrip, buton As ToolStripItem)
+                               Dim p As New Point(buton.Bounds.X + buton.Bounds.Width \ 2, buton.Bounds.Y + buton.Bounds.Height \ 2)
+                               For Each m As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
+                                   GetType(ToolStrip).GetMethod(m, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(strip, New Object() {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+                               Next
+                           End Sub
+                Dim configurare As ToolStripButton = CType(membru(frm, "tsbConfigurareGrupuriColoane"), ToolStripButton)
+                Dim baraConfigurare As ToolStrip = configurare.Owner
+                Dim bara As ToolStrip = CType(membru(frm, "tsButoaneStandard"), ToolStrip)
+                Dim ok As New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmInvestitii_ConfigurareSeturiColoane), Sub(f) CType(membru(f, "btnOK"), Button).PerformClick()}}
+                ' Mono's third revert of the groups' merge threw, so the dialog is used three times.
+                For i As Integer = 1 To 3
+                    ' "Configurare grupuri coloane", its dialog closed with OK; then the last group's button on the toolbar.
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() clic(baraConfigurare, configurare), ok))
+                    Dim grupuri As List(Of ToolStripButton) = bara.Items.OfType(Of ToolStripButton).ToList
+                    Assert.True(grupuri.Count > 1, String.Join(" | ", mesaje))
+                    clic(bara, grupuri.Last)
+                    ' Its columns shown, the first group's others hidden.
+                    Dim coloane = Function(b As ToolStripButton) CType(b.Tag, List(Of DataGridViewColumn))
+                    Assert.True(coloane(grupuri.Last).All(Function(c) c.Visible) AndAlso
+                                coloane(grupuri(0)).Except(coloane(grupuri.Last)).All(Function(c) Not c.Visible), String.Join(" | ", mesaje))
+                Next
+            End Sub)
     End Sub
 
 End Class
