@@ -320,11 +320,12 @@ Partial Public Class frmInvestitii_2011
 
     Private Sub SetVizibilitateColoane()
         ' The merge moved the group buttons into tsButoaneStandard. Reverting first returns them
-        ' to tsGrupuriColoane, and the rebuild starts on a new strip, merged at the end. The strip
-        ' merged in is named: Mono's one-argument form throws while nothing is merged yet. Mono's
-        ' ToolStrip reverts only the items of its first merge (others throw), hence a new strip each
-        ' time; the window's own strip keeps its "Configurare grupuri coloane" button.
+        ' to tsGrupuriColoane, so Clear removes them all before the rebuild. The merge is redone
+        ' at the end. The strip merged in is named: Mono's one-argument form throws while nothing
+        ' is merged yet, and Mono's ToolStrip reverts only the items of its first merge (others
+        ' throw), so each rebuild's buttons go on a new strip.
         ToolStripManager.RevertMerge(tsButoaneStandard, tsGrupuriColoane)
+        tsGrupuriColoane.Items.Clear()
         tsGrupuriColoane = New ToolStrip
 
         ' Standard groups are added before user groups, so index 0, the fallback, is the first

@@ -677,7 +677,7 @@ Partial Class frmInvestitii_2011
         '
         'tsGrupuriColoane
         '
-        Me.tsGrupuriColoane.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbConfigurareGrupuriColoane})
+        Me.tsButoaneStandard.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbConfigurareGrupuriColoane})
         Me.tsGrupuriColoane.Name = "tsGrupuriColoane"
         '
         'cmsConsultaGrid
@@ -696,12 +696,11 @@ Partial Class frmInvestitii_2011
         '
         'tsConfigurareSP
         '
-        Me.tsConfigurareSP.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbtnConfigurareSP_AutosizeColoane, Me.tsbtnConfigurareSP_Salvare})
+        Me.tsConfigurareSP.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbtnConfigurareSP_AutosizeColoane, Me.tsbtnConfigurareSP_Salvare, Me.tsbConfigurareGrupuriColoaneConfigurareSP})
         Me.tsConfigurareSP.Name = "tsConfigurareSP"
         '
         'tsGrupuriColoaneConfigurareSP
         '
-        Me.tsGrupuriColoaneConfigurareSP.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbConfigurareGrupuriColoaneConfigurareSP})
         Me.tsGrupuriColoaneConfigurareSP.Name = "tsGrupuriColoaneConfigurareSP"
         '
         'cmsRapoarte

@@ -138,6 +138,8 @@ Public Class CaleaInvestitiiTests
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), situatie)))
                 Assert.DoesNotContain(mesaje, Function(m) m.Contains("sourceToolStrip"))
                 Assert.NotEqual(0, CType(membru(frm, "tsConfigurareSP"), ToolStrip).Items.Count)
+                ' Its "Configurare grupuri coloane" stays on its toolbar.
+                Assert.Same(membru(frm, "tsConfigurareSP"), CType(membru(frm, "tsbConfigurareGrupuriColoaneConfigurareSP"), ToolStripItem).Owner)
 
                 ' The estimate in its editor, as openFolder makes it.
                 Dim editor As frmDeviz = Nothing
@@ -784,7 +786,7 @@ Public Class CaleaInvestitiiTests
                 For i As Integer = 1 To 3
                     ' "Configurare grupuri coloane", its dialog closed with OK; then the last group's button on the toolbar.
                     mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() clic(baraConfigurare, configurare), ok))
-                    Dim grupuri As List(Of ToolStripButton) = bara.Items.OfType(Of ToolStripButton).ToList
+                    Dim grupuri As List(Of ToolStripButton) = bara.Items.OfType(Of ToolStripButton).Where(Function(b) b IsNot configurare).ToList
                     Assert.True(grupuri.Count > 1, String.Join(" | ", mesaje))
                     clic(bara, grupuri.Last)
                     ' Its columns shown, the first group's others hidden.
