@@ -332,9 +332,9 @@ endEvent:
 			End Try
 		End If
 
-		' A Simbol change reloads the whole grid.
+		' A Simbol change reloads the whole grid, once the grid has ended the edit that raised this.
 		If drColoana.Denumire = dgcolSimbol.Name Then
-			FillGridStructura(True)
+			dgvInvestitiiStructura.BeginInvoke(New Action(Of Boolean)(AddressOf FillGridStructura), True)
 		End If
 	End Sub
 

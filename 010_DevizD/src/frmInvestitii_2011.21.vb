@@ -98,6 +98,9 @@ Partial Public Class frmInvestitii_2011
 
     Private Sub FillGridStructura(ByVal FillFortat As Boolean)
         Try
+            ' A cell still in edit is committed while its row is in the view: the branches below
+            ' detach the view from its table.
+            dgvInvestitiiStructura.EndEdit()
 
             tsbAfiseazaOfertele.Checked = SetariFormatare.AfiseazaStruturaCompletaInvestitieContractata
             If tsbAfiseazaOfertele.Checked Then
@@ -214,6 +217,9 @@ Partial Public Class frmInvestitii_2011
                 End If
 
             End If
+            ' Set anew: Mono links the grid's columns to the view's fields only as its DataSource is set.
+            dgvInvestitiiStructura.DataSource = Nothing
+            dgvInvestitiiStructura.DataSource = dvwInvStructura
 
             ' Levels 1501 and 1007 show their whole loaded set unfiltered. Every other level of
             ' 100 or more, including 1012, is narrowed to the selected node.
@@ -319,6 +325,9 @@ Partial Public Class frmInvestitii_2011
             frmWinDocBase.frmCronometru_timpIntermediar("Grid: Fill dtgrid rapoarte " & _dtGridRapoarte.Rows.Count)
             dvwInvRapoarte.Table = _dtGridRapoarte
             dvwInvRapoarte.Sort = "Pozitie"
+            ' Set anew, as the structure grid is.
+            dgvInvestitiiRapoarte.DataSource = Nothing
+            dgvInvestitiiRapoarte.DataSource = dvwInvRapoarte
 
             _listaButoaneDejaAdaugateTipRaport.Clear()
             tsFiltruRapoarte.Items.Clear()

@@ -715,4 +715,56 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
+    <Fact>
+    Public Sub GrilaProiectelor_DenumireInEditare_AdaugareObiecteDinMeniulGrilei_DenumireaSalvataSiObiectulAdaugat()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                ' The name typed, its cell still in edit; a right click on the row's symbol cell, then the grid's menu "Adaugare nou > Obiecte".
+                grila.EditingControl.Text = "Bloc C1"
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        frm.GetType.GetMethod("dgvInvestitiiStructura_MouseDown", BindingFlags.Instance Or BindingFlags.NonPublic) _
+                            .Invoke(frm, New Object() {grila, New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0)})
+                        CType(membru(frm, "tsmiAdaugareNou_Obiecte_1"), ToolStripMenuItem).PerformClick()
+                        asteapta(200)
+                    End Sub))
+                Assert.True("Bloc C1" = CStr(_db.Valoare("SELECT Denumire FROM Structura WHERE codStructura=" & proiect)), String.Join(" | ", mesaje))
+                Assert.Equal(1, CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)))
+                ' The grid shows the project's row again, its name in its cell.
+                Assert.Contains("Bloc C1", grila.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("dgcolDenumire").Value)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GrilaProiectelor_SimbolTastat_SeSalveaza_GrilaSiRapoarteleArataRandurile()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EditingControl.Text = "Bloc C1"
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                ' A symbol typed in the project's row.
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        grila.CurrentCell = grila.CurrentRow.Cells("dgcolSimbol")
+                        grila.BeginEdit(True)
+                        grila.EditingControl.Text = "P01"
+                        grila.EndEdit()
+                        asteapta(500)
+                    End Sub))
+                Assert.True("P01" = CStr(_db.Valoare("SELECT Simbol FROM Structura WHERE codStructura=" & proiect)), String.Join(" | ", mesaje))
+                ' The grid filled again shows the project's row, its symbol and name in their cells.
+                Assert.Contains("P01 Bloc C1", grila.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("dgcolSimbol").Value) & " " & Convert.ToString(r.Cells("dgcolDenumire").Value)))
+                ' The reports list, filled with it, shows its reports' names.
+                Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
+                Assert.Contains("AMcp.rpt AMcp - Antemasuratoare -  cumulat proiect", rapoarte.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("dgcolGridRapSimbol").Value) & " " & Convert.ToString(r.Cells("dgcolGridRapDenumire").Value)))
+            End Sub)
+    End Sub
+
 End Class
