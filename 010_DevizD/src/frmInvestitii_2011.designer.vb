@@ -2024,55 +2024,55 @@ Partial Class frmInvestitii_2011
         '
         'dgcolBeneficiar
         '
-        Me.dgcolBeneficiar.DataPropertyName = "Beneficiar"
+        Me.dgcolBeneficiar.DataPropertyName = "DenumireBeneficiar"
         Me.dgcolBeneficiar.HeaderText = "Beneficiar"
         Me.dgcolBeneficiar.Name = "dgcolBeneficiar"
         '
         'dgcolExecutant
         '
-        Me.dgcolExecutant.DataPropertyName = "Executant"
+        Me.dgcolExecutant.DataPropertyName = "DenumireExecutant"
         Me.dgcolExecutant.HeaderText = "Executant"
         Me.dgcolExecutant.Name = "dgcolExecutant"
         '
         'dgcolProiectant
         '
-        Me.dgcolProiectant.DataPropertyName = "Proiectant"
+        Me.dgcolProiectant.DataPropertyName = "DenumireProiectant"
         Me.dgcolProiectant.HeaderText = "Proiectant"
         Me.dgcolProiectant.Name = "dgcolProiectant"
         '
         'dgcolSubcontractant
         '
-        Me.dgcolSubcontractant.DataPropertyName = "Subcontractant"
+        Me.dgcolSubcontractant.DataPropertyName = "DenumireSubcontractant"
         Me.dgcolSubcontractant.HeaderText = "Subcontractant"
         Me.dgcolSubcontractant.Name = "dgcolSubcontractant"
         '
         'dgcolChDirMaterial
         '
-        Me.dgcolChDirMaterial.DataPropertyName = "ChDirMaterial"
+        Me.dgcolChDirMaterial.DataPropertyName = "CheltDirMaterial"
         Me.dgcolChDirMaterial.HeaderText = "ChDirMaterial"
         Me.dgcolChDirMaterial.Name = "dgcolChDirMaterial"
         '
         'dgcolChDirManopera
         '
-        Me.dgcolChDirManopera.DataPropertyName = "ChDirManopera"
+        Me.dgcolChDirManopera.DataPropertyName = "CheltDirManopera"
         Me.dgcolChDirManopera.HeaderText = "ChDirManopera"
         Me.dgcolChDirManopera.Name = "dgcolChDirManopera"
         '
         'dgcolChDirUtilaj
         '
-        Me.dgcolChDirUtilaj.DataPropertyName = "ChDirUtilaj"
+        Me.dgcolChDirUtilaj.DataPropertyName = "CheltDirUtilaj"
         Me.dgcolChDirUtilaj.HeaderText = "ChDirUtilaj"
         Me.dgcolChDirUtilaj.Name = "dgcolChDirUtilaj"
         '
         'dgcolChDirTransport
         '
-        Me.dgcolChDirTransport.DataPropertyName = "ChDirTransport"
+        Me.dgcolChDirTransport.DataPropertyName = "CheltDirTransport"
         Me.dgcolChDirTransport.HeaderText = "ChDirTransport"
         Me.dgcolChDirTransport.Name = "dgcolChDirTransport"
         '
         'dgcolChDir
         '
-        Me.dgcolChDir.DataPropertyName = "ChDir"
+        Me.dgcolChDir.DataPropertyName = "CheltDir"
         Me.dgcolChDir.HeaderText = "ChDir"
         Me.dgcolChDir.Name = "dgcolChDir"
         '
@@ -2084,7 +2084,7 @@ Partial Class frmInvestitii_2011
         '
         'dgcolValoareRecapitulatie
         '
-        Me.dgcolValoareRecapitulatie.DataPropertyName = "ValoareRecapitulatie"
+        Me.dgcolValoareRecapitulatie.DataPropertyName = "Recapitulatie"
         Me.dgcolValoareRecapitulatie.HeaderText = "ValoareRecapitulatie"
         Me.dgcolValoareRecapitulatie.Name = "dgcolValoareRecapitulatie"
         '
@@ -2096,19 +2096,19 @@ Partial Class frmInvestitii_2011
         '
         'dgcolTotalValoareDevize
         '
-        Me.dgcolTotalValoareDevize.DataPropertyName = "TotalValoareDevize"
+        Me.dgcolTotalValoareDevize.DataPropertyName = "ValoareCalculataDevize"
         Me.dgcolTotalValoareDevize.HeaderText = "TotalValoareDevize"
         Me.dgcolTotalValoareDevize.Name = "dgcolTotalValoareDevize"
         '
         'dgcolTotalValoareEchipamente
         '
-        Me.dgcolTotalValoareEchipamente.DataPropertyName = "TotalValoareEchipamente"
+        Me.dgcolTotalValoareEchipamente.DataPropertyName = "ValoareCalculataEchipamente"
         Me.dgcolTotalValoareEchipamente.HeaderText = "TotalValoareEchipamente"
         Me.dgcolTotalValoareEchipamente.Name = "dgcolTotalValoareEchipamente"
         '
         'dgcolTotalValoare
         '
-        Me.dgcolTotalValoare.DataPropertyName = "TotalValoare"
+        Me.dgcolTotalValoare.DataPropertyName = "ValoareCalculata"
         Me.dgcolTotalValoare.HeaderText = "TotalValoare"
         Me.dgcolTotalValoare.Name = "dgcolTotalValoare"
         '
@@ -2120,43 +2120,43 @@ Partial Class frmInvestitii_2011
         '
         'dgcolTotalTotalOfertat
         '
-        Me.dgcolTotalTotalOfertat.DataPropertyName = "TotalTotalOfertat"
+        Me.dgcolTotalTotalOfertat.DataPropertyName = "TotalOfertat"
         Me.dgcolTotalTotalOfertat.HeaderText = "TotalTotalOfertat"
         Me.dgcolTotalTotalOfertat.Name = "dgcolTotalTotalOfertat"
         '
         'dgcolTotalRenuntatAnterior
         '
-        Me.dgcolTotalRenuntatAnterior.DataPropertyName = "TotalRenuntatAnterior"
+        Me.dgcolTotalRenuntatAnterior.DataPropertyName = "RenuntatAnterior"
         Me.dgcolTotalRenuntatAnterior.HeaderText = "TotalRenuntatAnterior"
         Me.dgcolTotalRenuntatAnterior.Name = "dgcolTotalRenuntatAnterior"
         '
         'dgcolTotalRenuntat
         '
-        Me.dgcolTotalRenuntat.DataPropertyName = "TotalRenuntat"
+        Me.dgcolTotalRenuntat.DataPropertyName = "Renuntat"
         Me.dgcolTotalRenuntat.HeaderText = "TotalRenuntat"
         Me.dgcolTotalRenuntat.Name = "dgcolTotalRenuntat"
         '
         'dgcolTotalRealizatAnterior
         '
-        Me.dgcolTotalRealizatAnterior.DataPropertyName = "TotalRealizatAnterior"
+        Me.dgcolTotalRealizatAnterior.DataPropertyName = "RealizatAnterior"
         Me.dgcolTotalRealizatAnterior.HeaderText = "TotalRealizatAnterior"
         Me.dgcolTotalRealizatAnterior.Name = "dgcolTotalRealizatAnterior"
         '
         'dgcolTotalRealizat
         '
-        Me.dgcolTotalRealizat.DataPropertyName = "TotalRealizat"
+        Me.dgcolTotalRealizat.DataPropertyName = "Realizat"
         Me.dgcolTotalRealizat.HeaderText = "TotalRealizat"
         Me.dgcolTotalRealizat.Name = "dgcolTotalRealizat"
         '
         'dgcolTotalRest
         '
-        Me.dgcolTotalRest.DataPropertyName = "TotalRest"
+        Me.dgcolTotalRest.DataPropertyName = "Rest"
         Me.dgcolTotalRest.HeaderText = "TotalRest"
         Me.dgcolTotalRest.Name = "dgcolTotalRest"
         '
         'dgcolTotalTotalAdaugat
         '
-        Me.dgcolTotalTotalAdaugat.DataPropertyName = "TotalTotalAdaugat"
+        Me.dgcolTotalTotalAdaugat.DataPropertyName = "TotalAdaugat"
         Me.dgcolTotalTotalAdaugat.HeaderText = "TotalTotalAdaugat"
         Me.dgcolTotalTotalAdaugat.Name = "dgcolTotalTotalAdaugat"
         '
@@ -2168,7 +2168,7 @@ Partial Class frmInvestitii_2011
         '
         'dgcolTotalGreutate
         '
-        Me.dgcolTotalGreutate.DataPropertyName = "TotalGreutate"
+        Me.dgcolTotalGreutate.DataPropertyName = "GreutateMateriale"
         Me.dgcolTotalGreutate.HeaderText = "TotalGreutate"
         Me.dgcolTotalGreutate.Name = "dgcolTotalGreutate"
         '
@@ -2216,7 +2216,7 @@ Partial Class frmInvestitii_2011
         '
         'dgcolMaterialBeneficiarDupaRecSiSpor
         '
-        Me.dgcolMaterialBeneficiarDupaRecSiSpor.DataPropertyName = "MaterialBeneficiarDupaRecSiSpor"
+        Me.dgcolMaterialBeneficiarDupaRecSiSpor.DataPropertyName = "TipMaterialBeneficiar"
         Me.dgcolMaterialBeneficiarDupaRecSiSpor.HeaderText = "MaterialBeneficiarDupaRecSiSpor"
         Me.dgcolMaterialBeneficiarDupaRecSiSpor.Name = "dgcolMaterialBeneficiarDupaRecSiSpor"
         '
@@ -2360,7 +2360,7 @@ Partial Class frmInvestitii_2011
         '
         'dgcolSporPretTransportSantier
         '
-        Me.dgcolSporPretTransportSantier.DataPropertyName = "SporPretTransportSantier"
+        Me.dgcolSporPretTransportSantier.DataPropertyName = "SporPretSantier"
         Me.dgcolSporPretTransportSantier.HeaderText = "SporPretTransportSantier"
         Me.dgcolSporPretTransportSantier.Name = "dgcolSporPretTransportSantier"
         '
@@ -2384,7 +2384,7 @@ Partial Class frmInvestitii_2011
         '
         'dgcolCatagorieDeLucrari
         '
-        Me.dgcolCatagorieDeLucrari.DataPropertyName = "CatagorieDeLucrari"
+        Me.dgcolCatagorieDeLucrari.DataPropertyName = "CategorieLucrari"
         Me.dgcolCatagorieDeLucrari.HeaderText = "CatagorieDeLucrari"
         Me.dgcolCatagorieDeLucrari.Name = "dgcolCatagorieDeLucrari"
         '

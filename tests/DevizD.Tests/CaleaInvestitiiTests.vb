@@ -715,4 +715,52 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
+    <Fact>
+    Public Sub RandulProiectului_CeluleleArataCheltuielileSiTotalurileInterogarii_SiCoeficientulSantierDupaReincarcare()
+        EditorDevizTests.adaugaMaterialInCatalog(900951, "MTB01", "Ciment bloc", 0.5D)
+        EditorDevizTests.adaugaMaterialInCatalog(900952, "MTB02", "Nisip bloc", 40D)
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' A collection of offers of its own, with project "Bloc C1"; 1.08 typed as its site transport price coefficient.
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EditingControl.Text = "Bloc C1"
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Bloc C1'")
+                grila.CurrentCell = grila.CurrentRow.Cells("dgcolSporPretTransportSantier")
+                grila.BeginEdit(True)
+                grila.EditingControl.Text = "1.08"
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() grila.EndEdit()))
+
+                ' Its object's estimate: 5 x MTB01 at 0.5 and 2 x MTB02 at 40 added in its editor, calculated and saved.
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                Dim editor As frmDeviz = EditorDevizTests.deschisInEditor(cod("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & obiect), mesaje)
+                For Each material In {Tuple.Create("Ciment bloc", 1, 5D), Tuple.Create("Nisip bloc", 2, 2D)}
+                    EditorDevizTests.adaugaMaterial(editor, material.Item1, mesaje, material.Item2).Rows(material.Item2 - 1).Cells("dgvCD_col_cntDB").Value = material.Item3
+                Next
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        EditorDevizTests.calculeaza(editor)
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        editor.Close()
+                        asteapta(500)
+                    End Sub))
+
+                ' The collection chosen, then the project: its row read again from the base. Its cells show its name, the
+                ' query's direct costs and totals (82.5; 98.175 with its 19 % TVA) and the coefficient.
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                clicDreapta(arbore, radacina)
+                clicDreapta(arbore, proiect)
+                Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CType(CType(r.DataBoundItem, DataRowView).Row, DSDateGrid.TreeViewSourceRow).codNod = proiect)
+                Dim celule As String = String.Join(" ", {"dgcolDenumire", "dgcolChDirMaterial", "dgcolChDirManopera", "dgcolChDirUtilaj", "dgcolChDirTransport", "dgcolChDir", "dgcolValoareRecapitulatie",
+                                                         "dgcolTotalValoareDevize", "dgcolTotalValoareEchipamente", "dgcolTotalValoare", "dgcolTotalGeneral", "dgcolSporPretTransportSantier"} _
+                                                         .Select(Function(c) Convert.ToString(rand.Cells(c).Value, Globalization.CultureInfo.InvariantCulture)))
+                Assert.True(celule = "Bloc C1 82.5 0 0 0 82.5 0 82.5 0 82.5 98.175 1.08", celule & " | " & String.Join(" | ", mesaje))
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
 End Class

@@ -228,7 +228,7 @@ Public Class EditorDevizTests
     ''' The material searched for by its name in the chooser the editor's add command opens; a double
     ''' click on the found line adds it to the estimate. The editor's grid, with the line.
     ''' </summary>
-    Private Shared Function adaugaMaterial(ByVal editor As frmDeviz, ByVal denumire As String, ByVal mesaje As List(Of String), Optional ByVal linii As Integer = 1) As DataGridView
+    Friend Shared Function adaugaMaterial(ByVal editor As frmDeviz, ByVal denumire As String, ByVal mesaje As List(Of String), Optional ByVal linii As Integer = 1) As DataGridView
         Dim alege As frmAddArtNew = deschideAlegerea(editor, mesaje)
         mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
             Sub()
