@@ -830,7 +830,7 @@ Public Enum enum_TipEditor As Long
     StucturaLista = 136
     TehnologieGigant = 137
     tip_Deviz_ValoricCheltuieli = Decont
-    Totaluri = BazaDePret
+    Totaluri = Decont
     Centralizator = 140
 End Enum
 

@@ -35,54 +35,56 @@ Partial Public Class utilCalculDecontDeviz
         ' (Q_deviz) and renounced (Q_deviz_curent) quantities, which the reports read as prefixed price
         ' columns and as CD columns; the previous statements' (Q_PC, Q_pr_incheiere); on any other level
         ' Q_SC, the estimate's own Cantitate (its C6 and C9 read CD.Cantitate), the column Toate
-        ' (ModificCantitateDecont) fills.
+        ' (ModificCantitateDecont) fills. The statement's configuration grid (ContractatInitial ...
+        ' CantitateAdaugata) and the reports' CantitateContractata, CantitateAdeviz, Ramas and RealizatCurent
+        ' are names of the same kinds.
         Calculat = TotalOfertat
         Ofertata = TotalOfertat
         TotalOfertat = 0
+        ContractatInitial = TotalOfertat
         Renuntat_Anterior = RenuntatAnterior
-        Renuntate_Anterior = RenuntatAnterior
         RenuntatAnterior = 1
+        Renuntate_Anterior = RenuntatAnterior
+        CantitateRenuntataAnterior = RenuntatAnterior
+        Renuntat = 2
         Q_deviz_curent = Renuntat
         Renuntate_Total = Renuntat
-        Renuntat = 2
+        CantitateRenuntata = Renuntat
+        RealizatAnterior = 3
         Realizat_Anterior = RealizatAnterior
         Q_PC = RealizatAnterior
         Q_pr_incheiere = RealizatAnterior
-        RealizatAnterior = 3
         Realizate_Anterior = RealizatAnterior
+        CantitateRealizataAnterior = RealizatAnterior
         Q_deviz = Realizat
         Realizat = 4
         Realizate_Total = Realizat
+        CantitateRealizata = Realizat
+        RealizatCurent = Realizat
+        CantitateRest = Rest
         Rest = 5
-        Suplimentat = TotalAdaugat
+        Ramas = Rest
         TotalAdaugat = 6
+        Suplimentat = TotalAdaugat
         Suplimentate = TotalAdaugat
         Suplimentara = TotalAdaugat
-        Cantitate = 7
+        CantitateAdaugata = TotalAdaugat
         Q_pv_incheiere = Cantitate
         Q_SC = Cantitate
+        Cantitate = 7
         Toate = Cantitate
+        CantitateContractata = Cantitate
+        CantitateAdeviz = Cantitate
         Adaugat = 8
         Ofertat = 9
-        CantitateAdaugata = 11
-        CantitateAdeviz = 12
         CantitateCentralizator = 13
-        CantitateContractata = 14
-        CantitateRealizata = 15
-        CantitateRealizataAnterior = 16
-        CantitateRenuntata = 17
-        CantitateRenuntataAnterior = 18
-        CantitateRest = 19
         consum = 20
-        ContractatInitial = 21
         Decontat = 22
         InstEE_Total = 23
         PretTotalMateriale = 25
         preturiActuale = 26
         PreturiCalculate = 27
         PreturiEstimateDiferenta = 28
-        Ramas = 35
-        RealizatCurent = 36
         Retea = 41
         Total = 46
         TotalCalculMateriale = 47

@@ -267,6 +267,35 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub SituatieDePlata_ConfigurareaInContracte_CantitatileDinLegaturaDevizului()
+        ' The settlement chosen in the contracts window's tree: its configuration grid's row of the estimate gives the
+        ' realised value and the rest as Link_Decont_Deviz holds them, and 0 where nothing was renounced or added.
+        Dim sit As Long = situatie()
+        Dim ldd = Function(c As String) numar(CDec(_db.Valoare("SELECT " & c & " FROM Link_Decont_Deviz WHERE codDeviz IN (SELECT codDeviz FROM Deviz WHERE codStructura=" & _structuri(2) & ")")))
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Dim valori As String = Nothing, legate As String = Nothing
+        Try
+            frm.Show()
+            Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+            selecteaza(arbore, _structuri(0))
+            selecteaza(arbore, sit)
+            incarcata(frm, "TimerConfigurareSP")
+            Dim rand As DataGridViewRow = CType(membru(frm, "dgvConfigurareSP"), DataGridView).Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codStructura")) = _structuri(2))
+            ' The quantities' columns shown by their group's button (Mono's PerformClick raises no ItemClicked: its handler is called).
+            Dim bara As ToolStrip = CType(membru(frm, "tsConfigurareSP"), ToolStrip)
+            Dim grup As ToolStripItem = bara.Items.OfType(Of ToolStripButton).First(Function(b) TypeOf b.Tag Is List(Of DataGridViewColumn) AndAlso CType(b.Tag, List(Of DataGridViewColumn)).Any(Function(c) c.Name = "dgColConfigurareSP_Realizat"))
+            GetType(frmInvestitii_2011).GetMethod("tsConfigurareSP_ItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {bara, New ToolStripItemClickedEventArgs(grup)})
+            Dim coloane As String() = {"RenuntatAnterior", "Renuntat", "RealizatAnterior", "Realizat", "Rest", "Adaugat"}
+            valori = String.Join(" ", coloane.Select(Function(c) c & "=" & numar(Optim.getDecimalValue(rand.Cells("dgColConfigurareSP_" & c).Value))))
+            legate = String.Join(" ", coloane.Select(Function(c) c & "=" & numar(Optim.getDecimalValue(CType(rand.DataBoundItem, DataRowView)(rand.Cells("dgColConfigurareSP_" & c).OwningColumn.DataPropertyName)))))
+        Finally
+            frm.Close()
+        End Try
+        Dim asteptat As String = "RenuntatAnterior=0 Renuntat=0 RealizatAnterior=0 Realizat=" & ldd("RealizatValoare") & " Rest=" & ldd("RestValoare") & " Adaugat=0"
+        Assert.True(asteptat = valori, valori & " / " & legate & " / " & asteptat)
+    End Sub
+
+    <Fact>
     Public Sub SituatieDePlata_C5SiC9_DinFolderelePlatiiDefalcatSiCumulat()
         ' The settlement chosen in the contracts window's tree, its reports grid filtered to "SP", Defalcat then Cumulat:
         ' C5 and C9 listed, generated, shown and exported (deschideRapoarte).
@@ -435,6 +464,30 @@ Public Class RapoarteContracteTests
                         End Sub}}))
             End Sub)
         Assert.True(resurse = "MCA01A1 MCZ01A1", resurse & " / " & String.Join(" | ", mesaje))
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlata_ListaResurse_ColoanaTotalurilorAscunsaRamaneDupaCalcul()
+        ' The settlement's list: "Calculare", then "Material" unticked (or ticked, as it stood) in the totals' columns
+        ' menu (Mono's PerformClick raises no ItemClicked: its handler is called) hides (shows) the column; the next
+        ' "Calculare" keeps it so. Ticked again after.
+        Dim mesaje As New List(Of String)
+        Dim inainte, dupaClic, dupaCalcul As Boolean
+        inListaSituatiei(mesaje,
+            Sub(lista)
+                Dim meniu As ContextMenuStrip = membru(Of ContextMenuStrip)(lista, "cms_Totaluri_Afiseaza_Coloane")
+                Dim clic = Sub() GetType(frmLista_2012).GetMethod("cmsTotaluriAfiseazaColoane_ItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, {meniu, New ToolStripItemClickedEventArgs(meniu.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Material"))})
+                Dim calcul = Sub() mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() membru(Of ToolStripButton)(lista, "tsbtnCalcul").PerformClick()))
+                Dim coloana = Function() membru(Of DataGridView)(lista, "dgv_Totaluri").Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.HeaderText = "Material")
+                calcul()
+                inainte = coloana().Visible
+                clic()
+                dupaClic = coloana().Visible
+                calcul()
+                dupaCalcul = coloana().Visible
+                clic()
+            End Sub)
+        Assert.True(inainte <> dupaClic AndAlso dupaCalcul = dupaClic, inainte & " " & dupaClic & " " & dupaCalcul & " / " & String.Join(" | ", mesaje))
     End Sub
 
     <Fact>
