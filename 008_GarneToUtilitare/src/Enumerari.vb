@@ -735,9 +735,9 @@ Public Enum enum_TipEditor As Long
     DevizLucrari = Deviz
     DevizNou = Deviz
     DevizOferta = 43
-    devizOfertaSheet = 44
-    devizOfertaSheetConstr = 45
-    devizOfertaSheetStoc = 46
+    devizOfertaSheet = Deviz
+    devizOfertaSheetConstr = BazaDePret
+    devizOfertaSheetStoc = Decont
     DevizS = Antemasurator
     DF = Decont
     ecDecont = Decont

@@ -33,8 +33,8 @@ Partial Public Class frmLista_2012
                                     "(RealizatAnterior<0 OR RealizatAnterior>0) OR " & _
                                     "(Realizat<0 OR Realizat>0) OR " & _
                                     "(TotalAdaugat<0 OR TotalAdaugat>0)")
-                ' The construction sheet always shows zero-quantity rows, whatever the toggle
-                ' says.
+                ' A price base's list (devizOfertaSheetConstr) always shows zero-quantity rows,
+                ' whatever the toggle says.
                 Case enum_TipEditor.devizOfertaSheetConstr
                     Me.AplicaFiltru("CantitateCuSpor", _
                                     "1=1")
@@ -65,8 +65,8 @@ Partial Public Class frmLista_2012
 #Region "Uniformizare preturi"
 
     Private Sub tsbUniformizarePreturi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbUniformizarePreturi.Click
-        ' Only devizOfertaSheet passes; devizOfertaSheetStoc and devizOfertaSheetConstr are
-        ' separate values, so they are refused here as well.
+        ' Only an estimate's or an offer's list (devizOfertaSheet, Deviz) passes; a settlement's
+        ' and a price base's are refused.
         If _tipLista <> enum_TipEditor.devizOfertaSheet Then
             MessageBox.Show("Aceasta operatie este permisa doar pt resursele devizelor din oferta !", _
                             "Atentie", _

@@ -14,14 +14,14 @@ Public Class CaracteristiciResursaTests
         _db = db
     End Sub
 
-    ''' <summary>A project whose estimate uses the material "Ciment Portland" (CIM1, kg) of the catalogue.</summary>
-    Private Sub proiectCuCiment(ByVal codStructura As Long, ByVal codMaterial As Long)
+    ''' <summary>A project whose estimate uses the material "Ciment Portland" (CIM1 or the code given, kg) of the catalogue.</summary>
+    Private Sub proiectCuCiment(ByVal codStructura As Long, ByVal codMaterial As Long, Optional ByVal simbol As String = "CIM1")
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & codStructura & ", 0, 100, 1, 'Hala', 'INV', 1, 5, '2024-03-01', 'lei')")
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & codStructura + 1 & ", " & codStructura & ", 1001, 1, 'Deviz A', 'D1', 1, 5, '2024-03-01', 'lei')")
         _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (" & codStructura + 2 & ", " & codStructura + 1 & ", 'Deviz A', 5)")
-        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (" & codStructura + 2 & ", 1, 1, 'CIM1', 'Ciment Portland', 'kg', 1, 'lei')")
+        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (" & codStructura + 2 & ", 1, 1, '" & simbol & "', 'Ciment Portland', 'kg', 1, 'lei')")
         _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate, CantitateFaraSpor) VALUES (" & codStructura + 2 & ", 1, 1, 1, 1, 2, 2)")
-        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM) VALUES (" & codMaterial & ", 'CIM1', 'Ciment Portland', 'kg')")
+        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM) VALUES (" & codMaterial & ", '" & simbol & "', 'Ciment Portland', 'kg')")
     End Sub
 
     ''' <summary>
@@ -119,6 +119,109 @@ Public Class CaracteristiciResursaTests
         Assert.Empty(mesaje)
         Assert.Equal(New String() {"Ciment gri"}, aliasuri.ToArray)
         Assert.Equal("Ciment gri", CStr(_db.Valoare("SELECT Alias FROM AliasMateriale WHERE codMaterial = 98300")))
+    End Sub
+
+    ''' <summary>A resource of an estimate of the project, with its quantity.</summary>
+    Private Sub resursaInDeviz(ByVal codDeviz As Long, ByVal codResursa As Long, ByVal tip As Integer, ByVal simbol As String, ByVal denumire As String, ByVal um As String, ByVal pret As Decimal, ByVal cantitate As Decimal)
+        Dim c As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (" & codDeviz & ", " & codResursa & ", " & tip & ", '" & simbol & "', '" & denumire & "', '" & um & "', " & pret.ToString(c) & ", 'lei')")
+        _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate, CantitateFaraSpor) VALUES (" & codDeviz & ", 1, " & codResursa & ", " & codResursa & ", 1, " & cantitate.ToString(c) & ", " & cantitate.ToString(c) & ")")
+    End Sub
+
+    ''' <summary>The list's page shown by its button, its first row made current, then the command's handler run.</summary>
+    Private Shared Sub comandaPePagina(ByVal lista As frmLista_2012, ByVal pagina As String, ByVal grila As String, ByVal comanda As String)
+        membru(Of ToolStripButton)(lista, pagina).PerformClick()
+        Dim dgv As DataGridView = membru(Of DataGridView)(lista, grila)
+        dgv.CurrentCell = dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        dgv.Rows(0).Selected = True
+        lista.GetType.GetMethod(comanda, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, New Object() {Nothing, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The details window's boxes typed in, then its Apply.</summary>
+    Private Shared Sub tasteazaSiAplica(ByVal f As Form, ByVal valori As String(,))
+        For i As Integer = 0 To valori.GetLength(0) - 1
+            Dim caseta As GarneTo.Utilitare.NumericTextBox = membru(Of GarneTo.Utilitare.NumericTextBox)(f, valori(i, 0))
+            caseta.Focus()
+            caseta.Text = valori(i, 1)
+        Next
+        f.GetType.GetMethod("btnApply_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Nothing, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' The machine's "Pret calculat" and the transport's "Calculat": the details window's calculated
+    ''' page filled from the row, the costs typed there and Apply; the price stored is the calculation's.
+    ''' </summary>
+    <Fact>
+    Public Sub PretCalculat_UtilajSiTransport_PretulCalculatEStocat()
+        proiectCuCiment(9850, 98500, "CIM5")
+        resursaInDeviz(9852, 2, 3, "UT1", "Excavator calculat", "ora", 100D, 10D)
+        resursaInDeviz(9852, 3, 4, "TR1", "Camion calculat", "t", 10D, 25D)
+        Dim mesaje As List(Of String) = Nothing
+        inBazaDePret(9850,
+            Sub(lista)
+                mesaje = FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        ' 10 l/h x 5 lei/l + 20 lei/h labour + 5 lei/h other costs.
+                        comandaPePagina(lista, "rbtUtilaj", "dgv_Utilaj", "tsmiPretulMeuCalculatUtilaj_Click")
+                        asteapta(500)
+                        tasteazaSiAplica(frm_Caracteristici_2012.getInstance(lista), {{"txtConsumCarburant", "10"}, {"txtPretCarburant", "5"}, {"txtPretManopera", "20"}, {"txtAlteCheltuieli", "5"}})
+                        ' The window closed before the page changes; 25 t in trucks of 10 t: 3 trips of 2 h x 50 lei/h + 30 km x 3 lei/km, over the 25 t.
+                        frm_Caracteristici_2012.getInstance(lista).Close()
+                        comandaPePagina(lista, "rbtTransport", "dgv_Transport", "tsmi_Transport_Pret_Meu_Calculat_Click")
+                        asteapta(500)
+                        tasteazaSiAplica(frm_Caracteristici_2012.getInstance(lista), {{"txtCapacitateAuto", "10"}, {"txtOreFunctionare", "2"}, {"txtPretManoperaTRA", "50"}, {"txtKmParcursi", "30"}, {"txtCheltuieliTransport", "3"}})
+                    End Sub)
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim preturi As String = Convert.ToString(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz = 9852 AND Simbol = 'UT1'"), Globalization.CultureInfo.InvariantCulture) & "/" & Convert.ToString(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz = 9852 AND Simbol = 'TR1'"), Globalization.CultureInfo.InvariantCulture)
+        Assert.True(preturi = "75/22.8", preturi & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
+    ''' The freight page's "Reinitializare greutate unitara": the material's unit weight taken again
+    ''' from the catalogue (set there after the material went into the estimate) and stored.
+    ''' </summary>
+    <Fact>
+    Public Sub ReinitializareGreutateUnitara_PeFraht_GreutateaCatalogului()
+        proiectCuCiment(9860, 98600, "CIM6")
+        _db.Executa("UPDATE MaterialTehnologic SET Greutate = 2.5 WHERE codMaterial = 98600")
+        ' The freight page lists a material by its link's quantity with allowance.
+        _db.Executa("UPDATE Link_GrupResursa_Resursa SET CantitateCuSpor = 2 WHERE codDeviz = 9862")
+        Dim mesaje As List(Of String) = Nothing
+        inBazaDePret(9860,
+            Sub(lista)
+                mesaje = FereastraPrincipalaTests.mesajeInTimp(Sub() comandaPePagina(lista, "rbtFraht", "dgv_Fraht", "tsmi_Fraht_ReinitializareGreutate_Click"))
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim greutate As String = Convert.ToString(_db.Valoare("SELECT Greutate FROM Resursa WHERE codDeviz = 9862"), Globalization.CultureInfo.InvariantCulture)
+        Assert.True(greutate = "2.5", greutate & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
+    ''' "Uniformizare preturi" on an offer's list, its dialog's choices as they open (all resources, the
+    ''' weighted mean): the material at 1 lei in one estimate and at 2 lei in the other, 2 kg each, gets 1.5.
+    ''' </summary>
+    <Fact>
+    Public Sub UniformizarePreturi_OfertaCuDouaDevize_UnSingurPret()
+        proiectCuCiment(9870, 98700, "CIM7")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9873, 9870, 1001, 2, 'Deviz B', 'D2', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9874, 9873, 'Deviz B', 5)")
+        resursaInDeviz(9874, 1, 1, "CIM7", "Ciment Portland", "kg", 2D, 2D)
+        Dim mesaje As List(Of String) = Nothing
+        inBazaDePret(9870,
+            Sub(lista)
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmTipUniformizarePreturi_2012), Sub(d) membru(Of Button)(d, "OK_Button").PerformClick()}}
+                mesaje = FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
+                        panaLaSfarsit(Function() Not membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare").IsBusy)
+                        asteapta(500)
+                    End Sub, raspunsuri)
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim preturi As String = String.Join(",", {9872L, 9874L}.Select(Function(d) Convert.ToString(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz = " & d), Globalization.CultureInfo.InvariantCulture)))
+        Assert.True(preturi = "1.5,1.5", preturi & " | " & String.Join(" | ", mesaje))
     End Sub
 
 End Class
