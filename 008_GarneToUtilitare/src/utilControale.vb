@@ -173,7 +173,7 @@ Public Class utilControale
             ' listed ones are.
             If coloaneleSuntExceptii Xor numeColoane.Contains(dgvc.Name) Then
                 ' AllCells measures every cell in the column, the header included.
-                dgvc.Width = dgvc.GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, False)
+                Grid.AutoResizeColumn(dgvc.Index, DataGridViewAutoSizeColumnMode.AllCells)
             End If
         Next
     End Sub

@@ -269,7 +269,7 @@ Partial Public Class frmComponenteAnexe
 		utilDB.FillDataTable(Sql, dtRapoarte)
 		dgvRapoarte.DataSource = dtRapoarte
 		' The width is measured after binding, so it fits the report names actually displayed.
-		dgcolDenumireRapoarte.Width = dgcolDenumireRapoarte.GetPreferredWidth(DataGridViewAutoSizeColumnMode.DisplayedCells, False)
+		dgvRapoarte.AutoResizeColumn(dgcolDenumireRapoarte.Index, DataGridViewAutoSizeColumnMode.DisplayedCells)
 	End Sub
 
 	Private Function valid() As Boolean

@@ -353,7 +353,8 @@ Partial Public Class frmInvestitii_2011
 
         Dim latimeColoana As Integer
         For Each coloana As DataGridViewColumn In dgvConfigurareSP.Columns
-            latimeColoana = coloana.GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, True)
+            dgvConfigurareSP.AutoResizeColumn(coloana.Index, DataGridViewAutoSizeColumnMode.AllCells)
+            latimeColoana = coloana.Width
             ' Preferred width is capped at two thirds of the grid, for example a 900 pixel grid
             ' limits any column to 600.
             If latimeColoana > CInt((dgvConfigurareSP.Width * 2) / 3) Then latimeColoana = CInt((dgvConfigurareSP.Width * 2) / 3)

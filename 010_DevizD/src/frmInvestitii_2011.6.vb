@@ -310,7 +310,7 @@ Partial Public Class frmInvestitii_2011
         For Each tcol In dgvInvestitiiStructura.Columns
             ' With fixedHeight True, the preferred width is measured over all cells at their
             ' current row heights.
-            curWidth = tcol.GetPreferredWidth(System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells, True)
+            dgvInvestitiiStructura.AutoResizeColumn(tcol.Index, System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells) : curWidth = tcol.Width
             ' Caps each column at two thirds of the grid width. For a 900 px grid, a column
             ' preferring 700 px gets 600 px.
             If curWidth > CInt(dgvInvestitiiStructura.Width * 2 / 3) Then

@@ -433,7 +433,8 @@ Partial Public Class frmLista_2012
 
         Dim latimeColoana As Integer
         For Each col As DataGridViewColumn In gridCurent.Columns
-            latimeColoana = col.GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, True)
+            gridCurent.AutoResizeColumn(col.Index, DataGridViewAutoSizeColumnMode.AllCells)
+            latimeColoana = col.Width
             ' Capped at two thirds of the grid width, so one wide column cannot push the rest out
             ' of view. A 900-pixel grid allows at most 600.
             If latimeColoana > CInt(gridCurent.Width * 2 / 3) Then latimeColoana = CInt(gridCurent.Width * 2 / 3)

@@ -313,8 +313,9 @@ Partial Public Class frmLista_2012
 
     Private Sub dgv_CurrentRowChanged(ByRef randVechi As DataGridViewRow, ByRef randNou As DataGridViewRow) Handles dgv_Material.CurrentRowChanged, dgv_Manopera.CurrentRowChanged, dgv_Utilaj.CurrentRowChanged, dgv_Transport.CurrentRowChanged, dgv_Fraht.CurrentRowChanged
         ' Only refreshes the details window if it is already open; moving the current row never
-        ' opens it.
-        If Not frm_Caracteristici_2012.isInstanced(Me) Then Return
+        ' opens it. A page refilling raises this with no current row (its rows cleared) and, under
+        ' Mono, with a row of its first column alone: the details wait for a row with its cells.
+        If Not frm_Caracteristici_2012.isInstanced(Me) OrElse gridCurent.CurrentRow Is Nothing OrElse gridCurent.CurrentRow.Cells.Count < 3 Then Return
         Call frm_Caracteristici_2012.getInstance(Me).Refill_Grid_Curent()
     End Sub
 

@@ -240,6 +240,56 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>"AutoSize coloane" on the materials page: the name column as wide as the material's name.</summary>
+    <Fact>
+    Public Sub ListaResurse_AutoSizeColoane_ColoanaEsteCatContinutul()
+        adaugaMaterialInCatalog(900731, "MTL31", "Caramida plina presata autosize", 0.5D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                Dim lista As frmLista_2012 = listaCuMaterial(editor, "Caramida plina presata autosize", mesaje)
+                Dim denumire As DataGridViewCell = membru(Of DataGridView)(lista, "dgv_Material").Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) Convert.ToString(c.FormattedValue) = "Caramida plina presata autosize")
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() membru(Of ToolStripButton)(lista, "tsbtnConfigurareSP_AutosizeColoane").PerformClick()))
+                Dim continut As Integer = TextRenderer.MeasureText(CStr(denumire.FormattedValue), denumire.InheritedStyle.Font).Width
+                Assert.True(denumire.OwningColumn.Width >= continut, denumire.OwningColumn.Width & " < " & continut & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>The details window ("Caracteristici") open on a material, the machines page chosen: it shows the page's machine, with no message.</summary>
+    <Fact>
+    Public Sub ListaResurse_PaginaSchimbataCuCaracteristicileDeschise_FaraMesaj()
+        adaugaMaterialInCatalog(900732, "MTL32", "Nisip caracteristici", 3D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                resursaNouaDinMeniu(editor, "tsmiNouResursaUtilaj", mesaje,
+                    Sub(f)
+                        membru(Of TextBox)(f, "txtDenUti").Text = "Excavator caracteristici"
+                        membru(Of TextBox)(f, "txtUMUti").Text = "ora"
+                        membru(Of TextBox)(f, "txtPretUti").Text = "30"
+                        membru(Of ComboBox)(f, "cboCateg").SelectedIndex = 0
+                    End Sub)
+                Dim grid As DataGridView = adaugaMaterial(editor, "Nisip caracteristici", mesaje, 2)
+                For Each rand As DataGridViewRow In grid.Rows
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            grid.CurrentCell = rand.Cells("dgvCD_col_cntDB")
+                            rand.Cells("dgvCD_col_cntDB").Value = 10D
+                        End Sub))
+                Next
+                Dim lista As frmLista_2012 = listaResurse(editor, mesaje)
+                Dim afisate As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "tsbtnCaracteristici").PerformClick()
+                        asteapta(500)
+                        membru(Of ToolStripButton)(lista, "rbtUtilaj").PerformClick()
+                        asteapta(500)
+                    End Sub)
+                Dim titlu As String = membru(Of Label)(frm_Caracteristici_2012.getInstance(lista), "lblTitlu").Text
+                Assert.True(titlu.Contains("Excavator caracteristici") AndAlso afisate.Count = 0, titlu & " | " & String.Join(" | ", afisate))
+            End Sub)
+    End Sub
+
     ''' <summary>A price base made by the offers window's tree ("Baze De Pret" > "Adaugare nou > Baza de pret"): its structure's code.</summary>
     Private Function bazaDePretNoua(ByVal mesaje As List(Of String)) As Long
         Dim baze As Long = CLng(_db.Valoare("SELECT MIN(codStructura) FROM Structura WHERE Nivel=" & enum_NivelStructuri.ColectieBP))
