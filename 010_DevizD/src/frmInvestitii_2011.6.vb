@@ -308,9 +308,9 @@ Partial Public Class frmInvestitii_2011
         Dim tcol As System.Windows.Forms.DataGridViewColumn
         Dim curWidth As Integer
         For Each tcol In dgvInvestitiiStructura.Columns
-            ' With fixedHeight True, the preferred width is measured over all cells at their
-            ' current row heights.
-            dgvInvestitiiStructura.AutoResizeColumn(tcol.Index, System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells) : curWidth = tcol.Width
+            ' The column is sized to the width its cells, the header included, need.
+            dgvInvestitiiStructura.AutoResizeColumn(tcol.Index, System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells)
+            curWidth = tcol.Width
             ' Caps each column at two thirds of the grid width. For a 900 px grid, a column
             ' preferring 700 px gets 600 px.
             If curWidth > CInt(dgvInvestitiiStructura.Width * 2 / 3) Then
