@@ -121,6 +121,9 @@ Partial Public Class frmInvestitii_2011
 #Region " Consulte  "
 
     Private Sub Handler_cmsConsultaGrid_Opening()
+        ' Mono's grid opens the current cell's editor at a right press; its old text, committed at
+        ' the next click, would overwrite the value the chooser writes into the cell.
+        dgvInvestitiiStructura.EndEdit()
         SeteazaMeniuConsulta()
     End Sub
 	''' <summary>

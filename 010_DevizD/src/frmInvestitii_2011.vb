@@ -94,7 +94,7 @@ Partial Public Class frmInvestitii_2011
     ''' A Date field starts as Date.MinValue until it is assigned.
     ''' </summary>
     Private _activareTimerSelectareCelula As Date
-    Private _dgvInvestitiiStructura_CellValueChanged__HandlerEnabled As Boolean
+    Private _dgvInvestitiiStructura_CellValueChanged__HandlerEnabled As Boolean = True
     Private _fillGridProprietati As Boolean
     Private _dgvProprietati_CurrentCellChanged As Boolean
     ''' <summary>

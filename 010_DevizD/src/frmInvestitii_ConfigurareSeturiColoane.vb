@@ -211,7 +211,7 @@ Public Class frmInvestitii_ConfigurareSeturiColoane
         Dim frSchimbaDenumire As New GarneTo.Utilitare.msgSchimbaDenumire(_dtSetariUtilizator, "Denumire", "Introduceti denumirea setului", "")
         If frSchimbaDenumire.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'Adaugare set nou coloane
-            Dim pozitieNoua As Integer = CInt(_dtSetariUtilizator.Compute("MAX(Pozitie)", "")) + 1
+            Dim pozitieNoua As Integer = Optim.getIntegerValue(_dtSetariUtilizator.Compute("MAX(Pozitie)", "")) + 1
             _dtSetariUtilizator.AddSetariUtilizatorRow(pozitieNoua, frSchimbaDenumire.Denumire, "SetareUtilizator_" & Format(pozitieNoua, "00") & "_" & frSchimbaDenumire.Denumire)
             Dim drSetare As dsMeniuInvestitii.SetariUtilizatorRow = _dtSetariUtilizator.FindByPozitie(pozitieNoua)
 

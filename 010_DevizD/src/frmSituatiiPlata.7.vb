@@ -495,6 +495,7 @@ Partial Public Class frmSituatiiPlata
     ''' calculation, so they show the new values.
     ''' </summary>
     Private Sub tsbtnCalcul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnCalcul.Click
+        If Not dgvCorpDeviz.EndEdit() Then dgvCorpDeviz.CancelEdit()
         calculareSituatiePlata()
         SetTotaluriEditor()
         SeteazaSumareEchipamente()

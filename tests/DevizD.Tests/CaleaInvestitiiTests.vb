@@ -698,25 +698,32 @@ Public Class CaleaInvestitiiTests
                 tasteaza("dgcolSporPretMat", "1.11")
 
                 ' The window closed and opened again, the project selected: its row in the grid's table.
-                frm.Close()
-                Dim redeschisa As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
-                Dim randuri As DataRow()
-                Try
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                        Sub()
-                            redeschisa.Show()
-                            asteapta(500)
-                            clicDreapta(CType(membru(redeschisa, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
-                        End Sub))
-                    randuri = CType(membru(redeschisa, "_dtGridStructura"), DataTable).Select("codNod=" & proiect)
-                Finally
-                    redeschisa.Dispose()
-                End Try
-                Assert.True(randuri.Length = 1, String.Join(" | ", mesaje))
-                Assert.Equal("45000000-7", CStr(randuri(0)("codCPV")))
-                Assert.Equal(1.11, CDbl(randuri(0)("SporPretMat")))
+                Dim rand As DataRow = randulDupaRedeschidere(frm, proiect, mesaje)
+                Assert.Equal("45000000-7", CStr(rand("codCPV")))
+                Assert.Equal(1.11, CDbl(rand("SporPretMat")))
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
+
+    ''' <summary>The window closed and opened again (of its kind), the node selected in its tree: the node's row in the grid's table.</summary>
+    Private Shared Function randulDupaRedeschidere(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal mesaje As List(Of String)) As DataRow
+        Dim fereastra As enum_TipFereastraInvestitii = CType(membru(frm, "_tipFereastra"), enum_TipFereastraInvestitii)
+        frm.Close()
+        Dim redeschisa As frmInvestitii_2011 = frmInvestitii_2011.getInstance(fereastra)
+        Dim randuri As DataRow()
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    redeschisa.Show()
+                    asteapta(500)
+                    clicDreapta(CType(membru(redeschisa, "trvInvestitii"), Investitii_DataSourceTreeview), nod)
+                End Sub))
+            randuri = CType(membru(redeschisa, "_dtGridStructura"), DataTable).Select("codNod=" & nod)
+        Finally
+            redeschisa.Dispose()
+        End Try
+        Assert.True(randuri.Length = 1, String.Join(" | ", mesaje))
+        Return randuri(0)
+    End Function
 
     <Fact>
     Public Sub GrilaStructurii_ClicDreaptaPeProiect_DeschideMeniulCuAdaugareNou()
@@ -895,6 +902,149 @@ Public Class CaleaInvestitiiTests
                                                          .Select(Function(c) Convert.ToString(rand.Cells(c).Value, Globalization.CultureInfo.InvariantCulture)))
                 Assert.True(celule = "Bloc C1 82.5 0 0 0 82.5 0 82.5 0 82.5 98.175 1.08", celule & " | " & String.Join(" | ", mesaje))
             End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
+    ''' <summary>
+    ''' A right click on the node's cell of the column in the structure grid, the grid's "Consulta" menu opened
+    ''' there and its item clicked, the chooser of the given type answered; the menu closed.
+    ''' </summary>
+    Private Shared Sub consulta(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal coloana As String, ByVal item As String, ByVal alegere As Type, ByVal raspuns As Action(Of Form), ByVal mesaje As List(Of String))
+        Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+        Dim celula As DataGridViewCell = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CType(CType(r.DataBoundItem, DataRowView).Row, DSDateGrid.TreeViewSourceRow).codNod = nod).Cells(coloana)
+        grila.CurrentCell = celula
+        Dim loc As Rectangle = grila.GetCellDisplayRectangle(celula.ColumnIndex, celula.RowIndex, False)
+        For Each m As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(m, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grila, New Object() {New MouseEventArgs(MouseButtons.Right, 1, loc.X + 5, loc.Y + 5, 0)})
+        Next
+        Dim meniu As ContextMenuStrip = CType(membru(frm, "cmsConsultaGrid"), ContextMenuStrip)
+        meniu.Show(grila, loc.Location)
+        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(frm, item), ToolStripMenuItem).PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {{alegere, raspuns}}))
+        meniu.Close()
+    End Sub
+
+    ''' <summary>A project added under the measurements window's root from the tree's menu, its name's edit ended.</summary>
+    Private Function proiectNou(ByVal frm As frmInvestitii_2011, ByVal comanda As Action(Of Long, String)) As Long
+        Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+        comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+        CType(membru(frm, "dgvInvestitiiStructura"), DataGridView).EndEdit()
+        Return cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+    End Function
+
+    <Fact>
+    Public Sub RandulProiectului_CPVSiCategoriaAleseDinConsulta_SalvateCuDenumirileLor()
+        ' The chooser tables of a new database are empty: two rows in each.
+        _db.Executa("INSERT INTO CPV_Structura (codCpv, Denumire) VALUES ('45000000-7', 'Lucrari de constructii'), ('45210000-2', 'Lucrari de constructii de cladiri')")
+        _db.Executa("INSERT INTO Categorii_Lucrari_Structura (codCategorie, Denumire) VALUES ('CL01', 'Terasamente'), ('CL09', 'Instalatii')")
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda)
+                ' "Consulta > CPV" and "Consulta > Categorii de lucrari" on the project's code cells, a row of each double-clicked.
+                Dim alege = Function(grila As String, camp As String, valoare As String, handler As String) _
+                    New Action(Of Form)(Sub(f)
+                                            Dim g As DataGridView = CType(membru(f, grila), DataGridView)
+                                            g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)(camp)) = valoare).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                                            f.GetType.GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {g, EventArgs.Empty})
+                                        End Sub)
+                consulta(frm, proiect, "dgcolCodCPV", "tsmiConsultaCPV", GetType(frmComponenteVariabile), alege("dgvCpv", "codCpv", "45210000-2", "dgvCpv_DoubleClick"), mesaje)
+                consulta(frm, proiect, "dgcolCodCategorieLucrari", "tsmiConsultaCatagoriiDeLucrari", GetType(frmComponenteVariabile), alege("dgvCategoriiLucrari", "codCategorie", "CL09", "dgvCATL_DoubleClick"), mesaje)
+                ' Codes and names stored, and shown after the window is opened again.
+                Dim rand As DataRow = randulDupaRedeschidere(frm, proiect, mesaje)
+                Assert.Equal("45210000-2 Lucrari de constructii de cladiri CL09 Instalatii", String.Join(" ", {"codCPV", "CPV", "codCategorieLucrari", "CategorieLucrari"}.Select(Function(c) Convert.ToString(rand(c)))))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SeturiDeColoane_SetNouFaraAltSetAlUtilizatorului_EsteFacutSiListat()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' "Configurare grupuri coloane", then "Set nou" with a name while the user has no set; the dialog closed with OK.
+                Dim inainte As Integer = -1
+                Dim listate As List(Of String) = Nothing
+                Dim numele As New Dictionary(Of Type, Action(Of Form)) From {{GetType(msgSchimbaDenumire), Sub(f)
+                                                                                                         CType(f, msgSchimbaDenumire).Denumire = "Setul meu"
+                                                                                                         CType(membru(f, "btnDa"), Button).PerformClick()
+                                                                                                     End Sub}}
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmInvestitii_ConfigurareSeturiColoane), Sub(f)
+                                                                           Dim seturi As ComboBox = CType(membru(RapoarteContracteTests.incarcata(f), "cmbSeturiColoaneUtilizator"), ComboBox)
+                                                                           inainte = seturi.Items.Count
+                                                                           mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(f, "btnSetNou"), Button).PerformClick(), numele))
+                                                                           listate = seturi.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Denumire"))).ToList
+                                                                           CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                       End Sub}}
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(frm, "tsbConfigurareGrupuriColoane"), ToolStripButton).PerformClick(), raspunsuri))
+                    ' The set made and listed in its dialog.
+                    Assert.True(inainte = 0 AndAlso listate IsNot Nothing AndAlso listate.SequenceEqual({"Setul meu"}), inainte & " | " & String.Join(" | ", mesaje))
+                Finally
+                    clsFormatareCheckBox.StergeSubCheieRegistru(clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.Antemasuratoare) & "\", "SetareUtilizator_01_Setul meu")
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RandulProiectului_BeneficiarAlesDupaClicDreapta_RamaneDupaUnClicPeAltaCelulaSiLaRedeschidere()
+        ' The chooser tables of a new database are empty: two partners.
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (98301, 'BEP', 'Beneficiar Unu'), (98302, 'BEP', 'Beneficiar Doi')")
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda)
+                ' "Consulta beneficiar" after a right click on the project's beneficiary cell, "Beneficiar Doi" chosen with OK.
+                consulta(frm, proiect, "dgcolBeneficiar", "tsmiConsultaBeneficiar", GetType(frmComponenteAnexe),
+                         Sub(f)
+                             Dim parteneri As DataGridView = CType(membru(f, "dgvParteneri"), DataGridView)
+                             parteneri.CurrentCell = parteneri.Rows.Cast(Of DataGridViewRow).Single(Function(r) Convert.ToString(r.Cells("dgcolDenumirePartener").Value) = "Beneficiar Doi").Cells("dgcolDenumirePartener")
+                             CType(membru(f, "btnOK"), Button).PerformClick()
+                         End Sub, mesaje)
+                ' Then a click on the project's name cell.
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                Dim loc As Rectangle = grila.GetCellDisplayRectangle(grila.Columns("dgcolDenumire").Index, grila.CurrentCell.RowIndex, False)
+                For Each m As String In {"OnMouseDown", "OnMouseUp"}
+                    GetType(Control).GetMethod(m, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grila, New Object() {New MouseEventArgs(MouseButtons.Left, 1, loc.X + 5, loc.Y + 5, 0)})
+                Next
+                asteapta(200)
+                Dim stocat As String = Convert.ToString(_db.Valoare("SELECT Beneficiar FROM Structura WHERE codStructura=" & proiect))
+                Assert.True("Beneficiar Doi" = stocat, "'" & stocat & "' | " & String.Join(" | ", mesaje))
+                Assert.Equal("Beneficiar Doi", Convert.ToString(randulDupaRedeschidere(frm, proiect, mesaje)("DenumireBeneficiar")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RandulProiectului_CursEuroAles_AjungeLaRandulDevizuluiSiLaDeviz()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda)
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                Dim deviz As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & obiect)
+                ' The project chosen in the tree, "Consulta curs euro" on its rate cell: 4.9733 of 10.12.2026 chosen.
+                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
+                consulta(frm, proiect, "dgcolCursEuro", "tsmiConsultaCursEuro", GetType(frmComponenteVariabile), Sub(f) RapoarteContracteTests.alegeCursEuro(f, 4.9733D, #12/10/2026#), mesaje)
+                ' The estimate's row shows it, and its Deviz holds it.
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                Dim randDeviz As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CType(CType(r.DataBoundItem, DataRowView).Row, DSDateGrid.TreeViewSourceRow).codNod = deviz)
+                Assert.True(4.9733 = CDbl(randDeviz.Cells("dgcolCursEuro").Value), Convert.ToString(randDeviz.Cells("dgcolCursEuro").Value) & " | " & String.Join(" | ", mesaje))
+                Assert.Equal(4.9733, CDbl(_db.Valoare("SELECT CursEuro FROM Deviz WHERE codStructura=" & deviz)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RandulProiectului_RecapitulatieAleasa_SeSalveazaCuDenumireaEi()
+        ' The chooser tables of a new database are empty: two recapitulations.
+        _db.Executa("INSERT INTO Recapitulatii (CodRecapitulatie, Denumire) VALUES (71, 'Recapitulatie A'), (72, 'Recapitulatie B')")
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda)
+                consulta(frm, proiect, "dgcolDenumireRecapitulatie", "tsmiConsultaRecapitulatie", GetType(frmSelectConfigConsult),
+                         Sub(f)
+                             CType(membru(f, "cmbRecapitulatia"), ComboBox).SelectedValue = 72L
+                             CType(membru(f, "btnOk"), Button).PerformClick()
+                         End Sub, mesaje)
+                Dim valoare = Function(c As String) Convert.ToString(_db.Valoare("SELECT " & c & " FROM Structura WHERE codStructura=" & proiect))
+                Dim stocata As String = valoare("codRecapitulatie") & " " & valoare("DenumireRecapitulatie")
+                Assert.True("72 Recapitulatie B" = stocata, stocata & " | " & String.Join(" | ", mesaje))
+            End Sub)
     End Sub
 
 End Class

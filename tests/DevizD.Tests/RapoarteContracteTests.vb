@@ -640,7 +640,7 @@ Public Class RapoarteContracteTests
     ''' The rates' window (frmComponenteVariabile) as the estimate's "Moneda calcul" opens it: all its dates
     ''' shown, a rate of the given value and date typed on a new row and that row double-clicked, which chooses it.
     ''' </summary>
-    Private Shared Sub alegeCursEuro(ByVal f As Form, ByVal curs As Decimal, Optional ByVal data As Date = #1/15/2026#)
+    Friend Shared Sub alegeCursEuro(ByVal f As Form, ByVal curs As Decimal, Optional ByVal data As Date = #1/15/2026#)
         Dim arbore As TreeView = membru(Of TreeView)(f, "trvCursEuro")
         If arbore.Nodes.Count > 0 Then arbore.SelectedNode = arbore.Nodes(0)
         Dim tabel As DataTable = membru(Of DataTable)(f, "_dtCursEuro")
@@ -688,18 +688,7 @@ Public Class RapoarteContracteTests
         Try
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                 Sub()
-                    sp.Show()
-                    incarcata(sp)
-                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
-                    arbore.SelectedNode = arbore.Nodes(0)
-                    CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
-                    Dim bgw As System.ComponentModel.BackgroundWorker = CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker)
-                    panaLaSfarsit(Function() Not bgw.IsBusy)
-                    asteapta(500)
-                    For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
-                        If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
-                    Next
-                    asteapta(500)
+                    devizAtasat(sp)
                     For Each r As dsDeviz.corpDevizRow In CType(membru(sp, "_dtGridDeviz"), dsDeviz.corpDevizDataTable).Select("Sursa='A'")
                         r("RzDB") = If(CStr(r("Simbol")) = "CA01A1", 6D, 2.5D)
                     Next
@@ -740,6 +729,62 @@ Public Class RapoarteContracteTests
                                                                                             End Sub}}))
         Return New Long() {s(0), s(2), sit}
     End Function
+
+    ''' <summary>The statement's window shown and loaded, the project's estimates attached from its tree's menu and the estimate's settlement chosen.</summary>
+    Private Shared Sub devizAtasat(ByVal sp As frmSituatiiPlata)
+        sp.Show()
+        incarcata(sp)
+        Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
+        arbore.SelectedNode = arbore.Nodes(0)
+        CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
+        Dim bgw As System.ComponentModel.BackgroundWorker = CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker)
+        panaLaSfarsit(Function() Not bgw.IsBusy)
+        asteapta(500)
+        For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
+            If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
+        Next
+        asteapta(500)
+    End Sub
+
+    <Fact>
+    Public Sub SituatieDePlata_CalculCuRealizatulInEditare_GrilaIsiPastreazaRandurileSiCantitateaIntraInCalcul()
+        ' A new project's estimate (CA01A1 10 x 300, CZ01A1 4 x 4000) attached to its new statement, in the statement's window:
+        ' 3 typed in CA01A1's realised cell, a click on CZ01A1's (which commits it), 2 typed there and "Calcul" pressed with it still in edit.
+        Dim mesaje As New List(Of String)
+        inContracte(mesaje,
+            Sub(frm)
+                Dim s As Long() = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        frm.Show()
+                        s = proiectCuDeviz(frm)
+                    End Sub))
+                Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2)))
+                douaArticole(codDeviz)
+                Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatieNoua(frm, s(0), laData(New List(Of String)), mesaje))
+                Dim simboluri As String = Nothing
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            devizAtasat(sp)
+                            Dim grila As DataGridView = membru(Of DataGridView)(sp, "dgvCorpDeviz")
+                            For Each realizat In {Tuple.Create("CA01A1", "3"), Tuple.Create("CZ01A1", "2")}
+                                grila.CurrentCell = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("dgvCD_col_Simbol").Value) = realizat.Item1).Cells("dgvCD_col_RzDB")
+                                grila.BeginEdit(True)
+                                grila.EditingControl.Text = realizat.Item2
+                            Next
+                            CType(membru(sp, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                            asteapta(500)
+                            simboluri = String.Join(" ", grila.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("dgvCD_col_Simbol").Value)))
+                        End Sub))
+                Finally
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+                End Try
+                ' Both lines still shown; both quantities stored and taken by this Calcul: 3 x 300 + 2 x 4000.
+                Assert.True(simboluri IsNot Nothing AndAlso simboluri.Contains("CA01A1") AndAlso simboluri.Contains("CZ01A1"), simboluri & " / " & String.Join(" | ", mesaje))
+                Assert.Equal(8900D, CDec(_db.Valoare("SELECT Realizat FROM Link_Decont_Deviz WHERE codDeviz=" & codDeviz)))
+            End Sub)
+    End Sub
 
     ''' <summary>
     ''' The statement's list opened from the contracts tree's "Baza de pret": in each material row the cells of the
