@@ -1893,6 +1893,10 @@ Partial Class frmInvestitii_2011
         Me.tsmiAdaugareNou_SablonDG.Name = "tsmiAdaugareNou_SablonDG"
         Me.tsmiAdaugareNou_SablonDG.Text = "Sablon dg"
         '
+        'bgwArhivare
+        '
+        Me.bgwArhivare.WorkerReportsProgress = True
+        '
         'tsmiRecalculareSimbol
         '
         Me.tsmiRecalculareSimbol.Name = "tsmiRecalculareSimbol"

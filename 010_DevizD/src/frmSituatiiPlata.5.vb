@@ -48,10 +48,10 @@ Partial Public Class frmSituatiiPlata
 
                 Next
 
-                SeteazaCalculatSP(False)
-
-
                 transaction.Commit()
+                ' The statement's flag goes through another connection and needs no part in the detach's
+                ' transaction: set after its Commit.
+                SeteazaCalculatSP(False)
             Finally
                 ' After a successful Commit, Rollback throws and is swallowed here. It only undoes
                 ' work when an exception left the transaction uncommitted.

@@ -590,7 +590,11 @@ Public Class dataSourceTreeView
     Private Sub stergeNod(ByVal nod As DataSourceTreeNode)
         scoateDinEvidenta(nod)
         If _nodColorat Is nod Then _nodColorat = Nothing
+        ' Windows selects the next node, else the parent, else the previous one in place of the selected node
+        ' removed; Mono's tree, its last node removed, selects none.
+        Dim vecin As TreeNode = If(Me.SelectedNode Is Nothing, Nothing, If(nod.NextNode, If(nod.Parent, nod.PrevNode)))
         nod.Remove()
+        If Me.SelectedNode Is Nothing AndAlso vecin IsNot Nothing Then Me.SelectedNode = vecin
     End Sub
 
     Private Sub scoateDinEvidenta(ByVal nod As DataSourceTreeNode)

@@ -897,4 +897,71 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
+    ''' <summary>A project "Bloc C1" made from the offers tree's root, its name typed in the grid.</summary>
+    Private Function proiectOferte(ByVal frm As frmInvestitii_2011, ByVal comanda As Action(Of Long, String)) As Long
+        Dim radacina As Long = cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+        Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+        comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+        grila.EditingControl.Text = "Bloc C1"
+        grila.EndEdit()
+        Return cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Bloc C1'")
+    End Function
+
+    <Fact>
+    Public Sub Arhivare_ProiectDinArbore_ArhivaScrisaSiProiectulInCos()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectOferte(frm, comanda)
+                Dim arhiva As String = IO.Path.Combine(IO.Path.GetTempPath(), "arhiva_" & Guid.NewGuid.ToString("N") & ".isam")
+                ' The file name typed in the save dialog once it has shown its folder (Mono's dialog closed while it makes the
+                ' thumbnail of a picture there hangs), and its button pressed; the worker let finish, its message confirmed.
+                Dim dialog As SaveFileDialog = CType(membru(frm, "sfdWxportStructura"), SaveFileDialog)
+                Dim camp = Function(nume As String) GetType(FileDialog).GetField(nume, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)
+                Dim scris As Boolean = False
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic), Sub(f)
+                                                                                                     If scris Then Return
+                                                                                                     scris = True
+                                                                                                     asteapta(2000)
+                                                                                                     CType(camp("fileNameComboBox"), ComboBox).Text = arhiva
+                                                                                                     CType(camp("openSaveButton"), Button).PerformClick()
+                                                                                                 End Sub}}
+                Try
+                    Dim mesajeArhivare As List(Of String) = FereastraPrincipalaTests.cuDialoguri(
+                        Sub()
+                            clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
+                            CType(membru(frm, "tsmiArhivare"), ToolStripMenuItem).PerformClick()
+                            panaLaSfarsit(Function() Not CType(membru(frm, "bgwArhivare"), System.ComponentModel.BackgroundWorker).IsBusy)
+                            asteapta(500)
+                        End Sub, raspunsuri)
+                    Assert.True(IO.File.Exists(arhiva), String.Join(" | ", mesajeArhivare))
+                    Assert.Equal(cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.recycle)),
+                                 cod("SELECT codParinte FROM Structura WHERE codStructura=" & proiect))
+                    Assert.Equal({"Fisierul a fost arhivat cu succes"}, mesajeArhivare)
+                Finally
+                    IO.File.Delete(arhiva)
+                End Try
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
+    <Fact>
+    Public Sub CosulDeGunoi_StergereDefinitivaDinArbore_FaraMesaj()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectOferte(frm, comanda)
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                Dim sterge = Function() cuDa(Sub()
+                                                 clicDreapta(arbore, proiect)
+                                                 CType(membru(frm, "tsmiStergere"), ToolStripMenuItem).PerformClick()
+                                                 asteapta(200)
+                                             End Sub)
+                sterge()
+                ' Deleted again, from the recycle bin: for good, its node gone, and only the question shown.
+                Dim mesajeCos As List(Of String) = sterge()
+                Assert.Equal(-666L, cod("SELECT codParinte FROM Structura WHERE codStructura=" & proiect))
+                Assert.Null(arbore.getNod(proiect))
+                Assert.Equal({"Sunteti sigur ca doriti stergerea?"}, mesajeCos)
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
 End Class

@@ -994,4 +994,48 @@ Public Class RapoarteContracteTests
             End Sub, enum_TipFereastraInvestitii.Contracte)
     End Sub
 
+    <Fact>
+    Public Sub SituatieDePlata_DetasareDevizCuContracteleDeschise_LegaturaStearsaCelalaltRamane()
+        ' A new project's object with two estimates, its statement, both estimates attached from the statement window;
+        ' the contracts window open, the second estimate detached from the statement window's tree, answered Yes.
+        Dim mesaje As New List(Of String)
+        structuri(mesaje)
+        Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
+        Dim sp As frmSituatiiPlata = Nothing
+        Try
+            Dim s As Long() = Nothing, deviz2 As Long
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    frm.Show()
+                    s = proiectCuDeviz(frm)
+                    selecteaza(CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView), s(1))
+                    CType(membru(frm, "tsmiAdaugareNou_Devize_1"), ToolStripMenuItem).PerformClick()
+                    Application.DoEvents()
+                    deviz2 = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & s(1) & " AND Nivel=1001"))
+                End Sub))
+            Dim sit As Long = situatieNoua(frm, s(0), laData(New List(Of String)), mesaje)
+            sp = frmSituatiiPlata.getInstance(sit)
+            Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {{GetType(GarneTo.CommonControlsSharp.MessageBoxCheckReference), Sub(f) f.DialogResult = DialogResult.Yes}}
+            mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                Sub()
+                    sp.Show()
+                    incarcata(sp)
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                    arbore.SelectedNode = arbore.Nodes(0)
+                    CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
+                    panaLaSfarsit(Function() Not CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker).IsBusy)
+                    asteapta(500)
+                    selecteaza(arbore, deviz2)
+                    CType(membru(sp, "tsmiDetasareDeviz"), ToolStripMenuItem).PerformClick()
+                    asteapta(500)
+                End Sub, raspunsuri))
+            Dim legate = Function(deviz As Long) CInt(_db.Valoare("SELECT COUNT(*) FROM Link_SituatiiPlata_Decont L INNER JOIN Structura S ON S.codStructura=L.codStructuraDecont WHERE L.codStructuraSituatiePlata=" & sit & " AND S.codParinte=" & deviz))
+            Assert.True(legate(deviz2) = 0 AndAlso legate(s(2)) = 1, legate(deviz2) & " " & legate(s(2)) & " / " & String.Join(" | ", mesaje))
+            Assert.Empty(mesaje)
+        Finally
+            If sp IsNot Nothing Then sp.Close()
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
