@@ -278,7 +278,7 @@ Public Enum enum_NivelStructuri As Long
     LangaTVA = 1763
     limita_obiecte = Deviz
     LINIE = 1765
-    Lista_Comparativa_Investitii = ComparativInvestitii
+    Lista_Comparativa_Investitii = Investitie
     Lista_Echipamente = ListaEchipamente
     Lista_Masuri = 1766
     ListaEchipamenteFolder = ListaEchipamente
@@ -579,7 +579,7 @@ Public Enum enum_TipFereastraInvestitii
     CA = 24
     CalculRepFin = 25
     Capitol = 26
-    Cheltuieli = 27
+    Cheltuieli = Oferte
     ComparativInvestitii = 28
     complet = 29
     Constructii = 30
@@ -616,7 +616,7 @@ Public Enum enum_TipFereastraInvestitii
     IERu_CLR = 60
     IERuIndicatori = 61
     IERuObiect = 62
-    Income = 63
+    Income = Antemasuratoare
     Indicatoare = 64
     Indicatori = 65
     Indicatori_Old = 66
@@ -656,8 +656,8 @@ Public Enum enum_TipFereastraInvestitii
     searchingOnly = 100
     SerieNoua = 101
     Sinteza = 102
-    structuraPropunereTemaProiectare = 103
-    structuraZeroPreliminarii = 104
+    structuraPropunereTemaProiectare = Oferte
+    structuraZeroPreliminarii = Antemasuratoare
     SubcapitoleSabloane_DG = DevizGeneral
     TaxeConectare = 106
     template = 107
@@ -1097,8 +1097,8 @@ Public Enum enum_tipuriColectii
     enumColectieInvestitii = 34
     Investitie = 35
     Investitii = 36
-    InvestitiiCheltuieliBirouProiectare = 37
-    InvestitiiVenitBirouProiectare = 38
+    InvestitiiCheltuieliBirouProiectare = sabloanepredefiniteinvestitii
+    InvestitiiVenitBirouProiectare = sabloanepredefiniteinvestitiiAM
     Liniar = 39
     ListaEchipamente = 40
     ListaPreturi = 41
@@ -1119,8 +1119,8 @@ Public Enum enum_tipuriColectii
     RapoarteDeviz = contracte
     Release = 57
     ReleaseOferta = 58
-    SablonProiect_AnexaHG = 59
-    SablonProiect_Obisnuit = 60
+    SablonProiect_AnexaHG = antemasuratoare
+    SablonProiect_Obisnuit = oferte
     Sinteza = 61
     sirCalcul = 62
     snapshot = sabloanepredefiniteinvestitii

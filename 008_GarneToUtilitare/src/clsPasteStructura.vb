@@ -716,7 +716,7 @@ Public Class clsPasteStructura
         FaraContinut_Devize_ListeEchipamente_DevizGeneral_Parteneri_DosarRaportare = 12345
         Copy = Complet
         Creare = Complet
-        paste = FaraContinut_Devize_ListeEchipamente_DevizGeneral_Parteneri_DosarRaportare
+        paste = Complet
         SIMPLU = Complet
     End Enum
 End Class

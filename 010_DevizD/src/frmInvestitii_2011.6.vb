@@ -28,7 +28,7 @@ Partial Public Class frmInvestitii_2011
                     End If
                 End If
                 If nivelNodCopiat = enum_NivelStructuri.DevizOferta_Comparativ Then          'sablon comparativ trimis prin copy
-                    ' A copied comparative template can be pasted only into a comparative list
+                    ' A copied comparative template can be pasted only into a project
                     ' filtered by the same parent the copied node came from.
                     If _nivelParintePaste = enum_NivelStructuri.Lista_Comparativa_Investitii AndAlso
                         codParinteFiltrare = codParinteNodCopiat Then
@@ -114,7 +114,7 @@ Partial Public Class frmInvestitii_2011
             Case tsmiAdaugareNou_Sablon_Sablon_10.Name
                 setMeniuSablonProiect(item, nivelBazaDate, 10)
             Case tsmiPM.Name
-                ' The PM command needs a comparative-list node and the PMActiv registry flag. A
+                ' The PM command needs a project node (the level DeschidereGantt opens) and the PMActiv registry flag. A
                 ' missing flag counts as False. Visible follows Enabled, so the command is hidden
                 ' rather than greyed out.
                 item.Enabled = ((trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = enum_NivelStructuri.Lista_Comparativa_Investitii) _

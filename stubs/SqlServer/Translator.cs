@@ -587,9 +587,9 @@ namespace SqlServerStandIn
             return s;
         }
 
-        /// <summary>A value going into a datetime or uniqueidentifier column, in the form the column keeps.</summary>
+        /// <summary>A value going into a datetime, uniqueidentifier or bit column, in the form the column keeps (a string into bit as SQL Server converts it).</summary>
         string Stored(SqlType t, string expr) =>
-            t != null && (t.Kind == SqlKind.DateTime || t.Kind == SqlKind.Guid) ? "tsql_convert('" + t + "', " + expr + ", NULL)" : expr;
+            t != null && (t.Kind == SqlKind.DateTime || t.Kind == SqlKind.Guid || t.Kind == SqlKind.Bit) ? "tsql_convert('" + t + "', " + expr + ", NULL)" : expr;
 
         Dictionary<string, SqlType> TypesOf(TableReference target)
         {

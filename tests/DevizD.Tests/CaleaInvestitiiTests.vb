@@ -896,5 +896,95 @@ Public Class CaleaInvestitiiTests
                 Assert.True(celule = "Bloc C1 82.5 0 0 0 82.5 0 82.5 0 82.5 98.175 1.08", celule & " | " & String.Join(" | ", mesaje))
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
+    <Fact>
+    Public Sub SablonDeProiect_SalvatDinOferte_ProiectNouDinElCuLiniileDevizului()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' A collection of offers of its own, beside the root one.
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                grila.EditingControl.Text = "Bloc T1"
+                grila.EndEdit()
+                Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Bloc T1'")
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                RapoarteContracteTests.douaArticole(cod("SELECT D.codDeviz FROM Structura S INNER JOIN Deviz D ON D.codStructura=S.codStructura WHERE S.codParinte=" & obiect))
+                ' The lines of the estimates under a project's objects.
+                Dim linii = Function(p As Long) CInt(_db.Valoare("SELECT COUNT(*) FROM Structura O INNER JOIN Structura S ON S.codParinte=O.codStructura " &
+                                                                 "INNER JOIN Deviz D ON D.codStructura=S.codStructura INNER JOIN GrupResursa G ON G.codDeviz=D.codDeviz WHERE O.codParinte=" & p))
+
+                ' Saved as a template: its copy under the offers' template collection, with the estimate's lines.
+                comanda(proiect, "tsmiSabloaneDeProiect_SalvareCaSablon")
+                lipireTerminata(frm)
+                Dim sabloane As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.sabloanepredefiniteinvestitii))
+                Dim sablon As Long = cod("SELECT ISNULL(MAX(codStructura), 0) FROM Structura WHERE codParinte=" & sabloane & " AND Denumire='Bloc T1'")
+                Assert.True(sablon <> 0, String.Join(" | ", mesaje))
+                Assert.Equal(2, linii(sablon))
+
+                ' Listed in the collection's "Din sablon de proiect"; chosen there, a new project made from it with its lines.
+                meniulNodului(frm, radacina)
+                Dim slot As ToolStripMenuItem = Enumerable.Range(1, 10).Select(Function(i) CType(membru(frm, "tsmiAdaugareNou_Sablon_Sablon_" & i), ToolStripMenuItem)) _
+                                                    .FirstOrDefault(Function(item) item.Enabled AndAlso item.Text = "Bloc T1")
+                Assert.True(slot IsNot Nothing, String.Join(" | ", mesaje))
+                comanda(radacina, slot.Name)
+                lipireTerminata(frm)
+                Dim nou As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Bloc T1'")
+                Assert.True(nou <> proiect, String.Join(" | ", mesaje))
+                Assert.Equal(2, linii(nou))
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
+    <Fact>
+    Public Sub ModificaPozitiaSiRecalculeazaSimbolurile_OferitePeProiect_NuPeColectie()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                CType(membru(frm, "dgvInvestitiiStructura"), DataGridView).EndEdit()
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                Dim oferite = Function(nod As Long) As Boolean()
+                                  meniulNodului(frm, nod)
+                                  Return {"tsmiModificaPozitie", "tsmiRecalculareSimbol"}.Select(Function(n) CType(membru(frm, n), ToolStripMenuItem).Enabled).ToArray()
+                              End Function
+                Assert.Equal({True, True}, oferite(proiect))
+                Assert.Equal({False, False}, oferite(radacina))
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
+    <Fact>
+    Public Sub FinalizareSiDefinalizareInvestitie_ProiectulRamaneInArbore()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim radacina As Long = cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte))
+                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
+                CType(membru(frm, "dgvInvestitiiStructura"), DataGridView).EndEdit()
+                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                ' The user's password asked again, as the log-in window asks it.
+                Dim parola As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmLoginApp), Sub(f)
+                                               CType(membru(f, "tbParola"), TextBox).Text = "admin"
+                                               CType(membru(f, "btnOK"), Button).PerformClick()
+                                           End Sub}}
+                For Each item As String In {"tsmiSecuritate_FinalizareInvestitie", "tsmiSecuritate_DefinalizareInvestitie"}
+                    ' Offered on the project's menu (the finished project's for the second), chosen there.
+                    meniulNodului(frm, proiect)
+                    Assert.True(CType(membru(frm, item), ToolStripMenuItem).Enabled, item & " | " & String.Join(" | ", mesaje))
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                        Sub()
+                            clicDreapta(arbore, proiect)
+                            CType(membru(frm, item), ToolStripMenuItem).PerformClick()
+                            asteapta(200)
+                        End Sub, parola))
+                    Assert.True(arbore.getNod(proiect) IsNot Nothing AndAlso arbore.getNod(proiect).Nodes.Count = 1, item & " | " & String.Join(" | ", mesaje))
+                    Assert.Equal(item.EndsWith("_FinalizareInvestitie"), CBool(_db.Valoare("SELECT Finalizat FROM Structura WHERE codStructura=" & proiect)))
+                Next
+            End Sub, enum_TipFereastraInvestitii.Contracte)
+    End Sub
 
 End Class
