@@ -154,10 +154,6 @@ namespace Garneto.ComparativInvestitii
             {
                 long codStructuraCurenta = getCodStructuraCelula(_celulaCurenta);
 
-                // The copy shares the caller's data source, so each row's DataRow is the same
-                // object the calling grid shows and can be handed back directly.
-                this.dgvArticole.DataSource = _celulaCurenta.DataGridView.DataSource;
-
                 // Se copiaza coloanele
                 foreach (DataGridViewColumn coloanaOriginala in _celulaCurenta.DataGridView.Columns)
                 {
@@ -174,6 +170,11 @@ namespace Garneto.ComparativInvestitii
                     // ascending order set below.
                     coloanaNoua.SortMode = DataGridViewColumnSortMode.NotSortable;
                 }
+
+                // The copy shares the caller's data source, so each row's DataRow is the same
+                // object the calling grid shows and can be handed back directly. Set after the
+                // columns, as Mono links the columns to the fields only then.
+                this.dgvArticole.DataSource = _celulaCurenta.DataGridView.DataSource;
 
                 // The copy is sorted ascending by the column the calling grid is sorted on.
                 dgvArticole.Sort(dgvArticole.Columns[_celulaCurenta.DataGridView.SortedColumn.Name], ListSortDirection.Ascending);

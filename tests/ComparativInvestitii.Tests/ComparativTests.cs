@@ -182,6 +182,44 @@ namespace ComparativInvestitii.Tests
         }
 
         [Fact]
+        public void DialogulMutaLiniaArataValorileRandurilorInCelule()
+        {
+            frmComparativ f = DeschideArticole(_bd.ComparativNou());
+            List<string> celule = new List<string>();
+            try
+            {
+                DataGridView articole = Taburi(f)[1].Grid;
+                articole.CurrentCell = articole.Rows[0].Cells["Denumire_20"];
+
+                // The move dialog is modal: a timer reads its list's name cells and cancels it.
+                Timer t = new Timer();
+                t.Interval = 100;
+                t.Tick += delegate
+                {
+                    foreach (Form deschis in Application.OpenForms)
+                    {
+                        if (deschis is frmModificPozitiaDeviz)
+                        {
+                            t.Stop();
+                            foreach (DataGridViewRow r in Camp<DataGridView>(deschis, "dgvArticole").Rows)
+                                celule.Add(Convert.ToString(r.Cells["Denumire_10"].FormattedValue));
+                            deschis.DialogResult = DialogResult.Cancel;
+                            return;
+                        }
+                    }
+                };
+                t.Start();
+                Camp<ToolStripButton>(f, "tsbMutaLinia").PerformClick();
+                t.Stop();
+            }
+            finally
+            {
+                f.Close();
+            }
+            Assert.Equal(new[] { "Beton A", "Sapatura A" }, celule);
+        }
+
+        [Fact]
         public void NotaAdaugataPeOLinieSeSalveazaSiSeReincarca()
         {
             long codComparativ = _bd.ComparativNou();

@@ -529,6 +529,28 @@ Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
+    ''' The estimate with a material added by the chooser and saved, then the report menu's "P5": the
+    ''' report opens in the viewer with the estimate's line.
+    ''' </summary>
+    <Fact>
+    Public Sub Devizul_P5DinMeniulRapoarte_RaportulCuLiniaDevizului()
+        adaugaMaterialInCatalog(900045, "MAT045", "Nisip P5 test", 4D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                adaugaMaterial(editor, "Nisip P5 test", mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        CType(membru(editor, "mnuP5"), ToolStripMenuItem).PerformClick()
+                    End Sub))
+                Dim raport As String = RapoarteContracteTests.exportPaginaDeschisa("P5", mesaje)
+                GarneTo.ReportTools.frmReportViewer.GetInstance().Close()
+                Assert.Contains("MAT045", raport)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' A take-off under the object with two lines: the first copied and pasted by the toolbar, with no
     ''' message, is stored as a third line with its quantity, which Save keeps.
     ''' </summary>

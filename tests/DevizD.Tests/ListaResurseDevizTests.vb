@@ -240,6 +240,46 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A project of the offers window whose estimate has 5 of a material at 0.5 lei and 2 of one at 40, saved;
+    ''' its price base opened as the tree's "Baza de pret" opens it, the two price cells selected in its grid:
+    ''' the sum the main window's status bar shows ("Suma", calculeazaSuma) is theirs. (The main window itself
+    ''' closes at the licence verdict.)
+    ''' </summary>
+    <Fact>
+    Public Sub BazaDePret_DouaPreturiSelectate_SumaLor()
+        adaugaMaterialInCatalog(900731, "MTS01", "Caramida suma", 0.5D)
+        adaugaMaterialInCatalog(900732, "MTS02", "Mortar suma", 40D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                adaugaMaterial(editor, "Caramida suma", mesaje)
+                Dim grid As DataGridView = adaugaMaterial(editor, "Mortar suma", mesaje, 2)
+                Dim proiect As Long = CLng(_db.Valoare("SELECT o.codParinte FROM Structura d JOIN Structura o ON o.codStructura=d.codParinte WHERE d.codStructura=" & coduri(0)))
+                Dim lista As frmLista_2012 = Nothing
+                Dim suma As String = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        For i As Integer = 0 To 1
+                            grid.CurrentCell = grid.Rows(i).Cells("dgvCD_col_cntDB")
+                            grid.Rows(i).Cells("dgvCD_col_cntDB").Value = If(i = 0, 5D, 2D)
+                        Next
+                        membru(Of ToolStripButton)(editor, "tsbtnSalvare").PerformClick()
+                        lista = frmLista_2012.getInstanceInvestitie(proiect, False, True)
+                        lista.Show()
+                        RapoarteContracteTests.incarcata(lista, "TimerStart")
+                        Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
+                        dgv.Focus()
+                        dgv.ClearSelection()
+                        For Each r As DataGridViewRow In dgv.Rows
+                            r.Cells("dgcol_Material_Pret").Selected = True
+                        Next
+                        suma = lista.calculeazaSuma()
+                    End Sub))
+                Assert.True(Optim.getDecimalValue(suma) = 40.5D, suma & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
     ''' <summary>A price base made by the offers window's tree ("Baze De Pret" > "Adaugare nou > Baza de pret"): its structure's code.</summary>
     Private Function bazaDePretNoua(ByVal mesaje As List(Of String)) As Long
         Dim baze As Long = CLng(_db.Valoare("SELECT MIN(codStructura) FROM Structura WHERE Nivel=" & enum_NivelStructuri.ColectieBP))
