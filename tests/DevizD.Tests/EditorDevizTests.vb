@@ -534,11 +534,11 @@ Public Class EditorDevizTests
     ''' </summary>
     <Fact>
     Public Sub Devizul_P5DinMeniulRapoarte_RaportulCuLiniaDevizului()
-        adaugaMaterialInCatalog(900045, "MAT045", "Nisip P5 test", 4D)
+        adaugaMaterialInCatalog(900045, "MAT045", "Balast P5", 4D)
         Dim mesaje As New List(Of String)
         cuDevizDeschis(mesaje,
             Sub(editor, arb, coduri)
-                adaugaMaterial(editor, "Nisip P5 test", mesaje)
+                adaugaMaterial(editor, "Balast P5", mesaje)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
