@@ -151,8 +151,8 @@ Public Enum enum_NivelStructuri As Long
     DecontDeviz_Realizare_lucrari_contractate = 1201
     DecontDeviz_Note_de_Renuntare = 1202
     DecontDeviz_Note_de_Comanda_Suplimentara = 1203
-    DecontDeviz_Situatie_de_plata = 1204
     Capitol_Situatie_Plata = DecontDeviz_Situatie_de_plata
+    DecontDeviz_Situatie_de_plata = 1204
     DecontDeviz_Rest_de_Realizat = 1205
     DecontDeviz_FolderRapoarteMaxim = 1206
 
