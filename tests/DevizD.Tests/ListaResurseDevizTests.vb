@@ -298,8 +298,8 @@ Partial Public Class EditorDevizTests
     ''' </summary>
     <Fact>
     Public Sub BazaDePret_DouaPreturiSelectate_SumaLor()
-        adaugaMaterialInCatalog(900731, "MTS01", "Caramida suma", 0.5D)
-        adaugaMaterialInCatalog(900732, "MTS02", "Mortar suma", 40D)
+        adaugaMaterialInCatalog(900741, "MTS01", "Caramida suma", 0.5D)
+        adaugaMaterialInCatalog(900742, "MTS02", "Mortar suma", 40D)
         Dim mesaje As New List(Of String)
         cuDevizOfertaDeschis(mesaje,
             Sub(editor, coduri)
