@@ -403,10 +403,10 @@ Partial Public Class frmLista_2012
             If Not IsDBNull(dg.Value) Then
                 ' Only Double, Decimal, Int32 and Int64 values are included (by the value's type: Mono's bound
                 ' cells have ValueType Object). Text, dates, nulls and other numeric types are skipped.
-                If dg.Value?.GetType Is Type.GetType("System.Double") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Decimal") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Int32") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Int64") Then
+                If TypeOf dg.Value Is Double _
+                OrElse TypeOf dg.Value Is Decimal _
+                OrElse TypeOf dg.Value Is Int32 _
+                OrElse TypeOf dg.Value Is Int64 Then
                     dTotal = dTotal + CDec(dg.Value)
                 End If
             End If
@@ -429,10 +429,10 @@ Partial Public Class frmLista_2012
 
         For Each dg As DataGridViewCell In gridCurent.SelectedCells
             If Not IsDBNull(dg.Value) Then
-                If dg.Value?.GetType Is Type.GetType("System.Double") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Decimal") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Int32") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Int64") Then
+                If TypeOf dg.Value Is Double _
+                OrElse TypeOf dg.Value Is Decimal _
+                OrElse TypeOf dg.Value Is Int32 _
+                OrElse TypeOf dg.Value Is Int64 Then
                     dTotal = dTotal + CDec(dg.Value)
                     nrCelule = nrCelule + 1
                 End If
@@ -467,10 +467,10 @@ Partial Public Class frmLista_2012
 
         For Each dg As DataGridViewCell In gridCurent.SelectedCells
             If Not IsDBNull(dg.Value) Then
-                If dg.Value?.GetType Is Type.GetType("System.Double") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Decimal") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Int32") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Int64") Then
+                If TypeOf dg.Value Is Double _
+                OrElse TypeOf dg.Value Is Decimal _
+                OrElse TypeOf dg.Value Is Int32 _
+                OrElse TypeOf dg.Value Is Int64 Then
                     If CDec(dg.Value) > dTotal Then
                         dTotal = CDec(dg.Value)
                     End If
@@ -494,10 +494,10 @@ Partial Public Class frmLista_2012
 
         For Each dg As DataGridViewCell In gridCurent.SelectedCells
             If Not IsDBNull(dg.Value) Then
-                If dg.Value?.GetType Is Type.GetType("System.Double") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Decimal") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Int32") _
-                OrElse dg.Value?.GetType Is Type.GetType("System.Int64") Then
+                If TypeOf dg.Value Is Double _
+                OrElse TypeOf dg.Value Is Decimal _
+                OrElse TypeOf dg.Value Is Int32 _
+                OrElse TypeOf dg.Value Is Int64 Then
                     If CDec(dg.Value) < dTotal Then
                         dTotal = CDec(dg.Value)
                     End If
