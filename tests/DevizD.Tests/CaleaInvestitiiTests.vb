@@ -910,11 +910,7 @@ Public Class CaleaInvestitiiTests
                 ' A collection of offers of its own, beside the root one.
                 comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
                 Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
-                Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
-                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
-                grila.EditingControl.Text = "Bloc T1"
-                grila.EndEdit()
-                Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Bloc T1'")
+                Dim proiect As Long = proiectNou(frm, comanda, radacina, "Bloc T1")
                 comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
                 Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
                 comanda(obiect, "tsmiAdaugareNou_Devize_1")
@@ -950,9 +946,7 @@ Public Class CaleaInvestitiiTests
             Sub(frm, comanda, mesaje)
                 comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
                 Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
-                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
-                CType(membru(frm, "dgvInvestitiiStructura"), DataGridView).EndEdit()
-                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                Dim proiect As Long = proiectNou(frm, comanda, radacina)
                 Dim oferite = Function(nod As Long) As Boolean()
                                   meniulNodului(frm, nod)
                                   Return {"tsmiModificaPozitie", "tsmiRecalculareSimbol"}.Select(Function(n) CType(membru(frm, n), ToolStripMenuItem).Enabled).ToArray()
@@ -966,10 +960,7 @@ Public Class CaleaInvestitiiTests
     Public Sub FinalizareSiDefinalizareInvestitie_ProiectulRamaneInArbore()
         inArbore(
             Sub(frm, comanda, mesaje)
-                Dim radacina As Long = cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte))
-                comanda(radacina, "tsmiAdaugareNou_Proiect_1")
-                CType(membru(frm, "dgvInvestitiiStructura"), DataGridView).EndEdit()
-                Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
+                Dim proiect As Long = proiectNou(frm, comanda, cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
                 comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
                 Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
                 ' The user's password asked again, as the log-in window asks it.
@@ -994,6 +985,15 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Contracte)
     End Sub
 
+    ''' <summary>A press and release of the mouse's button on the cell, as the grid gets them: the cell's rectangle.</summary>
+    Private Shared Function clicPeCelula(ByVal celula As DataGridViewCell, ByVal buton As MouseButtons) As Rectangle
+        Dim loc As Rectangle = celula.DataGridView.GetCellDisplayRectangle(celula.ColumnIndex, celula.RowIndex, False)
+        For Each m As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(m, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(celula.DataGridView, New Object() {New MouseEventArgs(buton, 1, loc.X + 5, loc.Y + 5, 0)})
+        Next
+        Return loc
+    End Function
+
     ''' <summary>
     ''' A right click on the node's cell of the column in the structure grid, the grid's "Consulta" menu opened
     ''' there and its item clicked, the chooser of the given type answered; the menu closed.
@@ -1002,21 +1002,23 @@ Public Class CaleaInvestitiiTests
         Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
         Dim celula As DataGridViewCell = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CType(CType(r.DataBoundItem, DataRowView).Row, DSDateGrid.TreeViewSourceRow).codNod = nod).Cells(coloana)
         grila.CurrentCell = celula
-        Dim loc As Rectangle = grila.GetCellDisplayRectangle(celula.ColumnIndex, celula.RowIndex, False)
-        For Each m As String In {"OnMouseDown", "OnMouseUp"}
-            GetType(Control).GetMethod(m, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grila, New Object() {New MouseEventArgs(MouseButtons.Right, 1, loc.X + 5, loc.Y + 5, 0)})
-        Next
+        Dim loc As Rectangle = clicPeCelula(celula, MouseButtons.Right)
         Dim meniu As ContextMenuStrip = CType(membru(frm, "cmsConsultaGrid"), ContextMenuStrip)
         meniu.Show(grila, loc.Location)
         mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(frm, item), ToolStripMenuItem).PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {{alegere, raspuns}}))
         meniu.Close()
     End Sub
 
-    ''' <summary>A project added under the measurements window's root from the tree's menu, its name's edit ended.</summary>
-    Private Function proiectNou(ByVal frm As frmInvestitii_2011, ByVal comanda As Action(Of Long, String)) As Long
-        Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+    ''' <summary>
+    ''' A project added from the tree's menu under the root given (the measurements window's root if none is), its name
+    ''' typed in the grid if one is given, its name's edit ended.
+    ''' </summary>
+    Private Function proiectNou(ByVal frm As frmInvestitii_2011, ByVal comanda As Action(Of Long, String), Optional ByVal radacina As Long = 0, Optional ByVal denumire As String = Nothing) As Long
+        If radacina = 0 Then radacina = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+        Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
         comanda(radacina, "tsmiAdaugareNou_Proiect_1")
-        CType(membru(frm, "dgvInvestitiiStructura"), DataGridView).EndEdit()
+        If denumire IsNot Nothing Then grila.EditingControl.Text = denumire
+        grila.EndEdit()
         Return cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
     End Function
 
@@ -1088,10 +1090,7 @@ Public Class CaleaInvestitiiTests
                          End Sub, mesaje)
                 ' Then a click on the project's name cell.
                 Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
-                Dim loc As Rectangle = grila.GetCellDisplayRectangle(grila.Columns("dgcolDenumire").Index, grila.CurrentCell.RowIndex, False)
-                For Each m As String In {"OnMouseDown", "OnMouseUp"}
-                    GetType(Control).GetMethod(m, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grila, New Object() {New MouseEventArgs(MouseButtons.Left, 1, loc.X + 5, loc.Y + 5, 0)})
-                Next
+                clicPeCelula(grila.CurrentRow.Cells("dgcolDenumire"), MouseButtons.Left)
                 asteapta(200)
                 Dim stocat As String = Convert.ToString(_db.Valoare("SELECT Beneficiar FROM Structura WHERE codStructura=" & proiect))
                 Assert.True("Beneficiar Doi" = stocat, "'" & stocat & "' | " & String.Join(" | ", mesaje))
@@ -1139,12 +1138,7 @@ Public Class CaleaInvestitiiTests
 
     ''' <summary>A project "Bloc C1" made from the offers tree's root, its name typed in the grid.</summary>
     Private Function proiectOferte(ByVal frm As frmInvestitii_2011, ByVal comanda As Action(Of Long, String)) As Long
-        Dim radacina As Long = cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
-        Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
-        comanda(radacina, "tsmiAdaugareNou_Proiect_1")
-        grila.EditingControl.Text = "Bloc C1"
-        grila.EndEdit()
-        Return cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Bloc C1'")
+        Return proiectNou(frm, comanda, cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "Bloc C1")
     End Function
 
     <Fact>

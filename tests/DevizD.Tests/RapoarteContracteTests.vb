@@ -195,19 +195,8 @@ Public Class RapoarteContracteTests
         Try
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                 Sub()
-                    sp.Show()
-                    incarcata(sp)
                     ' The project's estimates attached from the tree's menu, then the realised quantities typed in the grid.
-                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
-                    arbore.SelectedNode = arbore.Nodes(0)
-                    CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
-                    Dim bgw As System.ComponentModel.BackgroundWorker = CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker)
-                    panaLaSfarsit(Function() Not bgw.IsBusy)
-                    asteapta(500)
-                    For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
-                        If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
-                    Next
-                    asteapta(500)
+                    devizAtasat(sp)
                     Dim linii As dsDeviz.corpDevizDataTable = CType(membru(sp, "_dtGridDeviz"), dsDeviz.corpDevizDataTable)
                     For Each r As dsDeviz.corpDevizRow In linii.Select("Sursa='A'")
                         r("RzDB") = If(CStr(r("Simbol")) = "CA01A1", 6D, 2.5D)
@@ -730,16 +719,21 @@ Public Class RapoarteContracteTests
         Return New Long() {s(0), s(2), sit}
     End Function
 
-    ''' <summary>The statement's window shown and loaded, the project's estimates attached from its tree's menu and the estimate's settlement chosen.</summary>
-    Private Shared Sub devizAtasat(ByVal sp As frmSituatiiPlata)
+    ''' <summary>The statement's window shown and loaded, the project's estimates attached from its tree's menu: the tree.</summary>
+    Private Shared Function devizeAtasate(ByVal sp As frmSituatiiPlata) As GarneTo.DataSourceComponents.dataSourceTreeView
         sp.Show()
         incarcata(sp)
         Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
         arbore.SelectedNode = arbore.Nodes(0)
         CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
-        Dim bgw As System.ComponentModel.BackgroundWorker = CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker)
-        panaLaSfarsit(Function() Not bgw.IsBusy)
+        panaLaSfarsit(Function() Not CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker).IsBusy)
         asteapta(500)
+        Return arbore
+    End Function
+
+    ''' <summary>The project's estimates attached in the statement's window (devizeAtasate) and the estimate's settlement chosen.</summary>
+    Private Shared Sub devizAtasat(ByVal sp As frmSituatiiPlata)
+        Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = devizeAtasate(sp)
         For Each nod As GarneTo.DataSourceComponents.DataSourceTreeNode In arbore.Nodes.Cast(Of TreeNode).SelectMany(Function(n) toate(n))
             If nod.DataSource.Nivel = enum_NivelStructuri.DecontDeviz Then arbore.SelectedNode = nod
         Next
@@ -1063,13 +1057,7 @@ Public Class RapoarteContracteTests
             Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {{GetType(GarneTo.CommonControlsSharp.MessageBoxCheckReference), Sub(f) f.DialogResult = DialogResult.Yes}}
             mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
                 Sub()
-                    sp.Show()
-                    incarcata(sp)
-                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(sp, "trvInvestitiiDeviz"), GarneTo.DataSourceComponents.dataSourceTreeView)
-                    arbore.SelectedNode = arbore.Nodes(0)
-                    CType(membru(sp, "tsmiAtasareDeviz"), ToolStripMenuItem).PerformClick()
-                    panaLaSfarsit(Function() Not CType(membru(sp, "bgwDevize"), System.ComponentModel.BackgroundWorker).IsBusy)
-                    asteapta(500)
+                    Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = devizeAtasate(sp)
                     selecteaza(arbore, deviz2)
                     CType(membru(sp, "tsmiDetasareDeviz"), ToolStripMenuItem).PerformClick()
                     asteapta(500)
