@@ -564,7 +564,7 @@ Public Enum enum_TipFereastraInvestitii
     ConfigurareSP = 123456
     ModificPozitia = 465461302
     AchizitiiMateriale = Antemasuratoare
-    ActeAditionale = 12
+    ActeAditionale = Contracte
     AF = 13
     AM = Antemasuratoare
     Annexa05 = 15
@@ -612,7 +612,7 @@ Public Enum enum_TipFereastraInvestitii
     frmRapoarte_Decont = 56
     FunctionareInstalatii = 57
     FurnizareEnElectrica = 58
-    GestionareAntemasuratori = 59
+    GestionareAntemasuratori = Antemasuratoare
     IERu_CLR = 60
     IERuIndicatori = 61
     IERuObiect = 62
@@ -632,7 +632,7 @@ Public Enum enum_TipFereastraInvestitii
     Lista = 76
     ListeEchipamenteD = 77
     Locatii = 78
-    Management = 79
+    Management = Oferte
     Modificari = 80
     NC = 81
     Nimic = 82
@@ -1217,11 +1217,11 @@ Public Enum enum_TipEditareGrid
     Multipla
     ColoanaTot = 2
     Edit = 3
-    Editabil = 4
+    Editabil = Valoare
     EditareCoeficienti = 5
     Multi = Multipla
     Normal = 6
-    Read_Only = 7
+    Read_Only = ColoanaTot
     SelectieMultipla = Multipla
     SelectieSimpla = Singulara
     [Single] = Singulara

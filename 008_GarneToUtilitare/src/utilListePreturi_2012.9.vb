@@ -374,18 +374,18 @@ Partial Public Class utilListePreturi_2012
         Beneficiar
         Alias_ = 6
         Altele = 7
-        Consum = 8
+        Consum = Fraht
         Favorite = 9
-        FrahtMat = 10
-        ListaBeneficiar = 11
+        FrahtMat = Fraht
+        ListaBeneficiar = Beneficiar
         ListaLucrari = 12
         ListaResurseCatalog = 13
-        LP_Fraht = 14
-        LP_Manopera = 15
-        LP_Material = 16
-        LP_Transport = 17
-        LP_Utilaj = 18
-        ManoperaPM = 19
+        LP_Fraht = Fraht
+        LP_Manopera = Manopera
+        LP_Material = Material
+        LP_Transport = Transport
+        LP_Utilaj = Utilaj
+        ManoperaPM = Manopera
         Materiale = Material
         Norme_Resurse = 21
         NormeTransport = 22

@@ -347,7 +347,7 @@ End Enum
 
 Public Enum enumTipNodSTR As Long
     Investitii = enum_NivelStructuri.Investitie
-    SituatiePlata = enum_NivelStructuri.DecontDeviz_Situatie_de_plata
+    SituatiePlata = enum_NivelStructuri.DecontInvestitie
 End Enum
 
 Public Enum enumFisiere As Long
