@@ -410,9 +410,8 @@ Partial Public Class frm_Caracteristici_2012
                     Simbol = row.Item("Simbol").ToString
                     DenumireAlternativa = row.Item("DenumireAlternativa").ToString
                     UM = row.Item("UM").ToString
-                    ' The resource type comes from the row's Tip value, so Tip must hold values
-                    ' that are valid for enum_TipResursaSelectat.
-                    tipResursa = CType(row.Tip, Utilitare.enum_TipResursaSelectat)
+                    ' The beneficiary page is built from the material rows.
+                    tipResursa = Utilitare.enum_TipResursaSelectat.Material
             End Select
 
         Dim frmMB As frmMaterialBeneficiar_2012

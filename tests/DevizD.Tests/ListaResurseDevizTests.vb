@@ -240,6 +240,69 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The freight page's "Salvare in BP" and "Preluare din BP": the freight price typed on an estimate's
+    ''' freight page saved into a price base, then taken from there by another estimate's freight page.
+    ''' </summary>
+    <Fact>
+    Public Sub ListaResurse_PreluareFrahtDinBazaDePret_PretulFrahtuluiDinBaza()
+        adaugaMaterialInCatalog(900791, "MTF91", "Caramida fraht", 0.5D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                Dim obiect As Long = CLng(_db.Valoare("SELECT codParinte FROM Structura WHERE codStructura=" & coduri(0)))
+                adaugaNou(frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte), obiect, "tsmiAdaugareNou_Devize_1", mesaje)
+                Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=(SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & obiect & ")"))
+                Dim bazaPret As Long = bazaDePretNoua(mesaje)
+                Dim lista As frmLista_2012 = listaCuMaterial(salvatSiRedeschis(editor, coduri(1), mesaje), "Caramida fraht", mesaje)
+                ' 3 lei/t/km typed in the freight page's price cell.
+                Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Fraht")
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "rbtFraht").PerformClick()
+                        dgv.CurrentCell = dgv.Rows(0).Cells("dgcol_Fraht_PretAuto")
+                        dgv.Rows(0).Cells("dgcol_Fraht_PretAuto").Value = 3D
+                        CType(dgv.Rows(0).DataBoundItem, DataRowView).EndEdit()
+                    End Sub))
+                mesaje.AddRange(prinTransfer(lista, "tsbtnSalvarePreturiInBP", bazaPret, "rbtFraht"))
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                For Each f As Form In Application.OpenForms.OfType(Of frmAddArtNew).ToList()
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() f.Close()))
+                Next
+                Dim altul As frmDeviz = deschisInEditor(codDeviz, mesaje)
+                lista = listaCuMaterial(altul, "Caramida fraht", mesaje)
+                mesaje.AddRange(prinTransfer(lista, "tsbtnPreluarePretDinBazaPret", bazaPret, "rbtFraht"))
+                mesaje.AddRange(FereastraPrincipalaTests.cuDa(Sub() lista.Close()))
+                salvatSiRedeschis(altul, codDeviz, mesaje)
+                Dim fraht As String = Convert.ToString(_db.Valoare("SELECT MAX(PretAuto) FROM Resursa WHERE Simbol='MTF91' AND codDeviz=" & codDeviz), Globalization.CultureInfo.InvariantCulture)
+                Assert.True(fraht = "3", fraht & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>"Articole de provenienta" on the beneficiary page: the usage window lists the estimate's line that uses the material.</summary>
+    <Fact>
+    Public Sub ListaResurse_ArticoleDeProvenientaPeBeneficiar_ArticolulCuMaterialul()
+        adaugaMaterialInCatalog(900792, "MTB92", "Mortar beneficiar", 40D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                Dim lista As frmLista_2012 = listaCuMaterial(editor, "Mortar beneficiar", mesaje)
+                Dim utilizare As DataGridView = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "rbtBeneficiar").PerformClick()
+                        Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Beneficiar")
+                        dgv.CurrentCell = dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                        dgv.Rows(0).Selected = True
+                        membru(Of ToolStripMenuItem)(lista, "tsmi_Beneficiar_ArticoleDeProvenienta").PerformClick()
+                        Dim f As Form = membru(Of Panel)(frm_Caracteristici_2012.getInstance(lista), "pnlMatBenef").Controls.OfType(Of frmMaterialBeneficiar_2012)().Single()
+                        utilizare = membru(Of DataGridView)(RapoarteContracteTests.incarcata(f), "dgv_ArticoleProvenienta")
+                    End Sub))
+                Dim linii As String = String.Join(" / ", utilizare.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)("Simbol").ToString & ":" & CType(r.DataBoundItem, DataRowView)("CantitateTotal").ToString))
+                Assert.True(linii = "MTB92:10", linii & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
     ''' <summary>"AutoSize coloane" on the materials page: the name column as wide as the material's name.</summary>
     <Fact>
     Public Sub ListaResurse_AutoSizeColoane_ColoanaEsteCatContinutul()
