@@ -224,4 +224,51 @@ Public Class CaracteristiciResursaTests
         Assert.True(preturi = "1.5,1.5", preturi & " | " & String.Join(" | ", mesaje))
     End Sub
 
+    ''' <summary>
+    ''' "Uniformizare preturi" on all resources with "Pret maxim" and the options given, the page shown
+    ''' first: a resource (1 material, 3 machine) at 0.5 lei in one estimate and at 40 lei with a markup
+    ''' of 10 % (its link's index) and a calculation text in the other. Per estimate: price, markup, text;
+    ''' with the markup kept, the 40 lei row's markup is not checked: rows of one symbol, name and unit
+    ''' share the markup stored, which the first row's move sets.
+    ''' </summary>
+    <Theory>
+    <InlineData(9880L, 1, "IndexMaterial", "rbtMateriale", "rbt_Uniformizare_PastrarePretSetareSporPret", "0.5 7900 -|40 * 4 x 10")>
+    <InlineData(9890L, 1, "IndexMaterial", "rbtMateriale", "chkSetarePretCuSpor,chkResetareSporPret", "44 0 -|44 0 4 x 10")>
+    <InlineData(9900L, 3, "IndexUtilaj", "rbtUtilaj", "", "40 - 4 x 10|40 10 4 x 10")>
+    Public Sub UniformizarePreturi_PretMaxim_DouaPreturi(ByVal codStructura As Long, ByVal tip As Integer, ByVal index As String, ByVal pagina As String, ByVal optiuni As String, ByVal asteptat As String)
+        proiectCuCiment(codStructura, codStructura * 10, "C" & codStructura)
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & codStructura + 3 & ", " & codStructura & ", 1001, 2, 'Deviz B', 'D2', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (" & codStructura + 4 & ", " & codStructura + 3 & ", 'Deviz B', 5)")
+        resursaInDeviz(codStructura + 2, 2, tip, "R" & codStructura, "Resursa uniformizata", "buc", 0.5D, 2D)
+        resursaInDeviz(codStructura + 4, 2, tip, "R" & codStructura, "Resursa uniformizata", "buc", 40D, 2D)
+        _db.Executa("UPDATE Link_GrupResursa_Resursa SET " & index & " = 10 WHERE codDeviz = " & codStructura + 4 & " AND codResursa = 2")
+        _db.Executa("UPDATE Resursa SET StringCalcul = '4 x 10' WHERE codDeviz = " & codStructura + 4 & " AND codResursa = 2")
+        Dim mesaje As List(Of String) = Nothing
+        Dim eroare As Exception = Nothing
+        inBazaDePret(codStructura,
+            Sub(lista)
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
+                                                                 For Each optiune As String In ("rbt_PretDorit_Maxim,rbt_Aplica_ToateResursele," & optiuni).Split(","c).Where(Function(o) o <> "")
+                                                                     membru(Of Object)(d, optiune).Checked = True
+                                                                 Next
+                                                                 membru(Of Button)(d, "OK_Button").PerformClick()
+                                                             End Sub}}
+                Dim bgw As System.ComponentModel.BackgroundWorker = membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare")
+                AddHandler bgw.RunWorkerCompleted, Sub(s, e) eroare = e.Error
+                mesaje = FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, pagina).PerformClick()
+                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
+                        panaLaSfarsit(Function() Not bgw.IsBusy)
+                        asteapta(500)
+                    End Sub, raspunsuri)
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim c As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        Dim valoare As Func(Of Long, String, String) = Function(d, col) Convert.ToString(_db.Valoare("SELECT " & col & " FROM Resursa R INNER JOIN Link_GrupResursa_Resursa LGRR ON LGRR.codDeviz = R.codDeviz AND LGRR.codResursa = R.codResursa WHERE R.codDeviz = " & d & " AND R.codResursa = 2"), c)
+        Dim valori As String = String.Join("|", {codStructura + 2, codStructura + 4}.Select(Function(d) String.Join(" ", {"R.pret", "LGRR." & index, "R.StringCalcul"}.Select(Function(col) If(valoare(d, col) = "", "-", valoare(d, col))))))
+        Assert.True(eroare Is Nothing AndAlso valori Like asteptat, valori & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
+    End Sub
+
 End Class
