@@ -265,7 +265,7 @@ Partial Public Class utilListePreturi_2012
                         dgvc.Frozen = cc.GrupColoane = "-"
                         ' For BazaPret and Material the key is "\Lista Baza de
                         ' pret\Coloane\Material", and the value is named after the column.
-                        dgvc.Width = Optim.getIntegerValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(GetLocatieRegistriBazaPret(tipBP) & "\Coloane\" & tipTabelDeschis.ToString, dgvc.Name), dgvc.Width)
+                        dgvc.Width = Optim.getIntegerValue(FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(GetLocatieRegistriBazaPret(tipBP) & "\Coloane\" & NumeDeBaza(tipTabelDeschis), dgvc.Name), dgvc.Width)
                         dgvc.SortMode = DataGridViewColumnSortMode.Automatic
                         dgv.Columns.Add(dgvc)
 

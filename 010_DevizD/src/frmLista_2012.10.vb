@@ -274,12 +274,13 @@ Partial Public Class frmLista_2012
         Me.stpNumarRes.Text = "Numar Utilaje : " & _dtUtilaj.Rows.Count
         utilitare.frmWinDocBase.frmCronometru_timpIntermediar("setare numar Utilaje")
 
-        SetareExpresiiTabel(utilListePreturi_2012.tipTabel.Utilaj)
-        utilitare.frmWinDocBase.frmCronometru_timpIntermediar("setare expresii Utilaje")
-
-        ' The automatic-pricing menu settings are rebuilt from the registry on every fill.
+        ' The automatic-pricing menu settings are rebuilt from the registry on every fill, before
+        ' the expressions: their AcceptChanges refreshes an open details window, which reads them.
         IncarcaSetariPretAutomatUtilaj()
         utilitare.frmWinDocBase.frmCronometru_timpIntermediar("Incarca Setari Pret Automat Utilaj")
+
+        SetareExpresiiTabel(utilListePreturi_2012.tipTabel.Utilaj)
+        utilitare.frmWinDocBase.frmCronometru_timpIntermediar("setare expresii Utilaje")
 
         utilitare.frmWinDocBase.frmCronometru_stopCronometrare("fill grid " & Me.stpNumarRes.Text)
     End Sub

@@ -178,12 +178,13 @@ Partial Public Class frmLista_2012
         Me.stpNumarRes.Text = "Numar Transport : " & _dtTransport.Rows.Count
         frmWinDocBase.frmCronometru_timpIntermediar("setare numar Transport")
 
-        SetareExpresiiTabel(utilListePreturi_2012.tipTabel.Transport)
-        frmWinDocBase.frmCronometru_timpIntermediar("setare expresii Transport")
-
-        ' Runs last on every fill, replacing the automatic price settings held in the menu Tags.
+        ' Runs on every fill, replacing the automatic price settings held in the menu Tags, before
+        ' the expressions: their AcceptChanges refreshes an open details window, which reads them.
         IncarcaSetariPretAutomatTransport()
         frmWinDocBase.frmCronometru_timpIntermediar("Incarca Setari Pret Automat Transport")
+
+        SetareExpresiiTabel(utilListePreturi_2012.tipTabel.Transport)
+        frmWinDocBase.frmCronometru_timpIntermediar("setare expresii Transport")
         frmWinDocBase.frmCronometru_stopCronometrare("fill grid " & Me.stpNumarRes.Text)
     End Sub
 

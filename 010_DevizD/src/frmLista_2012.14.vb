@@ -102,7 +102,7 @@ Partial Public Class frmLista_2012
         'aici se defineste fereastra
         Dim result As Windows.Forms.DialogResult = _
             frmTipUniformizarePreturi_2012.Show(tipIdentificareResurse, tipPretDorit, tipUniformizare, _
-                                                tipAplicare, GetLocatieRegistriBazaPret(_tipLista), getTipGridCurent().ToString(), _
+                                                tipAplicare, GetLocatieRegistriBazaPret(_tipLista), NumeDeBaza(getTipGridCurent()), _
                                                 resetareSporPret, setarePretCuSpor)
 
         If result = Windows.Forms.DialogResult.OK Then

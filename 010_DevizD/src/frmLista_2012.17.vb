@@ -452,7 +452,7 @@ Partial Public Class frmLista_2012
 
             ' Widths are stored per column name under the price-list location, separately for each
             ' grid type.
-            cm.regKey_DevizD_Value(locatieRegistriBazaPret & "\Coloane\" & getTipGridCurent.ToString, col.Name) = col.Width
+            cm.regKey_DevizD_Value(locatieRegistriBazaPret & "\Coloane\" & NumeDeBaza(getTipGridCurent), col.Name) = col.Width
 
         Next
 

@@ -178,15 +178,16 @@ Partial Public Class frmLista_2012
             stpNumarRes.Text = "Numar Manopera : " & _dtManopera.Rows.Count
             frmWinDocBase.frmCronometru_timpIntermediar("setare numar Manopera")
 
-            SetareExpresiiTabel(utilListePreturi_2012.tipTabel.Manopera)
-
-            frmWinDocBase.frmCronometru_timpIntermediar("setare expresii Manopera")
-
             ' Automatic-pricing settings are reloaded from the registry on every fill, including
-            ' the refill after a replacement.
+            ' the refill after a replacement, before the expressions, whose AcceptChanges refreshes
+            ' an open details window that reads them.
             IncarcaSetariPretAutomatManopera()
 
             frmWinDocBase.frmCronometru_timpIntermediar("Incarca Setari Pret Automat Manopera")
+
+            SetareExpresiiTabel(utilListePreturi_2012.tipTabel.Manopera)
+
+            frmWinDocBase.frmCronometru_timpIntermediar("setare expresii Manopera")
 
             frmWinDocBase.frmCronometru_stopCronometrare("fill grid " & stpNumarRes.Text)
         End If

@@ -129,7 +129,7 @@ Public Class CaracteristiciResursaTests
     End Sub
 
     ''' <summary>The list's page shown by its button, its first row made current, then the command's handler run.</summary>
-    Private Shared Sub comandaPePagina(ByVal lista As frmLista_2012, ByVal pagina As String, ByVal grila As String, ByVal comanda As String)
+    Friend Shared Sub comandaPePagina(ByVal lista As frmLista_2012, ByVal pagina As String, ByVal grila As String, ByVal comanda As String)
         membru(Of ToolStripButton)(lista, pagina).PerformClick()
         Dim dgv As DataGridView = membru(Of DataGridView)(lista, grila)
         dgv.CurrentCell = dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
@@ -138,7 +138,7 @@ Public Class CaracteristiciResursaTests
     End Sub
 
     ''' <summary>The details window's boxes typed in, then its Apply.</summary>
-    Private Shared Sub tasteazaSiAplica(ByVal f As Form, ByVal valori As String(,))
+    Friend Shared Sub tasteazaSiAplica(ByVal f As Form, ByVal valori As String(,))
         For i As Integer = 0 To valori.GetLength(0) - 1
             Dim caseta As GarneTo.Utilitare.NumericTextBox = membru(Of GarneTo.Utilitare.NumericTextBox)(f, valori(i, 0))
             caseta.Focus()
@@ -222,6 +222,99 @@ Public Class CaracteristiciResursaTests
             End Sub)
         Dim preturi As String = String.Join(",", {9872L, 9874L}.Select(Function(d) Convert.ToString(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz = " & d), Globalization.CultureInfo.InvariantCulture)))
         Assert.True(preturi = "1.5,1.5", preturi & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
+    ''' The details window open on the material's "Preturi de referinta", then the machines page shown (its first
+    ''' fill): the window shows the machine's reference price from the catalogue, with no message.
+    ''' </summary>
+    <Fact>
+    Public Sub PreturiReferinta_PaginaSchimbata_PreturileDeReferintaAlePaginii()
+        proiectCuCiment(9880, 98800, "CIM8")
+        resursaInDeviz(9882, 2, 3, "UT8", "Excavator referinta", "ora", 100D, 10D)
+        EditorDevizTests.adaugaUtilajInCatalog(98801, "UT8", "Excavator referinta", 50D)
+        Dim preturi As String = Nothing
+        Dim mesaje As List(Of String) = Nothing
+        inBazaDePret(9880,
+            Sub(lista)
+                mesaje = FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        comandaPePagina(lista, "rbtMateriale", "dgv_Material", "tsmi_Pret_Manual_Referinta_Click")
+                        asteapta(500)
+                        membru(Of ToolStripButton)(lista, "rbtUtilaj").PerformClick()
+                        asteapta(500)
+                        Dim referinta As DataTable = CType(membru(Of DataGridView)(frm_Caracteristici_2012.getInstance(lista), "dgv_Pret_Referinta").DataSource, DataTable)
+                        preturi = String.Join(",", referinta.Rows.Cast(Of DataRow)().Select(Function(r) Convert.ToString(r("Pret"), Globalization.CultureInfo.InvariantCulture)))
+                    End Sub)
+                cuDa(Sub() lista.Close())
+            End Sub)
+        Assert.True(preturi = "50" AndAlso mesaje.Count = 0, preturi & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
+    ''' "Uniformizare preturi" on a selection: the material's two rows (1 and 2 lei, one in each estimate) selected
+    ''' and "Selectie" chosen in the dialog (whose "page shown" choice names the materials page) get 1.5; the
+    ''' other material (3 and 5 lei) keeps its prices.
+    ''' </summary>
+    <Fact>
+    Public Sub UniformizarePreturi_Selectie_DoarResursaAleasa()
+        proiectCuCiment(9890, 98900, "CIM9")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9893, 9890, 1001, 2, 'Deviz B', 'D2', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9894, 9893, 'Deviz B', 5)")
+        resursaInDeviz(9894, 1, 1, "CIM9", "Ciment Portland", "kg", 2D, 2D)
+        resursaInDeviz(9892, 2, 1, "NIS9", "Nisip uniformizare", "kg", 3D, 2D)
+        resursaInDeviz(9894, 2, 1, "NIS9", "Nisip uniformizare", "kg", 5D, 2D)
+        Dim mesaje As List(Of String) = Nothing
+        Dim paginaAfisata As String = Nothing
+        inBazaDePret(9890,
+            Sub(lista)
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
+                                                                  paginaAfisata = membru(Of RadioButton)(d, "rbt_Aplica_TabSelectat").Text
+                                                                  membru(Of RadioButton)(d, "rbt_Aplica_Selectie").Checked = True
+                                                                  membru(Of Button)(d, "OK_Button").PerformClick()
+                                                              End Sub}}
+                mesaje = FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
+                        dgv.ClearSelection()
+                        For Each r As DataGridViewRow In dgv.Rows
+                            r.Selected = CStr(CType(r.DataBoundItem, DataRowView)("Simbol")) = "CIM9"
+                        Next
+                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
+                        panaLaSfarsit(Function() Not membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare").IsBusy)
+                        asteapta(500)
+                    End Sub, raspunsuri)
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim preturi As String = String.Join(",", {"CIM9", "NIS9"}.SelectMany(Function(s) {9892L, 9894L}.Select(Function(d) Convert.ToString(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz = " & d & " AND Simbol = '" & s & "'"), Globalization.CultureInfo.InvariantCulture))))
+        Assert.True(preturi = "1.5,1.5,3,5", preturi & " | " & String.Join(" | ", mesaje))
+        ' The dialog names the page shown by the page's own name.
+        Assert.Equal("Material", paginaAfisata)
+    End Sub
+
+    ''' <summary>
+    ''' The freight page's "Pret calculat auto": the costs typed in the details window and Apply; the freight's
+    ''' price stored is the calculation's (10 l/h x 5 lei/l + 20 lei/h labour + 5 lei/h other costs).
+    ''' </summary>
+    <Fact>
+    Public Sub PretCalculatAuto_PeFraht_PretulCalculatEStocat()
+        proiectCuCiment(9910, 99100, "CIM1")
+        ' The freight page lists a material by its link's quantity with allowance.
+        _db.Executa("UPDATE Link_GrupResursa_Resursa SET CantitateCuSpor = 2 WHERE codDeviz = 9912")
+        Dim mesaje As List(Of String) = Nothing
+        inBazaDePret(9910,
+            Sub(lista)
+                mesaje = FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        comandaPePagina(lista, "rbtFraht", "dgv_Fraht", "tsmi_Fraht_Pret_Calculat_Click")
+                        asteapta(500)
+                        tasteazaSiAplica(frm_Caracteristici_2012.getInstance(lista), {{"txtConsumCarburant", "10"}, {"txtPretCarburant", "5"}, {"txtPretManopera", "20"}, {"txtAlteCheltuieli", "5"}})
+                    End Sub)
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim pret As String = Convert.ToString(_db.Valoare("SELECT PretAuto FROM Resursa WHERE codDeviz = 9912"), Globalization.CultureInfo.InvariantCulture)
+        Assert.True(pret = "75", pret & " | " & String.Join(" | ", mesaje))
     End Sub
 
 End Class

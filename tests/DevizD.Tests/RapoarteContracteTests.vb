@@ -516,6 +516,61 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub SituatieDePlata_ListaResurse_PretCalculatUtilaj()
+        ' A new project's estimate with a machine line besides its two materials, attached to its new statement; in the
+        ' statement's list (its zero quantities shown) the machine's "Pret calculat", its costs typed and Apply: 10 l/h x
+        ' 5 lei/l + 20 lei/h labour + 5 lei/h other costs settle it at 75, no message.
+        Dim mesaje As New List(Of String)
+        Dim pret As Object = Nothing
+        Dim afisate As List(Of String) = Nothing
+        inContracte(mesaje,
+            Sub(frm)
+                Dim s As Long() = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        frm.Show()
+                        s = proiectCuDeviz(frm)
+                    End Sub))
+                Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2)))
+                douaArticole(codDeviz)
+                ' The machine's line, as douaArticole adds the materials'.
+                Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+                    cn.Open()
+                    Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+                    Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDeviz, 3, "A", "Sapatura mecanizata", "TS01A1", "mc", 10, True)
+                    Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, codDeviz, enum_TipResursaSelectat.Utilaj, "Excavator", "UTS01", "ora", 0, 100, "lei", False)
+                    utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, codDeviz, articol, 3, resursa, 1, 1, "R", "")
+                    utilCalculDecontDeviz.CalculareDevize(codDeviz.ToString, cmd, False)
+                    cmd.Transaction.Commit()
+                End Using
+                Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatieNoua(frm, s(0), laData(New List(Of String)), mesaje))
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            devizAtasat(sp)
+                            CType(membru(sp, "tsbtnListaResurse"), ToolStripButton).PerformClick()
+                        End Sub))
+                    Dim lista As frmLista_2012 = incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
+                    afisate = FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            membru(Of ToolStripButton)(lista, "tsbtnAfisareResurseCantitateZero").PerformClick()
+                            CaracteristiciResursaTests.comandaPePagina(lista, "rbtUtilaj", "dgv_Utilaj", "tsmiPretulMeuCalculatUtilaj_Click")
+                            asteapta(500)
+                            CaracteristiciResursaTests.tasteazaSiAplica(frm_Caracteristici_2012.getInstance(lista), {{"txtConsumCarburant", "10"}, {"txtPretCarburant", "5"}, {"txtPretManopera", "20"}, {"txtAlteCheltuieli", "5"}})
+                            pret = CType(lista.gridCurent.CurrentRow.DataBoundItem, DataRowView)("Decontare_Pret")
+                        End Sub)
+                Finally
+                    Dim nu As New Dictionary(Of Type, Action(Of Form)) From {{GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic), Sub(f) f.DialogResult = DialogResult.No}}
+                    For Each f As Form In Application.OpenForms.OfType(Of frmLista_2012).ToList()
+                        FereastraPrincipalaTests.cuDialoguri(Sub() f.Close(), nu)
+                    Next
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+                End Try
+            End Sub)
+        Assert.True(Convert.ToString(pret, Globalization.CultureInfo.InvariantCulture) = "75" AndAlso afisate IsNot Nothing AndAlso afisate.Count = 0, Convert.ToString(pret) & " / " & String.Join(" | ", mesaje.Concat(If(afisate, New List(Of String)))))
+    End Sub
+
+    <Fact>
     Public Sub SituatieDePlataFaraDeviz_DevizAtasatInConfigurare_ConfigurareaReafisataCuDevizulAtasat()
         ' A new project's settlement chosen in the contracts window's tree: its configuration lists the estimate, not
         ' attached. The estimate attached from the grid's menu and saved: the settlement's configuration is shown again,
