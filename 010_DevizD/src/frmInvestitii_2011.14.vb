@@ -121,9 +121,14 @@ Partial Public Class frmInvestitii_2011
 #Region " Consulte  "
 
     Private Sub Handler_cmsConsultaGrid_Opening()
-        ' Mono's grid opens the current cell's editor at a right press; its old text, committed at
-        ' the next click, would overwrite the value the chooser writes into the cell.
-        dgvInvestitiiStructura.EndEdit()
+        ' Mono's grid opens the current cell's editor at a right press; that edit is dropped as
+        ' Escape drops it, so its old text is neither written again (to the deeper rows) nor
+        ' committed over the value the chooser writes into the cell.
+        If dgvInvestitiiStructura.IsCurrentCellInEditMode Then
+            _ValoareInitialaEditare = Nothing
+            dgvInvestitiiStructura.CancelEdit()
+            dgvInvestitiiStructura.EndEdit()
+        End If
         SeteazaMeniuConsulta()
     End Sub
 	''' <summary>

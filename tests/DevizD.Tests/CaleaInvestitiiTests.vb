@@ -1125,15 +1125,59 @@ Public Class CaleaInvestitiiTests
         inArbore(
             Sub(frm, comanda, mesaje)
                 Dim proiect As Long = proiectNou(frm, comanda)
-                consulta(frm, proiect, "dgcolDenumireRecapitulatie", "tsmiConsultaRecapitulatie", GetType(frmSelectConfigConsult),
-                         Sub(f)
-                             CType(membru(f, "cmbRecapitulatia"), ComboBox).SelectedValue = 72L
-                             CType(membru(f, "btnOk"), Button).PerformClick()
-                         End Sub, mesaje)
-                Dim valoare = Function(c As String) Convert.ToString(_db.Valoare("SELECT " & c & " FROM Structura WHERE codStructura=" & proiect))
-                Dim stocata As String = valoare("codRecapitulatie") & " " & valoare("DenumireRecapitulatie")
-                Assert.True("72 Recapitulatie B" = stocata, stocata & " | " & String.Join(" | ", mesaje))
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
+                ' Chosen on the project's cell twice: 72, then 71.
+                For Each recapitulatie As Long In {72L, 71L}
+                    consulta(frm, proiect, "dgcolDenumireRecapitulatie", "tsmiConsultaRecapitulatie", GetType(frmSelectConfigConsult),
+                             Sub(f)
+                                 CType(membru(f, "cmbRecapitulatia"), ComboBox).SelectedValue = recapitulatie
+                                 CType(membru(f, "btnOk"), Button).PerformClick()
+                             End Sub, mesaje)
+                Next
+                ' The second stored, and reaching the object.
+                Dim valoare = Function(nod As Long, c As String) Convert.ToString(_db.Valoare("SELECT " & c & " FROM Structura WHERE codStructura=" & nod))
+                Dim stocata As String = String.Join(" ", {proiect, obiect}.Select(Function(nod) valoare(nod, "codRecapitulatie") & " " & valoare(nod, "DenumireRecapitulatie")))
+                Assert.True("71 Recapitulatie A 71 Recapitulatie A" = stocata, stocata & " | " & String.Join(" | ", mesaje))
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RandulProiectului_ConsultaAnulat_ObiectulIsiPastreazaExecutantul()
+        ' The chooser tables of a new database are empty: two partners.
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (98311, 'BEP', 'Alfa'), (98312, 'BEP', 'Beta')")
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda)
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
+                ' "Consulta executant": 'Beta' chosen with OK on the project's cell, then 'Alfa' on the object's own.
+                Dim alege = Function(denumire As String) _
+                    New Action(Of Form)(Sub(f)
+                                            Dim parteneri As DataGridView = CType(membru(f, "dgvParteneri"), DataGridView)
+                                            parteneri.CurrentCell = parteneri.Rows.Cast(Of DataGridViewRow).Single(Function(r) Convert.ToString(r.Cells("dgcolDenumirePartener").Value) = denumire).Cells("dgcolDenumirePartener")
+                                            CType(membru(f, "btnOK"), Button).PerformClick()
+                                        End Sub)
+                consulta(frm, proiect, "dgcolExecutant", "tsmiConsultaExecutant", GetType(frmComponenteAnexe), alege("Beta"), mesaje)
+                consulta(frm, obiect, "dgcolExecutant", "tsmiConsultaExecutant", GetType(frmComponenteAnexe), alege("Alfa"), mesaje)
+                ' The project's cell again, the chooser cancelled: the object keeps its own.
+                consulta(frm, proiect, "dgcolExecutant", "tsmiConsultaExecutant", GetType(frmComponenteAnexe), Sub(f) CType(membru(f, "btnCancel"), Button).PerformClick(), mesaje)
+                Dim stocat As String = Convert.ToString(_db.Valoare("SELECT Executant FROM Structura WHERE codStructura=" & obiect))
+                Assert.True("Alfa" = stocat, "'" & stocat & "' | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MeniulProiectuluiInContracte_FaraSalvareCaSablon()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda, cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
+                meniulNodului(frm, proiect)
+                Assert.False(CType(membru(frm, "tsmiSabloaneDeProiect_SalvareCaSablon"), ToolStripMenuItem).Available, String.Join(" | ", mesaje))
+            End Sub, enum_TipFereastraInvestitii.Contracte)
     End Sub
 
     ''' <summary>A project "Bloc C1" made from the offers tree's root, its name typed in the grid.</summary>

@@ -780,6 +780,46 @@ Public Class RapoarteContracteTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SituatieDePlata_CalculApoiBazaPret_SituatiaCalculataApoiNecalculata()
+        ' A new project's estimate attached to its new statement, the contracts window open: in the statement's window
+        ' "Calcul" marks the statement calculated, then its "Baza pret" (the prices may change) not calculated.
+        Dim mesaje As New List(Of String)
+        inContracte(mesaje,
+            Sub(frm)
+                Dim s As Long() = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        frm.Show()
+                        s = proiectCuDeviz(frm)
+                    End Sub))
+                douaArticole(CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2))))
+                Dim sit As Long = situatieNoua(frm, s(0), laData(New List(Of String)), mesaje)
+                Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(sit)
+                Dim stari As New List(Of Boolean)
+                Dim calculata = Sub() stari.Add(Optim.getBoolValue(_db.Valoare("SELECT InvestitieCalculata FROM Structura WHERE codStructura=" & sit)))
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            devizAtasat(sp)
+                            CType(membru(sp, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                            asteapta(500)
+                            calculata()
+                            CType(membru(sp, "tsbtnListaResurse"), ToolStripButton).PerformClick()
+                            incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
+                            calculata()
+                        End Sub))
+                Finally
+                    Dim nu As New Dictionary(Of Type, Action(Of Form)) From {{GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic), Sub(f) f.DialogResult = DialogResult.No}}
+                    For Each f As Form In Application.OpenForms.OfType(Of frmLista_2012).ToList()
+                        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() f.Close(), nu))
+                    Next
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+                End Try
+                Assert.True(stari.SequenceEqual({True, False}), String.Join(" ", stari) & " / " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' The statement's list opened from the contracts tree's "Baza de pret": in each material row the cells of the
     ''' fields given typed (valoare of the row's code and the field), then saved and closed.
