@@ -1141,33 +1141,40 @@ Public Class CaleaInvestitiiTests
         Return proiectNou(frm, comanda, cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "Bloc C1")
     End Function
 
+    ''' <summary>
+    ''' "Arhiveaza" on the project's node: the file name typed in the save dialog once it has shown its folder (Mono's dialog
+    ''' closed while it makes the thumbnail of a picture there hangs), and its button pressed; the worker let finish, its
+    ''' messages confirmed and returned.
+    ''' </summary>
+    Private Shared Function arhiveaza(ByVal frm As frmInvestitii_2011, ByVal proiect As Long, ByVal arhiva As String) As List(Of String)
+        Dim dialog As SaveFileDialog = CType(membru(frm, "sfdWxportStructura"), SaveFileDialog)
+        Dim camp = Function(nume As String) GetType(FileDialog).GetField(nume, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)
+        Dim scris As Boolean = False
+        Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic), Sub(f)
+                                                                                             If scris Then Return
+                                                                                             scris = True
+                                                                                             asteapta(2000)
+                                                                                             CType(camp("fileNameComboBox"), ComboBox).Text = arhiva
+                                                                                             CType(camp("openSaveButton"), Button).PerformClick()
+                                                                                         End Sub}}
+        Return FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
+                CType(membru(frm, "tsmiArhivare"), ToolStripMenuItem).PerformClick()
+                panaLaSfarsit(Function() Not CType(membru(frm, "bgwArhivare"), System.ComponentModel.BackgroundWorker).IsBusy)
+                asteapta(500)
+            End Sub, raspunsuri)
+    End Function
+
     <Fact>
     Public Sub Arhivare_ProiectDinArbore_ArhivaScrisaSiProiectulInCos()
         inArbore(
             Sub(frm, comanda, mesaje)
                 Dim proiect As Long = proiectOferte(frm, comanda)
                 Dim arhiva As String = IO.Path.Combine(IO.Path.GetTempPath(), "arhiva_" & Guid.NewGuid.ToString("N") & ".isam")
-                ' The file name typed in the save dialog once it has shown its folder (Mono's dialog closed while it makes the
-                ' thumbnail of a picture there hangs), and its button pressed; the worker let finish, its message confirmed.
-                Dim dialog As SaveFileDialog = CType(membru(frm, "sfdWxportStructura"), SaveFileDialog)
-                Dim camp = Function(nume As String) GetType(FileDialog).GetField(nume, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)
-                Dim scris As Boolean = False
-                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
-                    {GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic), Sub(f)
-                                                                                                     If scris Then Return
-                                                                                                     scris = True
-                                                                                                     asteapta(2000)
-                                                                                                     CType(camp("fileNameComboBox"), ComboBox).Text = arhiva
-                                                                                                     CType(camp("openSaveButton"), Button).PerformClick()
-                                                                                                 End Sub}}
                 Try
-                    Dim mesajeArhivare As List(Of String) = FereastraPrincipalaTests.cuDialoguri(
-                        Sub()
-                            clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
-                            CType(membru(frm, "tsmiArhivare"), ToolStripMenuItem).PerformClick()
-                            panaLaSfarsit(Function() Not CType(membru(frm, "bgwArhivare"), System.ComponentModel.BackgroundWorker).IsBusy)
-                            asteapta(500)
-                        End Sub, raspunsuri)
+                    Dim mesajeArhivare As List(Of String) = arhiveaza(frm, proiect, arhiva)
                     Assert.True(IO.File.Exists(arhiva), String.Join(" | ", mesajeArhivare))
                     Assert.Equal(cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.recycle)),
                                  cod("SELECT codParinte FROM Structura WHERE codStructura=" & proiect))
@@ -1195,6 +1202,68 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal(-666L, cod("SELECT codParinte FROM Structura WHERE codStructura=" & proiect))
                 Assert.Null(arbore.getNod(proiect))
                 Assert.Equal({"Sunteti sigur ca doriti stergerea?"}, mesajeCos)
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
+    ''' <summary>
+    ''' Logged in through the program's log-in (his account remembered, as it keeps it) as "ion", whose group is restricted
+    ''' from the investments windows' reports and deletes, the rows as the accounts and groups windows store them; the
+    ''' steps run, then the upgrade's account logged in again.
+    ''' </summary>
+    Private Sub caIon(ByVal pasi As Action)
+        If cod("SELECT COUNT(*) FROM Utilizatori WHERE Nume='Ionescu'") = 0 Then
+            Dim drepturi As Utilizatori.enum_DrepturiAcces() = {Utilizatori.enum_DrepturiAcces.AccesRapoarteAntemasuratoare, Utilizatori.enum_DrepturiAcces.AccesRapoarteEstimator, Utilizatori.enum_DrepturiAcces.AccesRapoarteDecont,
+                Utilizatori.enum_DrepturiAcces.StergereStructuriAntemasuratoare, Utilizatori.enum_DrepturiAcces.StergereStructuriEstimator, Utilizatori.enum_DrepturiAcces.StergereStructuriDecont}
+            _db.Executa("INSERT INTO GrupuriSecuritate ([Nume], NumeAfisat, idGrupSecuritate) VALUES ('Restrictionati', 'Restrictionati', 109)")
+            _db.Executa("INSERT INTO DrepturiAccesAtribuite (IdGrupuriSecuritate, IdDrepturiAcces) SELECT 109, ID FROM DrepturiAcces WHERE ID IN (" & String.Join(",", drepturi.Select(Function(d) CInt(d))) & ")")
+            _db.Executa("INSERT INTO Utilizatori ([User], Parola, Prenume, Nume, idUtilizator) VALUES ('" & Utilizatori.criptare("ion") & "', '" & Utilizatori.criptare("Parola9") & "', 'Ion', 'Ionescu', 109)")
+            _db.Executa("INSERT INTO GrupuriSecuritateAtribuite (idUtilizator, idGrupuriSecuritate) VALUES (109, 109)")
+        End If
+        Dim logare = Sub(user As String, parola As String)
+                         clsFormatareCheckBox.regKey_DevizD_Value("", "User") = Utilizatori.criptare(user)
+                         clsFormatareCheckBox.regKey_DevizD_Value("", "Parola") = Utilizatori.criptare(parola)
+                         Assert.True(frmLoginApp.TryLogin())
+                     End Sub
+        logare("ion", "Parola9")
+        Try
+            pasi()
+        Finally
+            logare("admin", "admin")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DrepturiDeAcces_FaraStergereInContracte_ArhivareaRefuzataSiProiectulRamane()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda, cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)), "Bloc W1")
+                Dim parinte As Long = cod("SELECT codParinte FROM Structura WHERE codStructura=" & proiect)
+                Dim arhiva As String = IO.Path.Combine(IO.Path.GetTempPath(), "arhiva_" & Guid.NewGuid.ToString("N") & ".isam")
+                Try
+                    caIon(Sub()
+                              Dim mesajeArhivare As List(Of String) = arhiveaza(frm, proiect, arhiva)
+                              ' The archive is written before the delete's rights are checked; the project is not moved.
+                              Assert.Equal({"Drepturile dumneavoastra de acces nu va permit stergerea de structuri", "Fisierul a fost arhivat cu succes"}, mesajeArhivare)
+                              Assert.Equal(parinte, cod("SELECT codParinte FROM Structura WHERE codStructura=" & proiect))
+                          End Sub)
+                Finally
+                    IO.File.Delete(arhiva)
+                End Try
+            End Sub, enum_TipFereastraInvestitii.Contracte)
+    End Sub
+
+    <Fact>
+    Public Sub DrepturiDeAcces_FaraRapoarteInOferte_RaportulRefuzat()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                caIon(Sub()
+                          ' The offers' root chosen in the tree, a report of its list opened from the reports grid's menu.
+                          clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)))
+                          Dim rapoarte As DataGridView = CType(membru(frm, "dgvInvestitiiRapoarte"), DataGridView)
+                          rapoarte.CurrentCell = rapoarte.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                          Dim mesajeRaport As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() CType(membru(frm, "tsmiDeschidereRaport"), ToolStripMenuItem).PerformClick())
+                          Assert.Equal({"Drepturile dumneavoastra de acces nu va permit deschiderea rapoartelor"}, mesajeRaport)
+                      End Sub)
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 

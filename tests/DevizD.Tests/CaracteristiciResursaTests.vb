@@ -224,4 +224,56 @@ Public Class CaracteristiciResursaTests
         Assert.True(preturi = "1.5,1.5", preturi & " | " & String.Join(" | ", mesaje))
     End Sub
 
+    ''' <summary>
+    ''' The "Proprietati" page of the details window ("Modificare material"): for the one row chosen its "Pret unitar"
+    ''' typed and applied; for two rows chosen (the toolbar's "Caracteristici") the property ticked, typed and applied
+    ''' to both; each stored by the list's "Salvare".
+    ''' </summary>
+    <Fact>
+    Public Sub Proprietati_PretTastatPeUnRand_ApoiBifatPeDouaRanduri_SeSalveaza()
+        proiectCuCiment(9890, 98900, "MTB01")
+        resursaInDeviz(9892, 2, 1, "MTB02", "Nisip", "mc", 40D, 2D)
+        Dim preturi As New List(Of String)
+        Dim mesaje As New List(Of String)
+        inBazaDePret(9890,
+            Sub(lista)
+                Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
+                Dim aplica = Sub(bifeaza As Boolean, valoare As String)
+                                 Dim f As frm_Caracteristici_2012 = frm_Caracteristici_2012.getInstance(lista)
+                                 asteapta(500)
+                                 Dim proprietati As DataGridView = membru(Of DataGridView)(f, "dgv_Proprietati")
+                                 Dim rand As DataGridViewRow = proprietati.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("dgcol_Proprietati_DenumireProprietate").Value) = "Pret unitar")
+                                 If bifeaza Then
+                                     ' The property ticked in its column, shown for several rows: the grid's content click raised on its cell (Mono's grid raised none from a mouse click in its middle).
+                                     Dim bifa As DataGridViewColumn = proprietati.Columns("dgcol_Proprietati_Bifat")
+                                     Assert.True(bifa.Visible)
+                                     proprietati.GetType.GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(proprietati, New Object() {New DataGridViewCellEventArgs(bifa.Index, rand.Index)})
+                                 End If
+                                 proprietati.CurrentCell = rand.Cells("dgcol_Proprietati_Valoare")
+                                 proprietati.BeginEdit(True)
+                                 proprietati.EditingControl.Text = valoare
+                                 proprietati.EndEdit()
+                                 membru(Of Button)(f, "btnApply").PerformClick()
+                                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()))
+                                 preturi.Add(String.Join("/", {1, 2}.Select(Function(r) Convert.ToString(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz = 9892 AND codResursa = " & r), Globalization.CultureInfo.InvariantCulture))))
+                             End Sub
+                ' The columns' group "Preturi" chosen on the list's toolbar (Mono's PerformClick raises no ItemClicked: its handler is called); "Valori" again at the end.
+                Dim grup = Sub(nume As String)
+                               Dim coloane As ToolStrip = membru(Of ToolStrip)(lista, "tsColoane")
+                               lista.GetType.GetMethod("tsConfigurareSP_ItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, {coloane, New ToolStripItemClickedEventArgs(coloane.Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = nume))})
+                           End Sub
+                grup("Preturi")
+                dgv.CurrentCell = dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                membru(Of ToolStripMenuItem)(lista, "tsmi_Material_Modificare").PerformClick()
+                aplica(False, "0.55")
+                dgv.Rows(0).Selected = True
+                dgv.Rows(1).Selected = True
+                membru(Of ToolStripButton)(lista, "tsbtnCaracteristici").PerformClick()
+                aplica(True, "0.6")
+                grup("Valori")
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() lista.Close()))
+            End Sub)
+        Assert.True(String.Join(" ", preturi) = "0.55/40 0.6/0.6", String.Join(" ", preturi) & " | " & String.Join(" | ", mesaje))
+    End Sub
+
 End Class
