@@ -244,10 +244,13 @@ Public Class CaracteristiciResursaTests
                                  Dim proprietati As DataGridView = membru(Of DataGridView)(f, "dgv_Proprietati")
                                  Dim rand As DataGridViewRow = proprietati.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("dgcol_Proprietati_DenumireProprietate").Value) = "Pret unitar")
                                  If bifeaza Then
-                                     ' The property ticked in its column, shown for several rows: the grid's content click raised on its cell (Mono's grid raised none from a mouse click in its middle).
+                                     ' A click in the middle of the property's box in the tick column, shown for several rows.
                                      Dim bifa As DataGridViewColumn = proprietati.Columns("dgcol_Proprietati_Bifat")
                                      Assert.True(bifa.Visible)
-                                     proprietati.GetType.GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(proprietati, New Object() {New DataGridViewCellEventArgs(bifa.Index, rand.Index)})
+                                     Dim loc As Drawing.Rectangle = proprietati.GetCellDisplayRectangle(bifa.Index, rand.Index, False)
+                                     For Each m As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                                         GetType(Control).GetMethod(m, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(proprietati, New Object() {New MouseEventArgs(MouseButtons.Left, 1, loc.X + loc.Width \ 2, loc.Y + loc.Height \ 2, 0)})
+                                     Next
                                  End If
                                  proprietati.CurrentCell = rand.Cells("dgcol_Proprietati_Valoare")
                                  proprietati.BeginEdit(True)
