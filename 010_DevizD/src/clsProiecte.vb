@@ -12,7 +12,7 @@ Public Class clsProiecte
     Dim numeSetare As String
     Dim codUtilizator As Integer
     For Each regKey As FormatareControale.clsFormatareCheckBox.subKeyRegistri_DevizD In FormatareControale.clsFormatareCheckBox.GetSubKeyRegistri_DevizD(getCaleRegistriColoane(tipFereastra))
-      If regKey.Nume.StartsWith(PrefixSetareUtilizator) Then
+      If regKey.Nume.StartsWith(PrefixSetareUtilizator, StringComparison.OrdinalIgnoreCase) Then
         numeSetare = regKey.Nume.Substring(PrefixSetareUtilizator.Length)
         ' The subkey name after the prefix is "<user code>_<column>". For example,
         ' "SetareUtilizator_12_Pret_Unitar" gives user 12 and column "Pret_Unitar". A name with no

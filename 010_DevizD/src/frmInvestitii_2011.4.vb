@@ -460,6 +460,15 @@ Partial Public Class frmInvestitii_2011
 
 #Region "Eveniment cu eveniment"
 
+    ''' <summary>
+    ''' The formats and column groups are set up before the group selection is applied.
+    ''' </summary>
+    Private Sub InitGrid()
+        SetariFormatare.FormateazaDataGridView(dgvInvestitiiStructura)
+        SeteazaFormatNumereGrid()
+        SetVizibilitateColoane()
+    End Sub
+
     Public ReadOnly Property TipFereastra() As enum_TipFereastraInvestitii
         Get
             Return _tipFereastra
@@ -482,6 +491,7 @@ Partial Public Class frmInvestitii_2011
         End If
 
         Init()
+        InitGrid()
         ' Saved widths and splitters are applied after Init, so they override the defaults set
         ' there.
         IncarcareSetariFereastra()

@@ -357,7 +357,7 @@ Public Class frmLista_ConfigurareSeturiColoane
         For Each subKeyColoaneRegistry As clsFormatareCheckBox.subKeyRegistri_DevizD In clsFormatareCheckBox.GetSubKeyRegistri_DevizD(getCaleRegistriColoane(tipLista, tipActualizare, tipResursa))
             ' Only subkeys with this prefix are column sets. Other subkeys under the same path are
             ' ignored.
-            If subKeyColoaneRegistry.Nume.StartsWith(PrefixSetareUtilizator) Then
+            If subKeyColoaneRegistry.Nume.StartsWith(PrefixSetareUtilizator, StringComparison.OrdinalIgnoreCase) Then
                 Dim denumire, numeSet As String
                 Dim pozitie As Integer
 

@@ -652,6 +652,7 @@ Public Class CaleaInvestitiiTests
                 Assert.Equal("Bloc C1", CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview).getNod(proiect).Text)
 
                 ' A material price coefficient typed in the project's row.
+                grupulColoanei(frm, "dgcolSporPretMat")
                 grila.CurrentCell = grila.CurrentRow.Cells("dgcolSporPretMat")
                 grila.BeginEdit(True)
                 grila.EditingControl.Text = "1.07"
@@ -661,6 +662,7 @@ Public Class CaleaInvestitiiTests
                 ' A set chosen through "Seturi de coeficienti" (the Consulta menu set as it opens on the set's cell): its name and values stored.
                 _db.Executa("INSERT INTO SetCoeficienti (codSetCoeficienti, Data, Denumire, SporMaterial, SporManopera, SporUtilaj, SporTRA, SporFraht, SporSantier) " &
                             "VALUES (9001, '2026-01-01', 'Set test', 1.11, 1.12, 1.13, 1.14, 1.15, 1.16)")
+                grupulColoanei(frm, "dgcolSetCoeficienti")
                 grila.CurrentCell = grila.CurrentRow.Cells("dgcolSetCoeficienti")
                 frm.GetType.GetMethod("SeteazaMeniuConsulta", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
                 Dim alege As New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmComponenteVariabile),
@@ -689,6 +691,7 @@ Public Class CaleaInvestitiiTests
 
                 ' A CPV code and a material price coefficient typed in the project's row.
                 Dim tasteaza = Sub(coloana As String, text As String)
+                                   grupulColoanei(frm, coloana)
                                    grila.CurrentCell = grila.CurrentRow.Cells(coloana)
                                    grila.BeginEdit(True)
                                    grila.EditingControl.Text = text
@@ -766,6 +769,7 @@ Public Class CaleaInvestitiiTests
                 grila.EndEdit()
                 Dim proiect As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie)
                 ' "CL07" typed in the project's work category code cell: stored as typed.
+                grupulColoanei(frm, "dgcolCodCategorieLucrari")
                 grila.CurrentCell = grila.CurrentRow.Cells("dgcolCodCategorieLucrari")
                 grila.BeginEdit(True)
                 grila.EditingControl.Text = "CL07"
@@ -870,6 +874,7 @@ Public Class CaleaInvestitiiTests
                 grila.EditingControl.Text = "Bloc C1"
                 grila.EndEdit()
                 Dim proiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Bloc C1'")
+                grupulColoanei(frm, "dgcolSporPretTransportSantier")
                 grila.CurrentCell = grila.CurrentRow.Cells("dgcolSporPretTransportSantier")
                 grila.BeginEdit(True)
                 grila.EditingControl.Text = "1.08"
@@ -985,6 +990,17 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Contracte)
     End Sub
 
+    ''' <summary>The column brought into view as the user does: a click on the toolbar's first group button that shows it.</summary>
+    Private Shared Sub grupulColoanei(ByVal frm As frmInvestitii_2011, ByVal coloana As String)
+        Dim bara As ToolStrip = CType(membru(frm, "tsButoaneStandard"), ToolStrip)
+        Dim grup As ToolStripButton = bara.Items.OfType(Of ToolStripButton).FirstOrDefault(Function(b) TypeOf b.Tag Is List(Of DataGridViewColumn) AndAlso CType(b.Tag, List(Of DataGridViewColumn)).Any(Function(c) c.Name = coloana))
+        If grup Is Nothing Then Return
+        For Each m As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
+            GetType(ToolStrip).GetMethod(m, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bara, New Object() {New MouseEventArgs(MouseButtons.Left, 1, grup.Bounds.X + grup.Bounds.Width \ 2, grup.Bounds.Y + grup.Bounds.Height \ 2, 0)})
+        Next
+        asteapta(200)
+    End Sub
+
     ''' <summary>A press and release of the mouse's button on the cell, as the grid gets them: the cell's rectangle.</summary>
     Private Shared Function clicPeCelula(ByVal celula As DataGridViewCell, ByVal buton As MouseButtons) As Rectangle
         Dim loc As Rectangle = celula.DataGridView.GetCellDisplayRectangle(celula.ColumnIndex, celula.RowIndex, False)
@@ -1001,6 +1017,7 @@ Public Class CaleaInvestitiiTests
     Private Shared Sub consulta(ByVal frm As frmInvestitii_2011, ByVal nod As Long, ByVal coloana As String, ByVal item As String, ByVal alegere As Type, ByVal raspuns As Action(Of Form), ByVal mesaje As List(Of String))
         Dim grila As DataGridView = CType(membru(frm, "dgvInvestitiiStructura"), DataGridView)
         Dim celula As DataGridViewCell = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CType(CType(r.DataBoundItem, DataRowView).Row, DSDateGrid.TreeViewSourceRow).codNod = nod).Cells(coloana)
+        grupulColoanei(frm, coloana)
         grila.CurrentCell = celula
         Dim loc As Rectangle = clicPeCelula(celula, MouseButtons.Right)
         Dim meniu As ContextMenuStrip = CType(membru(frm, "cmsConsultaGrid"), ContextMenuStrip)
@@ -1060,7 +1077,13 @@ Public Class CaleaInvestitiiTests
                     {GetType(frmInvestitii_ConfigurareSeturiColoane), Sub(f)
                                                                            Dim seturi As ComboBox = CType(membru(RapoarteContracteTests.incarcata(f), "cmbSeturiColoaneUtilizator"), ComboBox)
                                                                            inainte = seturi.Items.Count
-                                                                           mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(f, "btnSetNou"), Button).PerformClick(), numele))
+                                                                           If inainte = 0 Then
+                                                                               mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(f, "btnSetNou"), Button).PerformClick(), numele))
+                                                                               ' A column added to it (a set with none is stored nowhere).
+                                                                               Dim coloane As DataGridView = CType(membru(f, "dgvSeturiColoaneStandard"), DataGridView)
+                                                                               coloane.CurrentCell = coloane.Rows(0).Cells(0)
+                                                                               CType(membru(f, "btnAdauga"), Button).PerformClick()
+                                                                           End If
                                                                            listate = seturi.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Denumire"))).ToList
                                                                            CType(membru(f, "btnOK"), Button).PerformClick()
                                                                        End Sub}}
@@ -1068,9 +1091,30 @@ Public Class CaleaInvestitiiTests
                     mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(frm, "tsbConfigurareGrupuriColoane"), ToolStripButton).PerformClick(), raspunsuri))
                     ' The set made and listed in its dialog.
                     Assert.True(inainte = 0 AndAlso listate IsNot Nothing AndAlso listate.SequenceEqual({"Setul meu"}), inainte & " | " & String.Join(" | ", mesaje))
+                    ' Then a button of its own on the toolbar, and listed again when the dialog is reopened (in lower case: Mono's registry names).
+                    Dim butoane = CType(membru(frm, "tsButoaneStandard"), ToolStrip).Items.Cast(Of ToolStripItem).Select(Function(b) b.Text.ToLower).ToList
+                    Assert.True(butoane.Contains("setul meu"), String.Join(" | ", butoane))
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(frm, "tsbConfigurareGrupuriColoane"), ToolStripButton).PerformClick(), raspunsuri))
+                    Assert.True(inainte = 1 AndAlso listate.Select(Function(d) d.ToLower).SequenceEqual({"setul meu"}), inainte & " | " & String.Join(" | ", mesaje))
                 Finally
                     clsFormatareCheckBox.StergeSubCheieRegistru(clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.Antemasuratoare) & "\", "SetareUtilizator_01_Setul meu")
                 End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FereastraDeschisa_ArataGrupurileDeColoane_GrupulSalvatSiFormatulValorilor()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim salvat As String = clsFormatareCheckBox.regKey_DevizD_Value(clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.Antemasuratoare), "GrupColoaneSelectat").ToString
+                Dim grupuri = CType(membru(frm, "tsButoaneStandard"), ToolStrip).Items.OfType(Of ToolStripButton).Where(Function(b) TypeOf b.Tag Is List(Of DataGridViewColumn)).ToList
+                Dim coloane = Function(b As ToolStripButton) CType(b.Tag, List(Of DataGridViewColumn))
+                Dim ales As ToolStripButton = If(grupuri.FirstOrDefault(Function(b) b.Text = salvat), grupuri.FirstOrDefault)
+                ' The group buttons on the toolbar as the window opens, the saved group (else the first) chosen: its columns shown, the other groups' hidden.
+                Assert.True(grupuri.Count > 1 AndAlso grupuri.Single(Function(b) b.Checked) Is ales AndAlso coloane(ales).All(Function(c) c.Visible) AndAlso
+                            grupuri.SelectMany(coloane).Except(coloane(ales)).All(Function(c) Not c.Visible), grupuri.Count & " | " & String.Join(" | ", mesaje))
+                ' The values in the user's decimals.
+                Assert.Equal(SetariFormatare.getFormatNumere(SetariFormatare.NumarZecimalePretTotal), CType(membru(frm, "dgcolTotalValoare"), DataGridViewColumn).DefaultCellStyle.Format)
             End Sub)
     End Sub
 
