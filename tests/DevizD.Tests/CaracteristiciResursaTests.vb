@@ -24,6 +24,12 @@ Public Class CaracteristiciResursaTests
         _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM) VALUES (" & codMaterial & ", '" & simbol & "', 'Ciment Portland', 'kg')")
     End Sub
 
+    ''' <summary>The project's second estimate "Deviz B": structure codStructura + 3, estimate codStructura + 4.</summary>
+    Private Sub devizB(ByVal codStructura As Long)
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & codStructura + 3 & ", " & codStructura & ", 1001, 2, 'Deviz B', 'D2', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (" & codStructura + 4 & ", " & codStructura + 3 & ", 'Deviz B', 5)")
+    End Sub
+
     ''' <summary>
     ''' The user logged in, the main window made and the project's price base shown with its
     ''' materials page filled; the steps get the base, then the main window is disposed.
@@ -204,8 +210,7 @@ Public Class CaracteristiciResursaTests
     <Fact>
     Public Sub UniformizarePreturi_OfertaCuDouaDevize_UnSingurPret()
         proiectCuCiment(9870, 98700, "CIM7")
-        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9873, 9870, 1001, 2, 'Deviz B', 'D2', 1, 5, '2024-03-01', 'lei')")
-        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9874, 9873, 'Deviz B', 5)")
+        devizB(9870)
         resursaInDeviz(9874, 1, 1, "CIM7", "Ciment Portland", "kg", 2D, 2D)
         Dim mesaje As List(Of String) = Nothing
         inBazaDePret(9870,
@@ -237,8 +242,7 @@ Public Class CaracteristiciResursaTests
     <InlineData(9900L, 3, "IndexUtilaj", "rbtUtilaj", "", "40 - 4 x 10|40 10 4 x 10")>
     Public Sub UniformizarePreturi_PretMaxim_DouaPreturi(ByVal codStructura As Long, ByVal tip As Integer, ByVal index As String, ByVal pagina As String, ByVal optiuni As String, ByVal asteptat As String)
         proiectCuCiment(codStructura, codStructura * 10, "C" & codStructura)
-        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & codStructura + 3 & ", " & codStructura & ", 1001, 2, 'Deviz B', 'D2', 1, 5, '2024-03-01', 'lei')")
-        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (" & codStructura + 4 & ", " & codStructura + 3 & ", 'Deviz B', 5)")
+        devizB(codStructura)
         resursaInDeviz(codStructura + 2, 2, tip, "R" & codStructura, "Resursa uniformizata", "buc", 0.5D, 2D)
         resursaInDeviz(codStructura + 4, 2, tip, "R" & codStructura, "Resursa uniformizata", "buc", 40D, 2D)
         _db.Executa("UPDATE Link_GrupResursa_Resursa SET " & index & " = 10 WHERE codDeviz = " & codStructura + 4 & " AND codResursa = 2")
@@ -306,8 +310,7 @@ Public Class CaracteristiciResursaTests
     <Fact>
     Public Sub UniformizarePreturi_Selectie_DoarResursaAleasa()
         proiectCuCiment(9940, 99400, "CIM9")
-        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9943, 9940, 1001, 2, 'Deviz B', 'D2', 1, 5, '2024-03-01', 'lei')")
-        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro) VALUES (9944, 9943, 'Deviz B', 5)")
+        devizB(9940)
         resursaInDeviz(9944, 1, 1, "CIM9", "Ciment Portland", "kg", 2D, 2D)
         resursaInDeviz(9942, 2, 1, "NIS9", "Nisip uniformizare", "kg", 3D, 2D)
         resursaInDeviz(9944, 2, 1, "NIS9", "Nisip uniformizare", "kg", 5D, 2D)

@@ -423,12 +423,17 @@ Public Class RapoarteContracteTests
                 End Sub))
             corp(incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart"))
         Finally
-            Dim nu As New Dictionary(Of Type, Action(Of Form)) From {{GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic), Sub(f) f.DialogResult = DialogResult.No}}
-            For Each f As Form In Application.OpenForms.OfType(Of frmLista_2012).ToList()
-                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() f.Close(), nu))
-            Next
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+            listeleSiSituatiaInchise(sp, mesaje)
         End Try
+    End Sub
+
+    ''' <summary>The lists left open closed, "No" to saving them, then the statement's window.</summary>
+    Private Shared Sub listeleSiSituatiaInchise(ByVal sp As frmSituatiiPlata, ByVal mesaje As List(Of String))
+        Dim nu As New Dictionary(Of Type, Action(Of Form)) From {{GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic), Sub(f) f.DialogResult = DialogResult.No}}
+        For Each f As Form In Application.OpenForms.OfType(Of frmLista_2012).ToList()
+            mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() f.Close(), nu))
+        Next
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
     End Sub
 
     ''' <summary>The rows of the list's page shown, all selected.</summary>
@@ -560,11 +565,7 @@ Public Class RapoarteContracteTests
                             pret = CType(lista.gridCurent.CurrentRow.DataBoundItem, DataRowView)("Decontare_Pret")
                         End Sub)
                 Finally
-                    Dim nu As New Dictionary(Of Type, Action(Of Form)) From {{GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic), Sub(f) f.DialogResult = DialogResult.No}}
-                    For Each f As Form In Application.OpenForms.OfType(Of frmLista_2012).ToList()
-                        FereastraPrincipalaTests.cuDialoguri(Sub() f.Close(), nu)
-                    Next
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+                    listeleSiSituatiaInchise(sp, mesaje)
                 End Try
             End Sub)
         Assert.True(Convert.ToString(pret, Globalization.CultureInfo.InvariantCulture) = "75" AndAlso afisate IsNot Nothing AndAlso afisate.Count = 0, Convert.ToString(pret) & " / " & String.Join(" | ", mesaje.Concat(If(afisate, New List(Of String)))))
@@ -865,11 +866,7 @@ Public Class RapoarteContracteTests
                             calculata()
                         End Sub))
                 Finally
-                    Dim nu As New Dictionary(Of Type, Action(Of Form)) From {{GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic), Sub(f) f.DialogResult = DialogResult.No}}
-                    For Each f As Form In Application.OpenForms.OfType(Of frmLista_2012).ToList()
-                        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() f.Close(), nu))
-                    Next
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+                    listeleSiSituatiaInchise(sp, mesaje)
                 End Try
                 Assert.True(stari.SequenceEqual({True, False}), String.Join(" ", stari) & " / " & String.Join(" | ", mesaje))
             End Sub)
