@@ -521,6 +521,25 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub SituatieDePlata_ListaResurse_PretCalculatAutoFraht()
+        ' The settlement's list, its freight page's "Pret calculat auto" on the first row, its costs typed and Apply:
+        ' 10 l/h x 5 lei/l + 20 lei/h labour + 5 lei/h other costs settle the freight at 75, no message.
+        Dim mesaje As New List(Of String)
+        Dim pret As Object = Nothing
+        inListaSituatiei(mesaje,
+            Sub(lista)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        CaracteristiciResursaTests.comandaPePagina(lista, "rbtFraht", "dgv_Fraht", "tsmi_Fraht_Pret_Calculat_Click")
+                        asteapta(500)
+                        CaracteristiciResursaTests.tasteazaSiAplica(frm_Caracteristici_2012.getInstance(lista), {{"txtConsumCarburant", "10"}, {"txtPretCarburant", "5"}, {"txtPretManopera", "20"}, {"txtAlteCheltuieli", "5"}})
+                        pret = CType(lista.gridCurent.CurrentRow.DataBoundItem, DataRowView)("Decontare_PretAuto")
+                    End Sub))
+            End Sub)
+        Assert.True(Convert.ToString(pret, Globalization.CultureInfo.InvariantCulture) = "75" AndAlso mesaje.Count = 0, Convert.ToString(pret) & " / " & String.Join(" | ", mesaje))
+    End Sub
+
+    <Fact>
     Public Sub SituatieDePlata_ListaResurse_PretCalculatUtilaj()
         ' A new project's estimate with a machine line besides its two materials, attached to its new statement; in the
         ' statement's list (its zero quantities shown) the machine's "Pret calculat", its costs typed and Apply: 10 l/h x
