@@ -233,7 +233,7 @@ End Enum
 
 Public Enum enum_TipNod As Long
     NodInvestitie = enum_NivelStructuri.Investitie
-    NodEchipamentDecontat = enum_NivelStructuri.DecontEchipament
+    NodEchipamentDecontat = enumTipNodSTR.SituatiePlata
 End Enum
 
 ''' <summary>Codes of the report dossier's special files.</summary>

@@ -169,7 +169,7 @@ Partial Public Class frmInvestitii_2011
     ''' <summary>
     ''' Recalculates payment statements for the selected node. The equipment list and statement
     ''' codes are handled in one transaction, and the settlements at contracted prices in a second.
-    ''' Settled-equipment nodes are then marked as calculated.
+    ''' The payment statements at and under the node are then marked as calculated.
     ''' </summary>
     Private Sub recalculareValoareStructuraDecontat(ByVal cuAfisareMesaj As Boolean)
 

@@ -872,6 +872,61 @@ Public Class RapoarteContracteTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SituatieDePlata_CuListaDeEchipamente_RecalculareValoareSituatiiPlata_CalculataInBazaSiInArbore()
+        ' A new project's estimate and its object's new equipment list (its context menu) attached to the project's new
+        ' statement in the statement's window, whose "Baza pret" makes it not calculated; then the project's
+        ' "Recalculare valoare situatii plata" in the contracts window: the statement stored calculated, its icon too.
+        Dim mesaje As New List(Of String)
+        inContracte(mesaje,
+            Sub(frm)
+                Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
+                Dim s As Long() = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        frm.Show()
+                        s = proiectCuDeviz(frm)
+                        selecteaza(arbore, s(1))
+                        CType(membru(frm, "tsmiAdaugareNou_ListaEchipamente_1"), ToolStripMenuItem).PerformClick()
+                        Application.DoEvents()
+                    End Sub))
+                douaArticole(CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2))))
+                Dim sit As Long = situatieNoua(frm, s(0), laData(New List(Of String)), mesaje)
+                Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(sit)
+                Dim stari As New List(Of String)
+                Dim stare = Sub() stari.Add(Optim.getBoolValue(_db.Valoare("SELECT InvestitieCalculata FROM Structura WHERE codStructura=" & sit)) & " " & arbore.getNod(sit).ImageIndex)
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            devizAtasat(sp)
+                            Dim echipamente As GarneTo.DataSourceComponents.dataSourceTreeView = membru(Of GarneTo.DataSourceComponents.dataSourceTreeView)(sp, "trvInvestitiiEchip")
+                            echipamente.SelectedNode = echipamente.Nodes(0)
+                            CType(membru(sp, "tsmiAtasareListaEchipamente"), ToolStripMenuItem).PerformClick()
+                            panaLaSfarsit(Function() Not CType(membru(sp, "bgwEchipamente"), System.ComponentModel.BackgroundWorker).IsBusy)
+                            asteapta(500)
+                            CType(membru(sp, "tsbtnListaResurse"), ToolStripButton).PerformClick()
+                            incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
+                        End Sub))
+                    stare()
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            selecteaza(arbore, s(0))
+                            CType(membru(frm, "tsmiRecalculareValoareSituatiiPlata"), ToolStripMenuItem).PerformClick()
+                            asteapta(500)
+                            stare()
+                            selecteaza(arbore, sit)
+                            stare()
+                        End Sub))
+                Finally
+                    listeleSiSituatiaInchise(sp, mesaje)
+                End Try
+                Dim detalii As String = String.Join(", ", stari) & " / " & String.Join(" | ", mesaje)
+                Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE Nivel=" & enum_NivelStructuri.DecontEchipament & " AND codParinte IN (SELECT codStructura FROM Structura WHERE codParinte=" & s(1) & ")")), detalii)
+                Assert.Contains("Calculul celor 1 situatii de plata s-a incheiat cu succes!", mesaje)
+                Assert.True(stari.SequenceEqual({"False 27", "True 26", "True 26"}), detalii)
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' The statement's list opened from the contracts tree's "Baza de pret": in each material row the cells of the
     ''' fields given typed (valoare of the row's code and the field), then saved and closed.
