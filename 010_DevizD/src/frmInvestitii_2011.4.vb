@@ -150,9 +150,9 @@ Partial Public Class frmInvestitii_2011
         Next
 
         Dim tsGrupCol As ToolStripButton
-        ' If several group buttons are checked, the last one wins. If none is checked, the stored
-        ' value is left unchanged.
-        For Each tsGrupCol In tsGrupuriColoane.Items
+        ' The group buttons are merged into tsButoaneStandard. If several are checked, the last one
+        ' wins. If none is checked, the stored value is left unchanged.
+        For Each tsGrupCol In tsButoaneStandard.Items
             If tsGrupCol.Checked Then
                 clsFormatareCheckBox.regKey_DevizD_Value(clsProiecte.getCaleRegistriColoane(_tipFereastra), "GrupColoaneSelectat") = tsGrupCol.Text
             End If

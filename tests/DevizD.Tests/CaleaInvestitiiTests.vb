@@ -1119,6 +1119,34 @@ Public Class CaleaInvestitiiTests
     End Sub
 
     <Fact>
+    Public Sub GrupulDeColoaneAles_FereastraInchisaSiRedeschisa_ArataAcelGrup()
+        Dim cale As String = clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.Oferte)
+        Dim vechi As Object = clsFormatareCheckBox.regKey_DevizD_Value(cale, "GrupColoaneSelectat")
+        Try
+            inArbore(
+                Sub(frm, comanda, mesaje)
+                    Dim grupAles = Function(f As frmInvestitii_2011) CType(membru(f, "tsButoaneStandard"), ToolStrip).Items.OfType(Of ToolStripButton).Where(Function(b) b.Checked).Select(Function(b) b.Text).ToList
+                    ' The "Valori" group chosen on the toolbar, the window closed and opened again: that group chosen.
+                    grupulColoanei(frm, "dgcolTotalValoare")
+                    Dim ales As List(Of String) = grupAles(frm)
+                    frm.Close()
+                    Dim redeschisa As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                    Try
+                        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub()
+                                                                                  redeschisa.Show()
+                                                                                  asteapta(500)
+                                                                              End Sub))
+                        Assert.True(ales.SequenceEqual({"Valori"}) AndAlso grupAles(redeschisa).SequenceEqual(ales), String.Join(" | ", grupAles(redeschisa).Concat(mesaje)))
+                    Finally
+                        redeschisa.Dispose()
+                    End Try
+                End Sub, enum_TipFereastraInvestitii.Oferte)
+        Finally
+            clsFormatareCheckBox.regKey_DevizD_Value(cale, "GrupColoaneSelectat") = If(vechi, String.Empty)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RandulProiectului_BeneficiarAlesDupaClicDreapta_RamaneDupaUnClicPeAltaCelulaSiLaRedeschidere()
         ' The chooser tables of a new database are empty: two partners.
         _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (98301, 'BEP', 'Beneficiar Unu'), (98302, 'BEP', 'Beneficiar Doi')")
