@@ -134,7 +134,7 @@ Partial Public Class utilListePreturi_2012
         Dim linie As dsLista_2012.MeniuListaResRow
         For Each linie In dtColoaneManopera.Select("", "")
             Dim VizibilitateColoana As String = linie(coloanaVizibilitate).ToString
-            If (VizibilitateColoana = "R" OrElse VizibilitateColoana = "E") AndAlso (linie.Salvare.ToLower = tipIdentificareSalvare.WHERE.ToString.ToLower OrElse linie.Salvare.ToLower = tipIdentificare.ToString.ToLower) Then
+            If (VizibilitateColoana = "R" OrElse VizibilitateColoana = "E") AndAlso (linie.Salvare.ToLower = tipIdentificareSalvare.WHERE.ToString.ToLower OrElse linie.Salvare.ToLower = NumeDeBaza(tipIdentificare).ToLower) Then
                 conditieWhereDB &= vbCrLf & "       AND ("
                 conditieWhereDS &= " AND ("
                 If linieEditata(linie.DataPropertyName).ToString.Trim = "" Then

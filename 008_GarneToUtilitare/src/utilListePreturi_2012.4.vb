@@ -287,7 +287,7 @@ Partial Public Class utilListePreturi_2012
                 Select Case dr.Salvare.ToLower
                     ' A column joins the condition when its Salvare is WHERE or equals the
                     ' requested identification type.
-                    Case tipIdentificareSalvare.WHERE.ToString.ToLower, tipIdentificare.ToString.ToLower
+                    Case tipIdentificareSalvare.WHERE.ToString.ToLower, NumeDeBaza(tipIdentificare).ToLower
                         conditieWhereDB = conditieWhereDB & vbNewLine & "       AND ("
                         conditieWhereDS = conditieWhereDS & " AND ("
                         ' An empty value also matches NULL, so blank and null cells count as the

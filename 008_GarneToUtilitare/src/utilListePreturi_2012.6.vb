@@ -19,7 +19,7 @@ Partial Public Class utilListePreturi_2012
             Dim tipEditareSrc As String = linieCol.Item(coloanaVizibilitate).ToString
             If tipEditareSrc = "R" OrElse tipEditareSrc = "E" Then
                 Dim tipSalvareCol As String = linieCol.Salvare.ToLower
-                If tipSalvareCol = tipIdentificareSalvare.WHERE.ToString.ToLower OrElse tipSalvareCol = tipIdentificare.ToString.ToLower Then
+                If tipSalvareCol = tipIdentificareSalvare.WHERE.ToString.ToLower OrElse tipSalvareCol = NumeDeBaza(tipIdentificare).ToLower Then
                     conditieWhereDB &= ControlChars.NewLine & "       AND ("
                     conditieWhereDS &= " AND ("
                     If linieEditata.Item(linieCol.DataPropertyName).ToString.Trim = "" Then
@@ -249,7 +249,7 @@ Partial Public Class utilListePreturi_2012
             Dim tipEditareSrc As String = linieCol.Item(coloanaVizibilitate).ToString
             If tipEditareSrc = "R" OrElse tipEditareSrc = "E" Then
                 Dim tipSalvareCol As String = linieCol.Salvare.ToLower
-                If tipSalvareCol = tipIdentificareSalvare.WHERE.ToString.ToLower OrElse tipSalvareCol = tipIdentificare.ToString.ToLower Then
+                If tipSalvareCol = tipIdentificareSalvare.WHERE.ToString.ToLower OrElse tipSalvareCol = NumeDeBaza(tipIdentificare).ToLower Then
                     conditieWhereDB &= ControlChars.NewLine & "       AND ("
                     conditieWhereDS &= " AND ("
                     If linieEditata.Item(linieCol.DataPropertyName).ToString.Trim = "" Then

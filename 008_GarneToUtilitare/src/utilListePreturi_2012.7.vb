@@ -155,7 +155,7 @@ Partial Public Class utilListePreturi_2012
                 ' Columns whose Salvare is "where" always take part. Others take part only when
                 ' Salvare names the requested tipIdentificare. The comparison ignores case.
                 If strIdentificare = utilListePreturi_2012.tipIdentificareSalvare.WHERE.ToString().ToLower() _
-                    OrElse strIdentificare = tipIdentificare.ToString().ToLower() Then
+                    OrElse strIdentificare = NumeDeBaza(tipIdentificare).ToLower() Then
 
                     conditieWhereDB &= vbCrLf & "       AND (" ' conditie cu where
                     conditieWhereDS &= " AND ("

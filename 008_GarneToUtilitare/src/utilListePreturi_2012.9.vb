@@ -359,7 +359,8 @@ Partial Public Class utilListePreturi_2012
         Implicit = 6
         linie = 7
         Manopera = 8
-        masura = 9
+        ' The price-uniformisation run (frmLista_2012): the price columns whose Salvare is Uniformizare join the save's condition.
+        masura = Uniformizare
         resursa = 10
     End Enum
 

@@ -233,11 +233,10 @@ Public Class CaracteristiciResursaTests
     ''' "Uniformizare preturi" on all resources with "Pret maxim" and the options given, the page shown
     ''' first: a resource (1 material, 3 machine) at 0.5 lei in one estimate and at 40 lei with a markup
     ''' of 10 % (its link's index) and a calculation text in the other. Per estimate: price, markup, text;
-    ''' with the markup kept, the 40 lei row's markup is not checked: rows of one symbol, name and unit
-    ''' share the markup stored, which the first row's move sets.
+    ''' with the markup kept, each row stores its own (the 0.5 lei row's moved to 40 lei, the 40 lei row's kept).
     ''' </summary>
     <Theory>
-    <InlineData(9880L, 1, "IndexMaterial", "rbtMateriale", "rbt_Uniformizare_PastrarePretSetareSporPret", "0.5 7900 -|40 * 4 x 10")>
+    <InlineData(9880L, 1, "IndexMaterial", "rbtMateriale", "rbt_Uniformizare_PastrarePretSetareSporPret", "0.5 7900 -|40 10 4 x 10")>
     <InlineData(9890L, 1, "IndexMaterial", "rbtMateriale", "chkSetarePretCuSpor,chkResetareSporPret", "44 0 -|44 0 4 x 10")>
     <InlineData(9900L, 3, "IndexUtilaj", "rbtUtilaj", "", "40 - 4 x 10|40 10 4 x 10")>
     Public Sub UniformizarePreturi_PretMaxim_DouaPreturi(ByVal codStructura As Long, ByVal tip As Integer, ByVal index As String, ByVal pagina As String, ByVal optiuni As String, ByVal asteptat As String)
