@@ -369,7 +369,7 @@ Partial Public Class utilListePreturi_2012
         Manopera
         Utilaj
         Transport
-        ' The transport page's name in getProcentActuailzarePreturi; declared next to Transport, so that Mono's ToString of 3 (column settings, button names) stays Transport.
+        ' The transport page's name in getProcentActuailzarePreturi. Mono's ToString of 3 gives TRA: the column settings' paths take NumeDeBaza.
         TRA = Transport
         Fraht
         Beneficiar

@@ -379,7 +379,7 @@ Public Class frmLista_ConfigurareSeturiColoane
     Public Shared Function getCaleRegistriColoane(ByVal tipLista As enum_TipEditor, ByVal tipActualizare As enum_tipDecont, ByVal tipResursa As utilListePreturi_2012.tipTabel) As String
         getCaleRegistriColoane = ""
         getCaleRegistriColoane &= utilListePreturi_2012.GetLocatieRegistriBazaPret(tipLista) & _
-            "\Coloane\" & tipResursa.ToString
+            "\Coloane\" & NumeDeBaza(tipResursa)
         If tipLista = enum_TipEditor.frmLista_Deviz And False Then getCaleRegistriColoane &= "\" & tipActualizare
     End Function
     ''' <summary>

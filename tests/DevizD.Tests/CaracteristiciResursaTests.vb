@@ -1,5 +1,7 @@
 Imports System.Windows.Forms
 Imports DevizD
+Imports GarneTo.FormatareControale
+Imports GarneTo.Utilitare
 
 ''' <summary>
 ''' The price base's "Caracteristici" window (frm_Caracteristici_2012) of a project's material, as
@@ -421,4 +423,50 @@ Public Class CaracteristiciResursaTests
         Assert.True(String.Join(" ", preturi) = "0.55/40 0.6/0.6", String.Join(" ", preturi) & " | " & String.Join(" | ", mesaje))
     End Sub
 
+    ''' <summary>
+    ''' "Configurare grupuri coloane" on the materials page (a kind with other names): "Set nou" with a
+    ''' column, OK, and the set's button chosen. The list opened again chooses it again, and the set and
+    ''' the chosen group stand under the page's key, where its widths are saved (issue 114).
+    ''' </summary>
+    <Fact>
+    Public Sub SetDeColoane_PePaginaMateriale_AlesDinNouLaRedeschidere()
+        proiectCuCiment(9970, 99700, "CIM7")
+        Dim mesaje As New List(Of String)
+        Dim cale As String = Nothing
+        Dim numele As New Dictionary(Of Type, Action(Of Form)) From {{GetType(msgSchimbaDenumire), Sub(f)
+                                                                                                 CType(f, msgSchimbaDenumire).Denumire = "Setul 114"
+                                                                                                 membru(Of Button)(f, "btnDa").PerformClick()
+                                                                                             End Sub}}
+        Dim setNou As New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmLista_ConfigurareSeturiColoane), Sub(f)
+                                                                                                                 RapoarteContracteTests.incarcata(f)
+                                                                                                                 mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() membru(Of Button)(f, "btnSetNou").PerformClick(), numele))
+                                                                                                                 Dim coloane As DataGridView = membru(Of DataGridView)(f, "dgvSeturiColoaneStandard")
+                                                                                                                 coloane.CurrentCell = coloane.Rows(0).Cells(0)
+                                                                                                                 membru(Of Button)(f, "btnAdauga").PerformClick()
+                                                                                                                 membru(Of Button)(f, "btnOK").PerformClick()
+                                                                                                             End Sub}}
+        ' The set's button on the list's toolbar (named in lower case: Mono's registry); its handler called, as above.
+        Dim butonul = Function(lista As frmLista_2012) membru(Of ToolStrip)(lista, "tsColoane").Items.Cast(Of ToolStripItem)().FirstOrDefault(Function(b) b.Text.ToLower = "setul 114")
+        Try
+            inBazaDePret(9970,
+                Sub(lista)
+                    cale = frmLista_ConfigurareSeturiColoane.getCaleRegistriColoane(lista._tipLista, membru(Of enum_tipDecont)(lista, "_tipActualizare"), lista.getTipGridCurent)
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() membru(Of ToolStripButton)(lista, "tsbConfigurareGrupuriColoaneConfigurareSP").PerformClick(), setNou))
+                    lista.GetType.GetMethod("tsConfigurareSP_ItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, {membru(Of ToolStrip)(lista, "tsColoane"), New ToolStripItemClickedEventArgs(butonul(lista))})
+                    mesaje.AddRange(cuDa(Sub() lista.Close()))
+                End Sub)
+            inBazaDePret(9970,
+                Sub(lista)
+                    Dim ales As ToolStripButton = CType(butonul(lista), ToolStripButton)
+                    Assert.True(ales IsNot Nothing AndAlso ales.Checked AndAlso CType(ales.Tag, List(Of DataGridViewColumn)).Single.Visible, String.Join(" | ", mesaje))
+                    Dim cheiaPaginii As String = lista.LocatieRegistriSetari & "\Coloane\" & NumeDeBaza(lista.getTipGridCurent)
+                    Assert.Equal("setul 114", clsFormatareCheckBox.regKey_DevizD_Value(cheiaPaginii, "GrupColoaneSelectat_ConfigurareSP").ToString.ToLower)
+                    Assert.Contains("setareutilizator_01_setul 114", clsFormatareCheckBox.GetSubKeyRegistri_DevizD(cheiaPaginii).Select(Function(k) k.Nume.ToLower))
+                    mesaje.AddRange(cuDa(Sub() lista.Close()))
+                End Sub)
+        Finally
+            clsFormatareCheckBox.StergeSubCheieRegistru(cale & "\", "SetareUtilizator_01_Setul 114")
+            clsFormatareCheckBox.StergereValoareRegistru(cale, "GrupColoaneSelectat_ConfigurareSP")
+        End Try
+    End Sub
 End Class
