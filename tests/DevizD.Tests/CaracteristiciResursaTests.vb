@@ -369,6 +369,48 @@ Public Class CaracteristiciResursaTests
     End Sub
 
     ''' <summary>
+    ''' "Uniformizare preturi" on the freight page, "Pret maxim" and "Pastrare pret cu setare spor pret": the first
+    ''' material's freight has no price in the first estimate and 3 in the other; the second material's freight at 2
+    ''' and 4 has its 2 row's markup set to 100 % (2 x 2 = 4), with no error.
+    ''' </summary>
+    <Fact>
+    Public Sub UniformizarePreturi_FrahtFaraPretPrimul_TreceLaResursaUrmatoare()
+        proiectCuCiment(11830, 118300, "CF118")
+        devizB(11830)
+        resursaInDeviz(11834, 1, 1, "CF118", "Ciment Portland", "kg", 1D, 2D)
+        resursaInDeviz(11832, 2, 1, "NF118", "Nisip fraht", "kg", 1D, 2D)
+        resursaInDeviz(11834, 2, 1, "NF118", "Nisip fraht", "kg", 1D, 2D)
+        ' The freight page lists a material by its link's quantity with allowance.
+        _db.Executa("UPDATE Link_GrupResursa_Resursa SET CantitateCuSpor = 2 WHERE codDeviz IN (11832, 11834)")
+        _db.Executa("UPDATE Resursa SET PretAuto = 3, MonedaPretAuto = 'lei' WHERE codDeviz = 11834 AND codResursa = 1")
+        _db.Executa("UPDATE Resursa SET PretAuto = codDeviz - 11830, MonedaPretAuto = 'lei' WHERE codResursa = 2")
+        Dim mesaje As List(Of String) = Nothing
+        Dim eroare As Exception = Nothing
+        inBazaDePret(11830,
+            Sub(lista)
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
+                                                                 For Each optiune As String In {"rbt_PretDorit_Maxim", "rbt_Aplica_ToateResursele", "rbt_Uniformizare_PastrarePretSetareSporPret"}
+                                                                     membru(Of Object)(d, optiune).Checked = True
+                                                                 Next
+                                                                 membru(Of Button)(d, "OK_Button").PerformClick()
+                                                             End Sub}}
+                Dim bgw As System.ComponentModel.BackgroundWorker = membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare")
+                AddHandler bgw.RunWorkerCompleted, Sub(s, e) eroare = e.Error
+                mesaje = FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "rbtFraht").PerformClick()
+                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
+                        panaLaSfarsit(Function() Not bgw.IsBusy)
+                        asteapta(500)
+                    End Sub, raspunsuri)
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim spor As String = String.Join(",", {11832L, 11834L}.Select(Function(d) Convert.ToString(_db.Valoare("SELECT IndexTransport FROM Link_GrupResursa_Resursa WHERE codDeviz = " & d & " AND codResursa = 2"), Globalization.CultureInfo.InvariantCulture)))
+        Assert.True(eroare Is Nothing AndAlso spor = "100,", spor & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
     ''' The "Proprietati" page of the details window ("Modificare material"): for the one row chosen its "Pret unitar"
     ''' typed and applied; for two rows chosen (the toolbar's "Caracteristici") the property ticked, typed and applied
     ''' to both; each stored by the list's "Salvare".
