@@ -345,6 +345,47 @@ Public Class CaracteristiciResursaTests
     End Sub
 
     ''' <summary>
+    ''' "Uniformizare preturi" by "Simbol, UM" with "Pret maxim" and "Pastrare pret cu setare spor pret", the machines
+    ''' page shown first: a machine named "A ..." with no price (as the catalogue gives one without a reference price)
+    ''' and named "B ..." at 40 lei with a markup of 10 %. The pass ends without error; the row with no price keeps
+    ''' its markup and takes the name of the 40 lei row. Per estimate: price, markup, name.
+    ''' </summary>
+    <Fact>
+    Public Sub UniformizarePreturi_PastrareSporPret_RandFaraPretIntai_FaraEroare()
+        proiectCuCiment(8150, 81500, "C8150")
+        devizB(8150)
+        resursaInDeviz(8152, 2, 3, "UT8150", "A excavator fara pret", "ora", 0D, 2D)
+        _db.Executa("UPDATE Resursa SET pret = NULL, SursaPret = 'Fara Pret' WHERE codDeviz = 8152 AND codResursa = 2")
+        resursaInDeviz(8154, 2, 3, "UT8150", "B excavator", "ora", 40D, 2D)
+        _db.Executa("UPDATE Link_GrupResursa_Resursa SET IndexUtilaj = 10 WHERE codDeviz = 8154 AND codResursa = 2")
+        Dim mesaje As List(Of String) = Nothing
+        Dim eroare As Exception = Nothing
+        inBazaDePret(8150,
+            Sub(lista)
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
+                                                                 For Each optiune As String In {"rbt_PretDorit_Maxim", "rbt_Aplica_ToateResursele", "rbt_Identificare_SimbUm", "rbt_Uniformizare_PastrarePretSetareSporPret"}
+                                                                     membru(Of Object)(d, optiune).Checked = True
+                                                                 Next
+                                                                 membru(Of Button)(d, "OK_Button").PerformClick()
+                                                             End Sub}}
+                Dim bgw As System.ComponentModel.BackgroundWorker = membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare")
+                AddHandler bgw.RunWorkerCompleted, Sub(s, e) eroare = e.Error
+                mesaje = FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "rbtUtilaj").PerformClick()
+                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
+                        panaLaSfarsit(Function() Not bgw.IsBusy)
+                        asteapta(500)
+                    End Sub, raspunsuri)
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim valoare As Func(Of Long, String, String) = Function(d, col) Convert.ToString(_db.Valoare("SELECT " & col & " FROM Resursa R INNER JOIN Link_GrupResursa_Resursa LGRR ON LGRR.codDeviz = R.codDeviz AND LGRR.codResursa = R.codResursa WHERE R.codDeviz = " & d & " AND R.codResursa = 2"), Globalization.CultureInfo.InvariantCulture)
+        Dim valori As String = String.Join("|", {8152L, 8154L}.Select(Function(d) String.Join(" ", {"R.pret", "LGRR.IndexUtilaj", "R.DenumireAlternativa"}.Select(Function(col) If(valoare(d, col) = "", "-", valoare(d, col))))))
+        Assert.True(eroare Is Nothing AndAlso valori = "- - B excavator|40 10 B excavator", valori & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
     ''' The freight page's "Pret calculat auto": the costs typed in the details window and Apply; the freight's
     ''' price stored is the calculation's (10 l/h x 5 lei/l + 20 lei/h labour + 5 lei/h other costs).
     ''' </summary>
