@@ -522,21 +522,41 @@ Public Class RapoarteContracteTests
 
     <Fact>
     Public Sub SituatieDePlata_ListaResurse_PretCalculatAutoFraht()
-        ' The settlement's list, its freight page's "Pret calculat auto" on the first row, its costs typed and Apply:
-        ' 10 l/h x 5 lei/l + 20 lei/h labour + 5 lei/h other costs settle the freight at 75, no message.
+        ' The settlement's list: the material of its freight page's first row settled at 40 euro and saved; that row's
+        ' "Pret calculat auto", its costs typed and Apply: 10 l/h x 5 lei/l + 20 lei/h labour + 5 lei/h other costs settle
+        ' the freight at 75. Saved (each save's message only), the material keeps its currency and price, in the list
+        ' opened again and in the settlement's resources.
         Dim mesaje As New List(Of String)
         Dim pret As Object = Nothing
+        Dim simbol As String = Nothing
+        Dim materiale As New List(Of String)
+        Dim material = Function(lista As frmLista_2012) CType(membru(Of DataGridView)(lista, "dgv_Material").Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("dgcol_Material_Simbol").Value) = simbol).DataBoundItem, DataRowView)
+        Dim retinut = Sub(lista As frmLista_2012) materiale.Add(material(lista)("Decontare_Moneda").ToString & " " & numar(CDec(material(lista)("Decontare_PretUnitarIn"))))
         inListaSituatiei(mesaje,
             Sub(lista)
                 mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
+                        membru(Of ToolStripButton)(lista, "rbtFraht").PerformClick()
+                        simbol = CStr(CType(lista.gridCurent.Rows(0).DataBoundItem, DataRowView)("Simbol"))
+                        membru(Of ToolStripButton)(lista, "rbtMateriale").PerformClick()
+                        Dim m As DataRowView = material(lista)
+                        m("Decontare_Pret") = 40D
+                        m("Decontare_Moneda") = "euro"
+                        m.EndEdit()
+                        membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
+                        retinut(lista)
                         CaracteristiciResursaTests.comandaPePagina(lista, "rbtFraht", "dgv_Fraht", "tsmi_Fraht_Pret_Calculat_Click")
                         asteapta(500)
                         CaracteristiciResursaTests.tasteazaSiAplica(frm_Caracteristici_2012.getInstance(lista), {{"txtConsumCarburant", "10"}, {"txtPretCarburant", "5"}, {"txtPretManopera", "20"}, {"txtAlteCheltuieli", "5"}})
                         pret = CType(lista.gridCurent.CurrentRow.DataBoundItem, DataRowView)("Decontare_PretAuto")
+                        membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
                     End Sub))
             End Sub)
-        Assert.True(Convert.ToString(pret, Globalization.CultureInfo.InvariantCulture) = "75" AndAlso mesaje.Count = 0, Convert.ToString(pret) & " / " & String.Join(" | ", mesaje))
+        inListaSituatiei(mesaje, Sub(lista) retinut(lista))
+        materiale.Add(CStr(_db.Valoare("SELECT MAX(Moneda) FROM ResursaDecont WHERE Simbol='" & simbol & "' AND codDecont IN (SELECT codDecont FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & situatie() & "))")))
+        Dim detalii As String = Convert.ToString(pret) & " " & simbol & " " & String.Join(", ", materiale) & " / " & String.Join(" | ", mesaje)
+        Assert.True(Convert.ToString(pret, Globalization.CultureInfo.InvariantCulture) = "75" AndAlso String.Join(" | ", mesaje) = "Baza de pret a fost salvata. | Baza de pret a fost salvata.", detalii)
+        Assert.True(String.Join(", ", materiale) = "euro 40, euro 40, euro", detalii)
     End Sub
 
     <Fact>
