@@ -141,7 +141,7 @@ Partial Public Class utilListePreturi_2012
                     conditieWhereDB &= linie.ColoanaBazaDate & " IS NULL OR "
                     conditieWhereDS &= linie.DataPropertyName & " IS NULL OR "
                 End If
-                conditieWhereDB &= linie.ColoanaBazaDate & "=" & getValoareFormatata(linieEditata(linie.DataPropertyName), linie, True)
+                conditieWhereDB &= getConditieDB(linieEditata(linie.DataPropertyName), linie)
                 conditieWhereDS &= linie.DataPropertyName & "=" & getValoareFormatata(linieEditata(linie.DataPropertyName), linie, False)
                 conditieWhereDB &= ")"
                 conditieWhereDS &= ")"

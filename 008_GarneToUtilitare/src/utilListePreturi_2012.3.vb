@@ -159,6 +159,18 @@ Partial Public Class utilListePreturi_2012
     End Function
 
     ''' <summary>
+    ''' The database condition of a column that identifies a row. A numeric column that joins by the
+    ''' identification kind (not WHERE) compares within the list's precision: the list's decimal of a
+    ''' float column may miss the stored value in its last digits.
+    ''' </summary>
+    Private Shared Function getConditieDB(ByVal Valoare As Object, ByVal linie As dsLista_2012.MeniuListaResRow) As String
+        If linie.Salvare.ToLower <> tipIdentificareSalvare.WHERE.ToString.ToLower AndAlso tipFormatare.getTipFormatare(linie.Format).tipCelula = tipFormatare.tipValoare._numeric Then
+            Return "ABS(" & linie.ColoanaBazaDate & "-(" & getValoareFormatata(Valoare, linie, True) & "))<0.000001"
+        End If
+        Return linie.ColoanaBazaDate & "=" & getValoareFormatata(Valoare, linie, True)
+    End Function
+
+    ''' <summary>
     ''' The result is used as a column name of MeniuListaRes. enum_tipDecont member names must
     ''' therefore match column names there.
     ''' </summary>

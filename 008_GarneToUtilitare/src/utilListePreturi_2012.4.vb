@@ -299,7 +299,7 @@ Partial Public Class utilListePreturi_2012
 
                         ' The database condition uses ColoanaBazaDate, while the DataTable
                         ' condition uses DataPropertyName for the same column.
-                        conditieWhereDB = conditieWhereDB & dr.ColoanaBazaDate & "=" + getValoareFormatata(linieEditata(dr.DataPropertyName), dr, True)
+                        conditieWhereDB = conditieWhereDB & getConditieDB(linieEditata(dr.DataPropertyName), dr)
                         conditieWhereDS = conditieWhereDS & dr.DataPropertyName & "=" + getValoareFormatata(linieEditata(dr.DataPropertyName), dr, False)
                         conditieWhereDB = conditieWhereDB & ")"
                         conditieWhereDS = conditieWhereDS & ")"

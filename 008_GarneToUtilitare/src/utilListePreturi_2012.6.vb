@@ -27,7 +27,7 @@ Partial Public Class utilListePreturi_2012
                         conditieWhereDS &= linieCol.DataPropertyName & " IS NULL OR "
                     End If
 
-                    conditieWhereDB &= linieCol.ColoanaBazaDate & "=" & getValoareFormatata(linieEditata.Item(linieCol.DataPropertyName), linieCol, True)
+                    conditieWhereDB &= getConditieDB(linieEditata.Item(linieCol.DataPropertyName), linieCol)
                     conditieWhereDS &= linieCol.DataPropertyName & "=" & getValoareFormatata(linieEditata.Item(linieCol.DataPropertyName), linieCol, False)
                     conditieWhereDB &= ")"
                     conditieWhereDS &= ")"
@@ -257,7 +257,7 @@ Partial Public Class utilListePreturi_2012
                         conditieWhereDS &= linieCol.DataPropertyName & " IS NULL OR "
                     End If
 
-                    conditieWhereDB &= linieCol.ColoanaBazaDate & "=" & getValoareFormatata(linieEditata.Item(linieCol.DataPropertyName), linieCol, True)
+                    conditieWhereDB &= getConditieDB(linieEditata.Item(linieCol.DataPropertyName), linieCol)
                     conditieWhereDS &= linieCol.DataPropertyName & "=" & getValoareFormatata(linieEditata.Item(linieCol.DataPropertyName), linieCol, False)
                     conditieWhereDB &= ")"
                     conditieWhereDS &= ")"

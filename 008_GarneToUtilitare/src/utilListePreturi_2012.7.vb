@@ -168,7 +168,7 @@ Partial Public Class utilListePreturi_2012
                     End If
                     ' The same value is formatted twice: for SQL against ColoanaBazaDate, and for
                     ' DataTable.Select against DataPropertyName.
-                    conditieWhereDB &= linie.ColoanaBazaDate & "=" & getValoareFormatata(linieEditata.Item(linie.DataPropertyName), linie, True)
+                    conditieWhereDB &= getConditieDB(linieEditata.Item(linie.DataPropertyName), linie)
                     conditieWhereDS &= linie.DataPropertyName & "=" & getValoareFormatata(linieEditata.Item(linie.DataPropertyName), linie, False)
 
                     conditieWhereDB &= ")"

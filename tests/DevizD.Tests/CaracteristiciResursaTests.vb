@@ -233,18 +233,20 @@ Public Class CaracteristiciResursaTests
 
     ''' <summary>
     ''' "Uniformizare preturi" on all resources with "Pret maxim" and the options given, the page shown
-    ''' first: a resource (1 material, 3 machine) at 0.5 lei in one estimate and at 40 lei with a markup
-    ''' of 10 % (its link's index) and a calculation text in the other. Per estimate: price, markup, text;
-    ''' with the markup kept, each row stores its own (the 0.5 lei row's moved to 40 lei, the 40 lei row's kept).
+    ''' first: a resource (1 material, 3 machine) at the price given (0.5 lei, or 1/3 lei, more digits than
+    ''' the list's decimal) in one estimate and at 40 lei with a markup of 10 % (its link's index) and a
+    ''' calculation text in the other. Per estimate: price, markup, text; with the markup kept, each row
+    ''' stores its own (the low row's moved to 40 lei, the 40 lei row's kept).
     ''' </summary>
     <Theory>
-    <InlineData(9880L, 1, "IndexMaterial", "rbtMateriale", "rbt_Uniformizare_PastrarePretSetareSporPret", "0.5 7900 -|40 10 4 x 10")>
-    <InlineData(9890L, 1, "IndexMaterial", "rbtMateriale", "chkSetarePretCuSpor,chkResetareSporPret", "44 0 -|44 0 4 x 10")>
-    <InlineData(9900L, 3, "IndexUtilaj", "rbtUtilaj", "", "40 - 4 x 10|40 10 4 x 10")>
-    Public Sub UniformizarePreturi_PretMaxim_DouaPreturi(ByVal codStructura As Long, ByVal tip As Integer, ByVal index As String, ByVal pagina As String, ByVal optiuni As String, ByVal asteptat As String)
+    <InlineData(9880L, 1, "IndexMaterial", "rbtMateriale", "rbt_Uniformizare_PastrarePretSetareSporPret", "0.5", "0.5 7900 -|40 10 4 x 10")>
+    <InlineData(9920L, 1, "IndexMaterial", "rbtMateriale", "rbt_Uniformizare_PastrarePretSetareSporPret", "0.3333333333333333", "0.33333333333333* 11900 -|40 10 4 x 10")>
+    <InlineData(9890L, 1, "IndexMaterial", "rbtMateriale", "chkSetarePretCuSpor,chkResetareSporPret", "0.5", "44 0 -|44 0 4 x 10")>
+    <InlineData(9900L, 3, "IndexUtilaj", "rbtUtilaj", "", "0.5", "40 - 4 x 10|40 10 4 x 10")>
+    Public Sub UniformizarePreturi_PretMaxim_DouaPreturi(ByVal codStructura As Long, ByVal tip As Integer, ByVal index As String, ByVal pagina As String, ByVal optiuni As String, ByVal pret As String, ByVal asteptat As String)
         proiectCuCiment(codStructura, codStructura * 10, "C" & codStructura)
         devizB(codStructura)
-        resursaInDeviz(codStructura + 2, 2, tip, "R" & codStructura, "Resursa uniformizata", "buc", 0.5D, 2D)
+        resursaInDeviz(codStructura + 2, 2, tip, "R" & codStructura, "Resursa uniformizata", "buc", Decimal.Parse(pret, Globalization.CultureInfo.InvariantCulture), 2D)
         resursaInDeviz(codStructura + 4, 2, tip, "R" & codStructura, "Resursa uniformizata", "buc", 40D, 2D)
         _db.Executa("UPDATE Link_GrupResursa_Resursa SET " & index & " = 10 WHERE codDeviz = " & codStructura + 4 & " AND codResursa = 2")
         _db.Executa("UPDATE Resursa SET StringCalcul = '4 x 10' WHERE codDeviz = " & codStructura + 4 & " AND codResursa = 2")
