@@ -232,6 +232,44 @@ Public Class CaracteristiciResursaTests
     End Sub
 
     ''' <summary>
+    ''' In the offer's price base, the page given shown, "Uniformizare preturi" on all resources with "Pret maxim"
+    ''' and the dialog's options given (comma separated) until its worker ends, the list closed; the worker's
+    ''' error returned, the messages shown added to mesaje.
+    ''' </summary>
+    Private Function uniformizarePretMaxim(ByVal codStructura As Long, ByVal pagina As String, ByVal optiuni As String, ByVal mesaje As List(Of String)) As Exception
+        Dim eroare As Exception = Nothing
+        inBazaDePret(codStructura,
+            Sub(lista)
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
+                                                                 For Each optiune As String In ("rbt_PretDorit_Maxim,rbt_Aplica_ToateResursele," & optiuni).Split(","c).Where(Function(o) o <> "")
+                                                                     membru(Of Object)(d, optiune).Checked = True
+                                                                 Next
+                                                                 membru(Of Button)(d, "OK_Button").PerformClick()
+                                                             End Sub}}
+                Dim bgw As System.ComponentModel.BackgroundWorker = membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare")
+                AddHandler bgw.RunWorkerCompleted, Sub(s, e) eroare = e.Error
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, pagina).PerformClick()
+                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
+                        panaLaSfarsit(Function() Not bgw.IsBusy)
+                        asteapta(500)
+                    End Sub, raspunsuri))
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Return eroare
+    End Function
+
+    ''' <summary>
+    ''' Per estimate given, the columns given of its resource 2 (R, with its link LGRR), "-" for an empty value.
+    ''' </summary>
+    Private Function valoriResursa2(ByVal devize As Long(), ByVal ParamArray coloane As String()) As String
+        Dim valoare As Func(Of Long, String, String) = Function(d, col) Convert.ToString(_db.Valoare("SELECT " & col & " FROM Resursa R INNER JOIN Link_GrupResursa_Resursa LGRR ON LGRR.codDeviz = R.codDeviz AND LGRR.codResursa = R.codResursa WHERE R.codDeviz = " & d & " AND R.codResursa = 2"), Globalization.CultureInfo.InvariantCulture)
+        Return String.Join("|", devize.Select(Function(d) String.Join(" ", coloane.Select(Function(col) If(valoare(d, col) = "", "-", valoare(d, col))))))
+    End Function
+
+    ''' <summary>
     ''' "Uniformizare preturi" on all resources with "Pret maxim" and the options given, the page shown
     ''' first: a resource (1 material, 3 machine) at the price given (0.5 lei, or 1/3 lei, more digits than
     ''' the list's decimal) in one estimate and at 40 lei with a markup of 10 % (its link's index) and a
@@ -250,31 +288,9 @@ Public Class CaracteristiciResursaTests
         resursaInDeviz(codStructura + 4, 2, tip, "R" & codStructura, "Resursa uniformizata", "buc", 40D, 2D)
         _db.Executa("UPDATE Link_GrupResursa_Resursa SET " & index & " = 10 WHERE codDeviz = " & codStructura + 4 & " AND codResursa = 2")
         _db.Executa("UPDATE Resursa SET StringCalcul = '4 x 10' WHERE codDeviz = " & codStructura + 4 & " AND codResursa = 2")
-        Dim mesaje As List(Of String) = Nothing
-        Dim eroare As Exception = Nothing
-        inBazaDePret(codStructura,
-            Sub(lista)
-                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
-                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
-                                                                 For Each optiune As String In ("rbt_PretDorit_Maxim,rbt_Aplica_ToateResursele," & optiuni).Split(","c).Where(Function(o) o <> "")
-                                                                     membru(Of Object)(d, optiune).Checked = True
-                                                                 Next
-                                                                 membru(Of Button)(d, "OK_Button").PerformClick()
-                                                             End Sub}}
-                Dim bgw As System.ComponentModel.BackgroundWorker = membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare")
-                AddHandler bgw.RunWorkerCompleted, Sub(s, e) eroare = e.Error
-                mesaje = FereastraPrincipalaTests.cuDialoguri(
-                    Sub()
-                        membru(Of ToolStripButton)(lista, pagina).PerformClick()
-                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
-                        panaLaSfarsit(Function() Not bgw.IsBusy)
-                        asteapta(500)
-                    End Sub, raspunsuri)
-                mesaje.AddRange(cuDa(Sub() lista.Close()))
-            End Sub)
-        Dim c As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
-        Dim valoare As Func(Of Long, String, String) = Function(d, col) Convert.ToString(_db.Valoare("SELECT " & col & " FROM Resursa R INNER JOIN Link_GrupResursa_Resursa LGRR ON LGRR.codDeviz = R.codDeviz AND LGRR.codResursa = R.codResursa WHERE R.codDeviz = " & d & " AND R.codResursa = 2"), c)
-        Dim valori As String = String.Join("|", {codStructura + 2, codStructura + 4}.Select(Function(d) String.Join(" ", {"R.pret", "LGRR." & index, "R.StringCalcul"}.Select(Function(col) If(valoare(d, col) = "", "-", valoare(d, col))))))
+        Dim mesaje As New List(Of String)
+        Dim eroare As Exception = uniformizarePretMaxim(codStructura, pagina, optiuni, mesaje)
+        Dim valori As String = valoriResursa2({codStructura + 2, codStructura + 4}, "R.pret", "LGRR." & index, "R.StringCalcul")
         Assert.True(eroare Is Nothing AndAlso valori Like asteptat, valori & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
     End Sub
 
@@ -360,30 +376,9 @@ Public Class CaracteristiciResursaTests
         _db.Executa("UPDATE Resursa SET pret = NULL, SursaPret = 'Fara Pret' WHERE codDeviz = 8152 AND codResursa = 2")
         resursaInDeviz(8154, 2, 3, "UT8150", "B excavator", "ora", 40D, 2D)
         _db.Executa("UPDATE Link_GrupResursa_Resursa SET IndexUtilaj = 10 WHERE codDeviz = 8154 AND codResursa = 2")
-        Dim mesaje As List(Of String) = Nothing
-        Dim eroare As Exception = Nothing
-        inBazaDePret(8150,
-            Sub(lista)
-                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
-                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
-                                                                 For Each optiune As String In {"rbt_PretDorit_Maxim", "rbt_Aplica_ToateResursele", "rbt_Identificare_SimbUm", "rbt_Uniformizare_PastrarePretSetareSporPret"}
-                                                                     membru(Of Object)(d, optiune).Checked = True
-                                                                 Next
-                                                                 membru(Of Button)(d, "OK_Button").PerformClick()
-                                                             End Sub}}
-                Dim bgw As System.ComponentModel.BackgroundWorker = membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare")
-                AddHandler bgw.RunWorkerCompleted, Sub(s, e) eroare = e.Error
-                mesaje = FereastraPrincipalaTests.cuDialoguri(
-                    Sub()
-                        membru(Of ToolStripButton)(lista, "rbtUtilaj").PerformClick()
-                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
-                        panaLaSfarsit(Function() Not bgw.IsBusy)
-                        asteapta(500)
-                    End Sub, raspunsuri)
-                mesaje.AddRange(cuDa(Sub() lista.Close()))
-            End Sub)
-        Dim valoare As Func(Of Long, String, String) = Function(d, col) Convert.ToString(_db.Valoare("SELECT " & col & " FROM Resursa R INNER JOIN Link_GrupResursa_Resursa LGRR ON LGRR.codDeviz = R.codDeviz AND LGRR.codResursa = R.codResursa WHERE R.codDeviz = " & d & " AND R.codResursa = 2"), Globalization.CultureInfo.InvariantCulture)
-        Dim valori As String = String.Join("|", {8152L, 8154L}.Select(Function(d) String.Join(" ", {"R.pret", "LGRR.IndexUtilaj", "R.DenumireAlternativa"}.Select(Function(col) If(valoare(d, col) = "", "-", valoare(d, col))))))
+        Dim mesaje As New List(Of String)
+        Dim eroare As Exception = uniformizarePretMaxim(8150, "rbtUtilaj", "rbt_Identificare_SimbUm,rbt_Uniformizare_PastrarePretSetareSporPret", mesaje)
+        Dim valori As String = valoriResursa2({8152L, 8154L}, "R.pret", "LGRR.IndexUtilaj", "R.DenumireAlternativa")
         Assert.True(eroare Is Nothing AndAlso valori = "- - B excavator|40 10 B excavator", valori & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
     End Sub
 
@@ -427,28 +422,8 @@ Public Class CaracteristiciResursaTests
         _db.Executa("UPDATE Link_GrupResursa_Resursa SET CantitateCuSpor = 2 WHERE codDeviz IN (11832, 11834)")
         _db.Executa("UPDATE Resursa SET PretAuto = 3, MonedaPretAuto = 'lei' WHERE codDeviz = 11834 AND codResursa = 1")
         _db.Executa("UPDATE Resursa SET PretAuto = codDeviz - 11830, MonedaPretAuto = 'lei' WHERE codResursa = 2")
-        Dim mesaje As List(Of String) = Nothing
-        Dim eroare As Exception = Nothing
-        inBazaDePret(11830,
-            Sub(lista)
-                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
-                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
-                                                                 For Each optiune As String In {"rbt_PretDorit_Maxim", "rbt_Aplica_ToateResursele", "rbt_Uniformizare_PastrarePretSetareSporPret"}
-                                                                     membru(Of Object)(d, optiune).Checked = True
-                                                                 Next
-                                                                 membru(Of Button)(d, "OK_Button").PerformClick()
-                                                             End Sub}}
-                Dim bgw As System.ComponentModel.BackgroundWorker = membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare")
-                AddHandler bgw.RunWorkerCompleted, Sub(s, e) eroare = e.Error
-                mesaje = FereastraPrincipalaTests.cuDialoguri(
-                    Sub()
-                        membru(Of ToolStripButton)(lista, "rbtFraht").PerformClick()
-                        membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
-                        panaLaSfarsit(Function() Not bgw.IsBusy)
-                        asteapta(500)
-                    End Sub, raspunsuri)
-                mesaje.AddRange(cuDa(Sub() lista.Close()))
-            End Sub)
+        Dim mesaje As New List(Of String)
+        Dim eroare As Exception = uniformizarePretMaxim(11830, "rbtFraht", "rbt_Uniformizare_PastrarePretSetareSporPret", mesaje)
         Dim spor As String = String.Join(",", {11832L, 11834L}.Select(Function(d) Convert.ToString(_db.Valoare("SELECT IndexTransport FROM Link_GrupResursa_Resursa WHERE codDeviz = " & d & " AND codResursa = 2"), Globalization.CultureInfo.InvariantCulture)))
         Assert.True(eroare Is Nothing AndAlso spor = "100,", spor & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
     End Sub
