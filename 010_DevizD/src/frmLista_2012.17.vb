@@ -74,14 +74,15 @@ Partial Public Class frmLista_2012
         End If
 
         If tipPretDorit = frmTipUniformizarePreturi_2012.enum_TipPretDorit.PretMediuPonderat Then
-            Dim TotalCantitate As Decimal = Optim.getDecimalValue(dtFraht.Compute("SUM(" & dtFraht.GreutateCuSporColumn.ColumnName & ")", whereFiltruCurent))
+            Dim TotalCantitate As Decimal = dtFraht.Select(whereFiltruCurent).Sum(Function(r) Optim.getDecimalValue(r(dtFraht.GreutateCuSporColumn)) / 1000 * Optim.getDecimalValue(r(dtFraht.DistantaAutoColumn)))
             Dim TotalValoare As Decimal = Optim.getDecimalValue(dtFraht.Compute("SUM(" & dtFraht.ValoareInColumn.ColumnName & ")", whereFiltruCurent))
-            ' With a zero total weight no average can be taken, so the defaults declared above are
-            ' kept.
+            ' With zero total tonne-kilometres no average can be taken, so the defaults declared above
+            ' are kept.
             If TotalCantitate <> 0 Then
                 denumire = linieFraht(dtFraht.DenumireAlternativaColumn.ColumnName).ToString
-                ' Weighted by GreutateCuSpor. Two rows weighing 10 and 30 with values 1000 and
-                ' 2400 give 3400 / 40 = 85.
+                ' Weighted by GreutateCuSpor / 1000 x DistantaAuto, as the freight's value is. Two
+                ' rows of 2,000 kg at 2 and 3,000 kg at 3, both 10 km, with values 40 and 90 give
+                ' 130 / (20 + 30) = 2.6.
                 pretManually = TotalValoare / TotalCantitate
                 monedaPret = monedaCalcul
                 dataPret = Optim.getDateValue(linieFraht(dtFraht.DataPretManualColumn.ColumnName))

@@ -233,7 +233,7 @@ Public Class CaracteristiciResursaTests
 
     ''' <summary>
     ''' In the offer's price base, the page given shown, "Uniformizare preturi" on all resources with "Pret maxim"
-    ''' and the dialog's options given (comma separated) until its worker ends, the list closed; the worker's
+    ''' (or the price an option names) and the dialog's options given (comma separated) until its worker ends, the list closed; the worker's
     ''' error returned, the messages shown added to mesaje.
     ''' </summary>
     Private Function uniformizarePretMaxim(ByVal codStructura As Long, ByVal pagina As String, ByVal optiuni As String, ByVal mesaje As List(Of String)) As Exception
@@ -426,6 +426,26 @@ Public Class CaracteristiciResursaTests
         Dim eroare As Exception = uniformizarePretMaxim(11830, "rbtFraht", "rbt_Uniformizare_PastrarePretSetareSporPret", mesaje)
         Dim spor As String = String.Join(",", {11832L, 11834L}.Select(Function(d) Convert.ToString(_db.Valoare("SELECT IndexTransport FROM Link_GrupResursa_Resursa WHERE codDeviz = " & d & " AND codResursa = 2"), Globalization.CultureInfo.InvariantCulture)))
         Assert.True(eroare Is Nothing AndAlso spor = "100,", spor & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
+    ''' "Uniformizare preturi" on the freight page with "Pret mediu ponderat": a material's freight at 2 lei (2,000 kg)
+    ''' in one estimate and 3 lei (3,000 kg) in the other, 10 km each (2 x 2 x 10 + 3 x 3 x 10 = 130): both rows take
+    ''' 130 / 50 t km = 2.6 and the freight's value stays 52 + 78 = 130. Per estimate: freight price, value.
+    ''' </summary>
+    <Fact>
+    Public Sub UniformizarePreturi_FrahtPretMediuPonderat_PastreazaValoarea()
+        proiectCuCiment(12100, 121000, "CF121")
+        devizB(12100)
+        resursaInDeviz(12102, 2, 1, "NF121", "Nisip fraht", "kg", 1D, 2000D)
+        resursaInDeviz(12104, 2, 1, "NF121", "Nisip fraht", "kg", 1D, 3000D)
+        ' The freight page lists a material by its link's quantity with allowance, its unit weight and its distance.
+        _db.Executa("UPDATE Link_GrupResursa_Resursa SET CantitateCuSpor = Cantitate WHERE codDeviz IN (12102, 12104)")
+        _db.Executa("UPDATE Resursa SET Greutate = 1, DistantaAuto = 10, PretAuto = (codDeviz - 12098) / 2, MonedaPretAuto = 'lei' WHERE codResursa = 2 AND codDeviz IN (12102, 12104)")
+        Dim mesaje As New List(Of String)
+        Dim eroare As Exception = uniformizarePretMaxim(12100, "rbtFraht", "rbt_PretDorit_MediuPonderat", mesaje)
+        Dim valori As String = valoriResursa2({12102L, 12104L}, "R.PretAuto", "ROUND(R.Greutate * LGRR.CantitateCuSpor / 1000 * R.DistantaAuto * R.PretAuto, 2)")
+        Assert.True(eroare Is Nothing AndAlso valori = "2.6 52|2.6 78", valori & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
     End Sub
 
     ''' <summary>
