@@ -170,13 +170,31 @@ Public Class RapoarteContracteTests
     Private Shared _mesajeSituatie As New List(Of String)
 
     ''' <summary>
-    ''' The project's settlement, made once from the project's context menu: its estimate attached, realised 6 and 2.5
-    ''' typed, Calcul's totals kept; then opened twice in its editor from the statement's menu and saved.
+    ''' The project's settlement, made once from the project's context menu after the estimate's euro rate 5 was chosen
+    ''' in its editor ("Moneda calcul", saved): its estimate attached, realised 6 and 2.5 typed, Calcul's totals kept;
+    ''' then opened twice in its editor from the statement's menu and saved.
     ''' </summary>
     Private Function situatie() As Long
         If _situatie <> 0 Then Return _situatie
         Dim mesaje As List(Of String) = _mesajeSituatie
         Dim s As Long() = structuri(mesaje)
+        SetariFormatare.IncarcaSetariFormatareDinRegistri()
+        SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
+        SetariFormatare.SalveazaSetariFormatareInRegistri()
+        Dim principala As frmWinDoc = Nothing
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+        Dim editorDeviz As frmDeviz = EditorDevizTests.deschisInEditor(CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & s(2))), mesaje)
+        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                CType(membru(editorDeviz, "tsbtnMonedaCalcul"), ToolStripButton).PerformClick()
+                asteapta(500)
+            End Sub, New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmComponenteVariabile), Sub(f) alegeCursEuro(f, 5D, #1/5/2026#)}}))
+        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                CType(membru(editorDeviz, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                editorDeviz.Dispose()
+                asteapta(500)
+            End Sub))
         ' The settlement made from the project's context menu, opened as openFolder opens it.
         Dim frm As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
         Try
@@ -210,11 +228,6 @@ Public Class RapoarteContracteTests
         End Try
         ' The settlement opened in its editor (an MDI child of the main window) from the statement's menu, saved and
         ' closed, then opened again.
-        SetariFormatare.IncarcaSetariFormatareDinRegistri()
-        SetariFormatare.Fereastra_Initiala = TipuriFerestreInitiale.Nimic
-        SetariFormatare.SalveazaSetariFormatareInRegistri()
-        Dim principala As frmWinDoc = Nothing
-        mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
         For i As Integer = 1 To 2
             Dim sp2 As frmSituatiiPlata = frmSituatiiPlata.getInstance(_situatie)
             Try
@@ -524,8 +537,9 @@ Public Class RapoarteContracteTests
     Public Sub SituatieDePlata_ListaResurse_PretCalculatAutoFraht()
         ' The settlement's list: the material of its freight page's first row settled at 40 euro and saved; that row's
         ' "Pret calculat auto", its costs typed and Apply: 10 l/h x 5 lei/l + 20 lei/h labour + 5 lei/h other costs settle
-        ' the freight at 75. Saved (each save's message only), the material keeps its currency and price, in the list
-        ' opened again and in the settlement's resources.
+        ' the freight at 75 lei. Saved (each save's message only), the material keeps its currency and price ("Pret unitar
+        ' in" 200 at the settlement's rate 5) in the list opened again; the settlement's resources keep both settled
+        ' currencies, and its calculation at settled prices, as the statement's C9 runs it, prices the material at 200.
         Dim mesaje As New List(Of String)
         Dim pret As Object = Nothing
         Dim simbol As String = Nothing
@@ -553,10 +567,22 @@ Public Class RapoarteContracteTests
                     End Sub))
             End Sub)
         inListaSituatiei(mesaje, Sub(lista) retinut(lista))
-        materiale.Add(CStr(_db.Valoare("SELECT MAX(Moneda) FROM ResursaDecont WHERE Simbol='" & simbol & "' AND codDecont IN (SELECT codDecont FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & situatie() & "))")))
+        Dim codDecont As String = CStr(_db.Valoare("SELECT MAX(codDecont) FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & situatie() & ")"))
+        Dim resursa As String = " FROM ResursaDecont R INNER JOIN Link_GrupResursaDecont_ResursaDecont L ON L.codResursa=R.codResursa AND L.codDeviz=R.codDeviz AND L.codDecont=R.codDecont" &
+            " INNER JOIN GrupResursaDecont GR ON GR.codGrupResursa=L.codGrupResursa AND GR.PozitieInDeviz=L.PozitieInDeviz AND GR.codDeviz=L.codDeviz AND GR.codDecont=L.codDecont WHERE R.Simbol='" & simbol & "' AND R.codDecont=" & codDecont
+        ' The settled currencies stored, then the calculation at settled prices in a transaction undone after, as fill_C9 runs it.
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim tr As SqlTransaction = cn.BeginTransaction()
+            Dim valoare = Function(sql As String) New SqlCommand("SELECT " & sql & resursa, cn, tr).ExecuteScalar()
+            materiale.Add(CStr(valoare("ISNULL(MAX(R.DecontareMoneda), '') + ' ' + ISNULL(MAX(R.DecontareMonedaPretAuto), '')")))
+            utilCalculDecontDeviz.CalculareDeconturi(cn, tr, codDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Decontare, True)
+            materiale.Add(numar(CDec(valoare("MAX(GR.RealizatPretTotalMateriale/L.Realizat)"))))
+            tr.Rollback()
+        End Using
         Dim detalii As String = Convert.ToString(pret) & " " & simbol & " " & String.Join(", ", materiale) & " / " & String.Join(" | ", mesaje)
         Assert.True(Convert.ToString(pret, Globalization.CultureInfo.InvariantCulture) = "75" AndAlso String.Join(" | ", mesaje) = "Baza de pret a fost salvata. | Baza de pret a fost salvata.", detalii)
-        Assert.True(String.Join(", ", materiale) = "euro 40, euro 40, euro", detalii)
+        Assert.True(String.Join(", ", materiale) = "euro 200, euro 200, euro lei, 200", detalii)
     End Sub
 
     <Fact>
