@@ -16,7 +16,7 @@ Partial Public Class frmLista_2012
 
         Dim comanda As String = _
                                 "   UPDATE R" & vbNewLine & _
-                                "   SET R." & sufixDecont & "Pret=R.Pret " & IIf(moneda = "lei", "*", "/").ToString & " D.CursEuro" & vbNewLine & _
+                                "   SET R." & sufixDecont & "Pret=R." & sufixDecont & "Pret " & IIf(moneda = "lei", "*", "/").ToString & " D.CursEuro" & vbNewLine & _
                                 "       , R." & sufixDecont & "Moneda='" & moneda & "'" & vbNewLine & _
                                 "   FROM " & IIf(_coduriDecont.Length > 0, "ResursaDecont", "Resursa").ToString & " R " & vbNewLine & _
                                 "       INNER JOIN " & IIf(_coduriDecont.Length > 0, "Link_Decont_Deviz", "Deviz").ToString & " D " & vbNewLine & _
@@ -36,7 +36,7 @@ Partial Public Class frmLista_2012
 
         Dim comanda As String = _
                                 "   UPDATE R" & vbNewLine & _
-                                "   SET R." & sufixDecont & "PretAuto=R.PretAuto " & IIf(moneda = "lei", "*", "/").ToString & " D.CursEuro" & vbNewLine & _
+                                "   SET R." & sufixDecont & "PretAuto=R." & sufixDecont & "PretAuto " & IIf(moneda = "lei", "*", "/").ToString & " D.CursEuro" & vbNewLine & _
                                 "       , R." & sufixDecont & "MonedaPretAuto='" & moneda & "'" & vbNewLine & _
                                 "   FROM " & IIf(_coduriDecont.Length > 0, "ResursaDecont", "Resursa").ToString & " R " & vbNewLine & _
                                 "       INNER JOIN " & IIf(_coduriDecont.Length > 0, "Link_Decont_Deviz", "Deviz").ToString & " D " & vbNewLine & _

@@ -611,6 +611,40 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub SituatieDePlata_ListaResurse_ConversiePretLei_DinPretulDecontat()
+        ' A new statement whose estimate has the rate 4.8 (situatieActualizata); in its list (the contracts tree's "Baza de
+        ' pret") MCZ01A1 (its own price 4000 lei) settled at 40 euro and saved, its row selected, "Conversie pret > lei"
+        ' and saved: settled at 40 x 4.8 lei.
+        Dim mesaje As New List(Of String)
+        Dim sit As Long
+        inContracte(mesaje,
+            Sub(frm)
+                sit = situatieActualizata(frm, "rbtActIndividual", Nothing, mesaje)(2)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        selecteaza(CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView), sit)
+                        CType(membru(frm, "tsmiBazaDePret"), ToolStripMenuItem).PerformClick()
+                        Dim lista As frmLista_2012 = incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
+                        Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
+                        Dim rand = Function() dgv.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("dgcol_Material_Simbol").Value) = "MCZ01A1")
+                        Dim m As DataRowView = CType(rand().DataBoundItem, DataRowView)
+                        m("Decontare_Pret") = 40D
+                        m("Decontare_Moneda") = "euro"
+                        m.EndEdit()
+                        membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
+                        dgv.ClearSelection()
+                        rand().Selected = True
+                        membru(Of ToolStripMenuItem)(lista, "tsmi_Material_ConversiePret_Lei").PerformClick()
+                        membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
+                        lista.Close()
+                        asteapta(500)
+                    End Sub))
+            End Sub)
+        Dim decontat As String = Convert.ToString(_db.Valoare("SELECT CAST(DecontarePret AS varchar(40)) + ' ' + DecontareMoneda FROM ResursaDecont WHERE Simbol='MCZ01A1' AND codDecont IN (SELECT codDecont FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & sit & "))"))
+        Assert.True(decontat = "192 lei", decontat & " / " & String.Join(" | ", mesaje))
+    End Sub
+
+    <Fact>
     Public Sub SituatieDePlataFaraDeviz_DevizAtasatInConfigurare_ConfigurareaReafisataCuDevizulAtasat()
         ' A new project's settlement chosen in the contracts window's tree: its configuration lists the estimate, not
         ' attached. The estimate attached from the grid's menu and saved: the settlement's configuration is shown again,
