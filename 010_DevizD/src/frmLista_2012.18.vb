@@ -67,6 +67,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
     Private Sub tsmi_Material_ConversiePret_Euro_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmi_Material_ConversiePret_Euro.Click
@@ -85,6 +86,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
 
@@ -107,6 +109,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
     Private Sub tsmi_Manopera_ConversiePret_Euro_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmi_Manopera_ConversiePret_Euro.Click
@@ -125,6 +128,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
 
@@ -147,6 +151,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
     Private Sub tsmi_Utilaj_ConversiePret_Euro_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmi_Utilaj_ConversiePret_Euro.Click
@@ -165,6 +170,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
 
@@ -187,6 +193,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
     Private Sub tsmi_Transport_ConversiePret_Euro_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmi_Transport_ConversiePret_Euro.Click
@@ -205,6 +212,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
 
@@ -227,6 +235,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
     Private Sub tsmi_Fraht_ConversiePret_Euro_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmi_Fraht_ConversiePret_Euro.Click
@@ -245,6 +254,7 @@ Partial Public Class frmLista_2012
         Finally
             sqlConnection1.Close()
             FillGrid()
+            tsbtnSalvare_Enabled = frmDeviz.PermitEditarePreturi(_tipLista)
         End Try
     End Sub
 

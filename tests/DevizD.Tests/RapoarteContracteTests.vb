@@ -639,10 +639,10 @@ Public Class RapoarteContracteTests
     <Fact>
     Public Sub SituatieDePlata_ListaResurse_ConversiePretLei_DinPretulDecontat()
         ' A new statement whose estimate has the rate 4.8 (situatieActualizata); in its list (the contracts tree's "Baza de
-        ' pret") MCZ01A1 (its own price 4000 lei) settled at 40 euro and saved, its row selected, "Conversie pret > lei"
-        ' and saved: settled at 40 x 4.8 lei.
+        ' pret") MCZ01A1 (its own price 4000 lei) settled at 40 euro and saved, its row selected, "Conversie pret > lei":
+        ' Salvare enabled again by the conversion alone, and saved: settled at 40 x 4.8 lei.
         Dim mesaje As New List(Of String)
-        Dim sit As Long
+        Dim sit As Long, activ As Boolean
         inContracte(mesaje,
             Sub(frm)
                 sit = situatieActualizata(frm, "rbtActIndividual", Nothing, mesaje)(2)
@@ -661,13 +661,14 @@ Public Class RapoarteContracteTests
                         dgv.ClearSelection()
                         rand().Selected = True
                         membru(Of ToolStripMenuItem)(lista, "tsmi_Material_ConversiePret_Lei").PerformClick()
+                        activ = membru(Of ToolStripButton)(lista, "tsbtnSalvare").Enabled
                         membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
                         lista.Close()
                         asteapta(500)
                     End Sub))
             End Sub)
         Dim decontat As String = Convert.ToString(_db.Valoare("SELECT CAST(DecontarePret AS varchar(40)) + ' ' + DecontareMoneda FROM ResursaDecont WHERE Simbol='MCZ01A1' AND codDecont IN (SELECT codDecont FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & sit & "))"))
-        Assert.True(decontat = "192 lei", decontat & " / " & String.Join(" | ", mesaje))
+        Assert.True(decontat & " " & activ = "192 lei True", decontat & " " & activ & " / " & String.Join(" | ", mesaje))
     End Sub
 
     <Fact>
