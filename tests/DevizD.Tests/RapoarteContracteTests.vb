@@ -637,6 +637,47 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub SituatieDePlata_ListaResurse_FrahtValoareIn_CuGreutateSiDistanta()
+        ' The shared settlement's MCZ01A1 (1,000 kg a unit, realised 2.5) given its freight's 10 km, as a settlement copies
+        ' it from its estimate's resource (taken off after); in its list MCZ01A1's freight settled at 53 lei and saved: its
+        ' "Valoare in" is 2.5 x 1 t x 10 km x 53 = 1325, the freight of the settlement's calculation at settled prices (in
+        ' a transaction undone after).
+        Dim mesaje As New List(Of String)
+        Dim valoareIn As Object = Nothing
+        Dim calculat As Object = Nothing
+        Dim codDecont As String = CStr(_db.Valoare("SELECT MAX(codDecont) FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & situatie() & ")"))
+        _db.Executa("UPDATE ResursaDecont SET DistantaAuto=10 WHERE Simbol='MCZ01A1' AND codDecont=" & codDecont)
+        Try
+            inListaSituatiei(mesaje,
+                Sub(lista)
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            membru(Of ToolStripButton)(lista, "rbtFraht").PerformClick()
+                            Dim fraht = Function() CType(lista.gridCurent.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Simbol")) = "MCZ01A1").DataBoundItem, DataRowView)
+                            Dim m As DataRowView = fraht()
+                            m("Decontare_PretAuto") = 53D
+                            m("Decontare_MonedaPretAuto") = "lei"
+                            m.EndEdit()
+                            membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
+                            valoareIn = fraht()("Decontare_ValoareIn")
+                        End Sub))
+                End Sub)
+            Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+                cn.Open()
+                Dim tr As SqlTransaction = cn.BeginTransaction()
+                utilCalculDecontDeviz.CalculareDeconturi(cn, tr, codDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Decontare, True)
+                calculat = New SqlCommand("SELECT MAX(GR.RealizatPretTotalTransportFraht) FROM ResursaDecont R INNER JOIN Link_GrupResursaDecont_ResursaDecont L ON L.codResursa=R.codResursa AND L.codDeviz=R.codDeviz AND L.codDecont=R.codDecont" &
+                    " INNER JOIN GrupResursaDecont GR ON GR.codGrupResursa=L.codGrupResursa AND GR.PozitieInDeviz=L.PozitieInDeviz AND GR.codDeviz=L.codDeviz AND GR.codDecont=L.codDecont WHERE R.Simbol='MCZ01A1' AND R.codDecont=" & codDecont, cn, tr).ExecuteScalar()
+                tr.Rollback()
+            End Using
+        Finally
+            _db.Executa("UPDATE ResursaDecont SET DistantaAuto=NULL WHERE Simbol='MCZ01A1' AND codDecont=" & codDecont)
+        End Try
+        Dim detalii As String = Convert.ToString(valoareIn) & " / " & Convert.ToString(calculat) & " / " & String.Join(" | ", mesaje)
+        Assert.True(numar(Optim.getDecimalValue(valoareIn)) = "1325" AndAlso numar(Optim.getDecimalValue(calculat)) = "1325", detalii)
+    End Sub
+
+    <Fact>
     Public Sub SituatieDePlata_ListaResurse_ConversiePretLei_DinPretulDecontat()
         ' A new statement whose estimate has the rate 4.8 (situatieActualizata); in its list (the contracts tree's "Baza de
         ' pret") MCZ01A1 (its own price 4000 lei) settled at 40 euro and saved, its row selected, "Conversie pret > lei"
