@@ -73,9 +73,9 @@ Public Class RapoarteContracteTests
         Return _structuri
     End Function
 
-    ''' <summary>A project under the window's root, its object and the object's estimate, each made from its parent's context menu in the shown window.</summary>
-    Private Function proiectCuDeviz(ByVal frm As frmInvestitii_2011) As Long()
-        Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
+    ''' <summary>A project under the window's root (of the collection given), its object and the object's estimate, each made from its parent's context menu in the shown window.</summary>
+    Private Function proiectCuDeviz(ByVal frm As frmInvestitii_2011, Optional ByVal colectie As enum_tipuriColectii = enum_tipuriColectii.contracte) As Long()
+        Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(colectie)))
         Dim arbore As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
         Dim comanda = Function(nod As Long, item As String, nivel As Integer) As Long
                           selecteaza(arbore, nod)
@@ -422,11 +422,11 @@ Public Class RapoarteContracteTests
     End Sub
 
     ''' <summary>
-    ''' The settlement's list opened from the statement window's "Baza pret", given to the body; closed after, its
-    ''' changes not saved (the question answered No), then the statement window.
+    ''' The settlement's list (of the shared statement, or the one given) opened from the statement window's "Baza pret",
+    ''' given to the body; closed after, its changes not saved (the question answered No), then the statement window.
     ''' </summary>
-    Private Sub inListaSituatiei(ByVal mesaje As List(Of String), ByVal corp As Action(Of frmLista_2012))
-        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(situatie())
+    Private Sub inListaSituatiei(ByVal mesaje As List(Of String), ByVal corp As Action(Of frmLista_2012), Optional ByVal sit As Long = 0)
+        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(If(sit = 0, situatie(), sit))
         Try
             mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
                 Sub()
@@ -638,41 +638,90 @@ Public Class RapoarteContracteTests
 
     <Fact>
     Public Sub SituatieDePlata_ListaResurse_FrahtValoareIn_CuGreutateSiDistanta()
-        ' The shared settlement's MCZ01A1 (1,000 kg a unit, realised 2.5) given its freight's 10 km, as a settlement copies
-        ' it from its estimate's resource (taken off after); in its list MCZ01A1's freight settled at 53 lei and saved: its
-        ' "Valoare in" is 2.5 x 1 t x 10 km x 53 = 1325, the freight of the settlement's calculation at settled prices (in
-        ' a transaction undone after).
+        ' An offer's estimate (douaArticole: MCZ01A1 1,000 kg a unit) given MCZ01A1's freight distance 10 km on its list's
+        ' Fraht page (the editor's "Lista resurse", its "Transport" columns shown) and saved there (its Salvare); its
+        ' object copied into a new contracts project (a contracts estimate's list is its settlements' list), whose new
+        ' statement takes it with MCZ01A1 realised 2.5 (situatieCalculata). In the statement's list MCZ01A1's freight
+        ' settled at 53 lei and saved: its "Valoare in" is 2.5 x 1 t x 10 km x 53 = 1325, the freight of the settlement's
+        ' calculation at settled prices (in a transaction undone after).
         Dim mesaje As New List(Of String)
         Dim valoareIn As Object = Nothing
         Dim calculat As Object = Nothing
-        Dim codDecont As String = CStr(_db.Valoare("SELECT MAX(codDecont) FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & situatie() & ")"))
-        _db.Executa("UPDATE ResursaDecont SET DistantaAuto=10 WHERE Simbol='MCZ01A1' AND codDecont=" & codDecont)
-        Try
-            inListaSituatiei(mesaje,
-                Sub(lista)
-                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                        Sub()
-                            membru(Of ToolStripButton)(lista, "rbtFraht").PerformClick()
-                            Dim fraht = Function() CType(lista.gridCurent.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Simbol")) = "MCZ01A1").DataBoundItem, DataRowView)
-                            Dim m As DataRowView = fraht()
-                            m("Decontare_PretAuto") = 53D
-                            m("Decontare_MonedaPretAuto") = "lei"
-                            m.EndEdit()
-                            membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
-                            valoareIn = fraht()("Decontare_ValoareIn")
-                        End Sub))
-                End Sub)
-            Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
-                cn.Open()
-                Dim tr As SqlTransaction = cn.BeginTransaction()
-                utilCalculDecontDeviz.CalculareDeconturi(cn, tr, codDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Decontare, True)
-                calculat = New SqlCommand("SELECT MAX(GR.RealizatPretTotalTransportFraht) FROM ResursaDecont R INNER JOIN Link_GrupResursaDecont_ResursaDecont L ON L.codResursa=R.codResursa AND L.codDeviz=R.codDeviz AND L.codDecont=R.codDecont" &
-                    " INNER JOIN GrupResursaDecont GR ON GR.codGrupResursa=L.codGrupResursa AND GR.PozitieInDeviz=L.PozitieInDeviz AND GR.codDeviz=L.codDeviz AND GR.codDecont=L.codDecont WHERE R.Simbol='MCZ01A1' AND R.codDecont=" & codDecont, cn, tr).ExecuteScalar()
-                tr.Rollback()
-            End Using
-        Finally
-            _db.Executa("UPDATE ResursaDecont SET DistantaAuto=NULL WHERE Simbol='MCZ01A1' AND codDecont=" & codDecont)
-        End Try
+        Dim sit As Long
+        inContracte(mesaje,
+            Sub(frm)
+                Dim oferte As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
+                Dim comanda = Sub(f As frmInvestitii_2011, nod As Long, item As String)
+                                  mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                                      Sub()
+                                          f.Show()
+                                          selecteaza(CType(membru(f, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView), nod)
+                                          CaleaInvestitiiTests.clicDreapta(CType(membru(f, "trvInvestitii"), GarneTo.DataSourceComponents.Investitii_DataSourceTreeview), nod)
+                                          CType(membru(f, item), ToolStripMenuItem).PerformClick()
+                                          asteapta(300)
+                                      End Sub))
+                              End Sub
+                Dim oferta As Long() = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        oferte.Show()
+                        oferta = proiectCuDeviz(oferte, enum_tipuriColectii.oferte)
+                    End Sub))
+                Dim codDeviz As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & oferta(2)))
+                douaArticole(codDeviz)
+                Dim editor As frmDeviz = EditorDevizTests.deschisInEditor(codDeviz, mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        membru(Of ToolStripButton)(editor, "tsbtnListaResurse").PerformClick()
+                        Dim lista As frmLista_2012 = incarcata(Application.OpenForms.OfType(Of frmLista_2012)().Single(), "TimerStart")
+                        membru(Of ToolStripButton)(lista, "rbtFraht").PerformClick()
+                        ' The "Transport" group's button (Mono's PerformClick raises no ItemClicked: its handler is called).
+                        Dim bara As ToolStrip = membru(Of ToolStrip)(lista, "tsColoane")
+                        Dim grup As ToolStripItem = bara.Items.OfType(Of ToolStripButton).First(Function(b) TypeOf b.Tag Is List(Of DataGridViewColumn) AndAlso CType(b.Tag, List(Of DataGridViewColumn)).Any(Function(c) c.Name = "dgcol_Fraht_DistantaAuto"))
+                        GetType(frmLista_2012).GetMethod("tsConfigurareSP_ItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, {bara, New ToolStripItemClickedEventArgs(grup)})
+                        Dim rand As DataGridViewRow = lista.gridCurent.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Simbol")) = "MCZ01A1")
+                        lista.gridCurent.CurrentCell = rand.Cells("dgcol_Fraht_DistantaAuto")
+                        rand.Cells("dgcol_Fraht_DistantaAuto").Value = 10D
+                        CType(rand.DataBoundItem, DataRowView).EndEdit()
+                        membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
+                        lista.Close()
+                        editor.Dispose()
+                        asteapta(500)
+                    End Sub))
+                ' The offer's object copied, pasted on a new contracts project.
+                comanda(oferte, oferta(1), "tsmiCopy")
+                Dim radacina As Long = CLng(_db.Valoare("SELECT codStructura FROM Structura WHERE codParinte=0 AND TipColectie=" & CInt(enum_tipuriColectii.contracte)))
+                comanda(frm, radacina, "tsmiAdaugareNou_Proiect_1")
+                Dim proiect As Long = CLng(_db.Valoare("SELECT MAX(codStructura) FROM Structura WHERE codParinte=" & radacina & " AND Nivel=" & enum_NivelStructuri.Investitie))
+                comanda(frm, proiect, "tsmiPaste")
+                panaLaSfarsit(Function() Not CType(membru(frm, "bgwPaste"), System.ComponentModel.BackgroundWorker).IsBusy)
+                asteapta(500)
+                oferte.Dispose()
+                sit = situatieCalculata(frm, proiect, mesaje)
+            End Sub)
+        inListaSituatiei(mesaje,
+            Sub(lista)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        membru(Of ToolStripButton)(lista, "rbtFraht").PerformClick()
+                        Dim fraht = Function() CType(lista.gridCurent.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Simbol")) = "MCZ01A1").DataBoundItem, DataRowView)
+                        Dim m As DataRowView = fraht()
+                        m("Decontare_PretAuto") = 53D
+                        m("Decontare_MonedaPretAuto") = "lei"
+                        m.EndEdit()
+                        membru(Of ToolStripButton)(lista, "tsbtnSalvare").PerformClick()
+                        valoareIn = fraht()("Decontare_ValoareIn")
+                    End Sub))
+            End Sub, sit)
+        Dim codDecont As String = CStr(_db.Valoare("SELECT MAX(codDecont) FROM Decont WHERE codStructura IN (SELECT codStructuraDecont FROM Link_SituatiiPlata_Decont WHERE codStructuraSituatiePlata=" & sit & ")"))
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim tr As SqlTransaction = cn.BeginTransaction()
+            utilCalculDecontDeviz.CalculareDeconturi(cn, tr, codDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Decontare, True)
+            calculat = New SqlCommand("SELECT MAX(GR.RealizatPretTotalTransportFraht) FROM ResursaDecont R INNER JOIN Link_GrupResursaDecont_ResursaDecont L ON L.codResursa=R.codResursa AND L.codDeviz=R.codDeviz AND L.codDecont=R.codDecont" &
+                " INNER JOIN GrupResursaDecont GR ON GR.codGrupResursa=L.codGrupResursa AND GR.PozitieInDeviz=L.PozitieInDeviz AND GR.codDeviz=L.codDeviz AND GR.codDecont=L.codDecont WHERE R.Simbol='MCZ01A1' AND R.codDecont=" & codDecont, cn, tr).ExecuteScalar()
+            tr.Rollback()
+        End Using
         Dim detalii As String = Convert.ToString(valoareIn) & " / " & Convert.ToString(calculat) & " / " & String.Join(" | ", mesaje)
         Assert.True(numar(Optim.getDecimalValue(valoareIn)) = "1325" AndAlso numar(Optim.getDecimalValue(calculat)) = "1325", detalii)
     End Sub
@@ -869,21 +918,7 @@ Public Class RapoarteContracteTests
                 asteapta(500)
             End Sub))
 
-        Dim sit As Long = situatieNoua(frm, s(0), laData(New List(Of String)), mesaje)
-        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(sit)
-        Try
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
-                Sub()
-                    devizAtasat(sp)
-                    For Each r As dsDeviz.corpDevizRow In CType(membru(sp, "_dtGridDeviz"), dsDeviz.corpDevizDataTable).Select("Sursa='A'")
-                        r("RzDB") = If(CStr(r("Simbol")) = "CA01A1", 6D, 2.5D)
-                    Next
-                    CType(membru(sp, "tsbtnCalcul"), ToolStripButton).PerformClick()
-                    asteapta(500)
-                End Sub))
-        Finally
-            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
-        End Try
+        Dim sit As Long = situatieCalculata(frm, s(0), mesaje)
 
         Dim arb As GarneTo.DataSourceComponents.dataSourceTreeView = CType(membru(frm, "trvInvestitii"), GarneTo.DataSourceComponents.dataSourceTreeView)
         If preturiDecont IsNot Nothing Then listaSalvata(frm, sit, {"Decontare_Pret"}, Function(simbol, camp) preturiDecont(If(simbol = "MCA01A1", 0, 1)), mesaje)
@@ -914,6 +949,27 @@ Public Class RapoarteContracteTests
                                                                                                 membru(Of Button)(f, "btnOK").PerformClick()
                                                                                             End Sub}}))
         Return New Long() {s(0), s(2), sit}
+    End Function
+
+    ''' <summary>The project's new statement (situatieNoua, the proposed date taken), its estimate attached and realised 6 and 2.5 typed and calculated in its window.</summary>
+    Private Function situatieCalculata(ByVal frm As frmInvestitii_2011, ByVal proiect As Long, ByVal mesaje As List(Of String)) As Long
+        Dim sit As Long = situatieNoua(frm, proiect, laData(New List(Of String)), mesaje)
+        Dim sp As frmSituatiiPlata = frmSituatiiPlata.getInstance(sit)
+        Try
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    devizAtasat(sp)
+                    For Each r As dsDeviz.corpDevizRow In CType(membru(sp, "_dtGridDeviz"), dsDeviz.corpDevizDataTable).Select("Sursa='A'")
+                        r("RzDB") = If(CStr(r("Simbol")) = "CA01A1", 6D, 2.5D)
+                    Next
+                    CType(membru(sp, "tsbtnCalcul"), ToolStripButton).PerformClick()
+                    asteapta(500)
+                End Sub))
+        Finally
+            mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() sp.Close()))
+        End Try
+
+        Return sit
     End Function
 
     ''' <summary>The statement's window shown and loaded, the project's estimates attached from its tree's menu: the tree.</summary>
