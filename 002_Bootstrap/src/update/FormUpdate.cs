@@ -59,6 +59,7 @@ namespace update
         private void FormUpdate_Load(object sender, EventArgs e)
         {
             var appPathResult = this.GetAppPath(Config.App.Instance.AppPath());
+            if (appPathResult == null) return;
 
             this._appPath = appPathResult.Item1;
             this._appRoot = appPathResult.Item2;
@@ -188,7 +189,17 @@ namespace update
         {
             if (e.Error != null) 
             {
-                throw e.Error;
+                MessageBox.Show(e.Error.Message, Config.Content.Instance.Error(), MessageBoxButtons.OK);
+                this.chkUpdate.Visible = false;
+                this.btnClose.Text = Config.Content.Instance.Close();
+                return;
+            }
+            if (!(bool)e.Result)
+            {
+                this.lblFiles.Text = Config.Content.Instance.IncompleteInstall();
+                this.chkUpdate.Visible = false;
+                this.btnClose.Text = Config.Content.Instance.Close();
+                return;
             }
             this.prgPercent.Maximum = 1;
             this.prgPercent.Value = 1;
@@ -247,36 +258,43 @@ namespace update
             log.AutoFlush = true;
             bool wasAllExtracted = true;
 
-            foreach (string key in this._hashListRemote.Keys)
+            try
             {
-                this._backgroundWorker.ReportProgress(0, Config.Content.Instance.Run() + i++ + Config.Content.Instance.Of() + key);
-
-                MemoryStream ms = this.DownloadFileList(new Uri(this._fileLoc), new string[] { key })[key];
-                ms.Position = 0;
-                try
+                foreach (string key in this._hashListRemote.Keys)
                 {
-                    using (ZipFile zippedFile = ZipFile.Read(ms))
+                    this._backgroundWorker.ReportProgress(0, Config.Content.Instance.Run() + i++ + Config.Content.Instance.Of() + key);
+
+                    MemoryStream ms = this.DownloadFileList(new Uri(this._fileLoc), new string[] { key })[key];
+                    ms.Position = 0;
+                    try
                     {
-                        if (key != Config.Content.Instance.Splitter1() && key != Config.Content.Instance.Splitter2() && key != Config.Content.Instance.Splitter3())
+                        using (ZipFile zippedFile = ZipFile.Read(ms))
                         {
-                            zippedFile.ExtractAll(this._appRoot.FullName, ExtractExistingFileAction.OverwriteSilently);
+                            if (key != Config.Content.Instance.Splitter1() && key != Config.Content.Instance.Splitter2() && key != Config.Content.Instance.Splitter3())
+                            {
+                                zippedFile.ExtractAll(this._appRoot.FullName, ExtractExistingFileAction.OverwriteSilently);
+                            }
+                        }
+                    }
+                    catch (Exception ex)
+                    {
+                        log.Write(Environment.NewLine);
+                        log.Write(DateTime.Now.ToString());
+                        log.Write(Config.Content.Instance.FailedArchive() + key + Config.Content.Instance.DashExtraction() + ex.Message);
+                        log.Write(Environment.NewLine);
+
+                        if (key != Config.Content.Instance.Dll())
+                        {
+                            wasAllExtracted = false;
                         }
                     }
                 }
-                catch (Exception ex)
-                {
-                    log.Write(Environment.NewLine);
-                    log.Write(DateTime.Now.ToString());
-                    log.Write(Config.Content.Instance.FailedArchive() + key + Config.Content.Instance.DashExtraction() + ex.Message);
-                    log.Write(Environment.NewLine);
-
-                    if (key != Config.Content.Instance.Dll())
-                    {
-                        wasAllExtracted = false;
-                    }
-                }
             }
-            log.Close();
+            finally
+            {
+                log.Close();
+            }
+            e.Result = wasAllExtracted;
             if (!wasAllExtracted)
             {
                 MessageBox.Show(Config.Content.Instance.IncompleteInstall() + Environment.NewLine + Config.Content.Instance.ErrorLog(), Config.Content.Instance.Meh(), MessageBoxButtons.OK);
@@ -334,6 +352,7 @@ namespace update
             {
                 MessageBox.Show(Config.Content.Instance.Write() + Environment.NewLine + Config.Content.Instance.Folder() + appRootDirectoryTree, Config.Content.Instance.WriteDenied(), MessageBoxButtons.OK);
                 this.Close();
+                return null;
             }
 
             string retVal = this.DirSearch(appRootDirectoryTree, Config.Content.Instance.GlobExe());
@@ -376,10 +395,10 @@ namespace update
 
                 foreach (FileSystemAccessRule rule in rules)
                 {
-                    if (identity.Groups.Contains(rule.IdentityReference) &&
-                        (rights & rule.FileSystemRights) == rights)
+                    if (identity.Groups.Contains(rule.IdentityReference) || rule.IdentityReference.Equals(identity.User))
                     {
-                        if (rule.AccessControlType == AccessControlType.Allow) return true;
+                        if (rule.AccessControlType == AccessControlType.Deny && (rights & rule.FileSystemRights) != 0) return false;
+                        if (rule.AccessControlType == AccessControlType.Allow && (rights & rule.FileSystemRights) == rights) return true;
                     }
                 }
             }
@@ -453,6 +472,7 @@ namespace update
                 {
                     MessageBox.Show(Config.Content.Instance.KillError() + this._appName + Environment.NewLine + Config.Content.Instance.SendReport(), Config.Content.Instance.Error(), MessageBoxButtons.OK);
                     this.Close();
+                    return;
                 }
             }
 
