@@ -97,9 +97,8 @@ namespace GarneTo.UpdateVariantaPM
         }
 
         /// <summary>
-        /// Writes the version to the Versiune table. The catch only covers exceptions thrown here,
-        /// and ExecuteCommand returns false instead of throwing, so the Proiect fallback is reached
-        /// only if that call itself throws.
+        /// Writes the version to the Versiune table. If that update reports failure, the version is
+        /// written to Proiect instead; the catch does the same for exceptions thrown here.
         /// </summary>
         private static bool SetVersion(String ver)
         {
@@ -108,7 +107,7 @@ namespace GarneTo.UpdateVariantaPM
             try
             {
                 comm = "UPDATE Versiune SET Versiune=?";
-                res = res && ExecuteCommand(comm, ver);
+                res = res && (ExecuteCommand(comm, ver) || ExecuteCommand("UPDATE Proiect SET Versiune=?", ver));
             }
             catch
             {
@@ -379,8 +378,10 @@ namespace GarneTo.UpdateVariantaPM
 
             for (int i = 0; (i < al.Count); i++)
             {
-                // Maps 1, 2 and 3 to the SimbolWBS names inserted above. Any other value leaves
-                // comm unchanged, so the previous statement runs again.
+                // Maps 1, 2 and 3 to the SimbolWBS names inserted above. Any other value is
+                // skipped.
+                if (!al[i].ToString().Equals("1") && !al[i].ToString().Equals("2") && !al[i].ToString().Equals("3"))
+                    continue;
                 if (al[i].ToString().Equals("1"))
                 {
                     comm = "UPDATE WBS SET tip ='litere mici' WHERE nivel = " + (i + 1);
@@ -678,6 +679,7 @@ SET Activitate.nrechipe = 1, Activitate.indice = 1;";
             }
             catch (Exception Ex)
             {
+                ok = false;
 
             }
             finally
