@@ -173,6 +173,7 @@ namespace Garneto.ComparativInvestitii
             + "             Deviz AS D ON CIEAD.codDeviz = D.codDeviz \n"
             + "   WHERE CIEAD.codComparativ="+codComparativ
             + "\n       AND CIEAD.codInvestitie="+codInvestitie
+            + "\n       AND D.codStructura="+codStructuraDeviz
             ;
             int nrLegaturi = 
                 Optim.getIntegerValue(utilDB.executeScalar(sql))
@@ -238,7 +239,7 @@ namespace Garneto.ComparativInvestitii
                 // When pairings exist, rows are kept by the saved pairing rather than by the
                 // current estimate, so the filter is on CIEAD.codDeviz; filtering on AD here would
                 // drop paired articles that are no longer in the estimate.
-                sql +=   "   WHERE CIEAD.codDeviz = (SELECT codDeviz FROM Deviz WHERE codStructura="+codStructuraDeviz+")"
+                sql +=   "   WHERE CIEAD.codDeviz IN (SELECT codDeviz FROM Deviz WHERE codStructura="+codStructuraDeviz+")"
                     + "\n       AND CIEAD.codInvestitie="+codInvestitie;
             }else{
                 sql +=   "   WHERE    AD.codStructura = " + codStructuraDeviz;
@@ -448,7 +449,7 @@ namespace Garneto.ComparativInvestitii
                 // Only resource types 1 to 4 are listed, matching the types the quantity and price
                 // expressions handle.
                 sql += "   WHERE  (CD.Tip IN (1, 2, 3, 4)) \n"
-                    +  "       AND CIER.codDeviz = (SELECT codDeviz FROM Deviz WHERE codStructura="+codStructuraDeviz+")"
+                    +  "       AND CIER.codDeviz = "+codDeviz
                     +  "\n       AND CIER.codInvestitie="+codInvestitie;
             
             } else{
@@ -502,13 +503,16 @@ namespace Garneto.ComparativInvestitii
                                                                long   codStructura
                                                            )
         {
-            string newExpresie = Expresie;
+            string newExpresie = "";
+            int poz = 0;
 
             // Each operand between + and - gets the structure code appended; e.g. "A+B" with code
-            // 7 gives "A_7+B_7". Replace acts on every occurrence, so an operand that is part of
-            // another, or a repeated operand, gets suffixed more than once.
+            // 7 gives "A_7+B_7". Operands are suffixed one by one in place, and an empty operand,
+            // as before a leading minus, is left as it is.
             foreach(string s in Expresie.Split("+-".ToCharArray())){
-                newExpresie = newExpresie.Replace( s, s+"_"+codStructura );
+                newExpresie += (s.Length > 0 ? s+"_"+codStructura : s)
+                             + (poz + s.Length < Expresie.Length ? Expresie[poz + s.Length].ToString() : "");
+                poz += s.Length + 1;
             }
 
             return newExpresie;
