@@ -121,7 +121,7 @@ namespace Garneto.ComparativInvestitii
             
            
             EnableSave(false);
-            EnablePaste(false);
+            EnablePaste(_clipboard.Count > 0);
             
             SetariFormatare.FormateazaToolStrip(ref tsComparativ);
             foreach (ToolStripItem n in tsComparativ.Items)
@@ -155,7 +155,7 @@ namespace Garneto.ComparativInvestitii
 
         /// <summary>
         /// An enabled Save button means unsaved changes. Yes saves, No discards, and Cancel keeps
-        /// the window open. In the first two cases the window leaves the instance list.
+        /// the window open. Unless closing is cancelled, the window leaves the instance list.
         /// </summary>
         private void frmRaportComparativ_FormClosing(object sender, FormClosingEventArgs e)
         {
@@ -175,8 +175,8 @@ namespace Garneto.ComparativInvestitii
                         e.Cancel = true;
                         return;
                 }
-                _minstances.Remove(this);
             }
+            _minstances.Remove(this);
         }
 
         #endregion
@@ -260,6 +260,7 @@ namespace Garneto.ComparativInvestitii
         /// </summary>
         private void adaugaInClipboard(bool goloreClipboard, bool cut)
         {
+            bool salvareActiva = tsbSalvare.Enabled;
             if (goloreClipboard == true) { _clipboard.Clear(); }
 
             foreach (DataRow n in _dsRaportComparativ.ComparativInvestitiiRaport.Select(""))
@@ -291,7 +292,14 @@ namespace Garneto.ComparativInvestitii
                     row.Delete();
                 }
             }
-            EnablePaste(true);
+            else
+            {
+                EnableSave(salvareActiva);
+            }
+            foreach (frmRaportComparativ fm in _minstances)
+            {
+                if (fm.IsDisposed == false) { fm.EnablePaste(true); }
+            }
         }
 
         /// <summary>
@@ -346,7 +354,10 @@ namespace Garneto.ComparativInvestitii
         {
             adaugaInClipboard(true, true);
             _clipboard.Clear();
-            EnablePaste(false);
+            foreach (frmRaportComparativ fm in _minstances)
+            {
+                if (fm.IsDisposed == false) { fm.EnablePaste(false); }
+            }
         }
 
         private void tsbMoveUp_Click(object sender, EventArgs e)
