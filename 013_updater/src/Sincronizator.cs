@@ -72,6 +72,7 @@ namespace updater
         private void Sincronizator_Load(object sender, EventArgs e)
         {
             Tuple<string, DirectoryInfo> pathCale = GetPathCale(Resources.Main.a());
+            if (pathCale == null) return;
             _pathCaleZipExe = pathCale.Item1;
             _dirWorking = pathCale.Item2;
             if (string.IsNullOrEmpty(_pathCaleZipExe))
@@ -190,11 +191,19 @@ namespace updater
 
         private void bgWorker_RunWorkerCompleted(object sender, RunWorkerCompletedEventArgs e)
         {
-            // The exception is rethrown on the UI thread so that an error inside DoWork is not
-            // lost without notice.
             if (e.Error != null)
             {
-                throw e.Error;
+                MessageBox.Show(e.Error.Message, Resources.Main.E());
+                _abrirSistema.Visible = false;
+                _btnCerrar.Text = Resources.Main.k();
+                return;
+            }
+            if (!(bool)e.Result)
+            {
+                _lblVersion.Text = Resources.Main.T();
+                _abrirSistema.Visible = false;
+                _btnCerrar.Text = Resources.Main.k();
+                return;
             }
 
             _pbBar.Maximum = 1;
@@ -313,6 +322,7 @@ namespace updater
             }
 
             Log.Close();
+            e.Result = !hasOGProblem;
             if (hasOGProblem)
             {
                 MessageBox.Show($"{Resources.Main.T()}{Environment.NewLine}{Resources.Main.t()}", Resources.Main.U(), MessageBoxButtons.OK);
@@ -462,6 +472,7 @@ namespace updater
             {
                 MessageBox.Show($"{Resources.Main.X()}{Environment.NewLine}{Resources.Main.x()}{wrkDir}", Resources.Main.Y(), MessageBoxButtons.OK);
                 Close();
+                return null;
             }
 
             string calezipExe = SearchCalezipExe(wrkDir, Resources.Main.y());
@@ -521,8 +532,13 @@ namespace updater
 
                 foreach (FileSystemAccessRule rule in rules)
                 {
-                    if (identity.Groups.Contains(rule.IdentityReference))
+                    if (rule.IdentityReference.Equals(identity.User) || identity.Groups.Contains(rule.IdentityReference))
                     {
+                        if (rule.AccessControlType == AccessControlType.Deny && (permission & rule.FileSystemRights) != 0)
+                        {
+                            return false;
+                        }
+
                         if ((permission & rule.FileSystemRights) == permission)
                         {
                             if (rule.AccessControlType == AccessControlType.Allow)
