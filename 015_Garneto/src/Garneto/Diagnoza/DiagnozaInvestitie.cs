@@ -147,8 +147,10 @@ namespace Garneto.Diagnoza
         {
             CheckDataSet();
 
-            frmConfigurare frm = new frmConfigurare();
-            frm.ShowDialog();
+            using (frmConfigurare frm = new frmConfigurare())
+            {
+                frm.ShowDialog();
+            }
         }
 
         private static void CheckDataSet()
