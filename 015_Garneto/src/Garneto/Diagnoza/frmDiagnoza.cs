@@ -1702,8 +1702,8 @@ WHERE     (codStructura IN (" + coduriStructuri + @")) AND (Nivel = 100)";
         }
 
         /// <summary>
-        /// Convert turns a NULL or DBNull result into 0, so an investment with no collection type
-        /// is treated as type 0.
+        /// A missing row or a NULL type gives 0, so an investment with no collection type is
+        /// treated as type 0.
         /// </summary>
         private static long getTipColectie(long codInvestitie)
         {
@@ -1711,7 +1711,8 @@ WHERE     (codStructura IN (" + coduriStructuri + @")) AND (Nivel = 100)";
 FROM         Structura
 WHERE     (codStructura = " + codInvestitie + ")";
 
-            long tipColectie = Convert.ToInt64(utilDB.executeScalar(comSql));
+            object rezultat = utilDB.executeScalar(comSql);
+            long tipColectie = rezultat == DBNull.Value ? 0 : Convert.ToInt64(rezultat);
             return tipColectie;
         }
 
