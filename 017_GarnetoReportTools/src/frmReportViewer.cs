@@ -190,7 +190,9 @@ public class frmReportViewer : Form
 			// The focus leaves the page first: Mono moves a removed page's focus through the tab
 			// strip while the strip still selects the removed index (ArgumentOutOfRange).
 			ActiveControl = TabControlRapoarte;
+			TabPage tabPage = TabControlRapoarte.TabPages[selectedIndex];
 			TabControlRapoarte.TabPages.RemoveAt(selectedIndex);
+			tabPage.Dispose();
 		}
 	}
 
@@ -386,14 +388,14 @@ public class frmReportViewer : Form
 	}
 
 	/// <summary>
-	/// Always reads state from m_Instance, including when the preview window closes.
+	/// Reads state from the window being closed, whether main or preview.
 	/// </summary>
 	private void frmReportViewer_FormClosing(object sender, FormClosingEventArgs e)
 	{
-		int width = m_Instance.Width;
-		int height = m_Instance.Height;
-		Point desktopLocation = m_Instance.DesktopLocation;
-		switch (m_Instance.WindowState)
+		int width = Width;
+		int height = Height;
+		Point desktopLocation = DesktopLocation;
+		switch (WindowState)
 		{
 		case FormWindowState.Maximized:
 			clsFormatareCheckBox.set_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "maximizat", true);
