@@ -387,14 +387,14 @@ Public Class frmAddModifCampuriDG
                         Case enum_operatieCampDG.adaugare
                             ' DataTable.Select compares case-insensitively by default, so names
                             ' differing only in case count as duplicates.
-                            If _sursaLst.Select("Denumire='" & utilDB.OptimizareStrForSql(txtDenumire.Text, True) & "'").Length > 0 Then
+                            If _sursaLst.Select("Denumire='" & utilDB.OptimizareStrForSql(txtDenumire.Text, True) & "[' + Simbol + ']'").Length > 0 Then
                                 err.SetError(txtDenumire, "Exista deja un camp cu aceasta denumire!")
                                 Return False
                             End If
                         Case enum_operatieCampDG.modificare
                             ' An unchanged name, ignoring case, skips the duplicate check.
                             If _denumireCamp.ToLower <> utilDB.OptimizareStrForSql(txtDenumire.Text, True).ToLower Then
-                                If _sursaLst.Select("Denumire = '" & utilDB.OptimizareStrForSql(txtDenumire.Text, True) & "'").Length > 0 Then
+                                If _sursaLst.Select("Denumire = '" & utilDB.OptimizareStrForSql(txtDenumire.Text, True) & "[' + Simbol + ']'").Length > 0 Then
                                     err.SetError(txtDenumire, "Exista deja un camp cu aceasta denumire!")
                                     Return False
                                 End If
@@ -430,7 +430,7 @@ Public Class frmAddModifCampuriDG
                             _sursaLst.CaseSensitive = True
                             ' Excludes the edited column's own row so it does not count as a
                             ' duplicate.
-                            If _sursaLst.Select("Simbol='" & utilDB.OptimizareStrForSql(txtSimbol.Text, True) & "' AND Denumire <> '" & _denumireCamp & "'").Length > 0 Then
+                            If _sursaLst.Select("Simbol='" & utilDB.OptimizareStrForSql(txtSimbol.Text, True) & "' AND Denumire <> '" & If(_denumireCamp, "").Replace("'", "''") & "'").Length > 0 Then
                                 err.SetError(txtSimbol, "Exista deja un camp cu acest simbol!")
                                 Return False
                             End If
