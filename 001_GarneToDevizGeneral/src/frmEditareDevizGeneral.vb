@@ -621,6 +621,7 @@ Public Class frmEditareDevizGeneral
             RemoveHandler dtproprietati.ColumnChanged, AddressOf dtproprietati_ColumnChanged
             RemoveHandler dtproprietati.ColumnChanging, AddressOf dtproprietati_ColumnChanging
             dgvProprietati.DataSource = Nothing
+            _lstColoaneAscunse.RemoveAll(Function(c) c.Table Is dtproprietati)
 
         End If
 
@@ -1421,6 +1422,8 @@ Public Class frmEditareDevizGeneral
                 '' se poate pune pe post de rand in deviz un deviz sau echipament
         End Select
 
+        If frmSel Is Nothing Then Exit Sub
+
         ' Pending edits are saved before attaching, because the grid is rebuilt from the database
         ' afterwards and unsaved edits would be lost.
         Salvare(True)
@@ -1646,7 +1649,7 @@ Public Class frmEditareDevizGeneral
                     Exit Sub
                 ElseIf numeColBaza.ToLower = "valoare" Then
 
-                    Dim codNod As Long = getCodNodSelectat
+                    Dim codNod As Long = CLng(e.Row("codDevizGeneral"))
                     'daca randul curent este cap de tabel se verifica daca are deviz
                     If (dtproprietati.Select("codParinte = " & codNod).Length = 0) Then
 
@@ -1674,7 +1677,7 @@ Public Class frmEditareDevizGeneral
 
                         ' The CM flag of the row decides how the formula is checked. On an error
                         ' message the previous value is restored.
-                        val = UtilDG.verificaFormula(moduriEditare.Investitie, _codStructura, getCodNodSelectat, e.ProposedValue.ToString, ecm)
+                        val = UtilDG.verificaFormula(moduriEditare.Investitie, _codStructura, codNod, e.ProposedValue.ToString, ecm)
 
                         If Not String.IsNullOrEmpty(val) Then
 
@@ -1855,6 +1858,7 @@ Public Class frmEditareDevizGeneral
     Private Sub creeazaControaleSumare()
 
         _sumare = New Dictionary(Of String, NumericTextBox)
+        _ctrlSumare.Clear()
         Dim nrco As Integer = 1
         Dim leftctrl As Integer = 80
         For Each col As DataGridViewColumn In _lstDgvColVizibile
@@ -1902,7 +1906,7 @@ Public Class frmEditareDevizGeneral
         For Each ctrl As Control In _ctrlSumare
 
 
-            ctrl.Visible = True
+            ctrl.Visible = vizibil
 
         Next
 
@@ -2041,6 +2045,7 @@ Public Class frmEditareDevizGeneral
 
         End If
 
+        If dtproprietati IsNot Nothing Then _lstColoaneAscunse.RemoveAll(Function(c) c.Table Is dtproprietati)
         Me.Dispose()
         GC.Collect(GC.GetGeneration(Me))
         GC.Collect()
@@ -2331,6 +2336,7 @@ Public Class frmEditareDevizGeneral
         Dim drCamp As DataRow
 
         _lstDgvColVizibile.Clear()
+        _lstDtColVizible.Clear()
 
         For Each drCamp In _dtCampuri.Select(String.Empty, "IndexCamp")
 
@@ -3047,16 +3053,19 @@ Public Class frmEditareDevizGeneral
             CType(dgvProprietati.CurrentCell.OwningRow.DataBoundItem, DataRowView).Row(denumireCampBaza) = frmsimulare.txtFormula.Text
             calculFormulaCelule()
 
+            Salvat = False
 
         End If
-
-        Salvat = False
 
     End Sub
     Private Sub cmsCampuri_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmsCampuri.Opening
 
-        ' This assumes a current row. With none, getCodNodSelectat returns -1 and dr is Nothing.
+        ' With no current row, getCodNodSelectat returns -1, dr is Nothing and the menu does not open.
         Dim dr As DSDate.TreeViewSourceRow = _tblTree.FindBycodNod(getCodNodSelectat)
+        If dr Is Nothing Then
+            e.Cancel = True
+            Exit Sub
+        End If
 
         With tsmiAtaseazaDevize
 
