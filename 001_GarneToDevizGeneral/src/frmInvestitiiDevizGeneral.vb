@@ -478,10 +478,10 @@ Public Class frmInvestitiiDevizGeneral
         ' A value containing "(curenta)" is the template already attached, so nothing is rebuilt.
         ' Only choosing a plain template name removes the indices and summary and attaches the new
         ' template.
-        If row.Recapitulatie.IndexOf("(curenta)") = -1 Then
+        If Not row.IsNull("Recapitulatie") AndAlso row.Recapitulatie.IndexOf("(curenta)") = -1 Then
             ' The template is found by name and the first match is used, so template names need to
             ' be unique.
-            If DsStructuraDevizGeneral.Recapitulatii.Select("Denumire='" & row.Recapitulatie & "'").GetUpperBound(0) > -1 Then
+            If _dsStructuraDG.Recapitulatii.Select("Denumire='" & row.Recapitulatie & "'").GetUpperBound(0) > -1 Then
 
                 ' se sterg inidci
                 sqlcmd = "DELETE FROM Indici WHERE codDeviz = " & row.codDeviz
@@ -492,7 +492,7 @@ Public Class frmInvestitiiDevizGeneral
                 utilDB.executeNonQuery(sqlcmd, cnn)
 
                 ' se updateaza recapitulatie si indicii pentru noua recapitulatie
-                adaugaRecapitulatieLaDeviz(CLng(DsStructuraDevizGeneral.Recapitulatii.Select("Denumire='" & row.Recapitulatie & "'")(0)("codRecapitulatie").ToString), row.codDeviz, cnn)
+                adaugaRecapitulatieLaDeviz(CLng(_dsStructuraDG.Recapitulatii.Select("Denumire='" & row.Recapitulatie & "'")(0)("codRecapitulatie").ToString), row.codDeviz, cnn)
 
             End If
         End If
@@ -816,7 +816,7 @@ Public Class frmInvestitiiDevizGeneral
                 utilDB.executeNonQuery(sqlcmd, New SqlConnection(utilDB.dataBaseConnectionString))
 
                 ' The node's data row is updated in place instead of rebuilding the whole tree.
-                trvInvestitii.SelectedDataSourceNode.DataSource.Denumire = utilDB.OptimizareStrForSql(frm.txtDenumire.Text, True)
+                trvInvestitii.SelectedDataSourceNode.DataSource.Denumire = frm.txtDenumire.Text
 
             End If
         End If
@@ -902,6 +902,11 @@ Public Class frmInvestitiiDevizGeneral
         mpbInvestitii.Visible = False
         Me.Enabled = True
 
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Duplicarea nu a reusit!" & vbCrLf & e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
         Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString)
         Dim tran As SqlTransaction
         Dim sqlcmd As String
@@ -909,18 +914,17 @@ Public Class frmInvestitiiDevizGeneral
         cnn.Open()
         tran = cnn.BeginTransaction
         Try
+            ' se schimba denumirea noului duplicat
+            sqlcmd = "UPDATE Structura SET Denumire='" & _denumireDuplicat & "' WHERE codStructura = " & _codStructuraNou
+            utilDB.executeNonQuery(sqlcmd, cnn, tran)
+
+            ' se schimba denumirea devizului
+            sqlcmd = "UPDATE Deviz SET Denumire='" & _denumireDuplicat & "' WHERE codStructura=" & _codStructuraNou
+            utilDB.executeNonQuery(sqlcmd, cnn, tran)
 
             tran.Commit()
         Finally
             Try
-                ' se schimba denumirea noului duplicat
-                sqlcmd = "UPDATE Structura SET Denumire='" & _denumireDuplicat & "' WHERE codStructura = " & _codStructuraNou
-                utilDB.executeNonQuery(sqlcmd, cnn, tran)
-
-                ' se schimba denumirea devizului
-                sqlcmd = "UPDATE Deviz SET Denumire='" & _denumireDuplicat & "' WHERE codStructura=" & _codStructuraNou
-                utilDB.executeNonQuery(sqlcmd, cnn, tran)
-
                 tran.Rollback()
             Catch
             End Try
