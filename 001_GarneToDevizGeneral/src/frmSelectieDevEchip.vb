@@ -13,7 +13,7 @@ Public Class frmSelectieDevEchip
     Private _selectie As enum_Selectie
     Private _codStructura As Long = -1
     Private _codCapitol As Long = -1
-    Private _coduriDevizeAtasate As String
+    Private _coduriDevizeAtasate As String = "-1"
     Private _lstCoduriDevizeAtasate As New List(Of Long)
     Private _tblTree As New TreeViewSourceDataTable
 
