@@ -175,7 +175,9 @@ Public Class clsFormatareCheckBox
                 chei.Close()
                 Return noRegistryString
             Else
-                Return chei.GetValue(name, noValueString)
+                Dim valoare As Object = chei.GetValue(name, noValueString)
+                chei.Close()
+                Return valoare
             End If
         End Get
         Set(ByVal Value As Object)
@@ -189,7 +191,7 @@ Public Class clsFormatareCheckBox
                     'cheia nu exista, o creez
                     chei = Registry.CurrentUser.CreateSubKey(caleRegistru)
                 Catch ex As Exception
-                    chei.Close()
+                    If Not chei Is Nothing Then chei.Close()
                     Throw New Exception("NU se poate crea in registrii Windows." & vbCrLf & _
                     "Aplicatia nu poate continua." & vbCrLf & vbCrLf & vbCrLf & ex.Message, ex.InnerException)
                 End Try
@@ -221,7 +223,9 @@ Public Class clsFormatareCheckBox
                 chei.Close()
                 Return noRegistryString
             Else
-                Return chei.GetValue(name, noValueString)
+                Dim valoare As Object = chei.GetValue(name, noValueString)
+                chei.Close()
+                Return valoare
             End If
         End Get
         Set(ByVal Value As Object)
@@ -233,7 +237,7 @@ Public Class clsFormatareCheckBox
                     'cheia nu exista, o creez
                     chei = Registry.CurrentUser.CreateSubKey(caleRegistru)
                 Catch ex As Exception
-                    chei.Close()
+                    If Not chei Is Nothing Then chei.Close()
                     Throw New Exception("NU se poate scrie in registrii Windows." & vbCrLf & _
                     "Aplicatia nu poate continua." & vbCrLf & vbCrLf & vbCrLf & ex.Message, ex.InnerException)
                 End Try
@@ -262,7 +266,9 @@ Public Class clsFormatareCheckBox
                 chei.Close()
                 Return noRegistryString
             Else
-                Return chei.GetValue(name, noValueString)
+                Dim valoare As Object = chei.GetValue(name, noValueString)
+                chei.Close()
+                Return valoare
             End If
         End Get
     End Property
@@ -280,7 +286,9 @@ Public Class clsFormatareCheckBox
                 chei.Close()
                 Return noRegistryString
             Else
-                Return chei.GetValue(name, noValueString)
+                Dim valoare As Object = chei.GetValue(name, noValueString)
+                chei.Close()
+                Return valoare
             End If
         End Get
         Set(ByVal Value As Object)
@@ -292,7 +300,7 @@ Public Class clsFormatareCheckBox
                     'cheia nu exista, o creez
                     chei = Registry.CurrentUser.CreateSubKey(caleRegistru)
                 Catch ex As Exception
-                    chei.Close()
+                    If Not chei Is Nothing Then chei.Close()
                     Throw New Exception("NU se poate scrie in registrii Windows." & vbCrLf & _
                     "Aplicatia nu poate continua." & vbCrLf & vbCrLf & vbCrLf & ex.Message, ex.InnerException)
                 End Try
@@ -321,7 +329,9 @@ Public Class clsFormatareCheckBox
                 chei.Close()
                 Return noRegistryString
             Else
-                Return chei.GetValue(name, noValueString)
+                Dim valoare As Object = chei.GetValue(name, noValueString)
+                chei.Close()
+                Return valoare
             End If
         End Get
     End Property
@@ -338,9 +348,9 @@ Public Class clsFormatareCheckBox
                 ' Each entry takes its kind and data from the registry at the time of listing.
                 ' Later registry changes do not refresh the list.
                 For Each denumireValori In chei.GetValueNames
-                    Dim cheiDeschisa As RegistryKey = Registry.CurrentUser.OpenSubKey(caleRegistru, True)
-                    rezultat.Add(New ValoriRegistri_ISCM(subFolder & "\" & denumireValori, denumireValori, chei.GetValueKind(denumireValori), chei.GetValue(denumireValori)))
+                    rezultat.Add(New ValoriRegistri_ISCM(subFolder, denumireValori, chei.GetValueKind(denumireValori), chei.GetValue(denumireValori)))
                 Next
+                chei.Close()
             End If
             Return rezultat
         End Get
@@ -355,9 +365,9 @@ Public Class clsFormatareCheckBox
             If Not chei Is Nothing Then
                 Dim denumireValori As String
                 For Each denumireValori In chei.GetValueNames
-                    Dim cheiDeschisa As RegistryKey = Registry.CurrentUser.OpenSubKey(caleRegistru, True)
-                    rezultat.Add(New ValoriRegistri_DevizD(subFolder & "\" & denumireValori, denumireValori, chei.GetValueKind(denumireValori), chei.GetValue(denumireValori)))
+                    rezultat.Add(New ValoriRegistri_DevizD(subFolder, denumireValori, chei.GetValueKind(denumireValori), chei.GetValue(denumireValori)))
                 Next
+                chei.Close()
             End If
             Return rezultat
         End Get
@@ -395,9 +405,9 @@ Public Class clsFormatareCheckBox
             If Not chei Is Nothing Then
                 Dim denumireSubKeys As String
                 For Each denumireSubKeys In chei.GetSubKeyNames
-                    Dim cheiDeschisa As RegistryKey = Registry.CurrentUser.OpenSubKey(caleRegistru, True)
-                    rezultat.Add(New subKeyRegistri_DevizD(subfolder & denumireSubKeys, denumireSubKeys))
+                    rezultat.Add(New subKeyRegistri_DevizD(subfolder & "\" & denumireSubKeys, denumireSubKeys))
                 Next
+                chei.Close()
             End If
             Return rezultat
         End Get
