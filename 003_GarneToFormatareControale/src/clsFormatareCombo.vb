@@ -482,6 +482,8 @@ Public Class clsFormatareCombo
 
         Next
 
+        Return True
+
     End Function
 
 End Class
