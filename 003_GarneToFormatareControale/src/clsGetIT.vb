@@ -76,7 +76,7 @@ Public Class clsGetIt
                     , "Divehi (Maldives)", "English (Hong Kong)", "French (Cameroon)", "French (Congo [DRC])", "French (Haiti)", "French (Ivory Coast)" _
                     , "French (Mali)", "French (Morocco)", "French (Réunion)", "French (Senegal)", "Georgian (Georgia)", "Gujarati (India)", "Hindi (India)" _
                     , "Inuktitut (Syllabics) (Canada)", "Kannada (India)", "Khmer (Cambodia)", "Konkani (India)", "Lao (Lao PDR)", "Malayalam (India)" _
-                    , "Maltese (Malta)", "Maori (New Zeeland)", "Marathi (India)", "Mongolian (Traditional Mongolian) (China)" _
+                    , "Maltese (Malta)", "Maori (New Zealand)", "Marathi (India)", "Mongolian (Traditional Mongolian) (China)" _
                     , "Mongolian (Traditional Mongolian) (Mongolia)", "Nepali (India)", "Nepali (Nepal)", "Odia (India)", "Oromo (Ethiopia)" _
                     , "Pashto (Afghanistan)", "Punjabi (India)", "Sanskrit (India)", "Sinhala (Sri Lanka)", "Somali (Somalia)" _
                     , "Southern Sotho (South Africa)", "Spanish (Latin America)", "Syriac (Syria)", "Tamil (India)", "Tamil (Sri Lanka)" _
@@ -104,8 +104,8 @@ Public Class clsGetIt
         parola = arh.arhivaXmlOf
         Dim msOut As New MemoryStream()
         Dim binWriter As New BinaryWriter(msOut)
-        Dim fsInp As New FileStream(caleArhiva, FileMode.Open, FileAccess.Read, FileShare.Read)
-        Dim inpStr As New ZipInputStream(fsInp)
+        Using fsInp As New FileStream(caleArhiva, FileMode.Open, FileAccess.Read, FileShare.Read)
+        Using inpStr As New ZipInputStream(fsInp)
         Dim numeSimpluArhiva As String = Path.GetFileNameWithoutExtension(caleArhiva)
         Dim caleRepertoriuArhiva As String = Path.GetDirectoryName(caleArhiva)
         Dim caleDestinatieExtragereArhiva As String = caleRepertoriuArhiva + "\" + numeSimpluArhiva + _sufixFisXML
@@ -133,6 +133,7 @@ Public Class clsGetIt
                         Return Nothing
 
                     End If
+                    Throw
                 End Try
 
                 ' Read returns 0 at the end of the entry.
@@ -143,6 +144,8 @@ Public Class clsGetIt
                 End If
             Loop
         End If
+        End Using
+        End Using
         Return msOut
 
     End Function
