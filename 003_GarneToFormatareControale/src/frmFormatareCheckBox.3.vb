@@ -81,7 +81,10 @@ Partial Public Class frmFormatareCheckBox
             ' WaitForExit blocks the caller until the import finishes.
             Dim RegEdit As System.Diagnostics.Process = System.Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\regedt32.exe", "/s """ & Application.StartupPath & "\uninstall.reg" & """")
             RegEdit.WaitForExit()
+            RegEdit.Dispose()
+            Return True
         End If
+        Return False
 
     End Function
 
@@ -94,17 +97,22 @@ Partial Public Class frmFormatareCheckBox
     ''' </summary>
     Private Sub CopyRegistru(ByVal Key As String, ByVal recursiv As Boolean)
         Key = Key.Replace("\\", "\")
-        Registry.CurrentUser.CreateSubKey(Key.Replace("HKEY_LOCAL_MACHINE\", ""))
+        Using cuKey As RegistryKey = Registry.CurrentUser.CreateSubKey(Key.Replace("HKEY_LOCAL_MACHINE\", ""))
+        End Using
         Dim subKeyName As String, itemName As String
-        For Each itemName In Registry.LocalMachine.OpenSubKey(Key.Replace("HKEY_LOCAL_MACHINE\", ""), False).GetValueNames
-            Registry.SetValue(Key.Replace("HKEY_LOCAL_MACHINE", "HKEY_CURRENT_USER"), itemName, Registry.GetValue(Key, itemName, Nothing))
-        Next
+        Using lmKey As RegistryKey = Registry.LocalMachine.OpenSubKey(Key.Replace("HKEY_LOCAL_MACHINE\", ""), False)
+            For Each itemName In lmKey.GetValueNames
+                Registry.SetValue(Key.Replace("HKEY_LOCAL_MACHINE", "HKEY_CURRENT_USER"), itemName, Registry.GetValue(Key, itemName, Nothing))
+            Next
+        End Using
 
         ' Subkeys are copied depth-first with the same flag, so the whole tree is mirrored.
         If recursiv Then
-            For Each subKeyName In Registry.LocalMachine.OpenSubKey(Key.Replace("HKEY_LOCAL_MACHINE\", ""), False).GetSubKeyNames
-                CopyRegistru(String.Concat(Key, "\", subKeyName), recursiv)
-            Next
+            Using lmSubKey As RegistryKey = Registry.LocalMachine.OpenSubKey(Key.Replace("HKEY_LOCAL_MACHINE\", ""), False)
+                For Each subKeyName In lmSubKey.GetSubKeyNames
+                    CopyRegistru(String.Concat(Key, "\", subKeyName), recursiv)
+                Next
+            End Using
         End If
     End Sub
 
@@ -595,6 +603,10 @@ Partial Public Class frmFormatareCheckBox
 
         Catch ex As Exception
             Return 0
+        Finally
+            If regversiuneDDkey IsNot Nothing Then regversiuneDDkey.Close()
+            If regversiuneISCMkey IsNot Nothing Then regversiuneISCMkey.Close()
+            If regversiuneCMkey IsNot Nothing Then regversiuneCMkey.Close()
         End Try
         Return 0
     End Function
