@@ -21,10 +21,14 @@ Public Class LogEroare
         Dim rezultat As String = ""
         rezultat &= "SO: " & My.Computer.Info.OSFullName
         If My.Computer.Info.OSFullName.IndexOf("Windows XP") >= 0 Then
-            rezultat &= "   " & CStr(My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE").OpenSubKey("Microsoft").OpenSubKey("Windows NT").OpenSubKey("CurrentVersion").GetValue("CSDVersion"))
+            Using cheie As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion")
+                rezultat &= "   " & CStr(cheie.GetValue("CSDVersion"))
+            End Using
         End If
         rezultat &= vbCrLf
-        rezultat &= CStr(My.Computer.Registry.LocalMachine.OpenSubKey("Hardware").OpenSubKey("DESCRIPTION").OpenSubKey("System").OpenSubKey("CentralProcessor").OpenSubKey("0").GetValue("ProcessorNameString")) & vbCrLf
+        Using cheie As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Hardware\DESCRIPTION\System\CentralProcessor\0")
+            rezultat &= CStr(cheie.GetValue("ProcessorNameString")) & vbCrLf
+        End Using
         ' Bytes to whole megabytes, e.g. 8589934592 gives 8192MB.
         rezultat &= "Mem:   " & (Math.Round(My.Computer.Info.TotalPhysicalMemory / 1024 / 1024)).ToString & "MB" & vbCrLf
         rezultat &= "RS: " & My.Computer.Info.InstalledUICulture.DisplayName
