@@ -213,10 +213,9 @@ Public Class frmSendEroare
             ' without a backslash makes Substring(0, -1) throw.
             fz.CreateZip(_logFile + ".zip", _logFile.Substring(0, _logFile.LastIndexOf("\")), False, _logFile.Substring(_logFile.LastIndexOf("\") + 1) & "$")
             Vlog = File.ReadAllBytes(_logFile + ".zip")
-            ' Both the temporary zip and the log are deleted here, before the INSERT runs, so the
-            ' log is gone even when the upload below fails.
+            ' The temporary zip is deleted here. The log is deleted only after the INSERT below
+            ' succeeds, so it is kept when the upload fails.
             File.Delete(_logFile + ".zip")
-            File.Delete(_logFile)
         End If
         If (File.Exists(_iniFile)) Then
             vIni = File.ReadAllBytes(_iniFile)
@@ -249,6 +248,7 @@ Public Class frmSendEroare
             cmd.Parameters("?InfoSistem").Value = GetSystemInfos()
 
             cmd.ExecuteNonQuery()
+            If (File.Exists(_logFile)) Then File.Delete(_logFile)
             MsgBox("Fisierul log a fost trimis!")
 
         Catch
@@ -276,8 +276,7 @@ Public Class frmSendEroare
             fz.CreateZip(_logFile + ".zip", _logFile.Substring(0, _logFile.LastIndexOf("\")), False, _logFile.Substring(_logFile.LastIndexOf("\") + 1) & "$")
             Vlog = File.ReadAllBytes(_logFile + ".zip")
             File.Delete(_logFile + ".zip")
-            ' As in SendLog, the log is deleted before the INSERT is attempted.
-            File.Delete(_logFile)
+            ' As in SendLog, the log is deleted only after the INSERT succeeds.
         End If
         If (File.Exists(_iniFile)) Then
             vIni = File.ReadAllBytes(_iniFile)
@@ -310,6 +309,7 @@ Public Class frmSendEroare
             Me.MySqlCommand1.Parameters("?InfoSistem").Value = GetSystemInfos()
 
             Me.MySqlCommand1.ExecuteNonQuery()
+            If (File.Exists(_logFile)) Then File.Delete(_logFile)
             MsgBox("Eroarea a fost trimisa!")
             ' The form closes only after a successful insert, so after a failure the user can
             ' still print.
