@@ -183,9 +183,20 @@ Public Class frmSelectieAvansata
             For Each dr As DataRow In DsReorganizareActivitati1.Activitate.Select("codObiect = 0")
 
                 NodeActivitate = New TreeNode(dr("Denumire").ToString)
+                NodeActivitate.Tag = CInt(dr("codWindoc"))
                 trvActivitati.Nodes.Add(NodeActivitate)
                 For Each rowSubactivitate As DataRow In DsReorganizareActivitati1.Activitate.Select("codObiect = " + dr("codWindoc").ToString)
                     NodeSubactivitate = New TreeNode(rowSubactivitate("denumire").ToString)
+                    If CInt(rowSubactivitate("idCorpDeviz")) = 0 Then
+                        NodeSubactivitate.Tag = CInt(rowSubactivitate("codWindoc"))
+                        For Each rowLinie As DataRow In DsReorganizareActivitati1.Activitate.Select("codObiect = " + rowSubactivitate("codWindoc").ToString)
+                            Dim NodeLinie As New TreeNode(rowLinie("Denumire").ToString)
+                            NodeLinie.Tag = rowLinie("idCorpDeviz")
+                            NodeSubactivitate.Nodes.Add(NodeLinie)
+                        Next
+                    Else
+                        NodeSubactivitate.Tag = rowSubactivitate("idCorpDeviz")
+                    End If
                     NodeActivitate.Nodes.Add(NodeSubactivitate)
                 Next
             Next
@@ -212,9 +223,12 @@ Public Class frmSelectieAvansata
         ' Commits a pending cell edit so the Selectat values are in the rows before the Select
         ' below.
         Dim result As Boolean = dtgArticole.EndEdit()
+        If trvObDev.SelectedNode Is Nothing Then
+            Return
+        End If
         inputbox = New PMClase.InputBox("Introduceti Denumirea", "Denumire", Nothing, "text", 190, False)
         inputbox.StartPosition = FormStartPosition.CenterParent
-        If inputbox.ShowDialog = Windows.Forms.DialogResult.OK And inputbox.Text <> "" Then
+        If inputbox.ShowDialog = Windows.Forms.DialogResult.OK And CStr(inputbox.Value) <> "" Then
             'creaza activitate
             Dim objMaxValue As Object
             objMaxValue = DsReorganizareActivitati1.Activitate.Compute("max(idActivitate)", "")
@@ -267,9 +281,9 @@ Public Class frmSelectieAvansata
                 ' Lines of provenance "D" take their code from codResursa; all others take it from
                 ' codArticol.
                 If dr("Provenienta").ToString = "D" Then
-                    DsReorganizareActivitati1.Activitate.AddActivitateRow(maxValue, 99, "0", CInt(dr("codResursa")), dr("Denumire").ToString, Date.Today, Date.Today, 0, cod, False, CInt(dr("Autonr")), 0, CInt(trvObDev.SelectedNode.Tag), dr("Pozitie"), "A")
+                    DsReorganizareActivitati1.Activitate.AddActivitateRow(maxValue, 99, "0", CInt(dr("codResursa")), dr("Denumire").ToString, Date.Today, Date.Today, 0, cod, False, CInt(dr("Autonr")), 0, CInt(dr("codDeviz")), dr("Pozitie"), "A")
                 Else
-                    DsReorganizareActivitati1.Activitate.AddActivitateRow(maxValue, 99, "0", CInt(dr("codArticol")), dr("Denumire").ToString, Date.Today, Date.Today, 0, cod, False, CInt(dr("Autonr")), 0, CInt(trvObDev.SelectedNode.Tag), dr("Pozitie"), "A")
+                    DsReorganizareActivitati1.Activitate.AddActivitateRow(maxValue, 99, "0", CInt(dr("codArticol")), dr("Denumire").ToString, Date.Today, Date.Today, 0, cod, False, CInt(dr("Autonr")), 0, CInt(dr("codDeviz")), dr("Pozitie"), "A")
                 End If
 
                 NodeSubactivitate = New TreeNode(dr("Denumire").ToString)
@@ -283,7 +297,7 @@ Public Class frmSelectieAvansata
     End Sub
 
     Private Sub trvObDev_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvObDev.AfterSelect
-        If Not IsDBNull(trvObDev.Parent) Then
+        If Not e.Node.Parent Is Nothing Then
             idDeviz = trvObDev.SelectedNode.Tag
             CorpDevizBindingSource.Filter = "codDeviz = " + idDeviz.ToString + " AND Mutat = False"
         End If
@@ -449,12 +463,18 @@ Public Class frmSelectieAvansata
                     End If
 
                 Next
+                For Each drActivitate As DataRow In DsReorganizareActivitati1.Activitate.Select("idActivitate = " & CInt(_selectedNode1.Tag).ToString & " AND codWindoc = " & CInt(_selectedNode1.Tag).ToString & " AND idCorpDeviz = 0")
+                    drActivitate.Delete()
+                Next
                 trvActivitati.SelectedNode.Remove()
                 IncarcaTreeObDev()
                 IncarcaTreeEchipamente()
             Else
                 Dim _selectedNode1 As New TreeNode
                 _selectedNode1 = trvActivitati.SelectedNode
+                For Each drActivitate As DataRow In DsReorganizareActivitati1.Activitate.Select("idActivitate = " & CInt(_selectedNode1.Tag).ToString & " AND codWindoc = " & CInt(_selectedNode1.Tag).ToString & " AND idCorpDeviz = 0")
+                    drActivitate.Delete()
+                Next
                 For i As Integer = 0 To _selectedNode1.Nodes.Count - 1
 
                     Dim idCorpDeviz As Integer = trvActivitati.SelectedNode.Nodes(i).Tag
@@ -544,7 +564,7 @@ Public Class frmSelectieAvansata
         End If
         inputbox.StartPosition = FormStartPosition.CenterParent
 
-        If inputbox.ShowDialog = Windows.Forms.DialogResult.OK And inputbox.Text <> "" Then
+        If inputbox.ShowDialog = Windows.Forms.DialogResult.OK And CStr(inputbox.Value) <> "" Then
             'creaza activitate
             Dim objMaxValue As Object
             objMaxValue = DsReorganizareActivitati1.Activitate.Compute("max(idActivitate)", "")
