@@ -38,8 +38,12 @@ Public Class frmTransformareRes
         Dim strSQL As String
         Dim row As DataRow
 
+        Dim resurseActualizate As New List(Of String)
+
         For Each row In Me._dt.Select()
-            If row("UM").ToString <> row("umfinal").ToString Then
+            If row("UM").ToString <> row("umfinal").ToString AndAlso _
+               Not resurseActualizate.Contains(row("IDResursa").ToString) Then
+                resurseActualizate.Add(row("IDResursa").ToString)
                 strSQL = "UPDATE Atasata SET Cantitate=Cantitate * " & _
                          Utils.DecimalToString(CDec(row("Raport"))) & _
                          " WHERE IDResursa=" & row("IDResursa").ToString & _
@@ -223,7 +227,7 @@ Public Class frmTransformareRes
                 row("raport") = 1
             Next
             ' The target unit's own row is hidden, as its ratio stays 1.
-            Me._dvw.RowFilter = "um<>'" & cmb1.Text & "'"
+            Me._dvw.RowFilter = "um<>'" & cmb1.Text.Replace("'", "''") & "'"
         End If
     End Sub
 
