@@ -81,10 +81,10 @@ Public Class AddActRec
         ' daily and weekly loops stop once past it. When finite is True, DSproiect keeps its
         ' default and is never read, since every test on it starts with Not finite.
         Dim finite As Boolean = (ds.Proiect.Rows(0)("tinContDIDS").Equals("DI"))
-        ' Daily and weekly occurrences start from the project start DIP. dtpDI sets only the
-        ' summary's start and the lower bound of the date check; the monthly and yearly branches
-        ' rebuild dataCurenta from DIP.
-        Dim dataCurenta As DateTime = DIP
+        ' Daily and weekly occurrences start from dtpDI, which also sets the summary's start and
+        ' the lower bound of the date check; the monthly and yearly branches rebuild dataCurenta
+        ' from DIP.
+        Dim dataCurenta As DateTime = dtpDI.Value
         Dim DSproiect As DateTime
         If Not finite Then
             DSproiect = CDate(ds.Proiect.Rows(0)("dataSfarsit"))
@@ -111,7 +111,7 @@ Public Class AddActRec
                             ' parent's rows with idSalvare 99. Any other value inserts right after
                             ' that position.
                             If pozitie = -1 Then
-                                ExecutiveSummary.IndexInParent = CInt(ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)) + 1
+                                ExecutiveSummary.IndexInParent = IndexMaximInParinte() + 1
                             Else
                                 ExecutiveSummary.IndexInParent = pozitie + 1
                                 Dim actRows As pmDataSet.ActivitateDataTable = ds.Activitate
@@ -167,7 +167,7 @@ Public Class AddActRec
                             ExecutiveSummary.CodWindoc = Activitate.GetCodWindocDS(ds.Activitate)
                             ExecutiveSummary.CodObiect = Me.codObiect
                             If pozitie = -1 Then
-                                ExecutiveSummary.IndexInParent = CInt(ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)) + 1
+                                ExecutiveSummary.IndexInParent = IndexMaximInParinte() + 1
                             Else
                                 ExecutiveSummary.IndexInParent = pozitie + 1
                                 Dim actRows As pmDataSet.ActivitateDataTable = ds.Activitate
@@ -232,7 +232,7 @@ Public Class AddActRec
                             ExecutiveSummary.CodWindoc = Activitate.GetCodWindocDS(ds.Activitate)
                             ExecutiveSummary.CodObiect = Me.codObiect
                             If pozitie = -1 Then
-                                ExecutiveSummary.IndexInParent = CInt(ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)) + 1
+                                ExecutiveSummary.IndexInParent = IndexMaximInParinte() + 1
                             Else
                                 ExecutiveSummary.IndexInParent = pozitie + 1
                                 Dim actRows As pmDataSet.ActivitateDataTable = ds.Activitate
@@ -249,11 +249,12 @@ Public Class AddActRec
                             ExecutiveSummary.RecalculeazaSimbolActivitate()
                             Dim k As Integer = 0
                             ' Each pass of n is one round through the selected weekdays, so apari
-                            ' counts rounds, not occurrences. Three rounds with Monday and
-                            ' Wednesday checked create six activities, numbered 1 to 6 by k.
+                            ' counts rounds, not occurrences; the first round skips weekdays before
+                            ' the start day. Three full rounds with Monday and Wednesday checked
+                            ' create six activities, numbered 1 to 6 by k.
                             For n As Integer = 0 To apari - 1
                                 For j As Integer = 0 To (zi.Length - 1)
-                                    If zi(j).ToString.Equals("1") Then
+                                    If zi(j).ToString.Equals("1") AndAlso (n > 0 OrElse j >= dataCurenta.DayOfWeek) Then
                                         ' Walks forward one day at a time until the weekday number
                                         ' equals j. Since j is 0 to 6, a match comes within six
                                         ' steps, so the loop always ends. After a match it moves
@@ -283,9 +284,8 @@ Public Class AddActRec
                                 ' nothing, so the next round starts the day after the last
                                 ' occurrence; index 1 adds 7 days. Example with Monday and
                                 ' Wednesday checked, starting Wednesday the 3rd: the first round
-                                ' gives Monday 8 and Wednesday 10 and leaves Thursday 11. Index 0
-                                ' then gives 15 and 17; index 1 jumps to Thursday 18 and gives 22
-                                ' and 24.
+                                ' gives Wednesday 3 and leaves Thursday 4. Index 0 then gives 8
+                                ' and 10; index 1 jumps to Thursday 11 and gives 15 and 17.
                                 dataCurenta = dataCurenta.AddDays(7 * cbRepet.SelectedIndex)
                                 ' The project end is tested only between rounds, after the week
                                 ' skip, so a round already begun is finished.
@@ -309,7 +309,7 @@ Public Class AddActRec
                             ExecutiveSummary.CodWindoc = Activitate.GetCodWindocDS(ds.Activitate)
                             ExecutiveSummary.CodObiect = Me.codObiect
                             If pozitie = -1 Then
-                                ExecutiveSummary.IndexInParent = CInt(ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)) + 1
+                                ExecutiveSummary.IndexInParent = IndexMaximInParinte() + 1
                             Else
                                 ExecutiveSummary.IndexInParent = pozitie + 1
                                 Dim actRows As pmDataSet.ActivitateDataTable = ds.Activitate
@@ -325,11 +325,13 @@ Public Class AddActRec
                             ExecutiveSummary.Salvare(False)
                             ExecutiveSummary.RecalculeazaSimbolActivitate()
                             Dim k As Integer = 0
+                            Dim primaRunda As Boolean = True
                             ' Each pass is one round of the selected weekdays, followed by the
-                            ' week skip from cbRepet.
+                            ' week skip from cbRepet; the first round skips weekdays before the
+                            ' start day.
                             While dataCurenta < dtpDS.Value
                                 For j As Integer = 0 To (zi.Length - 1)
-                                    If zi(j).ToString.Equals("1") Then
+                                    If zi(j).ToString.Equals("1") AndAlso (Not primaRunda OrElse j >= dataCurenta.DayOfWeek) Then
                                         Do
                                             ' Ends the walk once it passes dtpDS.Value. The later
                                             ' days in the mask then exit at once, and after the
@@ -356,6 +358,7 @@ Public Class AddActRec
                                         Loop
                                     End If
                                 Next
+                                primaRunda = False
                                 dataCurenta = dataCurenta.AddDays(7 * cbRepet.SelectedIndex)
                                 If Not finite AndAlso dataCurenta > DSproiect Then
                                     Exit While
@@ -379,10 +382,10 @@ Public Class AddActRec
                             Dim ExecutiveSummary As Activitate = Activitate.NewActivitate(True, ds.Activitate)
                             ExecutiveSummary.Denumire = txtDenumireActivitate.Text.Trim
                             'setare DataInceput
-                            dataCurenta = New DateTime(dataCurenta.Year, dataCurenta.Month, apari)
-                            ' Moves the first date onto day apari of a month not before the
-                            ' project start. Example: a project start of 20 March with day 5 gives
-                            ' 5 March, then 5 April.
+                            dataCurenta = New DateTime(DIP.Year, DIP.Month, Math.Min(apari, DateTime.DaysInMonth(DIP.Year, DIP.Month)))
+                            ' Moves the first date onto day apari (or the last day of a shorter
+                            ' month) of a month not before the project start. Example: a project
+                            ' start of 20 March with day 5 gives 5 March, then 5 April.
                             While dataCurenta < DIP
                                 dataCurenta = dataCurenta.AddMonths(1)
                             End While
@@ -392,7 +395,7 @@ Public Class AddActRec
                             ExecutiveSummary.CodWindoc = Activitate.GetCodWindocDS(ds.Activitate)
                             ExecutiveSummary.CodObiect = Me.codObiect
                             If pozitie = -1 Then
-                                ExecutiveSummary.IndexInParent = CInt(ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)) + 1
+                                ExecutiveSummary.IndexInParent = IndexMaximInParinte() + 1
                             Else
                                 ExecutiveSummary.IndexInParent = pozitie + 1
                                 Dim actRows As pmDataSet.ActivitateDataTable = ds.Activitate
@@ -444,7 +447,7 @@ Public Class AddActRec
                             Dim ExecutiveSummary As Activitate = Activitate.NewActivitate(True, ds.Activitate)
                             ExecutiveSummary.Denumire = txtDenumireActivitate.Text.Trim
                             'setare DI
-                            dataCurenta = New DateTime(dataCurenta.Year, dataCurenta.Month, apari)
+                            dataCurenta = New DateTime(DIP.Year, DIP.Month, Math.Min(apari, DateTime.DaysInMonth(DIP.Year, DIP.Month)))
                             While dataCurenta < DIP
                                 dataCurenta = dataCurenta.AddMonths(1)
                             End While
@@ -454,7 +457,7 @@ Public Class AddActRec
                             ExecutiveSummary.CodWindoc = Activitate.GetCodWindocDS(ds.Activitate)
                             ExecutiveSummary.CodObiect = Me.codObiect
                             If pozitie = -1 Then
-                                ExecutiveSummary.IndexInParent = CInt(ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)) + 1
+                                ExecutiveSummary.IndexInParent = IndexMaximInParinte() + 1
                             Else
                                 ExecutiveSummary.IndexInParent = pozitie + 1
                                 Dim actRows As pmDataSet.ActivitateDataTable = ds.Activitate
@@ -510,7 +513,7 @@ Public Class AddActRec
                             ExecutiveSummary.CodWindoc = Activitate.GetCodWindocDS(ds.Activitate)
                             ExecutiveSummary.CodObiect = Me.codObiect
                             If pozitie = -1 Then
-                                ExecutiveSummary.IndexInParent = CInt(ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)) + 1
+                                ExecutiveSummary.IndexInParent = IndexMaximInParinte() + 1
                             Else
                                 ExecutiveSummary.IndexInParent = pozitie + 1
                                 Dim actRows As pmDataSet.ActivitateDataTable = ds.Activitate
@@ -527,13 +530,13 @@ Public Class AddActRec
                             ExecutiveSummary.RecalculeazaSimbolActivitate()
                             For i As Integer = 0 To apari - 1
                                 Dim ActivitateRecurenta As Activitate = Activitate.NewActivitate(True, ds.Activitate)
-                                ActivitateRecurenta.Denumire = txtDenumireActivitate.Text.Trim + " " + i.ToString
+                                ActivitateRecurenta.Denumire = txtDenumireActivitate.Text.Trim + " " + (i + 1).ToString
                                 ActivitateRecurenta.DataInceput = dataCurenta
                                 ActivitateRecurenta.DurataOre = CInt(ds.Proiect.Rows(0)("numarOreStandard")) * Convert.ToInt32(dudDurata.Value)
                                 ActivitateRecurenta.DataSfarsit = ActivitateRecurenta.SetareDataSfarsit(ActivitateRecurenta.DataInceput, ActivitateRecurenta.DurataOre, "+", False)
                                 ActivitateRecurenta.CodWindoc = Activitate.GetCodWindocDS(ds.Activitate)
                                 ActivitateRecurenta.CodObiect = ExecutiveSummary.IDActivitate
-                                ActivitateRecurenta.IndexInParent = i
+                                ActivitateRecurenta.IndexInParent = i + 1
                                 ActivitateRecurenta.Salvare(False)
                                 ActivitateRecurenta.RecalculeazaSimbolActivitate()
                                 dataCurenta = dataCurenta.AddYears(1)
@@ -558,7 +561,7 @@ Public Class AddActRec
                             ExecutiveSummary.CodWindoc = Activitate.GetCodWindocDS(ds.Activitate)
                             ExecutiveSummary.CodObiect = Me.codObiect
                             If pozitie = -1 Then
-                                ExecutiveSummary.IndexInParent = CInt(ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)) + 1
+                                ExecutiveSummary.IndexInParent = IndexMaximInParinte() + 1
                             Else
                                 ExecutiveSummary.IndexInParent = pozitie + 1
                                 Dim actRows As pmDataSet.ActivitateDataTable = ds.Activitate
@@ -725,6 +728,14 @@ Public Class AddActRec
     ''' </summary>
     Private Function CalculDSP() As DateTime
         Return ds.Activitate.Compute("MAX(dataSfarsit)", "")
+    End Function
+
+    Private Function IndexMaximInParinte() As Integer
+        Dim max As Object = ds.Activitate.Compute("MAX(indexInParent)", "idSalvare = 99 AND codObiect= " + codObiect.ToString)
+        If IsDBNull(max) Then
+            Return 0
+        End If
+        Return CInt(max)
     End Function
 
     ''' <summary>
