@@ -90,19 +90,9 @@ Public Class EditareActivitate
         Dim k, cantitateNenula As Integer
 
         If TypeOf act Is Wizard.FazeProiect Then
-            CType(act, Wizard.FazeProiect).Note = Me.rtbNote.Rtf
             ' With no decimal places the value prints as a whole number, e.g. 12 gives "12" and
             ' parses to 12. A failed parse keeps the initial 1.
             okDurata = Integer.TryParse(Me.nudDurata.Value.ToString, durata)
-            If okDurata Then
-                If durata > 0 Then
-                    CType(act, Wizard.FazeProiect).Durata = durata
-                Else
-                    CType(act, Wizard.FazeProiect).Durata = durata
-                End If
-            Else
-                CType(act, Wizard.FazeProiect).Durata = durata
-            End If
 
             ' Resurse is a flat list of pairs: even index = resource id, odd index = quantity.
             cantitateNenula = 0
@@ -132,25 +122,26 @@ Public Class EditareActivitate
                     End If
                 End If
             Next
-            ' Notes and duration are already written, so they stay on the object while the dialog
-            ' remains open.
+            ' Notes and duration are written only once a quantity is given, so they stay off the
+            ' object while the dialog remains open.
             If cantitateNenula = 0 Then
                 okInchidere = False
                 MessageBox.Show("Precizati cantitatile de participare." & ControlChars.NewLine & _
                                 "Modificati valorile din coloana 'Cantitate'", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Else
+                CType(act, Wizard.FazeProiect).Note = Me.rtbNote.Rtf
+                If okDurata Then
+                    If durata > 0 Then
+                        CType(act, Wizard.FazeProiect).Durata = durata
+                    Else
+                        CType(act, Wizard.FazeProiect).Durata = durata
+                    End If
+                Else
+                    CType(act, Wizard.FazeProiect).Durata = durata
+                End If
             End If
         Else
-            CType(act, Wizard.ActivitateProiect).Note = Me.rtbNote.Rtf
             okDurata = Integer.TryParse(Me.nudDurata.Value.ToString, durata)
-            If okDurata Then
-                If durata > 0 Then
-                    CType(act, Wizard.ActivitateProiect).Durata = durata
-                Else
-                    CType(act, Wizard.ActivitateProiect).Durata = durata
-                End If
-            Else
-                CType(act, Wizard.ActivitateProiect).Durata = durata
-            End If
 
             cantitateNenula = 0
             For i = 0 To Me.dgvResurse.Rows.Count - 1
@@ -184,6 +175,17 @@ Public Class EditareActivitate
                 okInchidere = False
                 MessageBox.Show("Precizati cantitatile de participare." & ControlChars.NewLine & _
                                 "Modificati valorile din coloana 'Cantitate'", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Else
+                CType(act, Wizard.ActivitateProiect).Note = Me.rtbNote.Rtf
+                If okDurata Then
+                    If durata > 0 Then
+                        CType(act, Wizard.ActivitateProiect).Durata = durata
+                    Else
+                        CType(act, Wizard.ActivitateProiect).Durata = durata
+                    End If
+                Else
+                    CType(act, Wizard.ActivitateProiect).Durata = durata
+                End If
             End If
         End If
 
