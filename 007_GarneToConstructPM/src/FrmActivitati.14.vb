@@ -45,6 +45,7 @@ Partial Public Class frmActivitati
         ' Each activity is reloaded by id under idSalvare 99, so it sees the saves made earlier in
         ' this loop.
         For i = 0 To listaAct.Count - 1
+            dataMinima = Date.MinValue
             If eDI Then
                 'Mergem in jos
                 act = Activitate.GetActivitate(listaAct.Item(i), True, CType(PmDataSet.Activitate, DataTable), True, True, 99)
@@ -82,14 +83,14 @@ Partial Public Class frmActivitati
                     If act.Predecesori(j).TipPrecedenta = TipPrecedenta.SF_SF Then
                         If actPred.DataSfarsit >= DataInceputActPred Then
                             dataMinima = DataInceputActPred
-                            DataInceputActPred = getDataIntarziata(actPred, actPred.DataSfarsit, act.Predecesori(0).Intarziere)
+                            DataInceputActPred = getDataIntarziata(actPred, actPred.DataSfarsit, act.Predecesori(j).Intarziere)
                             act.DataInceput = DataInceputActPred
                             act.DataSfarsit = act.SetareDataSfarsit(DataInceputActPred, act.DurataOre, "+", False)
                             act.Save()
                         End If
                     ElseIf act.Predecesori(j).TipPrecedenta = TipPrecedenta.SS_INC Then
                         If actPred.DataInceput >= DataInceputActPred Then
-                            DataInceputActPred = getDataIntarziata(actPred, actPred.DataInceput, act.Predecesori(0).Intarziere)
+                            DataInceputActPred = getDataIntarziata(actPred, actPred.DataInceput, act.Predecesori(j).Intarziere)
                             act.DataInceput = DataInceputActPred
                             act.DataSfarsit = act.SetareDataSfarsit(DataInceputActPred, act.DurataOre, "+", False)
                             act.Save()
@@ -97,7 +98,7 @@ Partial Public Class frmActivitati
                     ElseIf act.Predecesori(j).TipPrecedenta = TipPrecedenta.IS_INC Then
                         If actPred.DataInceput >= DataInceputActPred Then
                             dataMinimaInc = DataInceputActPred
-                            DataInceputActPred = getDataIntarziata(actPred, actPred.DataInceput, act.Predecesori(0).Intarziere)
+                            DataInceputActPred = getDataIntarziata(actPred, actPred.DataInceput, act.Predecesori(j).Intarziere)
                             ' For IS_INC, the activity must end on the working day before the
                             ' delayed predecessor date. Its start is then computed backward from
                             ' its duration.
@@ -118,12 +119,12 @@ Partial Public Class frmActivitati
                     ElseIf act.Predecesori(j).TipPrecedenta = TipPrecedenta.IS_SF Then
                         If actPred.DataSfarsit >= DataInceputActPred Then
                             dataMinimaSf = DataInceputActPred
-                            DataInceputActPred = getDataIntarziata(actPred, actPred.DataSfarsit, act.Predecesori(0).Intarziere)
+                            DataInceputActPred = getDataIntarziata(actPred, actPred.DataSfarsit, act.Predecesori(j).Intarziere)
                             act.DataSfarsit = DataInceputActPred
                             act.DataInceput = act.SetareDataSfarsit(act.DataSfarsit, act.DurataOre, "-", False)
                             ' dataMinima is set only in the SF_SF branch. The floor applies only
-                            ' when its short date text differs from 1/1/0001.
-                            If Not dataMinima.ToShortDateString.Equals("1/1/0001") Then
+                            ' when it was set for the current activity.
+                            If dataMinima <> Date.MinValue Then
                                 If act.DataInceput < dataMinima Then
                                     act.DataInceput = act.UrmatoareaZiLucratoare(dataMinima)
                                     act.DataSfarsit = act.SetareDataSfarsit(act.DataInceput, act.DurataOre, "+", False)
@@ -168,7 +169,7 @@ Partial Public Class frmActivitati
                     act.Save()
                 ElseIf act.Precede(0).TipPrecedenta = TipPrecedenta.SS_INC Then
                     act.DataInceput = actPred.DataInceput
-                    act.DataSfarsit = actPred.SetareDataSfarsit(act.DataInceput, act.DurataOre, "+", False)
+                    act.DataSfarsit = act.SetareDataSfarsit(act.DataInceput, act.DurataOre, "+", False)
                     ' A forward result must not end after the project end. If it would, the
                     ' activity is pulled back to end on that date.
                     If act.DataSfarsit > CType(Me.currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit"), Date) Then
