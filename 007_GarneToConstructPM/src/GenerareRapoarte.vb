@@ -157,12 +157,12 @@ Public Class GenerareRapoarte
         Next
         conditieFiltrareResurse &= ")"
         Dim rows() As GarneTo.PMDatasets.pmDataSet.AtasataRow
-        ' With no matching activities the list would be the empty "()", so the activity condition
-        ' is dropped and every attached resource of this type with idSalvare 99 is taken.
+        ' With no matching activities the list would be the empty "()", so no select is run
+        ' and no attached resource is taken.
         If atds.Length <> 0 Then
             rows = CType(ds.Atasata.Select("idActivitate IN " & conditieFiltrareResurse & " AND tip = " & CInt(tipRes).ToString & "  AND idSalvare=" & 99 & ""), GarneTo.PMDatasets.pmDataSet.AtasataRow())
         Else
-            rows = CType(ds.Atasata.Select("tip = " & CInt(tipRes).ToString & "  AND idSalvare=" & 99 & ""), GarneTo.PMDatasets.pmDataSet.AtasataRow())
+            rows = New GarneTo.PMDatasets.pmDataSet.AtasataRow() {}
         End If
         Dim r As GarneTo.PMDatasets.pmDataSet.AtasataRow
         Dim res As GarneTo.PMDatasets.pmDataSet.ListaResurseRow
