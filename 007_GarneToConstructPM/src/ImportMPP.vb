@@ -28,6 +28,10 @@ Public Class ImportMPP
         If ofdSelectie.ShowDialog = Windows.Forms.DialogResult.OK Then
             tbCale.Text = ofdSelectie.FileName
             CreeazaDS()
+            If dsMPP.Tables("Project") Is Nothing Then
+                tbCale.Text = String.Empty
+                Exit Sub
+            End If
             ' The file's project name is cut at its last dot, e.g. "Bridge.mpp" gives "Bridge"; a
             ' name without a dot makes Substring fail.
             txtDenumire.Text = dsMPP.Tables("Project").Rows(0).Item("name").ToString.Substring(0, dsMPP.Tables("Project").Rows(0).Item("name").ToString.LastIndexOf("."))
@@ -96,10 +100,12 @@ Public Class ImportMPP
     End Sub
 
     Private Sub CreeazaDS()
+        dsMPP = New DataSet
         Dim fs As FileStream = New FileStream(tbCale.Text, FileMode.Open)
         Try
             dsMPP.ReadXml(fs)
         Catch ex As Exception
+            dsMPP = New DataSet
             MessageBox.Show(ex.Message, "Eroare import!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             fs.Close()
@@ -229,6 +235,7 @@ Public Class ImportMPP
         Dim cmdProiect As OleDbCommand
         Dim myConnection As OleDbConnection = DBUtils.ConnectionFromFile(cale)
         myConnection.Open()
+        Try
         Dim i As Integer
         Dim intervalulOreDeLucru As String = String.Empty
         For Each localDaytimeRow As DataRow In dsMPP.Tables("WorkingTimes").Select("")
@@ -415,7 +422,7 @@ Public Class ImportMPP
                 resursaNoua.Save()
                 Dim rasignariDeAlocat() As DataRow = dsMPP.Tables("Assignment").Select("ResourceUID = '" & linieResursa.Item("UID").ToString & "'")
                 For Each rasignare As DataRow In rasignariDeAlocat
-                    Dim activitateMPP() As DataRow = dsMPP.Tables("Task").Select("ID = '" & rasignare.Item("TaskUID").ToString & "'")
+                    Dim activitateMPP() As DataRow = dsMPP.Tables("Task").Select("UID = '" & rasignare.Item("TaskUID").ToString & "'")
                     If activitateMPP.Length > 0 Then
                         ' The task is found in the new data by its OutlineNumber, which was stored
                         ' as simbolActivitate.
@@ -431,7 +438,9 @@ Public Class ImportMPP
             End If
             bgw.ReportProgress(CInt(((i - 1) * 100) / (CType(dsMPP.Tables("Task").Rows.Count + dsMPP.Tables("Resource").Rows.Count, Double))))
         Next
-        myConnection.Close()
+        Finally
+            myConnection.Close()
+        End Try
     End Sub
 
     Private Sub bgw_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgw.ProgressChanged
@@ -444,6 +453,11 @@ Public Class ImportMPP
     End Sub
 
     Private Sub bgw_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Eroare import!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Return
+        End If
         ' Each adapter is pointed at the new file before saving, so the in-memory tables land in
         ' the imported project.
         Me.ActivitateTableAdapter.Connection = DBUtils.ConnectionFromFile(cale)
@@ -482,6 +496,6 @@ Public Class ImportMPP
 
     Private Sub dtpDataSfarsit_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpDataSfarsit.ValueChanged
         Dim proposedDate As Date = CDate(dsMPP.Tables("Project").Rows(0).Item("FinishDate"))
-        dtpDataInceput.Value = proposedDate
+        dtpDataSfarsit.Value = proposedDate
     End Sub
 End Class
