@@ -199,7 +199,8 @@ Public Class UtilizatoriIni
                 ' path.
                 If arrUser(i).CaleaBDserver = "" Then
                     arrUser(i).CaleaBDserver = "nedefinit"
-                ElseIf arrUser(i).CaleaPM = "" Then
+                End If
+                If arrUser(i).CaleaPM = "" Then
                     arrUser(i).CaleaPM = "nedefinit"
                 End If
                 Return "gasit"
