@@ -423,7 +423,7 @@ Public Class Wizard
 
     Private Sub btnGata_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGata.Click
 
-        Me.denumireProiect = Me.UcDenumireProiect.tbDenumire.Text
+        Me.denumireProiect = Me.UcDenumireProiect.tbDenumire.Text.Trim
 
         ' The template pm.mdb is copied to the project path before any step check, so every branch
         ' below writes into that copy.
@@ -437,8 +437,8 @@ Public Class Wizard
             Else
                 Me.Close()
 
+                Dim con As New OleDbConnection(DBUtils.ConnectionStringFromFile(Me.cale))
                 Try
-                    Dim con As New OleDbConnection(DBUtils.ConnectionStringFromFile(Me.cale))
                     con.Open()
                     ' OLE DB binds "?" parameters by position, so the name given to AddWithValue
                     ' does not matter. Only the project name comes from the user; the other values
@@ -457,9 +457,22 @@ Public Class Wizard
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "Atentie!", _
                                         MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Finally
+                    con.Close()
                 End Try
             End If
         ElseIf Me.UcFazeProiect.Visible Then
+            Dim n As Integer = 0
+            For Each dgr As DataGridViewRow In Me.UcFazeProiect.dgvFaze.Rows
+                If Not dgr.IsNewRow Then
+                    n += 1
+                End If
+            Next
+            If n = 0 Then
+                MessageBox.Show("Introduceti fazele proiectului.", "Atentie!", _
+                   MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             Dim con As New OleDbConnection(DBUtils.ConnectionStringFromFile(Me.cale))
             Try
                 con.Open()
@@ -512,8 +525,6 @@ Public Class Wizard
 
         ElseIf Me.UcTaskuriProiect.Visible Then
 
-            Me.Close()
-
             Dim con As New OleDbConnection(DBUtils.ConnectionStringFromFile(Me.cale))
             Try
                 con.Open()
@@ -562,9 +573,12 @@ Public Class Wizard
                 Loop
             End If
 
+            Me.Close()
+
             Me.SalvareFaze()
             Me.SalvareActivitati()
 
+            i = 1
             For Each dgr As DataGridViewRow In Me.UcTaskuriProiect.dgvActivitati.Rows
                 If Not dgr.IsNewRow Then
                     Dim act As New ActivitateProiect(Me.lastIndex, dgr.Cells(0).Value.ToString)
@@ -596,8 +610,6 @@ Public Class Wizard
             Me.ProiectNou(Me.denumireProiect)
         ElseIf Me.UcResurse.Visible Then
 
-            Me.Close()
-
             Dim con As New OleDbConnection(DBUtils.ConnectionStringFromFile(Me.cale))
             Try
                 con.Open()
@@ -624,6 +636,8 @@ Public Class Wizard
             Me.ProiectTableAdapter.Update(Me.PmDataSet.Proiect)
 
             Me.WbsTableAdapter.Fill(Me.PmDataSet.WBS)
+
+            Me.Close()
 
             Me.SalvareFaze()
             Me.SalvareActivitati()
@@ -639,8 +653,6 @@ Public Class Wizard
 
         ElseIf Me.UcAtribuire.Visible Then
 
-            Me.Close()
-
             Dim con As New OleDbConnection(DBUtils.ConnectionStringFromFile(Me.cale))
             Try
                 con.Open()
@@ -667,6 +679,8 @@ Public Class Wizard
             Me.ProiectTableAdapter.Update(Me.PmDataSet.Proiect)
 
             Me.WbsTableAdapter.Fill(Me.PmDataSet.WBS)
+
+            Me.Close()
 
             Me.SalvareFaze()
             Me.SalvareActivitati()
@@ -798,14 +812,14 @@ Public Class Wizard
 
                 Dim pret As Decimal
                 ' Parsing uses the current culture. A price that does not parse is stored as 0.
-                Dim bool As Boolean = Decimal.TryParse(dgr.Cells(2).Value.ToString, pret)
+                Dim bool As Boolean = Decimal.TryParse(Convert.ToString(dgr.Cells(2).Value), pret)
                 If bool Then
                     r.Pret = pret
                 Else
                     r.Pret = 0D
                 End If
 
-                r.UM = dgr.Cells(3).Value.ToString
+                r.UM = Convert.ToString(dgr.Cells(3).Value)
 
                 r.Save()
                 i += 1
@@ -870,10 +884,10 @@ Public Class Wizard
                         Dim id As Integer = 0
 
                         ' The number before the first dot in the node text, minus one, is used as
-                        ' a position in activitati. Activities are numbered by a running counter j
-                        ' across all phases, so "3. Zidarie" gives id 2 and opens activitati(2),
-                        ' even when it sits under the second phase. This holds only while
-                        ' activitati lists activities in the same order the tree numbered them.
+                        ' a position in the activities listed phase by phase, as the tree numbered
+                        ' them. Activities are numbered by a running counter j across all phases,
+                        ' so "3. Zidarie" gives id 2 and opens the third of them, even when it
+                        ' sits under the second phase.
                         id = CInt(Me.UcAtribuire.KsTreeList1.SelectedNode.Columns(0).ToString.Substring(0, Me.UcAtribuire.KsTreeList1.SelectedNode.Columns(0).ToString.IndexOf("."))) - 1
 
                         Dim isActivity As Boolean = False
@@ -891,7 +905,11 @@ Public Class Wizard
                                 Return
                             End If
 
-                            Dim form As New EditareActivitate(CType(Me.activitati.Item(id), ActivitateProiect), _
+                            Dim ordine As New ArrayList
+                            For Each f As FazeProiect In Me.faze
+                                ordine.AddRange(Me.Selectie(f.Index))
+                            Next
+                            Dim form As New EditareActivitate(CType(ordine.Item(id), ActivitateProiect), _
                                                              New DataView(Me.PmDataSet.Resursa))
                             form.ShowDialog()
                         Else
