@@ -349,6 +349,7 @@ Public Class ctrlListaResurse
         Dim frm As New frmResursa(ds)
 
         If frm.ShowDialog = DialogResult.OK Then
+            NavClicked = String.Empty
             Call fillDataGrid_dtgBrowse(tipRes, sort)
         End If
     End Sub
@@ -402,6 +403,7 @@ Public Class ctrlListaResurse
     ''' This repeats the ctmSterg_Click flow, and a change to one should be mirrored in the other.
     ''' </summary>
     Private Sub dtgListaResurse_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtgListaResurse.KeyDown
+        If frmPrincipal.ArePermisiuneEditarePreturi = False Then Return
         If e.KeyCode = Keys.Delete AndAlso dtgListaResurse.CurrentRow IsNot Nothing AndAlso dtgListaResurse.CurrentRow.Index >= 0 Then
 
             ' To access to current Row binded Item (current selected row)
@@ -984,6 +986,7 @@ Public Class ctrlListaResurse
         ' The copy holds the selected rows in the same filter and sort order as the listing, so
         ' row i of dt is the i-th row shown. Only its idResursa values are read.
         Dim dt As New DataTable()
+        Dim enforceAnterior As Boolean = ds.EnforceConstraints
         ds.EnforceConstraints = False
         dt = ds.Resursa.Clone()
         dt.Constraints.Clear()
@@ -991,6 +994,7 @@ Public Class ctrlListaResurse
         For i As Integer = 0 To drResurse.Length - 1
             dt.ImportRow(drResurse(i))
         Next
+        ds.EnforceConstraints = enforceAnterior
 
 
         totalRows = dt.Rows.Count()
