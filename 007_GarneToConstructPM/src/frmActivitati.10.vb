@@ -66,15 +66,15 @@ Partial Public Class frmActivitati
 
         If currentDS.Tables("Proiect").Rows.Count > 0 AndAlso currentDS.Tables("Proiect").Rows(0).Item("tinContDIDS").Equals("DI") Then
             tinContDIDS = "DI"
-            Me.Gantt1.TimeItemLayouts(0).AllowResizeWest = True
-            Me.Gantt1.TimeItemLayouts(1).AllowResizeWest = True
-            Me.Gantt1.TimeItemLayouts(2).AllowResizeWest = True
-            Me.Gantt1.TimeItemLayouts(3).AllowResizeWest = True
+            Me.Gantt1.TimeItemLayouts(0).AllowResizeWest = False
+            Me.Gantt1.TimeItemLayouts(1).AllowResizeWest = False
+            Me.Gantt1.TimeItemLayouts(2).AllowResizeWest = False
+            Me.Gantt1.TimeItemLayouts(3).AllowResizeWest = False
 
-            Me.Gantt1.TimeItemLayouts(0).AllowResizeEast = False
-            Me.Gantt1.TimeItemLayouts(1).AllowResizeEast = False
-            Me.Gantt1.TimeItemLayouts(2).AllowResizeEast = False
-            Me.Gantt1.TimeItemLayouts(3).AllowResizeEast = False
+            Me.Gantt1.TimeItemLayouts(0).AllowResizeEast = True
+            Me.Gantt1.TimeItemLayouts(1).AllowResizeEast = True
+            Me.Gantt1.TimeItemLayouts(2).AllowResizeEast = True
+            Me.Gantt1.TimeItemLayouts(3).AllowResizeEast = True
             If currentDS.Tables("Proiect").Rows(0).Item("rezolutieGantt").ToString.Equals(String.Empty) = False Then
                 Dim rez() As String
                 Dim cc As String = currentDS.Tables("Proiect").Rows(0).Item("rezolutieGantt").ToString
@@ -322,7 +322,11 @@ Partial Public Class frmActivitati
             Dim val As String = afterEdit.Cell.GridNode.CellValueAsString(colIndex)
             If Not IsNumeric(val) Then
                 MessageBox.Show("Introduceti doar valori numerice", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                afterEdit.Cell.Content.Value = ultimaValoare.ToString
+                If ultimaValoare IsNot Nothing Then
+                    afterEdit.Cell.Content.Value = ultimaValoare.ToString
+                Else
+                    afterEdit.Cell.Content.Value = String.Empty
+                End If
             Else
                 CType(afterEdit.Cell.GridNode.ListItemWhenDataBound, DataRowView).Row("cantitate") = val
             End If
