@@ -514,6 +514,12 @@ Partial Public Class frmActivitati
                     Me.inMouseDown = False
                 End If
             End If
+        Else
+            e.Allow = False
+            If Me.inMouseDown Then
+                Windows.Forms.MessageBox.Show("Pentru a putea efectua modificari asupra activitatilor trebuie sa " & Environment.NewLine & " eliminati criteriile de filtrare si grupare alese.", "Atentie!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Me.inMouseDown = False
+            End If
         End If
     End Sub
 
