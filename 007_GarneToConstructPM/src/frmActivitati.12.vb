@@ -207,7 +207,7 @@ Partial Public Class frmActivitati
                     'ajuns la capat
                     Dim activitati As System.Collections.ArrayList = OrdonareActivitatiDS(activitate1, CType(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit"), Date))
                     For i As Integer = 0 To activitati.Count - 1
-                        Dim ac As Activitate = Activitate.GetActivitate(CType(activitati.Item(i), Integer), True, currentDS.Activitate, False, False, 99)
+                        Dim ac As Activitate = Activitate.GetActivitate(CType(activitati.Item(i), InfoAct).id, True, currentDS.Activitate, False, False, 99)
 
                         ' Each activity moves earlier by the number of working days dragged, not
                         ' calendar days. nrZileAdaugate counts upward in both drag directions.
@@ -357,6 +357,7 @@ Partial Public Class frmActivitati
         If activitate1.TipCalcul = TipCalcul.Prin_Norme OrElse activitate1.TipCalcul = TipCalcul.Prin_Normare_Norme Then
             Dim f As New frmTipCalcul
             Dim r As DialogResult = f.ShowDialog
+            f.Dispose()
             If r = Windows.Forms.DialogResult.Yes Then
                 activitate1.TipCalcul = TipCalcul.Neutru
                 activitate1.Save()
@@ -506,6 +507,7 @@ Partial Public Class frmActivitati
 
                             For Each row1 As DataRow In dtModificate.Rows
                                 For Each row2 As DataRow In currentDS.Activitate
+                                    If row1.RowState <> DataRowState.Deleted AndAlso row2.RowState <> DataRowState.Deleted Then
                                     If CType(row1.Item("idActivitate"), Integer) = _
                                     CType(row2.Item("idActivitate"), Integer) Then
                                         ' Here only the duration decides whether a row is
@@ -520,6 +522,7 @@ Partial Public Class frmActivitati
                                             act.Save()
                                             Exit For
                                         End If
+                                    End If
                                     End If
                                 Next
                             Next
