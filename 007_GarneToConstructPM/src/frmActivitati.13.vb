@@ -138,6 +138,9 @@ Partial Public Class frmActivitati
                     ' later than midnight on the project's last day counts as past the project
                     ' end.
                     If activAfterMove.DataSfarsit > CDate(CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataSfarsit"), DateTime)).ToShortDateString) Then
+                        inAfterMove = True
+                        dataAux = activAfterMove.DataSfarsit
+                        activAfterMove.DataSfarsit = CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataSfarsit"), DateTime))
                         activAfterMove.DataInceput = activAfterMove.SetareDataSfarsit(CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataSfarsit"), DateTime)), activAfterMove.DurataOre, "-", False)
                         textExceptieQ = "Ati mutat activitatea  '" & activAfterMove.Denumire & "' pentru a se finaliza la data '" & dataAux.ToShortDateString & "'. " & Chr(13) & Chr(10) & _
                                     "Aceasta data este dupa data de sfarsit a proiectului ('" & CDate(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit")).ToShortDateString & "')"
@@ -267,7 +270,7 @@ Partial Public Class frmActivitati
                     ' 35 percent gives a 70 px line, 4 px thick and centred vertically.
                     w = Fix(Math.Round(e.Rect.Width * procentIncheiat / 100))
                     yMijloc = Fix(e.Rect.Top + e.Rect.Height / 2)
-                    e.G.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.Black), System.Drawing.Rectangle.FromLTRB(e.Rect.Left, yMijloc - 2, e.Rect.Left + w, yMijloc + 2))
+                    e.G.FillRectangle(System.Drawing.Brushes.Black, System.Drawing.Rectangle.FromLTRB(e.Rect.Left, yMijloc - 2, e.Rect.Left + w, yMijloc + 2))
                 End If
             Catch ex As Exception
             End Try
