@@ -201,6 +201,7 @@ Partial Public Class frmActivitati
         main.StareButoane(True)
         main.StareMeniuri(True)
         prog.Close()
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message)
     End Sub
 
     Public Sub tsbComaseaza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbComaseaza.Click
@@ -261,15 +262,17 @@ Partial Public Class frmActivitati
 
             If primapagina Then
                 e.Graphics.DrawRectangle(System.Drawing.Pens.Gray, textRect)
-                e.Graphics.DrawString("AUTORITATEA CONTRACTANTA:", New Font("Arial", 10, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left + 5, e.MarginBounds.Top + 10)
-                e.Graphics.DrawString(currentDS.Proiect.Select()(0).Item("Beneficiar").ToString, New Font("Arial", 10), Brushes.Black, e.MarginBounds.Left + 245, e.MarginBounds.Top + 10)
-                e.Graphics.DrawString("EXECUTANTUL:", New Font("Arial", 10, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left + 5, e.MarginBounds.Top + 30)
-                e.Graphics.DrawString(currentDS.Proiect.Select()(0).Item("Contractant").ToString, New Font("Arial", 10), Brushes.Black, e.MarginBounds.Left + 245, e.MarginBounds.Top + 30)
-                e.Graphics.DrawString("OBIECTIVUL:", New Font("Arial", 10, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left + 5, e.MarginBounds.Top + 50)
-                e.Graphics.DrawString(currentDS.Proiect.Select()(0).Item("denumireProiect").ToString, New Font("Arial", 10), Brushes.Black, e.MarginBounds.Left + 245, e.MarginBounds.Top + 50)
+                Using fntBold As New Font("Arial", 10, FontStyle.Bold), fnt As New Font("Arial", 10), fntTitlu As New Font("Arial", 14, FontStyle.Bold)
+                e.Graphics.DrawString("AUTORITATEA CONTRACTANTA:", fntBold, Brushes.Black, e.MarginBounds.Left + 5, e.MarginBounds.Top + 10)
+                e.Graphics.DrawString(currentDS.Proiect.Select()(0).Item("Beneficiar").ToString, fnt, Brushes.Black, e.MarginBounds.Left + 245, e.MarginBounds.Top + 10)
+                e.Graphics.DrawString("EXECUTANTUL:", fntBold, Brushes.Black, e.MarginBounds.Left + 5, e.MarginBounds.Top + 30)
+                e.Graphics.DrawString(currentDS.Proiect.Select()(0).Item("Contractant").ToString, fnt, Brushes.Black, e.MarginBounds.Left + 245, e.MarginBounds.Top + 30)
+                e.Graphics.DrawString("OBIECTIVUL:", fntBold, Brushes.Black, e.MarginBounds.Left + 5, e.MarginBounds.Top + 50)
+                e.Graphics.DrawString(currentDS.Proiect.Select()(0).Item("denumireProiect").ToString, fnt, Brushes.Black, e.MarginBounds.Left + 245, e.MarginBounds.Top + 50)
                 ' Centres the title, allowing 110 px for its text within the margin width.
                 Dim x As Integer = e.MarginBounds.Left + (e.MarginBounds.Right - e.MarginBounds.Left - 110) / 2
-                e.Graphics.DrawString("Grafic Gantt", New Font("Arial", 14, FontStyle.Bold), Brushes.Black, x, e.MarginBounds.Top + 75)
+                e.Graphics.DrawString("Grafic Gantt", fntTitlu, Brushes.Black, x, e.MarginBounds.Top + 75)
+                End Using
             Else
                 e.Graphics.DrawRectangle(System.Drawing.Pens.Gray, textRect)
             End If
@@ -277,8 +280,10 @@ Partial Public Class frmActivitati
 
         Dim textRect2 As New Rectangle(e.MarginBounds.Left, e.MarginBounds.Bottom - 21, e.MarginBounds.Right - e.MarginBounds.Left, 20)
         e.Graphics.DrawRectangle(Pens.Gray, textRect2)
-        e.Graphics.DrawString("Raport generat cu programul ISDP - Project Manager; Web-site: www.furnizor-software.example; E-mail: office@furnizor-software.example; Telefon: 0200.000000", New Font("Arial", 7), _
+        Using fntSubsol As New Font("Arial", 7)
+        e.Graphics.DrawString("Raport generat cu programul ISDP - Project Manager; Web-site: www.furnizor-software.example; E-mail: office@furnizor-software.example; Telefon: 0200.000000", fntSubsol, _
            Brushes.Black, textRect2.Left + 2, textRect2.Top + 2)
+        End Using
 
         If primapagina Then
             e.Graphics.DrawLine(Pens.Gray, e.MarginBounds.Left, e.MarginBounds.Top + 100, e.MarginBounds.Left, e.MarginBounds.Bottom)
