@@ -140,21 +140,25 @@ Partial Public Class frmActivitati
 
         If Me.primapagina = True Then
 
-            e.Graphics.DrawString("AUTORITATEA CONTRACTANTA: ", New Font("Arial", 10, FontStyle.Bold), Brushes.Black, e.MarginBounds.X + 5, e.MarginBounds.Y + 5)
+            Using fntBold As New Font("Arial", 10, FontStyle.Bold), fnt As New Font("Arial", 10)
+            e.Graphics.DrawString("AUTORITATEA CONTRACTANTA: ", fntBold, Brushes.Black, e.MarginBounds.X + 5, e.MarginBounds.Y + 5)
             ' Proiect must hold at least one row, or indexing (0) throws.
-            e.Graphics.DrawString(Me.PmDataSet.Proiect.Select()(0)("Beneficiar").ToString, New Font("Arial", 10, FontStyle.Regular), Brushes.Black, e.MarginBounds.X + 230, e.MarginBounds.Y + 5)
+            e.Graphics.DrawString(Me.PmDataSet.Proiect.Select()(0)("Beneficiar").ToString, fnt, Brushes.Black, e.MarginBounds.X + 230, e.MarginBounds.Y + 5)
 
-            e.Graphics.DrawString("EXECUTANTUL: ", New Font("Arial", 10, FontStyle.Bold), Brushes.Black, e.MarginBounds.X + 5, e.MarginBounds.Y + 25)
-            e.Graphics.DrawString(Me.PmDataSet.Proiect.Select()(0)("Contractant").ToString, New Font("Arial", 10), Brushes.Black, e.MarginBounds.Left + 120, e.MarginBounds.Top + 25)
+            e.Graphics.DrawString("EXECUTANTUL: ", fntBold, Brushes.Black, e.MarginBounds.X + 5, e.MarginBounds.Y + 25)
+            e.Graphics.DrawString(Me.PmDataSet.Proiect.Select()(0)("Contractant").ToString, fnt, Brushes.Black, e.MarginBounds.Left + 120, e.MarginBounds.Top + 25)
 
-            e.Graphics.DrawString("OBIECTIVUL: ", New Font("Arial", 10, FontStyle.Bold), Brushes.Black, e.MarginBounds.X + 5, e.MarginBounds.Y + 45)
-            e.Graphics.DrawString(CStr(Me.PmDataSet.Proiect.Select()(0)("denumireProiect")), New Font("Arial", 10), Brushes.Black, e.MarginBounds.Left + 110, e.MarginBounds.Top + 45)
+            e.Graphics.DrawString("OBIECTIVUL: ", fntBold, Brushes.Black, e.MarginBounds.X + 5, e.MarginBounds.Y + 45)
+            e.Graphics.DrawString(CStr(Me.PmDataSet.Proiect.Select()(0)("denumireProiect")), fnt, Brushes.Black, e.MarginBounds.Left + 110, e.MarginBounds.Top + 45)
+            End Using
             e.Graphics.DrawLine(Pens.Black, e.MarginBounds.X, e.MarginBounds.Y + 65, e.MarginBounds.X + e.MarginBounds.Width, e.MarginBounds.Y + 65)
 
         End If
         e.Graphics.DrawLine(Pens.Black, e.MarginBounds.X, e.MarginBounds.Y + e.MarginBounds.Height - 18, e.MarginBounds.Width + e.MarginBounds.X, e.MarginBounds.Y + e.MarginBounds.Height - 18)
 
-        e.Graphics.DrawString("Raport generat cu programul ISDP - Project Manager; Web-site: www.producator.example; E-mail: office@producator.example; Telefon: 0000.000000", New Font("Arial", 7, FontStyle.Bold), Brushes.Black, CType(e.MarginBounds.X + 5, Single), e.MarginBounds.Y + e.MarginBounds.Height - 15)
+        Using fntSubsol As New Font("Arial", 7, FontStyle.Bold)
+        e.Graphics.DrawString("Raport generat cu programul ISDP - Project Manager; Web-site: www.producator.example; E-mail: office@producator.example; Telefon: 0000.000000", fntSubsol, Brushes.Black, CType(e.MarginBounds.X + 5, Single), e.MarginBounds.Y + e.MarginBounds.Height - 15)
+        End Using
 
         'desenez chartu
         singlepaint = New Bitmap(e.MarginBounds.Width, Me.Chart1.Height)
@@ -172,6 +176,7 @@ Partial Public Class frmActivitati
         ' The chart is bottom-aligned 40 above the margin bottom, which keeps it clear of the
         ' footer line at -18.
         e.Graphics.DrawImage(b, e.MarginBounds.X, e.MarginBounds.Y + e.MarginBounds.Height - 40 - b.Height)
+        singlepaint.Dispose()
 
         ' This is the only place that ends the print job. Until dfinalprint reaches dsscaler,
         ' PrintPage is called again and reads the page state kept in the fields.
@@ -268,7 +273,9 @@ Partial Public Class frmActivitati
         For toti = 0 To arPtPol.Count - 1
             ptPol(toti) = CType(arPtPol(toti), Point)
         Next
-        g.FillPolygon(New SolidBrush(Color.FromArgb(CInt(Me._setari.GetOptiune("CuloareFillGI")))), ptPol)
+        Using brFillGI As New SolidBrush(Color.FromArgb(CInt(Me._setari.GetOptiune("CuloareFillGI"))))
+            g.FillPolygon(brFillGI, ptPol)
+        End Using
 
         ' If the first in-range date is exactly di, points 1 and 2 share r.Left. The start moves
         ' past point 1 so the same vertical line is not drawn twice.
@@ -285,6 +292,8 @@ Partial Public Class frmActivitati
         For toti = toti To arPtPol.Count - 2
             g.DrawLine(lDashStyleGI, CType(ptPol(toti), Point).X, CType(ptPol(toti), Point).Y, CType(ptPol(toti), Point).X, r.Bottom)
         Next
+        lDashStyleGI.Dispose()
+        Dim fontGI As New Font("Arial", 8, FontStyle.Regular)
         firstValNormala = False
         For Each drDataInceputPrecedentaPrint In drFIncarcari
             x = r.Left + CInt(Math.Round(CDate(drDataInceputPrecedentaPrint("data")).Subtract(di).TotalMilliseconds / timeSpan.TotalMilliseconds * r.Width))
@@ -293,10 +302,11 @@ Partial Public Class frmActivitati
             If firstValNormala Then y = r.Bottom Else y = r.Bottom + 12
             ' This keeps the first five characters of the formatted date, so the format must give
             ' at least five.
-            g.DrawString(Utils.DateToString(CDate(drDataInceputPrecedentaPrint("data"))).Substring(0, 5), New Font("Arial", 8, FontStyle.Regular), Brushes.Black, x, y)
-            If Me.chkValori.Checked Then g.DrawString(drDataInceputPrecedentaPrint("incarcare").ToString, New Font("Arial", 8, FontStyle.Regular), Brushes.Black, x, CType(r.Bottom - 15 - CDec(drDataInceputPrecedentaPrint("incarcare")) / maxIncarcare * r.Height, Single))
+            g.DrawString(Utils.DateToString(CDate(drDataInceputPrecedentaPrint("data"))).Substring(0, 5), fontGI, Brushes.Black, x, y)
+            If Me.chkValori.Checked Then g.DrawString(drDataInceputPrecedentaPrint("incarcare").ToString, fontGI, Brushes.Black, x, CType(r.Bottom - 15 - CDec(drDataInceputPrecedentaPrint("incarcare")) / maxIncarcare * r.Height, Single))
             firstValNormala = Not firstValNormala
         Next
+        fontGI.Dispose()
         g.DrawLine(Pens.Gray, r.Left, r.Bottom, r.Right, r.Bottom)
     End Sub
 
@@ -312,12 +322,14 @@ Partial Public Class frmActivitati
 
         Dim b As Drawing2D.HatchBrush
         Dim p As Pen
+        b = New Drawing2D.HatchBrush(System.Drawing.Drawing2D.HatchStyle.DottedGrid, Color.White, Color.WhiteSmoke)
+        p = New Pen(b, 0.5F)
         While actm < Gantt1.DateScaler.StopTime
-            b = New Drawing2D.HatchBrush(System.Drawing.Drawing2D.HatchStyle.DottedGrid, Color.White, Color.WhiteSmoke)
-            p = New Pen(b, 0.5F)
             e.G.DrawLine(p, Gantt1.DateScaler.TimeToPixel(actm), Gantt1.TimeItemArea.CalcTop, Gantt1.DateScaler.TimeToPixel(actm), Gantt1.TimeItemArea.CalcBottom)
             actm = actm.AddDays(1)
         End While
+        p.Dispose()
+        b.Dispose()
 
     End Sub
 
