@@ -180,11 +180,15 @@ Partial Public Class frmActivitati
         conex.Close()
 
         cmd = New OleDbCommand("SELECT MAX(INT(indexInParent)) AS indexP FROM activitate WHERE codObiect = 0", conex)
+        Dim indexP As Integer
         conex.Open()
-        ' This needs at least one activity with codObiect = 0. Otherwise the empty string cannot
-        ' be converted to Integer.
-        Dim indexP As Integer = cmd.ExecuteScalar.ToString
-        conex.Close()
+        Try
+            ' This needs at least one activity with codObiect = 0. Otherwise the empty string cannot
+            ' be converted to Integer.
+            indexP = cmd.ExecuteScalar.ToString
+        Finally
+            conex.Close()
+        End Try
         ''Cautare coduri de articol diferite
 
 
@@ -262,9 +266,13 @@ Partial Public Class frmActivitati
                         ' consecutive additions get 13, 14 and so on.
                         cmd = New OleDbCommand("SELECT MAX(INT(simbolActivitate)) AS simbl FROM activitate WHERE INSTR(simbolActivitate,'.')=0 ", conex)
 
+                        Dim simbolAct As String = String.Empty
                         conex.Open()
-                        Dim simbolAct As String = cmd.ExecuteScalar.ToString
-                        conex.Close()
+                        Try
+                            simbolAct = cmd.ExecuteScalar.ToString
+                        Finally
+                            conex.Close()
+                        End Try
                         Dim parts() As String = simbolAct.Split(New Char() {"."c})
                         If parts.Length > 0 Then
                             For i As Integer = 0 To parts.Length - 1
@@ -430,7 +438,7 @@ Partial Public Class frmActivitati
 
                         Next
                     Else
-                        Dim updt As String = " UPDATE Activitate SET  " & " procentincheiat=" & RealizatProc.ToString & " where CodWindoc=" & rowParinte.Key.ToString
+                        Dim updt As String = " UPDATE Activitate SET  " & " procentincheiat=" & Utils.DecimalToString(RealizatProc) & " where CodWindoc=" & rowParinte.Key.ToString
                         ComandaQuery(updt)
 
                     End If
@@ -440,10 +448,12 @@ Partial Public Class frmActivitati
                 ' stops at two levels.
                 For Each rowParinte As KeyValuePair(Of Integer, List(Of Decimal)) In dicp
                     Dim RealizatProc As Decimal = rowParinte.Value(0) / rowParinte.Value(1)
-                    Dim updt As String = " UPDATE Activitate SET  " & " procentincheiat=" & RealizatProc.ToString & " where CodWindoc=" & rowParinte.Key.ToString
+                    Dim updt As String = " UPDATE Activitate SET  " & " procentincheiat=" & Utils.DecimalToString(RealizatProc) & " where CodWindoc=" & rowParinte.Key.ToString
                     ComandaQuery(updt)
                 Next
-                bwImportRE.ReportProgress((((index - 1) * 100) / (dt2.Rows.Count * dt.Rows.Count)))
+                If dt2.Rows.Count > 0 Then
+                    bwImportRE.ReportProgress((((index - 1) * 100) / (dt2.Rows.Count * dt.Rows.Count)))
+                End If
             Next
             MessageBox.Show("Importul raportului de executie s-a incheiat cu succes !", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
@@ -462,6 +472,10 @@ Partial Public Class frmActivitati
     ''' </summary>
     Private Sub bwImportRE_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwImportRE.RunWorkerCompleted
         pbarSalvare.Visible = False
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+            Return
+        End If
         SaveToDB(PmDataSet)
         System.IO.File.Delete(caleRapExecutie)
         Fisier.CopiereFisier(caleBDAplicationData, stringSalvareFisier, False)
