@@ -41,7 +41,7 @@ Partial Public Class frmActivitati
 
         tipes = New Hashtable
 
-        If TabAct.Rows.Count > 0 Then
+        If TabAct.Rows.Count > 0 AndAlso Not IsDBNull(TabAct.Rows(0).Item("IDAct")) Then
             crtact = CType(TabAct.Rows(0).Item("IDAct"), Integer)
         Else
             crtact = 1
@@ -53,16 +53,30 @@ Partial Public Class frmActivitati
         Dim cmdMaxResursa As New OleDb.OleDbCommand("SELECT MAX(idResursa) FROM Resursa", cnn)
         cnn.Open()
         ' Next free resource id. It is passed ByRef to AdaugaResursa, which advances it.
-        crtResurse = CInt(cmdMaxResursa.ExecuteScalar.ToString) + 1
-        cnn.Close()
+        Try
+            Dim maxResursa As String = cmdMaxResursa.ExecuteScalar.ToString
+            If maxResursa = String.Empty Then
+                maxResursa = "0"
+            End If
+            crtResurse = CInt(maxResursa) + 1
+        Finally
+            cnn.Close()
+        End Try
 
         ' indexInParent is stored as text, so INT() is needed for a numeric maximum. Only
         ' top-level activities (codObiect = 0) count; each added activity takes the next index so
         ' it lands at the end.
         cmdMaxResursa = New OleDb.OleDbCommand("SELECT MAX(INT(indexInParent)) AS indexP FROM activitate WHERE codObiect = 0", cnn)
         cnn.Open()
-        crtresmax = CInt(cmdMaxResursa.ExecuteScalar.ToString)
-        cnn.Close()
+        Try
+            Dim maxIndex As String = cmdMaxResursa.ExecuteScalar.ToString
+            If maxIndex = String.Empty Then
+                maxIndex = "0"
+            End If
+            crtresmax = CInt(maxIndex)
+        Finally
+            cnn.Close()
+        End Try
 
         ' Citim activitatile adaugate din CD (DA|AR|...)
         strActivitate = " SELECT corpDeviz.Denumire, corpDeviz.CantitateCuSpor, corpDeviz.Realizat, corpDeviz.TipCorpDeviz, corpDeviz.Provenienta,  IIf(corpDeviz.Provenienta='A',corpDeviz.CodArticol,corpDeviz.codResursa) AS codArt, Tip,Pozitie  FROM(corpDeviz) GROUP BY corpDeviz.Denumire, corpDeviz.CantitateCuSpor, corpDeviz.Realizat, corpDeviz.TipCorpDeviz, corpDeviz.Provenienta,  IIf(corpDeviz.Provenienta='A',corpDeviz.CodArticol,corpDeviz.codResursa),Tip,Pozitie  HAVING (((corpDeviz.TipCorpDeviz)='Adaugat' or corpDeviz.TipcorpDeviz='Realizat' or corpdeviz.TipcorpDeviz='Renuntat') AND ((corpDeviz.Provenienta)='A' Or (corpDeviz.Provenienta)='D')  AND corpDeviz.Realizat<>0 )"
@@ -364,9 +378,9 @@ Partial Public Class frmActivitati
             .CodWindoc = CInt(dr.Item("codResursa"))
             .Tip = CType(dr.Item("TipCorectat"), TipResursa)
             .IDSalvare = 99
-            ' Deduplication key: the type digits joined to the resource code, plus the price in
-            ' hundredths. For example, Tip 2, code 145 and price 12.50 give 2145 + 1250 = 3395.
-            Dim key As Decimal = CDec(CInt(CStr(CInt(.Tip)) & CStr(.CodWindoc)) + .Pret * 100)
+            ' Deduplication key: the type, the resource code and the price joined with '|'.
+            ' For example, Tip 2, code 145 and price 12.50 give "2|145|" followed by the price.
+            Dim key As String = CStr(CInt(.Tip)) & "|" & CStr(.CodWindoc) & "|" & CStr(.Pret)
             If Not resAdaugate.Contains(key) Then
                 .Save()
                 resAdaugate.Add(key, resNoua)
