@@ -83,6 +83,9 @@ Partial Public Class frmActivitati
             Dim cellLayout As PlexityHide.GTP.CellLayout
             For Each c As PlexityHide.GTP.Cell In celuleSelectate
                 cellLayout = Me.Gantt1.Grid.CellLayouts.GetFromName("grid1")
+                If Not (c.Node.GetCell(2) Is Nothing) Then
+                    c.Node.GetCell(2).Layout = cellLayout
+                End If
             Next
             ' Forgets the cells recorded by the previous copy before recording the current
             ' selection.
@@ -219,6 +222,7 @@ Partial Public Class frmActivitati
                 End If
             Next
 
+            If cell Is Nothing Then Exit Sub
             Dim rwL As PMDatasets.pmDataSet.ActivitateRow
             rwL = CType(cell.Node.ListItemWhenDataBound.Row, PMDatasets.pmDataSet.ActivitateRow)
 
@@ -235,8 +239,8 @@ Partial Public Class frmActivitati
             Dim cloneCopii As New List(Of Activitate)
 
             ' Entries must come parent before child: a descendant finds its parent's clone, and
-            ' every predecessor its clone, through asocieri, and the Dictionary indexer throws for
-            ' an id not yet cloned.
+            ' every predecessor its clone, through asocieri; a predecessor with no clone yet is
+            ' left unlinked.
             For i As Integer = 0 To listaIndici.Count - 1
 
                 editableChild = PMClase.Activitate.GetActivitate(listaIndici.Values(i), True, Me.PmDataSet.Activitate, True)
@@ -289,8 +293,10 @@ Partial Public Class frmActivitati
 
                 'restabilesc predecesori
                 For Each pre As ActivitatePredecesor In editableChild.Predecesori
-                    clona.Predecesori.Adauga(Me.asocieri(pre.IDPredecesor), pre.TipPrecedenta, pre.Intarziere)
-                    clona.Predecesori(Me.asocieri(pre.IDPredecesor), False).Denumire = editableChild.Predecesori(pre.IDPredecesor, False).Denumire
+                    If Me.asocieri.ContainsKey(pre.IDPredecesor) Then
+                        clona.Predecesori.Adauga(Me.asocieri(pre.IDPredecesor), pre.TipPrecedenta, pre.Intarziere)
+                        clona.Predecesori(Me.asocieri(pre.IDPredecesor), False).Denumire = editableChild.Predecesori(pre.IDPredecesor, False).Denumire
+                    End If
                 Next
 
 
@@ -632,6 +638,7 @@ Partial Public Class frmActivitati
 
             Dim ppd As New frmPrintPreview(pdIncarcare, Nothing)
             ppd.ShowDialog()
+            ppd.Dispose()
 
             ' Rebuilds the view once the preview closes, after the print-time splitter and chart
             ' settings.
@@ -686,5 +693,8 @@ Partial Public Class frmActivitati
         Me.main.StareButoane(True)
         Me.main.StareMeniuri(True)
         prog.Close()
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        End If
     End Sub
 End Class
