@@ -98,7 +98,7 @@ Partial Public Class frmActivitati
 
                         End If
                     Catch ex As Exception
-
+                        MessageBox.Show(ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
 
                     RecalculeazaDateObiecte1(actPrec.CodObiect)
@@ -158,6 +158,9 @@ Partial Public Class frmActivitati
         main.StareButoane(True)
         main.StareMeniuri(True)
         prog.Close()
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        End If
     End Sub
 
     Public Sub Unlink(ByVal bgw As System.ComponentModel.BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs)
@@ -441,6 +444,7 @@ Partial Public Class frmActivitati
     Private Sub tsmiRedenumire_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiRedenumire.Click
         ' Rename works on the focused cell, not on the context-menu cell celula.
         If IsNothing(Gantt1.Grid.GridStructure.FocusedCell) Then Exit Sub
+        If Gantt1.Grid.GridStructure.FocusedCell.Node.ListItemWhenDataBound Is Nothing Then Exit Sub
         ' The new name is written straight into the bound data row.
         Dim drow As ActivitateRow = CType(CType(Gantt1.Grid.GridStructure.FocusedCell.Node.ListItemWhenDataBound, DataRowView).Row, ActivitateRow)
         Dim ferestra As New GarneTo.Utilitare.frmEditNod("Redenumire activitate", drow.denumire)
