@@ -257,6 +257,7 @@ Partial Public Class frmActivitati
             ' through e.Cancel, and Cancel restores the previous value.
             If Not String.IsNullOrEmpty(e.FormattedValue.ToString) Then
                 Dim valoare As Decimal = Convert.ToDecimal(e.FormattedValue)
+                If valoare < 0 Then Throw New ArgumentOutOfRangeException("valoare")
             End If
         Catch ex As Exception
             Dim rezultat As DialogResult
