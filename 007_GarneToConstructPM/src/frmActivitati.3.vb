@@ -179,6 +179,9 @@ Partial Public Class frmActivitati
     Me.Cursor = Cursors.Default
     Gantt1.Grid.Update()
     prog.Close()
+    If e.Error IsNot Nothing Then
+      MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Eroare!")
+    End If
   End Sub
 
   Public Sub PornesteRefacereSimbol(ByVal celule As ArrayList)
