@@ -66,6 +66,10 @@ Partial Public Class frmActivitati
                 activity.codObiect = 1
                 tmp.ImportRow(activity)
 
+                If ExistaNULL = False AndAlso IsDBNull(activity.Item(CampSelect)) = True Then
+                    ExistaNULL = True
+                End If
+
             ElseIf ActOrig.Length = 0 Then
                 tmp.ImportRow(activity)
 
@@ -140,6 +144,8 @@ Partial Public Class frmActivitati
                         Next
 
                         idInsertatHook = True
+                    Else
+                        Continue For
                     End If
                 Else
                     grupareDS.Activitate.AddActivitateRow(activity_sumar)
@@ -386,6 +392,7 @@ Partial Public Class frmActivitati
         If frm.ShowDialog = Windows.Forms.DialogResult.OK AndAlso frm.Sterge = True Then
             System.IO.File.Delete(cale)
         End If
+        frm.Dispose()
     End Sub
 
     Public Function ImportaRE() As String
@@ -461,7 +468,7 @@ Partial Public Class frmActivitati
                         Dim DenumireInvestitie As String = CType(cmdCurent.ExecuteScalar, String)
 
                         If DenumireInvestitie = numeProiect Then
-                            lista.Add(New ComboItem(contor, file.Substring(file.LastIndexOf("\") + 1), Nothing))
+                            lista.Add(New ComboItem(contor, file.Substring(file.LastIndexOf("\") + 1), file.Substring(file.LastIndexOf("\") + 1)))
                             contor += 1
                         End If
                     Catch ex As Exception
@@ -506,5 +513,8 @@ Partial Public Class frmActivitati
         main.StareButoane(True)
         main.StareMeniuri(True)
         prog.Close()
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        End If
     End Sub
 End Class
