@@ -89,7 +89,7 @@ Partial Public Class frmActivitati
             fiu = Activitate.GetActivitate(tata.CodObiect, True, currentDS.Activitate, False, False, 99)
             ' In "DI" mode end dates are propagated upward. In "DS" mode start dates are.
             If currentDS.Proiect(0).tinContDIDS.Equals("DI") Then
-                If currentDS.Activitate.Select("idSalvare = " & 99 & " AND codObiect =" & tata.IDActivitate.ToString).Length > 0 Then
+                If currentDS.Activitate.Select("idSalvare = " & 99 & " AND codObiect =" & tata.CodObiect.ToString).Length > 0 Then
                     dfmax = CDate(currentDS.Activitate.Compute("max(dataSfarsit)", "idSalvare = " & 99 & " AND codObiect =" & tata.CodObiect.ToString))
                     dfmin = CDate(currentDS.Activitate.Compute("min(dataInceput)", "idSalvare = " & 99 & " AND codObiect =" & tata.CodObiect.ToString))
                     If fiu.DataSfarsit < dfmax Then
@@ -99,7 +99,7 @@ Partial Public Class frmActivitati
                     End If
                 End If
             ElseIf currentDS.Proiect(0).tinContDIDS.Equals("DS") Then
-                If currentDS.Activitate.Select("idSalvare = " & 99 & " AND codObiect =" & tata.IDActivitate.ToString).Length > 0 Then
+                If currentDS.Activitate.Select("idSalvare = " & 99 & " AND codObiect =" & tata.CodObiect.ToString).Length > 0 Then
 
                     Dim di As DateTime = CType(currentDS.Activitate.Compute("min(dataInceput)", "idSalvare = " & 99 & " AND codObiect =" & tata.CodObiect.ToString), DateTime)
                     Dim ds As DateTime = CType(currentDS.Activitate.Compute("max(dataSfarsit)", "idSalvare = " & 99 & " AND codObiect =" & tata.CodObiect.ToString), DateTime)
@@ -195,6 +195,7 @@ Partial Public Class frmActivitati
     Public Sub ListaResurse()
         Dim frm As New frmListaResurse(PmDataSet, Nothing, False)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Public Sub ReincarcareChart(ByVal conditie As Boolean, ByVal afisareMesajResurse As Boolean, ByVal integral As Boolean)
@@ -285,13 +286,13 @@ Partial Public Class frmActivitati
                 Dim u As Activitate = Activitate.GetActivitate(rAoa.idActivitate, True, PmDataSet.Activitate, True, False, 99)
                 For Each r As ActivitateResursa In u.Resurse
                     dataInc = u.DataInceput
-                    ' This branch steps by period, not by day, and adds cost divided by Durata at
-                    ' each step: quantity 10 at price 50 over Durata 5 adds 100 per step.
+                    ' This branch steps one day at a time and adds cost divided by Durata for
+                    ' each day: quantity 10 at price 50 over Durata 5 adds 100 per day.
                     While dataInc.Date < u.DataSfarsit
                         Dim dataPInc As Date = getDataAferentaIncarcare(dataInc.Date, False)
                         Dim rinc As pmDataSet.IncarcareRow = PmDataSet.Incarcare.FindBydata(dataPInc)
                         rinc.incarcare = rinc.incarcare + ((r.Cantitate * r.Pret) / u.Durata)
-                        dataInc = getDataIncarcareUrmatoare(dataInc)
+                        dataInc = dataInc.AddDays(1)
                     End While
                 Next 'r
             Next 'rAoa
@@ -310,6 +311,7 @@ Partial Public Class frmActivitati
                         For Each row2 In PmDataSet.CorespondentaAlocare.Select(fs)
                             If Not row2.IsziuaNull Then
                                 Dim rowAloc As pmDataSet.AlocareRow = _dtAlocareCurent.FindByidSalvareziua(99, row2.ziua)
+                                dAlocare = 0
                                 If Not IsNothing(rowAloc) Then dAlocare = rowAloc.muncitori
                                 i.alocare = i.alocare + dAlocare
                             End If
