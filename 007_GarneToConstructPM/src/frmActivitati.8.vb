@@ -40,10 +40,10 @@ Partial Public Class frmActivitati
                         Else
                             rw.incarcare += (CType(ra, PMClase.Atasare).Cantitate * ra.Pret / a.Durata)
                         End If
-                        ' Stepping is from dref, not from the period start. With month resolution
-                        ' starting 15 Mar, dref visits 15 Mar, 15 Apr, and so on. Each visited
+                        ' Stepping is from the period start of dref. With month resolution
+                        ' starting 15 Mar, dref visits 15 Mar, 1 Apr, and so on. Each visited
                         ' period gets one share added.
-                        dref = getDataIncarcareUrmatoare(dref)
+                        dref = getDataIncarcareUrmatoare(dtcurent)
                     End While
                 End If
             Next
@@ -144,7 +144,7 @@ Partial Public Class frmActivitati
                 End If
 
 
-                dref = getDataIncarcareUrmatoare(dref)
+                dref = getDataIncarcareUrmatoare(dtcurent)
             End While
         Else
             dref = a.DataInceput
@@ -154,7 +154,7 @@ Partial Public Class frmActivitati
                 Dim numarManopera As Decimal = 0
                 Dim cantitateManopera As Decimal = 0
                 If a.TipCalcul = PMClase.TipCalcul.Durata_fixa_iterativ_ptr_activitate Then
-                    numarManopera = a.NumarOreManoperaNecesare
+                    cantitateManopera = a.NumarOreManoperaNecesare
                 ElseIf a.TipCalcul = PMClase.TipCalcul.Durata_fixa Then
                     For i As Integer = 0 To a.Resurse.Count - 1
                         If a.Resurse(i).TipResursa = PMClase.TipResursa.Manopera Then
@@ -179,7 +179,7 @@ Partial Public Class frmActivitati
                 Else
                     rw.Item("incarcare") = CDec(rw.Item("incarcare")) + cantitateManopera / a.DurataOre
                 End If
-                dref = getDataIncarcareUrmatoare(dref)
+                dref = getDataIncarcareUrmatoare(dtcurent)
             End While
         End If
     End Sub
