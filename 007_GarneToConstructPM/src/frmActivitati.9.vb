@@ -238,6 +238,7 @@ Partial Public Class frmActivitati
         detchideriBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent25, Color.Yellow, White)
 
         weekEndBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent25, White, White)
+        weekEndBrush.Dispose() : libereBrush.Dispose() : detchideriBrush.Dispose()
 
         ' The three shading colours come from columns 13, 14 and 15 of the first Proiect row by
         ' position, as ARGB integers; an empty value falls back to white, light gray or rosy
@@ -300,6 +301,8 @@ Partial Public Class frmActivitati
 
             BackTime = BackTime.AddDays(1)
         End While
+
+        weekEndBrush.Dispose() : libereBrush.Dispose() : detchideriBrush.Dispose()
 
     End Sub
 
