@@ -173,12 +173,18 @@ Public Class frmCalculareDurata
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Dim d As Integer
         If txtDurata.Text.Trim = "" Then
             MsgBox("Durata nu este calculata!")
             ' btnOK has DialogResult OK, so resetting to None keeps the dialog open until a
             ' duration exists.
             Me.DialogResult = Windows.Forms.DialogResult.None
+        ElseIf Not Integer.TryParse(txtDurata.Text, d) OrElse d < 1 Then
+            ErrorProvider1.SetError(txtDurata, "Introduceti un numar intreg mai mare decat 0!")
+            Me.DialogResult = Windows.Forms.DialogResult.None
         Else
+            txtDurata.Text = CStr(d)
+            ErrorProvider1.SetError(txtDurata, "")
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
     End Sub
