@@ -133,6 +133,10 @@ Public Class frmCautare
         ElseIf cbSus.Checked = True AndAlso pozitieCurenta < 0 Then
             pozitieCurenta = listaCELULE.Count - 1
             MessageBox.Show("Cautarea a ajuns la inceput, o luam de la capat!", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ElseIf pozitieCurenta > listaCELULE.Count - 1 Then
+            pozitieCurenta = listaCELULE.Count - 1
+        ElseIf pozitieCurenta < 0 Then
+            pozitieCurenta = 0
         End If
 
         ' Every visible cell is selected so the whole row shows as highlighted.
@@ -161,6 +165,7 @@ Public Class frmCautare
             Dim strFiltre As String = String.Empty
             listaCELULE.Clear()
             listaID.Clear()
+            pozitieCurenta = 0
 
             For i As Integer = 0 To frmAct.Gantt1.Grid.GridStructure.Columns.Count - 1
                 If Not (frmAct.Gantt1.Grid.GridStructure.Columns.Item(i).Hide) AndAlso frmAct.Gantt1.Grid.GridStructure.Columns.Item(i).DataSourceColumn.Equals(cbCautare.Text) Then
