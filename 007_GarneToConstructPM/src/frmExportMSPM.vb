@@ -408,11 +408,11 @@ Public Class frmExportMSPM
             drTask.ActualDuration = New TimeSpan(drRowTask("OreRealizat"), 0, 0)
             drTask.ActualCost = 0
             drTask.ActualOvertimeCost = 0
-            ' The zero branch also keeps ProcentRealizat out of the division below.
+            ' The zero branch writes no actual work.
             If CType(drRowTask("ProcentRealizat"), Long) = 0 Then
                 drTask.ActualWork = New TimeSpan(0, 0, 0)
             Else
-                drTask.ActualWork = New TimeSpan(Fix(CType(drRowTask("OreManopera"), Integer) / CType(drRowTask("ProcentRealizat"), Integer)), 0, 0)
+                drTask.ActualWork = New TimeSpan(Fix(CType(drRowTask("OreManopera"), Integer) * CType(drRowTask("ProcentRealizat"), Integer) / 100), 0, 0)
             End If
             drTask.ActualOvertimeWork = New TimeSpan(0, 0, 0)
             drTask.RegularWork = New TimeSpan(drRowTask("OreManopera"), 0, 0)
@@ -421,7 +421,7 @@ Public Class frmExportMSPM
             If CType(drRowTask("ProcentRealizat"), Long) = 0 Then
                 drTask.RemainingWork = New TimeSpan(CType(drRowTask("Durata"), Integer), 0, 0)
             Else
-                drTask.RemainingWork = New TimeSpan(CType(drRowTask("Durata"), Integer) - Fix(CType(drRowTask("OreManopera"), Integer) / CType(drRowTask("ProcentRealizat"), Integer)), 0, 0)
+                drTask.RemainingWork = New TimeSpan(CType(drRowTask("Durata"), Integer) - Fix(CType(drRowTask("OreManopera"), Integer) * CType(drRowTask("ProcentRealizat"), Integer) / 100), 0, 0)
             End If
 
             drTask.RemainingOvertimeCost = 0
@@ -613,7 +613,7 @@ Public Class frmExportMSPM
                 If CType(drRowTask("ProcentRealizat"), Long) = 0 Then
                     drAssignment.RemainingWork = New TimeSpan(CType(drRowTask("Durata"), Integer), 0, 0)
                 Else
-                    drAssignment.RemainingWork = New TimeSpan(CType(drRowTask("Durata"), Integer) - Fix(CType(drRowTask("OreManopera"), Integer) / CType(drRowTask("ProcentRealizat"), Integer)), 0, 0)
+                    drAssignment.RemainingWork = New TimeSpan(CType(drRowTask("Durata"), Integer) - Fix(CType(drRowTask("OreManopera"), Integer) * CType(drRowTask("ProcentRealizat"), Integer) / 100), 0, 0)
                 End If
 
                 drAssignment.ResponsePending = False
