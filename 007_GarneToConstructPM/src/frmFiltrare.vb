@@ -26,7 +26,7 @@ Public Class frmFiltrare
     End Property
 
     ''' <summary>
-    ''' Kind codes are 1 integer, 2 decimal, 3 date, 4 text inserted as typed, 5 contains-match.
+    ''' Kind codes are 1 integer, 2 decimal, 3 date, 4 text quoted as a literal, 5 contains-match.
     ''' </summary>
     Private Sub IncarcaCampuriInCombo()
         _listaCampuri = New List(Of ComboItem)
@@ -98,7 +98,7 @@ Public Class frmFiltrare
                 ' The #...# marks a date literal in the filter expression.
                 _filtru = camp.ValueMember.ToString & cmbOper.Text & "#" & Utils.DateToString(dtpData.Value) & "#"
             Case 4
-                _filtru = camp.ValueMember.ToString & cmbOper.Text & cmbValoare.Text.Trim
+                _filtru = camp.ValueMember.ToString & cmbOper.Text & "'" & cmbValoare.Text.Trim.Replace("'", "''") & "'"
             Case 5
                 ' Doubled quotes keep an apostrophe inside the literal, so a'b gives denumire like
                 ' '%a''b%'. The operator is ignored here.
