@@ -100,6 +100,8 @@ Public Class frmListaActivitati
                 If MsgBox("Activitatea precede " & act.Precede.Count.ToString & " activitati." & vbCrLf & "Sunteti sigur ca doriti sa o stergeti?", MsgBoxStyle.YesNo, "Confirmare") = MsgBoxResult.Yes Then
                     Activitate.DeleteActivitate(act.IDActivitate, True, ds.Activitate)
                 End If
+            Else
+                Activitate.DeleteActivitate(act.IDActivitate, True, ds.Activitate)
             End If
         End If
     End Sub
