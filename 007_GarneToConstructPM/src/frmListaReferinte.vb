@@ -37,6 +37,8 @@ Public Class frmListaReferinte
                 ' incarca is set only when this baseline's data is not already loaded.
                 If Not PMClase.DBUtils.ReferintaIncarcata(dt, idSalvare) Then
                     incarca = idSalvare
+                Else
+                    incarca = 0
                 End If
             End If
 
@@ -103,9 +105,14 @@ Public Class frmListaReferinte
                 ' active. CurrentRows leaves out the row just deleted, and when no rows remain,
                 ' none is marked.
                 If selectata Then
+                    incarca = 0
                     Dim rows() As DataRow = dt.Salvari.Select("", "", DataViewRowState.CurrentRows)
                     If rows.Length > 0 Then
                         rows(0)("selectata") = True
+                        Dim idNou As Integer = CInt(rows(0)("idSalvare"))
+                        If Not PMClase.DBUtils.ReferintaIncarcata(dt, idNou) Then
+                            incarca = idNou
+                        End If
                     End If
 
                 End If
