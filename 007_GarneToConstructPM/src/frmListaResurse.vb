@@ -14,7 +14,7 @@ Public Class frmListaResurse
 
     Public ReadOnly Property IDSelectat() As Integer
         Get
-            If atasez And DataGridView1.CurrentRow.Index >= 0 Then
+            If atasez AndAlso DataGridView1.CurrentRow IsNot Nothing AndAlso DataGridView1.CurrentRow.Index >= 0 Then
                 Dim drv As DataRowView
 
                 drv = DataGridView1.CurrentRow.DataBoundItem
@@ -37,7 +37,7 @@ Public Class frmListaResurse
 
             If atasez And DataGridView1.Rows.Count > 0 Then
                 For Each dgvr In DataGridView1.Rows
-                    If Decimal.Compare(dgvr.Cells("cantitate").Value, 0) > 0 Then
+                    If Not IsDBNull(dgvr.Cells("cantitate").Value) AndAlso Decimal.Compare(dgvr.Cells("cantitate").Value, 0) > 0 Then
                         drv = dgvr.DataBoundItem
                         lst.Add(drv("idResursa"))
                     End If
@@ -108,7 +108,7 @@ Public Class frmListaResurse
     Public ReadOnly Property DenumireSelectata() As String
         Get
             Dim dr As DataRowView
-            If atasez And DataGridView1.CurrentRow.Index >= 0 Then
+            If atasez AndAlso DataGridView1.CurrentRow IsNot Nothing AndAlso DataGridView1.CurrentRow.Index >= 0 Then
                 dr = DataGridView1.CurrentRow.DataBoundItem
                 Return dr.Item("denumire")
             End If
@@ -342,11 +342,11 @@ Public Class frmListaResurse
                 For Each r As DataGridViewRow In DataGridView1.Rows
                     ' i counts rows with no quantity. If it reaches the row count, nothing was
                     ' entered.
-                    If r.Cells("Cantitate").Value Is Nothing Then
+                    If r.Cells("Cantitate").Value Is Nothing OrElse IsDBNull(r.Cells("Cantitate").Value) Then
                         i = i + 1
                     End If
                     ' CDec of an empty cell gives 0, so empty rows pass this check.
-                    If CDec(r.Cells("Cantitate").Value) < 0 Then
+                    If Not IsDBNull(r.Cells("Cantitate").Value) AndAlso CDec(r.Cells("Cantitate").Value) < 0 Then
                         MessageBox.Show("Cantitatile de participare trebuie sa aiba valori pozitive!", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
@@ -480,6 +480,7 @@ Public Class frmListaResurse
         Else
             dv.RowFilter = "idSalvare = " & 99 & ""
         End If
+        SetareCantitati()
     End Sub
 
     Private Sub txtCauta_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCauta.KeyUp
