@@ -542,6 +542,7 @@ Partial Public Class frmModificaActivitate
                     MsgBox(ex.Message)
                 End Try
             End If
+            frmListaActivitati.Dispose()
         Else
             MessageBox.Show("Pentru a putea adauga precedente trebuie sa mai adaugati cel putin o activitate.", "Atentie!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
