@@ -48,9 +48,14 @@ Partial Public Class frmModificaActivitate
                             ElseIf frmLR.TipuriSelectate.Item(i) = TipResursa.echipament Then
                                 tip = "echipament"
                             End If
-                            dtgResurse.Rows.Add(frmLR.CoduriSelectate(i), frmLR.DenumiriSelectate(i), tip, _
-                                                CType(frmLR.CantitatiSelectate(i), Decimal), frmLR.PreturiSelectate(i), _
-                                                frmLR.UMSelectate(i))
+                            If dtgResurse.DataSource Is Nothing Then
+                                dtgResurse.Rows.Add(frmLR.CoduriSelectate(i), frmLR.DenumiriSelectate(i), tip, _
+                                                    CType(frmLR.CantitatiSelectate(i), Decimal), frmLR.PreturiSelectate(i), _
+                                                    frmLR.UMSelectate(i))
+                            Else
+                                dtgResurse.DataSource = Nothing
+                                dtgResurse.DataSource = act.Resurse
+                            End If
                             Me.RecalculezEchipa()
                         Else
                             ' Each activity is loaded and saved on its own, so a failure on one
@@ -68,7 +73,7 @@ Partial Public Class frmModificaActivitate
                                     myact.Resurse(CType(frmLR.IDuriSelectate(i), Long), True).CodRes = CType(frmLR.CoduriSelectate(i), Long)
                                     myact.Salvare(False)
                                 Catch ex As Exception
-
+                                    Windows.Forms.MessageBox.Show(ex.Message)
                                 End Try
                             Next
                             Dim tip As String = String.Empty
@@ -89,13 +94,14 @@ Partial Public Class frmModificaActivitate
                             Me.RecalculezEchipaMultiplu()
                         End If
                     Catch ex As Exception
-
+                        Windows.Forms.MessageBox.Show(ex.Message)
                     End Try
                 Next
             Else
                 Exit While
             End If
         End While
+        frmLR.Dispose()
     End Sub
 
     Private Sub StergeResursa()
@@ -116,7 +122,14 @@ Partial Public Class frmModificaActivitate
                                                                          ds.Activitate, True, True, 99)
                     Dim IDResursa As Long = CType(myact.Resurse(current).IDResursa, Long)
                     myact.Resurse.Remove(IDResursa)
+                    myact.Salvare(False)
                 Next
+            End If
+            If dtgResurse.DataSource Is Nothing Then
+                dtgResurse.Rows.RemoveAt(current)
+            Else
+                dtgResurse.DataSource = Nothing
+                dtgResurse.DataSource = act.Resurse
             End If
         End If
     End Sub
