@@ -69,9 +69,9 @@ Partial Public Class frmModificaActivitate
                 If cbMultipla.Checked = True Then
                     Dim nr As Integer = 0
                     Dim esteNumar As Boolean = Integer.TryParse(tbNrAct.Text, nr)
-                    ' TryParse fails on an empty or non-numeric count, and zero is rejected
-                    ' explicitly.
-                    If esteNumar = False OrElse nr = 0 Then
+                    ' TryParse fails on an empty or non-numeric count, and zero or a negative
+                    ' count is rejected explicitly.
+                    If esteNumar = False OrElse nr <= 0 Then
                         MessageBox.Show("Introduceti un numar mai mare decat 0.", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         inchid = False
                         Exit Sub
@@ -103,7 +103,7 @@ Partial Public Class frmModificaActivitate
                 End If
 
                 ' The three zero checks keep the divisor of the duration formula from being zero.
-                If CDbl(txtEchipa.Text.Trim) = 0 Then
+                If CInt(txtEchipa.Text.Trim) = 0 Then
                     MessageBox.Show("Numarul de muncitori nu poate fi 0.", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     inchid = False
                     Exit Sub
@@ -446,7 +446,7 @@ Partial Public Class frmModificaActivitate
                 End If
 
                 If CBool(dictionar("cbMunc")) Then
-                    If CStr(dictionar("txtEchipa")).Trim = String.Empty OrElse (CStr(dictionar("txtEchipa")).Trim = "0") Then
+                    If CStr(dictionar("txtEchipa")).Trim = String.Empty OrElse CInt(CStr(dictionar("txtEchipa")).Trim) = 0 Then
                         muncitori = 1
                     Else
                         muncitori = CStr(dictionar("txtEchipa")).Trim
