@@ -253,7 +253,7 @@ Partial Public Class frmModificaActivitate
 
     Private Sub dtgResurse_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgResurse.CellClick
         ' RowIndex -1 is the column header row, and no cell value is read for it.
-        If e.RowIndex <> -1 Then
+        If e.RowIndex <> -1 AndAlso e.ColumnIndex <> -1 Then
             ' Column 3 is the quantity. It is the only value that can be edited through valTextBox
             ' and saveButton.
             If (e.ColumnIndex = 3) Then
@@ -267,9 +267,10 @@ Partial Public Class frmModificaActivitate
                 valTextBox.BackColor = SystemColors.Control
                 If (e.ColumnIndex = 2) Then
                     Dim smth As String = String.Empty
-                    If Not (act Is Nothing) Then
+                    If Not (act Is Nothing) AndAlso (dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value Is Nothing OrElse IsNumeric(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)) Then
                         ' With a single activity, column 2 is read as a numeric TipResursa value
-                        ' and shown by name. Any other value leaves the text empty.
+                        ' and shown by name. Any other number leaves the text empty, and a type
+                        ' name is shown as it is.
                         If CDec(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = TipResursa.Material Then
                             smth = "material"
                         ElseIf CDec(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = TipResursa.Manopera Then
@@ -297,7 +298,7 @@ Partial Public Class frmModificaActivitate
         For i As Integer = 0 To CInt(frmPrincipal._setari.GetOptiune("numarZecimale")) - 1
             formatz &= "0"
         Next
-        If e.ColumnIndex = 4 Then
+        If e.ColumnIndex = 4 AndAlso e.RowIndex <> -1 Then
             valTextBox.Text = CSng(valTextBox.Text).ToString(formatz)
         End If
         currentRow = e.RowIndex
@@ -320,7 +321,7 @@ Partial Public Class frmModificaActivitate
             valTextBox.BackColor = SystemColors.Control
             If (e.ColumnIndex = 2) Then
                 Dim smth As String = String.Empty
-                If Not (act Is Nothing) Then
+                If Not (act Is Nothing) AndAlso (dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value Is Nothing OrElse IsNumeric(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)) Then
                     If CDec(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = TipResursa.Material Then
                         smth = "material"
                     ElseIf CDec(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = TipResursa.Manopera Then
@@ -357,8 +358,8 @@ Partial Public Class frmModificaActivitate
         ' The grid's row index is used directly as the index into act.Resurse, so grid rows must
         ' stay in the same order as the activity's resources. This needs a single activity, with
         ' act set.
-        Dim resact As ActivitateResursa = act.Resurse(dtgResurse.CurrentRow.Index)
         Try
+            Dim resact As ActivitateResursa = act.Resurse(dtgResurse.CurrentRow.Index)
             ' Text that CDec cannot parse throws and is swallowed, leaving both the resource and
             ' the cell unchanged.
             Dim nculoare As Decimal = CDec(valTextBox.Text.Trim)
@@ -448,11 +449,12 @@ Partial Public Class frmModificaActivitate
         ' of the notes. Clipboard.Clear afterwards also removes anything the user had copied
         ' before.
         If OpenFileDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
-            Dim img As Image = System.Drawing.Image.FromFile(OpenFileDialog.FileName)
-            Clipboard.SetImage(img)
-            txtNote.SelectionStart = 0
-            txtNote.Paste()
-            Clipboard.Clear()
+            Using img As Image = System.Drawing.Image.FromFile(OpenFileDialog.FileName)
+                Clipboard.SetImage(img)
+                txtNote.SelectionStart = 0
+                txtNote.Paste()
+                Clipboard.Clear()
+            End Using
         End If
     End Sub
 
