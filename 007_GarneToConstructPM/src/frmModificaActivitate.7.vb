@@ -15,6 +15,8 @@ Partial Public Class frmModificaActivitate
 #End Region
 
 #Region " rez "
+    Private oreRezultat1 As Decimal
+    Private oreRezultat As Decimal
     Private Sub bGet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bGet1.Click
         'verificari valabilitate
         If Me.txtEchipeI.Text.Trim.Equals(String.Empty) Then
@@ -38,7 +40,7 @@ Partial Public Class frmModificaActivitate
         totalman = CDec(Me.txtTotalManoperaI.Text.Trim)
         ' A crew size of 0 counts as one worker, so the divisor in the duration formula never
         ' becomes zero for that reason.
-        If CDbl(Me.txtEchipaI.Text.Trim) = 0 Then
+        If CInt(Me.txtEchipaI.Text.Trim) = 0 Then
             muncitori = 1
         Else
             muncitori = CInt(Me.txtEchipaI.Text.Trim)
@@ -50,6 +52,7 @@ Partial Public Class frmModificaActivitate
         ' rounded up. For example, 480 hours with 4 workers, 2 crews and index 1.5 gives 480 / 12
         ' = 40 hours. A value of 40.2 would become 41.
         Dim myVar1 As Decimal = CDec(Utils.DecimalToString(Decimal.Ceiling(totalman / (muncitori * nrEchipe * indiceRandament))))
+        oreRezultat1 = myVar1
 
         If Me.cmbAleg1.SelectedIndex = 0 Then
             ' Index 0 of cmbAleg1 shows the result in days: hours divided by the project's
@@ -81,7 +84,7 @@ Partial Public Class frmModificaActivitate
                 Exit Sub
             End If
 
-            If CDbl(Me.txtEchipa.Text.Trim) = 0 Then
+            If CInt(Me.txtEchipa.Text.Trim) = 0 Then
                 MessageBox.Show("Numarul de muncitori nu poate fi 0.", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             ElseIf CDbl(Me.txtEchipe.Text.Trim) = 0 Then
@@ -98,6 +101,7 @@ Partial Public Class frmModificaActivitate
             indiceRandament = CDec(Me.txtIndice.Text.Trim)
 
             Dim myVar As Decimal = CDec(Utils.DecimalToString(Decimal.Ceiling(totalman / (muncitori * nrEchipe * indiceRandament))))
+            oreRezultat = myVar
 
             If Me.cmbAleg2.SelectedIndex = 0 Then
                 Me.tbRezultat.Text = Math.Ceiling(myVar / CDec(ds.Proiect(0).numarOreStandard))
@@ -115,13 +119,11 @@ Partial Public Class frmModificaActivitate
     Private Sub cmbAleg1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAleg.SelectedIndexChanged, cmbAleg1.SelectedIndexChanged
         If Not Me.tbRezultat1.Text.Trim.Equals(String.Empty) Then
             If Me.cmbAleg1.SelectedIndex = 0 Then
-                ' Switching to days converts the hours already shown. Switching back recomputes
-                ' hours from the fields kept by the last calculation, so those fields must be set
-                ' before the combo box changes.
-                Me.tbRezultat1.Text = Math.Ceiling(CInt(Me.tbRezultat1.Text) / ds.Proiect(0).numarOreStandard)
+                ' Switching to days converts the hours kept by the last calculation. Switching
+                ' back shows those same hours.
+                Me.tbRezultat1.Text = Math.Ceiling(oreRezultat1 / CDec(ds.Proiect(0).numarOreStandard))
             Else
-                Dim myVar1 As Decimal = CDec(Utils.DecimalToString(Decimal.Ceiling(totalman / (muncitori * nrEchipe * indiceRandament))))
-                Me.tbRezultat1.Text = myVar1.ToString
+                Me.tbRezultat1.Text = oreRezultat1.ToString
             End If
         End If
     End Sub
@@ -131,12 +133,11 @@ Partial Public Class frmModificaActivitate
     Private Sub cmbAleg2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAleg.SelectedIndexChanged, cmbAleg2.SelectedIndexChanged
         If Not Me.tbRezultat.Text.Trim.Equals(String.Empty) Then
             If Me.cmbAleg2.SelectedIndex = 0 Then
-                ' Converts the shown hours to days, rounding up. At 8 hours a day, 41 hours
-                ' becomes 6.
-                Me.tbRezultat.Text = Math.Ceiling(CInt(Me.tbRezultat.Text) / ds.Proiect(0).numarOreStandard)
+                ' Converts the hours kept by the last calculation to days, rounding up. At 8 hours
+                ' a day, 41 hours becomes 6.
+                Me.tbRezultat.Text = Math.Ceiling(oreRezultat / CDec(ds.Proiect(0).numarOreStandard))
             Else
-                Dim myVar As Decimal = CDec(Utils.DecimalToString(Decimal.Ceiling(totalman / (muncitori * nrEchipe * indiceRandament))))
-                Me.tbRezultat.Text = myVar.ToString
+                Me.tbRezultat.Text = oreRezultat.ToString
             End If
         End If
     End Sub
@@ -204,10 +205,10 @@ Partial Public Class frmModificaActivitate
     End Sub
     Dim WithEvents tbCur As TextBox
     Private Sub dgvCampuri_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvCampuri.EditingControlShowing
+        ' Removing the handler before adding it prevents a second attachment, because the grid
+        ' can reuse the same editing control for later cells.
+        RemoveHandler dgvCampuri.EditingControl.KeyPress, AddressOf tbCur_KeyPress
         If rbtNumeric.Checked Then
-            ' Removing the handler before adding it prevents a second attachment, because the grid
-            ' can reuse the same editing control for later cells.
-            RemoveHandler dgvCampuri.EditingControl.KeyPress, AddressOf tbCur_KeyPress
             AddHandler dgvCampuri.EditingControl.KeyPress, AddressOf tbCur_KeyPress
         End If
     End Sub
@@ -450,11 +451,17 @@ Partial Public Class frmModificaActivitate
     End Sub
     ''' <summary>
     ''' Buttons and menus are re-enabled and values are recalculated before this form and the
-    ''' progress window close.
+    ''' progress window close. If the save failed, only the progress window closes and the error
+    ''' is shown.
     ''' </summary>
     Private Sub bgwSalvare_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwSalvare.RunWorkerCompleted
         princ.Principal.StareButoane(True)
         princ.Principal.StareMeniuri(True)
+        If e.Error IsNot Nothing Then
+            princ.prog.Close()
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         princ.RecalculeazaDateObiecte(0)
         Me.Close()
         princ.prog.Close()
