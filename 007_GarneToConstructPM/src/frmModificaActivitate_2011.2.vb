@@ -96,7 +96,7 @@ Partial Public Class frmModificaActivitate_2011
             End If
             cbDurata.Visible = True
             cbProc.Visible = True
-            cbDI.Visible = True
+            cbDI.Visible = _ds.Proiect(0).tinContDIDS.Equals("DI")
             cbMan.Visible = True
             cbMunc.Visible = True
             cbCantitate.Visible = True
