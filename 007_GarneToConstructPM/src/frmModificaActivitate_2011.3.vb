@@ -224,6 +224,7 @@ Partial Public Class frmModificaActivitate_2011
                     MsgBox(ex.Message)
                 End Try
             End If
+            frmPrec.Dispose()
         Else
             MessageBox.Show("Pentru a putea adauga precedente trebuie sa mai adaugati cel putin o activitate.", "Atentie!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
@@ -295,7 +296,12 @@ Partial Public Class frmModificaActivitate_2011
                         ElseIf frmRes.TipuriSelectate(i) = TipResursa.Echipament Then
                             tip = "echipament"
                         End If
-                        dtgResurse.Rows.Add(frmRes.CoduriSelectate(i), frmRes.DenumiriSelectate(i), tip, CType(frmRes.CantitatiSelectate(i), Decimal), frmRes.PreturiSelectate(i), frmRes.UMSelectate(i))
+                        If dtgResurse.DataSource Is Nothing Then
+                            dtgResurse.Rows.Add(frmRes.CoduriSelectate(i), frmRes.DenumiriSelectate(i), tip, CType(frmRes.CantitatiSelectate(i), Decimal), frmRes.PreturiSelectate(i), frmRes.UMSelectate(i))
+                        Else
+                            dtgResurse.DataSource = Nothing
+                            dtgResurse.DataSource = act.Resurse
+                        End If
                         RecalculezEchipa()
                     Else
                         'atasez resursa la toate activitatile selectate
@@ -303,14 +309,14 @@ Partial Public Class frmModificaActivitate_2011
                             Try
                                 Dim actSelectata As Activitate = Activitate.GetActivitate(_lstIdActivitati.Item(j), True, _ds.Activitate, True, True, 99)
                                 actSelectata.Resurse.Ataseaza(CType(frmRes.IDuriSelectate(i), Long), frmRes.CantitatiSelectate(i))
-                                actSelectata.Resurse(frmRes.IDSelectat, True).Denumire = frmRes.DenumiriSelectate(i)
-                                actSelectata.Resurse(frmRes.IDSelectat, True).TipResursa = frmRes.TipuriSelectate(i)
-                                actSelectata.Resurse(frmRes.IDSelectat, True).Pret = frmRes.PreturiSelectate(i)
-                                actSelectata.Resurse(frmRes.IDSelectat, True).UM = frmRes.UMSelectate(i)
-                                actSelectata.Resurse(frmRes.IDSelectat, True).CodRes = frmRes.CoduriSelectate(i)
+                                actSelectata.Resurse(CType(frmRes.IDuriSelectate(i), Long), True).Denumire = frmRes.DenumiriSelectate(i)
+                                actSelectata.Resurse(CType(frmRes.IDuriSelectate(i), Long), True).TipResursa = frmRes.TipuriSelectate(i)
+                                actSelectata.Resurse(CType(frmRes.IDuriSelectate(i), Long), True).Pret = frmRes.PreturiSelectate(i)
+                                actSelectata.Resurse(CType(frmRes.IDuriSelectate(i), Long), True).UM = frmRes.UMSelectate(i)
+                                actSelectata.Resurse(CType(frmRes.IDuriSelectate(i), Long), True).CodRes = frmRes.CoduriSelectate(i)
                                 actSelectata.Salvare(False)
                             Catch ex As Exception
-
+                                MsgBox(ex.Message)
                             End Try
                         Next
 
@@ -330,11 +336,12 @@ Partial Public Class frmModificaActivitate_2011
                         RecalculezEchipaMultiplu()
                     End If
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
                 i += 1
             Loop
         Loop
+        frmRes.Dispose()
     End Sub
     Private Sub StergeResursa()
         If dtgResurse.CurrentRow Is Nothing Then Exit Sub
@@ -355,7 +362,14 @@ Partial Public Class frmModificaActivitate_2011
                     Dim actSelectata As Activitate = Activitate.GetActivitate(_lstIdActivitati.Item(j), True, _ds.Activitate, True, True, 99)
                     idres = actSelectata.Resurse(index).IDResursa
                     actSelectata.Resurse.Remove(idres)
+                    actSelectata.Salvare(False)
                 Next
+            End If
+            If dtgResurse.DataSource Is Nothing Then
+                dtgResurse.Rows.RemoveAt(index)
+            Else
+                dtgResurse.DataSource = Nothing
+                dtgResurse.DataSource = act.Resurse
             End If
         End If
     End Sub
@@ -384,7 +398,13 @@ Partial Public Class frmModificaActivitate_2011
                 If txtDurata.Text.Equals(String.Empty) Then txtDurata.Text = "1"
                 act.Denumire = txtDenumireActivitate.Text
                 act.DataFixa = cbDataFixa.Checked
-                act.Cantitate = CType(txtCantitate.Text, Decimal)
+                Dim cantitate As Decimal
+                If Not Decimal.TryParse(txtCantitate.Text, cantitate) Then
+                    MessageBox.Show("Introduceti o cantitate valida.", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    inchid = False
+                    Exit Sub
+                End If
+                act.Cantitate = cantitate
                 act.UM = txtUM.Text
                 Dim tinDI As Boolean = False
                 If _ds.Proiect.Rows(0).Item("tinContDIDS").Equals("DI") Then tinDI = True Else tinDI = False
@@ -408,7 +428,7 @@ Partial Public Class frmModificaActivitate_2011
                 If cbMultipla.Checked Then
                     Dim nrAct As Integer = 0
                     Dim reusit As Boolean = Integer.TryParse(tbNrAct.Text, nrAct)
-                    If Not reusit OrElse nrAct = 0 Then
+                    If Not reusit OrElse nrAct <= 0 Then
                         MessageBox.Show("Introduceti un numar mai mare decat 0.", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         inchid = False
                         Exit Sub
@@ -514,7 +534,7 @@ Partial Public Class frmModificaActivitate_2011
                     End If
                 End If
                 If parametri.cbMuncitori Then
-                    If parametri.txtEchipa.Trim.Equals(String.Empty) OrElse parametri.txtEchipa.Trim.Equals("0") Then 'ca si mai sus
+                    If parametri.txtEchipa.Trim.Equals(String.Empty) OrElse CInt(parametri.txtEchipa.Trim) = 0 Then 'ca si mai sus
                         numar = 1
                     Else
                         numar = CInt(parametri.txtEchipa.Trim)
