@@ -20,7 +20,7 @@ Partial Public Class frmModificaActivitate_2011
 
         ' A crew of zero is stored as one worker. It only reaches the activity when
         ' inclusivOreManNrMunc is set.
-        If txtNumarMuncitoriNecesar.Text.Trim() = 0 Then
+        If txtNumarMuncitoriNecesar.Text.Trim() = "" OrElse txtNumarMuncitoriNecesar.Text.Trim() = 0 Then
             NumarMuncitoriNecesar = 1
         End If
 
@@ -363,9 +363,9 @@ Partial Public Class frmModificaActivitate_2011
     Private Sub dudDurata_Leave(sender As Object, e As System.EventArgs) Handles txtDurata.Leave
         If Not IsNothing(act) Then
             If _ds.Proiect(0).tinContDIDS.Equals("DI") Then
-                dtpDataSfarsit.Value = act.SetareDataSfarsit(dtpDataInceput.Value, CInt(txtDurata.Text), "+", False)
+                dtpDataSfarsit.Value = act.SetareDataSfarsit(dtpDataInceput.Value, Optim.getIntegerValue(txtDurata.Text), "+", False)
             Else
-                dtpDataInceput.Value = act.SetareDataInceput(dtpDataSfarsit.Value, CInt(txtDurata.Text))
+                dtpDataInceput.Value = act.SetareDataInceput(dtpDataSfarsit.Value, Optim.getIntegerValue(txtDurata.Text))
             End If
         End If
     End Sub
@@ -411,7 +411,7 @@ Partial Public Class frmModificaActivitate_2011
                 valTextBox.BackColor = SystemColors.Control
                 If e.ColumnIndex = 2 Then
                     Dim tip As String = String.Empty
-                    If act IsNot Nothing Then
+                    If act IsNot Nothing AndAlso IsNumeric(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
                         If CDec(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = TipResursa.Material Then
                             tip = "material"
                         ElseIf CDec(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = TipResursa.Manopera Then
@@ -461,7 +461,7 @@ Partial Public Class frmModificaActivitate_2011
             valTextBox.BackColor = SystemColors.Control
             If e.ColumnIndex = 2 Then
                 Dim tip As String = String.Empty
-                If act IsNot Nothing Then
+                If act IsNot Nothing AndAlso IsNumeric(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
                     If CDec(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = TipResursa.Material Then
                         tip = "material"
                     ElseIf CDec(dtgResurse.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = TipResursa.Manopera Then
@@ -499,8 +499,8 @@ Partial Public Class frmModificaActivitate_2011
     ''' </summary>
     Private Sub saveButton_Click(sender As Object, e As System.EventArgs) Handles saveButton.Click
 
-        Dim atasareTemp As ActivitateResursa = act.Resurse.Item(dtgResurse.CurrentRow.Index)
         Try
+            Dim atasareTemp As ActivitateResursa = act.Resurse.Item(dtgResurse.CurrentRow.Index)
             Dim cant As Decimal
             ''salvez in act resurse
             cant = CDec(valTextBox.Text.Trim())
@@ -591,11 +591,12 @@ Partial Public Class frmModificaActivitate_2011
         OpenFileDialog.Filter = "Imagini (*.bmp,*.gif,*.jpg)|*.bmp;*.gif;*.jpg||"
         If OpenFileDialog.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
 
-            Dim imagine As Image = Image.FromFile(OpenFileDialog.FileName)
-            Clipboard.SetImage(imagine)
-            txtNote.SelectionStart = 0
-            txtNote.Paste()
-            Clipboard.Clear()
+            Using imagine As Image = Image.FromFile(OpenFileDialog.FileName)
+                Clipboard.SetImage(imagine)
+                txtNote.SelectionStart = 0
+                txtNote.Paste()
+                Clipboard.Clear()
+            End Using
         End If
     End Sub
 
