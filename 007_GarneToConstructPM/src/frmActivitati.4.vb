@@ -330,6 +330,7 @@ Partial Public Class frmActivitati
         Try
             p = New frmPrintPreview(pdIncarcare, Nothing)
             p.ShowDialog()
+            p.Dispose()
         Catch ex As Exception
             MessageBoxEroare.Show(Windows.Forms.MessageBoxButtons.OK, True, True, "Export esuat!", "Export esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
             System.Windows.Forms.MessageBox.Show("An error occurred while printing", ex.ToString())
