@@ -171,6 +171,9 @@ Partial Public Class frmActivitati
         main.StareButoane(True)
         main.StareMeniuri(True)
         prog.Close()
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        End If
     End Sub
 
 #End Region
