@@ -115,7 +115,7 @@ Partial Public Class frmModificaActivitate_2011
         End If
 
         ' This zero check comes before the division below, which uses the worker count as divisor.
-        If CDbl(txtNumarMuncitoriNecesar.Text.Trim) = 0 Then
+        If CInt(txtNumarMuncitoriNecesar.Text.Trim) = 0 Then
             MessageBox.Show("Numarul de muncitori nu poate fi 0.", "", MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Exit Sub
         End If
@@ -208,8 +208,8 @@ Partial Public Class frmModificaActivitate_2011
     Private Sub dgvCampuri_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvCampuri.EditingControlShowing
         ' aici e varianta generala; daca iti convine ceva mai concret gasesti exemple - destule - si in MSDN
         ' dar e deja OverKill pentru exemplul asta!
+        RemoveHandler dgvCampuri.EditingControl.KeyPress, AddressOf tbCur_KeyPress
         If rbtNumeric.Checked = True Then
-            RemoveHandler dgvCampuri.EditingControl.KeyPress, AddressOf tbCur_KeyPress
             AddHandler dgvCampuri.EditingControl.KeyPress, AddressOf tbCur_KeyPress
         End If
     End Sub
@@ -437,11 +437,16 @@ Partial Public Class frmModificaActivitate_2011
 
     ''' <summary>
     ''' Buttons and menus are re-enabled and the data recalculated before this form and the progress
-    ''' window close.
+    ''' window close. If the save failed, only the progress window closes and the error is shown.
     ''' </summary>
     Private Sub bgwSalvare_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwSalvare.RunWorkerCompleted
         _frmAct.Principal.StareButoane(True)
         _frmAct.Principal.StareMeniuri(True)
+        If e.Error IsNot Nothing Then
+            _frmAct.prog.Close()
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         _frmAct.RecalculeazaDateObiecte(0)
 
