@@ -219,6 +219,64 @@ namespace ComparativInvestitii.Tests
             Assert.Equal(new[] { "Beton A", "Sapatura A" }, celule);
         }
 
+        /// <summary>
+        /// Pairings saved for another estimate of investment A (one no longer in its tree) leave
+        /// the articles of Deviz A listed as in the estimate.
+        /// </summary>
+        [Fact]
+        public void EchivalenteSalvateDoarPentruAltDevizNuAscundArticoleleDevizului()
+        {
+            long codComparativ = _bd.ComparativNou();
+            long codDeviz = 1000 + codComparativ;
+            _bd.Executa("INSERT INTO Deviz (codDeviz, codStructura) VALUES (" + codDeviz + ", " + (2000 + codComparativ) + ")");
+            _bd.Executa("INSERT INTO ComparativInvestitiiEchivalenteArticoleDeviz (codComparativ, PozitieAfisare, codDeviz, PozitieInDeviz, codGrupResursa, Flag, codInvestitie) VALUES (" + codComparativ + ", 1, " + codDeviz + ", 1, 1, 0, 10)");
+            frmComparativ f = DeschideArticole(codComparativ);
+            try
+            {
+                DataGridView articole = Taburi(f)[1].Grid;
+                Assert.Equal(2, articole.Rows.Count);
+                Assert.Equal("Beton A", Celula(articole, 0, "Denumire_10"));
+                Assert.Equal("Sapatura A", Celula(articole, 1, "Denumire_10"));
+            }
+            finally
+            {
+                f.Close();
+            }
+        }
+
+        /// <summary>
+        /// A note copied in the notes of one investment is pasted in the notes of the other, already
+        /// open; the copy leaves the saved notes saved.
+        /// </summary>
+        [Fact]
+        public void NotaCopiataSeLipesteInNoteleCeleilalteInvestitii()
+        {
+            long codComparativ = _bd.ComparativNou();
+            frmRaportComparativ a = frmRaportComparativ.getInstance(codComparativ, 10);
+            frmRaportComparativ b = frmRaportComparativ.getInstance(codComparativ, 20);
+            try
+            {
+                a.AdaugaNota("Deviz A / Beton A");
+                Camp<ToolStripButton>(a, "tsbSalvare").PerformClick();
+                a.Show();
+                Application.DoEvents();
+                Camp<DataGridView>(a, "dgvRaportComparativ").Rows[0].Selected = true;
+                Camp<ToolStripButton>(a, "tsbCopy").PerformClick();
+                Assert.False(Camp<ToolStripButton>(a, "tsbSalvare").Enabled);
+
+                Assert.True(Camp<ToolStripButton>(b, "tsbPaste").Enabled);
+                Camp<ToolStripButton>(b, "tsbPaste").PerformClick();
+                dsComparativ ds = Camp<dsComparativ>(b, "_dsRaportComparativ");
+                Assert.Equal(1, ds.ComparativInvestitiiRaport.Count);
+                Assert.Equal("Deviz A / Beton A", ds.ComparativInvestitiiRaport[0].LegatDe);
+            }
+            finally
+            {
+                a.Dispose();
+                b.Dispose();
+            }
+        }
+
         [Fact]
         public void NotaAdaugataPeOLinieSeSalveazaSiSeReincarca()
         {

@@ -99,4 +99,22 @@ Public Class DGDinSablonTests
         Assert.Equal(5, CInt(_bd.Valoare("SELECT COUNT(*) FROM StructuraSablonDevizGeneral WHERE codSablonDevizGeneral = 1")))
     End Sub
 
+    <Fact>
+    Public Sub CampNouCuDenumireaUnuiCampExistentEsteRefuzat()
+        Dim numar As String = "SELECT COUNT(*) FROM CampuriDG CDG INNER JOIN StructuraSablonDevizGeneral SSDG ON CDG.codDevizGeneral = SSDG.codDevizGeneral " & _
+                              "WHERE SSDG.codSablonDevizGeneral = 1 AND CDG.Denumire = 'Euro'"
+        Dim inainte As Integer = CInt(_bd.Valoare(numar))
+        Using frm As New frmAddModifCampuriDG(1)
+            frm.Show()
+            ' An entered number field named like the template's computed "Euro", with a new symbol.
+            frm.txtDenumire.Text = "Euro"
+            frm.txtSimbol.Text = "E2"
+            frm.rbtnEditabil.Checked = True
+            frm.rbtnFctCap.Checked = True
+            CType(GetType(frmAddModifCampuriDG).GetProperty("btnOk", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(frm, Nothing), Windows.Forms.Button).PerformClick()
+            Assert.Equal(Windows.Forms.DialogResult.None, frm.DialogResult)
+        End Using
+        Assert.Equal(inainte, CInt(_bd.Valoare(numar)))
+    End Sub
+
 End Class

@@ -103,6 +103,18 @@ namespace Diagnoza.Tests
         }
 
         /// <summary>
+        /// The check opens, as the investments window opens it, on an investment whose collection
+        /// type is NULL.
+        /// </summary>
+        [Fact]
+        public void Diagnoza_PeInvestitieFaraTipColectie()
+        {
+            _bd.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Simbol, Denumire, InvestitieCalculata, Tva) VALUES (9200, 0, 100, 2, 'I2', 'Investitie fara tip', 1, 19)");
+
+            new DiagnozaInvestitie(enum_DomeniuValidare.InvestitieDeviz, 9200);
+        }
+
+        /// <summary>
         /// The VAT check on an investment whose two estimates carry different VAT: the check ends
         /// in Probleme and lists the investment, its object and both estimates; once both carry
         /// 19 it ends OK with no rows.

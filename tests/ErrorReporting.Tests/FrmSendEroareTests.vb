@@ -110,6 +110,25 @@ Public Class FrmSendEroareTests
     End Sub
 
     <Fact>
+    Public Sub Trimite_InserareRefuzata_PastreazaLogul()
+        ' The server answers, but the database it names has no Erori table, so the INSERT fails.
+        frmSendEroare.Conexiune = New MySqlConnectionStringBuilder(Conexiune) With {.Database = "information_schema"}.ConnectionString
+        Dim continut As String = File.ReadAllText(_log)
+        Dim frm As frmSendEroare = Formular("Eroare la inserare")
+        Try
+            Using modale As New FerestreModale()
+                CType(FerestreModale.Control(frm, "btnTrimite"), Button).PerformClick()
+                Assert.Equal(1, modale.Mesaje.Count)
+                Assert.Contains("A aparut o eroare la trimiterea datelor!", modale.Mesaje(0))
+            End Using
+            Assert.False(frm.IsDisposed)
+            Assert.Equal(continut, File.ReadAllText(_log))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Printeaza_DeschideRaportulCuParametriiInFereastraRapoartelor()
         frmSendEroare.Conexiune = ""
         Dim frm As frmSendEroare = Formular("Eroare de tiparit")
