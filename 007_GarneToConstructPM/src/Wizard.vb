@@ -225,13 +225,7 @@ Public Class Wizard
 
             Me.btnBack.Enabled = True
 
-            ' The placeholder new row is not counted, so an untouched grid counts as zero phases.
-            Dim i As Integer = 0
-            For Each dgr As DataGridViewRow In Me.UcFazeProiect.dgvFaze.Rows
-                If Not dgr.IsNewRow Then
-                    i += 1
-                End If
-            Next
+            Dim i As Integer = Me.NumarFaze()
 
             If i > 0 Then
 
@@ -340,6 +334,19 @@ Public Class Wizard
 
         End If
     End Sub
+    ''' <summary>
+    ''' Counts the phases in the grid. The placeholder new row is not counted, so an untouched grid
+    ''' counts as zero phases.
+    ''' </summary>
+    Private Function NumarFaze() As Integer
+        Dim n As Integer = 0
+        For Each dgr As DataGridViewRow In Me.UcFazeProiect.dgvFaze.Rows
+            If Not dgr.IsNewRow Then
+                n += 1
+            End If
+        Next
+        Return n
+    End Function
     ''' <summary>
     ''' Returns the activities of one phase in activitati order, or an empty list if there are none.
     ''' </summary>
@@ -462,13 +469,7 @@ Public Class Wizard
                 End Try
             End If
         ElseIf Me.UcFazeProiect.Visible Then
-            Dim n As Integer = 0
-            For Each dgr As DataGridViewRow In Me.UcFazeProiect.dgvFaze.Rows
-                If Not dgr.IsNewRow Then
-                    n += 1
-                End If
-            Next
-            If n = 0 Then
+            If Me.NumarFaze() = 0 Then
                 MessageBox.Show("Introduceti fazele proiectului.", "Atentie!", _
                    MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
