@@ -99,7 +99,7 @@ Public Class frmOptComasare
 
         cnData = New Data.OleDb.OleDbConnection(DBUtils.ConnString)
         da = New Data.OleDb.OleDbDataAdapter(sqlQuery, cnData)
-        ' An OleDbException is swallowed and the list stays empty, so btnOK then starts nothing.
+        ' An OleDbException is shown and the list stays empty, so btnOK then starts nothing.
         Try
             cnData.Open()
             da.Fill(dt)
@@ -112,6 +112,7 @@ Public Class frmOptComasare
             Next
 
         Catch exc As OleDb.OleDbException
+            MessageBox.Show(exc.Message)
         Finally
             cnData.Close()
         End Try
@@ -300,7 +301,7 @@ Public Class frmOptComasare
                                 ' The / yields a Double that ReportProgress gets as an Integer.
                                 ' With 4 groups the steps are 0, 25, 50 and 75, so the bar never
                                 ' shows 100.
-                                worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count)
+                                worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count, StareCurenta())
                                 'Lansam interogarea pentru incheierea comasari
                                 IncheieComasare(dtId)
                                 dinGrid = False
@@ -310,7 +311,7 @@ Public Class frmOptComasare
                         End If
 
                         ' Notificam progresul
-                        worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count)
+                        worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count, StareCurenta())
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
                     Finally
@@ -334,6 +335,7 @@ Public Class frmOptComasare
         contor = 0
 
         Dim dtM As New DataTable
+        Dim idPastrate As New Hashtable
 
         If worker.CancellationPending = True Then
             e.Cancel = True
@@ -370,7 +372,7 @@ Public Class frmOptComasare
                     contor += 1
                     strResursaCurenta = dr("DenumireResursa").ToString
                     sqlQuery = "SELECT DISTINCT (Resursa.denumire) AS DenumireResursa, Resursa.pret,Resursa.IDResursa as IDRes," & _
-                    "Resursa.um,Atasata.IDActivitate  " & _
+                    "Resursa.um,Resursa.CodWindoc,Atasata.IDActivitate  " & _
                     "FROM Resursa INNER JOIN Atasata ON (Resursa.idSalvare = Atasata.idSalvare) AND (Resursa.idResursa = Atasata.idResursa) " & _
                     "WHERE (((Resursa.denumire) Like ?) AND ((Resursa.tip) = " & dr("tip").ToString() & ") AND ((Resursa.idSalvare)=99))"
                     dtTemp.Clear()
@@ -379,7 +381,7 @@ Public Class frmOptComasare
                     ' Altfel nu avem acces la struct returnata de Data Set.
                     Dim cnData As OleDbConnection = New Data.OleDb.OleDbConnection(DBUtils.ConnString)
                     Dim da As OleDbDataAdapter = New Data.OleDb.OleDbDataAdapter(sqlQuery, cnData)
-                    da.SelectCommand.Parameters.AddWithValue("@denumire", dr("DenumireResursa").ToString() & "%")
+                    da.SelectCommand.Parameters.AddWithValue("@denumire", TiparDenumire(dr("DenumireResursa").ToString()))
 
                     Dim umNec As String
                     Dim OkComaseaza As Boolean
@@ -391,14 +393,14 @@ Public Class frmOptComasare
 
                         If dtTemp.Rows.Count = 0 Then
                             sqlQuery = "SELECT DISTINCT (Resursa.denumire) AS DenumireResursa, Resursa.pret,Resursa.IDResursa as IDRes," & _
-                    "Resursa.um  FROM Resursa  WHERE (((Resursa.denumire) Like ?) " & _
+                    "Resursa.um,Resursa.CodWindoc  FROM Resursa  WHERE (((Resursa.denumire) Like ?) " & _
                     "AND ((Resursa.tip) = " & dr("tip").ToString() & ") AND ((Resursa.idSalvare)=99))"
                             dtTemp.Clear()
 
                             ' Aici facem HACK pentru definire data adapter si Data connection 
                             ' Altfel nu avem acces la struct returnata de Data Set.
                             da = New Data.OleDb.OleDbDataAdapter(sqlQuery, cnData)
-                            da.SelectCommand.Parameters.AddWithValue("@denumire", dr("DenumireResursa").ToString() & "%")
+                            da.SelectCommand.Parameters.AddWithValue("@denumire", TiparDenumire(dr("DenumireResursa").ToString()))
                             da.Fill(dtTemp)
                         End If
 
@@ -430,7 +432,7 @@ Public Class frmOptComasare
                             If tipResursa <> 0 Then
                                 ' New ids follow MAX(idResursa) when one type is chosen, because
                                 ' resources of the other types stay and their ids must not be
-                                ' reused. With every type chosen, all of Resursa is deleted and
+                                ' reused. With every type chosen, all of save 99 is deleted and
                                 ' ids restart at 1. contor also counts groups skipped for their
                                 ' UM, so ids can have gaps: with MAX 250 the third group gets 253
                                 ' even if the second was skipped.
@@ -488,33 +490,55 @@ Public Class frmOptComasare
 
                             Console.WriteLine("Am de comasat " & dt.Rows.Count & " resurse si am ajuns la " & contor)
 
-                            ' Verificam daca am comasat toata coloana
-                            If (contor = dt.Rows.Count) Then
-                                strResursaCurenta = "gata"
-                                ' "gata" makes the status read "Refacere baza de date..." while
-                                ' IncheieComasare runs, and btnCancel_Click checks for that text.
-                                worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count)
-                                'Lansam interogarea pentru incheierea comasari
-                                If tipResursa <> 0 Then
-                                    ' Only the ids of the chosen type, read into dtM before the
-                                    ' loop, are deleted and rewritten. With every type chosen,
-                                    ' Resursa and Atasata are emptied outright.
-                                    IncheieComasare(dtM)
-                                Else
-                                    IncheieComasare()
-                                End If
-                            End If
                         Else
                             stareResursaCurenta = "UM diferite"
+                            ' The group stays unmerged, but its resources are deleted with the rest,
+                            ' so each one, attached or not, is written back under an id after those
+                            ' of the groups.
+                            da = New Data.OleDb.OleDbDataAdapter("SELECT Resursa.denumire AS DenumireResursa, Resursa.pret,Resursa.IDResursa as IDRes,Resursa.um,Resursa.CodWindoc " & _
+                            "FROM Resursa WHERE (((Resursa.denumire) Like ?) AND ((Resursa.tip) = " & dr("tip").ToString() & ") AND ((Resursa.idSalvare)=99))", cnData)
+                            da.SelectCommand.Parameters.AddWithValue("@denumire", TiparDenumire(dr("DenumireResursa").ToString()))
+                            da.Fill(dtTemp)
+                            For Each dr2 As DataRow In dtTemp.Rows
+                                If Not idPastrate.ContainsKey(dr2("IDRes")) Then
+                                    idPastrate.Add(dr2("IDRes"), index + dt.Rows.Count + idPastrate.Count + 1)
+                                    dtResurse.Rows.Add(idPastrate(dr2("IDRes")), CShort(99), IIf(Convert.IsDBNull(dr2("CodWindoc")), idPastrate(dr2("IDRes")), dr2("CodWindoc")), dr2("DenumireResursa"), VirgulaInPunct(CDec(dr2("Pret"))), dr("tip"), dr2("um"))
+                                End If
+                                If Not Convert.IsDBNull(dr2("IDActivitate")) Then
+                                    ComandaQuery("INSERT INTO TabIndex (IndexNou, IndexVechi, IDSalvare, IDActivitate) Values ('" _
+                                    & idPastrate(dr2("IDRes")).ToString() & "','" & dr2("IdRes").ToString() & "','99','" & dr2("IDActivitate").ToString() & "')")
+                                End If
+                            Next
                         End If
 
                         ' Notificam progresul
-                        worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count)
+                        worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count, StareCurenta())
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
                     Finally
                         cnData.Close()
                     End Try
+
+                    ' Verificam daca am comasat toata coloana
+                    If (contor = dt.Rows.Count) Then
+                        strResursaCurenta = "gata"
+                        ' "gata" makes the status read "Refacere baza de date..." while
+                        ' IncheieComasare runs, and btnCancel_Click checks for that text.
+                        worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count, StareCurenta())
+                        'Lansam interogarea pentru incheierea comasari
+                        Try
+                            If tipResursa <> 0 Then
+                                ' Only the ids of the chosen type, read into dtM before the
+                                ' loop, are deleted and rewritten. With every type chosen,
+                                ' Resursa and Atasata of save 99 are emptied outright.
+                                IncheieComasare(dtM)
+                            Else
+                                IncheieComasare()
+                            End If
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message)
+                        End Try
+                    End If
 
                 End If
             Next
@@ -567,7 +591,7 @@ Public Class frmOptComasare
     ''' <summary>
     ''' Writes the merge back. Summed attachments are read through TabIndex, then old resources and
     ''' their attachments are deleted, the queued resources and attachments are inserted, and
-    ''' TabIndex is dropped. ceSterg lists the ids to replace; Nothing replaces everything.
+    ''' TabIndex is dropped. ceSterg lists the ids of save 99 to replace; Nothing replaces everything in save 99.
     ''' </summary>
     Private Sub IncheieComasare(Optional ByVal ceSterg As DataTable = Nothing)
         Dim sqlIndex As String
@@ -597,11 +621,11 @@ Public Class frmOptComasare
 
         'stergem resursa existenta
         If ceSterg Is Nothing Then
-            sqlIndex = "delete * from resursa"
+            sqlIndex = "delete * from resursa where idSalvare = 99"
             ComandaQuery(sqlIndex)
         Else
             For i As Integer = 0 To ceSterg.Rows.Count - 1
-                sqlIndex = "delete * from resursa where resursa.idResursa = " & ceSterg.Rows(i)(0).ToString
+                sqlIndex = "delete * from resursa where idSalvare = 99 and resursa.idResursa = " & ceSterg.Rows(i)(0).ToString
                 ComandaQuery(sqlIndex)
             Next
         End If
@@ -634,31 +658,14 @@ Public Class frmOptComasare
             End Try
         Next
 
-        ' daca avem activitatea deschisa padpam tabela de resurse, pentru refresh !
-        cnData = _
-            New OleDbConnection(DBUtils.ConnString)
-        ' The active MDI child of the main form must be a frmActivitati. Another form makes
-        ' DirectCast throw, and no child leaves activ Nothing.
-        Dim activ As frmActivitati = DirectCast(frmPrincipal.getUniqueInstance.main.ActiveMdiChild, frmActivitati)
-
-        activ.ResursaTableAdapter.Connection = cnData
-        activ.AtasataTableAdapter.Connection = cnData
-
-        activ.PmDataSet.Resursa.Clear()
-        activ.PmDataSet.Atasata.Clear()
-
-        activ.ResursaTableAdapter.FillBySalvare(activ.PmDataSet.Resursa, 99)
-        activ.AtasataTableAdapter.FillBySalvare(activ.PmDataSet.Atasata, 99)
-
-
         'stergem atasarile celor in materiale ce nu mai apar
         If ceSterg Is Nothing Then
-            ' As for Resursa, ceSterg Nothing removes all of Atasata.
-            sqlIndex = "delete * from atasata"
+            ' As for Resursa, ceSterg Nothing removes all of Atasata in save 99.
+            sqlIndex = "delete * from atasata where idSalvare = 99"
             ComandaQuery(sqlIndex)
         Else
             For i As Integer = 0 To ceSterg.Rows.Count - 1
-                sqlIndex = "delete * from atasata where idResursa = " & ceSterg.Rows(i)(0).ToString
+                sqlIndex = "delete * from atasata where idSalvare = 99 and idResursa = " & ceSterg.Rows(i)(0).ToString
                 ComandaQuery(sqlIndex)
             Next
 
@@ -696,7 +703,38 @@ Public Class frmOptComasare
 
         dtResurse.Rows.Clear()
         dtAtasate.Rows.Clear()
+
+        ' daca avem activitatea deschisa padpam tabela de resurse, pentru refresh !
+        ' The reload runs on the thread of the main form, after the attachments are rewritten.
+        If frmPrincipal.getUniqueInstance.main.InvokeRequired Then
+            frmPrincipal.getUniqueInstance.main.Invoke(New MethodInvoker(AddressOf ReincarcaActivitate))
+        Else
+            ReincarcaActivitate()
+        End If
     End Sub
+
+    Private Sub ReincarcaActivitate()
+        ' Only an active MDI child of the main form that is a frmActivitati is reloaded.
+        Dim activ As frmActivitati = TryCast(frmPrincipal.getUniqueInstance.main.ActiveMdiChild, frmActivitati)
+        If activ Is Nothing Then
+            Return
+        End If
+        Dim cnData As OleDbConnection = _
+            New OleDbConnection(DBUtils.ConnString)
+
+        activ.ResursaTableAdapter.Connection = cnData
+        activ.AtasataTableAdapter.Connection = cnData
+
+        activ.PmDataSet.Resursa.Clear()
+        activ.PmDataSet.Atasata.Clear()
+
+        activ.ResursaTableAdapter.FillBySalvare(activ.PmDataSet.Resursa, 99)
+        activ.AtasataTableAdapter.FillBySalvare(activ.PmDataSet.Atasata, 99)
+    End Sub
+
+    Private Function StareCurenta() As Object()
+        Return New Object() {contor, strResursaCurenta, stareResursaCurenta}
+    End Function
 
     ''' <summary>
     ''' Runs one statement on its own connection. Every exception raised inside the Try is
@@ -747,28 +785,33 @@ Public Class frmOptComasare
     End Sub
 
     Private Sub bgw_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgw.ProgressChanged
+        ' The worker sends contor and the status fields with each report, since it may already
+        ' be on a later group when this runs.
+        Dim stare() As Object = CType(e.UserState, Object())
+        Dim rand As Integer = CInt(stare(0)) - 1
+        Dim resursa As String = CStr(stare(1))
+        Dim stareRand As String = CStr(stare(2))
         pbProgres.Value = e.ProgressPercentage
-        If (strResursaCurenta.Equals("gata")) Then
+        If (resursa.Equals("gata")) Then
             tslStatus.Text = "Refacere baza de date..."
         Else
-            tslStatus.Text = "Comasez resursa " & strResursaCurenta & "..."
+            tslStatus.Text = "Comasez resursa " & resursa & "..."
         End If
 
-        ' contor - 1 is the list row of the current group, so lbResurse must hold one item per row
-        ' of the merged table, in the same order. The worker sets contor and the status fields
-        ' before each ReportProgress.
-        lbResurse.Items(contor - 1).SubItems(1).Text = stareResursaCurenta
-        If stareResursaCurenta.Equals("Comasat") Then
-            lbResurse.Items(contor - 1).SubItems(1).ForeColor = Color.Green
+        ' rand is the list row of the reported group, so lbResurse must hold one item per row
+        ' of the merged table, in the same order.
+        lbResurse.Items(rand).SubItems(1).Text = stareRand
+        If stareRand.Equals("Comasat") Then
+            lbResurse.Items(rand).SubItems(1).ForeColor = Color.Green
             lbResurse.Update()
-        ElseIf stareResursaCurenta.Equals("UM diferite") Then
-            lbResurse.Items(contor - 1).SubItems(1).ForeColor = Color.Red
+        ElseIf stareRand.Equals("UM diferite") Then
+            lbResurse.Items(rand).SubItems(1).ForeColor = Color.Red
             lbResurse.Update()
         End If
 
-        lbResurse.Items(contor - 1).Selected = True
-        lbResurse.Items(contor - 1).Focused = True
-        lbResurse.TopItem = lbResurse.Items(contor - 1)
+        lbResurse.Items(rand).Selected = True
+        lbResurse.Items(rand).Focused = True
+        lbResurse.TopItem = lbResurse.Items(rand)
     End Sub
 
     Private Sub bgw_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
@@ -842,7 +885,7 @@ Public Class frmOptComasare
             sqlQuery = "SELECT DISTINCT (Resursa.denumire) AS DenumireResursa, Resursa.pret,Resursa.IDResursa as IDRes," & _
                 "Resursa.um,Atasata.IDActivitate  " & _
                 "FROM Resursa INNER JOIN Atasata ON (Resursa.idSalvare = Atasata.idSalvare) AND (Resursa.idResursa = Atasata.idResursa) " & _
-                "WHERE (" & sqlSelect & " AND ((Resursa.tip) = " & CStr(id(1)) & ") AND ((Resursa.idSalvare)=99))"
+                "WHERE ((" & sqlSelect & ") AND ((Resursa.tip) = " & CStr(id(1)) & ") AND ((Resursa.idSalvare)=99))"
 
 
             Dim cnDataGrup As OleDbConnection = _
@@ -856,15 +899,15 @@ Public Class frmOptComasare
             daGrup.Fill(dt)
             If dt.Rows.Count = 0 Then
                 sqlQuery = "SELECT DISTINCT (Resursa.denumire) AS DenumireResursa, Resursa.pret,Resursa.IDResursa as IDRes," & _
-                            "Resursa.um,Atasata.IDActivitate  " & _
+                            "Resursa.um, Null AS IDActivitate  " & _
                             "FROM Resursa  " & _
-                            "WHERE (" & sqlSelect & " AND ((Resursa.tip) = " & CStr(id(1)) & ") AND ((Resursa.idSalvare)=99))"
+                            "WHERE ((" & sqlSelect & ") AND ((Resursa.tip) = " & CStr(id(1)) & ") AND ((Resursa.idSalvare)=99))"
                 dt.Clear()
                 daGrup = New Data.OleDb.OleDbDataAdapter(sqlQuery, cnDataGrup)
                 daGrup.Fill(dt)
             End If
 
-            sqlQuery = "SELECT DISTINCT Resursa.IDResursa as IDRes  FROM Resursa  WHERE (" & sqlSelect & " AND ((Resursa.tip) = " & CStr(id(1)) & ") AND ((Resursa.idSalvare)=99))"
+            sqlQuery = "SELECT DISTINCT Resursa.IDResursa as IDRes  FROM Resursa  WHERE ((" & sqlSelect & ") AND ((Resursa.tip) = " & CStr(id(1)) & ") AND ((Resursa.idSalvare)=99))"
             dtId = New DataTable
             daGrup.SelectCommand = New Data.OleDb.OleDbCommand(sqlQuery, cnDataGrup)
             daGrup.Fill(dtId)
@@ -928,11 +971,23 @@ Public Class frmOptComasare
             princ.ctrlResurse.RefreshTabel(1, True, ctrlListaResurse.sort, "")
             princ.cpm_tscbGrup.SelectedIndex = 0
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             cnData.Close()
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' The Like pattern for a merge key. A key that ends in a space matches every name starting
+    ''' with that word; a one-word key matches only that exact name.
+    ''' </summary>
+    Private Shared Function TiparDenumire(ByVal cheie As String) As String
+        If cheie.EndsWith(" ") Then
+            Return cheie & "%"
+        End If
+        Return cheie
+    End Function
 
     ''' <summary>
     ''' Formats a Decimal with a dot as the separator whatever the current culture, because the
