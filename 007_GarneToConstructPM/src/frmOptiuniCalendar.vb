@@ -31,7 +31,7 @@ Public Class frmOptiuniCalendar
                 zL += zileLucratoare.Chars(i) + "-"
                 zL += ds.Tables("Proiect").Rows(0).Item("numarOreStandard").ToString + "-"
             Next
-            If zL.Chars(zL.Length - 1).Equals(Char.Parse("-")) Then
+            If zL.Length > 0 AndAlso zL.Chars(zL.Length - 1).Equals(Char.Parse("-")) Then
                 zL = zL.Remove(zL.Length - 1)
             End If
             zileLucratoare = zL
@@ -39,7 +39,7 @@ Public Class frmOptiuniCalendar
         s = zileLucratoare.Split("-")
 
         ' Even indices hold day codes and odd indices hold that day's hours.
-        For i As Integer = 0 To s.Length / 2 - 1
+        For i As Integer = 0 To s.Length \ 2 - 1
             If Val(s(i * 2)) = 1 Then
                 CheckBox1.Checked = True
                 tbLuni.Text = Val(s(i * 2 + 1))
@@ -108,8 +108,6 @@ Public Class frmOptiuniCalendar
 
         zL = String.Empty
         s0 = bK.Split("-")
-        ' Day codes are single digits, so IndexOf on this concatenation gives the pair index into
-        ' s0.
         For i As Integer = 0 To s0.Length / 2 - 1
             zL += s0(i * 2)
         Next
@@ -117,49 +115,49 @@ Public Class frmOptiuniCalendar
         ' Sunday is written first, then Monday to Saturday.
         If CheckBox7.Checked Then
             If zL.Contains("0") Then
-                bK += "0-" + s0(zL.IndexOf("0") * 2 + 1) + "-"
+                bK += "0-" + nud.Value.ToString + "-"
             Else
                 bK += "0-" + nud.Value.ToString + "-"
             End If
         End If
         If CheckBox1.Checked Then
             If zL.Contains("1") Then
-                bK += "1-" + s0(zL.IndexOf("1") * 2 + 1) + "-"
+                bK += "1-" + nud.Value.ToString + "-"
             Else
                 bK += "1-" + nud.Value.ToString + "-"
             End If
         End If
         If CheckBox2.Checked Then
             If zL.Contains("2") Then
-                bK += "2-" + s0(zL.IndexOf("2") * 2 + 1) + "-"
+                bK += "2-" + nud.Value.ToString + "-"
             Else
                 bK += "2-" + nud.Value.ToString + "-"
             End If
         End If
         If CheckBox3.Checked Then
             If zL.Contains("3") Then
-                bK += "3-" + s0(zL.IndexOf("3") * 2 + 1) + "-"
+                bK += "3-" + nud.Value.ToString + "-"
             Else
                 bK += "3-" + nud.Value.ToString + "-"
             End If
         End If
         If CheckBox4.Checked Then
             If zL.Contains("4") Then
-                bK += "4-" + s0(zL.IndexOf("4") * 2 + 1) + "-"
+                bK += "4-" + nud.Value.ToString + "-"
             Else
                 bK += "4-" + nud.Value.ToString + "-"
             End If
         End If
         If CheckBox5.Checked Then
             If zL.Contains("5") Then
-                bK += "5-" + s0(zL.IndexOf("5") * 2 + 1) + "-"
+                bK += "5-" + nud.Value.ToString + "-"
             Else
                 bK += "5-" + nud.Value.ToString + "-"
             End If
         End If
         If CheckBox6.Checked Then
             If zL.Contains("6") Then
-                bK += "6-" + s0(zL.IndexOf("6") * 2 + 1)
+                bK += "6-" + nud.Value.ToString
             Else
                 bK += "6-" + nud.Value.ToString + "-"
             End If
