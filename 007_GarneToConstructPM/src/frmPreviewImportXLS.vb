@@ -50,7 +50,8 @@ Public Class frmPreviewImportXLS
             For i = 0 To varRecords.GetLength(1) - 1
                 If Not varRecords(0, i).ToString.EndsWith("$") Then
                     varRecords(0, i) = varRecords(0, i).ToString.Substring(1, varRecords(0, i).ToString.Length - 2)
-                Else
+                End If
+                If varRecords(0, i).ToString.EndsWith("$") Then
                     ' Only names ending in "$" are worksheets; the "$" is dropped for display
                     ' (e.g. "Sheet1$" becomes "Sheet1") because getDataFromXLS adds it back. Other
                     ' names are never listed.
@@ -59,7 +60,7 @@ Public Class frmPreviewImportXLS
             Next
         Catch ex As Exception
         Finally
-            c.Close()
+            If c.State <> CInt(ObjectStateEnum.adStateClosed) Then c.Close()
         End Try
 
         Return lstSheets
@@ -82,8 +83,11 @@ Public Class frmPreviewImportXLS
             Dim oleDBDataAdapter As New OleDbDataAdapter
             oleDBDataAdapter.SelectCommand = cmdexcel
             Dim dt As New DataTable
-            oleDBDataAdapter.Fill(dt)
-            excelConnection.Close()
+            Try
+                oleDBDataAdapter.Fill(dt)
+            Finally
+                excelConnection.Close()
+            End Try
             oleDBDataAdapter = Nothing
             Return dt
         Catch ex As Exception
