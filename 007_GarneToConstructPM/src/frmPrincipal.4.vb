@@ -82,6 +82,7 @@ Partial Public Class frmPrincipal
             End Try
             ' A new resource-list control is built from the project's PmDataSet on every switch
             ' and fills the whole form.
+            If ctrlResurse IsNot Nothing AndAlso ctrlResurse.Parent Is Nothing Then ctrlResurse.Dispose()
             ctrlResurse = New ctrlListaResurse(CType(main.ActiveMdiChild, frmActivitati), CType(main.ActiveMdiChild, frmActivitati).PmDataSet)
             ctrlResurse.Dock = DockStyle.Fill
             CType(main.ActiveMdiChild, frmActivitati).Controls.Add(ctrlResurse)
@@ -215,6 +216,10 @@ Partial Public Class frmPrincipal
             ' The new project file goes into the Main folder under the project path and is named
             ' after the text the user typed.
             fileName = CStr(frmProiecte.CaleBazaDeDatePM & "\Main\" & CStr(inputForma.Value) & ".mdb")
+            If System.IO.File.Exists(fileName) AndAlso MsgBox("Exista deja un proiect cu aceasta denumire! Suprascrieti?", MsgBoxStyle.YesNo, "Confirmare...") = MsgBoxResult.No Then
+                inputForma.Dispose()
+                Exit Sub
+            End If
             ' The new database starts as a copy of pm.mdb from the application's startup folder.
             Fisier.CopiereFisier(Application.StartupPath & "\pm.mdb", fileName, True)
             Dim cmd As OleDbCommand
@@ -248,6 +253,7 @@ Partial Public Class frmPrincipal
             proiectForm.Setari = Setari
             ' If the project cannot be opened, the form is never shown.
             If Not proiectForm.OpenProject(fileName) Then
+                inputForma.Dispose()
                 Exit Sub
             End If
 
@@ -255,6 +261,7 @@ Partial Public Class frmPrincipal
 
 
         End If
+        inputForma.Dispose()
 
 
     End Sub
@@ -344,8 +351,8 @@ Partial Public Class frmPrincipal
 
     ''' <summary>
     ''' Splits both symbols on "." and compares them segment by segment. A numeric segment counts as
-    ''' its integer value; any other segment counts as the code of its first character. Returns 1 as
-    ''' soon as a segment of sir2 is greater than the matching segment of sir1, otherwise 0.
+    ''' its integer value; any other segment counts as the code of its first character. Stops at the
+    ''' first segment that differs and returns 1 if the segment of sir2 is greater there, otherwise 0.
     ''' Example: "1.2" and "1.10" give 2 against 10, so the result is 1.
     ''' </summary>
     Private Function Compar(ByVal sir1 As String, ByVal sir2 As String) As Integer
@@ -370,6 +377,8 @@ Partial Public Class frmPrincipal
             End If
             If val2 > val1 Then
                 Return 1
+            ElseIf val2 < val1 Then
+                Return 0
             End If
         Next
 
@@ -410,8 +419,8 @@ Partial Public Class frmPrincipal
                     simb2 = randuri(j).Item("simbolActivitate").ToString
                 End If
                 cmp = Compar(simb1, simb2)
-                ' The rows at i and j swap when Compar returns 0, that is, when no segment of row
-                ' j's symbol exceeds the matching segment of row i's.
+                ' The rows at i and j swap when Compar returns 0, that is, when row j's symbol is
+                ' not greater than row i's at the first segment where they differ.
                 If cmp = 0 Then
                     tmpRow = randuri(j)
                     randuri(j) = randuri(i)
