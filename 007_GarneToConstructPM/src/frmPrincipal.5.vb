@@ -294,12 +294,14 @@ Partial Public Class frmPrincipal
         If main.cpm_tscbFiltrare.Text = "Toate activitatile" Then
             If main.ActiveMdiChild IsNot Nothing AndAlso TypeOf main.ActiveMdiChild Is frmActivitati Then
                 CType(main.ActiveMdiChild, frmActivitati).FiltrareActuala = ""
+                CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport = "Toate activitatile"
                 If main.cpm_tscbGrupare.Text.Equals("Fara grupare") OrElse _
                 main.cpm_tscbGrupare.Text.Trim.Equals(String.Empty) Then
                     ActivareButoaneGrupare(True)
                 End If
             Else
                 MsgBox("Selectati un proiect!")
+                AddHandler main.cpm_tscbFiltrare.SelectedIndexChanged, AddressOf Me.tscbFiltrare_SelectedIndexChanged
                 Return
             End If
         Else
@@ -470,7 +472,8 @@ Partial Public Class frmPrincipal
     Public Sub tlsbModRes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cpm_tlsbModRes.Click
         ' Intra in fereastra resursa
 
-        If Not ctrlResurse Is Nothing AndAlso Not ctrlResurse.dtgListaResurse.CurrentRow Is Nothing AndAlso ctrlResurse.dtgListaResurse.CurrentRow.Index >= 0 Then
+        If Not ctrlResurse Is Nothing AndAlso Not ctrlResurse.dtgListaResurse.CurrentRow Is Nothing AndAlso ctrlResurse.dtgListaResurse.CurrentRow.Index >= 0 _
+        AndAlso main.ActiveMdiChild IsNot Nothing AndAlso TypeOf main.ActiveMdiChild Is frmActivitati Then
             ' The row is located by its idResursa column, not by its grid position.
             Dim drv As DataRowView = CType(ctrlResurse.dtgListaResurse.CurrentRow.DataBoundItem, DataRowView)
             Dim frm As New frmResursa(CType(main.ActiveMdiChild, frmActivitati).currentDS, CInt(drv("idResursa")), True)
