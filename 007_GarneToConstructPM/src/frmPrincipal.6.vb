@@ -106,6 +106,9 @@ Partial Public Class frmPrincipal
             End Try
             ' A new list control is built on every switch and replaces the one held in
             ' ctrlResurse.
+            If Not ctrlResurse Is Nothing AndAlso ctrlResurse.Parent Is Nothing Then
+               ctrlResurse.Dispose()
+            End If
             ctrlResurse = New ctrlListaResurse(DirectCast(main.ActiveMdiChild, frmActivitati), DirectCast(main.ActiveMdiChild, frmActivitati).PmDataSet)
             ctrlResurse.Dock = DockStyle.Fill
             DirectCast(main.ActiveMdiChild, frmActivitati).Controls.Add(ctrlResurse)
@@ -319,7 +322,7 @@ Partial Public Class frmPrincipal
             MessageBox.Show("Introduceti o valoare mai mare decat 0!", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
          End If
-         main.cpm_tlcbCaut.Text = intCod
+         main.cpm_tltbCaut.Text = intCod.ToString
          codWindoc = String.Empty
          If Not main.cpm_tscbGrup.SelectedIndex >= 5 Then
             filtru = "idSalvare = " & 99 & " and tip = " & (main.cpm_tscbGrup.SelectedIndex + 1).ToString & " AND codWindoc =" & main.cpm_tltbCaut.Text
