@@ -7,22 +7,22 @@ Partial Public Class frmPrincipal
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Swaps the decimal separator before converting, so a value written with either "," or "." is
-    ''' parsed by CDec under the current culture. Only the first separator is kept, and any later
-    ''' ones are dropped from the fractional part. For example, "3,25" becomes "3.25", and "1,000,5"
-    ''' becomes "1.0005". A string with no separator goes straight to CDec, so an empty string
-    ''' throws.
+    ''' Replaces the decimal separator with the current culture's one before converting, so a value
+    ''' written with either "," or "." is parsed by CDec under the current culture. Only the first
+    ''' separator is kept, and any later ones are dropped from the fractional part. For example,
+    ''' "3,25" is read as 3.25, and "1,000,5" as 1.0005. A string with no separator goes straight
+    ''' to CDec, so an empty string throws.
     ''' </summary>
     Shared Function ModificareSeparatorZecimal(ByVal nr As String) As Double
         Dim intreg, fractional As String
         If nr.IndexOf(",") > -1 Then
             intreg = nr.Substring(0, nr.IndexOf(","))
             fractional = nr.Substring(nr.IndexOf(",") + 1, nr.Length - nr.IndexOf(",") - 1)
-            Return CDec(intreg + "." + fractional.Replace(",", ""))
+            Return CDec(intreg + System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + fractional.Replace(",", ""))
         ElseIf nr.IndexOf(".") > -1 Then
             intreg = nr.Substring(0, nr.IndexOf("."))
             fractional = nr.Substring(nr.IndexOf(".") + 1, nr.Length - nr.IndexOf(".") - 1)
-            Return CDec(intreg + "," + fractional.Replace(".", ""))
+            Return CDec(intreg + System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator + fractional.Replace(".", ""))
         Else
             Return CDec(nr)
         End If
