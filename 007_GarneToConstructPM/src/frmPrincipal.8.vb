@@ -90,15 +90,17 @@ Partial Public Class frmPrincipal
         If Not frmAct Is Nothing Then
             If Not frmAct.celula Is Nothing Then
                 Dim gridRow As GanttRow = Gantt.GanttRowFromGridNode(frmAct.celula.Node)
-                ' Uses the first time item of the first layer, so the selected row must already
-                ' have one drawn.
-                frmAct.Gantt1.FocusedTimeItem = gridRow.Layers(0)(0)
-                Dim oGridRow As Object = gridRow.Layers(0)(0).GanttRow.GridNode.ListItemWhenDataBound
-                Dim val As Object = gridRow.Layers(0)(0).GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(oGridRow)
-                Dim codObiect As Long
-                codObiect = CInt(val)
-                Dim act As Activitate = Activitate.GetActivitate(codObiect, True, frmAct.currentDS.Activitate, False, True)
-                frmAct.RefaceSimbol(act.IDActivitate)
+                ' Uses the first time item of the first layer; a row without one drawn is
+                ' skipped.
+                If gridRow.Layers.Count > 0 AndAlso gridRow.Layers(0).Count > 0 Then
+                    frmAct.Gantt1.FocusedTimeItem = gridRow.Layers(0)(0)
+                    Dim oGridRow As Object = gridRow.Layers(0)(0).GanttRow.GridNode.ListItemWhenDataBound
+                    Dim val As Object = gridRow.Layers(0)(0).GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find("idActivitate", True).GetValue(oGridRow)
+                    Dim codObiect As Long
+                    codObiect = CInt(val)
+                    Dim act As Activitate = Activitate.GetActivitate(codObiect, True, frmAct.currentDS.Activitate, False, True)
+                    frmAct.RefaceSimbol(act.IDActivitate)
+                End If
             End If
         End If
     End Sub
@@ -135,14 +137,17 @@ Partial Public Class frmPrincipal
         ' The thread culture is switched to en-US while Excel is filled and put back from oldCI
         ' once the sheet is done.
         Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
-        generareExcel()
-        generareSheet1("SIGRID")
-        ' This must run before the header and body, because it sets indexRowStartCapTabel. Title
-        ' at row 2, indexRowStartCapTabel = 3, so the column header lands on row 5.
-        afiseazaAntetSIGRID()
-        afiseazaCapTabelSIGRID(Me.indexColStartCapTabel, Me.indexRowStartCapTabel + 2)
-        afiseazaStructuraSIGRID(Me.indexColStartCapTabel, Me.indexRowStartCapTabel + 2)
-        Thread.CurrentThread.CurrentCulture = oldCI
+        Try
+            generareExcel()
+            generareSheet1("SIGRID")
+            ' This must run before the header and body, because it sets indexRowStartCapTabel. Title
+            ' at row 2, indexRowStartCapTabel = 3, so the column header lands on row 5.
+            afiseazaAntetSIGRID()
+            afiseazaCapTabelSIGRID(Me.indexColStartCapTabel, Me.indexRowStartCapTabel + 2)
+            afiseazaStructuraSIGRID(Me.indexColStartCapTabel, Me.indexRowStartCapTabel + 2)
+        Finally
+            Thread.CurrentThread.CurrentCulture = oldCI
+        End Try
     End Sub
 
     Private Sub pregatireActivitati()
