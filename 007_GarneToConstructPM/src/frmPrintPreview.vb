@@ -42,9 +42,9 @@ Public Class frmPrintPreview
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Margins are read before the chosen printer's settings replace the document's,
             ' because those settings carry their own default margins.
-            Dim marginiSetate As System.Drawing.Printing.Margins = PrintPreviewControl1.Document.PrinterSettings.DefaultPageSettings.Margins
+            Dim marginiSetate As System.Drawing.Printing.Margins = PrintPreviewControl1.Document.DefaultPageSettings.Margins
             PrintPreviewControl1.Document.PrinterSettings = PrintDialog1.PrinterSettings
-            PrintPreviewControl1.Document.PrinterSettings.DefaultPageSettings.Margins = marginiSetate
+            PrintPreviewControl1.Document.DefaultPageSettings.Margins = marginiSetate
             PrintPreviewControl1.Document.Print()
         End If
     End Sub
