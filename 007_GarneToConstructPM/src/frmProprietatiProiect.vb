@@ -104,10 +104,10 @@ Public Class frmProprietatiProiect
             Else
                 d(cc).BackColor1 = clrZiLucr
             End If
-            Dim _zileLucratoare As String = _ds.Tables("Proiect").Rows(0).Item("zileLucratoare").ToString
+            Dim _zileLucratoare As String = ZileDinString(_ds.Tables("Proiect").Rows(0).Item("zileLucratoare").ToString)
             ' Monday to Friday become non-working when their digit is missing; Saturday and Sunday
-            ' become working when "6" or "7" is present. The digit is searched for anywhere in the
-            ' string.
+            ' become working when "6" or "7" is present. The digit is searched for among the day
+            ' entries of the string, not its hours.
             If Not _zileLucratoare.Contains("1") Then
                 If d(cc).Date.DayOfWeek = DayOfWeek.Monday Then
                     d(cc).BackColor1 = clrZiNelucr
@@ -187,8 +187,8 @@ Public Class frmProprietatiProiect
 
     End Sub
     ''' <summary>
-    ''' Short constructor that prepares only the properties tab. d, hashOreCustom and the colours
-    ''' stay unset, which is why MonthChanged and btnOptiuni_Click check hashOreCustom for Nothing.
+    ''' Short constructor that prepares only the properties tab. d starts with only its empty last
+    ''' slot, hashOreCustom starts empty, and the colours stay unset.
     ''' </summary>
     Sub New(ByRef ds As pmDataSet, ByVal _frmActivitati As frmActivitati, Optional ByVal nou As Boolean = False)
         InitializeComponent()
@@ -198,6 +198,8 @@ Public Class frmProprietatiProiect
         'Setam implicit modurile de calcul asociate proiectelor
         scheduleComboBox.SelectedIndex = IIf(_ds.Tables("Proiect").Rows(0).Item("tinContDIDS").Equals("DI"), 0, 1)
         Size = New Size(New Point(443, 543))
+        hashOreCustom = New Hashtable
+        d = New Pabo.Calendar.DateItem(0) {}
     End Sub
 #End Region
 
@@ -509,7 +511,7 @@ Public Class frmProprietatiProiect
                     'daca activitatea nu are activitati precedente 
                     If act.Precede.Count = 0 AndAlso act.Predecesori.Count = 0 Then
                         _drow.Item("dataSfarsit") = _dataSfarsitProiect
-                        _drow.Item("dataInceput") = CalculDataSfarsit(_dataSfarsitProiect, CInt(_drow.Item("durataOre")), "-")
+                        _drow.Item("dataInceput") = CalculDataInceput(_dataSfarsitProiect, CInt(_drow.Item("durataOre")))
                         act.DataInceput = _drow.Item("dataInceput")
                         act.DataSfarsit = _drow.Item("dataSfarsit")
                         act.Salvare(False)
@@ -638,10 +640,9 @@ Public Class frmProprietatiProiect
                     End If
                 End If
             End If
-            ' Exit Sub leaves the whole method, not only this iteration. Once a predecessor
-            ' without predecessors of its own is met, entries listed after it in act.Predecesori
-            ' are not visited in this call.
-            If actPred.Predecesori.Count = 0 Then Exit Sub
+            ' Continue For skips only this entry. A predecessor without predecessors of its own
+            ' ends its branch, and entries listed after it in act.Predecesori are still visited.
+            If actPred.Predecesori.Count = 0 Then Continue For
             RefacereRecursiva(actPred, dsp, dspTemp, dtCons)
         Next
     End Sub
@@ -1056,7 +1057,7 @@ Public Class frmProprietatiProiect
                                     decalaj = act1.Predecesori.Item(0).Intarziere
                                     'de aici iau in calcul tipul de precedenta pe care il are act1 cu 
                                     'activitatile precedente
-                                    If actPred0.Precede(0).TipPrecedenta = TipPrecedenta.SfarsitSfarsit Then
+                                    If act1.Predecesori(0).TipPrecedenta = TipPrecedenta.SfarsitSfarsit Then
                                         'verificam predecesorii activitatii actPred0 
                                         drow1 = DirectCast(_ds.Tables("Activitate").Select("idSalvare = " & 99 & " AND idActivitate = " & act1.IDActivitate.ToString).GetValue(0), DataRow)
 
@@ -1074,7 +1075,7 @@ Public Class frmProprietatiProiect
                                             act1.DataInceput = .Item("dataInceput")
                                             act1.DataSfarsit = .Item("dataSfarsit")
                                         End With
-                                    ElseIf actPred0.Precede(0).TipPrecedenta = TipPrecedenta.SfarsitInceput Then
+                                    ElseIf act1.Predecesori(0).TipPrecedenta = TipPrecedenta.SfarsitInceput Then
 
                                         drow1 = DirectCast(_ds.Tables("Activitate").Select("idSalvare = " & 99 & " AND idActivitate = " & act1.IDActivitate.ToString).GetValue(0), DataRow)
                                         With drow1
@@ -1083,7 +1084,7 @@ Public Class frmProprietatiProiect
                                             act1.DataInceput = .Item("dataInceput")
                                             act1.DataSfarsit = .Item("dataSfarsit")
                                         End With
-                                    ElseIf actPred0.Precede(0).TipPrecedenta = TipPrecedenta.InceputInceput Then
+                                    ElseIf act1.Predecesori(0).TipPrecedenta = TipPrecedenta.InceputInceput Then
                                         drow1 = DirectCast(_ds.Tables("Activitate").Select("idSalvare = " & 99 & " AND idActivitate = " & act1.IDActivitate.ToString).GetValue(0), DataRow)
                                         With drow1
                                             'ATENTIE CALCUL ACTIVITATE PRECEDENTA
@@ -1092,11 +1093,11 @@ Public Class frmProprietatiProiect
                                             act1.DataInceput = .Item("dataInceput")
                                             act1.DataSfarsit = .Item("dataSfarsit")
                                         End With
-                                    ElseIf actPred0.Precede(0).TipPrecedenta = TipPrecedenta.InceputSfarsit Then
+                                    ElseIf act1.Predecesori(0).TipPrecedenta = TipPrecedenta.InceputSfarsit Then
                                         drow1 = DirectCast(_ds.Tables("Activitate").Select("idSalvare = " & 99 & " AND idActivitate = " & act1.IDActivitate.ToString).GetValue(0), DataRow)
                                         With drow1
                                             'ATENTIE CALCUL ACTIVITATE PRECEDENTA
-                                            .Item("dataSfarsit") = frmActivitati.getDataIntarziata(act1, act1.DataInceput, decalaj)
+                                            .Item("dataSfarsit") = frmActivitati.getDataIntarziata(actPred0, actPred0.DataInceput, decalaj)
                                             .Item("dataInceput") = act1.SetareDataSfarsit(drow1.Item("dataSfarsit"), drow1.Item("durataOre"), "-", False)
                                             If CDate(.Item("dataInceput")) < _dataInceputProiect Then
                                                 .Item("dataInceput") = _dataInceputProiect
@@ -1376,7 +1377,7 @@ Public Class frmProprietatiProiect
 
             ' A day's category is recognised only by its BackColor1, which is why the three
             ' colours must stay distinct.
-            For i As Integer = 0 To Me.d.Length - 1
+            For i As Integer = 0 To Me.d.Length - 2
                 If d.Date = Me.d(i).Date Then
                     If Me.d(i).BackColor1 = clrZiLucr Then
                         txbXore.Enabled = False
@@ -1688,7 +1689,7 @@ Public Class frmProprietatiProiect
                     d(cc).BackColor1 = clrZiLucr
                 Else
                     d(cc).BackColor1 = clrCustom
-                    ' hashOreCustom is Nothing after the short constructor. Existing keys are
+                    ' hashOreCustom is checked for Nothing before use. Existing keys are
                     ' kept, so hours typed in this session are not replaced by the stored ones.
                     If Not hashOreCustom Is Nothing AndAlso Not hashOreCustom.ContainsKey(d(cc).Date) Then
                         hashOreCustom.Add(d(cc).Date, Integer.Parse(row.Item("ore").ToString))
@@ -1717,6 +1718,15 @@ Public Class frmProprietatiProiect
         tp.ShowAlways = True
         tp.SetToolTip(componenta, text)
     End Sub
+    Private Function ZileDinString(ByVal zile As String) As String
+        If Not zile.Contains("-") Then Return zile
+        Dim _zi As String = String.Empty
+        Dim vector() As String = zile.Split(CChar("-"))
+        For a As Integer = 0 To vector.Length \ 2 - 1
+            _zi &= vector(a * 2)
+        Next
+        Return _zi
+    End Function
 #End Region
 
     ''' <summary>
@@ -1894,15 +1904,15 @@ Public Class frmProprietatiProiect
                     'Daca new zi = mai mare cu o val celei actuale si e ultima plecat run
                     If ziRepetitiva > Val(_zile(_zile.Length - 1)) Then
                         If txbXore.Text.Equals(String.Empty) Then Continue For
-                        zile = zile & "-" & ziRepetitiva.ToString & "-" & txbXore.Text
+                        vector(vector.Length - 1) &= "-" & ziRepetitiva.ToString & "-" & txbXore.Text
                         Exit For
                         'Daca new zi e mai mica ca zi cu care compar 
                     ElseIf Val(_zile(0)) > ziRepetitiva Then
                         If txbXore.Text.Equals(String.Empty) Then Continue For
-                        zile = zile.Insert(0, ziRepetitiva.ToString & "-" & txbXore.Text & "-")
+                        vector(0) = ziRepetitiva.ToString & "-" & txbXore.Text & "-" & vector(0)
                         Exit For
                     ElseIf Val(_zile(i)) < ziRepetitiva AndAlso Val(_zile(i + 1)) > ziRepetitiva AndAlso Not txbXore.Text.Equals(String.Empty) Then
-                        vector((i + 1) * 2 - 1) = ziRepetitiva.ToString & "-" & txbXore.Text & "-"
+                        vector((i + 1) * 2 - 1) &= "-" & ziRepetitiva.ToString & "-" & txbXore.Text
                         Exit For
                     End If
                 Next
@@ -1956,7 +1966,7 @@ Public Class frmProprietatiProiect
             Else
                 d(cc).BackColor1 = clrZiLucr
             End If
-            Dim _zileLucratoare As String = _ds.Tables("Proiect").Rows(0).Item("zileLucratoare").ToString
+            Dim _zileLucratoare As String = ZileDinString(_ds.Tables("Proiect").Rows(0).Item("zileLucratoare").ToString)
             If Not _zileLucratoare.Contains("1") Then
                 If d(cc).Date.DayOfWeek = DayOfWeek.Monday Then
                     d(cc).BackColor1 = clrZiNelucr
