@@ -108,7 +108,7 @@ Public Class frmRaportExecutie
                     tnode.Tag = New ResAt(aarow.idActivitate, earow.idResursa, earow.cantitate)
                     ' Child nodes are rebuilt from _dtSterse, so quantities already distributed
                     ' reappear when the grid selection returns to this resource.
-                    For Each r As DataRow In _dtSterse.Select("idActivitate= " & aarow.idActivitate.ToString)
+                    For Each r As DataRow In _dtSterse.Select("idActivitate= " & aarow.idActivitate.ToString & " AND idResursa = " & earow.idResursa.ToString)
                         Dim chnode As New TreeNode(r("denumire").ToString)
                         chnode.Tag = r("AutoNr")
                         tnode.Nodes.Add(chnode)
@@ -362,7 +362,7 @@ Public Class frmRaportExecutie
             If CDbl(inputboxcantitate.Value) > sdrow.Realizat Then
                 MsgBox("Cantitatea selectata este mai mare decat cea din raportul de executie!")
                 Return
-            ElseIf CDbl(inputboxcantitate.Value) > CType(Me.trvSterse.SelectedNode.Tag, ResAt).cant Then
+            ElseIf CDbl(inputboxcantitate.Value) + CantDistribuita(CType(Me.trvSterse.SelectedNode.Tag, ResAt)) > CType(Me.trvSterse.SelectedNode.Tag, ResAt).cant Then
                 MsgBox("Cantitatea selectata este mai mare decat cea atasata!")
                 Return
             Else
@@ -408,6 +408,14 @@ Public Class frmRaportExecutie
         End If
 
     End Sub
+
+    Private Function CantDistribuita(ByVal ra As ResAt) As Double
+        Dim total As Double = 0
+        For Each r As DataRow In _dtSterse.Select("idActivitate = " & ra.idActivitate.ToString & " AND idResursa = " & ra.idResursa.ToString)
+            total += CDbl(r("cantitate"))
+        Next
+        Return total
+    End Function
 
     Private Sub btnStergeJos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStergeJos.Click
         If Me.trvSterse.SelectedNode Is Nothing Then
@@ -506,7 +514,7 @@ Public Class frmRaportExecutie
             ' Dropped rows are checked only when every added row is allocated. The first row with
             ' quantity left asks the question and ends the loop, whatever the answer.
             For Each dgv As DataGridViewRow In Me.dgvSterse.Rows
-                If CType(CType(dgv.DataBoundItem, DataRowView).Row.Item("Realizat"), Decimal) > 0 Then
+                If Not IsDBNull(CType(dgv.DataBoundItem, DataRowView).Row.Item("Realizat")) AndAlso CType(CType(dgv.DataBoundItem, DataRowView).Row.Item("Realizat"), Decimal) > 0 Then
                     If MsgBox("Au ramas resurse din raport nealocate! Stergeti raportul de executie?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         Me._sterge = True
                     End If
