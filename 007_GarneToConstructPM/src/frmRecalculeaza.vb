@@ -53,7 +53,7 @@ Public Class frmRecalculeaza
             ErrorProvider1.SetError(txtIndice, "Numarul depaseste domeniul de valori! Introduceti un numar mai mic")
             Return False
         End Try
-        If d < 0 Then
+        If d <= 0 Then
             ErrorProvider1.SetError(txtIndice, "Introduceti o valoare mai mare decat 0!")
             Return False
         Else
