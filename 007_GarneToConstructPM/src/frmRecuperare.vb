@@ -90,9 +90,9 @@ Public Class frmRecuperare
             For Each lvi In lvwProiecte.SelectedItems
                 Dim PathFolder As String = frmProiecte.CaleBazaDeDatePM & "\Salvari\" & lvi.SubItems(0).Text & ".zip"
                 Dim info As New System.IO.FileInfo(PathFolder)
-                ' The prompt appears only when ReadOnly is the only attribute set. Answering No
+                ' The prompt appears whenever the ReadOnly attribute is set. Answering No
                 ' leaves the remaining selected items undeleted and the list unrefreshed.
-                If (info.Attributes = System.IO.FileAttributes.ReadOnly) Then
+                If (info.Attributes And System.IO.FileAttributes.ReadOnly) = System.IO.FileAttributes.ReadOnly Then
                     If MsgBox("Fisierul '" & lvi.Text & "' este read-only! Stergeti?", MsgBoxStyle.YesNo, "Atentie...") = MsgBoxResult.No Then Exit Sub
                     info.Attributes = info.Attributes And Not System.IO.FileAttributes.ReadOnly
                 End If
@@ -108,15 +108,15 @@ Public Class frmRecuperare
     End Sub
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
-        If lvwProiecte.SelectedItems.Count > 0 Then
+        If lvwProiecte.SelectedItems.Count > 0 AndAlso Not bgw.IsBusy Then
             cale = clsFormatareCombo.getFolderParinteBazeDeDate(clsFormatareControl.Demo) & "GarneTo-Date"
             ' CreateDirectory also creates the missing parent folder.
             If Not Directory.Exists(cale) Then Directory.CreateDirectory(cale & "\PM")
             If Not Directory.Exists(cale & "\PM\Main") Then Directory.CreateDirectory(cale & "\PM\Main")
 
-            ' Colons are replaced because Windows file names cannot contain them. Only the first
+            ' Colons and slashes are replaced because Windows file names cannot contain them. Only the first
             ' selected backup is restored.
-            cale = cale & "\PM\Main\" & lvwProiecte.SelectedItems.Item(0).SubItems(1).Text & " " & lvwProiecte.SelectedItems.Item(0).SubItems(3).Text.Replace(":", "-") & ".mdb"
+            cale = cale & "\PM\Main\" & lvwProiecte.SelectedItems.Item(0).SubItems(1).Text & " " & lvwProiecte.SelectedItems.Item(0).SubItems(3).Text.Replace(":", "-").Replace("/", "-") & ".mdb"
             FileName = frmProiecte.CaleBazaDeDatePM & "\Salvari\" & lvwProiecte.SelectedItems.Item(0).SubItems(0).Text & ".zip"
 
 
@@ -193,7 +193,8 @@ Public Class frmRecuperare
                 SimbolWBSTableAdapter.Update(ds.SimbolWBS)
                 ComasateTableAdapter.Update(ds.Comasate)
             Catch ex As Exception
-                MessageBox.Show(ex.Message)
+                ' The completion handler shows the error once the worker ends.
+                Throw
             End Try
 
 
@@ -309,6 +310,10 @@ Public Class frmRecuperare
 
     Private Sub bgw_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
         ProgressBar1.Visible = False
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         MessageBox.Show("Operatiunea de recuperare a proiectului a fost indeplinita cu succes!" & vbCrLf & "Baza de date o gasiti aici: " & cale, "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub
