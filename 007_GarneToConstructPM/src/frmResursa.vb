@@ -95,7 +95,7 @@ Public Class frmResursa
             ErrorProvider1.SetError(txtPret, "")
         End If
 
-        If Not IsNumeric(TextBox1.Text) Then
+        If Not Integer.TryParse(TextBox1.Text, Nothing) Then
             MessageBox.Show("Introduceti un numar intreg!", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         Else
@@ -130,9 +130,10 @@ Public Class frmResursa
         '' adaugat coloana explicatie la tabela Resurse
         If Not ds.Resursa.Columns.Contains("Explicatie") Then
             ' The Explicatie column is created once per data set, and every row's text is derived
-            ' from its tip code.
+            ' from its tip code. Deleted rows are skipped because reading their fields throws.
             ds.Resursa.Columns.Add(New DataColumn("Explicatie", GetType(String)))
             For Each x As DataRow In ds.Resursa.Rows
+                If x.RowState = DataRowState.Deleted Then Continue For
                 Select Case CInt(x("tip"))
                     Case 1
                         x("Explicatie") = "material"
