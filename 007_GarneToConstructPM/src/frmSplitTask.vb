@@ -32,8 +32,8 @@ Public Class frmSplitTask
             nudA2.Value = a.Durata / 2
 
         Else
-            nudA1.Value = CInt(a.Durata / 2)
-            nudA2.Value = CInt(a.Durata / 2) + 1
+            nudA1.Value = a.Durata \ 2
+            nudA2.Value = (a.Durata \ 2) + 1
         End If
 
         ' Bar widths follow the day split. For example, 491 px with 4 of 10 days gives 196 px,
