@@ -22,12 +22,17 @@ Partial Public Class ClasaCursEuro
     Public Shared Function GetLastCurs() As ClasaCursEuro
         Dim rezultat As New ClasaCursEuro
         Dim con As New SqlConnection(dataBaseConnectionString)
-        Dim cmm As SqlCommand
-        con.Open()
-        cmm = New SqlCommand("", con)
-        cmm.CommandTimeout = con.ConnectionTimeout
-        rezultat = GetLastCurs(Date.MaxValue, cmm)
-        con.Close()
+        Dim cmm As SqlCommand = Nothing
+        Try
+            con.Open()
+            cmm = New SqlCommand("", con)
+            cmm.CommandTimeout = con.ConnectionTimeout
+            rezultat = GetLastCurs(Date.MaxValue, cmm)
+        Finally
+            If cmm IsNot Nothing Then cmm.Dispose()
+            con.Close()
+            con.Dispose()
+        End Try
         Return rezultat
     End Function
 
@@ -37,12 +42,17 @@ Partial Public Class ClasaCursEuro
     Public Shared Function GetLastCurs(ByVal data As Date) As ClasaCursEuro
         Dim rezultat As New ClasaCursEuro
         Dim con As New SqlConnection(dataBaseConnectionString)
-        Dim cmm As SqlCommand
-        con.Open()
-        cmm = New SqlCommand("", con)
-        cmm.CommandTimeout = con.ConnectionTimeout
-        rezultat = GetLastCurs(data, cmm)
-        con.Close()
+        Dim cmm As SqlCommand = Nothing
+        Try
+            con.Open()
+            cmm = New SqlCommand("", con)
+            cmm.CommandTimeout = con.ConnectionTimeout
+            rezultat = GetLastCurs(data, cmm)
+        Finally
+            If cmm IsNot Nothing Then cmm.Dispose()
+            con.Close()
+            con.Dispose()
+        End Try
         Return rezultat
     End Function
 
