@@ -88,6 +88,9 @@ Partial Public Class ColapPanel
                 ' The header bar is kept at the collapsed height, so the bar and the collapsed
                 ' panel are always the same height.
                 Me.labelHeight = value
+                If _Collapsed Then
+                    Redimensioneaza()
+                End If
             End If
         End Set
     End Property
@@ -175,10 +178,11 @@ Partial Public Class ColapPanel
     ''' open, opening moves Top by 23 - 150 = -127, so the bottom edge does not move.
     ''' </summary>
     Private Sub Redimensioneaza()
+        Dim inaltimeVeche As Integer = Me.Height
         If _Collapsed = False Then
             If _up Then
                 Me.Height = _inaltimeDeschis
-                Me.Top = Me.Top + _inaltimeInchis - _inaltimeDeschis
+                Me.Top = Me.Top + inaltimeVeche - Me.Height
                 btnColapse.ImageIndex = 0
             Else 'dupa jos
                 Me.Height = _inaltimeDeschis
@@ -187,7 +191,7 @@ Partial Public Class ColapPanel
         Else
             If _up Then
                 Me.Height = _inaltimeInchis
-                Me.Top = Me.Top - _inaltimeInchis + _inaltimeDeschis
+                Me.Top = Me.Top + inaltimeVeche - Me.Height
                 btnColapse.ImageIndex = 1
             Else 'dupa jos
                 Me.Height = _inaltimeInchis
