@@ -41,7 +41,7 @@ Public Class DataGridViewDateTimePickerCell
         Dim ctl As CalendarEditingControl = _
             CType(DataGridView.EditingControl, CalendarEditingControl)
         ' Use default value if Value is DBNull.
-        If IsDBNull(Me.Value) Then
+        If Me.Value Is Nothing OrElse IsDBNull(Me.Value) Then
             ' An empty database value opens the picker on today's date instead of failing the
             ' conversion.
             ctl.Value = DateTime.Today
