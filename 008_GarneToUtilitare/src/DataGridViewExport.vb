@@ -29,11 +29,12 @@ Public Class DataGridViewExport
     End Enum
 
     Private Sub btnExportExcel_Click(sender As Object, e As System.EventArgs) Handles btnExportExcel.Click
-        Dim frmOptiuniExportGrid As New frmOptiuniExportGrid
-        frmOptiuniExportGrid.BackColor = Me.ColumnHeadersDefaultCellStyle.BackColor
-        If frmOptiuniExportGrid.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            clsExportExcelBase.ExportaTabelGrid.ExportGrid(Me, frmOptiuniExportGrid.caleFisier, frmOptiuniExportGrid.tipExport, frmOptiuniExportGrid.DeschideFisierCreat, frmOptiuniExportGrid.WrapText)
-        End If
+        Using frmOptiuniExportGrid As New frmOptiuniExportGrid
+            frmOptiuniExportGrid.BackColor = Me.ColumnHeadersDefaultCellStyle.BackColor
+            If frmOptiuniExportGrid.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                clsExportExcelBase.ExportaTabelGrid.ExportGrid(Me, frmOptiuniExportGrid.caleFisier, frmOptiuniExportGrid.tipExport, frmOptiuniExportGrid.DeschideFisierCreat, frmOptiuniExportGrid.WrapText)
+            End If
+        End Using
     End Sub
 
     Private _AfiseazaButonExport As Boolean = True
