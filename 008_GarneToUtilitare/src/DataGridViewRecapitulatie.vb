@@ -215,7 +215,7 @@ Public Class DataGridViewRecapitulatie
         Me.dgcolDenumire.DataPropertyName = "Denumire"
         Me.dgcolDenumire.HeaderText = "Denumire"
         Me.dgcolDenumire.Name = "dgcolDenumire"
-        Me.dgcolDenumire.ReadOnly = True
+        Me.dgcolDenumire.ReadOnly = False
         Me.dgcolDenumire.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         '
         'dgcolValoare
@@ -484,6 +484,7 @@ Public Class DataGridViewRecapitulatie
         Dim rowTotal As dsIndiciRecapitulatii.ExempluRow
         Dim ExistaTotalNivel As Boolean
         Dim where_sums As String
+        Dim NivelTotalPrec As Integer = 0
 
 
         Do
@@ -563,7 +564,7 @@ Public Class DataGridViewRecapitulatie
                 ExistaTotalNivel = Not IsNothing(_dtExemplu.FindBycodRecapitulatieCodIndice(_codRecapitulatie, indexTotal + Nivel))
                 where_niv_prec = _dtExemplu.NivelColumn.ColumnName & " = " & Nivel & _
                                  " AND " & _dtExemplu.TipRandColumn.ColumnName & " <> " & TipRandExemplu.Total
-                where_nivtotal = _dtExemplu.NivelColumn.ColumnName & " = " & Nivel - 1 & " AND " & _
+                where_nivtotal = _dtExemplu.NivelColumn.ColumnName & " = " & NivelTotalPrec & " AND " & _
                                  _dtExemplu.TipRandColumn.ColumnName & " IN (" & _
                                  TipRandExemplu.Total & ", " & _
                                  TipRandExemplu.DateIntrare & ")"
@@ -611,6 +612,7 @@ Public Class DataGridViewRecapitulatie
 
 
                 If Not ExistaTotalNivel Then _dtExemplu.AddExempluRow(rowTotal)
+                NivelTotalPrec = Nivel
 
 
             End If
@@ -652,6 +654,7 @@ Public Class DataGridViewRecapitulatie
         End With
 
         where = _dtExemplu.NivelColumn.ColumnName & " = " & Nivel & _
+                " AND " & _dtExemplu.codRecapitulatieColumn.ColumnName & " = " & row.codRecapitulatie & _
                 " AND " & _dtExemplu.TipRandColumn.ColumnName & " IN (" & TipRandExemplu.Coeficient & ", " & TipRandExemplu.AntetNivel & ")"
         ' Collapsing hides the level's header along with its coefficients and leaves only the
         ' Total visible. That is why a double-click on a Total row also toggles the level.
@@ -704,6 +707,23 @@ Public Class DataGridViewRecapitulatie
         AutoGenerateColumns = False
     End Sub
 
+    Private _fontBold As Font
+    Private _fontRegular As Font
+
+    Private Function FontRand(ByVal stil As FontStyle) As Font
+        If stil = FontStyle.Bold Then
+            If _fontBold Is Nothing Then _fontBold = New Font(DefaultCellStyle.Font, FontStyle.Bold)
+            Return _fontBold
+        End If
+        If _fontRegular Is Nothing Then _fontRegular = New Font(DefaultCellStyle.Font, FontStyle.Regular)
+        Return _fontRegular
+    End Function
+
+    Private Sub DataGridViewRecapitulatie_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If _fontBold IsNot Nothing Then _fontBold.Dispose()
+        If _fontRegular IsNot Nothing Then _fontRegular.Dispose()
+    End Sub
+
 
     Private Sub DataGridViewExempluRecapitulatie_RowPrePaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPrePaintEventArgs) Handles MyBase.RowPrePaint
 
@@ -713,14 +733,14 @@ Public Class DataGridViewRecapitulatie
         Select Case TipRandCurentGridExemplu(row)
             Case TipRandExemplu.AntetNivel
                 'formatare linie
-                row.DefaultCellStyle.Font = New Font(DefaultCellStyle.Font, FontStyle.Bold)
+                row.DefaultCellStyle.Font = FontRand(FontStyle.Bold)
                 row.DefaultCellStyle.BackColor = Color.Orange
                 ' Header names are editable only for levels above 3. CellValidated reports such
                 ' edits through DenumireModificata.
                 row.Cells(dgcolDenumire.Name).ReadOnly = row.Cells(dgcolNivel.Name).Value <= 3
                 row.Cells(dgcolValoare.Name).ReadOnly = True
             Case TipRandExemplu.Coeficient
-                row.DefaultCellStyle.Font = New Font(DefaultCellStyle.Font, FontStyle.Regular)
+                row.DefaultCellStyle.Font = FontRand(FontStyle.Regular)
                 For Each cell As DataGridViewCell In row.Cells
                     If String.Compare(cell.OwningColumn.Name, dgcolValoare.Name) = 0 Then
                         cell.Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
@@ -731,7 +751,7 @@ Public Class DataGridViewRecapitulatie
                 row.Cells(dgcolDenumire.Name).ReadOnly = True
                 row.Cells(dgcolValoare.Name).ReadOnly = False
             Case TipRandExemplu.Total
-                row.DefaultCellStyle.Font = New Font(DefaultCellStyle.Font, FontStyle.Bold)
+                row.DefaultCellStyle.Font = FontRand(FontStyle.Bold)
                 row.DefaultCellStyle.BackColor = Color.LightGreen
                 ' Totals are computed, so the whole row is locked. CellValidating skips read-only
                 ' rows.
@@ -890,7 +910,8 @@ Public Class DataGridViewRecapitulatie
                 ' later rebuilds it as "Total " plus the lowercased name.
                 If row(_dtExemplu.TipRandColumn.ColumnName) = TipRandExemplu.AntetNivel Then
                     rowTotal = _dtExemplu.Select(_dtExemplu.NivelColumn.ColumnName & " = " & _
-                                                 row(_dtExemplu.NivelColumn.ColumnName).ToString & "AND " & _
+                                                 row(_dtExemplu.NivelColumn.ColumnName).ToString & " AND " & _
+                                                 _dtExemplu.codRecapitulatieColumn.ColumnName & " = " & row(_dtExemplu.codRecapitulatieColumn.ColumnName).ToString & " AND " & _
                                                  _dtExemplu.TipRandColumn.ColumnName & " = " & TipRandExemplu.Total)(0)
                     rowTotal(_dtExemplu.DenumireColumn.ColumnName) = "Total " & row(_dtExemplu.DenumireColumn.ColumnName).ToString
                 End If
