@@ -42,7 +42,12 @@ Public Class Optim
             End If
             Return valoareFinala
         ElseIf vechi_sep = "." AndAlso val.IndexOf(vechi_sep) = -1 AndAlso val.IndexOf(",") > -1 Then
-            Return ModificareSeparatorZecimal(_val)
+            valFinal = ModificareSeparatorZecimal(_val)
+            valoareFinala = valFinal
+            If are_exp Then
+                valoareFinala = mutaSeparatorul(valFinal, vechi_sep, CInt(exp.Replace("E", "")))
+            End If
+            Return valoareFinala
         Else
             ' Input already in the culture's format is returned as-is, exponent included.
             Return valInitial.Trim
@@ -106,8 +111,8 @@ Public Class Optim
 
 
     ''' <summary>
-    ''' Moves the separator poz places, left when negative. nr must contain the separator. A right
-    ''' shift pads nothing, so Substring throws unless at least poz digits follow the separator.
+    ''' Moves the separator poz places, left when negative. nr must contain the separator for a left
+    ''' shift. A right shift pads with zeros when fewer than poz digits follow the separator.
     ''' </summary>
     Public Shared Function mutaSeparatorul(ByVal nr As String, ByVal separator As String, ByVal poz As Integer) As String
         Dim nouNr As String
@@ -132,6 +137,13 @@ Public Class Optim
 
         Else
             sepActualIndex = nr.IndexOf(separator)
+            If sepActualIndex = -1 Then
+                nr = nr & separator
+                sepActualIndex = nr.Length - 1
+            End If
+            If nr.Length - sepActualIndex - 1 < poz Then
+                nr = nr & New String("0"c, poz - (nr.Length - sepActualIndex - 1))
+            End If
             nouNr = nr.Replace(separator, "").Substring(0, sepActualIndex + poz) & separator & nr.Replace(separator, "").Substring(sepActualIndex + poz)
         End If
         Return nouNr
