@@ -109,13 +109,15 @@ Public Class Structura
             tran = cnn.BeginTransaction
         End If
 
-        Dim cmm As New SqlClient.SqlCommand(sqlQ, cnn, tran)
-        ' The connection timeout (seconds) is reused as the command timeout.
-        cmm.CommandTimeout = cnn.ConnectionTimeout
-        Dim dap As New SqlClient.SqlDataAdapter(cmm)
-        dap.Fill(data_out)
-
-        If Not deschisInAfara Then cnn.Close()
+        Try
+            Dim cmm As New SqlClient.SqlCommand(sqlQ, cnn, tran)
+            ' The connection timeout (seconds) is reused as the command timeout.
+            cmm.CommandTimeout = cnn.ConnectionTimeout
+            Dim dap As New SqlClient.SqlDataAdapter(cmm)
+            dap.Fill(data_out)
+        Finally
+            If Not deschisInAfara Then cnn.Close()
+        End Try
 
         Return getSimbolDenumire(data_out, SimbolParinte, PrefixDenumire)
     End Function
