@@ -34,6 +34,7 @@ Partial Public Class UtilInv
                     Dim valoareCod As Long
                     If Long.TryParse(cod.Trim(), valoareCod) Then coduriValide.Add(valoareCod.ToString())
                 Next
+                If coduriValide.Count = 0 Then coduriValide.Add("-1")
                 condIn = " codStructura in (" & String.Join(",", coduriValide) & ") "
                 condInStructura = condIn
 
@@ -233,7 +234,7 @@ Partial Public Class UtilInv
         ' Children of codStructura 3 and 5 never appear, whatever the filters. The two nodes
         ' themselves still do, with an empty PozitieGrid.
         sFields = sFields & _
-        "   FROM Structura where codParinte <> 5 and codParinte <> 3 " & separteOferteContracteqq & condAnd & tabelaStandardBifat & condInStructura
+        "   FROM Structura where (codParinte IS NULL OR (codParinte <> 5 and codParinte <> 3)) " & separteOferteContracteqq & condAnd & tabelaStandardBifat & condInStructura
 
         Dim i As Long = 0
         ' fisiere adds the child branches: estimates, estimate structures, partial reports,
