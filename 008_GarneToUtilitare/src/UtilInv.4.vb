@@ -163,7 +163,7 @@ Partial Public Class UtilInv
        "LEFT OUTER JOIN Structura AS Structura_2 " & vbCrLf & _
        "     ON Structura_1.codParinte = Structura_2.codStructura " & vbCrLf & _
        "RIGHT OUTER JOIN Structura " & vbCrLf & _
-       "     ON Structura_2.codParinte = Structura.codStructura " & vbCrLf & _
+       "     ON Structura_1.codStructura = Structura.codParinte " & vbCrLf & _
        " where Structura.codParinte <> 5 and Structura.codParinte <> 3 " & vbCrLf & _
        "         AND (Structura.nivel<=" & 100 & "         OR Structura.Nivel = " & 1501 & " ) " & colectiiDeAfis & prefisAndStructuraExistenta & sqlStringStr & sqlStringAuxiliara2
         Else
