@@ -164,7 +164,7 @@ Partial Public Class UtilInv
             "                      CASE WHEN Structura.Nivel = 100 THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
             "                      1000 THEN Structura_1.Pozitie+100  WHEN Structura.Nivel IN (" & 1001 & ", " & 1005 & ") " & vbCrLf &
             "                      THEN Structura_2.Pozitie+100 WHEN Structura.Nivel IN(" & 1002 & "," & 1009 & ") THEN 887 WHEN Structura.Nivel=" & 1606 & " THEN 777 WHEN Structura.Nivel=" & 1011 & " THEN Structura.Pozitie+1 WHEN Structura.Nivel=" & 1607 & " THEN 888 WHEN Structura.Nivel=" & 1008 & " THEN Structura_2.Pozitie+100 END AS PozitieInvestitie, " & vbCrLf &
-            "                      CASE WHEN Structura.Nivel = 100 AND Structura.Nivel=" & 1011 & " THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
+            "                      CASE WHEN Structura.Nivel = 100 OR Structura.Nivel=" & 1011 & " THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
             "                      1000 THEN Structura.Pozitie WHEN Structura.Nivel IN (" & 1001 & ", " & 1005 & ") " & vbCrLf &
             "                      THEN Structura_1.Pozitie  WHEN Structura.Nivel=" & 1008 & " THEN Structura_1.Pozitie WHEN Structura.Nivel IN (" & 1002 & ", " & 1009 & ") THEN Structura_2.Pozitie END AS PozitieObiect, " & vbCrLf &
             "                      CASE WHEN Structura.Nivel = 100 THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
@@ -204,8 +204,8 @@ Partial Public Class UtilInv
             "       END AS CheltDir,".Trim() & " " & vbCrLf &
             "       CASE WHEN " & conditieValori & "           THEN  " & caseDeviz & "  ISNULL(Structura.Valoare,0.0)-((1+ISNULL(Structura.SporMat,0)/100)*ISNULL(Structura.CheltDirMaterial,0) + (1+ISNULL(Structura.SporMan,0)/100)* ISNULL(Structura.CheltDirManopera,0) + (1+IsNULL(Structura.SporUti,0)/100)*ISNULL(Structura.CheltDirUtilaj,0) + (1+IsNULL(Structura.SporTra,0)/100)*ISNULL(Structura.CheltDirTransport,0))+" &
             "               CASE WHEN Structura.TipMaterialBeneficiar=".Trim() & " " & 1 &
-            "                   THEN Structura.ValoareMaterialBeneficiar".Trim() & " " &
-            "                   ELSE Structura.ValoareMaterialBeneficiar".Trim() & " " &
+            "                   THEN ISNULL(Structura.ValoareMaterialBeneficiar,0)".Trim() & " " &
+            "                   ELSE ISNULL(Structura.ValoareMaterialBeneficiar,0)".Trim() & " " &
             "               END".Trim() &
             "           " & endCase & "   ELSE NULL        END AS Recapitulatie," & vbCrLf &
             "       CASE WHEN " & conditieValori & " THEN CASE WHEN Structura.Nivel=" & 1008 & " THEN ISNULL(Structura.Valoare,0.0) ELSE ISNULL(Structura.Valoare,0.0) END ELSE NULL END AS ValoareCalculata," & vbCrLf &
@@ -470,6 +470,7 @@ Partial Public Class UtilInv
         End If
 
         If Not fisiere Then
+            sql &= vbCrLf & "UNION ALL "
             Dim sufixSimbol As String = "           CASE WHEN (Fisier.codFisier IN (4,5,6,7,8,9,10,11,25,26,27,28,29,33,34,35,48)) THEN" & vbCrLf &
                 "               CASE Structura.Nivel" & vbCrLf &
                 "                   WHEN " & 100 & " THEN 'cp'" & vbCrLf &
@@ -519,8 +520,8 @@ Partial Public Class UtilInv
                 "       NULL AS ValoareSantier, NULL as SporPretTRAart, NULL as SporPretFraht, NULL AS CalculRotunjit, NULL AS P91,NULL AS NrArticoleDeviz, NULL AS DenumireSetCoeficienti " & vbCrLf &
                 "   FROM Fisier " & vbCrLf &
                 "       INNER JOIN Link_Structura_Fisier ON Fisier.codFisier=Link_Structura_Fisier.codFisier " & vbCrLf &
-                "       INNER JOIN Structura ON Link_Structura_Fisier.codStructura=Structura.codStructura" & sqlWhere & prefixStructura & conditieCod & vbCrLf &
-                "   WHERE codFisier=" & 53
+                "       INNER JOIN Structura ON Link_Structura_Fisier.codStructura=Structura.codStructura" & vbCrLf &
+                "   WHERE Fisier.codFisier=" & 53 & sqlAnd & prefixStructura & conditieCod
         End If
 
         Return sql
