@@ -33,6 +33,8 @@ Partial Public Class UtilInv
 
         SetTransaction(JOIN_IndiciRecapitulatii_L_R_IRTableAdapter, tran)
         JOIN_IndiciRecapitulatii_L_R_IRTableAdapter.Fill(dsConf.JOIN_IndiciRecapitulatii_L_R_IR)
+        SetTransaction(RecapitulatieTableAdapter, tran)
+        RecapitulatieTableAdapter.Fill(dsConf.Recapitulatie)
 
         Dim cmdInsertIndici As String
 
@@ -86,7 +88,7 @@ Partial Public Class UtilInv
                 drNou.AplicatUtilaj = drLink.AplicatUtilaj
                 drNou.Denumire = drLink.Denumire
                 drNou.Nivel = CLng(drLink.Nivel)
-                drNou.Pozitie = drLink.Pozitie.ToString
+                drNou.Pozitie = getPozitieStringRecap(drLink.Pozitie)
                 drNou.TipValoare = drLink.TipValoare
                 drNou.Valoare = drLink.Valoare
             End If
