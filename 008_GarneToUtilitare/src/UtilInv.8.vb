@@ -277,7 +277,7 @@ Partial Public Class UtilInv
                 nrRanduri = cmd.ExecuteNonQuery()
 
                 strSQL = "UPDATE Resursa SET Pret = PM.Pret, Moneda = PM.Moneda, SursaPret = '" & utilListePreturi.SursaPret.Pret_BazaPret_Investitii.ToString &
-                    "', DataSetarePret = LBPM.DataSetarePret, DataPret = PM.Pret " & vbCrLf &
+                    "', DataSetarePret = LBPM.DataSetarePret, DataPret = PM.Data " & vbCrLf &
                     "FROM Resursa INNER JOIN Manopera M ON Resursa.codSursa = M.codManopera INNER JOIN PretManopera PM ON M.codManopera = PM.codManopera " & vbCrLf &
                     "   INNER JOIN Link_BazaPret_Manopera LBPM ON PM.codPretManopera = LBPM.codPretManopera " & vbCrLf &
                     "WHERE Resursa.codDeviz IN (" & coduriDevize &
