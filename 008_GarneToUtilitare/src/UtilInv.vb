@@ -19,7 +19,7 @@ Partial Public Class UtilInv
 #End Region
 
     Shared Function IncrementLitere(ByRef str As String, ByVal mari As Boolean) As String
-        str = str.ToLower
+        If Not String.IsNullOrEmpty(str) Then str = str.ToLower
         Dim rez, lit As String
         Dim poz As Char
         lit = "a"
@@ -226,9 +226,12 @@ Partial Public Class UtilInv
             cnn.ConnectionString = utilDB.dataBaseConnectionString
             cnn.Open()
             Dim tran As SqlTransaction = cnn.BeginTransaction
-            rez = getCoduriSubStructuri(coduriStructuri, cnn, tran, incepeCuVirgula, cuConditie, conditie)
-            tran.Rollback()
-            cnn.Close()
+            Try
+                rez = getCoduriSubStructuri(coduriStructuri, cnn, tran, incepeCuVirgula, cuConditie, conditie)
+                tran.Rollback()
+            Finally
+                cnn.Close()
+            End Try
         End If
         Return rez
     End Function
