@@ -892,7 +892,7 @@ Public Class UtilInv_2011
                         " ELSE NULL END AS CheltDirTransport " & vbCrLf & _
                 "       , CASE WHEN " & tabelDetalieColoana & "" & _
                 "               THEN  " & iifTestColoanaNULLPentruInstructura & _
-                " ((1+ISNULL(Structura.SporMat,0)/100)*ISNULL(Structura.CheltDirMaterial,0) + (1+ISNULL(Structura.SporMat,0)/100)*ISNULL(Structura.CheltDirManopera,0) + (1+ISNULL(Structura.SporUti,0)/100)*IsNULL(Structura.CheltDirUtilaj,0) + (1+ISNULL(Structura.SporTra,0)/100)*ISNULL(Structura.CheltDirTransport,0) - ".Trim & " " & vbCrLf & _
+                " ((1+ISNULL(Structura.SporMat,0)/100)*ISNULL(Structura.CheltDirMaterial,0) + (1+ISNULL(Structura.SporMan,0)/100)*ISNULL(Structura.CheltDirManopera,0) + (1+ISNULL(Structura.SporUti,0)/100)*IsNULL(Structura.CheltDirUtilaj,0) + (1+ISNULL(Structura.SporTra,0)/100)*ISNULL(Structura.CheltDirTransport,0) - ".Trim & " " & vbCrLf & _
                 "                   CASE WHEN Structura.TipMaterialBeneficiar=".Trim & _
                 " " & CStr(0) & _
                 "                       THEN Structura.ValoareMaterialBeneficiar".Trim & _
@@ -2275,7 +2275,7 @@ Public Class UtilInv_2011
 
         ' First transport pass for SimbolUM, matching on codEx. The text from getWhereTransport is
         ' appended after the WHERE of the built UPDATE, so it narrows the match to transport codes
-        ' starting with TRA.
+        ' not starting with TRA.
         If Not String.IsNullOrEmpty(ClauzaON_TRSimbol) Then
             sql = getSqlSincronizareTransport(ClauzaON_TRSimbol, coduriDeviz, False) _
                 & getWhereTransport(False)
@@ -2336,8 +2336,8 @@ Public Class UtilInv_2011
                 clauzaON_Tra & " WHERE R.Tip=4 AND R.codDeviz IN (" & coduriDeviz & ")"
     End Function
     ''' <summary>
-    ''' Returns the condition that keeps only transport codes starting with TRA. Both transport
-    ''' passes append it.
+    ''' Returns the condition that keeps only transport codes starting with TRA, or, when pozitiv
+    ''' is False, only those not starting with TRA. Both transport passes append it.
     ''' </summary>
     Private Shared Function getWhereTransport(pozitiv As Boolean) As String
         Dim neg As String
@@ -2345,7 +2345,7 @@ Public Class UtilInv_2011
         neg = String.Empty
         If Not pozitiv Then neg = " NOT"
 
-        getWhereTransport = " AND (TR.codEx LIKE 'TRA%')"
+        getWhereTransport = " AND (TR.codEx" & neg & " LIKE 'TRA%')"
 
     End Function
 End Class
