@@ -105,7 +105,7 @@ Partial Public Class UtilInv
 
             sql &= "(codStructura, nivel, Denumire, CuloareAfisata ,Expanded, TipColectie, Pozitie, codParinte, codDictionar, Cantitate" & _
                    IIf(fillTbl.Columns.Contains("TVA"), ", TVA", "").ToString & ") " & vbCrLf & _
-                   "   VALUES (" & codNou & ", " & nivelNou & ", '" & utilDB.OptimizareStrForSql(denumire, True) & "', '" & culoareLinie.ToString & "', 0, " & _
+                   "   VALUES (" & codNou & ", " & nivelNou & ", '" & utilDB.OptimizareStrForSql(denumire, True) & "', '" & culoareLinie.Name.ToString & "', 0, " & _
                    tipColectie & ", " & pozitieNoua & ", " & 0 & ", 0, 1" & _
                    IIf(fillTbl.Columns.Contains("TVA"), ", 19", "").ToString & ")"
         Else
