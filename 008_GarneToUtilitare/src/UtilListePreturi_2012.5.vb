@@ -162,7 +162,7 @@ Partial Public Class utilListePreturi_2012
         Dim textSelect As String = "   DELETE FROM R" & vbCrLf & _
         "   FROM " & IIf(coduriDecont.Length > 0, "ResursaDecont", "Resursa").ToString & " R" & vbCrLf & _
         "   WHERE " & conditieWhereDB
-        utilDB.executeNonQuery(textSelect)
+        utilDB.executeNonQuery(textSelect, cmm)
         linieEditata.DeSters = True
 
     End Sub
