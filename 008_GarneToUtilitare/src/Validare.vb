@@ -150,6 +150,8 @@ Public Class Validare
             End Select
         Catch OpExc As InvalidCastException
             Return RaspunsNumeric.Eroare
+        Catch OvExc As OverflowException
+            Return RaspunsNumeric.Eroare
         End Try
     End Function
 
