@@ -221,6 +221,7 @@ Public Class clsActualizareCoduri
                     "                      " & tb_temp_necesara & " ON " & leg.TabelModificare & "." & leg.NumeColoanaEditare & _
                     " = " & tb_temp_necesara & "." & _
                     _dsActualizari.ModificariNecesare.ValoareVecheColumn.ColumnName & vbCrLf & _
+                    " AND " & tb_temp_necesara & "." & _dsActualizari.ModificariNecesare.TabelParinteColumn.ColumnName & " = @TabelParinte" & _
                     " AND " & leg.NUmeColoanaConstrangere & " = "
 
                     ' LEFT JOIN ... IS NULL removes rows whose code has no pair, NULL codes
@@ -230,19 +231,22 @@ Public Class clsActualizareCoduri
                     "                      " & tb_temp_necesara & " ON " & leg.TabelModificare & "." & leg.NumeColoanaEditare & _
                     " = " & tb_temp_necesara & "." & _
                     _dsActualizari.ModificariNecesare.ValoareVecheColumn.ColumnName & vbCrLf & _
+                    " AND " & tb_temp_necesara & "." & _dsActualizari.ModificariNecesare.TabelParinteColumn.ColumnName & " = @TabelParinte" & vbCrLf & _
                     "WHERE     (" & tb_temp_necesara & "." & _
                     _dsActualizari.ModificariNecesare.ValoareVecheColumn.ColumnName & " IS NULL)" & " AND " & leg.NUmeColoanaConstrangere & "="
 
                     ' A link runs once for each condition whose TabelConstrangere matches it.
                     ' With no matching condition, the link changes nothing.
+                    Dim cmdLeg As New SqlCommand("", cnn, tran) With {.CommandTimeout = cnn.ConnectionTimeout}
+                    cmdLeg.Parameters.AddWithValue("@TabelParinte", leg.TabelParinte)
                     For Each constr_ch_str In _dsActualizari.ConstrangeriCheieStraina.Select(_dsActualizari.ConstrangeriCheieStraina.TabelConstrangereColumn.ColumnName & "='" & leg.TabelConstrangere & "'")
                         conditieCheieStraina = constr_ch_str.ValoareConditieCheieStraina
                         ' The delete must come before the update. Otherwise a row already
                         ' moved to a new code would no longer match any ValoareVeche and would
                         ' be deleted. For example, with 5→7, an update first sets 7, and the
                         ' delete then removes it.
-                        totalComenzi += executeNonQuery(strDeleteSql & conditieCheieStraina, cnn, tran)
-                        totalComenzi += executeNonQuery(strSql & conditieCheieStraina, cnn, tran)
+                        totalComenzi += executeNonQuery(strDeleteSql & conditieCheieStraina, cmdLeg)
+                        totalComenzi += executeNonQuery(strSql & conditieCheieStraina, cmdLeg)
                     Next
                 Next
 
