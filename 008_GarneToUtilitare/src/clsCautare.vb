@@ -241,9 +241,11 @@ Public Class clsCautare
 
         Dim candidatFiltru As String = ""
 
-        Dim listaInputSpatii As String() = input.Split(New Char() {" "c})
+        Dim listaInputSpatii As String() = input.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+        Dim indexCuvant As Integer = 0
         For Each cuvant As String In listaInputSpatii
             If cuvant = "" Then Continue For 'daca sunt spatii multiple
+            indexCuvant += 1
             Dim filtruCuv As String = "(" & numeCamp & " " & "LIKE '"
             If candidatFiltru.Length = 0 Then
                 If deschisStanga Then filtruCuv += "%"
@@ -257,7 +259,7 @@ Public Class clsCautare
             End If
 
             filtruCuv += formatareCaractereCautare(cuvant)
-            If Array.IndexOf(listaInputSpatii, cuvant) < listaInputSpatii.Length - 1 OrElse deschisDreapta Then
+            If indexCuvant < listaInputSpatii.Length OrElse deschisDreapta Then
                 filtruCuv += "%"
             End If
 
