@@ -168,7 +168,7 @@ Public Class clsExportExcelBase
                         End If
 
                         rangeCelula.Style = workBookLoco.Styles(cStil._nume)
-                        rangeCelula.Style.WrapText = wrapText
+                        rangeCelula.WrapText = wrapText
                     End If
                 Next
             Next
@@ -210,7 +210,7 @@ Public Class clsExportExcelBase
                     End If
 
                     rangeCelula.Style = workBookLoco.Styles(cStil._nume)
-                    rangeCelula.Style.WrapText = True
+                    rangeCelula.WrapText = True
 
                     ' Pixels to character width, clamped to 5..255. A 100 px column gives
                     ' (100-6)/7 = 13.43.

@@ -79,6 +79,7 @@ namespace SpreadsheetGear
         object Value { get; set; }
         string Text { get; }
         IStyle Style { get; set; }
+        bool WrapText { get; set; }
         double ColumnWidth { get; set; }
         double RowHeight { get; set; }
         bool MergeCells { get; set; }
@@ -235,6 +236,23 @@ namespace SpreadsheetGear
         }
 
         public IStyle this[int index] { get { return List[index]; } }
+
+        internal Style CuWrap(Style s, bool wrap)
+        {
+            if (s.WrapText == wrap) return s;
+            string name = s.Name + (wrap ? " wrap" : " nowrap");
+            Style f = (Style)this[name];
+            if (f != null) return f;
+            f = (Style)Add(name);
+            f.FontObj.Name = s.FontObj.Name; f.FontObj.Size = s.FontObj.Size; f.FontObj.Bold = s.FontObj.Bold;
+            f.FontObj.Italic = s.FontObj.Italic; f.FontObj.Color = s.FontObj.Color;
+            f.InteriorObj.Color = s.InteriorObj.Color;
+            foreach (KeyValuePair<BordersIndex, Border> b in s.BorderMap)
+                f.BorderMap[b.Key] = new Border { LineStyle = b.Value.LineStyle, Weight = b.Value.Weight };
+            f.NumberFormat = s.NumberFormat; f.HorizontalAlignment = s.HorizontalAlignment;
+            f.VerticalAlignment = s.VerticalAlignment; f.WrapText = wrap;
+            return f;
+        }
 
         public IStyle Add(string name)
         {
@@ -462,6 +480,14 @@ namespace SpreadsheetGear
         {
             get { Cell c = First(false); return (c == null ? null : c.Style) ?? _ws.Book.StylesObj["Normal"]; }
             set { foreach (Cell c in All()) c.Style = (Style)value; }
+        }
+
+        // The cells' own wrap flag: a cell whose style wraps otherwise gets a copy of that style
+        // with the flag changed; the named style itself stays as it is.
+        public bool WrapText
+        {
+            get { return Style.WrapText; }
+            set { foreach (Cell c in All()) c.Style = _ws.Book.StylesObj.CuWrap(c.Style ?? _ws.Book.StylesObj.List[0], value); }
         }
 
         public double ColumnWidth
