@@ -28,8 +28,9 @@ Public Class clsFiltreCautare
             'Determinare criteriu Cod Extern
             If NumeColCodEx.Length > 0 Then
                 ' The code criterion ignores the "Lista: " prefix and always uses the "%"
-                ' pattern, whatever the combo selection.
-                criteriuCOd &= getCriteriuLIKE(NumeColCodEx, "", textString.Replace("Lista: ", ""), "%")
+                ' pattern, whatever the combo selection. getCriteriuLIKE pads by character
+                ' position, so a "[" stays one character until the pattern is built.
+                criteriuCOd &= getCriteriuLIKE(NumeColCodEx, "", textString.Replace("Lista: ", "").Replace("[", ChrW(0)), "%").Replace(ChrW(0), "[[]")
             End If
 
             'Determinare criteriu Denumire
@@ -42,13 +43,13 @@ Public Class clsFiltreCautare
 
                 Select Case tipCriteriu
                     Case 0
-                        criteriuDenumire &= getCriteriuLIKE(numeColDenumire, "", textString, "%")
+                        criteriuDenumire &= getCriteriuLIKE(numeColDenumire, "", textString.Replace("[", ChrW(0)), "%").Replace(ChrW(0), "[[]")
                     Case 1
-                        criteriuDenumire &= clsCautare.stringLike(numeColDenumire, textString, True, True, False)
+                        criteriuDenumire &= clsCautare.stringLike(numeColDenumire, textString.Replace("[", "[[]"), True, True, False)
                     Case 2
-                        criteriuDenumire &= clsCautare.stringLike(numeColDenumire, textString, False, True, False)
+                        criteriuDenumire &= clsCautare.stringLike(numeColDenumire, textString.Replace("[", "[[]"), False, True, False)
                     Case 3
-                        criteriuDenumire &= clsCautare.stringLike(numeColDenumire, textString, True, False, False)
+                        criteriuDenumire &= clsCautare.stringLike(numeColDenumire, textString.Replace("[", "[[]"), True, False, False)
                     Case 4
                         criteriuDenumire &= numeColDenumire & " = '" & _
                             textString & "'"
@@ -78,9 +79,9 @@ Public Class clsFiltreCautare
                 strCondii = "(1=1)"
             End If
 
-            ' Every "[" in the finished condition, column names included, becomes "[[]", which
-            ' LIKE reads as a literal bracket.
-            getConditieFiltru = strCondii.Replace("[", "[[]")
+            ' Every "[" in the search text passed to LIKE became "[[]", which LIKE reads as a
+            ' literal bracket; column names and the exact comparison keep theirs.
+            getConditieFiltru = strCondii
 
         Else
             getConditieFiltru = "(1=1)"
