@@ -304,10 +304,13 @@ Public Class clsGetCod
             _cmm.CommandTimeout = _cnn.ConnectionTimeout
         End If
         ' ValoareMinima is passed as the fallback for the case where no code matches.
-        codMax = Optim.getLongValue(Optim.getLongValue(utilDB.executeScalar(cmd, _cmm), ValoareMinima)) + 1
-        If linieDeConectareLocala Then
-            _cnn.Close()
-        End If
+        Try
+            codMax = Optim.getLongValue(Optim.getLongValue(utilDB.executeScalar(cmd, _cmm), ValoareMinima)) + 1
+        Finally
+            If linieDeConectareLocala Then
+                _cnn.Close()
+            End If
+        End Try
         'FOARTE IMPORTANT!!!
         setUltimulCodGenerat(codMax)
         Return codMax
@@ -349,10 +352,13 @@ Public Class clsGetCod
             End If
             _cmm.CommandTimeout = _cnn.ConnectionTimeout
         End If
-        codMax = Optim.getLongValue(Optim.getLongValue(utilDB.executeScalar(cmd, _cmm), ValoareMinima)) + 1
-        If linieDeConectareLocala Then
-            _cnn.Close()
-        End If
+        Try
+            codMax = Optim.getLongValue(Optim.getLongValue(utilDB.executeScalar(cmd, _cmm), ValoareMinima)) + 1
+        Finally
+            If linieDeConectareLocala Then
+                _cnn.Close()
+            End If
+        End Try
         'FOARTE IMPORTANT!!!
         setUltimulCodGenerat(codMax)
         Return codMax
@@ -516,7 +522,7 @@ Public Class clsGetCod
         ' 17001500000 is saved.
         Dim codMaxDinHASPInInterval As Long = codMaxDinHASP Mod 20000000
         'Cel mai mare cod din baza de date in intervalul respectiv
-        Dim pad As Long = (codMaxDinHASP \ 10000000) * 10000000
+        Dim pad As Long = (codMaxDinHASP \ interval) * interval
 
         Dim codMaxDinDB As Long = 0
         Dim codMaxDinDBInInterval As Long
