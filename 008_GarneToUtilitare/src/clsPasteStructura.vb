@@ -130,11 +130,13 @@ Public Class clsPasteStructura
             For Each rowPaste In dtPaste.Select("denumireColoana='codStructura' AND (Nivel=" & 1002L & " OR Nivel=" & 1009L & ")")
                 strSQL = "   SELECT codStructuraSituatiePlata    FROM Link_SituatiiPlata_Decont    WHERE codStructuraDecont=" & rowPaste.codNou
                 codStructuraSituatiePlata = Optim.getLongValue(utilDB.executeScalar(strSQL, cnn, tran))
-                ' The linked payment-situation node must be part of this paste, since dtPaste
-                ' holds only codes created during it.
-                codStructuraSituatiePlataNou = dtPaste.FindBydenumireColoanacodVechi("codStructura", codStructuraSituatiePlata).codNou
-                strSQL = "   UPDATE Link_SituatiiPlata_Decont    SET codStructuraSituatiePlata=" & codStructuraSituatiePlataNou & "   WHERE codStructuraDecont=" & rowPaste.codNou
-                rezultat = utilDB.executeNonQuery(strSQL, cnn, tran)
+                ' A node with no payment-situation link is left as it is. A linked payment-situation
+                ' node must be part of this paste, since dtPaste holds only codes created during it.
+                If codStructuraSituatiePlata <> 0 Then
+                    codStructuraSituatiePlataNou = dtPaste.FindBydenumireColoanacodVechi("codStructura", codStructuraSituatiePlata).codNou
+                    strSQL = "   UPDATE Link_SituatiiPlata_Decont    SET codStructuraSituatiePlata=" & codStructuraSituatiePlataNou & "   WHERE codStructuraDecont=" & rowPaste.codNou
+                    rezultat = utilDB.executeNonQuery(strSQL, cnn, tran)
+                End If
                 ' For Nivel 1009 nodes, the equipment of the node's highest-coded settlement is
                 ' re-pointed to the node's parent.
                 If rowPaste.Nivel = 1009 Then
@@ -368,11 +370,11 @@ Public Class clsPasteStructura
                 ' The new report code is one past the current maximum, read inside the
                 ' transaction. If the source node has several reports, only the first one returned
                 ' is copied.
-                codRaportPartialNou = CLng(utilDB.executeScalar("SELECT MAX(codRaportPartial) FROM RaportPartial ", cnn, tran)) + 1
+                codRaportPartialNou = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(codRaportPartial) FROM RaportPartial ", cnn, tran)) + 1
                 codRaportPartialVechi = CLng(utilDB.executeScalar("SELECT codRaportPartial FROM RaportPartial WHERE codStructura=" & codStructura, cnn, tran))
                 Optim.DuplicareLiniiTabel(cnn, tran, "RaportPartial", "codRaportPartial", codRaportPartialVechi, codRaportPartialNou, "codStructura", codNou)
                 Optim.DuplicareLiniiTabel(cnn, tran, "Link_RaportPartial_Structura", "codRaportPartial", codRaportPartialVechi, codRaportPartialNou, "", 0)
-                _actualizareCoduriPaste.AdaugareConstrangereCheieStraina("DosarRaportare", codRaportPartialNou.ToString)
+                _actualizareCoduriPaste.AdaugareConstrangereCheieStraina("RaportPartial", codRaportPartialNou.ToString)
             End If
 
             If Not _tabeleExclusePaste.DosarRaportare Then
@@ -643,7 +645,7 @@ Public Class clsPasteStructura
                     Next
                 End If
 
-                Optim.DuplicareLiniiTabel(cnn, tran, "ParametriSablonDevizGeneral", "codSablonDevizGeneral", CLng(rowSablon("codSablonDevizGeneral")), codSablonNou, "codSablonDevizGeneral", codNou)
+                Optim.DuplicareLiniiTabel(cnn, tran, "ParametriSablonDevizGeneral", "codSablonDevizGeneral", CLng(rowSablon("codSablonDevizGeneral")), codSablonNou, "", 0)
             Next
         End If
 
