@@ -315,8 +315,8 @@ Namespace dsConfigurareTableAdapters
             Me._commandCollection(0).Connection = Me.Connection
             Me._commandCollection(0).CommandText = "SELECT     Adresa, Atribute, Banca, BifaFiltru, CNPContact, CodCM, CodFiscal, "& _ 
                 "codPartener, CodPostal, Cont, Contact, Denumire, Email, Fax, GrupaCM, Localitate"& _ 
-                ", "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                      Mobil, RegCom, Telefon"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM         Paren"& _ 
-                "teri"
+                ", "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                      Mobil, RegCom, Telefon"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM         Parte"& _ 
+                "neri"
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
         
