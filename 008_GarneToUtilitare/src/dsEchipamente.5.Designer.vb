@@ -297,7 +297,7 @@ Partial Public Class dsEchipamente
         Public Property NotaSubsol() As String
             Get
                 If Me.IsNotaSubsolNull Then
-                    Return "(Empty)"
+                    Return String.Empty
                 Else
                     Return CType(Me(Me.tableEchipamenteAtasate.NotaSubsolColumn),String)
                 End If
