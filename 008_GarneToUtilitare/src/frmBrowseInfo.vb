@@ -35,7 +35,9 @@ Public Class frmBrowseInfo
         index = tbcFiseTehnice.SelectedIndex
         ' SelectedIndex is -1 when no tabs are left.
         If index < 0 Then Exit Sub
+        Dim pagina As TabPage = tbcFiseTehnice.TabPages(index)
         tbcFiseTehnice.TabPages.RemoveAt(index)
+        pagina.Dispose()
     End Sub
 
     ''' <summary>
