@@ -311,7 +311,9 @@ Public Class frmEditareFisa
         dr("SpecificatiiProducator") = SpecificatiiProducator
 
         If Not _editareInEditorEchipamente Then
-            dr("codColectie") = _codColectie
+            If dr.Table.Columns.Contains("codColectie") Then
+                dr("codColectie") = _codColectie
+            End If
         Else
             dr("codStructura") = _codStructura
             dr("codEchipament") = _codEchipament
