@@ -134,11 +134,23 @@ Public Class frmFiltruStringDecimal
         txtMaiMicDecat.Enabled = rbtMaiMicDecat.Checked
     End Sub
 
+    ''' <summary>
+    ''' The comma becomes a point because filter expressions use a point as the decimal
+    ''' separator: "12,5" gives "12.5". Text that is not a number gives Nothing.
+    ''' </summary>
+    Private Shared Function valoareNumerica(ByVal text As String) As String
+        Dim valoare As Decimal
+        If Decimal.TryParse(text.Replace(","c, "."c), Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, valoare) = False Then Return Nothing
+        Return valoare.ToString(Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     Private Sub txtMaiMicDecat_TextChanged(sender As Object, e As EventArgs) Handles txtMaiMicDecat.TextChanged
-        ' The comma becomes a point because filter expressions use a point as the decimal
-        ' separator: "12,5" gives "Col < 12.5". Numeric text goes in unquoted.
-        rbtMaiMicDecat.Tag = _numeColoanaModificare + " < " + txtMaiMicDecat.Text.Replace(","c, "."c)
-        txtMaiMicDecat.Tag = _numeColoanaModificare + " < " + txtMaiMicDecat.Text.Replace(","c, "."c)
+        ' Numeric text goes in unquoted: "12,5" gives "Col < 12.5". Text that is not numeric keeps
+        ' the last valid filter.
+        Dim valoareText As String = valoareNumerica(txtMaiMicDecat.Text)
+        If valoareText Is Nothing Then Return
+        rbtMaiMicDecat.Tag = _numeColoanaModificare + " < " + valoareText
+        txtMaiMicDecat.Tag = _numeColoanaModificare + " < " + valoareText
     End Sub
 
 #Region "Merge"
