@@ -3,6 +3,7 @@ Public Class frmShowTb
     Private Sub afisare()
         Dim tabela As String = cmbDataTables.Text.Trim
         Try
+            If ds.Tables(tabela) Is Nothing Then Throw New ArgumentException(tabela)
             setTabel(ds.Tables(tabela))
             Me.Text = tabela & "OK "
         Catch exp As Exception
@@ -82,7 +83,9 @@ Public Class frmShowTb
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         For Each column As DataGridViewColumn In dgvTabel.Columns
-            column.Visible = getBoolValue(dgvColoane.Rows(column.Index).Cells(0).Value)
+            If column.Index < dgvColoane.Rows.Count Then
+                column.Visible = getBoolValue(dgvColoane.Rows(column.Index).Cells(0).Value)
+            End If
         Next
     End Sub
 
