@@ -17,18 +17,20 @@ Public Class frmTipUniformizare
     Public Const caleRegistru As String = "\ListaResurse\TipUniformizare\"
     Public Const numeRegistruNuMaiArata As String = "dontshow"
     Const numeRegistruValoare As String = "valoare"
+    Const numeRegistruComasare As String = "comasare"
     Public Shared Sub Show(ByRef tipUniformizarePreturi As enum_TipUniformizare, ByRef tipComasareResurse As enum_TipComasareResurse)
         ' A missing registry value reads as False, so the dialog is shown.
         Dim noDisturb As Boolean = getBoolValue(regKey_DevizD_Value(caleRegistru, numeRegistruNuMaiArata), False)
         Dim uniformizz As enum_TipUniformizare
         Dim comasare As enum_TipComasareResurse
-        ' When the dialog is suppressed only the saved price rule is read back; comasare is never
-        ' stored, so it keeps its default SimbolDenumireUM (0).
+        ' When the dialog is suppressed the saved price rule and comasare are read back; a missing
+        ' comasare value gives SimbolDenumireUM (0).
         If noDisturb Then
             'de folosit ultima valoare
             uniformizz = CType(getIntegerValue(regKey_DevizD_Value(caleRegistru, numeRegistruValoare), 0), enum_TipUniformizare)
+            comasare = CType(getIntegerValue(regKey_DevizD_Value(caleRegistru, numeRegistruComasare), 0), enum_TipComasareResurse)
         Else
-            Dim currentFrmTipUniformizare As New frmTipUniformizare()
+            Using currentFrmTipUniformizare As New frmTipUniformizare()
             If currentFrmTipUniformizare.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Select Case True
                     Case currentFrmTipUniformizare.rbDA.Checked
@@ -60,6 +62,8 @@ Public Class frmTipUniformizare
             ' Saved as the enum's integer in text, e.g. PretMinim is stored as "3";
             ' getIntegerValue above reads it back.
             regKey_DevizD_Value(caleRegistru, numeRegistruValoare) = CStr(CInt(uniformizz))
+            regKey_DevizD_Value(caleRegistru, numeRegistruComasare) = CStr(CInt(comasare))
+            End Using
         End If
         tipComasareResurse = comasare
         tipUniformizarePreturi = uniformizz
