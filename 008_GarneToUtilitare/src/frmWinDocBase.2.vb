@@ -47,7 +47,7 @@ Partial Public Class frmWinDocBase
         Const SC_CLOSE As Integer = &HF060
         ' Only the system close command is intercepted: the X button, Alt+F4 and the system menu.
         ' Every other message passes straight to the base handler.
-        If ((m.Msg = WM_SYSCOMMAND) And (m.WParam.ToInt32() = SC_CLOSE)) Then
+        If ((m.Msg = WM_SYSCOMMAND) AndAlso (m.WParam.ToInt32() = SC_CLOSE)) Then
             If SetariFormatare.CereConfirmareInchidereAplicatie Then
                 Dim res As DialogResult = MessageBox.Show("Doriti inchiderea aplicatiei ?", "Confirmare", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If res = Windows.Forms.DialogResult.No Then
