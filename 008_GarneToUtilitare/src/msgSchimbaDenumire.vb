@@ -61,7 +61,7 @@ Public Class msgSchimbaDenumire
                     err.Clear()
                     Exit Sub
                 End If
-            Else
+            ElseIf txtInput.Text.Trim <> _denumireVeche Then
                 ' Quotes are doubled for the Select filter, so the name Pod 'A' becomes Col='Pod
                 ' ''A'''.
                 If _dtDenumiriExistente.Select(_ColoanaDenumiriExistente & "='" & Denumire.Replace("'", "''") & "'").Length > 0 Then
