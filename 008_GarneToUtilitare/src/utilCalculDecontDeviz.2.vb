@@ -311,6 +311,8 @@ Partial Public Class utilCalculDecontDeviz
               "      , GR.PretUnitarUtilajTermic_Reteta       = 0" + vbCrLf + _
               "      , GR.PretUnitarUtilajTermic_Explicitat   = 0" + vbCrLf + _
               "      , GR.OreUtilaj                = 0" + vbCrLf + _
+              "      , GR.OreUtilaj_Reteta         = 0" + vbCrLf + _
+              "      , GR.OreUtilaj_Explicitat     = 0" + vbCrLf + _
               "   FROM " + GrupResursa + " GR " + vbCrLf + _
               "   WHERE GR.codDeviz IN (" + coduriDeviz + ")" + _
               IIf(codDecont.Length > 0, " AND GR.codDecont IN(" + codDecont + ")", "").ToString
@@ -717,10 +719,10 @@ Partial Public Class utilCalculDecontDeviz
               "	SET Pondere =   CASE WHEN (ISNULL(GR.PretUnitarMateriale,0)*(1+ISNULL(GR.ProcentMaterialMarunt,0)/100)+ISNULL(GR.PretUnitarManopera,0)+ISNULL(GR.PretUnitarUtilaj,0)+ISNULL(GR.PretUnitarTransport,0))=0" + vbCrLf + _
               "					    THEN 0" + vbCrLf + _
               "					    ELSE (" + vbCrLf + _
-              "					             (  ISNULL(LGRR." + Cantitate + ",0)*(1+CASE R.Tip WHEN 1 THEN  LGRR.SporMaterial  WHEN 2 THEN  LGRR.SporManopera WHEN 3 THEN  LGRR.SporUtilaj WHEN 4 THEN  LGRR.SporTransport ELSE 0 END/100)" + vbCrLf + _
+              "					             (  ISNULL(LGRR." + Cantitate + ",0)*(1+ISNULL(CASE R.Tip WHEN 1 THEN  LGRR.SporMaterial  WHEN 2 THEN  LGRR.SporManopera WHEN 3 THEN  LGRR.SporUtilaj WHEN 4 THEN  LGRR.SporTransport ELSE 0 END,0)/100)" + vbCrLf + _
               "					            *(" + vbCrLf + _
-              "					                ISNULL(   R.Pret             ,0)*(1+CASE R.Tip WHEN 1 THEN LGRR.IndexMaterial  WHEN 2 THEN LGRR.IndexManopera WHEN 3 THEN LGRR.IndexUtilaj WHEN 4 THEN LGRR.IndexTransport ELSE 0 END/100)*" + cursValutar + vbCrLf + _
-              "					               +ISNULL(   R.PretAuto         ,0)*(1+CASE R.Tip WHEN 1 THEN LGRR.IndexTransport ELSE 0 END/100)*ISNULL(R.Greutate,0)/1000*ISNULL(R.DistantaAuto,0)*" + cursValutar.Replace("Moneda", "MonedaPretAuto") + ")" + vbCrLf + _
+              "					                ISNULL(   R.Pret             ,0)*(1+ISNULL(CASE R.Tip WHEN 1 THEN LGRR.IndexMaterial  WHEN 2 THEN LGRR.IndexManopera WHEN 3 THEN LGRR.IndexUtilaj WHEN 4 THEN LGRR.IndexTransport ELSE 0 END,0)/100)*" + cursValutar + vbCrLf + _
+              "					               +ISNULL(   R.PretAuto         ,0)*(1+ISNULL(CASE R.Tip WHEN 1 THEN LGRR.IndexTransport ELSE 0 END,0)/100)*ISNULL(R.Greutate,0)/1000*ISNULL(R.DistantaAuto,0)*" + cursValutar.Replace("Moneda", "MonedaPretAuto") + ")" + vbCrLf + _
               "						        /(ISNULL(GR.PretUnitarMateriale,0)*(1+ISNULL(GR.ProcentMaterialMarunt,0)/100)+ISNULL(GR.PretUnitarManopera,0)+ISNULL(GR.PretUnitarUtilaj,0)+ISNULL(GR.PretUnitarTransport,0)))" + vbCrLf + _
               "					            )*100" + vbCrLf + _
               "				    END" + vbCrLf + _
@@ -1044,8 +1046,10 @@ Partial Public Class utilCalculDecontDeviz
 
         ' Runs only when requested. coduriInvestitie is "-1" here when no investment was found.
         If updatareSumare Then
-            CalculareValoriStructuraInvOb( _
-            Optim.getLongValue(coduriInvestitie), cmm)
+            For Each codInvestitie As String In coduriInvestitie.Split(","c)
+                CalculareValoriStructuraInvOb( _
+                Optim.getLongValue(codInvestitie.Trim), cmm)
+            Next
         End If
 
         ' Runs last on every call, after all the values above are written.
