@@ -1436,7 +1436,7 @@ Partial Public Class utilCalculDecontDeviz
                  vbTab & vbTab & vbTab & " ON SDev.codStructura = SDec.codParinte " & vbNewLine & _
                  vbTab & vbTab & "INNER JOIN Decont AS D" & vbNewLine & _
                  vbTab & vbTab & vbTab & " ON SDec.codStructura = D.codStructura " & vbNewLine & _
-                 vbTab & vbTab & "INNER JOIN Link_Decont_Deviz AS LDD" & vbNewLine & _
+                 vbTab & vbTab & "INNER JOIN (SELECT DISTINCT codDecont FROM Link_Decont_Deviz) AS LDD" & vbNewLine & _
                  vbTab & vbTab & vbTab & " ON D.codDecont = LDD.codDecont" & vbNewLine & _
                  vbTab & vbTab & "INNER JOIN Structura AS SSP" & vbNewLine & _
                  vbTab & vbTab & vbTab & " ON SInv.codStructura = SSP.codParinte " & vbNewLine & _
