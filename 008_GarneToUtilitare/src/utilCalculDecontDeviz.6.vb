@@ -315,17 +315,21 @@ Partial Public Class utilCalculDecontDeviz
         ' Opens the connection only if it is closed and closes only what it opened, so the
         ' caller's connection state is kept.
         Dim sterge As Boolean = False
-        If cmm.Connection.State = ConnectionState.Closed Then
-            cmm.Connection.Open()
-            sterge = True
-        End If
+        Dim deviz_P91 As Boolean
+        Try
+            If cmm.Connection.State = ConnectionState.Closed Then
+                cmm.Connection.Open()
+                sterge = True
+            End If
 
-        Dim codStructuraDeviz As Long = UtilInv.getCodStructuraDeviz(codDeviz, cmm)
-        Dim coduriInv As String = UtilInv.getCoduriInvestitiiDinSubstructura(codStructuraDeviz.ToString, cmm)
-        ' With several investment codes, executeScalar returns the P91 of the first row only.
-        Dim deviz_P91 As Boolean = Optim.getBoolValue(utilDB.executeScalar("SELECT P91 FROM Structura WHERE codStructura IN(" & coduriInv & ")", cmm))
-
-        If sterge Then cmm.Connection.Close()
+            Dim codStructuraDeviz As Long = UtilInv.getCodStructuraDeviz(codDeviz, cmm)
+            Dim coduriInv As String = UtilInv.getCoduriInvestitiiDinSubstructura(codStructuraDeviz.ToString, cmm)
+            If String.IsNullOrEmpty(coduriInv) Then coduriInv = "-1"
+            ' With several investment codes, executeScalar returns the P91 of the first row only.
+            deviz_P91 = Optim.getBoolValue(utilDB.executeScalar("SELECT P91 FROM Structura WHERE codStructura IN(" & coduriInv & ")", cmm))
+        Finally
+            If sterge Then cmm.Connection.Close()
+        End Try
 
 
         '/************************** Includem sporurile la valoarea recapitulatiei ***************************/
