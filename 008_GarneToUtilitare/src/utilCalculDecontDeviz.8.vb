@@ -898,6 +898,16 @@ Partial Public Class utilCalculDecontDeviz_0
         'CALCUL VALOARE MATERIAL BENEFICIAR ---  *** REALIZAT *** 
         '*******************************************************************
         Dim tipTot As tipCantitateCalculDecont = tipCantitateCalculDecont.Realizat
+
+        strSQL = "   UPDATE D" & vbCrLf & _
+                 "   SET   DataCalcul = GETDATE()"
+        For Each tipCant As tipCantitateCalculDecont In lstTipuriCantitati
+            strSQL &= vbCrLf & "       , D." & tipCant.ToString & "ValoareMaterialBeneficiar       = 0 " & _
+                      vbCrLf & "       , D." & tipCant.ToString & "GreutateMaterialBeneficiar      = 0 "
+        Next
+        strSQL &= vbCrLf & "   FROM Link_Decont_Deviz D " & _
+                  vbCrLf & "   WHERE D.codDecont IN(" & coduriDecont & ")"
+        sTmp = utilDB.executeNonQuery(strSQL, cmm)
         '_____________________________________________
         'MATERIAL BENEFICIAR = REALIZAT
         Dim strTmp1 As String = _
@@ -942,16 +952,6 @@ Partial Public Class utilCalculDecontDeviz_0
         sTmp = utilDB.executeNonQuery(strSQL, cmm)
 
         strSQL = "DROP TABLE " & denTempTable
-        sTmp = utilDB.executeNonQuery(strSQL, cmm)
-
-        strSQL = "   UPDATE D" & vbCrLf & _
-                 "   SET   DataCalcul = GETDATE()"
-        For Each tipCant As tipCantitateCalculDecont In lstTipuriCantitati
-            strSQL &= vbCrLf & "       , D." & tipCant.ToString & "ValoareMaterialBeneficiar       = 0 " & _
-                      vbCrLf & "       , D." & tipCant.ToString & "GreutateMaterialBeneficiar      = 0 "
-        Next
-        strSQL &= vbCrLf & "   FROM Link_Decont_Deviz D " & _
-                  vbCrLf & "   WHERE D.codDecont IN(" & coduriDecont & ")"
         sTmp = utilDB.executeNonQuery(strSQL, cmm)
 
         For Each tipCant As tipCantitateCalculDecont In lstTipuriCantitati
