@@ -267,7 +267,7 @@ ByVal tipPreturi As tipPreturiCalculDecont) As tipPrefixPreturiCalculDecont
         For Each flg As String In CampuriFlagDecont_Echipament
 
             strSQL = "	UPDATE Structura" & vbCrLf & _
-                     "	SET " & flg.Split(" ")(0) & " = CAST(1 AS BIT)" & vbCrLf & _
+                     "	SET " & flg.Split(" ")(0) & " = CAST(0 AS BIT)" & vbCrLf & _
                      "	FROM Structura " & vbCrLf & _
                      "		INNER JOIN Decont " & vbCrLf & _
                      "			 ON Structura.codStructura = Decont.codStructura " & vbCrLf & _
