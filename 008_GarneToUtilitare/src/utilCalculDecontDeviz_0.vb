@@ -11,6 +11,9 @@ Partial Public Class utilCalculDecontDeviz_0
         ' Only integers reach the IN lists below; a part that is not an integer throws before any
         ' query runs.
         coduriDecont = listaCoduriNumerice(coduriDecont)
+        If String.IsNullOrEmpty(coduriDecont) Then
+            Exit Sub
+        End If
         ' The adapter's select command is cmm itself, so every query here runs on the caller's
         ' command and connection.
         Dim daLDD As New SqlDataAdapter(cmm)
