@@ -362,7 +362,12 @@ Public Class utilControale
             Else 'pozitie_mutare="Down"
                 destPosition = newPosition
             End If
-            destinationRow = dt.Select("" & numeCampPozitie & "=" & destPosition.ToString)(0)
+            Dim randuriDestinatie As DataRow() = dt.Select("" & numeCampPozitie & "=" & destPosition.ToString)
+            If randuriDestinatie.Length > 0 Then
+                destinationRow = randuriDestinatie(0)
+            Else
+                destinationRow = Nothing
+            End If
             For Each dr1 As DataRow In dt.Select("" & numeCampPozitie & " IN(" & valoriPozitieText & ")", "" & numeCampPozitie & " " & IIf(directie = enum_MutarePozitie.DOWN, "ASC", "DESC").ToString)
                 ' Each position changes by directie, so a positive value moves rows toward higher
                 ' positions and a negative one toward lower.
@@ -370,7 +375,9 @@ Public Class utilControale
             Next
             ' The neighbour lands on the far side of the block, with the same arithmetic as the
             ' DataTable overload.
-            destinationRow(numeCampPozitie) = Optim.IIF(destPosition = newPosition, targetPosition, newPosition) + directie
+            If Not IsNothing(destinationRow) Then
+                destinationRow(numeCampPozitie) = Optim.IIF(destPosition = newPosition, targetPosition, newPosition) + directie
+            End If
             ' AcceptChanges marks the new positions as original values, so the rows no longer
             ' report as modified to a later update.
             dt.AcceptChanges()
@@ -439,7 +446,7 @@ Public Class utilControale
             'daca exista o linie cu pozitia maxima (valoarea lui Long.MaxValue) si aceasta nu
             'face parte din selectie, atunci nici o mutare nu mai este posibila, deoarece
             'rezulta translatarea liniii maxim pozitionate inafara gridului
-            If newPosition > CLng(dt.Compute("MAX(" & numeCampPozitie & ")", numeCampPozitie & " <> " & Long.MaxValue & Optim.IIF(String.IsNullOrEmpty(conditieSuplimentara), String.Empty, " AND " & conditieSuplimentara))) AndAlso directie > 0 Then
+            If newPosition > CLng(dt.Compute("MAX(" & numeCampPozitie & ")", numeCampPozitie & " <> " & Long.MaxValue & Optim.IIF(String.IsNullOrEmpty(conditieSuplimentara), String.Empty, " AND (" & conditieSuplimentara & ")"))) AndAlso directie > 0 Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Asterisk)
                 Exit Sub
             End If
@@ -552,7 +559,7 @@ Public Class utilControale
                     Continue For
                 End If
             End If
-            If Not dgvc.Value.Equals(valoare) Then
+            If Not Object.Equals(dgvc.Value, valoare) Then
                 dgvc.Value = valoare
             End If
         Next dgvc
@@ -569,7 +576,7 @@ Public Class utilControale
 #Region "ListView, ComboBox"
     Public Shared Sub selectLinieInListView(ByRef lv As ListView, ByVal numeCheiePrimara As String, ByVal valoareId As Long)
         Dim col As New ColumnHeader(numeCheiePrimara)
-        If lv.Columns.Contains(col) Then
+        If lv.Columns.ContainsKey(numeCheiePrimara) Then
             For Each lvi As ListViewItem In lv.Items
                 If CLng(lvi.SubItems(numeCheiePrimara).Text) = valoareId Then
                     lvi.EnsureVisible()
