@@ -237,6 +237,8 @@ Public Class utilDB
                         Exit While
                     Catch exQ As Exception
                         Return unableQueryDB
+                    Finally
+                        cnn.Close()
                     End Try
                 Catch ex As Exception
                     If seEncearca = 1 Then
@@ -606,7 +608,7 @@ Public Class utilDB
         If stergereCrLF Then ' stergerea (default) e benefica cand stochez memo in BD
             strForSql = Replace(strForSql, vbCrLf, " ")
         End If
-        If strForSql.Length > 1 Then
+        If strForSql IsNot Nothing AndAlso strForSql.Length > 1 Then
             strForSql = strForSql.Substring(0, 1).ToUpper & strForSql.Substring(1).ToLower
         End If
         If strForSql Is Nothing Then strForSql = ""
