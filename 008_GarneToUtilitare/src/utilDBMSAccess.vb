@@ -42,11 +42,14 @@ Public Class utilDBMSAccess
     Public Shared Function ExecuteScalar(ByVal commandText As String, ByVal caleDB As String) As Object
         Dim cnn As New System.Data.OleDb.OleDbConnection(CnnString(caleDB))
         Dim cmd As New System.Data.OleDb.OleDbCommand(commandText, cnn)
-        cnn.Open()
-        Dim rezultat As Object = cmd.ExecuteScalar
-        cnn.Close()
-        cnn.Dispose()
-        Return rezultat
+        Try
+            cnn.Open()
+            Dim rezultat As Object = cmd.ExecuteScalar
+            Return rezultat
+        Finally
+            cnn.Close()
+            cnn.Dispose()
+        End Try
     End Function
 
 
@@ -56,11 +59,14 @@ Public Class utilDBMSAccess
     Public Shared Function ExecuteNonQuery(ByVal commandText As String, ByVal caleDB As String) As Object
         Dim cnn As New System.Data.OleDb.OleDbConnection(CnnString(caleDB))
         Dim cmd As New System.Data.OleDb.OleDbCommand(commandText, cnn)
-        cnn.Open()
-        Dim rezultat As Object = cmd.ExecuteNonQuery
-        cnn.Close()
-        cnn.Dispose()
-        Return rezultat
+        Try
+            cnn.Open()
+            Dim rezultat As Object = cmd.ExecuteNonQuery
+            Return rezultat
+        Finally
+            cnn.Close()
+            cnn.Dispose()
+        End Try
     End Function
 
 
@@ -135,6 +141,10 @@ Public Class utilDBMSAccess
                 cn.Close()
             Catch
             End Try
+            Try
+                cnDestinatie.Close()
+            Catch
+            End Try
         End Try
 
     End Sub
@@ -186,7 +196,7 @@ Public Class utilDBMSAccess
                     Case "System.Double", "System.Int64"
                         comanda = comanda + coloana.ColumnName + " double," + vbCrLf
                     Case "System.Decimal"
-                        comanda = comanda + coloana.ColumnName + " decimal," + vbCrLf
+                        comanda = comanda + coloana.ColumnName + " decimal(28,10)," + vbCrLf
                     Case "System.Int32", "System.Int16", "System.Boolean"
                         comanda = comanda + coloana.ColumnName + " Integer," + vbCrLf
                     Case "System.DateTime"
