@@ -116,7 +116,7 @@ finalizare:
             If cuPropagare = False Then
                 GoTo finalizare
             End If
-            codDeviz = UtilInv.getCoduriDeviz(codStructura.ToString)
+            codDeviz = UtilInv.getCoduriDeviz(codStructura.ToString, cnn, tran)
         Else
             codDeviz = obj.ToString
         End If
