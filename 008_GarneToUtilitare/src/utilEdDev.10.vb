@@ -212,8 +212,11 @@ Partial Public Class utilEdDev
 		' The 180 below is meant only for this update, and the caller's timeout is put back
 		' afterwards.
 		Dim oldTimeOut As Integer = cmm.CommandTimeout
-		utilDB.executeNonQuery(sqlCmd, cmm, 180)
-		cmm.CommandTimeout = oldTimeOut
+		Try
+			utilDB.executeNonQuery(sqlCmd, cmm, 180)
+		Finally
+			cmm.CommandTimeout = oldTimeOut
+		End Try
 	End Sub
 
 #End Region
