@@ -411,7 +411,7 @@ Partial Public Class utilEdDev
 
         Dim sqlNonQuery As String = "" & _
             "   UPDATE " & tabelGrupResursa & vbCrLf & _
-            "   SET " & NumeColoana(coloanaInaltimeLinie) & "=" & IIf(InaltimeLinie = 0, "NULL", InaltimeLinie).ToString & vbCrLf & _
+            "   SET " & NumeColoana(coloanaInaltimeLinie) & "=" & IIf(InaltimeLinie = 0, "NULL", InaltimeLinie.ToString(Globalization.CultureInfo.InvariantCulture)).ToString & vbCrLf & _
             "   WHERE codDeviz=" & codDeviz & " AND PozitieInDeviz=" & pozitieInDeviz & " AND codGrupResursa=" & codGrupResursa & dec
 
         result += utilDB.executeNonQuery(sqlNonQuery, cmm)
@@ -441,7 +441,7 @@ Partial Public Class utilEdDev
 
         Dim sqlNonQuery As String = "" & _
             "   UPDATE " & tabelLinkGrupResursa & vbCrLf & _
-            "   SET " & NumeColoana(coloanaInaltimeLinie) & "=" & IIf(InaltimeLinie = 0, "NULL", InaltimeLinie).ToString & vbCrLf & _
+            "   SET " & NumeColoana(coloanaInaltimeLinie) & "=" & IIf(InaltimeLinie = 0, "NULL", InaltimeLinie.ToString(Globalization.CultureInfo.InvariantCulture)).ToString & vbCrLf & _
             "   WHERE codDeviz=" & codDeviz & " AND PozitieInDeviz=" & pozitieInDeviz & " AND codGrupResursa=" & codGrupResursa & _
             "       AND pozitieInArticol=" & pozitieInArticol & " AND codResursa=" & codResursa & dec
 
