@@ -441,6 +441,9 @@ Partial Public Class utilEdDev
                     da.SelectCommand.CommandText = sql
                     da.Fill(dtParametrii)
 
+                    sql = "DELETE FROM ParametriiNC WHERE codNormaCompusa=" & codResursa
+                    rez = utilDB.executeNonQuery(sql, cnn)
+
                     For Each drParametrii As DataRow In dtParametrii.Select
                         ' Each parameter row gets its own code from getCodMax. These inserts run
                         ' without a transaction.
