@@ -58,7 +58,7 @@ Partial Public Class utilEdDev
                 cmd.Parameters.AddWithValue("@Denumire", drSel("Denumire"))
                 cmd.Parameters.AddWithValue("@Pret449", CSng(drSel("Pret449")))
                 cmd.Parameters.AddWithValue("@Moneda", drSel("Moneda"))
-                cmd.Parameters.AddWithValue("@Greutate", CSng(drSel("Greutate")))
+                cmd.Parameters.AddWithValue("@Greutate", If(IsDBNull(drSel("Greutate")), DBNull.Value, CObj(CSng(drSel("Greutate")))))
                 If IsDBNull(drSel("PretAuto")) OrElse IsDBNull(drSel("Greutate")) Then
                     cmd.Parameters.AddWithValue("@Fraht", DBNull.Value)
                 Else
@@ -138,7 +138,7 @@ Partial Public Class utilEdDev
         For Each drSel As DataRow In dt.Select()
             codSursa = getLongValue(drSel("codSursa"))
             'trebuie sa verificam daca suntem in cazul unei salvari ca sau daca el nu exista deja
-            Dim sSQL As String = "SELECT COUNT(codManopera) FROM Manopera WHERE codManopera=" & drSel("codSursa").ToString
+            Dim sSQL As String = "SELECT COUNT(codManopera) FROM Manopera WHERE codManopera=" & codSursa
 
             ' A "save as" always copies the row. Otherwise the row is copied only when its
             ' codSursa is not already in Manopera.
@@ -212,7 +212,7 @@ Partial Public Class utilEdDev
         For Each drSel As DataRow In dt.Select()
             codSursa = getLongValue(drSel("codSursa"))
             'trebuie sa verificam daca suntem in cazul unei salvari ca sau daca el nu exista deja
-            Dim sSQL As String = "SELECT COUNT(codUtilaj) FROM Utilaj WHERE codUtilaj=" & drSel("codSursa").ToString
+            Dim sSQL As String = "SELECT COUNT(codUtilaj) FROM Utilaj WHERE codUtilaj=" & codSursa
 
             If tipSalvare = utilEdDev.tipSalvare.salvareCa OrElse getLongValue(utilDB.executeScalar(sSQL, cnn)) = 0 Then
 
@@ -287,7 +287,7 @@ Partial Public Class utilEdDev
         For Each drSel As DataRow In dt.Select()
             codSursa = getLongValue(drSel("codSursa"))
             'trebuie sa verificam daca suntem in cazul unei salvari ca sau daca el nu exista deja
-            Dim sSQL As String = "SELECT COUNT(codTransport) FROM Transport WHERE codTransport=" & drSel("codSursa").ToString
+            Dim sSQL As String = "SELECT COUNT(codTransport) FROM Transport WHERE codTransport=" & codSursa
 
             If tipSalvare = utilEdDev.tipSalvare.salvareCa OrElse getLongValue(utilDB.executeScalar(sSQL, cnn)) = 0 Then
 
@@ -360,7 +360,7 @@ Partial Public Class utilEdDev
         For Each drSel As DataRow In dt.Select()
             codSursa = getLongValue(drSel("codSursa"))
             'trebuie sa verificam daca suntem in cazul unei salvari ca sau daca el nu exista deja
-            Dim sSQL As String = "SELECT COUNT(codListaResurse) FROM ListaResurse WHERE codListaResurse=" & drSel("codSursa").ToString
+            Dim sSQL As String = "SELECT COUNT(codListaResurse) FROM ListaResurse WHERE codListaResurse=" & codSursa
 
             If tipSalvare = utilEdDev.tipSalvare.salvareCa OrElse getLongValue(utilDB.executeScalar(sSQL, cnn)) = 0 Then
 
