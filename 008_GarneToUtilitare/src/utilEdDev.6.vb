@@ -242,7 +242,7 @@ Partial Public Class utilEdDev
         For l = 1 To 7
             If CalculRotunjit = False Then
                 tabelCorpDeviz.Columns("PretTotal" & l).Expression = _
-                    "Pret" & l & "Indexat" & "*" & "CantitateCuSpor"
+                    "Pret" & l & "Indexat" & "*" & expresieCantitate
             Else
                 ' The rounding helper columns are added on the first rounded run and reused
                 ' afterwards. They must exist before the PretTotal expression that references them
