@@ -326,6 +326,10 @@ Partial Public Class utilEdDev
 	''' </summary>
 	Public Shared Sub DezatasareDevizeDeLaDecont(ByVal codDecont As Long, coduriDevizDezatasate As String)
 		Dim lstTabeleDelete As New List(Of String)
+		lstTabeleDelete.Add("Link_GrupResursaDecont_ResursaDecont")
+		lstTabeleDelete.Add("Link_Decont_GrupResursaDecont")
+		lstTabeleDelete.Add("GrupResursaParintiDecont")
+		lstTabeleDelete.Add("IndiciDecont")
 		lstTabeleDelete.Add("RecapitulatieDecont")
 		lstTabeleDelete.Add("GrupResursaDecont")
 		lstTabeleDelete.Add("ResursaDecont")
