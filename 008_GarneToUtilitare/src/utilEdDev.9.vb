@@ -117,10 +117,11 @@ Partial Public Class utilEdDev
                         " INTO xxxResursaValabila" & vbCrLf & _
                         " FROM    " & denumireResursaTmp & " AS ResurseCorecte INNER JOIN " & vbCrLf & _
                         "                       (" & query & ") AS qGrupe ON ResurseCorecte.Tip = qGrupe.Tip AND " & vbCrLf & _
-                        "                  " & Replace(conditieCoduriGrupePreturiMediiPonderate, "p_stanga", "ResurseCorecte").Replace("p_dreapta", "qGrupe") & vbCrLf & _
+                        "                  " & Replace(conditieCoduriGrupePreturiMediiPonderate, "p_stanga", "ResurseCorecte").Replace("p_dreapta", "qGrupe") & IIf(tipUniformizarePreturi = frmTipUniformizare.enum_TipUniformizare.PretMediuPonderat, "", " AND " & conditieJoinTipUniformizarePreturi).ToString & vbCrLf & _
                         "                  " & Replace(innerJoin, "ALIASRESURSA", "ResurseCorecte")
 
 
+            Try
             queryExecute = utilDB.executeNonQuery(queryFiltruGrupe, connection)
 
 
@@ -147,7 +148,9 @@ Partial Public Class utilEdDev
 
 
             queryExecute = utilDB.executeNonQuery(queryUpdate, connection)
-            utilDB.executeNonQuery("DROP TABLE " & numeTabelTmpCoduri, connection)
+            Finally
+                utilDB.executeNonQuery("DROP TABLE " & numeTabelTmpCoduri, connection)
+            End Try
 
             Try
                 queryExecute = utilDB.executeNonQuery("DROP TABLE xxxResursaValabila", connection)
