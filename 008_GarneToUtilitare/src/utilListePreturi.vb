@@ -840,7 +840,7 @@ Public Class utilListePreturi
         For i As Integer = 0 To 5
             sqlOperatiiPePret = "(" & sqlOperatiiPePret & ")*(1+ISNULL(RC.TotalIndiciMaterial_" & CStr(i) & ",0)/100)"
             sqlOperatiiPePret = sqlOperatiiPePret & _
-              "+ISNULL(R.CantitateSporita,0)*ISNULL(R.GreutateUnitar,0)*RC.TotalIndiciGreutateMaterial_" & CStr(i)
+              "+ISNULL(R.CantitateSporita,0)*ISNULL(R.GreutateUnitar,0)*ISNULL(RC.TotalIndiciGreutateMaterial_" & CStr(i) & ",0)"
             sqlOperatiiPeFraht = "(" & sqlOperatiiPeFraht & ")*(1+ISNULL(RC.TotalIndiciTransport_" & CStr(i) & ",0)/100)"
         Next
         ' Grouping by price, currency, date, supplier and the settlement columns means one
@@ -1017,7 +1017,7 @@ Public Class utilListePreturi
         For i As Integer = 0 To 5
             sqlOperatiiPePret = "(" & sqlOperatiiPePret & ")*(1+ISNULL(RC.TotalIndiciManopera_" & CStr(i) & ",0)/100)"
             sqlOperatiiPePret = sqlOperatiiPePret & _
-            "+ISNULL(R.CantitateSporita,0)*RC.TotalIndiciOreManopera_" & CStr(i)
+            "+ISNULL(R.CantitateSporita,0)*ISNULL(RC.TotalIndiciOreManopera_" & CStr(i) & ",0)"
         Next
         Dim sqlListaPreturi As String = _
         "   SELECT R.codResursa As codResursaNou" & vbCrLf & _
