@@ -73,6 +73,11 @@ Partial Public Class utilListePreturi_2012
                 "   WHERE LSF.codStructura IN (" & strCodStructuraInitiala & ")"
         obj = executeNonQuery(sqlString, cmm)
 
+        sqlString = "   DELETE FROM ZS" & vbCrLf & _
+                "   FROM ZileSpeciale AS ZS" & vbCrLf & _
+                "   WHERE ZS.codStructura IN (" & strCodStructuraInitiala & ")"
+        obj = executeNonQuery(sqlString, cmm)
+
 
         sqlString = "   DELETE FROM PS" & vbCrLf & _
                 "   FROM PrecedentaStructura AS PS" & vbCrLf & _
