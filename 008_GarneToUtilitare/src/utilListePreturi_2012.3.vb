@@ -344,8 +344,8 @@ Partial Public Class utilListePreturi_2012
 
         ' Joins are added by plain substring search, so any "D." or "LGRR." text in the SET or the
         ' WHERE pulls in the matching join.
-        If valoareUpdate.Contains("D.") Or conditieWhereDB.Contains("D.") Then
-            numeTabelaModif = "D"
+        If valoareUpdate.Contains("D.") Or conditieWhereDB.Contains("D.") Or valoareUpdate.Contains("Deviz.") Or conditieWhereDB.Contains("Deviz.") Then
+            numeTabelaModif = IIf(valoareUpdate.Contains("Deviz.") Or conditieWhereDB.Contains("Deviz."), "Deviz", "D").ToString
             'join cu Tabela Deviz
             SQLupd = SQLupd & vbCrLf _
                    & "       INNER JOIN " & IIf(coduriDecont.Length > 0, "Link_Decont_Deviz", "Deviz").ToString & " AS " & numeTabelaModif & " " & vbCrLf _
