@@ -215,6 +215,7 @@ Partial Public Class utilListePreturi_2012
 
         filtrainclude = New List(Of String)
         cuvinte = textFiltrare.Split(" ")
+        If textFiltrare = "" AndAlso tipCautare = tipCautareSurseOferta.DenumireResursa AndAlso tipFiltru <> tipFiltruSelectat.Exact Then cuvinte = New String() {}
         Select Case tipFiltru
             Case tipFiltruSelectat.Exact
                 filtrainclude.Add("='" & utilDB.OptimizareStrForSql(textFiltrare, True) & "'")
@@ -317,7 +318,7 @@ Partial Public Class utilListePreturi_2012
             "   FROM " & IIf(coduriDecont.Length > 0, "ResursaDecont", "Resursa").ToString & " R" & vbNewLine &
             "   WHERE " & strDeleteWhere
 
-        utilDB.executeNonQuery(strDELETE)
+        If cmm Is Nothing Then utilDB.executeNonQuery(strDELETE) Else utilDB.executeNonQuery(strDELETE, cmm)
         ' This flags the in-memory row for removal after the database delete.
         linieEditata.DeSters = True
     End Sub
