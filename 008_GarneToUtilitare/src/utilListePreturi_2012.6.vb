@@ -47,7 +47,7 @@ Partial Public Class utilListePreturi_2012
                              & "   FROM " & IIf(coduriDecont.Length > 0, "ResursaDecont", "Resursa").ToString & " R" & ControlChars.NewLine _
                              & "   WHERE " & conditieWhere
 
-        utilDB.executeNonQuery(scmd)
+        utilDB.executeNonQuery(scmd, cmm)
         linieEditata.DeSters = True
     End Sub
     Public Shared Sub InlocuireUtilajInDeviz(ByRef cmm As System.Data.SqlClient.SqlCommand, ByVal coduriDeviz As String, ByVal coduriDecont As String, ByVal linieEditata As dsLista_2012.UtilajRow _
@@ -277,7 +277,7 @@ Partial Public Class utilListePreturi_2012
                              & "   FROM " & IIf(coduriDecont.Length > 0, "ResursaDecont", "Resursa").ToString & " R" & ControlChars.NewLine _
                              & "   WHERE " & conditieWhere
 
-        utilDB.executeNonQuery(scmd)
+        utilDB.executeNonQuery(scmd, cmm)
 
         linieEditata.DeSters = True
     End Sub
