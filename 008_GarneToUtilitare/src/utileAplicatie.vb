@@ -32,8 +32,8 @@ Public Class utileAplicatie
                     ' Up to 11 attempts, for counter values 0 through 10. Success sets the
                     ' counter to Integer.MaxValue to leave the loop. A failure clears the
                     ' table so no partial fill stays behind. If every attempt fails, the cache
-                    ' stays empty and no error reaches the caller, so the next call tries
-                    ' again.
+                    ' stays empty and the last error is passed to the caller; the next call
+                    ' tries again.
                     Do While incercare <= 10
                         Try
                             Dim da As New SqlDataAdapter(strSql, dataBaseConnectionString(denumireBazaDate, 60))
@@ -43,6 +43,7 @@ Public Class utileAplicatie
                         Catch ex As Exception
                             dtColoane.Clear()
                             incercare += 1
+                            If incercare > 10 Then Throw
                         End Try
                     Loop
                 End If
@@ -73,6 +74,7 @@ Public Class utileAplicatie
                         Catch ex As Exception
                             dtColoane.Clear()
                             incercare += 1
+                            If incercare > 10 Then Throw
                         End Try
                     Loop
                 End If
