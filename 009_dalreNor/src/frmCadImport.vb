@@ -192,7 +192,8 @@ Public Class frmCadImport
 
         cadImagine.Enabled = False
 
-        If frmOpen.ShowDialog <> DialogResult.OK Then
+        dialogAcceptat = (frmOpen.ShowDialog = DialogResult.OK)
+        If Not dialogAcceptat Then
             If Not IsNothing(cadImageFld) Then
                 cadImagine.Visible = True
                 cadImagine.Enabled = True
@@ -258,7 +259,11 @@ Public Class frmCadImport
             End Try
         End If
         CADImport.CADImage.LastLoadedFilePath = System.IO.Path.GetDirectoryName(fileName)
-        SetCADImageOptions()
+        If cadImageFld IsNot Nothing Then
+            SetCADImageOptions()
+        Else
+            Cursor = Cursors.Default
+        End If
     End Sub
 
     ''' <summary>
@@ -1038,18 +1043,18 @@ Public Class frmCadImport
                     stergereString()
 
                 Case Else
-                    ' A KeyData name of one character is a letter key. Its case follows Shift and
+                    ' A key name of one character, Shift aside, is a letter key. Its case follows Shift and
                     ' Caps Lock: either one alone gives upper case, and both together give lower
                     ' case.
-                    If e.KeyData.ToString.Length = 1 Then
+                    If (e.KeyData And Not Keys.Shift).ToString.Length = 1 Then
 
 
                         If My.Computer.Keyboard.ShiftKeyDown AndAlso My.Computer.Keyboard.CapsLock Then
-                            addValoareLaString(e.KeyData.ToString.ToLower())
+                            addValoareLaString(e.KeyCode.ToString.ToLower())
                         ElseIf My.Computer.Keyboard.ShiftKeyDown OrElse My.Computer.Keyboard.CapsLock Then
-                            addValoareLaString(e.KeyData.ToString.ToUpper())
+                            addValoareLaString(e.KeyCode.ToString.ToUpper())
                         Else
-                            addValoareLaString(e.KeyData.ToString.ToLower())
+                            addValoareLaString(e.KeyCode.ToString.ToLower())
                         End If
 
                     ElseIf e.KeyData.ToString.Length = 2 AndAlso e.KeyData.ToString.StartsWith("D") OrElse _
@@ -1077,7 +1082,7 @@ Public Class frmCadImport
         If txtUltimaValoare.Text.EndsWith("+") OrElse txtUltimaValoare.Text.EndsWith("-") OrElse _
         txtUltimaValoare.Text.EndsWith("/") OrElse txtUltimaValoare.Text.EndsWith("*") Then
             If txtUltimaValoare.Text.Length > 1 Then
-                txtUltimaValoare.Text = txtUltimaValoare.Text.Trim.Substring(0, txtUltimaValoare.Text.Length - 1)
+                txtUltimaValoare.Text = txtUltimaValoare.Text.Trim.Substring(0, txtUltimaValoare.Text.Trim.Length - 1)
             Else
                 txtUltimaValoare.Text = ""
             End If
@@ -1388,10 +1393,14 @@ Public Class frmCadImport
         End Set
     End Property
 
+    Private dialogAcceptat As Boolean = False
+
     Private Sub DeschideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDESCHIDE.Click
         Me.ShowLoadFileDialog()
 
-        adaugaInMenuFisierUltimDeschis()
+        If dialogAcceptat Then
+            adaugaInMenuFisierUltimDeschis()
+        End If
     End Sub
     ''' <summary>
     ''' lstValoriFisiere is filled on DropDownOpening, which comes before a click on mnuDESCHIDE
@@ -1414,16 +1423,19 @@ Public Class frmCadImport
             Else
                 Dim lstValFis As GarneTo.FormatareControale.clsFormatareCheckBox.ValoriRegistri_DevizD
                 ' At 10 entries, UltimaValoare (default 1) picks the entry to drop, and the new
-                ' entry is named one higher. Example: with UltimaValoare 1, index 0 goes, the new
-                ' name is 2, and the counter becomes 2.
+                ' entry takes the dropped entry's name. Example: with UltimaValoare 1, index 0
+                ' goes, the new entry takes its name, and the counter becomes 2.
                 Dim ultVal As Integer = getIntegerValue(GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value("\ACAD", "UltimaValoare"), 1)
+                Dim numeEliberat As String
                 If ultVal = 1 Then
+                    numeEliberat = lstValoriFisiere(0).Nume
                     lstValoriFisiere.RemoveAt(0)
                 Else
+                    numeEliberat = lstValoriFisiere(ultVal - 1).Nume
                     lstValoriFisiere.RemoveAt(ultVal - 1)
                 End If
                 GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value("\ACAD", "UltimaValoare") = ultVal + 1
-                lstValFis = New GarneTo.FormatareControale.clsFormatareCheckBox.ValoriRegistri_DevizD(locatieReg, ultVal + 1, Microsoft.Win32.RegistryValueKind.String, Me.frmOpen.FileName.ToString)
+                lstValFis = New GarneTo.FormatareControale.clsFormatareCheckBox.ValoriRegistri_DevizD(locatieReg, numeEliberat, Microsoft.Win32.RegistryValueKind.String, Me.frmOpen.FileName.ToString)
                 lstValoriFisiere.Add(lstValFis)
             End If
             salveazaInRegistri()
@@ -1509,8 +1521,9 @@ Public Class frmCadImport
 
     Private Sub btnCauta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCauta.Click
         Dim strcaut As String = txtCauta.Text
-        ' Requires a selected layer. The text "Cautare dupa simbolul dimensiunii" in the box is
-        ' read as an empty search.
+        ' Does nothing without a selected layer. The text "Cautare dupa simbolul dimensiunii" in
+        ' the box is read as an empty search.
+        If cbLayere.SelectedItem Is Nothing Then Return
         Dim lay As String = cbLayere.SelectedItem.ToString
         If strcaut = "Cautare dupa simbolul dimensiunii" Then
             cautaInToateEntitatile("", lay)
