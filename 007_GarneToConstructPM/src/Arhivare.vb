@@ -39,8 +39,10 @@ Public Class Arhivare
         Dim fi As New System.IO.FileInfo(fisXML)
         'Deschid fisierul pe HDD pentru a fi arhivat
         Dim str As System.IO.FileStream = System.IO.File.OpenRead(fisXML)
+        Dim stream As System.IO.FileStream = Nothing
+        Try
         'Creez fisierul-arhiva.
-        Dim stream As System.IO.FileStream = System.IO.File.Create(FileName)
+        stream = System.IO.File.Create(FileName)
         'Creez obiect ZipOutputStream
         Dim compresStream As New ICSharpCode.SharpZipLib.Zip.ZipOutputStream(stream)
         compresStream.Password = _pass
@@ -65,6 +67,10 @@ Public Class Arhivare
         str.Close()
         'Inchid fisier arhiva.
         compresStream.Close()
+        Finally
+            str.Close()
+            If stream IsNot Nothing Then stream.Close()
+        End Try
         If modDeLucruRemote Then
             ' The finished archive overwrites any file at the original path, then the remote copy
             ' is removed.
@@ -79,6 +85,8 @@ Public Class Arhivare
         _pass = parola
         'Deschid fisier arhiva.
         Dim StreamR As New System.IO.FileStream(FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
+        Dim StreamW As System.IO.FileStream = Nothing
+        Try
         'Creez obiect ZipInputStream
         Dim zipstream As New ZipInputStream(StreamR)
         'Prin ZipInputStream extrag numele fisierului continut a fi arhivat.
@@ -97,7 +105,7 @@ Public Class Arhivare
                 fisXML = fisXML & "1"
             End While
             fisXML = fisXML & ".xml"
-            Dim StreamW As New System.IO.FileStream(fisXML, System.IO.FileMode.CreateNew, System.IO.FileAccess.ReadWrite, System.IO.FileShare.ReadWrite)
+            StreamW = New System.IO.FileStream(fisXML, System.IO.FileMode.CreateNew, System.IO.FileAccess.ReadWrite, System.IO.FileShare.ReadWrite)
             'Creez buffer tampon
             temp = New Byte(2048) {}
             'Citesc tot ce e in arhiva si il scriu in fisierul xml
@@ -114,6 +122,10 @@ Public Class Arhivare
         zipstream.Close()
         'fisier-xml-nou
         Return fisXML
+        Finally
+            If StreamW IsNot Nothing Then StreamW.Close()
+            StreamR.Close()
+        End Try
     End Function
 
 End Class
