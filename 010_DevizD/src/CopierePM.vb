@@ -527,10 +527,10 @@ Public Class CopierePM
                                 ", PozitieInDevizSuccesor" & vbNewLine & _
                                 ", " & getColoaneTabelInsertSelect(numeTabel, "", "'codDevizPredecesor', 'codDevizSuccesor', 'PozitieInDevizPredecesor', 'PozitieInDevizSuccesor'", cmm)
                             Dim expresieColoaneInsertSelect As String = _
-                                "CASE WHEN codDevizPredecesor = " & codDevizSursa & " THEN " & codDevizDestinatie & " ELSE T.codDevizPredecesor END AS codDevizPredecesor" & vbNewLine & _
-                                ", CASE WHEN codDevizSuccesor = " & codDevizSursa & " THEN " & codDevizDestinatie & " ELSE T.codDevizSuccesor END AS codDevizSuccesor" & vbNewLine & _
-                                ", CASE WHEN PozitieInDevizPredecesor = " & PozitieInDevizSursa & " THEN " & PozitieInDevizDestinatie & " ELSE T.PozitieInDevizPredecesor END AS PozitieInDevizPredecesor" & vbNewLine & _
-                                ", CASE WHEN PozitieInDevizSuccesor = " & PozitieInDevizSursa & " THEN " & PozitieInDevizDestinatie & " ELSE T.PozitieInDevizSuccesor END AS PozitieInDevizSuccesor" & vbNewLine & _
+                                "CASE WHEN codDevizPredecesor = " & codDevizSursa & " AND PozitieInDevizPredecesor = " & PozitieInDevizSursa & " THEN " & codDevizDestinatie & " ELSE T.codDevizPredecesor END AS codDevizPredecesor" & vbNewLine & _
+                                ", CASE WHEN codDevizSuccesor = " & codDevizSursa & " AND PozitieInDevizSuccesor = " & PozitieInDevizSursa & " THEN " & codDevizDestinatie & " ELSE T.codDevizSuccesor END AS codDevizSuccesor" & vbNewLine & _
+                                ", CASE WHEN codDevizPredecesor = " & codDevizSursa & " AND PozitieInDevizPredecesor = " & PozitieInDevizSursa & " THEN " & PozitieInDevizDestinatie & " ELSE T.PozitieInDevizPredecesor END AS PozitieInDevizPredecesor" & vbNewLine & _
+                                ", CASE WHEN codDevizSuccesor = " & codDevizSursa & " AND PozitieInDevizSuccesor = " & PozitieInDevizSursa & " THEN " & PozitieInDevizDestinatie & " ELSE T.PozitieInDevizSuccesor END AS PozitieInDevizSuccesor" & vbNewLine & _
                                 ", " & getColoaneTabelInsertSelect(numeTabel, "T", "'codDevizPredecesor', 'codDevizSuccesor', 'PozitieInDevizPredecesor', 'PozitieInDevizSuccesor'", cmm)
 
                             sqls = "INSERT INTO PrecedentaGrupResursa" & vbNewLine & _
