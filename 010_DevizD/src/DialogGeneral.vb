@@ -30,7 +30,7 @@ Public Class DialogGeneral
     Private _valoareVecheDescriere As String = ""
     Private _valoareVecheCale As String = ""
     ''' <summary>
-    ''' Upper bound for a new position, used only when no node is given. The default leaves it
+    ''' Upper bound for a new position, set only when no node is given. The default leaves it
     ''' unbounded.
     ''' </summary>
     Private _pozitieMaxima As Long = Long.MaxValue
@@ -503,7 +503,8 @@ Public Class DialogGeneral
                 enum_tipuriDialog.DIALOG_DENUMIRE_COLECTIE, enum_tipuriDialog.DIALOG_DENUMIRE_CAPITOL, _
                 enum_tipuriDialog.DIALOG_DENUMIRE_SUBCAPITOL, enum_tipuriDialog.DIALOG_DENUMIRE_CENTRALIZATOR, _
                 enum_tipuriDialog.DIALOG_DENUMIRE_NOTA, enum_tipuriDialog.DIALOG_DENUMIRE_CATEGORIE, _
-                enum_tipuriDialog.DIALOG_DENUMIRE_SUBCATEGORIE, enum_tipuriDialog.DIALOG_NOUA_LUCRARI_ANEXA, enum_tipuriDialog.DIALOG_ACTUALIZARE_PRET_GENERAL
+                enum_tipuriDialog.DIALOG_DENUMIRE_SUBCATEGORIE, enum_tipuriDialog.DIALOG_NOUA_LUCRARI_ANEXA, enum_tipuriDialog.DIALOG_ACTUALIZARE_PRET_GENERAL, _
+                enum_tipuriDialog.DIALOG_DENUMIRE_SET
 
                 _valoareNouaDenumire = txtModificare.Text.Trim
             Case enum_tipuriDialog.DIALOG_TIP_GENERAL, enum_tipuriDialog.DIALOG_MODIFICARE_COLECTIE, _
@@ -534,7 +535,7 @@ Public Class DialogGeneral
         Select Case _tipDialog
 
             Case enum_tipuriDialog.DIALOG_MODIFICARE_POZITIE
-                Dim pozitieMaxima As Long
+                Dim pozitieMaxima As Long = _pozitieMaxima
                 If IsNothing(_nodSelectat) Then
                     pozitieMaxima = _pozitieMaxima
                 End If
@@ -561,12 +562,13 @@ Public Class DialogGeneral
 
             Case enum_tipuriDialog.DIALOG_MODIFICARE_DENUMIRE
                 Dim cn As New SqlConnection(dataBaseConnectionString)
-                ' Counts siblings under the same parent, excluding the node itself, so keeping its
-                ' own name is not a duplicate.
+                ' Counts siblings under the same parent (at root, of the same TipColectie), excluding
+                ' the node itself, so keeping its own name is not a duplicate.
                 Dim cmd As String = "SELECT count(lower(Denumire)) from Structura where codStructura <> " & CStr(_nodSelectat.codNod) & _
                                         " and codParinte = " & CStr(_nodSelectat.DataSource.codParinte) & _
+                                        If(_nodSelectat.DataSource.codParinte = 0, " and TipColectie = " & CStr(_nodSelectat.DataSource.TipColectie), "") & _
                                         " and Denumire = '" & OptimizareStrForSql(txtModificare.Text.Trim.ToLower, True) & "'"
-                Dim nr As Integer = executeNonQuery(cmd)
+                Dim nr As Integer = executeScalar(cmd)
                 If nr > 0 Then
                     ' Cleared so that a rejected name is not left in ValoareNoua. The dialog stays
                     ' open.
@@ -722,7 +724,7 @@ Public Class DialogGeneral
             Case enum_tipuriDialog.DIALOG_TIP_GENERAL
                 Return "Selectia nu este valida."
 
-            Case enum_tipuriDialog.DIALOG_DENUMIRE_CENTRALIZATOR, enum_tipuriDialog.DIALOG_DENUMIRE_NOTA
+            Case enum_tipuriDialog.DIALOG_DENUMIRE_COLECTIE, enum_tipuriDialog.DIALOG_DENUMIRE_CENTRALIZATOR, enum_tipuriDialog.DIALOG_DENUMIRE_NOTA
                 Return "Denumirea noua este aceeasi cu cea veche."
 
             Case enum_tipuriDialog.DIALOG_DENUMIRE_CAPITOL
