@@ -57,11 +57,12 @@ Public Class ExportBazePret
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
             GarneTo.ErrorReporting.MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Export esuat!", "Export esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
         Finally
+            If completed Then transaction.Commit() Else transaction.Rollback()
+            conn.Close()
 
-            ' The archive is written in Finally, so it is also written after a failure and then
-            ' holds only the tables added before the exception; only the success message depends
-            ' on completed.
-            Arhivare.arhiveaza(cale, dataset, False, "", "<archive-password>")
+            ' The archive and the success message are written only when completed is set, so a
+            ' failed export leaves the target path untouched.
+            If completed Then Arhivare.arhiveaza(cale, dataset, False, "", "<archive-password>")
             If completed Then MessageBox.Show("Operatiunea de export a BAZELOR de PRET s-a incheiat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
