@@ -69,6 +69,7 @@ FROM         (SELECT     codStructura, Simbol, Denumire
                             FROM          Structura
                             WHERE      (Nivel = 1001)) AS Deviz ON Obiect.codStructura = Deviz.codParinte INNER JOIN 
                             Deviz AS Devize ON Devize.codStructura = Deviz.codStructura
+WHERE Investitie.codStructura IN (" & CoduriNumerice(codStructura & ", " & codStructuri) & ")
 UNION ALL
 SELECT     Investitie.codStructura AS CodInvestitie, Investitie.Simbol AS SimbolInvestitie, Investitie.Denumire AS DenumireInvestitie, 
                       Obiect.codStructura AS codObiect, Obiect.Simbol AS SimbolObiect, Obiect.Denumire AS DenumireObiect, NULL AS codDeviz, NULL 
@@ -83,7 +84,7 @@ FROM         (SELECT     codStructura, Simbol, Denumire
                           (SELECT     codParinte, codStructura, Simbol, Denumire, DataInceput, DataSfarsit, Valoare
                             FROM          Structura
                             WHERE      (Nivel = 1001)) AS Deviz ON Obiect.codStructura = Deviz.codParinte
-WHERE Investitie.codStructura IN (" & codStructura & ", " & CoduriNumerice(codStructuri) & ")
+WHERE Investitie.codStructura IN (" & CoduriNumerice(codStructura & ", " & codStructuri) & ")
 GROUP BY Investitie.codStructura, Investitie.Simbol, Investitie.Denumire, Obiect.codStructura, Obiect.Simbol, Obiect.Denumire, Obiect.Tip"
             dt_DetaliiInvObDev = New DataTable("DetaliiInvObDev")
             oCmd.SelectCommand.CommandText = sSQL
