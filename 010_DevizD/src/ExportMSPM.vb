@@ -523,7 +523,7 @@ Public Class ExportMSPM
                     If nivel > 2 Then
                         _tblActivitati.Rows.Add(newRowAct)
 
-                        Dim dvCorpDev As DataRow() = dsExportMPM.Tables("corpDeviz").Select("codDeviz=" & rowDVDeviz("codDeviz").ToString & " AND (Provenienta = 'D' OR Provenienta = 'A' OR Provenienta = '_NC')")
+                        Dim dvCorpDev As DataRow() = dsExportMPM.Tables("corpDeviz").Select("codDeviz=" & rowDVDeviz("codDeviz").ToString & " AND (Provenienta = 'D' OR Provenienta = 'A' OR Provenienta = 'NC')")
 
                         For Each row As DataRow In dvCorpDev
                             ' String.Equals compares ordinally and case-sensitively, unaffected by
@@ -918,7 +918,7 @@ Public Class ExportMSPM
             If pos > -1 Then
                 If resurse.Length >= 255 Then
                     lResurse.Add(resurse.Substring(0, pos + 1))
-                    If pos + 2 > 255 Then
+                    If pos + 2 > resurse.Length Then
                         resurse = resurse.Substring(255)
                         [continue] = False	'd-oasta scapam, cel mai probabil...
                     Else
