@@ -172,7 +172,9 @@ Public Class ExportNormeXLS
                         adA.InsertCommand.Parameters.Add("@" & col.ColumnName, OleDbType.Numeric, 100, col.ColumnName)
                     Case "Boolean"
                         adA.InsertCommand.Parameters.Add("@" & col.ColumnName, OleDbType.Boolean, 100, col.ColumnName)
-                    Case "Char", "String", "Decimal", "Double"
+                    Case "Decimal", "Double"
+                        adA.InsertCommand.Parameters.Add("@" & col.ColumnName, OleDbType.Double, 100, col.ColumnName)
+                    Case "Char", "String"
                         adA.InsertCommand.Parameters.Add("@" & col.ColumnName, OleDbType.Char, 65536, col.ColumnName)
                     Case "DateTime"
                         adA.InsertCommand.Parameters.Add("@" & col.ColumnName, OleDbType.DBTimeStamp, 100, col.ColumnName)
