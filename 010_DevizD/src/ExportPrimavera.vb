@@ -149,13 +149,13 @@ Public Class ExportPrimavera
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP1.DENINColumn.ColumnName, OleDbType.Char, 100, Me.dsExportPrimav.EP1.DENINColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP1.VALCColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP1.VALCColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP1.DATAOFColumn.ColumnName, OleDbType.Date, 8, Me.dsExportPrimav.EP1.DATAOFColumn.ColumnName)
-        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP1.BENEFColumn.ColumnName, OleDbType.Char, 50, Me.dsExportPrimav.EP1.BENEFColumn.ColumnName)
+        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP1.BENEFColumn.ColumnName, OleDbType.Char, 100, Me.dsExportPrimav.EP1.BENEFColumn.ColumnName)
         adp1.InsertCommand = oleDbInsertCommand
 
         'addComm2
         oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP2.sqsAddCommand(s), dBaseCnn)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP2.CODOBColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP2.CODOBColumn.ColumnName)
-        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP2.DENOBColumn.ColumnName, OleDbType.Char, 50, Me.dsExportPrimav.EP2.DENOBColumn.ColumnName)
+        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP2.DENOBColumn.ColumnName, OleDbType.Char, 100, Me.dsExportPrimav.EP2.DENOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP2.VALCColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP2.VALCColumn.ColumnName)
         adp2.InsertCommand = oleDbInsertCommand
         'addComm3
@@ -163,7 +163,7 @@ Public Class ExportPrimavera
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.CODOBColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP3.CODOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.NRDEVColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP3.NRDEVColumn.ColumnName)
 
-        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.DENOBColumn.ColumnName, OleDbType.Char, 50, Me.dsExportPrimav.EP3.DENOBColumn.ColumnName)
+        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.DENOBColumn.ColumnName, OleDbType.Char, 100, Me.dsExportPrimav.EP3.DENOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.VALCColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP3.VALCColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.P_CH_INDColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP3.P_CH_INDColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP3.P_PROFITColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP3.P_PROFITColumn.ColumnName)
@@ -173,9 +173,9 @@ Public Class ExportPrimavera
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.CODOBColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP4.CODOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.NRDEVColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP4.NRDEVColumn.ColumnName)
 
-        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.IDColumn.ColumnName, OleDbType.Char, 3, Me.dsExportPrimav.EP4.IDColumn.ColumnName)
+        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.IDColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP4.IDColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.CODARTColumn.ColumnName, OleDbType.Char, 15, Me.dsExportPrimav.EP4.CODARTColumn.ColumnName)
-        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.DENART1Column.ColumnName, OleDbType.Char, 100, Me.dsExportPrimav.EP4.DENART1Column.ColumnName)
+        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.DENART1Column.ColumnName, OleDbType.Char, 254, Me.dsExportPrimav.EP4.DENART1Column.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.DENART2Column.ColumnName, OleDbType.Char, 200, Me.dsExportPrimav.EP4.DENART2Column.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.CANTColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP4.CANTColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP4.UMColumn.ColumnName, OleDbType.Char, 8, Me.dsExportPrimav.EP4.UMColumn.ColumnName)
@@ -187,7 +187,7 @@ Public Class ExportPrimavera
         oleDbInsertCommand = New OleDbCommand(ExportInPrimavera.EP5.sqsAddCommand(s), dBaseCnn)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.CODOBColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP5.CODOBColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.NRDEVColumn.ColumnName, OleDbType.Char, 10, Me.dsExportPrimav.EP5.NRDEVColumn.ColumnName)
-        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.IDColumn.ColumnName, OleDbType.Char, 3, Me.dsExportPrimav.EP5.IDColumn.ColumnName)
+        oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.IDColumn.ColumnName, OleDbType.Double, 255, Me.dsExportPrimav.EP5.IDColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.CODARTColumn.ColumnName, OleDbType.Char, 15, Me.dsExportPrimav.EP5.CODARTColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.TIPREColumn.ColumnName, OleDbType.Char, 1, Me.dsExportPrimav.EP5.TIPREColumn.ColumnName)
         oleDbInsertCommand.Parameters.Add(Me.dsExportPrimav.EP5.CODREColumn.ColumnName, OleDbType.Char, 20, Me.dsExportPrimav.EP5.CODREColumn.ColumnName)
@@ -251,7 +251,7 @@ Public Class ExportPrimavera
         ' CODART is copied from each EP4 row to the EP5 rows with the same CODOB, NRDEV and ID.
         ' This must run before the percentage pass below, whose filter matches on CODART.
         For Each r_4 As DataRow In dsExportPrimav.EP4.Rows
-            For Each r_5 As DataRow In dsExportPrimav.EP5.Select("CODOB=" + r_4("CODOB").ToString + " AND NRDEV=" + r_4("NRDEV").ToString + " AND ID=" + r_4("ID").ToString)
+            For Each r_5 As DataRow In dsExportPrimav.EP5.Select("CODOB='" + r_4("CODOB").ToString + "' AND NRDEV='" + r_4("NRDEV").ToString + "' AND ID=" + r_4("ID").ToString)
                 r_5("CODART") = r_4("CODART")
             Next
 
