@@ -86,8 +86,8 @@ Public Class ExportRecapitulatii
             ds.Tables.Add(dtCategoriiIndici)
             ds.Tables.Add(dtIndiciRecapitulatii)
             ds.Tables.Add(dtVersiune)
-            Arhivare.arhiveaza(cale, ds, False)
             If connectionOK Then
+                Arhivare.arhiveaza(cale, ds, False)
                 MessageBox.Show("Operatiunea de export a RECAPITULATIILOR s-a incheiat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End Try
