@@ -220,9 +220,9 @@ Public Class ExportResurse
             If toateMan = True Then
                 mesaj = ""
             Else
-                ' A labour item qualifies if it appears in any Link_Manopera_COR row, or in a link
-                ' row of a chosen list.
-                mesaj = "where M.codManopera in (select codManopera from Link_Manopera_COR) OR M.codManopera IN (SELECT codManopera FROM Link_ListaResurse_Manopera AS L where L.codListaResurse in (-1 " & CStr(IIf(coduriListe.Equals(String.Empty), "", "," & coduriListe)).ToString & "))"
+                ' A labour item qualifies if it appears in a Link_Manopera_COR row of a chosen COR2
+                ' code, or in a link row of a chosen list.
+                mesaj = "where M.codManopera in (select C.codManopera from Link_Manopera_COR AS C where C.codCOR2 in (-1 " & CStr(IIf(coduriCOR2.Equals(String.Empty), "", "," & coduriCOR2)).ToString & ")) OR M.codManopera IN (SELECT codManopera FROM Link_ListaResurse_Manopera AS L where L.codListaResurse in (-1 " & CStr(IIf(coduriListe.Equals(String.Empty), "", "," & coduriListe)).ToString & "))"
             End If
             queryString = "SELECT * FROM Manopera As M " & mesaj
             selectAdapt.SelectCommand.CommandText = queryString
@@ -254,7 +254,7 @@ Public Class ExportResurse
             End If
 
             'Parteneri
-            bgw.ReportProgress(1, New GarneTo.Utilitare.Class_Param_Progress(17, 16, "Export Parteneri..."))
+            bgw.ReportProgress(1, New GarneTo.Utilitare.Class_Param_Progress(21, 16, "Export Parteneri..."))
             If toateEchip = True Then
                 ' Only partners referenced by some PretEchipament row in the database are
                 ' exported.
@@ -266,7 +266,7 @@ Public Class ExportResurse
             'FisaTehnica
             bgw.ReportProgress(1, New GarneTo.Utilitare.Class_Param_Progress(21, 17, "Export FisaTehnica..."))
             If toateEchip = True Then
-                queryString = "SELECT * FROM FisaTehnica As F WHERE codFisaTehnica IN (select codEchipament from Echipamente)"
+                queryString = "SELECT * FROM FisaTehnica As F WHERE F.codFisaTehnica IN (SELECT L.codFisaTehnica FROM Link_Echipamente_FisaTehnica AS L WHERE L.codEchipament IN (SELECT codEchipament FROM Echipamente))"
                 selectAdapt.SelectCommand.CommandText = queryString
                 selectAdapt.Fill(FisaTehnica)
             End If
@@ -278,9 +278,9 @@ Public Class ExportResurse
                 selectAdapt.SelectCommand.CommandText = queryString
                 selectAdapt.Fill(Utilaj)
             Else
-                ' SELECT * over the join also returns the link columns, and a utilaj linked to
-                ' several chosen lists comes back once per link row.
-                queryString = "SELECT * FROM Utilaj As U INNER JOIN Link_ListaResurse_Utilaj AS L ON U.codUtilaj = L.codUtilaj where L.codListaResurse in (-1 " & CStr(IIf(coduriListe.Equals(String.Empty), "", "," & coduriListe)).ToString & ")"
+                ' Only the Utilaj columns are returned, and a utilaj linked to several chosen
+                ' lists comes back once.
+                queryString = "SELECT U.* FROM Utilaj As U WHERE U.codUtilaj IN (SELECT L.codUtilaj FROM Link_ListaResurse_Utilaj AS L where L.codListaResurse in (-1 " & CStr(IIf(coduriListe.Equals(String.Empty), "", "," & coduriListe)).ToString & "))"
                 selectAdapt.SelectCommand.CommandText = queryString
                 selectAdapt.Fill(Utilaj)
             End If
@@ -294,9 +294,9 @@ Public Class ExportResurse
                 selectAdapt.SelectCommand.CommandText = queryString
                 selectAdapt.Fill(Transport)
             Else
-                ' As with Utilaj, the joined link columns come along and a transport appears once
-                ' per matching link row.
-                queryString = "SELECT * FROM Transport As U INNER JOIN Link_ListaResurse_Transport AS L ON U.codTransport = L.codTransport where L.codListaResurse in (-1 " & CStr(IIf(coduriListe.Equals(String.Empty), "", "," & coduriListe)).ToString & ")"
+                ' As with Utilaj, only the Transport columns are returned and a transport appears
+                ' once.
+                queryString = "SELECT U.* FROM Transport As U WHERE U.codTransport IN (SELECT L.codTransport FROM Link_ListaResurse_Transport AS L where L.codListaResurse in (-1 " & CStr(IIf(coduriListe.Equals(String.Empty), "", "," & coduriListe)).ToString & "))"
                 selectAdapt.SelectCommand.CommandText = queryString
                 selectAdapt.Fill(Transport)
             End If
