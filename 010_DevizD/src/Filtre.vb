@@ -42,7 +42,7 @@ Public Class Filtre
 
         ' The filter name saved in the registry is applied only when a row with exactly that name
         ' exists. Otherwise the selection made by binding stays as it is.
-        If tabelFiltru.Select("Denumire='" & clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Filtru selectat").ToString.Trim & "'").Length > 0 Then
+        If tabelFiltru.Select("Denumire='" & Replace(clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Filtru selectat").ToString.Trim, "'", "''") & "'").Length > 0 Then
             cmbFiltru.Text = clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Filtru selectat").ToString
         End If
 
