@@ -221,8 +221,9 @@ Partial Public Class frmDeviz
                                             ' The group value is spread in proportion to offered
                                             ' totals. For example, group TotalOfertat 100, child
                                             ' TotalOfertat 40 and proposed 25 give the child 25 *
-                                            ' 40 / 100 = 10. A zero proposal sets 0.
-                                            rtw(e.Column.ColumnName) = IIf(CDec(e.ProposedValue) = 0, 0.0, (CDec(e.ProposedValue) * Optim.getDecimalValue(rtw("TotalOfertat"))) / Optim.getDecimalValue(linieModificata("TotalOfertat")))
+                                            ' 40 / 100 = 10. A zero proposal or a zero group
+                                            ' TotalOfertat sets 0.
+                                            rtw(e.Column.ColumnName) = If(CDec(e.ProposedValue) = 0 OrElse Optim.getDecimalValue(linieModificata("TotalOfertat")) = 0, 0D, (CDec(e.ProposedValue) * Optim.getDecimalValue(rtw("TotalOfertat"))) / Optim.getDecimalValue(linieModificata("TotalOfertat")))
                                         Finally
                                             _linieModificataDinColumnChanging = False
                                         End Try
@@ -240,9 +241,9 @@ Partial Public Class frmDeviz
                                     End If
                                 Next
 
-                                ' The group row also keeps the value in its own Ad_ column for
-                                ' this level.
-                                linieModificata("Ad_" & CStr(linieModificata.Nivel - 1)) = CDec(e.ProposedValue)
+                                ' The group row also keeps the value in its own column for the
+                                ' edited operation at this level.
+                                linieModificata(colName & "_" & CStr(linieModificata.Nivel - 1)) = CDec(e.ProposedValue)
                                 utilEdDev.ModificareCantitateGrupResursa(cmDeviz, _codDecont, _codDeviz, linieModificata.codResursa, linieModificata.Poz_0, e.ProposedValue, tipOperatieDeviz)
 
                             Case Else
