@@ -75,7 +75,7 @@ Partial Public Class frmImportExportNewMain
         Dim d As IO.DirectoryInfo
         Dim director As String
         Dim folder As String = ""
-        folder = sursaDir.Remove(sursaDir.Length - 5, 5)
+        folder = sursaDir.Remove(sursaDir.Length - Path.GetExtension(sursaDir).Length)
         d = New IO.DirectoryInfo(folder)
         director = folder
         If Not director = "" Then
@@ -484,7 +484,7 @@ Partial Public Class frmImportExportNewMain
     ''' <remarks></remarks>
     Public Sub verificaFisiere(ByVal caleArhiva As String, ByVal denumireFis As String)
         Dim arh As New clsArhiva
-        Dim folderTempArch As String = denumireFis.Remove(denumireFis.Length - 5, 5) & "\"
+        Dim folderTempArch As String = denumireFis.Remove(denumireFis.Length - Path.GetExtension(denumireFis).Length) & "\"
         StergeDirectorTemp(folderTemp & denumireFis)
         arh.ExtractArchiveDir(caleArhiva, folderTemp & folderTempArch, "")
         AflaAllZipsInDir(folderTemp & denumireFis)
@@ -497,7 +497,7 @@ Partial Public Class frmImportExportNewMain
     Private Sub AflaAllZipsInDir(ByVal sursaDir As String)
         Dim d As IO.DirectoryInfo
         Dim folder As String = ""
-        folder = sursaDir.Remove(sursaDir.Length - 5, 5)
+        folder = sursaDir.Remove(sursaDir.Length - Path.GetExtension(sursaDir).Length)
         d = New IO.DirectoryInfo(folder)
         sursaDirectorului = folder
         AflaAllZipInreg(d)
@@ -703,11 +703,11 @@ Partial Public Class frmImportExportNewMain
         Dim compatibilitatebaza As Boolean = True ' false asta facea ca importul sa verifice versiunea bazei de date ca si cea a XML ului XML-ul trebuie sa fie mai nou decat baza de data
         Dim denPachet As String = ""
         Dim existaUnScript As String = ""
-        For Each rr As dsImportExportRecapitulatie.XmlCompatibilRow In DsImportExportRecapitulatieCL.XmlCompatibil.Rows
-            If Optim.getDecimalValue(Optim.FormatareNumar(verificaBazaCompatibila)) >= Optim.getDecimalValue(Optim.FormatareNumar(rr.versiuneXmlCompatibila.ToString)) Then
+        For Each rr As DataRow In DsImportResurse.Tables("XmlCompatibil").Rows
+            If Optim.getDecimalValue(Optim.FormatareNumar(verificaBazaCompatibila)) >= Optim.getDecimalValue(Optim.FormatareNumar(rr("versiuneXmlCompatibila").ToString)) Then
                 compatibilitatebaza = True
             End If
-            existaUnScript = rr.codPachet.ToString
+            existaUnScript = rr("codPachet").ToString
             denPachet = utilDB.OptimizareStrForSql(rr("DenumirePachetOriginala").ToString, True)
         Next
         If compatibilitatebaza = False Then
@@ -885,7 +885,10 @@ Partial Public Class frmImportExportNewMain
                     End If
                 Next
             End If
-            For Each s As String In lista
+            ' A package that cannot be extracted resets the window through mysetup, which empties
+            ' lista; the loops walk a copy and stop there.
+            For Each s As String In lista.ToArray()
+                If lista.Count = 0 Then Exit For
                 If s.EndsWith(".isrec") Then
                     panStartImport.Visible = False
                     panProgresImport.Visible = True
@@ -899,7 +902,8 @@ Partial Public Class frmImportExportNewMain
             "actualizarea se refera la improspatarea denumirilor, " & vbCrLf & _
             "unitatilor de masura, greutatea materialelor," & vbCrLf & _
             "preturile 449 (preturile de referinta) ?"
-            For Each s As String In lista
+            For Each s As String In lista.ToArray()
+                If lista.Count = 0 Then Exit For
 #Region "Import Materiale "
                 If s.EndsWith(".ismt") Then
                     If Not importResIst Then
@@ -972,7 +976,8 @@ Partial Public Class frmImportExportNewMain
             Next
 #End Region
 #Region "Import indici"
-            For Each s As String In lista
+            For Each s As String In lista.ToArray()
+                If lista.Count = 0 Then Exit For
                 If s.EndsWith(".isidc") Then
                     panStartImport.Visible = False
                     panProgresImport.Visible = True
