@@ -276,7 +276,7 @@ Partial Public Class frmOptiuniAplicatie
         Me.cmbZecimaleAcad.SelectedIndex = numarZecimaleACAD
         Me.ckbInsertUltimOperator.Checked = insertUltimOperatorAcad
         Me.ckbSelectEntitateLaClick.Checked = SelectAcadEntitateUnClick
-        Me.cmbTipTextACAD.SelectedText = tipFormatareACAD
+        Me.cmbTipTextACAD.Text = tipFormatareACAD
 
         ' The assignments above fire change handlers that enable Apply. This reset must stay last
         ' so the dialog opens with nothing pending.
@@ -360,9 +360,10 @@ Partial Public Class frmOptiuniAplicatie
                 ' The Font constructor throws if the family does not support a style. Building all
                 ' three styles checks that before the font is accepted; the test fonts themselves
                 ' are not used.
-                Dim fontNormal As New Font(Me.fdSetartAplicatie.Font, FontStyle.Regular)
-                Dim fontInclinat As New Font(Me.fdSetartAplicatie.Font, FontStyle.Bold)
-                Dim fontIngrosat As New Font(Me.fdSetartAplicatie.Font, FontStyle.Italic)
+                Using fontNormal As New Font(Me.fdSetartAplicatie.Font, FontStyle.Regular), _
+                      fontInclinat As New Font(Me.fdSetartAplicatie.Font, FontStyle.Bold), _
+                      fontIngrosat As New Font(Me.fdSetartAplicatie.Font, FontStyle.Italic)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("selectati un font care sa suporte si Normal (Regular), Bold (Ingrosat), Italic(Aldin)", "Font nesuportat", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
