@@ -104,18 +104,24 @@ Partial Public Class FrmSelectDB
         dgvImportWinDoc.Rows.Add(New String() {"Creare proceduri specifice Baza date Garneto", "0%"})
     End Sub
 
-    Private Function fillDataConstruct(ByVal serverConnnectionString As String) As Boolean
+    Private Function fillDataConstruct(ByVal serverConnnectionString As String, Optional ByVal tran As SqlTransaction = Nothing) As Boolean
 
-        Dim cnn As New SqlConnection(serverConnnectionString)
+        Dim cnn As SqlConnection = If(tran Is Nothing, New SqlConnection(serverConnnectionString), tran.Connection)
         dsDataConstruct1.Clear()
         Dim SelectCommand As String = "SELECT * FROM DataConstruct"
         Dim dataAdapter_DataConstruct As New SqlDataAdapter(SelectCommand, cnn)
+        dataAdapter_DataConstruct.SelectCommand.Transaction = tran
         Dim dataTable_DataConstruct As New DataTable()
-        ' A failed query is swallowed and leaves the table empty, which is reported as success
-        ' with an empty package list.
+        ' At connection a failed query leaves the table empty and counts as an empty package list
+        ' (a database not yet upgraded has no DataConstruct table). Inside a transaction, where the
+        ' list is about to be saved over, it is reported and the load returns False.
         Try
             dataAdapter_DataConstruct.Fill(dataTable_DataConstruct)
         Catch ex As Exception
+            If tran IsNot Nothing Then
+                MessageBox.Show("Eroare incarcare DataConstruct!" & ex.ToString())
+                Return False
+            End If
         End Try
         Dim InstClsFormatareCelula = GarneTo.FormatareControale.clsFormatareCelulaGrid.GetInstance()
         Dim ClsCriptareDC As New GarneTo.FormatareControale.clsArhiveP
@@ -247,7 +253,7 @@ Partial Public Class FrmSelectDB
         Dim ClsArhivaP As New clsArhiva
         ' The list is reloaded from the server first, so entries already stored there are kept. If
         ' loading fails, nothing is written.
-        If fillDataConstruct(cnn.ConnectionString) = False Then
+        If fillDataConstruct(cnn.ConnectionString, tran) = False Then
             Return False
         End If
 
