@@ -37,7 +37,7 @@ Partial Public Class FrmSelectDB
                     ' exists. Each pass strips the spaces and parentheses from the suffix and adds
                     ' one to the number left, giving for example "Proiect (1)", then "Proiect
                     ' (2)".
-                    While dt.Select("DATABASE_NAME='" & numeBazaTemp & extensie & "'").Length <> 0 Or IO.Directory.Exists(folderGarnetoDate & "\" & numeBazaTemp & extensie)
+                    While dt.Select("DATABASE_NAME='" & (numeBazaTemp & extensie).Replace("'", "''") & "'").Length <> 0 Or IO.Directory.Exists(folderGarnetoDate & "\" & numeBazaTemp & extensie)
                         extensie = " (" & (Utilitare.Optim.getLongValue(extensie.Replace(" ", "").Replace("(", "").Replace(")", "")) + 1).ToString & ")"
                     End While
                     numeBazaTemp &= extensie
@@ -155,7 +155,7 @@ Partial Public Class FrmSelectDB
             ' is offered in the name dialog. For example, with "Main" taken and "Main1" free, the
             ' dialog opens on "Main1". A typed name that is also taken makes the search go on from
             ' the next number.
-            If dtBaze.Select("DATABASE_NAME = '" & denumireBD & "'").Length > 0 Then
+            If dtBaze.Select("DATABASE_NAME = '" & denumireBD.Replace("'", "''") & "'").Length > 0 Then
                 extensie = String.Empty
                 Dim contor As Long = 0
                 Dim denum As String
@@ -163,13 +163,13 @@ Partial Public Class FrmSelectDB
                 Do
                     ' Counter 0 stands for the bare name, which is already known to be taken.
                     If contor = 0 Then denum = String.Empty Else denum = contor
-                    dr = dtBaze.Select("DATABASE_NAME = '" & denumireBD & denum & "'")
+                    dr = dtBaze.Select("DATABASE_NAME = '" & (denumireBD & denum).Replace("'", "''") & "'")
                     If dr.Length = 0 Then
                         extensie = denumireBD & denum
                         If MessageBox.Show("Exista deja o baza de date cu aceeasi denumire. Alegem alta?", "Atentie", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                             Dim denumireAux As String = Me.insertDenumireBD(extensie)
                             If String.IsNullOrEmpty(denumireAux) Then Exit Sub
-                            dr = dtBaze.Select("DATABASE_NAME = '" & denumireAux & "'")
+                            dr = dtBaze.Select("DATABASE_NAME = '" & denumireAux.Replace("'", "''") & "'")
                             If dr.Length = 0 Then
                                 extensie = denumireAux
                                 Exit Do
