@@ -323,13 +323,16 @@ Partial Public Class FrmSelectDB
     Private Sub AdaugareSituatiiPlataLipsaPentruDeconturi(ByVal DenumireDB As String)
         Dim _cnSrc As SqlConnection = New SqlConnection(utilDB.dataBaseConnectionString(DenumireDB))
         _cnSrc.Open()
+        Try
 
         Dim _cmSrc As SqlCommand = New SqlCommand("", _cnSrc)
         ' The command timeout is copied from the connection timeout.
         _cmSrc.CommandTimeout = _cnSrc.ConnectionTimeout
 
         GarneTo.Utilitare.UtilInv.AdaugareSituatiiPlataLipsaPentruDeconturi(_cmSrc)
-        _cnSrc.Close()
+        Finally
+            _cnSrc.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -460,8 +463,17 @@ Partial Public Class FrmSelectDB
 
                 nrInreg = GarneTo.Utilitare.utilDB.executeNonQuery(scalarString, ScCol, tr)
 
-                ' The structure levels are removed from the bottom up: three levels below, then
-                ' two levels below, then the direct children together with the collection itself.
+                ' The structure levels are removed from the bottom up: four levels below, then
+                ' three levels below, then two levels below, then the direct children together
+                ' with the collection itself.
+                scalarString = "DELETE FROM S " & vbCrLf & _
+                                "FROM         Structura AS S INNER JOIN" & vbCrLf & _
+                                "             Structura AS S1 ON S.codParinte = S1.codStructura  INNER JOIN" & vbCrLf & _
+                                "             Structura AS S2 ON S1.codParinte = S2.codStructura  INNER JOIN" & vbCrLf & _
+                                "             Structura AS S3 ON S2.codParinte = S3.codStructura" & vbCrLf & _
+                                "WHERE     (S3.codParinte = " & CodStructura & ")"
+
+                nrInreg = GarneTo.Utilitare.utilDB.executeNonQuery(scalarString, ScCol, tr)
                 scalarString = "DELETE FROM S " & vbCrLf & _
                                 "FROM         Structura AS S INNER JOIN" & vbCrLf & _
                                 "             Structura AS S1 ON S.codParinte = S1.codStructura  INNER JOIN" & vbCrLf & _
