@@ -588,7 +588,10 @@ Partial Public Class FrmSelectDB
 
                 'stergere inv aterior incarcata
 
-                txtSelect = "DELETE FROM Structura WHERE codParinte=" & codInvestitieDeSters.ToString
+                txtSelect = "DELETE FROM Structura WHERE codParinte=" & codInvestitieDeSters.ToString & " OR " & _
+                                                      "codStructura=" & codInvestitieDeSters.ToString
+
+                r = GarneTo.Utilitare.utilDB.executeNonQuery(txtSelect, cnn, tran)
 
                 tran.Commit()
                 cnn.Close()
