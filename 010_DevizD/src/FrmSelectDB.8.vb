@@ -453,9 +453,10 @@ Partial Public Class FrmSelectDB
 
             ' Only non-zero values at Nivel 1008 are set to 0. NULLs and zeros are left as they
             ' are, so running it again changes nothing.
+            Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString(DenumireBD))
             utilDB.executeNonQuery("UPDATE    Structura" & _
                              " SET              CheltDirTransportResursa = 0" & _
-                             " WHERE     (CheltDirTransportResursa IS NOT NULL) AND (CheltDirTransportResursa <> 0) AND (Nivel = 1008)")
+                             " WHERE     (CheltDirTransportResursa IS NOT NULL) AND (CheltDirTransportResursa <> 0) AND (Nivel = 1008)", cnn)
 
         Catch ex As Exception
             MessageBox.Show("Eroare la corectare valori: " & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -480,6 +481,7 @@ Partial Public Class FrmSelectDB
             System.Data.SqlClient.SqlConnection.ClearAllPools()
             utilDB.executeNonQuery(com, cnn)
         Catch ex As Exception
+            MessageBox.Show("Eroare la compactare: " & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
 
     End Sub
@@ -518,10 +520,13 @@ Partial Public Class FrmSelectDB
         ' returns without throwing.
         cm.Transaction = cm.Connection.BeginTransaction
 
-        updateDBClient.SetareOptiuniRaportareDupaXML(cm)
+        Try
+            updateDBClient.SetareOptiuniRaportareDupaXML(cm)
 
-        cm.Transaction.Commit()
-        cm.Connection.Close()
+            cm.Transaction.Commit()
+        Finally
+            cm.Connection.Close()
+        End Try
     End Sub
 
 
@@ -534,10 +539,13 @@ Partial Public Class FrmSelectDB
         ' commit comes only after it returns.
         cm.Transaction = cm.Connection.BeginTransaction
 
-        UtilInv_2011.RecalculeazaPozitiiStructura(cm, "")
+        Try
+            UtilInv_2011.RecalculeazaPozitiiStructura(cm, "")
 
-        cm.Transaction.Commit()
-        cm.Connection.Close()
+            cm.Transaction.Commit()
+        Finally
+            cm.Connection.Close()
+        End Try
     End Sub
 
 #Region "Optimizeaza BD"
