@@ -31,6 +31,13 @@ Partial Public Class FrmSelectDB
             ' The file name must contain a dot; everything from the last dot on is dropped.
             drBD.NumeBazaFisier = drBD.NumeBazaFisier.Substring(0, drBD.NumeBazaFisier.LastIndexOf("."c))
 
+            If CampuriCale.Length < 5 Then
+                drBD.NumeBazaFolder = ""
+                drBD.NumeFolderSQLServer = ""
+                drBD.NumeFolderGarnetoDate = ""
+                drBD.CaleFolderDB = ""
+                Continue For
+            End If
             drBD.NumeBazaFolder = CampuriCale(CampuriCale.Length - 2)
             drBD.NumeFolderSQLServer = CampuriCale(CampuriCale.Length - 3)
             drBD.NumeFolderGarnetoDate = CampuriCale(CampuriCale.Length - 4)
@@ -106,16 +113,16 @@ Partial Public Class FrmSelectDB
             If Value = "" Then
                 GarneTo.FormatareControale.clsFormatareCheckBox.regKey_GarneTo_Value("", "Locatie Folder Baze Date") = ""
                 lblFolderBazeDate.Text = "Locatie fisiere:   Locatie nespecificata sau inaccesibila"
+                _FolderDBValid = False
                 ActivareDezactivareOperatiiFisiere(False, False)
                 _locatieGarneToDate = String.Empty
-                _FolderDBValid = False
             Else
                 'momentan in versiunea laptop nu se tine folderul GarneTo-Date
                 Dim LocatieDBRol As String = Value & IIf(Value.StartsWith("\\") = True, "", "GarneTo-Date").ToString
                 lblFolderBazeDate.Text = "Locatie fisiere:   " & LocatieDBRol
+                _FolderDBValid = True
                 ActivareDezactivareOperatiiFisiere(False, False)
                 _locatieGarneToDate = LocatieDBRol
-                _FolderDBValid = True
             End If
         End Set
     End Property
@@ -357,8 +364,8 @@ Partial Public Class FrmSelectDB
             Do
                 index += 1
                 Try
-                    System.IO.File.Copy(caleFisierBazaDate & ".mdf", caleDestinatieFisiereSalvare & ".mdf")
-                    System.IO.File.Copy(caleFisierBazaDate & "_log.ldf", caleDestinatieFisiereSalvare & "_log.ldf")
+                    System.IO.File.Copy(caleFisierBazaDate & ".mdf", caleDestinatieFisiereSalvare & ".mdf", True)
+                    System.IO.File.Copy(caleFisierBazaDate & "_log.ldf", caleDestinatieFisiereSalvare & "_log.ldf", True)
                     index = 10000 ' forteaza iesirea din bucla
                 Catch ex As Exception
                     index += 1
@@ -369,8 +376,8 @@ Partial Public Class FrmSelectDB
             ' 30 one-second retries. This last copy runs outside the inner Try, so its exception
             ' reaches the outer Catch.
             If index = 61 Then
-                System.IO.File.Copy(caleFisierBazaDate & ".mdf", caleDestinatieFisiereSalvare & ".mdf")
-                System.IO.File.Copy(caleFisierBazaDate & "_log.ldf", caleDestinatieFisiereSalvare & "_log.ldf")
+                System.IO.File.Copy(caleFisierBazaDate & ".mdf", caleDestinatieFisiereSalvare & ".mdf", True)
+                System.IO.File.Copy(caleFisierBazaDate & "_log.ldf", caleDestinatieFisiereSalvare & "_log.ldf", True)
             End If
             Dim listaCaleFisiere As New List(Of String)
             listaCaleFisiere.Add(caleDestinatieFisiereSalvare & ".mdf")
@@ -492,6 +499,7 @@ Partial Public Class FrmSelectDB
         ' Close at the end writes the zip central directory and closes the file; without it the
         ' archive cannot be opened.
         Dim s As New ICSharpCode.SharpZipLib.Zip.ZipOutputStream(System.IO.File.Create(denumireFisierDestinatie))
+        Try
         s.SetLevel(9) ' 0-9, 9 being the highest level of compression
         ' The description is stored in the archive itself, so it travels with the backup.
         s.SetComment(descriere) ' text descrierele arhivei
@@ -510,6 +518,7 @@ Partial Public Class FrmSelectDB
             entry.Size = fi.Length
 
             fs = System.IO.File.OpenRead(CaleFisier)
+            Try
             s.PutNextEntry(entry)
             buffer = New Byte(8192 - 1) {}
 
@@ -521,10 +530,14 @@ Partial Public Class FrmSelectDB
                     s.Write(buffer, 0, sourceBytes)
                 End If
             Loop While sourceBytes <> 0
-            ' Close the files.
-            fs.Close()
+            Finally
+                ' Close the files.
+                fs.Close()
+            End Try
         Next
-        s.Close()
+        Finally
+            s.Close()
+        End Try
     End Sub
 
     Private Sub tsmiDetasareGarneto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiDetasareGarneto.Click, tsbDetasare.Click
