@@ -230,7 +230,7 @@ Public Class frmTipTransferPreturi
 
             Dim row As TreeViewSourceRow
             ' Every loaded row is flagged as a folder before it is bound to the tree.
-            For Each row In _dtTreeStructuri.Select("IsFolder=FALSE OR IsFolder=NULL")
+            For Each row In _dtTreeStructuri.Select("IsFolder=FALSE OR IsFolder IS NULL")
                 row.IsFolder = True
             Next
 
@@ -745,9 +745,9 @@ Public Class frmTipTransferPreturi
                     "                   AND simbol='" & Simbol.ToString.Replace("'", "''") & "'" & vbCrLf & _
                     "                   AND DenumireAlternativa='" & denumire.ToString & "'" & vbCrLf & _
                     "                   AND UM='" & UM.ToString.Replace("'", "''") & "'"
-                    ' The INSERT below uses codResursa to test whether a destination deviz already
-                    ' holds this resource.
-                    clauzaDestinatie = "                       codResursa=" & codResursa
+                    ' The INSERT below uses codResursa, or tip, simbol, DenumireAlternativa and UM,
+                    ' to test whether a destination deviz already holds this resource.
+                    clauzaDestinatie = "                       (codResursa=" & codResursa & " OR (" & clauza.Trim & "))"
                 End If
 
                 ' The user is asked only in Intrebare mode, only for groups found in more than one
@@ -778,6 +778,7 @@ Public Class frmTipTransferPreturi
                     ' Once set, STOP_BUGGING stays True. Every remaining duplicate then keeps the
                     ' codDeviz picked by MAX in the query.
                     STOP_BUGGING = STOP_BUGGING Or frm.stopBuggingMe
+                    frm.Dispose()
                 End If
 
                 ' Every destination row matching the source on tip and simbol gets the copied
@@ -812,7 +813,8 @@ Public Class frmTipTransferPreturi
                 Dim nr As Long = executeNonQuery(strSQL, cnSqlSursa, 120)
 
                 ' This inserts a copy of the source resource into every destination deviz that
-                ' lacks a row with this codResursa. The CROSS JOIN yields one row per such deviz.
+                ' lacks this resource, by codResursa or by tip, simbol, DenumireAlternativa and UM.
+                ' The CROSS JOIN yields one row per such deviz.
                 ' A failed insert is ignored and the loop goes on.
                 If Me._ActiuneResurseNoi = enum_ActiuneResurseNoi.Adaugare Then
                     Try
