@@ -435,17 +435,19 @@ Public Class ImportDelta
 
                             bgw.ReportProgress(1, New Class_Param_Progress(nrDevSelectate, countDevImportate, "Import Investitia: " & invDelta("Denumire").ToString().Trim() & vbCrLf & "Obiectul: " & obDelta("Denumire").ToString().Trim() & vbCrLf & "Devizul: " & devData("Denumire").ToString().Trim()))
 
+                            Dim invNou As Boolean = False
                             If htblInvImportate.Contains(dtw1.codInvestitie) = False Then
                                 codInv = importaInvestitie(dtw1.codInvestitie, cnnD, tranD)
-                                htblInvImportate.Add(dtw1.codInvestitie, codInv)
+                                invNou = True
                             Else
                                 codInv = htblInvImportate.Item(dtw1.codInvestitie)
                             End If
 
                             Dim codObBDN As Long = 0
+                            Dim obNou As Boolean = False
                             If htblObImportate.Contains(dtw1.codObiect) = False Then
                                 codObBDN = importaObiect(dtw1.codObiect, codInv, cnnD, tranD)
-                                htblObImportate.Add(dtw1.codObiect, codObBDN)
+                                obNou = True
                             Else
                                 codObBDN = htblObImportate.Item(dtw1.codObiect)
                             End If
@@ -492,6 +494,9 @@ Public Class ImportDelta
                             clsGetCod.SalvareCod()
 
                             tranD.Commit()
+
+                            If invNou Then htblInvImportate.Add(dtw1.codInvestitie, codInv)
+                            If obNou Then htblObImportate.Add(dtw1.codObiect, codObBDN)
                         Finally
                             Try
                                 tranD.Rollback()
@@ -598,6 +603,8 @@ Public Class ImportDelta
                     dt = detaliiResursa(_tipLista, row("Articol").ToString())
             End Select
 
+            If dt.Rows.Count = 0 Then Exit Sub
+
             Dim dataPret As Date
             Dim pret As Decimal
 
@@ -644,14 +651,14 @@ Public Class ImportDelta
 
                 Case _tipManopera
                     strSql = "INSERT INTO Resursa (codDeviz, codResursa, codSursa, Tip, Simbol, Denumire, UM, Pret449,codGrup1, codGrup2, DenumireGrup1, DenumireGrup2, Pret, Moneda, SursaPret, DataSetarePret, DataPret, codPartener)" & vbCrLf & _
-                             "VALUES(" & codDevizBD & ", " & codResursa & ", 0, 2, '" & TextSql(row("Resursa").ToString()) & "', '" & utilDB.OptimizareStrForSql(dt.Rows(0)("Denumire").ToString().Trim(), True) & "', 'ora', " & Optim.getDecimalValue(dt.Rows(0)("Tarif_449")) & ", 0, 0, 'Diverse', 'Diverse', " & utilDB.VirgulaInPunctDec(pret) & ", 'lei', '" & utilListePreturi.SursaPret.Delta.ToString() & "', GETDATE(), GETDATE(), 0)"
+                             "VALUES(" & codDevizBD & ", " & codResursa & ", 0, 2, '" & TextSql(row("Resursa").ToString()) & "', '" & utilDB.OptimizareStrForSql(dt.Rows(0)("Denumire").ToString().Trim(), True) & "', 'ora', " & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(dt.Rows(0)("Tarif_449"))) & ", 0, 0, 'Diverse', 'Diverse', " & utilDB.VirgulaInPunctDec(pret) & ", 'lei', '" & utilListePreturi.SursaPret.Delta.ToString() & "', GETDATE(), GETDATE(), 0)"
                     cmd.CommandText = strSql
                     cmd.ExecuteNonQuery()
                     exista = True
 
                 Case _tipUtilaj
                     strSql = "INSERT INTO Resursa (codDeviz, codResursa, codSursa, Tip, Simbol, Denumire, UM, Pret449, TipUtilaj, PretCarburant, MonedaCarburant, ConsumCarburant, Pret, Moneda, SursaPret, DataSetarePret, DataPret, codPartener)" & vbCrLf & _
-                             "VALUES(" & codDevizBD & ", " & codResursa & ", 0, 3, '" & TextSql(row("Resursa").ToString()) & "', '" & utilDB.OptimizareStrForSql(dt.Rows(0)("Denumire").ToString().Trim(), True) & "', 'ora', " & Optim.getDecimalValue(dt.Rows(0)("Functionare_449")) & ", 'Termic', 0, 'lei', 0, " & utilDB.VirgulaInPunctDec(pret) & ", 'lei', '" & utilListePreturi.SursaPret.Delta.ToString() & "', GETDATE(), GETDATE(), 0)"
+                             "VALUES(" & codDevizBD & ", " & codResursa & ", 0, 3, '" & TextSql(row("Resursa").ToString()) & "', '" & utilDB.OptimizareStrForSql(dt.Rows(0)("Denumire").ToString().Trim(), True) & "', 'ora', " & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(dt.Rows(0)("Functionare_449"))) & ", 'Termic', 0, 'lei', 0, " & utilDB.VirgulaInPunctDec(pret) & ", 'lei', '" & utilListePreturi.SursaPret.Delta.ToString() & "', GETDATE(), GETDATE(), 0)"
                     cmd.CommandText = strSql
                     cmd.ExecuteNonQuery()
                     exista = True
@@ -803,6 +810,8 @@ Public Class ImportDelta
 
             End Select
 
+            If dt.Rows.Count = 0 Then Exit Sub
+
             Dim dataPret As Date
             Dim pret As Decimal
 
@@ -866,6 +875,7 @@ Public Class ImportDelta
             End Select
 
             Dim coefPoz As Decimal = CDec(rowParinte("Cantitate"))
+            If coefPoz = 0 Then coefPoz = 1
 
             Dim codOriginal As Long = 0
 
@@ -1278,7 +1288,7 @@ Public Class ImportDelta
     Private Function incarcaRecapitulatii(ByVal codInv As Integer, ByVal codOb As Integer, ByVal codDeviz As Integer) As String
         Dim cnn As New SqlConnection(BDSConnectionString)
 
-        Dim codBazaPret As String = CStr(executeScalar("SELECT Baza_pret FROM DEVIZ WHERE Investitia = '" & TextSql(dtInv.Select("codNou = '" & CStr(codInv) & "'")(0)("codInv").ToString().Split(CChar("-"))(2)) & "' AND Obiect = '" & TextSql(dtOb.Select("codNou = '" & CStr(codOb) & "'")(0)("Obiect").ToString().Split(CChar("-"))(4)) & "' AND Deviz = '" & TextSql(dtDev.Select("codNou = '" & CStr(codDeviz) & "'")(0)("Deviz").ToString().Split(CChar("-"))(6)) & "'", cnn))
+        Dim codBazaPret As String = CStr(executeScalar("SELECT Baza_pret FROM DEVIZ WHERE Investitia = '" & TextSql(parteCheie(dtInv.Select("codNou = '" & CStr(codInv) & "'")(0)("codInv").ToString(), 1)) & "' AND Obiect = '" & TextSql(parteCheie(dtOb.Select("codNou = '" & CStr(codOb) & "'")(0)("Obiect").ToString(), 2)) & "' AND Deviz = '" & TextSql(parteCheie(dtDev.Select("codNou = '" & CStr(codDeviz) & "'")(0)("Deviz").ToString(), 3)) & "'", cnn))
 
         Dim strSql As String = "SELECT * FROM BAZA_PRETURI_COEFICIENTI WHERE Baza = '" & TextSql(codBazaPret) & "'"
 
@@ -1344,9 +1354,9 @@ Public Class ImportDelta
 
         Dim strSql As String = "SELECT * FROM ANTEMASURATOARE_ARTICOLE WHERE Investitia = @investitia AND Obiect = @obiect AND Deviz = @deviz"
         Dim da As New SqlDataAdapter(strSql, cnn)
-        da.SelectCommand.Parameters.AddWithValue("@investitia", dtInv.Select("codNou = '" & CStr(codInv) & "'")(0)("codInv").ToString().Split(CChar("-"))(2))
-        da.SelectCommand.Parameters.AddWithValue("@obiect", dtOb.Select("codNou = '" & CStr(codOb) & "'")(0)("Obiect").ToString().Split(CChar("-"))(4))
-        da.SelectCommand.Parameters.AddWithValue("@deviz", dtDev.Select("codNou = '" & CStr(codDeviz) & "'")(0)("Deviz").ToString().Split(CChar("-"))(6))
+        da.SelectCommand.Parameters.AddWithValue("@investitia", parteCheie(dtInv.Select("codNou = '" & CStr(codInv) & "'")(0)("codInv").ToString(), 1))
+        da.SelectCommand.Parameters.AddWithValue("@obiect", parteCheie(dtOb.Select("codNou = '" & CStr(codOb) & "'")(0)("Obiect").ToString(), 2))
+        da.SelectCommand.Parameters.AddWithValue("@deviz", parteCheie(dtDev.Select("codNou = '" & CStr(codDeviz) & "'")(0)("Deviz").ToString(), 3))
         dtResurse = New DataTable
         da.Fill(dtResurse)
     End Sub
@@ -1362,6 +1372,10 @@ Public Class ImportDelta
     Private Shared Function TextSql(ByVal valoare As String) As String
         If valoare Is Nothing Then Return ""
         Return valoare.Replace("'", "''")
+    End Function
+
+    Private Shared Function parteCheie(ByVal cheie As String, ByVal index As Integer) As String
+        Return cheie.Split(New String() {"-$^$-"}, StringSplitOptions.None)(index)
     End Function
 
     Private Sub importaResursaDirecta(ByVal codDevizDS As Integer, ByVal codDevizBD As Long, ByVal nivel As Integer, ByVal row As DataRow, ByVal codBP As String, ByRef cnn As SqlConnection, ByRef tran As SqlTransaction)
