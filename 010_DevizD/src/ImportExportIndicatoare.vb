@@ -16,8 +16,8 @@ Public Class ImportExportIndicatoare
     Private Const maxPasiExport As Integer = 32
     ''' <summary>
     ''' Everything runs on one connection that is never opened here; SqlDataAdapter.Fill opens and
-    ''' closes a closed connection by itself. The archive is written from the Finally block, so it
-    ''' is produced even when a query throws; continua only controls the success message.
+    ''' closes a closed connection by itself. The archive is written from the Finally block, but
+    ''' only when continua shows that every query succeeded.
     ''' </summary>
     Public Shared Sub Exporta(ByRef bgw As System.ComponentModel.BackgroundWorker, _
                        ByVal cale As String, _
@@ -405,8 +405,7 @@ Public Class ImportExportIndicatoare
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
             GarneTo.ErrorReporting.MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
         Finally
-            ' Runs on success and on failure. After an error, the archive holds the tables filled
-            ' up to that point and empty ones for the rest.
+            ' Runs on success and on failure; the archive is written only on success.
             Dim ds As New DataSet("Indicatoare")
             ds.Tables.Add(dt)
             ds.Tables.Add(ti)
@@ -437,8 +436,8 @@ Public Class ImportExportIndicatoare
             ds.Tables.Add(lmt)
             ds.Tables.Add(lmc)
             ds.Tables.Add(dtv)
-            Arhivare.arhiveaza(cale, ds, False, "", "<ARCHIVE_PASSWORD>")
             If continua Then
+                Arhivare.arhiveaza(cale, ds, False, "", "<ARCHIVE_PASSWORD>")
                 MessageBox.Show("Operatiunea de export a INDICATOARELOR s-a incheiat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End Try
@@ -545,6 +544,7 @@ Public Class ImportExportIndicatoare
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
             GarneTo.ErrorReporting.MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
         Finally
+            cnn.Dispose()
         End Try
     End Sub
 
@@ -922,7 +922,7 @@ Public Class ImportExportIndicatoare
                     "INTO            tmp" & vbCrLf & _
                     "FROM         " & numeTabela & " INNER JOIN" & vbCrLf & _
                     "                      " & echivalente(numeTabela) & " ON " & _
-                                            echivalente(numeTabela) & "." & numeCheiePrimara & " = " & _
+                                            numeTabela & "." & numeCheiePrimara & " = " & _
                                             echivalente(numeTabela) & "." & numeCheiePrimara & " AND ISNULL(" & numeTabela & "." & numeCampSimbol & _
                                             ",'_') <> ISNULL(" & echivalente(numeTabela) & "." & numeCampSimbol & ",'_')"
                 Select Case criteriuEchivalare
@@ -1156,8 +1156,8 @@ Public Class ImportExportIndicatoare
                 comanInsert = "INSERT INTO Articole" & vbCrLf & _
                         "                      (" & getSelectColoane("Articole", "", cmd) & ")" & vbCrLf & _
                         "SELECT     " & selectCampuri.Replace("A.codCapitol", "C.codCorectat") & vbCrLf & _
-                        "FROM         ArticoleTmp0 AS A INNER JOIN" & vbCrLf & _
-                        "                      CapitoleTmp1 AS C ON A.codCapitol = C.codCapitol LEFT OUTER JOIN" & vbCrLf & _
+                        "FROM         " & echivalente("Articole") & " AS A INNER JOIN" & vbCrLf & _
+                        "                      " & echivalente("Capitole") & " AS C ON A.codCapitol = C.codCapitol LEFT OUTER JOIN" & vbCrLf & _
                         "                      Articole AS SA ON A.codArticol = SA.codArticol" & vbCrLf & _
                         "WHERE     (SA.codArticol IS NULL)"
                 comanUpdate = "UPDATE SA SET " & getSetColoane("Articole", "SA", "A", listaColoaneExceptie, cmd) & _
@@ -1490,17 +1490,17 @@ Public Class ImportExportIndicatoare
         importaCopil(comanInsert, comanUpdate, tratament, continuaCuVariante, cmd)
 
         bgw.ReportProgress(1, New Class_Param_Progress(maxPasiImport, 43, "Import Link_ListaResurse_Material..."))
-        ' Grouped by material alone, so this inserts one row per material even when staging links
-        ' it to several lists, taking each MAX on its own column. The five expressions are paired
+        ' Grouped by list and material, so this inserts one row per link even when staging holds
+        ' the same link several times, taking each MAX on its own column. The five expressions are paired
         ' with the column list by position, so the live table must have exactly these columns in
         ' this order.
         comanInsert = "INSERT INTO Link_ListaResurse_Material (" & getSelectColoane("Link_ListaResurse_Material", "", cmd) & _
-                                    ") SELECT " & " MAX(C.codListaResurse), C.codMaterial, MAX(C.Pozitie), MAX(C.Raport), MAX(C.Tip)" & _
+                                    ") SELECT " & " C.codListaResurse, C.codMaterial, MAX(C.Pozitie), MAX(C.Raport), MAX(C.Tip)" & _
                                     " FROM " & echivalente("Link_ListaResurse_Material") & _
                                     " AS C LEFT JOIN Link_ListaResurse_Material AS SC ON C.codListaResurse = SC.codListaResurse " & _
                                     " AND C.codMaterial = SC.codMaterial" & _
                                     " WHERE SC.codListaResurse IS NULL" & _
-                                    " GROUP BY C.codMaterial"
+                                    " GROUP BY C.codListaResurse, C.codMaterial"
 
         comanUpdate = "UPDATE SC SET " & getSetColoane("Link_ListaResurse_Material", "SC", "C", listaColoaneExceptie, cmd) & _
                                        " FROM " & echivalente("Link_ListaResurse_Material") & _
@@ -1658,6 +1658,7 @@ Public Class ImportExportIndicatoare
     ''' the same NormaCompusa condition used when loading.
     ''' </summary>
     Private Shared Sub stergeTabeleTemporare(ByVal echivalente As Generic.Dictionary(Of String, String), ByRef cnn As SqlClient.SqlConnection, ByRef ds As DataSet)
+        stergeTabelTemporar(echivalente("CapitoleCoduriTmp"), cnn)
         stergeTabelTemporar(echivalente("Indicatoare"), cnn)
         stergeTabelTemporar(echivalente("ColectiiIndicatoare"), cnn)
         stergeTabelTemporar(echivalente("Capitole"), cnn)
