@@ -160,9 +160,11 @@ Public Class ImportLstDocLib
         Catch ex As Exception
             ' Rolls back staging, code assignment and copying. UM rows added during parsing are
             ' not part of this transaction.
-            tran.Rollback()
+            If tran.Connection IsNot Nothing Then tran.Rollback()
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
             GarneTo.ErrorReporting.MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
+        Finally
+            conn.Close()
         End Try
 
     End Sub
@@ -184,7 +186,7 @@ Public Class ImportLstDocLib
         Dim conn As SqlClient.SqlConnection = New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
         Dim sqlTxt As String = String.Empty
         dsHelper.SelectGroupByInto("TempMaterialTehnologicUnice", ds.Tables("TempMaterialTehnologic"), "codMaterial, First(codEx) codEx, First(codDestinatieMat) codDestinatieMat, First(Denumire) Denumire, First(UM) UM, First(Pret449) Pret449, First(PretRef) PretRef,First(Lista) Lista, First(PrefixData) PrefixData, First(Greutate) Greutate", "", "codMaterial", False)
-        dsHelper.SelectGroupByInto("TempListaMatUnice", ds.Tables("TempListaMat"), "FIRST(codListaResurse) codListaResurse, codMaterial, First(codDestinatieLista) codDestinatieLista, First(codDestinatieMat) codDestinatieMat, First(Pozitie) Pozitie", "", "codMaterial", False)
+        dsHelper.SelectGroupByInto("TempListaMatUnice", ds.Tables("TempListaMat"), "codListaResurse, codMaterial, First(codDestinatieLista) codDestinatieLista, First(codDestinatieMat) codDestinatieMat, First(Pozitie) Pozitie", "", "codListaResurse,codMaterial", False)
         dsHelper.SelectGroupByInto("TempListaUnice", ds.Tables("TempLista"), "codListaResurse, First(codDestinatieLista) codDestinatieLista,First(Denumire) Denumire,First(codEx) codEx", "", "codListaResurse", False)
     End Sub
 
@@ -560,12 +562,12 @@ Public Class ImportLstDocLib
                 NrInregistrari = utilDB.executeNonQuery(sqlTxt, cnn, tran)
 
 
-                ' Final Pozitie is the ROW_NUMBER over the whole batch, ordered by staged Pozitie,
+                ' Final Pozitie is the ROW_NUMBER within each list, ordered by staged Pozitie,
                 ' plus the list's highest existing position (0 when it has none, through the LEFT
                 ' JOIN and ISNULL).
                 sqlTxt = "INSERT INTO Link_ListaResurse_Material" & vbCrLf & _
                "                      (codListaResurse, codMaterial, Pozitie, Raport, Tip)" & vbCrLf & _
-               "SELECT     xxxxxxLink_ListaResurse_Material.codListaResurse, xxxxxxLink_ListaResurse_Material.codMaterial, ROW_NUMBER() OVER(ORDER BY xxxxxxLink_ListaResurse_Material.Pozitie)+ISNULL(MAX(Link_ListaResurse_Material_1.Pozitie),0) AS Pozitie, " & vbCrLf & _
+               "SELECT     xxxxxxLink_ListaResurse_Material.codListaResurse, xxxxxxLink_ListaResurse_Material.codMaterial, ROW_NUMBER() OVER(PARTITION BY xxxxxxLink_ListaResurse_Material.codListaResurse ORDER BY xxxxxxLink_ListaResurse_Material.Pozitie)+ISNULL(MAX(Link_ListaResurse_Material_1.Pozitie),0) AS Pozitie, " & vbCrLf & _
                "                      xxxxxxLink_ListaResurse_Material.Raport, xxxxxxLink_ListaResurse_Material.Tip" & vbCrLf & _
                "FROM         xxxxxxLink_ListaResurse_Material LEFT OUTER JOIN" & vbCrLf & _
                "                      Link_ListaResurse_Material AS Link_ListaResurse_Material_1 ON " & vbCrLf & _
@@ -666,6 +668,7 @@ Public Class ImportLstDocLib
         ' Uses VB file number 1. Both branches close it, so the next call can reuse the number.
         FileOpen(1, CaleFis, OpenMode.Input)
 
+        Try
         Select Case tipFis
             Case "materiale"
                 ' A file counts as having prices only if some line contains "Pret Livrare". That
@@ -680,9 +683,9 @@ Public Class ImportLstDocLib
                         If linie.Trim.Length > 10 Then
                             ' AndAlso binds tighter than OrElse. A line is kept if it starts with
                             ' a number in columns 0–6, or if columns 0–17 are blank and 18–21 are
-                            ' not (a wrapped name line). Non-numeric lines must be at least 22
-                            ' characters long or Substring throws.
-                            If (IsNumeric(linie.Substring(0, 7).Trim)) OrElse (linie.Substring(0, 18).Trim = "") AndAlso linie.Substring(18, 4).Trim <> "" Then
+                            ' not (a wrapped name line). Non-numeric lines shorter than 22
+                            ' characters are skipped.
+                            If (IsNumeric(linie.Substring(0, 7).Trim)) OrElse (linie.Length >= 22 AndAlso linie.Substring(0, 18).Trim = "" AndAlso linie.Substring(18, 4).Trim <> "") Then
                                 ' Drops title, page, separator and column-header lines that pass
                                 ' the test above.
                                 If linie.IndexOf("L I S T A  de  M A T E R I A L E") = -1 AndAlso _
@@ -718,6 +721,9 @@ Public Class ImportLstDocLib
                 sw.Close()
 
         End Select
+        Finally
+            FileClose(1)
+        End Try
 
         Return caleDirector & "\importPrelucrat.lst"
 
@@ -833,7 +839,7 @@ Public Class ImportLstDocLib
                         ' The next line is a continuation if columns 0–17 are blank and 18–21 are
                         ' not. Its text is appended directly, with no separator.
                         If rowInFisFMNext.Linie.Substring(0, 18).Trim() = "" AndAlso Not rowInFisFMNext.Linie.Substring(18, 4).Trim() = "" Then
-                            den = den + rowInFisFMNext.Linie.Substring(18, 100).Trim()
+                            den = den + rowInFisFMNext.Linie.Substring(18, Math.Min(100, rowInFisFMNext.Linie.Length - 18)).Trim()
                         End If
                     End If
                     ' This layout has no prices, so both prices are set to 1.
@@ -929,6 +935,7 @@ Public Class ImportLstDocLib
 
         srr = New StreamReader(caleFis)
 
+        Try
         While Not (srr.EndOfStream)
 
             linie = srr.ReadLine
@@ -1019,8 +1026,9 @@ Public Class ImportLstDocLib
                 End If
             End If
         End While
-
-        srr.Close()
+        Finally
+            srr.Close()
+        End Try
 
     End Sub
 
