@@ -93,6 +93,8 @@ Public Class ImportMaterialeXLS
         End Try
         If excelReader Is Nothing OrElse Not excelReader.ExceptionMessage Is Nothing Then
 
+            fs.Close()
+            excelReader = Nothing
             fs = System.IO.File.Open(caleExcel, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Try
                 'Microsoft Excel 2007 files (.xlsx)
@@ -159,9 +161,11 @@ Repeat1:
                     frmMon.ShowDialog()
                     If frmMon.DialogResult = Windows.Forms.DialogResult.OK Then
                         If frmMon.Salt Then
-                            GoTo Repeat1
+                            frmMon.Dispose()
+                            Exit Try
                         Else
                             Pret = frmMon.pret
+                            dr("Pret") = frmMon.pret
                             frmMon.Dispose()
                             GoTo Repeat1
                         End If
@@ -192,9 +196,11 @@ Repeat2:
                     frmMon.ShowDialog()
                     If frmMon.DialogResult = Windows.Forms.DialogResult.OK Then
                         If frmMon.Salt Then
-                            GoTo Repeat2
+                            frmMon.Dispose()
+                            Exit Try
                         Else
                             Greutate = frmMon.pret
+                            dr("Greutate") = frmMon.pret
                             frmMon.Dispose()
                             GoTo Repeat2
                         End If
@@ -303,6 +309,7 @@ Repeat2:
 
             count = dtMaterialTehnologic.Rows.Count
             Dim isVersiuneLucrata As Boolean = False
+            Dim codCaenLucrat As Long = -1
 
             Dim cs As Decimal
             Dim prefixData As Integer = Optim.getIntegerValue(utilDB.executeScalar("SELECT PrefixPretRef FROM Versiune"))
@@ -324,7 +331,7 @@ Repeat2:
                 Else
                     codMaterial = OptimizareStrForSql(row("Cod").ToString)
                     codMaterial = codMaterial.Trim
-                    If codMaterial.Length > 250 Then codMaterial = codMaterial.Substring(0, 249)
+                    If codMaterial.Length > 250 Then codMaterial = codMaterial.Substring(0, 250)
                     If codMaterial = "" Then
                         If _tipIdentificare <> tipIdentificareMaterial.denumire_um Then
                             Continue For
@@ -360,7 +367,7 @@ Repeat2:
                     End If
                 End If
 
-                If Not isVersiuneLucrata Then
+                If Not isVersiuneLucrata OrElse codCaen <> codCaenLucrat Then
                     Dim pret1, pret2, pret3, pret4 As Decimal
 
                     pret1 = Optim.getDecimalValue(utilDB.executeScalar("SELECT [90-92] FROM CAEN WHERE codCAEN = " & codCaen, cnn, tran)) / 100D
@@ -381,6 +388,7 @@ Repeat2:
                     pret4 = Optim.getDecimalValue(utilDB.executeScalar("SELECT Valoare FROM IndiceCAEN WHERE codCAEN = " & codCaen & " AND PrefixData = " & prefixData, cnn, tran)) / 100D
                     pretRefMaterial = (1 / pret1) / pret2 / pret3 / pret6 / pret7 / pret8 / pret4
                     isVersiuneLucrata = True
+                    codCaenLucrat = codCaen
                 End If
 
                 denumire = OptimizareStrForSql(row("Material").ToString)
@@ -431,7 +439,9 @@ Repeat2:
                     Else
                         cursSelectat = ""
                         frmMonImp.Dispose()
-                        Exit For
+                        tran.Rollback()
+                        bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
+                        Return False
                     End If
 
                 End If
@@ -440,7 +450,7 @@ Repeat2:
                 '30.09.2015 - pret modificat
                 pretMaterial *= CDec(valoriCoeficMo.Item(pozMo))
 
-                Dim cm = addMatTeh(denumire, um, codMaterial, codCaen, codCpsa, greutateMaterial, pretMaterial * pretRefMaterial * CDec(IIf(moneda.ToLower <> "lei", cs, 1)), cnn, tran)
+                Dim cm = addMatTeh(denumire, um, codMaterial, codCaen, codCpsa, greutateMaterial, pretMaterial * pretRefMaterial * CDec(IIf(valoriMostandard.Item(pozMo).ToString <> "lei", cs, 1)), cnn, tran)
 
                 If cm = comandaMaterial.Insert Then
                     countP = countP + 1
