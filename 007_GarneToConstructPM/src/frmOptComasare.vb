@@ -197,9 +197,8 @@ Public Class frmOptComasare
                     Dim da As OleDbDataAdapter = New Data.OleDb.OleDbDataAdapter(sqlQuery, cnData)
                     ' OleDb binds ? by position and ignores the parameter name. The key "Ciment "
                     ' gives the pattern "Ciment %", which matches every name starting with that
-                    ' word and a space. A one-word key such as "Ciment" becomes "Ciment%", which
-                    ' also matches longer words that begin with it.
-                    da.SelectCommand.Parameters.AddWithValue("@denumire", dr("DenumireResursa").ToString() & "%")
+                    ' word and a space. A one-word key such as "Ciment" matches only that name.
+                    da.SelectCommand.Parameters.AddWithValue("@denumire", TiparDenumire(dr("DenumireResursa").ToString()))
 
                     Dim umNec As String
                     Dim OkComaseaza As Boolean
@@ -220,7 +219,7 @@ Public Class frmOptComasare
                             ' Aici facem HACK pentru definire data adapter si Data connection 
                             ' Altfel nu avem acces la struct returnata de Data Set.
                             da = New Data.OleDb.OleDbDataAdapter(sqlQuery, cnData)
-                            da.SelectCommand.Parameters.AddWithValue("@denumire", dr("DenumireResursa").ToString() & "%")
+                            da.SelectCommand.Parameters.AddWithValue("@denumire", TiparDenumire(dr("DenumireResursa").ToString()))
                             da.Fill(dtTemp)
                         End If
 
@@ -295,19 +294,14 @@ Public Class frmOptComasare
 
                             Console.WriteLine("Am de comasat " & dt.Rows.Count & " resurse si am ajuns la " & contor)
 
-                            ' Verificam daca am comasat toata coloana
-                            If (contor = dt.Rows.Count) Then
-                                strResursaCurenta = "gata"
-                                ' The / yields a Double that ReportProgress gets as an Integer.
-                                ' With 4 groups the steps are 0, 25, 50 and 75, so the bar never
-                                ' shows 100.
-                                worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count, StareCurenta())
-                                'Lansam interogarea pentru incheierea comasari
-                                IncheieComasare(dtId)
-                                dinGrid = False
-                            End If
                         Else
                             stareResursaCurenta = "UM diferite"
+                            ' The group stays unmerged, so its resources are kept out of the ids to replace.
+                            For Each dr2 As DataRow In dtTemp.Rows
+                                For Each drId As DataRow In dtId.Select("IDRes = " & dr2("IDRes").ToString())
+                                    dtId.Rows.Remove(drId)
+                                Next
+                            Next
                         End If
 
                         ' Notificam progresul
@@ -317,6 +311,22 @@ Public Class frmOptComasare
                     Finally
                         cnData.Close()
                     End Try
+
+                    ' Verificam daca am comasat toata coloana
+                    If (contor = dt.Rows.Count) Then
+                        strResursaCurenta = "gata"
+                        ' The / yields a Double that ReportProgress gets as an Integer.
+                        ' With 4 groups the steps are 0, 25, 50 and 75, so the bar never
+                        ' shows 100.
+                        worker.ReportProgress(((contor - 1) * 100) / dt.Rows.Count, StareCurenta())
+                        'Lansam interogarea pentru incheierea comasari
+                        Try
+                            IncheieComasare(dtId)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message)
+                        End Try
+                        dinGrid = False
+                    End If
 
                 End If
             Next
