@@ -159,4 +159,35 @@ Public Class ImportExportTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PachetZipCuNumeScurt_SeDezarhiveazaInDosarulSau_CelelalteFisiereTemporareRaman()
+        ' A package "a.zip" chosen in "DataConstruct > Import Actualizari" (or by the certificate
+        ' prompt of FrmSelectDB), unpacked in the window's temp folder beside another file.
+        Dim temp As String = Path.Combine(Path.GetTempPath(), "dct_" & Guid.NewGuid.ToString("N")) & Path.DirectorySeparatorChar
+        Dim sursa As String = Path.Combine(Path.GetTempPath(), "dcs_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(temp)
+        Directory.CreateDirectory(sursa)
+        File.WriteAllText(Path.Combine(temp, "alt.txt"), "x")
+        File.WriteAllText(Path.Combine(sursa, "resurse.ismt"), "x")
+        Dim arhiva As String = Path.Combine(Path.GetTempPath(), "dcz_" & Guid.NewGuid.ToString("N"), "a.zip")
+        Directory.CreateDirectory(Path.GetDirectoryName(arhiva))
+        Call New ICSharpCode.SharpZipLib.Zip.FastZip().CreateZip(arhiva, sursa, False, "")
+        Try
+            Dim lista As List(Of String) = Nothing
+            FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    Dim frm As New frmImportExportNewMain()
+                    GetType(frmImportExportNewMain).GetField("folderTemp", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, temp)
+                    frm.verificaFisiere(arhiva, "a.zip")
+                    lista = frm.lista
+                End Sub)
+            Assert.Equal({"resurse.ismt"}, lista.Select(Function(f) Path.GetFileName(f)).ToArray())
+            Assert.True(File.Exists(Path.Combine(temp, "alt.txt")))
+        Finally
+            Directory.Delete(temp, True)
+            Directory.Delete(sursa, True)
+            Directory.Delete(Path.GetDirectoryName(arhiva), True)
+        End Try
+    End Sub
+
 End Class
