@@ -212,4 +212,14 @@ Public Class CadImportTests
 
         Assert.Equal("7", Calcul())
     End Sub
+
+    <Fact>
+    Public Sub LiteraCuShift_SeScrie()
+        Incarca(Plan)
+
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(Imagine(), New Object() {New KeyEventArgs(Keys.A Or Keys.Shift)})
+
+        Assert.Equal("A", Calcul().ToUpperInvariant())
+    End Sub
 End Class
