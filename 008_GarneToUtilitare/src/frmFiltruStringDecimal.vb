@@ -159,8 +159,10 @@ Public Class frmFiltruStringDecimal
     End Sub
 
     Private Sub txtMaiMicSauEgalDecat_TextChanged(sender As Object, e As EventArgs) Handles txtMaiMicSauEgalDecat.TextChanged
-        rbtMaiMicSauEgalDecat.Tag = _numeColoanaModificare + " <= " + txtMaiMicSauEgalDecat.Text.Replace(","c, "."c)
-        txtMaiMicSauEgalDecat.Tag = _numeColoanaModificare + " <= " + txtMaiMicSauEgalDecat.Text.Replace(","c, "."c)
+        Dim valoareText As String = valoareNumerica(txtMaiMicSauEgalDecat.Text)
+        If valoareText Is Nothing Then Return
+        rbtMaiMicSauEgalDecat.Tag = _numeColoanaModificare + " <= " + valoareText
+        txtMaiMicSauEgalDecat.Tag = _numeColoanaModificare + " <= " + valoareText
     End Sub
 #End Region
 
@@ -169,8 +171,10 @@ Public Class frmFiltruStringDecimal
     End Sub
 
     Private Sub txtEgalCu_TextChanged(sender As Object, e As EventArgs) Handles txtEgalCu.TextChanged
-        rbtEgalCu.Tag = _numeColoanaModificare + " = " + txtEgalCu.Text.Replace(","c, "."c)
-        txtEgalCu.Tag = _numeColoanaModificare + " = " + txtEgalCu.Text.Replace(","c, "."c)
+        Dim valoareText As String = valoareNumerica(txtEgalCu.Text)
+        If valoareText Is Nothing Then Return
+        rbtEgalCu.Tag = _numeColoanaModificare + " = " + valoareText
+        txtEgalCu.Tag = _numeColoanaModificare + " = " + valoareText
     End Sub
 
 #Region "Merge"
@@ -179,8 +183,10 @@ Public Class frmFiltruStringDecimal
     End Sub
 
     Private Sub txtMaiMareSauEgalDecat_TextChanged(sender As Object, e As EventArgs) Handles txtMaiMareSauEgalDecat.TextChanged
-        rbtMaiMareSauEgalDecat.Tag = _numeColoanaModificare + " >= " + txtMaiMareSauEgalDecat.Text.Replace(","c, "."c)
-        txtMaiMareSauEgalDecat.Tag = _numeColoanaModificare + " >= " + txtMaiMareSauEgalDecat.Text.Replace(","c, "."c)
+        Dim valoareText As String = valoareNumerica(txtMaiMareSauEgalDecat.Text)
+        If valoareText Is Nothing Then Return
+        rbtMaiMareSauEgalDecat.Tag = _numeColoanaModificare + " >= " + valoareText
+        txtMaiMareSauEgalDecat.Tag = _numeColoanaModificare + " >= " + valoareText
     End Sub
 #End Region
 
@@ -189,8 +195,10 @@ Public Class frmFiltruStringDecimal
     End Sub
 
     Private Sub txtMaiMareDecat_TextChanged(sender As Object, e As EventArgs) Handles txtMaiMareDecat.TextChanged
-        rbtMaiMareDecat.Tag = _numeColoanaModificare + " > " + txtMaiMareDecat.Text.Replace(","c, "."c)
-        txtMaiMareDecat.Tag = _numeColoanaModificare + " > " + txtMaiMareDecat.Text.Replace(","c, "."c)
+        Dim valoareText As String = valoareNumerica(txtMaiMareDecat.Text)
+        If valoareText Is Nothing Then Return
+        rbtMaiMareDecat.Tag = _numeColoanaModificare + " > " + valoareText
+        txtMaiMareDecat.Tag = _numeColoanaModificare + " > " + valoareText
     End Sub
 
     Private Sub rbtIncepeCu_CheckedChanged(sender As Object, e As EventArgs) Handles rbtIncepeCu.CheckedChanged
