@@ -35,4 +35,10 @@ Public Class ValidareTests
         Assert.Equal(Validare.RaspunsUnicitate.Ok, Validare.RaspunsUnicitate.Unic)
     End Sub
 
+    <Fact>
+    Public Sub IsInteger_NumarPesteDomeniulInteger_EsteEroare()
+        ' A number typed past Integer's range is an error answer, not an exception.
+        Assert.Equal(Validare.RaspunsNumeric.Eroare, Validare.isInteger("99999999999"))
+    End Sub
+
 End Class
