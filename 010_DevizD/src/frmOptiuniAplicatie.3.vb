@@ -97,7 +97,7 @@ Partial Public Class frmOptiuniAplicatie
         SetariFormatare.numarZecimaleACAD = cmbZecimaleAcad.SelectedIndex
         SetariFormatare.insertUltimOperatorAcad = ckbInsertUltimOperator.Checked
         SetariFormatare.SelectAcadEntitateUnClick = ckbSelectEntitateLaClick.Checked
-        SetariFormatare.tipFormatareACAD = cmbTipTextACAD.SelectedText
+        SetariFormatare.tipFormatareACAD = cmbTipTextACAD.Text
 
     End Sub
 
