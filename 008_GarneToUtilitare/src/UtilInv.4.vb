@@ -164,7 +164,7 @@ Partial Public Class UtilInv
        "     ON Structura_1.codParinte = Structura_2.codStructura " & vbCrLf & _
        "RIGHT OUTER JOIN Structura " & vbCrLf & _
        "     ON Structura_1.codStructura = Structura.codParinte " & vbCrLf & _
-       " where Structura.codParinte <> 5 and Structura.codParinte <> 3 " & vbCrLf & _
+       " where (Structura.codParinte IS NULL OR (Structura.codParinte <> 5 and Structura.codParinte <> 3)) " & vbCrLf & _
        "         AND (Structura.nivel<=" & 100 & "         OR Structura.Nivel = " & 1501 & " ) " & colectiiDeAfis & prefisAndStructuraExistenta & sqlStringStr & sqlStringAuxiliara2
         Else
             ' Structura_1 is the node's parent and Structura_2 its grandparent, as
