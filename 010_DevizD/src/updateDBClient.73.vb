@@ -168,7 +168,7 @@ Partial Public Class updateDBClient
                "       CASE WHEN Nivel = 1001 THEN ISNULL(MaterialBeneficiar,0.0) ELSE NULL END AS MaterialBeneficiar," & vbCrLf &
                "       CASE WHEN Nivel = 1001 THEN (ISNULL(Valoare,0) + ISNULL(MaterialBeneficiar,0)) ELSE NULL END AS TotalGeneral, " & vbCrLf &
                "       DataInceput, DataSfarsit" & vbCrLf &
-               "   FROM Structura where codParinte <> 5 and codParinte <> 3 " & conditieSuplimentarTip & condAnd & sSSursaAlias & condWWithAlias
+               "   FROM Structura where (codParinte IS NULL OR (codParinte <> 5 and codParinte <> 3)) " & conditieSuplimentarTip & condAnd & sSSursaAlias & condWWithAlias
 
         ' Leaf rows from the other tables are added only when fisiere is True. Without them the
         ' tree holds structures only.
