@@ -218,11 +218,33 @@ Partial Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
+    ''' A recapitulation with 10% on level 2 and 5% on level 5, none on level 4: the level 5 total
+    ''' builds on the level 3 total, so the grid ends at 110 + 5.5.
+    ''' </summary>
+    <Fact>
+    Public Sub Recapitulatia_FaraIndiciPeNivelul4_TotalulNivelului5PleacaDinNivelul3()
+        adaugaMaterialInCatalog(900011, "MAT011", "Bitum test", 100D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim linii As DataGridView = adaugaMaterial(editor, "Bitum test", mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        linii.Rows(0).Cells("dgvCD_col_cntDB").Value = 1D
+                        calculeaza(editor)
+                    End Sub))
+                recapitulatieCuDouaIndici(editor, mesaje, 501)
+                Dim grila As DataGridViewRecapitulatie = CType(membru(editor, "DataGridViewExempluRecapitulatie1"), DataGridViewRecapitulatie)
+                Assert.True(grila.TotalGeneral = 115.5D, grila.TotalGeneral & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The estimate's "Recapitulatii" button: a collection and a recapitulation made in its dialog's
     ''' tree, the index picker opened and closed, OK; two indices put on it, 10% and 5% on the
-    ''' materials of its level 2, and the recapitulation chosen again from the dialog.
+    ''' materials of its level 2 (the second one at pozitie2), and the recapitulation chosen again from the dialog.
     ''' </summary>
-    Private Sub recapitulatieCuDouaIndici(ByVal editor As frmDeviz, ByVal mesaje As List(Of String))
+    Private Sub recapitulatieCuDouaIndici(ByVal editor As frmDeviz, ByVal mesaje As List(Of String), Optional ByVal pozitie2 As Integer = 202)
         Dim apel = Sub(obj As Object, nume As String) obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, {Nothing, If(nume.EndsWith("Opening"), New System.ComponentModel.CancelEventArgs, EventArgs.Empty)})
         Dim recapitulatii = Function(dialog As Action(Of frmRecapitulatii)) cuDialog(Of frmRecapitulatii)(Sub() apel(editor, "btnRecapitulatii_Click"),
             Sub(rec)
@@ -254,8 +276,9 @@ Partial Public Class EditorDevizTests
         Using c As New SqlConnection(utilDB.dataBaseConnectionString)
             c.Open()
             Dim cmd As New SqlCommand("INSERT INTO IndiciRecapitulatii (CodIndice, Aplicat, Denumire, Tip) VALUES (@i, '1', 'Indice 0', 1), (@i + 1, '1', 'Indice 1', 1);" &
-                                      "INSERT INTO Link_Recapitulatii_IndiciRecapitulatii (CodIndice, CodRecapitulatie, Pozitie, TipValoare, Valoare) VALUES (@i, @r, 201, '%', 10), (@i + 1, @r, 202, '%', 5)", c)
+                                      "INSERT INTO Link_Recapitulatii_IndiciRecapitulatii (CodIndice, CodRecapitulatie, Pozitie, TipValoare, Valoare) VALUES (@i, @r, 201, '%', 10), (@i + 1, @r, @p, '%', 5)", c)
             cmd.Parameters.AddWithValue("@r", recap)
+            cmd.Parameters.AddWithValue("@p", pozitie2)
             cmd.Parameters.AddWithValue("@i", 9901 + CLng(_db.Valoare("SELECT COUNT(*) FROM IndiciRecapitulatii WHERE CodIndice > 9900")))
             cmd.ExecuteNonQuery()
         End Using
