@@ -92,6 +92,29 @@ Public Class SablonTests
         Assert.Equal(3000.0, CDbl(_db.Valoare("SELECT CheltDirMaterial FROM Deviz WHERE codDeviz = 880100")))
     End Sub
 
+    ''' <summary>
+    ''' The article holds 3 of a sub-group with 2 machine hours: computed twice (as each opening
+    ''' does), its recipe machine hours are those 6, cleared and summed anew on each pass.
+    ''' </summary>
+    <Fact>
+    Public Sub Devizul_CalculatDeDouaOri_ArticolulAreOreleUtilajDinSubgrup()
+        devizCuUnArticol(880600)
+        _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, UM, Tip, ProcentMaterialMarunt) VALUES (880600, 502, 1, 2, 'TSD01', 'Compactare', 'mc', 'A', 0)")
+        _db.Executa("INSERT INTO GrupResursaParinti (codDeviz, codGrupResursa, PozitieInDeviz, codParinte, PozitieInParinte, Cantitate) VALUES (880600, 502, 1, 501, 2, 3)")
+        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, Simbol, denumire, UM, pret, Moneda, tip) VALUES (880600, 9002, '9100001', 'Compactor', 'ora', 50, 'lei', 3)")
+        _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, PozitieInDeviz, codResursa, PozitieInArticol, Cantitate, SporUtilaj, Sursa, R) VALUES (880600, 502, 1, 9002, 1, 2, 0, 'U', 'U')")
+        For i As Integer = 1 To 2
+            Using cnn As New Data.SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
+                cnn.Open()
+                Dim cmd As New Data.SqlClient.SqlCommand("", cnn)
+                cmd.Transaction = cnn.BeginTransaction
+                utilCalculDecontDeviz.CalculareDevize("880600", cmd, False)
+                cmd.Transaction.Commit()
+            End Using
+        Next
+        Assert.Equal("6", _db.Valoare("SELECT OreUtilaj_Reteta FROM GrupResursa WHERE codDeviz = 880600 AND codGrupResursa = 501").ToString)
+    End Sub
+
     <Fact>
     Public Sub ListaDeResurseADevizului_SeIncarcaInTabelulDeLucru()
         devizCuUnArticol(880200)
