@@ -501,12 +501,7 @@ Public Class Wizard
 
             Me.WbsTableAdapter.Fill(Me.PmDataSet.WBS)
 
-            Dim i As Integer = 0
-            For Each dgr As DataGridViewRow In Me.UcFazeProiect.dgvFaze.Rows
-                If Not dgr.IsNewRow Then
-                    i += 1
-                End If
-            Next
+            Dim i As Integer = Me.NumarFaze()
 
             If i > 0 Then
 
