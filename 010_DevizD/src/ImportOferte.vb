@@ -21,6 +21,8 @@ Public Class ImportOferte
         Dim cnImport As New SqlConnection(utilDB.dataBaseConnectionString)
         Dim cmdImport As SqlCommand = cnImport.CreateCommand()
         Dim query As String = String.Empty
+        Dim SrcBulkCopy1 As SqlBulkCopy = Nothing
+        Dim tabeleTemp As New System.Collections.Generic.List(Of String)
 
         Try
             Dim TRImport As SqlTransaction
@@ -35,7 +37,6 @@ Public Class ImportOferte
             Dim i As Integer
             Dim ds2 As New DataSet()
             Dim dt2 As DataTable = ds.Tables("PretMaterialOferta").Copy()
-            Dim SrcBulkCopy1 As SqlBulkCopy
 
             ds2.Tables.Add(dt2)
             'le copiez intr-o tabela temporara
@@ -48,6 +49,7 @@ Public Class ImportOferte
 
             query = " SELECT * INTO " & PretMaterialOfertaTmp & " FROM PretMaterialOferta WHERE codPretMaterialOferta = -1"
             executeNonQuery(query, cnImport)
+            tabeleTemp.Add(PretMaterialOfertaTmp)
 
 
             dt2.TableName = PretMaterialOfertaTmp
@@ -72,6 +74,7 @@ Public Class ImportOferte
 
             query = " SELECT * INTO " & Link_MaterialOferta_CPSATemp & " FROM Link_MaterialOferta_CPSA WHERE codMaterialOferta = -1"
             executeNonQuery(query, cnImport)
+            tabeleTemp.Add(Link_MaterialOferta_CPSATemp)
 
             dt2.TableName = Link_MaterialOferta_CPSATemp
             SrcBulkCopy1.DestinationTableName = Link_MaterialOferta_CPSATemp
@@ -94,6 +97,7 @@ Public Class ImportOferte
 
             query = " SELECT * INTO " & CPSATemp & " FROM CPSA WHERE codCPSA = -1"
             executeNonQuery(query, cnImport)
+            tabeleTemp.Add(CPSATemp)
 
 
             dt2.TableName = CPSATemp
@@ -118,6 +122,7 @@ Public Class ImportOferte
 
             query = " SELECT * INTO " & CAENTemp & " FROM CAEN WHERE codCAEN = -1"
             executeNonQuery(query, cnImport)
+            tabeleTemp.Add(CAENTemp)
 
             dt2.TableName = CAENTemp
             SrcBulkCopy1.DestinationTableName = CAENTemp
@@ -186,8 +191,8 @@ Public Class ImportOferte
                     Dim msg As New msgDifImpIndic()
                     msg.dgvDif.DataSource = dtimport
                     If dtimport.Rows.Count > 0 Then
-                        dePusMat = True
                         If msg.ShowDialog() = Windows.Forms.DialogResult.Yes Then
+                            dePusMat = True
                             query = "UPDATE SC SET " & getSetColoane("MaterialOferta", "SC", "C") & " FROM " & _MaterialOferta & " AS C INNER JOIN MaterialOferta AS SC ON C.codMaterialOferta = SC.codMaterialOferta  INNER JOIN " & _Parteneri & " AS P ON C.codPartener = P.codPartener WHERE P.codPartener IN (" & coduriParteneriOferte & ")"
                             executeNonQuery(query, cnImport, TRImport)
                         End If
@@ -240,7 +245,7 @@ Public Class ImportOferte
 
 
                 bgw.ReportProgress(1, New Class_Param_Progress(6, 4, "Import CPSA..."))
-                query = "INSERT INTO CPSA (" & getSelectColoane("CPSA") & ") SELECT " & vbCrLf & getSelectColoane(CPSATemp, "C") & " FROM " & vbCrLf & CPSATemp & " AS C LEFT JOIN CPSA AS SC ON C.codCAEN = SC.codCAEN AND C.codCPSA = SC.codCPSA " & vbCrLf & " INNER JOIN " & Link_MaterialOferta_CPSATemp & " AS P ON C.codCAEN = P.codCAEN AND C.codCPSA = P.codCPSA WHERE SC.codCAEN IS NULL"
+                query = "INSERT INTO CPSA (" & getSelectColoane("CPSA") & ") SELECT " & vbCrLf & getSelectColoane(CPSATemp, "C") & " FROM " & vbCrLf & CPSATemp & " AS C LEFT JOIN CPSA AS SC ON C.codCAEN = SC.codCAEN AND C.codCPSA = SC.codCPSA " & vbCrLf & " WHERE SC.codCAEN IS NULL AND EXISTS (SELECT 1 FROM " & Link_MaterialOferta_CPSATemp & " AS P WHERE C.codCAEN = P.codCAEN AND C.codCPSA = P.codCPSA)"
                 executeNonQuery(query, cnImport, TRImport)
 
 
@@ -267,7 +272,7 @@ Public Class ImportOferte
                 End If
 
                 bgw.ReportProgress(1, New Class_Param_Progress(6, 5, "Import CAEN..."))
-                query = "INSERT INTO CAEN (" & getSelectColoane("CAEN") & ") SELECT " & vbCrLf & getSelectColoane(CAENTemp, "C") & " FROM " & vbCrLf & CAENTemp & " AS C LEFT JOIN CAEN AS SC ON C.codCAEN = SC.codCAEN " & vbCrLf & " INNER JOIN " & CPSATemp & " AS S ON C.codCAEN = S.codCAEN " & vbCrLf & " INNER JOIN " & Link_MaterialOferta_CPSATemp & " AS P ON S.codCAEN = P.codCAEN AND S.codCPSA = P.codCPSA WHERE SC.codCAEN IS NULL"
+                query = "INSERT INTO CAEN (" & getSelectColoane("CAEN") & ") SELECT " & vbCrLf & getSelectColoane(CAENTemp, "C") & " FROM " & vbCrLf & CAENTemp & " AS C LEFT JOIN CAEN AS SC ON C.codCAEN = SC.codCAEN " & vbCrLf & " WHERE SC.codCAEN IS NULL AND EXISTS (SELECT 1 FROM " & CPSATemp & " AS S " & vbCrLf & " INNER JOIN " & Link_MaterialOferta_CPSATemp & " AS P ON S.codCAEN = P.codCAEN AND S.codCPSA = P.codCPSA WHERE C.codCAEN = S.codCAEN)"
                 executeNonQuery(query, cnImport, TRImport)
 
                 If tratament.Equals("suprascriu") Then
@@ -331,6 +336,16 @@ Public Class ImportOferte
         Catch ex As Exception
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
             MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
+            cnImport.Close()
+            For Each tabela As String In tabeleTemp
+                Try
+                    executeNonQuery("IF OBJECT_ID('[dbo].[" & tabela & "]') IS NOT NULL DROP TABLE [dbo].[" & tabela & "]", cnImport)
+                Catch
+                End Try
+            Next
+        Finally
+            If SrcBulkCopy1 IsNot Nothing Then SrcBulkCopy1.Close()
+            cnImport.Dispose()
         End Try
 
     End Sub
@@ -359,7 +374,7 @@ Public Class ImportOferte
 
             Next
         Catch
-
+            Throw
         End Try
 
         If result.Length > 0 Then
@@ -388,7 +403,7 @@ Public Class ImportOferte
                 result += aliasTabela1 & ".[" & CStr(dr("name")) & "] = " & aliasTabela2 & ".[" & CStr(dr("name")) & "],"
             Next
         Catch
-
+            Throw
         End Try
 
         If result.Length > 0 Then
