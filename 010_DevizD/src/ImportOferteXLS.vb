@@ -107,6 +107,7 @@ Partial Public Class ImportOferteXLS
         End Try
 
         If excelReader Is Nothing OrElse excelReader.ExceptionMessage IsNot Nothing Then
+            fs.Close()
             fs = System.IO.File.Open(caleExcel, IO.FileMode.Open, IO.FileAccess.Read)
             Try
                 excelReader = ExcelReaderFactory.CreateOpenXmlReader(fs)
@@ -116,6 +117,7 @@ Partial Public Class ImportOferteXLS
 
         If excelReader Is Nothing Then
             MessageBox.Show("Acest tip de fisier nu poate fi citit de aplicatie." & vbCrLf & "Va trebui sa il salvati in format Excel (xls)")
+            fs.Close()
             Return dsIRX
         End If
 
@@ -179,12 +181,12 @@ Partial Public Class ImportOferteXLS
                     Dim dtExpirare As Date
                     Dim dtAchiz As Date
 
+                    Text = ""
+                    If dt.Columns.Contains("Pret               ".Trim) Then
+                        Text = linie("Pret").ToString
+                    End If
 Wtext:
                     Try
-                        Text = ""
-                        If dt.Columns.Contains("Pret               ".Trim) Then
-                            Text = linie("Pret").ToString
-                        End If
 
                         ''validare daca e o valoare numerica
                         dublu = 0
@@ -197,12 +199,12 @@ Wtext:
                         msgm.ShowDialog()
                         If msgm.DialogResult = Windows.Forms.DialogResult.OK Then
                             If msgm.Salt Then
-                                GoTo Wtext
+                                msgm.Dispose()
                             Else
                                 Text = msgm.pret
+                                msgm.Dispose()
+                                GoTo Wtext
                             End If
-                            msgm.Dispose()
-                            GoTo Wtext
                         Else
                             msgm.Dispose()
                         End If
@@ -363,7 +365,9 @@ Wtext:
                     Else
                         strCPSA = ""
                         mesaj.Dispose()
-                        Exit For
+                        tran.Rollback()
+                        bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
+                        Return False
                     End If
                 End If
 
