@@ -49,18 +49,9 @@ Public Class ImportRecapitulatii
                 sqlText = "UPDATE " & tRecapitulatii & " SET codColectie=" & codColectie.ToString
                 utilDB.executeNonQuery(sqlText, sqlConn, tran)
 
-                ' INSERT and SELECT column lists are matched by position, so the temporary table
-                ' must have the target's columns in the same order.
-                sqlText = "INSERT INTO Recapitulatii (" & getSelectColoane("Recapitulatii") & ") " & _
-                          "SELECT " & getSelectColoane(_Recapitulatii, "C") & _
-                          " FROM " & tRecapitulatii & " AS C LEFT JOIN Recapitulatii AS SC ON C.codRecapitulatie = SC.codRecapitulatie " & _
-                          "WHERE SC.codRecapitulatie IS NULL " & _
-                          "AND C.codRecapitulatie IN (" & listaCoduri & ")"
-                executaComanda(myCmd, sqlText)
-
                 If tratament.Equals("suprascriu") Then
-                    ' This update also matches the rows just inserted and rewrites them with the
-                    ' same values.
+                    ' This update runs before the insert, so it only matches summaries that
+                    ' already exist.
                     sqlText = "UPDATE SC SET " & getSetColoane("Recapitulatii", "SC", "C") & _
                               " FROM " & tRecapitulatii & " AS C INNER JOIN Recapitulatii AS SC ON C.codRecapitulatie = SC.codRecapitulatie " & _
                               "WHERE C.codRecapitulatie IN (" & listaCoduri & ")"
@@ -70,8 +61,8 @@ Public Class ImportRecapitulatii
                 Dim exista As Boolean = False
                 If tratament.Equals("intreb") Then
 
-                    ' This runs after the insert, so the list also holds summaries added a moment
-                    ' ago.
+                    ' This runs before the insert, so the list holds only summaries that already
+                    ' exist.
                     sqlText = "SELECT SC.denumire FROM " & tRecapitulatii & " AS C INNER JOIN Recapitulatii AS SC ON C.codRecapitulatie = SC.codRecapitulatie " & _
                               "WHERE C.codRecapitulatie IN (" & listaCoduri & ")"
                     myCmd.CommandText = sqlText
@@ -80,22 +71,32 @@ Public Class ImportRecapitulatii
                     dt.Clear()
                     da.Fill(dt)
 
-                    Dim frm As New msgDifImpIndic
+                    Using frm As New msgDifImpIndic
                     frm.dgvDif.DataSource = dt
 
                     If dt.Rows.Count > 0 Then
-                        ' exista is set before the dialog. The indicator and link updates below
-                        ' therefore run whenever matches were found, whatever the user answers.
-                        exista = True
+                        ' exista is set only when the user agrees, so the indicator and link
+                        ' updates below run only after a Yes answer.
 
                         If (frm.ShowDialog = Windows.Forms.DialogResult.Yes) Then
+                            exista = True
                             sqlText = "UPDATE SC SET " & getSetColoane("Recapitulatii", "SC", "C") & _
                               " FROM " & tRecapitulatii & " AS C INNER JOIN Recapitulatii AS SC ON C.codRecapitulatie = SC.codRecapitulatie " & _
                               "WHERE C.codRecapitulatie IN (" & listaCoduri & ")"
                             executaComanda(myCmd, sqlText)
                         End If
                     End If
+                    End Using
                 End If
+
+                ' INSERT and SELECT column lists are matched by position, so the temporary table
+                ' must have the target's columns in the same order.
+                sqlText = "INSERT INTO Recapitulatii (" & getSelectColoane("Recapitulatii") & ") " & _
+                          "SELECT " & getSelectColoane(_Recapitulatii, "C") & _
+                          " FROM " & tRecapitulatii & " AS C LEFT JOIN Recapitulatii AS SC ON C.codRecapitulatie = SC.codRecapitulatie " & _
+                          "WHERE SC.codRecapitulatie IS NULL " & _
+                          "AND C.codRecapitulatie IN (" & listaCoduri & ")"
+                executaComanda(myCmd, sqlText)
 
                 '///////////////////////////////////////////////
                 bgw.ReportProgress(1, New Class_Param_Progress(4, 2, "Import IndiciRecapitulatii..."))
@@ -236,7 +237,7 @@ Public Class ImportRecapitulatii
     ''' <summary>
     ''' Returns the comma-separated column names of the table, e.g. "C.a,C.b" with alias C. The
     ''' table is matched by name in any schema. The lookup uses its own connection, outside the
-    ''' import transaction. Any error yields an empty string.
+    ''' import transaction. Any error is passed on to the caller.
     ''' </summary>
     Private Function getSelectColoane(ByVal denTabela As String, Optional ByVal aliasTabela As String = "") As String
         Dim sqlText As String = String.Empty
@@ -251,7 +252,8 @@ Public Class ImportRecapitulatii
                   "WHERE object_id IN" & vbCrLf & _
                   "    (SELECT object_id" & vbCrLf & _
                   "     FROM sys.tables" & vbCrLf & _
-                  "     WHERE name = @denTabela)"
+                  "     WHERE name = @denTabela)" & vbCrLf & _
+                  "ORDER BY column_id"
         Try
             da = New SqlDataAdapter(sqlText, sqlConn)
             da.SelectCommand.Parameters.AddWithValue("@denTabela", denTabela)
@@ -266,6 +268,7 @@ Public Class ImportRecapitulatii
                 End If
             Next
         Catch ex As Exception
+            Throw
         End Try
 
         If (res.Length > 0) Then
@@ -277,7 +280,7 @@ Public Class ImportRecapitulatii
 
     ''' <summary>
     ''' Builds "SC.a = C.a,SC.b = C.b" from the columns of denTabela, key columns included. The
-    ''' source table must have every one of those columns. Errors yield an empty string.
+    ''' source table must have every one of those columns. Errors are passed on to the caller.
     ''' </summary>
     Private Function getSetColoane(ByVal denTabela As String, ByVal aliasTabela1 As String, ByVal aliasTabela2 As String) As String
         Dim sqlText As String = String.Empty
@@ -302,6 +305,7 @@ Public Class ImportRecapitulatii
                 res &= aliasTabela1 & "." & CStr(dr("name")) & " = " & aliasTabela2 & "." & CStr(dr("name")) & ","
             Next
         Catch ex As Exception
+            Throw
         End Try
 
         If (res.Length > 0) Then
