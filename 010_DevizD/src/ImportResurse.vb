@@ -713,7 +713,7 @@ Public Class ImportResurse
                 bgw.ReportProgress(1, New Class_Param_Progress(28, 13, "Import Utilaj..."))
 
                 'ASIGNARE_13
-                If toateTra1 = True Then
+                If toateUtil = True Then
                     filtru1 = ""
                     filtru2 = "WHERE SC.codUtilaj IS NULL"
                 Else
@@ -1023,7 +1023,7 @@ Public Class ImportResurse
                                 getSetColoane("FisaTehnica", "SC", "C") & _
                                 " FROM " & vbCrLf & _
                                 _FisaTehnica & " AS C INNER JOIN FisaTehnica AS SC ON C.codFisaTehnica = SC.codFisaTehnica " & vbCrLf & _
-                                " INNER JOIN " & _Link_Echipamente_FisaTehnica & " AS CP ON CP.codEchipament = C.codEchipament"
+                                " INNER JOIN " & _Link_Echipamente_FisaTehnica & " AS CP ON CP.codFisaTehnica = C.codFisaTehnica"
                         utilDB.executeNonQuery(query, cn, tran)
                     End If
 
@@ -1034,7 +1034,7 @@ Public Class ImportResurse
                                     getSetColoane("FisaTehnica", "SC", "C") & _
                                     " FROM " & vbCrLf & _
                                     _FisaTehnica & " AS C INNER JOIN FisaTehnica AS SC ON C.codFisaTehnica = SC.codFisaTehnica " & vbCrLf & _
-                                    " INNER JOIN " & _Link_Echipamente_FisaTehnica & " AS CP ON CP.codEchipament = C.codEchipament"
+                                    " INNER JOIN " & _Link_Echipamente_FisaTehnica & " AS CP ON CP.codFisaTehnica = C.codFisaTehnica"
                             utilDB.executeNonQuery(query, cn, tran)
                         End If
                     End If
@@ -1215,9 +1215,9 @@ Public Class ImportResurse
                 cm.CommandTimeout = 300
 
                 bgw.ReportProgress(1, New Class_Param_Progress(28, 24, "Adaugare preturi referinta materiale..."))
-                ' The date is passed as dd/MM/yyyy text, so any time of day is dropped before it
+                ' The date is passed without its time of day, so any time of day is dropped before it
                 ' reaches the DateTime parameter.
-                cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = Format(dataCurenta, "dd/MM/yyyy")
+                cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = dataCurenta.Date
                 cm.CommandText = "addPreturiReferintaMateriale"
                 cm.ExecuteNonQuery()
 
@@ -1225,7 +1225,7 @@ Public Class ImportResurse
                 ' The procedures take different parameters, so the collection is cleared before
                 ' each call.
                 cm.Parameters.Clear()
-                cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = Format(dataCurenta, "dd/MM/yyyy")
+                cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = dataCurenta.Date
                 ' The new code is obtained on the same connection and transaction as the procedure
                 ' that uses it.
                 cm.Parameters.Add("@codPretManopera", SqlDbType.BigInt).Value = New clsGetCod("PretManopera", "codPretManopera", cn, tran).getCod
@@ -1235,7 +1235,7 @@ Public Class ImportResurse
 
                 bgw.ReportProgress(1, New Class_Param_Progress(28, 26, "Adaugare preturi referinta utilaje..."))
                 cm.Parameters.Clear()
-                cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = Format(dataCurenta, "dd/MM/yyyy")
+                cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = dataCurenta.Date
                 cm.Parameters.Add("@codPretUtilaj", SqlDbType.BigInt).Value = New clsGetCod("PretUtilaj", "codPretUtilaj", cn, tran).getCod
                 cm.Parameters.Add("@codPretUtilajFinal", SqlDbType.BigInt).Value = 0
                 cm.CommandText = "addPreturiReferintaUtilaj"
@@ -1243,7 +1243,7 @@ Public Class ImportResurse
 
                 bgw.ReportProgress(1, New Class_Param_Progress(28, 27, "Adaugare preturi referinta transport..."))
                 cm.Parameters.Clear()
-                cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = Format(dataCurenta, "dd/MM/yyyy")
+                cm.Parameters.Add("@Data", SqlDbType.DateTime).Value = dataCurenta.Date
                 cm.Parameters.Add("@codPretTransport", SqlDbType.BigInt).Value = New clsGetCod("PretTransport", "codPretTransport", cn, tran).getCod
                 cm.Parameters.Add("@codPretTransportFinal", SqlDbType.BigInt).Value = 0
                 cm.CommandText = "addPreturiReferintaTransport"
@@ -1328,6 +1328,8 @@ Public Class ImportResurse
             ' A total of 1 resets the progress display to a single step.
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
             GarneTo.ErrorReporting.MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
