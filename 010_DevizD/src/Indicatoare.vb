@@ -58,8 +58,8 @@ Public Class Indicatoare
         Dim sql As String
 
         ' UNION ALL counts simple variants and composite norms together, so a chapter's total is
-        ' the sum of both tables. Chapters with no norms produce no row here and keep their old
-        ' numarNorme at the update below.
+        ' the sum of both tables. Chapters with no norms produce no row here and are set to 0 at
+        ' the update below.
         sql = "SELECT     Articole.codCapitol, COUNT(qNorme.codNorma) AS numarNorme" & vbCrLf & "INTO            tmpNumarNorme" & vbCrLf & _
                     "FROM         Articole INNER JOIN" & vbCrLf & _
                     "                          (SELECT     codArticol, codVarianta AS codNorma" & vbCrLf & "                            FROM          Variante" & vbCrLf & "                            UNION ALL" & vbCrLf & _
@@ -86,8 +86,20 @@ Public Class Indicatoare
 
         utilDB.executeNonQuery(sql, cmm)
 
-        sql = "UPDATE    Capitole" & vbCrLf & "SET              numarNorme = tmpNumarNorme.numarNorme" & vbCrLf & _
-                    "FROM         tmpNumarNorme INNER JOIN" & vbCrLf & "                      Capitole ON tmpNumarNorme.codCapitol = Capitole.codCapitol"
+        sql = "UPDATE    Capitole" & vbCrLf & "SET              numarNorme = ISNULL(tmpNumarNorme.numarNorme, 0)" & vbCrLf & _
+                    "FROM         Capitole LEFT OUTER JOIN" & vbCrLf & "                      tmpNumarNorme ON tmpNumarNorme.codCapitol = Capitole.codCapitol" & vbCrLf
+
+        If Not String.IsNullOrEmpty(coduriIndicatoare) Then
+            utilDB.addConditieLaSql(sql, "Capitole.codIndicator IN (" & coduriIndicatoare & ")")
+        End If
+
+        If Not String.IsNullOrEmpty(coduriCapitole) Then
+            utilDB.addConditieLaSql(sql, "Capitole.codCapitol IN (" & coduriCapitole & ")")
+        End If
+
+        If Not String.IsNullOrEmpty(coduriArticole) Then
+            utilDB.addConditieLaSql(sql, "Capitole.codCapitol IN (SELECT codCapitol FROM Articole WHERE codArticol IN (" & coduriArticole & "))")
+        End If
 
         utilDB.executeNonQuery(sql, cmm)
 
@@ -342,22 +354,22 @@ Public Class Indicatoare
                     "FROM         (SELECT     Link_Variante_Material.codVarianta, AVG(Link_Variante_Material.Cantitate) * " & Optim.getNumeFunctie(x) & "(PretMaterialTehnologic.Pret) AS Valoare" & vbCrLf & _
                     "                       FROM          Link_Variante_Material INNER JOIN" & vbCrLf & _
                     "                                              PretMaterialTehnologic ON Link_Variante_Material.CodMaterial = PretMaterialTehnologic.codMaterial" & vbCrLf & _
-                    "                       GROUP BY Link_Variante_Material.codVarianta" & vbCrLf & _
+                    "                       GROUP BY Link_Variante_Material.codVarianta, Link_Variante_Material.CodMaterial" & vbCrLf & _
                     "                       UNION ALL" & vbCrLf & _
                     "                       SELECT     Link_Variante_Manopera.codVarianta, AVG(Link_Variante_Manopera.Cantitate) * " & Optim.getNumeFunctie(x) & "(PretManopera.Pret) AS Valoare" & vbCrLf & _
                     "                       FROM         PretManopera INNER JOIN" & vbCrLf & _
                     "                                             Link_Variante_Manopera ON PretManopera.codManopera = Link_Variante_Manopera.codManopera" & vbCrLf & _
-                    "                       GROUP BY Link_Variante_Manopera.codVarianta" & vbCrLf & _
+                    "                       GROUP BY Link_Variante_Manopera.codVarianta, Link_Variante_Manopera.codManopera" & vbCrLf & _
                     "                       UNION ALL" & vbCrLf & _
                     "                       SELECT     Link_Variante_Utilaj.codVarianta, AVG(Link_Variante_Utilaj.Cantitate) * " & Optim.getNumeFunctie(x) & "(PretUtilaj.Pret) AS Valoare" & vbCrLf & _
                     "                       FROM         PretUtilaj INNER JOIN" & vbCrLf & _
                     "                                             Link_Variante_Utilaj ON PretUtilaj.codUtilaj = Link_Variante_Utilaj.codUtilaj" & vbCrLf & _
-                    "                       GROUP BY Link_Variante_Utilaj.codVarianta" & vbCrLf & _
+                    "                       GROUP BY Link_Variante_Utilaj.codVarianta, Link_Variante_Utilaj.codUtilaj" & vbCrLf & _
                     "                       UNION ALL" & vbCrLf & _
                     "                       SELECT     Link_Variante_Transport.codVarianta, AVG(Link_Variante_Transport.Cantitate) * " & Optim.getNumeFunctie(x) & "(PretTransport.Pret) AS Valoare" & vbCrLf & _
                     "                       FROM         PretTransport INNER JOIN" & vbCrLf & _
                     "                                             Link_Variante_Transport ON PretTransport.codTransport = Link_Variante_Transport.codTransport" & vbCrLf & _
-                    "                       GROUP BY Link_Variante_Transport.codVarianta" & vbCrLf & _
+                    "                       GROUP BY Link_Variante_Transport.codVarianta, Link_Variante_Transport.codTransport" & vbCrLf & _
                     "                       UNION ALL" & vbCrLf & _
                     "                       SELECT     codVarianta, AVG(Valoare) AS Valoare" & vbCrLf & _
                     "                       FROM         (SELECT     Link_Variante_ListaResurse.codVarianta, Link_ListaResurse_Material.codListaResurse, AVG(Link_Variante_ListaResurse.Cantitate) " & vbCrLf & _
@@ -533,6 +545,9 @@ Public Class Indicatoare
     ''' </summary>
     Private Sub bgw_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
         frmprb.Hide()
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         RaiseEvent CalculareTerminata()
     End Sub
 
