@@ -258,7 +258,7 @@ Public Class Optiuni
         Try
             If System.IO.File.Exists(optRap.Sigla_Cale) Then
                 Dim fs As New System.IO.FileStream(optRap.Sigla_Cale, IO.FileMode.Open)
-                Dim buf(CInt(fs.Length)) As Byte
+                Dim buf(CInt(fs.Length) - 1) As Byte
                 fs.Read(buf, 0, CInt(fs.Length))
                 optRap.Sigla = buf
                 optRap.Sigla1 = buf
@@ -364,8 +364,8 @@ Public Class Optiuni
                 Return 0
             End If
 
-            Dim tipValoare As String
-            tipValoare = CStr(r(0).Item("tip"))
+            Dim tipValoare As Integer
+            tipValoare = CInt(r(0).Item("tip"))
             ' "test" is matched after trimming and lowercasing and points to SiglaTest.jpg in the
             ' startup folder.
             If denumire = "Sigla_Cale" AndAlso CStr(r(0).Item(tipValoare)).Trim.ToLower = "test" Then
