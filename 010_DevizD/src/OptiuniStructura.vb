@@ -18,8 +18,8 @@ Public Class OptiuniStructura
     '##########optiuni pentru raportare####################
     Private _dsRap As New dsOptiuniRaportare
     ''' <summary>
-    ''' Bound once, when the object is created, to the table of the dataset made with it. Replacing
-    ''' DSRapoarte later does not rebind this field.
+    ''' Bound, when the object is created, to the table of the dataset made with it. Replacing
+    ''' DSRapoarte later rebinds this field to the table of the new dataset.
     ''' </summary>
     Private _dtOptiuni As dsOptiuniRaportare.Link_OptiuniRaportare_StructuraDataTable = _dsRap.Link_OptiuniRaportare_Structura
 
@@ -67,7 +67,7 @@ FROM         Fisier INNER JOIN
 
             Try
                 Return _dtOptiuni.FindBycodOptiunecodStructuracodFisier(codOptiune, _codStructura, codFisier).Valoare
-            Catch ex As IndexOutOfRangeException
+            Catch ex As Exception When TypeOf ex Is IndexOutOfRangeException OrElse TypeOf ex Is NullReferenceException
                 MessageBox.Show("Nu exista valoare pentru optiunea solicitata", "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return ""
             End Try
@@ -77,7 +77,7 @@ FROM         Fisier INNER JOIN
                 ' Only the in-memory row changes. No statement in this class writes the value back
                 ' to the database.
                 _dtOptiuni.FindBycodOptiunecodStructuracodFisier(codOptiune, _codStructura, codFisier).Valoare = Value
-            Catch ex As IndexOutOfRangeException
+            Catch ex As Exception When TypeOf ex Is IndexOutOfRangeException OrElse TypeOf ex Is NullReferenceException
                 MessageBox.Show("Nu exista valoare pentru optiunea solicitata", "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End Set
@@ -88,9 +88,10 @@ FROM         Fisier INNER JOIN
             Return _dsRap
         End Get
         Set(ByVal Value As dsOptiuniRaportare)
-            ' The indexer and both loaders keep using _dtOptiuni, which still points at the table
-            ' of the first dataset.
+            ' The indexer and both loaders use _dtOptiuni, which is rebound to the table of the
+            ' new dataset.
             _dsRap = Value
+            _dtOptiuni = _dsRap.Link_OptiuniRaportare_Structura
         End Set
     End Property
 
