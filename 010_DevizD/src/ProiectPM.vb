@@ -538,8 +538,9 @@ Public Class ProiectPM
                                              ByRef bgw As System.ComponentModel.BackgroundWorker)
 
         calculeazaDevize(cmm, coduriStructuri)
-        calculeazaParinti(cmm, coduriStructuri, enum_NivelStructuri.Obiect, enum_NivelStructuri.Investitie)
         calculeazaParinti(cmm, coduriStructuri, enum_NivelStructuri.Deviz, enum_NivelStructuri.Deviz)
+        calculeazaParinti(cmm, coduriStructuri, enum_NivelStructuri.Obiect, enum_NivelStructuri.Obiect)
+        calculeazaParinti(cmm, coduriStructuri, enum_NivelStructuri.Investitie, enum_NivelStructuri.Investitie)
 
     End Sub
 
@@ -602,7 +603,9 @@ Public Class ProiectPM
                         "SET              DurataZile = " & VirgulaInPunctDec(durata) & vbCrLf & _
                         "WHERE     (codStructura = " & rd.Item("codStructura").ToString & ")"
             executeNonQuery(sql, cmm)
-            bgw.ReportProgress(indexStructuraCurenta / numarSructuri * 100)
+            If Not IsNothing(bgw) Then
+                bgw.ReportProgress(indexStructuraCurenta / numarSructuri * 100)
+            End If
             indexStructuraCurenta = indexStructuraCurenta + 1
         Next
 
