@@ -148,7 +148,7 @@ Public Class Structura
                       "FROM         Structura INNER JOIN" & vbCrLf & _
                       "                      Link_Structura_Utilizatori ON Structura.codStructura = Link_Structura_Utilizatori.codStructura INNER JOIN" & vbCrLf & _
                       "                      Utilizatori ON Link_Structura_Utilizatori.codUtilizator = Utilizatori.idUtilizator" & vbCrLf & _
-                      "WHERE     (Structura.codStructura IN (" & coduriSub & ")) AND (Structura.Nivel <= 100) AND (Structura.Nivel > 1000) AND " & vbCrLf & _
+                      "WHERE     (Structura.codStructura IN (" & coduriSub & ")) AND ((Structura.Nivel <= 100) OR (Structura.Nivel > 1000)) AND " & vbCrLf & _
                       "                      (Link_Structura_Utilizatori.codUtilizator <> " & Optim.getIntegerValue(codUtilizator) & ")" & vbCrLf & _
                       "UNION" & vbCrLf & _
                       "SELECT     NumeAfisat AS [User], Denumire, 1 AS Grup" & vbCrLf & _
@@ -160,7 +160,7 @@ Public Class Structura
                       "                      GrupuriSecuritateAtribuite ON Link_Structura_GrupuriSecuritate.codGrupSecuritate = GrupuriSecuritateAtribuite.IdGrupuriSecuritate" & vbCrLf & _
                       "WHERE     (Link_Structura_GrupuriSecuritate.codStructura IN (" & coduriSub & ")) AND " & vbCrLf & _
                       "                      (GrupuriSecuritateAtribuite.IdUtilizator IS NULL OR" & vbCrLf & _
-                      "                      GrupuriSecuritateAtribuite.IdUtilizator = " & Optim.getIntegerValue(codUtilizator) & ") AND (Structura.Nivel <= 100) AND (Structura.Nivel > 1000)) AS alocari" & vbCrLf & _
+                      "                      GrupuriSecuritateAtribuite.IdUtilizator = " & Optim.getIntegerValue(codUtilizator) & ") AND ((Structura.Nivel <= 100) OR (Structura.Nivel > 1000))) AS alocari" & vbCrLf & _
                       "WHERE     (IdUtilizator IS NULL)"
                 utilDB.FillDataTable(sql, dt)
             End If
@@ -221,8 +221,8 @@ Public Class Structura
         utilDB.FillDataTable(sql, dt, cmm)
         For Each dr In dt.Select
             ' The ", " prefix lets the first code in the list be found the same way as the others.
-            If Not (", " & coduri).Contains(", " & dr(0).ToString) Then coduri += ", " & dr(0).ToString
-            If Not (", " & coduri).Contains(", " & dr(1).ToString) Then coduri += ", " & dr(1).ToString
+            If Not (", " & coduri & ",").Contains(", " & dr(0).ToString & ",") Then coduri += ", " & dr(0).ToString
+            If Not (", " & coduri & ",").Contains(", " & dr(1).ToString & ",") Then coduri += ", " & dr(1).ToString
         Next
         Return coduri
     End Function
@@ -387,19 +387,28 @@ Public Class Structura
             cnn = New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
             cnn.Open()
         End If
-        If Not tranzactieActiva Then
-            tran = cnn.BeginTransaction
-        End If
+        Try
+            If Not tranzactieActiva Then
+                tran = cnn.BeginTransaction
+            End If
 
-        Dim cmm As New SqlClient.SqlCommand
-        cmm.Connection = cnn
-        cmm.Transaction = tran
-        ' The command timeout reuses the connection's timeout value, in seconds.
-        cmm.CommandTimeout = cnn.ConnectionTimeout
-        getSimbolDenumire = getSimbolDenumire(tabelCautare, coloanaFK, valoareFK, coloanaPK, valoriPK, numeColoanaSimbol, Simbol, numeColoanaDenumire, Denumire, cmm)
-        If Not conexiuneDeschisa Then
-            cnn.Close()
-        End If
+            Dim cmm As New SqlClient.SqlCommand
+            cmm.Connection = cnn
+            cmm.Transaction = tran
+            ' The command timeout reuses the connection's timeout value, in seconds.
+            cmm.CommandTimeout = cnn.ConnectionTimeout
+            getSimbolDenumire = getSimbolDenumire(tabelCautare, coloanaFK, valoareFK, coloanaPK, valoriPK, numeColoanaSimbol, Simbol, numeColoanaDenumire, Denumire, cmm)
+            If Not tranzactieActiva Then
+                tran.Commit()
+            End If
+        Finally
+            If Not tranzactieActiva AndAlso Not IsNothing(tran) Then
+                tran.Dispose()
+            End If
+            If Not conexiuneDeschisa Then
+                cnn.Close()
+            End If
+        End Try
     End Function
     Public Shared Function getSimbolDenumire(ByVal tabelCautare As String, ByVal coloanaFK As String, ByVal valoareFK As Long, ByVal coloanaPK As String, ByVal valoriPK As String, _
                                              ByVal numeColoanaSimbol As String, ByVal Simbol As String, _
