@@ -266,8 +266,16 @@ Public Class Utilizatori
         'deblocare structuri blocate la grup de utilizatori
         sqlExec = "UPDATE    Structura" & vbCrLf & _
         "SET              codUtilizator = NULL" & vbCrLf & _
-        "WHERE     (Nivel IN (" & Utilitare.enum_NivelStructuri.ManoperaGrup & ", " & Utilitare.enum_NivelStructuri.MaterialGrup & "))"
-        utilDB.executeNonQuery(sqlExec)
+        "WHERE     (Nivel IN (" & Utilitare.enum_NivelStructuri.ManoperaGrup & ", " & Utilitare.enum_NivelStructuri.MaterialGrup & ")) AND (codUtilizator IN (SELECT idUtilizator FROM Utilizatori WHERE [User] = @User))"
+        Dim cmd As New SqlClient.SqlCommand(sqlExec, New SqlClient.SqlConnection(utilDB.dataBaseConnectionString))
+        cmd.CommandTimeout = cmd.Connection.ConnectionTimeout
+        cmd.Parameters.AddWithValue("@User", If(user, String.Empty))
+        Try
+            cmd.Connection.Open()
+            cmd.ExecuteNonQuery()
+        Finally
+            cmd.Connection.Close()
+        End Try
     End Sub
 
     Private Shared Sub updateLogInOut(ByVal user As String, ByVal valoare As Object)
@@ -282,9 +290,12 @@ Public Class Utilizatori
         cmd.Parameters.AddWithValue("@NumeCalculator", My.Computer.Name)
         cmd.Parameters.AddWithValue("@NumeUtilizatorWin", Environment.UserName)
         cmd.Parameters.AddWithValue("@User", If(user, String.Empty))
-        cn.Open()
-        cmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
 
     End Sub
 
@@ -425,16 +436,19 @@ Public Class Utilizatori
         End If
 
         Dim cn As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
-        cn.Open()
         Dim cmd As New SqlClient.SqlCommand
         cmd.Connection = cn
         cmd.CommandTimeout = cn.ConnectionTimeout
         Dim valoare As Integer
-        For Each sqlExec In listaComenzi
-            cmd.CommandText = sqlExec
-            valoare = cmd.ExecuteNonQuery
-        Next
-        cn.Close()
+        Try
+            cn.Open()
+            For Each sqlExec In listaComenzi
+                cmd.CommandText = sqlExec
+                valoare = cmd.ExecuteNonQuery
+            Next
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Friend Shared Function StructuraBlocata(ByVal codStructura As Long, ByVal InclusivParinti As Boolean, ByRef numeUtilizatoriBlocatori As String) As enum_RestrictieStructura
@@ -596,6 +610,7 @@ Public Class Utilizatori
             For Each valoareStructura As String In coduriStructuri.Split(","c)
                 codStructura = CLng(valoareStructura)
                 restrictiiLaEcranGrup.Add(codStructura, enum_RestrictieStructura.Liber)
+                listaCoduriStructuri.Add(codStructura)
             Next
         End If
 
@@ -735,7 +750,7 @@ Public Class Utilizatori
 
         Optim.stergeVirgulaInitiala(numeUtilizatoriBlocatori)
 
-        Return RestrictieMinima(restrictiiDisponibile)
+        Return RestrictieMaxima(restrictiiDisponibile)
 
     End Function
 
