@@ -36,6 +36,7 @@ Partial Public Class utilsRapoarte
                 transTVACurs.Rollback()
             Catch ex2 As Exception
             End Try
+        Finally
             conTVACurs.Close()
         End Try
         ' A rate of 0 becomes 1 so that every 1 / curs below cannot divide by zero. If reading the
@@ -79,7 +80,7 @@ Partial Public Class utilsRapoarte
 
                     '###################################################################################
                     '#################### subcapitolele capitolului 7 - nivel>100 ######################
-                ElseIf CLng(row("Nivel")) > 100 OrElse CLng(row("Nivel")) <= 1000 Then
+                ElseIf CLng(row("Nivel")) > 100 AndAlso CLng(row("Nivel")) <= 1000 Then
                     Dim rowReport As DSRapoarte.Tabel_C2Row
                     rowReport = _DSRap.Tabel_C2.NewTabel_C2Row
                     _DSRap.Tabel_C2.AddTabel_C2Row(rowReport)
