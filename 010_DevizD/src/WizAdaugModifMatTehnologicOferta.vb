@@ -319,9 +319,9 @@ Public Class WizAdaugModifMatTehnologicOferta
         Cursor = Cursors.WaitCursor
         If Not txtDenMatTeh.Text.Trim.Equals(String.Empty) Then
             Dim strCodCAENSugestie As String = ""
-            ' Split() cuts on white space. A name starting with a space yields an empty first
-            ' word, and LIKE '%' then matches every material.
-            Dim MyArray As String() = txtDenMatTeh.Text.Split()
+            ' Split() cuts on white space. The name is trimmed first, so leading spaces do not
+            ' yield an empty first word.
+            Dim MyArray As String() = txtDenMatTeh.Text.Trim.Split()
             MyArray(0) = MyArray(0).Replace(",", "").Replace(".", "")
             Dim strSqlCAEN As String = "SELECT CAEN.codCAEN FROM " & _
                                        "MaterialTehnologic INNER JOIN ((CAEN INNER JOIN CPSA ON CAEN.codCAEN = CPSA.codCAEN) INNER JOIN Link_MaterialTehnologic_CPSA ON (CPSA.codCPSA = Link_MaterialTehnologic_CPSA.codCPSA) AND (CPSA.codCAEN = " & _
@@ -333,7 +333,7 @@ Public Class WizAdaugModifMatTehnologicOferta
             daCAENsugestie.Fill(daTblTempCAEN)
             daCAENsugestie.Dispose()
             For Each rwCodCAEN As DataRow In daTblTempCAEN.Rows
-                If strCodCAENSugestie.Contains(rwCodCAEN.Item(0).ToString) = False Then
+                If (strCodCAENSugestie & ", ").Contains(", " & rwCodCAEN.Item(0).ToString & ", ") = False Then
                     If strCodCAENSugestie = "" Then
                         ' The first code also gets a ", " prefix, removed below. Rows 10 and 20
                         ' build ", 10, 20", which becomes "10, 20".
@@ -414,11 +414,11 @@ Public Class WizAdaugModifMatTehnologicOferta
     End Function
 
     ''' <summary>
-    ''' The test always reads cboMoneda's selection. The argument only decides which control shows
-    ''' the message.
+    ''' The test reads the selection of the combo passed as argument, which also shows the
+    ''' message.
     ''' </summary>
     Private Function verificaMoneda(ByRef controlCmbMoneda As ComboBox) As Boolean
-        If cboMoneda.SelectedIndex = -1 Then
+        If controlCmbMoneda.SelectedIndex = -1 Then
             ErrorProvider1.SetError(controlCmbMoneda, "Trebuie sa alegeti o moneda!")
             Return False
         Else
@@ -509,8 +509,8 @@ Public Class WizAdaugModifMatTehnologicOferta
     End Function
 
     ''' <summary>
-    ''' Uniqueness check used when adding. Gol, or any result not listed, falls through and returns
-    ''' False, so the caller's duplicate prompt also appears then.
+    ''' Uniqueness check used when adding. An empty code is accepted, as when editing. Any result
+    ''' not listed falls through and returns False.
     ''' </summary>
     Private Function verificaCodEx() As Boolean
         Select Case isLong(txtCod.Text)
@@ -526,6 +526,9 @@ Public Class WizAdaugModifMatTehnologicOferta
                         Return False
                     Case RaspunsUnicitate.Gol
                 End Select
+            Case RaspunsNumeric.Gol
+                ErrorProvider1.SetError(txtCod, String.Empty)
+                Return True
             Case RaspunsNumeric.NuEsteNumar
                 ErrorProvider1.SetError(txtCod, "Trebuie sa introduceti un numar intreg!")
                 Return False
@@ -575,8 +578,8 @@ Public Class WizAdaugModifMatTehnologicOferta
                 Exit Sub
             End If
         End If
-        ' The prompt appears only when verificaCodEx fails. Yes keeps the code as entered.
-        If verificaCodEx() OrElse MessageBox.Show("Codul ales exista in baza de date. Continuam cu acest cod? " & vbCrLf & "Puteti alege alt cod cu ajutorul butonului de sugestie.", "Atentie", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
+        ' The prompt appears only when verificaCodEx fails on a valid whole number. Yes keeps the code as entered.
+        If verificaCodEx() OrElse isLong(txtCod.Text) = RaspunsNumeric.Ok AndAlso MessageBox.Show("Codul ales exista in baza de date. Continuam cu acest cod? " & vbCrLf & "Puteti alege alt cod cu ajutorul butonului de sugestie.", "Atentie", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
 
             Dim cmd As SqlCommand = createSProcCommand("addMaterialTehnologicNouLista")
             Try
@@ -769,12 +772,12 @@ Public Class WizAdaugModifMatTehnologicOferta
     End Function
 
     ''' <summary>
-    ''' An empty code is accepted. IsNumeric also accepts values such as "12.5" or "-3", unlike the
-    ''' isLong check used when adding.
+    ''' An empty code is accepted. A non-empty code must pass the same isLong check used when
+    ''' adding.
     ''' </summary>
     Private Function verificaCodEx(ByVal faraAsta As Boolean) As Boolean
         If txtCod.Text <> "" Then
-            If Not IsNumeric(txtCod.Text) Then
+            If isLong(txtCod.Text) <> RaspunsNumeric.Ok Then
                 ErrorProvider1.SetError(txtCod, "Trebuie sa introduceti un numar intreg!")
                 Return False
             End If
@@ -974,10 +977,14 @@ Public Class WizAdaugModifMatTehnologicOferta
 
 
     ''' <summary>
-    ''' It runs on both checking and unchecking. The check state itself is never read.
+    ''' Checking applies the suggestion filter. Unchecking removes it.
     ''' </summary>
     Public Sub ckbSugereazaCAEN_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbSugereazaCAEN.CheckedChanged
-        sugereazaCAEN()
+        If ckbSugereazaCAEN.Checked Then
+            sugereazaCAEN()
+        Else
+            _tblCAEN.DefaultView.RowFilter = ""
+        End If
     End Sub
 
     Private Enum SortareCAEN
