@@ -152,7 +152,7 @@ Partial Public Class WizAdaugModifResurse
 
             ' Split with no arguments breaks on whitespace. Only the first word, without commas
             ' and periods, is matched as a name prefix.
-            cuvinte = txtDenMan.Text.Split
+            cuvinte = txtDenMan.Text.Trim.Split
             cuvinte(0) = cuvinte(0).Replace(",", "").Replace(".", "")
 
             sqlStr = "SELECT     COR.codCOR" & vbCrLf & _
@@ -175,7 +175,7 @@ Partial Public Class WizAdaugModifResurse
             ' Every code is prefixed with ', ', including the first. The leading separator is
             ' removed after the loop.
             For Each row In tbl.Rows
-                If codCOR.Contains(row(0).ToString) = False Then
+                If (codCOR & ", ").Contains(", " & row(0).ToString & ", ") = False Then
                     If codCOR = "" Then
                         codCOR = ", " & row(0).ToString
                     Else
