@@ -88,7 +88,7 @@ Partial Public Class WizAdaugModifResurse
                     End If
                     txtDenumireTransport.Clear()
                     txtCodTransport.Clear()
-                    txtPretManPeOra.Clear()
+                    txtPretTrManPeOra.Clear()
                     txtTrAlteCheltPeOra.Clear()
                     txtConsumTr.Clear()
                     txtRetetaTra.Clear()
@@ -130,12 +130,12 @@ Partial Public Class WizAdaugModifResurse
                     ' box keeps the stored value. In the catalogue a currency is written only
                     ' together with its amount.
                     If Not txtTrAlteCheltPeOra.Text.Trim = String.Empty Then
-                        SqlCommandText &= ",pretAlteChelt=" & CDec(FormatareNumar(txtTrAlteCheltPeOra.Text)) & _
+                        SqlCommandText &= ",pretAlteChelt=" & utilDB.VirgulaInPunctDec(CDec(FormatareNumar(txtTrAlteCheltPeOra.Text))) & _
                         ", pretAlteCheltMoneda=@pretAlteCheltMoneda"
                     End If
 
                     If Not txtPretTrManPeOra.Text.Trim = String.Empty Then
-                        SqlCommandText &= ",pretManopera=" & CDec(FormatareNumar(txtPretTrManPeOra.Text)) & _
+                        SqlCommandText &= ",pretManopera=" & utilDB.VirgulaInPunctDec(CDec(FormatareNumar(txtPretTrManPeOra.Text))) & _
                         ", pretManoperaMoneda=@pretManoperaMoneda "
                     End If
 
@@ -164,6 +164,7 @@ Partial Public Class WizAdaugModifResurse
                 Catch ex As Exception
                     SqlTransaction.Rollback()
                     MessageBox.Show(ex.Message & vbCrLf & ex.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 Finally
                     SqlConnection.Close()
                 End Try
@@ -189,11 +190,11 @@ Partial Public Class WizAdaugModifResurse
                     End If
 
                     If txtPretTrManPeOra.Text <> "" Then
-                        sqlCommandText &= ", PretManopera=" & CDec(FormatareNumar(txtPretTrManPeOra.Text)) & " " & vbCrLf
+                        sqlCommandText &= ", PretManopera=" & utilDB.VirgulaInPunctDec(CDec(FormatareNumar(txtPretTrManPeOra.Text))) & " " & vbCrLf
                     End If
 
                     If txtTrAlteCheltPeOra.Text <> "" Then
-                        sqlCommandText &= ",AlteCheltuieli=" & CDec(FormatareNumar(txtTrAlteCheltPeOra.Text)) & " " & vbCrLf
+                        sqlCommandText &= ",AlteCheltuieli=" & utilDB.VirgulaInPunctDec(CDec(FormatareNumar(txtTrAlteCheltPeOra.Text))) & " " & vbCrLf
                     End If
                     sqlCommandText &= ",MonedaPretManopera=@MonedaPretManopera " & vbCrLf
                     sqlCommandText &= ",MonedaAlteCheltuieli=@MonedaAlteCheltuieli " & vbCrLf
@@ -228,6 +229,7 @@ Partial Public Class WizAdaugModifResurse
                 Catch ex As Exception
                     invSqlTransaction.Rollback()
                     MessageBox.Show(ex.Message & ex.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 Finally
                     invSqlConnection.Close()
                 End Try
