@@ -90,8 +90,8 @@ Partial Public Class WizAdaugModifResurse
         txtRetetaEchip1.BackColor = Utilitare.SetariFormatare.CuloareFundalTabeleEditabil
         cboFurnizor1.BackColor = Utilitare.SetariFormatare.CuloareFundalTabeleEditabil
 
-        ' verificaCodEx checks txtCod with IsNumeric whatever mask is chosen here, so a free-text
-        ' material code is still refused when saved through that check.
+        ' verificaCodEx checks txtCod with IsNumeric only when alphanumeric codes are not allowed,
+        ' matching the mask chosen here.
         If Utilitare.SetariFormatare.PermiteSimboluriAlfanumerice Then
             txtCod.Masked = Utilitare.TextBoxMasca.Mask.Libera
 
@@ -428,12 +428,12 @@ Partial Public Class WizAdaugModifResurse
                 com.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = txtDenMatTeh.Text
                 ' Price and currency come from the _pret and _Moneda fields, not from a box on
                 ' this page.
-                com.Parameters.Add("@Pret", SqlDbType.Float).Value = CType(Utilitare.Optim.FormatareNumar(_pret), Single)
+                com.Parameters.Add("@Pret", SqlDbType.Float).Value = CType(Utilitare.Optim.FormatareNumar(_pret), Double)
                 com.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = _Moneda
-                ' Each number passes through Single before reaching the Float parameter, so it
-                ' keeps about seven significant digits; 1234567.89 is stored as 1234567.875.
-                com.Parameters.Add("@Greutate", SqlDbType.Float).Value = CType(Utilitare.Optim.FormatareNumar(txtGreutate.Text), Single)
-                com.Parameters.Add("@Fraht", SqlDbType.Float).Value = CType(Utilitare.Optim.FormatareNumar(txtFraht.Text), Single)
+                ' Each number passes through Double before reaching the Float parameter, so it
+                ' keeps the precision of the Float column.
+                com.Parameters.Add("@Greutate", SqlDbType.Float).Value = CType(Utilitare.Optim.FormatareNumar(txtGreutate.Text), Double)
+                com.Parameters.Add("@Fraht", SqlDbType.Float).Value = CType(Utilitare.Optim.FormatareNumar(txtFraht.Text), Double)
                 com.Parameters.Add("@MonedaFraht", SqlDbType.VarChar, 255).Value = cboMonedaFraht.Text
                 ' The CAEN code is parsed from the string form of SelectedValue, so the combo's
                 ' value list must hold integers.
@@ -479,11 +479,11 @@ Partial Public Class WizAdaugModifResurse
 
     ''' <summary>
     ''' An empty code is accepted without a database lookup. A code that is present must be numeric
-    ''' and must not already exist in MaterialTehnologic.codEx.
+    ''' unless alphanumeric codes are allowed, and must not already exist in MaterialTehnologic.codEx.
     ''' </summary>
     Private Function verificaCodEx(ByVal faraAsta As Boolean) As Boolean
         If txtCod.Text <> "" Then
-            If Not IsNumeric(txtCod.Text) Then
+            If Not Utilitare.SetariFormatare.PermiteSimboluriAlfanumerice AndAlso Not IsNumeric(txtCod.Text) Then
                 ErrorProvider1.SetError(txtCod, "Trebuie sa introduceti un numar intreg!")
 
                 Return False
