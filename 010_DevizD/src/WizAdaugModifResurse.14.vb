@@ -17,7 +17,8 @@ Partial Public Class WizAdaugModifResurse
 
     ''' <summary>
     ''' Boolean overload. It counts rows with the same name in MaterialTehnologic when the control
-    ''' is txtDenMatTeh, and in MaterialOferta otherwise. With faraAsta True the record being edited
+    ''' is txtDenMatTeh, in UtilajOferta when it is tbDenUtOferta, and in MaterialOferta otherwise.
+    ''' With faraAsta True the record being edited
     ''' (_codResursa) is left out, so its own name does not count. An empty name fails before any
     ''' query.
     ''' </summary>
@@ -35,6 +36,8 @@ Partial Public Class WizAdaugModifResurse
             tabela = String.Empty
             If txtDenMatTeh.Name = "txtDenMatTeh" Then
                 tabela = "MaterialTehnologic"
+            ElseIf txtDenMatTeh.Name = "tbDenUtOferta" Then
+                tabela = "UtilajOferta"
             Else
                 tabela = "MaterialOferta"
             End If
@@ -44,6 +47,8 @@ Partial Public Class WizAdaugModifResurse
             If faraAsta Then
                 If txtDenMatTeh.Name = "txtDenMatTeh" Then
                     sqlStr = sqlStr & " AND codMaterial<>" & _codResursa
+                ElseIf txtDenMatTeh.Name = "tbDenUtOferta" Then
+                    sqlStr = sqlStr & " AND codUtilajOferta<>" & _codResursa
                 Else
                     sqlStr = sqlStr & " AND codMaterialOferta<>" & _codResursa
                 End If
