@@ -177,7 +177,7 @@ Partial Public Class WizAdaugModifResurse
             ' Builds a comma list with a leading ", " that is cut off below. Rows 10 and 20 give
             ' ", 10, 20", which becomes "10, 20".
             For Each rw As DataRow In tbl.Rows
-                If Not codCAENuriOferta.Contains(rw(0).ToString) Then
+                If Not (codCAENuriOferta & ",").Contains(", " & rw(0).ToString & ",") Then
                     If codCAENuriOferta = "" Then
                         codCAENuriOferta = ", " & rw(0).ToString
                     Else
@@ -294,5 +294,8 @@ Partial Public Class WizAdaugModifResurse
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         tbCodExUtOferta.Text = getCodEx(tbDenUtOferta.Text, "UtilajOferta")
+        If tbCodExUtOferta.Text = "0" Then
+            tbCodExUtOferta.Clear()
+        End If
     End Sub
 End Class
