@@ -444,13 +444,14 @@ Partial Public Class WizAdaugModifResurse
     End Sub
 
     ''' <summary>
-    ''' Unlike the other constructors, this one does not set _sursaEditor or Me.Text.
+    ''' Unlike the other constructors, this one does not set _sursaEditor.
     ''' </summary>
     Public Sub New(ByVal sursa As enum_Sursa, ByVal titlu As String, ByRef frmEchAt As frmAtasareEchipamente)
         Me.InitializeComponent()
 
         Me._sursa = sursa
         Me._frmEchipamenteAtasate = frmEchAt
+        Me.Text = titlu
 
         Me.MySetup()
     End Sub
