@@ -200,7 +200,9 @@ Partial Public Class WizAdaugModifResurse
             commandSQL = New SqlCommand(SQLstr, New SqlConnection(utilDB.dataBaseConnectionString))
             commandSQL.CommandTimeout = commandSQL.Connection.ConnectionTimeout
             commandSQL.Connection.Open()
-            Dim dataReader As SqlDataReader = commandSQL.ExecuteReader()
+            Dim dataReader As SqlDataReader = Nothing
+            Try
+            dataReader = commandSQL.ExecuteReader()
             Do While dataReader.Read
                 'Unitatea de masura
                 cboUMechip.Text = dataReader.Item("UM").ToString
@@ -280,8 +282,10 @@ Partial Public Class WizAdaugModifResurse
                     cboMonedaEchipCostDiv.Text = dataReader.Item("pretAlteCheltMoneda").ToString
                 End If
             Loop
-            dataReader.Close()
-            commandSQL.Connection.Close()
+            Finally
+                If dataReader IsNot Nothing Then dataReader.Close()
+                commandSQL.Connection.Close()
+            End Try
 
             'citire fisa tehnica
             Select Case _sursa
@@ -382,6 +386,7 @@ Partial Public Class WizAdaugModifResurse
                     dtpDataEchip1.Text = myReader.Item("Data").ToString
                 End If
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
                 myReader.Close()
             End Try
@@ -415,6 +420,7 @@ Partial Public Class WizAdaugModifResurse
             comboBoxFurnizor.DisplayMember = "Denumire"
             comboBoxFurnizor.ValueMember = "codPartener"
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Function verificaSimbolDenumireEchipament(ByVal txtDenEchip As TextBox, ByVal numeCamp As String) As Boolean
