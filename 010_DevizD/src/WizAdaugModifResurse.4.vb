@@ -205,12 +205,12 @@ Partial Public Class WizAdaugModifResurse
         ' Blank cost fields are left out of SET, so their stored values stay unchanged. Amounts
         ' are written as decimal literals and only the currency goes in as a parameter.
         If txtEchipAlteCheltPeOra.Text.Trim <> String.Empty Then
-            strPretAlteChelt = ",pretAlteChelt=" & CDec(FormatareNumar(txtEchipAlteCheltPeOra.Text)) & ", pretAlteCheltMoneda=@pretAlteCheltMoneda"
+            strPretAlteChelt = ",pretAlteChelt=" & utilDB.VirgulaInPunctDec(CDec(FormatareNumar(txtEchipAlteCheltPeOra.Text))) & ", pretAlteCheltMoneda=@pretAlteCheltMoneda"
             parametriEchipament.Add(New SqlParameter("@pretAlteCheltMoneda", SqlDbType.VarChar, 20) With {.Value = cboMonedaEchipCostDiv.Text})
         End If
 
         If txtPretEchipManPeOra.Text.Trim <> String.Empty Then
-            strPretAlteChelt = strPretAlteChelt & ",pretManopera=" & CDec(FormatareNumar(txtPretEchipManPeOra.Text)) & ", pretManoperaMoneda=@pretManoperaMoneda "
+            strPretAlteChelt = strPretAlteChelt & ",pretManopera=" & utilDB.VirgulaInPunctDec(CDec(FormatareNumar(txtPretEchipManPeOra.Text))) & ", pretManoperaMoneda=@pretManoperaMoneda "
             parametriEchipament.Add(New SqlParameter("@pretManoperaMoneda", SqlDbType.VarChar, 20) With {.Value = cboMonedaEchipCostMan.Text})
         End If
         ' codPartener and the key are put into the text directly, so the supplier combo must have
@@ -383,7 +383,7 @@ Partial Public Class WizAdaugModifResurse
 
         Catch ex As Exception
             ' Undoes every step above, including any partner inserted for the supplier.
-            cmd.Transaction.Rollback()
+            If cmd.Transaction IsNot Nothing Then cmd.Transaction.Rollback()
             MessageBox.Show("Eroare la salvarea echipamentului in surse" & vbCrLf & ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' A failure while closing is swallowed so it cannot hide the outcome already reported.
@@ -436,7 +436,7 @@ Partial Public Class WizAdaugModifResurse
                     utilDB.VirgulaInPunctDec(CDec(txtPretEchip1.Text)) & ", @Moneda)"
         Try
 
-            executaComanda(strAdaugarePret, New SqlParameter("@Moneda", SqlDbType.VarChar, 20) With {.Value = cboMonedaEchip1.Text})
+            executaComanda(strAdaugarePret, New SqlCommand(String.Empty, cn, trans), New SqlParameter("@Moneda", SqlDbType.VarChar, 20) With {.Value = cboMonedaEchip1.Text})
             trans.Commit()
 
             Me.DialogResult = Windows.Forms.DialogResult.OK
