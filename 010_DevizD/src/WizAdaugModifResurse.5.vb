@@ -196,10 +196,12 @@ WHERE     (UtilajOferta.codUtilajOferta = " & _codResursa & ")"
 
 
             Catch exp As Exception
+                MessageBox.Show("Eroare la citirea datelor: " & exp.Message)
             Finally
                 rdSelUti.Close()
             End Try
         Catch exp As Exception
+            MessageBox.Show("Eroare la citirea datelor: " & exp.Message)
         Finally
             cmdSelUti.Connection.Close()
         End Try
@@ -290,10 +292,12 @@ WHERE     (Utilaj.codUtilaj = " & _codResursa & ")"
 
 
             Catch exp As Exception
+                MessageBox.Show("Eroare la citirea datelor: " & exp.Message)
             Finally
                 rdSelUti.Close()
             End Try
         Catch exp As Exception
+            MessageBox.Show("Eroare la citirea datelor: " & exp.Message)
         Finally
             cmdSelUti.Connection.Close()
         End Try
@@ -332,10 +336,12 @@ WHERE     (Utilaj.codUtilaj = " & _codResursa & ")"
                 End If
 
             Catch exp As Exception
+                MessageBox.Show("Eroare la citirea datelor: " & exp.Message)
             Finally
                 rdSelPretUti.Close()
             End Try
         Catch exp As Exception
+            MessageBox.Show("Eroare la citirea datelor: " & exp.Message)
         Finally
             cmdSelPretUti.Connection.Close()
         End Try
