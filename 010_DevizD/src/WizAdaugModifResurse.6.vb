@@ -44,6 +44,7 @@ Partial Public Class WizAdaugModifResurse
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             'inchid conexiunea
             cmd.Connection.Close()
