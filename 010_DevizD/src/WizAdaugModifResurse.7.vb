@@ -119,6 +119,7 @@ Partial Public Class WizAdaugModifResurse
         Catch ex As Exception
             dbTrans.Rollback()
             MessageBox.Show(ex.Message & ex.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
         Finally
             dbCon.Close()
         End Try
@@ -491,14 +492,15 @@ Partial Public Class WizAdaugModifResurse
                 _codGrupEchipamente = 1
             Else
                 If Not _codGrupEchipamente = -1 Then
-                    cboCategEchip.SelectedValue = parinte.codJudetEchipamentReal
+                    If parinte IsNot Nothing Then cboCategEchip.SelectedValue = parinte.codJudetEchipamentReal
                 Else
                     _codGrupEchipamente = 0
-                    cboCategEchip.SelectedValue = parinte.codJudetEchipamentReal
+                    If parinte IsNot Nothing Then cboCategEchip.SelectedValue = parinte.codJudetEchipamentReal
 
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
