@@ -419,6 +419,7 @@ Partial Public Class WizAdaugModifResurse
 
             sqlstr = "SELECT DISTINCT COR2.codCOR2, COR2.codCOR, COR2.Denumire FROM COR2 ORDER BY COR2.Denumire "
             dad.SelectCommand.CommandText = sqlstr
+            _tblCOR2.Clear()
             dad.Fill(_tblCOR2)
             cboCOR2.DataSource = _tblCOR2
             cboCOR2.DisplayMember = "Denumire"
@@ -456,13 +457,17 @@ Partial Public Class WizAdaugModifResurse
                     If rdr.Read Then
                         Me.txtDenMan.Text = rdr.Item("Denumire").ToString
                         Me.txtUMMan.Text = rdr.Item("UM").ToString
-                        ' A NULL codCOR or codCOR2 makes CType throw. The fields after it stay
-                        ' unfilled, and the outer Catch shows the message.
+                        ' A NULL codCOR makes CType throw. The fields after it stay unfilled, and
+                        ' the outer Catch shows the message. A NULL codCOR2 leaves no COR2 selected.
                         Me.cboCOR1.SelectedValue = CType(rdr.Item("codCOR"), Int64)
                         ' The COR2 list is narrowed to the loaded COR before its value is
                         ' selected, so the value is among the shown items.
                         _tblCOR2.DefaultView.RowFilter = "codCOR=" & rdr.Item("codCOR").ToString
-                        Me.cboCOR2.SelectedValue = CType(rdr.Item("codCOR2"), Int64)
+                        If IsDBNull(rdr.Item("codCOR2")) Then
+                            Me.cboCOR2.SelectedIndex = -1
+                        Else
+                            Me.cboCOR2.SelectedValue = CType(rdr.Item("codCOR2"), Int64)
+                        End If
                         Me.txtCodMan.Text = rdr.Item("codEx").ToString
                         Me.txtPretMan.Text = rdr.Item("Pret").ToString
                         Me.cboMonedaMan.Text = rdr.Item("Moneda").ToString
