@@ -174,7 +174,10 @@ Partial Public Class WizAdaugModifResurse
         Select Case Validare.isDecimal(txtPretMan.Text)
             Case Validare.RaspunsNumeric.Decimal
                 'Unic doar pentru resursa curenta
-                Dim conditie As String = "Pret=" & utilDB.VirgulaInPunctDec(CDec(Optim.FormatareNumar(txtPretMan.Text))) & " AND Moneda='" & cboMonedaMan.Text.Replace("'", "''") & "' AND codManopera= " & _codResursa
+                Dim conditie As String = "Pret=" & utilDB.VirgulaInPunctDec(CDec(Optim.FormatareNumar(txtPretMan.Text))) & " AND Moneda='" & If(txtPretMan Is txtPretMan1, cboMonedaMan1, cboMonedaMan).Text.Replace("'", "''") & "' AND codManopera= " & _codResursa
+                If _codPretResursa <> -1 Then
+                    conditie &= " AND codPretManopera<>" & _codPretResursa
+                End If
                 Select Case Validare.isUnic(txtPretMan.Text, "PretManopera", conditie)
                     Case Validare.RaspunsUnicitate.Gol
                     Case Validare.RaspunsUnicitate.Unic
@@ -374,9 +377,11 @@ Partial Public Class WizAdaugModifResurse
                 txtDenMan.Clear()
                 txtRetetaMan.Clear()
                 txtCodMan.Clear()
+                _codResursa = -1
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             sproc.Connection.Close()
         End Try
@@ -466,7 +471,7 @@ Partial Public Class WizAdaugModifResurse
                 End If
             End If
         Catch ex As Exception
-            tr.Rollback()
+            If tr.Connection IsNot Nothing Then tr.Rollback()
             MsgBox(ex.Message & vbCrLf & ex.StackTrace)
         Finally
             conn.Close()
