@@ -108,7 +108,7 @@ Public Class clsAddInDeviz
                 ' Reaching the start cell again means every other cell was tested. The message
                 ' appears only if the start cell does not hold the text either.
                 If c Is CurrentCell Then
-                    If Not c.FormattedValue.ToString.Contains(textCautare.Trim) Then
+                    If Not c.FormattedValue.ToString.ToLower.Contains(textCautare.Trim.ToLower) Then
                         GarneTo.CommonControlsSharp.MessageBoxCheckReference.Show(CautareFaraRezultat.bifat, CautareFaraRezultat.rezultat, _
                        "NU ma mai avertiza in aceasta privinta", _
                        "Nu a fost gasit nici o valoare care sa contina <" & textCautare.Trim & ">")
@@ -146,7 +146,7 @@ Public Class clsAddInDeviz
         columnIndex = 0
         ' Without a focused cell the search starts at the top node, in the first column not marked
         ' Hide.
-        While IsNothing(CurrentCell)
+        While IsNothing(CurrentCell) AndAlso GridSelectat.GridStructure.TopNode IsNot Nothing
             If Not GridSelectat.GridStructure.Columns(columnIndex).Hide Then
                 CurrentCell = GridSelectat.GridStructure.TopNode.GetCell(columnIndex)
             Else
@@ -234,7 +234,7 @@ Public Class clsAddInDeviz
         c.Selected = True
 
         If c Is CurrentCell Then
-            If Not c.Content.Value.ToString.Contains(textCautare.Trim) Then
+            If Not c.Content.Value.ToString.ToLower.Contains(textCautare.Trim.ToLower) Then
                 GarneTo.CommonControlsSharp.MessageBoxCheckReference.Show(CautareFaraRezultat.bifat, CautareFaraRezultat.rezultat, _
                         "NU ma mai avertiza in aceasta privinta", _
                         "Nu a fost gasit nici o valoare care sa contina <" & textCautare.Trim & ">")
@@ -695,9 +695,9 @@ Public Class clsAddInDeviz
          "       AND codDeviz=" & codDeviz & _
          IIf(codDecont <> 0, vbCrLf & "       AND codDecont=" & codDecont, "").ToString
         ' If that code is already used at this position, a replacement is drawn between 100000000
-        ' and 200000000. The lookup runs on GrupResursa in both estimate and settlement mode.
+        ' and 200000000. The lookup runs on the same table as the parent row.
         If CInt(utilDB.executeScalar(sqlString, cmm)) > 0 Then
-            Dim cgcNorma As clsGetCod = New clsGetCod("GrupResursa", "codGrupResursa", cmm)
+            Dim cgcNorma As clsGetCod = New clsGetCod(ParentNod, "codGrupResursa", cmm)
             cgcNorma.ValoareMinima = 100000000
             cgcNorma.ValoareMaxima = 200000000
             codNormaCompusaLocal = cgcNorma.getCodMax
@@ -796,6 +796,9 @@ Public Class clsAddInDeviz
                                     ' Trim removes it from the evaluated text, but the raw line
                                     ' stored below keeps it.
                                     For Each Sir As String In dr.Item("sirCalcul").ToString.Split(Environment.NewLine)
+                                        If Sir.LastIndexOf("="c) < 0 Then
+                                            Continue For
+                                        End If
                                         index = index + 1
                                         Dim formula As mcCalc = New mcCalc
                                         ' A line of '=' signs ends the formula part; everything
@@ -803,10 +806,10 @@ Public Class clsAddInDeviz
                                         If Sir.Contains("===========") Then
                                             Exit For
                                         End If
-                                        ' Every line before the separator must contain '='. The
+                                        ' Lines before the separator that contain '=' are read. The
                                         ' text before the last '=' is the formula, e.g. "2*3 = 6"
-                                        ' gives "2*3", and it is normalised as a SUM. Without '=',
-                                        ' LastIndexOf returns -1 and Substring throws.
+                                        ' gives "2*3", and it is normalised as a SUM. Lines without
+                                        ' '=' are skipped above.
                                         Dim sir1 As String = frmCalculCantitate.NormalizareFormula(frmCalculCantitate.TipCalcul.SUM, Sir.Substring(0, Sir.LastIndexOf("="c)).Trim)
                                         Dim valoareSir As Double = formula.evaluate(sir1)
                                         ' A new codSir is drawn for every line, whether or not the
@@ -884,7 +887,7 @@ Public Class clsAddInDeviz
                     Dim codGrupResursaLocal_CareEsteC1 As Long = utilEdDev.AdaugareResursaInDeviz(cmm, codDecont, codDeviz, CLng(dr.Item("cod")), CInt(dr.Item("Tip")), codBazaPret, False)
                     ' List resources are linked under the variant's group recorded in
                     ' codGrupResursa, not under the norm, with Sursa 'L'.
-                    utilEdDev.AtasareResursaLaGrupResursa(cmm, codDecont, codDeviz, CLng(dr.Item("codGrupResursa")), pozitieInDeviz, codGrupResursaLocal_CareEsteC1, CLng(dr.Item("cod")), cantitateBruta1, "L", dr.Item("Cantitate").ToString)
+                    utilEdDev.AtasareResursaLaGrupResursa(cmm, codDecont, codDeviz, CLng(dr.Item("codGrupResursa")), pozitieInDeviz, codGrupResursaLocal_CareEsteC1, CLng(dr.Item("Pozitie")), cantitateBruta1, "L", dr.Item("Cantitate").ToString)
             End Select
         Next
         ' Parameters are copied after all components. SetValori stays Nothing when the norm has no
@@ -1238,10 +1241,12 @@ Public Class clsAddInDeviz
                             ' offer price row.
                             codResursa = _frmMatDinOfe.codResursa
 
-                            SQLstring = " " & _
-                                "INSERT INTO Link_MaterialTehnologic_MaterialOferta (codMaterial, codMaterialOferta, Raport)    " & vbCrLf & _
-                                " VALUES (" & codResursa & ", " & cod_Dictionar_Resursa & ", " & utilDB.VirgulaInPunctDec(raportred) & ") "
-                            utilDB.executeNonQuery(SQLstring, cmm)
+                            If raportred <> -1 Then
+                                SQLstring = " " & _
+                                    "INSERT INTO Link_MaterialTehnologic_MaterialOferta (codMaterial, codMaterialOferta, Raport)    " & vbCrLf & _
+                                    " VALUES (" & codResursa & ", " & cod_Dictionar_Resursa & ", " & utilDB.VirgulaInPunctDec(raportred) & ") "
+                                utilDB.executeNonQuery(SQLstring, cmm)
+                            End If
                             ' The list link is offered only when the material is not yet in list
                             ' codLista. It is appended at the highest Pozitie + 1 (1 for an empty
                             ' list) with Raport 1.
@@ -1663,6 +1668,7 @@ Public Class clsAddInDeviz
                     cn1.Close()
                 End If
             End If
+            cn.Dispose()
         End If
         OFD.Dispose()
     End Sub
