@@ -25,7 +25,9 @@ Public Class clsArhiva
         Dim zipInStream As ZipInputStream = Nothing
 
         Dim rtn As Integer = 1
+        Try
         zipInStream = New ZipInputStream(New FileStream(zipFilename, FileMode.Open, FileAccess.Read))
+        zipInStream.Password = _pass
 
         zipEntry = zipInStream.GetNextEntry()
 
@@ -51,7 +53,7 @@ Public Class clsArhiva
                 End If
 
                 fileStream = New FileStream(ExtractDir & "\" & _
-                            zipEntry.Name, FileMode.OpenOrCreate, _
+                            zipEntry.Name, FileMode.Create, _
                                             FileAccess.Write)
 
                 ' Se lucreaza in bytes
@@ -81,12 +83,14 @@ Public Class clsArhiva
             End Try
 
         Loop
+        Finally
         If Not zipInStream Is Nothing Then
             zipInStream.Close()
         End If
         If Not fileStream Is Nothing Then
             fileStream.Close()
         End If
+        End Try
     End Sub
 
     ''' <summary>
@@ -116,6 +120,7 @@ Public Class clsArhiva
         Dim fsread = New FileStream(caleArhiva, System.IO.FileMode.Open, FileAccess.Read, FileShare.Read)
 
         Dim zipstreamread = New ZipInputStream(fsread)
+        Try
 
         Dim fileName = Path.GetFileNameWithoutExtension(caleArhiva)
 
@@ -145,6 +150,7 @@ Public Class clsArhiva
                         MessageBox.Show("Certificatul nu este in licenta acestui USB stik")
                         Return Nothing
                     End If
+                    Throw
 
                 End Try
 
@@ -161,6 +167,9 @@ Public Class clsArhiva
 
         End If
         Return newMemStream
+        Finally
+            zipstreamread.Close()
+        End Try
 
     End Function
 
@@ -196,6 +205,7 @@ Public Class clsArhiva
         Dim fsread = New FileStream(FileName, System.IO.FileMode.Open, FileAccess.Read,
                                     FileShare.Read)
         Dim zipstreamread = New ZipInputStream(fsread)
+        Try
         Dim filename2 = Path.GetFileNameWithoutExtension(FileName)
 
         Dim Temporarfis = Path.GetTempPath().ToString & "\" & filename2 & _sufixFisXML
@@ -214,6 +224,7 @@ Public Class clsArhiva
 
             ' CreateNew throws if a file with this name appeared after the check.
             Dim fs = New FileStream(Temporarfis, System.IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, FileShare.ReadWrite)
+            Try
 
             Dim dataBuffer(2048) As Byte
             While (True)
@@ -230,10 +241,15 @@ Public Class clsArhiva
 
             End While
 
+            Finally
             fs.Close()
+            End Try
 
         End If
         Return Temporarfis
+        Finally
+            zipstreamread.Close()
+        End Try
 
     End Function
 
