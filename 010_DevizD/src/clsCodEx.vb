@@ -60,9 +60,9 @@ Public Class clsCodEx
         Catch ex As Exception
             MessageBox.Show("Probleme la generarea codEx: " + vbCrLf + ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            smTran.Rollback()
+            If smTran.Connection IsNot Nothing Then smTran.Rollback()
+            mConnection.Close()
         End Try
-        mConnection.Close()
         Return codEx
     End Function
 
