@@ -14,7 +14,7 @@ Public Class clsCorectareDBWinDoc
 
     ''' <summary>
     ''' Name of the temporary COUNTER column added to each table. It gives every row a distinct
-    ''' value, so the all-column WHERE built in StergereValoriDinDB matches one row even when the
+    ''' value, so the WHERE built in StergereValoriDinDB matches one row even when the
     ''' other columns are identical.
     ''' </summary>
     Private Const _numeColoanaAutoNumber As String = "colPK_AutoNumberCoded"
@@ -261,9 +261,9 @@ Public Class clsCorectareDBWinDoc
                     i += 1
                 Next
 
-                ' The delete matches on every column, including the counter column, so only the
+                ' The delete matches on the counter column, so only the
                 ' marked copies are removed.
-                Dim dtstTmp As StatisticiBazaDate = StergereValoriDinDB(cnn, dtVerifDuplicitate, Me.NumeTabel, i)
+                Dim dtstTmp As StatisticiBazaDate = StergereValoriDinDB(cnn, dtVerifDuplicitate, Me.NumeTabel, i - 1)
                 dtst.NumarLiniiSterse += dtstTmp.NumarLiniiSterse
                 dtst.NumarLiniiNeSterse += dtstTmp.NumarLiniiNeSterse
 
@@ -416,7 +416,7 @@ Public Class clsCorectareDBWinDoc
                              "             ON"
                     ' A failed LEFT JOIN leaves every Parinte column null, so testing the first
                     ' parent column is enough.
-                    suplimentOn = " Parinte." & relatie.ColoanaParinte & " IS NULL"
+                    suplimentOn = " Parinte.[" & relatie.ColoanaParinte & "] IS NULL"
                 Else
                     strON &= vbCrLf & _
                              "            AND"
@@ -424,9 +424,9 @@ Public Class clsCorectareDBWinDoc
                                       "            OR"
                 End If
 
-                suplimentWhere += " (Copil." & relatie.ColoanaTabel & " IS NULL)"
+                suplimentWhere += " (Copil.[" & relatie.ColoanaTabel & "] IS NULL)"
 
-                strON &= " Copil." & relatie.ColoanaTabel & "=Parinte." & relatie.ColoanaParinte
+                strON &= " Copil.[" & relatie.ColoanaTabel & "]=Parinte.[" & relatie.ColoanaParinte & "]"
             Next
 
             suplimentWhere &= vbCrLf & _
@@ -572,7 +572,8 @@ Public Class clsCorectareDBWinDoc
             If Fraction <> 0 Then
                 ' The fraction text is taken after its first two characters ("0." or "0,"). Output
                 ' always uses a dot, e.g. -3.25 gives "-3.25".
-                Dim strZecimal As String = Fraction.ToString.Substring(2, Fraction.ToString.Length - 2)
+                Dim strFractie As String = Fraction.ToString("0." & New String("#"c, 340))
+                Dim strZecimal As String = strFractie.Substring(2, strFractie.Length - 2)
                 Return semn & Int & "." & strZecimal
             Else
                 Return semn & Int
@@ -698,7 +699,6 @@ Public Class clsCorectareDBWinDoc
                 End If
             Next
 
-            dtsCorectareBazaDate.NumarLiniiSterse += numarStergeriFK
             dtsCorectareBazaDate.NumarTreceriFK += 1
         End While
 
@@ -793,6 +793,7 @@ Public Class clsCorectareDBWinDoc
         Dim SQL As String = ""
 
         ' cnn is opened once for all the ALTER statements, so it must be closed on entry.
+        Try
         cnn.Open()
 
         For Each tbl As Table In DB_2.Tables
@@ -812,10 +813,12 @@ Public Class clsCorectareDBWinDoc
                 End Select
             End If
         Next
-        cnn.Close()
+        Finally
+            cnn.Close()
 
-        DB_2.ActiveConnection = Nothing
-        DB_Master2.Close()
+            DB_2.ActiveConnection = Nothing
+            DB_Master2.Close()
+        End Try
 
         Return numarTabele
 
@@ -871,7 +874,8 @@ Public Class clsCorectareDBWinDoc
     ''' <param name="cnn">conexiunea la o baza de date</param>
     ''' <remarks></remarks>
     Private Shared Function StergereValoriDinDB(ByVal cnn As OleDbConnection, ByVal dt As DataTable, ByVal denumireTabel As String, ByVal numarLiniiDeSters As Long) As StatisticiBazaDate
-        ' Builds a DELETE whose WHERE compares every column of dt. Update runs it once for each
+        ' Builds a DELETE whose WHERE compares the counter column of dt, or every column when it is
+        ' missing. Update runs it once for each
         ' row in Deleted state, taking values from the row's original version.
         Dim daUpdate As OleDbDataAdapter = New OleDbDataAdapter("", cnn)
 
@@ -892,6 +896,10 @@ Public Class clsCorectareDBWinDoc
                 Continue For
             End If
 
+            If dt.Columns.Contains(_numeColoanaAutoNumber) AndAlso Column.ColumnName <> _numeColoanaAutoNumber Then
+                Continue For
+            End If
+
             Dim tipColoana As System.Data.OleDb.OleDbType
 
             ' Only these column types are mapped. Any other type throws here, outside the Try, so
@@ -899,6 +907,14 @@ Public Class clsCorectareDBWinDoc
             Select Case Column.DataType.Name
                 Case "Int32", "Int16"
                     tipColoana = OleDbType.Integer
+                Case "Int64"
+                    tipColoana = OleDbType.BigInt
+                Case "Byte"
+                    tipColoana = OleDbType.UnsignedTinyInt
+                Case "Single"
+                    tipColoana = OleDbType.Single
+                Case "Decimal"
+                    tipColoana = OleDbType.Decimal
                 Case "String"
                     tipColoana = OleDbType.VarWChar
                 Case "DateTime"
@@ -923,7 +939,8 @@ Public Class clsCorectareDBWinDoc
 
             If sqlUpdateWhere.Length > 0 Then sqlUpdateWhere += vbCrLf & "          AND "
             ' OLE DB binds "?" by position, so parameter order follows column order. "=?" never
-            ' matches NULL, so a row with a null in any column affects 0 rows. The adapter then
+            ' matches NULL, so without the counter column a row with a null in any column affects
+            ' 0 rows. The adapter then
             ' raises DBConcurrencyException, which is handled below.
             sqlUpdateWhere += "[" & Column.ColumnName & "]=?"
 
