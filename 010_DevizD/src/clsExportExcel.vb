@@ -20,6 +20,20 @@ Public Class clsExportExcel
     End Sub
 
     ''' <summary>
+    ''' Sheet name for one naming attempt: characters Excel does not allow in sheet names become _,
+    ''' and the name is shortened so that, with its counter suffix, it fits in 31 characters.
+    ''' </summary>
+    Private Shared Function numeFoaieExcel(ByVal numeFoaie As String, ByVal indice As Integer) As String
+        Dim sufix As String = IIf(indice = 0, "", "(" & CStr(indice) & ")").ToString
+        numeFoaie = numeFoaie & ""
+        For Each caracter As Char In ":\/?*[]"
+            numeFoaie = numeFoaie.Replace(caracter, "_"c)
+        Next
+        If numeFoaie.Length + sufix.Length > 31 Then numeFoaie = numeFoaie.Substring(0, 31 - sufix.Length)
+        Return numeFoaie & sufix
+    End Function
+
+    ''' <summary>
     ''' Pairs one grid tab page with the sheet name wanted for it. A list of these drives every
     ''' export, and item i becomes worksheet i.
     ''' </summary>
@@ -237,7 +251,7 @@ Public Class clsExportExcel
                             ' Setting a name the workbook rejects throws, and each failure retries
                             ' with a counter suffix: the sheet name, then the name with (1), then
                             ' with (2), and so on. The loop ends only when an assignment succeeds.
-                            _workSheet.Name = .NumeFoaie & IIf(indicele_Foaie = 0, "", "(" & CStr(indicele_Foaie) & ")").ToString
+                            _workSheet.Name = numeFoaieExcel(.NumeFoaie, indicele_Foaie)
                             esteNumeRedenumit = True
                         Catch ex As Exception
                             indicele_Foaie += 1
@@ -510,7 +524,7 @@ Public Class clsExportExcel
                     Dim indicele_Foaie As Integer = 0, esteNumeRedenumit As Boolean = False
                     While Not esteNumeRedenumit
                         Try
-                            _workSheet.Name = .NumeFoaie & IIf(indicele_Foaie = 0, "", "(" & CStr(indicele_Foaie) & ")").ToString
+                            _workSheet.Name = numeFoaieExcel(.NumeFoaie, indicele_Foaie)
                             esteNumeRedenumit = True
                         Catch ex As Exception
                             indicele_Foaie += 1
@@ -784,7 +798,7 @@ Public Class clsExportExcel
             Dim denumireStil = stil.denumireExcel
             ' adaug stilul denumit 
             ' cu toate setarile default(albe)
-            If workBookLoco.Styles(stil.ToString) Is Nothing Then workBookLoco.Styles.Add(denumireStil)
+            If workBookLoco.Styles(denumireStil) Is Nothing Then workBookLoco.Styles.Add(denumireStil)
             workBookLoco.Styles(denumireStil).Font.Name = "Arial"
             SeteazaBorduriStil(workBookLoco.Styles(denumireStil), stil._stilBordura)
             workBookLoco.Styles(denumireStil).Font.Color = SpreadsheetGear.Drawing.Color.FromArgb(Color.Black.ToArgb)
@@ -913,7 +927,7 @@ Public Class clsExportExcel
                     Dim indicele_Foaie As Integer = 0, esteNumeRedenumit As Boolean = False
                     While Not esteNumeRedenumit
                         Try
-                            _workSheet.Name = .NumeFoaie & IIf(indicele_Foaie = 0, "", "(" & CStr(indicele_Foaie) & ")").ToString
+                            _workSheet.Name = numeFoaieExcel(.NumeFoaie, indicele_Foaie)
                             esteNumeRedenumit = True
                         Catch ex As Exception
                             indicele_Foaie += 1
@@ -1190,7 +1204,7 @@ Public Class clsExportExcel
             Dim denumireStil = stil.denumireExcel
             ' adaug stilul denumit 
             ' cu toate setarile default(albe)
-            If workBookLoco.Styles(stil.ToString) Is Nothing Then workBookLoco.Styles.Add(denumireStil)
+            If workBookLoco.Styles(denumireStil) Is Nothing Then workBookLoco.Styles.Add(denumireStil)
             workBookLoco.Styles(denumireStil).Font.Name = "Arial"
             SeteazaBorduriStil(workBookLoco.Styles(denumireStil), stil._stilBordura)
             workBookLoco.Styles(denumireStil).Font.Color = SpreadsheetGear.Drawing.Color.FromArgb(Color.Black.ToArgb)
@@ -1319,7 +1333,7 @@ Public Class clsExportExcel
                     Dim indicele_Foaie As Integer = 0, esteNumeRedenumit As Boolean = False
                     While Not esteNumeRedenumit
                         Try
-                            _workSheet.Name = .NumeFoaie & IIf(indicele_Foaie = 0, "", "(" & CStr(indicele_Foaie) & ")").ToString
+                            _workSheet.Name = numeFoaieExcel(.NumeFoaie, indicele_Foaie)
                             esteNumeRedenumit = True
                         Catch ex As Exception
                             indicele_Foaie += 1
@@ -1617,7 +1631,7 @@ Public Class clsExportExcel
                     Dim indicele_Foaie As Integer = 0, esteNumeRedenumit As Boolean = False
                     While Not esteNumeRedenumit
                         Try
-                            _workSheet.Name = .NumeFoaie & IIf(indicele_Foaie = 0, "", "(" & CStr(indicele_Foaie) & ")").ToString
+                            _workSheet.Name = numeFoaieExcel(.NumeFoaie, indicele_Foaie)
                             esteNumeRedenumit = True
                         Catch ex As Exception
                             indicele_Foaie += 1
@@ -1960,7 +1974,7 @@ Public Class clsExportExcel
                     Dim indicele_Foaie As Integer = 0, esteNumeRedenumit As Boolean = False
                     While Not esteNumeRedenumit
                         Try
-                            _workSheet.Name = .NumeFoaie & IIf(indicele_Foaie = 0, "", "(" & CStr(indicele_Foaie) & ")").ToString
+                            _workSheet.Name = numeFoaieExcel(.NumeFoaie, indicele_Foaie)
                             esteNumeRedenumit = True
                         Catch ex As Exception
                             indicele_Foaie += 1
@@ -2164,7 +2178,7 @@ Public Class clsExportExcel
                     Dim indicele_Foaie As Integer = 0, esteNumeRedenumit As Boolean = False
                     While Not esteNumeRedenumit
                         Try
-                            _workSheet.Name = .NumeFoaie & IIf(indicele_Foaie = 0, "", "(" & CStr(indicele_Foaie) & ")").ToString
+                            _workSheet.Name = numeFoaieExcel(.NumeFoaie, indicele_Foaie)
                             esteNumeRedenumit = True
                         Catch ex As Exception
                             indicele_Foaie += 1
@@ -2182,7 +2196,7 @@ Public Class clsExportExcel
                             ' Value.ToString. DBNull reaches the last branch and becomes ="".
                             If IsNothing(Rand.Cells(Coloanaa.Index).Value) Then
                                 iRange.Formula = ""
-                            ElseIf IsNumeric(Rand.Cells(Coloanaa.Index).Value) AndAlso Not IsNothing(Rand.Cells(Coloanaa.Index).Tag) AndAlso CType(Rand.Cells(Coloanaa.Index).Tag, TagCelulaExcel).Stil.ToString.Contains("Number") Then
+                            ElseIf IsNumeric(Rand.Cells(Coloanaa.Index).Value) AndAlso Not IsNothing(Rand.Cells(Coloanaa.Index).Tag) AndAlso CType(Rand.Cells(Coloanaa.Index).Tag, TagCelulaExcel).Stil >= StiluriExport_PM.LinieNecesar AndAlso CType(Rand.Cells(Coloanaa.Index).Tag, TagCelulaExcel).Stil <= StiluriExport_PM.LinieDiferenta_Negativa Then
                                 iRange.Formula = utilDB.VirgulaInPunctDec(Optim.getDecimalValue(Rand.Cells(Coloanaa.Index).Value))
                             ElseIf Rand.Cells(Coloanaa.Index).Value.ToString.StartsWith("=") Then
                                 ' Formulas pass through before the length test, so they are never
