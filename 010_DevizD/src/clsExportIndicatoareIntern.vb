@@ -2,6 +2,7 @@ Option Compare Text
 
 Imports GarneTo.Utilitare
 Imports System.Data.SqlClient
+Imports System.Collections.Generic
 Imports GarneTo.ErrorReporting
 Imports GarneTo.FormatareControale
 
@@ -50,6 +51,7 @@ Public Class clsExportIndicatoareIntern
     Private _bis As Boolean = False
     Private _versiunePachet As String = ""
     Private _cale As String = ""
+    Private _exportEsuat As Boolean = False
 
     ''' <summary>
     ''' The whole export runs inside the constructor: one package per code in the comma-separated
@@ -72,7 +74,7 @@ Public Class clsExportIndicatoareIntern
             initializareDataTable()
             exportaIndicatorul(bgw, codColectie, codIndicator)
         Next
-        MessageBox.Show("Operatiunea de export a INDICATOARELOR s-a incheiat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If Not _exportEsuat Then MessageBox.Show("Operatiunea de export a INDICATOARELOR s-a incheiat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub initializareDataTable()
@@ -106,9 +108,10 @@ Public Class clsExportIndicatoareIntern
 
     Private Sub exportaIndicatorul(ByRef bgw As System.ComponentModel.BackgroundWorker, ByVal codColectie As String, ByVal codIndicator As String)
         Dim simbolIndicator As String = ""
+        Dim continuaExportul As Boolean = False
+        Dim tabeleTemporare As New List(Of String)
         Try
 
-            Dim continuaExportul As Boolean = False
 
             ' Adding columns by name works only on the fresh table from initializareDataTable. On
             ' a table that already has them, Add throws for the duplicate name.
@@ -207,6 +210,7 @@ Public Class clsExportIndicatoareIntern
                 cmdInto.ExecuteNonQuery()
                 If Not conexiuneDeschisa Then connStr.Close()
             End Using
+            tabeleTemporare.Add(tmpName)
 
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 6, "Export LinkVarianteMaterial..."))
             cmdText = "" & _
@@ -275,6 +279,7 @@ Public Class clsExportIndicatoareIntern
             "INNER JOIN " & tmpName & " As V ON DLR.codVarianta=V.codVarianta " & vbCrLf & _
              "GROUP BY L.codListaResurse"
             utilDB.executeNonQuery(cmdText, connStr)
+            tabeleTemporare.Add(tmpName1)
 
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 12, "Export LinkListaResurseMaterial..."))
             cmdText = "" & _
@@ -358,6 +363,7 @@ Public Class clsExportIndicatoareIntern
             "inner join " & tmpName1 & " LR on LR.codListaResurse = LLM.codListaREsurse) M" & vbCrLf & _
             "GROUP BY M.codMaterial"
             utilDB.executeNonQuery(cmdText, connStr)
+            tabeleTemporare.Add(tmpName2)
 
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 17, "Export Manopera..."))
             cmdText = "select MAX(M.codEx) AS codEx, M.codManopera, MAX(M.Denumire) AS Denumire, MAX(M.Pret449) AS Pret449, MAX(M.UM) AS UM" & vbCrLf & _
@@ -391,6 +397,7 @@ Public Class clsExportIndicatoareIntern
             "inner join " & tmpName1 & " LR on LR.codListaResurse = LLM.codListaREsurse) M" & vbCrLf & _
             "GROUP BY M.codManopera"
             utilDB.executeNonQuery(cmdText, connStr)
+            tabeleTemporare.Add(tmpName3)
 
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 18, "Export Utilaj..."))
             cmdText = "select MAX(M.codEx) As codEx, M.codUtilaj, MAX(M.ConsumCarburant) As ConsumCarburant, " & vbCrLf & _
@@ -495,8 +502,8 @@ Public Class clsExportIndicatoareIntern
             daOferte.SelectCommand.CommandText = cmdText
             daOferte.Fill(_tblLinkGrupUtilaj)
 
-            ' This point is reached only when every query above succeeded. Suffixed names left by
-            ' an interrupted run are skipped by the probe loops of later runs.
+            ' This point is reached only when every query above succeeded. On a failure the Catch
+            ' drops the tables created so far.
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 27, "Sterg temporare..."))
             cmdText = "DROP TABLE [dbo].[" & tmpName & "]"
             utilDB.executeNonQuery(cmdText, connStr)
@@ -506,6 +513,7 @@ Public Class clsExportIndicatoareIntern
             utilDB.executeNonQuery(cmdText, connStr)
             cmdText = "DROP TABLE [dbo].[" & tmpName3 & "]"
             utilDB.executeNonQuery(cmdText, connStr)
+            tabeleTemporare.Clear()
 
             ' Both source tables must hold at least one row. Otherwise Rows(0) throws and the
             ' export goes to Catch.
@@ -539,9 +547,18 @@ Public Class clsExportIndicatoareIntern
 
             continuaExportul = True
         Catch ex As Exception
-            ' Exit Sub does not skip the Finally block: the package is still built, written and
-            ' uploaded, holding only the tables filled before the failure.
+            ' Exit Sub does not skip the Finally block, but the package is written and uploaded
+            ' only when the export completed.
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(1, 1, "Intrerupt..."))
+            _exportEsuat = True
+            Using connSterge As New SqlConnection(utilDB.dataBaseConnectionString)
+                For Each tabel As String In tabeleTemporare
+                    Try
+                        utilDB.executeNonQuery("DROP TABLE [dbo].[" & tabel & "]", connSterge)
+                    Catch
+                    End Try
+                Next
+            End Using
             MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
             Exit Sub
         Finally
@@ -577,12 +594,13 @@ Public Class clsExportIndicatoareIntern
 
             Dim ag As clsArhiveP = New clsArhiveP()
             Dim arhivaXmlOf As String = ag.arhivaXmlOf
-            ' If the failure came before the symbol was read, simbolIndicator is still empty and
-            ' the path ends in "\.isind". The file name ignores _bis and the version, so a later
+            ' The file name ignores _bis and the version, so a later
             ' export of the same symbol to the same folder targets the same file.
-            Arhivare.arhiveaza(_cale & "\" & simbolIndicator.ToUpper & ".isind", dsDeviz, False, "", arhivaXmlOf)
+            If continuaExportul Then
+                Arhivare.arhiveaza(_cale & "\" & simbolIndicator.ToUpper & ".isind", dsDeviz, False, "", arhivaXmlOf)
 
-            UrcaPeFTP(_cale & "\" & simbolIndicator.ToUpper & ".isind")
+                UrcaPeFTP(_cale & "\" & simbolIndicator.ToUpper & ".isind")
+            End If
         End Try
     End Sub
 
@@ -602,8 +620,6 @@ Public Class clsExportIndicatoareIntern
 
     ''' <summary>
     ''' The upload happens inside the clsFtpIntern constructor; the instance is not used afterwards.
-    ''' denPachet is not reset between indicators. After an early failure, it still holds the
-    ''' previous indicator's name, or is empty for the first one.
     ''' </summary>
     Private Sub UrcaPeFTP(ByVal numeFisierManifestZip As String)
         Dim clsftp As clsFtpIntern = New clsFtpIntern(numeFisierManifestZip, denPachet, ".isind")
