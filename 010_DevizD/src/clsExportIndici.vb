@@ -38,8 +38,8 @@ Public Class clsExportIndici
 
         interval = ""
         ' Only the month and year of the chosen date count; the day is ignored. For luna 4 this
-        ' reads BETWEEN '4/1/an' AND '4/30/an'. DaysInMonth gives 29 for February in a leap year.
-        interval = " BETWEEN '" & luna & "/1/" & an & "' AND '" & luna & "/" & DateTime.DaysInMonth(an, luna).ToString & "/" & an & "'"
+        ' reads BETWEEN 'an0401' AND 'an0430' (yyyyMMdd). DaysInMonth gives 29 for February in a leap year.
+        interval = " BETWEEN '" & an.ToString("0000") & luna.ToString("00") & "01' AND '" & an.ToString("0000") & luna.ToString("00") & DateTime.DaysInMonth(an, luna).ToString("00") & "'"
 
         SelectMyCmdB = "SELECT     C.*" & vbCrLf & _
                             "FROM         CAEN C INNER JOIN" & vbCrLf & _
