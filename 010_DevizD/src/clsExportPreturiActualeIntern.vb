@@ -121,7 +121,7 @@ Public Class clsExportPreturiActualeIntern
                   " FROM MaterialTehnologic M " & _
                   "   WHERE (M.codMaterial<50000000 OR M.codMaterial>100000000) AND " & _
                   "       (NOT M.PretulMeu_DC Is NULL AND M.PretulMeu_DC>0) AND " & _
-                  "         M.Validat_DC = True " & _
+                  "         M.Validat_DC = 1 " & _
                   " "
 
             adp = New SqlDataAdapter("", cnn)
