@@ -129,7 +129,7 @@ Public Class clsExportRecapitulatii
         'FTP
         Dim ftp As New clsFtpIntern(denumireArhivaConDir, numarOfertei, extensie)
         'MYSQL ADD ONLINE RECAP
-        Dim myRec As New clsMysqlFunctii(dsRecapitulatie.Recapitulatii.Rows(0)("Denumire").ToString, numarOfertei, numarOfertei & "." & extensie, getDateValue(datarec), "", codMax, 0)
+        Dim myRec As New clsMysqlFunctii(dsRecapitulatie.Recapitulatii.Rows(0)("Denumire").ToString, numarOfertei, numarOfertei & extensie, getDateValue(datarec), "", codMax, 0)
 
     End Sub
 
