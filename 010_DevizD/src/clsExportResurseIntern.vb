@@ -171,9 +171,8 @@ Public Class clsExportResurseIntern
             Dim selectStr As String
             ' The range filter drops codes from 50000000 to 100000000 inclusive. For example,
             ' 49999999 and 100000001 are exported, while 50000000 and 100000000 are not. The
-            ' ISNULL expression has no alias, so the adapter names that column itself rather than
-            ' "Vagonabil".
-            selectStr = "SELECT codEx, codMaterial, Denumire, Greutate, Index449New, Pret449, Pret449New, UM, Fraht, MonedaFraht, ISNULL(Vagonabil,1) " & vbCrLf & _
+            ' ISNULL expression is aliased as "Vagonabil".
+            selectStr = "SELECT codEx, codMaterial, Denumire, Greutate, Index449New, Pret449, Pret449New, UM, Fraht, MonedaFraht, ISNULL(Vagonabil,1) AS Vagonabil " & vbCrLf & _
                          "FROM MaterialTehnologic WHERE codMaterial<50000000 OR codMaterial>100000000"
             adp = New SqlDataAdapter("", cnn)
             adp.SelectCommand.CommandText = selectStr
@@ -484,7 +483,7 @@ Public Class clsExportResurseIntern
             adp.Fill(_tblLinkMaterialTehnologicGrupeMaterialeLista)
 
             'insert la manopera
-            interogare = "SELECT M.codEx, M.codManopera, M.Denumire, M.Pret449, M.UM FROM Manopera AS M INNER JOIN Link_ListaResurse_Manopera L ON L.codManopera=M.codManopera"
+            interogare = "SELECT DISTINCT M.codEx, M.codManopera, M.Denumire, M.Pret449, M.UM FROM Manopera AS M INNER JOIN Link_ListaResurse_Manopera L ON L.codManopera=M.codManopera"
             adp.SelectCommand.CommandText = interogare
             adp.Fill(_tblManoperaLista)
 
@@ -495,7 +494,7 @@ Public Class clsExportResurseIntern
             adp.Fill(_tblUtilajLista)
 
             'insert la transport
-            interogare = "SELECT M.codEx, M.codTransport, M.Denumire, M.Pret449, M.UM, M.pretAlteCheltMoneda, M.pretManoperaMoneda, M.pretAlteChelt, M.pretManopera, M.ConsumCarburant " & vbCrLf & _
+            interogare = "SELECT DISTINCT M.codEx, M.codTransport, M.Denumire, M.Pret449, M.UM, M.pretAlteCheltMoneda, M.pretManoperaMoneda, M.pretAlteChelt, M.pretManopera, M.ConsumCarburant " & vbCrLf & _
                         " FROM Transport AS M INNER JOIN Link_ListaResurse_Transport L ON L.codTransport=M.codTransport"
             adp.SelectCommand.CommandText = interogare
             adp.Fill(_tblTransportLista)
@@ -553,7 +552,7 @@ Public Class clsExportResurseIntern
 
             bgo.ReportProgress(95)
 
-            ' Fifteen tables plus the version row, each with a distinct name, as a DataSet
+            ' Seventeen tables plus the version row, each with a distinct name, as a DataSet
             ' requires.
             Dim setDate As New DataSet("ListaResurse")
             setDate.Tables.Add(_tblListaResurse)
@@ -562,6 +561,8 @@ Public Class clsExportResurseIntern
             setDate.Tables.Add(_tblLinkListaResurseUtilaj)
             setDate.Tables.Add(_tblLinkListaResurseTransport)
             setDate.Tables.Add(_tblMaterialLista)
+            setDate.Tables.Add(_tblGrupeMaterialeLista)
+            setDate.Tables.Add(_tblLinkMaterialTehnologicGrupeMaterialeLista)
             setDate.Tables.Add(_tblManoperaLista)
             setDate.Tables.Add(_tblUtilajLista)
             setDate.Tables.Add(_tblTransportLista)
