@@ -61,19 +61,26 @@ Public Class clsFtpIntern
         Dim bytesRead As Int32
 
 
-        ' Retries until the file opens, with no limit or delay.
+        ' A file that cannot be opened ends the upload with the error.
         Do
         Try
             fs = ffServerInfo.OpenRead
             Exit Do
 
                 Catch
+                    Throw
         End Try
         Loop
 
 
         ' This is outside the try, so connection errors reach the caller.
-        Dim stream As System.IO.Stream = request.GetRequestStream
+        Dim stream As System.IO.Stream = Nothing
+        Try
+            stream = request.GetRequestStream
+        Catch
+            fs.Close()
+            Throw
+        End Try
 
 
         Try
