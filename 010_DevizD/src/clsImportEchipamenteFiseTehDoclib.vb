@@ -1063,6 +1063,8 @@ Public Class clsImportEchipamenteFiseTehDoclib
             tran.Rollback()
             bgw.ReportProgress(1, New Utilitare.Class_Param_Progress(1, 1, "Intrerupt..."))
             MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
+        Finally
+            cnn.Dispose()
         End Try
 
     End Sub
@@ -1361,13 +1363,13 @@ Public Class clsImportEchipamenteFiseTehDoclib
         ' codColectie.
         codColectie = (New Utilitare.clsGetCod("ColectiiFise", "codColectie", cnn, tran)).getCod
         ' With shared codes the sheet base is the collection code + 1, so collection 600 gives
-        ' sheets 602, 603... ultimulCod is raised by the sheet count: 507 with two sheets returns
-        ' 509.
+        ' sheets 602, 603... ultimulCod is raised to at least the last sheet code: two sheets
+        ' return 603.
         If Utilitare.clsGetCod.MergePeCodUnic Then
             'primul cod adaugat e codUnic + 1, dupa el vin cu 1, 2,... pozitiile
             codFisaTehnica = codColectie + 1
-            ultimulCod = ultimulCod + Utilitare.Optim.getLongValue(utilDB.executeScalar("SELECT COUNT(*) FROM xxxFisaTehnica " & _
-                           " WHERE codFisaTehnica IS NULL ", cnn, tran))
+            ultimulCod = Math.Max(ultimulCod, codFisaTehnica + Utilitare.Optim.getLongValue(utilDB.executeScalar("SELECT COUNT(*) FROM xxxFisaTehnica " & _
+                           " WHERE codFisaTehnica IS NULL ", cnn, tran)))
         Else
             'pe fise
             codFisaTehnica = (New Utilitare.clsGetCod("FisaTehnica", "codFisaTehnica", cnn, tran)).getCod - 1
