@@ -735,6 +735,8 @@ Public Class clsImportEchipamenteFiseTehWinDev
             tran.Rollback()
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
             ErrorReporting.MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
+        Finally
+            cnn.Dispose()
         End Try
     End Sub
 
@@ -1071,12 +1073,12 @@ Public Class clsImportEchipamenteFiseTehWinDev
         Dim codColectie As Long = New clsGetCod("ColectiiFise", "codColectie", cnn, tran).getCod()
         Dim codFisaTehnica As Long
         If clsGetCod.MergePeCodUnic = True Then
-            ' Example in unique-code mode: collection 2000 gives sheets 2002, 2003, ... A previous
-            ' last code of 1007 with 4 sheets returns 1011. In separate mode the returned value is
-            ' 0.
+            ' Example in unique-code mode: collection 2000 gives sheets 2002, 2003, ... With 4
+            ' sheets the returned last code is 2005, unless the previous last code is higher. In
+            ' separate mode the returned value is 0.
             codFisaTehnica = codColectie + 1
-            ultimulCod = ultimulCod + Optim.getLongValue(utilDB.executeScalar("SELECT COUNT(*) FROM xxxFisaTehnica" _
-                                    & "  WHERE codFisaTehnica IS NULL ", cnn, tran))
+            ultimulCod = Math.Max(ultimulCod, codFisaTehnica + Optim.getLongValue(utilDB.executeScalar("SELECT COUNT(*) FROM xxxFisaTehnica" _
+                                    & "  WHERE codFisaTehnica IS NULL ", cnn, tran)))
         Else
             codFisaTehnica = New clsGetCod("FisaTehnica", "codFisaTehnica", cnn, tran).getCod - 1
             ultimulCod = 0
