@@ -76,7 +76,7 @@ Partial Public Class clsImportEchipamenteFiseTehWord
                     Dim val As String = WordTable.Cell(I, c).Range.Text
 
                 Catch ex As Exception
-                    c += 1
+                    Continue For
                 End Try
 
             Next
