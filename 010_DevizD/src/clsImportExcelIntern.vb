@@ -96,7 +96,7 @@ Public Class clsImportExcelIntern
                     End Try
 
                 Next
-                If nrAparitii > 1 Then
+                If nrAparitii > 0 Then
 
                     areDublicate = True
                 End If
@@ -190,6 +190,9 @@ Public Class clsImportExcelIntern
         ' Runs when DoWork ends, including when it threw.
         tegutseb = False
         EndedAt = "Terminat   : " + Format(Now, "h:mm:ss") + "." & Now.Millisecond
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Eroare")
+        End If
         If Notifieonend = True Then
             MsgBox(Timestamp, , "Proces gata")
         End If
