@@ -138,12 +138,19 @@ Public Class clsImportIndiciDC
         'pentru fiecare rand modificat se sterg toate randurile cu acelasi Prefix din BD
         Dim d As dsImportExportIndici.IndiciCAENRow
         Dim ir As Integer
-        ' Each incoming codCAEN/PrefixData group replaces the stored group as a whole. Old rows
-        ' are marked deleted here, and the new ones are inserted after.
+        ' Each incoming codCAEN/PrefixData group replaces the stored group as a whole. One old row
+        ' per group is marked deleted here, since its DELETE removes the whole group, the other
+        ' old rows are only dropped from the local table, and the new ones are inserted after.
         For Each d In dataSetulDC.IndiciCAEN.Rows
             Dim rowsCAEN() As System.Data.DataRow = dsCAEN.Tables(0).Select("codCAEN=" & d.codCAEN & " AND PrefixData=" & d.PrefixData)
+            Dim primulRand As Boolean = True
             For Each rowCAEN As System.Data.DataRow In rowsCAEN
-                rowCAEN.Delete()
+                If primulRand Then
+                    rowCAEN.Delete()
+                    primulRand = False
+                Else
+                    dsCAEN.Tables(0).Rows.Remove(rowCAEN)
+                End If
             Next
         Next
 
@@ -190,7 +197,7 @@ Public Class clsImportIndiciDC
             Dim sqlSelect As String = "UPDATE IndexReferinta SET DataPretReferinta=" & Optim.DataInString(row.Data) _
                         & " WHERE IndexPretReferinta=" & row.PrefixData
 
-            utilDB.executeNonQuery(sqlSelect)
+            utilDB.executeNonQuery(sqlSelect, cnn, tran)
 
         Next
     End Sub
