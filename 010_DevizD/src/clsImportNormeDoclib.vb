@@ -63,9 +63,13 @@ Public Class clsImportNormeDoclib
             calculPretRef()
 
         Catch ex As Exception
-            tran.Rollback()
+            If tran.Connection IsNot Nothing Then tran.Rollback()
             bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
             MessageBoxEroare.Show(Windows.Forms.MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
+        Finally
+            tran.Dispose()
+            cmd.Dispose()
+            cnn.Dispose()
         End Try
     End Sub
 
@@ -238,8 +242,8 @@ Public Class clsImportNormeDoclib
         ' appears.
         strSQL = "UPDATE xxxNormeDoclib SET codVarianta = " & strCodVar & " + y.IndexPoz, ResursaNoua=1 " & vbCrLf & _
         "FROM xxxNormeDoclib x INNER JOIN " & vbCrLf & _
-        " (SELECT row_number() over (order by PozUnica) As IndexPoz, Simbol  FROM xxxNormeDoclib " & _
-        " WHERE codResursa IS NULL AND Tip =0) y ON x.Simbol=y.Simbol " & vbCrLf & _
+        " (SELECT row_number() over (order by PozUnica) As IndexPoz, PozUnica  FROM xxxNormeDoclib " & _
+        " WHERE codResursa IS NULL AND Tip =0) y ON x.PozUnica=y.PozUnica " & vbCrLf & _
         "WHERE x.codResursa IS NULL AND x.Tip=0;" & vbCrLf & vbCrLf & _
         "UPDATE xxxNormeDoclib SET codResursa = " & strCodSALA & " + y.IndexPoz, ResursaNoua=1, Pret449=" & _
             utilDB.VirgulaInPunctDec(coefLunaBaza) & vbCrLf & _
