@@ -369,12 +369,17 @@ FROM         xxxPretMaterialOferta AS XM
                     dtXCAEN.ImportRow(mat)
                 Next
                 dtXCAEN.AcceptChanges()
+                Dim materialeSterse As New System.Collections.Generic.List(Of String)
                 For Each linkurile As dsImportOferteDC.Link_MaterialOferta_CPSARow In dtXCAEN.Rows
                     ' A link row is marked Deleted only when its material already has links
-                    ' stored.
-                    For Each r As DataRow In linkMaterialOfertaCPSA.Tables(0).Select("codMaterialOferta=" & linkurile.codMaterialOferta)
-                        linkurile.Delete()
-                    Next
+                    ' stored, and only the first such row of each material.
+                    Dim codMat As String = linkurile.codMaterialOferta.ToString
+                    If Not materialeSterse.Contains(codMat) Then
+                        For Each r As DataRow In linkMaterialOfertaCPSA.Tables(0).Select("codMaterialOferta=" & codMat)
+                            linkurile.Delete()
+                            materialeSterse.Add(codMat)
+                        Next
+                    End If
                 Next
                 adp.Update(dtXCAEN)
 
