@@ -122,21 +122,21 @@ Public Class clsImportResurse
         ' This insert runs in both modes and adds only codes missing from MaterialTehnologic.
         ' GROUP BY with MAX folds duplicate codes into one row, with each column taking its own
         ' maximum, so values can come from different source rows. For one code, staged rows
-        ' (Denumire A, Pret449 20) and (Denumire B, Pret449 10) insert (B, 20). Vagonabil is
-        ' grouped on rather than aggregated, so one code staged with two Vagonabil values inserts
-        ' two rows.
+        ' (Denumire A, Pret449 20) and (Denumire B, Pret449 10) insert (B, 20). Vagonabil takes
+        ' the highest value staged for the code, so each code inserts a single row.
         sql = "INSERT INTO MaterialTehnologic " & _
                         "             ( codEx, codMaterial, Denumire, Greutate, " & _
                         "               Index449New, Pret449, Pret449New, UM, Fraht, MonedaFraht, Vagonabil)  " & _
                         " " & _
                         "   SELECT     MAX(XLR.codEx) AS codEx, XLR.codMaterial, MAX(XLR.Denumire) AS Denumire, MAX(XLR.Greutate) AS Greutate,     " & _
                         "              MAX(XLR.Index449New) AS Index449New, MAX(XLR.Pret449) AS Pret449, MAX(XLR.Pret449New) AS Pret449New, MAX(XLR.UM) AS UM,    " & _
-                        "              MAX(XLR.Fraht) AS Fraht, MAX(XLR.MonedaFraht) AS MonedaFraht, XLR.Vagonabil  " & _
+                        "              MAX(XLR.Fraht) AS Fraht, MAX(XLR.MonedaFraht) AS MonedaFraht, " & _
+                        "              (SELECT TOP 1 X2.Vagonabil FROM xxxMaterialTehnologic AS X2 WHERE X2.codMaterial = XLR.codMaterial ORDER BY X2.Vagonabil DESC) AS Vagonabil  " & _
                         "          FROM         xxxMaterialTehnologic AS XLR                      " & _
                         "                          LEFT OUTER JOIN                                " & _
                         "                      MaterialTehnologic AS LR                           " & _
                         "                      ON XLR.codMaterial = LR.codMaterial                " & _
-                        " WHERE  (LR.codMaterial IS NULL)     GROUP BY  XLR.codMaterial , XLR.Vagonabil   "
+                        " WHERE  (LR.codMaterial IS NULL)     GROUP BY  XLR.codMaterial   "
         i = 0
         i = utilDB.executeNonQuery(sql, cnn, tran)
         ' The staging table is created and dropped within the import transaction, so after a
