@@ -75,7 +75,7 @@ Partial Public Class clsImportToSQLServer
            "                   ) LEFT JOIN " & vbCrLf & _
            "                       (" & vbCrLf & _
            "                           SELECT Lk_Mat_CPSA.codMaterial, Lk_Mat_CPSA.codCAEN AS codGrup1, Lk_Mat_CPSA.codCPSA AS codGrup2," & vbCrLf & _
-           "                               CPSA.Denumire AS DenumireGrup1, CAEN.Denumire AS DenumireGrup2" & vbCrLf & _
+           "                               CAEN.Denumire AS DenumireGrup1, CPSA.Denumire AS DenumireGrup2" & vbCrLf & _
            "                           FROM " & vbCrLf & _
            "                               (" & _PrfLkTbMainInv & "Link_MaterialCPSA AS Lk_Mat_CPSA " & vbCrLf & _
            "                                   INNER JOIN " & _PrfLkTbMainInv & "CPSA AS CPSA" & vbCrLf & _
