@@ -375,10 +375,10 @@ Partial Public Class clsImportToSQLServer
         _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBSurse)
 
         ' When the update matched no row, the collection is missing from the imported set, so it
-        ' is inserted with this code and name.
+        ' is inserted with this code, name and position.
         If Optim.getLongValue(_rezultatAccess) = 0 Then
-            _sqls = "   INSERT INTO ColectiiIndicatoare (codColectie, Denumire)" & vbCrLf & _
-                    "   VALUES (" & codColectie & ", '" & Replace(Denumire, "'", "''") & "')"
+            _sqls = "   INSERT INTO ColectiiIndicatoare (codColectie, Denumire, Pozitie)" & vbCrLf & _
+                    "   VALUES (" & codColectie & ", '" & Replace(Denumire, "'", "''") & "', " & pozitie & ")"
             _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBSurse)
         End If
 
