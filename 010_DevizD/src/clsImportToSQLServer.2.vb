@@ -15,7 +15,7 @@ Partial Public Class clsImportToSQLServer
         Try
             Try
                 ' The backup service is stopped while the database is built. It is started again
-                ' on success and when an exception is caught. A failure to stop it does not block
+                ' when the function returns. A failure to stop it does not block
                 ' the transfer.
                 Dim prc As Process = Process.Start("net", "stop ""Backup baze de date GarneTo""")
                 prc.WaitForExit()
@@ -151,6 +151,8 @@ Partial Public Class clsImportToSQLServer
             If _Surse Then
                 If RaporteazaProgres("", tipRaporteazaProgres.Inceput_UploadSurse) = _
                     tipRaportareProgres.Cancelled Then
+                    trans.Rollback()
+                    cnn.Close()
                     Return tipRaportareProgres.Cancelled
                 End If
                 CreateStructure(cnn, trans, sursaDB)
@@ -170,8 +172,11 @@ Partial Public Class clsImportToSQLServer
                     Try
                         ' Removes the half-built database and its folder. Failures are ignored so
                         ' that the cancellation still returns.
+                        trans.Rollback()
+                        cnn.Close()
+                        SqlConnection.ClearPool(cnn)
                         Sir_Execute = "DROP DATABASE [" & nume_DB.Replace("]", "]]") & "]"
-                        utilDB.executeNonQuery(Sir_Execute, cnn)
+                        utilDB.executeNonQuery(Sir_Execute, New SqlConnection(utilDB.serverConnectionString(utilDB.caleServer(False), 180)))
                         Directory.Delete(_caleFolderSQLServer & "\" & nume_DB)
                     Catch
 
@@ -182,6 +187,8 @@ Partial Public Class clsImportToSQLServer
             If _Investitii And Not _doarStock Then
                 If RaporteazaProgres("", tipRaporteazaProgres.Inceput_UploadInvestitii) = _
                     tipRaportareProgres.Cancelled Then
+                    trans.Rollback()
+                    cnn.Close()
                     Return tipRaportareProgres.Cancelled
                 End If
                 CreateStructure(cnn, trans, sursaDBInvest)
@@ -199,8 +206,11 @@ Partial Public Class clsImportToSQLServer
 
                     End Try
                     Try
+                        trans.Rollback()
+                        cnn.Close()
+                        SqlConnection.ClearPool(cnn)
                         Sir_Execute = "DROP DATABASE [" & nume_DB.Replace("]", "]]") & "]"
-                        utilDB.executeNonQuery(Sir_Execute, cnn)
+                        utilDB.executeNonQuery(Sir_Execute, New SqlConnection(utilDB.serverConnectionString(utilDB.caleServer(False), 180)))
                         Directory.Delete(_caleFolderSQLServer & "\" & nume_DB)
                     Catch
 
@@ -230,6 +240,7 @@ Partial Public Class clsImportToSQLServer
                     cmdExe.CommandTimeout = cnn.ConnectionTimeout
                     Dim upDBC As New updateDBClient(cmdExe, "493", True)
                     Sir_Execute = "SELECT codDeviz FROM Deviz"
+                    cmdExe.CommandText = Sir_Execute
                     dt = New DataTable
                     Dim dad As New SqlDataAdapter(cmdExe)
                     dad.Fill(dt)
@@ -244,6 +255,7 @@ Partial Public Class clsImportToSQLServer
                     CompactareDB(nume_DB, cnn)
                     cnn.Open()
                     trans = cnn.BeginTransaction
+                    cmdExe.Transaction = trans
                     Try
                         ' Recalculation errors are ignored, and the transaction is still
                         ' committed.
@@ -281,7 +293,9 @@ Partial Public Class clsImportToSQLServer
                 If _Investitii AndAlso Not _doarStock Then
                     File.Delete(sursaDBInvest)
                 End If
-                File.Delete(sursaDB)
+                If File.Exists(sursaDB) Then
+                    File.Delete(sursaDB)
+                End If
             Catch
                 MessageBox.Show("Bazele de date temporare nu au putut fi sterse...")
             End Try
@@ -290,26 +304,21 @@ Partial Public Class clsImportToSQLServer
                    Format(totaltime.Minutes, "#,#00") & ":" & _
                    Format(totaltime.Seconds, "#,#00") & "." & _
                    Format(totaltime.Milliseconds, "000"))
-            Try
-                Dim prc As Process = Process.Start("net", "start ""Backup baze de date GarneTo""")
-                prc.WaitForExit()
-            Catch
-
-            End Try
             ' Nothing means success. Cancellation returns Cancelled, and an exception returns a
             ' rezultatimport.
             Return Nothing
         Catch ex As Exception
+            ' Carries the step-by-step result together with the exception that stopped the
+            ' transfer.
+            Return New rezultatimport(_RezultatImportPasCuPas, ex)
+
+        Finally
             Try
                 Dim prc As Process = Process.Start("net", "start ""Backup baze de date GarneTo""")
                 prc.WaitForExit()
             Catch
 
             End Try
-            ' Carries the step-by-step result together with the exception that stopped the
-            ' transfer.
-            Return New rezultatimport(_RezultatImportPasCuPas, ex)
-
         End Try
 
     End Function
