@@ -125,6 +125,7 @@ Partial Public Class clsImportToSQLServer
             _sqls = "INSERT INTO IstoricInterogari" & vbCrLf & _
                    "   SELECT IstoricInterogari.*" & vbCrLf & _
                    "   FROM " & _PrfLkTbMainSurse & "IstoricInterogari AS IstoricInterogari"
+            _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBSurse)
             If tipRaportareProgres.Cancelled = RaporteazaProgres("Done", tipRaporteazaProgres.PasIntermediar_Sfarsit) Then Return tipRaportareProgres.Cancelled
         End If
 
@@ -161,18 +162,21 @@ Partial Public Class clsImportToSQLServer
             _sqls = "INSERT INTO PretEnergieElectrica" & vbCrLf & _
                    "   SELECT PretEnergieElectrica.*" & vbCrLf & _
                    "   FROM " & _PrfLkTbMainSurse & "PretEnergieElectrica AS PretEnergieElectrica"
+            _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBSurse)
             If tipRaportareProgres.Cancelled = RaporteazaProgres("Done", tipRaporteazaProgres.PasIntermediar_Sfarsit) Then Return tipRaportareProgres.Cancelled
 
             If tipRaportareProgres.Cancelled = RaporteazaProgres("Import PretInitial.....", tipRaporteazaProgres.PasIntermediar_Inceput) Then Return tipRaportareProgres.Cancelled
             _sqls = "INSERT INTO PretInitial" & vbCrLf & _
                    "   SELECT PretInitial.*" & vbCrLf & _
                    "   FROM " & _PrfLkTbMainSurse & "PretInitial AS PretInitial"
+            _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBSurse)
             If tipRaportareProgres.Cancelled = RaporteazaProgres("Done", tipRaporteazaProgres.PasIntermediar_Sfarsit) Then Return tipRaportareProgres.Cancelled
 
             If tipRaportareProgres.Cancelled = RaporteazaProgres("Import SalariuMediu.....", tipRaporteazaProgres.PasIntermediar_Inceput) Then Return tipRaportareProgres.Cancelled
             _sqls = "INSERT INTO SalariuMediu" & vbCrLf & _
                    "   SELECT SalariuMediu.*" & vbCrLf & _
                    "   FROM " & _PrfLkTbMainSurse & "SalariuMediu AS SalariuMediu"
+            _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBSurse)
             If tipRaportareProgres.Cancelled = RaporteazaProgres("Done", tipRaporteazaProgres.PasIntermediar_Sfarsit) Then Return tipRaportareProgres.Cancelled
 
             If tipRaportareProgres.Cancelled = RaporteazaProgres("Import SetariColoaneGrid.....", tipRaporteazaProgres.PasIntermediar_Inceput) Then Return tipRaportareProgres.Cancelled
