@@ -70,11 +70,11 @@ Partial Public Class clsImportToSQLServer
             ' from the estimate.
             _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnAccess)
 
-            ' Start the generated group codes one above the largest code copied from the estimate.
+            ' Start the generated group codes one above the largest code in the estimate.
             ' Counter values are distinct positive numbers, so codGrupResursaCounter plus this
             ' base never collides with an existing code or with another generated code. Example:
             ' max 50, counter 3 gives 54.
-            Dim contorGrupResurse As Long = 1 + Optim.getLongValue(utilDBMSAccess.ExecuteScalar("SELECT MAX(codGrupResursa) FROM LinkRaportExecutieArticol", cnnAccess))
+            Dim contorGrupResurse As Long = 1 + Optim.getLongValue(utilDBMSAccess.ExecuteScalar("SELECT MAX(codGrupResursa) FROM Link_DevizArticol", cnnAccess))
 
             _sqls = "   UPDATE LinkRaportExecutieArticol" & vbCrLf & _
                     "   SET codGrupResursa=codGrupResursaCounter+" + contorGrupResurse.ToString & vbCrLf & _
