@@ -49,6 +49,7 @@ Partial Public Class clsImportToSQLServer
         cnn2.Open(utilDBMSAccess.CnnString(caleDB))
 
         catalog.ActiveConnection = cnn2
+        Try
 
         Dim table As ADOX.Table
         Dim columnsList As String
@@ -135,6 +136,14 @@ Partial Public Class clsImportToSQLServer
                                     columnsList &= " BIT"
                                 Case ADOX.DataTypeEnum.adLongVarBinary
                                     columnsList &= " VARBINARY(MAX)"
+                                Case ADOX.DataTypeEnum.adCurrency
+                                    columnsList &= " MONEY"
+                                Case ADOX.DataTypeEnum.adUnsignedTinyInt
+                                    columnsList &= " TINYINT"
+                                Case ADOX.DataTypeEnum.adSingle
+                                    columnsList &= " REAL"
+                                Case ADOX.DataTypeEnum.adGUID
+                                    columnsList &= " UNIQUEIDENTIFIER"
                                 Case Else
                                     ' An unmapped type only shows its name. The column is then
                                     ' left without a type in the CREATE TABLE statement.
@@ -366,6 +375,13 @@ Reincearca:
 
         Return tipRaportareProgres.Continuare
 
+        Finally
+            If cnn2.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                catalog.ActiveConnection = Nothing
+                cnn2.Close()
+            End If
+        End Try
+
     End Function
     ''' <summary>
     ''' Reads the whole table from Access on its own OleDb connection, then inserts every row into
@@ -441,21 +457,31 @@ Reincearca:
                     type = SqlDbType.Bit
                 Case "Int64"
                     type = SqlDbType.BigInt
+                Case "Decimal"
+                    type = SqlDbType.Money
+                Case "Byte"
+                    type = SqlDbType.TinyInt
+                Case "Single"
+                    type = SqlDbType.Real
+                Case "Byte[]"
+                    type = SqlDbType.VarBinary
+                Case "Guid"
+                    type = SqlDbType.UniqueIdentifier
                 Case Else
                     type = SqlDbType.Bit
             End Select
 
 
-            ' A hyphen is not valid in a parameter name, so it becomes an underscore, e.g. column
-            ' Pret-Unitar gets @par_Pret_Unitar. The bracketed column name in the INSERT keeps the
-            ' hyphen.
-            adpSQL.InsertCommand.Parameters.Add(New SqlClient.SqlParameter("@par_" & cln.ColumnName.Replace("-", "_"), type, 0, ParameterDirection.Input, 18, 0, "" & cln.ColumnName & "", DataRowVersion.Current, False, Nothing, "", "", ""))
+            ' A character that is not valid in a parameter name, such as a hyphen or a space,
+            ' becomes an underscore, e.g. column Pret-Unitar gets @par_Pret_Unitar. The bracketed
+            ' column name in the INSERT keeps the original characters.
+            adpSQL.InsertCommand.Parameters.Add(New SqlClient.SqlParameter("@par_" & System.Text.RegularExpressions.Regex.Replace(cln.ColumnName, "\W", "_"), type, 0, ParameterDirection.Input, 18, 0, "" & cln.ColumnName & "", DataRowVersion.Current, False, Nothing, "", "", ""))
 
             If campuri.Length > 0 Then campuri = campuri & ", "
             campuri = campuri & "[" & cln.ColumnName & "]"
 
             If par.Length > 0 Then par = par & ", "
-            par = par & "@par_" & cln.ColumnName.Replace("-", "_")
+            par = par & "@par_" & System.Text.RegularExpressions.Regex.Replace(cln.ColumnName, "\W", "_")
 
         Next
 
