@@ -31,6 +31,7 @@ Partial Public Class clsImportToSQLServer
             For i As Integer = 0 To lista.Count - 1
                 ' Option Compare Text makes these names match case-insensitively, and Trim drops
                 ' surrounding spaces before the match.
+                If lista(i).ToString.Trim.StartsWith("MSys", StringComparison.OrdinalIgnoreCase) Then Continue For
                 Select Case lista(i).ToString.Trim
                     Case "MSysAccessObjects"
                         Continue For
