@@ -31,6 +31,7 @@ Partial Public Class clsImportToSQLServer
 
         ' connM1 is opened once here and stays open for every write until the end of the routine.
         connM1.Open()
+        Try
         lstMesaje.Items.Add("Corectia A1 !")
         lstMesaje.SelectedIndex = lstMesaje.Items.Count - 1
         mesaj += "A1" + vbCrLf
@@ -523,19 +524,21 @@ numarulAFostSchimbat:
         mesaj += "B8" + vbCrLf
 
 
-        ' For each codManopera with several rows, a row survives only when its codCOR and codCOR2
-        ' both equal the group maxima. Example: rows (5,1) and (5,9) give maxima (5,9), so only
-        ' (5,9) is kept.
+        ' For each codManopera with several rows, only rows with the largest codCOR survive, and
+        ' among them only those with the largest codCOR2. Example: rows (5,1) and (5,9) keep
+        ' only (5,9); rows (5,1) and (3,9) keep only (5,1).
         strSql = "SELECT codManopera, MAX(codCOR) As codCOR, MAX(codCOR2) As codCOR2,Count(codManopera) AS CountCodManopera " & _
         " FROM Link_ManoperaCOR GROUP BY codManopera HAVING Count(codManopera) > 1"
         dtr = utilDBMSAccess.ExecuteReader(strSql, connM)
 
         While dtr.Read
             strSql = "DELETE * FROM Link_ManoperaCOR WHERE codManopera=" & dtr("codManopera").ToString & _
-               " AND (codCOR<>" & dtr("codCOR").ToString & " OR codCOR2<>" & dtr("codCOR2").ToString & ")"
+               " AND codCOR<>" & dtr("codCOR").ToString
             utilDBMSAccess.ExecuteNonQuery(strSql, connM1)
         End While
         dtr.Close()
+        strSql = "DELETE * FROM Link_ManoperaCOR WHERE codCOR2 < (SELECT MAX(L2.codCOR2) FROM Link_ManoperaCOR AS L2 WHERE L2.codManopera = Link_ManoperaCOR.codManopera)"
+        utilDBMSAccess.ExecuteNonQuery(strSql, connM1)
         connM.Close()
 
         '------------------------------------------------------------------
@@ -554,10 +557,12 @@ numarulAFostSchimbat:
 
         While dtr.Read
             strSql = "DELETE * FROM Link_MaterialCPSA WHERE codMaterial=" & dtr("codMaterial").ToString & _
-               " AND (codCAEN<>" & dtr("codCAEN").ToString & " OR codCPSA<>" & dtr("codCPSA").ToString & ")"
+               " AND codCAEN<>" & dtr("codCAEN").ToString
             utilDBMSAccess.ExecuteNonQuery(strSql, connM1)
         End While
         dtr.Close()
+        strSql = "DELETE * FROM Link_MaterialCPSA WHERE codCPSA < (SELECT MAX(L2.codCPSA) FROM Link_MaterialCPSA AS L2 WHERE L2.codMaterial = Link_MaterialCPSA.codMaterial)"
+        utilDBMSAccess.ExecuteNonQuery(strSql, connM1)
         connM.Close()
 
         '------------------------------------------------------------------
@@ -575,10 +580,12 @@ numarulAFostSchimbat:
 
         While dtr.Read
             strSql = "DELETE * FROM Link_OfertaCPSA WHERE codMaterialOferta=" & dtr("codMaterialOferta").ToString & _
-               " AND (codCAEN<>" & dtr("codCAEN").ToString & " OR codCPSA<>" & dtr("codCPSA").ToString & ")"
+               " AND codCAEN<>" & dtr("codCAEN").ToString
             utilDBMSAccess.ExecuteNonQuery(strSql, connM1)
         End While
         dtr.Close()
+        strSql = "DELETE * FROM Link_OfertaCPSA WHERE codCPSA < (SELECT MAX(L2.codCPSA) FROM Link_OfertaCPSA AS L2 WHERE L2.codMaterialOferta = Link_OfertaCPSA.codMaterialOferta)"
+        utilDBMSAccess.ExecuteNonQuery(strSql, connM1)
         connM.Close()
 
         '------------------------------------------------------------------
@@ -707,10 +714,10 @@ numarulAFostSchimbat:
         "   WHERE (((PMO.codPretMaterialOferta)<0 Or (PMO.codPretMaterialOferta)>100000000) " & vbCrLf & _
         "        AND ((MO.codPartener)<>10))"
 
-        ' The loop runs while the smallest out-of-range price code of non-10 partners is above 0.
+        ' The loop runs while an out-of-range price code of non-10 partners exists (minimum not 0).
         ' Worked example: if the smallest such code is 100,000,050 and GetCod returns 2,000, then
         ' diferenta = 100,000,050 - 2,000 - 2 = 99,998,048. That moves the code to 2,002.
-        Do While Optim.getDoubleValue(utilDBMSAccess.ExecuteScalar(strSql, connM1)) > 0
+        Do While Optim.getDoubleValue(utilDBMSAccess.ExecuteScalar(strSql, connM1)) <> 0
             Try
                 Dim codMinPretMaterialOferta As Long = GetCod("codPretMaterialOferta", "PretmaterialOferta", connM1)
                 Dim codMinExistent As Long = CLng(utilDBMSAccess.ExecuteScalar(strSql, connM1))
@@ -718,13 +725,14 @@ numarulAFostSchimbat:
                 Dim diferenta As Long = codMinExistent - codMinPretMaterialOferta - 2
                 ' Every matching code is lowered by the same diferenta, so the codes keep their
                 ' relative order and spacing. Rows of codPartener 10 are never moved.
-                strSql = "   UPDATE MaterialOferta AS MO INNER JOIN PretMaterialOferta AS PMO " & vbCrLf & _
+                Dim strSqlUpdate As String = "   UPDATE MaterialOferta AS MO INNER JOIN PretMaterialOferta AS PMO " & vbCrLf & _
                 "       ON MO.codMaterialOferta = PMO.codMaterialOferta " & vbCrLf & _
                 "   SET PMO.codPretMaterialOferta=PMO.codPretMaterialOferta-" & diferenta & vbCrLf & _
                 "   WHERE (((PMO.codPretMaterialOferta)<0 Or (PMO.codPretMaterialOferta)>100000000) " & vbCrLf & _
                 "       AND ((MO.codPartener)<>10))"
-                utilDBMSAccess.ExecuteNonQuery(strSql, connM1)
+                utilDBMSAccess.ExecuteNonQuery(strSqlUpdate, connM1)
             Catch ex As Exception
+                Exit Do
             End Try
         Loop
 
@@ -841,5 +849,9 @@ numarulAFostSchimbat:
 
         lstMesaje.Items.Add("Corectarea preturilor duplicate s-a incheiat cu succes !")
         lstMesaje.SelectedIndex = lstMesaje.Items.Count - 1
+        Finally
+            connM.Close()
+            connM1.Close()
+        End Try
     End Sub
 End Class
