@@ -19,7 +19,7 @@ Partial Public Class clsImportToSQLServer
         Dim codEnuntare As Integer
         If Not IsDBNull(rez) Then
             codEnuntare = CInt(rez) + 1
-            If codEnuntare < 50000000 Then
+            If codEnuntare < 50000001 Then
                 codEnuntare = 50000001
             End If
         Else
