@@ -45,6 +45,7 @@ Partial Public Class clsImportToSQLServer
                 " SELECT FisierMain.codFisier-FisierMain.Aplicat*100 AS codFisier, LinkInvestitieFisier.codInvestitie-5e7+1*" & IncrementStructura & " AS codStructura" & vbCrLf & _
                 " FROM " & _PrfLkTbMainInv & "Fisier AS FisierMain INNER JOIN " & _PrfLkTbMainInv & "LinkInvestitieFisier AS LinkInvestitieFisier ON" & vbCrLf & _
                 " FisierMain.codFisier = LinkInvestitieFisier.codFisier" & vbCrLf & _
+                " WHERE FisierMain.Aplicat<4" & vbCrLf & _
                 " GROUP BY FisierMain.codFisier-FisierMain.Aplicat*100, LinkInvestitieFisier.codInvestitie"
         _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBInvestitii)
         If RaporteazaProgres("Done", tipRaporteazaProgres.PasIntermediar_Sfarsit) = tipRaportareProgres.Cancelled Then
@@ -59,6 +60,7 @@ Partial Public Class clsImportToSQLServer
         _sqls = "INSERT INTO Link_Structura_Fisier" & vbCrLf & _
                 " SELECT FisierMain.codFisier-FisierMain.Aplicat*100 AS codFisier, LinkObiectFisier.codObiect-5e7+2*" & IncrementStructura & " AS codStructura" & vbCrLf & _
                 " FROM " & _PrfLkTbMainInv & "Fisier AS FisierMain INNER JOIN " & _PrfLkTbMainInv & "LinkObiectFisier AS LinkObiectFisier ON FisierMain.codFisier = LinkObiectFisier.codFisier" & vbCrLf & _
+                " WHERE FisierMain.Aplicat<4" & vbCrLf & _
                 " GROUP BY FisierMain.codFisier-FisierMain.Aplicat*100, LinkObiectFisier.codObiect"
         _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBInvestitii)
         If RaporteazaProgres("Done", tipRaporteazaProgres.PasIntermediar_Sfarsit) = tipRaportareProgres.Cancelled Then
@@ -73,6 +75,7 @@ Partial Public Class clsImportToSQLServer
         _sqls = "INSERT INTO Link_Structura_Fisier" & vbCrLf & _
                 " SELECT FisierMain.codFisier-FisierMain.Aplicat*100 AS codFisier, LinkDevizFisier.codDeviz-5e7+3*" & IncrementStructura & " AS codStructura" & vbCrLf & _
                 " FROM " & _PrfLkTbMainInv & "Fisier AS FisierMain INNER JOIN " & _PrfLkTbMainInv & "LinkDevizFisier AS LinkDevizFisier ON FisierMain.codFisier = LinkDevizFisier.codFisier" & vbCrLf & _
+                " WHERE FisierMain.Aplicat<4" & vbCrLf & _
                 " GROUP BY FisierMain.codFisier-FisierMain.Aplicat*100, LinkDevizFisier.codDeviz"
         _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBInvestitii)
         If RaporteazaProgres("Done", tipRaporteazaProgres.PasIntermediar_Sfarsit) = tipRaportareProgres.Cancelled Then
@@ -87,6 +90,7 @@ Partial Public Class clsImportToSQLServer
         _sqls = "INSERT INTO Link_Structura_Fisier" & vbCrLf & _
                 " SELECT FisierMain.codFisier-FisierMain.Aplicat*100 AS codFisier, LinkSituatiiPlataFisier.codDecont-5e7+4*" & IncrementStructura & " AS codStructura" & vbCrLf & _
                 " FROM " & _PrfLkTbMainInv & "Fisier AS FisierMain INNER JOIN " & _PrfLkTbMainInv & "LinkSituatiiPlataFisier AS LinkSituatiiPlataFisier ON FisierMain.codFisier = LinkSituatiiPlataFisier.codFisier" & vbCrLf & _
+                " WHERE FisierMain.Aplicat<4" & vbCrLf & _
                 " GROUP BY FisierMain.codFisier-FisierMain.Aplicat*100, LinkSituatiiPlataFisier.codDecont"
         _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBInvestitii)
         If RaporteazaProgres("Done", tipRaporteazaProgres.PasIntermediar_Sfarsit) = tipRaportareProgres.Cancelled Then
