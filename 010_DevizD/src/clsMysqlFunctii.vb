@@ -23,6 +23,7 @@ Public Class clsMysqlFunctii
         If clsG.getId(1).ToString = "err" Then Exit Sub
         cnnMySQL.ConnectionString = clsG.getId(1)
         cnnMySQL.Open()
+        Try
 
         myCommand.Connection = cnnMySQL
         ' Text values pass through OptimizareStrForSql before being placed between quotes.
@@ -38,7 +39,9 @@ Public Class clsMysqlFunctii
         myCommand.CommandTimeout = 30
         myCommand.ExecuteNonQuery()
 
-        cnnMySQL.Close()
+        Finally
+            cnnMySQL.Close()
+        End Try
 
     End Sub
 
@@ -57,7 +60,11 @@ Public Class clsMysqlFunctii
         If clsG.getId(1).ToString = "err" Then Exit Sub
         cnnMySQL.ConnectionString = clsG.getId(1)
         cnnMySQL.Open()
+        Dim tranzactie As MySqlTransaction = Nothing
+        Try
+        tranzactie = cnnMySQL.BeginTransaction()
         myCommand.Connection = cnnMySQL
+        myCommand.Transaction = tranzactie
         ' Removing the series' existing rows first makes the insert below a full replacement, so
         ' running it twice for one series does not duplicate prices. An empty Tables(0) leaves the
         ' series with no rows.
@@ -105,10 +112,16 @@ Public Class clsMysqlFunctii
 
         myAdapter.InsertCommand = myCommand
 
-        ' Only Tables(0) is written. The delete above ran on its own, outside any transaction, so
-        ' if an insert fails the series keeps just the rows inserted before the failure.
+        ' Only Tables(0) is written. The delete above runs in the same transaction, so
+        ' if an insert fails the series keeps its old rows.
         myAdapter.Update(datasetul.Tables(0))
-        cnnMySQL.Close()
+        tranzactie.Commit()
+        Catch
+            If tranzactie IsNot Nothing Then tranzactie.Rollback()
+            Throw
+        Finally
+            cnnMySQL.Close()
+        End Try
 
       
     End Sub
@@ -121,7 +134,11 @@ Public Class clsMysqlFunctii
         If clsG.getId(1).ToString = "err" Then Exit Sub
         cnnMySQL.ConnectionString = clsG.getId(1)
         cnnMySQL.Open()
+        Dim tranzactie As MySqlTransaction = Nothing
+        Try
+        tranzactie = cnnMySQL.BeginTransaction()
         myCommand.Connection = cnnMySQL
+        myCommand.Transaction = tranzactie
         ' Same replace-by-series order as for offer prices: old indicator rows for the series are
         ' deleted before all rows of Tables(0) are inserted.
         myCommand.CommandText = "DELETE FROM Indicatoare WHERE SeriePachetDC=?SeriePachetDC"
@@ -165,7 +182,13 @@ Public Class clsMysqlFunctii
 
         myAdapter.InsertCommand = myCommand
         myAdapter.Update(datasetul.Tables(0))
-        cnnMySQL.Close()
+        tranzactie.Commit()
+        Catch
+            If tranzactie IsNot Nothing Then tranzactie.Rollback()
+            Throw
+        Finally
+            cnnMySQL.Close()
+        End Try
 
     End Sub
 
