@@ -196,7 +196,7 @@ RepetaTiparire:
 
                             Case Else : rez.Raport.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
                         End Select
-                        If (backW.CancellationPending) Then Exit Sub
+                        If (backW.CancellationPending) Then rez.Raport.Dispose() : Exit Sub
                         ' Duplex is copied only when the printer supports it. Otherwise the report
                         ' keeps its own duplex setting.
                         If fereastraParametruiTiparire.PrinterSettings.CanDuplex = True Then
@@ -341,7 +341,7 @@ RepetaTiparire:
                         rez.setPaginaStart = CLng(linie.PaginaStart) - 1
                     End If
 
-                    If backW.CancellationPending Then Exit Sub
+                    If backW.CancellationPending Then rez.Raport.Dispose() : Exit Sub
 
                     ExportaRaport(rez, linie, frm, formatNrPag, traseuInvestitieCrt)
 
