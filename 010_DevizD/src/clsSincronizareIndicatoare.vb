@@ -295,7 +295,7 @@ Public Class clsSincronizareIndicatoare
                         & "WHERE     (tmpCorespondentaVariante.codVariantaCurent IS NULL)"
             utilDB.executeNonQuery(strSQl, cmm)
 
-            Indicatoare.enableDisableTriggereCalculare(False, cmm)
+            Indicatoare.enableDisableTriggereCalculare(True, cmm)
 
             ' Back-fills codVariantaCurent for the rows that just got a copy. The insert steps
             ' skip rows where it is NULL, so without this the new variants would stay empty.
