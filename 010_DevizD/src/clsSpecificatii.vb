@@ -34,13 +34,14 @@ Public Class clsSpecificatii
 
             Dim frmBrowse As GarneTo.Utilitare.frmBrowseInfo = GarneTo.Utilitare.frmBrowseInfo.GetInstance(dialog)
             If dialog Then
+                frmBrowse.addBrowser(demo, target, denumirefurnizor, -1, "")
                 frmBrowse.ShowDialog()
             Else
                 frmBrowse.MdiParent = frmParinte
                 frmBrowse.Show()
                 frmBrowse.BringToFront()
+                frmBrowse.addBrowser(demo, target, denumirefurnizor, -1, "")
             End If
-            frmBrowse.addBrowser(demo, target, denumirefurnizor, -1, "")
         Else
             'iti deschide help-ul cu un mesaj
             'ca nu exista specificatie(fisier) in Indicatoare.mdb
@@ -52,13 +53,14 @@ Public Class clsSpecificatii
 
             Dim frmBrowse As GarneTo.Utilitare.frmBrowseInfo = GarneTo.Utilitare.frmBrowseInfo.GetInstance(dialog)
             If dialog Then
+                frmBrowse.addBrowser(demo, target, denumirefurnizor, -1, "")
                 frmBrowse.ShowDialog()
             Else
                 frmBrowse.MdiParent = frmParinte
                 frmBrowse.Show()
                 frmBrowse.BringToFront()
+                frmBrowse.addBrowser(demo, target, denumirefurnizor, -1, "")
             End If
-            frmBrowse.addBrowser(demo, target, denumirefurnizor, -1, "")
         End If
     End Sub
 End Class
