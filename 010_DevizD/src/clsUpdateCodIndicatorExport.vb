@@ -411,7 +411,7 @@ Public Class clsUpdateCodIndicatorExport
             "SET codVarianta=" & codMaxAnt & " + Sub.Nr " & vbCrLf & _
             "FROM (SELECT V.codVarianta, ROW_NUMBER() OVER(ORDER By V.codVarianta ASC) AS Nr FROM Variante AS V " & _
             " INNER JOIN Link_NormaCompusa_Variante AS NC ON V.codVarianta=NC.codVarianta WHERE V.codVarianta<" & valoareMinima & vbCrLf & _
-            "       AND NC.codNormaCompusa<=" & codMax & " AND NC.codNormaCompusa>=" & codMinNC & ") Sub " & vbCrLf & _
+            "       AND NC.codNormaCompusa<=" & codMax & " AND NC.codNormaCompusa>=" & codMinNC & " GROUP BY V.codVarianta) Sub " & vbCrLf & _
             "       INNER JOIN Variante V ON Sub.codVarianta=V.codVarianta "
 
         valLunaP = Optim.getLongValue(utilDB.executeNonQuery(_sql, cnn, tran))
@@ -441,7 +441,7 @@ Public Class clsUpdateCodIndicatorExport
         _sql = "UPDATE ListaResurse SET codListaResurse=" & codMaxAnt & "+ Sub.Nr " & vbCrLf & _
              "   FROM (SELECT LR.codListaResurse, ROW_NUMBER() OVER(ORDER By LR.codListaResurse ASC) AS Nr FROM ListaResurse LR " & vbCrLf & _
              "         INNER JOIN Link_Variante_ListaResurse LC ON LC.codListaResurse=LR.codListaResurse " & vbCrLf & _
-             "         WHERE LR.codListaResurse<" & valoareMinima & " AND LC.codVarianta<=" & codMaxVarianta & " AND LC.codVarianta>=" & codMinVarianta & ") Sub " & vbCrLf & _
+             "         WHERE LR.codListaResurse<" & valoareMinima & " AND LC.codVarianta<=" & codMaxVarianta & " AND LC.codVarianta>=" & codMinVarianta & " GROUP BY LR.codListaResurse) Sub " & vbCrLf & _
              "INNER JOIN ListaResurse L ON Sub.codListaResurse=L.codListaResurse "
 
         valLunaP = Optim.getLongValue(utilDB.executeNonQuery(_sql, cnn, tran))
