@@ -229,7 +229,7 @@ Public Class clsUpdateCoduriResurseIntern
         ' Temporary codes that are not linked keep their value.
         If m_UpdateLista Then
             sql = "UPDATE MaterialTehnologic SET codMaterial=" & codLst & "+ Sub.Nr " & vbCrLf & _
-                  "   FROM (SELECT LR.codMaterial, ROW_NUMBER() OVER(ORDER By LR.codMaterial ASC) AS Nr FROM MaterialTehnologic LR " & vbCrLf & _
+                  "   FROM (SELECT LR.codMaterial, DENSE_RANK() OVER(ORDER By LR.codMaterial ASC) AS Nr FROM MaterialTehnologic LR " & vbCrLf & _
                   "                 INNER JOIN Link_ListaResurse_Material AS LLM ON LR.codMaterial=LLM.codMaterial " & vbCrLf & _
                   "         WHERE LR.codMaterial>=" & m_codMinimUpdate & " AND LR.codMaterial<=" & m_codMaximUpdate & _
                   ") Sub " & vbCrLf & "INNER JOIN MaterialTehnologic L ON Sub.codMaterial=L.codMaterial "
@@ -260,7 +260,7 @@ Public Class clsUpdateCoduriResurseIntern
         End If
         If m_UpdateLista Then
             sql = "UPDATE Manopera SET codManopera=" & codLst & "+ Sub.Nr " & vbCrLf & _
-            "   FROM (SELECT LR.codManopera, ROW_NUMBER() OVER(ORDER By LR.codManopera ASC) AS Nr FROM Manopera LR " & vbCrLf & _
+            "   FROM (SELECT LR.codManopera, DENSE_RANK() OVER(ORDER By LR.codManopera ASC) AS Nr FROM Manopera LR " & vbCrLf & _
             "                 INNER JOIN Link_ListaResurse_Manopera AS LLM ON LR.codManopera=LLM.codManopera " & vbCrLf & _
             "         WHERE LR.codManopera>=" & m_codMinimUpdate & " AND LR.codManopera<=" & m_codMaximUpdate & _
             ") Sub " & vbCrLf & "INNER JOIN Manopera L ON Sub.codManopera=L.codManopera "
@@ -289,7 +289,7 @@ Public Class clsUpdateCoduriResurseIntern
 
         If m_UpdateLista Then
             sql = "UPDATE Utilaj SET codUtilaj=" & codLst & "+ Sub.Nr " & vbCrLf & _
-            "   FROM (SELECT LR.codUtilaj, ROW_NUMBER() OVER(ORDER By LR.codUtilaj ASC) AS Nr FROM Utilaj LR " & vbCrLf & _
+            "   FROM (SELECT LR.codUtilaj, DENSE_RANK() OVER(ORDER By LR.codUtilaj ASC) AS Nr FROM Utilaj LR " & vbCrLf & _
             "                 INNER JOIN Link_ListaResurse_Utilaj AS LLM ON LR.codUtilaj=LLM.codUtilaj " & vbCrLf & _
             "         WHERE LR.codUtilaj>=" & m_codMinimUpdate & " AND LR.codUtilaj<=" & m_codMaximUpdate & _
             ") Sub " & vbCrLf & "INNER JOIN Utilaj L ON Sub.codUtilaj=L.codUtilaj "
@@ -317,7 +317,7 @@ Public Class clsUpdateCoduriResurseIntern
         End If
         If m_UpdateLista Then
             sql = "UPDATE Transport SET codTransport=" & codLst & "+ Sub.Nr " & vbCrLf & _
-                  "   FROM (SELECT LR.codTransport, ROW_NUMBER() OVER(ORDER By LR.codTransport ASC) AS Nr FROM Transport LR " & vbCrLf & _
+                  "   FROM (SELECT LR.codTransport, DENSE_RANK() OVER(ORDER By LR.codTransport ASC) AS Nr FROM Transport LR " & vbCrLf & _
                   "                 INNER JOIN Link_ListaResurse_Transport AS LLM ON LR.codTransport=LLM.codTransport " & vbCrLf & _
                   "         WHERE LR.codTransport>=" & m_codMinimUpdate & " AND LR.codTransport<=" & m_codMaximUpdate & _
                   ") Sub " & vbCrLf & "INNER JOIN Transport L ON Sub.codTransport=L.codTransport "
