@@ -74,7 +74,7 @@ Partial Class dsInvestitii
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodInvestitie, Me.columncodComparativ}, true))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columncodComparativ}, false))
             Me.columncodComparativ.AllowDBNull = false
-            Me.columncodComparativ.Unique = true
+            Me.columncodComparativ.Unique = false
             Me.columncodInvestitie.AllowDBNull = false
         End Sub
         
