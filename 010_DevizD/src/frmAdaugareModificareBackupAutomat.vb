@@ -22,8 +22,9 @@ Public Class frmAdaugareModificareBackupAutomat
     ''' Returns OK only after salvare succeeds. A failed save keeps the dialog open.
     ''' </summary>
     Public Shared Function Show(ByRef drw As dsBackupAutomat.SalvareAutomataBazaDateRow) As DialogResult
-        Dim frmInstance As New frmAdaugareModificareBackupAutomat(drw)
-        Return frmInstance.ShowDialog()
+        Using frmInstance As New frmAdaugareModificareBackupAutomat(drw)
+            Return frmInstance.ShowDialog()
+        End Using
     End Function
 
     Private Sub Init()
