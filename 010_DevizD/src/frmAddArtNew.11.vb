@@ -60,7 +60,7 @@ Partial Public Class frmAddArtNew
             End If
         Next rowIndex
 
-        For Each celulaCurenta As DataGridViewCell In Me.dtgvRezultatCautare.SelectedCells
+        For Each celulaCurenta As DataGridViewCell In Me.dtgvRezultatAdaugare.SelectedCells
             celulaCurenta.Selected = False
         Next
 
@@ -160,8 +160,6 @@ Partial Public Class frmAddArtNew
             ' Substring throws.
             pozitie = CType(CType(linieGrid.DataBoundItem, DataRowView).Row, dsDeviz.CautareResurseRow).Pozitie.Substring(0, GarneTo.Utilitare.Optim.getLongValue((_NrMaximLiniiTabel * 10).ToString.Length))
 
-            liniaCurenta.Selectat = liniaCurenta.Selectat Or linieGrid.Selected
-
             ' There is one entry per distinct prefix, in the order the prefixes first appear in
             ' the grid. A new entry gets its own prefix as current, becomes the next of the entry
             ' before it, and pre-fills the following entry with itself as previous. The first
@@ -180,6 +178,8 @@ Partial Public Class frmAddArtNew
                 liniaCurenta = liniaUrmatoare
                 liniaUrmatoare = New LiniiSelectate()
             End If
+
+            liniaAnteioara.Selectat = liniaAnteioara.Selectat Or linieGrid.Selected
         Next linieGrid
 
         Return listaLiniileSelectate
@@ -268,7 +268,7 @@ Partial Public Class frmAddArtNew
                 If umLista.ToLower.Trim = umResursa.ToLower.Trim Then
                     raport = 1D
                 Else
-                    Dim frmRaport As New frmRaportUM("1 " & umLista & " " & denumireResursaDinLista, umResursa & " " & denumireResursa, "?,???")
+                    Using frmRaport As New frmRaportUM("1 " & umLista & " " & denumireResursaDinLista, umResursa & " " & denumireResursa, "?,???")
                     If Not frmRaport.ShowDialog() = DialogResult.Cancel Then
                         If Not frmRaport.Inversat Then
                             raport = Optim.getDecimalValue(frmRaport.Raport)
@@ -281,6 +281,7 @@ Partial Public Class frmAddArtNew
                         ' Cancelling the ratio dialog writes no link.
                         Exit Sub
                     End If
+                    End Using
                 End If
             End If
         End If
@@ -306,13 +307,14 @@ Partial Public Class frmAddArtNew
         ' Article mode uses indicator filters, and either offer mode uses partner filters. With no
         ' mode checked, nothing opens.
         If True = Me.rdbArticol.Checked Then
-            Dim frmF As New frmFiltruIndicatoare("", tipDeschidere)
+            Using frmF As New frmFiltruIndicatoare("", tipDeschidere)
             If frmF.ShowDialog = DialogResult.OK Then
                 ' The list is refilled before its text is set, so the new filter's name is among
                 ' the items.
                 FillFiltru()
                 Me.cmbFiltruResurse.Text = frmF.DenumireFiltruAdaugat
             End If
+            End Using
 
         ElseIf True = Me.rdbOferta.Checked OrElse True = Me.rdbOfertaUt.Checked Then
             Dim frmF As New frmFiltruParteneri("", tipDeschidere)
