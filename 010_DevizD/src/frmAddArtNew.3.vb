@@ -144,7 +144,9 @@ Partial Public Class frmAddArtNew
             _Inst = New frmAddArtNew(tipCautare, cod, permiteCantitateNULL, afiseazaColoanaPreturi)
             aaa.Add(_Inst)
         ElseIf _Inst.IsDisposed Then
+            aaa.Remove(_Inst)
             _Inst = New frmAddArtNew(tipCautare, cod, permiteCantitateNULL, afiseazaColoanaPreturi)
+            aaa.Add(_Inst)
         End If
         Return _Inst
     End Function
@@ -169,7 +171,9 @@ Partial Public Class frmAddArtNew
             _Inst = New frmAddArtNew(EditorDeviz, tipCautare, permiteCantitateNULL, afiseazaColoanaPreturi)
             aaa.Add(_Inst)
         ElseIf _Inst.IsDisposed Then
+            aaa.Remove(_Inst)
             _Inst = New frmAddArtNew(EditorDeviz, tipCautare, permiteCantitateNULL, afiseazaColoanaPreturi)
+            aaa.Add(_Inst)
         End If
         Return _Inst
     End Function
@@ -589,7 +593,7 @@ Partial Public Class frmAddArtNew
     ''' </summary>
     Private Sub keyboardHook_KeyboardEvent(ByVal kEvent As Kennedy.ManagedHooks.KeyboardEvents, ByVal key As System.Windows.Forms.Keys)
         Select Case key
-            Case Keys.Control
+            Case Keys.ControlKey, Keys.LControlKey, Keys.RControlKey
                 If Form.ActiveForm Is Me Then
                     If kEvent = KeyboardEvents.KeyDown Then
                         _ctrlApasat = True
