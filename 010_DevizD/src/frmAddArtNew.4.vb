@@ -49,17 +49,17 @@ Partial Public Class frmAddArtNew
             Case Keys.NumPad0, Keys.NumPad1, Keys.NumPad2, Keys.NumPad3, Keys.NumPad4, Keys.NumPad5, Keys.NumPad6, Keys.NumPad7, Keys.NumPad8, Keys.NumPad9
                 Select Case componentaSelectata.Name
                     Case dtgvRezultatAdaugare.Name
-                        dtgvRezultatAdaugare.CurrentCell = dtgvRezultatAdaugare.CurrentRow.Cells(dg_RezultatAdaugare_ColumnCantitate.Name)
+                        If dtgvRezultatAdaugare.CurrentRow IsNot Nothing Then dtgvRezultatAdaugare.CurrentCell = dtgvRezultatAdaugare.CurrentRow.Cells(dg_RezultatAdaugare_ColumnCantitate.Name)
                     Case dtgvRezultatCautare.Name
-                        dtgvRezultatCautare.CurrentCell = dtgvRezultatCautare.CurrentRow.Cells(dg_RezultatCautare_ColumnCantitate.Name)
+                        If dtgvRezultatCautare.CurrentRow IsNot Nothing Then dtgvRezultatCautare.CurrentCell = dtgvRezultatCautare.CurrentRow.Cells(dg_RezultatCautare_ColumnCantitate.Name)
                 End Select
 
             Case Keys.D0, Keys.D1, Keys.D2, Keys.D3, Keys.D4, Keys.D5, Keys.D6, Keys.D7, Keys.D8, Keys.D9
                 Select Case componentaSelectata.Name
                     Case dtgvRezultatAdaugare.Name
-                        dtgvRezultatAdaugare.CurrentCell = dtgvRezultatAdaugare.CurrentRow.Cells(dg_RezultatAdaugare_ColumnCantitate.Name)
+                        If dtgvRezultatAdaugare.CurrentRow IsNot Nothing Then dtgvRezultatAdaugare.CurrentCell = dtgvRezultatAdaugare.CurrentRow.Cells(dg_RezultatAdaugare_ColumnCantitate.Name)
                     Case dtgvRezultatCautare.Name
-                        dtgvRezultatCautare.CurrentCell = dtgvRezultatCautare.CurrentRow.Cells(dg_RezultatCautare_ColumnCantitate.Name)
+                        If dtgvRezultatCautare.CurrentRow IsNot Nothing Then dtgvRezultatCautare.CurrentCell = dtgvRezultatCautare.CurrentRow.Cells(dg_RezultatCautare_ColumnCantitate.Name)
                 End Select
 
             ' Escape and F2 get no special handling and go to the base form.
@@ -208,15 +208,17 @@ Partial Public Class frmAddArtNew
                         Select Case decimalSeparator
                             Case "."
                                 If keyData <> Keys.OemPeriod Then
-                                    ' Re-enter with the key that matches the separator. The
-                                    ' recursive call passes that key, which skips the remap, so it
-                                    ' recurses at most once. With separator "," a press of
-                                    ' OemPeriod is handled as Oemcomma.
-                                    Return ProcessCmdKey(msg, Keys.OemPeriod)
+                                    ' Send the character that matches the separator in place of
+                                    ' the pressed key. The sent key matches the separator, so it
+                                    ' is not remapped again. With separator "," a press of
+                                    ' OemPeriod types a comma.
+                                    SendKeys.Send(decimalSeparator)
+                                    Return True
                                 End If
                             Case ","
                                 If keyData <> Keys.Oemcomma Then
-                                    Return ProcessCmdKey(msg, Keys.Oemcomma)
+                                    SendKeys.Send(decimalSeparator)
+                                    Return True
                                 End If
                         End Select
                 End Select
