@@ -59,7 +59,7 @@ Partial Public Class frmAddArtNew
         ' 3 as the default.
         clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", Me.cmbTipCautare.Tag.ToString) = Me.cmbTipCautare.SelectedIndex
         'setezi pozitia numai daca formularul nu e maximizat
-        If Me.Height >= Me.MinimumSize.Height And Me.Width >= Me.MinimumSize.Width Then
+        If Me.WindowState <> Windows.Forms.FormWindowState.Maximized AndAlso Me.Height >= Me.MinimumSize.Height And Me.Width >= Me.MinimumSize.Width Then
             clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Pozitie Start X") = Me.Location.X
             clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Pozitie Start Y") = Me.Location.Y
             clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = Me.Size.Width
@@ -378,18 +378,29 @@ Partial Public Class frmAddArtNew
         End Select
         Select Case tipResurseSelectatTmp
             Case enum_TipResursaSelectat.DevArt : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol
-            Case enum_TipResursaSelectat.nuDevArt : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol : row.DefaultCellStyle.Font = New Font(dtgv.DefaultCellStyle.Font, FontStyle.Bold)
+            Case enum_TipResursaSelectat.nuDevArt : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol : row.DefaultCellStyle.Font = getFontStil(dtgv.DefaultCellStyle.Font, FontStyle.Bold)
             Case enum_TipResursaSelectat.dM : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Material
             Case enum_TipResursaSelectat.nuDM : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Material
 
             Case enum_TipResursaSelectat.Man : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Manopera
             Case enum_TipResursaSelectat.Utl : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Utilaj
 
-            Case enum_TipResursaSelectat.nuDU : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Utilaj : row.DefaultCellStyle.Font = New Font(dtgv.DefaultCellStyle.Font, FontStyle.Italic)
+            Case enum_TipResursaSelectat.nuDU : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Utilaj : row.DefaultCellStyle.Font = getFontStil(dtgv.DefaultCellStyle.Font, FontStyle.Italic)
             Case enum_TipResursaSelectat.dT : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Transport
             Case enum_TipResursaSelectat.Lista : row.DefaultCellStyle.ForeColor = CuloriTipResursa.Liste
         End Select
     End Sub
+
+    Private Shared _fonturiStil As New Generic.Dictionary(Of String, Font)
+    Private Shared Function getFontStil(ByVal baza As Font, ByVal stil As FontStyle) As Font
+        Dim cheie As String = baza.Name & "|" & baza.Size.ToString() & "|" & CInt(baza.Unit).ToString() & "|" & CInt(stil).ToString()
+        Dim f As Font = Nothing
+        If Not _fonturiStil.TryGetValue(cheie, f) Then
+            f = New Font(baza, stil)
+            _fonturiStil.Add(cheie, f)
+        End If
+        Return f
+    End Function
 
     Private Sub dtgvRezultatAdaugare_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dtgvRezultatAdaugare.ColumnHeaderMouseClick
     End Sub
