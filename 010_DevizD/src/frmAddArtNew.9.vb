@@ -222,9 +222,12 @@ Partial Public Class frmAddArtNew
                     ' The grid is detached while Fill adds rows, so it does not follow the table
                     ' row by row, and is then reattached to the same DataView.
                     dtgvRezultatAdaugare.DataSource = Nothing
-                    sqlResurseListaResurse.Fill(_dsSursaAdaugare.CautareResurse)
-                    dtgvRezultatAdaugare.DataSource = _dvwSursaAdaugare
-                    Cursor = Cursors.Default
+                    Try
+                        sqlResurseListaResurse.Fill(_dsSursaAdaugare.CautareResurse)
+                    Finally
+                        dtgvRezultatAdaugare.DataSource = _dvwSursaAdaugare
+                        Cursor = Cursors.Default
+                    End Try
                 End If
 
             Else
