@@ -128,22 +128,23 @@ Public Class frmAddDenLista
                 ' The command is allowed as long as the connection timeout.
                 cmd.CommandTimeout = cn.ConnectionTimeout
                 cn.Open()
-                Dim rdr As SqlClient.SqlDataReader
+                Dim rdr As SqlClient.SqlDataReader = Nothing
+                Try
+                    rdr = cmd.ExecuteReader()
 
-                rdr = cmd.ExecuteReader()
-
-                ' If several rows match, the last one wins. If none match, the fields stay empty
-                ' and TipLista stays 0.
-                While rdr.Read
-                    cboUM.SelectedValue = rdr.Item("UM").ToString
-                    txtDenumire.Text = rdr.Item("Denumire").ToString
-                    txtCod.Text = rdr.Item("codEx").ToString
-                    ' A NULL Tip makes CLng throw, which the Catch below reports.
-                    TipLista = CLng(rdr.Item("Tip"))
-                End While
-
-                rdr.Close()
-                cn.Close()            'inchid conexiunea
+                    ' If several rows match, the last one wins. If none match, the fields stay empty
+                    ' and TipLista stays 0.
+                    While rdr.Read
+                        cboUM.SelectedValue = rdr.Item("UM").ToString
+                        txtDenumire.Text = rdr.Item("Denumire").ToString
+                        txtCod.Text = rdr.Item("codEx").ToString
+                        ' A NULL Tip makes CLng throw, which the Catch below reports.
+                        TipLista = CLng(rdr.Item("Tip"))
+                    End While
+                Finally
+                    If rdr IsNot Nothing Then rdr.Close()
+                    cn.Close()            'inchid conexiunea
+                End Try
 
                 _modificare = True
 
@@ -239,11 +240,11 @@ Public Class frmAddDenLista
             cmdAdd.Parameters.Add("@CodEx", SqlDbType.VarChar, 255).Value = CodExLista
             cmdAdd.Parameters.Add("@Tip", SqlDbType.BigInt).Value = TipLista
 
-            cmdAdd.Connection.Open()
+            cmdAdd.Connection = cn
+            cmdAdd.Transaction = tran
             ' The key returned by the procedure is the parent of every row copied below, so this
             ' insert must run first.
             Dim IDResursaInserata As Long = cmdAdd.ExecuteScalar
-            cmdAdd.Connection.Close()
 
             'adaug datele pentru liste multiple  
             sqlstr = "INSERT INTO AliasListeResurse" & vbCrLf & _
