@@ -190,7 +190,7 @@ Public Class frmAddModifOfertaUtilaj
         btnNext.Visible = False
         btnBack.Visible = False
 
-        Dim strQuery As String = "SELECT Pret, Moneda, Data FROM PretUtilajOferta WHERE codPretUtilajOferta = " & Me._codPretUtilajOferta
+        Dim strQuery As String = "SELECT Pret, Moneda, Data, codUtilajOferta FROM PretUtilajOferta WHERE codPretUtilajOferta = " & Me._codPretUtilajOferta
         Dim cmd As New SqlCommand(strQuery, New SqlConnection(utilDB.dataBaseConnectionString))
         cmd.Connection.Open()
         Try
@@ -202,6 +202,7 @@ Public Class frmAddModifOfertaUtilaj
                     ' verificaMoneda fails.
                     cmbMoneda.Text = reader("Moneda").ToString
                     dtpDataPret.Value = Optim.getDateValue(reader("Data"))
+                    Me._codUtilajOferta = Optim.getLongValue(reader("codUtilajOferta"), -1)
                 End If
                 reader.Close()
             End Using
@@ -383,8 +384,8 @@ Public Class frmAddModifOfertaUtilaj
             tbctrlOfertaUtilaj.SelectedTab = tbOfertaUtilaj
             btnBack.Enabled = True
         ElseIf tp = tbOfertaUtilaj.Name Then
-            ' Name and type are checked here only in AdaugareOfertaNoua.
-            If Me._SursaOperatie = enum_TipOperatie.AdaugareOfertaNoua Then
+            ' Name and type are checked here in both new-offer modes.
+            If Me._SursaOperatie = enum_TipOperatie.AdaugareOfertaNoua OrElse Me._SursaOperatie = enum_TipOperatie.AdaugareOfertaFurnizorDat Then
                 If Not verificaDenumireOfertaUtilaj() Then Exit Sub
                 If Not verificaTip() Then Exit Sub
             End If
