@@ -404,6 +404,7 @@ Public Class frmAddModifParamNC
         Me._ParametriNC.CaseSensitive = True
         If _ParametriNC.Select(filtru).GetUpperBound(0) > -1 Then
             err.SetError(txtSimbol, "Exista deja un parametru cu acest simbol!")
+            Me._ParametriNC.CaseSensitive = False
             Return False
         End If
         Me._ParametriNC.CaseSensitive = False
@@ -415,6 +416,7 @@ Public Class frmAddModifParamNC
     Private Function verificaUM() As Boolean
         If Me.cmbUM.SelectedIndex = -1 Then
             err.SetError(cmbUM, "Trebuie sa alegeti o UM!")
+            Return False
         End If
 
         err.SetError(cmbUM, "")
@@ -632,6 +634,10 @@ Public Class frmAddModifParamNC
         AddHandler utilitare.frmWinDocBase._keyboardHook.KeyboardEvent, New Kennedy.ManagedHooks.KeyboardHook.KeyboardEventHandler(AddressOf keyboardHook_KeyboardEvent)
 
 
+    End Sub
+
+    Private Sub frmAddModifParamNC_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler utilitare.frmWinDocBase._keyboardHook.KeyboardEvent, New Kennedy.ManagedHooks.KeyboardHook.KeyboardEventHandler(AddressOf keyboardHook_KeyboardEvent)
     End Sub
 
     ''' <summary>
