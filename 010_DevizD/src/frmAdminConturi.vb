@@ -119,8 +119,11 @@ Public Class frmAdminConturi
                 cms.CommandText = "Delete from GrupuriSecuritateAtribuite Where IdUtilizator = @idUtilizator"
                 cms.Parameters.AddWithValue("@idUtilizator", CStr(tvUseri.SelectedNode.Tag))
                 cms.CommandType = CommandType.Text
+                Dim tr As SqlTransaction = Nothing
                 Try
                     cnUseri.Open()
+                    tr = cnUseri.BeginTransaction()
+                    cms.Transaction = tr
                     cms.ExecuteNonQuery()
                     Dim idUser As String = CStr(tvUseri.SelectedNode.Tag) 'req* 1139
                     ' The parameter is reused for the next two deletes with the same id.
@@ -129,9 +132,12 @@ Public Class frmAdminConturi
                     cms.ExecuteNonQuery()
                     cms.CommandText = "Delete from Utilizatori Where idUtilizator = @idUtilizator"
                     cms.ExecuteNonQuery()
+                    tr.Commit()
+                    tr = Nothing
                     MessageBox.Show("Userul a fost sters din baza de date!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     PopulareUseri()
                 Catch ex As Exception
+                    If tr IsNot Nothing Then tr.Rollback()
                     Throw New Exception(ex.Message)
                 Finally
                     cnUseri.Close()
