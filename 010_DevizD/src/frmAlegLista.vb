@@ -154,15 +154,17 @@ Public Class frmAlegLista
             col.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
         Next
 
+        Dim filtruUMSalvat As String = cmbUM.Text
         cmbUM.DataSource = dtUM
         cmbUM.DisplayMember = "UM"
         cmbUM.ValueMember = "UM"
+        cmbUM.Text = filtruUMSalvat
     End Sub
     Private Function saveFilter() As Boolean
         dvwLista.RowFilter = ""
         If FiltruResurse.Length > 0 OrElse FiltruUM.Length > 0 Then
             utilDB.addConditieLaDvw(dvwLista.RowFilter, utilDB.stringLike("Denumire", FiltruResurse, True))
-            utilDB.addConditieLaDvw(dvwLista.RowFilter, "UM = '" & FiltruUM & "'")
+            If FiltruUM.Length > 0 Then utilDB.addConditieLaDvw(dvwLista.RowFilter, "UM = '" & FiltruUM & "'")
         End If
 
         If valid() Then
@@ -189,7 +191,8 @@ Public Class frmAlegLista
     Private Function valid() As Boolean
         If cbPozImplicit.Checked Then
             Dim filtruPoz As Long = CLng(nudPozitieImplicit.Value)
-            If filtruPoz > CLng(dtResurse.Compute("Max(Pozitie)", "")) Then
+            Dim maxPoz As Object = dtResurse.Compute("Max(Pozitie)", "")
+            If IsDBNull(maxPoz) OrElse filtruPoz > CLng(maxPoz) Then
                 ErrorProvider1.SetError(nudPozitieImplicit, "Alegeti o valoare mai mica sau egala cu pozitia maxima")
                 Return False
             End If
