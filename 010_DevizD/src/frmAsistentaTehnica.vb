@@ -91,13 +91,16 @@ Public Class frmAsistentaTehnica
                         rdr = cmd.ExecuteReader
                         Dim nrCols As Integer = rdr.FieldCount
                         Dim rezultat_text As String = ""
+                        Try
                         Do While rdr.Read
                             For counter = 0 To nrCols - 1
                                 rezultat_text &= "-C" & counter & ":" & rdr(counter).ToString
                             Next
                             rezultat_text &= Chr(13) + Chr(10)
                         Loop
-                        rdr.Close()
+                        Finally
+                            rdr.Close()
+                        End Try
                         If dt.Rows.Count > 0 Then Me.afiseazaRezultat(dt, rezultat_text, tipRezultat, tipInterogare)
                 End Select
                 Dim clsCod As New GarneTo.Utilitare.clsGetCod("IstoricInterogari", "codInterogare", cnn, tran)
@@ -113,6 +116,7 @@ Public Class frmAsistentaTehnica
                 Catch ex As Exception
                     'nu trebuie facuta nici o instructiune
                 End Try
+                cnn.Close()
             End Try
         Catch ex As Exception
             GarneTo.ErrorReporting.MessageBoxEroare.Show(MessageBoxButtons.OK, True, True, "Export esuat!", _
