@@ -93,7 +93,7 @@ Partial Public Class frmAtasareEchipamente
                         Else
                             Dim sirStructuriSelectate = getCoduriStructuriCopii(dtTreeFrm, drLink.codNod)
                             If Not IsNothing(sirStructuriSelectate) AndAlso Not sirStructuriSelectate = "" Then
-                                sirStructuriInvestitii &= ", " & sirStructuriSelectate
+                                sirStructuriInvestitii &= sirStructuriSelectate
                             End If
                         End If
                     Next
@@ -207,13 +207,13 @@ Partial Public Class frmAtasareEchipamente
                             sql &= " AND " & vbCrLf &
                                    "                                              (Parteneri.Denumire = " & adaugaParametruText(parametri, "@DenumirePartener", drE.DenumirePartener) & ")"
                         End If
-                        ' The aggregate is joined back on the price value alone. Grouping also by
-                        ' supplier yields one aggregate per supplier, so several rows may return
-                        ' and the last one read wins.
+                        ' The aggregate is joined back on the price value and on Simbol, UM and
+                        ' Denumire. Grouping also by supplier yields one aggregate per supplier,
+                        ' so several rows may return and the last one read wins.
                         sql &= ") AS qPretFunctie INNER JOIN" & vbCrLf &
                                "                      vPretEchipamentLei AS vPretEchipamentLei_1 ON qPretFunctie.PretLei = vPretEchipamentLei_1.PretLei INNER JOIN" & vbCrLf &
                                "                      PretEchipament ON vPretEchipamentLei_1.codPretEchipament = PretEchipament.codPretEchipament INNER JOIN" & vbCrLf &
-                               "                      Echipamente AS Echipamente_1 ON PretEchipament.codEchipament = Echipamente_1.codEchipament INNER JOIN" & vbCrLf &
+                               "                      Echipamente AS Echipamente_1 ON PretEchipament.codEchipament = Echipamente_1.codEchipament AND ISNULL(Echipamente_1.Simbol, '') = ISNULL(qPretFunctie.Simbol, '') AND Echipamente_1.UM = qPretFunctie.UM AND Echipamente_1.Denumire = qPretFunctie.Denumire INNER JOIN" & vbCrLf &
                                "                      Parteneri AS Parteneri_1 ON Echipamente_1.codPartener = Parteneri_1.codPartener"
                     End If
 
@@ -324,7 +324,7 @@ Partial Public Class frmAtasareEchipamente
                         ' The join keeps the temp rows whose price equals their group's aggregate.
                         ' Ties give several rows, and the reader keeps the last.
                         sql &= " AND " & vbCrLf &
-                               "                      tmpEchipamentLei.UM = qtmpEchipamentLei.UM AND tmpEchipamentLei.Pret = qtmpEchipamentLei.Pret INNER JOIN" & vbCrLf &
+                               "                      tmpEchipamentLei.UM = qtmpEchipamentLei.UM AND tmpEchipamentLei.Denumire = qtmpEchipamentLei.Denumire AND tmpEchipamentLei.Pret = qtmpEchipamentLei.Pret INNER JOIN" & vbCrLf &
                                "                      Echipament ON tmpEchipamentLei.codEchipament = Echipament.codEchipament AND tmpEchipamentLei.codStructura = Echipament.codStructura AND " & vbCrLf &
                                "                      tmpEchipamentLei.Pozitie = Echipament.Pozitie  "
                     End If
@@ -395,7 +395,7 @@ Partial Public Class frmAtasareEchipamente
             Else
                 Dim sirTemp = getCoduriStructuriCopii(dtTreeFrm, drLink.codNod)
                 If Not String.IsNullOrEmpty(sirTemp) Then
-                    sir &= ", " & sirTemp
+                    sir &= sirTemp
                 End If
             End If
         Next
