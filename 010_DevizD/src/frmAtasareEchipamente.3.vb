@@ -33,6 +33,7 @@ Partial Public Class frmAtasareEchipamente
 
             Dim conn As New SqlConnection(utilDB.dataBaseConnectionString)
             conn.Open()
+            Try
             Dim cmd As New SqlCommand("", conn)
             cmd.CommandTimeout = conn.ConnectionTimeout
             codStructuraDecont = _codStructura
@@ -118,7 +119,6 @@ Partial Public Class frmAtasareEchipamente
 
             cmd.CommandText = ""
 
-            Try
                 utilEdDev.SetareCantitatiAnterioareEchipamente(_codDecont, cmd)
             Finally
                 ' The connection is closed here even if updating the prior quantities throws.
