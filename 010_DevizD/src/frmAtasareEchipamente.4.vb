@@ -99,10 +99,7 @@ Partial Public Class frmAtasareEchipamente
 
         connSet = New SqlConnection(dataBaseConnectionString)
         cmd = connSet.CreateCommand
-        connSet.Open()
-        Dim myTr As SqlTransaction
-        myTr = connSet.BeginTransaction("SalvareEchipamenteAtasate")
-        cmd.Transaction = myTr
+        Dim myTr As SqlTransaction = Nothing
 
         Dim tblLegatura As String = "Link_Structura_Echipament"
         Dim tblEchipament As String = "Echipament"
@@ -115,6 +112,9 @@ Partial Public Class frmAtasareEchipamente
         End If
 
         Try
+            connSet.Open()
+            myTr = connSet.BeginTransaction("SalvareEchipamenteAtasate")
+            cmd.Transaction = myTr
             If Me._listaSingura Then
                 ' In single-list mode this field holds exactly one structure code. In multi-list
                 ' mode it is a comma-separated list placed inside IN (...).
@@ -382,6 +382,7 @@ Partial Public Class frmAtasareEchipamente
             myTr.Commit()
             ' Pending changes are accepted only after a successful commit.
             _dtEchipamenteAtasate.AcceptChanges()
+            Me.SalvareEnabled = False
         Catch ex As Exception
             Dim msg As String
 
@@ -402,14 +403,12 @@ Partial Public Class frmAtasareEchipamente
             connSet.Close()
         End Try
 
-        ' Runs whether the save succeeded or failed. The tree is refreshed and saving is disabled
-        ' in both cases.
+        ' Runs whether the save succeeded or failed. The tree is refreshed in both cases; saving
+        ' is disabled only after a successful commit.
         If Not (_editorSP Is Nothing) Then
             _editorSP.FillTree()
         End If
         frmWinDocBase.frmCronometru_stopCronometrare("Salvare lista de echipamente")
-
-        Me.SalvareEnabled = False
 
     End Sub
 
