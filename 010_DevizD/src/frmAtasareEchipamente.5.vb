@@ -38,7 +38,9 @@ Partial Public Class frmAtasareEchipamente
 				If numar > 0 Then
 					Dim codPret As Long = New Utilitare.clsGetCod("PretEchipament", "codPretEchipament", Conn, tr).getCodMax
 					_Sql = "INSERT INTO PretEchipament(codEchipament, codPretEchipament, Data, Moneda, Pret) VALUES (" & row("codEchipament").ToString & ", " & codPret & ", " & DataInString(Optim.getDateValue(row("DataPret").ToString)) & ", '" & utilDB.OptimizareStrForSql(row("Moneda").ToString, True) & "', " & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(row("Pret"))) & ")"
-					executeNonQuery(_Sql)
+					Using cmd As New SqlClient.SqlCommand(_Sql, Conn, tr)
+						cmd.ExecuteNonQuery()
+					End Using
 				End If
 			End If
 
@@ -263,7 +265,7 @@ Partial Public Class frmAtasareEchipamente
 				   "                                   F.ConditiiSPr, F.ConditiiGPr, F.AltePr" & vbNewLine & _
 				   "                        FROM          Link_Echipamente_FisaTehnica AS LiEFT INNER JOIN" & vbNewLine & _
 				   "                                      FisaTehnica AS F ON LiEFT.codFisaTehnica = F.codFisaTehnica) AS FT ON E.codEchipament = FT.codEchipament CROSS JOIN" & vbNewLine & _
-				   "                      Echipament" & vbNewLine & _
+				   "                      " & Echipament & vbNewLine & _
 				   "   WHERE E.codEchipament=" & codEchipament & vbNewLine & _
 				   "       AND " & Echipament & ".codEchipament =" & codEchipament & vbNewLine & _
 				   "       AND " & Echipament & ".codStructura = " & codStructuraEchipament & IIf(Not codDecontEchipament = 0, vbNewLine & _
