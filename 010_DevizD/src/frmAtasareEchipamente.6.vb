@@ -150,6 +150,11 @@ Partial Public Class frmAtasareEchipamente
                                                       frmAddPretNou.codPartenerEchipament
                     Dim cnC As New SqlConnection(utilDB.dataBaseConnectionString)
                     Dim DenPartener As String = utilDB.executeScalar(SqlGetDenPart, cnC)
+                    Dim PretRealNou As Decimal = Optim.getDecimalValue(frmAddPretNou.PretEchipament)
+                    If frmAddPretNou.MonedaEchipament.ToString <> "lei" Then
+                        Dim codParentNou As Long = utilDB.executeScalar("SELECT codParinte FROM Structura WHERE codStructura=" & _codStructura)
+                        PretRealNou = Optim.getDecimalValue(utilDB.executeScalar("SELECT MAX(cursEuro) FROM Structura WHERE codStructura=" & codParentNou)) * PretRealNou
+                    End If
                     _dtEchipamenteAtasate.AddEchipamenteAtasateRow(_codStructura, drEchipAAsoc("codEchipament"), _
                                                         PozitieEchipPretInit, _
                                                         drEchipAAsoc("Simbol").ToString, _
@@ -166,7 +171,7 @@ Partial Public Class frmAtasareEchipamente
                                                         drEchipAAsoc("Transport"), _
                                                         drEchipAAsoc("TipValoareTransport").ToString, _
                                                         drEchipAAsoc("NotaSubsol").ToString, False, 0, _
-                                                        CLng(IIf(_tipEditor = enum_TipEditor.Oferta, 0, frmAddPretNou.Cantitate)) * frmAddPretNou.PretEchipament)
+                                                        CLng(IIf(_tipEditor = enum_TipEditor.Oferta, 0, frmAddPretNou.Cantitate)) * PretRealNou)
                 End If
                 SalvareEnabled = True
             End If
@@ -367,25 +372,25 @@ Partial Public Class frmAtasareEchipamente
                 Optim.getDecimalValue( _
                     _dtEchipamenteAtasate.Compute( _
                         "       SUM(Suplimentat_Valoare_Expresie)", ""))
-            ValoareEuroPret = TotalPret / CursEuro
+            If CursEuro <> 0 Then ValoareEuroPret = TotalPret / CursEuro
 
             ' RENUNTAT
             ValoarePiese = Optim.getDecimalValue( _
                 _dtEchipamenteAtasate.Compute( _
                     "    SUM(Renuntat_Valoare_Expresie   )", ""))
-            ValoarePieseEuro = ValoarePiese / CursEuro
+            If CursEuro <> 0 Then ValoarePieseEuro = ValoarePiese / CursEuro
 
             ' REALIZAT
             ValoareTransp = Optim.getDecimalValue( _
                 _dtEchipamenteAtasate.Compute( _
                     "SUM(Realizat_Valoare_Expresie   )", ""))
-            ValoareTranspEuro = ValoareTransp / CursEuro
+            If CursEuro <> 0 Then ValoareTranspEuro = ValoareTransp / CursEuro
 
             TotalValoare = _
                 Optim.getDecimalValue( _
                     _dtEchipamenteAtasate.Compute( _
                         "  SUM(Total_Valoare_Expresie      )", ""))
-            TotalValoareEuro = TotalValoare / CursEuro
+            If CursEuro <> 0 Then TotalValoareEuro = TotalValoare / CursEuro
         Else
             _dtEchipamenteAtasate.Total_Direct_ExpresieColumn.Expression = _
                 "Cantitate*Pret*IIF(Moneda='lei',1," & utilDB.VirgulaInPunctDec(CursEuro) & ")"
