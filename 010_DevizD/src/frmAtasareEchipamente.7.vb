@@ -208,9 +208,12 @@ Partial Public Class frmAtasareEchipamente
     Private Sub frmAtasareEchipamente_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' tsbSalvare.Enabled serves as the pending-changes flag.
         If tsbSalvare.Enabled Then
-            If MessageBox.Show("Salvati modificarile?", "Salvare...", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
-                salvare()
-            End If
+            Select Case MessageBox.Show("Salvati modificarile?", "Salvare...", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+                Case DialogResult.Yes
+                    salvare()
+                Case DialogResult.Cancel
+                    e.Cancel = True
+            End Select
         End If
     End Sub
 
@@ -482,13 +485,13 @@ Partial Public Class frmAtasareEchipamente
         If frmModifPret.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             Dim rowSursa As dsEchipamente.EchipamenteAtasateRow = DirectCast(_dtEchipamenteAtasate.Select("codStructura=" & _codStructura & " AND codEchipament=" & codEchipament)(0), dsEchipamente.EchipamenteAtasateRow)
             Dim rowDest As dsEchipamente.EchipamenteAtasateRow = DirectCast(DirectCast(dgvEchipamenteAtasate.CurrentRow.DataBoundItem, DataRowView).Row, dsEchipamente.EchipamenteAtasateRow)
-            ' Pret is assigned after DataPret, and the ColumnChanged handler on Pret may replace
-            ' the date from the dialog with one taken from the settings. DenumirePartener is
+            ' Pret is assigned before DataPret, so the date from the dialog always wins over the
+            ' date the ColumnChanged handler on Pret takes from the settings. DenumirePartener is
             ' assigned last, so the supplier from the dialog always wins over the handler's
             ' supplier.
             rowDest.BeginEdit()
-            rowDest.DataPret = frmModifPret.Data
             rowDest.Pret = Optim.getDecimalValue(frmModifPret.Pret)
+            rowDest.DataPret = frmModifPret.Data
             rowDest.Moneda = frmModifPret.Moneda
             rowDest.DenumirePartener = frmModifPret.DenumirePartener
             rowDest.EndEdit()
