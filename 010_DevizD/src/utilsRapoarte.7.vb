@@ -39,6 +39,7 @@ Partial Public Class utilsRapoarte
             Catch
 
             End Try
+        Finally
             cnConstr.Close()
         End Try
         ' IIf evaluates both of its arguments, so 1/curs is computed even for lei reports. Without
