@@ -89,6 +89,7 @@ Partial Public Class utilsRapoarte
                 tranz.Rollback()
             Catch
             End Try
+        Finally
             cn_c.Close()
         End Try
 
