@@ -51,6 +51,7 @@ Partial Public Class utilsRapoarte
                 trans.Rollback()
             Catch
             End Try
+        Finally
             conn.Close()
         End Try
 
