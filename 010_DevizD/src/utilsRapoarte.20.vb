@@ -50,6 +50,7 @@ Partial Public Class utilsRapoarte
                 tr.Rollback()
             Catch
             End Try
+        Finally
             cn.Close()
         End Try
 
