@@ -61,6 +61,7 @@ Partial Public Class utilsRapoarte
                 trans.Rollback()
             Catch
             End Try
+        Finally
             cnn.Close()
         End Try
 
