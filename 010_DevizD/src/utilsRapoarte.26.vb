@@ -53,7 +53,7 @@ Partial Public Class utilsRapoarte
                 myTrans.Rollback()
             Catch
             End Try
-
+        Finally
             conn.Close()
         End Try
         Dim totalFinantarePartLei As Decimal = 0, totalFinantarePartEuro As Decimal = 0
