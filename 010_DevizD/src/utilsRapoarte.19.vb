@@ -29,8 +29,8 @@ Partial Public Class utilsRapoarte
 
 
         CursData = Fix(Date.Today.ToOADate)
-        ' The connection stays open after the commit because the grouping below runs its Structura
-        ' queries on it, outside the transaction.
+        ' The grouping below opens the connection again for its Structura queries, so it is closed
+        ' once these reads end.
         Dim con As New SqlConnection(utilDB.dataBaseConnectionString)
         con.Open()
         Dim transact As SqlTransaction = con.BeginTransaction
@@ -50,8 +50,9 @@ Partial Public Class utilsRapoarte
             Catch
 
             End Try
-            con.Close()
             Exit Sub
+        Finally
+            con.Close()
         End Try
 
 
