@@ -242,9 +242,9 @@ Partial Public Class WizAdaugModifResurse
             Dim Coduri As String = ""
             ' Split with no arguments breaks on whitespace, and only the first word is used,
             ' without commas or periods. For example, "Ciment, Portland" becomes the pattern
-            ' "Ciment%". If the text starts with a space, the first word is empty and the pattern
-            ' is just "%".
-            Dim cuvinte As String() = txtDenMatTeh.Text.Split
+            ' "Ciment%". The name is trimmed first, so leading spaces do not yield an empty first
+            ' word.
+            Dim cuvinte As String() = txtDenMatTeh.Text.Trim.Split
             cuvinte(0) = cuvinte(0).Replace(",", "").Replace(".", "")
             Dim sqlStr As String
             sqlStr = "SELECT CAEN.codCAEN" & _
