@@ -164,7 +164,7 @@ Partial Public Class WizAdaugModifResurse
 
             ' Only the first whitespace-separated word of the name is used, with commas and
             ' periods stripped, as a prefix match against existing offer material names.
-            cuvCheie = tbDenMatOferta.Text.Split
+            cuvCheie = tbDenMatOferta.Text.Trim.Split
             cuvCheie(0) = cuvCheie(0).Replace(",", "").Replace(".", "")
 
             strSql = "SELECT CAEN.codCAEN FROM MaterialOferta INNER JOIN ((CAEN INNER JOIN CPSA ON CAEN.codCAEN = CPSA.codCAEN) INNER JOIN Link_MaterialOferta_CPSA ON (CPSA.codCPSA = Link_MaterialOferta_CPSA.codCPSA) AND (CPSA.codCAEN =  Link_MaterialOferta_CPSA.codCAEN)) ON MaterialOferta.codMaterialOferta = Link_MaterialOferta_CPSA.codMaterialOferta WHERE (((MaterialOferta.Denumire) Like @denumire + '%'))" & vbCrLf & " GROUP BY CAEN.codCAEN"
