@@ -321,7 +321,7 @@ Public Class frmEditMaterialOferta
             Dim listaCAEN As String = ""
             ' Only the first whitespace-separated word, without commas and periods, is matched as
             ' a prefix, so "Ciment, Portland" searches for "Ciment%".
-            Dim secvCuv As String() = tbDenMatOferta.Text.Split()
+            Dim secvCuv As String() = tbDenMatOferta.Text.Trim.Split()
             secvCuv(0) = secvCuv(0).Replace(",", "").Replace(".", "")
             Dim strSelect As String = "SELECT CAEN.codCAEN FROM MaterialOferta INNER JOIN ((CAEN INNER JOIN CPSA ON CAEN.codCAEN = CPSA.codCAEN) INNER JOIN Link_MaterialOferta_CPSA ON (CPSA.codCPSA = Link_MaterialOferta_CPSA.codCPSA) AND (CPSA.codCAEN =  Link_MaterialOferta_CPSA.codCAEN)) ON MaterialOferta.codMaterialOferta = Link_MaterialOferta_CPSA.codMaterialOferta WHERE (((MaterialOferta.Denumire) Like @Denumire))" & Environment.NewLine & _
                                        " GROUP BY CAEN.codCAEN"
@@ -332,7 +332,7 @@ Public Class frmEditMaterialOferta
             da.Dispose()
             For Each r As DataRow In DataTable.Rows
 
-                If Not listaCAEN.Contains(r.Item(0).ToString) Then
+                If Not (listaCAEN & ", ").Contains(", " & r.Item(0).ToString & ", ") Then
 
                     ' Each code is prefixed with ", " and the leading one is removed after the
                     ' loop.
