@@ -105,7 +105,7 @@ Partial Public Class frmWizardOferte
         Me.Cursor = Cursors.WaitCursor
         If ckbSugereazaCAEN.Checked = True And (txtDenMat.Text <> "") Then
             Dim listCod As String = ""
-            Dim tokens = txtDenMat.Text.Split()
+            Dim tokens = txtDenMat.Text.Trim.Split()
             ' Commas and periods are stripped from the first word of the name, so "Ciment,"
             ' searches as "Ciment%". Split() with no arguments splits on whitespace.
             tokens(0) = tokens(0).Replace(",", "").Replace(".", "")
@@ -116,7 +116,7 @@ Partial Public Class frmWizardOferte
             adapter.Fill(rez)
             adapter.Dispose()
             For Each rw As DataRow In rez.Rows
-                If listCod.Contains(rw(0).ToString) = False Then
+                If (listCod & ", ").Contains(", " & rw(0).ToString & ", ") = False Then
                     If listCod = "" Then
                         listCod = ", " & rw(0).ToString
                     Else
