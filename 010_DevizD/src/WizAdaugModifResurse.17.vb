@@ -152,7 +152,11 @@ Partial Public Class WizAdaugModifResurse
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
-        sugereazaCAENOferta()
+        If CheckBox2.Checked Then
+            sugereazaCAENOferta()
+        Else
+            _tblCAEN.DefaultView.RowFilter = ""
+        End If
     End Sub
     Private Sub sugereazaCAENOferta()
         Me.Cursor = Cursors.WaitCursor
