@@ -309,7 +309,11 @@ Public Class frmEditMaterialOferta
     End Function
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
-        sugereazaCAENOferta()
+        If CheckBox2.Checked Then
+            sugereazaCAENOferta()
+        Else
+            CType(cbCAENMatOferta.DataSource, DataTable).DefaultView.RowFilter = ""
+        End If
     End Sub
     Private Sub sugereazaCAENOferta()
         Me.Cursor = Cursors.WaitCursor
