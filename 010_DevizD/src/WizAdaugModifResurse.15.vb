@@ -449,7 +449,11 @@ Partial Public Class WizAdaugModifResurse
     ''' Both checkboxes trigger the same suggestion.
     ''' </summary>
     Private Sub ckbSugereazaCAEN_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbSugereazaCAEN.CheckedChanged, ckbSugereazaCOR.CheckedChanged
-        sugereazaCOR()
+        If ckbSugereazaCAEN.Checked OrElse ckbSugereazaCOR.Checked Then
+            sugereazaCOR()
+        Else
+            _tblCOR.DefaultView.RowFilter = ""
+        End If
     End Sub
 
     ''' <summary>
