@@ -331,6 +331,7 @@ Partial Public Class WizAdaugModifResurse
                     txtCodUti.Clear()
                     txtPretManPeOra.Clear()
                     txtAlteCheltPeOra.Clear()
+                    _codResursa = -1
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message)
