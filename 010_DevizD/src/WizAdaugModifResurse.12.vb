@@ -92,6 +92,7 @@ Partial Public Class WizAdaugModifResurse
                     txtTrAlteCheltPeOra.Clear()
                     txtConsumTr.Clear()
                     txtRetetaTra.Clear()
+                    _codResursa = -1
                 End If
 
             Catch ex As Exception
