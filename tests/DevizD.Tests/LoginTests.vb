@@ -39,6 +39,8 @@ Public Class LoginFixture
         Executa("CREATE TABLE GrupuriSecuritateAtribuite (IdUtilizator int NOT NULL, IdGrupuriSecuritate int NOT NULL, PRIMARY KEY (IdUtilizator, IdGrupuriSecuritate))")
         Executa("CREATE TABLE DrepturiAcces (codGrup int NULL, ID int NOT NULL PRIMARY KEY, DreptAcces varchar(50) NULL)")
         Executa("CREATE TABLE DrepturiAccesAtribuite (IdGrupuriSecuritate int NOT NULL, IdDrepturiAcces int NOT NULL)")
+        ' The columns of Structura that the log-out uses.
+        Executa("CREATE TABLE Structura (codStructura bigint NOT NULL PRIMARY KEY, Nivel int NULL, codUtilizator int NULL)")
         ' As 000.0074 seeds them: admin in Administrator, the group Utilizator restricted from both
         ' administration rights.
         Executa("INSERT INTO GrupuriSecuritate VALUES (1, 'Administrator', 'Administrator')")
@@ -148,6 +150,18 @@ Public Class LoginTests
         Assert.Equal("Nume utilizator sau parola gresita!", mesaj)
         Assert.Equal(String.Empty, clsFormatareCheckBox.regKey_DevizD_Value("", "User"))
         Assert.True(IsDBNull(_db.Valoare("SELECT idCalculator FROM Utilizatori WHERE idUtilizator = 2")))
+    End Sub
+
+    <Fact>
+    Public Sub SetLogout_FreesOnlyTheLeavingUsersGroupLocks()
+        ' A labour group held by admin and a material group held by ana.
+        _db.Executa("INSERT INTO Structura VALUES (10, " & enum_NivelStructuri.ManoperaGrup & ", 1)")
+        _db.Executa("INSERT INTO Structura VALUES (11, " & enum_NivelStructuri.MaterialGrup & ", 2)")
+
+        Utilizatori.setLogout(Utilizatori.criptare("ana"), False)
+
+        Assert.Equal("1", _db.Valoare("SELECT codUtilizator FROM Structura WHERE codStructura = 10").ToString)
+        Assert.True(IsDBNull(_db.Valoare("SELECT codUtilizator FROM Structura WHERE codStructura = 11")))
     End Sub
 
 End Class
