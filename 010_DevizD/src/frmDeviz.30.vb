@@ -331,11 +331,13 @@ Partial Public Class frmDeviz
 
                                         codResursa = _frmMatDinOfe.codResursa
 
+                                        If frmDevRatio <> -1 Then
                                         retStr = " INSERT INTO Link_MaterialTehnologic_MaterialOferta (codMaterial, codMaterialOferta, Raport)    " + vbCrLf + _
                                         " VALUES (" + CStr(codResursa) + ", " + CStr(codMaterialOferta) + ", " + _
                                         utilDB.VirgulaInPunctDec(frmDevRatio) + ") "
 
                                         utilDB.executeNonQuery(retStr, sqlC)
+                                        End If
 
                                         'verificam daca exista in lista
                                         If CType(utilDB.executeScalar("SELECT COUNT(*) FROM Link_ListaResurse_Material WHERE codListaResurse = " + CStr(codListaResurse) + " AND codMaterial = " + CStr(codResursa), sqlC), Long) = 0 Then
