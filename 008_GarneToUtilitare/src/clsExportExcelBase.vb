@@ -236,7 +236,7 @@ Public Class clsExportExcelBase
         ''' format and alignment.
         ''' </summary>
         Private Shared Sub AdaugaStilExportGrid(ByRef workBookLoco As IWorkbook, ByVal stil As StilExportGrid)
-            If workBookLoco.Styles(stil.ToString) Is Nothing Then
+            If workBookLoco.Styles(stil._nume) Is Nothing Then
                 workBookLoco.Styles.Add(stil._nume)
             End If
 
