@@ -31,7 +31,7 @@ Public Class clsUpdateCoduriIndici
             Dim an As Integer = myD.Year
             Dim zi As Integer = myD.Day
 
-            Dim intervalBrut As String = " BETWEEN '" & luna & "/1/" & an & "' AND '" & luna & "/" & DateTime.DaysInMonth(an, luna).ToString & "/" & an & "'"
+            Dim intervalBrut As String = " BETWEEN '" & an.ToString("0000") & luna.ToString("00") & "01' AND '" & an.ToString("0000") & luna.ToString("00") & DateTime.DaysInMonth(an, luna).ToString("00") & "'"
 
             Dim result As Long
             Dim nr As Long
