@@ -78,9 +78,8 @@ Partial Public Class frmExportOferteIntern
             valoareFiltruData = " = " & datastr
         Else
             ' Covers the whole month of the selected date. For March 2024 this gives BETWEEN
-            ' '3/1/2024' AND '3/31/2024'. The literals are month/day/year, so the server's date
-            ' format decides how they are read.
-            valoareFiltruData = " BETWEEN '" & luna & "/1/" & an & "' AND '" & luna & "/" & System.DateTime.DaysInMonth(an, luna).ToString & "/" & an & "'"
+            ' '20240301' AND '20240331' (yyyyMMdd).
+            valoareFiltruData = " BETWEEN '" & an.ToString("0000") & luna.ToString("00") & "01' AND '" & an.ToString("0000") & luna.ToString("00") & System.DateTime.DaysInMonth(an, luna).ToString("00") & "'"
         End If
 
         denumirePac = Me.txtDenumirePachet.Text.ToString
