@@ -60,6 +60,7 @@ Public Class clsExportIndicatoareNC
         Dim simbol As String = ""
         versiuneInd = versiunePachet
         Dim okExport As Boolean = False
+        Dim tabeleTemporare As New System.Collections.Generic.List(Of String)
         Dim result As clsMysqlFunctii
         Dim strSQL As String
         Dim codPachet As String
@@ -151,6 +152,7 @@ Public Class clsExportIndicatoareNC
                     "   ON NC.codArticol=DA.codArticol INNER JOIN Capitole As CA ON DA.codCapitol=CA.codCapitol " & _
                     "  WHERE CA.codIndicator =" & codIndicator
             utilDB.executeNonQuery(strSQL, conn)
+            tabeleTemporare.Add(nume)
             strSQL = "SELECT P.* FROM ParametriiNC AS P INNER JOIN " & nume & " AS NC ON P.codNormaCompusa=NC.codNormaCompusa"
             utilDB.executeNonQuery(strSQL, conn)
             adp.SelectCommand.CommandText = strSQL
@@ -195,6 +197,7 @@ Public Class clsExportIndicatoareNC
             strSQL = " SELECT V.* INTO " & numeD & " FROM Variante As V INNER JOIN Link_NormaCompusa_Variante AS LV ON V.codVarianta=LV.codVarianta " & vbCrLf & _
                         "                           INNER JOIN " & nume & " AS NC ON LV.codNormaCompusa=NC.codNormaCompusa " 'sa iau orice varianta
             utilDB.executeNonQuery(strSQL, conn)
+            tabeleTemporare.Add(numeD)
 
             '10. Link_Variante_Material
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 6, "Export LinkVarianteMaterial..."))
@@ -252,6 +255,7 @@ Public Class clsExportIndicatoareNC
                      "INNER JOIN " & numeD & " As V ON DLR.codVarianta=V.codVarianta " & vbCrLf & _
                      "GROUP BY L.codListaResurse"
             utilDB.executeNonQuery(strSQL, conn)
+            tabeleTemporare.Add(numeL)
             '16. Link_ListaResurse_Material
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 12, "Export LinkListaResurseMaterial..."))
             strSQL = "SELECT L.* FROM Link_ListaResurse_Material As L INNER JOIN " & numeL & " As DLi ON L.codListaResurse=DLi.codListaResurse "
@@ -339,6 +343,7 @@ Public Class clsExportIndicatoareNC
 "inner join " & nume & " LRNC on LRNC.codNormaCompusa = LLMNC.codNormaCompusa) M " & vbCrLf & _
 "GROUP BY M.codMaterial"
             utilDB.executeNonQuery(strSQL, conn)
+            tabeleTemporare.Add(numeMT)
             '21. Manopera (asociate variantelor)
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 17, "Export Manopera..."))
             strSQL = "select MAX(M.codEx) AS codEx, M.codManopera, MAX(M.Denumire) AS Denumire, MAX(M.Pret449) AS Pret449, MAX(M.UM) AS UM" & vbCrLf & _
@@ -381,6 +386,7 @@ Public Class clsExportIndicatoareNC
 "inner join " & nume & " NC on NC.codNormaCompusa = LNC.codNormaCompusa) M" & vbCrLf & _
 "GROUP BY M.codManopera"
             utilDB.executeNonQuery(strSQL, conn)
+            tabeleTemporare.Add(numeM)
             '22. Utilaj (asociate variantelor)
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 18, "Export Utilaj..."))
             ' Equipment and transport are not stored in temporary tables. The group-link queries
@@ -506,9 +512,8 @@ Public Class clsExportIndicatoareNC
             adp.SelectCommand.CommandText = strSQL
             adp.Fill(_tblLinkGrupUtilaj)
 
-            ' This point is reached only when every step above succeeded. Leftover *Tmp tables
-            ' from an interrupted run do not block later runs, because each probe picks the next
-            ' free suffix.
+            ' This point is reached only when every step above succeeded. On a failure the Catch
+            ' drops the *Tmp tables created so far.
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(27, 27, "Sterg temporare..."))            'stergem tabla numeD
             strSQL = "DROP TABLE [dbo].[" & numeD & "]"
             utilDB.executeNonQuery(strSQL, conn)
@@ -524,6 +529,7 @@ Public Class clsExportIndicatoareNC
             'stergem tabla nume
             strSQL = "DROP TABLE [dbo].[" & nume & "]"
             utilDB.executeNonQuery(strSQL, conn)
+            tabeleTemporare.Clear()
             Dim rind, row As DataRow
             ' Rows(0) fails when the indicator code matched no row, and the exception goes to the
             ' Catch block. With several collection codes, the package takes its collection code
@@ -560,6 +566,14 @@ Public Class clsExportIndicatoareNC
 
         Catch ex As Exception
             bgw.ReportProgress(1, New Class_Param_ProgressIntern(1, 1, "Intrerupt..."))
+            Using connSterge As New SqlConnection(utilDB.dataBaseConnectionString)
+                For Each tabel As String In tabeleTemporare
+                    Try
+                        utilDB.executeNonQuery("DROP TABLE [dbo].[" & tabel & "]", connSterge)
+                    Catch
+                    End Try
+                Next
+            End Using
             MessageBoxEroare.Show(Windows.Forms.MessageBoxButtons.OK, True, True, "Import esuat!", "Import esuat! Luati legatura cu serviciul tehnic GarneTo!", ex)
 
 
@@ -608,10 +622,12 @@ Public Class clsExportIndicatoareNC
             Dim parola As String = arh.arhivaXmlOf
             ' cale is joined with a backslash, so it should not end in one. The symbol is
             ' upper-cased in the file name but not in codPachet.
-            Arhivare.arhiveaza(cale & "\" & simbol.ToUpper & ".isind", dtsIndicatoare, False, "", parola)
-            ' The upload uses the same path as the archive just written. denPachet is still "" if
-            ' the failure came before it was set.
-            Me.UrcaPeFTP(cale & "\" & simbol.ToUpper & ".isind")
+            ' The package is written and uploaded only when the export completed.
+            If okExport Then
+                Arhivare.arhiveaza(cale & "\" & simbol.ToUpper & ".isind", dtsIndicatoare, False, "", parola)
+                ' The upload uses the same path as the archive just written.
+                Me.UrcaPeFTP(cale & "\" & simbol.ToUpper & ".isind")
+            End If
 
             If okExport = True Then MessageBox.Show("Operatiunea de export a INDICATOARELOR s-a incheiat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
