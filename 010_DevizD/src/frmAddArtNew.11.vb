@@ -317,11 +317,12 @@ Partial Public Class frmAddArtNew
             End Using
 
         ElseIf True = Me.rdbOferta.Checked OrElse True = Me.rdbOfertaUt.Checked Then
-            Dim frmF As New frmFiltruParteneri("", tipDeschidere)
+            Using frmF As New frmFiltruParteneri("", tipDeschidere)
             If frmF.ShowDialog = DialogResult.OK Then
                 FillFiltru()
                 Me.cmbFiltruResurse.Text = frmF.DenumireFiltruAdaugat
             End If
+            End Using
         End If
     End Sub
 
