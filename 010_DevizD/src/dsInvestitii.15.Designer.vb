@@ -374,7 +374,6 @@ Partial Class dsInvestitii
             Me.columncodGrupResursa = New Global.System.Data.DataColumn("codGrupResursa", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columncodGrupResursa)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodDeviz, Me.columncodDecont, Me.columnPozitieInDeviz, Me.columncodGrupResursa}, true))
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columncodDeviz, Me.columncodDecont}, false))
             Me.columncodDeviz.AllowDBNull = false
             Me.columncodDecont.AllowDBNull = false
             Me.columnPozitieInDeviz.AllowDBNull = false
