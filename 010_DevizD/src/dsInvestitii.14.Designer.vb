@@ -67,7 +67,7 @@ Partial Public Class dsInvestitii
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodComparativ, Me.columncodDeviz, Me.columnPozitieAfisare}, true))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columncodComparativ}, false))
             Me.columncodComparativ.AllowDBNull = false
-            Me.columncodComparativ.Unique = true
+            Me.columncodComparativ.Unique = false
             Me.columnPozitieAfisare.AllowDBNull = false
             Me.columncodDeviz.AllowDBNull = false
         End Sub
@@ -360,7 +360,7 @@ Partial Public Class dsInvestitii
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodComparativ, Me.columncodInvestitie, Me.columnPozitieAfisare}, true))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columncodComparativ}, false))
             Me.columncodComparativ.AllowDBNull = false
-            Me.columncodComparativ.Unique = true
+            Me.columncodComparativ.Unique = false
             Me.columnPozitieAfisare.AllowDBNull = false
             Me.columncodInvestitie.AllowDBNull = false
         End Sub
