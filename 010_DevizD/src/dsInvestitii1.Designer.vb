@@ -92,7 +92,7 @@ Partial Public Class dsInvestitii
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodComparativ, Me.columncodGrupResursa, Me.columnPozitieInDeviz, Me.columncodDeviz, Me.columnPozitieAfisare}, true))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columncodComparativ}, false))
             Me.columncodComparativ.AllowDBNull = false
-            Me.columncodComparativ.Unique = true
+            Me.columncodComparativ.Unique = false
             Me.columnPozitieAfisare.AllowDBNull = false
             Me.columncodDeviz.AllowDBNull = false
             Me.columnPozitieInDeviz.AllowDBNull = false
@@ -374,7 +374,7 @@ Partial Public Class dsInvestitii
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodComparativ, Me.columnDenumireSetare}, true))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columncodComparativ}, false))
             Me.columncodComparativ.AllowDBNull = false
-            Me.columncodComparativ.Unique = true
+            Me.columncodComparativ.Unique = false
             Me.columnDenumireSetare.AllowDBNull = false
         End Sub
         
