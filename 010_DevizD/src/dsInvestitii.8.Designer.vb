@@ -65,7 +65,6 @@ Partial Public Class dsInvestitii
             Me.columncodIndice = New Global.System.Data.DataColumn("codIndice", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columncodIndice)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodDeviz, Me.columncodDecont, Me.columncodRecapitulatie, Me.columncodIndice}, true))
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columncodDeviz, Me.columncodDecont}, false))
             Me.columncodDeviz.AllowDBNull = false
             Me.columncodDecont.AllowDBNull = false
             Me.columncodRecapitulatie.AllowDBNull = false
