@@ -24,7 +24,6 @@ Partial Public Class dsInvestitii
             Me.columnPozitieInArticol = New Global.System.Data.DataColumn("PozitieInArticol", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPozitieInArticol)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncodDeviz, Me.columncodDecont, Me.columnPozitieInDeviz, Me.columncodGrupResursa, Me.columncodResursa, Me.columnPozitieInArticol}, true))
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columncodDeviz, Me.columncodDecont}, false))
             Me.columncodDeviz.AllowDBNull = false
             Me.columncodDecont.AllowDBNull = false
             Me.columnPozitieInDeviz.AllowDBNull = false
