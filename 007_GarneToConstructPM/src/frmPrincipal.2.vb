@@ -90,7 +90,7 @@ Partial Public Class frmPrincipal
                     ' The hook delivers keys one at a time, so Ctrl is remembered in a flag.
                     ' The flag stays set until Ctrl+N or a key other than Ctrl, Subtract or
                     ' Add arrives.
-                    If key = Keys.Control Then
+                    If key = Keys.ControlKey Or key = Keys.LControlKey Or key = Keys.RControlKey Then
                         CTRLapasat = True
                     End If
 
@@ -163,7 +163,7 @@ Partial Public Class frmPrincipal
                                 CType(main.ActiveMdiChild, frmActivitati).ReincarcareChart(CType(main.ActiveMdiChild, frmActivitati).cmbTipRes.SelectedIndex >= 0, True, False)
                             End If
                         End If
-                    ElseIf key <> Keys.Control And key <> Keys.Subtract And key <> Keys.Add Then
+                    ElseIf key <> Keys.ControlKey And key <> Keys.LControlKey And key <> Keys.RControlKey And key <> Keys.Subtract And key <> Keys.Add Then
                         CTRLapasat = False
                     End If
                 End If
