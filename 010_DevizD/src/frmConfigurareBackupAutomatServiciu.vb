@@ -36,9 +36,10 @@ Public Class frmConfigurareBackupAutomatServiciu
     ''' Shadows Form.Show and opens the dialog modally. The result is OK only after btnOK has run.
     ''' </summary>
     Public Shared Shadows Function Show(ByVal dataBaseConnectionString As String) As Windows.Forms.DialogResult
-        Dim frm As New frmConfigurareBackupAutomatServiciu(dataBaseConnectionString)
+        Using frm As New frmConfigurareBackupAutomatServiciu(dataBaseConnectionString)
 
-        Return frm.ShowDialog()
+            Return frm.ShowDialog()
+        End Using
     End Function
     Private Sub FillGrid()
         ' Detached before the table is replaced, so the grid never binds to a half-filled table.
