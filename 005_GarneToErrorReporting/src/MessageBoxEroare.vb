@@ -5,9 +5,10 @@ Public Class MessageBoxEroare
     ''' dialog.
     ''' </summary>
     Public Shared Shadows Function Show(ByVal buttons As MessageBoxButtons, ByVal detailsButton As Boolean, ByVal copyButton As Boolean, ByVal caption As String, ByVal ErrorMessage As String, ByRef ex As Exception) As DialogResult
-        Dim frm As New MessageBoxEroare(buttons, detailsButton, copyButton, caption, ErrorMessage, ex)
+        Using frm As New MessageBoxEroare(buttons, detailsButton, copyButton, caption, ErrorMessage, ex)
 
-        Return frm.ShowDialog()
+            Return frm.ShowDialog()
+        End Using
     End Function
 
     Private Sub New(ByVal buttons As MessageBoxButtons, ByVal detailsButton As Boolean, ByVal copyButton As Boolean, ByVal caption As String, ByVal ErrorMessage As String, ByRef ex As Exception)
