@@ -353,6 +353,10 @@ Partial Public Class frmCalculCantitate
         End If
     End Sub
 
+    Private Sub frmCalculCantitate_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler frmWinDocBase._keyboardHook.KeyboardEvent, AddressOf Me.keyboardHook_KeyboardEvent
+    End Sub
+
     Private Sub dgvSir_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvSir.SelectionChanged
         ' One-shot redirect to row _indexRand, applied once that row exists.
         If Me._testEdit Then
