@@ -45,6 +45,26 @@ Public Class EchipamenteTests
     End Sub
 
     <Fact>
+    Public Sub InchidereCuModificari_RaspunsulCancel_LasaListaDeschisa()
+        ' An object's equipment list with one piece of equipment, its quantity changed in the grid.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9030, 0, 100, 3, 'Liceu', 'INV3', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9031, 9030, 101, 1, 'Corp C', 'OB3', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9033, 9031, 1008, 1, 'Echipamente', 'E3', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Echipament (codEchipament, codStructura, Pozitie, Simbol, Denumire, Cantitate, UM, Pret, Moneda) VALUES (3, 9033, 1, 'P3', 'Pompa', 2, 'buc', 1500, 'lei')")
+
+        Dim frm As frmAtasareEchipamente = frmAtasareEchipamente.getInstance(9033, enum_TipFereastraInvestitii.Oferte, False)
+        frm.Show()
+        RapoarteContracteTests.incarcata(frm)
+        membru(Of DataGridView)(frm, "dgvEchipamenteAtasate").Rows(0).Cells("dgvtbc_Cantitate").Value = 3
+        Dim modificata As Boolean = membru(Of ToolStripButton)(frm, "tsbSalvare").Enabled
+        ' "Salvati modificarile?" closed with its Cancel.
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() frm.Close())
+        Dim deschisa As Boolean = Not frm.IsDisposed AndAlso frm.Visible
+        If deschisa Then FereastraPrincipalaTests.cuDa(Sub() frm.Close())
+        Assert.True(modificata AndAlso deschisa, String.Join(" | ", mesaje))
+    End Sub
+
+    <Fact>
     Public Sub AdaugareNou_DouaEchipamenteDinAsistent_IntraInListaSiSeSalveaza()
         ' An object's empty equipment list and a supplier.
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9020, 0, 100, 2, 'Gradinita', 'INV2', 1, 5, '2024-03-01', 'lei')")
