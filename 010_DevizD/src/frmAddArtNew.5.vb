@@ -177,7 +177,7 @@ Partial Public Class frmAddArtNew
                                                 sqlPretNou = "INSERT INTO Link_MaterialTehnologic_MaterialOferta (codMaterial, codMaterialOferta, Raport)    " & vbCrLf & _
                                                              "	VALUES (" & codResursa & ", " & drNou("codMaterialOferta").ToString & ", " & utilDB.VirgulaInPunctDec(raportMaterial) & ") "
 
-                                                utilDB.executeNonQuery(sqlPretNou)
+                                                If raportMaterial <> -1 Then utilDB.executeNonQuery(sqlPretNou)
                                                 codMatOf = getLongValue(drNou!codMaterialOferta)
                                                 codPretMatOf = getLongValue(drNou!codPretMaterialOferta)
                                             Else
@@ -353,7 +353,7 @@ Partial Public Class frmAddArtNew
                                                     sqlPretNou = "INSERT INTO Link_MaterialTehnologic_MaterialOferta (codMaterial, codMaterialOferta, Raport)    " & vbCrLf & _
                                                                  "	VALUES (" & codMaterialDinLista & ", " & drNou("codMaterialOferta").ToString & ", " & utilDB.VirgulaInPunctDec(raportMaterial) & ") "
 
-                                                    utilDB.executeNonQuery(sqlPretNou)
+                                                    If raportMaterial <> -1 Then utilDB.executeNonQuery(sqlPretNou)
                                                     ' codPretMatOf is not set in this path, so the price
                                                     ' update below takes the most recent offer price.
                                                     codMatTeh = codMaterialDinLista
