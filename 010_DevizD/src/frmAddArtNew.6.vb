@@ -74,6 +74,7 @@ Partial Public Class frmAddArtNew
         _isStillOpen = False
         frmWinDoc.getUniqueInstance.refreshWindowList()
         aaa.Remove(Me)
+        RemoveHandler Utilitare.frmWinDocBase._keyboardHook.KeyboardEvent, AddressOf keyboardHook_KeyboardEvent
     End Sub
     Private Sub frmAddArtNew_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.cmbTipCautare.SelectedIndex = Utilitare.Optim.getLongValue(clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", Me.cmbTipCautare.Tag.ToString), 3)
