@@ -676,7 +676,7 @@ Public Class frmAddModifParamNC
     Private Sub keyboardHook_KeyboardEvent(ByVal kEvent As Kennedy.ManagedHooks.KeyboardEvents, ByVal key As System.Windows.Forms.Keys)
 
         Select Case key
-            Case Keys.Control
+            Case Keys.ControlKey, Keys.LControlKey, Keys.RControlKey
                 ' Ctrl is tracked only while this form is active, because the hook sees keys meant
                 ' for every form.
                 If Form.ActiveForm Is Me Then
