@@ -214,12 +214,12 @@ Partial Public Class ImportOferteUtilajeXLS
                 End If
 
                 ''pret' verificam daca e numar si daca are punct are fi bine sa il convertim
+                sPret = ""
+                If table.Columns.Contains("Pret               ".Trim) Then
+                    sPret = row("Pret").ToString
+                End If
                 Do While True
                     Try
-                        sPret = ""
-                        If table.Columns.Contains("Pret               ".Trim) Then
-                            sPret = row("Pret").ToString
-                        End If
                         pret = 0
                         If table.Columns.Contains("Pret               ".Trim) Then
                             pret = Optim.FormatareNumar(sPret)
@@ -233,7 +233,7 @@ Partial Public Class ImportOferteUtilajeXLS
 
                         If frmMoneda.DialogResult = Windows.Forms.DialogResult.OK Then
                             If frmMoneda.Salt Then
-                                Continue Do
+                                Exit Do
                             End If
 
                             sPret = frmMoneda.pret
@@ -396,7 +396,9 @@ Partial Public Class ImportOferteUtilajeXLS
                         Else
                             Eroare = ""
                             frmMoneda.Dispose()
-                            Exit For
+                            tran.Rollback()
+                            bgw.ReportProgress(1, New Class_Param_Progress(1, 1, "Intrerupt..."))
+                            Return False
                         End If
                     End If
 
