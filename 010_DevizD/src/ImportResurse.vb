@@ -1365,8 +1365,8 @@ Public Class ImportResurse
     ''' Builds a comma-separated column list for INSERT and SELECT. With alias C and columns
     ''' codCAEN, denumire it gives "C.[codCAEN],C.[denumire]"; with no alias it gives
     ''' "[codCAEN],[denumire]". OBJECT_ID accepts bracketed or schema-qualified names, which is why
-    ''' the bracketed temporary names work here. An unknown table or a failed read yields an empty
-    ''' string, so the statement built from it fails when executed, not here.
+    ''' the bracketed temporary names work here. An unknown table yields an empty string, so the
+    ''' statement built from it fails when executed, not here; a failed read is passed on.
     ''' </summary>
     Private Function getSelectColoane(ByVal denTabela As String, Optional ByVal aliasTabela As String = "") As String
         Dim query As String = String.Empty
@@ -1385,7 +1385,8 @@ Public Class ImportResurse
           "WHERE object_id IN" & Chr(13) & Chr(10) & _
           "    (SELECT object_id" & Chr(13) & Chr(10) & _
           "     FROM sys.tables" & Chr(13) & Chr(10) & _
-          "     WHERE object_id = OBJECT_ID(@denTabela))"
+          "     WHERE object_id = OBJECT_ID(@denTabela))" & Chr(13) & Chr(10) & _
+          "ORDER BY column_id"
         Try
             da = New SqlDataAdapter(query, cn)
             da.SelectCommand.Parameters.AddWithValue("@denTabela", denTabela)
@@ -1398,7 +1399,7 @@ Public Class ImportResurse
                 End If
             Next
         Catch ex As Exception
-
+            Throw
         End Try
         ' The trailing comma is removed. An empty list stays empty.
         If coloane.Length > 0 Then coloane = coloane.Substring(0, coloane.Length - 1)
@@ -1409,7 +1410,7 @@ Public Class ImportResurse
     ''' Builds the SET list of an UPDATE from every column of the main table, keys included. With
     ''' aliases SC and C and columns codCAEN, denumire it gives "SC.[codCAEN] =
     ''' C.[codCAEN],SC.[denumire] = C.[denumire]". Every such column must also exist in the
-    ''' temporary table. Errors return an empty string, just as in getSelectColoane.
+    ''' temporary table. Errors are passed on, just as in getSelectColoane.
     ''' </summary>
     Private Function getSetColoane(ByVal denTabela As String, ByVal aliasTabela1 As String, ByVal aliasTabela2 As String) As String
         Dim query As String = String.Empty
@@ -1434,7 +1435,7 @@ Public Class ImportResurse
                 coloane = coloane & aliasTabela1 & ".[" & CType(dr("name"), String) & "] = " & aliasTabela2 & ".[" & CType(dr("name"), String) & "],"
             Next
         Catch ex As Exception
-
+            Throw
         End Try
         ' The trailing comma is removed. An empty list stays empty.
         If coloane.Length > 0 Then coloane = coloane.Substring(0, coloane.Length - 1)
