@@ -359,7 +359,7 @@ Public Class ImportOferte
         Dim da As SqlDataAdapter = Nothing
         Dim dt As New DataTable()
 
-        query = "SELECT name" & vbCrLf & "FROM sys.columns" & vbCrLf & "WHERE object_id IN" & vbCrLf & "    (SELECT object_id" & vbCrLf & "     FROM sys.tables" & vbCrLf & "     WHERE name = @denTabela)"
+        query = "SELECT name" & vbCrLf & "FROM sys.columns" & vbCrLf & "WHERE object_id IN" & vbCrLf & "    (SELECT object_id" & vbCrLf & "     FROM sys.tables" & vbCrLf & "     WHERE name = @denTabela)" & vbCrLf & "ORDER BY column_id"
         Try
             da = New SqlDataAdapter(query, cn)
             da.SelectCommand.Parameters.AddWithValue("@denTabela", denTabela)
