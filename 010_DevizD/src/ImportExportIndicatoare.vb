@@ -1751,7 +1751,7 @@ Public Class ImportExportIndicatoare
     ''' Builds 'a1.col = a2.col' pairs for every column of the live table denTabela except those in
     ''' listaColoaneExceptie; a Nothing list excludes none. It reads sys.columns through cmm, so
     ''' inside the caller's transaction, and it overwrites cmm.CommandText. If the query fails, the
-    ''' error is not raised; the pairs built so far, possibly none, are returned.
+    ''' error is passed on.
     ''' </summary>
     Private Shared Function getSetColoane(ByVal denTabela As String, ByVal aliasTabela1 As String, ByVal aliasTabela2 As String, ByVal listaColoaneExceptie As Generic.List(Of String), ByRef cmm As SqlClient.SqlCommand) As String
         Dim sqlSelectColumns As String = String.Empty
@@ -1778,6 +1778,7 @@ Public Class ImportExportIndicatoare
                 End If
             Next
         Catch ex As Exception
+            Throw
         End Try
         If rezultat.Length > 0 Then
             rezultat = rezultat.Substring(0, rezultat.Length - 1)
