@@ -338,7 +338,7 @@ Partial Public Class frmRetetaArticol
         ' The leading ", " lets the first code in the list match the same ", code" pattern as the
         ' others. Codes already present are only counted.
         For Each varianta As Int64 In coduriVarianta.Split(",")
-            If Not (", " & coduriVariante).Contains(", " & varianta) Then
+            If Not (", " & coduriVariante & ",").Contains(", " & varianta & ",") Then
                 _coduriVariante = _coduriVariante & ", " & varianta
             Else
                 nrVariante += 1
