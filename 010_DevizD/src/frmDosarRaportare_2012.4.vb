@@ -450,7 +450,7 @@ Partial Public Class frmDosarRaportare_2012
             ' When no selection is saved, every item is checked. Otherwise an item is checked when
             ' ", " & code occurs in ", " & the saved list. The prefix lets the first code match as
             ' well. For example, ", 12, 40" contains ", 40".
-            cmbSituatiiPlata.Items.Add(New CheckComboBox.CCBoxItem(dr.Item("Denumire").ToString, codS), Not (Not String.IsNullOrEmpty(_coduriSituatiiPlataSelectate) AndAlso Not (", " & _coduriSituatiiPlataSelectate).Contains(", " & codS)))
+            cmbSituatiiPlata.Items.Add(New CheckComboBox.CCBoxItem(dr.Item("Denumire").ToString, codS), Not (Not String.IsNullOrEmpty(_coduriSituatiiPlataSelectate) AndAlso Not (", " & _coduriSituatiiPlataSelectate & ",").Contains(", " & codS & ",")))
         Next
     End Sub
 
