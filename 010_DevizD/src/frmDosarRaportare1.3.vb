@@ -276,7 +276,7 @@ Partial Public Class frmDosarRaportare1
         rdrSelectCodFisier = cmdSelectCodFisier.ExecuteReader(CommandBehavior.CloseConnection)
         While rdrSelectCodFisier.Read
             Dim val As String = rdrSelectCodFisier.Item(0).ToString
-            If Not selCodFisier.Contains(", " & val) Then selCodFisier &= ", " & val
+            If Not (selCodFisier & ",").Contains(", " & val & ",") Then selCodFisier &= ", " & val
         End While
         rdrSelectCodFisier.Close()
 
