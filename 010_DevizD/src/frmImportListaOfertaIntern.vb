@@ -191,7 +191,7 @@ Public Class frmImportListaOfertaIntern
                     Dim sirCodResurse As String = ""
                     For Each rx As DataRow In _dataset.Tables(0).Select("CodPartener is NOT NULL")
                         Dim codPartenerRand As String = Optim.getLongValue(rx("CodPartener")).ToString
-                        If Not sirCodResurse.Contains(", " & codPartenerRand) Then
+                        If Not (sirCodResurse & ",").Contains(", " & codPartenerRand & ",") Then
                             sirCodResurse = sirCodResurse & ", " & codPartenerRand
                         End If
                     Next
