@@ -485,7 +485,7 @@ Partial Public Class utilsRapoarte
                 ' FileStream(path, FileMode.Open) asks for read/write access. A read-only file or
                 ' one locked by another program ends up in the Catch and shows the message.
                 fs = New System.IO.FileStream(cale, FileMode.Open)
-                Dim bin(fs.Length) As Byte
+                Dim bin(fs.Length - 1) As Byte
                 fs.Read(bin, 0, fs.Length)
                 ' Clearing first leaves this image as the only row in the table.
                 _DSRap.ImaginiInRapoarte.Clear()
