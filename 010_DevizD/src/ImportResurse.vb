@@ -265,11 +265,10 @@ Public Class ImportResurse
                     Dim frm As New msgDifImpIndic
                     frm.dgvDif.DataSource = dt
                     If dt.Rows.Count > 0 Then
-                        ' The flag is set as soon as overlapping rows exist, whatever the user
-                        ' answers in the dialog. The Link_Manopera_COR section below then
-                        ' overwrites its matching rows on this flag alone, without asking.
-                        ImportCor2 = True
+                        ' The flag is set only when the user agrees. The Link_Manopera_COR section
+                        ' below then overwrites its matching rows on this flag alone, without asking.
                         If frm.ShowDialog = Windows.Forms.DialogResult.Yes Then
+                            ImportCor2 = True
                             query = "UPDATE SC SET " & _
                                     getSetColoane("COR2", "SC", "C") & _
                                     " FROM " & vbCrLf & _
@@ -321,11 +320,10 @@ Public Class ImportResurse
                     Dim frm As New msgDifImpIndic
                     frm.dgvDif.DataSource = dt
                     If dt.Rows.Count > 0 Then
-                        ' The flag is set when overlapping CPSA rows exist, even if the user
-                        ' declines. The Link_MaterialTehnologic_CPSA section then overwrites its
-                        ' matching rows without asking.
-                        ImportCPSA = True
+                        ' The flag is set only when the user agrees. The Link_MaterialTehnologic_CPSA
+                        ' section then overwrites its matching rows without asking.
                         If frm.ShowDialog = Windows.Forms.DialogResult.Yes Then
+                            ImportCPSA = True
                             query = "UPDATE SC SET " & _
                                     getSetColoane("CPSA", "SC", "C") & _
                                     " FROM " & vbCrLf & _
@@ -478,11 +476,11 @@ Public Class ImportResurse
                     Dim frm As New msgDifImpIndic
                     frm.dgvDif.DataSource = dt
                     If dt.Rows.Count > 0 Then
-                        ' The flag is set when the lists overlap, regardless of the user's choice.
-                        ' All four Link_ListaResurse_* sections below then overwrite their
-                        ' matching rows on this flag without a dialog of their own.
-                        ImportListaResurse = True
+                        ' The flag is set only when the user agrees. All four Link_ListaResurse_*
+                        ' sections below then overwrite their matching rows on this flag without a
+                        ' dialog of their own.
                         If frm.ShowDialog = Windows.Forms.DialogResult.Yes Then
+                            ImportListaResurse = True
                             query = "UPDATE SC SET " & _
                                     getSetColoane("ListaResurse", "SC", "C") & _
                                     " FROM " & _ListaResurse & " AS C INNER JOIN ListaResurse AS SC ON C.codListaResurse = SC.codListaResurse " & vbCrLf & _
@@ -919,11 +917,11 @@ Public Class ImportResurse
                         Dim frm As New msgDifImpIndic
                         frm.dgvDif.DataSource = dt
                         If dt.Rows.Count > 0 Then
-                            ' The flag is set when equipment overlaps, regardless of the user's
-                            ' choice. Link_Echipamente_FisaTehnica, PretEchipament, FisaTehnica
-                            ' and Parteneri below are then overwritten on it without asking.
-                            ImportEchipamente = True
+                            ' The flag is set only when the user agrees. Link_Echipamente_FisaTehnica,
+                            ' PretEchipament, FisaTehnica and Parteneri below are then overwritten on it
+                            ' without asking.
                             If frm.ShowDialog = Windows.Forms.DialogResult.Yes Then
+                                ImportEchipamente = True
                                 query = "UPDATE SC SET " & _
                                         getSetColoane("Echipamente", "SC", "C") & _
                                         " FROM " & vbCrLf & _
@@ -1109,11 +1107,10 @@ Public Class ImportResurse
                         Dim frm As New msgDifImpIndic
                         frm.dgvDif.DataSource = dt
                         If dt.Rows.Count > 0 Then
-                            ' The flag is set when vehicles overlap, regardless of the user's
-                            ' choice. TipAuto and PretAuto below are then overwritten on it
-                            ' without asking.
-                            ImportParcAuto = True
+                            ' The flag is set only when the user agrees. TipAuto and PretAuto below are
+                            ' then overwritten on it without asking.
                             If frm.ShowDialog = Windows.Forms.DialogResult.Yes Then
+                                ImportParcAuto = True
                                 query = "UPDATE SC SET " & _
                                         getSetColoane("ParcAuto", "SC", "C") & _
                                         " FROM " & vbCrLf & _
