@@ -743,7 +743,7 @@ Public Class Utilizatori
                             numeUtilizatorABlocat = rowDrept.Item(numeCampDenumire).ToString
                     End Select
 
-                    If Not numeUtilizatoriBlocatori.Contains(", " & numeUtilizatorABlocat) Then numeUtilizatoriBlocatori = numeUtilizatoriBlocatori & ", " & numeUtilizatorABlocat
+                    If Not (numeUtilizatoriBlocatori & ", ").Contains(", " & numeUtilizatorABlocat & ", ") Then numeUtilizatoriBlocatori = numeUtilizatoriBlocatori & ", " & numeUtilizatorABlocat
             End Select
 
         Next
