@@ -90,7 +90,8 @@ Partial Public Class frmPrincipal
                     ' The hook delivers keys one at a time, so Ctrl is remembered in a flag.
                     ' The flag stays set until Ctrl+N or a key other than Ctrl, Subtract or
                     ' Add arrives.
-                    If key = Keys.ControlKey Or key = Keys.LControlKey Or key = Keys.RControlKey Then
+                    Dim tastaCtrl As Boolean = key = Keys.ControlKey OrElse key = Keys.LControlKey OrElse key = Keys.RControlKey
+                    If tastaCtrl Then
                         CTRLapasat = True
                     End If
 
@@ -163,7 +164,7 @@ Partial Public Class frmPrincipal
                                 CType(main.ActiveMdiChild, frmActivitati).ReincarcareChart(CType(main.ActiveMdiChild, frmActivitati).cmbTipRes.SelectedIndex >= 0, True, False)
                             End If
                         End If
-                    ElseIf key <> Keys.ControlKey And key <> Keys.LControlKey And key <> Keys.RControlKey And key <> Keys.Subtract And key <> Keys.Add Then
+                    ElseIf Not tastaCtrl And key <> Keys.Subtract And key <> Keys.Add Then
                         CTRLapasat = False
                     End If
                 End If

@@ -157,9 +157,10 @@ Partial Public Class frmCalculCantitate
             ' Control arrives as its own key event, so its held state is tracked across events.
             ' The shortcuts are Ctrl+Add for a sum, Ctrl+Subtract for a difference, Ctrl+S for a
             ' subtotal and Ctrl+T for a note. The handlers get Nothing as event args.
-            If (key = Keys.ControlKey Or key = Keys.LControlKey Or key = Keys.RControlKey) And kEvent = KeyboardEvents.KeyDown Then
+            Dim tastaCtrl As Boolean = key = Keys.ControlKey OrElse key = Keys.LControlKey OrElse key = Keys.RControlKey
+            If tastaCtrl And kEvent = KeyboardEvents.KeyDown Then
                 _CTRLapasat = True
-            ElseIf (key = Keys.ControlKey Or key = Keys.LControlKey Or key = Keys.RControlKey) And kEvent = KeyboardEvents.KeyUp Then
+            ElseIf tastaCtrl And kEvent = KeyboardEvents.KeyUp Then
                 _CTRLapasat = False
             ElseIf key = Keys.Add And _CTRLapasat = True And kEvent = KeyboardEvents.KeyDown Then
                 Me.btnSum_Click(Me.btnSum, Nothing)
