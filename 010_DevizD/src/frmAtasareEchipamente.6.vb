@@ -6,6 +6,14 @@ Imports System.Data.SqlClient
 Partial Public Class frmAtasareEchipamente
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The rate is taken from the parent structure, not from the current one.
+    ''' </summary>
+    Private Function cursEuroParinte() As Decimal
+        Dim codParent As Long = utilDB.executeScalar("SELECT codParinte FROM Structura WHERE codStructura=" & _codStructura)
+        Return Optim.getDecimalValue(utilDB.executeScalar("SELECT MAX(cursEuro) FROM Structura WHERE codStructura=" & codParent))
+    End Function
+
     Public Sub addEchipamentNouRe(ByRef frmAddEchip As WizAdaugModifResurse)
         Dim codResursa As Long = frmAddEchip.codResursa
         Dim SqlGetPret As String = "SELECT TOP 1 codPretEchipament FROM PretEchipament WHERE codEchipament=" & codResursa.ToString
@@ -28,10 +36,7 @@ Partial Public Class frmAtasareEchipamente
         daEchip.Fill(dtEchip)
 
 
-        Dim codParent As Long = utilDB.executeScalar("SELECT codParinte FROM Structura WHERE codStructura=" & _codStructura)
-        Dim cursCodParent As Decimal = 1
-        ' The rate is taken from the parent structure, not from the current one.
-        cursCodParent = Optim.getDecimalValue(utilDB.executeScalar("SELECT MAX(cursEuro) FROM Structura WHERE codStructura=" & codParent))
+        Dim cursCodParent As Decimal = cursEuroParinte()
         ' With no matching price row nothing is added, and the wizard fields keep their values.
         If dtEchip.Rows.Count > 0 Then
             Dim drEchip As DataRow = dtEchip.Rows(0)
@@ -151,10 +156,7 @@ Partial Public Class frmAtasareEchipamente
                     Dim cnC As New SqlConnection(utilDB.dataBaseConnectionString)
                     Dim DenPartener As String = utilDB.executeScalar(SqlGetDenPart, cnC)
                     Dim PretRealNou As Decimal = Optim.getDecimalValue(frmAddPretNou.PretEchipament)
-                    If frmAddPretNou.MonedaEchipament.ToString <> "lei" Then
-                        Dim codParentNou As Long = utilDB.executeScalar("SELECT codParinte FROM Structura WHERE codStructura=" & _codStructura)
-                        PretRealNou = Optim.getDecimalValue(utilDB.executeScalar("SELECT MAX(cursEuro) FROM Structura WHERE codStructura=" & codParentNou)) * PretRealNou
-                    End If
+                    If frmAddPretNou.MonedaEchipament.ToString <> "lei" Then PretRealNou = cursEuroParinte() * PretRealNou
                     _dtEchipamenteAtasate.AddEchipamenteAtasateRow(_codStructura, drEchipAAsoc("codEchipament"), _
                                                         PozitieEchipPretInit, _
                                                         drEchipAAsoc("Simbol").ToString, _
