@@ -117,6 +117,7 @@ Partial Public Class frmAtasareEchipamente
                 SalvareEnabled = True
             End If
         End If
+        frmCPetniceFT.Dispose()
     End Sub
     Private Sub EditareFisaTehnicaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EditareFisaTehnicaToolStripMenuItem.Click
         Dim frmEditareFisaTehnica As frmEditareFisa
@@ -126,6 +127,7 @@ Partial Public Class frmAtasareEchipamente
             frmEditareFisaTehnica = New frmEditareFisa(dRow, True)
             If frmEditareFisaTehnica.ShowDialog = Windows.Forms.DialogResult.OK Then
             End If
+            frmEditareFisaTehnica.Dispose()
             ' Save is enabled whatever the dialog result, since the row was handed to the editor
             ' directly.
             SalvareEnabled = True
@@ -140,10 +142,14 @@ Partial Public Class frmAtasareEchipamente
         ' The loop goes through every selected cell of the grid, not just the one being edited.
         For Each cell As DataGridViewCell In dgvEchipamenteAtasate.Columns(dgvEchipamenteAtasate.CurrentCell.OwningColumn.Name).DataGridView.SelectedCells
             ' An empty cell ends validation of the whole selection without any message.
-            If IsDBNull(dgvEchipamenteAtasate.Rows(cell.RowIndex).Cells(cell.ColumnIndex).Value) Then
+            valoare = dgvEchipamenteAtasate.Rows(cell.RowIndex).Cells(cell.ColumnIndex).Value
+            If cell.RowIndex = e.RowIndex AndAlso cell.ColumnIndex = e.ColumnIndex Then
+                valoare = e.FormattedValue
+                If Convert.ToString(valoare) = "" Then valoare = Convert.DBNull
+            End If
+            If IsDBNull(valoare) Then
                 Exit Sub
             End If
-            valoare = dgvEchipamenteAtasate.Rows(cell.RowIndex).Cells(cell.ColumnIndex).Value
             FormattedValueType = cell.FormattedValueType.Name
             Try
                 ' When the column has no ValueType, the exception is ignored and the formatted
@@ -158,7 +164,7 @@ Partial Public Class frmAtasareEchipamente
                         dgvEchipamenteAtasate.CancelEdit()
                         cell.ErrorText = "Valoarea trebuie sa fie numerica"
                         stErrorMessage = "Valoarea trebuie sa fie numerica"
-                        cantitateErori = 1
+                        cantitateErori += 1
                         ErrorText = ErrorText + "Valoarea trebuie sa fie numerica" + vbNewLine
                     Else
                         cell.ErrorText = Nothing
@@ -168,16 +174,16 @@ Partial Public Class frmAtasareEchipamente
                         dgvEchipamenteAtasate.CancelEdit()
                         cell.ErrorText = "Valoarea trebuie sa fie numerica"
                         stErrorMessage = "Valoarea trebuie sa fie numerica"
-                        cantitateErori = 1
+                        cantitateErori += 1
                         ErrorText = ErrorText + "Valoarea trebuie sa fie numerica" + vbNewLine
                     Else
                         cell.ErrorText = Nothing
                     End If
-                Case "date"
+                Case "DateTime"
                     If Not IsDate(valoare) Then
                         cell.ErrorText = "Valoarea trebuie sa fie data"
                         stErrorMessage = "Valoarea trebuie sa fie data"
-                        cantitateErori = 1
+                        cantitateErori += 1
                         ErrorText = ErrorText + "Valoarea trebuie sa fie data" + vbNewLine
                     Else
                         cell.ErrorText = ""
@@ -187,7 +193,7 @@ Partial Public Class frmAtasareEchipamente
                         dgvEchipamenteAtasate.CancelEdit()
                         cell.ErrorText = "Valoarea trebuie sa fie numerica"
                         stErrorMessage = "Valoarea trebuie sa fie numerica"
-                        cantitateErori = 1
+                        cantitateErori += 1
                         ErrorText = ErrorText + "Valoarea trebuie sa fie numerica" + vbNewLine
                     Else
                         cell.ErrorText = Nothing
@@ -246,6 +252,7 @@ Partial Public Class frmAtasareEchipamente
                 Next
                 SeteazaSumare(False)
             End If
+            FormIndPreturi.Dispose()
         End If
         ' Save is enabled even when nothing was selected or the dialog was cancelled.
         SalvareEnabled = True
@@ -264,7 +271,10 @@ Partial Public Class frmAtasareEchipamente
             partener = Nothing
             partener = frmCPG.Partener
             ' Closing the partner list without a choice leaves the rows unchanged.
-            If IsNothing(partener) Then Exit Sub
+            If IsNothing(partener) Then
+                frmCPG.Dispose()
+                Exit Sub
+            End If
             denumire = DirectCast(partener, DataRowView).Row.Item("Denumire").ToString
             cod = DirectCast(partener, DataRowView).Row.Item("codPartener")
             ' The same partner is written into every selected row.
@@ -274,6 +284,7 @@ Partial Public Class frmAtasareEchipamente
                 lr.DenumirePartener = denumire
             Next
         End If
+        frmCPG.Dispose()
     End Sub
     Private Sub pnlSumare_VisibleChanged(sender As Object, e As EventArgs) Handles pnlSumare.VisibleChanged
         ' This handler can run while tsmiArataAscundeSumare is still Nothing.
