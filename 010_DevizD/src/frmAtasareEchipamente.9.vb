@@ -54,9 +54,9 @@ Partial Public Class frmAtasareEchipamente
 
             ' Looks in this form's list for the same symbol, name and unit within this structure,
             ' and also within this settlement in the settlement editor.
-            Dim sqlSelect As String = " Simbol = '" & drExista.Item("Simbol").ToString() & "' " & vbCrLf & _
-                                      " AND Denumire = '" & drExista.Item("Denumire").ToString() & "' " & vbCrLf & _
-                                      " AND UM = '" & drExista.Item("UM").ToString() & "' " & vbCrLf & _
+            Dim sqlSelect As String = " Simbol = '" & drExista.Item("Simbol").ToString().Replace("'", "''") & "' " & vbCrLf & _
+                                      " AND Denumire = '" & drExista.Item("Denumire").ToString().Replace("'", "''") & "' " & vbCrLf & _
+                                      " AND UM = '" & drExista.Item("UM").ToString().Replace("'", "''") & "' " & vbCrLf & _
                                       " AND codStructura = " & _codStructura & _
                                       IIf(_tipEditor = enum_TipEditor.Editor_Decontare, vbCrLf & " AND codDecont=" & _codDecont, "").ToString()
 
@@ -64,7 +64,7 @@ Partial Public Class frmAtasareEchipamente
 
             ' One code is used for both the row in the list and the inserted row, so the two refer
             ' to the same equipment.
-            Dim codEchipament As Long = New clsGetCod("Echipament", "codEchipament").getCodMax
+            Dim codEchipament As Long = New clsGetCod(tabelEchipament, "codEchipament").getCodMax
 
             Dim rand2 As dsEchipamente.EchipamenteAtasateRow
 
@@ -184,9 +184,13 @@ Partial Public Class frmAtasareEchipamente
             cmdInsert.Parameters.AddWithValue("@Denumire", rand.Item("Denumire").ToString())
             cmdInsert.Parameters.AddWithValue("@UM", rand.Item("UM").ToString())
 
-            conexInsert.Open()
-            cmdInsert.ExecuteNonQuery()
-            conexInsert.Close()
+            Try
+                conexInsert.Open()
+                cmdInsert.ExecuteNonQuery()
+            Finally
+                cmdInsert.Dispose()
+                conexInsert.Close()
+            End Try
 
 
         End If
@@ -207,11 +211,12 @@ Partial Public Class frmAtasareEchipamente
 
         For Each r As DataGridViewRow In dgvEchipamenteAtasate.Rows
             If r.Selected Then
-                If Not _randuriCopy.Contains(_dtEchipamenteAtasate.Select("Simbol = '" & r.Cells(dgvtbc_Simbol.Name).Value.ToString() & "' AND Denumire='" & r.Cells(dgvtbc_Denumire.Name).Value.ToString() & "' AND UM='" & r.Cells(dgvtbc_UM.Name).Value.ToString & "'")(0)) Then
+                Dim filtru As String = "Simbol = '" & r.Cells(dgvtbc_Simbol.Name).Value.ToString().Replace("'", "''") & "' AND Denumire='" & r.Cells(dgvtbc_Denumire.Name).Value.ToString().Replace("'", "''") & "' AND UM='" & r.Cells(dgvtbc_UM.Name).Value.ToString().Replace("'", "''") & "'"
+                If dtEchipamenteAtasateCOPY.Select(filtru).Length = 0 Then
 
                     ' The selected grid row is mapped back to its data row by symbol, name and
                     ' unit, and the first match is taken.
-                    Dim rSursa As dsEchipamente.EchipamenteAtasateRow = _dtEchipamenteAtasate.Select("Simbol = '" & r.Cells(dgvtbc_Simbol.Name).Value.ToString() & "' AND Denumire='" & r.Cells(dgvtbc_Denumire.Name).Value.ToString() & "' AND UM='" & r.Cells(dgvtbc_UM.Name).Value.ToString & "'")(0)
+                    Dim rSursa As dsEchipamente.EchipamenteAtasateRow = _dtEchipamenteAtasate.Select(filtru)(0)
 
 
                     valoare = rSursa.Item("Cantitate")
@@ -287,9 +292,13 @@ Partial Public Class frmAtasareEchipamente
         da.SelectCommand.Parameters.AddWithValue("@Denumire", Optim.getStringValue(rand.Denumire))
         da.SelectCommand.Parameters.AddWithValue("@UM", Optim.getStringValue(rand.UM))
 
-        conex.Open()
-        Dim nr As Long = getLongValue(da.SelectCommand.ExecuteScalar)
-        conex.Close()
+        Dim nr As Long
+        Try
+            conex.Open()
+            nr = getLongValue(da.SelectCommand.ExecuteScalar)
+        Finally
+            conex.Close()
+        End Try
 
         ' Any nonzero count means the item exists. Only a count of 0 returns False.
         If nr <> 0 Then
