@@ -140,6 +140,7 @@ Partial Public Class frmCalculCantitate
             adaptSursaDate.Fill(_dtTree)
         Finally
             varTranzaction.Rollback()
+            connSursaDate.Close()
         End Try
 
         ' The tree was unbound before the table was cleared and is rebound only after all three
@@ -210,7 +211,7 @@ Partial Public Class frmCalculCantitate
                 _tipRandAdaugat = CType(DirectCast(sender, DataGridView).Rows(DirectCast(sender, DataGridView).SelectedCells(DirectCast(sender, DataGridView).SelectedCells.Count - 1).RowIndex).Cells("Tip").Value, TipCalcul)
                 ' An empty string on the current row adds no new line. The cursor moves one row up
                 ' instead, and the Catch absorbs the out-of-range index on the first row.
-                If (DirectCast(sender, DataGridView).Rows(DirectCast(sender, DataGridView).SelectedCells(DirectCast(sender, DataGridView).SelectedCells.Count - 1).RowIndex).Cells("Sir").Value.ToString.Equals(String.Empty)) Then
+                If (Convert.ToString(DirectCast(sender, DataGridView).Rows(DirectCast(sender, DataGridView).SelectedCells(DirectCast(sender, DataGridView).SelectedCells.Count - 1).RowIndex).Cells("Sir").Value).Equals(String.Empty)) Then
                     Try
                         DirectCast(sender, DataGridView).CurrentCell = DirectCast(sender, DataGridView).Rows(DirectCast(sender, DataGridView).SelectedCells(DirectCast(sender, DataGridView).SelectedCells.Count - 1).RowIndex - 1).Cells("Sir")
                     Catch
@@ -368,7 +369,7 @@ Partial Public Class frmCalculCantitate
             End If
         End If
         If Not IsNothing(frmCAD) Then
-            If Not IsNothing(dgvSir.CurrentRow) Then
+            If Not IsNothing(dgvSir.CurrentRow) AndAlso Not IsNothing(dgvSir.CurrentRow.DataBoundItem) Then
                 ' The CAD import window is told which calculation line is current.
                 frmCAD.linieValoareCalculCantitate = DirectCast(dgvSir.CurrentRow.DataBoundItem, DataRowView).Row
             End If
