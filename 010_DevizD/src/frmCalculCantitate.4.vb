@@ -444,9 +444,9 @@ Partial Public Class frmCalculCantitate
                 strCalcul.Append(Environment.NewLine)
 
                 For Each dr As DataRow In dsSir.Tables("dtSir").Rows
-                    ' This sum covers only NORMAL and SUM rows and is used only in the printed
+                    ' This sum covers NORMAL, SUM and DIF rows and is used only in the printed
                     ' text.
-                    If CByte(dr("Tip")) = TipCalcul.NORMAL OrElse CByte(dr("Tip")) = TipCalcul.SUM Then _total += getDecimalValue( _
+                    If CByte(dr("Tip")) = TipCalcul.NORMAL OrElse CByte(dr("Tip")) = TipCalcul.SUM OrElse CByte(dr("Tip")) = TipCalcul.DIF Then _total += getDecimalValue( _
                                                                                                   dr("Cnt"))
                 Next
 
@@ -533,6 +533,7 @@ Partial Public Class frmCalculCantitate
     End Sub
 
     Private Sub dgvSir_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvSir.CellClick
+        If e.RowIndex < 0 Then Exit Sub
 
         _indexRand = e.RowIndex
         _indexColoana = 1
