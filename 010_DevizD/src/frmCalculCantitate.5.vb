@@ -148,6 +148,9 @@ Partial Public Class frmCalculCantitate
 
             ' An expression that mcCalc rejects is still accepted while dgvSir has no rows.
             If mc.IsValid Or Me.dgvSir.Rows.Count = 0 Then
+                If Me._tipCalcul = TipCalcul.MEMO Then
+                    Me._tipCalcul = TipCalcul.SUM
+                End If
                 Dim textDeAdaugat As String = Me.tbFormula.Text.Trim
                 Dim formulaCalcul As String = String.Empty
                 ' Any type other than SUM is recorded as a subtraction, with its value negated in
@@ -189,9 +192,9 @@ Partial Public Class frmCalculCantitate
                 ' MEMO rows are skipped, so a subtotal is never added on top of the lines it sums.
                 For Each r In Me._dtSiruri.Rows
                     If CInt(r("Tip")) = TipCalcul.SUM Then
-                        total += Optim.getDecimalValue(mc.evaluate(r("Sir").ToString.Replace(","c, "."c)))
+                        total += Optim.getDecimalValue(mc.evaluate(System.Text.RegularExpressions.Regex.Replace(r("Sir").ToString.Replace(","c, "."c), "[^0-9+-/()'*']", "")))
                     ElseIf CInt(r("Tip")) = TipCalcul.DIF Then
-                        total -= Optim.getDecimalValue(mc.evaluate(r("Sir").ToString.Replace(","c, "."c)))
+                        total -= Optim.getDecimalValue(mc.evaluate(System.Text.RegularExpressions.Regex.Replace(r("Sir").ToString.Replace(","c, "."c), "[^0-9+-/()'*']", "")))
                     End If
                 Next
 
@@ -256,11 +259,11 @@ Partial Public Class frmCalculCantitate
         _tipRandAdaugat = TipCalcul.DIF
 
         Dim rNou As DataRow = dsSir.Tables("dtSir").NewRow
-        dsSir.Tables("dtSir").Rows.Add(rNou)
         rNou("Sir") = ""
         rNou("Pozitie") = dsSir.Tables("dtSir").Rows.Count + 1
         rNou("Cnt") = Convert.DBNull
         rNou("TipExplicat") = "-"
+        dsSir.Tables("dtSir").Rows.Add(rNou)
 
         dgvSir.CurrentCell = dgvSir.Rows(dgvSir.Rows.Count - 1).Cells("Sir")
         rNou("Tip") = TipCalcul.DIF
