@@ -267,6 +267,7 @@ Partial Public Class frmCalculCantitate
     Private Sub btnOptiuniRotunjire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOptiuniRotunjire.Click
         Dim fr As New frmOptiuniRorunjire
         fr.ShowDialog()
+        fr.Dispose()
         calculTotal()
     End Sub
 
