@@ -320,6 +320,7 @@ Public Class frmCautare
         Dim col, col2 As DataGridViewColumn
         If Not String.IsNullOrEmpty(cbFiltru.Text) OrElse _
            _sursa = enum_SursaFindAdd.addechipamentlistaechipamenteatasata OrElse _
+           _sursa = enum_SursaFindAdd.coduritehnologice OrElse _
            _sursa = enum_SursaFindAdd.consultareofertematerialelistaanexe AndAlso Optim.getLongValue(cbPartener.SelectedValue, 0) <> 0 Then
 
             Me.Cursor = Cursors.WaitCursor
@@ -449,7 +450,7 @@ Public Class frmCautare
             Next
 
             If nrCoduri < 10 Then
-                Dim codMaxim As Long = CLng(_tabFind.Rows(_tabFind.Rows.Count - 1).Item("Cod")) + 1
+                Dim codMaxim As Long = If(_tabFind.Rows.Count > 0, CLng(_tabFind.Rows(_tabFind.Rows.Count - 1).Item("Cod")), CLng(dt.Rows(dt.Rows.Count - 1).Item("cod"))) + 1
                 Dim row As DataRow
                 Do While nrCoduri < 10
                     Dim sqlCautareExistentaCod As String = "SELECT COUNT(*) FROM MaterialTehnologic WHERE codEx='" & codMaxim & "'"
@@ -1033,7 +1034,7 @@ Public Class frmCautare
         If _codResursa = -1 Then
             Dim filtruElimPartener, filtruNumaiBifa As String
             filtruElimPartener = " P.codPartener<>10"
-            filtruNumaiBifa = " P.BifaFiltru = True"
+            filtruNumaiBifa = " P.BifaFiltru = 1"
 
             strSql = "SELECT DISTINCT MO.codMaterialOferta, MO.codEx AS Cod, MO.codPartener,MO.Denumire, P.Denumire AS Furnizor,  " & vbCrLf & _
                                 "		MO.UM, PretRecent.Pret, PretRecent.Moneda, PretRecent.Data, PretRecent.codPretMaterialOferta  " & vbCrLf & _
@@ -1194,7 +1195,7 @@ Public Class frmCautare
         If _codResursa = -1 Then
             Dim filtruElimPartener, filtruNumaiBifa As String
             filtruElimPartener = " P.codPartener<>10"
-            filtruNumaiBifa = " P.BifaFiltru = True"
+            filtruNumaiBifa = " P.BifaFiltru = 1"
 
             strSql = "SELECT DISTINCT UO.codUtilajOferta, UO.codEx AS Cod, UO.codPartener,UO.Denumire, P.Denumire AS Furnizor,  " & vbCrLf & _
                                 "		UO.UM, PretRecent.Pret, PretRecent.Moneda, PretRecent.Data, PretRecent.codPretUtilajOferta  " & vbCrLf & _
@@ -1817,7 +1818,7 @@ Public Class frmCautare
         If filtru = "" Then Exit Sub
         Dim HeaderText As String = dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).HeaderText
         Dim DataPropertyName As String = dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).DataPropertyName
-        dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).HeaderText = tsmiLblFiltruIncepe.TextLabelPanou & " " & tsmiLblFiltruIncepe.TextPanou
+        dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).ToolTipText = tsmiLblFiltruIncepe.TextLabelPanou & " " & tsmiLblFiltruIncepe.TextPanou
 
         If filtre.ContainsKey(HeaderText) Then
             filtre(HeaderText) = filtru
@@ -1842,7 +1843,7 @@ Public Class frmCautare
         If filtru = "" Then Exit Sub
         Dim HeaderText As String = dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).HeaderText
         Dim DataPropertyName As String = dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).DataPropertyName
-        dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).HeaderText = tsmiLblFiltruContine.TextLabelPanou & " " & tsmiLblFiltruContine.TextPanou
+        dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).ToolTipText = tsmiLblFiltruContine.TextLabelPanou & " " & tsmiLblFiltruContine.TextPanou
 
         If filtre.ContainsKey(HeaderText) Then
             filtre(HeaderText) = filtru
@@ -1867,7 +1868,7 @@ Public Class frmCautare
         If filtru = "" Then Exit Sub
         Dim HeaderText As String = dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).HeaderText
         Dim DataPropertyName As String = dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).DataPropertyName
-        dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).HeaderText = tsmiLblFiltruIncepeContine.TextLabelPanou & " " & tsmiLblFiltruIncepeContine.TextPanou
+        dgvRezultate.Columns(dgvRezultate.CurrentCell.ColumnIndex).ToolTipText = tsmiLblFiltruIncepeContine.TextLabelPanou & " " & tsmiLblFiltruIncepeContine.TextPanou
 
         If filtre.ContainsKey(HeaderText) Then
             filtre(HeaderText) = filtru
@@ -1892,6 +1893,7 @@ Public Class frmCautare
 
     Private Function compuneFiltru(ByVal Tipfiltru As enum_TipuriFiltreDictionar, ByVal text As String, ByVal dgv As DataGridView) As String
         Dim DataPropertyName As String = dgv.Columns(dgv.CurrentCell.ColumnIndex).DataPropertyName
+        text = text.Replace("'", "''")
         Dim Filtru As String = ""
 
         Select Case Tipfiltru
@@ -1923,7 +1925,7 @@ Public Class frmCautare
     Private Function compuneFiltru(ByVal dgv As DataGridView, ByVal tsmi As ToolStripMenuItem) As String
         Dim tip_filtru As String = tsmi.Text
         Dim DataPropertyName As String = dgv.Columns(dgv.CurrentCell.ColumnIndex).DataPropertyName
-        Dim text As String = dgv.CurrentCell.Value.ToString
+        Dim text As String = dgv.CurrentCell.Value.ToString.Replace("'", "''")
         Dim Filtru As String = ""
 
         Select Case tip_filtru
