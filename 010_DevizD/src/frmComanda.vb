@@ -9,6 +9,7 @@ Imports GarneTo.Utilitare
 ''' </summary>
 Public Class frmComanda
     Dim datasetul As New DataSet
+    Dim dsRaport As DataSet
 
     Public Sub New(ByVal datasetu As DataSet)
         InitializeComponent()
@@ -47,6 +48,7 @@ Public Class frmComanda
 
             datasetul.AcceptChanges()
 
+            dsRaport = dsComanda
             openRaport()
 
         Else
@@ -71,7 +73,7 @@ Public Class frmComanda
         r.NumeTab = "Raport Comanda DC"
 
 
-        r.Raport.SetDataSource(datasetul)
+        r.Raport.SetDataSource(dsRaport)
         r.Raport.PrintOptions.PaperOrientation = PaperOrientation.DefaultPaperOrientation
         r.Raport.SummaryInfo.ReportTitle = "Comanda VelleVia"
         rrr.addReport(clsDrepturiAplicatie.drepturiAplicatie.Demo, r.Raport, NumeRaport + "-" + r.NumeTab, -1, NumeRaport + "-" + r.NumeTab)
