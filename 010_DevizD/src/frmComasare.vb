@@ -81,6 +81,11 @@ Public Class frmComasare
         Me.Cursor = Cursors.Default
         EnableDisableControls(True)
 
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End If
+
         ' Setting DialogResult closes the modal dialog.
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
