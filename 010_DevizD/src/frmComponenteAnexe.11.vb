@@ -23,9 +23,9 @@ Partial Public Class frmComponenteAnexe
                             tsmiAdaugareTree.Enabled = mnuAdaugareUmEnabled()
                     End Select
                 Else
-                    ' With no node selected only the caption changes. Enabled keeps the value from
-                    ' the last opening.
+                    ' With no node selected the caption changes and Add is disabled.
                     tsmiAdaugareTree.Text = "Adaugare"
+                    tsmiAdaugareTree.Enabled = False
                 End If
 
                 With tsmiModificareTree
@@ -247,6 +247,7 @@ Partial Public Class frmComponenteAnexe
         ' Case Else hides it. GridSelectat is read before the tab check, so it must be assigned on
         ' every tab.
         Me.tsmiStergereGrid.Enabled = Me.GridSelectat.RowCount > 0
+        Me.tsmiAdaugareGrid.Visible = True
 
         Select Case FereastraSelectata
             Case PaginaInitiala.UM
