@@ -92,8 +92,8 @@ Partial Public Class frmComponenteAnexe
                     rowParam("Formula") = frm.Formula
                     rowParam("Simbol") = frm.txtSimbol.Text
                     rowParam("UM") = frm.cmbUM.Text
+                    TabSelectat.Modificat = True
                 End If
-                TabSelectat.Modificat = True
             Case Else
                 ' The context menu is expected only on the pages handled above; any other page is
                 ' treated as an error.
@@ -143,7 +143,9 @@ Partial Public Class frmComponenteAnexe
             grid.Rows.Remove(row)
         Next
 
-        TabSelectat.Modificat = True
+        If randuriSelectate.Count > 0 Then
+            TabSelectat.Modificat = True
+        End If
     End Sub
 
     Private Sub tsmiPrevizualizare_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiPrevizualizare.Click
