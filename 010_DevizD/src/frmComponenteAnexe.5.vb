@@ -371,9 +371,9 @@ Partial Public Class frmComponenteAnexe
 
 	Private Function validParteneri() As Boolean
 		For Each row As DataRow In dtParteneri.Select
-			' A partner with a blank or whitespace-only name is discarded, the same way as a blank
+			' A new partner with a blank or whitespace-only name is discarded, the same way as a blank
 			' unit. This check never fails.
-			If row("Denumire").ToString.Trim.Length = 0 Then
+			If row.RowState = DataRowState.Added AndAlso row("Denumire").ToString.Trim.Length = 0 Then
 				row.AcceptChanges()
 				dtParteneri.Rows.Remove(row)
 			End If
