@@ -140,7 +140,7 @@ Partial Public Class frmComponenteAnexe
         Dim sqlwhere As String
 
         Select Case e.ColumnIndex
-            Case dgcolDenumireFisa.Index
+            Case dgcolTitluDocument.Index
                 ' Validam ca numele nou apare o singura data
                 sqlwhere = "Titlu = '" & utilDB.OptimizareStrForSql(e.FormattedValue.ToString, True) & "'"
                 If Not IsDBNull(dgvDocumenteExterne.Rows(e.RowIndex).Cells(dgcolcodDocument.Index).Value) Then
