@@ -14,7 +14,7 @@ Partial Public Class frmComponenteAnexe
             ' Rows without codNod are not written, but the AcceptChanges below still marks them
             ' unchanged.
             For Each drCateg As DataRow In dtTreeDocumenteExterne.Rows
-                If IsDBNull(drCateg.Item("codNod")) Then
+                If drCateg.RowState <> Data.DataRowState.Deleted AndAlso IsDBNull(drCateg.Item("codNod")) Then
                     Continue For
                 End If
 
@@ -176,13 +176,14 @@ Partial Public Class frmComponenteAnexe
                         delColectieNote(CLng(dtrNode.Item("codNod", Data.DataRowVersion.Original)))
                 End Select
             Next
+            dtTreeNoteSubsol.AcceptChanges()
 
-            ' Notes with no name are dropped from the table instead of being saved. Select()
+            ' New notes with no name are dropped from the table instead of being saved. Select()
             ' returns a separate array, so rows can be removed from the table while this loop
             ' runs.
             Dim toDel() As Data.DataRow = dtNoteSubsol.Select()
             For Each drDel As Data.DataRow In toDel
-                If String.IsNullOrEmpty(drDel.Item("Denumire").ToString) Then
+                If drDel.RowState = Data.DataRowState.Added AndAlso String.IsNullOrEmpty(drDel.Item("Denumire").ToString) Then
                     dtNoteSubsol.Rows.Remove(drDel)
                 End If
             Next
@@ -435,6 +436,7 @@ Partial Public Class frmComponenteAnexe
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Throw
             Finally
                 cmd.Connection.Close()
             End Try
