@@ -36,6 +36,7 @@ Partial Public Class frmComponenteAnexe
 
         dtTreeIndiciRecapitulatie.AcceptChanges()
 
+        Dim randuriSalvate As New System.Collections.Generic.List(Of DataRow)
         For Each drRecapitulatie As dsIndiciRecapitulatii.IndiciRecapitulatiiRow In dtIndiciRecapitulatie.Rows
             Select Case drRecapitulatie.RowState
                 Case DataRowState.Added
@@ -53,6 +54,7 @@ Partial Public Class frmComponenteAnexe
                                                                     "," & drRecapitulatie("codCategorie").ToString)) & _
                                                     ",'" & strAplicat & "','" & utilDB.OptimizareStrForSql(drRecapitulatie.Denumire, True) & "'," & CStr(drRecapitulatie("Tip")) & ")"
                     utilDB.executeNonQuery(str)
+                    randuriSalvate.Add(drRecapitulatie)
                 Case DataRowState.Modified
                     Try
                         Dim sqlUpdateQuery As String = "UPDATE IndiciRecapitulatii SET Denumire='" & utilDB.OptimizareStrForSql(drRecapitulatie.Denumire, True) & _
@@ -62,6 +64,7 @@ Partial Public Class frmComponenteAnexe
                                      drRecapitulatie.GreutateMaterial, drRecapitulatie.OreManopera) & _
                                                         "'  WHERE codIndice=" & drRecapitulatie.CodIndice
                         utilDB.executeNonQuery(sqlUpdateQuery, New SqlClient.SqlConnection(utilDB.dataBaseConnectionString))
+                        randuriSalvate.Add(drRecapitulatie)
                     Catch exc As Exception
                         MessageBox.Show("Eroare baza de date:" & ControlChars.NewLine & exc.Message & _
                                         ControlChars.NewLine & exc.StackTrace, "Eroare", _
@@ -72,6 +75,7 @@ Partial Public Class frmComponenteAnexe
                         Dim SqlDeleteQuery As String = "DELETE FROM IndiciRecapitulatii " & _
                                                             " WHERE codIndice=" & CStr(drRecapitulatie("codIndice", DataRowVersion.Original))
                         utilDB.executeNonQuery(SqlDeleteQuery, New SqlClient.SqlConnection(utilDB.dataBaseConnectionString))
+                        randuriSalvate.Add(drRecapitulatie)
                     Catch exc As Exception
                         MessageBox.Show("Eroare baza de date:" & ControlChars.NewLine & exc.Message & _
                                         ControlChars.NewLine & exc.StackTrace, "Eroare", _
@@ -80,9 +84,11 @@ Partial Public Class frmComponenteAnexe
             End Select
         Next
 
-        dtIndiciRecapitulatie.AcceptChanges()
+        For Each drSalvat As DataRow In randuriSalvate
+            drSalvat.AcceptChanges()
+        Next
 
-        tpIndiciRecapitulatie.Modificat = False
+        tpIndiciRecapitulatie.Modificat = Not IsNothing(dtIndiciRecapitulatie.GetChanges())
     End Sub
 
     Private Sub adaugareIndice()
