@@ -635,13 +635,14 @@ Partial Public Class frmComponenteAnexe
     End Sub
 
     Private Sub dgvDocumenteExterne_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDocumenteExterne.CellContentClick
+        If e.RowIndex < 0 OrElse e.ColumnIndex <> dgcolCaleDocument.Index Then Exit Sub
         Dim dgcCale As DataGridViewCell = dgvDocumenteExterne.Rows(e.RowIndex).Cells(dgcolCaleDocument.Index)
         Dim ofd As New OpenFileDialog
 
         ofd.Filter = filtruOfd
         ' The dialog opens on the stored file only when that file still exists. Otherwise it opens
         ' without a preselected name.
-        If IO.File.Exists(dgcCale.Value.ToString) Then ofd.FileName = dgcCale.Value.ToString
+        If IO.File.Exists(Convert.ToString(dgcCale.Value)) Then ofd.FileName = Convert.ToString(dgcCale.Value)
 
         ' Cancelling the dialog leaves the stored path unchanged.
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -683,7 +684,7 @@ Partial Public Class frmComponenteAnexe
         ' The new code is reserved from the TipAuto table and passed to the procedure.
         sqlCmd.Parameters.Add("@codTipAuto", SqlDbType.BigInt).Value = New GarneTo.Utilitare.clsGetCod("TipAuto", "codTipAuto").getCod
 
-        sqlCmd.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = utilDB.OptimizareStrForSql(Denumire, True)
+        sqlCmd.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = Denumire
 
         Try
             sqlCmd.Connection.Open()
