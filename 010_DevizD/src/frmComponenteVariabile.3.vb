@@ -327,6 +327,7 @@ Partial Public Class frmComponenteVariabile
 
     Private Sub saveICAEN()
         Dim commandText As String
+        Dim randuriEsuate As New List(Of DataRow)
         For Each dr As DataRow In _dtGridCAEN.Rows
             Select Case dr.RowState
                 Case DataRowState.Added
@@ -345,6 +346,7 @@ Partial Public Class frmComponenteVariabile
 
                         Catch ex As Exception
                             MsgBox(ex.Message)
+                            randuriEsuate.Add(dr)
                         Finally
                             cmd.Connection.Close()
                         End Try
@@ -363,9 +365,9 @@ Partial Public Class frmComponenteVariabile
                             New SqlParameter("@codIndice", SqlDbType.BigInt) With {.Value = dr.Item("codIndice")})
                     Catch ex As Exception
                         MsgBox(ex.Message)
-                        ' After an update error, the remaining rows are skipped and execution
-                        ' jumps straight to the reference-price cleanup.
-                        GoTo e1
+                        ' After an update error, the row stays pending and the remaining rows
+                        ' are still processed.
+                        randuriEsuate.Add(dr)
                     End Try
 
 
@@ -382,6 +384,7 @@ e1:
         ' The command timeout is set equal to the connection timeout.
         cmd1.CommandTimeout = cmd1.Connection.ConnectionTimeout
         cmd1.Connection.Open()
+        Try
         cmd1.Parameters.AddWithValue("@Data", Nothing)
         With cmd1
             ' _listaDatePreturiDeSters must not be Nothing here. Every listed date loses all of
@@ -418,13 +421,22 @@ e1:
                 .ExecuteNonQuery()
             Next
         End With
-
-        cmd1.Connection.Close()
+        Finally
+            cmd1.Connection.Close()
+        End Try
         ' The list is cleared after the deletes so the same dates are not processed again on the
         ' next save.
         _listaDatePreturiDeSters.Clear()
-        _dtGridCAEN.AcceptChanges()
-        tpICAEN.Modificat = False
+        If randuriEsuate.Count = 0 Then
+            _dtGridCAEN.AcceptChanges()
+            tpICAEN.Modificat = False
+        Else
+            Dim randuri(_dtGridCAEN.Rows.Count - 1) As DataRow
+            _dtGridCAEN.Rows.CopyTo(randuri, 0)
+            For Each r As DataRow In randuri
+                If Not randuriEsuate.Contains(r) Then r.AcceptChanges()
+            Next
+        End If
     End Sub
 
     Private Sub saveITPC()
@@ -480,6 +492,8 @@ e1:
             trn.Commit()
         Catch ex As Exception
             trn.Rollback()
+            MsgBox(ex.Message)
+            Return
         Finally
             conn.Close()
         End Try
