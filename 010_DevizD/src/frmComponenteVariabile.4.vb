@@ -12,13 +12,17 @@ Partial Public Class frmComponenteVariabile
 
     Private Sub savePretEnergie()
         Dim stradd, strUpd, strDel As String
+        Dim rwSarite As New System.Collections.Generic.List(Of DataRow)
 
         For Each rwPretEnergie As DataRow In _dtPretEnergie.Rows
             Select Case rwPretEnergie.RowState
                 Case DataRowState.Added
-                    ' A new row with an empty price is not inserted. AcceptChanges below still
-                    ' marks it unchanged.
-                    If rwPretEnergie("PretEnergie").ToString.Length = 0 Then Continue For
+                    ' A new row with an empty price is not inserted. It is marked Added again
+                    ' after AcceptChanges below, so a later save inserts it.
+                    If rwPretEnergie("PretEnergie").ToString.Length = 0 Then
+                        rwSarite.Add(rwPretEnergie)
+                        Continue For
+                    End If
 
                     stradd = "INSERT INTO PretEnergieElectrica (Data, PretEnergie) VALUES (" _
                     & Optim.DataInString(rwPretEnergie("Data")) & "," _
@@ -45,16 +49,23 @@ Partial Public Class frmComponenteVariabile
         ' and marks the rest unchanged. If it ran earlier, nothing would be written. If a
         ' statement throws, this line is not reached and the row states stay as they were.
         _dtPretEnergie.AcceptChanges()
+        For Each rwSarit As DataRow In rwSarite
+            rwSarit.SetAdded()
+        Next
         tpPretEnergie.Modificat = False
     End Sub
 
     Private Sub saveSalariuMediu()
         Dim stradd, strUpd, strDel As String
+        Dim rwSarite As New System.Collections.Generic.List(Of DataRow)
 
         For Each rwSalariuMediu As DataRow In _dtSalariuMediu.Rows
             Select Case rwSalariuMediu.RowState
                 Case DataRowState.Added
-                    If rwSalariuMediu("Salariu").ToString.Length = 0 Then Continue For
+                    If rwSalariuMediu("Salariu").ToString.Length = 0 Then
+                        rwSarite.Add(rwSalariuMediu)
+                        Continue For
+                    End If
                     stradd = "INSERT INTO SalariuMediu (Data, Salariu)  VALUES (" _
                     & Optim.DataInString(rwSalariuMediu("Data")) & "," _
                     & utilDB.VirgulaInPunctDec(Optim.FormatareNumar(rwSalariuMediu("Salariu").ToString)) & ")"
@@ -74,17 +85,25 @@ Partial Public Class frmComponenteVariabile
         Next
 
         _dtSalariuMediu.AcceptChanges()
+        For Each rwSarit As DataRow In rwSarite
+            rwSarit.SetAdded()
+        Next
         tpSalariuMediu.Modificat = False
     End Sub
 
     Private Sub saveSetCoeficienti()
         Dim stradd, strUpd, strDel As String
+        Dim rwSarite As New System.Collections.Generic.List(Of DataRow)
 
         For Each rwSetCoeficienti As DataRow In _dtSetCoeficienti.Rows
             Select Case rwSetCoeficienti.RowState
                 Case DataRowState.Added
-                    ' A new set with a blank or whitespace-only name is skipped.
-                    If rwSetCoeficienti(_denDenumire).ToString.Trim = "" Then Continue For
+                    ' A new set with a blank or whitespace-only name is skipped. It is marked Added
+                    ' again after AcceptChanges below, so a later save inserts it.
+                    If rwSetCoeficienti(_denDenumire).ToString.Trim = "" Then
+                        rwSarite.Add(rwSetCoeficienti)
+                        Continue For
+                    End If
                     ' A code is fetched for each inserted set, just before its INSERT runs.
                     Dim codSet As Int64 = (New clsGetCod("SetCoeficienti", "codSetCoeficienti")).getCodMax
                     stradd = " INSERT INTO SetCoeficienti ( codSetCoeficienti, Data, Denumire, SporMaterial, SporManopera, SporUtilaj, SporTRA, SporFraht, SporSantier)  VALUES (" & codSet & "," _
@@ -97,6 +116,7 @@ Partial Public Class frmComponenteVariabile
                                   & utilDB.VirgulaInPunctDec(Optim.FormatareNumar(rwSetCoeficienti("SporFraht").ToString)) & "," _
                                   & utilDB.VirgulaInPunctDec(Optim.FormatareNumar(rwSetCoeficienti("SporSantier").ToString)) & ")"
                     utilDB.executeNonQuery(stradd)
+                    rwSetCoeficienti("codSetCoeficienti") = codSet
 
                 ' Coefficient sets are matched by codSetCoeficienti, so their date can change
                 ' without affecting which row is updated.
@@ -114,13 +134,16 @@ Partial Public Class frmComponenteVariabile
                     utilDB.executeNonQuery(strUpd)
 
                 Case DataRowState.Deleted
-                    strDel = "DELETE FROM SetCoeficienti WHERE codSetCoeficienti = " & rwSetCoeficienti("codSetCoeficienti").ToString
+                    strDel = "DELETE FROM SetCoeficienti WHERE codSetCoeficienti = " & rwSetCoeficienti("codSetCoeficienti", DataRowVersion.Original).ToString
                     utilDB.executeNonQuery(strDel)
 
             End Select
         Next
 
         _dtSetCoeficienti.AcceptChanges()
+        For Each rwSarit As DataRow In rwSarite
+            rwSarit.SetAdded()
+        Next
         tpSetCoeficienti.Modificat = False
 
     End Sub
@@ -319,7 +342,7 @@ Partial Public Class frmComponenteVariabile
 
         ' RIGHT JOIN keeps every CAEN entry, even one with no index rows. For such an entry Data,
         ' An, codNodLuna and Valoare are null.
-        strsql = "SELECT     IndiceCAEN.codCAEN, CAEN.Denumire, IndiceCAEN.codIndice, CAEN.CuvantCheie, YEAR(IndiceCAEN.Data) AS An, (YEAR(Data)) * 100 + MONTH(Data) AS codNodLuna, IndiceCAEN.Data, IndiceCAEN.PrefixData, IndiceCAEN.Valoare" & vbCrLf & _
+        strsql = "SELECT     CAEN.codCAEN, CAEN.Denumire, IndiceCAEN.codIndice, CAEN.CuvantCheie, YEAR(IndiceCAEN.Data) AS An, (YEAR(Data)) * 100 + MONTH(Data) AS codNodLuna, IndiceCAEN.Data, IndiceCAEN.PrefixData, IndiceCAEN.Valoare" & vbCrLf & _
         "FROM         IndiceCAEN RIGHT JOIN" & vbCrLf & _
         "                      CAEN ON IndiceCAEN.codCAEN = CAEN.codCAEN"
         With New SqlClient.SqlDataAdapter(strsql, utilDB.dataBaseConnectionString)
