@@ -27,7 +27,7 @@ Partial Public Class frmComponenteVariabile
                 'filtrare dupa denumire - case sensitive
                 Select Case criteriuFiltrare
                     Case TipFiltrare.Incepe
-                        strFiltruDenumire = "Denumire LIKE '" & valoare & "%'"
+                        strFiltruDenumire = "Denumire LIKE '" & valoare.Replace("'", "''") & "%'"
                         dgcolDenumireCAEN.HeaderCell.Value = "Denumire incepe cu '" & valoare.ToLower & "'"
                     Case TipFiltrare.Contine
                         strFiltruDenumire = clsCautare.stringLike(_denDenumire, valoare, True, True, False)
@@ -47,18 +47,18 @@ Partial Public Class frmComponenteVariabile
                 'filtrare dupa cuvantul cheie - case sensitive
                 Select Case criteriuFiltrare
                     Case TipFiltrare.Incepe
-                        strFiltruCuvCheie = "CuvantCheie LIKE '" & valoare & "%'"
-                        dgcolAnCAEN.HeaderCell.Value = "CuvantCheie incepe cu '" & valoare.ToLower & "'"
+                        strFiltruCuvCheie = "CuvantCheie LIKE '" & valoare.Replace("'", "''") & "%'"
+                        dgcolCuvCheieCAEN.HeaderCell.Value = "CuvantCheie incepe cu '" & valoare.ToLower & "'"
                     Case TipFiltrare.Contine
                         strFiltruCuvCheie = clsCautare.stringLike("CuvantCheie", valoare, True, True, False)
-                        dgcolAnCAEN.HeaderCell.Value = "CuvantCheie contine '" & textFormatatHeader(valoare.ToLower) & "'"
+                        dgcolCuvCheieCAEN.HeaderCell.Value = "CuvantCheie contine '" & textFormatatHeader(valoare.ToLower) & "'"
                     Case TipFiltrare.IncepeContine
                         strFiltruCuvCheie = clsCautare.stringLike("CuvantCheie", valoare, False, True, False)
-                        dgcolAnCAEN.HeaderCell.Value = "CuvantCheie incepe cu '" & valoare.Split()(0).ToLower & "' si contine '" & textFormatatHeader(valoare.Replace(valoare.Split()(0) & " ", String.Empty).ToLower) & "'"
+                        dgcolCuvCheieCAEN.HeaderCell.Value = "CuvantCheie incepe cu '" & valoare.Split()(0).ToLower & "' si contine '" & textFormatatHeader(valoare.Replace(valoare.Split()(0) & " ", String.Empty).ToLower) & "'"
                     Case Else
                         Throw New Exception("Coloana CuvantCheie nu poate fi filtrata dupa criteriul " & criteriuFiltrare.ToString)
                 End Select
-                dgcolAnCAEN.HeaderCell.Style.BackColor = CuloareColoanaFiltrata
+                dgcolCuvCheieCAEN.HeaderCell.Style.BackColor = CuloareColoanaFiltrata
                 setFilterICAEN()
             Case dgcolValoareCAEN.DataPropertyName
                 'filtrare dupa valoare
@@ -124,13 +124,13 @@ Partial Public Class frmComponenteVariabile
     End Sub
     Private Sub dgvIndiciCAEN_CellBeginEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvIndiciCAEN.CellBeginEdit
         Dim cell As DataGridViewCell = Me.dgvIndiciCAEN.Rows(e.RowIndex).Cells(e.ColumnIndex)
-        If CStr(cell.Value).Length = 0 Then
+        If Not IsDBNull(cell.Value) AndAlso String.IsNullOrEmpty(CStr(cell.Value)) Then
             cell.Value = String.Empty
         End If
     End Sub
     Private Sub dgvIndiciCAEN_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvIndiciCAEN.CellEndEdit
         Dim cell As DataGridViewCell = Me.dgvIndiciCAEN.Rows(e.RowIndex).Cells(e.ColumnIndex)
-        If String.IsNullOrEmpty(CStr(cell.Value)) Then
+        If Not IsDBNull(cell.Value) AndAlso String.IsNullOrEmpty(CStr(cell.Value)) Then
         End If
     End Sub
     Private Sub dgvIndiciCAEN_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvIndiciCAEN.CellDoubleClick
