@@ -236,7 +236,7 @@ Partial Public Class frmComponenteVariabile
             Case tpSetCoeficienti.Name
                 ' A coefficient set has no date, so Add is blocked while any set has an empty name
                 ' and Modify stays disabled on this tab.
-                tsmiAddValori.Enabled = _dtSetCoeficienti.Select("Denumire=''").Length <= 0
+                tsmiAddValori.Enabled = _dtSetCoeficienti.Select("Denumire='' OR Denumire IS NULL").Length <= 0
                 tsmiModValori.Enabled = False
                 tsmiDelValori.Enabled = Not IsNothing(dgvSetCoeficienti.CurrentRow)
             Case Else
