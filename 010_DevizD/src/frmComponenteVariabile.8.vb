@@ -350,7 +350,7 @@ Partial Public Class frmComponenteVariabile
         ' With Option Compare Text this comparison ignores case. The extra TipColectie column is
         ' selected only for that table.
         If numeTabelSursa = "IndiceCAEN" Then
-            SelectCommand = SelectCommand & ", PrefixData AS TipColectie" & vbCrLf
+            SelectCommand = SelectCommand & ", MAX(PrefixData) AS TipColectie" & vbCrLf
         End If
         SelectCommand = SelectCommand & "FROM         " & numeTabelSursa & vbCrLf & _
                         "GROUP BY (YEAR(Data)) * 100 + MONTH(Data), MONTH(Data), YEAR(Data)" & vbCrLf
