@@ -155,16 +155,18 @@ Partial Public Class frmComponenteVariabile
                 '' toate preturile pentru Manopera se genereaza automat, odata ce este detectata
                 '' clasa CAEN aferenta
                 If (", " & clause & ",").Contains(", 2,") Then
-                    ' All labour prices at this index are removed, whatever their currency,
-                    ' because labour is regenerated in full from the class 2 index.
-                    sqlString = "DELETE FROM PretManopera WHERE     (IndexPretReferinta = " & indexReferinta & ")"
+                    ' When class 2 has an index row for this period, all labour prices at this
+                    ' index are removed, whatever their currency, because labour is regenerated in
+                    ' full from the class 2 index.
+                    sqlString = "DELETE FROM PretManopera WHERE     (IndexPretReferinta = " & indexReferinta & ")" & vbCrLf & _
+                                "          AND EXISTS (SELECT * FROM IndiceCAEN WHERE IndiceCAEN.codCAEN = 2 AND IndiceCAEN.PrefixData = " & indexReferinta & ")"
                     executeNonQuery(sqlString, conn, sqlTrans)
 
                     ' codPretManopera follows the same index × 100000000 scheme, but the product
                     ' is computed in VB from the Int64 index. Through the CROSS JOIN, every
                     ' Manopera row is priced with the class 2 index for this period. When class 2
-                    ' has no IndiceCAEN row for the period, this inserts nothing, and the delete
-                    ' above has already removed the old labour prices.
+                    ' has no IndiceCAEN row for the period, this inserts nothing and the old labour
+                    ' prices stay.
                     sqlString = "INSERT INTO PretManopera" & vbCrLf & _
                                 "              (codManopera, " & vbCrLf & _
                                 "				codPretManopera, " & vbCrLf & _
@@ -198,10 +200,11 @@ Partial Public Class frmComponenteVariabile
                     sqlString = "DELETE FROM PretUtilaj" & vbCrLf & _
                                 "FROM         PretUtilaj INNER JOIN" & vbCrLf & _
                                 "                      Utilaj ON PretUtilaj.codUtilaj = Utilaj.codUtilaj" & vbCrLf & _
-                                "WHERE     (Utilaj.Tip = 'termic') AND PretUtilaj.IndexPretReferinta = " & indexReferinta & ""
+                                "WHERE     (Utilaj.Tip = 'termic') AND PretUtilaj.IndexPretReferinta = " & indexReferinta & "" & vbCrLf & _
+                                "          AND EXISTS (SELECT * FROM IndiceCAEN WHERE IndiceCAEN.codCAEN = 3 AND IndiceCAEN.PrefixData = " & indexReferinta & ")"
                     ' Machinery of type 'termic' is tied to CAEN class 3 and 'electric' to class
-                    ' 4. All rows of that type at this index are regenerated, whatever their
-                    ' currency.
+                    ' 4. When the class has an index row for this period, all rows of that type
+                    ' at this index are regenerated, whatever their currency.
                     executeNonQuery(sqlString, conn, sqlTrans)
 
                     ' *******************************************************************
@@ -214,7 +217,9 @@ Partial Public Class frmComponenteVariabile
                     ' k is the single class 3 multiplier for this period, and every 'termic'
                     ' machine price below is Pret449 × k. k is embedded in the SQL text, so its
                     ' decimal separator must be a point for the literal to be valid.
-                    Dim k As Decimal = executeScalar(sqlString, conn, sqlTrans)
+                    Dim kRez As Object = executeScalar(sqlString, conn, sqlTrans)
+                    If kRez IsNot Nothing AndAlso Not IsDBNull(kRez) Then
+                    Dim k As Decimal = kRez
 
 
                     sqlString = "INSERT INTO PretUtilaj" & vbCrLf & _
@@ -238,6 +243,7 @@ Partial Public Class frmComponenteVariabile
                                 "                      PretUtilaj ON Utilaj.codUtilaj = PretUtilaj.codUtilaj" & vbCrLf & _
                                 "WHERE     (Utilaj.Tip = 'termic') AND PretUtilaj.IndexPretReferinta = " & indexReferinta & ""
                     executeNonQuery(sqlString, conn, sqlTrans)
+                    End If
                 End If
 
                 '' Utilaj tip 4 <=> Caen 4
@@ -246,7 +252,8 @@ Partial Public Class frmComponenteVariabile
                     sqlString = "DELETE FROM PretUtilaj" & vbCrLf & _
                                 "FROM         PretUtilaj INNER JOIN" & vbCrLf & _
                                 "                      Utilaj ON PretUtilaj.codUtilaj = Utilaj.codUtilaj" & vbCrLf & _
-                                "WHERE     (Utilaj.Tip = 'electric') AND PretUtilaj.IndexPretReferinta = " & indexReferinta & ""
+                                "WHERE     (Utilaj.Tip = 'electric') AND PretUtilaj.IndexPretReferinta = " & indexReferinta & "" & vbCrLf & _
+                                "          AND EXISTS (SELECT * FROM IndiceCAEN WHERE IndiceCAEN.codCAEN = 4 AND IndiceCAEN.PrefixData = " & indexReferinta & ")"
                     executeNonQuery(sqlString, conn, sqlTrans)
 
                     ' *******************************************************************
@@ -257,7 +264,9 @@ Partial Public Class frmComponenteVariabile
                                 "                      IndiceCAEN ON CAEN.codCAEN = IndiceCAEN.codCAEN" & vbCrLf & _
                                 "WHERE     (CAEN.codCAEN = 4) AND (IndiceCAEN.PrefixData = " & indexReferinta & ")"
                     ' Same steps as for class 3, applied to 'electric' machinery.
-                    Dim k As Decimal = executeScalar(sqlString, conn, sqlTrans)
+                    Dim kRez As Object = executeScalar(sqlString, conn, sqlTrans)
+                    If kRez IsNot Nothing AndAlso Not IsDBNull(kRez) Then
+                    Dim k As Decimal = kRez
 
 
                     sqlString = "INSERT INTO PretUtilaj" & vbCrLf & _
@@ -277,6 +286,7 @@ Partial Public Class frmComponenteVariabile
                                 "                      PretUtilaj ON Utilaj.codUtilaj = PretUtilaj.codUtilaj" & vbCrLf & _
                                 "WHERE     (Utilaj.Tip = 'electric') AND PretUtilaj.IndexPretReferinta = " & indexReferinta & ""
                     executeNonQuery(sqlString, conn, sqlTrans)
+                    End If
                 End If
 
                 '' preturi transport pentru 6024 (Constructii Montaj)
@@ -285,10 +295,11 @@ Partial Public Class frmComponenteVariabile
                 If (", " & clause & ",").Contains(", 6024,") OrElse (", " & clause & ",").Contains(", 4941,") Then
                     '' stergem preturile vechi de transport
                     sqlString = "DELETE FROM PretTransport" & vbCrLf & _
-                                "WHERE     (IndexPretReferinta = " & indexReferinta & ")"
+                                "WHERE     (IndexPretReferinta = " & indexReferinta & ")" & vbCrLf & _
+                                "          AND EXISTS (SELECT * FROM IndiceCAEN WHERE (IndiceCAEN.codCAEN = 6024 OR IndiceCAEN.codCAEN = 4941) AND IndiceCAEN.PrefixData = " & indexReferinta & ")"
                     ' Either 6024 or 4941 triggers a full rebuild of transport prices at this
                     ' index. The insert reads the index of whichever of the two classes has a row
-                    ' for this period.
+                    ' for this period, and that of 6024 when both have one.
                     executeNonQuery(sqlString, conn, sqlTrans)
 
                     '' inseram preturile noi de transport
@@ -312,7 +323,8 @@ Partial Public Class frmComponenteVariabile
                                               "FROM         IndiceCAEN INNER JOIN" & vbCrLf & _
                                               "                      CAEN ON IndiceCAEN.codCAEN = CAEN.codCAEN CROSS JOIN" & vbCrLf & _
                                               "                      Transport" & vbCrLf & _
-                                              "WHERE     (IndiceCAEN.codCAEN = 6024 OR IndiceCAEN.codCAEN = 4941) AND (IndiceCAEN.PrefixData = " & indexReferinta & ")"
+                                              "WHERE     (IndiceCAEN.codCAEN = 6024 OR IndiceCAEN.codCAEN = 4941) AND (IndiceCAEN.PrefixData = " & indexReferinta & ")" & vbCrLf & _
+                                              "          AND (IndiceCAEN.codCAEN = 6024 OR NOT EXISTS (SELECT * FROM IndiceCAEN AS IndiceCAEN_1 WHERE IndiceCAEN_1.codCAEN = 6024 AND IndiceCAEN_1.PrefixData = " & indexReferinta & "))"
                     executeNonQuery(sqlString, conn, sqlTrans)
                 End If
 
