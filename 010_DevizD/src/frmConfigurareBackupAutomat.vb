@@ -78,10 +78,10 @@ Public Class frmConfigurareBackupAutomat
         jobulEsteActiv = False
         Dim jobul_arhivare_activ As String
         Dim denumireSql As String = Replace(denumireBaza, "'", "''")
-        Dim sql As String = "SELECT isEnabled FROM ScheduledJobs WHERE JobName LIKE '" & denumireSql & "'"
+        Dim sql As String = "SELECT isEnabled FROM ScheduledJobs WHERE JobName = '" & denumireSql & "'"
         jobul_arhivare_activ = Optim.getStringValue(utilDB.executeScalar(sql, cnn))
 
-        Dim JOB_ID As Long = Optim.getLongValue(utilDB.executeScalar("SELECT ID FROM ScheduledJobs WHERE JobName LIKE '" & denumireSql & "'", cnn), 0)
+        Dim JOB_ID As Long = Optim.getLongValue(utilDB.executeScalar("SELECT ID FROM ScheduledJobs WHERE JobName = '" & denumireSql & "'", cnn), 0)
         If jobul_arhivare_activ = "True" Then jobulEsteActiv = True
         If activeaza AndAlso JOB_ID > 0 Then jobulEsteActiv = True
         Return JOB_ID
@@ -190,8 +190,8 @@ EXEC usp_StartScheduledJob @ScheduledJobId;"
     End Sub
 
     ''' <summary>
-    ''' Stops the job, removes it, then removes the schedule. Each step is in its own Try, so a
-    ''' failure in one does not stop the next.
+    ''' Stops the job, removes it, then removes the schedule. Each step is in its own Try; a
+    ''' failure to stop does not stop the next step, but a failure to remove the job is passed on.
     ''' </summary>
     Private Sub DezactiveazaJob(ByVal JOBID As Long)
         Dim sqlDezactiveaza As String
@@ -214,7 +214,7 @@ EXECUTE @RC = [TestScheduledJobs].[dbo].[usp_RemoveScheduledJob]
 @ScheduledJobId ;"
             utilDB.executeNonQuery(sqlDezactiveaza, cnn)
         Catch ex As Exception
-
+            Throw
         End Try
         Try
             sqlDezactiveaza = "DECLARE @RC int, @JobScheduleId INT
