@@ -14,6 +14,7 @@ Public Class frmConfigurareBackupAutomatServiciu
     Private _dataBaseConnectionString As String
     Private _dtSalvari As SalvareAutomataBazaDateDataTable
     Private _dtVersiune As VersiuneDataTable
+    Private _salvareEsuata As Boolean
     
     ''' <summary>
     ''' Private; the dialog is created only through Show.
@@ -168,6 +169,9 @@ Public Class frmConfigurareBackupAutomatServiciu
 
     Private Sub tsmiEditare_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiEditare.Click
         ' This needs a current row; the grid's DataBoundItem is cast straight to DataRowView.
+        If Me.dgvConfigurareBackup.CurrentRow Is Nothing OrElse Not TypeOf Me.dgvConfigurareBackup.CurrentRow.DataBoundItem Is DataRowView Then
+            Return
+        End If
         Dim dr As SalvareAutomataBazaDateRow = CType(CType(Me.dgvConfigurareBackup.CurrentRow.DataBoundItem, DataRowView).Row, SalvareAutomataBazaDateRow)
 
         If frmAdaugareModificareBackupAutomat.Show(dr) = DialogResult.OK Then
@@ -197,9 +201,13 @@ Public Class frmConfigurareBackupAutomatServiciu
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        ' salvare reports its own errors in a message box and does not rethrow. The configuration
-        ' file is written and OK is returned even when the save did not commit.
+        ' salvare reports its own errors in a message box and does not rethrow. When the save did
+        ' not commit, the configuration file is not written and the dialog stays open.
+        Me._salvareEsuata = False
         Call salvare()
+        If Me._salvareEsuata Then
+            Return
+        End If
 
         salveazaFisierConfigurareBackUp()
 
@@ -309,6 +317,7 @@ Public Class frmConfigurareBackupAutomatServiciu
 
             tr.Commit()
         Catch x As Exception
+            Me._salvareEsuata = True
             MessageBox.Show(x.ToString)
         Finally
             Try
