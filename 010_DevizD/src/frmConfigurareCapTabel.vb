@@ -68,6 +68,11 @@ Public Class frmConfigurareCapTabel
         ' Removes the placeholder token left from the last pass and prepends SELECT.
         Query = "    SELECT " & Query.Replace("<parantezadecacao>", "")
 
+        _tabel.Clear()
+        Using da As New System.Data.OleDb.OleDbDataAdapter(Query, utilDBMSAccess.CnnStringISDP(Application.StartupPath & "\Meniuri.mdb"))
+            da.Fill(_tabel)
+        End Using
+
         DataGridView1.DataSource = _tabel
 
         For Each col As String In _reaconlyColumns
