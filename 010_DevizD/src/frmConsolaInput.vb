@@ -241,7 +241,7 @@ Public Class frmConsolaInput
                         If pozCursor = 0 Then
                             frmCalcul.tbFormula.SelectionStart = frmCalcul.tbFormula.Text.Length
                         Else
-                            pozCursor = pozCursor + 1
+                            pozCursor = pozCursor - 1
                             frmCalcul.tbFormula.SelectionStart = pozCursor
                         End If
                     End If
@@ -268,8 +268,10 @@ Public Class frmConsolaInput
                     Dim sir As String = frmCalcul.tbFormula.Text
                     Dim calc As New mcCalc
                     Dim rez As Double = calc.evaluate(frmCalcul.tbFormula.Text)
-                    frmCalcul.tbFormula.Text = rez.ToString
-                    frmCalcul.tbFormula.SelectionStart = frmCalcul.tbFormula.Text.Length
+                    If calc.IsValid Then
+                        frmCalcul.tbFormula.Text = rez.ToString
+                        frmCalcul.tbFormula.SelectionStart = frmCalcul.tbFormula.Text.Length
+                    End If
             End Select
         ElseIf frmParam.tbFormula IsNot Nothing Then
             If frmParam.tbFormula.Text.Trim.Equals(String.Empty) Then
@@ -440,7 +442,7 @@ Public Class frmConsolaInput
                         If pozCursor = 0 Then
                             frmParam.tbFormula.SelectionStart = frmParam.tbFormula.Text.Length
                         Else
-                            pozCursor = pozCursor + 1
+                            pozCursor = pozCursor - 1
                             frmParam.tbFormula.SelectionStart = pozCursor
                         End If
                     End If
@@ -460,8 +462,10 @@ Public Class frmConsolaInput
                     Dim sir As String = frmParam.tbFormula.Text
                     Dim calc As New mcCalc
                     Dim rez As Double = calc.evaluate(frmParam.tbFormula.Text)
-                    frmParam.tbFormula.Text = rez.ToString
-                    frmParam.tbFormula.SelectionStart = frmParam.tbFormula.Text.Length
+                    If calc.IsValid Then
+                        frmParam.tbFormula.Text = rez.ToString
+                        frmParam.tbFormula.SelectionStart = frmParam.tbFormula.Text.Length
+                    End If
 
             End Select
 
