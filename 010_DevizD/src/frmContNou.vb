@@ -245,6 +245,9 @@ Public Class frmContNou
                     Exit Sub
                 End If
                 selectate = utilControale.randuriCuSelectie(dgvAdaugati)
+                If selectate.Count >= dgvAdaugati.RowCount Then
+                    selectate.RemoveAt(selectate.Count - 1)
+                End If
         End Select
         For Each row As DataGridViewRow In selectate
             Dim idGrup As Integer = DirectCast(row.DataBoundItem, DataRowView).Row("idGrupSecuritate")
