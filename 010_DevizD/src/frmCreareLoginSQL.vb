@@ -87,7 +87,7 @@ Public Class frmCreareLoginSQL
                     utilDB.executeNonQuery(sqlComm, sqlConn)
                 End If
             Else
-                If Optim.getBoolValue(dr.Item("ParolaSchimbata")) Then
+                If Optim.getBoolValue(dr.Item("ParolaSchimbata")) AndAlso Not Optim.getBoolValue(dr.Item("Adaugat")) Then
                     ' The password is a string literal, so single quotes are doubled: o'k becomes
                     ' 'o''k'.
                     sqlComm = "ALTER LOGIN [" & Replace(dr.Item("NumeUtilizator").ToString, "]", "]]") & "] WITH PASSWORD='" & Replace(dr.Item("Parola").ToString, "'", "''") & "'"
