@@ -155,12 +155,15 @@ Public Class frmCriteriuTabPreturi
 
                 ' A checked box turns its own date off (see the CheckedChanged handlers). So with
                 ' only Min checked the key bounds Data by the maximum date, and with only Max
-                ' checked by the minimum date. A date condition is added only when exactly one box
-                ' is checked.
+                ' checked by the minimum date. With neither box checked both dates bound Data, and
+                ' with both checked no date condition is added.
                 If chkMin.Checked = True AndAlso Not chkMax.Checked = True Then
                     _cheie &= " AND DATEDIFF(day,Data," & Optim.DataInString(dtpDataMaxima.Value) & ") >=0"
                 ElseIf Not chkMin.Checked = True AndAlso chkMax.Checked = True Then
                     _cheie &= " AND DATEDIFF(day," & Optim.DataInString(dtpDataMinima.Value) & ",Data) >=0"
+                ElseIf Not chkMin.Checked = True AndAlso Not chkMax.Checked = True Then
+                    _cheie &= " AND DATEDIFF(day," & Optim.DataInString(dtpDataMinima.Value) & ",Data) >=0"
+                    _cheie &= " AND DATEDIFF(day,Data," & Optim.DataInString(dtpDataMaxima.Value) & ") >=0"
                 End If
 
                 Dim conn As New SqlConnection(utilDB.dataBaseConnectionString)
