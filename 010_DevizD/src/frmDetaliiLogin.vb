@@ -12,8 +12,9 @@ Public Class frmDetaliiLogin
     ''' </summary>
     Public Overloads Shared Function Show(ByVal mesaj As String, ByVal titlu As String, _
                                           ByVal tabel As DataTable) As DialogResult
-        Dim k As New frmDetaliiLogin(mesaj, titlu, tabel)
-        Return k.ShowDialog()
+        Using k As New frmDetaliiLogin(mesaj, titlu, tabel)
+            Return k.ShowDialog()
+        End Using
     End Function
 
     Private Sub New(ByVal mesaj As String, ByVal titlu As String, _
