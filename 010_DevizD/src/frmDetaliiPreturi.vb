@@ -51,16 +51,16 @@ Public Class frmDetaliiPreturi
                 cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1 AND codSursa = 0"
                 lblNealoc.Text = (utilDB.executeScalar(cmdSQL, conStatistici)).ToString
             Case enum_TipResursaSelectat.resursa_Manopera
-                cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1"
+                cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 2"
                 lblTotalTot.Text = (utilDB.executeScalar(cmdSQL, conStatistici)).ToString
 
-                cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1 AND codPartener = 10"
+                cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 2 AND codPartener = 10"
                 lblTotalRef.Text = (utilDB.executeScalar(cmdSQL, conStatistici)).ToString
 
-                cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1 AND codPartener<>10 AND codPartener <> 11"
+                cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 2 AND codPartener<>10 AND codPartener <> 11"
                 lblTotalOfe.Text = (utilDB.executeScalar(cmdSQL, conStatistici)).ToString
 
-                cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1 AND codSursa = 0"
+                cmdSQL = "SELECT COUNT(*) FROM " & _denumTabelResursaTMP & " WHERE Tip = 2 AND codSursa = 0"
                 lblNealoc.Text = (utilDB.executeScalar(cmdSQL, conStatistici)).ToString
             Case enum_TipResursaSelectat.resursa_Utilaje
             Case enum_TipResursaSelectat.resursa_Transp
@@ -158,32 +158,32 @@ Public Class frmDetaliiPreturi
                 ' Example: 10 euro at a rate of 4.9 counts as 49, and with a 20 row in the other
                 ' currency the average is (49 + 20) / 2 = 34.5. Rows with UM '%' are left out of
                 ' both material averages.
-                cmdSQL = "SELECT AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1 AND UM<>'%'"
+                cmdSQL = "SELECT ISNULL(AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END), 0) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1 AND UM<>'%'"
                 valPU = CDec(utilDB.executeScalar(cmdSQL, New SqlConnection(utilDB.dataBaseConnectionString)))
                 ' Averages the converted unit price times Cantitate per row, not the average unit
                 ' price times the average quantity.
-                cmdSQL = "SELECT AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END * Cantitate) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1 AND UM<>'%'"
+                cmdSQL = "SELECT ISNULL(AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END * Cantitate), 0) FROM " & _denumTabelResursaTMP & " WHERE Tip = 1 AND UM<>'%'"
                 valPT = CDec(utilDB.executeScalar(cmdSQL, New SqlConnection(utilDB.dataBaseConnectionString)))
                 ' Setting Checked raises rbttipresurse_checkedchanged, which rebuilds _tipResursa
                 ' from the radio buttons and fills the count labels. The averages above are
                 ' already computed by then.
                 rbtMaterial.Checked = True
             Case enum_TipResursaSelectat.resursa_Manopera
-                cmdSQL = "SELECT AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END) FROM " & _denumTabelResursaTMP & " WHERE Tip = 2"
+                cmdSQL = "SELECT ISNULL(AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END), 0) FROM " & _denumTabelResursaTMP & " WHERE Tip = 2"
                 valPU = CDec(utilDB.executeScalar(cmdSQL, New SqlConnection(utilDB.dataBaseConnectionString)))
-                cmdSQL = "SELECT AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END * Cantitate) FROM " & _denumTabelResursaTMP & " WHERE Tip = 2"
+                cmdSQL = "SELECT ISNULL(AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END * Cantitate), 0) FROM " & _denumTabelResursaTMP & " WHERE Tip = 2"
                 valPT = CDec(utilDB.executeScalar(cmdSQL, New SqlConnection(utilDB.dataBaseConnectionString)))
                 rbtManopera.Checked = True
             Case enum_TipResursaSelectat.resursa_Utilaje
-                cmdSQL = "SELECT AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END) FROM " & _denumTabelResursaTMP & " WHERE Tip = 3"
+                cmdSQL = "SELECT ISNULL(AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END), 0) FROM " & _denumTabelResursaTMP & " WHERE Tip = 3"
                 valPU = CDec(utilDB.executeScalar(cmdSQL, New SqlConnection(utilDB.dataBaseConnectionString)))
-                cmdSQL = "SELECT AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END * Cantitate) FROM " & _denumTabelResursaTMP & " WHERE Tip = 3"
+                cmdSQL = "SELECT ISNULL(AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END * Cantitate), 0) FROM " & _denumTabelResursaTMP & " WHERE Tip = 3"
                 valPT = CDec(utilDB.executeScalar(cmdSQL, New SqlConnection(utilDB.dataBaseConnectionString)))
                 rbtUtilaj.Checked = True
             Case enum_TipResursaSelectat.resursa_Transp
-                cmdSQL = "SELECT AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END) FROM " & _denumTabelResursaTMP & " WHERE Tip = 4"
+                cmdSQL = "SELECT ISNULL(AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END), 0) FROM " & _denumTabelResursaTMP & " WHERE Tip = 4"
                 valPU = CDec(utilDB.executeScalar(cmdSQL, New SqlConnection(utilDB.dataBaseConnectionString)))
-                cmdSQL = "SELECT AVG(CASE WHEN Moneda='euro' THEN Pret * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END * Cantitate) FROM " & _denumTabelResursaTMP & " WHERE Tip = 4"
+                cmdSQL = "SELECT ISNULL(AVG(CASE WHEN Moneda='euro' THEN PretUnitar * " & utilDB.VirgulaInPunctDec(_valCurs) & " ELSE PretUnitar END * Cantitate), 0) FROM " & _denumTabelResursaTMP & " WHERE Tip = 4"
                 valPT = CDec(utilDB.executeScalar(cmdSQL, New SqlConnection(utilDB.dataBaseConnectionString)))
                 rbtTransport.Checked = True
         End Select
