@@ -159,11 +159,11 @@ Partial Public Class frmDeviz
                 Dim cSplEFSupDecRecap As New clsPreturiResurse
                 Dim cSplEFSupDecActualizat As New clsPreturiResurse
 
-                ' This recalculates settlement data at offer prices inside the transaction before
-                ' any totals are read. The reads depend on its results.
-                utilCalculDecontDeviz.CalculareDeconturi(_tmpCon, _tmpTran, _codDecont.ToString, utilCalculDecontDeviz.tipPreturiCalculDecont.Preturi_Oferta, True)
-
                 Try
+                    ' This recalculates settlement data at offer prices inside the transaction before
+                    ' any totals are read. The reads depend on its results.
+                    utilCalculDecontDeviz.CalculareDeconturi(_tmpCon, _tmpTran, _codDecont.ToString, utilCalculDecontDeviz.tipPreturiCalculDecont.Preturi_Oferta, True)
+
                     Dim calculActualizat As Boolean = False
 
                     Dim tsObtineDateRecap As TimeSpan
@@ -210,15 +210,15 @@ Partial Public Class frmDeviz
 
                     tsObtineDateRecap = Now.Subtract(DateStartObtineDateRecap)
 
-                    _tmpTran.Commit()
+                    _tmpTran.Rollback()
 
                 Finally
 
                     'ABANDON DATE RECAP
                     Try
-                        ' After a successful Commit, Rollback throws and the empty Catch ignores
-                        ' it. If an exception occurs before Commit, this rollback discards the
-                        ' recalculation.
+                        ' After the Rollback in the Try block, this Rollback throws and the empty
+                        ' Catch ignores it. If an exception occurs before that, this rollback
+                        ' discards the recalculation.
                         _tmpTran.Rollback()
                     Catch
                     End Try
@@ -294,7 +294,7 @@ Partial Public Class frmDeviz
                 trEfectDevDeReal.Material_Beneficiar_InainteRecap = -CDec(IIf(_tipMatBen = 0, cEfecDevDeRe.MaterialBeneficiar, 0))
                 trReEfectDinDec.Material_Beneficiar_InainteRecap = -CDec(IIf(_tipMatBen = 0, cReEfectDinDec.MaterialBeneficiar, 0))
                 trEfectReDinDec.Material_Beneficiar_InainteRecap = -CDec(IIf(_tipMatBen = 0, cEfectReDinDec.MaterialBeneficiar, 0))
-                trNEREDinDec.Material_Beneficiar_InainteRecap = -(trOfer.Material_Beneficiar_InainteRecap - traReDinDec.Material_Beneficiar_InainteRecap - trEfectDevDeReal.Material_Beneficiar_InainteRecap - trReEfectDinDec.Material_Beneficiar_InainteRecap - trEfectReDinDec.Material_Beneficiar_InainteRecap)
+                trNEREDinDec.Material_Beneficiar_InainteRecap = trOfer.Material_Beneficiar_InainteRecap - traReDinDec.Material_Beneficiar_InainteRecap - trEfectDevDeReal.Material_Beneficiar_InainteRecap - trReEfectDinDec.Material_Beneficiar_InainteRecap - trEfectReDinDec.Material_Beneficiar_InainteRecap
                 trSuplEFDeviz.Material_Beneficiar_InainteRecap = -CDec(IIf(_tipMatBen = 0, cSplEFSupDec.MaterialBeneficiar, 0))
                 trValoareActu.Material_Beneficiar_InainteRecap = trEfectReDinDec.Material_Beneficiar_InainteRecap + trSuplEFDeviz.Material_Beneficiar_InainteRecap
 
@@ -303,7 +303,7 @@ Partial Public Class frmDeviz
                 trEfectDevDeReal.Material_Beneficiar_DupaRecap = -CDec(IIf(_tipMatBen = 1, cEfecDevDeRe.MaterialBeneficiar, 0))
                 trReEfectDinDec.Material_Beneficiar_DupaRecap = -CDec(IIf(_tipMatBen = 1, cReEfectDinDec.MaterialBeneficiar, 0))
                 trEfectReDinDec.Material_Beneficiar_DupaRecap = -CDec(IIf(_tipMatBen = 1, cEfectReDinDec.MaterialBeneficiar, 0))
-                trNEREDinDec.Material_Beneficiar_DupaRecap = -(trOfer.Material_Beneficiar_DupaRecap - traReDinDec.Material_Beneficiar_DupaRecap - trEfectDevDeReal.Material_Beneficiar_DupaRecap - trReEfectDinDec.Material_Beneficiar_DupaRecap - trEfectReDinDec.Material_Beneficiar_DupaRecap)
+                trNEREDinDec.Material_Beneficiar_DupaRecap = trOfer.Material_Beneficiar_DupaRecap - traReDinDec.Material_Beneficiar_DupaRecap - trEfectDevDeReal.Material_Beneficiar_DupaRecap - trReEfectDinDec.Material_Beneficiar_DupaRecap - trEfectReDinDec.Material_Beneficiar_DupaRecap
                 trSuplEFDeviz.Material_Beneficiar_DupaRecap = -CDec(IIf(_tipMatBen = 1, cSplEFSupDec.MaterialBeneficiar, 0))
                 trValoareActu.Material_Beneficiar_DupaRecap = trEfectReDinDec.Material_Beneficiar_DupaRecap + trSuplEFDeviz.Material_Beneficiar_DupaRecap
 
