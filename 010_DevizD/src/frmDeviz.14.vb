@@ -27,11 +27,12 @@ Partial Public Class frmDeviz
         Dim cmd = New SqlClient.SqlCommand("", cn, sTran)
         cmd.CommandTimeout = cn.ConnectionTimeout
         Dim s As String
-        ' The new item goes one past the highest position in this settlement and estimate, e.g. a
-        ' maximum of 7 gives 8.
-        s = "SELECT MAX(PozitieInDeviz) FROM Link_Decont_GrupResursaDecont WHERE codDecont=" & linieCd.codDecont & " AND codDeviz=" & linieCd.codDeviz
-        Dim _maxPoz1 As Long = Optim.getLongValue(utilDB.executeScalar(s, cmd)) + 1
+        Dim _maxPoz1 As Long
         Try
+            ' The new item goes one past the highest position in this settlement and estimate, e.g. a
+            ' maximum of 7 gives 8.
+            s = "SELECT MAX(PozitieInDeviz) FROM Link_Decont_GrupResursaDecont WHERE codDecont=" & linieCd.codDecont & " AND codDeviz=" & linieCd.codDeviz
+            _maxPoz1 = Optim.getLongValue(utilDB.executeScalar(s, cmd)) + 1
             Select Case linieCd.Tip
                 Case 0 'punere la dispozitie 
                     Dim numeTbl As String
