@@ -138,11 +138,11 @@ Partial Public Class frmDeviz
 
         Dim fisrtRow = CType(CType(dgvCorpDeviz.Rows(0).DataBoundItem, DataRowView).Row, dsDeviz.corpDevizRow)
         ' Beep when nothing can move up: no selection, the top row selected, or the second row
-        ' selected under a first row with Sursa SF. AndAlso binds tighter than Or, so the SF test
+        ' selected under a first row with Sursa SF. AndAlso binds tighter than OrElse, so the SF test
         ' pairs only with the Rows(1) test.
-        If dgvCorpDeviz.Rows.Count = 0 Or _
-           dgvCorpDeviz.SelectedRows.Count = 0 Or _
-            dgvCorpDeviz.Rows(0).Selected Or _
+        If dgvCorpDeviz.Rows.Count = 0 OrElse _
+           dgvCorpDeviz.SelectedRows.Count = 0 OrElse _
+            dgvCorpDeviz.Rows(0).Selected OrElse _
             fisrtRow.Sursa = "SF" AndAlso dgvCorpDeviz.Rows(1).Selected Then
             My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
         Else
@@ -276,20 +276,26 @@ Partial Public Class frmDeviz
             End If
             cnn = New SqlConnection(Me._EdDevizDataBaseConnectionString)
             cnn.Open()
-            ' All shifts run in one transaction and are committed only after every step has run,
-            ' so the temporary shifted or negative positions are not committed on their own.
-            Dim fft = cnn.BeginTransaction
-            dbcmm = New SqlCommand("", cnn, fft)
-            dbcmm.CommandTimeout = cnn.ConnectionTimeout
-            ' poz is shifted whenever a step's range contains it, so it keeps naming the same row
-            ' through every step. The new selection is computed from it.
-            For Each pcleva As clsPasiModPoz In lsdpmpinc
-                IncrementarePozitieInDeviz(dbcmm, pcleva.pozitieMinimaIncrement, pcleva.pozitieMaximaIncrement, pcleva.valoareIncrement)
-                If (poz >= pcleva.pozitieMinimaIncrement) AndAlso (poz <= pcleva.pozitieMaximaIncrement) Then
-                    poz = poz + pcleva.valoareIncrement
-                End If
-            Next
-            fft.Commit()
+            Try
+                ' All shifts run in one transaction and are committed only after every step has run,
+                ' so the temporary shifted or negative positions are not committed on their own.
+                Dim fft = cnn.BeginTransaction
+                dbcmm = New SqlCommand("", cnn, fft)
+                dbcmm.CommandTimeout = cnn.ConnectionTimeout
+                ' poz is shifted whenever a step's range contains it, so it keeps naming the same row
+                ' through every step. The new selection is computed from it.
+                For Each pcleva As clsPasiModPoz In lsdpmpinc
+                    IncrementarePozitieInDeviz(dbcmm, pcleva.pozitieMinimaIncrement, pcleva.pozitieMaximaIncrement, pcleva.valoareIncrement)
+                    If (poz >= pcleva.pozitieMinimaIncrement) AndAlso (poz <= pcleva.pozitieMaximaIncrement) Then
+                        poz = poz + pcleva.valoareIncrement
+                    End If
+                Next
+                fft.Commit()
+            Catch
+                ' Closing the connection rolls back a transaction that was not committed.
+                cnn.Close()
+                Throw
+            End Try
             SetSaveRequired = True
             addUndoPoint("Modificare pozitie articol")
             cnn.Close()
