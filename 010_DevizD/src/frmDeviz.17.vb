@@ -38,7 +38,7 @@ Partial Public Class frmDeviz
                 ' Only top-level rows whose Tip is not 8 take part, both as groups to move and as
                 ' neighbours. Their child rows are skipped.
                 If virtualRow.Tip <> 8 AndAlso virtualRow.Nivel = 1 Then
-                    If gridDataRow.Selected Then
+                    If gridDataRow.Selected AndAlso noduDupaCareTrebuieInserat IsNot Nothing Then
                         gruriDeScambiat.Add(New clsIstoricModoficari(Optim.getLongValue(virtualRow.Poz_0), Optim.getLongValue(noduDupaCareTrebuieInserat.Poz_0)))
                     End If
                     ' The neighbour is updated even after a selected group, so each pair records
@@ -48,7 +48,6 @@ Partial Public Class frmDeviz
                     noduDupaCareTrebuieInserat = DirectCast(DirectCast(gridDataRow.DataBoundItem, DataRowView).Row, dsDeviz.corpDevizRow)
                 End If
             Next
-            sqlTran.Commit()
             Try
                 ' Must run before the swaps and the refill. It puts the selected groups on the
                 ' clipboard, and the positions passed to SelecteazaLiniiGrid below are read back
@@ -58,6 +57,7 @@ Partial Public Class frmDeviz
                 For Each rowGrupAMutat As clsIstoricModoficari In gruriDeScambiat
                     inversareGrupResursa(sqlConn, sqlTran, rowGrupAMutat.ValoareVeche, rowGrupAMutat.ValoareNoua)
                 Next
+                sqlTran.Commit()
 
                 fillCorpDeviz(False, "")
 
@@ -110,16 +110,20 @@ Partial Public Class frmDeviz
                         End If
                 End Select
             Catch ex As Exception
-                ' Refills the grid from the data so it reflects any swaps that already ran, then
+                ' Rolls back any swaps not yet committed, refills the grid from the data, then
                 ' passes the error on.
+                Try
+                    sqlTran.Rollback()
+                Catch
+                End Try
                 fillCorpDeviz(False, "")
                 Throw ex
             End Try
         Finally
             _SelectareLiniiDinCod = False
             Try
-                ' Rollback throws once the transaction has completed, which is always the case
-                ' after the Commit above. The empty Catch absorbs that so Close still runs and an
+                ' Rollback throws once the transaction has completed, as after the Commit or the
+                ' rollback above. The empty Catch absorbs that so Close still runs and an
                 ' exception from the Try is not replaced.
                 sqlTran.Rollback()
             Catch
@@ -303,6 +307,7 @@ Partial Public Class frmDeviz
         tsmiSetareIndexManopera.Enabled = False
         tsmiSetareIndexUtilaj.Enabled = False
         tsmiSetareIndexTransport.Enabled = False
+        tsmiSetareIndexSantier.Enabled = False
         tsmiSetareCantitate.Enabled = False
 
         tsmiSetareCantitateTotala.Enabled = False
