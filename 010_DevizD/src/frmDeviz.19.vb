@@ -17,13 +17,14 @@ Partial Public Class frmDeviz
         ' end is not added.
         _ColumnChanging_dtCorpDeviz_modificareExternaGrid = True
         Try
-            Dim frm As New msgCnt(msgCnt.enum_motivDeschidereMsgCnt.cantitate, "Index", "Introduceti valoarea noua pentru index", "%")
+            Using frm As New msgCnt(msgCnt.enum_motivDeschidereMsgCnt.cantitate, "Index", "Introduceti valoarea noua pentru index", "%")
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The transport index is held in the IndexDB4 column.
                 For Each dgvCell As DataGridViewCell In getCeluleSelectateByColumnName(dgvCD_col_IndexDB4.Name)
                     dgvCell.Value = frm.Suma
                 Next
             End If
+            End Using
         Finally
             _ColumnChanging_dtCorpDeviz_modificareExternaGrid = False
         End Try
@@ -34,13 +35,14 @@ Partial Public Class frmDeviz
         SetCurrentRowLiniiSelectateGridPunctUndo()
         _ColumnChanging_dtCorpDeviz_modificareExternaGrid = True
         Try
-            Dim frm As New msgCnt(msgCnt.enum_motivDeschidereMsgCnt.cantitate, "Index", "Introduceti valoarea noua pentru index", "%")
+            Using frm As New msgCnt(msgCnt.enum_motivDeschidereMsgCnt.cantitate, "Index", "Introduceti valoarea noua pentru index", "%")
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The site index is held in the IndexDB7 column.
                 For Each dgvCell As DataGridViewCell In getCeluleSelectateByColumnName(dgvCD_col_IndexDB7.Name)
                     dgvCell.Value = frm.Suma
                 Next
             End If
+            End Using
         Finally
             _ColumnChanging_dtCorpDeviz_modificareExternaGrid = False
         End Try
