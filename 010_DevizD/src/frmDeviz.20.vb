@@ -62,9 +62,14 @@ Partial Public Class frmDeviz
                 Dim denumireNC As String = cFrmModificareIndicator.txtDenumire.Text
                 Dim simbolNC As String = cFrmModificareIndicator.txtSimbol.Text
                 Dim umNC As String = cFrmModificareIndicator.cmbUm.Text
-                ' The text is converted implicitly, so a non-numeric value throws here; the value
-                ' is the divisor for every linked quantity below.
-                Dim cantitateNC As Decimal = cFrmModificareIndicator.txtCantitateInDeviz.Text
+                ' The text must be a non-zero number; the value is the divisor for every linked
+                ' quantity below.
+                Dim cantitateNC As Decimal
+                If Not Decimal.TryParse(cFrmModificareIndicator.txtCantitateInDeviz.Text, cantitateNC) OrElse cantitateNC = 0 Then
+                    MessageBox.Show("Cantitatea trebuie sa fie un numar diferit de zero!", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Me.Cursor = Cursors.Default
+                    Return
+                End If
 
                 Dim cIndicatoare As frmIndicatoare = frmIndicatoare.getInstanceSaveAs(utilEdDev.TipSalvareIndicatoareCa.normaCompusa, Nothing, 0, "0")
                 cIndicatoare.VizibilPanSimbolDenumireUM = True
@@ -286,6 +291,7 @@ Partial Public Class frmDeviz
                 Next
                 edConn.Open()
                 Dim edTransact As SqlClient.SqlTransaction = edConn.BeginTransaction
+                Try
                 Dim cSqlComm As New SqlCommand("", edConn, edTransact)
                 cSqlComm.CommandTimeout = edConn.ConnectionTimeout
                 ' The parent line is inserted inside the transaction, so it is discarded along
@@ -341,7 +347,7 @@ Partial Public Class frmDeviz
                     sqlQuery = _
                     "   UPDATE GrupResursa " & vbCrLf & _
                     "   SET " & vbCrLf & _
-                    "         codGrupResursa = " & codGrupResursa & vbCrLf & _
+                    "         codGrupResursa = CASE WHEN codGrupResursa = " & articolDeviz.codGrupResursa & " THEN " & codGrupResursa & " ELSE codGrupResursa END" & vbCrLf & _
                     "       , PozitieInDeviz = " & poz & vbCrLf & _
                     "       , Nivel = Nivel-(" & nivelSursaGrupul - 2 & ")" & vbCrLf & _
                     "   WHERE codDeviz = " & Me._codDeviz & vbCrLf & _
@@ -397,7 +403,12 @@ Partial Public Class frmDeviz
                 Next
                 IncrementarePozitieInDeviz(cSqlComm, pozVechi + 1, getPozitieMaxima(cSqlComm), poz - pozVechi)
                 edTransact.Commit()
-                edConn.Close()
+                Catch
+                    edTransact.Rollback()
+                    Throw
+                Finally
+                    edConn.Close()
+                End Try
 
                 fillCorpDeviz(False, "")
                 ' The grid is reloaded and the composite line at poz is selected before the undo
