@@ -81,6 +81,9 @@ Partial Public Class frmDeviz
 
         'stabilire pozitie maxima in deviz
         commandSelectPts = New SqlDataAdapter("", connDeg)
+        Dim lstPozitiiNCDegrupate As List(Of Long) = New List(Of Long)
+
+        Try
         connDeg.Open()
 
         ' Every split in this run shares one transaction, so either all selected composites are
@@ -95,9 +98,7 @@ Partial Public Class frmDeviz
         ' The highest position currently used in the estimate. It is the upper bound for the
         ' shifts made by IncrementarePozitieInDeviz.
         pozInNC = getPozitieMaxima(command)
-        Dim lstPozitiiNCDegrupate As List(Of Long) = New List(Of Long)
 
-        Try
             Dim cmdArt As ArticolDevizClipboardItem
             If _clipboard.SursaCopiere = ConstanteClipboardValues.SursaResursaCopiata.deviz Then
                 For Each cmdArt In _clipboard.items
