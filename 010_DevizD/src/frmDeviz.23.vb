@@ -153,10 +153,10 @@ Partial Public Class frmDeviz
                 End With
 
                 With totaluriCuResursaListaCuRecap
-                    ._valoareMateriale += (totaluriFaraResurseListaCuRecap._valoareMateriale * getDecimalValue(drwRecapitulatie("TotalIndiciMaterial_" & sNivel)) / 100) _
+                    ._valoareMateriale += (totaluriCuResursaListaCuRecap._valoareMateriale * getDecimalValue(drwRecapitulatie("TotalIndiciMaterial_" & sNivel)) / 100) _
                                         + (totaluriCuResursaListaCuRecap._GreutateMateriale * getDecimalValue(drwRecapitulatie("TotalIndiciGreutateMaterial_" & sNivel)))
 
-                    ._valoareManopera += (totaluriFaraResurseListaCuRecap._valoareManopera * getDecimalValue(drwRecapitulatie("TotalIndiciManopera_" & sNivel)) / 100) _
+                    ._valoareManopera += (totaluriCuResursaListaCuRecap._valoareManopera * getDecimalValue(drwRecapitulatie("TotalIndiciManopera_" & sNivel)) / 100) _
                                         + (totaluriCuResursaListaCuRecap._OreManopera * getDecimalValue(drwRecapitulatie("TotalIndiciOreManopera_" & sNivel)))
 
                     ._valoareUtilaj += (totaluriCuResursaListaCuRecap._valoareUtilaj * getDecimalValue(drwRecapitulatie("TotalIndiciUtilaj_" & sNivel)) / 100)
