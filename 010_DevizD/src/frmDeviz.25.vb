@@ -291,7 +291,7 @@ Partial Public Class frmDeviz
         Dim listaArticoleSelectate As String = ""
         Dim listaResurseSelecatate As String = ""
         Dim cmdText As String = ""
-        If dgvCorpDeviz.SelectedRows.Count = 0 Then Return ""
+        If dgvCorpDeviz.SelectedCells.Count = 0 Then Return ""
 
         'Selectie
         For Each dRowGrid As DataGridViewRow In getSelectedCorpDevizGridRows(False)
