@@ -132,7 +132,8 @@ Partial Public Class frmDeviz
                                 ' positions after it shift up by one, so no gap is left. For
                                 ' example, with three items pasted at 6 where the second fails,
                                 ' the items end up at 6 and 7.
-                                IncrementarePozitieInDeviz(cmm, PozitieMinimaIncrementareInDeviz, pozitieMaximaIncrementareInDeviz, -1)
+                                IncrementarePozitieInDeviz(cmm, PozitieMinimaIncrementareInDeviz, pozitieMaximaIncrementareInDeviz + newClipboard.items.Count, -1)
+                                pozitieMaximaIncrementareInDeviz -= 1
                             Else
                                 ListaInsertataInDeviz.Add(New ArticolDevizClipboardItem(_codDeviz, ceste.tipResursa, PozitieMinimaIncrementareInDeviz, pozInDevizRezultat, Decimal.Zero, Decimal.Zero, ceste.cantitate.ToString))
                                 PozitieMinimaIncrementareInDeviz += 1
