@@ -103,10 +103,10 @@ Partial Public Class frmDeviz
             lista = {"	UPDATE GrupResursaDecont
 	SET NumarVariabil=NULL 
 	WHERE codDeviz=", _codDeviz, " 
-           AND PozitieInDeviz>=", pozitieMinimaIncrementare, "
-           AND PozitieInDeviz<=", pozitieMaximaIncrementare, "
+           AND ((PozitieInDeviz>=", pozitieMinimaIncrementare, "
+           AND PozitieInDeviz<=", pozitieMaximaIncrementare, ") OR NumarVariabil=1)
            AND codDecont=", _codDecont}
-            ' Resets the flag on the whole range so the next call starts clean.
+            ' Resets the flag on the whole range and on the shifted rows so the next call starts clean.
             sir = String.Concat(lista)
             Utilitare.utilDB.executeNonQuery(sir, cmm)
 
@@ -381,9 +381,16 @@ Partial Public Class frmDeviz
 
         cnn.Open()
         tran = cnn.BeginTransaction()
-        getCoduriSubGrupResursa = getCoduriSubGrupResursa(cnn, tran, codDeviz, pozitieInDeviz, coduriGrupResursa)
-        tran.Commit()
-        cnn.Close()
+        Try
+            getCoduriSubGrupResursa = getCoduriSubGrupResursa(cnn, tran, codDeviz, pozitieInDeviz, coduriGrupResursa)
+            tran.Commit()
+        Finally
+            Try
+                tran.Rollback()
+            Catch
+            End Try
+            cnn.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -466,11 +473,11 @@ Partial Public Class frmDeviz
         cnn.Open()
         tran = cnn.BeginTransaction
 
-        cmd = New SqlClient.SqlCommand("", cnn, tran)
-        cmd.CommandTimeout = cnn.ConnectionTimeout
-        PozitieMaxima = getPozitieMaxima(cmd)
-        id = 0
         Try
+            cmd = New SqlClient.SqlCommand("", cnn, tran)
+            cmd.CommandTimeout = cnn.ConnectionTimeout
+            PozitieMaxima = getPozitieMaxima(cmd)
+            id = 0
             drr = getSelectedCorpDevizRows(False)
            
             'daca s-a selectat un rand in deviz trebuie verificat ce element se doreste a fi sters
