@@ -353,6 +353,7 @@ Partial Public Class frmDeviz
       ' Appended after the highest position, at level 1, with a settlement code of 0.
       AutoNr = clsAddInDeviz.AdaugareInDeviz(cmd, 0, _codDeviz, 0, enum_TipResursaSelectat.TRS_ARTICOLGENERIC, poz, 1, 0, 0,
                                    False)
+      cnn.Close()
       fillCorpDeviz(False, "Poz_0=" & poz)
       ' Passing the last grid row as the first visible row scrolls the grid to the end, where the
       ' new line sits.
@@ -398,6 +399,7 @@ Partial Public Class frmDeviz
          AutoNr = clsAddInDeviz.AdaugareInDeviz(cmd, _codDecont, _codDeviz, 0, enum_TipResursaSelectat.TRS_ARTICOLGENERIC, pozitie, 1, 0, 0,
                                     False)
       Next
+      cnn.Close()
 
       fillCorpDeviz(False, "")
       If CuSelectareLinii Then
@@ -426,6 +428,7 @@ Partial Public Class frmDeviz
          poz = getPozitieMaxima() + 1
          AutoNr = clsAddInDeviz.AdaugareInDeviz(cmd, 0, _codDeviz, 0, enum_TipResursaSelectat.TRS_STADIUFIZIC, poz, 1, 0,
                                       0, False)
+         cnn.Close()
          fillCorpDeviz(False, "")
 
 
@@ -448,6 +451,7 @@ Partial Public Class frmDeviz
          End If
 
          SelecteazaLiniiGrid(poz, poz, New Generic.List(Of Long), poz, dgvCorpDeviz.Rows.Count - 1)
+         SetSaveRequired = True
          addUndoPoint("Adaugare stadiu fizic")
 
       Finally
@@ -555,7 +559,7 @@ Partial Public Class frmDeviz
             End If
          End If
          'Postam inserarea exact pozitiei de inserat pentru a permite si inserari sub rand galben ('total articol' sau 'total grup resurse')
-         Dim poz As Long = drwCD.Poz_0
+         Dim poz As Long = CType(CType(dgvCorpDeviz.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, dsDeviz.corpDevizRow).Poz_0
          adaugareResursa(poz, 1, True)
 
 
@@ -602,6 +606,7 @@ Partial Public Class frmDeviz
 
          ' Selects the new stage without entering edit mode.
          Me.SelectGrupResursaAM(cod, poz, False)
+         SetSaveRequired = True
 
       End If
 
@@ -630,6 +635,7 @@ Partial Public Class frmDeviz
 
       AutoNr = clsAddInDeviz.AdaugareInDeviz(cmd, 0, _codDeviz, 0, enum_TipResursaSelectat.TRS_STADIUFIZIC, poz, 1, 0,
                                              0, False)
+      cnn.Close()
 
       ' The empty filter refills the whole grid, because every later row has changed position.
       fillCorpDeviz(False, "")
