@@ -62,7 +62,7 @@ Partial Public Class frmDeviz
         End If
 
         ' The position shift and the insert run on this one connection and command.
-        Dim cn As New SqlConnection(utilDB.dataBaseConnectionString)    'pentru toata functia foloses acelasi cn si acelasi command
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)    'pentru toata functia foloses acelasi cn si acelasi command
         cn.Open()
         Dim cmdSql As New SqlCommand("", cn)
         cmdSql.CommandTimeout = cn.ConnectionTimeout
@@ -84,6 +84,7 @@ Partial Public Class frmDeviz
 
         'selectez grupul de resurse din deviz (in grid)
         SelectGrupResursaAM(codResursa, poz_0, False)
+        End Using
 
     End Sub
 
@@ -113,7 +114,7 @@ Partial Public Class frmDeviz
 
         End If
 
-        Dim cn As New SqlConnection(utilDB.dataBaseConnectionString)    'pentru toata functia foloses acelasi cn si acelasi command
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)    'pentru toata functia foloses acelasi cn si acelasi command
         cn.Open()
         Dim cmdSql As New SqlCommand("", cn)
         cmdSql.CommandTimeout = cn.ConnectionTimeout
@@ -127,6 +128,7 @@ Partial Public Class frmDeviz
         ' The count must match the shift above, so the 10 new articles fill exactly the gap opened
         ' at poz_0.
         Adaugare_AG(10, poz_0, True, True)
+        End Using
 
 
     End Sub
@@ -163,7 +165,7 @@ Partial Public Class frmDeviz
 
                     End If
 
-                    Dim cn As New SqlConnection(utilDB.dataBaseConnectionString)    'pentru toata functia foloses acelasi cn si acelasi command
+                    Using cn As New SqlConnection(utilDB.dataBaseConnectionString)    'pentru toata functia foloses acelasi cn si acelasi command
                     cn.Open()
                     Dim cmdSql As New SqlCommand("", cn)
                     cmdSql.CommandTimeout = cn.ConnectionTimeout
@@ -176,6 +178,7 @@ Partial Public Class frmDeviz
 
                     ' Same count as the shift, so every freed position receives an article.
                     Adaugare_AG(CLng(tstbInserareNumarArticoleGenerice.Text), poz_0, True, True)
+                    End Using
 
                 End If
 
