@@ -188,10 +188,10 @@ Partial Public Class frmDeviz
                                 Case enum_TipResursaSelectat.Transport
                                     frmAddArtDeviz.initialPreviuosButton = frmAddArtDeviz.rdbTransport
                                 Case enum_TipResursaSelectat.ListaResurse
-                                    ' Exit Sub leaves the whole method, so the remaining rows, the
-                                    ' grid refill and the reselection are skipped.
+                                    ' Exit For leaves the row loop, so the remaining rows are
+                                    ' skipped; the connection is still closed and the grid refilled.
                                     MessageBox.Show("Operatie realizabila pentru resurse")
-                                    Exit Sub
+                                    Exit For
                             End Select
                         End If
 
@@ -208,7 +208,7 @@ Partial Public Class frmDeviz
 
                         Select Case tipInlocuire_Incadrare
                             Case enum_TipAdaugareResursa.Inlocuire
-                                If corpDevizRow.Sursa <> "L" Then
+                                If corpDevizRow.Sursa <> "L" AndAlso Not corpDevizRow.IsDenumireAlternativaNull Then
                                     ' Filters the dialog on the first word of the alternate name.
                                     frmAddArtDeviz.cmbFiltrare_Text = corpDevizRow.DenumireAlternativa.Trim.Split(" ")(0).Trim
                                 End If
