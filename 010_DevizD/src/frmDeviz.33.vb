@@ -211,10 +211,10 @@ Partial Public Class frmDeviz
             txtActualizareCAENTransportDecont.Valoare = totalDecontTransport
         End Try
     End Sub
-    Private Sub txtActualizareCAENOferta_ValoareModificata(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtActualizareCAENManoperaOferta.ValoareInModificare, txtActualizareCAENTransportOferta.ValoareInModificare, txtActualizareCAENUtilajOferta.ValoareInModificare
+    Private Sub txtActualizareCAENOferta_ValoareModificata(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtActualizareCAENMaterialOferta.ValoareInModificare, txtActualizareCAENManoperaOferta.ValoareInModificare, txtActualizareCAENTransportOferta.ValoareInModificare, txtActualizareCAENUtilajOferta.ValoareInModificare
         txtActualizareCAENTotalOferta.Valoare = txtActualizareCAENMaterialOferta.Valoare + txtActualizareCAENManoperaOferta.Valoare + txtActualizareCAENUtilajOferta.Valoare + txtActualizareCAENTransportOferta.Valoare
     End Sub
-    Private Sub txtActualizareCAENDecont_ValoareModificata(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtActualizareCAENManoperaDecont.ValoareInModificare, txtActualizareCAENTransportDecont.ValoareInModificare, txtActualizareCAENUtilajDecont.ValoareInModificare
+    Private Sub txtActualizareCAENDecont_ValoareModificata(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtActualizareCAENMaterialDecont.ValoareInModificare, txtActualizareCAENManoperaDecont.ValoareInModificare, txtActualizareCAENTransportDecont.ValoareInModificare, txtActualizareCAENUtilajDecont.ValoareInModificare
         txtActualizareCAENTotalDecont.Valoare = txtActualizareCAENMaterialDecont.Valoare + txtActualizareCAENManoperaDecont.Valoare + txtActualizareCAENUtilajDecont.Valoare + txtActualizareCAENTransportDecont.Valoare
     End Sub
     Private Sub txtActualizareCAENMaterial_ValoareModificata(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtActualizareCAENMaterialDecont.ValoareInModificare, txtActualizareCAENMaterialOferta.ValoareInModificare
