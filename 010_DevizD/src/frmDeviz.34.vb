@@ -24,6 +24,18 @@ Partial Public Class frmDeviz
 
 #Region "Adaugare Expert"
 
+    Private _fontBoldAdaugareExpert As Font
+    Private _fontItalicAdaugareExpert As Font
+
+    Private Function getFontAdaugareExpert(ByVal stil As FontStyle) As Font
+        If stil = FontStyle.Bold Then
+            If _fontBoldAdaugareExpert Is Nothing Then _fontBoldAdaugareExpert = New Font(dgvAdaugareExpert.DefaultCellStyle.Font, FontStyle.Bold)
+            Return _fontBoldAdaugareExpert
+        End If
+        If _fontItalicAdaugareExpert Is Nothing Then _fontItalicAdaugareExpert = New Font(dgvAdaugareExpert.DefaultCellStyle.Font, FontStyle.Italic)
+        Return _fontItalicAdaugareExpert
+    End Function
+
     Private Sub activeazaTimerAdaugareExpert()
         If SetariFormatare.ActiveazaISDP2010 = False Then Return
         ' --- determina daca pornim TimerAdaugareExpert
@@ -125,19 +137,19 @@ Partial Public Class frmDeviz
         Select Case CType(tipRes, enum_TipResursaSelectat)
             Case enum_TipResursaSelectat.Articol
                 r.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol
-                r.DefaultCellStyle.Font = New Font(dgvAdaugareExpert.DefaultCellStyle.Font, FontStyle.Bold)
+                r.DefaultCellStyle.Font = getFontAdaugareExpert(FontStyle.Bold)
             Case enum_TipResursaSelectat.Material
                 r.DefaultCellStyle.ForeColor = CuloriTipResursa.Material
             Case enum_TipResursaSelectat.MaterialEx
                 r.DefaultCellStyle.ForeColor = CuloriTipResursa.Material
-                r.DefaultCellStyle.Font = New Font(dgvAdaugareExpert.DefaultCellStyle.Font, FontStyle.Italic)
+                r.DefaultCellStyle.Font = getFontAdaugareExpert(FontStyle.Italic)
             Case enum_TipResursaSelectat.Manopera
                 r.DefaultCellStyle.ForeColor = CuloriTipResursa.Manopera
             Case enum_TipResursaSelectat.Utilaj
                 r.DefaultCellStyle.ForeColor = CuloriTipResursa.Utilaj
             Case enum_TipResursaSelectat.UtilajEx
                 r.DefaultCellStyle.ForeColor = CuloriTipResursa.Utilaj
-                r.DefaultCellStyle.Font = New Font(dgvAdaugareExpert.DefaultCellStyle.Font, FontStyle.Italic)
+                r.DefaultCellStyle.Font = getFontAdaugareExpert(FontStyle.Italic)
             Case enum_TipResursaSelectat.Transport
                 r.DefaultCellStyle.ForeColor = CuloriTipResursa.Transport
             Case enum_TipResursaSelectat.ListaMateriale, enum_TipResursaSelectat.ListaManopera, enum_TipResursaSelectat.ListaUtilaje, enum_TipResursaSelectat.ListaTransport, enum_TipResursaSelectat.ListaText
@@ -181,7 +193,7 @@ Partial Public Class frmDeviz
         If SetariFormatare.ActiveazaISDP2010 = False Then Return
         Dim dif As TimeSpan
         dif = Now.Subtract(_MomentUltimaApasareTasta)
-        If (dif.TotalMilliseconds >= SetariFormatare.IntervalAdaugareExpertMilisecunde) AndAlso (dif.TotalMilliseconds <= SetariFormatare.IntervalAdaugareExpertMilisecunde + 150) Then
+        If (dif.TotalMilliseconds >= SetariFormatare.IntervalAdaugareExpertMilisecunde) Then
             TimerAdaugareExpert.Enabled = False
             If tsbtnActivareAdaugareExpert.Checked Then
                 fillDatasetAdaugareExpert_resursaDirectaInDeviz()
