@@ -158,13 +158,12 @@ Partial Public Class frmDeviz
             End If
             Dim coduriListeResurseDeViz As String = getSelectedCorpDevizRowsCoduriSurse(enum_TipResursaSelectat.ListeResurse)
             If coduriListeResurseDeViz <> "" Then
-                ' Grouped by Alias only, with MAX(G.codResursa). An alias linked to resources 10
-                ' and 12 yields one row with codResursaD = 12, so a line with codResursa 10 gets
-                ' nothing from that alias.
+                ' Grouped by Alias and G.codResursa. An alias linked to resources 10 and 12 yields
+                ' one row for each, so both lines get that alias.
                 sql = " SELECT MAX(A.codListaResurse) AS codResursa, MAX(A.codAliasListaResurse) AS codAliasResursa, A.Alias, MAX(G.codResursa) AS codResursaD " & vbCrLf & _
                   " FROM AliasListeResurse AS A INNER JOIN Resursa AS G ON A.codListaResurse=G.codSursa " & _
                   " WHERE A.codListaResurse IN(" & coduriListeResurseDeViz & ") AND G.codDeviz=" & _codDeviz & " AND G.Tip=5" & _
-                  " GROUP BY A.Alias"
+                  " GROUP BY A.Alias, G.codResursa"
                 Dim da As New SqlClient.SqlDataAdapter(sql, cnx)
                 Dim dt As New DataTable
                 da.Fill(dt)
@@ -182,7 +181,7 @@ Partial Public Class frmDeviz
                 sql = " SELECT MAX(A.codMaterial) AS codResursa, MAX(A.codAliasMaterial) AS codAliasResursa, A.Alias, MAX(G.codResursa) AS codResursaD " & vbCrLf & _
                   " FROM AliasMateriale AS A  INNER JOIN Resursa AS G ON A.codMaterial=G.codSursa " & _
                   " WHERE A.codMaterial IN(" & coduriMaterialeDeViz & ") AND G.codDeviz=" & _codDeviz & " AND G.Tip=1" & _
-                  " GROUP BY A.Alias"
+                  " GROUP BY A.Alias, G.codResursa"
                 Dim da As New SqlClient.SqlDataAdapter(sql, cnx)
                 Dim dt As New DataTable
                 da.Fill(dt)
@@ -200,7 +199,7 @@ Partial Public Class frmDeviz
                 sql = " SELECT MAX(A.codManopera) AS codResursa, MAX(A.codAliasManopera) AS codAliasResursa, A.Alias, MAX(G.codResursa) AS codResursaD " & vbCrLf & _
                   " FROM AliasManopera AS A INNER JOIN Resursa AS G ON A.codManopera=G.codSursa " & _
                   " WHERE A.codManopera IN(" & coduriManoperaDeViz & ") AND G.codDeviz=" & _codDeviz & " AND G.Tip=2" & _
-                  " GROUP BY A.Alias"
+                  " GROUP BY A.Alias, G.codResursa"
                 Dim da As New SqlClient.SqlDataAdapter(sql, cnx)
                 Dim dt As New DataTable
                 da.Fill(dt)
@@ -218,7 +217,7 @@ Partial Public Class frmDeviz
                 sql = " SELECT MAX(A.codUtilaj) AS codResursa, MAX(A.codAliasUtilaj) AS codAliasResursa, A.Alias, MAX(G.codResursa) AS codResursaD " & vbCrLf & _
                   " FROM AliasUtilaj AS A INNER JOIN Resursa AS G ON A.codUtilaj=G.codSursa " & _
                   " WHERE A.codUtilaj IN(" & coduriUtilajeDeViz & ") AND G.codDeviz=" & _codDeviz & " AND G.Tip=3" & _
-                  " GROUP BY A.Alias"
+                  " GROUP BY A.Alias, G.codResursa"
                 Dim da As New SqlClient.SqlDataAdapter(sql, cnx)
                 Dim dt As New DataTable
                 da.Fill(dt)
@@ -236,7 +235,7 @@ Partial Public Class frmDeviz
                 sql = " SELECT MAX(A.codTransport) AS codResursa, MAX(A.codAliasTransport) AS codAliasResursa, A.Alias, MAX(G.codResursa) AS codResursaD " & vbCrLf & _
                   " FROM AliasTransport AS A INNER JOIN Resursa AS G ON A.codTransport=G.codSursa " & _
                   " WHERE A.codTransport IN(" & coduriTranspoerturiDeViz & ") AND G.codDeviz=" & _codDeviz & " AND G.Tip=4" & _
-                  " GROUP BY A.Alias"
+                  " GROUP BY A.Alias, G.codResursa"
                 Dim da As New SqlClient.SqlDataAdapter(sql, cnx)
                 Dim dt As New DataTable
                 da.Fill(dt)
@@ -291,16 +290,12 @@ Partial Public Class frmDeviz
                 "   WHERE codDevizEditare=" & codDeviz
             utilDB.executeNonQuery(sql)
 
-            ' Deletes only the current user's rows. History rows of other users for the same edit
-            ' stay in IstoricEditariDevize after their copy was inserted above.
+            ' Deletes every history row of this edit, matching the rows inserted above.
             sql = "" & _
                 "   DELETE FROM IstoricEditariDevize" & vbCrLf & _
-                "   WHERE codDevizEditare=" & codDeviz & " AND numeUtilizator=@numeUtilizator"
+                "   WHERE codDevizEditare=" & codDeviz
             Using cnxSterge As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
                 Using cmdSterge As New SqlClient.SqlCommand(sql, cnxSterge)
-                    ' The stored user name is decrypted so it compares against numeUtilizator as
-                    ' written in the history rows.
-                    cmdSterge.Parameters.AddWithValue("@numeUtilizator", Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString()))
                     cnxSterge.Open()
                     cmdSterge.ExecuteNonQuery()
                 End Using
