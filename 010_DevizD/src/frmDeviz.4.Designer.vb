@@ -182,7 +182,7 @@ Partial Public Class frmDeviz
         '
         'dgvCD_col_Moneda5CuIndex
         '
-        Me.dgvCD_col_Moneda5CuIndex.DataPropertyName = "Moneda5"
+        Me.dgvCD_col_Moneda5CuIndex.DataPropertyName = "MonedaConvertit"
         Me.dgvCD_col_Moneda5CuIndex.HeaderText = ""
         Me.dgvCD_col_Moneda5CuIndex.Name = "dgvCD_col_Moneda5CuIndex"
         Me.dgvCD_col_Moneda5CuIndex.ReadOnly = True
