@@ -476,17 +476,17 @@ Partial Public Class frmDeviz
                 instance = New frmDeviz(cod, tipEditor, doarInCitire)
                 _mInstances.Add(instance)
             ElseIf instance.IsDisposed Then
+                _mInstances.Remove(instance)
                 instance = New frmDeviz(cod, tipEditor, doarInCitire)
+                _mInstances.Add(instance)
             End If
         End If
         Return instance
     End Function
 
     Public Shared Function IsInstanced(ByVal cod As Long, ByVal tipEditor As GarneTo.Utilitare.enum_TipEditor) As Boolean
-        Dim instance As frmDeviz = Nothing
-
         If (cod = codDevizInexistent) AndAlso (tipEditor = enum_TipEditor.DevizNou) Then
-            instance = New frmDeviz(cod, tipEditor, False)
+            Return False
         Else
             For Each editor As frmDeviz In _mInstances
                 If editor.tipEditor = tipEditor And editor.cod = cod Then
