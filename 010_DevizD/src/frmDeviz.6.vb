@@ -179,6 +179,7 @@ Partial Public Class frmDeviz
             tsbtnCalcul_Click(sender, e)
             SaveDetaliiDeviz()
         End If
+        frm.Dispose()
 
     End Sub
 
@@ -234,7 +235,7 @@ Partial Public Class frmDeviz
                 End Select
 
                 codDeviz = CType(dr("codDeviz"), Long)
-                _dtRecapitulatie.AddRecapitulatiiRow(codDecont, codDeviz, CType(dtRecap.Rows(0).Item("codRecapitulatie"), Long), dtRecap.Rows(0).Item("Denumire").ToString)
+                _dtRecapitulatie.AddRecapitulatiiRow(codDecont, codDeviz, CType(dr.Item("codRecapitulatie"), Long), dr.Item("Denumire").ToString)
             Next
         Else
             'daca devizul nu are asociata nici o recapitulatie
