@@ -131,8 +131,9 @@ Partial Public Class frmDeviz
                     If MessageBox.Show(MajusculaInitiala(tipe) & " nu poate fi salvat" & IIF(tipe.EndsWith("a"), "a", "") & " deoarece este deschis" & IIF(tipe.EndsWith("a"), "a", "") & " doar in citire. Doriti sa " & IIF(tipe.EndsWith("a"), "o", "il") & " lasam deschis" & IIF(tipe.EndsWith("a"), "a", "") & " pentru a salva o copie?", _
                                        "Atentie", _
                                        MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-                        ' There is no Return here, so the steps after the save block still run.
+                        ' Returns at once, so the steps after the save block do not run.
                         e.Cancel = True
+                        Return
                     Else
                         Me.StergEditat()
                     End If
