@@ -165,13 +165,20 @@ Partial Public Class frmDeviz
         If frmRec.ShowDialog = DialogResult.OK Then
             ' Starts from the recap selected in the combo. It is kept when the dialog returns no
             ' level-2 node.
-            Dim codRecap As Long = _dtRecapitulatie.FindByAutoNr(Optim.getLongValue(cmbRecap.SelectedValue)).codRecapitulatie
+            Dim codRecap As Long = 0
+            Dim areRecap As Boolean = _dtRecapitulatie.FindByAutoNr(Optim.getLongValue(cmbRecap.SelectedValue)) IsNot Nothing
+            If areRecap Then
+                codRecap = _dtRecapitulatie.FindByAutoNr(Optim.getLongValue(cmbRecap.SelectedValue)).codRecapitulatie
+            End If
             If (Not frmRec.trvColectiiRecapitulatii.SelectedDataSourceNode Is Nothing) AndAlso CType(frmRec.trvColectiiRecapitulatii.SelectedDataSourceNode, System.Windows.Forms.TreeNode).Level = 2 Then
                 ' Recap nodes carry an offset of 200000000. A node code of 200000015 gives recap
                 ' 15.
                 codRecap = frmRec.trvColectiiRecapitulatii.SelectedDataSourceNode.codNod - 200000000
+                areRecap = True
             End If
-            FillRecap(codRecap)
+            If areRecap Then
+                FillRecap(codRecap)
+            End If
 
         End If
 
