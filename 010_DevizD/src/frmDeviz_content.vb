@@ -170,7 +170,7 @@ Partial Public Class frmDeviz
                                     "FROM Resursa ResursaDestinatie INNER JOIN    (" & vbCrLf &
                                     "       SELECT Resursa.* " & vbCrLf &
                                     "       FROM Resursa " & vbCrLf &
-                                    "       WHERE codResursa=" & codResursa & vbCrLf &
+                                    "       WHERE codResursa=" & codResursa & " AND codDeviz=" & codDeviz.ToString & vbCrLf &
                                     "   ) ResursaSursa" & vbCrLf &
                                     "        ON ResursaDestinatie.tip      = ResursaSursa.tip" & vbCrLf &
                                     "       AND ResursaDestinatie.codSursa = ResursaSursa.codSursa" & vbCrLf &
