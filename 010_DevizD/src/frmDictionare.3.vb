@@ -384,6 +384,7 @@ Partial Public Class frmDictionare
         Try
             Dim sql As String = ""
             Dim dgvr As DataGridViewRow
+            Dim randuriSterse As New List(Of dsDictionare.TermeniRow)
             For Each dgvr In Me.getRanduriSelectate
                 Dim drw As dsDictionare.TermeniRow = CType(CType(dgvr.DataBoundItem, DataRowView).Row, dsDictionare.TermeniRow)
                 Dim tipR As enum_TipResursaSelectat = CType(drw.Tip, enum_TipResursaSelectat)
@@ -410,12 +411,15 @@ Partial Public Class frmDictionare
                         sql = "DELETE FROM TermeniUtilaj WHERE codTermenUtilaj = " & drw.codTermen
                         utilDB.executeNonQuery(sql, connAdd, tranAdd)
                 End Select
-                ' This marks the bound row deleted in the local table. It does not send anything
-                ' to the database.
-                drw.Delete()
+                randuriSterse.Add(drw)
             Next
 
             tranAdd.Commit()
+            ' This marks the bound rows deleted in the local table. It does not send anything
+            ' to the database.
+            For Each drwSters As dsDictionare.TermeniRow In randuriSterse
+                drwSters.Delete()
+            Next
         Finally
             ' As in adaugaTermenNou, this Rollback throws after a Commit, and the throw is
             ' swallowed.
