@@ -96,7 +96,7 @@ Partial Public Class frmDictionare
                 Else
                     isValid = True
                     Dim codDictionar As Long = adaugaDictionar(utilDB.OptimizareStrForSql(dlgAddDictionar.txtModificare.Text, True))
-                    Dim tn As New TreeNode(utilDB.OptimizareStrForSql(dlgAddDictionar.txtModificare.Text, True))
+                    Dim tn As New TreeNode(dlgAddDictionar.txtModificare.Text)
                     tn.Tag = codDictionar
                     Dim tnNorma As New TreeNode("Norme")
                     tnNorma.Tag = enum_TipResursaSelectat.Norma
@@ -160,7 +160,7 @@ Partial Public Class frmDictionare
                     Else
                         isValid = True
                         modificaDictionar(OptimizareStrForSql(dlgAddDictionar.txtModificare.Text, True), codExDictionar)
-                        trvDictionare.SelectedNode.Text = OptimizareStrForSql(dlgAddDictionar.txtModificare.Text, True)
+                        trvDictionare.SelectedNode.Text = dlgAddDictionar.txtModificare.Text
                     End If
 
                 Else
@@ -209,13 +209,14 @@ Partial Public Class frmDictionare
 
     Private Sub cmsDictionare_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmsDictionare.Opening
         ' Delete and rename apply only to dictionary nodes at level 1.
-        If trvDictionare.SelectedNode.Level = 0 Then
+        If trvDictionare.SelectedNode Is Nothing OrElse trvDictionare.SelectedNode.Level = 0 Then
             tsmiStergereDictionar.Enabled = False
             tsmiRedenumireDictionar.Enabled = False
             PreiaTermeniToolStripMenuItem.Enabled = False
         ElseIf trvDictionare.SelectedNode.Level = 2 Then
             tsmiStergereDictionar.Enabled = False
             tsmiRedenumireDictionar.Enabled = False
+            PreiaTermeniToolStripMenuItem.Enabled = True
         Else
             tsmiStergereDictionar.Enabled = True
             tsmiRedenumireDictionar.Enabled = True
@@ -440,7 +441,11 @@ Partial Public Class frmDictionare
     End Sub
     Private Sub bkwAduTermeniInvestitii_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bkwAduTermeniInvestitii.RunWorkerCompleted
         ' This runs whenever the investment worker finishes.
-        MessageBox.Show("Transfer reusit!")
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Transferul a esuat: " & e.Error.Message, "Transfer", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            MessageBox.Show("Transfer reusit!")
+        End If
         AddHandler dgvAliasuri.CellValueChanged, AddressOf dgvAliasuri_CellValueChanged
         AddHandler dgvAliasuri.CurrentCellChanged, AddressOf dgvAliasuri_CurrentCellChanged
 
