@@ -219,12 +219,11 @@ Partial Public Class frmDictionare
             ' preiaTermen calls.
             dtIntervalAducereTermeni = dtStart.Subtract(dtRezultat)
             dtIntervalPopulareTermeni = dtStop.Subtract(dtStart)
-            ' The box is shown before Commit, so the transaction and its locks stay open until the
-            ' user closes it. Seconds is only the seconds part of the interval: 75 seconds shows
-            ' as 15.
-            MessageBox.Show(dtIntervalAducereTermeni.Seconds.ToString & " ; " & dtIntervalPopulareTermeni.Seconds.ToString)
-
+            ' The box is shown after Commit, so the transaction and its locks are released before
+            ' the user closes it. TotalSeconds gives the whole interval.
             tr.Commit()
+
+            MessageBox.Show(dtIntervalAducereTermeni.TotalSeconds.ToString & " ; " & dtIntervalPopulareTermeni.TotalSeconds.ToString)
 
         Finally
             ' After a successful Commit, Rollback throws and the empty Catch swallows it. It only
