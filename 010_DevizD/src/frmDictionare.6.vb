@@ -29,8 +29,12 @@ Partial Public Class frmDictionare
     End Sub
 
     Private Sub bkwAduTermeniIndicatoare_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bkwAduTermeniIndicatoare.RunWorkerCompleted
-        fillTermeniDictionar()
-        MessageBox.Show("transfer terminat!")
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+        Else
+            fillTermeniDictionar()
+            MessageBox.Show("transfer terminat!")
+        End If
         AddHandler dgvAliasuri.CellValueChanged, AddressOf dgvAliasuri_CellValueChanged
         AddHandler dgvAliasuri.CurrentCellChanged, AddressOf dgvAliasuri_CurrentCellChanged
         dgvAliasuri.AutoGenerateColumns = False
@@ -102,7 +106,7 @@ Partial Public Class frmDictionare
         ' these edits do not reach it. It is attached again at the end.
         RemoveHandler dgvAliasuri.CellValueChanged, AddressOf dgvAliasuri_CellValueChanged
 
-        Dim simb As String = row.SimbolResursa
+        Dim simb As String = row.SimbolResursa.Replace("'", "''")
         Dim codDictionar As Long = row.codDictionar
         Dim codTermen As Long = row.codTermen
         Dim Tip As Integer = row.Tip
@@ -420,9 +424,9 @@ Partial Public Class frmDictionare
             If filtru = "" Then
                 Exit Sub
             End If
-            ' The key is read from HeaderText before the next line replaces it with the filter
-            ' label.
-            Dim colTextHeader As String = dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).HeaderText
+            ' The key is the stored header text, because the next line replaces HeaderText with
+            ' the filter label.
+            Dim colTextHeader As String = _dictHeaderColoane(dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex))
             Dim colValoare As String = dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).DataPropertyName
             dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).HeaderText = tsmiLblFiltruIncepe.TextLabelPanou & " " & tsmiLblFiltruIncepe.TextPanou
             If filtre.ContainsKey(colTextHeader) Then
@@ -453,7 +457,7 @@ Partial Public Class frmDictionare
             If filtru = "" Then
                 Exit Sub
             End If
-            Dim colTextHeader As String = dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).HeaderText
+            Dim colTextHeader As String = _dictHeaderColoane(dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex))
             Dim colValoare As String = dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).DataPropertyName
             dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).HeaderText = tsmiLblFiltruContine.TextLabelPanou & " " & tsmiLblFiltruContine.TextPanou
             If filtre.ContainsKey(colTextHeader) Then
@@ -483,7 +487,7 @@ Partial Public Class frmDictionare
             If filtru = "" Then
                 Exit Sub
             End If
-            Dim colTextHeader As String = dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).HeaderText
+            Dim colTextHeader As String = _dictHeaderColoane(dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex))
             Dim colValoare As String = dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).DataPropertyName
             dgvAliasuri.Columns(dgvAliasuri.CurrentCell.ColumnIndex).HeaderText = tsmiLblFiltruIncepeContine.TextLabelPanou & " " & tsmiLblFiltruIncepeContine.TextPanou
             If filtre.ContainsKey(colTextHeader) Then
@@ -532,7 +536,7 @@ Partial Public Class frmDictionare
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 Else
-                    filtru = dataPropertyName & " LIKE '" & text & "%'"
+                    filtru = dataPropertyName & " LIKE '" & escapeazaValoareLike(text) & "%'"
                 End If
             Case enum_TipuriFiltreDictionar.IncepeCuSiContine
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
@@ -542,9 +546,9 @@ Partial Public Class frmDictionare
                     ' Denumire LIKE '%armat%'". Consecutive spaces give empty words, and an empty
                     ' word becomes LIKE '%%'.
                     Dim words() As String = text.Split(" "c)
-                    filtru = dataPropertyName & " LIKE '" & words(0) & "%'"
+                    filtru = dataPropertyName & " LIKE '" & escapeazaValoareLike(words(0)) & "%'"
                     For i As Integer = 1 To words.Length - 1
-                        filtru = filtru & " AND " & dataPropertyName & " LIKE '%" & words(i) & "%'"
+                        filtru = filtru & " AND " & dataPropertyName & " LIKE '%" & escapeazaValoareLike(words(i)) & "%'"
                     Next
 
                 End If
@@ -552,7 +556,7 @@ Partial Public Class frmDictionare
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 Else
-                    filtru = dataPropertyName & " LIKE '%" & text & "%'"
+                    filtru = dataPropertyName & " LIKE '%" & escapeazaValoareLike(text) & "%'"
                 End If
         End Select
 
