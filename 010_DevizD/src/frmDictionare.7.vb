@@ -75,6 +75,9 @@ Partial Public Class frmDictionare
         For Each col As DataGridViewColumn In Me.dgvAliasuri.Columns
             col.ToolTipText = ""
         Next
+        For Each col As DataGridViewColumn In _lstColoane
+            col.HeaderText = _dictHeaderColoane(col)
+        Next
         filtre.Clear()
     End Sub
 
@@ -107,6 +110,8 @@ Partial Public Class frmDictionare
         _dtTermeni.DefaultView.RowFilter = filtruToateColoanele & " AND " & creeazaFiltruDupaSelectieTree()
     End Sub
 
+    Private _fontResursaLipsa As Font
+
     Private Sub dgvAliasuri_CellPainting(sender As Object, e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles dgvAliasuri.CellPainting
         If e.ColumnIndex = -1 Then Exit Sub
         If e.RowIndex = -1 Then Exit Sub
@@ -119,7 +124,8 @@ Partial Public Class frmDictionare
         ' Terms with no matching resource are drawn grey and italic.
         If dgvAliasuri.Columns(e.ColumnIndex).Name = dgvtbc_Resursa.Name AndAlso _
                 e.Value.ToString().Trim = strResursaNull Then
-            e.CellStyle.Font = New Font(e.CellStyle.Font, FontStyle.Italic)
+            If _fontResursaLipsa Is Nothing Then _fontResursaLipsa = New Font(e.CellStyle.Font, FontStyle.Italic)
+            e.CellStyle.Font = _fontResursaLipsa
             e.CellStyle.ForeColor = Color.Gray
         End If
     End Sub
@@ -175,7 +181,7 @@ Partial Public Class frmDictionare
     Private Sub dgvAliasuri_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAliasuri.CellContentClick
         Dim resursa As TermeniRow
         ' Only clicks in the Predefinit checkbox column act, and they pass the bound row.
-        If dgvAliasuri.Columns(e.ColumnIndex).Name = dgvtbc_Predefinit.Name Then
+        If e.RowIndex >= 0 AndAlso dgvAliasuri.Columns(e.ColumnIndex).Name = dgvtbc_Predefinit.Name Then
             resursa = CType(CType(dgvAliasuri.CurrentRow.DataBoundItem, DataRowView).Row, TermeniRow)
             completareDatePredefinit(resursa)
         End If
