@@ -147,7 +147,9 @@ Partial Public Class frmDosarRaportare1
             _mInstances.Add(newInstance)
         Else
             If newInstance.IsDisposed Then
+                _mInstances.Remove(newInstance)
                 newInstance = New frmDosarRaportare1(codDosarRaportare, nivel, tipFereastra, demo, doarInCitire)
+                _mInstances.Add(newInstance)
             End If
         End If
         Return newInstance
@@ -236,7 +238,7 @@ Partial Public Class frmDosarRaportare1
                                 "		 , S_Sit.codStructura AS codStructuraSituatiePlata" & vbCrLf & _
                                 "		 , S_RSP.codStructura AS codStructuraCumulatSituatiePlata" & vbCrLf & _
                                 "		 , S_RCS.codStructura AS codStructuraRapoarteSituatiePlata" & vbCrLf & _
-                                "		 , S_Obe.codStructura AS codStructuraDosarRaportare" & vbCrLf & _
+                                "		 , S_Dos.codStructura AS codStructuraDosarRaportare" & vbCrLf & _
                                 "		 , DR.codDosarRaportare" & vbCrLf & _
                                 "	FROM DosarRaportare AS DR " & vbCrLf & _
                                 "		INNER JOIN Structura AS S_Dos" & vbCrLf & _
