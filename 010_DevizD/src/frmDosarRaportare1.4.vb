@@ -75,7 +75,7 @@ Partial Public Class frmDosarRaportare1
         Utilitare.frmWinDocBase.frmCronometru_startCronometrare()
         Dim dtr As GarneTo.DataSourceComponents.DSDate.TreeViewSourceRow
 
-        For Each dtr In _dtTree.Select("Selected=False")
+        For Each dtr In _dtTree.Select("Checked=False OR Checked IS NULL")
             dtr.Checked = True
         Next
 
