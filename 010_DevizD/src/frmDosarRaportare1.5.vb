@@ -86,7 +86,7 @@ Partial Public Class frmDosarRaportare1
                     If cbInterval.Checked Then
                         ' Both ends of the interval are inclusive. A row outside the interval is
                         ' unchecked no matter what the checkbox says.
-                        If rTree.Data.Date >= dtpDataInceput.Value AndAlso rTree.Data.Date <= dtpDataSfarsit.Value Then
+                        If rTree.Data.Date >= dtpDataInceput.Value.Date AndAlso rTree.Data.Date <= dtpDataSfarsit.Value Then
                             rTree.Checked = cbDeconturi.Checked
                         Else
                             rTree.Checked = False
@@ -98,7 +98,7 @@ Partial Public Class frmDosarRaportare1
                 Case liviNivelSituatiiLunare
                     'solduri
                     If cbInterval.Checked Then
-                        If rTree.Data.Date >= dtpDataInceput.Value AndAlso rTree.Data.Date <= dtpDataSfarsit.Value Then
+                        If rTree.Data.Date >= dtpDataInceput.Value.Date AndAlso rTree.Data.Date <= dtpDataSfarsit.Value Then
                             rTree.Checked = cbExtraseResurseSP.Checked
                         Else
                             rTree.Checked = False
@@ -231,7 +231,7 @@ Partial Public Class frmDosarRaportare1
                 tsmiTreeSelectListEch.Enabled = True
                 tsmiTreeSelectListEch.Visible = True
             Else
-                cmsTreeDosarRaportare.Hide()
+                e.Cancel = True
 
                 tsmiTreeSelecteazaObiecte.Enabled = False
                 tsmiTreeSelecteazaDevize.Enabled = False
@@ -465,6 +465,8 @@ Partial Public Class frmDosarRaportare1
 
         End While
 
+        frmImportDocExt.Dispose()
+
     End Sub
 
     Private Sub AdaugareCuprinsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -623,14 +625,9 @@ Partial Public Class frmDosarRaportare1
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) _
     Handles bgwDosarRaportare.DoWork
         Try
-            Dim ctr As Control
             ' Every top-level control except Panel1 is disabled for the duration of the count. Any
             ' exception from this loop is ignored.
-            For Each ctr In Me.Controls
-                If ctr.Name <> Me.Panel1.Name Then
-                    ctr.Enabled = False
-                End If
-            Next
+            Me.Invoke(New MethodInvoker(AddressOf dezactivareControale))
         Catch
 
         End Try
@@ -639,5 +636,14 @@ Partial Public Class frmDosarRaportare1
 
         objDschRap = e.Argument
         objDschRap.Start(Me.bgwDosarRaportare, Me._dtDosarRaportare, objDschRap.DoarSelectie)
+    End Sub
+
+    Private Sub dezactivareControale()
+        Dim ctr As Control
+        For Each ctr In Me.Controls
+            If ctr.Name <> Me.Panel1.Name Then
+                ctr.Enabled = False
+            End If
+        Next
     End Sub
 End Class
