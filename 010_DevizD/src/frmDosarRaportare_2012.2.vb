@@ -76,7 +76,11 @@ Partial Public Class frmDosarRaportare_2012
 
             ' A window that was closed and disposed cannot be shown again, so a fresh one is built
             ' with the given arguments.
-            If (_instance1.IsDisposed) Then _instance1 = New frmDosarRaportare_2012(codDosarRaportare, nivel, tipFereastra, demo, doarInCitire)
+            If (_instance1.IsDisposed) Then
+                _mInstances.Remove(_instance1)
+                _instance1 = New frmDosarRaportare_2012(codDosarRaportare, nivel, tipFereastra, demo, doarInCitire)
+                _mInstances.Add(_instance1)
+            End If
         End If
 
         Return _instance1
@@ -277,7 +281,7 @@ Partial Public Class frmDosarRaportare_2012
                     "		 , S_Sit.codStructura AS codStructuraSituatiePlata" & vbCrLf & _
                     "		 , S_RSP.codStructura AS codStructuraCumulatSituatiePlata" & vbCrLf & _
                     "		 , S_RCS.codStructura AS codStructuraRapoarteSituatiePlata" & vbCrLf & _
-                    "		 , S_Obe.codStructura AS codStructuraDosarRaportare" & vbCrLf & _
+                    "		 , S_Dos.codStructura AS codStructuraDosarRaportare" & vbCrLf & _
                     "		 , DR.codDosarRaportare" & vbCrLf & _
                     "	FROM DosarRaportare AS DR " & vbCrLf & _
                     "		INNER JOIN Structura AS S_Dos" & vbCrLf & _
@@ -333,7 +337,9 @@ Partial Public Class frmDosarRaportare_2012
 
         End Select
 
-        ' Levels not handled above return an empty string.
+        ' Levels not handled above, and dossiers without a complete chain, return "-1" so the
+        ' IN lists built from it stay valid.
+        If coduriSubStructuri.Length = 0 Then coduriSubStructuri = "-1"
         Return coduriSubStructuri
     End Function
 
