@@ -97,7 +97,7 @@ Partial Public Class frmDosarRaportare_2012
     Private Sub tsbSelectAllTree()
         _incarcatDinCod = True
         frmWinDocBase.frmCronometru_startCronometrare()
-        For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Selected=False")
+        For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Checked=False OR Checked IS NULL")
             rand.Checked = True
         Next
         frmWinDocBase.frmCronometru_timpIntermediar("Gata for cici")
