@@ -229,6 +229,7 @@ Partial Public Class frmDosarRaportare_2012
             drDosarRaportare("codDosarRaportare") = _codDosarRaportare
 
             _dtDosarRaportare.AdddtDosarRaportareRow(drDosarRaportare)
+            SalvareEnabled = True
         End If
     End Sub
 
@@ -371,9 +372,11 @@ Partial Public Class frmDosarRaportare_2012
         Dim ctr As Control
 
         Try
-            For Each ctr In Me.Controls
-                If ctr.Name <> Panel1.Name Then ctr.Enabled = False
-            Next
+            Me.Invoke(New MethodInvoker(Sub()
+                                            For Each ctr In Me.Controls
+                                                If ctr.Name <> Panel1.Name Then ctr.Enabled = False
+                                            Next
+                                        End Sub))
 
         Catch
         End Try
@@ -425,6 +428,9 @@ Partial Public Class frmDosarRaportare_2012
 
         End Try
         ' The error is raised on the UI thread only after the controls have been re-enabled.
+        If Not IsNothing(e.Error) Then
+            Throw e.Error
+        End If
         If Not IsNothing(_err_Print_Calcul) Then
             Throw _err_Print_Calcul
         End If
@@ -460,7 +466,9 @@ Partial Public Class frmDosarRaportare_2012
         End If
 
 
-        _mInstances.Remove(Me)
+        If Not e.Cancel Then
+            _mInstances.Remove(Me)
+        End If
     End Sub
 
     Private Sub frmDosarRaportare1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -483,9 +491,9 @@ Partial Public Class frmDosarRaportare_2012
         End If
 
         ' The last page number is PaginaStart + NrPaginiRaport - 1 of the printed row with the
-        ' highest AutoNr, not the highest Pozitia. A start of 41 with 5 pages gives 45.
-        pnUltima = GarneTo.Utilitare.Optim.getIntegerValue(Me._dtDosarRaportare.Select(Me._dtDosarRaportare.TiparesteColumn.ColumnName, "AutoNr DESC")(0).Item(Me._dtDosarRaportare.PaginaStartColumn.ColumnName)) + _
-                        GarneTo.Utilitare.Optim.getIntegerValue(Me._dtDosarRaportare.Select(Me._dtDosarRaportare.TiparesteColumn.ColumnName, "AutoNr DESC")(0).Item(Me._dtDosarRaportare.NrPaginiRaportColumn.ColumnName)) - 1
+        ' highest Pozitia. A start of 41 with 5 pages gives 45.
+        pnUltima = GarneTo.Utilitare.Optim.getIntegerValue(Me._dtDosarRaportare.Select(Me._dtDosarRaportare.TiparesteColumn.ColumnName, "Pozitia DESC")(0).Item(Me._dtDosarRaportare.PaginaStartColumn.ColumnName)) + _
+                        GarneTo.Utilitare.Optim.getIntegerValue(Me._dtDosarRaportare.Select(Me._dtDosarRaportare.TiparesteColumn.ColumnName, "Pozitia DESC")(0).Item(Me._dtDosarRaportare.NrPaginiRaportColumn.ColumnName)) - 1
         Return pnUltima
 
     End Function
