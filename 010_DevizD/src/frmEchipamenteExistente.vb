@@ -46,8 +46,6 @@ Public Class frmEchipamenteExistente
                 _codDecont = Utilitare.Optim.getLongValue(Utilitare.utilDB.executeScalar("SELECT MAX(codDecont) FROM Decont WHERE codStructura=" & _codSelectat))
         End Select
 
-        fontNodCuEchipamente = New Drawing.Font(DSTrvInvObDev.Font.FontFamily, DSTrvInvObDev.Font.Size, Drawing.FontStyle.Bold)
-
         UmpleCopac()
     End Sub
 
@@ -250,7 +248,7 @@ Public Class frmEchipamenteExistente
                             areEchipamente = 1
                         Next
 
-                        If Not n4.NodeFont.Bold And areEchipamente = 0 Then
+                        If (n4.NodeFont Is Nothing OrElse Not n4.NodeFont.Bold) And areEchipamente = 0 Then
                             noduriDeSters.Add(n4)
                         End If
                     Next
@@ -327,6 +325,13 @@ Public Class frmEchipamenteExistente
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Dispose()
+    End Sub
+
+    Private Sub frmEchipamenteExistente_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If fontNodCuEchipamente IsNot Nothing Then
+            fontNodCuEchipamente.Dispose()
+            fontNodCuEchipamente = Nothing
+        End If
     End Sub
 
     Private Sub DSTrvInvObDev_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles DSTrvInvObDev.AfterSelect
