@@ -15,8 +15,8 @@ Public Class frmEditErrImportEchip
         txtErr.Text = rand.Cells("colErr").Value.ToString() 'TextBox
         ' Only "lei" or "euro" are kept. Any other currency falls back to the first list item,
         ' "lei".
-        If rand.Cells("colMoneda").Value.ToString().Trim().ToLower.Equals("lei") OrElse rand.Cells("colMoneda").Value.ToString.ToLower.Equals("euro") Then
-            cmbMoneda.SelectedItem = rand.Cells("colMoneda").Value.ToString().Trim() 'TextBox
+        If rand.Cells("colMoneda").Value.ToString().Trim().ToLower.Equals("lei") OrElse rand.Cells("colMoneda").Value.ToString.Trim().ToLower.Equals("euro") Then
+            cmbMoneda.SelectedIndex = cmbMoneda.FindStringExact(rand.Cells("colMoneda").Value.ToString().Trim()) 'TextBox
         Else
             cmbMoneda.SelectedIndex = 0
         End If
