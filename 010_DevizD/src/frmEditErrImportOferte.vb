@@ -13,8 +13,8 @@ Public Class frmEditErrImportOferte
         randEdit = rand
         txtErr.Text = rand.Cells("colErr1").Value.ToString
         ' Any currency other than lei or euro falls back to the first item, lei.
-        If rand.Cells("colMoneda1").Value.ToString.Trim.ToLower.Equals("lei") OrElse rand.Cells("colMoneda1").Value.ToString.ToLower.Equals("euro") Then
-            cmbMoneda.SelectedItem = rand.Cells("colMoneda1").Value.ToString.Trim
+        If rand.Cells("colMoneda1").Value.ToString.Trim.ToLower.Equals("lei") OrElse rand.Cells("colMoneda1").Value.ToString.Trim.ToLower.Equals("euro") Then
+            cmbMoneda.SelectedIndex = cmbMoneda.FindStringExact(rand.Cells("colMoneda1").Value.ToString.Trim)
         Else
             cmbMoneda.SelectedIndex = 0
         End If
