@@ -43,7 +43,7 @@ Public Class frmEditIndiceRecapImpDocLib
 
         'setare controale din exceptii
         If Me._tblExceptii.Select("Denumire='" & denumireIndice.Trim.Replace("'", "''") & "'").GetUpperBound(0) > -1 Then
-            Dim _rowExceptie As dsStructuraImportDocLib.ExceptiiRow = CType(Me._tblExceptii.Select("Denumire='" & denumireIndice.Replace("'", "''") & "'")(0), dsStructuraImportDocLib.ExceptiiRow)
+            Dim _rowExceptie As dsStructuraImportDocLib.ExceptiiRow = CType(Me._tblExceptii.Select("Denumire='" & denumireIndice.Trim.Replace("'", "''") & "'")(0), dsStructuraImportDocLib.ExceptiiRow)
 
             ' A stored exception is used only if its line number exists in the shown text.
             ' Otherwise the checkboxes keep the values passed in and the remember box stays
