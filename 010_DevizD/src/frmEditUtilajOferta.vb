@@ -41,7 +41,7 @@ Public Class frmEditUtilajOferta
             comboBoxFurnizor.DisplayMember = "Denumire"
             comboBoxFurnizor.ValueMember = "codPartener"
         Catch ex As Exception
-
+            MessageBox.Show("Lista furnizorilor nu a putut fi incarcata: " & ex.Message, "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
     Private Sub btnFurnNouMatOferta_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFurnUtOferta.Click
@@ -53,6 +53,7 @@ Public Class frmEditUtilajOferta
             fillFurnizori(cbFurnUtOferta)
             cbFurnUtOferta.SelectedValue = frmNouFurnizor.PartenerSelectat_codPartener
         End If
+        frmNouFurnizor.Dispose()
     End Sub
     Private Sub btnCodExMatOferta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Cursor = Cursors.WaitCursor
@@ -181,6 +182,12 @@ Public Class frmEditUtilajOferta
     ''' </summary>
     Private Function Valid() As Boolean
         Dim esteValid As Boolean = True
+        If cbFurnUtOferta.SelectedValue Is Nothing Then
+            ErrorProvider1.SetError(cbFurnUtOferta, "Alegeti furnizorul")
+            esteValid = False
+        Else
+            ErrorProvider1.SetError(cbFurnUtOferta, "")
+        End If
         If String.IsNullOrEmpty(cbTipUtOferta.Text) Then
             ErrorProvider1.SetError(cbTipUtOferta, "Alegeti tipul utilajului")
             esteValid = False
