@@ -153,8 +153,8 @@ Partial Public Class frmEditareResursaLista
         Dim strUpdDec As String
         strUpdDec = ""
         ' The "Decontare" suffix redirects every SET column to its settlement twin, for example
-        ' PretUnitar to PretUnitarDecontare. DataSetarePret keeps no suffix in SQL, while the row
-        ' sets DataSetarePretDecontare.
+        ' PretUnitar to PretUnitarDecontare, and DataSetarePret to DataSetarePretDecontare, as the
+        ' row does.
         If _lista._tipLista = enum_TipEditor.Decontare Then
             strUpdDec = "Decontare"
         End If
@@ -183,7 +183,7 @@ Partial Public Class frmEditareResursaLista
                    "  SET          PretUnitar" & strUpdDec & "=" & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(dr("Pret").ToString) * pretUM) & "" & _
                        "       , Moneda" & strUpdDec & "='" & Replace(dr("Moneda").ToString, "'", "''") & "'" & _
                        "       , SursaPret" & strUpdDec & "='" & utilListePreturi.SursaPret.OfertaMaterial.ToString & "'" & _
-                       "       , DataSetarePret=GETDATE()" & _
+                       "       , DataSetarePret" & strUpdDec & "=GETDATE()" & _
                        "       , Data" & strUpdDec & "=" & Optim.DataInString(CDate(dr("Data").ToString)) & "" & _
                        "       , SimbolOferta" & strUpdDec & "='" & Replace(dr("codEx").ToString, "'", "''") & "'" & _
                        "       , DenumireOferta" & strUpdDec & "='" & Replace(dr("Denumire").ToString, "'", "''") & "'" & _
@@ -363,7 +363,7 @@ Partial Public Class frmEditareResursaLista
                     "         PretUnitar" & strUpdDec & "=" & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(dr("Pret").ToString) * pretUM) & vbCrLf & _
                            "       , Moneda" & strUpdDec & "='" & Replace(dr("Moneda").ToString, "'", "''") & "'" & vbCrLf & _
                            "       , SursaPret" & strUpdDec & "='" & utilListePreturi.SursaPret.OfertaMaterial.ToString & "'" & vbCrLf & _
-                           "       , DataSetarePret=GETDATE()" & vbCrLf & _
+                           "       , DataSetarePret" & strUpdDec & "=GETDATE()" & vbCrLf & _
                            "       , Data" & strUpdDec & "=" & Optim.DataInString(CDate(dr("Data").ToString)) & vbCrLf & _
                            "       , SimbolOferta" & strUpdDec & "='" & Replace(dr("codEx").ToString, "'", "''") & "'" & vbCrLf & _
                            "       , DenumireOferta" & strUpdDec & "='" & Replace(dr("Denumire").ToString, "'", "''") & "'" & vbCrLf & _
