@@ -265,7 +265,7 @@ Partial Public Class frmEditareResursaLista
                     "         PretUnitar" & prefixDecontare & "=" & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(dtr("Pret").ToString) * coeficient) & vbCrLf & _
                     "       , Moneda" & prefixDecontare & "='" & Replace(dtr("Moneda").ToString, "'", "''") & "'" & vbCrLf & _
                     "       , SursaPret" & prefixDecontare & "='" & CType(utilListePreturi.SursaPret.PRET_FAVORIT_MANOPERA, utilListePreturi.SursaPret).ToString & "'" & vbCrLf & _
-                    "       , DataSetarePret=GETDATE()" & vbCrLf & _
+                    "       , DataSetarePret" & prefixDecontare & "=GETDATE()" & vbCrLf & _
                     "       , Data" & prefixDecontare & "=" & Optim.DataInString(CType(dtr("Data").ToString, Date)) & vbCrLf & _
                     "       , SimbolOferta" & prefixDecontare & "='" & Replace(dtr("codEx").ToString, "'", "''") & "'" & vbCrLf & _
                     "       , DenumireOferta" & prefixDecontare & "='" & Replace(dtr("Denumire").ToString, "'", "''") & "'" & vbCrLf & _
