@@ -63,7 +63,7 @@ Partial Public Class frmEditareResursaLista
                               "       PretUnitar" & strOperator & "=" & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(drObAccesorii("Pret").ToString) * raportUM) & vbCrLf & _
                               "       , Moneda" & strOperator & "='" & drObAccesorii("Moneda").ToString.Replace("'", "''") & "'" & vbCrLf & _
                               "       , SursaPret" & strOperator & "='" & utilListePreturi.SursaPret.DinOferte.ToString & "'" & vbCrLf & _
-                              "       , DataSetarePret=GETDATE()" & vbCrLf & _
+                              "       , DataSetarePret" & strOperator & "=GETDATE()" & vbCrLf & _
                               "       , Data" & strOperator & "=" & Optim.DataInString(CDate(drObAccesorii("Data").ToString)) & vbCrLf & _
                               "       , SimbolOferta" & strOperator & "='" & drObAccesorii("codEx").ToString.Replace("'", "''") & "'" & vbCrLf & _
                               "       , DenumireOferta" & strOperator & "='" & drObAccesorii("Denumire").ToString.Replace("'", "''") & "'" & vbCrLf & _
@@ -185,7 +185,7 @@ Partial Public Class frmEditareResursaLista
                               "         PretUnitar" & strOperator & "=" & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(drObAccesorii("Pret").ToString) * raportUM) & vbCrLf & _
                               "       , Moneda" & strOperator & "='" & drObAccesorii("Moneda").ToString.Replace("'", "''") & "'" & vbCrLf & _
                               "       , SursaPret" & strOperator & "='" & utilListePreturi.SursaPret.DinOferte.ToString & "'" & vbCrLf & _
-                              "       , DataSetarePret=GETDATE()" & vbCrLf & _
+                              "       , DataSetarePret" & strOperator & "=GETDATE()" & vbCrLf & _
                               "       , Data" & strOperator & "=" & Optim.DataInString(CDate(drObAccesorii("Data").ToString)) & vbCrLf & _
                               "       , SimbolOferta" & strOperator & "='" & drObAccesorii("codEx").ToString.Replace("'", "''") & "'" & vbCrLf & _
                               "       , DenumireOferta" & strOperator & "='" & drObAccesorii("Denumire").ToString.Replace("'", "''") & "'" & vbCrLf & _
@@ -345,7 +345,13 @@ Partial Public Class frmEditareResursaLista
                         datR.SursaPret = GarneTo.Utilitare.utilListePreturi.SursaPret.DinIndexReferinta.ToString
                         datR.DataSetarePret = Now.Date
                         datR.Data = CDate(drObAccesorii("DataPretReferinta").ToString)
+                        datR.SimbolOferta = ""
+                        datR.DenumireOferta = ""
+                        datR.UMOferta = ""
+                        datR.codPartener = 0
+                        datR.Furnizor = ""
                         datR.IndexPretReferinta = Optim.getIntegerValue(drObAccesorii("IndexPretReferinta"))
+                        datR.codPretSursa = 0
                     Else
                         _lista.AfiseazaAvertizarePretReadOnly()
                         strSQL = ""
