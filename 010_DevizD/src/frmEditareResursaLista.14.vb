@@ -57,7 +57,7 @@ Partial Public Class frmEditareResursaLista
 
                 rowCurent.StringCalculDecontare = StringCalcul
 
-                If txtCapacitateAuto.Valoare <> 0 Then
+                If txtCapacitateAuto.Valoare <> 0 AndAlso rowCurent.Cantitate <> 0 Then
                     pretNou = (Math.Ceiling(txtToneTransportate.Valoare / txtCapacitateAuto.Valoare) * (txtOreFunctionare.Valoare * txtPretManoperaTRA.Valoare + txtKmParcursi.Valoare * txtCheltuieliTransport.Valoare)) / rowCurent.Cantitate
                 End If
 
@@ -88,7 +88,7 @@ Partial Public Class frmEditareResursaLista
 
                 rowCurent.StringCalcul = StringCalcul
 
-                If txtCapacitateAuto.Valoare <> 0 Then
+                If txtCapacitateAuto.Valoare <> 0 AndAlso rowCurent.Cantitate <> 0 Then
                     pretNou = (Math.Ceiling(txtToneTransportate.Valoare / txtCapacitateAuto.Valoare) * (txtOreFunctionare.Valoare * txtPretManoperaTRA.Valoare + txtKmParcursi.Valoare * txtCheltuieliTransport.Valoare)) / rowCurent.Cantitate
                 End If
 
