@@ -223,6 +223,7 @@ Partial Public Class frmEditareResursaLista
         End If
         If _editareResursa = enum_TipEditareGrid.Single Then
             Me.rbtPreturiFurnizori.Visible = True
+            Me.rbtPreturiFurnizori.Text = Me.rbtPreturiFurnizori.Text.Replace("utilaje", "materiale")
             Me.rbtPreturiFavorite.Visible = True
             Me.rbtPreturiReferinta.Visible = True
             Me.rbtFraht.Visible = False
@@ -279,7 +280,7 @@ Partial Public Class frmEditareResursaLista
         If _editareResursa = enum_TipEditareGrid.Single Then
             Me.rbtPreturiFurnizori.Visible = True
             ' Replace works on the current text, so repeated calls change nothing further. The
-            ' other setup methods do not restore it.
+            ' materials setup restores it.
             Me.rbtPreturiFurnizori.Text = Me.rbtPreturiFurnizori.Text.Replace("materiale", "utilaje")
             Me.rbtPreturiFavorite.Visible = True
             Me.rbtPreturiReferinta.Visible = True
