@@ -165,7 +165,12 @@ Partial Public Class frmEditareResursaLista
         UsrCtrlFrmResursaBeneficiar.TopLevel = False
         UsrCtrlFrmResursaBeneficiar.Dock = DockStyle.Fill
         UsrCtrlFrmResursaBeneficiar.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+        Dim controaleVechi(pnlMatBenef.Controls.Count - 1) As Control
+        pnlMatBenef.Controls.CopyTo(controaleVechi, 0)
         pnlMatBenef.Controls.Clear()
+        For Each ctrlVechi As Control In controaleVechi
+            ctrlVechi.Dispose()
+        Next
         pnlMatBenef.Controls.Add(UsrCtrlFrmResursaBeneficiar)
         UsrCtrlFrmResursaBeneficiar.Visible = True
     End Sub
@@ -372,7 +377,7 @@ safr:
             ' A saved point beyond the width or height of its screen's working area sends the form
             ' to (1,1). For example, X = 2500 on a 1920-wide area resets it.
             Dim myScreen As Rectangle = Screen.GetWorkingArea(New Point(x, y))
-            If Me.Location.X > myScreen.Width OrElse Me.Location.Y > myScreen.Height Then
+            If Me.Location.X > myScreen.Width OrElse Me.Location.Y > myScreen.Height OrElse Me.Location.X < myScreen.Left OrElse Me.Location.Y < myScreen.Top Then
                 Me.Location = New Point(1, 1)
             End If
 
