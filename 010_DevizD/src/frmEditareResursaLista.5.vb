@@ -31,6 +31,7 @@ Partial Public Class frmEditareResursaLista
             Dim transExceptiiAlias As SqlTransaction = conDelete.BeginTransaction()
             Try
                 Dim insertSQL As String
+                Dim rowsDeSters As New List(Of dsConsultaPret.PreturiRow)
                 For Each rowFiltru As Windows.Forms.DataGridViewRow In dgvCautareTotMat.SelectedRows
 
                     ' The grid rows are bound through a DataRowView, so the typed dataset row is
@@ -47,13 +48,16 @@ Partial Public Class frmEditareResursaLista
                             insertSQL = String.Empty
                     End Select
                     utilDB.executeNonQuery(insertSQL, conDelete, transExceptiiAlias)
-                    ' Marking the bound row as deleted removes it from the grid's view as well.
-                    rowDelete.Delete()
+                    rowsDeSters.Add(rowDelete)
                 Next
                 ' All DELETE statements for the selected rows go through one transaction. After a
                 ' successful Commit the Rollback throws and is swallowed. If a statement fails,
                 ' the Rollback undoes the statements already run.
                 transExceptiiAlias.Commit()
+                ' Marking the bound row as deleted removes it from the grid's view as well.
+                For Each rowSters As dsConsultaPret.PreturiRow In rowsDeSters
+                    rowSters.Delete()
+                Next
 
             Finally
                 Try
@@ -324,6 +328,7 @@ Partial Public Class frmEditareResursaLista
 
 
         End Select
+        If dictAliasuri = "" Then Exit Sub
         Dim rowTermen As DataRow
         For Each rowfiltru As DataGridViewRow In _dgv.SelectedRows
             rowTermen = CType(rowfiltru.DataBoundItem, DataRowView).Row
