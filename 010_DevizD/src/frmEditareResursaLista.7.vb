@@ -152,28 +152,28 @@ Partial Public Class frmEditareResursaLista
         If _lista._tipLista = enum_TipEditor.Decontare Then
             If rowUtilaj.IsStringCalculDecontareNull Then
                 If Not rowUtilaj.IsConsumCarburantDecontareNull Then
-                    ConsumCarburant = rowUtilaj.ConsumCarburant
+                    ConsumCarburant = rowUtilaj.ConsumCarburantDecontare
                 End If
                 If Not rowUtilaj.IsPretCarburantDecontareNull Then
-                    PretCarburant = rowUtilaj.PretCarburant
+                    PretCarburant = rowUtilaj.PretCarburantDecontare
                 End If
                 If Not rowUtilaj.IsMonedaCarburantDecontareNull Then
-                    MonCarb = rowUtilaj.MonedaCarburant
+                    MonCarb = rowUtilaj.MonedaCarburantDecontare
                 End If
                 If Not rowUtilaj.IsPretManoperaDecontareNull Then
-                    PretManopera = rowUtilaj.PretManopera
+                    PretManopera = rowUtilaj.PretManoperaDecontare
                 End If
                 If Not rowUtilaj.IsMonedaPretManoperaDecontareNull Then
-                    MonPM = rowUtilaj.MonedaPretManopera
+                    MonPM = rowUtilaj.MonedaPretManoperaDecontare
                 End If
                 If Not rowUtilaj.IsAlteCheltuieliDecontareNull Then
-                    AlteCheltuieli = rowUtilaj.AlteCheltuieli
+                    AlteCheltuieli = rowUtilaj.AlteCheltuieliDecontare
                 End If
                 If Not rowUtilaj.IsMonedaAlteCheltuieliDecontareNull Then
-                    MonAC = rowUtilaj.MonedaAlteCheltuieli
+                    MonAC = rowUtilaj.MonedaAlteCheltuieliDecontare
                 End If
             Else
-                Dim strCalcul As String = rowUtilaj.StringCalcul ' format: "Consum_carburant;Pret_carburant;Moneda_pret_carburant;Pret_manopera;Moneda_pret_manopera;Alte_cheltuieli;Moneda_alte_cheltuieli"
+                Dim strCalcul As String = rowUtilaj.StringCalculDecontare ' format: "Consum_carburant;Pret_carburant;Moneda_pret_carburant;Pret_manopera;Moneda_pret_manopera;Alte_cheltuieli;Moneda_alte_cheltuieli"
                 valCalcul = strCalcul.Split(CChar(";"))
                 If valCalcul.Length = 7 Then
                     ConsumCarburant = Optim.getDecimalValue(valCalcul(0), 0D)
@@ -260,7 +260,7 @@ Partial Public Class frmEditareResursaLista
                     TarifCursaMenuRightclick = rowTransport.PretFrahtDecontare
                 End If
             Else
-                Dim strCalcul As String = rowTransport.StringCalcul ' format: "Capacitate_auto;Ore_lucru;Tarif_ora;Km_cursa;Tarif_cursa"
+                Dim strCalcul As String = rowTransport.StringCalculDecontare ' format: "Capacitate_auto;Ore_lucru;Tarif_ora;Km_cursa;Tarif_cursa"
                 valCalcul = strCalcul.Split(CChar(";"))
                 If valCalcul.Length = 5 Then
                     CapacitateMenuRightclick = Optim.getDecimalValue(valCalcul(0), 0D)
@@ -276,14 +276,14 @@ Partial Public Class frmEditareResursaLista
                 If Not rowTransport.IsCapacitateFrahtNull Then
                     CapacitateMenuRightclick = rowTransport.CapacitateFraht
                 End If
-                If Not rowTransport.IsConsumCarburantDecontareNull Then
-                    OreFunctionareRightclick = rowTransport.ConsumCarburantDecontare
+                If Not rowTransport.IsConsumCarburantNull Then
+                    OreFunctionareRightclick = rowTransport.ConsumCarburant
                 End If
                 If Not rowTransport.IsPretManoperaNull Then
-                    TarifOraMenuRightclick = rowTransport.PretManoperaDecontare
+                    TarifOraMenuRightclick = rowTransport.PretManopera
                 End If
-                If Not rowTransport.IsAlteCheltuieliDecontareNull Then
-                    KmParcursiMenuRightclick = rowTransport.AlteCheltuieliDecontare
+                If Not rowTransport.IsAlteCheltuieliNull Then
+                    KmParcursiMenuRightclick = rowTransport.AlteCheltuieli
                 End If
                 If Not rowTransport.IsPretFrahtNull Then
                     TarifCursaMenuRightclick = rowTransport.PretFraht
@@ -321,28 +321,28 @@ Partial Public Class frmEditareResursaLista
         If _lista._tipLista = enum_TipEditor.Decontare Then
             If rowMateriale.IsStringCalculDecontareNull Then
                 If Not rowMateriale.IsConsumCarburantDecontareNull Then
-                    ConsumCarburant = rowMateriale.ConsumCarburant
+                    ConsumCarburant = rowMateriale.ConsumCarburantDecontare
                 End If
                 If Not rowMateriale.IsPretCarburantDecontareNull Then
-                    PretCarburant = rowMateriale.PretCarburant
+                    PretCarburant = rowMateriale.PretCarburantDecontare
                 End If
                 If Not rowMateriale.IsMonedaCarburantDecontareNull Then
-                    MonCarb = rowMateriale.MonedaCarburant
+                    MonCarb = rowMateriale.MonedaCarburantDecontare
                 End If
                 If Not rowMateriale.IsPretManoperaDecontareNull Then
-                    PretManopera = rowMateriale.PretManopera
+                    PretManopera = rowMateriale.PretManoperaDecontare
                 End If
                 If Not rowMateriale.IsMonedaPretManoperaDecontareNull Then
-                    MonPM = rowMateriale.MonedaPretManopera
+                    MonPM = rowMateriale.MonedaPretManoperaDecontare
                 End If
                 If Not rowMateriale.IsAlteCheltuieliDecontareNull Then
-                    AlteCheltuieli = rowMateriale.AlteCheltuieli
+                    AlteCheltuieli = rowMateriale.AlteCheltuieliDecontare
                 End If
                 If Not rowMateriale.IsMonedaAlteCheltuieliDecontareNull Then
-                    MonAC = rowMateriale.MonedaAlteCheltuieli
+                    MonAC = rowMateriale.MonedaAlteCheltuieliDecontare
                 End If
             Else
-                Dim strCalcul As String = rowMateriale.StringCalcul ' format: "Consum_carburant;Pret_carburant;Moneda_pret_carburant;Pret_manopera;Moneda_pret_manopera;Alte_cheltuieli;Moneda_alte_cheltuieli"
+                Dim strCalcul As String = rowMateriale.StringCalculDecontare ' format: "Consum_carburant;Pret_carburant;Moneda_pret_carburant;Pret_manopera;Moneda_pret_manopera;Alte_cheltuieli;Moneda_alte_cheltuieli"
                 valCalcul = strCalcul.Split(CChar(";"))
                 If valCalcul.Length = 7 Then
                     ConsumCarburant = Optim.getDecimalValue(valCalcul(0), 0D)
