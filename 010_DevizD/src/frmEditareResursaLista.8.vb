@@ -146,6 +146,7 @@ Partial Public Class frmEditareResursaLista
             row.EndEdit()
         End If
         chkAlwaysOnTop.Checked = alwaysOnTop
+        frmModif.Dispose()
     End Sub
 
     ''' <summary>
@@ -176,6 +177,7 @@ Partial Public Class frmEditareResursaLista
             row.EndEdit()
         End If
         chkAlwaysOnTop.Checked = alwaysOnTop
+        frmPret.Dispose()
     End Sub
 
 
@@ -276,7 +278,7 @@ Partial Public Class frmEditareResursaLista
                 End If
                 dgv.CurrentCell = dgv.Rows(ht.RowIndex).Cells(i)
                 dgv.CurrentCell.Selected = True
-            ElseIf ht Is DataGridView.HitTestInfo.Nowhere Then
+            ElseIf ht.Type = DataGridViewHitTestType.None Then
                 dgv.ContextMenuStrip = Me.cmsConsultarePreturiTot
             Else
                 dgv.ContextMenuStrip = Me.cmsCapTabelCautare
@@ -303,10 +305,11 @@ Partial Public Class frmEditareResursaLista
 
             ofertaRef.BeginEdit()
             ofertaRef.Pret = Optim.getDecimalValue(Optim.FormatareNumar(frm.txtPret.Text))
-            ofertaRef.Moneda = utilDB.OptimizareStrForSql(frm.cmbMoneda.Text, True)
+            ofertaRef.Moneda = frm.cmbMoneda.Text
             ofertaRef.EndEdit()
         End If
         chkAlwaysOnTop.Checked = alwaysOnTop
+        frm.Dispose()
     End Sub
     ''' <summary>
     ''' Stergerea ofertelor reprezentative selectate din favorite
