@@ -432,6 +432,7 @@ Partial Public Class frmEditareResursaLista
         End If
 
         chkAlwaysOnTop.Checked = memoAlwaysOnTop
+        frmFrs.Dispose()
 
     End Sub
 
