@@ -112,16 +112,16 @@ Partial Public Class frmExportIndicatoareIntern
 
     Private Sub ExportIndicatoare(ByVal bgw As BackgroundWorker, _
                                   ByVal param As Object)
-        Dim versiune As String = txtVersiune.Text.ToString
+        Dim versiune As String = CType(param, ArrayList)(4).ToString
         Dim cale As String = CType(param, ArrayList)(0).ToString
         Dim coduriIndicatoare As String = CType(param, ArrayList)(2).ToString
         Dim coduriColectii As String = CType(param, ArrayList)(3).ToString
-        Dim expIndicator As New clsExportIndicatoareIntern(bgw, cale, coduriIndicatoare, coduriColectii, versiune, ckbBis.Checked)
+        Dim expIndicator As New clsExportIndicatoareIntern(bgw, cale, coduriIndicatoare, coduriColectii, versiune, CBool(CType(param, ArrayList)(5)))
     End Sub
 
     Private Sub ExportIndicatoareCuNormeCompuse(ByVal bgw As BackgroundWorker, _
                                   ByVal param As Object)
-        Dim versiune As String = txtVersiune.Text.ToString
+        Dim versiune As String = CType(param, ArrayList)(4).ToString
         Dim cale As String = CType(param, ArrayList)(0).ToString
         Dim coduriIndicatoare As String = CType(param, ArrayList)(2).ToString
         Dim coduriColectii As String = CType(param, ArrayList)(3).ToString
@@ -152,7 +152,8 @@ Partial Public Class frmExportIndicatoareIntern
                     Next
                 Next
             Next
-            ' Drops the leading comma. This expects at least one checked node.
+            ' Drops the leading comma. Returns "" when no node is checked.
+            If indBifate = "" Then Return ""
             Return indBifate.Substring(1)
         End Get
     End Property
@@ -180,13 +181,21 @@ Partial Public Class frmExportIndicatoareIntern
     End Sub
 
     ''' <summary>
-    ''' The form closes as soon as the worker finishes.
+    ''' The form closes as soon as the worker finishes without an error.
     ''' </summary>
     Private Sub bgwTransfer_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwTransfer.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+            Exit Sub
+        End If
         Me.Close()
     End Sub
 
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
+        If Me.bgwTransfer.IsBusy Then
+            Exit Sub
+        End If
+
         If txtCauta.Text = "" Then
             MessageBox.Show("Atentie nu ati selectat calea de salvare")
             Exit Sub
@@ -208,10 +217,16 @@ Partial Public Class frmExportIndicatoareIntern
         params.Add(1)
 
         Dim indBifate As String = getIndicatoareBifate
+        If indBifate = "" Then
+            MessageBox.Show("Atentie nu ati selectat niciun indicator")
+            Exit Sub
+        End If
         Dim colBifate As String = getColectiiBifate(indBifate)
 
         params.Add(colBifate)
         params.Add(indBifate)
+        params.Add(txtVersiune.Text)
+        params.Add(ckbBis.Checked)
 
         ' params is passed to DoWork as e.Argument.
         Me.bgwTransfer.RunWorkerAsync(params)
