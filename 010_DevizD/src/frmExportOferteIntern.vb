@@ -137,6 +137,7 @@ Partial Public Class frmExportOferteIntern
             Try
                 ' Pass 0 builds the construction package and pass 1 the installations package.
                 ' Progress runs from 15 to 50 for the first and from 65 to 96 for the second.
+                Dim denumireBaza As String = denumirePac
                 For indCategorie As Integer = 0 To 1
                     Dim dtMaterialOferta As New DataTable("MaterialOferta")
                     Dim dtPretMaterialOferta As New DataTable("PretMaterialOferta")
@@ -147,7 +148,7 @@ Partial Public Class frmExportOferteIntern
                     Dim dtJudete As New DataTable("Judete")
                     Dim dtXmlCompatibil As New DataTable("XmlCompatibil")
 
-                    denumirePac = Me.txtDenumirePachet.Text.ToString
+                    denumirePac = denumireBaza
 
                     If indCategorie = 0 Then
                         tipCategorie = GarneTo.Utilitare.enum_tipCategorieOferteSauNorme.oferte_constructii
@@ -237,14 +238,13 @@ Partial Public Class frmExportOferteIntern
                     End If
 
 
-                    ' Joins through the price copy, so each link row appears once for every
-                    ' matching price row of its material.
+                    ' Checks the price copy with EXISTS, so each link row appears once even when
+                    ' its material has several matching price rows.
                     sqlStr = "SELECT     LMC.*" & vbCrLf & _
                 "FROM         Link_MaterialOferta_CPSA  LMC INNER JOIN" & vbCrLf & _
                 "                      " & nume_tabela & " M ON LMC.codMaterialOferta" & _
-                " = M.codMaterialOferta INNER JOIN" & vbCrLf & _
-                "                      " & nume_tabell & " P ON M.codMaterialOferta = P.codMaterialOferta" & vbCrLf & _
-                "WHERE     (P.Data  " & valoareFiltruData & ")" & _
+                " = M.codMaterialOferta" & vbCrLf & _
+                "WHERE     EXISTS (SELECT 1 FROM " & nume_tabell & " P WHERE M.codMaterialOferta = P.codMaterialOferta AND P.Data  " & valoareFiltruData & ")" & _
                 " AND (M.Categorie = '" & tipCategorie.ToString & "')"
 
                     sqlAdapter = New SqlDataAdapter(sqlStr, cnn)
@@ -418,6 +418,7 @@ Partial Public Class frmExportOferteIntern
             Finally
                 ' cale is the name chosen in the save dialog. It is created as a directory, and
                 ' the archives are written inside it.
+                If succes Then
                 My.Computer.FileSystem.CreateDirectory(cale)
                 Dim arhiveazaP As New GarneTo.FormatareControale.clsArhiveP()
                 Dim arhivaXml As String = arhiveazaP.arhivaXmlOf
@@ -428,6 +429,7 @@ Partial Public Class frmExportOferteIntern
 
                 UrcaPeFTP(numeFisierManifestZipConstructii)
                 UrcaPeFTP(numeFisierManifestZipInstalatii)
+                End If
 
                 bgw.ReportProgress(Math.Floor(100))
 
@@ -437,10 +439,14 @@ Partial Public Class frmExportOferteIntern
                 End If
             End Try
 
-            ' The inner Catch shows the error and does not rethrow it, so the commit still runs
-            ' after a failed category. Only failures opening the connection, in the archive or
-            ' upload step, or in the commit itself reach the outer Catch.
-            tran.Commit()
+            ' The inner Catch shows the error and does not rethrow it, so after a failed category
+            ' the transaction is rolled back here instead of committed. Only failures opening the
+            ' connection, in the archive or upload step, or in the commit itself reach the outer Catch.
+            If succes Then
+                tran.Commit()
+            Else
+                tran.Rollback()
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Try
