@@ -124,9 +124,9 @@ Public Class frmFiltruIndicatoare
                                         & "	    ('Indicatoare.codIndicator IN(" & listaSelectieMCR & ")', " & codCategorieIndicatoare & ", " & vbNewLine _
                                         & "	    " & Optim.DataInString(Today) & ", '" & utilDB.OptimizareStrForSql(rtbDenumireFiltru.Text.Trim, True) & "')")
                         utilDB.executeNonQuery(SQL)
-                        ' This holds the name in the same OptimizareStrForSql form that was
-                        ' written to NumeFiltrare.
-                        _DenumireFiltruAdaugat = utilDB.OptimizareStrForSql(rtbDenumireFiltru.Text.Trim, True)
+                        ' This holds the name as it is stored in NumeFiltrare, without the
+                        ' SQL escaping.
+                        _DenumireFiltruAdaugat = rtbDenumireFiltru.Text.Trim
                     End If
                 End If
 
@@ -144,7 +144,7 @@ Public Class frmFiltruIndicatoare
                                     & "	    AND NumeFiltrare='" & utilDB.OptimizareStrForSql(cmbSelectFiltru.Text.Trim, True) & "'")
                     ' The row is matched by category and by the name shown in the combo box.
                     utilDB.executeNonQuery(SQL)
-                    _DenumireFiltruAdaugat = utilDB.OptimizareStrForSql(cmbSelectFiltru.Text.Trim, True)
+                    _DenumireFiltruAdaugat = cmbSelectFiltru.Text.Trim
                 End If
         End Select
     End Function
