@@ -168,9 +168,8 @@ Public Class frmFiltruParteneri
 
 						utilDB.executeNonQuery(strSql)
 
-						' Stores the name in the form produced by OptimizareStrForSql, the same
-						' form written to the database.
-						Me._DenumireFiltruAdaugat = utilDB.OptimizareStrForSql(Me.rtbDenumireFiltru.Text.Trim, True)
+						' Stores the trimmed name as entered, the same value the database holds.
+						Me._DenumireFiltruAdaugat = Me.rtbDenumireFiltru.Text.Trim
 
 					End If
 				End If
@@ -192,7 +191,7 @@ Public Class frmFiltruParteneri
 
 					utilDB.executeNonQuery(strSql)
 
-					Me._DenumireFiltruAdaugat = utilDB.OptimizareStrForSql(Me.cmbSelectFiltru.Text.Trim, True)
+					Me._DenumireFiltruAdaugat = Me.cmbSelectFiltru.Text.Trim
 
 				End If
 		End Select
@@ -260,13 +259,13 @@ Public Class frmFiltruParteneri
 		strUncheckedSelect = strCheckedSelect.Replace("codNod IN(", "codNod NOT IN(")
 
 		Dim sourceRow As DSDate.TreeViewSourceRow
-		For Each sourceRow In _dtSursaTree.Select(strCheckedSelect & " AND (Checked='False' OR Checked IS NULL )")
+		For Each sourceRow In _dtSursaTree.Select(strCheckedSelect)
 			sourceRow.Checked = True
 
 			Dim sourceRow1 As DSDate.TreeViewSourceRow
 			' Checks the partner's county too and records it, so the second pass does not uncheck
 			' it.
-			For Each sourceRow1 In _dtSursaTree.Select("codNod=" & sourceRow.codParinte & " AND (Checked='False' OR Checked IS NULL )")
+			For Each sourceRow1 In _dtSursaTree.Select("codNod=" & sourceRow.codParinte)
 				sourceRow1.Checked = True
 				strCodNodCopii = strCodNodCopii & ", " & sourceRow.codParinte
 			Next
@@ -278,7 +277,7 @@ Public Class frmFiltruParteneri
 
 			Dim sourceRow1 As DSDate.TreeViewSourceRow
 
-			For Each sourceRow1 In _dtSursaTree.Select("codNod=" & sourceRow.codParinte & " AND (Checked='True') AND (codNod NOT IN (" & strCodNodCopii & "))")
+			For Each sourceRow1 In _dtSursaTree.Select("codNod=" & sourceRow.codParinte & " AND (Checked='True')" & CStr(IIf(strCodNodCopii.Length > 0, " AND (codNod NOT IN (" & strCodNodCopii & "))", "")))
 				sourceRow1.Checked = False
 			Next
 		Next
