@@ -89,7 +89,7 @@ Public Class frmFurnizoriProcesati
                 End If
             End If
         Next
-        trvFurnizoriExcel.SelectedNode = trvFurnizoriExcel.TopNode
+        trvFurnizoriExcel.SelectedNode = trvFurnizoriExcel.Nodes(0)
     End Sub
 
     Private Sub incarcaGrid(ByVal nodSelectat As TreeNode)
@@ -100,10 +100,10 @@ Public Class frmFurnizoriProcesati
             ' Single quotes are doubled so the name stays one literal inside the RowFilter
             ' expression.
             Dim textFiltru As String = trvFurnizoriExcel.SelectedNode.Text.Replace("'", "''")
-            ' Names shorter than 2 characters, with no space, or starting with a space use only
-            ' the full-text pattern. This keeps IndexOf(" ") at 1 or more, so the Substring length
-            ' below is never negative.
-            If trvFurnizoriExcel.SelectedNode.Text.Length < 2 OrElse trvFurnizoriExcel.SelectedNode.Text.IndexOf(" ") < 1 Then
+            ' Names shorter than 2 characters, with no space, or whose first space is before the
+            ' third character use only the full-text pattern. This keeps IndexOf(" ") at 2 or more,
+            ' so the Substring length below is never zero or negative.
+            If trvFurnizoriExcel.SelectedNode.Text.Length < 2 OrElse trvFurnizoriExcel.SelectedNode.Text.IndexOf(" ") < 2 Then
                 datasetDinBaza.Tables(0).DefaultView.RowFilter = "Denumire LIKE '%" & textFiltru & "%'"
                 Exit Sub
             End If
