@@ -54,8 +54,10 @@ Public Class frmGrupuri
 			cbTipUser.DataSource = dt
 			cbTipUser.DisplayMember = "NumeAfisat"
 			cbTipUser.ValueMember = "idGrupSecuritate"
-			cbTipUser.SelectedIndex = 0
-			PopulareRestrictiiEditare()
+			If dt.Rows.Count > 0 Then
+				cbTipUser.SelectedIndex = 0
+				PopulareRestrictiiEditare()
+			End If
 		Finally
 			conn.Close()
 		End Try
@@ -85,6 +87,7 @@ Public Class frmGrupuri
 		cmd.Connection = conn
 		Try
 			conn.Open()
+			cmd.Transaction = conn.BeginTransaction()
 			' Edit replaces the group's whole assignment set: all existing rows are deleted, then
 			' the current list is inserted again.
 			cmd.CommandText = "Delete from DrepturiAccesAtribuite Where IdGrupuriSecuritate = @IdGrup"
@@ -102,15 +105,17 @@ Public Class frmGrupuri
 				' after every statement.
 				cmd.Parameters.Clear()
 			Next
+			cmd.Transaction.Commit()
 			If MessageBox.Show("Modificarea s-a facut cu succes! Continuati modificarea?", "Info", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
 				tbType.Text = String.Empty
 				dgvRestrictiiActive.DataSource = Nothing
 				dtDGV.Rows.Clear()
-				PopulareRestrictii()
+				PopulareRestrictiiEditare()
 			Else : Me.Close()
 			End If
 		Catch ex As Exception
-
+			If cmd.Transaction IsNot Nothing AndAlso cmd.Transaction.Connection IsNot Nothing Then cmd.Transaction.Rollback()
+			MessageBox.Show(ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
 		Finally
 			conn.Close()
 		End Try
@@ -130,6 +135,7 @@ Public Class frmGrupuri
 				Dim cod As New clsGetCod("GrupuriSecuritate", "idGrupSecuritate", cmd)
 				cod.ValoareMinima = 1
 				Dim codNou As Int64 = cod.getCodMax
+				cmd.Transaction = conn.BeginTransaction()
 				' @Nume from the count query is still in the parameter collection, so this insert
 				' names its parameter @Nume1 instead.
 				cmd.CommandText = "Insert into GrupuriSecuritate ([Nume], NumeAfisat, idGrupSecuritate) Values (@Nume1, @NumeAfisat, @idGrupSecuritate);"
@@ -137,13 +143,14 @@ Public Class frmGrupuri
 				cmd.Parameters.AddWithValue("@NumeAfisat", tbType.Text.Trim)
 				cmd.Parameters.AddWithValue("@idGrupSecuritate", codNou)
 				cmd.ExecuteNonQuery()
-				For Each newRow As DataGridViewRow In dgvRestrictiiActive.Rows
+				For Each newRow As DataRow In dtDGV.Select
 					cmd.CommandText = "Insert into DrepturiAccesAtribuite (IdGrupuriSecuritate, IdDrepturiAcces) Values (@IdUtilizator, @IdDrepturiAcces)"
 					cmd.Parameters.AddWithValue("@IdUtilizator", codNou)
-					cmd.Parameters.AddWithValue("@IdDrepturiAcces", newRow.Cells(0).Value.ToString)
+					cmd.Parameters.AddWithValue("@IdDrepturiAcces", newRow(0).ToString)
 					cmd.ExecuteNonQuery()
 					cmd.Parameters.Clear()
 				Next
+				cmd.Transaction.Commit()
 				If MessageBox.Show("Adaugarea s-a facut cu succes! Continuati adaugarea?", "Info", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
 					tbType.Text = String.Empty
 					dgvRestrictiiActive.DataSource = Nothing
@@ -154,7 +161,8 @@ Public Class frmGrupuri
 			Else : tbType.Text = String.Empty : MessageBox.Show("Tipul de utilizator ales exista deja!", "Atentie!", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			End If
 		Catch ex As Exception
-
+			If cmd.Transaction IsNot Nothing AndAlso cmd.Transaction.Connection IsNot Nothing Then cmd.Transaction.Rollback()
+			MessageBox.Show(ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
 		Finally
 			conn.Close()
 		End Try
@@ -213,7 +221,7 @@ Public Class frmGrupuri
 			' and SetareGriduri rely on.
 			dtDGV = dtAcces.Clone
 		Catch ex As Exception
-
+			MessageBox.Show(ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
 		Finally
 			conn.Close()
 		End Try
@@ -333,6 +341,7 @@ Public Class frmGrupuri
 				Dim i As Integer = cmd.ExecuteScalar
 				If i = 0 Then
 					If MessageBox.Show("Stergeti grupul '" + cbTipUser.Text + "' ?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+						cmd.Transaction = conn.BeginTransaction()
 						' Assignments and structure links are deleted before the group row itself.
 						cmd.CommandText = "Delete from DrepturiAccesAtribuite Where IdGrupuriSecuritate = @IdGrup"
 						cmd.ExecuteNonQuery()
@@ -343,6 +352,7 @@ Public Class frmGrupuri
 
 						cmd.CommandText = "Delete from GrupuriSecuritate Where idGrupSecuritate = @IdGrup"
 						cmd.ExecuteNonQuery()
+						cmd.Transaction.Commit()
 						' Reloads the combo so the deleted group disappears and the first
 						' remaining group is loaded.
 						populareTipUtilizator()
@@ -350,7 +360,8 @@ Public Class frmGrupuri
 				Else : MessageBox.Show("Exista utilizatori atasati acestui grup. Pentru a se efectua stergerea " + Chr(13) + Chr(10) + "va trebui sa stergeti utilizatorii sau le modificati apartenenta.", "Atentie!", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				End If
 			Catch ex As Exception
-
+				If cmd.Transaction IsNot Nothing AndAlso cmd.Transaction.Connection IsNot Nothing Then cmd.Transaction.Rollback()
+				MessageBox.Show(ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Finally
 				conn.Close()
 			End Try
