@@ -30,6 +30,7 @@ Partial Public Class frmImportDocLib
                         'Populam devizul pe grid;
                         ixFisier = 0
                         nrLinii = dsImportDL.Fisier.Rows.Count - 1
+                        If nrLinii >= 0 Then
                         Do
 
                             tempRowFisier = dsImportDL.Fisier.Rows(ixFisier)
@@ -82,6 +83,7 @@ Partial Public Class frmImportDocLib
                             End If
 
                         Loop While ixFisier < nrLinii
+                        End If
 
                         populeazaFooterDevize(lc, CInt(nodDeviz.Tag.ToString))
 
