@@ -63,7 +63,7 @@ Partial Public Class frmImportDocLib
                     For i = 0 To elementeSplit.GetUpperBound(0)
                         denIndice += elementeSplit(i).Trim & " "
                     Next
-                    denIndice.Trim()
+                    denIndice = denIndice.Trim()
                     If i < elementeSplit.GetUpperBound(0) Then
                         valoare = GarneTo.Utilitare.Optim.FormatareNumar(elementeSplit(i))
                         Dim Obiect As String = DsStructImport.Investitii.Select("codInvestitie=" & randChDirecteP.codInvestitie)(0)("Denumire")
@@ -169,7 +169,7 @@ Partial Public Class frmImportDocLib
                                     If valoare = Decimal.Zero Then
                                         Dim strVal As String = line.Substring(line.IndexOf(")"c) + 1, line.IndexOf("="c) - line.IndexOf(")"c) - 1).Trim.Replace("*"c, " "c)
                                         valoare = CDec(GarneTo.Utilitare.Optim.FormatareNumar(strVal.Trim)) * 100
-                                        If ManoperaDeFolosit <> Decimal.Zero Then
+                                        If ManoperaDeFolosit <> Decimal.Zero AndAlso ValManopera <> Decimal.Zero Then
                                             Dim v As Decimal = ManoperaDeFolosit * valoare / 100
                                             valoare = (v / ValManopera) * 100
                                             valoare = Math.Round(valoare, 3)
@@ -224,11 +224,11 @@ Partial Public Class frmImportDocLib
                                     spor = ((tarif + valUtilaj) / valUtilaj - 1) * 100
                                 End If
                                 randDeviz.SporUtilaj = spor
-                                randDeviz.DenumireSporManopera = "MANIPULARE MECANICA"
+                                randDeviz.DenumireSporUtilaj = "MANIPULARE MECANICA"
                                 Continue For
                             End If
-                            If DsStructImport.Exceptii.Select("Denumire='" & denIndice.Trim & "' AND Retine=TRUE").GetUpperBound(0) > -1 Then
-                                Dim lineP As dsStructuraImportDocLib.ExceptiiRow = DsStructImport.Exceptii.Select("Denumire='" & denIndice.Trim & "'")(0)
+                            If DsStructImport.Exceptii.Select("Denumire='" & denIndice.Trim.Replace("'", "''") & "' AND Retine=TRUE").GetUpperBound(0) > -1 Then
+                                Dim lineP As dsStructuraImportDocLib.ExceptiiRow = DsStructImport.Exceptii.Select("Denumire='" & denIndice.Trim.Replace("'", "''") & "'")(0)
                                 Dim linieSplit() As String = CStr(IIf(lineP.NrLinie = 0, randChDirecteP.Linie, IIf(lineP.NrLinie = 1, randLiniei.Linie, randLiniei2.Linie))).Split(New Char() {"="c, "*"c})
                                 If linieSplit.GetUpperBound(0) >= lineP.Index Then
                                     If IsNumeric(linieSplit(lineP.Index).Trim) Then
@@ -255,6 +255,7 @@ Partial Public Class frmImportDocLib
                                     greutateMaterial = frm.chkGreutMat.Checked
                                     oreManoperaTot = frm.chkOreManop.Checked
                                 End If
+                                frm.Dispose()
                             End If
                             If randLiniei.Linie.IndexOf("-"c) = -1 OrElse randLiniei.Linie.IndexOf("-") > _index.IndexInceput Then
                                 If randLiniei.Linie.IndexOf("Total cheltuieli directe:") = -1 Then
