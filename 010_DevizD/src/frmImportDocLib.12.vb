@@ -12,6 +12,9 @@ Partial Public Class frmImportDocLib
 
 #Region "Proprietati"
 
+    ' Local codes of the investments touched by the current transfer.
+    Private _coduriInvestitiiTransferate As New System.Collections.Generic.List(Of Long)
+
 
 
 #End Region
@@ -30,15 +33,17 @@ Partial Public Class frmImportDocLib
             Dim strCoduri As String
             ' Recalculation and article/resource synchronization run inside the same transaction,
             ' so a failure there also discards the imported rows.
-            strCoduri = UtilInv.getCoduriDeviz(codInvestitie.ToString, cnn, tran)
-
             Dim cmd9 As New SqlCommand("", cnn, tran)
             cmd9.CommandTimeout = cnn.ConnectionTimeout
-            utilCalculDecontDeviz.CalculareDevize(strCoduri, cmd9, True)
+            For Each codInv As Long In _coduriInvestitiiTransferate
+                strCoduri = UtilInv.getCoduriDeviz(codInv.ToString, cnn, tran)
 
-            ' Updatare cantitate materiale/manopera in functie de articolele la care participa.
+                utilCalculDecontDeviz.CalculareDevize(strCoduri, cmd9, True)
 
-            UtilInv_2011.sincronizare_Articole_Resurse_Cu_Sursele_coduriDeviz(UtilInv_2011.tipuriIdentificare.numeDeviz, strCoduri, cnn, tran)
+                ' Updatare cantitate materiale/manopera in functie de articolele la care participa.
+
+                UtilInv_2011.sincronizare_Articole_Resurse_Cu_Sursele_coduriDeviz(UtilInv_2011.tipuriIdentificare.numeDeviz, strCoduri, cnn, tran)
+            Next
             tran.Commit()
 
         Catch ex As System.Exception
@@ -65,6 +70,7 @@ Partial Public Class frmImportDocLib
         ' The added-resources cache is reset per transfer, so codes cached by a previous run are
         ' not reused.
         _dtResurseAdaugate.Rows.Clear()
+        _coduriInvestitiiTransferate.Clear()
         For Each trvD As TreeNode In Me.trvDevize.Nodes
             k = 0
             For Each trvD1 As TreeNode In trvD.Nodes
@@ -94,6 +100,9 @@ Partial Public Class frmImportDocLib
                         htblInvImportate.Add(rowDevDS.codInvestitie, codInvestitieLocal)
                     Else
                         codInvestitieLocal = htblInvImportate(rowDevDS.codInvestitie)
+                    End If
+                    If Not _coduriInvestitiiTransferate.Contains(codInvestitieLocal) Then
+                        _coduriInvestitiiTransferate.Add(codInvestitieLocal)
                     End If
 
 
@@ -274,6 +283,8 @@ Partial Public Class frmImportDocLib
                 If codRes = plajaLibera + 10000000 Then
                     Dim plaje As New PlajeCoduri("Resursa", "codResursa", cmd2)
                     plaje.determinaPlajeLibere("Resursa", "codResursa")
+                    plajaLibera = plaje.getPlajaLibera
+                    codRes = New clsGetCod("Resursa", "codResursa", cmd2, plajaLibera, plajaLibera + 10000000).getCodMax_PlajeCoduri
                 End If
             Else
                 codRes = rowsRes(0).codResursa
