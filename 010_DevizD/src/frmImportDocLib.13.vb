@@ -37,8 +37,8 @@ Partial Public Class frmImportDocLib
             valTransport += row.PUTransport * row.Cantitate
         End If
 
-        ' If this insert fails, only a message is shown and the import goes on. The rows below are
-        ' still marked as imported.
+        ' If this insert fails, a message is shown and the error is passed on to the caller. The
+        ' rows below are then not marked as imported.
         Try
             sql = "INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInArticol, PozitieInDeviz, Cantitate, codLista, IndexManopera, IndexMaterial, IndexUtilaj, IndexTransport, SporManopera, SporMaterial, SporTransport, SporUtilaj, Sursa, UMLista) " & vbNewLine & _
                 "VALUES (" & codDevizBD & ", " & codGrupResursa & ", " & codResursa & ", " & codLista & ", " & row.Pozitie & ", " & utilDB.VirgulaInPunctDec(row.Cantitate / cantArticol) & ", 0, 0, 0, 0, 0, 0, 0, 0, 0, 'L', '')"
@@ -46,6 +46,7 @@ Partial Public Class frmImportDocLib
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show("Atentie!")
+            Throw
         End Try
 
         'pun in coll randurile refera
@@ -259,9 +260,8 @@ Partial Public Class frmImportDocLib
                 End If
 
                 If sumaGreutati > 0 Then
-                    ' For a component, the value is added to the existing price instead of
-                    ' replacing it.
-                    sql = "UPDATE GrupResursa SET PretUnitarTransportSantierGrupResursa=PretUnitarTransportSantierGrupResursa+" & utilDB.VirgulaInPunctDec((valTransport / row.Cantitate) / sumaGreutati * 1000) & " WHERE codGrupResursa=" & codGrupResursa & " AND codDeviz=" & codDevizBD & " AND PozitieInDeviz=" & row.Pozitie
+                    ' For a component too, the per-unit total replaces the value set above.
+                    sql = "UPDATE GrupResursa SET PretUnitarTransportSantierGrupResursa=" & utilDB.VirgulaInPunctDec((valTransport / row.Cantitate) / sumaGreutati * 1000) & " WHERE codGrupResursa=" & codGrupResursa & " AND codDeviz=" & codDevizBD & " AND PozitieInDeviz=" & row.Pozitie
                     cmd.CommandText = sql
                     cmd.ExecuteNonQuery()
                 End If
