@@ -114,14 +114,18 @@ Partial Public Class frmImportDocLib
         ' equipment, transport. If all four are zero, the type stays 1. For example, PUMateriale 0
         ' and PUManopera 5 give type 2.
         Dim tipArticol As Integer = 1 'material
+        Dim pretArticol As Decimal = CDec(row.PUMateriale)
         If row.PUMateriale > 0 Then
             tipArticol = 1 'material
         ElseIf row.PUManopera > 0 Then
             tipArticol = 2 'manopera
+            pretArticol = CDec(row.PUManopera)
         ElseIf row.PUUtilaje > 0 Then
             tipArticol = 3 'utilaj
+            pretArticol = CDec(row.PUUtilaje)
         ElseIf row.PUTransport > 0 Then
             tipArticol = 4 'transport
+            pretArticol = CDec(row.PUTransport)
         End If
 
         'inserez resursa in deviz
@@ -129,7 +133,7 @@ Partial Public Class frmImportDocLib
                "DenumireAlternativa, UM, Pret449, Greutate, codGrup1, codGrup2, DenumireGrup1, DenumireGrup2, Pret, Moneda, " & _
                "SursaPret, DataSetarePret, DataPret, SimbolOferta, DenumireOferta, UMOferta, codPartener, " & _
                 "DenumirePartener, codGrup1Oferta, codGrup2Oferta, DenumireGrup1Oferta, DenumireGrup2Oferta) " & vbNewLine & _
-           "VALUES (" + codDevizBD.ToString + ", " & codResursaBD & ", 0, " & tipArticol & ", '" & utilDB.OptimizareStrForSql(row.Simbol, True) & "', '" & utilDB.OptimizareStrForSql(row.Denumire, True) & "', '" & utilDB.OptimizareStrForSql(row.Denumire, True) & "','" & utilDB.OptimizareStrForSql(row.UM, True).Replace(".", "").Trim & "', 1, " & utilDB.VirgulaInPunctDec(row.Greutate) & ", 0, 0, 'Diverse', 'Diverse', " & utilDB.VirgulaInPunctDec(row.PUMateriale) & ", 'lei', " & _
+           "VALUES (" + codDevizBD.ToString + ", " & codResursaBD & ", 0, " & tipArticol & ", '" & utilDB.OptimizareStrForSql(row.Simbol, True) & "', '" & utilDB.OptimizareStrForSql(row.Denumire, True) & "', '" & utilDB.OptimizareStrForSql(row.Denumire, True) & "','" & utilDB.OptimizareStrForSql(row.UM, True).Replace(".", "").Trim & "', 1, " & utilDB.VirgulaInPunctDec(row.Greutate) & ", 0, 0, 'Diverse', 'Diverse', " & utilDB.VirgulaInPunctDec(pretArticol) & ", 'lei', " & _
     "'" & GarneTo.Utilitare.utilListePreturi.SursaPret.LibrarieDoclib.ToString & "', GETDATE(), GETDATE(), '" & utilDB.OptimizareStrForSql(row.Simbol, True) & "', '" & utilDB.OptimizareStrForSql(row.Denumire, True) & "', '" & utilDB.OptimizareStrForSql(row.UM, True).Replace(".", "").Trim & "', 0, 'Furnizor DocLib', 0, 0, 'Diverse', 'Diverse')"
         cmd.CommandText = query
         cmd.ExecuteNonQuery()
