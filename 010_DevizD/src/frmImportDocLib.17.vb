@@ -258,6 +258,14 @@ Partial Public Class frmImportDocLib
 
     Private Sub bwImportOferteDocLib_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwImportOferteDocLib.RunWorkerCompleted
         Me.Enabled = True
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Importul nu s-a realizat: " & e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.ProgressBar1.Visible = False
+            Me._frmImpExp.Enabled = True
+            Me._frmImpExp.btnPrev.Enabled = True
+            Me._frmImpExp.btnCancel.Text = "Iesire"
+            Exit Sub
+        End If
         MessageBox.Show("Importul s-a realizat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.ProgressBar1.Visible = False
         Me._frmImpExp.Enabled = True
@@ -327,6 +335,13 @@ Partial Public Class frmImportDocLib
     End Sub
     Private Sub bwImportSitPlataDocLib_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwImportSitPlataDocLib.RunWorkerCompleted
         Me.Enabled = True
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Importul nu s-a realizat: " & e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.ProgressBar1.Visible = False
+            Me._frmImpExp.Enabled = True
+            Me._frmImpExp.btnPrev.Enabled = True
+            Exit Sub
+        End If
         MessageBox.Show("Importul s-a realizat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.ProgressBar1.Visible = False
         Me._frmImpExp.Enabled = True
