@@ -272,6 +272,11 @@ Partial Public Class frmImportDocLib
 
     Private Sub bwPrelucrareFisDocLib_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwPrelucrareFisDocLib.RunWorkerCompleted
         Me.Enabled = True
+        If e.Error IsNot Nothing Then
+            ProgressBar1.Visible = False
+            MessageBox.Show(e.Error.Message)
+            Exit Sub
+        End If
         ' The message box blocks, so the second phase starts only after the user dismisses it.
         MessageBox.Show("Populare devize terminata")
         ProgressBar1.Visible = False
