@@ -405,17 +405,18 @@ Partial Public Class frmImportDocLib
                     Exit Do
                 End If
 
-                ' There is no end-of-rows check here. The loop relies on a line with "Deviz
-                ' oferta" at column 19 being present, otherwise the row index runs past the table.
+                ' The scan stops at the last row when no such line exists, and denDeviz then stays
+                ' empty.
+                If ds.Fisier.Rows.Count <= ds.Fisier.Rows.IndexOf(rowFisier2) + 1 Then Exit Do
                 rowFisier2 = DirectCast(ds.Fisier.Rows(ds.Fisier.Rows.IndexOf(rowFisier2) + 1), dsImportDocLib.FisierRow)
             Loop
 
             'preluare cod investitie
             codInv = DirectCast(DsStructImport.Investitii.Select("Denumire='" & denInvestCurent.Replace("'", "''") & "'")(0), dsStructuraImportDocLib.InvestitiiRow).codInvestitie
-            codOb = (DirectCast(DsStructImport.Obiecte.Select("Denumire='" & denObiectCurent.Replace("'", "''") & "'")(0), dsStructuraImportDocLib.ObiecteRow)).codObiect
+            codOb = (DirectCast(DsStructImport.Obiecte.Select("Denumire='" & denObiectCurent.Replace("'", "''") & "' AND codInvestitie=" & codInv)(0), dsStructuraImportDocLib.ObiecteRow)).codObiect
 
             Dim obDr As dsStructuraImportDocLib.ObiecteRow
-            obDr = DirectCast(DsStructImport.Obiecte.Select("Denumire='" & denObiectCurent.Replace("'", "''") & "'")(0), dsStructuraImportDocLib.ObiecteRow)
+            obDr = DirectCast(DsStructImport.Obiecte.Select("Denumire='" & denObiectCurent.Replace("'", "''") & "' AND codInvestitie=" & codInv)(0), dsStructuraImportDocLib.ObiecteRow)
             ' The investment of the object row is filled in only while it is still 0. A nonzero
             ' investment is left as it is.
             If obDr.codInvestitie = 0 Then
@@ -565,9 +566,9 @@ Partial Public Class frmImportDocLib
                 If rowAnterior.Linie.IndexOf("Sectiunea tehnica") > -1 Then
                     Return False
                 End If
-                ' The minimum length test runs only for rows after the first.
-                If row.Linie.Length < (_index.IndexInceput + _index.Lungime) Then Return False
             End If
+            ' The minimum length test runs for every row.
+            If row.Linie.Length <= (_index.IndexInceput + _index.Lungime) Then Return False
             '20080116
             'se va considera ca linia in care sunt '0', '1', '2' nu va fi continut
             If row.Linie.IndexOf("0") = 8 AndAlso _
