@@ -258,7 +258,9 @@ Partial Public Class frmComponenteAnexe
             Case PaginaInitiala.UM
                 saveUM()
             Case PaginaInitiala.IndiciRecapitulatii
+                ' SalvareTotala sets the flag itself and leaves it on while a row failed to save.
                 SalvareTotala()
+                Return
             Case PaginaInitiala.Parteneri
                 saveParteneri()
             Case PaginaInitiala.FiseTehnice
