@@ -70,7 +70,7 @@ Partial Public Class frmDeviz
         Dim codResursa As Long
         ' One past the highest position, used as the upper bound of the shift below.
         Dim pozMax As Long = getPozitieMaxima() + 1
-        Dim poz_0 As Long = row.Poz_0
+        Dim poz_0 As Long = CType(CType(dgvCorpDeviz.CurrentRow.DataBoundItem, DataRowView).Row, dsDeviz.corpDevizRow).Poz_0
 
         'cresc pozitiile
         IncrementarePozitieInDeviz(cmdSql, poz_0, pozMax, 1)
@@ -120,7 +120,7 @@ Partial Public Class frmDeviz
         cmdSql.CommandTimeout = cn.ConnectionTimeout
 
         Dim pozMax As Long = getPozitieMaxima() + 1
-        Dim poz_0 As Long = row.Poz_0
+        Dim poz_0 As Long = CType(CType(dgvCorpDeviz.CurrentRow.DataBoundItem, DataRowView).Row, dsDeviz.corpDevizRow).Poz_0
 
         'cresc pozitiile
         IncrementarePozitieInDeviz(cmdSql, poz_0, pozMax, 10)
@@ -171,7 +171,7 @@ Partial Public Class frmDeviz
                     cmdSql.CommandTimeout = cn.ConnectionTimeout
 
                     Dim pozMax As Long = getPozitieMaxima() + 1
-                    Dim poz_0 As Long = row.Poz_0
+                    Dim poz_0 As Long = CType(CType(dgvCorpDeviz.CurrentRow.DataBoundItem, DataRowView).Row, dsDeviz.corpDevizRow).Poz_0
 
                     'cresc pozitiile
                     IncrementarePozitieInDeviz(cmdSql, poz_0, pozMax, CLng(tstbInserareNumarArticoleGenerice.Text))
