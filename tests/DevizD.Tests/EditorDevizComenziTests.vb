@@ -41,6 +41,21 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>"Mutare in sus" on an estimate whose only line is a physical stage: nothing moves and no error.</summary>
+    <Fact>
+    Public Sub Devizul_DoarStadiuFizic_MutareaInSusNuDaEroare()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim cuMetoda = Sub(nume As String) GetType(frmDeviz).GetMethod(nume, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(editor, {Nothing, EventArgs.Empty})
+                Dim faraMesaj As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() cuMetoda("tsmiAdaugareSF_Click"))
+                Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
+                grid.Rows(0).Selected = True
+                faraMesaj.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() cuMetoda("tsbMoveUp_Click")))
+                Assert.True(liniiCuStadii(editor) = "1:SF:" AndAlso faraMesaj.Count = 0, liniiCuStadii(editor) & " | " & String.Join(" | ", faraMesaj))
+            End Sub)
+    End Sub
+
     ''' <summary>"Transformare articole generice in resurse" on an estimate with no lines: the command's own message.</summary>
     <Fact>
     Public Sub Devizul_FaraLinii_TransformareaArticolelorGenericeCereOSelectie()
