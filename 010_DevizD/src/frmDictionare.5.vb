@@ -31,6 +31,7 @@ Partial Public Class frmDictionare
 
     Private Sub bkwTermeni_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bkwTermeni.RunWorkerCompleted
 
+        If e.Error IsNot Nothing Then MessageBox.Show(e.Error.Message)
         fillTermeniDictionar()
 
         ' This reattaches the handlers detached before the worker started. Adding them without
