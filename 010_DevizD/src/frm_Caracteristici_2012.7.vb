@@ -425,7 +425,12 @@ Partial Public Class frm_Caracteristici_2012
             frmMB.FormBorderStyle = FormBorderStyle.None
             ' The panel shows only one usage form at a time, so the previous one is removed before
             ' the new one is added.
+            Dim controaleVechi(pnlMatBenef.Controls.Count - 1) As Control
+            pnlMatBenef.Controls.CopyTo(controaleVechi, 0)
             pnlMatBenef.Controls.Clear()
+            For Each ctrlVechi As Control In controaleVechi
+                ctrlVechi.Dispose()
+            Next
             pnlMatBenef.Controls.Add(frmMB)
             frmMB.Visible = True
         End With
