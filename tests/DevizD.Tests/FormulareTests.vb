@@ -61,4 +61,23 @@ Public Class FormulareTests
         End Try
         Assert.True(apelat, "the double click did not reach apply()")
     End Sub
+
+    <Fact>
+    Public Sub FurnizoriProcesati_FurnizorCuPrimulCuvantDeOLitera_NuAfiseazaTotiPartenerii()
+        ' A supplier of the workbook whose name begins with a one-letter word, beside two partners
+        ' of the database that have nothing in common with it.
+        Dim excel As New DataSet
+        excel.Tables.Add("Lista").Columns.Add("Furnizor", GetType(String))
+        excel.Tables("Lista").Rows.Add("X Constructii")
+        Dim baza As New DataSet
+        baza.Tables.Add("Parteneri").Columns.Add("Denumire", GetType(String))
+        baza.Tables(0).Rows.Add("Beton SRL")
+        baza.Tables(0).Rows.Add("Lemn SA")
+        Using frm As New frmFurnizoriProcesati(excel, baza)
+            Dim tree As TreeView = CType(membru(frm, "trvFurnizoriExcel"), TreeView)
+            tree.SelectedNode = tree.Nodes(0).Nodes(0)
+            frm.GetType.GetMethod("incarcaGrid", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {tree.SelectedNode})
+            Assert.Equal(0, baza.Tables(0).DefaultView.Count)
+        End Using
+    End Sub
 End Class
