@@ -53,6 +53,8 @@ Partial Public Class frmImportDocLib
                 If codMaterial_DinExcel = plajaLibera + intervalDisp Then
                     Dim codRes As New PlajeCoduri("Resursa", "codResursa", cmd)
                     codRes.determinaPlajeLibere("Resursa", "codResursa")
+                    plajaLibera = codRes.getPlajaLibera
+                    codMaterial_DinExcel = (New clsGetCod("Resursa", "codResursa", cmd, plajaLibera, plajaLibera + intervalDisp)).getCodMax_PlajeCoduri()
                 End If
                 ' Material keeps the file's unit. Labour and equipment always use "ora" and
                 ' transport always uses "tona".
@@ -77,6 +79,8 @@ Partial Public Class frmImportDocLib
                 If codManopera_DinExcel = plajaLibera + intervalDisp Then
                     Dim codRes As New PlajeCoduri("Resursa", "codResursa", cmd)
                     codRes.determinaPlajeLibere("Resursa", "codResursa")
+                    plajaLibera = codRes.getPlajaLibera
+                    codManopera_DinExcel = (New clsGetCod("Resursa", "codResursa", cmd, plajaLibera, plajaLibera + intervalDisp)).getCodMax_PlajeCoduri()
                 End If
                 frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codManopera_DinExcel, 0, row1.Simbol, _
                 "Manopera norma: " & row1.Denumire, "ora", row1.PUManopera, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Manopera)
@@ -95,6 +99,8 @@ Partial Public Class frmImportDocLib
                 If codUtilaj_DinExcel = plajaLibera + intervalDisp Then
                     Dim codRes As New PlajeCoduri("Resursa", "codResursa", cmd)
                     codRes.determinaPlajeLibere("Resursa", "codResursa")
+                    plajaLibera = codRes.getPlajaLibera
+                    codUtilaj_DinExcel = (New clsGetCod("Resursa", "codResursa", cmd, plajaLibera, plajaLibera + intervalDisp)).getCodMax_PlajeCoduri()
                 End If
                 frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codUtilaj_DinExcel, 0, row1.Simbol, _
                 "Utilaj norma: " & row1.Denumire, "ora", row1.PUUtilaje, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Utilaj)
@@ -113,6 +119,8 @@ Partial Public Class frmImportDocLib
                 If codTransport_DinExcel = plajaLibera + intervalDisp Then
                     Dim codRes As New PlajeCoduri("Resursa", "codResursa", cmd)
                     codRes.determinaPlajeLibere("Resursa", "codResursa")
+                    plajaLibera = codRes.getPlajaLibera
+                    codTransport_DinExcel = (New clsGetCod("Resursa", "codResursa", cmd, plajaLibera, plajaLibera + intervalDisp)).getCodMax_PlajeCoduri()
                 End If
                 frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codTransport_DinExcel, 0, row1.Simbol, _
                 "Transport norma: " & row1.Denumire, "tona", row1.PUTransport, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Transport)
