@@ -48,6 +48,7 @@ Partial Public Class frmImportDocLib
 
         Catch ex As System.Exception
             MessageBox.Show(ex.ToString)
+            Throw
         Finally
             Try
                 ' Runs on every path, including after Commit. Once the transaction is committed,
