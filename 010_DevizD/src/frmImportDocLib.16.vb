@@ -199,6 +199,7 @@ Partial Public Class frmImportDocLib
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Throw
         Finally
             ' Rollback runs even after a successful Commit. It then throws, and the empty Catch
             ' swallows that. After an error it undoes the whole import.
