@@ -107,6 +107,8 @@ Partial Public Class frmImportDocLib
 
             Dim plajeCoduri As New GarneTo.Utilitare.PlajeCoduri("Resursa", "codResursa", cmd)
             plajeCoduri.determinaPlajeLibere("Resursa", "codResursa")
+            codResursaPrim = plajeCoduri.getPlajaLibera
+            codResursaBD = New GarneTo.Utilitare.clsGetCod("Resursa", "codResursa", cmd, codResursaPrim, codResursaPrim + 10000000).getCodMax_PlajeCoduri
 
         End If
 
