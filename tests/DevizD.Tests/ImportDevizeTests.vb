@@ -229,6 +229,29 @@ Public Class ImportDevizeTests
     End Sub
 
     <Fact>
+    Public Sub ImportDocLib_RandDeUnsprezeceCaractere_FaraEroareSiCuLiniaSa()
+        logat(
+            Sub(frm, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                ' A line of exactly eleven characters under the form's title (a page mark) is no resource line:
+                ' the reader passes over it without an error message and the estimate keeps its line.
+                Dim fisier As String = fisierDocLib("Scoala DocLib pagina")
+                Dim linii As New List(Of String)(IO.File.ReadAllLines(fisier))
+                linii.Insert(1, "   Pagina 2")
+                IO.File.WriteAllLines(fisier, linii)
+                Try
+                    importa(frm, "rbImportDoclib", fisier, radacina, mesaje, Sub(importator) Return)
+                Finally
+                    IO.File.Delete(fisier)
+                End Try
+                Assert.False(mesaje.Any(Function(m) m.StartsWith("Eroare")), String.Join(" | ", mesaje))
+                Dim investitie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala DocLib pagina'")
+                Dim deviz As Long = cod("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura INNER JOIN Structura O ON O.codStructura=S.codParinte WHERE O.codParinte=" & investitie)
+                Assert.Equal("10001:10", liniiInEditor(deviz, mesaje))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExportMSProject_DevizulImportat_FisierulTineLiniaSa()
         logat(
             Sub(frm, mesaje)
