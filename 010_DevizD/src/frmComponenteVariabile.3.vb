@@ -283,12 +283,14 @@ Partial Public Class frmComponenteVariabile
 
         Dim conn As New SqlConnection(utilDB.dataBaseConnectionString)
         Dim commandText As String
+        Dim rwSarite As New List(Of DataRow)
 
         For Each r As DataRow In _dtCursEuro.Rows
             Select Case r.RowState
                 Case DataRowState.Added
                     ' With Option Strict Off, a non-zero Length counts as True. An empty or DBNull
-                    ' cell gives length 0, so that row is not inserted.
+                    ' cell gives length 0, so that row is not inserted; it is marked Added again
+                    ' after AcceptChanges below, so a later save inserts it.
                     If r.Item("CursEuro").ToString.Length Then
                         commandText = _
                             "INSERT INTO CursEuro (Data, CursEuro)  VALUES (@Data, @CursEuro)"
@@ -296,6 +298,8 @@ Partial Public Class frmComponenteVariabile
                         executaComanda(commandText, conn, Nothing, _
                             New SqlParameter("@Data", r.Item("Data")), _
                             New SqlParameter("@CursEuro", CDec(FormatareNumar(r.Item("CursEuro").ToString))))
+                    Else
+                        rwSarite.Add(r)
                     End If
 
                 Case DataRowState.Modified
@@ -321,6 +325,9 @@ Partial Public Class frmComponenteVariabile
         ' AcceptChanges runs after the loop so rows already sent are not sent again on the next
         ' save.
         _dtCursEuro.AcceptChanges()
+        For Each rwSarit As DataRow In rwSarite
+            rwSarit.SetAdded()
+        Next
         tpCursEuro.Modificat = False
 
     End Sub
@@ -445,6 +452,7 @@ e1:
         ' All inserts, updates and deletes of this save, plus the key reservation, share one
         ' transaction. Any failure rolls them all back together.
         Dim trn As SqlTransaction = conn.BeginTransaction
+        Dim rwSarite As New List(Of DataRow)
         Try
             For Each r As DataRow In _dtITPC.Rows
                 Select Case r.RowState
@@ -465,6 +473,8 @@ e1:
 
                             r("codIndiceTotal") = cmdIns.ExecuteScalar
 
+                        Else
+                            rwSarite.Add(r)
                         End If
                     Case DataRowState.Modified
                         Dim commandText As String = _
@@ -498,12 +508,16 @@ e1:
             conn.Close()
         End Try
         _dtITPC.AcceptChanges()
+        For Each rwSarit As DataRow In rwSarite
+            rwSarit.SetAdded()
+        Next
         tpITPC.Modificat = False
     End Sub
 
     Private Sub savePretCarburant()
 
         Dim commandText As String
+        Dim rwSarite As New List(Of DataRow)
 
         For Each r As DataRow In _dtPretCarburant.Rows
             Select Case r.RowState
@@ -515,6 +529,8 @@ e1:
                         executaComanda(commandText, New SqlConnection(utilDB.dataBaseConnectionString), Nothing, _
                             New SqlParameter("@Data", r.Item("Data")), _
                             New SqlParameter("@Pret", CDec(FormatareNumar(r.Item("Pret").ToString))))
+                    Else
+                        rwSarite.Add(r)
                     End If
                 Case DataRowState.Modified 'update in DB
                     commandText = _
@@ -536,6 +552,9 @@ e1:
         Next
 
         _dtPretCarburant.AcceptChanges()
+        For Each rwSarit As DataRow In rwSarite
+            rwSarit.SetAdded()
+        Next
         tpPretCarburant.Modificat = False
     End Sub
 
