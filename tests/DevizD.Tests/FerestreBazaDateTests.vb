@@ -115,4 +115,48 @@ Public Class FerestreBazaDateTests
         Assert.Contains(login, nume)
     End Sub
 
+    ''' <summary>
+    ''' A login added in the SQL logins window and its password edited before OK: OK creates it.
+    ''' </summary>
+    <Fact>
+    Public Sub UtilizatorulSQLAdaugatSiCuParolaEditata_SeCreeazaLaOK()
+        Dim login As String = "u" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim server As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.serverConnectionString("", 60))
+        ' the add dialog gets the name and a password, the edit dialog (name read-only) another
+        Dim scrie As Action(Of Form) =
+            Sub(f)
+                Dim user As TextBox = CType(f.Controls.Find("tbUser", True)(0), TextBox)
+                Dim parola As String = If(user.ReadOnly, "p2", "p1")
+                If Not user.ReadOnly Then user.Text = login
+                CType(f.Controls.Find("tbParola", True)(0), TextBox).Text = parola
+                CType(f.Controls.Find("tbConfirmare", True)(0), TextBox).Text = parola
+                CType(f.Controls.Find("btnOK", True)(0), Button).PerformClick()
+            End Sub
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                Dim frm As New frmCreareLoginSQL
+                Dim grila As DataGridView = CType(frm.Controls.Find("dgvUseriSQL", True)(0), DataGridView)
+                frm.Show()
+                Dim limita As Date = Now.AddSeconds(30)
+                Do While grila.DataSource Is Nothing AndAlso Now < limita
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                Loop
+                Dim meniu As ContextMenuStrip = CType(FereastraPrincipalaTests.membru(frm, "cmsUseriSQL"), ContextMenuStrip)
+                meniu.Show(grila, New Drawing.Point(5, 5))
+                CType(FereastraPrincipalaTests.membru(frm, "AdaugareUtilizatorToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+                meniu.Close()
+                grila.CurrentCell = grila.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("NumeUtilizator")) = login).Cells(0)
+                meniu.Show(grila, New Drawing.Point(5, 5))
+                CType(FereastraPrincipalaTests.membru(frm, "EditareParolaToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+                meniu.Close()
+                CType(frm.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                frm.Close()
+            End Sub, New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmEditareUser), scrie}})
+        Dim exista As Integer = CInt(GarneTo.Utilitare.utilDB.executeScalar("SELECT COUNT(*) FROM sys.server_principals WHERE name = '" & login & "'", server))
+        If exista > 0 Then GarneTo.Utilitare.utilDB.executeNonQuery("DROP LOGIN [" & login & "]", server)
+        Assert.True(mesaje.Count = 0, String.Join(" | ", mesaje))
+        Assert.Equal(1, exista)
+    End Sub
+
 End Class
