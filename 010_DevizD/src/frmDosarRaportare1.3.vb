@@ -225,7 +225,7 @@ Partial Public Class frmDosarRaportare1
 
             Dim selRowFilterSelected As String = _dtRapoartePosibile.ImageIndexColumn.ColumnName & " = " & rowSel("codFisier").ToString & " AND " & vbCrLf & _
                 "NivelParinte = " & rowSel("NivelStructura").ToString & " AND " & vbCrLf & _
-                "Selected = True"
+                "Selected = True AND codParinte IN(" & selStrRowFilterCodNod & ")"
             Dim selectedCound As Integer = _dtRapoartePosibile.Select(selRowFilterSelected).Length
             ' This is left untyped so it can hold False, True or DBNull.
             Dim bSelectat
