@@ -321,8 +321,8 @@ Partial Public Class frmDosarRaportare1
         Dim iNumarRaport As Integer
         If dgvDosarRaportare.Columns(e.ColumnIndex).Name <> dgvtbc_PaginaStart.Name Then Exit Sub
         ' Non-numeric input keeps the cursor in the cell. Numeric text beyond the Integer range
-        ' makes CInt throw, and fractional text is rounded.
-        If Not IsNumeric(e.FormattedValue) Then e.Cancel = True : Exit Sub
+        ' is refused the same way, and fractional text is rounded.
+        If Not IsNumeric(e.FormattedValue) OrElse Math.Round(CDbl(e.FormattedValue)) > Integer.MaxValue OrElse Math.Round(CDbl(e.FormattedValue)) < Integer.MinValue Then e.Cancel = True : Exit Sub
         iNumarRaport = CInt(e.FormattedValue.ToString)
         If dgvDosarRaportare.Columns(e.ColumnIndex).Name <> dgvtbc_PaginaStart.Name Then Exit Sub
         ' The first row has no predecessor, so it accepts any number.
