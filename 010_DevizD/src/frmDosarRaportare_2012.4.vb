@@ -283,11 +283,13 @@ Partial Public Class frmDosarRaportare_2012
     Private Sub tsFiltrare_ItemCheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If TypeOf sender Is ToolStripButton Then
             Dim tsb As ToolStripButton = sender
+            Dim fontVechi As Font = tsb.Font
             If tsb.Checked Then
                 tsb.Font = New Font(tsb.Font, FontStyle.Bold)
             Else
                 tsb.Font = New Font(tsb.Font, FontStyle.Regular)
             End If
+            If fontVechi IsNot tsFiltrare.Font Then fontVechi.Dispose()
         End If
     End Sub
 
