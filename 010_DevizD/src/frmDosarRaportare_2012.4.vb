@@ -363,7 +363,7 @@ Partial Public Class frmDosarRaportare_2012
 
         'filtrare butoane filtrare
         For Each btn As ToolStripItem In tsFiltrare.Items
-            If Not btn.Tag Is Nothing AndAlso CType(btn, ToolStripButton).Checked Then
+            If Not btn.Tag Is Nothing AndAlso CType(btn, ToolStripButton).Checked AndAlso Not String.IsNullOrEmpty(CType(btn.Tag, TsFiltrareTag)._filtru) Then
                 dvwFisiere.RowFilter &= " AND (" & CType(btn.Tag, TsFiltrareTag)._filtru & ")"
             End If
         Next
