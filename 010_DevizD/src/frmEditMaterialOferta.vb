@@ -154,7 +154,9 @@ Public Class frmEditMaterialOferta
     End Sub
     Private Sub tsmiAfisareCheie_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAfisareCheie.Click
         If tsmiAfisareCheie.Checked Then
-            tsmiAfisareCheie.Checked = False
+            If tsmiAfisareCAEN.Checked OrElse tsmiAfisareDen.Checked Then
+                tsmiAfisareCheie.Checked = False
+            End If
         Else
             tsmiAfisareCheie.Checked = True
         End If
