@@ -306,6 +306,12 @@ Public Class frmEditMaterialOferta
         Else
             ErrorProvider1.SetError(tbPrRefMatOferta, "")
         End If
+        If cbFurnMatOferta.SelectedValue Is Nothing Then
+            ErrorProvider1.SetError(cbFurnMatOferta, "Alegeti furnizorul")
+            Validare = False
+        Else
+            ErrorProvider1.SetError(cbFurnMatOferta, "")
+        End If
 
         Return Validare
     End Function
