@@ -220,6 +220,7 @@ Public Class frmEditMaterialOferta
         cmd.Connection = New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
         Try
             cmd.Connection.Open()
+            cmd.Transaction = cmd.Connection.BeginTransaction()
             ' A material counts as existing only when supplier, name and unit all match.
             cmd.CommandText = "SELECT     codMaterialOferta" & Environment.NewLine & _
                             "FROM         MaterialOferta" & Environment.NewLine & _
@@ -274,6 +275,7 @@ Public Class frmEditMaterialOferta
             cmd.Parameters.AddWithValue("@Pret", CSng(Optim.FormatareNumar(tbPrRefMatOferta.Text)))
             cmd.ExecuteNonQuery()
 
+            cmd.Transaction.Commit()
             ' The codes are saved only after every insert has run; an exception skips this call.
             clsGetCod.SalvareCod()
             Return codMaterialOferta
