@@ -335,7 +335,7 @@ Partial Public Class frmDosarRaportare_2012
 
             strR = _dtRapoartePosibile.ImageIndexColumn.ColumnName & " = " & dr("codFisier").ToString & " AND " & vbCrLf & _
                 "NivelParinte = " & dr("NivelStructura").ToString & " AND " & vbCrLf & _
-                    "Selected = True"
+                    "Selected = True AND codParinte IN(" & coduriStructura & ")"
             snf = _dtRapoartePosibile.Select(strR).Length
 
             ' Case 0 is tested before nf, so a file with no matching reports shows as unchecked.
