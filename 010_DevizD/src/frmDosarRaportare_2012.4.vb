@@ -478,7 +478,7 @@ Partial Public Class frmDosarRaportare_2012
     Private Sub dgvDosarRaportare_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles dgvDosarRaportare.CellValidating
         If dgvDosarRaportare.Columns(e.ColumnIndex).Name = dgvtbc_PaginaStart.Name Then
             'Validare valoare Numerica
-            If Not IsNumeric(e.FormattedValue) Then
+            If Not IsNumeric(e.FormattedValue) OrElse Math.Round(CDbl(e.FormattedValue)) > Integer.MaxValue OrElse Math.Round(CDbl(e.FormattedValue)) < Integer.MinValue Then
                 e.Cancel = True
                 Exit Sub
             End If
