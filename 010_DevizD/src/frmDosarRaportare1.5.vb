@@ -503,6 +503,7 @@ Partial Public Class frmDosarRaportare1
         rNouCuprins.Item("codDosarRaportare") = _codDosarRaportare
 
         _dtDosarRaportare.AdddtDosarRaportareRow(rNouCuprins)
+        SalvareEnabled = True
     End Sub
 
 
