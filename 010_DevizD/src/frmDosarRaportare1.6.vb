@@ -58,6 +58,7 @@ Partial Public Class frmDosarRaportare1
 
         ' The error kept from the worker is rethrown here on the UI thread, after the progress
         ' window is closed and the controls are enabled again.
+        If Not IsNothing(e.Error) Then Throw e.Error
         If Not IsNothing(_err_Print_Calcul) Then Throw _err_Print_Calcul
     End Sub
     Private Sub _progres_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles _progres.FormClosing
