@@ -94,7 +94,7 @@ Partial Public Class frmDosarRaportare1
                     e.Cancel = True
             End Select
         End If
-        _mInstances.Remove(Me)
+        If Not e.Cancel Then _mInstances.Remove(Me)
     End Sub
 
     Private Sub frmDosarRaportare1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
