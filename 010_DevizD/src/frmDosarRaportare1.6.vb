@@ -123,9 +123,9 @@ Partial Public Class frmDosarRaportare1
 
         If _dtDosarRaportare.Select(_dtDosarRaportare.TiparesteColumn.ColumnName & " = TRUE AND NrPaginiRaport <>'0'").Length = 0 Then Exit Function
 
-        ' Uses the printed row with the highest AutoNr. For example, PaginaStart 12 with 3 pages
+        ' Uses the printed row with the highest Pozitia. For example, PaginaStart 12 with 3 pages
         ' gives 12 + 3 - 1 = 14.
-        getNumarPaginiTotale = Optim.getIntegerValue(_dtDosarRaportare.Select(_dtDosarRaportare.TiparesteColumn.ColumnName, "AutoNr DESC")(0).Item(_dtDosarRaportare.PaginaStartColumn.ColumnName)) + Optim.getIntegerValue(_dtDosarRaportare.Select(_dtDosarRaportare.TiparesteColumn.ColumnName, "AutoNr DESC")(0).Item(_dtDosarRaportare.NrPaginiRaportColumn.ColumnName)) - 1
+        getNumarPaginiTotale = Optim.getIntegerValue(_dtDosarRaportare.Select(_dtDosarRaportare.TiparesteColumn.ColumnName, "Pozitia DESC")(0).Item(_dtDosarRaportare.PaginaStartColumn.ColumnName)) + Optim.getIntegerValue(_dtDosarRaportare.Select(_dtDosarRaportare.TiparesteColumn.ColumnName, "Pozitia DESC")(0).Item(_dtDosarRaportare.NrPaginiRaportColumn.ColumnName)) - 1
 
 
     End Function
