@@ -45,7 +45,6 @@ Public Class frmEditMaterialOferta
 
         ' Only partners whose Atribute contains "F" are listed.
         Dim sqlFurnizori As String = "SELECT codPartener, Denumire FROM Parteneri WHERE Atribute LIKE '%F%' ORDER BY Denumire"
-        ' A failed query is ignored and the list keeps whatever rows were filled, possibly none.
         Try
             utilDB.FillDataTable(sqlFurnizori, tableFurnizori)
 
@@ -53,6 +52,7 @@ Public Class frmEditMaterialOferta
             comboBoxFurnizor.DisplayMember = "Denumire"
             comboBoxFurnizor.ValueMember = "codPartener"
         Catch ex As Exception
+            MessageBox.Show("Lista furnizorilor nu a putut fi incarcata: " & ex.Message, "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
     End Sub
