@@ -186,12 +186,14 @@ Public Class frmEditMaterialOferta
 
             cbFurnMatOferta.SelectedValue = partnerEditor.PartenerSelectat_codPartener
         End If
+        partnerEditor.Dispose()
 
     End Sub
     Private Sub btnUmNouMatOferta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUmNouMatOferta.Click
         Const ATENTIE As Boolean = False
         Dim partnerEditor As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.UM, ATENTIE)
         partnerEditor.ShowDialog()
+        partnerEditor.Dispose()
         ' The units are reloaded however the editor was closed.
         fillCmbUM(cbUmMatOferta)
     End Sub
