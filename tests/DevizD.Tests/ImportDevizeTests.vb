@@ -313,4 +313,20 @@ Public Class ImportDevizeTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The recapitulation index dialog, as the DocLib and WinDev imports open it, for an index whose
+    ''' name was read with a leading space and whose remembered choice is stored under the trimmed
+    ''' name: it opens with that choice.
+    ''' </summary>
+    <Fact>
+    Public Sub IndiceRecapitulatie_DenumireCuSpatiuInFata_SeDeschideCuAlegereaRetinuta()
+        Dim ds As New dsStructuraImportDocLib
+        ds.Exceptii.AddExceptiiRow("Profit", 0, 1, False, True, False, False, False, False, False)
+        Using dialog As New frmEditIndiceRecapImpDocLib("Scoala", "Corp A", "Zidarie", "220.00 * 0.05 = 11.00", " Profit", 0.05D,
+                                                        True, False, False, False, False, False, 1, ds.Recapitulatii, ds.Exceptii)
+            Assert.True(CType(membru(dialog, "chkManopera"), CheckBox).Checked)
+            Assert.False(CType(membru(dialog, "chkMaterial"), CheckBox).Checked)
+        End Using
+    End Sub
+
 End Class
