@@ -450,8 +450,8 @@ Partial Public Class frmDosarRaportare_2012
             codS = Optim.getLongValue(dr.Item("codStructura"))
 
             ' When no selection is saved, every item is checked. Otherwise an item is checked when
-            ' ", " & code occurs in ", " & the saved list. The prefix lets the first code match as
-            ' well. For example, ", 12, 40" contains ", 40".
+            ' ", " & code & "," occurs in ", " & the saved list & ",". The separators let the first and
+            ' last codes match and keep a code from matching a longer one: ", 12, 40," holds ", 40," but not ", 4,".
             cmbSituatiiPlata.Items.Add(New CheckComboBox.CCBoxItem(dr.Item("Denumire").ToString, codS), Not (Not String.IsNullOrEmpty(_coduriSituatiiPlataSelectate) AndAlso Not (", " & _coduriSituatiiPlataSelectate & ",").Contains(", " & codS & ",")))
         Next
     End Sub
