@@ -279,6 +279,19 @@ Partial Public Class frmComponenteVariabile
 
     End Sub
 
+    ''' <summary>
+    ''' Accepts the changes of every row of the table except the given ones, which stay pending
+    ''' (Added, Modified or Deleted) for the next save.
+    ''' </summary>
+    Private Shared Sub acceptaModificarileFara(ByVal tabel As DataTable, ByVal randuriRamase As List(Of DataRow))
+        ' A deleted row leaves the table when its change is accepted, so the rows are copied first.
+        Dim randuri(tabel.Rows.Count - 1) As DataRow
+        tabel.Rows.CopyTo(randuri, 0)
+        For Each r As DataRow In randuri
+            If Not randuriRamase.Contains(r) Then r.AcceptChanges()
+        Next
+    End Sub
+
     Private Sub saveCursEuro()
 
         Dim conn As New SqlConnection(utilDB.dataBaseConnectionString)
@@ -289,8 +302,8 @@ Partial Public Class frmComponenteVariabile
             Select Case r.RowState
                 Case DataRowState.Added
                     ' With Option Strict Off, a non-zero Length counts as True. An empty or DBNull
-                    ' cell gives length 0, so that row is not inserted; it is marked Added again
-                    ' after AcceptChanges below, so a later save inserts it.
+                    ' cell gives length 0, so that row is not inserted; it stays Added, so a later
+                    ' save inserts it.
                     If r.Item("CursEuro").ToString.Length Then
                         commandText = _
                             "INSERT INTO CursEuro (Data, CursEuro)  VALUES (@Data, @CursEuro)"
@@ -324,10 +337,7 @@ Partial Public Class frmComponenteVariabile
 
         ' AcceptChanges runs after the loop so rows already sent are not sent again on the next
         ' save.
-        _dtCursEuro.AcceptChanges()
-        For Each rwSarit As DataRow In rwSarite
-            rwSarit.SetAdded()
-        Next
+        acceptaModificarileFara(_dtCursEuro, rwSarite)
         tpCursEuro.Modificat = False
 
     End Sub
@@ -434,16 +444,8 @@ e1:
         ' The list is cleared after the deletes so the same dates are not processed again on the
         ' next save.
         _listaDatePreturiDeSters.Clear()
-        If randuriEsuate.Count = 0 Then
-            _dtGridCAEN.AcceptChanges()
-            tpICAEN.Modificat = False
-        Else
-            Dim randuri(_dtGridCAEN.Rows.Count - 1) As DataRow
-            _dtGridCAEN.Rows.CopyTo(randuri, 0)
-            For Each r As DataRow In randuri
-                If Not randuriEsuate.Contains(r) Then r.AcceptChanges()
-            Next
-        End If
+        acceptaModificarileFara(_dtGridCAEN, randuriEsuate)
+        If randuriEsuate.Count = 0 Then tpICAEN.Modificat = False
     End Sub
 
     Private Sub saveITPC()
@@ -507,10 +509,7 @@ e1:
         Finally
             conn.Close()
         End Try
-        _dtITPC.AcceptChanges()
-        For Each rwSarit As DataRow In rwSarite
-            rwSarit.SetAdded()
-        Next
+        acceptaModificarileFara(_dtITPC, rwSarite)
         tpITPC.Modificat = False
     End Sub
 
@@ -551,10 +550,7 @@ e1:
             End Select
         Next
 
-        _dtPretCarburant.AcceptChanges()
-        For Each rwSarit As DataRow In rwSarite
-            rwSarit.SetAdded()
-        Next
+        acceptaModificarileFara(_dtPretCarburant, rwSarite)
         tpPretCarburant.Modificat = False
     End Sub
 

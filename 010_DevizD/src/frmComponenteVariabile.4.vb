@@ -17,8 +17,8 @@ Partial Public Class frmComponenteVariabile
         For Each rwPretEnergie As DataRow In _dtPretEnergie.Rows
             Select Case rwPretEnergie.RowState
                 Case DataRowState.Added
-                    ' A new row with an empty price is not inserted. It is marked Added again
-                    ' after AcceptChanges below, so a later save inserts it.
+                    ' A new row with an empty price is not inserted. It stays Added, so a later
+                    ' save inserts it.
                     If rwPretEnergie("PretEnergie").ToString.Length = 0 Then
                         rwSarite.Add(rwPretEnergie)
                         Continue For
@@ -48,10 +48,7 @@ Partial Public Class frmComponenteVariabile
         ' This runs only after every statement has run, because AcceptChanges drops deleted rows
         ' and marks the rest unchanged. If it ran earlier, nothing would be written. If a
         ' statement throws, this line is not reached and the row states stay as they were.
-        _dtPretEnergie.AcceptChanges()
-        For Each rwSarit As DataRow In rwSarite
-            rwSarit.SetAdded()
-        Next
+        acceptaModificarileFara(_dtPretEnergie, rwSarite)
         tpPretEnergie.Modificat = False
     End Sub
 
@@ -84,10 +81,7 @@ Partial Public Class frmComponenteVariabile
 
         Next
 
-        _dtSalariuMediu.AcceptChanges()
-        For Each rwSarit As DataRow In rwSarite
-            rwSarit.SetAdded()
-        Next
+        acceptaModificarileFara(_dtSalariuMediu, rwSarite)
         tpSalariuMediu.Modificat = False
     End Sub
 
@@ -98,8 +92,8 @@ Partial Public Class frmComponenteVariabile
         For Each rwSetCoeficienti As DataRow In _dtSetCoeficienti.Rows
             Select Case rwSetCoeficienti.RowState
                 Case DataRowState.Added
-                    ' A new set with a blank or whitespace-only name is skipped. It is marked Added
-                    ' again after AcceptChanges below, so a later save inserts it.
+                    ' A new set with a blank or whitespace-only name is skipped. It stays Added,
+                    ' so a later save inserts it.
                     If rwSetCoeficienti(_denDenumire).ToString.Trim = "" Then
                         rwSarite.Add(rwSetCoeficienti)
                         Continue For
@@ -140,10 +134,7 @@ Partial Public Class frmComponenteVariabile
             End Select
         Next
 
-        _dtSetCoeficienti.AcceptChanges()
-        For Each rwSarit As DataRow In rwSarite
-            rwSarit.SetAdded()
-        Next
+        acceptaModificarileFara(_dtSetCoeficienti, rwSarite)
         tpSetCoeficienti.Modificat = False
 
     End Sub
