@@ -165,11 +165,10 @@ Partial Public Class frmDeviz
         If frmRec.ShowDialog = DialogResult.OK Then
             ' Starts from the recap selected in the combo. It is kept when the dialog returns no
             ' level-2 node.
+            Dim recapCurenta As dsDeviz.RecapitulatiiRow = _dtRecapitulatie.FindByAutoNr(Optim.getLongValue(cmbRecap.SelectedValue))
+            Dim areRecap As Boolean = recapCurenta IsNot Nothing
             Dim codRecap As Long = 0
-            Dim areRecap As Boolean = _dtRecapitulatie.FindByAutoNr(Optim.getLongValue(cmbRecap.SelectedValue)) IsNot Nothing
-            If areRecap Then
-                codRecap = _dtRecapitulatie.FindByAutoNr(Optim.getLongValue(cmbRecap.SelectedValue)).codRecapitulatie
-            End If
+            If areRecap Then codRecap = recapCurenta.codRecapitulatie
             If (Not frmRec.trvColectiiRecapitulatii.SelectedDataSourceNode Is Nothing) AndAlso CType(frmRec.trvColectiiRecapitulatii.SelectedDataSourceNode, System.Windows.Forms.TreeNode).Level = 2 Then
                 ' Recap nodes carry an offset of 200000000. A node code of 200000015 gives recap
                 ' 15.
