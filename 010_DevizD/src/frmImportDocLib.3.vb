@@ -274,8 +274,8 @@ Partial Public Class frmImportDocLib
             Try
                 randPrimDescriere = ds.Fisier.Rows(ds.Fisier.Rows.IndexOf(randPrimDescriere) + 1)
             Catch ex As Exception
-                ' The end of the table is recognised by the text of the exception message.
-                If ex.Message.StartsWith("There is no row at position") Then
+                ' The end of the table is recognised by the exception type or its message text.
+                If TypeOf ex Is IndexOutOfRangeException OrElse ex.Message.StartsWith("There is no row at position") Then
                     Exit While
                 End If
             End Try
@@ -306,7 +306,7 @@ Partial Public Class frmImportDocLib
                     Dim simbol As String = randPrimDescriere.Linie.Substring(_simbol.IndexInceput, _simbol.Lungime).Trim
                     If IsNumeric(simbol) Then
                         verificaResursaDirecta(randPrimDescriere, randuriVerificate)
-                    ElseIf simbol.Trim.Substring(0, 3) = "TRA" Then
+                    ElseIf simbol.Trim.StartsWith("TRA", StringComparison.CurrentCultureIgnoreCase) Then
                         verificaResursaDirecta(randPrimDescriere, randuriVerificate)
                     Else
                         verificaArticol(randPrimDescriere, randuriVerificate)
@@ -363,9 +363,8 @@ Partial Public Class frmImportDocLib
                     End If
                 ElseIf rand.Linie.IndexOf("Norma negasita in NOR.DAT!") > -1 Then
                     seteazaEroare(rand, "Eroare : Resursa necunoscuta!")
-                    ' This leaves the remaining rows and all later estimates unchecked, and it
-                    ' skips the grid refresh.
-                    Exit Sub
+                    ' Checking goes on with the remaining rows and later estimates.
+                    Continue For
                 End If
             Next
         Next
@@ -392,7 +391,7 @@ Partial Public Class frmImportDocLib
             ' recipes this gives cuRetetaFaraPreturi, otherwise faraRetetaFaraPreturi.
             If ds.Fisier.Select("Linie LIKE '%TOTAL cu TVA%'").Length > 0 AndAlso _
             ds.Fisier.Select("Linie LIKE '%TOTAL cu TVA%'")(0)("Linie").ToString.ToLower.Replace("total cu tva", "").Trim = "" Then
-                If rez = tipFisierO60.cuReteta Then
+                If rez = tipFisierO60.cuReteta OrElse rez = tipFisierO60.cuRetetaFaraPreturi Then
                     rez = tipFisierO60.cuRetetaFaraPreturi
                 Else
                     rez = tipFisierO60.faraRetetaFaraPreturi
@@ -407,41 +406,44 @@ Partial Public Class frmImportDocLib
     ''' </summary>
     Public Sub citesteFisierOferte(ByVal caleFisier As String)
         Dim sr As New StreamReader(caleFisier)
-        Dim stringCitit As String = ""
-        Dim ds As dsImportDocLib
-        dsImportDL.Fisier.Clear()
-        ds = Nothing
-        arrDevize.Clear()
-        Do
-            stringCitit = sr.ReadLine
+        Try
+            Dim stringCitit As String = ""
+            Dim ds As dsImportDocLib
+            dsImportDL.Fisier.Clear()
+            ds = Nothing
+            arrDevize.Clear()
+            Do
+                stringCitit = sr.ReadLine
 
-            ' Continue Do inside Do...Loop While jumps to the Loop While test, so the Nothing
-            ' check here keeps a null line out of the table and still lets the loop end at end of
-            ' file.
-            If stringCitit Is Nothing OrElse stringCitit.Trim = "" OrElse stringCitit.IndexOf("===========================================") > -1 OrElse _
-            stringCitit.IndexOf(vbFormFeed) > -1 OrElse stringCitit.IndexOf("Total manopera la UM") > -1 Then
-                Continue Do
-            End If
-            ' Lines longer than 105 characters whose first 105 are blank hold text only on the
-            ' right-hand side and are dropped.
-            If stringCitit.Length > 105 AndAlso stringCitit.Substring(0, 105).Trim = "" Then
-                Continue Do
-            End If
-            ' Each form header starts a new dataset, so arrDevize holds one estimate per header,
-            ' in file order.
-            If stringCitit.IndexOf("Formularul C5") > -1 OrElse stringCitit.IndexOf("Formularul F3") > -1 Then
-                ds = New dsImportDocLib
-                arrDevize.Add(ds)
-            End If
-            ' ds stays Nothing until the first "Formularul C5" or "Formularul F3" line, so any
-            ' kept line before it fails here; the file must begin with an estimate header.
-            ds.Fisier.AddFisierRow(0, stringCitit, False, 0, 0, 0, 0, _
-                                            "", "", -1, "", -1, -1, "", _
-                                              0, 0, 0, 0, 0, _
-                                              0, 0, 0, 0, _
-                                                0, 0, "", "", "", 0, -1, 0, 0, 0, 0, "")
-        Loop While Not stringCitit Is Nothing
-        sr.Close()
+                ' Continue Do inside Do...Loop While jumps to the Loop While test, so the Nothing
+                ' check here keeps a null line out of the table and still lets the loop end at end of
+                ' file.
+                If stringCitit Is Nothing OrElse stringCitit.Trim = "" OrElse stringCitit.IndexOf("===========================================") > -1 OrElse _
+                stringCitit.IndexOf(vbFormFeed) > -1 OrElse stringCitit.IndexOf("Total manopera la UM") > -1 Then
+                    Continue Do
+                End If
+                ' Lines longer than 105 characters whose first 105 are blank hold text only on the
+                ' right-hand side and are dropped.
+                If stringCitit.Length > 105 AndAlso stringCitit.Substring(0, 105).Trim = "" Then
+                    Continue Do
+                End If
+                ' Each form header starts a new dataset, so arrDevize holds one estimate per header,
+                ' in file order.
+                If stringCitit.IndexOf("Formularul C5") > -1 OrElse stringCitit.IndexOf("Formularul F3") > -1 Then
+                    ds = New dsImportDocLib
+                    arrDevize.Add(ds)
+                End If
+                ' ds stays Nothing until the first "Formularul C5" or "Formularul F3" line, so any
+                ' kept line before it fails here; the file must begin with an estimate header.
+                ds.Fisier.AddFisierRow(0, stringCitit, False, 0, 0, 0, 0, _
+                                                "", "", -1, "", -1, -1, "", _
+                                                  0, 0, 0, 0, 0, _
+                                                  0, 0, 0, 0, _
+                                                    0, 0, "", "", "", 0, -1, 0, 0, 0, 0, "")
+            Loop While Not stringCitit Is Nothing
+        Finally
+            sr.Close()
+        End Try
         ' verificaDevize and verificaArticol read the content and footer line codes from
         ' DsStructImport.Devize, so that table must be filled before they run.
         proceseazaHeader(arrDevize)
@@ -501,32 +503,35 @@ Partial Public Class frmImportDocLib
     End Sub
     Public Sub citesteFisierSituatiiPlata(ByVal caleFisier As String)
         Dim sr As New StreamReader(caleFisier)
-        Dim stringCitit As String = ""
-        Dim ds As dsImportDocLib
-        dsImportDL.Fisier.Clear()
-        ds = Nothing
-        arrDevize.Clear()
-        Do
-            stringCitit = sr.ReadLine
+        Try
+            Dim stringCitit As String = ""
+            Dim ds As dsImportDocLib
+            dsImportDL.Fisier.Clear()
+            ds = Nothing
+            arrDevize.Clear()
+            Do
+                stringCitit = sr.ReadLine
 
-            If stringCitit Is Nothing OrElse stringCitit.Trim = "" OrElse stringCitit.IndexOf("===========================================") > -1 OrElse _
-            stringCitit.IndexOf(vbFormFeed) > -1 Then
-                Continue Do
-            End If
+                If stringCitit Is Nothing OrElse stringCitit.Trim = "" OrElse stringCitit.IndexOf("===========================================") > -1 OrElse _
+                stringCitit.IndexOf(vbFormFeed) > -1 Then
+                    Continue Do
+                End If
 
-            ' Payment statements are split at each "Obiectivul:" line. The right-hand-only and
-            ' "Total manopera la UM" filters do not apply here.
-            If stringCitit.IndexOf("Obiectivul:") > -1 Then
-                ds = New dsImportDocLib
-                arrDevize.Add(ds)
-            End If
-            ds.Fisier.AddFisierRow(0, stringCitit, False, 0, 0, 0, 0, _
-                                            "", "", -1, "", -1, -1, "", _
-                                              0, 0, 0, 0, 0, _
-                                              0, 0, 0, 0, _
-                                                0, 0, "", "", "", 0, -1, 0, 0, 0, 0, "")
-        Loop While Not stringCitit Is Nothing
-        sr.Close()
+                ' Payment statements are split at each "Obiectivul:" line. The right-hand-only and
+                ' "Total manopera la UM" filters do not apply here.
+                If stringCitit.IndexOf("Obiectivul:") > -1 Then
+                    ds = New dsImportDocLib
+                    arrDevize.Add(ds)
+                End If
+                ds.Fisier.AddFisierRow(0, stringCitit, False, 0, 0, 0, 0, _
+                                                "", "", -1, "", -1, -1, "", _
+                                                  0, 0, 0, 0, 0, _
+                                                  0, 0, 0, 0, _
+                                                    0, 0, "", "", "", 0, -1, 0, 0, 0, 0, "")
+            Loop While Not stringCitit Is Nothing
+        Finally
+            sr.Close()
+        End Try
         proceseazaHeader(arrDevize)
         proceseazaHeaderReteta(arrDevize)
         proceseazaDevizeSituatiiPlata()
