@@ -63,21 +63,21 @@ Partial Public Class frmImportDocLib
             If CInt(r("Nivel")) = 100 Then
                 ' Matching is by exact name and needs exactly one hit. A missing or duplicated
                 ' name leaves the doclib columns empty and the item is not marked as matched.
-                If Me.DsStructImport.Investitii.Select("Denumire='" & r("Denumire").ToString & "'").Length = 1 Then
+                If Me.DsStructImport.Investitii.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "'").Length = 1 Then
                     rSit("DenumireDoclib") = r("Denumire")
                     rSit("codParinteDoclib") = 0
-                    rSit("codStructuraDoclib") = Me.DsStructImport.Investitii.Select("Denumire='" & r("Denumire").ToString & "'")(0)("codInvestitie")
+                    rSit("codStructuraDoclib") = Me.DsStructImport.Investitii.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "'")(0)("codInvestitie")
                     ' Marking the match keeps this investment out of the later pass that appends
                     ' unmatched items as new.
-                    Me.DsStructImport.Investitii.Select("Denumire='" & r("Denumire").ToString & "'")(0)("AreCorespondent") = True
+                    Me.DsStructImport.Investitii.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "'")(0)("AreCorespondent") = True
                 End If
             ElseIf CInt(r("Nivel")) > 100 AndAlso CInt(r("Nivel")) < 1001 Then
 
-                If Me.DsStructImport.Obiecte.Select("Denumire='" & r("Denumire").ToString & "'").Length = 1 Then
+                If Me.DsStructImport.Obiecte.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "'").Length = 1 Then
                     rSit("DenumireDoclib") = "    " & r("Denumire").ToString
                     rSit("codParinteDoclib") = 0
-                    rSit("codStructuraDoclib") = Me.DsStructImport.Obiecte.Select("Denumire='" & r("Denumire").ToString & "'")(0)("codObiect")
-                    Me.DsStructImport.Obiecte.Select("Denumire='" & r("Denumire").ToString & "'")(0)("AreCorespondent") = True
+                    rSit("codStructuraDoclib") = Me.DsStructImport.Obiecte.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "'")(0)("codObiect")
+                    Me.DsStructImport.Obiecte.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "'")(0)("AreCorespondent") = True
                 End If
             ElseIf CInt(r("Nivel")) = 1001 Then
                 Dim codObiect As Long
@@ -88,11 +88,11 @@ Partial Public Class frmImportDocLib
                 If Me.DsStructImport.SituatiiPlataDoclib.Select("NivelISDP>" & 100 & " AND NivelISDP<" & 1001 & " AND codStructuraISDP=" & r("codParinte").ToString).Length > 0 Then
                     codObiect = Optim.getLongValue(Me.DsStructImport.SituatiiPlataDoclib.Select("NivelISDP>" & 100 & " AND NivelISDP<" & 1001 & " AND codStructuraISDP=" & r("codParinte").ToString)(0)("codStructuraDoclib"), -1)
                 End If
-                If Me.DsStructImport.Devize.Select("Denumire='" & r("Denumire").ToString & "' AND codObiect=" & codObiect).Length = 1 Then
+                If Me.DsStructImport.Devize.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "' AND codObiect=" & codObiect).Length = 1 Then
                     rSit("DenumireDoclib") = "        " & r("Denumire").ToString
                     rSit("codParinteDoclib") = codObiect
-                    rSit("codStructuraDoclib") = Me.DsStructImport.Devize.Select("Denumire='" & r("Denumire").ToString & "' AND codObiect=" & codObiect)(0)("codDeviz")
-                    Me.DsStructImport.Devize.Select("Denumire='" & r("Denumire").ToString & "' AND codObiect=" & codObiect)(0)("AreCorespondent") = True
+                    rSit("codStructuraDoclib") = Me.DsStructImport.Devize.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "' AND codObiect=" & codObiect)(0)("codDeviz")
+                    Me.DsStructImport.Devize.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "' AND codObiect=" & codObiect)(0)("AreCorespondent") = True
                     areSitPlata = True
                     codDeviz = CLng(rSit("codStructuraDoclib"))
                 End If
@@ -128,7 +128,7 @@ Partial Public Class frmImportDocLib
 
         Next
         'AC.018 inceput
-        If areSitPlata OrElse Me.DsStructImport.Investitii.Select("AreCorespondent=True").Length > 0 Then
+        If Me.DsStructImport.Devize.Select("AreCorespondent=True").Length > 0 OrElse Me.DsStructImport.Investitii.Select("AreCorespondent=True").Length > 0 Then
             'AC.018 sfarsit
             For Each r As DataRow In Me.DsStructImport.Obiecte.Select("AreCorespondent<>True")
                 ' Objects with no counterpart are appended in red at level 1000 with ISDP codes of
@@ -259,9 +259,13 @@ Partial Public Class frmImportDocLib
         ' Type 2 rows have an empty DenumireISDP, so the TipSituatiePlata test is what makes them
         ' bold.
         If r("TipSituatiePlata").ToString = CStr(2) OrElse r("DenumireISDP").ToString.IndexOf("NOU") > -1 OrElse r("DenumireISDP").ToString.IndexOf("NCS") > -1 Then
-            row.DefaultCellStyle.Font = New Font(dgvOferteSituatiiPlata.DefaultCellStyle.Font.SystemFontName, dgvOferteSituatiiPlata.DefaultCellStyle.Font.Size, FontStyle.Bold)
+            If row.DefaultCellStyle.Font Is Nothing OrElse Not row.DefaultCellStyle.Font.Bold Then
+                row.DefaultCellStyle.Font = New Font(dgvOferteSituatiiPlata.DefaultCellStyle.Font.SystemFontName, dgvOferteSituatiiPlata.DefaultCellStyle.Font.Size, FontStyle.Bold)
+            End If
         Else
-            row.DefaultCellStyle.Font = New Font(dgvOferteSituatiiPlata.DefaultCellStyle.Font.SystemFontName, dgvOferteSituatiiPlata.DefaultCellStyle.Font.Size, FontStyle.Regular)
+            If row.DefaultCellStyle.Font Is Nothing OrElse row.DefaultCellStyle.Font.Bold Then
+                row.DefaultCellStyle.Font = New Font(dgvOferteSituatiiPlata.DefaultCellStyle.Font.SystemFontName, dgvOferteSituatiiPlata.DefaultCellStyle.Font.Size, FontStyle.Regular)
+            End If
         End If
     End Sub
 
