@@ -126,6 +126,9 @@ Partial Public Class frmImportDocLib
                         preluareTt = 1
 
                     End If
+                Else
+                    cntMat = 0
+                    simbMat = ""
                 End If
             Else
                 ' A continuation line is longer than 56 characters and has empty index and symbol
@@ -305,10 +308,17 @@ Partial Public Class frmImportDocLib
             ElseIf (_tipImport = tipImportDoclib.situatiiplata) OrElse (_tipImport = tipImportDoclib.oferte AndAlso _tipFisierO60 <> tipFisierO60.faraRetetaFaraPreturi) Then
                 randuriRD.Add(CType(rowT, dsImportDocLib.FisierRow))
             End If
+            If Me.dsImportDL.Fisier.Rows.IndexOf(rowT) + 1 >= Me.dsImportDL.Fisier.Rows.Count Then
+                GoTo asdfg
+            End If
             Dim rowfin As dsImportDocLib.FisierRow = CType(Me.dsImportDL.Fisier.Rows(Me.dsImportDL.Fisier.Rows.IndexOf(rowT) + 1), dsImportDocLib.FisierRow)
 
             ' The limit comes from the estimate of the row after the block. It is that estimate's
-            ' codLinieIncepFooter, and the estimate must exist in Devize.
+            ' codLinieIncepFooter. When the block ends the file or that estimate is not in Devize,
+            ' no continuation lines are taken.
+            If Me.DsStructImport.Devize.Select("coddeviz=" & rowfin.codDeviz).Length = 0 Then
+                GoTo asdfg
+            End If
             Dim linieFin As Integer = CInt(Me.DsStructImport.Devize.Select("coddeviz=" & rowfin.codDeviz)(0)("codLinieIncepFooter").ToString)
 
             ' Price-less offers take no continuation lines, so the block is written as it stands.
@@ -410,7 +420,7 @@ asdfg:
                 randuriProcesate.Add(dr.codLinie)
             Next
         Catch ex As Exception
-            MessageBox.Show("XXX")
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
