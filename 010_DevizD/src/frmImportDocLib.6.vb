@@ -166,10 +166,10 @@ sari:
                 ' The material is looked up first in this estimate, then in any estimate, and the
                 ' first match wins. Without a match the weight stays 1 and the name and price stay
                 ' as parsed.
-                If DsStructImport.Materiale.Select("codMaterial='" & simbolResursa & "' AND codDeviz=" & row.codDeviz).GetUpperBound(0) > -1 Then
+                If DsStructImport.Materiale.Select("codMaterial='" & simbolResursa.Replace("'", "''") & "' AND codDeviz=" & row.codDeviz).GetUpperBound(0) > -1 Then
 
                     Dim rowMaterial As DataRow
-                    rowMaterial = DsStructImport.Materiale.Select("codMaterial='" & simbolResursa & "' AND codDeviz=" & row.codDeviz)(0)
+                    rowMaterial = DsStructImport.Materiale.Select("codMaterial='" & simbolResursa.Replace("'", "''") & "' AND codDeviz=" & row.codDeviz)(0)
                     greutateMaterial = CType(rowMaterial.Item("Greutate").ToString, Decimal)
                     If Me._preluareDenumire_C6 Then
                         denumireMaterial = rowMaterial.Item("Denumire").ToString
@@ -179,9 +179,9 @@ sari:
                         PUMaterial = CType(rowMaterial.Item("PretUnitar").ToString, Decimal)
                         row.PUMateriale = PUMaterial
                     End If
-                ElseIf DsStructImport.Materiale.Select("codMaterial='" & simbolResursa & "'").GetUpperBound(0) > -1 Then
+                ElseIf DsStructImport.Materiale.Select("codMaterial='" & simbolResursa.Replace("'", "''") & "'").GetUpperBound(0) > -1 Then
                     Dim rowMaterial As DataRow
-                    rowMaterial = DsStructImport.Materiale.Select("codMaterial='" & simbolResursa & "'")(0)
+                    rowMaterial = DsStructImport.Materiale.Select("codMaterial='" & simbolResursa.Replace("'", "''") & "'")(0)
                     greutateMaterial = CType(rowMaterial.Item("Greutate").ToString, Decimal)
                     If Me._preluareDenumire_C6 Then
                         denumireMaterial = rowMaterial.Item("Denumire").ToString
