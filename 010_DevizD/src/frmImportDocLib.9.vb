@@ -385,7 +385,7 @@ Partial Public Class frmImportDocLib
                    "			, 0" & vbCrLf & _
                    "			, ''" & vbCrLf & _
                    "			, CAST(1 AS BIT)" & vbCrLf & _
-                   "			, '" & TipResursa.ToString & "'" & vbCrLf & _
+                   "			, '" & utilDB.OptimizareStrForSql(Simbol, True) & "'" & vbCrLf & _
                    "			, ''" & vbCrLf & _
                    "			, ''" & vbCrLf & _
                    "			, '" & SursaPret.CatalogPredefinit.ToString & "'" & vbCrLf & _
