@@ -29,30 +29,30 @@ Public Class frmImportExcel
     End Sub
 
     Private Sub btnCauta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCauta.Click
-        Dim CautaFisier As OpenFileDialog
-        CautaFisier = New OpenFileDialog
-        CautaFisier.Filter = "Excel 2003|*.xls| Excel 2007|*.xlsx"
-        If CautaFisier.ShowDialog = Windows.Forms.DialogResult.OK Then
-            If CautaFisier.CheckFileExists = False Then
-                MessageBox.Show("Fisierul nu exista")
+        Using CautaFisier As New OpenFileDialog
+            CautaFisier.Filter = "Excel 2003|*.xls| Excel 2007|*.xlsx"
+            If CautaFisier.ShowDialog = Windows.Forms.DialogResult.OK Then
+                If CautaFisier.CheckFileExists = False Then
+                    MessageBox.Show("Fisierul nu exista")
+                End If
+                If CautaFisier.CheckPathExists = False Then
+                    MessageBox.Show("Calea catre fisier nu exista")
+                End If
+                txtCauta.Text = CautaFisier.FileName.ToString
+                Dim CaleFisier As String = txtCauta.Text.Trim
+                If CaleFisier = "" Then
+                    MessageBox.Show("Este necesar sa selectati fisierul")
+                    Exit Sub
+                End If
+                _caleFisier = CaleFisier
+                If Not bgw.IsBusy Then
+                    ' The grid stays unbound while the worker fills the DataSet. bgw_RunWorkerCompleted
+                    ' rebinds it once loading ends.
+                    dgvImport.DataSource = Nothing
+                    bgw.RunWorkerAsync()
+                End If
             End If
-            If CautaFisier.CheckPathExists = False Then
-                MessageBox.Show("Calea catre fisier nu exista")
-            End If
-            txtCauta.Text = CautaFisier.FileName.ToString
-            Dim CaleFisier As String = txtCauta.Text.Trim
-            If CaleFisier = "" Then
-                MessageBox.Show("Este necesar sa selectati fisierul")
-                Exit Sub
-            End If
-            _caleFisier = CaleFisier
-            If Not bgw.IsBusy Then
-                bgw.RunWorkerAsync()
-            End If
-            ' This binds the grid while the worker may still be running. bgw_RunWorkerCompleted
-            ' rebinds it once loading ends.
-            mysetup()
-        End If
+        End Using
     End Sub
 
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
@@ -61,16 +61,17 @@ Public Class frmImportExcel
         ' caption does nothing here.
         If btnImport.Text = "Import" Then
             btnCauta.Enabled = False
-            Dim f As New frmImportListaOfertaIntern(dtImport)
-            If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' Duplicate and expired prices are removed only after the offer dialog confirms
-                ' the import.
-                DevizD.PretMaterialOferta.StergePreturiDuplicateExpirate()
-                MessageBox.Show("Proces import succes")
-            Else
-                MessageBox.Show("Ati anulat procesul fereastra se va inchide")
-                Me.Dispose()
-            End If
+            Using f As New frmImportListaOfertaIntern(dtImport)
+                If f.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    ' Duplicate and expired prices are removed only after the offer dialog confirms
+                    ' the import.
+                    DevizD.PretMaterialOferta.StergePreturiDuplicateExpirate()
+                    MessageBox.Show("Proces import succes")
+                Else
+                    MessageBox.Show("Ati anulat procesul fereastra se va inchide")
+                    Me.Dispose()
+                End If
+            End Using
         ElseIf btnImport.Text = "Verifica" Then
             Dim verificare As Boolean
             Dim esteOk As Boolean = False
@@ -123,6 +124,11 @@ Public Class frmImportExcel
     Private Sub bgw_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
         pnlBgw.Visible = False
         pnlBgw.Enabled = False
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+            mysetup()
+            Exit Sub
+        End If
         ' Moves the Import button into its verification step.
         btnImport.Text = "Verifica"
         mysetup()
