@@ -22,6 +22,8 @@ Partial Public Class frmImportWinDev
 
             Dim dw_Art As Decimal = dsImportWD.Fisier.Select("coddeviz=" & _
                 row.codDeviz & " AND Pozitie=" & row.Pozitie & " AND Tip='" & _tipArticol & "'", "codLinie")(0).Item("Cantitate")
+            Dim cantitateRes As Decimal = row.Cantitate
+            If dw_Art <> 0 Then cantitateRes = cantitateRes / dw_Art
 
             Dim uniqueKeyResAt As Long
             uniqueKeyResAt = 0
@@ -33,7 +35,7 @@ Partial Public Class frmImportWinDev
 
             Dim sql As String = "INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInArticol, PozitieInDeviz, Cantitate, codLista, IndexManopera, IndexMaterial, IndexUtilaj, IndexTransport, SporManopera, SporMaterial, SporTransport, SporUtilaj, Sursa, UMLista) " & _
                 vbNewLine & "VALUES (" & codDevizBD & ", " & codGrupResursa & ", " & codResAt & ", " & uniqueKeyResAt & ", " & _
-                row.Pozitie & ", " & VirgulaInPunctDec(row.Cantitate / dw_Art) & ", 0, 0, 0, 0, 0, 0, 0, 0, 0, 'L', '')"
+                row.Pozitie & ", " & VirgulaInPunctDec(cantitateRes) & ", 0, 0, 0, 0, 0, 0, 0, 0, 0, 'L', '')"
             cmd.CommandText = sql
             cmd.ExecuteNonQuery()
 
