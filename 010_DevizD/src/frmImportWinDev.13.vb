@@ -188,7 +188,7 @@ Partial Public Class frmImportWinDev
             Try
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Throw
             End Try
         End If
         randuriImportate.Add(row.codLinie)
