@@ -175,6 +175,12 @@ Partial Public Class frmImportWinDev
 
     Private Sub bwImportOferteWinDev_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwImportOferteWinDev.RunWorkerCompleted
         Me.Enabled = True
+        If e.Error IsNot Nothing Then
+            Me.ProgressBar1.Visible = False
+            Me._frmImpExp.Enabled = True
+            MessageBox.Show("Importul nu s-a realizat!" & vbCrLf & e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         MessageBox.Show("Importul s-a realizat cu succes !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Me.ProgressBar1.Visible = False
@@ -312,6 +318,11 @@ Partial Public Class frmImportWinDev
 
     Private Sub bwPrelucrareFisWinDev_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwPrelucrareFisWinDev.RunWorkerCompleted
         Me.Enabled = True
+        If e.Error IsNot Nothing Then
+            Me.ProgressBar1.Visible = False
+            MessageBox.Show("Popularea devizelor nu s-a realizat!" & vbCrLf & e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         MessageBox.Show("Populare devize terminata")
         Me.ProgressBar1.Visible = False
         ' Starts at 1 and adds one step per four articles, e.g. 10 articles give 10 \ 4 = 2, so
