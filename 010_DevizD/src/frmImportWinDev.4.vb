@@ -53,11 +53,10 @@ Partial Public Class frmImportWinDev
             rowManopera = dsImportWD.Fisier.Rows(idx + 1)
             Dim manopera As Decimal = FormatareNumarComplexa(rowManopera.Linie.Substring(_manopera.IndexInceput, rowManopera.Linie.Length - _manopera.IndexInceput).Trim)
             pumanop = manopera / cantitate
-            ' -1 stays when the labour line has no surcharge block, and it is then stored, because
-            ' only zero values are left unwritten.
-            Dim sporMat As Decimal = -1
-            Dim sporMan As Decimal = -1
-            Dim sporUtil As Decimal = -1
+            ' 0 stays when the labour line has no surcharge block, and zero values are left unwritten.
+            Dim sporMat As Decimal = 0
+            Dim sporMan As Decimal = 0
+            Dim sporUtil As Decimal = 0
             ' Surcharges are read only when "Sp.mat" starts at column 13 of the labour line. Each
             ' value sits right after its six-character marker, and "**" counts as zero.
             If rowManopera.Linie.IndexOf("Sp.mat") = 13 Then
@@ -124,7 +123,7 @@ Partial Public Class frmImportWinDev
                     Dim continua As Boolean = True
                     While continua
                         denumire = denumire.Substring(1).Trim
-                        If Not IsNumeric(denumire.Substring(0, 1)) Then
+                        If denumire = "" OrElse Not IsNumeric(denumire.Substring(0, 1)) Then
                             continua = False
                         End If
                     End While
@@ -308,7 +307,7 @@ Partial Public Class frmImportWinDev
                     Dim continua As Boolean = True
                     While continua
                         denCap = denCap.Substring(1).Trim
-                        If Not IsNumeric(denCap.Substring(0, 1)) Then
+                        If denCap = "" OrElse Not IsNumeric(denCap.Substring(0, 1)) Then
                             continua = False
                         End If
                     End While
