@@ -157,7 +157,7 @@ Partial Public Class frmImportWinDev
         Do
             nextRow = CType(dsImportWD.Fisier.Rows(dsImportWD.Fisier.Rows.IndexOf(nextRow) + 1), dsImportWinDev.FisierRow)
             If randuriProcesate.IndexOf(nextRow.codLinie) <= -1 Then
-                If Not found AndAlso nextRow.Linie.IndexOf("Reteta normei " & Replace(row.Simbol, "*", "[*]")) > -1 Then
+                If Not found AndAlso nextRow.Linie.IndexOf("Reteta normei " & row.Simbol) > -1 Then
                     found = True
                     If randuriProcesate.IndexOf(nextRow.codLinie) = -1 Then
                         randuriProcesate.Add(nextRow.codLinie)
@@ -198,7 +198,7 @@ Partial Public Class frmImportWinDev
                                             foundExtras = True
                                         End If
                                     End If
-                                ElseIf nextRow.Linie.IndexOf("Reteta normei " & Replace(row.Simbol, "*", "[*]")) > -1 Then
+                                ElseIf nextRow.Linie.IndexOf("Reteta normei " & row.Simbol) > -1 Then
                                     found = True
                                     nextRow = CType(dsImportWD.Fisier.Rows(dsImportWD.Fisier.Rows.IndexOf(nextRow) + 1), dsImportWinDev.FisierRow)
                                     Exit Do
