@@ -180,10 +180,10 @@ Partial Public Class frmImportWinDev
                     Dim Greutate As Decimal = 1
                     ' The weight comes from the same estimate first, then from any estimate with
                     ' that material code. If neither has one, it stays 1.
-                    If DsStructImport.Materiale.Select("codMaterial='" & simbolCmp & "' AND codDeviz=" & row.codDeviz).GetUpperBound(0) > -1 Then
-                        Greutate = CType(DsStructImport.Materiale.Select("codMaterial='" & simbolCmp & "' AND codDeviz=" & row.codDeviz)(0)("Greutate").ToString, Decimal)
-                    ElseIf DsStructImport.Materiale.Select("codMaterial='" & simbolCmp & "'").GetUpperBound(0) > -1 Then
-                        Greutate = CType(DsStructImport.Materiale.Select("codMaterial='" & simbolCmp & "'")(0)("Greutate").ToString, Decimal)
+                    If DsStructImport.Materiale.Select("codMaterial='" & simbolCmp.Replace("'", "''") & "' AND codDeviz=" & row.codDeviz).GetUpperBound(0) > -1 Then
+                        Greutate = CType(DsStructImport.Materiale.Select("codMaterial='" & simbolCmp.Replace("'", "''") & "' AND codDeviz=" & row.codDeviz)(0)("Greutate").ToString, Decimal)
+                    ElseIf DsStructImport.Materiale.Select("codMaterial='" & simbolCmp.Replace("'", "''") & "'").GetUpperBound(0) > -1 Then
+                        Greutate = CType(DsStructImport.Materiale.Select("codMaterial='" & simbolCmp.Replace("'", "''") & "'")(0)("Greutate").ToString, Decimal)
                     End If
                     tmpArt.Greutate = Greutate
                 End If
@@ -223,10 +223,11 @@ Partial Public Class frmImportWinDev
 
 
         ' Scans forward from the row after codLinieReteta. Rows shorter than 33 characters are
-        ' skipped. The loop ends only when an Articol row is found.
+        ' skipped. The loop ends when an Articol row is found or the table ends.
         Do
 
             index = dsImportWD.Fisier.Rows.IndexOf(row)
+            If index + 1 >= dsImportWD.Fisier.Rows.Count Then Exit Do
             row = CType(dsImportWD.Fisier.Rows(index + 1), dsImportWinDev.FisierRow)
 
             'verificam daca randul nu e gol
