@@ -276,8 +276,8 @@ ByVal Simbol As String, ByVal Denumire As String, ByVal UM As String, ByVal Pret
         Dim strSql As String = ""
         If Optim.getLongValue(utilDB.executeScalar(" SELECT COUNT(codDeviz) FROM ResursaDecont  WHERE codDeviz=" & CType(codDeviz, String) & _
          " AND codDecont=" & CType(codDecont, String) & " AND codResursa=" & CType(codResursa, String), cnn, tran)) = 0 Then
-            ' CType of the enum to String gives its number for the Tip column, while ToString
-            ' gives its name for Simbol. I1_SeteazaSporPretResursa_ValoareTotala reads Tip back as
+            ' CType of the enum to String gives its number for the Tip column, while Simbol
+            ' takes the caller's symbol. I1_SeteazaSporPretResursa_ValoareTotala reads Tip back as
             ' an integer, so Tip must stay numeric.
             strSql = _
                 "	INSERT INTO ResursaDecont" & vbCrLf & _
@@ -384,7 +384,7 @@ ByVal Simbol As String, ByVal Denumire As String, ByVal UM As String, ByVal Pret
                 "			, 0" & vbCrLf & _
                 "			, ''" & vbCrLf & _
                 "			, CAST(1 AS BIT)" & vbCrLf & _
-                "			, '" & TipResursa.ToString() & "'" & vbCrLf & _
+                "			, '" & Replace(Simbol, "'", "''") & "'" & vbCrLf & _
                 "			, ''" & vbCrLf & _
                 "			, ''" & vbCrLf & _
                 "			, '" & utilListePreturi.SursaPret.DevizD.ToString() & "'" & vbCrLf & _
