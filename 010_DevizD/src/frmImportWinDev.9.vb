@@ -33,7 +33,7 @@ Partial Public Class frmImportWinDev
                         primulRand = 0
                         ultimulRand = dsImportWD.Fisier.Rows.Count - 1
                         indexRand = primulRand
-                        Do
+                        Do While indexRand <= ultimulRand
                             Dim rand As dsImportWinDev.FisierRow = CType(dsImportWD.Fisier.Rows(indexRand), dsImportWinDev.FisierRow)
                             ' The populate routines record every row they consume, so rows
                             ' belonging to an already-read article are skipped here. Progress is
@@ -64,7 +64,7 @@ Partial Public Class frmImportWinDev
                                 indexRand += 1
                                 bwPrelucrareFisWinDev.ReportProgress(1)
                             End If
-                        Loop While indexRand < ultimulRand
+                        Loop
                         ' Runs after the body because it relies on randuriProcesate to ignore rows
                         ' already consumed.
                         populeazaFooterDevize(randuriProcesate, CInt(nodDeviz.Tag.ToString()))
@@ -144,6 +144,7 @@ Partial Public Class frmImportWinDev
                 Dim cuvinte() As String = eliminareSpatiiArrString(textLinie.Split(New Char() {"-"c, ":"c, "%"c, "="c, " "c}))
                 Dim indexCuvant As Integer
                 For indexCuvant = 0 To cuvinte.GetUpperBound(0)
+                    If IsNumeric(cuvinte(indexCuvant).Trim()) Then Exit For
                     denumire = denumire & cuvinte(indexCuvant).Trim() & " "
                 Next
                 denumire = denumire.Trim()
