@@ -145,7 +145,7 @@ Partial Public Class frmIndicatoare
         ''' completed.
         ''' </summary>
         Public Function start(ByRef backW As System.ComponentModel.BackgroundWorker) As Long
-            ' The connection opened here is never closed by this class.
+            ' The connection opened here is closed when the paste ends.
             Dim cnn As New SqlConnection(utilDB.dataBaseConnectionString)
             cnn.Open()
             Dim tran As SqlTransaction = cnn.BeginTransaction
@@ -158,6 +158,8 @@ Partial Public Class frmIndicatoare
             Catch ex As Exception
                 tran.Rollback()
                 Throw ex
+            Finally
+                cnn.Close()
             End Try
 
             Return _codNouResursa
@@ -498,7 +500,7 @@ Partial Public Class frmIndicatoare
 
         ' Only variant nodes open the usage window. Subtracting IndexVar gives the table code,
         ' e.g. 4000000000000123 becomes 123.
-        If dSrow.ImageIndex = enum_ImageIndex.Variante Then
+        If Not IsNothing(dSrow) AndAlso dSrow.ImageIndex = enum_ImageIndex.Variante Then
             ' A single usage window is reused, and a new one is created only when none exists or
             ' the previous one was closed.
             If IsNothing(_frmUtilizare) OrElse _frmUtilizare.IsDisposed Then
