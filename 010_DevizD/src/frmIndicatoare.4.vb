@@ -225,6 +225,9 @@ Partial Public Class frmIndicatoare
 
     Private Sub dgvExplorer_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvExplorer.CellDoubleClick
         Dim codNod As Long
+        If IsNothing(dgvExplorer.CurrentRow) Then
+            Return
+        End If
         Dim randCurent As dsDate.TreeViewSourceRow = Me(dgvExplorer.CurrentRow)
         codNod = randCurent.codNod
         ' Folder rows navigate the tree. Any other row needs editor rights before anything
@@ -341,7 +344,10 @@ Partial Public Class frmIndicatoare
                     Else
                         ghilimea = String.Empty
                     End If
-                    sql = "SELECT COUNT(*) FROM " & tabela & " WHERE " & coloana & " = '" & utilDB.OptimizareStrForSql(valoareaPropusa, True) & "' " & vbCrLf & "AND " & cheiePrimara & " <> " & codTabela & vbCrLf & "AND " & cheieStraina & " = " & codParinteTabela
+                    sql = "SELECT COUNT(*) FROM " & tabela & " WHERE " & coloana & " = '" & utilDB.OptimizareStrForSql(valoareaPropusa, True) & "' " & vbCrLf & "AND " & cheiePrimara & " <> " & codTabela
+                    If Not String.IsNullOrEmpty(cheieStraina) Then
+                        sql = sql & vbCrLf & "AND " & cheieStraina & " = " & codParinteTabela
+                    End If
                     ' Only Denumire and Simbol must be unique, and only among rows with the same
                     ' parent, excluding the row being edited. Because AndAlso short-circuits, the
                     ' count query runs only when verificaUnicitate is true. A False result means
