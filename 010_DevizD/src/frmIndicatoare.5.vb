@@ -312,7 +312,7 @@ Partial Public Class frmIndicatoare
                 If Not String.IsNullOrEmpty(codNormeCompuse) Then
                     Dim codNormaCompusa As Long
                     For Each cod As String In codNormeCompuse.Split(",")
-                        codNormaCompusa = cod
+                        codNormaCompusa = CLng(cod) + 5000000000000000
                         rowSelected = _dtTree.FindBycodNod(codNormaCompusa)
                         If Not IsNothing(rowSelected) Then
                             rowSelected.Delete()
@@ -439,7 +439,7 @@ Partial Public Class frmIndicatoare
         ' anywhere. For example, "beton armat" gives (Denumire LIKE 'beton%' AND Denumire LIKE
         ' '%armat%'). Consecutive spaces give an empty word, whose '%%' term matches any name.
         For Each subString As String In text.Split(" ")
-            actualFiltru &= subString.Trim() & "%'"
+            actualFiltru &= subString.Trim().Replace("'", "''") & "%'"
             actualFiltru &= " AND Denumire LIKE '%"
         Next
         ' Strips the trailing connector that the loop adds after the last word.
