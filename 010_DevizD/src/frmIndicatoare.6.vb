@@ -248,6 +248,9 @@ Partial Public Class frmIndicatoare
                                 Catch ex As Exception
                                     cmd.Transaction.Rollback()
                                     MessageBox.Show(ex.Message & vbCrLf & ex.StackTrace, "Eroare Paste", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                    frmWinDoc.getUniqueInstance().MultiProgressBar1.dataSource = Nothing
+                                    _qCoduriCopy.Clear()
+                                    Exit Sub
                                 Finally
                                     cmd.Connection.Close()
                                 End Try
