@@ -174,6 +174,7 @@ ORDER BY RN.SimbolIndicator, RN.SimbolCapitol, RN.SimbolArticol,
         Do Until Not coduriVar.Contains(", , ")
             coduriVar = coduriVar.Replace(", , ", ", ")
         Loop
+        If coduriVar.EndsWith(", ") Then coduriVar = coduriVar.Substring(0, coduriVar.Length - 2)
         ' Drops the leading ", " added before the first item. ", 7" becomes "7".
         If coduriVar.Length > 0 Then coduriVar = coduriVar.Substring(2)
         Return coduriVar
@@ -199,6 +200,7 @@ ORDER BY RN.SimbolIndicator, RN.SimbolCapitol, RN.SimbolArticol,
         Do Until Not coduriVar.Contains(", , ")
             coduriVar = coduriVar.Replace(", , ", ", ")
         Loop
+        If coduriVar.EndsWith(", ") Then coduriVar = coduriVar.Substring(0, coduriVar.Length - 2)
         If coduriVar.Length > 0 Then coduriVar = coduriVar.Substring(2)
         Return coduriVar
     End Function
