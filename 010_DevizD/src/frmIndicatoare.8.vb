@@ -173,10 +173,10 @@ Partial Public Class frmIndicatoare
                 If CType(dsRap.ReteteExplicitate.Rows(i - 1), DSRapoarte.ReteteExplicitateRow).SimbolIndicator <> row.SimbolIndicator AndAlso IsNothing(dsRap.SpecInd.FindBySimbolIndicator(row.SimbolIndicator)) Then
                     dsRap.SpecInd.AddSpecIndRow(row.SimbolIndicator, "")
                 End If
-                If CType(dsRap.ReteteExplicitate.Rows(i - 1), DSRapoarte.ReteteExplicitateRow).SimbolCapitol <> row.SimbolCapitol AndAlso IsNothing(dsRap.SpecInd.FindBySimbolIndicator(row.SimbolCapitol)) Then
+                If CType(dsRap.ReteteExplicitate.Rows(i - 1), DSRapoarte.ReteteExplicitateRow).SimbolCapitol <> row.SimbolCapitol AndAlso Not dsRap.SpecCap.Any(Function(c) c.SimbolCapitol = row.SimbolCapitol) Then
                     dsRap.SpecCap.AddSpecCapRow(row.SimbolCapitol, "")
                 End If
-                If CType(dsRap.ReteteExplicitate.Rows(i - 1), DSRapoarte.ReteteExplicitateRow).SimbolArticol <> row.SimbolArticol AndAlso IsNothing(dsRap.SpecInd.FindBySimbolIndicator(row.SimbolArticol)) Then
+                If CType(dsRap.ReteteExplicitate.Rows(i - 1), DSRapoarte.ReteteExplicitateRow).SimbolArticol <> row.SimbolArticol AndAlso Not dsRap.SpecArt.Any(Function(a) a.SimbolArticol = row.SimbolArticol) Then
                     dsRap.SpecArt.AddSpecArtRow(row.SimbolArticol, "")
                 End If
             End If
@@ -260,8 +260,11 @@ Partial Public Class frmIndicatoare
         If index > -1 Then
             Dim text As String = String.Empty
             Dim adaug As Boolean = False
-            ' The search is limited to the markup between the anchor and the next "<br>" after it.
-            Dim textCauta As String = textHTML.Substring(index, textHTML.Substring(index).IndexOf("<br>"))
+            ' The search is limited to the markup between the anchor and the next "<br>" after it,
+            ' or the end of the markup when there is none.
+            Dim lungimeCauta As Integer = textHTML.Substring(index).IndexOf("<br>")
+            If lungimeCauta < 0 Then lungimeCauta = textHTML.Length - index
+            Dim textCauta As String = textHTML.Substring(index, lungimeCauta)
             ' Only characters after a '>' are collected, and the loop stops at the first '<',
             ' space or CR once something is collected. For `<a name="X"><b>1.2 Title</b>` the
             ' result is "1.2", the first word of the visible title.
@@ -342,8 +345,11 @@ Partial Public Class frmIndicatoare
 
         ' Copies are chained: each completion starts the next queued element. The form's controls
         ' are re-enabled only once the queue is empty.
+        If Not IsNothing(e.Error) Then
+            MessageBox.Show(e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         If _qCoduriCopy.Count = 0 Then
-            If _codNouPaste > 0 Then
+            If IsNothing(e.Error) AndAlso _codNouPaste > 0 Then
                 Me.Show()
 
                 frmWinDoc.getUniqueInstance().MultiProgressBar1.dataSource = Nothing
