@@ -30,7 +30,7 @@ Partial Public Class frmIndicatoare
             Me.Cursor = Cursors.WaitCursor
 
             If _dtList.TableName.Length = 0 Then _dtList.TableName = "Default"
-            indexNod = indexBazaNod
+            indexNod = indexBazaNod(codNod)
             Select Case indexNod
                 ' A start node of level 0 or a collection searches from indicators down, an
                 ' indicator from chapters down, and a chapter from norms down. Any other level
@@ -405,7 +405,8 @@ Partial Public Class frmIndicatoare
                             ' The tree display name is the symbol followed by the tooltip. The old
                             ' tooltip is cut out and the new text appended. Example: name "A1
                             ' Beton", tooltip "Beton", new value "Zidarie" gives "A1 Zidarie".
-                            Dim denNoua As String = trvRow.Denumire.Replace(trvRow.ToolTip, "") & valNoua
+                            Dim denNoua As String = trvRow.Denumire & valNoua
+                            If Not String.IsNullOrEmpty(trvRow.ToolTip) Then denNoua = trvRow.Denumire.Replace(trvRow.ToolTip, "") & valNoua
                             ' Each field is compared before it is set, so an unchanged row gets no
                             ' write.
                             If trvRow.Denumire <> denNoua Then trvRow.Denumire = denNoua
@@ -468,7 +469,7 @@ Partial Public Class frmIndicatoare
                     Dim trvRow As DSDate.TreeViewSourceRow = Nothing
                     Try
                         ' A grid row with no bound data row yields Nothing and is skipped.
-                        trvRow = CType(CType(dgvExplorer.Rows(e.RowIndex).DataBoundItem, DataRowView).Row, DSDate.TreeViewSourceRow)
+                        If Not IsNothing(dgvExplorer.Rows(e.RowIndex).DataBoundItem) Then trvRow = CType(CType(dgvExplorer.Rows(e.RowIndex).DataBoundItem, DataRowView).Row, DSDate.TreeViewSourceRow)
                     Catch ex As IndexOutOfRangeException
                         trvRow = Nothing
                     End Try
@@ -524,7 +525,7 @@ Partial Public Class frmIndicatoare
 
         If Not IsNothing(dgvExplorer.CurrentRow) Then codSel = CLng(dgvExplorer.CurrentRow.Cells(dgcolCod.Name).Value)
 
-        Dim expandat As Boolean = trvIndicatoare.SelectedNode.IsExpanded
+        Dim expandat As Boolean = Not IsNothing(trvIndicatoare.SelectedNode) AndAlso trvIndicatoare.SelectedNode.IsExpanded
 
         mySetupTree()
         mySetupList()
@@ -558,7 +559,7 @@ Partial Public Class frmIndicatoare
     Public ReadOnly Property getArboreGenealogic(ByVal nod As DataSourceTreeNode) As Generic.Stack(Of Long)
         Get
             Dim coduri As New Generic.Stack(Of Long)
-            addParintii(nod, coduri)
+            If Not IsNothing(nod) Then addParintii(nod, coduri)
             Return coduri
         End Get
     End Property
