@@ -188,6 +188,7 @@ Public Class frmInlocuireArticolInInvestitie
                     cmdSql = New SqlCommand("", conSQL, traSQL)
                     cmdSql.CommandTimeout = conSQL.ConnectionTimeout
                     Dim listaDevize As New List(Of Long)
+                    Dim randuriInlocuite As New List(Of dsDeviz.CautareArticoleInDevizRow)
 
                     For Each row As dsDeviz.CautareArticoleInDevizRow In Me._dsInlocuire.CautareArticoleInDeviz.Select("SelectatInlocuire")
                         Dim newCodGrupResursa As Long
@@ -257,7 +258,7 @@ Public Class frmInlocuireArticolInInvestitie
                             listaDevize.Add(row.codDeviz)
                         End If
 
-                        row.Delete()
+                        randuriInlocuite.Add(row)
 
                     Next
 
@@ -288,7 +289,12 @@ Public Class frmInlocuireArticolInInvestitie
                     Next
 
                     traSQL.Commit()
+                    For Each rowInlocuit As dsDeviz.CautareArticoleInDevizRow In randuriInlocuite
+                        rowInlocuit.Delete()
+                    Next
                     MessageBox.Show("Inlocuire cu succes")
+                Catch ex As Exception
+                    MessageBox.Show("Inlocuirea nu a fost efectuata: " & ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Finally
                     Try
                         traSQL.Rollback() 'ceea ce este deja comis, nu va fi anulat la rollback (!!!)
