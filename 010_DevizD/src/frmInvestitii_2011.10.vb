@@ -44,6 +44,7 @@ Partial Public Class frmInvestitii_2011
         ' never reset back to False.
         Dim DeschidereFortata As Boolean
         DeschidereFortata = False
+        Dim alegereNumaiCitire As Boolean = False
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         '' Inserare validare pentru ca sa nu se permita deschiderea bazei de pret in cazul in care
         '' lucreaza cineva in devize
@@ -114,6 +115,7 @@ Partial Public Class frmInvestitii_2011
                 ' ContinueAndDeblock leaves DeschidereFortata as the earlier prompts set it. Only
                 ' this choice forces it.
                 DeschidereFortata = True
+                alegereNumaiCitire = True
             Else
                 Exit Sub
             End If
@@ -185,6 +187,7 @@ Partial Public Class frmInvestitii_2011
         ' The two flags are independent. With both on, two forms open; with neither on, nothing
         ' opens after all the checks.
         If GarneTo.Utilitare.SetariFormatare.Activeaza_Baza_Pret_vechi Then
+            If alegereNumaiCitire Then tipEditor = enum_TipEditor.NumaiCitire
             Dim frmLista As frmLista = frmLista.getInstance(codInvestitieSelectata, codInvestitieSelectata, Nothing, tipEditor, pornireInitiala, utilDB.dataBaseConnectionString, False)
             frmLista.MdiParent = Me.MdiParent
             frmLista.BringToFront()
@@ -336,6 +339,8 @@ Partial Public Class frmInvestitii_2011
             UtilInv.PreluareAliasuriDevize(listaCoduriSelectate)
         ElseIf trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = 100 Then
             UtilInv.PreluareAliasuriDevize(trvInvestitii.SelectedDataSourceNode.codNod.ToString)
+        Else
+            Exit Sub
         End If
 
         MessageBox.Show("Aliasurile au fost preluate cu succes", "Informatie", MessageBoxButtons.OK, MessageBoxIcon.Information)
