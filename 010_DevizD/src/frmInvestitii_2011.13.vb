@@ -386,6 +386,7 @@ endEvent:
 		' A single click toggles a boolean cell, but only when its background marks it as
 		' editable. EndEdit then raises the value-changed handling that saves it.
 		If e.ColumnIndex >= 0 And e.RowIndex >= 0 AndAlso _
+			_dtGrupuriColoane.FindByDenumire(dgvInvestitiiStructura.Columns(e.ColumnIndex).Name) IsNot Nothing AndAlso _
 			_dtGrupuriColoane.FindByDenumire(dgvInvestitiiStructura.Columns(e.ColumnIndex).Name).TipColoana.ToLower = "boolean" AndAlso _
 			dgvInvestitiiStructura.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil Then
 
