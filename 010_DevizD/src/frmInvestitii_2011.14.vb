@@ -328,11 +328,11 @@ Partial Public Class frmInvestitii_2011
                     ' The command timeout reuses the connection timeout in seconds.
                     cmd.CommandTimeout = cn.ConnectionTimeout
 
-                    ' The investment's own code is followed by its substructure codes, and the
-                    ' estimate codes are looked up for all of them.
-                    Dim codVarf As String = codInvestitieCalculata.ToString & UtilInv.getCoduriSubStructuri(codInvestitieCalculata.ToString, cn, trans, True, False, "")
-                    Dim codDev As String = UtilInv.getCoduriDeviz(codVarf, cn, trans)
                     Try
+                        ' The investment's own code is followed by its substructure codes, and the
+                        ' estimate codes are looked up for all of them.
+                        Dim codVarf As String = codInvestitieCalculata.ToString & UtilInv.getCoduriSubStructuri(codInvestitieCalculata.ToString, cn, trans, True, False, "")
+                        Dim codDev As String = UtilInv.getCoduriDeviz(codVarf, cn, trans)
                         ' With no estimates found, nothing is calculated, but the transaction
                         ' still commits and the node reloads.
                         If codDev.Length > 0 Then
