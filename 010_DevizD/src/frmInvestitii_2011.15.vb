@@ -59,7 +59,7 @@ Partial Public Class frmInvestitii_2011
                     If Structura.AreElementeBlocateDeAltii(getLongValue(dr("codNod")), False) Then
                         deviz_blocat = True
                         MessageBox.Show("Functia nu se permite deoarece exista devize utilizate de alti utilizatori")
-                        Exit Sub
+                        Exit For
                     Else
                         Dim cod As Long = getLongValue(dr("codNod"))
 
@@ -142,6 +142,8 @@ Partial Public Class frmInvestitii_2011
 
                 If Structura.AreElementeBlocateDeAltii(getLongValue(dr("codNod")), False) Then
                     MessageBox.Show("Nu se pot copia elementele selectate deoarece exista alti utilizatori care lucreaza pe acestea")
+                    _nivelParintePaste = CType(0L, Utilitare.enum_NivelStructuri)
+                    _coduri_Copy.Clear()
                     Exit Sub
                 Else
                     Dim cod As Long = getLongValue(dr("codNod"))
@@ -317,10 +319,9 @@ Partial Public Class frmInvestitii_2011
                     ' dc avea ceva in coduri_continue daca exista de exemplu si comparativul si progresul era nevoie sa se realizeze doar pt comparativ. 
                     ' dupa ce se facea acest pas inainte trecea pasul urmator acum continua pasul 
                     If Not valida Then
-                        ' Return leaves the whole handler, not only this item. Sources moved
-                        ' earlier in the loop stay moved, the cut list is kept and the tree is not
-                        ' reloaded.
-                        Return
+                        ' Only this item is skipped. The remaining sources are still moved, the
+                        ' tree is reloaded and the cut list is emptied after the loop.
+                        Continue For
                     End If
 
 
