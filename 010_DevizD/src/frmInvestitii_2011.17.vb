@@ -66,6 +66,7 @@ Partial Public Class frmInvestitii_2011
             Catch ex As Exception
 
             End Try
+            conn.Close()
         End Try
 
         frmCronometru_timpIntermediar("1 - Recalculare liste echipamente")
@@ -77,6 +78,7 @@ Partial Public Class frmInvestitii_2011
         ' 3) calculez devize
         If String.IsNullOrEmpty(CoduriDevize) = False Then
             Try
+                conn.Open()
                 cmd.Transaction = cmd.Connection.BeginTransaction
                 utilCalculDecontDeviz.CalculareDevize(CoduriDevize, cmd, False)
 
@@ -107,8 +109,8 @@ Partial Public Class frmInvestitii_2011
         ' 4) calculez structura
 
         Try
-            ' When no estimate codes were found, step 3 never closed the connection, and opening
-            ' an open connection throws, so that error is ignored here.
+            ' Steps 1 and 3 close the connection, so it is opened again here; an error from
+            ' opening it is ignored.
             conn.Open()
         Catch ex As Exception
         End Try
