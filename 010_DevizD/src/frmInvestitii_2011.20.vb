@@ -188,18 +188,19 @@ Partial Public Class frmInvestitii_2011
     ''' </summary>
     Private Sub CalculInversEchipamente(ByVal tipSpor As TipSporAdaugat)
         If tipSpor = TipSporAdaugat.IndexarePreturiResurse Then
-            Dim fIndexare As New frmIndexarePreturiListaEch
-            If fIndexare.ShowDialog = DialogResult.OK Then
-                Dim procent As Decimal = fIndexare.Procent
-                Dim codNod As String = trvInvestitii.SelectedDataSourceNode.codNod.ToString
-                Dim ue As New clsUpdatePreturiListaEchipamente(codNod, procent)
-                ' A success message appears only when ue.OK is set. Otherwise nothing is reported
-                ' here.
-                If ue.OK Then
-                    MessageBox.Show("Indexare succes!")
+            Using fIndexare As New frmIndexarePreturiListaEch
+                If fIndexare.ShowDialog = DialogResult.OK Then
+                    Dim procent As Decimal = fIndexare.Procent
+                    Dim codNod As String = trvInvestitii.SelectedDataSourceNode.codNod.ToString
+                    Dim ue As New clsUpdatePreturiListaEchipamente(codNod, procent)
+                    ' A success message appears only when ue.OK is set. Otherwise nothing is reported
+                    ' here.
+                    If ue.OK Then
+                        MessageBox.Show("Indexare succes!")
 
+                    End If
                 End If
-            End If
+            End Using
         End If
     End Sub
 
@@ -364,9 +365,9 @@ Partial Public Class frmInvestitii_2011
                 ListSporuriDeviz_Structura.Add(getStringResporireValoare("", ResetareSporInitial, "SporTransportArticol", sporTraTRA))
             Else
                 ListSporuriDeviz_Structura.Add(getStringResporireValoare("", ResetareSporInitial, "SporPretTRAart", sporTraTRA))
-            End If
 
-            ListSporuriDeviz_Structura.Add(getStringResporireValoare("", ResetareSporInitial, PrefixSpor.ToString & "TransportArticol", sporTraTRA))
+                ListSporuriDeviz_Structura.Add(getStringResporireValoare("", ResetareSporInitial, PrefixSpor.ToString & "TransportArticol", sporTraTRA))
+            End If
         End If
 
 
