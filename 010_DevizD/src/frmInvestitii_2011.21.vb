@@ -354,7 +354,7 @@ Partial Public Class frmInvestitii_2011
                     If tsb.Text = valTipRaportSelectat Then
                         tsbTipRaportSelectat = tsb
                     End If
-                    _listaButoaneDejaAdaugateTipRaport.Add(dr.TipRaport)
+                    _listaButoaneDejaAdaugateTipRaport.Add(dr.TipRaport.Trim)
                 End If
             Next
 
@@ -389,7 +389,7 @@ Partial Public Class frmInvestitii_2011
                     If tsb.Text = valTipCumulatSelectat Then
                         tsbTipCumulatSelectat = tsb
                     End If
-                    _listaButoaneDejaAdaugateTipCumulat.Add(dr.TipCumulat)
+                    _listaButoaneDejaAdaugateTipCumulat.Add(dr.TipCumulat.Trim)
                 End If
             Next
 
@@ -417,7 +417,7 @@ Partial Public Class frmInvestitii_2011
                 ' this settlement, and the bottom label names the settlement's parent.
                 Case 1002, 1009       'breviare Proprie
                     Dim codStructuraInSP As Long = Optim.getLongValue(utilDB.executeScalar("SELECT codStructuraSituatiePlata FROM Link_SituatiiPlata_Decont WHERE codStructuraDecont=" & _codStructuraFillRapoarte))
-                    Me.lblRapoarteSus.Text = "Rapoarte: " & utilDB.executeScalar("SELECT Denumire FROM Structura WHERE codStructura=" & codStructuraInSP).ToString
+                    Me.lblRapoarteSus.Text = "Rapoarte: " & Convert.ToString(utilDB.executeScalar("SELECT Denumire FROM Structura WHERE codStructura=" & codStructuraInSP))
                     Me.lblRapoarteJos.Text = "       >>> " & utilDB.executeScalar("SELECT Denumire FROM Structura WHERE codStructura=(SELECT codParinte FROM Structura WHERE codStructura=(" & _codStructuraFillRapoarte & "))").ToString
                 Case Else
                     Me.lblRapoarteSus.Text = "Rapoarte: " & utilDB.executeScalar("SELECT Denumire FROM Structura WHERE codStructura=" & _codStructuraFillRapoarte).ToString
