@@ -191,9 +191,10 @@ Partial Class frmInvestitii_2011
                         Dim codDevizOrGen As Long = nod.codNod
                         Dim readOnly_ As Boolean = False
 
-                        ' This Select has no BlocatDeGarneTo case, so that state falls to Case
-                        ' Else, goes through the price base check and takes the lock.
+                        ' BlocatDeGarneTo opens read-only without asking, as for estimates.
                         Select Case Utilizatori.DevizBlocat(codDevizOrGen)
+                            Case Utilizatori.enum_RestrictieStructura.BlocatDeGarneTo
+                                readOnly_ = True
                             Case Utilizatori.enum_RestrictieStructura.BlocatDarAdmin, Utilizatori.enum_RestrictieStructura.BlocatDeAltul
                                 Dim actiune As String = decizieActiuneDevizBlocat(codDevizOrGen, nod.Text)
                                 If actiune = Retry Then
