@@ -372,13 +372,17 @@ Partial Public Class frmInvestitii_2011
     Public Function calculeazaMaxSelectie() As String
         If dgvInvestitiiStructura.SelectedCells.Count = 0 Then Return "0"
         Dim max As Decimal = 0
+        Dim gasitMax As Boolean = False
         For Each cell As DataGridViewCell In dgvInvestitiiStructura.SelectedCells
             If Not IsDBNull(cell.Value) AndAlso _
             (cell.ValueType Is Type.GetType("System.Double") OrElse _
             cell.ValueType Is Type.GetType("System.Decimal") OrElse _
             cell.ValueType Is Type.GetType("System.Int32") OrElse _
             cell.ValueType Is Type.GetType("System.Int64")) Then
-                If CType(cell.Value, Decimal) > max Then max = CType(cell.Value, Decimal)
+                If Not gasitMax OrElse CType(cell.Value, Decimal) > max Then
+                    max = CType(cell.Value, Decimal)
+                    gasitMax = True
+                End If
             End If
         Next
         Return max.ToString
@@ -386,14 +390,18 @@ Partial Public Class frmInvestitii_2011
 
     Public Function calculeazaMinSelectie() As String
         If dgvInvestitiiStructura.SelectedCells.Count = 0 Then Return "0"
-        Dim min As Decimal = 999999999999D
+        Dim min As Decimal = 0
+        Dim gasitMin As Boolean = False
         For Each cell As DataGridViewCell In dgvInvestitiiStructura.SelectedCells
             If Not IsDBNull(cell.Value) AndAlso _
             (cell.ValueType Is Type.GetType("System.Double") OrElse _
             cell.ValueType Is Type.GetType("System.Decimal") OrElse _
             cell.ValueType Is Type.GetType("System.Int32") OrElse _
             cell.ValueType Is Type.GetType("System.Int64")) Then
-                If CType(cell.Value, Decimal) < min Then min = CType(cell.Value, Decimal)
+                If Not gasitMin OrElse CType(cell.Value, Decimal) < min Then
+                    min = CType(cell.Value, Decimal)
+                    gasitMin = True
+                End If
             End If
         Next
         Return min.ToString
