@@ -181,6 +181,7 @@ Partial Public Class frmInvestitii_2011
         ' The dialog edits the shared group table, so the buttons are rebuilt after it closes.
         Dim _frmConfigurareSeturiColoane As New frmInvestitii_ConfigurareSeturiColoane(_dtGrupuriColoaneConfigurareSP, enum_TipFereastraInvestitii.ConfigurareSP)
         _frmConfigurareSeturiColoane.ShowDialog()
+        _frmConfigurareSeturiColoane.Dispose()
 
         IncarcaXMLMeniu(True)
         SetVizibilitateColoane_ConfigurareSP()
