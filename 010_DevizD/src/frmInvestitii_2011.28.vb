@@ -200,6 +200,7 @@ Partial Public Class frmInvestitii_2011
         ' CurrentRow.
         If clsDrepturiAplicatie.drepturiAplicatie.Editoare Then
             With dgvConfigurareSP
+                If e.RowIndex < 0 Then Exit Sub
                 Dim dtrW As dsMeniuInvestitii.DevizeSituatiiPlataRow = DirectCast(CType(.CurrentRow.DataBoundItem, System.Data.DataRowView).Row, dsMeniuInvestitii.DevizeSituatiiPlataRow)
                 Select Case .Columns(e.ColumnIndex).Name
                     Case dgColConfigurareSP_AtasatDecont.Name
@@ -280,7 +281,7 @@ Partial Public Class frmInvestitii_2011
             ' leaves RealizatEstimat unchanged. This step is skipped while the flag is set.
             Case _dtConfigurareSP_DevizeSP.ProcentRealizatEstimatColumn.ColumnName
                 If getDecimalValue(e.ProposedValue) <> 0 Then
-                    _dtrW.RealizatEstimat = (_dtrW.Ofertat * getDecimalValue(e.ProposedValue)) / 100
+                    _dtrW.RealizatEstimat = (getDecimalValue(_dtrW("Ofertat")) * getDecimalValue(e.ProposedValue)) / 100
                 End If
         End Select
     End Sub
@@ -346,6 +347,7 @@ Partial Public Class frmInvestitii_2011
             Next
 
         End If
+        fRecapitulatii.Dispose()
     End Sub
 
 #Region "Seteaza TVA"
@@ -363,6 +365,7 @@ Partial Public Class frmInvestitii_2011
             Next
 
         End If
+        msgProcentTVA.Dispose()
     End Sub
 
     Private Sub Handler_tsmiConfigurareSP_ConsultaCursEuro_Click()
@@ -389,6 +392,7 @@ Partial Public Class frmInvestitii_2011
                 End If
             Next
         End If
+        frmCursEuro.Dispose()
     End Sub
 
     Private Sub Handler_tsmiConfigurareSP_SeteazaTipActualizare_Click()
@@ -410,6 +414,7 @@ Partial Public Class frmInvestitii_2011
             'incarcat si reicarcat pentru ca sa se puna corect textul(dS) ptr.rowul de lucrari
             ConfigurareSP_incarcareAltiParametriiDecontare()
         End If
+        frmUpdate.Dispose()
     End Sub
 
 #End Region
