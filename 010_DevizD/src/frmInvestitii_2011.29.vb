@@ -185,7 +185,7 @@ Partial Public Class frmInvestitii_2011
                                 ' Rest mode sets the percentage that covers the estimated
                                 ' completed plus the estimated remaining, e.g. (300 + 200) / 1000
                                 ' * 100 = 50.
-                                dataRow.ProcentRealizatEstimat = (dataRow.RestEstimat + dataRow.RealizatEstimat) / dataRow.Ofertat * 100
+                                dataRow.ProcentRealizatEstimat = (getDecimalValue(dataRow.Item("RestEstimat")) + getDecimalValue(dataRow.Item("RealizatEstimat"))) / dataRow.Ofertat * 100
                             Case msgCnt.enum_TipCalculInversDecont.Procentual
                                 dataRow.ProcentRealizatEstimat = pret
                             Case msgCnt.enum_TipCalculInversDecont.Valoare
