@@ -518,12 +518,13 @@ Partial Public Class frmInvestitii_2011
                     ' After that the chart opens directly.
                     If CountProprietati = 0 Then
                         'Comasare
-                        Dim fComasare As frmComasare = New frmComasare(CType(node, DataSourceTreeNode).codNod)
-                        ' Anything other than OK, including closing the dialog, aborts without
-                        ' opening the chart.
-                        If fComasare.ShowDialog() <> Windows.Forms.DialogResult.OK Then
-                            Exit Sub
-                        End If
+                        Using fComasare As frmComasare = New frmComasare(CType(node, DataSourceTreeNode).codNod)
+                            ' Anything other than OK, including closing the dialog, aborts without
+                            ' opening the chart.
+                            If fComasare.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                                Exit Sub
+                            End If
+                        End Using
                     End If
 
                     ' The chart is keyed by the investment's parent code and its own structure
