@@ -178,7 +178,7 @@ Partial Public Class frmInvestitii_2011
                         utilDB.executeNonQuery("UPDATE    Decont SET DataCurs=" + Optim.DataInString(devizDateSP.DataCursDecont) + " WHERE codStructura=" & codStructuraDecont, myconn, myTrans)
                     End If
 
-                    If Not devizDateSP.IsTipActualizareNull Then
+                    If Not devizDateSP.IsTipActualizareNull AndAlso Not devizDateSP.IsTipDecontNull Then
                         utilDB.executeNonQuery("UPDATE    Decont SET TipDecont=" & devizDateSP.Item("TipDecont").ToString & " WHERE codStructura=" & codStructuraDecont, myconn, myTrans)
                     End If
 
