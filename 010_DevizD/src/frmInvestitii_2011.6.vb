@@ -72,21 +72,21 @@ Partial Public Class frmInvestitii_2011
                 item.Enabled = ((_controlSelectat Is trvInvestitii) AndAlso
                     ((CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Sablon HG 1179.2002") And
                     (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Sablon HG 28.2008") Or
-                    (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent.Text <> "Colectie Sabloane DG"))) _
+                    (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent Is Nothing OrElse CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent.Text <> "Colectie Sabloane DG"))) _
                     OrElse ((_controlSelectat Is dgvInvestitiiStructura) AndAlso
                     (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Colectie Sabloane DG"))
             Case tsmiStergere.Name
                 item.Enabled = ((_controlSelectat Is trvInvestitii) AndAlso
                     ((CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Sablon HG 1179.2002") And
                     (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Sablon HG 28.2008") Or
-                    (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent.Text <> "Colectie Sabloane DG"))) _
+                    (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent Is Nothing OrElse CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent.Text <> "Colectie Sabloane DG"))) _
                      OrElse ((_controlSelectat Is dgvInvestitiiStructura) AndAlso
                     (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Colectie Sabloane DG"))
             Case tsmiCut.Name
                 item.Enabled = ((_controlSelectat Is trvInvestitii) AndAlso
                     ((CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Sablon HG 1179.2002") And
                     (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Sablon HG 28.2008") Or
-                    (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent.Text <> "Colectie Sabloane DG"))) _
+                    (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent Is Nothing OrElse CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Parent.Text <> "Colectie Sabloane DG"))) _
                      OrElse ((_controlSelectat Is dgvInvestitiiStructura) AndAlso
                     (CType(trvInvestitii.SelectedDataSourceNode, TreeNode).Text <> "Colectie Sabloane DG"))
             Case tsmiAdaugareNou_SablonDG.Name
@@ -375,6 +375,7 @@ Partial Public Class frmInvestitii_2011
         ' it closes, whatever the dialog result.
         Dim frmConfig As New frmInvestitii_ConfigurareSeturiColoane(_dtGrupuriColoane, _tipFereastra)
         frmConfig.ShowDialog()
+        frmConfig.Dispose()
         IncarcaXMLMeniu(True)
         SetVizibilitateColoane()
     End Sub
