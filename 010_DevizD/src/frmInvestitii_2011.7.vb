@@ -229,8 +229,9 @@ Partial Public Class frmInvestitii_2011
     Private WithEvents _obCautare As clsCautare
 
     Private Sub Handler_clpcInvestitii_DeschidereCheiCautareSolicitat()
-        Dim fAnexe As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.CheiCautare, False)
-        fAnexe.ShowDialog()
+        Using fAnexe As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.CheiCautare, False)
+            fAnexe.ShowDialog()
+        End Using
     End Sub
 
     Private Sub Handler_clpcInvestitii_RezultatKey()
