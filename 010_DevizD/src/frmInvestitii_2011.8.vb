@@ -387,6 +387,7 @@ Partial Public Class frmInvestitii_2011
         ' Every write in a branch shares this transaction, which is committed only after the
         ' branch has finished.
         Dim trans As SqlTransaction = cn.BeginTransaction
+        Try
         Dim cmm As New SqlCommand("", cn, trans)
         cmm.CommandTimeout = cn.ConnectionTimeout
 
@@ -465,7 +466,15 @@ Partial Public Class frmInvestitii_2011
         End Select
 
         trans.Commit()
-        cn.Close()
+        Catch
+            Try
+                trans.Rollback()
+            Catch
+            End Try
+            Throw
+        Finally
+            cn.Close()
+        End Try
 
         Return resultCodStructura
     End Function
