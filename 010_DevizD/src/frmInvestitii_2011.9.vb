@@ -117,7 +117,7 @@ Partial Public Class frmInvestitii_2011
 
                         If subTreeNode.DataSource.Nivel = Utilitare.UtilInv.enum_prLclInvestitie.Principal Then subTreeNode.DataSource.Nivel = Utilitare.UtilInv.enum_prLclInvestitie.Obiect
                         If subTreeNode.DataSource.ImageIndex = 21 Then subTreeNode.DataSource.ImageIndex = 20
-                        If subTreeNode.DataSource.SelectedImageIndex = 21 Then subTreeNode.SelectedImageIndex = 20
+                        If subTreeNode.DataSource.SelectedImageIndex = 21 Then subTreeNode.DataSource.SelectedImageIndex = 20
 
                     End If
                 Next
@@ -262,6 +262,8 @@ Partial Public Class frmInvestitii_2011
         Dim _conn As New SqlConnection(utilDB.dataBaseConnectionString)
         _conn.Open()
         Dim cmd As SqlCommand = New SqlCommand("", _conn)
+        Dim tran As SqlClient.SqlTransaction = Nothing
+        Try
         cmd.CommandTimeout = _conn.ConnectionTimeout
 
         Dim _denumireNoua As String = _dg.ValoareNoua.ToString
@@ -277,7 +279,7 @@ Partial Public Class frmInvestitii_2011
         End If
 
 
-        Dim tran As SqlClient.SqlTransaction = _conn.BeginTransaction
+        tran = _conn.BeginTransaction
         cmd.Transaction = tran
 
         Dim _codStructura As Long = Me.trvInvestitii.SelectedDataSourceNode.codNod
@@ -329,7 +331,10 @@ Partial Public Class frmInvestitii_2011
         End If
 
         tran.Commit()
-        _conn.Close()
+        Finally
+            Try : tran.Rollback() : Catch : End Try
+            _conn.Close()
+        End Try
 
     End Sub
 
@@ -484,10 +489,13 @@ Partial Public Class frmInvestitii_2011
         cmd.CommandTimeout = _conn.ConnectionTimeout
 
         _conn.Open()
-        ' Covers the investment itself and all of its substructures.
-        UtilInv_2011.RecalculeazaPozitiiStructura(cmd, "Structura.codStructura IN(" & _
-                                        codInvestitie.ToString & UtilInv.getCoduriSubStructuri(codInvestitie.ToString, True, False, "") & ")")
-        _conn.Close()
+        Try
+            ' Covers the investment itself and all of its substructures.
+            UtilInv_2011.RecalculeazaPozitiiStructura(cmd, "Structura.codStructura IN(" & _
+                                            codInvestitie.ToString & UtilInv.getCoduriSubStructuri(codInvestitie.ToString, True, False, "") & ")")
+        Finally
+            _conn.Close()
+        End Try
 
         Dim _nr As Object
 
