@@ -368,12 +368,14 @@ Partial Public Class frmLista
 
             Dim dR As System.Data.SqlClient.SqlDataReader
             Dim extensieReg As String
+            Dim gasit As Boolean = False
 
             Try
                 cnn.Open()
                 dR = cmd.ExecuteReader()
                 Try
                     If dR.Read Then
+                        gasit = True
                         extensieReg = ""
                         If _tipLista = 2 Then extensieReg = "Decontare"
                         ' The price keeps the offer's own currency with no conversion, Data takes
@@ -423,11 +425,12 @@ Partial Public Class frmLista
                 "' AND UM='" & dgvListaPreturiMateriale.CurrentRow.Cells(dgvtbcMaterial_UM.Name).Value.ToString.Replace("'", "''") & "'"
             End If
 
-            utilDB.executeNonQuery(sqlCom, cnn)
+            If gasit Then utilDB.executeNonQuery(sqlCom, cnn)
 
             fillMateriale()
             EnableBtnSalvare()
         End If
+        frmConsulta.Dispose()
 
 
         Reactivare_AlwaysOnTop_Caracteristici()
@@ -512,6 +515,7 @@ Partial Public Class frmLista
             fillMateriale()
             EnableBtnSalvare()
         End If
+        frmConsulta.Dispose()
 
 
         Reactivare_AlwaysOnTop_Caracteristici()
