@@ -66,6 +66,7 @@ Partial Public Class frmLista
     End Sub
 
     Private Sub dgvListaPreturiMateriale_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvListaPreturiMateriale.CellContentClick
+        If e.RowIndex < 0 Then Return
         Dim ColumnName = dgvListaPreturiMateriale.Columns(e.ColumnIndex).Name
         Select Case ColumnName
             Case dgvtbcMaterial_btnICPCAENDecontare.Name, dgvtbcMaterial_btnICPCAENOfertare.Name
