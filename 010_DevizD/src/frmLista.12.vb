@@ -397,7 +397,7 @@ Partial Public Class frmLista
                     Dim sCoduriDeviz$ = getCoduriDeviz
                     strSqlUpdate = "   UPDATE " & _denumTabelResursaTMP & vbCrLf & _
                                      "   SET        codPartenerDecontare=" & CStr(getLongValue(.Item("codPartenerDecontare"))) & _
-                                     "       , FurnizorDecontare='" & Replace(CType(.Item("FurnizorDecontare"), String), "'", "''") & "'" & _
+                                     "       , FurnizorDecontare='" & Replace(.Item("FurnizorDecontare").ToString, "'", "''") & "'" & _
                                      "   WHERE codResursa=" & .codResursa.ToString & " " & vbCrLf & _
                                      "       AND codDeviz IN(" & sCoduriDeviz & ")" & vbCrLf & _
                                      "       AND Tip = 1"
