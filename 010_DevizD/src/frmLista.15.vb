@@ -198,10 +198,13 @@ Partial Public Class frmLista
             Dim selectedRow As dsListaPreturi.ManoperaRow = drv.Row
             Dim sirCoduriDeviz As String = getCoduriDeviz()
             Dim strUpdate As String
+            Dim pretBaza As Decimal = getDecimalValue(selectedRow("PretUnitar"))
+            If Not selectedRow.IsMonedaDecontareNull AndAlso selectedRow("Moneda").ToString <> selectedRow.MonedaDecontare Then
+                pretBaza = getDecimalValue(selectedRow("PretUnitarIn"))
+            End If
             strUpdate = "   UPDATE " & _denumTabelResursaTMP & _
                         "   SET   PretUnitarDecontare=" & VirgulaInPunctDec( _
-                        getDecimalValue(selectedRow("ProcentActualizare")) * getDecimalValue( _
-                        selectedRow("PretUnitar")) / 100) & vbCrLf & _
+                        getDecimalValue(selectedRow("ProcentActualizare")) * pretBaza / 100) & vbCrLf & _
                         "       , ProcentActualizare =" & VirgulaInPunctDec( _
                         getDecimalValue(selectedRow("ProcentActualizare"))) & vbCrLf & _
                         "   WHERE codResursa=" & selectedRow.codResursa & " " & vbCrLf & _
@@ -211,7 +214,7 @@ Partial Public Class frmLista
                         "       AND DenumireAlternativa='" & OptimizareStrForSql(selectedRow.DenumireAlternativa.ToString, False) & "'" & _
                         "       AND UM='" & OptimizareStrForSql(selectedRow.UM.ToString, False) & "'"
             executeNonQuery(strUpdate, New SqlConnection(dataBaseConnectionString))
-            selectedRow.PretUnitarDecontare = selectedRow.ProcentActualizare * selectedRow.PretUnitar / 100
+            selectedRow.PretUnitarDecontare = selectedRow.ProcentActualizare * pretBaza / 100
         End If
         If dgvListaPreturiManopera.SelectedCells.Count > 1 Then
             If Not _ModificareAlteColoaneManopera Then
