@@ -97,13 +97,13 @@ Partial Public Class frmLista
 
                     sqlStr = "   UPDATE " & _denumTabelResursaTMP & " " & vbCrLf & _
                                    "	SET PretUnitar" & periodAddDecont & " = PU.Pret" & vbCrLf & _
-                                   "	    , Moneda = PU.Moneda" & periodAddDecont & vbCrLf & _
+                                   "	    , Moneda" & periodAddDecont & " = PU.Moneda" & vbCrLf & _
                                    "	    , SursaPret" & periodAddDecont & " = " & vbCrLf & _
                                    "	            CASE WHEN PU.IndexPretReferinta = 0 " & vbCrLf & _
                                    "	                THEN '" & utilListePreturi.SursaPret.PretUtilajManualProdAlteUtilaj.ToString & "' " & vbCrLf & _
                                    "	                ELSE '" & utilListePreturi.SursaPret.PretUtilajReferinta.ToString & "' " & vbCrLf & _
                                    "	            END" & vbCrLf & _
-                                   "	    , DataSetarePret = GETDATE()" & vbCrLf & _
+                                   "	    , DataSetarePret" & periodAddDecont & " = GETDATE()" & vbCrLf & _
                                    "	    , Data" & periodAddDecont & " = PU.Data" & vbCrLf & _
                                    "	    , IndexPretReferinta" & periodAddDecont & " = PU.IndexPretReferinta" & vbCrLf & _
                                    "	    , codPretSursa" & periodAddDecont & " = PU.codPretUtilaj " & vbCrLf & _
@@ -113,7 +113,7 @@ Partial Public Class frmLista
                                    "		    FROM PretUtilaj " & vbCrLf & _
                                    "           WHERE codUtilaj = " & rowUtilajRow.codSursa & vbCrLf & _
                                    "		    GROUP BY codUtilaj" & vbCrLf & _
-                                   "	    ) PUMAX ON PU.codUtilaj = PUMAX.codUtilaj AND PU.Pret = PUMAX.Pret " & vbCrLf & _
+                                   "	    ) PUMAX ON PU.codUtilaj = PUMAX.codUtilaj AND (CASE WHEN PU.Moneda = 'euro' THEN PU.Pret*" & CursEuroStr & " ELSE PU.Pret END) = PUMAX.Pret " & vbCrLf & _
                                    "   WHERE codDeviz IN (" & coduriDeviz & ") AND res.Tip = " & utilListePreturi.CategoriiResurse.Utilaj & " "
 
                     utilDB.executeNonQuery(sqlStr, DevCons, DeviTansaction)
@@ -130,6 +130,7 @@ Partial Public Class frmLista
             Catch
             End Try
             DevCons.Close()
+            Me.Cursor = Cursors.Default
         End Try
 
         fillUtilaje()
