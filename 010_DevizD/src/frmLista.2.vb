@@ -22,8 +22,8 @@ Partial Public Class frmLista
     Public Shared _refillResurseTMP As Boolean = False
 
     ''' <summary>
-    ''' These lists are shared by every window of this type. An entry stays in them after its window
-    ''' closes.
+    ''' These lists are shared by every window of this type. An entry is removed from them when its
+    ''' window is disposed.
     ''' </summary>
     Private Shared lstInstanteBP As New List(Of frmLista)
     Private Shared lstInstanceLR As New List(Of frmLista)
@@ -33,12 +33,12 @@ Partial Public Class frmLista
         End Get
     End Property
     ''' <summary>
-    ''' Only price-base windows are checked, and disposed ones still count. A closed window for this
-    ''' code keeps this returning True.
+    ''' Only price-base windows are checked, and disposed ones are skipped. A closed window for this
+    ''' code does not make this return True.
     ''' </summary>
     Public Shared Function isInstanced(ByVal codBazaPret As Int64) As Boolean
         For Each frm As frmLista In lstInstanteBP
-            If frm.CodStructuraSursa = codBazaPret Then
+            If frm.CodStructuraSursa = codBazaPret AndAlso Not frm.IsDisposed Then
                 Return True
             End If
         Next
@@ -66,6 +66,7 @@ Partial Public Class frmLista
             ' by estimate form, which search only lstInstanceLR, therefore see them too.
             lstInstanceLR.Add(instanceDex)
             lstInstanteBP.Add(instanceDex)
+            AddHandler instanceDex.Disposed, AddressOf eliminaInstanta
         End If
         Return instanceDex
     End Function
@@ -86,20 +87,26 @@ Partial Public Class frmLista
         ' The match is on codStructuraSursa alone. An open window is returned even if it was
         ' created with a different codStructura, estimate form, list type or start-up view.
         For Each frm As frmLista In lstInstanceLR
-            If frm.CodStructuraSursa = codStructuraSursa Then
+            If frm.CodStructuraSursa = codStructuraSursa AndAlso Not frm.IsDisposed Then
                 instanceDex = frm
                 Exit For
             End If
         Next
 
-        ' Closed windows are never taken out of the registries. When the first match is disposed,
-        ' a new window is appended beside it.
+        ' Disposed windows are taken out of the registries and skipped above. When no open window
+        ' matches, a new window is appended.
         If instanceDex Is Nothing OrElse instanceDex.IsDisposed Then
             instanceDex = New frmLista(codStructura, codStructuraSursa, formularDeviz, tipLista, sursa, frmListaConnectionString, doarInCitire)
             lstInstanceLR.Add(instanceDex)
+            AddHandler instanceDex.Disposed, AddressOf eliminaInstanta
         End If
         Return instanceDex
     End Function
+    Private Shared Sub eliminaInstanta(ByVal sender As Object, ByVal e As EventArgs)
+        Dim frm As frmLista = DirectCast(sender, frmLista)
+        lstInstanceLR.Remove(frm)
+        lstInstanteBP.Remove(frm)
+    End Sub
     Private Sub New(ByVal codBazaPret As Int64, ByVal frmListaConnectionString As String, ByVal doarInCitire As Boolean)
         InitializeComponent()
         _initialisedComponent = True
