@@ -201,7 +201,7 @@ Partial Public Class frmLista
                 "		FROM PretTransport " & vbCrLf & _
                 "       WHERE codTransport = " & dr.codSursa & vbCrLf & _
                 "		GROUP BY codTransport" & vbCrLf & _
-                "	) PTMAX ON PT.codTransport = PTMAX.codTransport AND PT.Pret = PTMAX.Pret " & vbCrLf & _
+                "	) PTMAX ON PT.codTransport = PTMAX.codTransport AND (CASE WHEN PT.Moneda = 'euro' THEN PT.Pret*" & curs & " ELSE PT.Pret END) = PTMAX.Pret " & vbCrLf & _
                 "WHERE codDeviz IN (" & s & ") AND res.Tip = 4 "
                 utilDB.executeNonQuery(sql, cnX, trans)
             Next
