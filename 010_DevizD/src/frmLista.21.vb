@@ -181,7 +181,7 @@ Partial Public Class frmLista
                     drTransport.MonedaDecontare = drTransport.Moneda
                 End If
 
-                If drTransport.Moneda <> drTransport.MonedaDecontare Then
+                If drTransport.IsMonedaNull OrElse drTransport.IsMonedaDecontareNull OrElse drTransport.Moneda <> drTransport.MonedaDecontare Then
                     If drTransport.PretUnitarIn <> 0 Then
                         drTransport.ProcentActualizare = (drTransport.PretUnitarInDecontare / drTransport.PretUnitarIn) * 100
                     Else
@@ -312,7 +312,7 @@ Partial Public Class frmLista
                 vbTab & "                THEN '" & SursaPret.PretTransportFaraReferinta.ToString & "' " & vbCrLf & _
                 vbTab & "                ELSE '" & SursaPret.PretTransport.ToString & "' " & vbCrLf & _
                 vbTab & "            END" & vbCrLf & _
-                vbTab & "    , DataSetarePret = GETDATE()" & vbCrLf & _
+                vbTab & "    , DataSetarePret" & DenumireColoanaDecontare & " = GETDATE()" & vbCrLf & _
                 vbTab & "    , Data" & DenumireColoanaDecontare & " = PT.Data" & vbCrLf & _
                 vbTab & "    , IndexPretReferinta" & DenumireColoanaDecontare & " = Pt.IndexPretReferinta " & vbCrLf & _
                 vbTab & "    , codPretSursa" & DenumireColoanaDecontare & " = PT.codPretTransport " & vbCrLf & _
