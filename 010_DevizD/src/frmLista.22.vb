@@ -96,6 +96,7 @@ Partial Public Class frmLista
 
             End If
             Reactivare_AlwaysOnTop_Caracteristici()
+            foConsultaPreturi.Dispose()
         End With
 
     End Sub
@@ -497,7 +498,7 @@ WHERE codDeviz IN (" & coduriDeviz & ") AND res.Tip = 4 "
                         Suffix = "Decontare"
                     End If
                     ' Freight is scaled per 1000 weight units: Fraht 50 and Greutate 2 give (50 /
-                    ' 2) * 1000 = 25000. A missing weight becomes 0.000000001 to avoid division by
+                    ' 2) * 1000 = 25000. A missing or zero weight becomes 0.000000001 to avoid division by
                     ' zero, and a missing freight becomes 0, giving price 0.
                     sqlCmdPret = "   UPDATE " & _denumTabelResursaTMP & " " & vbCr & vbLf & _
                                             "   SET   PretFraht" & Suffix & " = (PT.Fraht / PT.Greutate) * 1000" & vbCr & vbLf & _
@@ -505,9 +506,9 @@ WHERE codDeviz IN (" & coduriDeviz & ") AND res.Tip = 4 "
                                              "       , DataFraht" & Suffix & " = GETDATE()" & vbCr & vbLf & _
                                             "   FROM " & _denumTabelResursaTMP & " res " & vbCr & vbLf & _
                                             "   INNER JOIN " & vbCr & vbLf & vbTab & _
-                                                    "    (   SELECT codEx, Max(Denumire) As Denumire, Max(ISNULL(Fraht,0)) As Fraht, Max(ISNULL(Greutate,0.000000001)) As Greutate, Max(MonedaFraht) As MonedaFraht" & vbCr & vbLf & vbTab & vbTab & _
+                                                    "    (   SELECT codEx, Max(Denumire) As Denumire, Max(ISNULL(Fraht,0)) As Fraht, Max(ISNULL(NULLIF(Greutate,0),0.000000001)) As Greutate, Max(MonedaFraht) As MonedaFraht" & vbCr & vbLf & vbTab & vbTab & _
                                                             "    FROM MaterialTehnologic " & vbCr & vbLf & _
-                                                            "           WHERE codEx ='" & CLng(row.Cells(dgvtbcFraht_Cod.Name).Value) & "' GROUP BY codEx" & vbCr & vbLf & vbTab & _
+                                                            "           WHERE codEx ='" & Replace(Convert.ToString(row.Cells(dgvtbcFraht_Cod.Name).Value).Trim, "'", "''") & "' GROUP BY codEx" & vbCr & vbLf & vbTab & _
                                                     "    ) PT ON res.Cod = PT.codEx  " & vbCr & vbLf & _
                                             "   WHERE codDeviz IN (" & coduriDeviz & ") AND res.Tip = 1 AND res.UM <> '%' "
 
