@@ -129,7 +129,7 @@ Partial Public Class frmLista
                         End If
                     Next
                 End If
-            ElseIf info Is DataGridView.HitTestInfo.Nowhere Then
+            ElseIf info.Type = DataGridViewHitTestType.None Then
                 seteazaMeniuContextual(False)
             Else
                 seteazaMeniuContextual(True)
