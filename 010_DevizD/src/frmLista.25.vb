@@ -59,6 +59,7 @@ Partial Public Class frmLista
                     MessageBox.Show("Intre deviz si baza de pret nu exista diferente de preturi", "Diferente", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Reactivare_AlwaysOnTop_Caracteristici()
                 End If
+                frmCmpBp.Dispose()
 
             End If
         End If
