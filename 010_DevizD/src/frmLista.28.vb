@@ -11,11 +11,11 @@ Partial Public Class frmLista
     Friend WithEvents cmsListaPreturiFraht As System.Windows.Forms.ContextMenuStrip
 
     ''' <summary>
-    ''' Exports the grid on the selected tab. Returns early when the materials grid has no rows,
-    ''' whatever tab is selected.
+    ''' Exports the grid on the selected tab. Returns early when the materials tab is selected and
+    ''' its grid has no rows.
     ''' </summary>
     Private Sub tsbtnExportToXML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnExportToExcel.Click
-        If dgvListaPreturiMateriale.Rows.Count = 0 Then
+        If tcListaResurse.SelectedTab Is tabMateriale AndAlso dgvListaPreturiMateriale.Rows.Count = 0 Then
             Exit Sub
         End If
 
@@ -388,14 +388,16 @@ Partial Public Class frmLista
     Public Function calculeazaMaxSelectie(ByVal dgv As DataGridView) As String
         If dgv.SelectedCells.Count = 0 Then Return "0"
 
-        ' Starts at 0, so the result is never below 0 and is "0" when no numeric cell is selected.
+        ' gasit decides whether any numeric cell was seen; maxim stays 0 when none is selected.
         Dim maxim As Decimal = 0
+        Dim gasit As Boolean = False
         For Each cel As DataGridViewCell In dgv.SelectedCells
             If IsDBNull(cel.Value) Then Continue For
 
             If cel.ValueType Is Type.GetType("System.Double") OrElse cel.ValueType Is Type.GetType("System.Decimal") _
             OrElse cel.ValueType Is Type.GetType("System.Int32") OrElse cel.ValueType Is Type.GetType("System.Int64") Then
-                If CType(cel.Value, Decimal) > maxim Then maxim = CType(cel.Value, Decimal)
+                If Not gasit OrElse CType(cel.Value, Decimal) > maxim Then maxim = CType(cel.Value, Decimal)
+                gasit = True
             End If
         Next
         Return maxim.ToString()
