@@ -222,7 +222,6 @@ Partial Public Class frmLista
             Case tabTransport.Name
                 Return enum_TipResursaSelectat.catTransport
             Case tabFraht.Name
-                MsgBox("nush :(")
                 Return enum_TipResursaSelectat.Neprecizat
             Case Else
                 Return enum_TipResursaSelectat.Neprecizat
@@ -250,7 +249,8 @@ Partial Public Class frmLista
                     utilEdDev.resetExpressionsTabel(_dtTransport)
                     setareExpresiiTransport()
             End Select
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub tsbtnCalculeazaPonderiPreturi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnCalculeazaPonderiPreturi.Click
@@ -316,6 +316,7 @@ Partial Public Class frmLista
     Private Sub tsbtnDataPretulMeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim f As New frmSetariDataFurnizorPretManual
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
@@ -372,6 +373,8 @@ Partial Public Class frmLista
                 Next
             End If
         End If
+        fca.Dispose()
+        fcc.Dispose()
     End Sub
 
     Private Sub tsbUniformizarePreturi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbUniformizarePreturi.Click
