@@ -275,7 +275,7 @@ Partial Public Class frmLista
     End Sub
 
     Private Sub Reactivare_AlwaysOnTop_Alias()
-        If _AlwaysOnTop_Alias AndAlso frmEditareResursaLista.isInstanced(Me) Then
+        If _AlwaysOnTop_Alias AndAlso frmSelectViewAlias.isInstanced(Me) Then
             frmSelectViewAlias.getInstance(Me).chkAlwaysOnTop.Checked = Me._AlwaysOnTop_Alias
         End If
     End Sub
