@@ -212,6 +212,7 @@ Partial Public Class frmLista
     Private Sub bgwSalvare_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwSalvare.RunWorkerCompleted
         ProgressBar1.Visible = False
         If Not e.Error Is Nothing Then
+            SetEnabled(True)
             Dim msg As New msgErr(e.Error.ToString, "eroare salvare baza de pret")
             msg.ShowDialog()
         Else
