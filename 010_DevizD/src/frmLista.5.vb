@@ -274,7 +274,7 @@ Partial Public Class frmLista
 		_codParinteTop = CLng(utilDB.executeScalar(strInterogare))
 		' In settlement mode every code is added with a leading ", ". This strips the first
 		' separator, the comma and the space.
-		If strCoduriStructuri.Chars(0) = "," Then
+		If strCoduriStructuri.Length > 0 AndAlso strCoduriStructuri.Chars(0) = "," Then
 			strCoduriStructuri = strCoduriStructuri.Substring(2)
 		End If
 		Return strCoduriStructuri
