@@ -63,6 +63,7 @@ Partial Public Class frmLista
                 "   SELECT codDeviz, codResursaNou " & vbCrLf & _
                 "   FROM " & denumTabelTMPBP & vbCrLf & _
                 "   WHERE codDeviz=" & valCodDeviz & vbCrLf & _
+                "       AND NOT codResursaNou IS NULL" & vbCrLf & _
                 "   GROUP BY codDeviz, codResursaNou" & vbCrLf & _
                 "   HAVING COUNT(*) <> 1"
                 da.Fill(dt)
