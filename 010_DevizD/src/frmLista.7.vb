@@ -85,7 +85,7 @@ Partial Public Class frmLista
             ' CLng runs only on a single code, because a list with commas would not convert. That
             ' one estimate's form is then recalculated, marked as needing a save and given an undo
             ' point.
-            If coduriDeviz.Contains(",") = False AndAlso frmDeviz.IsInstanceDevizDuplicated(CLng(coduriDeviz)) = True Then
+            If Me._formularDeviz IsNot Nothing AndAlso coduriDeviz.Contains(",") = False AndAlso frmDeviz.IsInstanceDevizDuplicated(CLng(coduriDeviz)) = True Then
                 Me._formularDeviz.tsbtnCalcul_Click(Nothing, Nothing)
                 Me._formularDeviz.SetSaveRequired = True
                 Me._formularDeviz.addUndoPoint("Editare lista preturi")
@@ -116,7 +116,7 @@ Partial Public Class frmLista
         Dim codDeviz As String = Me.getCoduriDeviz
 
         If Me._tipLista = enum_TipEditor.listaPreturiOferta Then
-            If codDeviz.Split(Chr(44)).Length > 0 Then
+            If codDeviz.Length > 0 Then
                 Dim tipUniformizarePreturi As frmTipUniformizare.enum_TipUniformizare
                 Dim tipComasareResurse As frmTipUniformizare.enum_TipComasareResurse
                 ' The dialog returns both choices through the ByRef arguments.
@@ -151,8 +151,8 @@ Partial Public Class frmLista
                     Me.Cursor = Cursors.Default
 
                     ' After a weighted average the price indexes are reset to 0 in one
-                    ' transaction. If that fails, it is rolled back without a message and the save
-                    ' below still runs.
+                    ' transaction. If that fails, it is rolled back, the error is shown and the
+                    ' save below is skipped.
                     If tipUniformizarePreturi = frmTipUniformizare.enum_TipUniformizare.PretMediuPonderat Then
                         Dim cnn As New SqlClient.SqlConnection(dataBaseConnectionString)
                         cnn.Open()
@@ -162,6 +162,8 @@ Partial Public Class frmLista
                             tran.Commit()
                         Catch ex As Exception
                             tran.Rollback()
+                            MessageBox.Show("Resetarea indicilor de pret nu a putut fi efectuata !" & vbCrLf & ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Return
                         Finally
                             cnn.Close()
                         End Try
