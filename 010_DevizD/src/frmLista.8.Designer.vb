@@ -131,7 +131,7 @@ Partial Class frmLista
         '
         'dgvtbcTransport_PretFrahtDecontare
         '
-        Me.dgvtbcTransport_PretFrahtDecontare.DataPropertyName = "PretFrahtDecontare)"
+        Me.dgvtbcTransport_PretFrahtDecontare.DataPropertyName = "PretFrahtDecontare"
         Me.dgvtbcTransport_PretFrahtDecontare.HeaderText = "PretFrahtDecontare"
         Me.dgvtbcTransport_PretFrahtDecontare.Name = "dgvtbcTransport_PretFrahtDecontare"
         Me.dgvtbcTransport_PretFrahtDecontare.ReadOnly = True
