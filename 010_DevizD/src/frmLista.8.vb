@@ -386,7 +386,7 @@ Partial Public Class frmLista
                 sqlText = "   UPDATE " & _denumTabelResursaTMP & " " & vbCrLf & _
                 "   SET " & vbCrLf & _
                 "         PretUnitar" & strTipDecontare & " = " & utilDB.VirgulaInPunctDec(pret) & vbCrLf & _
-                "       , Moneda" & strTipDecontare & " = PMT.Moneda" & vbCrLf & _
+                "       , Moneda" & strTipDecontare & " = 'lei'" & vbCrLf & _
                 "       , SursaPret" & strTipDecontare & " = '" & utilListePreturi.SursaPret.PretActIRef.ToString & "'" & vbCrLf & _
                 "       , DataSetarePret" & strTipDecontare & " = GETDATE()" & vbCrLf & _
                 "       , Data" & strTipDecontare & " = IR.DataPretReferinta" & vbCrLf & _
