@@ -9,8 +9,8 @@ Partial Public Class frmLista
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Writes each eligible row's lowest reference price, with euro prices converted at the current
-    ''' rate, into the table. All rows go into one transaction, so they are saved together or not at
+    ''' Writes each eligible row's lowest reference price, ranked with euro prices converted at the
+    ''' current rate, into the table. All rows go into one transaction, so they are saved together or not at
     ''' all.
     ''' </summary>
     Private Sub pretReferintaMaterialMinim(ByVal tipAplicare As tipAplicarePret)
@@ -95,6 +95,12 @@ datePermiteEditarea:
 
                 SqlCommandCautaMin += vbCrLf & "           )"
 
+                If tsmiPretReferintaLimitareDataMaterial.Tag IsNot Nothing Then
+                    Dim PI As frmInterval.ProprietatiInterval = DirectCast(tsmiPretReferintaLimitareDataMaterial.Tag, frmInterval.ProprietatiInterval)
+                    SqlCommandCautaMin +=
+                             vbCrLf & "       AND IR.DataPretReferinta BETWEEN " & Optim.DataInString(PI.DataInceput) & " AND " & Optim.DataInString(PI.DataSfarsit)
+                End If
+
                 ' The same command is reused for the UPDATE below. The reader must be closed
                 ' before that, because the connection cannot run a second command while a reader
                 ' is open.
@@ -121,12 +127,11 @@ datePermiteEditarea:
                 ' sets must exist in the table.
                 If _tipLista = enum_TipEditor.Decontare Then AdaugatLaDecontare = "Decontare"
 
-                ' PretUnitar gets the converted lei value found above, while Moneda is copied from
-                ' the price row itself.
+                ' PretUnitar and Moneda are both copied from the chosen price row itself.
                 Dim strUpdate As String =
                   "   UPDATE " & Me._denumTabelResursaTMP & vbCrLf &
                   "   SET " & vbCrLf &
-                  "         PretUnitar" & AdaugatLaDecontare & " = " & utilDB.VirgulaInPunctDec(pret_MinimMaterial) & vbCrLf &
+                  "         PretUnitar" & AdaugatLaDecontare & " = PMT.Pret" & vbCrLf &
                   "       , Moneda" & AdaugatLaDecontare & " = PMT.Moneda" & vbCrLf &
                   "       , SursaPret" & AdaugatLaDecontare & " = '" & utilListePreturi.SursaPret.PretMaterialDirect.ToString & "'" & vbCrLf &
                   "       , DataSetarePret" & AdaugatLaDecontare & " = GETDATE()" & vbCrLf &
@@ -458,7 +463,7 @@ datePermiteEditarea:
                  "               WHERE LMTMO.codMaterial = " & drResursa.codSursa.ToString()
 
                 ' The range uses the offer menu item's Tag, the same one as the latest-offer fill,
-                ' and limits only the aggregate subquery.
+                ' and limits both the aggregate subquery and the offers matched against it.
                 If tsmiPretFavoriteLimitareDataMaterial.Tag IsNot Nothing Then
                     Dim PI As frmInterval.ProprietatiInterval = DirectCast(tsmiPretFavoriteLimitareDataMaterial.Tag, frmInterval.ProprietatiInterval)
                     SqlCommandCautaMin += vbCrLf &
@@ -466,6 +471,12 @@ datePermiteEditarea:
                 End If
 
                 SqlCommandCautaMin += vbCrLf & "           )"
+
+                If tsmiPretFavoriteLimitareDataMaterial.Tag IsNot Nothing Then
+                    Dim PI As frmInterval.ProprietatiInterval = DirectCast(tsmiPretFavoriteLimitareDataMaterial.Tag, frmInterval.ProprietatiInterval)
+                    SqlCommandCautaMin += vbCrLf &
+                        "       AND PMO.Data BETWEEN " & Optim.DataInString(PI.DataInceput) & " AND " & Optim.DataInString(PI.DataSfarsit)
+                End If
 
                 Dim cmdCautaMin As New System.Data.SqlClient.SqlCommand(SqlCommandCautaMin, cnMemorie, tr)
                 Dim pret_MinimMaterial As Decimal = 0
