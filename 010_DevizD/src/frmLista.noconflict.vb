@@ -360,7 +360,7 @@ Partial Public Class frmLista
                     ' to the criterion. Example: criterion "Depozit" with name "Depozit Nord 2"
                     ' becomes "Depozit Nord".
                     If tdf.ToLower.IndexOf(tf.ToLower) > -1 Then ' daca categoria de furnizor se regaseste in denumirea furnizorului
-                        Dim faraCat As String = tdf.Substring(tf.Length).Trim
+                        Dim faraCat As String = tdf.Substring(tdf.ToLower.IndexOf(tf.ToLower) + tf.Length).Trim
                         tf += " " + faraCat.Split(" ")(0)
                         .cmbCriteriuFurnizor.Text = tf
                         .fillDatelePaginii(frmEditareResursaLista.tabDeschidereExtern._neschimbat)
