@@ -172,10 +172,11 @@ Partial Public Class frmLista
                     sqlCmd.CommandText = "SELECT IR.IndexPretReferinta, MAX(IR.DataPretReferinta) AS Data FROM PretMaterialTehnologic PMT INNER JOIN IndexReferinta IR ON" & vbCr & vbLf & _
                                          "   PMT.IndexPretReferinta = IR.IndexPretReferinta " & vbCr & vbLf & _
                                          "WHERE PMT.codMaterial = " & rowResursa.codSursa & vbCr & vbLf & _
-                                         "GROUP BY IR.IndexPretReferinta"
+                                         "GROUP BY IR.IndexPretReferinta " & vbCr & vbLf & _
+                                         "ORDER BY MAX(IR.DataPretReferinta) DESC"
 
                     ' The query groups by reference index, so each index comes back as its own row
-                    ' with its own latest date. Only the first row read is taken.
+                    ' with its own latest date. The latest index comes first, and only it is taken.
                     sqlReader = sqlCmd.ExecuteReader
                     ' An indexPretReferinta of 0 means "no reference price". So a material whose
                     ' only reference index is 0 is treated like one without a reference price when
@@ -267,7 +268,7 @@ Partial Public Class frmLista
                                  "	SET PretUnitar" & suffix & " = PM.Pret" & vbCr & vbLf & _
                                  "	    , Moneda" & suffix & " = PM.Moneda" & vbCr & vbLf & _
                                  "	    , SursaPret" & suffix & " = " & vbCr & vbLf & _
-                                 "	            CASE WHEN IR.IndexPretReferinta = 0 " & vbCr & vbLf & _
+                                 "	            CASE WHEN PM.IndexPretReferinta = 0 " & vbCr & vbLf & _
                                  "	                THEN '" & SursaPret.PretInteriorDeBaza.ToString & "' " & vbCr & vbLf & _
                                  "	                ELSE '" & SursaPret.PretDeReferinta.ToString & "' " & vbCr & vbLf & _
                                  "	            END" & vbCr & vbLf & _
@@ -338,6 +339,8 @@ Partial Public Class frmLista
 
             ' inchid conexiunea DB
             dbCon.Close()
+
+            Me.Cursor = Cursors.Default
         End Try
 
         ' The grid is reloaded only when the loop finished without an exception. Rows then show
@@ -481,9 +484,9 @@ Partial Public Class frmLista
                 e.Cancel = True
             End If
         ElseIf dgvColoana.ValueType Is GetType(Decimal) OrElse dgvColoana.ValueType Is GetType(Double) OrElse dgvColoana.ValueType Is GetType(Int64) Then
-            ' Empty text passes. The check is made on the cell's current Value, not on
+            ' Empty text passes. The check is made on the proposed text in
             ' e.FormattedValue, and IsNumeric follows the current culture's separators.
-            If dgvRow.Cells(dgvColoana.Name).Value.ToString <> "" AndAlso Not IsNumeric(dgvRow.Cells(dgvColoana.Name).Value) Then
+            If Convert.ToString(e.FormattedValue) <> "" AndAlso Not IsNumeric(e.FormattedValue) Then
                 dgvRow.Cells(dgvColoana.Name).Value = CType(dgvRow.DataBoundItem, DataRowView).Row(dgvColoana.DataPropertyName)
                 e.Cancel = True
             End If
