@@ -97,7 +97,7 @@ Partial Public Class frmLista
                     'numai pentru coloanele text
                     Return ""
                 End If
-                filter = field & " LIKE '" & textPanou & "%'"
+                filter = field & " LIKE '" & textPanou.Replace("'", "''") & "%'"
 
             Case "Incepe cu ... si contine ... "
                 If Not dgv.CurrentCell.ValueType Is System.Type.GetType("System.String") Then
@@ -108,7 +108,7 @@ Partial Public Class frmLista
                 ' first word must start the value; the rest, rejoined with single spaces, must
                 ' appear anywhere. For example "beton armat C25" gives "F LIKE 'beton%' AND F
                 ' LIKE '%armat C25%'".
-                Dim filtreText() As String = textPanou.Split(" ")
+                Dim filtreText() As String = textPanou.Replace("'", "''").Split(" ")
                 filter = field & " LIKE '" & filtreText(0) & "%'"
                 If filtreText.Length > 1 Then
                     Dim indNextAnd As String = ""
@@ -128,7 +128,7 @@ Partial Public Class frmLista
                 Dim filtreText() As String = textPanou.Split(" ")
                 ' Unlike the case above, the whole text, spaces included, is used as one
                 ' pattern.
-                filter = field & " LIKE '%" & textPanou & "%'"
+                filter = field & " LIKE '%" & textPanou.Replace("'", "''") & "%'"
         End Select
         Return filter
     End Function
@@ -179,7 +179,7 @@ Partial Public Class frmLista
                         filtreTransport.Clear()
                     Else
                         If indexTP = tcListaResurse.TabPages.IndexOf(tabFraht) Then
-                            _dtMateriale.DefaultView.RowFilter = ""
+                            DsListaPreturi1.MijlocTransport.DefaultView.RowFilter = ""
                             For Each c As DataGridViewColumn In dgvListaPreturiFraht.Columns
                                 c.ToolTipText = ""
                             Next
