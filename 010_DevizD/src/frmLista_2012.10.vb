@@ -110,8 +110,8 @@ Partial Public Class frmLista_2012
                 ' True lets the date rule in the settings also update the price date.
                 set_Data_TipPret_PretManual_Manopera(liniaRes, True)
             Next
-            Reactivare_AlwaysOnTop_Caracteristici()
         End If
+        Reactivare_AlwaysOnTop_Caracteristici()
     End Sub
 
 
@@ -191,8 +191,8 @@ Partial Public Class frmLista_2012
                 set_Data_TipPret_PretManual_Manopera(liniaRes, True)
 
             Next
-            Reactivare_AlwaysOnTop_Caracteristici()
         End If
+        Reactivare_AlwaysOnTop_Caracteristici()
     End Sub
 
 
@@ -226,8 +226,8 @@ Partial Public Class frmLista_2012
 
                 set_Data_TipPret_PretManual_Manopera(liniaRes, True)
             Next
-            Reactivare_AlwaysOnTop_Caracteristici()
         End If
+        Reactivare_AlwaysOnTop_Caracteristici()
     End Sub
 
 
@@ -476,6 +476,8 @@ Partial Public Class frmLista_2012
 
             End If
         End If
+        fParteneri.Dispose()
+        fConfigParteneri.Dispose()
     End Sub
 
 #End Region
