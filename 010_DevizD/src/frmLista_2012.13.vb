@@ -367,19 +367,24 @@ Partial Public Class frmLista_2012
             connAddArt = New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString)
             connAddArt.Open()
             cmdAddArt = New SqlClient.SqlCommand("", connAddArt)
-            cmdAddArt.CommandTimeout = connAddArt.ConnectionTimeout
+            Try
+                cmdAddArt.CommandTimeout = connAddArt.ConnectionTimeout
 
-            ' Every selected resource is added to every estimate code in _coduriDeviz. For
-            ' example, codes "12,15" with three selected resources give six inserts, all through
-            ' the same command and connection.
-            For Each res In frmAddArt.getResurseSelectate
-                ' crtItem is a Long, so each comma-separated piece is converted on assignment. An
-                ' empty or non-numeric piece, such as one left by a trailing comma, throws an
-                ' InvalidCastException.
-                For Each crtItem In _coduriDeviz.Split(","c)
-                    utilEdDev.AdaugareResursaInDeviz(cmdAddArt, 0, crtItem, res.codResursa, res.tipResursa, 0, False)
+                ' Every selected resource is added to every estimate code in _coduriDeviz. For
+                ' example, codes "12,15" with three selected resources give six inserts, all through
+                ' the same command and connection.
+                For Each res In frmAddArt.getResurseSelectate
+                    ' crtItem is a Long, so each comma-separated piece is converted on assignment. An
+                    ' empty or non-numeric piece, such as one left by a trailing comma, throws an
+                    ' InvalidCastException.
+                    For Each crtItem In _coduriDeviz.Split(","c)
+                        utilEdDev.AdaugareResursaInDeviz(cmdAddArt, 0, crtItem, res.codResursa, res.tipResursa, 0, False)
+                    Next
                 Next
-            Next
+            Finally
+                cmdAddArt.Dispose()
+                connAddArt.Dispose()
+            End Try
 
             ' The selection buffer is cleared so the next pass does not add the same resources
             ' again. The grid is refilled after each batch.
