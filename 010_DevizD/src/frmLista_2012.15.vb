@@ -53,7 +53,7 @@ Partial Public Class frmLista_2012
         If linieUtilaj.IsSimbolNull Then
             _where = _where & " AND " & dtUtilaj.SimbolColumn.ColumnName & " IS NULL"
         Else
-            _where = _where & " AND " & dtUtilaj.SimbolColumn.ColumnName & " = '" & linieUtilaj.Simbol & "'"
+            _where = _where & " AND " & dtUtilaj.SimbolColumn.ColumnName & " = '" & utilDB.OptimizareStrForSql(linieUtilaj.Simbol, True) & "'"
         End If
 
         ' The name is part of the match when identification includes it, or when there is no
@@ -72,7 +72,7 @@ Partial Public Class frmLista_2012
         If linieUtilaj.IsUMNull Then
             _where = _where & " AND " & dtUtilaj.UMColumn.ColumnName & " IS NULL"
         Else
-            _where = _where & " AND " & dtUtilaj.UMColumn.ColumnName & " = '" & linieUtilaj.UM & "'"
+            _where = _where & " AND " & dtUtilaj.UMColumn.ColumnName & " = '" & utilDB.OptimizareStrForSql(linieUtilaj.UM, True) & "'"
         End If
 
         ' Every row of a handled group is flagged DeSters in the loop below, so a flagged row
@@ -113,6 +113,8 @@ Partial Public Class frmLista_2012
                     StringCalculOK = linieUtilaj(dtUtilaj.StringCalculColumn.ColumnName).ToString
                     TipUtilajOK = Optim.getStringValue(linieUtilaj("TipUtilaj"))
 
+                Else
+                    Exit Sub
                 End If
 
             Else
@@ -164,16 +166,16 @@ Partial Public Class frmLista_2012
 
             End If
 
-            Dim _denumireAlternativa As String = ""
+            Dim _denumireAlternativa As String = Nothing
 
             ' Sorted by name so that rows sharing a name are adjacent. Only the first row of
             ' each distinct name updates the database or its surcharge, but every row is
             ' flagged.
             For Each _lin As dsLista_2012.UtilajRow In dtUtilaj.Select(_where, dtUtilaj.DenumireAlternativaColumn.ColumnName & " ASC")
 
-                If _lin.DenumireAlternativa <> _denumireAlternativa Then
+                If _denumireAlternativa Is Nothing OrElse _lin(dtUtilaj.DenumireAlternativaColumn.ColumnName).ToString <> _denumireAlternativa Then
 
-                    _denumireAlternativa = _lin.DenumireAlternativa
+                    _denumireAlternativa = _lin(dtUtilaj.DenumireAlternativaColumn.ColumnName).ToString
 
                     Select Case tipUniformizare
 
