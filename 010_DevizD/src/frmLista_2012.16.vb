@@ -144,15 +144,19 @@ Partial Class frmLista_2012
 
 
         Dim denumireAlternativaPrecedent As String = ""
+        Dim primaLinie As Boolean = True
         ' Sorting by name puts rows with the same DenumireAlternativa next to each other, so the
-        ' block below runs once per distinct name. Every row is still marked at the end of the
-        ' loop.
+        ' price update below runs once per distinct name, while the markup rescaling runs for
+        ' every row. Every row is still marked at the end of the loop.
         For Each drTransport As dsLista_2012.TransportRow In dtTransport.Select(filtruTransport, dtTransport.DenumireAlternativaColumn.ColumnName & " ASC")
 
             'daca am alte simboluri
-            If drTransport.DenumireAlternativa <> denumireAlternativaPrecedent Then
+            If primaLinie _
+                OrElse tipUniformizare = frmTipUniformizarePreturi_2012.enum_TipUniformizare.PastrarePretSetareSporPret _
+                OrElse drTransport(dtTransport.DenumireAlternativaColumn.ColumnName).ToString <> denumireAlternativaPrecedent Then
 
-                denumireAlternativaPrecedent = drTransport.DenumireAlternativa
+                primaLinie = False
+                denumireAlternativaPrecedent = drTransport(dtTransport.DenumireAlternativaColumn.ColumnName).ToString
                 Select Case tipUniformizare
                     Case frmTipUniformizarePreturi_2012.enum_TipUniformizare.ModificarePretResetareSporPret
                         Dim setarePret As String = "" & vbCrLf & _
