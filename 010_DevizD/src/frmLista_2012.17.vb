@@ -43,7 +43,7 @@ Partial Public Class frmLista_2012
         If linieFraht.IsSimbolNull Then
             whereFiltruCurent &= " AND " & dtFraht.SimbolColumn.ColumnName & " IS NULL"
         Else
-            whereFiltruCurent &= " AND " & dtFraht.SimbolColumn.ColumnName & " = '" & linieFraht.Simbol & "'"
+            whereFiltruCurent &= " AND " & dtFraht.SimbolColumn.ColumnName & " = '" & utilDB.OptimizareStrForSql(linieFraht.Simbol, True) & "'"
         End If
 
         ' The alternate name joins the match when the mode is SimbolDenumireUM or when the row has
@@ -59,7 +59,7 @@ Partial Public Class frmLista_2012
         If linieFraht.IsUMNull Then
             whereFiltruCurent &= " AND " & dtFraht.UMColumn.ColumnName & " IS NULL"
         Else
-            whereFiltruCurent &= " AND " & dtFraht.UMColumn.ColumnName & " = '" & linieFraht.UM & "'"
+            whereFiltruCurent &= " AND " & dtFraht.UMColumn.ColumnName & " = '" & utilDB.OptimizareStrForSql(linieFraht.UM, True) & "'"
         End If
 
         ' A row marked in an earlier call belongs to a group already handled, so nothing is done
@@ -87,8 +87,8 @@ Partial Public Class frmLista_2012
                 monedaPret = monedaCalcul
                 dataPret = Optim.getDateValue(linieFraht(dtFraht.DataPretManualColumn.ColumnName))
                 sursaPretManual = utilListePreturi_2012.SursaPret.PretManual.ToString
-                If dtFraht.Select(dtFraht.ValoareInColumn.ColumnName & " Is NULL AND " & whereFiltruCurent).Length > 0 Then
-                    grupMateriale = Optim.getStringValue(dtFraht.Compute("MAX(" & dtFraht.ValoareInColumn.ColumnName & ")", whereFiltruCurent & " AND " & dtFraht.ValoareInColumn.ColumnName & " IS NULL"))
+                If dtFraht.Select(dtFraht.DenumireGrupaMaterialeColumn.ColumnName & " Is NULL AND " & whereFiltruCurent).Length > 0 Then
+                    grupMateriale = Optim.getStringValue(dtFraht.Compute("MAX(" & dtFraht.DenumireGrupaMaterialeColumn.ColumnName & ")", whereFiltruCurent & " AND NOT " & dtFraht.DenumireGrupaMaterialeColumn.ColumnName & " IS NULL"))
                 End If
                 ConsumCarburant = Optim.getDecimalValue(linieFraht("ConsumCarburant"))
                 PretCarburant = Optim.getDecimalValue(linieFraht("PretCarburant"))
@@ -146,7 +146,7 @@ Partial Public Class frmLista_2012
             ' database update below then runs once per distinct name, not once per row.
             For Each linieFraht In dtFraht.Select(whereFiltruCurent, dtFraht.DenumireAlternativaColumn.ColumnName & " ASC")
 
-            If linieFraht.DenumireAlternativa <> denumireAlternativaAnterioara Then
+            If linieFraht.DenumireAlternativa <> denumireAlternativaAnterioara OrElse tipUniformizare = frmTipUniformizarePreturi_2012.enum_TipUniformizare.PastrarePretSetareSporPret Then
                 denumireAlternativaAnterioara = linieFraht.DenumireAlternativa
                 Select Case tipUniformizare
                     Case frmTipUniformizarePreturi_2012.enum_TipUniformizare.ModificarePretResetareSporPret
@@ -424,6 +424,7 @@ Partial Public Class frmLista_2012
         ' The dialog is modal, so the buttons are rebuilt only after the set configuration is
         ' closed.
         frmConfigurareColoane.ShowDialog()
+        frmConfigurareColoane.Dispose()
 
         'Modificarea vizibilitatii coloanelor
         SetVizibilitateColoane_BazaPret()

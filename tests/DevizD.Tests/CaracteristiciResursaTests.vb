@@ -409,7 +409,7 @@ Public Class CaracteristiciResursaTests
     ''' <summary>
     ''' "Uniformizare preturi" on the freight page, "Pret maxim" and "Pastrare pret cu setare spor pret": the first
     ''' material's freight has no price in the first estimate and 3 in the other; the second material's freight at 2
-    ''' and 4 has its 2 row's markup set to 100 % (2 x 2 = 4), with no error.
+    ''' and 4 has its 2 row's markup set to 100 % (2 x 2 = 4) and its 4 row's to 0 %, with no error.
     ''' </summary>
     <Fact>
     Public Sub UniformizarePreturi_FrahtFaraPretPrimul_TreceLaResursaUrmatoare()
@@ -425,7 +425,7 @@ Public Class CaracteristiciResursaTests
         Dim mesaje As New List(Of String)
         Dim eroare As Exception = uniformizarePretMaxim(11830, "rbtFraht", "rbt_Uniformizare_PastrarePretSetareSporPret", mesaje)
         Dim spor As String = String.Join(",", {11832L, 11834L}.Select(Function(d) Convert.ToString(_db.Valoare("SELECT IndexTransport FROM Link_GrupResursa_Resursa WHERE codDeviz = " & d & " AND codResursa = 2"), Globalization.CultureInfo.InvariantCulture)))
-        Assert.True(eroare Is Nothing AndAlso spor = "100,", spor & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
+        Assert.True(eroare Is Nothing AndAlso spor = "100,0", spor & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
     End Sub
 
     ''' <summary>
