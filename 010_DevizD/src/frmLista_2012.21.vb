@@ -286,17 +286,17 @@ Partial Public Class frmLista_2012
         Dim filtruSelectare As String
         filtruSelectare = ""
         For Each cheie As String In filtreCurente.Keys
-            filtruSelectare = filtruSelectare & " AND " & filtreCurente.Item(cheie)
+            filtruSelectare = filtruSelectare & " AND (" & filtreCurente.Item(cheie) & ")"
         Next
-        ' With no filters left, the view filter becomes empty and every row is shown.
+        ' With no filters left, the view filter keeps only the duplicates condition, or becomes
+        ' empty and every row is shown.
         If filtruSelectare = "" Then
-            CType(gridCurent.DataSource, DataTable).DefaultView.RowFilter = filtruSelectare
+            CType(gridCurent.DataSource, DataTable).DefaultView.RowFilter = If(Me.tsbtnAfisareDuplicate.Checked, "NumarResurse>1", filtruSelectare)
             Exit Sub
         Else
-            ' Substring(4) strips the leading " AND" from the joined string. For example, " AND
-            ' Pret>5 AND UM='kg'" becomes " Pret>5 AND UM='kg'". This rebuild uses neither the
-            ' NumarResurse condition nor the parentheses.
-            filtruSelectare = filtruSelectare.Substring(4)
+            ' The NumarResurse condition is placed before the joined clauses, as in AplicaFiltru.
+            ' For example, " AND (Pret>5)" becomes "NumarResurse>0 AND (Pret>5)".
+            filtruSelectare = If(Me.tsbtnAfisareDuplicate.Checked, "NumarResurse>1", "NumarResurse>0") & filtruSelectare
         End If
 
         CType(gridCurent.DataSource, DataTable).DefaultView.RowFilter = filtruSelectare
@@ -464,6 +464,7 @@ Partial Public Class frmLista_2012
         If gridCurent.SelectedCells.Count = 0 Then Return "0"
 
         Dim dTotal As Decimal = 0
+        Dim bGasit As Boolean = False
 
         For Each dg As DataGridViewCell In gridCurent.SelectedCells
             If Not IsDBNull(dg.Value) Then
@@ -471,8 +472,9 @@ Partial Public Class frmLista_2012
                 OrElse TypeOf dg.Value Is Decimal _
                 OrElse TypeOf dg.Value Is Int32 _
                 OrElse TypeOf dg.Value Is Int64 Then
-                    If CDec(dg.Value) > dTotal Then
+                    If Not bGasit OrElse CDec(dg.Value) > dTotal Then
                         dTotal = CDec(dg.Value)
+                        bGasit = True
                     End If
                 End If
             End If
@@ -490,7 +492,8 @@ Partial Public Class frmLista_2012
     Public Function calculeazaMinSelectie() As String
         If gridCurent.SelectedCells.Count = 0 Then Return "0"
 
-        Dim dTotal As Decimal = 999999999999D
+        Dim dTotal As Decimal = 0
+        Dim bGasit As Boolean = False
 
         For Each dg As DataGridViewCell In gridCurent.SelectedCells
             If Not IsDBNull(dg.Value) Then
@@ -498,8 +501,9 @@ Partial Public Class frmLista_2012
                 OrElse TypeOf dg.Value Is Decimal _
                 OrElse TypeOf dg.Value Is Int32 _
                 OrElse TypeOf dg.Value Is Int64 Then
-                    If CDec(dg.Value) < dTotal Then
+                    If Not bGasit OrElse CDec(dg.Value) < dTotal Then
                         dTotal = CDec(dg.Value)
+                        bGasit = True
                     End If
                 End If
             End If
