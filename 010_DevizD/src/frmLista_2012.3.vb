@@ -31,8 +31,8 @@ Partial Public Class frmLista_2012
         If codColectieNivel1001 = 0 Then codColectieNivel1001 = codStructuraInitial
         For Each frmExistaBP As frmLista_2012 In _m_instances
             ' The loop does not stop at the first match, so the instance added last for a key
-            ' wins. Disposed forms are never removed from _m_instances, so a replacement is
-            ' appended after them and is the one found later.
+            ' wins. Disposed forms are removed from _m_instances when a replacement is created,
+            ' and the replacement is appended last.
             If frmExistaBP._codStructuraSursaClonare = codColectieNivel1001 Then
                 frmEdit = frmExistaBP
             End If
@@ -40,6 +40,7 @@ Partial Public Class frmLista_2012
 
         If frmEdit Is Nothing OrElse frmEdit.IsDisposed Then
             frmEdit = New frmLista_2012(codColectieNivel1001, codStructuraInitial, doarInCitire, clonareSalvare)
+            _m_instances.RemoveAll(Function(f) f.IsDisposed)
             _m_instances.Add(frmEdit)
         End If
 
@@ -77,9 +78,9 @@ Partial Public Class frmLista_2012
 
     Public Shared Function getInstanceIfExistsEditorDeviz(ByVal formularDeviz As frmDeviz) As frmLista_2012
         For Each frmEdit As frmLista_2012 In _m_instances
-            ' Forms are matched by reference, and the first match is returned. Nothing is returned
+            ' Forms are matched by reference, and the first open match is returned. Nothing is returned
             ' when no window was opened for this form.
-            If frmEdit._formularDeviz Is formularDeviz Then
+            If frmEdit._formularDeviz Is formularDeviz AndAlso Not frmEdit.IsDisposed Then
                 Return frmEdit
             End If
         Next
@@ -88,7 +89,7 @@ Partial Public Class frmLista_2012
 
     Public Shared Function getInstanceIfExistsEditorPM(ByVal formularPM As frmPM) As frmLista_2012
         For Each frmEdit As frmLista_2012 In _m_instances
-            If frmEdit._formularPM Is formularPM Then
+            If frmEdit._formularPM Is formularPM AndAlso Not frmEdit.IsDisposed Then
                 Return frmEdit
             End If
         Next
