@@ -197,9 +197,9 @@ Partial Public Class frmLista_2012
         ponderi2.Tip = "Pondere 2"
         preturi.AddTotaluriDecontRow(ponderi2)
 
-        ' The guard checks the four direct costs. When they sum to zero, every share is set to
+        ' The guard checks the same sum as the divisor below. When it is zero, every share is set to
         ' zero instead of being divided.
-        If totalRow.Material + totalRow.Manopera + totalRow.Utilaj + totalRow.Transport = 0 Then
+        If totalRow.Material + totalRow.Manopera + totalRow.Utilaj + totalRow.Transport + totalRow.Material_Beneficiar_InainteRecap = 0 Then
             ponderi1.Material = 0
             ponderi1.Manopera = 0
             ponderi1.Utilaj = 0
