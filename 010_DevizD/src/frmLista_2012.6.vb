@@ -242,7 +242,7 @@ Partial Public Class frmLista_2012
             r_Ofertat.Material_Beneficiar_DupaRecap += -CDec(IIf(moneda_decont = enum_tipMaterialBeneficiar.manopera, preturi_Ofertat.MaterialBeneficiar, 0))
             r_Renuntat_Anterior.Material_Beneficiar_DupaRecap += -CDec(IIf(moneda_decont = enum_tipMaterialBeneficiar.manopera, preturi_Renuntat_Anterior.MaterialBeneficiar, 0))
             r_Renuntat.Material_Beneficiar_DupaRecap += -CDec(IIf(moneda_decont = enum_tipMaterialBeneficiar.manopera, preturi_Renuntat.MaterialBeneficiar, 0))
-            r_Realizat_Anterior.Material_Beneficiar_DupaRecap += CDec(IIf(moneda_decont = enum_tipMaterialBeneficiar.manopera, preturi_Realizat_Anterior.MaterialBeneficiar, 0))
+            r_Realizat_Anterior.Material_Beneficiar_DupaRecap += -CDec(IIf(moneda_decont = enum_tipMaterialBeneficiar.manopera, preturi_Realizat_Anterior.MaterialBeneficiar, 0))
             r_Realizat.Material_Beneficiar_DupaRecap += -CDec(IIf(moneda_decont = enum_tipMaterialBeneficiar.manopera, preturi_Realizat.MaterialBeneficiar, 0))
             r_Nerealizat.Material_Beneficiar_DupaRecap = r_Ofertat.Material_Beneficiar_DupaRecap - r_Renuntat_Anterior.Material_Beneficiar_DupaRecap - r_Renuntat.Material_Beneficiar_DupaRecap - r_Realizat_Anterior.Material_Beneficiar_DupaRecap - r_Realizat.Material_Beneficiar_DupaRecap
             r_Suplimentat.Material_Beneficiar_DupaRecap += -CDec(IIf(moneda_decont = enum_tipMaterialBeneficiar.manopera, preturi_Suplimentat.MaterialBeneficiar, 0))
