@@ -181,7 +181,7 @@ Partial Public Class frmLista_2012
             ' row is returned instead. This covers a blank row that is being added.
             If selectedRows.Count = 0 Then
                 ' niciun rand nu e selectat => nu exista coloane vizibile => nu exista randuri vizibile
-                If gridCurent.CurrentRow.Index >= 0 Then
+                If gridCurent.CurrentRow IsNot Nothing AndAlso gridCurent.CurrentRow.Index >= 0 Then
                     ' daca e selectata o linie goala (adaugare linie goala) atunci o adaug
                     selectedRows.Add(gridCurent.CurrentRow)
                 End If
@@ -494,6 +494,9 @@ Partial Public Class frmLista_2012
             End If
 
         End If
+
+        frmCompAnexe.Dispose()
+        fConfigConsult.Dispose()
 
     End Sub
 #End Region
