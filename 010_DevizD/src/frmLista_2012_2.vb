@@ -210,9 +210,9 @@ Partial Public Class frmLista_2012
 
     End Sub
     Private Sub set_Data_TipPret_PretManual_Fraht(ByRef linie As dsLista_2012.FrahtRow, ByVal setareData As Boolean)
-        ' The date is changed only when PretManual_ModificareDataPret is on. Any other
+        ' The date is changed only when setareData is True and PretManual_ModificareDataPret is on. Any other
         ' TipSetarePret value leaves the date as it was.
-        If PretManual_ModificareDataPret Then
+        If setareData AndAlso PretManual_ModificareDataPret Then
             Select Case PretManual_tipSetDataPret
                 Case TipSetarePret.AziData
                     linie.Item(getPrefixColoanaPret & "DataPretAuto") = Today
