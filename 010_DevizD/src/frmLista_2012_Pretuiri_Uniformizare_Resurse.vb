@@ -61,7 +61,7 @@ Partial Public Class frmLista_2012
         If linieMaterial.IsSimbolNull Then
             where += " AND " + dtMaterial.SimbolColumn.ColumnName + " IS NULL"
         Else
-            where += " AND " + dtMaterial.SimbolColumn.ColumnName + " = '" + linieMaterial.Simbol + "'"
+            where += " AND " + dtMaterial.SimbolColumn.ColumnName + " = '" + utilDB.OptimizareStrForSql(linieMaterial.Simbol, True) + "'"
         End If
 
         ' The name joins the filter when identification is by symbol, name and unit. It also joins
@@ -79,7 +79,7 @@ Partial Public Class frmLista_2012
         If linieMaterial.IsUMNull Then
             where += " AND " + dtMaterial.UMColumn.ColumnName + " IS NULL"
         Else
-            where += " AND " + dtMaterial.UMColumn.ColumnName + " = '" + linieMaterial.UM + "'"
+            where += " AND " + dtMaterial.UMColumn.ColumnName + " = '" + utilDB.OptimizareStrForSql(linieMaterial.UM, True) + "'"
         End If
 
         'stergerea de preturui, este deci al doilea pas, normal este ordinea inversa
@@ -272,7 +272,7 @@ Partial Public Class frmLista_2012
         If linieManopera.IsSimbolNull Then
             where += " AND " + dtManopera.SimbolColumn.ColumnName + " IS NULL"
         Else
-            where += " AND " + dtManopera.SimbolColumn.ColumnName + " = '" + linieManopera.Simbol + "'"
+            where += " AND " + dtManopera.SimbolColumn.ColumnName + " = '" + utilDB.OptimizareStrForSql(linieManopera.Simbol, True) + "'"
         End If
 
         If tipIdentificareResurse = frmTipUniformizarePreturi_2012.enum_TipIdentificareResurse.SimbolDenumireUM OrElse linieManopera.IsSimbolNull OrElse linieManopera.Simbol.Trim.Length = 0 Then
@@ -287,7 +287,7 @@ Partial Public Class frmLista_2012
         If linieManopera.IsUMNull Then
             where += " AND " + dtManopera.UMColumn.ColumnName + " IS NULL"
         Else
-            where += " AND " + dtManopera.UMColumn.ColumnName + " = '" + linieManopera.UM + "'"
+            where += " AND " + dtManopera.UMColumn.ColumnName + " = '" + utilDB.OptimizareStrForSql(linieManopera.UM, True) + "'"
         End If
 
         'stergerea de preturui, este deci al doilea pas, normal este ordinea inversa
