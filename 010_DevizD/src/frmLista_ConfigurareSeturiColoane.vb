@@ -208,7 +208,7 @@ Public Class frmLista_ConfigurareSeturiColoane
             _dtSetariUtilizator.AddSetariUtilizatorRow(Pozitie, f.Denumire, PrefixSetareUtilizator & Format(Pozitie, "00") & "_" & f.Denumire)
             Dim linieSetariUtilizator As SetariUtilizatorRow = _dtSetariUtilizator.FindByPozitie(Pozitie)
             AdaugareSetInRegistri(linieSetariUtilizator.NumeRegistru)
-            cmbSeturiColoaneStandard.SelectedText = f.Denumire
+            cmbSeturiColoaneUtilizator.SelectedValue = Pozitie
             cmbSeturiColoaneUtilizator_SelectedIndexChanged(sender, e)
         End If
     End Sub
