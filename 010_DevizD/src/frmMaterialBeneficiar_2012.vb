@@ -489,7 +489,7 @@ Public Class frmMaterialBeneficiar_2012
 
         ' No calls setTotaluri, which puts the grid's own sum back into the text box, so the loop
         ' below finds no difference. Yes and Cancel keep the typed value.
-        If txtCantitateMaterialBeneficiar.Valoare > _cantitateMaximMaterialBeneficiar Then
+        If Not _editing AndAlso txtCantitateMaterialBeneficiar.Valoare > _cantitateMaximMaterialBeneficiar Then
             Select Case MessageBox.Show("Cantitatea beneficiar depaseste cantitatea resursei! Doriti sa continuati ignorand aceasta depasire?", _
                               "Depasire", _
                               MessageBoxButtons.YesNoCancel, _
@@ -590,9 +590,12 @@ Public Class frmMaterialBeneficiar_2012
                             cantitateTotalaNeseletata = txtCantitateTotal.Valoare - getTotalGeneral("NOT(" & conditieCalcul & ")")
                             ' For example, typing 100 when the untargeted rows already hold 20,
                             ' with an overall total of 500 of which 100 is untargeted, gives 80 /
-                            ' 400 = 0.2. Each target row then gets CantitateInArticol × 0.2. The
-                            ' target rows must have a nonzero total quantity, since Decimal
-                            ' division by zero throws.
+                            ' 400 = 0.2. Each target row then gets CantitateInArticol × 0.2. When
+                            ' the target rows have a zero total quantity, nothing is distributed
+                            ' and the dialog asks again.
+                            If cantitateTotalaNeseletata = 0 Then
+                                Exit Select
+                            End If
                             rata = CantitateDePlatit / cantitateTotalaNeseletata
 
                             For Each matb As dsListaPreturi.MaterialBeneficiarRow In _dtMatBen.Select(conditieCalcul)
