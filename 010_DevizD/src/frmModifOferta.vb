@@ -87,10 +87,13 @@ Public Class frmModifOferta
         Dim myDataAdapter As SqlDataAdapter = New SqlDataAdapter("SELECT Simbol FROM UM ", MyConnection)
         myDataAdapter.SelectCommand.CommandType = CommandType.Text
         Try
+            Dim umAles As Object = cmbUM.SelectedValue
+            _tblUM.Clear()
             myDataAdapter.Fill(_tblUM)
             cmbUM.DataSource = _tblUM
             cmbUM.DisplayMember = "Simbol"
             cmbUM.ValueMember = "Simbol"
+            If umAles IsNot Nothing Then cmbUM.SelectedValue = umAles
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -169,8 +172,8 @@ Public Class frmModifOferta
                     " FROM MaterialOferta WHERE Denumire LIKE '" & utilDB.OptimizareStrForSql(txtDenumire.Text, True) & "'" & vbCrLf & _
                     " AND codPartener=" & _codPartener & " AND codMaterialOferta<>" & _codMaterialOferta
             Dim MyCommand As New SqlCommand(sqlstr, New SqlConnection(utilDB.dataBaseConnectionString))
-            ' If the query fails, the function returns the default False and the save is blocked
-            ' with the name error.
+            ' If the query fails, its error is shown, the function returns the default False and
+            ' the save is blocked with the name error.
             Try
                 MyCommand.Connection.Open()
 
@@ -180,6 +183,7 @@ Public Class frmModifOferta
                     Return True
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message)
             Finally
                 MyCommand.Connection.Close()
             End Try
