@@ -74,8 +74,8 @@ Public Class frmModificaDataSiPretDC
             .DataSource = dsPerioade.Tables(0)
             .DisplayMember = "Data"
             .ValueMember = "Data"
-            ' This needs at least one price date. With an empty list, setting index 0 throws.
-            .SelectedIndex = 0
+            ' The first price date is selected only when the list is not empty.
+            If .Items.Count > 0 Then .SelectedIndex = 0
         End With
 
         Me.BackColor = SetariFormatare.CuloareFundalFereastraAplicatie
