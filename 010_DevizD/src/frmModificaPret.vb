@@ -161,7 +161,7 @@ Public Class frmModificaPret
                     DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
 
@@ -239,13 +239,13 @@ Public Class frmModificaPret
 
             utilDB.executeNonQuery(sqlQuery, cnx, T)
 
-            ' The CASE thresholds test the edited indexReferinta, not each row's PrefixData. Every
-            ' rebuilt period therefore gets the same choice of period columns, and only
-            ' IndiceCAEN.Valoare varies per row.
+            ' The CASE thresholds test each row's PrefixData, so every rebuilt period gets the
+            ' period columns and rounding for its own index, and IndiceCAEN.Valoare varies per
+            ' row.
             factorUpdate = "( (CAEN.[90-92] / 100) * (CAEN.[92-97] / 100) * (CAEN.[97-2000] / 100) * " & vbCrLf & _
-                                    " (CASE WHEN " & indexReferinta.ToString & "<21 THEN 1 ELSE (CAEN.[00-05] / 100) END) * " & _
-                                    " (CASE WHEN " & indexReferinta.ToString & "<70 THEN 1 ELSE (CAEN.[05-10] / 100) END) * " & _
-                                    " (CASE WHEN " & indexReferinta.ToString & "<130 THEN 1 ELSE (CAEN.[10-15] / 100) END) * " & _
+                                    " (CASE WHEN IndiceCAEN.PrefixData<21 THEN 1 ELSE (CAEN.[00-05] / 100) END) * " & _
+                                    " (CASE WHEN IndiceCAEN.PrefixData<70 THEN 1 ELSE (CAEN.[05-10] / 100) END) * " & _
+                                    " (CASE WHEN IndiceCAEN.PrefixData<130 THEN 1 ELSE (CAEN.[10-15] / 100) END) * " & _
                                     " (IndiceCAEN.Valoare / 100))"
 
             sqlQuery = "INSERT INTO PretMaterialTehnologic" & vbCrLf & _
@@ -253,7 +253,7 @@ Public Class frmModificaPret
                       "SELECT     MaterialTehnologic.codMaterial, " & vbCrLf & _
                       "		IndiceCAEN.PrefixData, " & vbCrLf & _
                       "		'lei' AS Moneda, " & vbCrLf & _
-                      "       (CASE WHEN " & indexReferinta.ToString & "<70 " & _
+                      "       (CASE WHEN IndiceCAEN.PrefixData<70 " & _
                       "             THEN MaterialTehnologic.Pret449 *" & factorUpdate & _
                       "             ELSE ROUND(MaterialTehnologic.Pret449 *" & factorUpdate & ", 2)" & _
                       "         END) As Pret" & _
