@@ -503,6 +503,7 @@ Public Class frmModificareIndicator
                 tran.Rollback()
             Catch
             End Try
+            Return False
         Finally
             cnn.Close()
         End Try
@@ -599,6 +600,7 @@ Public Class frmModificareIndicator
                 SendKeys.Send(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 Return True
         End Select
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 End Class
