@@ -95,8 +95,9 @@ Public Class frmOptiuniCalendar
     Private _numarOreStandardInitial As Byte
 
     Private Sub nud_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles nud.Leave
-        If nud.Value.ToString.Trim.Equals(String.Empty) Then
+        If nud.Text.Trim.Equals(String.Empty) Then
             nud.Value = _numarOreStandardInitial
+            nud.Text = _numarOreStandardInitial.ToString
         End If
     End Sub
 
