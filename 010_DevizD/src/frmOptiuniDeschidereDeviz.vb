@@ -29,6 +29,7 @@ Public Class frmOptiuniDeschidereDeviz
             With New frmOptiuniDeschidereDeviz
                 .ShowDialog()
                 NecesaraClonareSursa = .rbtStergereEditare.Checked
+                .Dispose()
             End With
         Else
             NecesaraClonareSursa = True
@@ -52,6 +53,7 @@ Public Class frmOptiuniDeschidereDeviz
             .rbtStergereEditare.Text = "[NERECOMANDAT] Stergere editare si deschidere investitie de la momentul ultimei salvari."
             .ShowDialog()
             NecesaraClonareInvestitie = .rbtStergereEditare.Checked
+            .Dispose()
         End With
     End Function
 End Class
