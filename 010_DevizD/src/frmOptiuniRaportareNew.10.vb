@@ -78,7 +78,9 @@ Partial Public Class frmOptiuniRaportareNew
                 ' A StrongTypingException when reading Valoare marks the row as having no value.
                 ' Such rows are not written at all.
                 Try
-                    _valoare = rowLinkOptiuniRaportare_Structura("Valoare").ToString
+                    If rowLinkOptiuniRaportare_Structura.RowState <> DataRowState.Deleted Then
+                        _valoare = rowLinkOptiuniRaportare_Structura("Valoare").ToString
+                    End If
                     _hasValue = True
                 Catch exc As System.Data.StrongTypingException
                     _hasValue = False
