@@ -90,7 +90,9 @@ Partial Public Class frmOptiuniRaportareNew
             uniqueInstance = New frmOptiuniRaportareNew(codVal, tipFereastra)
             _m_Instances.Add(uniqueInstance)
         ElseIf uniqueInstance.IsDisposed Then
+            _m_Instances.Remove(uniqueInstance)
             uniqueInstance = New frmOptiuniRaportareNew(codVal, tipFereastra)
+            _m_Instances.Add(uniqueInstance)
         End If
 
         getInstance = uniqueInstance
