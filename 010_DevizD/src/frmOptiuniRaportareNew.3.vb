@@ -98,6 +98,9 @@ Partial Public Class frmOptiuniRaportareNew
         If colectieCodFisier.Length > 2 Then
             colectieCodFisier = colectieCodFisier.Remove(0, 2)
         End If
+        If colectieCodFisier.Length = 0 Then
+            Exit Sub
+        End If
         Dim rowSelectedDef() As DataRow
         rowSelectedDef = _Opt.dtOptiuniDefault.Select("codFisier IN (" & colectieCodFisier & ")")
         Dim row As dsOptiuniRaportare.Link_OptiuniRaportare_StructuraRow
@@ -207,10 +210,14 @@ Partial Public Class frmOptiuniRaportareNew
         Dim r As Integer
         Try
 
-            ' Every stored row of the target structure is deleted, not only the rows for the files
-            ' loaded here. Only the rows held in memory are written back, so the delete and the
+            ' Only the stored rows of the target structure for the files loaded here are deleted.
+            ' Only the rows held in memory are written back, so the delete and the
             ' inserts share one transaction.
-            selectString = "DELETE FROM Link_OptiuniRaportare_Structura WHERE codStructura=" & codStructuraSave
+            selectString = "DELETE FROM Link_OptiuniRaportare_Structura WHERE codStructura=" & codStructuraSave & _
+                " AND codFisier IN (SELECT Fisier.codFisier FROM FisierVizivbilitate INNER JOIN" & _
+                " Fisier ON FisierVizivbilitate.codFisier = Fisier.codFisier INNER JOIN" & _
+                " Structura ON FisierVizivbilitate.TipColectie = Structura.TipColectie" & _
+                " WHERE (Structura.codStructura = " & _codStructura & ") AND (FisierVizivbilitate.Vizibil = 'True') AND (Fisier.Extensie IN ('.rpt','.xls')))"
             cmd.CommandText = selectString
             r = cmd.ExecuteNonQuery()
             adp.Update(dtLink)
