@@ -137,7 +137,7 @@ Partial Public Class frmOptiuniRaportareNew
                         dgvcCheckBox.IndeterminateValue = "Nedefinit"
                         ' Option Compare Text makes this comparison case-insensitive, so
                         ' "nedefinit" in any casing also gives the indeterminate state.
-                        If vb.ToString <> "Nedefinit" Then
+                        If vb IsNot Nothing AndAlso vb.ToString <> "Nedefinit" Then
                             dgvcCheckBox.Value = Optim.getBoolValue(vb)
                         Else
                             dgvcCheckBox.Value = "Nedefinit"
@@ -326,9 +326,9 @@ Partial Public Class frmOptiuniRaportareNew
 
                         ' The value is drawn in the font it names, at size 10. When
                         ' ValoareIdentica is False it is drawn bold italic instead.
-                        gvr.Cells(s).Style.Font = New Font(vb.ToString, 10, FontStyle.Regular)
+                        gvr.Cells(s).Style.Font = New Font(If(vb Is Nothing, dgvPrototip.DefaultCellStyle.Font.FontFamily.Name, vb.ToString), 10, FontStyle.Regular)
                         If Optim.getBoolValue(dr("ValoareIdentica")) = False Then
-                            gvr.Cells(s).Style.Font = New Font(vb.ToString, 10, FontStyle.Bold Or FontStyle.Italic)
+                            gvr.Cells(s).Style.Font = New Font(If(vb Is Nothing, dgvPrototip.DefaultCellStyle.Font.FontFamily.Name, vb.ToString), 10, FontStyle.Bold Or FontStyle.Italic)
                         End If
 
 
@@ -408,7 +408,7 @@ verificareRelationari:
                             Dim dgvcCheckBox As New DataGridViewCheckBoxCell(True)
                             dgvcCheckBox.IndeterminateValue = "Nedefinit"
 
-                            If vbRelationat.ToString <> "Nedefinit" Then
+                            If vbRelationat IsNot Nothing AndAlso vbRelationat.ToString <> "Nedefinit" Then
                                 dgvcCheckBox.Value = Optim.getBoolValue(vbRelationat)
                             Else
                                 dgvcCheckBox.Value = "Nedefinit"
