@@ -257,12 +257,12 @@ Partial Public Class frmOptiuniRaportareNew
                             enOptiuneTip.DarkStyle, enOptiuneTip.text, enOptiuneTip.CharFormatare_5
                                 If valoare.ToString <> drOptiuneStructura("Valoare").ToString Then
                                     'a gasit o valoare diferita si iese din loop
-                                    drPrototip("ValoareIdenticaRelationata") = False
+                                    drPrototip("ValoareIdenticaRelationat") = False
                                     valoareAdevar = False
                                     Exit For
                                 Else
                                     valoare = drOptiuneStructura("Valoare").ToString
-                                    drPrototip("ValoareRelationata") = drOptiuneStructura.Valoare
+                                    drPrototip("ValoareRelationat") = drOptiuneStructura.Valoare
                                 End If
 
                             Case enOptiuneTip.Spatiere
@@ -302,7 +302,7 @@ Partial Public Class frmOptiuniRaportareNew
             Next
 
             If i = 0 Then
-                Select Case CType(drPrototip("TipOptiune"), enOptiuneTip)
+                Select Case CType(drPrototip("TipOptiuneRelationat"), enOptiuneTip)
                     Case enOptiuneTip.doubleLista, enOptiuneTip.Lista, enOptiuneTip.Lista_Cu_Valoare
                         drPrototip("ValoareRelationat") = "..."
                     Case enOptiuneTip.Bool
@@ -318,7 +318,7 @@ Partial Public Class frmOptiuniRaportareNew
 
             ElseIf i > 0 Then
                 If valoareAdevar = True Then
-                    Select Case CType(drPrototip("TipOptiune"), enOptiuneTip)
+                    Select Case CType(drPrototip("TipOptiuneRelationat"), enOptiuneTip)
                         Case enOptiuneTip.doubleLista, enOptiuneTip.Lista, enOptiuneTip.Lista_Cu_Valoare
                             drPrototip("ValoareRelationat") = valoare.ToString
                             drPrototip("ValoareIdenticaRelationat") = True
