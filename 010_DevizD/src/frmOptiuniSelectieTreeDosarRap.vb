@@ -119,7 +119,7 @@ Public Class frmOptiuniSelectieTreeDosarRap
 
 
     Private Sub chkBifeazaDeconturiSituatiiDePlata_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBifeazaDeconturiSituatiiDePlata.CheckedChanged
-        setChecked(1451, 1451, DirectCast(sender, CheckBox).Checked)
+        setChecked(1475, 1475, DirectCast(sender, CheckBox).Checked)
     End Sub
 
     Private Sub chkBifeazaRealizariSituatiiDePlata_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBifeazaRealizariSituatiiDePlata.CheckedChanged
