@@ -389,8 +389,9 @@ Partial Public Class frmPM
     End Sub
 
     Public Sub PrinteazaGraficGantt(ByVal setatiImprimanta As PageSettings)
-        Dim _frmPrintPreview As New frmPrintPreview(PrintDocument1, setatiImprimanta)
-        _frmPrintPreview.ShowDialog()
+        Using _frmPrintPreview As New frmPrintPreview(PrintDocument1, setatiImprimanta)
+            _frmPrintPreview.ShowDialog()
+        End Using
     End Sub
 
     Private Sub tsmiGraficIncarcareResursa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiGraficIncarcareResursa.Click
