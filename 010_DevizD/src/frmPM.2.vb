@@ -47,7 +47,7 @@ Partial Public Class frmPM
         InitializareColoaneGrid(7, _dtTask.NumarMuncitoriUtilizatorColumn.ColumnName, dgColNumarMuncitori)
         InitializareColoaneGrid(8, _dtTask.StartColumn.ColumnName, dgColDataInceput)
         InitializareColoaneGrid(9, _dtTask.StopColumn.ColumnName, dgColDataSfarsit)
-        InitializareColoaneGrid(procentZoom, _dtTask.ProcentRealizatColumn.ColumnName, dgColProcentRealizat)
+        InitializareColoaneGrid(10, _dtTask.ProcentRealizatColumn.ColumnName, dgColProcentRealizat)
     End Sub
 
     Private Sub InitializareColoaneGrid(ByVal indexColoana As Integer, ByVal numeColoanaDataSet As String, ByRef dgCol As PlexityHide.GTP.GridColumn)
