@@ -494,7 +494,7 @@ Partial Public Class frmPM
         ' The codes come back comma-separated, so more than one piece means at least two
         ' activities.
         If coduriActivitati.Split(CChar(",")).Length > 1 Then
-            Dim resursa As New frmModificareIndicator(frmModificareIndicator.tipResursa.comasareActivitati)
+            Using resursa As New frmModificareIndicator(frmModificareIndicator.tipResursa.comasareActivitati)
             If resursa.ShowDialog() = DialogResult.OK Then
                 Dim denIndicator As String = resursa.txtDenumire.Text
                 Dim simbolIndicator As String = resursa.txtSimbol.Text
@@ -536,6 +536,7 @@ Partial Public Class frmPM
                     Try : sqlCmd.Connection.Close() : Catch ex As Exception : End Try
                 End Try
             End If
+            End Using
         Else
             MessageBox.Show("Pentru a putea comasa e necesar sa selectati cel putin 2 activitati de pe ultimul nivel!", "Atentie!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
