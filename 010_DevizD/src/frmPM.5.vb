@@ -110,7 +110,7 @@ Partial Public Class frmPM
 
                 Dim sqlSelect As String = "SELECT     COUNT(*) AS Expr1" & vbCrLf & _
                                           "FROM         GrupResursa" & vbCrLf & _
-                                          "WHERE     (codDeviz = " & rowSortare.codDeviz & ") AND (codGrupResursa = " & codGrResNou & ") AND (PozitieInDeviz = " & rowSortare.PozitieInDeviz & ")"
+                                          "WHERE     (codDeviz = " & rowSortare.codDeviz & ") AND (codGrupResursa = " & codGrResNou & ") AND (PozitieInDeviz = " & minPozitieInDeviz & ")"
                 Dim nrInregistrariNivelNou As Long = Optim.getLongValue(utilDB.executeScalar(sqlSelect, cmm))
                 If nrInregistrariNivelNou > 0 Then ' este cazul in care a mai fost o operatie de comasare si s-a luat codGrupResursaNou ca norma compusa principala. In acest caz se trece in cazul acesta pentru a schimba codGrupResursa in cadrul aceleasi activitati
                     codGrResNou = New clsGetCod("GrupResursa", "codGrupResursa", cmm).getCod
