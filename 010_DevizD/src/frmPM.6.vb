@@ -368,7 +368,7 @@ Partial Public Class frmPM
             Dim drTaskParteEgalaGrid As dsGantt.TaskRow = _dtTask.FindBycodTask(codtask)
             ' Only the first clipboard row is checked. Paste is offered only when its parent has
             ' the same Tip as the selected grid row, and even then only if _EnablePaste allows it.
-            If drTaskParteEgalaCliple.Tip = drTaskParteEgalaGrid.Tip Then 'se permite paste doar in obiectul par
+            If drTaskParteEgalaCliple IsNot Nothing AndAlso drTaskParteEgalaGrid IsNot Nothing AndAlso drTaskParteEgalaCliple.Tip = drTaskParteEgalaGrid.Tip Then 'se permite paste doar in obiectul par
                 tsmiPaste.Enabled = _EnablePaste
             Else
                 tsmiPaste.Enabled = False
