@@ -338,7 +338,7 @@ Partial Public Class frmPM
                     For Each dgvr In dgvAlocare.Rows
                         Select Case dgvr.Cells.Item(0).Value.ToString
                             Case "Zile calendaristice"
-                                dgvr.Cells.Item(dc.Name).ReadOnly = False
+                                dgvr.Cells.Item(dc.Name).ReadOnly = True
                                 dgvr.Cells.Item(dc.Name).Style.BackColor = getCuloare(Utilitare.SetariFormatare.CuloareFundalTabeleReadOnly, 0.666666666666667D)
                             Case Else
                                 If dr.IsziuaNull Then
@@ -497,6 +497,7 @@ Partial Public Class frmPM
                         If Not dr3.IsziuaNull Then
 
                             nAlocariEfective += 1
+                            vAloc = 0
                             Dim dr4 As dsGantt.AlocareRow = _dtAlocareCurent.FindByziua(dr3.ziua)
                             If Not IsNothing(dr4) Then
                                 'ne asiguram ca avem valoarea modificata manual
