@@ -188,6 +188,8 @@ Partial Public Class frmPM
                         For Each it As Garneto.ClipboardValues.clipboardItem In cb.items
                             Dim drTask As dsGantt.TaskRow = DirectCast(it.ObiectCopiat, dsGantt.TaskRow)
 
+                            ' An activity is never moved under itself or under one of its own descendants.
+                            If esteInSubarbore(codTaskSelectat, drTask.codTask) Then Continue For
                             Dim Pozitie As Long = drTask.Pozitie
                             Dim codParinte As String = drTask.codParinte
 
@@ -220,20 +222,8 @@ Partial Public Class frmPM
                     SelectareActivitatiAnteriorSelectate()
                 End Try
             Case Garneto.ClipboardValues.ConstanteClipboardValues.TipCopiere.clsDataRowCopiat
-                Dim i As Integer = 0
-                ' This checks every 10 seconds and gives up after the seventh wait, about 70
-                ' seconds. The sleep runs on the calling thread.
-                While _bgwCopiere.IsBusy = True
-                    Dim ts As New TimeSpan(0, 0, 10)
-                    Thread.Sleep(ts)
-
-                    i += 1
-                    If i > 6 Then
-                        MessageBox.Show("Este o alta copiere in curs, va rugam reveniti", "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        Exit Sub
-                    End If
-                End While
-
+                ' While an earlier copy is still running, the items only join the queue and
+                ' RunWorkerCompleted starts them in turn.
                 For Each it As Garneto.ClipboardValues.clipboardItem In cb.items
                     Dim drTask As dsGantt.TaskRow = DirectCast(it.ObiectCopiat, dsGantt.TaskRow)
                     _coduriCopy.Enqueue(New clsCopiere(drTask, _dtTask.FindBycodTask(codTaskSelectat)))
@@ -241,7 +231,7 @@ Partial Public Class frmPM
 
                 ' Only the first item starts here. Each further item is dequeued in
                 ' RunWorkerCompleted, so the copies run one at a time on the worker.
-                If _coduriCopy.Count > 0 Then
+                If _bgwCopiere.IsBusy = False AndAlso _coduriCopy.Count > 0 Then
                     ExecutaPasteLaCopy(_coduriCopy.Dequeue)
                 End If
         End Select
@@ -262,15 +252,19 @@ Partial Public Class frmPM
 
     Private Sub _bgwCopiere_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _bgwCopiere.RunWorkerCompleted
         If _coduriCopy.Count > 0 Then
+            If Not IsNothing(e.Error) Then
+                MessageBox.Show(e.Error.Message & vbCrLf & e.Error.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
             ExecutaPasteLaCopy(_coduriCopy.Dequeue)
         Else
             Garneto.ClipboardValues.ClipboardComponents.getClipboard.clearClipboard()
-            Dim codParinteDestinatie As String = DirectCast(e.Result, clsCopiere)._drParinteDestinatie.codTask
+            Dim codParinteDestinatie As String = String.Empty
+            If IsNothing(e.Error) Then codParinteDestinatie = DirectCast(e.Result, clsCopiere)._drParinteDestinatie.codTask
             ' Structure codes are reread before Fill so the copied rows are included.
             _coduriStructuri = ProiectPM.getCoduriToateStructurile(_codInvestitieClona)
             Fill()
 
-            RecalculareIntervaleParinte(codParinteDestinatie, String.Empty)
+            If IsNothing(e.Error) Then RecalculareIntervaleParinte(codParinteDestinatie, String.Empty)
 
             ActivareDezactivareControale(True)
             SelectareActivitatiAnteriorSelectate()
@@ -443,7 +437,7 @@ Partial Public Class frmPM
         ' activitatePrincipala stays True, so this branches on whether the task has children. A
         ' task with children gets the Collection layout. Otherwise a milestone comes before a
         ' critical task, and anything else is blue.
-        Select Case activitatePrincipala = (DsGantt1.Task.Select(DsGantt1.Task.codParinteColumn.ColumnName & " = " & dr.codTask).Length > 0)
+        Select Case activitatePrincipala = (DsGantt1.Task.Select(DsGantt1.Task.codParinteColumn.ColumnName & " = '" & dr.codTask & "'").Length > 0)
             Case True
                 ti.TimeItemLayout = gantt1.TimeItemLayouts.GetFromName("Collection")
             Case Else
@@ -479,13 +473,13 @@ Partial Public Class frmPM
 
         ' An activity with subactivities cannot be a predecessor. The successor check below
         ' applies the same rule.
-        If _dtTask.Select(_dtTask.codParinteColumn.ColumnName & " = " & codPredecesor).Length > 0 Then
+        If _dtTask.Select(_dtTask.codParinteColumn.ColumnName & " = '" & codPredecesor & "'").Length > 0 Then
             MessageBox.Show("Nu puteti avea ca si predecesor o activitate care contine subactivitati.", "Atentie!", _
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
 
-        If _dtTask.Select(_dtTask.codParinteColumn.ColumnName & " = " & codSuccesor).Length > 0 Then
+        If _dtTask.Select(_dtTask.codParinteColumn.ColumnName & " = '" & codSuccesor & "'").Length > 0 Then
             MessageBox.Show("Nu puteti avea ca si succesor o activitate care contine subactivitati.", "Atentie!", _
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
@@ -566,7 +560,7 @@ Partial Public Class frmPM
 
 
                 ' The strip is 4 pixels high, centred vertically in the bar.
-                e.G.FillRectangle(New SolidBrush(Color.Black), Rectangle.FromLTRB(e.Rect.Left, halfy - 2, e.Rect.Left + latime, halfy + 2))
+                e.G.FillRectangle(Brushes.Black, Rectangle.FromLTRB(e.Rect.Left, halfy - 2, e.Rect.Left + latime, halfy + 2))
 
             Catch ex As Exception
                 'nu face nimic
@@ -686,6 +680,16 @@ Partial Public Class frmPM
         End If
 
     End Sub
+
+    Private Function esteInSubarbore(ByVal codTask As String, ByVal codStramos As String) As Boolean
+        Dim dr As dsGantt.TaskRow = _dtTask.FindBycodTask(codTask)
+        While Not IsNothing(dr)
+            If dr.codTask = codStramos Then Return True
+            If dr.IsNull(_dtTask.codParinteColumn) Then Return False
+            dr = _dtTask.FindBycodTask(dr.codParinte)
+        End While
+        Return False
+    End Function
 
     Private Function AjustareData(ByVal dataPropusa As DateTime) As DateTime
         Dim res As DateTime = dataPropusa.Date
