@@ -65,8 +65,8 @@ Public Class frmPregatirePreturiActuale
 
         If ckbFolosit_DC.Checked = True Then
             ' 1.d. Actualizarea informatiilor privind Folosit_DC
-            sql = " UPDATE M SET M.FolositInLista_DC=A.NrAparitii " & _
-                         " FROM MaterialTehnologic M INNER JOIN ( " & _
+            sql = " UPDATE M SET M.FolositInLista_DC=ISNULL(A.NrAparitii,0) " & _
+                         " FROM MaterialTehnologic M LEFT JOIN ( " & _
                          "       SELECT MM.codMaterial, COUNT(MM.codMaterial) As NrAparitii" & _
                          "         FROM MaterialTehnologic MM " & _
                          "              INNER JOIN Link_ListaResurse_Material L ON MM.codMaterial=L.codMaterial " & _
@@ -74,12 +74,12 @@ Public Class frmPregatirePreturiActuale
                          ""
             da = utilDB.executeNonQuery(sql, cnn)
 
-            ' This turns NULL into 0 for materials the join above did not reach.
+            ' This turns any remaining NULL into 0.
             sql = " UPDATE MaterialTehnologic SET FolositInLista_DC=0 WHERE FolositInLista_DC IS NULL"
             da = utilDB.executeNonQuery(sql, cnn)
 
-            sql = " UPDATE M SET M.FolositInVariante_DC=A.NrAparitii " & _
-                             " FROM MaterialTehnologic M INNER JOIN ( " & _
+            sql = " UPDATE M SET M.FolositInVariante_DC=ISNULL(A.NrAparitii,0) " & _
+                             " FROM MaterialTehnologic M LEFT JOIN ( " & _
                              "       SELECT MM.codMaterial, COUNT(MM.codMaterial) As NrAparitii" & _
                              "         FROM MaterialTehnologic MM " & _
                              "              INNER JOIN Link_Variante_Material L ON MM.codMaterial=L.codMaterial " & _
