@@ -101,6 +101,7 @@ Public Class frmPreluareDateDinExcel
         ' the file is opened again on a new stream and tried as OpenXml (.xlsx). The reader is
         ' still Nothing only when both factory calls throw.
         If xlsReader Is Nothing OrElse xlsReader.ExceptionMessage IsNot Nothing Then
+            fs.Close()
             fs = System.IO.File.Open(caleExcel, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Try
                 xlsReader = Excel.ExcelReaderFactory.CreateOpenXmlReader(fs)
@@ -139,8 +140,9 @@ Public Class frmPreluareDateDinExcel
                                                                Nothing)))))), DataGridView).Columns
                 ' Outside Beneficiar, only editable grid columns are offered. For Beneficiar,
                 ' editable columns are always offered, and read-only ones only when they are Cod,
-                ' Denumire or UM. imperechereLinii applies the same filter and also skips hidden
-                ' columns, so a column offered here but hidden in the grid gets no mapping there.
+                ' Denumire or UM. Hidden columns are skipped here, as imperechereLinii applies the
+                ' same filter and also skips hidden columns.
+                If Not clmExcel.Visible Then Continue For
                 If Not _lista.getTipGridCurent = GarneTo.Utilitare.utilListePreturi_2012.tipTabel.Beneficiar Then
                     If Not clmExcel.ReadOnly Then
                         If dt.Columns.Contains(clmExcel.HeaderText) Then
@@ -283,6 +285,7 @@ Public Class frmPreluareDateDinExcel
         ' On an open or read failure, PreluareContinutExcel shows a message and returns an empty
         ' table with no columns.
         Dim dtResurseExcel As DataTable = PreluareContinutExcel(txtCaleExcel.Text, arrWHERE, arrSET)
+        If dtResurseExcel.Columns.Count = 0 Then Exit Sub
 
         Select Case _lista.getTipGridCurent
             Case utilListePreturi_2012.tipTabel.Materiale
@@ -318,6 +321,7 @@ Public Class frmPreluareDateDinExcel
         End Try
 
         If xlsReader Is Nothing OrElse xlsReader.ExceptionMessage IsNot Nothing Then
+            fs.Close()
             fs = System.IO.File.Open(caleExcel, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Try
                 xlsReader = Excel.ExcelReaderFactory.CreateOpenXmlReader(fs)
@@ -454,7 +458,7 @@ Public Class frmPreluareDateDinExcel
                 Dim dgCell As DataGridViewCell = dgrow.Cells(dictWHERE(where_val))
                 Select Case where_val.Substring(0, 3)
                     Case "S__"
-                        where_clause &= " AND " & where_val & " = '" & OptimizareStrForExcel(getStringValue(dgCell.Value)) & "'"
+                        where_clause &= " AND [" & where_val & "] = '" & OptimizareStrForExcel(getStringValue(dgCell.Value)) & "'"
                     Case "D__"
                         ' DataTable filter expressions take strings inside single quotes and
                         ' numbers with a dot as decimal separator, so each value is written in
