@@ -60,6 +60,7 @@ Public Class frmPreluareDateDinExcel_Resurse
             ' The file is opened again for the OpenXml attempt, so that reader starts from a fresh
             ' stream.
             fs = File.Open(caleExcel, FileMode.Open, FileAccess.Read)
+            excelReader = Nothing
             Try
                 excelReader = Excel.ExcelReaderFactory.CreateOpenXmlReader(fs)
             Catch
@@ -183,7 +184,7 @@ Public Class frmPreluareDateDinExcel_Resurse
         Dim arrWHERE As New ArrayList
         Dim arrSET As New ArrayList
         Dim dtResurseExcel As DataTable = PreluareContinutExcel(txtCaleExcel.Text, arrWHERE, arrSET)
-        If _lista.getResursaCurenta Is _lista.TblMaterialeCAEN Then
+        If arrWHERE.Count > 0 AndAlso _lista.getResursaCurenta Is _lista.TblMaterialeCAEN Then
             imperechereLinii(dtResurseExcel, arrWHERE, arrSET, _lista.dgvResurse)
         End If
     End Sub
@@ -206,6 +207,7 @@ Public Class frmPreluareDateDinExcel_Resurse
 
         If excelReader Is Nothing OrElse excelReader.ExceptionMessage IsNot Nothing Then
             fs = File.Open(caleExcel, FileMode.Open, FileAccess.Read)
+            excelReader = Nothing
             Try
                 excelReader = Excel.ExcelReaderFactory.CreateOpenXmlReader(fs)
             Catch
@@ -225,11 +227,12 @@ Public Class frmPreluareDateDinExcel_Resurse
 
         getStructuraTabelSET_WHERE(dtResurse, arrWHERE, arrSET)
 
-        ' Rows from every sheet go into one table. Each sheet must contain every chosen header, or
-        ' drExcel.Item throws.
+        ' Rows from every sheet go into one table. A sheet that lacks any chosen header is
+        ' skipped.
         For Each dt As DataTable In excelSet.Tables
             Dim nume As String = dt.TableName
             Dim nr As Integer = 0
+            If Not foaieContineColoane(dt, arrWHERE, arrSET) Then Continue For
             For Each drExcel As DataRow In dt.Select
                 nr += 1
                 Dim drExport As DataRow = dtResurse.NewRow
@@ -262,6 +265,16 @@ Public Class frmPreluareDateDinExcel_Resurse
         Next
 
         Return dtResurse
+    End Function
+
+    Private Function foaieContineColoane(ByVal dt As DataTable, ByVal arrWHERE As ArrayList, ByVal arrSET As ArrayList) As Boolean
+        For Each col As String In arrWHERE
+            If Not dt.Columns.Contains(col.Substring(3)) Then Return False
+        Next
+        For Each col As String In arrSET
+            If Not dt.Columns.Contains(col.Substring(3)) Then Return False
+        Next
+        Return True
     End Function
 
     Private Sub getStructuraTabelSET_WHERE(ByRef dtResurse As DataTable, ByRef arrWHERE As ArrayList, ByRef arrSET As ArrayList)
@@ -322,10 +335,10 @@ Public Class frmPreluareDateDinExcel_Resurse
         Dim diCol_Where As New Dictionary(Of String, String)
         Dim diCol_Set As New Dictionary(Of String, String)
         For Each col As DataGridViewColumn In dgv.Columns
-            ' For materials, hidden or read-only grid columns are never written or matched, except
-            ' codmaterial. Because WHERE is tested before SET, a header listed in both would count
+            ' For materials, read-only grid columns are never written or matched, except
+            ' codmaterial and um. Because WHERE is tested before SET, a header listed in both would count
             ' only as a match column.
-            If _lista.getResursaCurenta Is _lista.TblMaterialeCAEN AndAlso (col.Visible = False OrElse col.ReadOnly = True) AndAlso col.Name.ToLower <> "codmaterial" Then Continue For
+            If _lista.getResursaCurenta Is _lista.TblMaterialeCAEN AndAlso col.ReadOnly = True AndAlso col.Name.ToLower <> "codmaterial" AndAlso col.HeaderText.ToLower <> "codmaterial" AndAlso col.HeaderText.ToLower <> "um" Then Continue For
             If arrWHERE.Contains("S__" & col.HeaderText) Then
                 diCol_Where.Add("S__" & col.HeaderText, col.Name)
             ElseIf arrWHERE.Contains("D__" & col.HeaderText) Then
@@ -352,19 +365,19 @@ Public Class frmPreluareDateDinExcel_Resurse
             For Each colWhere As String In arrWHERE
                 Dim cel As DataGridViewCell
                 ' Item throws KeyNotFoundException when no grid column passed the filter above for
-                ' colWhere. Every match column needs a visible, editable grid column with that
-                ' header, or must be codmaterial.
+                ' colWhere. Every match column needs an editable grid column with that
+                ' header, or must be codmaterial or um.
                 cel = randDgv.Cells(diCol_Where.Item(colWhere))
                 Dim cod As String = colWhere.Substring(0, 3)
                 If cod = "S__" Then
                     ' Text keys are compared against values that PreluareContinutExcel already
                     ' transformed. Changing the treatment on only one side stops rows from
                     ' pairing.
-                    strWhere &= " AND " & colWhere & " = '" & utilDB.OptimizareStrForExcel(Optim.getStringValue(cel.Value)) & "'"
+                    strWhere &= " AND [" & colWhere & "] = '" & utilDB.OptimizareStrForExcel(Optim.getStringValue(cel.Value)) & "'"
                 ElseIf cod = "D__" Then
                     ' DataTable.Select reads numeric literals with a dot separator whatever the
                     ' culture, so the value must be written that way.
-                    strWhere &= " AND " & colWhere & " = " & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(cel.Value))
+                    strWhere &= " AND [" & colWhere & "] = " & utilDB.VirgulaInPunctDec(Optim.getDecimalValue(cel.Value))
                 ElseIf cod = "E__" Then
                     strWhere &= " AND " & colWhere & " = " & Optim.DataInString(Optim.getDateValue(cel.Value))
                 ElseIf cod = "B__" Then
