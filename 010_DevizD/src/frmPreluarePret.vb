@@ -7,7 +7,7 @@ Public Class frmPreluarePret
     ''' Returns Nothing unless the user confirms with OK, so callers must test for Nothing.
     ''' </summary>
     Public Shared Function getEchivalare() As RezultatReturn
-        Dim frm As New frmPreluarePret
+        Using frm As New frmPreluarePret
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim retValue As New RezultatReturn
             retValue.DoarFurnizorulCurent = frm.cbDoarFurnizor.Checked
@@ -27,6 +27,7 @@ Public Class frmPreluarePret
         Else
             Return Nothing
         End If
+        End Using
     End Function
 
     Public Enum enum_CriteriuEchivalare
