@@ -281,18 +281,22 @@ Public Class frmPreluareSalvarePreturiBP_2012
     End Sub
     Private Sub transfera()
 
-        ' Disabled first because RunWorkerAsync throws while the worker is busy.
+        ' Both lists are built first, on the UI thread. When the checked nodes yield no estimate
+        ' codes the run does not start.
+        Dim codsursa As String = getCoduriSursa()
+        Dim codDestinatie As String = getCoduriDestinatie()
+        If codsursa.Length = 0 OrElse codDestinatie.Length = 0 Then
+            MessageBox.Show("Nu exista devize in structura selectata.", "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+        End If
+
+        ' Disabled before the run because RunWorkerAsync throws while the worker is busy.
         btnOK.Enabled = False
         Me.tcTransferPreturi.SelectedTab = Me.tpEfectuareTransfer
 
         'presupun ca utilizatorul a confirmat ca doreste efectuarea transferului selectat
 
         InitTransfer()
-
-        ' Both lists are built now, on the UI thread. getCoduriSelectateTreeList throws when the
-        ' checked nodes yield no estimate codes.
-        Dim codsursa As String = getCoduriSursa()
-        Dim codDestinatie As String = getCoduriDestinatie()
 
         ' Choices are copied into the worker object here, so changing radio buttons during the run
         ' has no effect on it.
@@ -348,8 +352,8 @@ Public Class frmPreluareSalvarePreturiBP_2012
             End Select
         Next
         ' Removes the leading ", ", e.g. ", 12, 15" becomes "12, 15". With nothing collected,
-        ' codSt is empty and Substring(2) throws.
-        codSt = codSt.Substring(2)
+        ' an empty string is returned.
+        If codSt.Length > 0 Then codSt = codSt.Substring(2)
         Return codSt
     End Function
     Function getCoduriStructuriSelectateTreeList() As String
@@ -553,7 +557,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
             Next
             dnt.DataSource.Checked = True
 
-            transfera()
+            If btnOK.Enabled AndAlso Not bgwTransfer.IsBusy Then transfera()
         End If
     End Sub
 
@@ -937,8 +941,8 @@ Public Class frmPreluareSalvarePreturiBP_2012
 
             cn = New SqlConnection(_connectionString)
             cn.Open()
-            ' This transaction only reads. tabeltemporar is a regular table that exists only
-            ' inside it, and the Rollback in Finally discards it even if the DROP is never
+            ' This transaction only reads. #tabeltemporar is a temporary table private to this
+            ' connection, and the Rollback in Finally discards it even if the DROP is never
             ' reached.
             objTransaction = cn.BeginTransaction
             Try
@@ -946,14 +950,14 @@ Public Class frmPreluareSalvarePreturiBP_2012
                 cmdSelect.CommandTimeout = cn.ConnectionTimeout
 
                 ' Building the winners table gets 600 seconds.
-                strSQL = "SELECT * INTO tabeltemporar FROM (" & getSQLResurseSursa() & ") as drgsdfgsdfgdgv"
+                strSQL = "SELECT * INTO #tabeltemporar FROM (" & getSQLResurseSursa() & ") as drgsdfgsdfgdgv"
                 executeNonQuery(strSQL, cn, objTransaction, 600)
 
                 ' Joins the winners back to Resursa in the winning estimate to get codResursa,
                 ' Pret and Moneda. With the Simbol criterion, every row of that estimate with the
                 ' same Tip and Simbol yields its own line.
                 strSQL = "   SELECT RDist.*, RToate.codResursa, RToate.Pret, RToate.Moneda" & vbCrLf & _
-                         "   FROM tabeltemporar AS RDist " & vbCrLf & _
+                         "   FROM #tabeltemporar AS RDist " & vbCrLf & _
                          "       INNER JOIN Resursa RToate" & vbCrLf & _
                          "            ON RDist.codDeviz = RToate.codDeviz "
                 If _CriteriuIdentificare = enum_CriteriuIdentificare.SimbolDenumireUM Then
@@ -997,7 +1001,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
                 dt = New DataTable
                 da.Fill(dt)
 
-                strSQL = "DROP TABLE tabeltemporar"
+                strSQL = "DROP TABLE #tabeltemporar"
                 executeNonQuery(strSQL, cn, objTransaction)
             Finally
                 objTransaction.Rollback()
@@ -1062,6 +1066,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
                         End If
                     End If
                     nuMaiIntreba = nuMaiIntreba Or frmSelectare.stopBuggingMe
+                    frmSelectare.Dispose()
                 End If
 
                 ' Overwrites every matching resource in every destination estimate with the
@@ -1125,7 +1130,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
 
                 ' A row appears in the grid only when the UPDATE changed something; inserted rows
                 ' do not count.
-                raporteazaProgres(1, "ValoareActuala", contor, tip, simbol, denumire, um, pret, moneda, nrActualizate <> 0)
+                raporteazaProgres(1, "ValoareActuala", contor, tip, simbol, dr("DenumireAlternativa").ToString, um, pret, moneda, nrActualizate <> 0)
                 ' Cancellation is checked after each resource, so the current one is finished
                 ' first. Exit Sub leaves e.Cancel unset, so RunWorkerCompleted reports Cancelled
                 ' as False.
@@ -1206,11 +1211,11 @@ Public Class frmPreluareSalvarePreturiBP_2012
                 cmdSelect = New SqlCommand("", cn, objTransaction)
                 cmdSelect.CommandTimeout = cn.ConnectionTimeout
 
-                strSQL = "SELECT * INTO tabeltemporar FROM (" & getSQLResurseSursa() & ") as drgsdfgsdfgdgv"
+                strSQL = "SELECT * INTO #tabeltemporar FROM (" & getSQLResurseSursa() & ") as drgsdfgsdfgdgv"
                 executeNonQuery(strSQL, cn, objTransaction, 600)
 
                 strSQL = "   SELECT RDist.*, RToate.codResursa, RToate.Pret, RToate.Moneda" & vbCrLf & _
-                         "   FROM tabeltemporar AS RDist " & vbCrLf & _
+                         "   FROM #tabeltemporar AS RDist " & vbCrLf & _
                          "       INNER JOIN Resursa RToate" & vbCrLf & _
                          "            ON RDist.codDeviz = RToate.codDeviz "
                 If _CriteriuIdentificare = enum_CriteriuIdentificare.SimbolDenumireUM Then
@@ -1252,7 +1257,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
                 dt = New DataTable
                 da.Fill(dt)
 
-                strSQL = "DROP TABLE tabeltemporar"
+                strSQL = "DROP TABLE #tabeltemporar"
                 executeNonQuery(strSQL, cn, objTransaction)
             Finally
                 objTransaction.Rollback()
@@ -1304,6 +1309,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
                         End If
                     End If
                     nuMaiIntreba = nuMaiIntreba Or frmSelectare.stopBuggingMe
+                    frmSelectare.Dispose()
                 End If
 
                 strSQL = "UPDATE ResursaDestinatie " & vbCrLf & _
@@ -1331,7 +1337,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
 
                 nrActualizate = executeNonQuery(strSQL, cn, 120)
 
-                raporteazaProgres(1, "ValoareActuala", contor, tip, simbol, denumire, um, pret, moneda, nrActualizate <> 0)
+                raporteazaProgres(1, "ValoareActuala", contor, tip, simbol, dr("DenumireAlternativa").ToString, um, pret, moneda, nrActualizate <> 0)
                 If _backw.CancellationPending Then
                     Exit Sub
                 End If
