@@ -64,7 +64,7 @@ Public Class frmPreluareSalvarePreturiBP_PA
                    ByVal tipResursa As enum_TipResursaSelectat)
         InitializeComponent()
 
-        Select Case _tipEditor
+        Select Case tipEditor
             Case enum_TipEditor.Deviz
                 _tipFereastraInvestitii = enum_TipFereastraInvestitii.PreturinDevizeDinInvestitii
             Case enum_TipEditor.DevizDeviz
