@@ -98,8 +98,9 @@ Public Class frmPret
 
                 Dim sqlComm As New SqlClient.SqlCommand(querry, New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString))
                 sqlComm.Connection.Open()
-                Dim dataRead As SqlClient.SqlDataReader = sqlComm.ExecuteReader()
+                Dim dataRead As SqlClient.SqlDataReader = Nothing
                 Try
+                    dataRead = sqlComm.ExecuteReader()
                     If dataRead.Read Then
                         lblFurnizor.Text = "Pret de referinta"
                         lblMaterial.Text = dataRead("Denumire").ToString
@@ -110,7 +111,7 @@ Public Class frmPret
                         dtpDataPret.Enabled = False
                     End If
                 Finally
-                    dataRead.Close()
+                    If dataRead IsNot Nothing Then dataRead.Close()
                     sqlComm.Connection.Close()
                 End Try
         End Select
