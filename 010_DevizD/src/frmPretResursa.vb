@@ -67,7 +67,11 @@ Public Class frmPretResursa
         Me.CuDataExpirare = arataDataExpirare
         ' The expiry defaults to one year less a day after the price date, so a price dated the
         ' 15th expires on the 14th of the same month a year later.
-        Me.dtpDataExpirare.Value = data.AddYears(1).AddDays(-1)
+        If dataExpirare = DataExpirareNothing Then
+            Me.dtpDataExpirare.Value = data.AddYears(1).AddDays(-1)
+        Else
+            Me.dtpDataExpirare.Value = dataExpirare
+        End If
     End Sub
 
     Public ReadOnly Property Pret() As Decimal
