@@ -344,6 +344,7 @@ Public Class frmProprietatiActivitate
             dr(_dtLink.tipPrecedentaColumn.ColumnName) = frm.TipPrecedenta
             dr(_dtLink.intarziereColumn.ColumnName) = frm.intarziere
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub dtgPrecedenta_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgPrecedenta.CellDoubleClick
