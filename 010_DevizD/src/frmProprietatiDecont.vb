@@ -387,10 +387,12 @@ Public Class frmProprietatiDecont
     Private Sub chkProcentEnergie_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkProcentEnergie.CheckedChanged
         txtProcentEnergie.Enabled = chkProcentEnergie.Checked
         lblProcentEnergie.Enabled = chkProcentEnergie.Checked
+        btnApply.Enabled = True
     End Sub
 
     Private Sub chkProcentTransport_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkProcentTransport.CheckedChanged
         txtProcentTransport.Enabled = chkProcentTransport.Checked
         lblProcentTransport.Enabled = chkProcentTransport.Checked
+        btnApply.Enabled = True
     End Sub
 End Class
