@@ -13,6 +13,7 @@ Public Class frmProprietatiProiect
     End Property
     Private _informatiiDate As New Dictionary(Of DateTime, Pabo.Calendar.DateItem)
     Private _suntInSetup As Boolean = False
+    Private _salvareReusita As Boolean = False
     Private _dateSelectateAnterior As Pabo.Calendar.SelectedDatesCollection
     Private ziRepetitiva As Integer = -1
     Private Property culoareZiLucratoare() As Color
@@ -137,6 +138,7 @@ Public Class frmProprietatiProiect
 
     End Sub
     Private Sub Salvare()
+        _salvareReusita = False
         Dim cm As New SqlCommand
         cm.Connection = New SqlConnection(utilDB.dataBaseConnectionString)
         Try
@@ -164,8 +166,8 @@ Public Class frmProprietatiProiect
                     "	CuloareZiLucratoare = " & culoareZiLucratoare.ToArgb & ", " & vbCrLf & _
                     "	CuloareZiNelucratoare = " & culoareZiNelucratoare.ToArgb & ", " & vbCrLf & _
                     "	CuloareZiCustom = " & culoareZiCustom.ToArgb & ", " & vbCrLf & _
-                    "	DataInceputProiect = " & Optim.DataInString(_pr.DataInceputProiect) & ", " & vbCrLf & _
-                    "	DataSfarsitProiect = " & Optim.DataInString(_pr.DataSfarsitProiect) & vbCrLf & _
+                    "	DataInceputProiect = " & Optim.DataInString(dtpDataInceput.Value) & ", " & vbCrLf & _
+                    "	DataSfarsitProiect = " & Optim.DataInString(dtpDataSfarsit.Value) & vbCrLf & _
                     "WHERE     (codStructura = " & _pr.codStructuraInvestitie & ")"
             utilDB.executeNonQuery(cmdText, cm)
 
@@ -185,6 +187,7 @@ Public Class frmProprietatiProiect
             Next row
 
             cm.Transaction.Commit()
+            _salvareReusita = True
         Catch ex As Exception
             ' Errors from Rollback are ignored so the original exception is the one shown.
             Try
@@ -222,7 +225,11 @@ Public Class frmProprietatiProiect
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Salvare()
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        If _salvareReusita Then
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        Else
+            Me.DialogResult = Windows.Forms.DialogResult.None
+        End If
     End Sub
 
     Private Sub rbtLucratoare_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtLucratoare.CheckedChanged
