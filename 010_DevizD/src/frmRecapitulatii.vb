@@ -494,7 +494,7 @@ Public Class frmRecapitulatii
                                 cmd = "UPDATE    Recapitulatii" & vbCrLf _
                                         & "SET              Denumire = '" & utilDB.OptimizareStrForSql(nod.Item("Denumire").ToString(), True) & "'" & vbCrLf _
                                         & "WHERE     (CodRecapitulatie = " & nod.codNod - indexRecapitulatii & ")"
-                                utilDB.executeNonQuery(cmd)
+                                utilDB.executeNonQuery(cmd, cnn, tran)
                             End If
 
                         Case DataRowState.Deleted
@@ -512,10 +512,6 @@ Public Class frmRecapitulatii
 
                     End Select
                 Next ' nod in modificate
-
-                ' Accepting clears the pending changes so the next SaveAll does not repeat these
-                ' statements.
-                _dtTreeColectii.AcceptChanges()
             End If
 
             'Salvare Link _dtLinkIndiciRecapitulatii	
@@ -555,8 +551,6 @@ Public Class frmRecapitulatii
                     End Select
                 Next ' indice in modificate
 
-                DsIndiciRecapitulatii1.CoeficientiRecapitulatie.AcceptChanges()
-
             End If
 
             ' Salvare Niveluri (Nivel >=4 si Denumire modificata)
@@ -587,10 +581,14 @@ Public Class frmRecapitulatii
                             utilDB.executeNonQuery(cmd, cnn, tran)
                     End Select
                 Next
-                DsIndiciRecapitulatii1.Niveluri.AcceptChanges()
             End If
             clsGetCod.SalvareCod()
             tran.Commit()
+            ' Accepting after the commit clears the pending changes so the next SaveAll does not
+            ' repeat these statements.
+            _dtTreeColectii.AcceptChanges()
+            DsIndiciRecapitulatii1.CoeficientiRecapitulatie.AcceptChanges()
+            DsIndiciRecapitulatii1.Niveluri.AcceptChanges()
         Catch ex As Exception
             tran.Rollback()
             MessageBox.Show(ex.Message & vbCrLf & ex.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -883,6 +881,7 @@ Public Class frmRecapitulatii
                     ' database, outside SaveAll. fillDataSets then reloads the tree and
                     ' coefficient tables from the database. The entry is not cleared after
                     ' pasting.
+                    SaveAll()
                     Dim sqlUpdate As String = "UPDATE Recapitulatii SET codColectie = " & clipboardAdresaRecapitulatie.codParinteNou & _
                                     " WHERE codRecapitulatie = " & clipboardAdresaRecapitulatie.codRecapitulatieOriginala
                     GarneTo.Utilitare.utilDB.executeNonQuery(sqlUpdate)
@@ -1078,9 +1077,9 @@ Public Class frmRecapitulatii
                 ' neither is a percentage.
                 Dim tipValoare As String
                 Select Case True
-                    Case detaliiIndice.GreutateMaterial
+                    Case getBoolValue(detaliiIndice("GreutateMaterial"))
                         tipValoare = "lei/tona"
-                    Case detaliiIndice.OreManopera
+                    Case getBoolValue(detaliiIndice("OreManopera"))
                         tipValoare = "lei/ora"
                     Case Else
                         tipValoare = "%"
@@ -1088,7 +1087,7 @@ Public Class frmRecapitulatii
                 ' This is the same "level. order" text the SELECT builds, e.g. 205 gives "2. 5".
                 pozitieCulese = (pozitie \ 100) & ". " & (pozitie Mod 100)
                 DsIndiciRecapitulatii1.CoeficientiRecapitulatie.AddCoeficientiRecapitulatieRow(codRecapitulatieSelectata, detaliiIndice.CodIndice, detaliiIndice.Denumire, pozitie, pozitieCulese, valoare, tipValoare)
-                DsIndiciRecapitulatii1.IndiciCoeficienti.AddIndiciCoeficientiRow(codRecapitulatieSelectata, detaliiIndice.CodIndice, pozitieNod, pozitieCulese, detaliiIndice.Denumire, valoare, tipValoare, detaliiIndice.Material, detaliiIndice.Manopera, detaliiIndice.Utilaj, detaliiIndice.Transport, detaliiIndice.GreutateMaterial, detaliiIndice.OreManopera)
+                DsIndiciRecapitulatii1.IndiciCoeficienti.AddIndiciCoeficientiRow(codRecapitulatieSelectata, detaliiIndice.CodIndice, pozitieNod, pozitieCulese, detaliiIndice.Denumire, valoare, tipValoare, getBoolValue(detaliiIndice("Material")), getBoolValue(detaliiIndice("Manopera")), getBoolValue(detaliiIndice("Utilaj")), getBoolValue(detaliiIndice("Transport")), getBoolValue(detaliiIndice("GreutateMaterial")), getBoolValue(detaliiIndice("OreManopera")))
             Next
             dgvExemplu.Setup(DsIndiciRecapitulatii1.IndiciCoeficienti, DsIndiciRecapitulatii1.Niveluri, codRecapitulatieSelectata, _
                             ValoareMaterial, ValoareManopera, ValoareUtilaj, ValoareTransport, ValoareGreutateMaterial, ValoareOreManopera)
@@ -1168,7 +1167,8 @@ Public Class frmRecapitulatii
                                                                                             & DsIndiciRecapitulatii1.CoeficientiRecapitulatie.PozitieBDColumn.ColumnName _
                                                                                             & " > " & indicelink.PozitieBD & " AND " _
                                                                                             & DsIndiciRecapitulatii1.CoeficientiRecapitulatie.PozitieBDColumn.ColumnName _
-                                                                                            & " < " & indicelink.PozitieBD + 100 - indicelink.PozitieBD Mod 100)
+                                                                                            & " < " & indicelink.PozitieBD + 100 - indicelink.PozitieBD Mod 100, _
+                                                                                            DsIndiciRecapitulatii1.CoeficientiRecapitulatie.PozitieBDColumn.ColumnName)
                             ' Each matched row takes the position held by the previous one in the
                             ' loop, starting with the deleted row's, so 204 becomes 203 and 205
                             ' becomes 204.
