@@ -287,7 +287,7 @@ Public Class frmResursaBeneficiar
         dvwMaterialBeneficiar.RowFilter = "codDeviz>0 AND codDeviz<0"
 
         ' Joins the estimate position and the article position with " >> ".
-        _dtMatBen.PozitieInInvestitieColumn.Expression = "IIF(PozitieDeviz=NULL, '', PozitieDeviz) + ' >> ' + IIF(PozitieArticol=NULL, '', PozitieArticol)"
+        _dtMatBen.PozitieInInvestitieColumn.Expression = "ISNULL(PozitieDeviz, '') + ' >> ' + ISNULL(PozitieArticol, '')"
 
         dvwMaterialBeneficiar.Table = _dtMatBen
     End Sub
