@@ -213,10 +213,10 @@ Partial Public Class frmResurse
                         If treeResurse.getTipNod = TipNodTree.MaterialeCPSA Then strFiltru &= " AND codCPSA=" & codCPSAReal
                 End Select
                 ' Reload when nothing is cached, when no cached row matches this CAEN/CPSA filter,
-                ' or when this CAEN code is on the search list. Because the table is cleared
+                ' when this CAEN code is on the search list, or for the plain Materiale node. Because the table is cleared
                 ' before each load, it only ever holds the last query's rows, so moving to another
                 ' CAEN code always misses and reloads.
-                If _tblMaterialeCAEN Is Nothing OrElse _tblMaterialeCAEN.Select(strFiltru).GetUpperBound(0) = -1 OrElse (Not _arrCoduriCAENCautare Is Nothing AndAlso _arrCoduriCAENCautare.IndexOf(codCAENReal) > -1) Then
+                If _tblMaterialeCAEN Is Nothing OrElse _tblMaterialeCAEN.Select(strFiltru).GetUpperBound(0) = -1 OrElse (Not _arrCoduriCAENCautare Is Nothing AndAlso _arrCoduriCAENCautare.IndexOf(codCAENReal) > -1) OrElse treeResurse.getTipNod = TipNodTree.Materiale Then
                     filltblMaterialeCAEN()
                     ' Dropped from the search list once reloaded, so later visits to the same code
                     ' use the cached rows until it is listed again.
@@ -429,6 +429,7 @@ Partial Public Class frmResurse
         Select Case Me.modGrupareOferte
             Case enum_grupareOferte.CAEN
                 strFiltru = "codCAEN=" & codCAENOfertaReal
+                strFiltru &= " AND CodPartener=" & Me.codPartenerOfertaRealNou
             Case enum_grupareOferte.Judete
                 strFiltru = "codJudet=" & codJudetOfertaReal
                 strFiltru &= " AND CodPartener=" & Me.codPartenerOfertaRealNou
