@@ -283,6 +283,7 @@ Partial Public Class frmResurse
             adapterManoperaCor.Fill(_tblManoperaCOR)
         Catch ex As Exception
             MsgBox(ex.Message)
+            If _tblManoperaCOR.Columns.Count = 1 Then _tblManoperaCOR = Nothing
         End Try
     End Sub
 
