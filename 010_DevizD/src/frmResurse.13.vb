@@ -205,7 +205,7 @@ Partial Public Class frmResurse
                 If dgvPreturi.Columns.Contains(_denumireColoanaMoneda) Then dgvPreturi.Columns.Remove(_denumireColoanaMoneda)
                 If dgvPreturi.Columns.Contains("Moneda") Then dgvPreturi.Columns.Remove("Moneda")
                 Dim colMoneda = DgColMoneda
-                If dgvPreturi.Columns.Contains(_denumireColoanaMoneda) Then dgvPreturi.Columns.Insert(3, colMoneda)
+                If dgvPreturi.Columns.Count > 2 Then dgvPreturi.Columns.Insert(3, colMoneda)
 
             Case TipNodTree.UtilajeGrupa
                 fillGridPreturiUtilaje()
