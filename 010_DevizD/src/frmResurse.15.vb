@@ -159,7 +159,7 @@ Partial Public Class frmResurse
                 tsmiStergereTree.Visible = True
                 tsmiStergereTree.Enabled = True
             Case TipNodTree.Materiale, TipNodTree.MaterialeCAEN, TipNodTree.MaterialeCPSA, TipNodTree.ListeAnexeMateriale, _
-                TipNodTree.MatOferta, TipNodTree.MatOfertaJudet, TipNodTree.MaterialeCAEN, _
+                TipNodTree.MatOferta, TipNodTree.MatOfertaJudet, TipNodTree.MatOfertaCAEN, _
                 TipNodTree.Manopera, TipNodTree.ManoperaCOR, TipNodTree.ManoperaCOR2, _
                 TipNodTree.Utilaje, TipNodTree.ListeAnexeUtilaje, TipNodTree.UtOferta, TipNodTree.UtOfertaJudet, _
                 TipNodTree.Fraht, TipNodTree.Transport, TipNodTree.Echipamente, TipNodTree.UtilajeGrupa, TipNodTree.FrahtGrupa, TipNodTree.TransportGrupa, _
