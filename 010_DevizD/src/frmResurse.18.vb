@@ -148,7 +148,7 @@ Partial Public Class frmResurse
                         treeResurse.selectNod(codPartenerUtOfertaTree(codNodFiuReal), False)    'selectare Furnizor
 
                     Case TipNodTree.UtOfertaJudet
-                        addTreeCopiiUtOfertaParteneri(codJudetOfertaTree(codNodParinteReal))
+                        addTreeCopiiUtOfertaParteneri(codJudetUtOfertaTree(codNodParinteReal))
                         treeResurse.selectNod(codPartenerUtOfertaTree(codNodFiuReal), False)    'selectare Furnizor
 
                 End Select
