@@ -99,10 +99,10 @@ Partial Public Class frmResurse
                         Dim existaUtilaj As Integer = utilDB.executeScalar(comanda)
                         If existaUtilaj > 0 Then
                             MessageBox.Show("Utilajul exista deja in aceasta lista!")
-                            ' Continue While leaves the For loop as well. The codes still
-                            ' unprocessed in this selection are dropped, the grid refresh and
-                            ' stop-timing below are skipped, and the search dialog opens again.
-                            Continue While
+                            ' Continue For skips only this code. The codes still unprocessed in
+                            ' this selection are handled, and the grid refresh and stop-timing
+                            ' below still run before the search dialog opens again.
+                            Continue For
                         End If
 
                         ' The UM and name shown on the left side of the ratio come from the list
