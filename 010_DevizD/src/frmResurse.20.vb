@@ -73,44 +73,48 @@ Partial Public Class frmResurse
                                               New SqlConnection(utilDB.dataBaseConnectionString))
                     cmd.Parameters.Add("@codPretMaterialOferta", SqlDbType.BigInt).Value = frmCautare.CoduriPretResurseAlese(i)
                     cmd.CommandTimeout = cmd.Connection.ConnectionTimeout
-                    cmd.Connection.Open()
+                    Try
+                        cmd.Connection.Open()
 
-                    Dim drMatOfScop As SqlDataReader = cmd.ExecuteReader
-                    ' The result of Read is not checked. If the price code has no row, the Item
-                    ' reads below throw and the whole batch rolls back through the Catch.
-                    drMatOfScop.Read()
+                        Dim drMatOfScop As SqlDataReader = cmd.ExecuteReader
+                        ' The result of Read is not checked. If the price code has no row, the Item
+                        ' reads below throw and the whole batch rolls back through the Catch.
+                        drMatOfScop.Read()
 
-                    Dim codCAEN, codCPSA As Long
-                    ' Under a CAEN node the material goes into the CAEN open in the form, with no
-                    ' CPSA. Other nodes keep the offer's own classification, which may be NULL
-                    ' because of the left join.
-                    If tipNod = TipNodTree.MaterialeCAEN Then
-                        codCAEN = Me.codCAENReal
-                        codCPSA = 0
-                    Else
-                        codCAEN = Optim.getLongValue(drMatOfScop.Item("codCAEN"))
-                        codCPSA = Optim.getLongValue(drMatOfScop.Item("codCPSA"))
-                    End If
-                    Dim codEx As String = Optim.getStringValue(drMatOfScop.Item("codEx"))
+                        Dim codCAEN, codCPSA As Long
+                        ' Under a CAEN node the material goes into the CAEN open in the form, with no
+                        ' CPSA. Other nodes keep the offer's own classification, which may be NULL
+                        ' because of the left join.
+                        If tipNod = TipNodTree.MaterialeCAEN Then
+                            codCAEN = Me.codCAENReal
+                            codCPSA = 0
+                        Else
+                            codCAEN = Optim.getLongValue(drMatOfScop.Item("codCAEN"))
+                            codCPSA = Optim.getLongValue(drMatOfScop.Item("codCPSA"))
+                        End If
+                        Dim codEx As String = Optim.getStringValue(drMatOfScop.Item("codEx"))
 
-                    Dim moneda As String = Optim.getStringValue(drMatOfScop.Item("Moneda"))
-                    Dim pret As Decimal = Optim.getDecimalValue(drMatOfScop.Item("Pret"))
-                    drMatOfScop.Close()
-                    cmd.Connection.Close()
+                        Dim moneda As String = Optim.getStringValue(drMatOfScop.Item("Moneda"))
+                        Dim pret As Decimal = Optim.getDecimalValue(drMatOfScop.Item("Pret"))
+                        drMatOfScop.Close()
+                        cmd.Connection.Close()
 
-                    ' The name passed here comes from the search form, not from the row just read.
-                    Dim codMaterialOferta As Long = adaugareMaterialOferta(frmCautare.CoduriMaterialOferta(i), _
-                                                   frmCautare.CoduriPretResurseAlese(i), _
-                                                    codCAEN, _
-                                                    codCPSA, _
-                                                    codEx, _
-                                                    frmCautare.DenumireResurse(i), _
-                                                    um, _
-                                                    pret, _
-                                                    moneda, _
-                                                    cnn, tran)
-                    ' Skipped items add a 0 here, so this list can hold zeros next to real codes.
-                    codMaterialeOferta.Add(codMaterialOferta)
+                        ' The name passed here comes from the search form, not from the row just read.
+                        Dim codMaterialOferta As Long = adaugareMaterialOferta(frmCautare.CoduriMaterialOferta(i), _
+                                                       frmCautare.CoduriPretResurseAlese(i), _
+                                                        codCAEN, _
+                                                        codCPSA, _
+                                                        codEx, _
+                                                        frmCautare.DenumireResurse(i), _
+                                                        um, _
+                                                        pret, _
+                                                        moneda, _
+                                                        cnn, tran)
+                        ' Skipped items add a 0 here, so this list can hold zeros next to real codes.
+                        codMaterialeOferta.Add(codMaterialOferta)
+                    Finally
+                        cmd.Connection.Dispose()
+                    End Try
                 Next i
                 ' Nothing is committed until every selected offer has been handled. An exception
                 ' on any item rolls back all of them, including ones already confirmed in the
@@ -283,7 +287,7 @@ Partial Public Class frmResurse
                       vbCrLf & "SELECT     derivedtbl_1.codMaterial, derivedtbl_1.codMaterialOferta, derivedtbl_1.Raport" & _
                       vbCrLf & "FROM         Link_MaterialTehnologic_MaterialOferta AS Link_MaterialTehnologic_MaterialOferta_1 RIGHT OUTER JOIN" & _
                       vbCrLf & "                          (SELECT     TOP (1) " & CLng(codMaterial) & " AS codMaterial, " & codMaterialOferta & " AS codMaterialOferta, 1.0 AS Raport" & _
-                      vbCrLf & "                            FROM          Link_MaterialTehnologic_MaterialOferta AS Link_MaterialTehnologic_MaterialOferta_2) AS derivedtbl_1 ON " & _
+                      vbCrLf & "                          ) AS derivedtbl_1 ON " & _
                       vbCrLf & "                      Link_MaterialTehnologic_MaterialOferta_1.codMaterial = derivedtbl_1.codMaterial AND " & _
                       vbCrLf & "                      Link_MaterialTehnologic_MaterialOferta_1.codMaterialOferta = derivedtbl_1.codMaterialOferta" & _
                       vbCrLf & "WHERE     (Link_MaterialTehnologic_MaterialOferta_1.codMaterial IS NULL)"
