@@ -363,7 +363,7 @@ sari:
                         If IsNumeric(simbol) Then
                             'avem de a face cu resursa
                             populeazaResursaDirecta(rwNext, randuriProcesate, nrComp, row.Simbol)
-                        ElseIf simbol.Substring(0, 3) = "TRA" Then
+                        ElseIf simbol.StartsWith("TRA", StringComparison.CurrentCultureIgnoreCase) Then
                             populeazaArticol(rwNext, randuriProcesate, nrComp, row.Simbol)
                         Else
                             'avem de a face cu articol si aici trebuie parsate resursele articolului
