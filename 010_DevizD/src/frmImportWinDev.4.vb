@@ -228,10 +228,10 @@ Partial Public Class frmImportWinDev
                     Dim greutate As Decimal = 1
                     ' Weight is looked up for this estimate first, then in any estimate, and
                     ' defaults to 1.
-                    If DsStructImport.Materiale.Select("codMaterial='" & simbol & "' AND codDeviz=" & row.codDeviz).GetUpperBound(0) > -1 Then
-                        greutate = CDec(DsStructImport.Materiale.Select("codMaterial='" & simbol & "' AND codDeviz=" & row.codDeviz)(0)("Greutate").ToString)
-                    ElseIf DsStructImport.Materiale.Select("codMaterial='" & simbol & "'").GetUpperBound(0) > -1 Then
-                        greutate = CDec(DsStructImport.Materiale.Select("codMaterial='" & simbol & "'")(0)("Greutate").ToString)
+                    If DsStructImport.Materiale.Select("codMaterial='" & simbol.Replace("'", "''") & "' AND codDeviz=" & row.codDeviz).GetUpperBound(0) > -1 Then
+                        greutate = CDec(DsStructImport.Materiale.Select("codMaterial='" & simbol.Replace("'", "''") & "' AND codDeviz=" & row.codDeviz)(0)("Greutate").ToString)
+                    ElseIf DsStructImport.Materiale.Select("codMaterial='" & simbol.Replace("'", "''") & "'").GetUpperBound(0) > -1 Then
+                        greutate = CDec(DsStructImport.Materiale.Select("codMaterial='" & simbol.Replace("'", "''") & "'")(0)("Greutate").ToString)
                     End If
 
                     rr.Greutate = greutate
@@ -492,10 +492,10 @@ Partial Public Class frmImportWinDev
                     row.PUMateriale = pu
 
                     Dim greutate As Decimal = 1
-                    If DsStructImport.Materiale.Select("codMaterial='" & simbol & "' AND codDeviz=" & row.codDeviz).GetUpperBound(0) > -1 Then
-                        greutate = CDec(DsStructImport.Materiale.Select("codMaterial='" & simbol & "' AND codDeviz=" & row.codDeviz)(0)("Greutate").ToString)
-                    ElseIf DsStructImport.Materiale.Select("codMaterial='" & simbol & "'").GetUpperBound(0) > -1 Then
-                        greutate = CDec(DsStructImport.Materiale.Select("codMaterial='" & simbol & "'")(0)("Greutate").ToString)
+                    If DsStructImport.Materiale.Select("codMaterial='" & simbol.Replace("'", "''") & "' AND codDeviz=" & row.codDeviz).GetUpperBound(0) > -1 Then
+                        greutate = CDec(DsStructImport.Materiale.Select("codMaterial='" & simbol.Replace("'", "''") & "' AND codDeviz=" & row.codDeviz)(0)("Greutate").ToString)
+                    ElseIf DsStructImport.Materiale.Select("codMaterial='" & simbol.Replace("'", "''") & "'").GetUpperBound(0) > -1 Then
+                        greutate = CDec(DsStructImport.Materiale.Select("codMaterial='" & simbol.Replace("'", "''") & "'")(0)("Greutate").ToString)
                     End If
                     ' Percentage materials get a weight of 0.001 instead of the looked-up weight.
                     If row.UM.Trim = "%" Then
