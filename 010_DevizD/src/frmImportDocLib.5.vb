@@ -81,7 +81,7 @@ Partial Public Class frmImportDocLib
                 End If
                 ' Only the first line for a given material and estimate pair is read. Later lines
                 ' for the same pair are skipped.
-                If DsStructImport.Materiale.Select("codMaterial='" & simbMat & "' AND codDeviz=" & cntMat).GetUpperBound(0) <= -1 Then
+                If DsStructImport.Materiale.Select("codMaterial='" & simbMat.Replace("'", "''") & "' AND codDeviz=" & cntMat).GetUpperBound(0) <= -1 Then
                     If IsNumeric(dr.Linie.Substring(_consumFisMat.IndexInceput, _consumFisMat.Lungime).Trim()) AndAlso IsNumeric(dr.Linie.Substring(_greutateFisMat.IndexInceput, _greutateFisMat.Lungime).Trim()) Then
                         Try
                             Dim Gr As Decimal = CDec(Optim.FormatareNumar(dr.Linie.Substring(_greutateFisMat.IndexInceput, _greutateFisMat.Lungime).Trim()))
