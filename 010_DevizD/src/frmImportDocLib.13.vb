@@ -21,6 +21,8 @@ Partial Public Class frmImportDocLib
         ' at least one 'Articol' row, and the first one by codLinie is used: 20 on the resource
         ' and 4 on the article store 5.
         cantArticol = dsImportDL.Fisier.Select("coddeviz=" & row.codDeviz & " AND Pozitie=" & row.Pozitie & " AND Tip='Articol'", "codLinie")(0)("Cantitate")
+        ' An article of quantity 0 leaves the resource quantity undivided.
+        If cantArticol = 0 Then cantArticol = 1
 
         Dim codLista As Long = 0
         If IsNumeric(row.Simbol) Then
