@@ -242,7 +242,7 @@ Partial Public Class frmExportIndicatoareIntern
     Private Sub btnCauta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCauta.Click
         dialogSalvare = New SaveFileDialog()
         dialogSalvare.DefaultExt = "Fisiere ISAM | *.isind"
-        dialogSalvare.Filter = "Fisiere ISAM | *.isind"
+        dialogSalvare.Filter = "Fisiere ISAM|*.isind"
         If dialogSalvare.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Only the folder is kept. "C:\Exp\a.isind" becomes "C:\Exp", and the chosen file name
             ' is discarded.
