@@ -85,7 +85,7 @@ Public Class frmImportListaOfertaIntern
                     ' r counts the rows without a partner code; these are the ones that get a new
                     ' supplier below.
                     Dim r As Integer = _dataset.Tables(0).Select("CodPartener is NULL").Length
-                    tssBaraProgres.Maximum = r
+                    Me.Invoke(New MethodInvoker(Sub() tssBaraProgres.Maximum = r))
                     Dim scor As Single
                     Dim hashtableParteneri As New Hashtable
 
@@ -131,6 +131,8 @@ Public Class frmImportListaOfertaIntern
                                 Dim sir As String = codLucrare.ToString() & "||" & rx("Furnizor").ToString
 
                                 hashtableParteneri.Add(rx("Furnizor").ToString, sir)
+                            Else
+                                codLucrare = Optim.getLongValue(hashtableParteneri(rx("Furnizor").ToString).ToString.Split("|"c)(0))
                             End If
                         End If
 
@@ -169,7 +171,7 @@ Public Class frmImportListaOfertaIntern
                         '------------------------------------------------------------------------------------------------
 
                         i = i + 1
-                        bgw.ReportProgress(getProcent(i * 100 / r))
+                        bgw.ReportProgress(getProcent(i / r))
                         rx.Delete()
                     Next
                     ' A filtered Select returns only current rows, so the rows deleted in the loop
@@ -178,6 +180,7 @@ Public Class frmImportListaOfertaIntern
                     ' This early return skips the column setup below. RunWorkerCompleted adds the
                     ' same columns afterwards.
                     If mml = 0 Then
+                        If bgw.CancellationPending Then e.Cancel = True : Exit Sub
                         tran.Commit()
                         If _CodUnicHasp <> 0 Then g.setCodMAX(_CodUnicHasp)
                         Exit Sub
@@ -226,11 +229,12 @@ Public Class frmImportListaOfertaIntern
                     Dim procentMaximAsemanare As Decimal = 0
                     For Each rx As DataRow In _dataset.Tables(0).Select("CodPartener is NOT NULL")
                         Dim val As Long = 0
+                        If bgw.CancellationPending Then Exit For
                         ' Rows come back from Fill as Unchanged and are deleted once priced, and
                         ' Select skips deleted rows. So each database material takes at most one
                         ' price per run, even if several Excel rows carry the same partner, name
                         ' and UM.
-                        For Each rDataBaza As DataRow In datasetBaza.Tables(0).Select("codPartener=" & rx("CodPartener").ToString & " AND Denumire='" & utilDB.OptimizareStrForSql(rx("Material").ToString, True) & "' AND UM='" & rx("UM").ToString & "'")
+                        For Each rDataBaza As DataRow In datasetBaza.Tables(0).Select("codPartener=" & rx("CodPartener").ToString & " AND Denumire='" & utilDB.OptimizareStrForSql(rx("Material").ToString, True) & "' AND UM='" & utilDB.OptimizareStrForSql(rx("UM").ToString, True) & "'")
                             '--------------------------------------------------------------------------------------
                             Dim codPretMaterial As Long
                             Dim IndexPretReferinta As Long
@@ -254,6 +258,7 @@ Public Class frmImportListaOfertaIntern
 
 
                                     MessageBox.Show("Ati oprit procesul de conversie aplicatia nu mai poate continua")
+                                    e.Cancel = True
                                     ' Leaving here skips Commit. The Finally block closes the
                                     ' connection, which rolls back the open transaction, so
                                     ' nothing from this run is kept.
@@ -284,7 +289,7 @@ Public Class frmImportListaOfertaIntern
 
                         i = i + 1
 
-                        bgw.ReportProgress(getProcent(i * 100 / r))
+                        bgw.ReportProgress(getProcent(i / mml))
 
                     Next
 
@@ -304,6 +309,7 @@ Public Class frmImportListaOfertaIntern
 
 
                 For Each rx As DataRow In _dataset.Tables(0).Rows
+                    If bgw.CancellationPending Then Exit For
                     i = i + 1
                     '2>>> OPERATII LA TABELUL MATERIALELE FACUT IMPORT BAZA NEESTE RELATIONAT CU ALTE TABELE MATERIAL SI MATERIAL ALOCAT SI SETARI CALCUL COST PREDEVIZ 
 
@@ -343,7 +349,7 @@ Public Class frmImportListaOfertaIntern
                         '------------------------------------------------------------------------------------------------
 
                     End If
-                    bgw.ReportProgress(getProcent(i * 100 / m))
+                    bgw.ReportProgress(getProcent(i / m))
                     ' After the AcceptChanges above every row is Unchanged, so Delete only marks
                     ' it Deleted and the Rows enumeration is not disturbed. The row leaves the
                     ' table at the AcceptChanges in RunWorkerCompleted.
@@ -352,6 +358,7 @@ Public Class frmImportListaOfertaIntern
                 Next
 
             End If
+            If bgw.CancellationPending Then e.Cancel = True : Exit Sub
             ' setCodMAX runs after Commit, so the code base is stored only together with committed
             ' data.
             tran.Commit()
@@ -367,6 +374,7 @@ Public Class frmImportListaOfertaIntern
             Catch
 
             End Try
+            Throw
 
         Finally
             ' The same connection is reused by the next run, and Open on an open connection
@@ -408,7 +416,8 @@ Public Class frmImportListaOfertaIntern
     End Sub
 
     ''' <summary>
-    ''' Every finished run, cancelled or failed included, sets DialogResult OK and closes the form.
+    ''' Every finished run closes the form: a cancelled or failed one with DialogResult Cancel and
+    ''' the worker's deletions undone, the others with OK.
     ''' </summary>
     Private Sub bgw_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
         If laLoad = True Then
@@ -426,8 +435,9 @@ Public Class frmImportListaOfertaIntern
                 End If
             End If
 
-            ' AcceptChanges here drops the rows the worker deleted. The caller's DataSet, the same
-            ' object passed to New, keeps only rows not imported.
+            ' On success, AcceptChanges here drops the rows the worker deleted. The caller's DataSet,
+            ' the same object passed to New, keeps only rows not imported.
+            If e.Cancelled OrElse e.Error IsNot Nothing Then _dataset.RejectChanges()
             _dataset.AcceptChanges()
             datasetBaza.AcceptChanges()
             If Not _dataset.Tables(0).Columns.Contains("CodMaterialAlocat") Then
@@ -437,15 +447,16 @@ Public Class frmImportListaOfertaIntern
                 datasetBaza.Tables(0).Columns.Add("CodMaterialExcel", System.Type.GetType("System.String"))
             End If
 
-            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.DialogResult = If(e.Cancelled OrElse e.Error IsNot Nothing, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
 
 
             Me.Close()
 
         Else
+            If e.Cancelled OrElse e.Error IsNot Nothing Then _dataset.RejectChanges()
             _dataset.AcceptChanges()
             datasetBaza.AcceptChanges()
-            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.DialogResult = If(e.Cancelled OrElse e.Error IsNot Nothing, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
 
 
             Me.Close()
@@ -516,11 +527,11 @@ Public Class frmImportListaOfertaIntern
 
     Private Sub EchivalareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EchivalareToolStripMenuItem.Click
 
-        If dgvExcel.CurrentRow.Index = -1 Then
+        If dgvExcel.CurrentRow Is Nothing OrElse dgvExcel.CurrentRow.Index = -1 Then
             Exit Sub
         End If
 
-        If dgvListaBaza.CurrentRow.Index = -1 Then
+        If dgvListaBaza.CurrentRow Is Nothing OrElse dgvListaBaza.CurrentRow.Index = -1 Then
             Exit Sub
         End If
         If dgvExcel.SelectedRows.Count <> dgvListaBaza.SelectedRows.Count Then
@@ -583,7 +594,7 @@ Public Class frmImportListaOfertaIntern
     End Sub
 
     Private Sub AdaugareCaMaterialNouToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdaugareCaMaterialNouToolStripMenuItem.Click
-        If controlSelectat.Name = dgvListaBaza.Name Then
+        If controlSelectat Is Nothing OrElse controlSelectat.Name = dgvListaBaza.Name Then
             Exit Sub
         End If
         ' Marks every Excel row sharing the selected Cod, so rows with the same Cod are imported
@@ -603,6 +614,11 @@ Public Class frmImportListaOfertaIntern
     End Sub
 
     Private Sub tsbCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCancel.Click
+        ' A running import is cancelled and rolled back; its end closes the form.
+        If bgw.IsBusy Then
+            bgw.CancelAsync()
+            Exit Sub
+        End If
         Me.Dispose()
     End Sub
 
@@ -625,6 +641,9 @@ Public Class frmImportListaOfertaIntern
     ''' follows clicks, not keyboard focus.
     ''' </summary>
     Private Sub AnuleazaEchivalareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnuleazaEchivalareToolStripMenuItem.Click
+        If controlSelectat Is Nothing Then
+            Exit Sub
+        End If
         If controlSelectat.Name = dgvListaBaza.Name Then
             Dim codMaterialOferta As Long
             Dim r1, r2 As DataRow
