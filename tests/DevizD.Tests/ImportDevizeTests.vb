@@ -178,6 +178,25 @@ Public Class ImportDevizeTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ImportWinDev_FaraSporuriInFisier_LiniaSeDeschideFaraSpor()
+        logat(
+            Sub(frm, mesaje)
+                Dim radacina As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Antemasuratoare'")
+                ' The labour line carries no surcharges (no "Sp.mat" block): the line opens in the editor with none.
+                Dim fisier As String = fisierWinDev(devizWinDev("Scoala fara spor", "Betoane", "3400123", "Beton C12/15", "200.00", "0.00"))
+                Try
+                    importa(frm, "rbImportWinDev", fisier, radacina, mesaje, Sub(importator) Return)
+                Finally
+                    IO.File.Delete(fisier)
+                End Try
+                Dim investitie As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & radacina & " AND Denumire='Scoala fara spor'")
+                Dim deviz As Long = cod("SELECT D.codDeviz FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura INNER JOIN Structura O ON O.codStructura=S.codParinte WHERE O.codParinte=" & investitie)
+                Dim corp As DataTable = CType(membru(EditorDevizTests.deschisInEditor(deviz, mesaje), "_dtCorpDeviz"), DataTable)
+                Assert.Equal("3400123:", String.Join(" / ", corp.Select("Tip=0", "Poz_0").Select(Function(r) r("Simbol").ToString.Trim & ":" & r("SporDB1").ToString)))
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' An offer estimate (form C5) as frmImportDocLib reads it, in a temporary file: the heading, then,
     ''' after the technical section's header, one labour resource on its four lines (index, symbol, unit,
