@@ -1383,4 +1383,40 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
+    ''' <summary>
+    ''' "Calcul invers" > "Spor la consumul de resurse" on an offer project with an estimate: 10 % typed as the detailed
+    ''' transport's (TRA) surcharge, the estimate and the project keep a 10 % transport surcharge, applied once.
+    ''' </summary>
+    <Fact>
+    Public Sub CalculInvers_SporConsumTransport_ProcentulAplicatOData()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' A collection of offers of its own, with a project, its object and the object's estimate.
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim radacina As Long = cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte))
+                Dim proiect As Long = proiectNou(frm, comanda, radacina, "Bloc S1")
+                comanda(proiect, "tsmiAdaugareNou_Obiecte_1")
+                Dim obiect As Long = cod("SELECT codStructura FROM Structura WHERE codParinte=" & proiect & " AND Nivel=" & enum_NivelStructuri.Obiect)
+                comanda(obiect, "tsmiAdaugareNou_Devize_1")
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        clicDreapta(arbore, proiect)
+                        CType(membru(frm, "tsmiCalculInvers_SporConsumDeResurse"), ToolStripMenuItem).PerformClick()
+                    End Sub,
+                    New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmCalculSporuri),
+                        Sub(d)
+                            membru(Of CheckBox)(d, "chkTransportDetaliat").Checked = True
+                            membru(Of CheckBox)(d, "ckbCalculeazaSporTransport_TRA").Checked = True
+                            Dim procent As NumericTextBox = membru(Of NumericTextBox)(d, "txtSporTransport_TRA")
+                            procent.Focus()
+                            procent.Text = "10"
+                            membru(Of Button)(d, "btnOK").PerformClick()
+                        End Sub}}))
+                Dim spor As String = Convert.ToString(_db.Valoare("SELECT D.SporTransportArticol FROM Deviz D INNER JOIN Structura S ON S.codStructura=D.codStructura WHERE S.codParinte=" & obiect), Globalization.CultureInfo.InvariantCulture) &
+                                     " " & Convert.ToString(_db.Valoare("SELECT SporTransportArticol FROM Structura WHERE codStructura=" & proiect), Globalization.CultureInfo.InvariantCulture)
+                Assert.True(spor = "10 10", spor & " | " & String.Join(" | ", mesaje))
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
 End Class
