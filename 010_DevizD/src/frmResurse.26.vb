@@ -242,8 +242,9 @@ Partial Public Class frmResurse
     End Sub
 
     Private Sub ColapPanelCautare1_DeschidereCheiCautareSolicitat() Handles ColapPanelCautare1.DeschidereCheiCautareSolicitat
-        Dim permisiuniBesic As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.CheiCautare, False)
-        permisiuniBesic.ShowDialog()
+        Using permisiuniBesic As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.CheiCautare, False)
+            permisiuniBesic.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ColapPanelCautare1_Rezultat(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ColapPanelCautare1.RezultatKey
