@@ -1259,6 +1259,41 @@ Public Class RapoarteContracteTests
     End Sub
 
     <Fact>
+    Public Sub Decont_ParametriDecont_ProcentEnergieDebifatSiAplicat_Salvat()
+        ' The panel's "Actualizare parametri decont": an energy percentage of 5 checked, typed and applied; opened
+        ' again, only its box unchecked, "Aplica": the settlement keeps 0.
+        Dim mesaje As New List(Of String)
+        inContracte(mesaje,
+            Sub(frm)
+                Dim s As Long() = situatieActualizata(frm, "rbtActCurs", Nothing, mesaje)
+                Dim editor As frmDeviz = editareAvansata(frm, s(1), mesaje)
+                Dim codDecont As Long
+                Try
+                    For Each procent As Decimal In {5D, 0D}
+                        mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                            Sub() CType(membru(editor, "btnActualizareParametriDecont"), Button).PerformClick(),
+                            New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmProprietatiDecont), Sub(f)
+                                                                                                               incarcata(f)
+                                                                                                               codDecont = CLng(membru(f, "_codDecont"))
+                                                                                                               membru(Of CheckBox)(f, "chkProcentEnergie").Checked = (procent <> 0D)
+                                                                                                               If procent <> 0D Then membru(Of NumericTextBox)(f, "txtProcentEnergie").Valoare = procent
+                                                                                                               membru(Of Button)(f, "btnApply").PerformClick()
+                                                                                                               membru(Of Button)(f, "btnOK").PerformClick()
+                                                                                                           End Sub}}))
+                        Dim salvat As Decimal = CDec("0" & _db.Valoare("SELECT ProcentEnergieElectrica FROM Decont WHERE codDecont=" & codDecont).ToString)
+                        Assert.True(procent = salvat, codDecont & ": " & salvat & " / " & String.Join(" | ", mesaje))
+                    Next
+                Finally
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                        Sub()
+                            editor.Close()
+                            asteapta(500)
+                        End Sub))
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Decont_MetodaPolinomiala_IndiceDinCoeficienti()
         ' A settlement updated by "Metoda polinomiala", its materials settled at 330 and 4400 over the offer's 300 and
         ' 4000: "Editare avansata" opens it with its coefficients, and "Calcul" gives them again: materials only
