@@ -155,7 +155,7 @@ Partial Public Class frmLista
                 ' example, 250 / 200 * 100 = 125. When the currencies differ, the PretUnitarIn
                 ' values are used instead. A zero price gives 0, since Decimal division by zero
                 ' would throw.
-                If row.Moneda <> row.MonedaDecontare Then
+                If row.IsMonedaNull OrElse row.IsMonedaDecontareNull OrElse row.Moneda <> row.MonedaDecontare Then
                     If row.PretUnitarIn <> 0D Then
                         row.ProcentActualizare = row.PretUnitarInDecontare / row.PretUnitarIn * 100
                     Else
