@@ -362,6 +362,59 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The main menu's "Recapitulatii" on a recapitulation whose level 2 holds three indices, their
+    ''' codes not in the order of their places: "Stergere" on the first moves the other two up in
+    ''' their order, and OK saves them at 201 and 202.
+    ''' </summary>
+    <Fact>
+    Public Sub Recapitulatii_StergereaPrimuluiIndice_CeilaltiUrcaInOrdine()
+        Dim mesaje As New List(Of String)
+        FereastraPrincipalaTests.cuUtilizatorAutentificat(
+            Sub()
+                FereastraPrincipalaTests.faraFereastraInitiala()
+                Dim principala As frmWinDoc = Nothing
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() principala = New frmWinDoc()))
+                Dim apel = Sub(obj As Object, nume As String) obj.GetType.GetMethod(nume, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(obj, {Nothing, If(nume.EndsWith("Opening"), New System.ComponentModel.CancelEventArgs, EventArgs.Empty)})
+                Dim recapitulatii = Function(dialog As Action(Of frmRecapitulatii)) cuDialog(Of frmRecapitulatii)(Sub() apel(principala, "mnuRecapitulatii_Click"),
+                    Sub(rec)
+                        dialog(rec)
+                        CType(membru(rec, "btnOK"), Button).PerformClick()
+                    End Sub)
+                Dim recap, indice As Long
+                Try
+                    mesaje.AddRange(recapitulatii(
+                        Sub(rec)
+                            CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView).selectNod(0, True)
+                            For i As Integer = 0 To 1
+                                apel(rec, "cmsColectiiRecapitulatii_Opening")
+                                apel(rec, "tsmiAddTree_Click")
+                                asteapta(300)
+                            Next
+                        End Sub))
+                    recap = CLng(_db.Valoare("SELECT MAX(codRecapitulatie) FROM Recapitulatii"))
+                    ' A at 201, C at 202, B at 203.
+                    indice = 9971 + CLng(_db.Valoare("SELECT COUNT(*) FROM IndiciRecapitulatii WHERE CodIndice > 9970"))
+                    _db.Executa("INSERT INTO IndiciRecapitulatii (CodIndice, Aplicat, Denumire, Tip) VALUES (" & indice & ", '1', 'Indice A', 1), (" & indice + 1 & ", '1', 'Indice B', 1), (" & indice + 2 & ", '1', 'Indice C', 1)")
+                    _db.Executa("INSERT INTO Link_Recapitulatii_IndiciRecapitulatii (CodIndice, CodRecapitulatie, Pozitie, TipValoare, Valoare) VALUES (" & indice & ", " & recap & ", 201, '%', 10), (" & indice + 2 & ", " & recap & ", 202, '%', 5), (" & indice + 1 & ", " & recap & ", 203, '%', 2)")
+
+                    mesaje.AddRange(recapitulatii(
+                        Sub(rec)
+                            CType(membru(rec, "trvColectiiRecapitulatii"), dataSourceTreeView).selectNod(frmRecapitulatii.indexRecapitulatii + recap, True)
+                            asteapta(300)
+                            Dim exemplu As DataGridView = CType(membru(rec, "dgvExemplu"), DataGridView)
+                            exemplu.CurrentCell = exemplu.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("dgcolDenumire").Value.ToString.Trim = "Indice A").Cells("dgcolDenumire")
+                            apel(rec, "tsmiStergere_Click")
+                        End Sub))
+                Finally
+                    principala.Dispose()
+                End Try
+                ' C, then B.
+                Dim pozitii As String = String.Join(" ", New Long() {indice + 2, indice + 1}.Select(Function(i) _db.Valoare("SELECT Pozitie FROM Link_Recapitulatii_IndiciRecapitulatii WHERE CodRecapitulatie=" & recap & " AND CodIndice=" & i).ToString))
+                Assert.True(pozitii = "201 202", pozitii & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
     ''' <summary>The quantity calculation of the editor's line (its "Calcul cantitate"), the dialog handed to its job as cuDialog does.</summary>
     Private Shared Function calculCantitate(ByVal ed As frmDeviz, ByVal rand As Integer, ByVal dialog As Action(Of frmCalculCantitate)) As List(Of String)
         Return cuDialog(Of frmCalculCantitate)(
