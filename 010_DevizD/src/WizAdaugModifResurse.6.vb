@@ -159,9 +159,9 @@ Partial Public Class WizAdaugModifResurse
 
             'adaug preturile indexate pt manopera
             Dim sqlIndexare As String = "( (CAEN.[90-92] / 100) * (CAEN.[92-97] / 100) * (CAEN.[97-2000] / 100) *" & vbCrLf & _
-                " (CASE WHEN " & _indexPretRefUt.ToString & "<21 THEN 1 ELSE (CAEN.[00-05] / 100) END) * " & _
-                " (CASE WHEN " & _indexPretRefUt.ToString & "<70 THEN 1 ELSE (CAEN.[05-10] / 100) END) * " & _
-                " (CASE WHEN " & _indexPretRefUt.ToString & "<130 THEN 1 ELSE (CAEN.[10-15] / 100) END) * " & _
+                " (CASE WHEN IndiceCAEN.PrefixData<21 THEN 1 ELSE (CAEN.[00-05] / 100) END) * " & _
+                " (CASE WHEN IndiceCAEN.PrefixData<70 THEN 1 ELSE (CAEN.[05-10] / 100) END) * " & _
+                " (CASE WHEN IndiceCAEN.PrefixData<130 THEN 1 ELSE (CAEN.[10-15] / 100) END) * " & _
                 " (IndiceCAEN.Valoare / 100))"
             ' Each reference index gets its own price code: IndexPretReferinta * 100000000 +
             ' codUtilaj, e.g. index 50 and codUtilaj 123 give 5000000123. Prices below threshold
@@ -169,7 +169,7 @@ Partial Public Class WizAdaugModifResurse
             sqlSelect = vbTab & vbTab & "INSERT INTO PretUtilaj" & vbCrLf & _
                         "                      (codUtilaj, codPretUtilaj, Moneda, Pret, Data, IndexPretReferinta)" & vbCrLf & _
                         vbTab & vbTab & "SELECT     Utilaj.codUtilaj, IndexReferinta.IndexPretReferinta * 100000000 + Utilaj.codUtilaj * SIGN(IndexReferinta.IndexPretReferinta) AS codPret, 'lei' AS Moneda, " & vbCrLf & _
-                        "                  (CASE WHEN " & _indexPretRefUt.ToString & "<70 " & _
+                        "                  (CASE WHEN IndiceCAEN.PrefixData<70 " & _
                         "                        THEN Utilaj.Pret449 *" & sqlIndexare & _
                         "                        ELSE ROUND(Utilaj.Pret449 *" & sqlIndexare & ", 2)" & _
                         "                    END) As Pret, " & vbTab & vbTab & vbTab & vbTab & _
