@@ -48,13 +48,13 @@ Partial Public Class WizAdaugModifResurse
                                         "WHERE     DataPretReferinta = " & utilDB.dataDeNules & " - 1 ", connectionWizard, tranzWizard)
 
             ' The factor multiplies the CAEN period percentages and the IndiceCAEN value, each
-            ' divided by 100. The [00-05], [05-10] and [10-15] terms count only once
-            ' _indexPretReferintaMan reaches 21, 70 and 130; below those limits they are 1. For
+            ' divided by 100. The [00-05], [05-10] and [10-15] terms count only once the row's
+            ' PrefixData reaches 21, 70 and 130; below those limits they are 1. For
             ' example, 110, 105, 120 and Valoare 100 with an index under 21 give 1.1 * 1.05 * 1.2
             ' * 1 = 1.386.
             Dim factorAdaptare As String = "(  (CAEN.[90-92] / 100) * (CAEN.[92-97] / 100) * (CAEN.[97-2000] / 100) *" & vbCrLf & _
-                    "  (CASE WHEN " & _indexPretReferintaMan.ToString & "<21 THEN 1 ELSE (CAEN.[00-05] / 100) END) *   (CASE WHEN " & _
-                                        _indexPretReferintaMan.ToString & "<70 THEN 1 ELSE (CAEN.[05-10] / 100) END) *   (CASE WHEN " & _indexPretReferintaMan.ToString & "<130 THEN 1 ELSE (CAEN.[10-15] / 100) END) *   (IndiceCAEN.Valoare / 100))"
+                    "  (CASE WHEN IndiceCAEN.PrefixData<21 THEN 1 ELSE (CAEN.[00-05] / 100) END) *   (CASE WHEN " & _
+                                        "IndiceCAEN.PrefixData<70 THEN 1 ELSE (CAEN.[05-10] / 100) END) *   (CASE WHEN IndiceCAEN.PrefixData<130 THEN 1 ELSE (CAEN.[10-15] / 100) END) *   (IndiceCAEN.Valoare / 100))"
 
             ' Dividing by the factor for the row whose PrefixData equals _indexPretReferintaMan
             ' turns the price back into a base value. With the factor 1.386, a price of 138.6
@@ -93,7 +93,7 @@ Partial Public Class WizAdaugModifResurse
                                 "						  (codManopera, codPretManopera, Data, Pret, Moneda, IndexPretReferinta)" & vbCrLf & _
                                 "	SELECT     Manopera.codManopera, IndiceCAEN.PrefixData * 100000000 + Manopera.codManopera * SIGN(IndiceCAEN.PrefixData) AS codPretManopera, " & vbCrLf & _
                                 "			   IndexReferinta.DataPretReferinta, " & vbCrLf & _
-                                "              (CASE WHEN " & _indexPretReferintaMan.ToString & "<70                     THEN Manopera.Pret449 *" & factorAdaptare & "                    ELSE ROUND(Manopera.Pret449 *" & factorAdaptare & ", 2)                END) As Pret, " & _
+                                "              (CASE WHEN IndiceCAEN.PrefixData<70                     THEN Manopera.Pret449 *" & factorAdaptare & "                    ELSE ROUND(Manopera.Pret449 *" & factorAdaptare & ", 2)                END) As Pret, " & _
                                 "				'lei' AS Moneda, IndexReferinta.IndexPretReferinta" & vbCrLf & _
                                 "	FROM         CAEN INNER JOIN" & vbCrLf & _
                                 "						  IndiceCAEN ON CAEN.codCAEN = IndiceCAEN.codCAEN INNER JOIN" & vbCrLf & _
@@ -102,9 +102,9 @@ Partial Public Class WizAdaugModifResurse
                                 "	WHERE     (IndiceCAEN.codCAEN = 2) AND (Manopera.codManopera = " & _codManopera & ")"
 
             ' One price row is added for each IndiceCAEN entry of CAEN 2 that has a matching
-            ' IndexReferinta. The CASE thresholds test _indexPretReferintaMan, not each row's own
-            ' index, so every row uses the same period terms and only IndiceCAEN.Valoare varies.
-            ' Prices are rounded to 2 decimals only when that index is 70 or more. Keys are
+            ' IndexReferinta. The CASE thresholds test each row's PrefixData, so every row uses the
+            ' period terms of its own index. Prices are rounded to 2 decimals only where that
+            ' index is 70 or more. Keys are
             ' PrefixData * 100000000 + codManopera: prefix 5 and code 123 give 500000123. SIGN
             ' makes a zero prefix give key 0, and keys stay distinct per prefix only while
             ' codManopera is below 100000000.
