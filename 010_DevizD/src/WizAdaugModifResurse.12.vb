@@ -350,17 +350,17 @@ Partial Public Class WizAdaugModifResurse
 
             ' Adaugam noile preturi de referinta calculate
             Dim sqlFormulaGeneralaCalculIndexPretReferintaTransport As String = "( (CAEN.[90-92] / 100) * (CAEN.[92-97] / 100) * (CAEN.[97-2000] / 100) *" & vbCrLf & _
-            " (CASE WHEN " & _indexPretReferintaTransport.ToString & "<21 THEN 1 ELSE (CAEN.[00-05] / 100) END) *  (CASE WHEN " & _indexPretReferintaTransport.ToString & "<70 THEN 1 ELSE (CAEN.[05-10] / 100) END) *  (CASE WHEN " & _indexPretReferintaTransport.ToString & "<130 THEN 1 ELSE (CAEN.[10-15] / 100) END) *  (IndiceCAEN.Valoare / 100))"
+            " (CASE WHEN IndiceCAEN.PrefixData<21 THEN 1 ELSE (CAEN.[00-05] / 100) END) *  (CASE WHEN IndiceCAEN.PrefixData<70 THEN 1 ELSE (CAEN.[05-10] / 100) END) *  (CASE WHEN IndiceCAEN.PrefixData<130 THEN 1 ELSE (CAEN.[10-15] / 100) END) *  (IndiceCAEN.Valoare / 100))"
 
             ' Rebuilds one row per IndexReferinta entry that has a matching IndiceCAEN value, all
             ' in lei. The key is index*100000000 + codTransport*SIGN(index), so index 5 with
-            ' codTransport 123 gives 500000123. The period cut-offs test the edited price's index,
-            ' not each row's own, so every inserted row uses the same factor set. Below index 70
+            ' codTransport 123 gives 500000123. The period cut-offs test each row's own index, so
+            ' every inserted row uses the factor set of its period. Below index 70
             ' the value is stored unrounded; from 70 up it is rounded to 2 decimals.
             sqlCommand = "		INSERT INTO PretTransport" & vbCrLf & _
                         "							  (codPretTransport, codTransport, Data, IndexPretReferinta, Moneda, Pret)" & vbCrLf & _
             "		SELECT     IndexReferinta.IndexPretReferinta * 100000000 + Transport.codTransport * SIGN(IndexReferinta.IndexPretReferinta) AS codPretTransport, Transport.codTransport, " & vbCrLf & _
-            "		  	       IndexReferinta.DataPretReferinta, IndexReferinta.IndexPretReferinta, 'lei' AS Moneda,                   (CASE WHEN " & _indexPretReferintaTransport.ToString & "<70                         THEN Transport.Pret449 *" & sqlFormulaGeneralaCalculIndexPretReferintaTransport & _
+            "		  	       IndexReferinta.DataPretReferinta, IndexReferinta.IndexPretReferinta, 'lei' AS Moneda,                   (CASE WHEN IndiceCAEN.PrefixData<70                         THEN Transport.Pret449 *" & sqlFormulaGeneralaCalculIndexPretReferintaTransport & _
                                   "                        ELSE ROUND(Transport.Pret449 *" & sqlFormulaGeneralaCalculIndexPretReferintaTransport & ", 2)                    END) As Pret " & _
                        "		FROM         IndiceCAEN INNER JOIN" & vbCrLf & _
             "							  CAEN ON IndiceCAEN.codCAEN = CAEN.codCAEN INNER JOIN" & vbCrLf & _
