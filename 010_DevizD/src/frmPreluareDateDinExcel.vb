@@ -103,6 +103,7 @@ Public Class frmPreluareDateDinExcel
         If xlsReader Is Nothing OrElse xlsReader.ExceptionMessage IsNot Nothing Then
             fs.Close()
             fs = System.IO.File.Open(caleExcel, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            xlsReader = Nothing
             Try
                 xlsReader = Excel.ExcelReaderFactory.CreateOpenXmlReader(fs)
             Catch ex As Exception
@@ -323,6 +324,7 @@ Public Class frmPreluareDateDinExcel
         If xlsReader Is Nothing OrElse xlsReader.ExceptionMessage IsNot Nothing Then
             fs.Close()
             fs = System.IO.File.Open(caleExcel, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            xlsReader = Nothing
             Try
                 xlsReader = Excel.ExcelReaderFactory.CreateOpenXmlReader(fs)
             Catch ex As Exception
@@ -344,13 +346,13 @@ Public Class frmPreluareDateDinExcel
         For Each dtResurseXls As DataTable In ds.Tables
             Dim strTableName As String = dtResurseXls.TableName
             Dim i As Integer = 0
+            ' Every sheet of the workbook is read into the same table. A sheet that lacks any
+            ' chosen column is skipped.
+            If arrWHERE.Cast(Of String).Concat(arrSET.Cast(Of String)).Any(Function(c) Not dtResurseXls.Columns.Contains(c.Substring(3))) Then Continue For
             For Each drSursa As DataRow In dtResurseXls.Select()
                 i += 1
                 Dim dr As DataRow = dt.NewRow
                 For Each set_val As String In arrWHERE
-                    ' Every sheet of the workbook is read into the same table, so each sheet must
-                    ' contain every chosen column. The DataRow indexer throws ArgumentException on
-                    ' a sheet that lacks one.
                     dr(set_val) = OptimizareStrForSql(getStringValue(drSursa(set_val.Substring(3)).ToString), True)
                 Next
                 For Each set_val As String In arrSET
