@@ -59,6 +59,7 @@ Public Class frmPreluareDateDinExcel_Resurse
         If excelReader Is Nothing OrElse excelReader.ExceptionMessage IsNot Nothing Then
             ' The file is opened again for the OpenXml attempt, so that reader starts from a fresh
             ' stream.
+            fs.Close()
             fs = File.Open(caleExcel, FileMode.Open, FileAccess.Read)
             excelReader = Nothing
             Try
@@ -206,6 +207,7 @@ Public Class frmPreluareDateDinExcel_Resurse
         End Try
 
         If excelReader Is Nothing OrElse excelReader.ExceptionMessage IsNot Nothing Then
+            fs.Close()
             fs = File.Open(caleExcel, FileMode.Open, FileAccess.Read)
             excelReader = Nothing
             Try
