@@ -635,8 +635,8 @@ Public Class frmPreluareSalvarePreturiBP_PA
             cnResurseSursa = New SqlConnection(_connectionString)
             cnResurseSursa.Open()
             ' This transaction is always rolled back in Finally. It only carries the creation and
-            ' reading of tabeltemporar, so the table disappears even when the DROP below is not
-            ' reached.
+            ' reading of #tabeltemporar, a temporary table private to this connection, so the table
+            ' disappears even when the DROP below is not reached.
             Dim tr As SqlTransaction = cnResurseSursa.BeginTransaction
             Try
                 '---crearea tabelei temporare
@@ -644,12 +644,12 @@ Public Class frmPreluareSalvarePreturiBP_PA
                 cmd.CommandTimeout = cnResurseSursa.ConnectionTimeout
                 ' A derived table in SQL Server must have an alias; the name itself is not used
                 ' anywhere.
-                strSQL = "SELECT * INTO tabeltemporar FROM (" & getSQLResurseSursa() & ") as drgsdfgsdfgdgv"
+                strSQL = "SELECT * INTO #tabeltemporar FROM (" & getSQLResurseSursa() & ") as drgsdfgsdfgdgv"
                 executeNonQuery(strSQL, cnResurseSursa, tr, 10 * 60)
 
                 '---populare datatable
                 strSQL = "   SELECT RDist.*, RToate.codResursa, RToate.Pret, RToate.Moneda" & vbCrLf & _
-                            "   FROM tabeltemporar AS RDist " & vbCrLf & _
+                            "   FROM #tabeltemporar AS RDist " & vbCrLf & _
                             "       INNER JOIN Resursa RToate" & vbCrLf & _
                             "            ON RDist.codDeviz = RToate.codDeviz "
 
@@ -705,7 +705,7 @@ Public Class frmPreluareSalvarePreturiBP_PA
                 daResurseSursa.Fill(dtResurseSursa)
 
                 '---stergere tabela temporara
-                strSQL = "DROP TABLE tabeltemporar"
+                strSQL = "DROP TABLE #tabeltemporar"
                 executeNonQuery(strSQL, cnResurseSursa, tr)
             Finally
                 tr.Rollback()
@@ -739,8 +739,7 @@ Public Class frmPreluareSalvarePreturiBP_PA
                 tip = getLongValue(drResurseSursa("Tip"))
                 sursa = getLongValue(drResurseSursa("codSursa"))
                 simbol = drResurseSursa("Simbol").ToString
-                ' denumire is escaped for SQL here, so it is used as is in the conditions below
-                ' and also in the progress report.
+                ' denumire is escaped for SQL here, so it is used as is in the conditions below.
                 denumire = utilDB.OptimizareStrForSql(drResurseSursa("DenumireAlternativa").ToString, True)
                 UM = drResurseSursa("UM").ToString
                 pret = getDecimalValue(drResurseSursa("Pret"))
@@ -796,6 +795,7 @@ Public Class frmPreluareSalvarePreturiBP_PA
                     ' Once the user asks not to be asked again, the remaining resources keep the
                     ' codDeviz from the group row, which is the largest code among the tied rows.
                     stopBuggingMe = stopBuggingMe Or frm.stopBuggingMe
+                    frm.Dispose()
                 End If
 
                 'actualizare resurse care exista
@@ -867,7 +867,7 @@ Public Class frmPreluareSalvarePreturiBP_PA
                     End Try
                 End If
 
-                raporteazaProgres(1, "ValoareActuala", numarLinieCurenta, tip, simbol, denumire, UM, pret, moneda, numarInregistrAfectate <> 0)
+                raporteazaProgres(1, "ValoareActuala", numarLinieCurenta, tip, simbol, drResurseSursa("DenumireAlternativa").ToString, UM, pret, moneda, numarInregistrAfectate <> 0)
                 ' Cancellation is checked once per resource. Statements already run stay applied,
                 ' and e.Cancel is not set, so completion looks like a normal finish.
                 If _backw.CancellationPending Then Exit Sub
