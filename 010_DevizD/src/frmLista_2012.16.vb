@@ -58,7 +58,7 @@ Partial Class frmLista_2012
         If linieTransport.IsSimbolNull() Then
             filtruTransport &= " AND " & dtTransport.SimbolColumn.ColumnName & " IS NULL"
         Else
-            filtruTransport &= " AND " & dtTransport.SimbolColumn.ColumnName & " = '" & linieTransport.Simbol & "'"
+            filtruTransport &= " AND " & dtTransport.SimbolColumn.ColumnName & " = '" & utilDB.OptimizareStrForSql(linieTransport.Simbol, True) & "'"
         End If
         ' The name is always part of the match when the symbol is null or blank, so rows without a
         ' symbol are grouped only with rows of the same name and unit.
@@ -74,7 +74,7 @@ Partial Class frmLista_2012
         If linieTransport.IsUMNull Then
             filtruTransport &= " AND " & dtTransport.UMColumn.ColumnName & " IS NULL"
         Else
-            filtruTransport &= " AND " & dtTransport.UMColumn.ColumnName & " = '" & linieTransport.UM & "'"
+            filtruTransport &= " AND " & dtTransport.UMColumn.ColumnName & " = '" & utilDB.OptimizareStrForSql(linieTransport.UM, True) & "'"
         End If
         ' Rows already harmonised by an earlier call are skipped. This runs after the filter is
         ' built but before any table query.
