@@ -169,11 +169,13 @@ Partial Public Class frmLista_2012
             Dim _denumireAlternativa As String = Nothing
 
             ' Sorted by name so that rows sharing a name are adjacent. Only the first row of
-            ' each distinct name updates the database or its surcharge, but every row is
-            ' flagged.
+            ' each distinct name updates the database, while the surcharge is rescaled on every
+            ' row. Every row is flagged.
             For Each _lin As dsLista_2012.UtilajRow In dtUtilaj.Select(_where, dtUtilaj.DenumireAlternativaColumn.ColumnName & " ASC")
 
-                If _denumireAlternativa Is Nothing OrElse _lin(dtUtilaj.DenumireAlternativaColumn.ColumnName).ToString <> _denumireAlternativa Then
+                If _denumireAlternativa Is Nothing _
+                    OrElse tipUniformizare = frmTipUniformizarePreturi_2012.enum_TipUniformizare.PastrarePretSetareSporPret _
+                    OrElse _lin(dtUtilaj.DenumireAlternativaColumn.ColumnName).ToString <> _denumireAlternativa Then
 
                     _denumireAlternativa = _lin(dtUtilaj.DenumireAlternativaColumn.ColumnName).ToString
 
