@@ -141,13 +141,13 @@ Partial Public Class frmLista_2012
             StringCalcul = linieFrahtEdit.Item(dtFraht.StringCalculColumn.ColumnName).ToString
         End If
 
-            Dim denumireAlternativaAnterioara As String = ""
+            Dim denumireAlternativaAnterioara As String = Nothing
             ' Rows are sorted by alternate name so equal names sit next to each other. The
             ' database update below then runs once per distinct name, not once per row.
             For Each linieFraht In dtFraht.Select(whereFiltruCurent, dtFraht.DenumireAlternativaColumn.ColumnName & " ASC")
 
-            If linieFraht.DenumireAlternativa <> denumireAlternativaAnterioara OrElse tipUniformizare = frmTipUniformizarePreturi_2012.enum_TipUniformizare.PastrarePretSetareSporPret Then
-                denumireAlternativaAnterioara = linieFraht.DenumireAlternativa
+            If denumireAlternativaAnterioara Is Nothing OrElse linieFraht(dtFraht.DenumireAlternativaColumn.ColumnName).ToString <> denumireAlternativaAnterioara OrElse tipUniformizare = frmTipUniformizarePreturi_2012.enum_TipUniformizare.PastrarePretSetareSporPret Then
+                denumireAlternativaAnterioara = linieFraht(dtFraht.DenumireAlternativaColumn.ColumnName).ToString
                 Select Case tipUniformizare
                     Case frmTipUniformizarePreturi_2012.enum_TipUniformizare.ModificarePretResetareSporPret
 
