@@ -76,8 +76,8 @@ Partial Public Class frmLista_2012
         If tipPretDorit = frmTipUniformizarePreturi_2012.enum_TipPretDorit.PretMediuPonderat Then
             Dim TotalCantitate As Decimal = dtFraht.Select(whereFiltruCurent).Sum(Function(r) Optim.getDecimalValue(r(dtFraht.GreutateCuSporColumn)) / 1000 * Optim.getDecimalValue(r(dtFraht.DistantaAutoColumn)))
             Dim TotalValoare As Decimal = Optim.getDecimalValue(dtFraht.Compute("SUM(" & dtFraht.ValoareInColumn.ColumnName & ")", whereFiltruCurent))
-            ' With zero total tonne-kilometres no average can be taken, so the defaults declared above
-            ' are kept.
+            ' With zero total tonne-kilometres no average can be taken, so the group is left as it
+            ' is.
             If TotalCantitate <> 0 Then
                 denumire = linieFraht(dtFraht.DenumireAlternativaColumn.ColumnName).ToString
                 ' Weighted by GreutateCuSpor / 1000 x DistantaAuto, as the freight's value is. Two
@@ -99,6 +99,8 @@ Partial Public Class frmLista_2012
                 MonedaAlteCheltuieli = Optim.getStringValue(linieFraht("MonedaAlteCheltuieli"))
                 StringCalcul = linieFraht.Item(dtFraht.StringCalculColumn.ColumnName).ToString
 
+            Else
+                Exit Sub
             End If
 
         Else
