@@ -95,8 +95,8 @@ Partial Public Class frmLista_2012
         If tipPretDorit = frmTipUniformizarePreturi_2012.enum_TipPretDorit.PretMediuPonderat Then
             cantitateCuSpor = Optim.getDecimalValue(dtMaterial.Compute("SUM(" + dtMaterial.CantitateCuSporColumn.ColumnName + ")", where))
             valoareInTotal = Optim.getDecimalValue(dtMaterial.Compute("SUM(" + dtMaterial.ValoareInColumn.ColumnName + ")", where))
-            ' Guards the division. With a total quantity of 0, the initial values declared above
-            ' stay in place.
+            ' Guards the division. With a total quantity of 0 no average can be taken, so the
+            ' group is left as it is.
             If cantitateCuSpor <> 0D Then
                 denumireAlternativa = linieMaterial(dtMaterial.DenumireAlternativaColumn.ColumnName).ToString
                 ' Weighted by quantity with markup. Lines of 10 units worth 50 and 30 units worth
@@ -109,6 +109,8 @@ Partial Public Class frmLista_2012
                 dataPret = Optim.getDateValue(linieMaterial(dtMaterial.DataPretManualColumn.ColumnName))
                 denumirePartener = SetariFormatare.PretManual_Furnizor
                 sursaPret = utilListePreturi_2012.SursaPret.PretManual_Furnizor.ToString
+            Else
+                Return
             End If
         Else
             Dim linieMaterialGasita As dsLista_2012.MaterialRow
@@ -309,6 +311,8 @@ Partial Public Class frmLista_2012
                 rowMoneda = monedaCalcul
                 dataPret = Optim.getDateValue(linieManopera(dtManopera.DataPretManualColumn.ColumnName))
                 sursaPret = utilListePreturi_2012.SursaPret.PretManual_Furnizor.ToString
+            Else
+                Return
             End If
         Else
             Dim linieManoperaGasita As dsLista_2012.ManoperaRow
