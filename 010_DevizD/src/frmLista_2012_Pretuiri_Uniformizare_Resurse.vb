@@ -142,20 +142,20 @@ Partial Public Class frmLista_2012
             sursaPret = linieMaterialGasita(dtMaterial.SursaPretColumn.ColumnName).ToString
         End If
 
-        Dim denumireVeche As String = ""
+        Dim denumireVeche As String = Nothing
         ' Sorting by DenumireAlternativa puts equal names next to each other. Only the first line
         ' of each name reaches the price step; later lines with the same name are only marked
         ' DeSters.
         For Each linieMaterialA As dsLista_2012.MaterialRow In dtMaterial.Select(where, dtMaterial.DenumireAlternativaColumn.ColumnName & " ASC")
 
             'daca linia noua denumirella coreseunde cu o denumire existenta atunci se skip linia
-            If linieMaterialA.DenumireAlternativa = denumireVeche Then
+            If denumireVeche IsNot Nothing AndAlso linieMaterialA(dtMaterial.DenumireAlternativaColumn.ColumnName).ToString = denumireVeche Then
                 ' Under Option Compare Text this equality ignores letter case, so names that
                 ' differ only in case count as the same name.
                 linieMaterialA.DeSters = True
                 Continue For
             Else
-                denumireVeche = linieMaterialA.DenumireAlternativa
+                denumireVeche = linieMaterialA(dtMaterial.DenumireAlternativaColumn.ColumnName).ToString
             End If
 
 
@@ -337,15 +337,15 @@ Partial Public Class frmLista_2012
             sursaPret = linieManoperaGasita(dtManopera.SursaPretColumn.ColumnName).ToString
         End If
 
-        Dim denumireVeche As String = ""
+        Dim denumireVeche As String = Nothing
         For Each linieManoperaA As dsLista_2012.ManoperaRow In dtManopera.Select(where, dtManopera.DenumireAlternativaColumn.ColumnName & " ASC")
 
             'daca linia noua denumirella coreseunde cu o denumire existenta atunci se skip linia
-            If linieManoperaA.DenumireAlternativa = denumireVeche Then
+            If denumireVeche IsNot Nothing AndAlso linieManoperaA(dtManopera.DenumireAlternativaColumn.ColumnName).ToString = denumireVeche Then
                 linieManoperaA.DeSters = True
                 Continue For
             Else
-                denumireVeche = linieManoperaA.DenumireAlternativa
+                denumireVeche = linieManoperaA(dtManopera.DenumireAlternativaColumn.ColumnName).ToString
             End If
 
 
