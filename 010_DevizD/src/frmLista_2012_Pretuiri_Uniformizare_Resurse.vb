@@ -145,11 +145,12 @@ Partial Public Class frmLista_2012
         Dim denumireVeche As String = Nothing
         ' Sorting by DenumireAlternativa puts equal names next to each other. Only the first line
         ' of each name reaches the price step; later lines with the same name are only marked
-        ' DeSters.
+        ' DeSters, except when the price is kept and every line gets its markup.
         For Each linieMaterialA As dsLista_2012.MaterialRow In dtMaterial.Select(where, dtMaterial.DenumireAlternativaColumn.ColumnName & " ASC")
 
             'daca linia noua denumirella coreseunde cu o denumire existenta atunci se skip linia
-            If denumireVeche IsNot Nothing AndAlso linieMaterialA(dtMaterial.DenumireAlternativaColumn.ColumnName).ToString = denumireVeche Then
+            If denumireVeche IsNot Nothing AndAlso tipUniformizare <> frmTipUniformizarePreturi_2012.enum_TipUniformizare.PastrarePretSetareSporPret _
+                AndAlso linieMaterialA(dtMaterial.DenumireAlternativaColumn.ColumnName).ToString = denumireVeche Then
                 ' Under Option Compare Text this equality ignores letter case, so names that
                 ' differ only in case count as the same name.
                 linieMaterialA.DeSters = True
@@ -341,7 +342,8 @@ Partial Public Class frmLista_2012
         For Each linieManoperaA As dsLista_2012.ManoperaRow In dtManopera.Select(where, dtManopera.DenumireAlternativaColumn.ColumnName & " ASC")
 
             'daca linia noua denumirella coreseunde cu o denumire existenta atunci se skip linia
-            If denumireVeche IsNot Nothing AndAlso linieManoperaA(dtManopera.DenumireAlternativaColumn.ColumnName).ToString = denumireVeche Then
+            If denumireVeche IsNot Nothing AndAlso tipUniformizare <> frmTipUniformizarePreturi_2012.enum_TipUniformizare.PastrarePretSetareSporPret _
+                AndAlso linieManoperaA(dtManopera.DenumireAlternativaColumn.ColumnName).ToString = denumireVeche Then
                 linieManoperaA.DeSters = True
                 Continue For
             Else
