@@ -70,8 +70,8 @@ Partial Public Class frmLista
         _dtSumare.AddTotaluriDecontRow(dataRowPonderea2)
 
         With dataRowPonderea1
-            ' When the four categories sum to zero, the shares are set to 0 instead of dividing.
-            If dataRowOfertat.Material + dataRowOfertat.Manopera + dataRowOfertat.Utilaj + dataRowOfertat.Transport = 0 Then
+            ' When the sum the shares divide by is zero, the shares are set to 0 instead of dividing.
+            If dataRowOfertat.Material + dataRowOfertat.Manopera + dataRowOfertat.Utilaj + dataRowOfertat.Transport + dataRowOfertat.Material_Beneficiar_InainteRecap = 0 Then
                 .Material = 0
                 .Manopera = 0
                 .Utilaj = 0
