@@ -420,9 +420,9 @@ Partial Public Class frmDeviz
                 r2.Tip = "Pondere 2"
                 _dtSumare.AddTotaluriDecontRow(r2)
 
-                ' When the four main costs sum to 0, the Pondere shares that would divide by them
-                ' are set to 0.
-                If (r.Material + r.Manopera + r.Utilaj + r.Transport) = 0 Then
+                ' When the direct costs with the client material before recap sum to 0, the
+                ' Pondere shares that would divide by them are set to 0.
+                If (r.Material + r.Manopera + r.Utilaj + r.Transport + r.Material_Beneficiar_InainteRecap) = 0 Then
 
                     r1.Material = 0
                     r1.Manopera = 0
