@@ -383,6 +383,22 @@ Public Class CaracteristiciResursaTests
     End Sub
 
     ''' <summary>
+    ''' "Uniformizare preturi" with "Pret maxim" on a material whose symbol holds an apostrophe (D'16, at 0.5 lei
+    ''' in one estimate and 40 lei in the other): the pass ends without error and both rows store 40 lei.
+    ''' </summary>
+    <Fact>
+    Public Sub UniformizarePreturi_SimbolCuApostrof_PretMaxim()
+        proiectCuCiment(8160, 81600, "C8160")
+        devizB(8160)
+        resursaInDeviz(8162, 2, 1, "D''16", "Otel beton", "kg", 0.5D, 2D)
+        resursaInDeviz(8164, 2, 1, "D''16", "Otel beton", "kg", 40D, 2D)
+        Dim mesaje As New List(Of String)
+        Dim eroare As Exception = uniformizarePretMaxim(8160, "rbtMateriale", "", mesaje)
+        Dim valori As String = valoriResursa2({8162L, 8164L}, "R.pret")
+        Assert.True(eroare Is Nothing AndAlso valori = "40|40", valori & " | " & If(eroare Is Nothing, "", eroare.ToString) & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
     ''' The freight page's "Pret calculat auto": the costs typed in the details window and Apply; the freight's
     ''' price stored is the calculation's (10 l/h x 5 lei/l + 20 lei/h labour + 5 lei/h other costs).
     ''' </summary>
