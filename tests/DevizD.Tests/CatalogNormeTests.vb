@@ -332,6 +332,26 @@ Public Class CatalogNormeTests
     End Sub
 
     ''' <summary>
+    ''' "Tiparire reteta" on the indicator, a second chapter added after the first and still empty: the
+    ''' viewer's recipes hold the first chapter's composite norm.
+    ''' </summary>
+    <Fact>
+    Public Sub TiparireReteta_PeIndicatorCuUltimulCapitolGol_ListeazaNormaCompusa()
+        cuNormaSiNormaCompusa(
+            Sub(norme, capitol, mesaje, coduri)
+                Dim indicator As Long = CLng(_db.Valoare("SELECT codIndicator FROM Capitole WHERE codCapitol=" & capitol))
+                adauga(norme, 2000000000000000 + indicator, "cmnAdd_Click", mesaje)
+                Try
+                    adauga(norme, 2000000000000000 + indicator, "cmnPrintRetete_Click", mesaje)
+                    Dim text As String = RapoarteContracteTests.exportPaginaDeschisa("Retete", mesaje)
+                    Assert.Contains(CStr(_db.Valoare("SELECT Denumire FROM NormaCompusa WHERE codNormaCompusa=" & coduri(1))), text)
+                Finally
+                    GarneTo.ReportTools.frmReportViewer.GetInstance().Close()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Once the catalogue's dialog has loaded (its Timer1), the tree's nodes on the path clicked in turn, as
     ''' the user opens them (a node's children load as it is selected).
     ''' </summary>
