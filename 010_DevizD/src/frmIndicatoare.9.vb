@@ -175,10 +175,9 @@ Partial Public Class frmIndicatoare
 
 
     Private Sub ColapPanel1_DeschidereCheiCautareSolicitat() Handles ColapPanel1.DeschidereCheiCautareSolicitat
-        Dim frmAfisareProprietati As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.CheiCautare, False)
-
-        frmAfisareProprietati.ShowDialog()
-
+        Using frmAfisareProprietati As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.CheiCautare, False)
+            frmAfisareProprietati.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ColapPanel1_RezultatKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ColapPanel1.RezultatKey
