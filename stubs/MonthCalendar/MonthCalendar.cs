@@ -1,7 +1,8 @@
 // Stand-in for the Pabo month calendar control (namespace Pabo.Calendar): shows one month as a
 // grid of days, each coloured by the DateItem given for it; a click selects the day (DayClick,
 // BeforeDaySelected, DaySelected), a click on the weekday header raises WeekdayClick, the arrows
-// move the month (MonthChanged). Only the members the parts use.
+// move the month (MonthChanged); selecting a date of another month shows that month first
+// (MonthChanged). Only the members the parts use.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -47,6 +48,7 @@ namespace Pabo.Calendar
         private int month = DateTime.Today.Month, year = DateTime.Today.Year;
         public int Month { get => month; set { if (value >= 1 && value <= 12 && value != month) { month = value; c.RaiseMonthChanged(); } } }
         public int Year { get => year; set { if (value != year) { year = value; c.RaiseMonthChanged(); } } }
+        internal void Show(DateTime d) { if (d.Year != year || d.Month != month) { year = d.Year; month = d.Month; c.RaiseMonthChanged(); } }
     }
 
     public class HeaderProperties { public Font Font { get; set; } = Control.DefaultFont; public Color TextColor { get; set; } = Color.Black; }
@@ -129,9 +131,10 @@ namespace Pabo.Calendar
             Invalidate();
         }
 
-        /// <summary>Selects one date (the selection is replaced), as a click does.</summary>
+        /// <summary>Selects one date (the selection is replaced), as a click does, showing its month first.</summary>
         public void SelectDate(DateTime d)
         {
+            ActiveMonth.Show(d);
             var a = new DayStateChangedEventArgs(d.ToShortDateString());
             BeforeDaySelected?.Invoke(this, a);
             if (a.Cancel) return;
