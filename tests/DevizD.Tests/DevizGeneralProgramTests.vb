@@ -445,6 +445,57 @@ Public Class DevizGeneralProgramTests
     End Sub
 
     <Fact>
+    Public Sub ProprietatiProiect_DinProgramulInvestitiei_DataDeInceputSchimbata_SeSalveaza()
+        inProgram(
+            Sub(mesaje)
+                Dim gazda As New Form With {.IsMdiContainer = True}
+                Try
+                    gazda.Show()
+                    Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                    investitii.MdiParent = gazda
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                    Dim deviz As Long
+                    Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz)
+                    Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
+                    arbore.SelectedNode = arbore.getNod(proiect)
+                    asteapta(200)
+                    mesaje.AddRange(cuDialoguri(Sub()
+                                                    CType(membru(investitii, "tsmiPM"), ToolStripMenuItem).PerformClick()
+                                                    panaLaSfarsit(Function() Application.OpenForms.OfType(Of frmPM).Any(Function(f) f.Visible AndAlso Not membru(Of Control)(f, "lgLoad").Visible))
+                                                End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                    {GetType(frmComasare), Sub(f) CType(membru(f, "btnOK"), Button).PerformClick()}}))
+                    Dim pm As frmPM = Application.OpenForms.OfType(Of frmPM).SingleOrDefault
+                    Assert.True(pm IsNot Nothing, String.Join(" | ", mesaje))
+
+                    ' The project's properties from the toolbar: the start moved a week on (the message it shows
+                    ' confirmed), then OK.
+                    Dim inceput As Date
+                    Dim mutat As Boolean = False
+                    mesaje.AddRange(cuDialoguri(Sub()
+                                                    CType(membru(pm, "tsbtnProprietatiProiect"), ToolStripButton).PerformClick()
+                                                    asteapta(300)
+                                                End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                    {GetType(frmProprietatiProiect), Sub(f)
+                                                                                         Dim dtp As DateTimePicker = CType(membru(f, "dtpDataInceput"), DateTimePicker)
+                                                                                         If inceput = Nothing Then
+                                                                                             inceput = dtp.Value.Date.AddDays(7)
+                                                                                             f.BeginInvoke(Sub()
+                                                                                                               dtp.Value = inceput
+                                                                                                               mutat = True
+                                                                                                           End Sub)
+                                                                                         ElseIf mutat Then
+                                                                                             CType(membru(f, "btnOK"), Button).PerformClick()
+                                                                                         End If
+                                                                                     End Sub}}))
+                    ' Written to the working copy of the investment the window edits.
+                    Assert.Equal(inceput, CDate(_db.Valoare("SELECT DataInceputProiect FROM ProprietatiInvestitiePM WHERE codStructura=" & CLng(membru(pm, "_codInvestitieClona")))).Date)
+                Finally
+                    gazda.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BazaDePret_DinArbore_DouaPreturiSchimbateSalvate_RamanLaRedeschidere()
         inProgram(
             Sub(mesaje)
