@@ -420,6 +420,7 @@ Public Class frmImportListaOfertaIntern
     ''' the worker's deletions undone, the others with OK.
     ''' </summary>
     Private Sub bgw_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
+        Dim esuat As Boolean = e.Cancelled OrElse e.Error IsNot Nothing
         If laLoad = True Then
             If IncarcaResurse Then
 
@@ -437,7 +438,7 @@ Public Class frmImportListaOfertaIntern
 
             ' On success, AcceptChanges here drops the rows the worker deleted. The caller's DataSet,
             ' the same object passed to New, keeps only rows not imported.
-            If e.Cancelled OrElse e.Error IsNot Nothing Then _dataset.RejectChanges()
+            If esuat Then _dataset.RejectChanges()
             _dataset.AcceptChanges()
             datasetBaza.AcceptChanges()
             If Not _dataset.Tables(0).Columns.Contains("CodMaterialAlocat") Then
@@ -447,16 +448,16 @@ Public Class frmImportListaOfertaIntern
                 datasetBaza.Tables(0).Columns.Add("CodMaterialExcel", System.Type.GetType("System.String"))
             End If
 
-            Me.DialogResult = If(e.Cancelled OrElse e.Error IsNot Nothing, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
+            Me.DialogResult = If(esuat, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
 
 
             Me.Close()
 
         Else
-            If e.Cancelled OrElse e.Error IsNot Nothing Then _dataset.RejectChanges()
+            If esuat Then _dataset.RejectChanges()
             _dataset.AcceptChanges()
             datasetBaza.AcceptChanges()
-            Me.DialogResult = If(e.Cancelled OrElse e.Error IsNot Nothing, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
+            Me.DialogResult = If(esuat, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
 
 
             Me.Close()
