@@ -313,6 +313,9 @@ Partial Public Class frmResurse
                                 If frUM.Inversat Then
                                     raport = 1 / frUM.Raport
                                 End If
+                            Else
+                                frUM.Dispose()
+                                Continue For
                             End If
                             frUM.Dispose()
                         Else
@@ -327,9 +330,9 @@ Partial Public Class frmResurse
                             fillGrid()
                         End If
                     Catch ex As Exception
-                        ' Every exception in this iteration reaches this message, not only a
-                        ' duplicate link. The loop then continues with the next offer.
-                        MessageBox.Show("Materialul exista deja in lista!")
+                        ' Every exception in this iteration is shown with its own message.
+                        ' The loop then continues with the next offer.
+                        MessageBox.Show(ex.Message)
                     End Try
                 Next
 
@@ -351,7 +354,7 @@ Partial Public Class frmResurse
                 If fc.ShowDialog <> DialogResult.OK Then Exit Sub
 
                 For i As Integer = 0 To fc.CoduriMaterialOferta.Count - 1
-                    ' In the list branch, failures are swallowed without a message and the loop
+                    ' In the list branch, failures are shown with their message and the loop
                     ' goes on with the next offer.
                     Try
                         'Obtinerea codului resursei pe linia selectata, obtinerea UM-ului materialului si denumirea materialului asociat bazei de date
@@ -382,6 +385,7 @@ Partial Public Class frmResurse
                             fillGrid()
                         End If
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message)
                     End Try
                 Next
 
@@ -425,6 +429,9 @@ Partial Public Class frmResurse
                                 If frUM.Inversat Then
                                     raport = 1 / frUM.Raport
                                 End If
+                            Else
+                                frUM.Dispose()
+                                Continue For
                             End If
                             frUM.Dispose()
                         Else
@@ -439,7 +446,7 @@ Partial Public Class frmResurse
                             fillGrid()
                         End If
                     Catch ex As Exception
-                        MessageBox.Show("Materialul exista deja in lista!")
+                        MessageBox.Show(ex.Message)
                     End Try
                 Next
 
@@ -572,15 +579,15 @@ Partial Public Class frmResurse
                             'Actualizarea valorii noi
                             Dim codEx As String = CStr(utilDB.executeScalar("SELECT codEx FROM ListaResurse WHERE codListaResurse=" & codLista))
                             ' rowMod(0) requires the selected node's codNod to be present in
-                            ' _tblTreeResurse. Any failure here or in the UPDATE is swallowed, and
-                            ' the tree keeps its old label.
+                            ' _tblTreeResurse. Any failure here or in the UPDATE is shown in a
+                            ' message, and the tree keeps its old label.
                             rowMod(0).BeginEdit()
                             rowMod(0).Item("Denumire") = codEx & " - " & frmADL.DenumireLista
                             rowMod(0).Item("ToolTip") = codEx & " - " & frmADL.DenumireLista
                             rowMod(0).EndEdit()
 
                         Catch ex As Exception
-
+                            MessageBox.Show(ex.Message)
                         End Try
 
                     Case Windows.Forms.DialogResult.Yes
