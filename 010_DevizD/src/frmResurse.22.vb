@@ -91,7 +91,7 @@ Partial Public Class frmResurse
                         ' variante,".
                         msg &= IIf(nrVariante > 0, IIf(nrVariante = 1, " intr-o varianta,", "in " & nrVariante & " variante,"), "")
                         msg &= IIf(nrBazaPret > 0, IIf(nrBazaPret = 1, " intr-o baza de pret,", "in " & nrBazaPret & " baze de pret,"), "")
-                        msg &= IIf(nrNorme > 0, IIf(nrNorme = 1, " intr-o norma compusa, ", "in " & nrNorme & " norme compuse,"), "")
+                        msg &= IIf(nrNorme > 0, IIf(nrNorme = 1, " intr-o norma compusa,", "in " & nrNorme & " norme compuse,"), "")
                         msg &= IIf(nrListaAnexe > 0, IIf(nrListaAnexe = 1, " intr-o lista anexe.", "in " & nrListaAnexe & " liste anexe."), "")
 
                         ' Drops the last character and closes the sentence with a period. For
@@ -516,6 +516,7 @@ Partial Public Class frmResurse
                     End If
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
