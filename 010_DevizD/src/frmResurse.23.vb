@@ -43,6 +43,8 @@ Partial Public Class frmResurse
                         _tblUtilajeListeAnexe.Rows.Remove(_tblUtilajeListeAnexe.Select("codUtilaj=" & codResursa)(0))
                 End Select
             Catch ex As Exception
+            Finally
+                com.Connection.Close()
             End Try
 
         Next
@@ -118,6 +120,7 @@ Partial Public Class frmResurse
                     utilDB.executeNonQuery(sqltxt, connection, Transaction)
                     sqltxt = "DELETE FROM MaterialTehnologic WHERE codMaterial IN (" & coduriMaterial & ")"
                     utilDB.executeNonQuery(sqltxt, connection, Transaction)
+                    Transaction.Commit()
                     Dim row As DataRow
                     For Each row In _tblPreturiMaterialeCAEN.Select("codMaterial IN (" & coduriMaterial & ")")
                         _tblPreturiMaterialeCAEN.Rows.Remove(row)
@@ -125,12 +128,11 @@ Partial Public Class frmResurse
                     For Each row In _tblMaterialeCAEN.Select("codMaterial IN (" & coduriMaterial & ")")
                         _tblMaterialeCAEN.Rows.Remove(row)
                     Next row
-                    ' The refresh runs before Commit, so an exception from it rolls back both
+                    ' The refresh runs after Commit, so an exception from it keeps both
                     ' deletes and reaches the outer message box.
                     fillgridPreturi()
-                    Transaction.Commit()
                 Catch ex As Exception
-                    Transaction.Rollback()
+                    If Transaction.Connection IsNot Nothing Then Transaction.Rollback()
                     Throw ex
                 End Try
             End Using
@@ -209,7 +211,7 @@ Partial Public Class frmResurse
             End If
 
             If intreb Then
-                If MessageBox.Show("Sunteti sigur ca doriti sa stergeti aceste utilaje oferta?", "Stergere utilaj oferta", MessageBoxButtons.YesNo) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+                If MessageBox.Show(Texxt & "Sunteti sigur ca doriti sa stergeti aceste utilaje oferta?", "Stergere utilaj oferta", MessageBoxButtons.YesNo) <> Windows.Forms.DialogResult.Yes Then Exit Sub
             End If
 
             Using connection As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
@@ -226,7 +228,7 @@ Partial Public Class frmResurse
                     Transaction.Commit()
                     fillgridPreturi()
                 Catch ex As Exception
-                    Transaction.Rollback()
+                    If Transaction.Connection IsNot Nothing Then Transaction.Rollback()
                     Throw ex
                 End Try
             End Using
@@ -274,7 +276,7 @@ Partial Public Class frmResurse
             End If
 
             If intreb Then
-                If MessageBox.Show("Sunteti sigur ca doriti sa stergeti aceste materiale?", "Stergere material oferta", MessageBoxButtons.YesNo) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+                If MessageBox.Show(Texxt & "Sunteti sigur ca doriti sa stergeti aceste materiale?", "Stergere material oferta", MessageBoxButtons.YesNo) <> Windows.Forms.DialogResult.Yes Then Exit Sub
             End If
 
             Using connection As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
