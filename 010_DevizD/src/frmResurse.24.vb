@@ -45,7 +45,7 @@ Partial Public Class frmResurse
                     message = "Utilajele ales apare "
                     message = message & CStr(IIf(nrVariante > 0, IIf(nrVariante = 1, " intr-o varianta,", "in " & nrVariante & " variante,"), ""))
                     message = message & CStr(IIf(nrBazePret > 0, IIf(nrBazePret = 1, " intr-o baza de pret,", "in " & nrBazePret & " baze de pret,"), ""))
-                    message = message & CStr(IIf(nrNormeCompuse > 0, IIf(nrNormeCompuse = 1, " intr-o norma compusa, ", "in " & nrNormeCompuse & " norme compuse,"), ""))
+                    message = message & CStr(IIf(nrNormeCompuse > 0, IIf(nrNormeCompuse = 1, " intr-o norma compusa,", "in " & nrNormeCompuse & " norme compuse,"), ""))
                     message = message & CStr(IIf(nrListeAnexe > 0, IIf(nrListeAnexe = 1, " intr-o lista anexe.", "in " & nrListeAnexe & " liste anexe."), ""))
                     ' Each usage fragment ends in a comma or a period, so the last character is
                     ' dropped and replaced by a period. For example, "Utilajele ales apare in 3
@@ -240,6 +240,7 @@ Partial Public Class frmResurse
                             Try
                                 utilDB.executeNonQuery(sSql)
                             Catch ex As Exception
+                                MsgBox(ex.Message)
                             End Try
                             ' This branch reloads the price grid, whereas the material branch
                             ' removes the row from the local table.
@@ -276,6 +277,7 @@ Partial Public Class frmResurse
                     ' follows the table without a reload.
                     _tblPreturiUtilaje.Rows.Remove(_tblPreturiUtilaje.Select("codPretUtilaj=" & dgvPreturi.CurrentRow.Cells("codPretUtilaj").Value.ToString)(0))
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
             End If
         End If
@@ -293,6 +295,7 @@ Partial Public Class frmResurse
                         utilDB.executeNonQuery(sSql)
                         _tblPreturiMaterialeCAEN.Rows.Remove(_tblPreturiMaterialeCAEN.Select("codMaterialOferta=" & CLng(dgvPreturi.CurrentRow.Cells("codMaterialOferta").Value))(0))
                     Catch ex As Exception
+                        MsgBox(ex.Message)
                     End Try
                 End If
             End If
@@ -306,9 +309,9 @@ Partial Public Class frmResurse
                 If CLng(dgvPreturi.CurrentRow.Cells("codPartener").Value) = 10 Then
                     MessageBox.Show("Nu puteti sterge un pret de referinta!")
                 Else
-                    ' Delete is refused when exactly one PretUtilajOferta row matches this price
-                    ' code. Any other count goes on to the confirmation.
-                    Dim sSql As String = "SELECT COUNT(*) FROM PretUtilajOferta WHERE codPretUtilajOferta=" & CLng(dgvPreturi.CurrentRow.Cells("codPretUtilajOferta").Value)
+                    ' Delete is refused when exactly one PretUtilajOferta row belongs to this
+                    ' equipment offer. Any other count goes on to the confirmation.
+                    Dim sSql As String = "SELECT COUNT(*) FROM PretUtilajOferta WHERE codUtilajOferta=" & CLng(dgvResurse.CurrentRow.Cells("codUtilajOferta").Value)
                     Dim nrPr As Integer = CInt(utilDB.executeScalar(sSql))
                     If nrPr = 1 Then
                         MessageBox.Show("Nu se poate sterge acest pret!Oferta de utilaj trebuie sa aiba cel putin un pret!", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -331,9 +334,9 @@ Partial Public Class frmResurse
                 If CLng(dgvPreturi.CurrentRow.Cells("codPartener").Value) = 10 Then
                     MessageBox.Show("Nu puteti sterge un pret de referinta!")
                 Else
-                    ' Delete is refused when exactly one PretMaterialOferta row matches this price
-                    ' code.
-                    Dim sSql As String = "SELECT COUNT(*) FROM PretMaterialOferta WHERE codPretMaterialOferta=" & CLng(dgvPreturi.CurrentRow.Cells("codPretMaterialOferta").Value)
+                    ' Delete is refused when exactly one PretMaterialOferta row belongs to this
+                    ' material offer.
+                    Dim sSql As String = "SELECT COUNT(*) FROM PretMaterialOferta WHERE codMaterialOferta=" & CLng(dgvResurse.CurrentRow.Cells("codMaterialOferta").Value)
                     Dim nrPr As Integer = CInt(utilDB.executeScalar(sSql))
                     If nrPr = 1 Then
                         MessageBox.Show("Nu se poate sterge acest pret!Oferta de utilaj trebuie sa aiba cel putin un pret!", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
