@@ -66,7 +66,9 @@ Partial Public Class frmResurse
                         Dim codNou As Long = infoMaterial(cod, codCAENSelectat)
                         coduriMateriale.Add(codNou)
                         coduriNoi.Add(codNou)
-                        strCoduri = strCoduri & ", " & CStr(cod)
+                        If codNou <> -1 Then
+                            strCoduri = strCoduri & ", " & CStr(cod)
+                        End If
                     Next
                     ' Originals are removed only after every copy was made. An exception from
                     ' infoMaterial leaves the handler before any original is deleted.
@@ -146,7 +148,9 @@ Partial Public Class frmResurse
                         Dim codNou As Long = infoUtilajOferta(cod, codPartener)
                         coduriUtOferta.Add(codNou)
                         coduriNoi.Add(codNou)
-                        strCoduri = strCoduri & ", " & CStr(cod)
+                        If codNou <> -1 Then
+                            strCoduri = strCoduri & ", " & CStr(cod)
+                        End If
                     Next
                     If eCut Then
                         stergeUtilajOferta(strCoduri, False)
@@ -237,9 +241,9 @@ Partial Public Class frmResurse
             Dim codRes As New clsGetCod("MaterialTehnologic", "codMaterial")
             comm.Parameters.Add("@codMaterial", SqlDbType.BigInt).Value = codRes.getCod()
             comm.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = denumire
-            ' CSng narrows to single precision before the Float column, so 1234567.89 is stored as
-            ' 1234568.
-            comm.Parameters.Add("@Pret", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(pret))
+            ' CDbl keeps double precision for the Float column, so 1234567.89 is stored as
+            ' 1234567.89.
+            comm.Parameters.Add("@Pret", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(pret))
             comm.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = moneda
             comm.Parameters.Add("@Greutate", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(greutate))
             comm.Parameters.Add("@Fraht", SqlDbType.Float).Value = fraht
@@ -280,7 +284,7 @@ Partial Public Class frmResurse
             codRes = New clsGetCod("PretUtilajOferta", "codPretUtilajOferta")
             comm.Parameters.Add("@codPretUtilajOferta", SqlDbType.BigInt).Value = codRes.getCod()
             comm.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = denumire
-            comm.Parameters.Add("@Pret", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(Optim.getDoubleValue(pret)))
+            comm.Parameters.Add("@Pret", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(Optim.getDoubleValue(pret)))
             comm.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = moneda
             comm.Parameters.Add("@ConsumCarburant", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(Optim.getDoubleValue(ConsumCarburant)))
             comm.Parameters.Add("@pretAlteCheltMoneda", SqlDbType.VarChar, 255).Value = pretAlteCheltMoneda
@@ -358,7 +362,7 @@ Partial Public Class frmResurse
                     vagonabil = Optim.getBoolValue(reader.Item("Vagonabil"))
 
                     ' A failed insert returns -1 instead of throwing, so the paste records -1 for
-                    ' this code and still deletes the original on a cut.
+                    ' this code and keeps the original on a cut.
                     lnq = adaugaMaterial(Denumire, Pret, valuta, Greutate, Fraht, monedaFraht, strCodCAEN, codSursa, codEx, UM, vagonabil)
                 End If
             Catch oex As Exception
