@@ -102,7 +102,7 @@ Partial Public Class frmResurse
 
       cod = New clsGetCod("PretMaterialOferta", "codPretMaterialOferta")
       cmd.Parameters.Add("@CodPretMaterialOferta", SqlDbType.BigInt).Value = cod.getCod()
-      cmd.Parameters.Add("@Pret", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(CStr(pret)))
+      cmd.Parameters.Add("@Pret", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(CStr(pret)))
       cmd.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = moneda
       cmd.Parameters.Add("@UM", SqlDbType.VarChar, 255).Value = UM
       cmd.Parameters.Add("@DataPret", SqlDbType.DateTime, 255).Value = data
@@ -275,6 +275,7 @@ Partial Public Class frmResurse
     Dim cn As New SqlConnection(utilDB.dataBaseConnectionString)
     cn.Open()
     Dim tran As SqlTransaction = cn.BeginTransaction
+    Try
     ' The new code is taken on the same connection and transaction as the copies that use it.
     Dim codechipamentnou As Long = (New clsGetCod("Echipamente", "codEchipament", cn, tran)).getCod
     Optim.DuplicareLiniiTabel(cn, tran, "Echipamente", "codEchipament", codEchipament, codechipamentnou, "codPartener", codPartener)
@@ -305,7 +306,7 @@ Partial Public Class frmResurse
     For Each dr As DataRow In dtNou.Select
       strSQL = "INSERT INTO PretEchipament" & vbCrLf & _
                     "                      (codEchipament, codPretEchipament, Data, Moneda, Pret)" & vbCrLf & _
-                    "VALUES     (" & codechipamentnou & "," & dr("codNou").ToString & "," & Optim.DataInString(CDate(dr("Data"))) & ",'" & dr("Moneda").ToString.Replace("'", "''") & "'," & dr("Pret").ToString & ")"
+                    "VALUES     (" & codechipamentnou & "," & dr("codNou").ToString & "," & Optim.DataInString(CDate(dr("Data"))) & ",'" & dr("Moneda").ToString.Replace("'", "''") & "'," & Convert.ToString(dr("Pret"), System.Globalization.CultureInfo.InvariantCulture) & ")"
       utilDB.executeNonQuery(strSQL, cn, tran)
     Next
 
@@ -326,6 +327,10 @@ Partial Public Class frmResurse
     tran.Commit()
     cn.Close()
     Return codechipamentnou
+    Finally
+      tran.Dispose()
+      cn.Dispose()
+    End Try
   End Function
 
   ''' <summary>
