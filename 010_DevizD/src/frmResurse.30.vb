@@ -28,7 +28,7 @@ Partial Public Class frmResurse
                 inpBox.StartPosition = FormStartPosition.CenterParent
 
                 ' Nothing is saved when the dialog is cancelled or the entered text is empty.
-                If inpBox.ShowDialog = Windows.Forms.DialogResult.OK And inpBox.Text <> "" Then
+                If inpBox.ShowDialog = Windows.Forms.DialogResult.OK AndAlso inpBox.Value.ToString <> "" Then
                     Dim verifCategUti As Long
                     Dim codCategUti As Long
                     Dim sqlAdaugCategUti As String
