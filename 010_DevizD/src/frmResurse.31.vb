@@ -382,8 +382,7 @@ Partial Public Class frmResurse
             conditieUnic &= " AND codEchipament<>" & _codResursa
         End If
 
-        ' Here a database query error lets the name pass, while the other name checks treat an
-        ' error as a failure.
+        ' A database query error counts as a failure, as in the other name checks.
         Select Case Validare.isUnic(denumire, "Echipamente", conditieUnic)
             Case Validare.RaspunsUnicitate.NimicGasit
                 Return True
@@ -392,7 +391,7 @@ Partial Public Class frmResurse
                  Validare.RaspunsUnicitate.AceeasiInregistrare
                 Return False
             Case Validare.RaspunsUnicitate.EroareLaInterogareaBazeiDeDate
-                Return True
+                Return False
         End Select
     End Function
 
@@ -446,7 +445,7 @@ Partial Public Class frmResurse
 
     Private Function verificaDenumireMijlocDeTransport(ByVal denumire As String, ByVal _codResursa As Long) As Boolean
         Dim conditieUnic As String = "LOWER(Denumire)='" & _
-                  utilDB.OptimizareStrForSql(denumire, True) & _
+                  utilDB.OptimizareStrForSql(denumire.ToLower(), True) & _
                   "'"
 
         If _codResursa <> -1 Then
