@@ -16,7 +16,7 @@ Partial Public Class frmResurse
         ' MsgBox handler below. A DBNull cell gives an empty string.
         Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
         Dim codEx As String = randSelectat.Cells("CodEx").Value.ToString
-        Dim codUtilaj As Long = dgvResurse.CurrentRow.Cells("codUtilaj").Value
+        Dim codUtilaj As Long = randSelectat.Cells("codUtilaj").Value
 
         Dim conn As New SqlConnection(utilDB.dataBaseConnectionString)
         Dim cmd As SqlCommand = conn.CreateCommand
@@ -24,6 +24,7 @@ Partial Public Class frmResurse
             conn.Open()
             ' Commit or roll back before reloading, so the grid refresh reads the saved state.
             Dim tran As SqlTransaction = conn.BeginTransaction("ModificareUtilaj")
+            Dim confirmat As Boolean = False
             Try
                 cmd.Transaction = tran
                 Dim str As String = "UPDATE Utilaj " & _
@@ -37,6 +38,7 @@ Partial Public Class frmResurse
                 cmd.Parameters.Add("@codUtilaj", SqlDbType.BigInt).Value = codUtilaj
                 cmd.ExecuteNonQuery()
                 tran.Commit()
+                confirmat = True
 
                 filltblUtilaje()
 
@@ -47,8 +49,8 @@ Partial Public Class frmResurse
                 End If
 
             Catch ex As Exception
-                tran.Rollback()
-                ' Rethrowing after rollback hands the error to the outer Catch, which shows the
+                If Not confirmat Then tran.Rollback()
+                ' Rethrowing after any needed rollback hands the error to the outer Catch, which shows the
                 ' message. The Finally then closes the connection.
                 Throw ex
             End Try
