@@ -335,6 +335,7 @@ Partial Public Class frmResurse
                 FillFiltru()
                 Me.cmbFiltre.Text = frmFiltruIndicatoare.DenumireFiltruAdaugat
             End If
+            frmFiltruIndicatoare.Dispose()
         End If
     End Sub
 
@@ -451,6 +452,7 @@ Partial Public Class frmResurse
                 Me._frmUtilizare.Incarca(enum_TipResursaSelectat.prematerialeweb, codResurs, tsrCurent.Simbol, tsrCurent.ToolTip, String.Empty)
 
             Case Me.dgvResurse.Name
+                If IsNothing(Me.dgvResurse.CurrentRow) Then Exit Select
                 Dim rs As DataRow = CType(Me.dgvResurse.CurrentRow.DataBoundItem, DataRowView).Row
 
                 Select Case Me.treeResurse.GetTipNod
@@ -495,8 +497,9 @@ Partial Public Class frmResurse
     Private Sub mutaPozitieTree(ByVal sens As enum_MutarePozitie)
         If Not IsNothing(Me.treeResurse.SelectedNode) Then
             Dim rowIndex As Integer = Me.treeResurse.SelectedNode.Index + sens
-            If rowIndex >= 0 AndAlso rowIndex < Me.treeResurse.SelectedNode.Parent.Nodes.Count Then
-                Me.treeResurse.SelectedNode = Me.treeResurse.SelectedNode.Parent.Nodes(rowIndex)
+            Dim noduri As TreeNodeCollection = If(IsNothing(Me.treeResurse.SelectedNode.Parent), Me.treeResurse.Nodes, Me.treeResurse.SelectedNode.Parent.Nodes)
+            If rowIndex >= 0 AndAlso rowIndex < noduri.Count Then
+                Me.treeResurse.SelectedNode = noduri(rowIndex)
             End If
         End If
     End Sub
