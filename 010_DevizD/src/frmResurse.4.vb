@@ -24,8 +24,8 @@ Partial Public Class frmResurse
     Function getSQLTreeResurse1() As String
         ' The INNER JOINs on the link tables mean a CAEN or COR class appears only if something is
         ' linked to it. DISTINCT drops the repeats the joins produce. In SQL Server,
-        ' SUBSTRING(Denumire,0,LEN(Denumire)) returns one character fewer than LEN, so these list
-        ' names lose their last character.
+        ' SUBSTRING(Denumire,0,LEN(Denumire)+1) returns the whole name, so these list
+        ' names keep their last character.
         Dim sql As String = "SELECT " & 100000000 & " AS CodNod, 0 AS CodParinte, 'Resurse' AS Denumire,   " & vbCrLf & _
                 "	" & "'Resurse' AS ToolTip, " & "'Black'" & " AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
                 "    -1 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder," & 0 & " AS TipNod, 0 AS Checked	   " & vbCrLf & _
@@ -45,8 +45,8 @@ Partial Public Class frmResurse
                 "UNION ALL " & vbCrLf & _
                 " " & vbCrLf & _
                 "SELECT distinct " & 310000000 & " + codListaResurse AS CodNod, " & 300000000 & " AS CodParinte,  " & vbCrLf & _
-                "	REPLACE ( CAST(codEx as varchar) + ' - ' + SUBSTRING(Denumire,0,LEN(Denumire)) , 'Lista: ' , '' ) AS Denumire,   " & vbCrLf & _
-                "	REPLACE ( SUBSTRING(Denumire,0,LEN(Denumire)) , 'Lista: ' , '' ) AS ToolTip, " & vbCrLf & _
+                "	REPLACE ( CAST(codEx as varchar) + ' - ' + SUBSTRING(Denumire,0,LEN(Denumire)+1) , 'Lista: ' , '' ) AS Denumire,   " & vbCrLf & _
+                "	REPLACE ( SUBSTRING(Denumire,0,LEN(Denumire)+1) , 'Lista: ' , '' ) AS ToolTip, " & vbCrLf & _
                 "   'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
                 "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & TipuriNod.ListaResurse & " AS TipNod, 0 AS Checked	  " & vbCrLf & _
                 "FROM ListaResurse " & vbCrLf & _
@@ -111,11 +111,6 @@ Partial Public Class frmResurse
                 "SELECT " & 600000000 & " AS CodNod, " & 100000000 & " AS CodParinte, 'Utilaje' AS Denumire,   " & vbCrLf & _
                 "	" & "'Utilaje' AS ToolTip, " & "'Black'" & " AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
                 "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & 5 & " AS TipNod, 0 AS Checked " & vbCrLf & _
-                " " & vbCrLf & _
-                "UNION ALL " & vbCrLf & _
-                "SELECT 600000000 AS CodNod, 100000000 AS CodParinte, 'Utilaje' AS Denumire,   " & vbCrLf & _
-                "	'Utilaje' AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
-                "    0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, 51 AS TipNod " & vbCrLf & _
                 " " & vbCrLf & _
                 "UNION ALL " & vbCrLf & _
                 " " & vbCrLf & _
