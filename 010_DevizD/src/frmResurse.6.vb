@@ -355,8 +355,9 @@ Partial Public Class frmResurse
         Try
             Dim tbl As New TreeViewSourceDataTable()
             da.Fill(tbl)
-            ' An empty result throws here. The catch below is empty, so the branch stays empty and
-            ' no message is shown.
+            ' An empty result adds no children and shows no message. A failed query shows its
+            ' message in the catch below.
+            If tbl.Rows.Count = 0 Then Exit Try
             codNodSelectat = tbl.Rows(0).Item("codNod")
             Dim i As Integer = 0
             For Each row As DataRow In tbl.Rows
@@ -395,6 +396,7 @@ Partial Public Class frmResurse
             Next
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Cursor = Cursors.Default
     End Sub
