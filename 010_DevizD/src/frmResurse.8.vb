@@ -19,8 +19,8 @@ Partial Public Class frmResurse
         ' The handler is attached after fillTree, so only selections made from here on reach
         ' treeResurse_AfterSelect, including the one set just below.
         AddHandler treeResurse.AfterSelect, New TreeViewEventHandler(AddressOf treeResurse_AfterSelect)
-        ' The first node is selected only when a node is already selected and the tree has roots.
-        If Not IsNothing(treeResurse.SelectedNode) AndAlso treeResurse.Nodes.Count > 0 Then
+        ' The first node is selected only when no node is selected yet and the tree has roots.
+        If IsNothing(treeResurse.SelectedNode) AndAlso treeResurse.Nodes.Count > 0 Then
             treeResurse.SelectedNode = treeResurse.Nodes(0)
         End If
     End Sub
