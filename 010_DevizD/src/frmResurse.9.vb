@@ -35,19 +35,21 @@ Partial Public Class frmResurse
         mySQLConn = New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
         mySQLCom = New SqlClient.SqlCommand(SQLCommString, mySQLConn)
 
+        tipListaResurse = -1
         Try
             mySQLCom.Connection.Open()
-            ' CInt of Nothing gives 0 when no list row matches. A DBNull Tip throws and is caught
-            ' below.
-            tipListaResurse = CInt(mySQLCom.ExecuteScalar())
+            ' Nothing comes back when no list row matches, and tipListaResurse stays -1. A DBNull
+            ' Tip throws and is caught below.
+            Dim tipResult As Object = mySQLCom.ExecuteScalar()
+            If tipResult IsNot Nothing Then tipListaResurse = CInt(tipResult)
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
             ' Runs even when Open or ExecuteScalar fails, so the connection is not left open.
             mySQLCom.Connection.Close()
         End Try
-        ' tipListaResurse keeps its initial 0 when the query throws, because the error is only
-        ' shown in a message box. In that case the variants branch below runs.
+        ' tipListaResurse keeps its initial -1 when the query throws, because the error is only
+        ' shown in a message box. In that case the method stops here.
         If tipListaResurse = -1 Then Return
 
         Dim _SqlDataAdapter As SqlClient.SqlDataAdapter
