@@ -257,8 +257,8 @@ Partial Public Class frmRetetaArticol
 
         ''' <summary>
         ''' Lists the other Indicatoare editors, skipping the one whose NumeIndex equals
-        ''' indexExclus. The menu is disabled only when it is empty and DisableIfEmpty is set, and
-        ''' nothing here re-enables it.
+        ''' indexExclus. When DisableIfEmpty is set, the menu is disabled while empty and enabled
+        ''' once it holds items.
         ''' </summary>
         Public Sub addItems(ByVal DisableIfEmpty As Boolean, Optional ByVal indexExclus As Long = -1)
             Me.DropDownItems.Clear()
@@ -272,6 +272,8 @@ Partial Public Class frmRetetaArticol
 
             If DisableIfEmpty AndAlso Me.DropDownItems.Count = 0 Then
                 Me.Enabled = False
+            ElseIf DisableIfEmpty Then
+                Me.Enabled = True
             End If
         End Sub
     End Class
