@@ -271,7 +271,7 @@ Partial Public Class frmRetetaArticol
         ' InitialStanga must be captured before repozitionareChart moves the panel, since the
         ' panel width is computed relative to it.
         InitialStanga = panGrafic.Left
-        Chart1.Width = Integer.MaxValue
+        Chart1.Width = DimensiuneColoaneNonFrozen
         repozitionareChart()
     End Sub
 
