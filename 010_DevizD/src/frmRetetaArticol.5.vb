@@ -34,8 +34,10 @@ Partial Public Class frmRetetaArticol
                 Case enum_TipResursaSelectat.ListaResurse
                     r.DefaultCellStyle.ForeColor = CuloriTipResursa.Liste
                 Case Else
-                    Dim f As Font = r.DataGridView.DefaultCellStyle.Font
-                    r.DefaultCellStyle.Font = New Font(f.Name, f.Size, FontStyle.Bold)
+                    If r.DefaultCellStyle.Font Is Nothing OrElse Not r.DefaultCellStyle.Font.Bold Then
+                        Dim f As Font = r.DataGridView.DefaultCellStyle.Font
+                        r.DefaultCellStyle.Font = New Font(f.Name, f.Size, FontStyle.Bold)
+                    End If
                     r.ReadOnly = True
             End Select
         Next
@@ -326,6 +328,10 @@ Partial Public Class frmRetetaArticol
                     Catch ex As Exception
                         sqlTran.Rollback()
                         MessageBox.Show(ex.Message + vbCrLf + ex.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        For Each drDisp As DataRow In _dtReteta.Select("Pozitie > " & strPoz)
+                            drDisp("Pozitie") = CLng(drDisp("Pozitie")) - 1
+                        Next
+                        Return 0
                     Finally
                         conRes.Close()
                     End Try
