@@ -304,6 +304,7 @@ Partial Public Class frmRetetaArticol
         cmd.CommandTimeout = cnn.ConnectionTimeout
 
 
+        Try
         Select Case _SursaEditorReteta
             Case TipSursaEditorReteta.Indicatoare
                 SalvareIndicatoare(cmd)
@@ -403,7 +404,9 @@ Partial Public Class frmRetetaArticol
                 End If
 
         End Select
-        cnn.Close()
+        Finally
+            cnn.Close()
+        End Try
 
 
         ' A save-as from an estimate ends the editing session and closes the window. Every other
@@ -600,12 +603,13 @@ Partial Public Class frmRetetaArticol
             Dim comNoiVariante As SortedList(Of Long, Long) = sFormBase._codVarianteArtCurent
 
             _dtVariante.DefaultView.Sort = "codVarianta"
-            ' A leading ", " makes every code, the first included, match the ", code" pattern used
-            ' by Replace. For example "12, 15" becomes ", 12, 15", and with new keys 40 and 41 it
+            ' A leading ", " gives every code, the first included, the same ", code" form as the
+            ' rebuilt list. For example "12, 15" becomes ", 12, 15", and with new keys 40 and 41 it
             ' ends as ", 40, 41". Remove(0, 2) strips the prefix again.
             coduriVariante = ", " & coduriVariante
             Dim comNoiVar() As String = coduriVariante.Split(","c)
             Dim IndexVarianta As Integer = 0
+            Dim coduriNoi As String = String.Empty
             For Each comVarVech As String In comNoiVar
                 ' The empty token left by the leading comma fails this check, so IndexVarianta
                 ' only advances on real codes and stays aligned with comNoiVariante.
@@ -614,14 +618,14 @@ Partial Public Class frmRetetaArticol
                     'Gridul are coloana cantitate##codV
                     _dtReteta.Columns(Me.prefixColoana & codV).ColumnName = Me.prefixColoana & comNoiVariante.Keys(IndexVarianta)
 
-                    Dim replac2 As String = ", " & codV
                     Dim replac3 As String = ", " & comNoiVariante.Keys(IndexVarianta)
-                    coduriVariante = coduriVariante.Replace(replac2, replac3)
+                    coduriNoi = coduriNoi & replac3
 
-                    _dtVariante.Rows(IndexVarianta)("codVarianta") = comNoiVariante.Keys(IndexVarianta)
+                    _dtVariante.Select("codVarianta = " & codV)(0)("codVarianta") = comNoiVariante.Keys(IndexVarianta)
                     IndexVarianta += 1
                 End If
             Next
+            coduriVariante = coduriNoi
             Optim.stergeVirgulaInitiala(_coduriVariante)
             _coduriVariante = coduriVariante.Remove(0, 2)
             salvare(coduriVariante.Remove(0, 2))
