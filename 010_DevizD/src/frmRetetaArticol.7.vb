@@ -245,7 +245,7 @@ Partial Public Class frmRetetaArticol
 
                 denumire = infArticol.Denumire
                 simbol = infArticol.Simbol
-                um = utilDB.OptimizareStrForSql(dr("UM").ToString, True)
+                um = dr("UM").ToString
                 NumarPuncte = getDecimalValue(dr("NumarPuncte"))
             Else
                 MsgBox("Mai e si alt tip de editor???" & vbCrLf & Environment.StackTrace)
