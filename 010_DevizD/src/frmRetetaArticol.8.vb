@@ -285,12 +285,14 @@ Partial Public Class frmRetetaArticol
 
     Private Sub frmRetetaArticol_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If AmCeSalva Then
-            ' With no changed variants the handler returns early, before the removal from
-            ' listaEditoareRereta and before DialogResult is set.
+            ' With no changed variants the handler returns early, after the removal from
+            ' listaEditoareRereta and after DialogResult is set.
             Dim coll = randuriVarianteModificate
             Dim strMsg As String
             Select Case coll.Count
                 Case 0
+                    listaEditoareRereta.Remove(Me)
+                    Me.DialogResult = Windows.Forms.DialogResult.OK
                     Exit Sub
                 Case 1
                     Select Case SursaEditorReteta
