@@ -102,7 +102,7 @@ Public Class frmSalvareCaDeviz
         _nivelStructuraDeviz = enum_NivelStructuri.deviz
         ' Estimates and take-offs stand in the offers, contracts and take-offs windows, whose kind
         ' is their TipColectie; the copy takes the level of the one copied (a take-off stays one).
-        ' Other collection types keep the deviz level set above; setup goes on after the message.
+        ' Other collection types are not supported; the dialog closes with Cancel after the message.
         Select Case tipFereastraInv
             Case enum_TipFereastraInvestitii.Oferte, enum_TipFereastraInvestitii.Contracte, enum_TipFereastraInvestitii.Antemasuratoare
                 Dim cmdNivel As New SqlClient.SqlCommand("SELECT Nivel FROM Structura WHERE codStructura=@cod", New SqlClient.SqlConnection(dataBaseConnectionString))
@@ -112,6 +112,8 @@ Public Class frmSalvareCaDeviz
                 cmdNivel.Connection.Close()
             Case Else
                 MessageBox.Show("Se pot salva ca doar devizele si antemasuratorile!!!")
+                Me.DialogResult = Windows.Forms.DialogResult.Cancel
+                Return
         End Select
         ' Keeps the nodes up to devizLucrari plus the existing estimates at the target level, all
         ' from the same collection type.
