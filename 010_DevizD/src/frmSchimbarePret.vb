@@ -112,6 +112,7 @@ Public Class frmSchimbarePret
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        If dgv.SelectedRows.Count = 0 Then Return
         _dataPretSelectat = CDate(dgv.SelectedRows(0).Cells("cData").Value)
         _denumirePartenerSelectat = dgv.SelectedRows(0).Cells("cFurnizor").Value.ToString
         _monedaSelectata = dgv.SelectedRows(0).Cells("cMoneda").Value.ToString
