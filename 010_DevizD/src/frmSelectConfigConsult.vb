@@ -87,7 +87,7 @@ Public Class frmSelectConfigConsult
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
-        If _tip = 2 Then
+        If _tip = 2 Or _tip = 3 Then
             _text = txtValoare.Text
         ElseIf _tip = 1 Then
             _data = dtpSelectData.Value
