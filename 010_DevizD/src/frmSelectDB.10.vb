@@ -117,7 +117,7 @@ Partial Public Class FrmSelectDB
                 If i = 120 Then
                     splashscreen.Close()
                     MessageBox.Show("Fisierele temporare nu au putut fi sterse.")
-                    atasareBaza(cnn, "", caleBackup & "\" & bazar.NumeBazaFolder & ".mdf", caleBackup & "\" & bazar.NumeBazaFolder & "_log.ldf")
+                    ' The restored database is already attached; only the renamed files remain.
                     Return
                 End If
 
@@ -152,7 +152,7 @@ Partial Public Class FrmSelectDB
         Dim fosZ As FileStream
         Dim result As Integer = 0
         Dim caleFisierDeDezarhivat As String = caleFolderArhiva & "\" & numeArhiva
-        Dim zi As New ICSharpCode.SharpZipLib.Zip.ZipInputStream(File.OpenRead(caleFisierDeDezarhivat))
+        Using zi As New ICSharpCode.SharpZipLib.Zip.ZipInputStream(File.OpenRead(caleFisierDeDezarhivat))
 
         While (result = 0)
             Dim ze As ICSharpCode.SharpZipLib.Zip.ZipEntry = zi.GetNextEntry()
@@ -162,6 +162,7 @@ Partial Public Class FrmSelectDB
                 ' flat in one folder, and a repeated name overwrites the earlier file.
                 Dim caleFisierDeSalvat As String = caleFolderDezarhivare & "\" + Path.GetFileName(ze.Name)
                 fosZ = File.Create(caleFisierDeSalvat)
+                Using fosZ
                 Dim size As Integer = 2048
                 ' VB declares the upper bound, so this buffer holds 2049 bytes; Read returns 0
                 ' only at the end of the entry.
@@ -172,13 +173,13 @@ Partial Public Class FrmSelectDB
                         fosZ.Write(data, 0, size)
                     End If
                 Loop While (size <> 0)
-                fosZ.Close()
+                End Using
                 caleFisiereDezarhivare.Add(caleFisierDeSalvat)
             Else
                 result = 1
             End If
         End While
-        zi.Close()
+        End Using
         Return caleFisiereDezarhivare
     End Function
 
@@ -230,6 +231,10 @@ Partial Public Class FrmSelectDB
             utilDB.executeNonQuery(command, cnn)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Try
+                utilDB.executeNonQuery("ALTER DATABASE [" & denbaza.Replace("]", "]]") & "] SET MULTI_USER", cnn)
+            Catch
+            End Try
         Finally
             ' The extracted .bak is removed whether or not the restore succeeded; the .isbak
             ' archive stays.
@@ -274,7 +279,8 @@ Partial Public Class FrmSelectDB
                 End Using
             Catch exc1 As Exception
 
-                MessageBox.Show(exc1.InnerException.ToString)
+                MessageBox.Show(If(exc1.InnerException, exc1).ToString)
+                Return False
             End Try
             Return True
 
