@@ -63,7 +63,7 @@ Public Class frmSelectDataIntern
 
     ''' <summary>
     ''' Runs from the constructor, so both queries run before the form is shown. An empty table
-    ''' makes SelectedIndex = 0 throw.
+    ''' leaves the date list with no selection.
     ''' </summary>
     Private Sub mysetup()
         Dim comm As String = ""
@@ -80,7 +80,7 @@ Public Class frmSelectDataIntern
             .DataSource = datasetul.Tables(0)
             .DisplayMember = "Data"
             .ValueMember = "Data"
-            .SelectedIndex = 0
+            If datasetul.Tables(0).Rows.Count > 0 Then .SelectedIndex = 0
         End With
 
         ' The same adapter is reused with only its command text changed. DESC lists partner names
