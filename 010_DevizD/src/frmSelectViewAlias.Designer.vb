@@ -177,7 +177,7 @@ Partial Class frmSelectViewAlias
         'btnAnterior
         '
         Me.btnAnterior.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.btnAnterior.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnAnterior.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnAnterior.Location = New System.Drawing.Point(12, 3)
         Me.btnAnterior.Name = "btnAnterior"
         Me.btnAnterior.Size = New System.Drawing.Size(31, 23)
