@@ -390,6 +390,7 @@ Public Class frmSelectViewAlias
     End Sub
 
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        If _dgv Is Nothing Then Exit Sub
         If editorDinCareSaApelat = 1 Then
             If (_dgv.CurrentRow.Index < _dgv.RowCount - 1) Then
                 ' Keeping the same column and moving CurrentCell changes CurrentRow, which MySetup
@@ -438,6 +439,7 @@ Public Class frmSelectViewAlias
     End Sub
 
     Private Sub btnAnterior_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnterior.Click
+        If _dgv Is Nothing Then Exit Sub
         ' Moving back is skipped on the first row, so no bounds exception occurs in either mode.
         If (_dgv.CurrentRow.Index > 0) Then
             _dgv.CurrentCell = _dgv.Rows(_dgv.CurrentRow.Index - 1).Cells(_dgv.CurrentCell.ColumnIndex)
@@ -485,9 +487,9 @@ Public Class frmSelectViewAlias
         Catch ex As Exception
         End Try
         dreptunghi = Screen.GetWorkingArea(New Point(Me.Location.X, Me.Location.Y))
-        ' A saved position beyond the working area's width or height would place the window off
+        ' A saved position beyond the working area's right or bottom edge would place the window off
         ' screen, so it is moved to the top-left corner.
-        If Me.Location.X > dreptunghi.Width OrElse Me.Location.Y > dreptunghi.Height Then
+        If Me.Location.X > dreptunghi.Right OrElse Me.Location.Y > dreptunghi.Bottom Then
             Me.Location = New Point(1, 1)
         End If
 
@@ -606,7 +608,7 @@ Public Class frmSelectViewAlias
                         Call data.executeNonQuery(sqls)
                     ElseIf codTip = 0 And codSursa = "D" Then
                         Dim codResursa As Int64 = rowdgvCorpDeviz.codResursa
-                        _codSursa = optim.getLongValue(data.executeScalar("SELECT codSursa FROM GrupResursa WHERE codGrupResursa=" & codResursa & " AND codDeviz=" & rowdgvCorpDeviz.codDeviz))
+                        _codSursa = optim.getLongValue(data.executeScalar("SELECT codSursa FROM GrupResursa WHERE codGrupResursa=" & codResursa & " AND codDeviz=" & rowdgvCorpDeviz.codDeviz & " AND Tip='D' AND PozitieInDeviz=" & rowdgvCorpDeviz.Poz_0))
                         Dim codAliasMaterialTemp As Int64 = New clsGetCod("AliasMateriale", "codAliasMaterial").getCodMax()
                         sqls = "INSERT INTO AliasMateriale(codAliasMaterial, codMaterial, Alias) Values (" & _
                                codAliasMaterialTemp & ", " & _codSursa & ", N'" & data.OptimizareStrForSql(aliasVal, True) & "')"
