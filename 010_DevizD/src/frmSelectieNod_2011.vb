@@ -81,12 +81,13 @@ Public Class frmSelectieNod_2011
     ''' Returns the chosen node's code, or -1 when the dialog is closed without OK.
     ''' </summary>
     Public Shared Function AfiseazaDialog(ByVal dr As dsMeniuInvestitii.NiveluriRow, ByVal tipFereastraInvestitii As Utilitare.enum_TipFereastraInvestitii) As Int64
-        Dim frm As New frmSelectieNod_2011(dr, tipFereastraInvestitii)
         Dim rez As Int64 = -1
-        Dim dRez As DialogResult = frm.ShowDialog()
-        If dRez = Windows.Forms.DialogResult.OK Then
-            rez = frm.trvDevize.SelectedDataSourceNode.codNod
-        End If
+        Using frm As New frmSelectieNod_2011(dr, tipFereastraInvestitii)
+            Dim dRez As DialogResult = frm.ShowDialog()
+            If dRez = Windows.Forms.DialogResult.OK Then
+                rez = frm.trvDevize.SelectedDataSourceNode.codNod
+            End If
+        End Using
         Return rez
     End Function
 
