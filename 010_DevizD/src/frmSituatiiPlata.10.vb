@@ -83,7 +83,7 @@ Partial Public Class frmSituatiiPlata
             dgvCorpDeviz.EndEdit()
             ' AdDB scales by the ratio of edited to stored cell value: stored 4, edited 6, AdDB
             ' 100 gives 150.
-            .AdDB = (valNoua1 / valNoua2) * adDBVechi
+            If valNoua2 <> 0 Then .AdDB = (valNoua1 / valNoua2) * adDBVechi
         End With
         _externalDataError = False
     End Sub
