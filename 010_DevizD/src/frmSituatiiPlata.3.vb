@@ -210,7 +210,9 @@ Partial Public Class frmSituatiiPlata
             frmTemp = New frmSituatiiPlata(codStructura)
             _mInstances.Add(frmTemp)
         ElseIf frmTemp.IsDisposed Then
+            _mInstances.Remove(frmTemp)
             frmTemp = New frmSituatiiPlata(codStructura)
+            _mInstances.Add(frmTemp)
         End If
         Return frmTemp
     End Function
