@@ -425,23 +425,23 @@ Partial Public Class frmSituatiiPlata
                     ' Expanded rows with XpnDB set get italic added on top of the source's usual
                     ' weight.
                     If rp.Expandat AndAlso rp.XpnDB Then
-                        ro.DefaultCellStyle.Font = New Drawing.Font(dgvCorpDeviz.DefaultCellStyle.Font, Drawing.FontStyle.Bold Or Drawing.FontStyle.Italic)
+                        seteazaFontLinie(ro, Drawing.FontStyle.Bold Or Drawing.FontStyle.Italic)
                     Else
-                        ro.DefaultCellStyle.Font = New Drawing.Font(dgvCorpDeviz.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
+                        seteazaFontLinie(ro, Drawing.FontStyle.Bold)
                     End If
                 Case "A", "D"
                     ro.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol
                     If rp.Expandat AndAlso rp.XpnDB Then
-                        ro.DefaultCellStyle.Font = New Drawing.Font(dgvCorpDeviz.DefaultCellStyle.Font, Drawing.FontStyle.Italic)
+                        seteazaFontLinie(ro, Drawing.FontStyle.Italic)
                     Else
-                        ro.DefaultCellStyle.Font = New Drawing.Font(dgvCorpDeviz.DefaultCellStyle.Font, Drawing.FontStyle.Regular)
+                        seteazaFontLinie(ro, Drawing.FontStyle.Regular)
                     End If
                 Case Else
                     ro.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol
                     If rp.Expandat AndAlso rp.XpnDB Then
-                        ro.DefaultCellStyle.Font = New Drawing.Font(dgvCorpDeviz.DefaultCellStyle.Font, Drawing.FontStyle.Italic)
+                        seteazaFontLinie(ro, Drawing.FontStyle.Italic)
                     Else
-                        ro.DefaultCellStyle.Font = New Drawing.Font(dgvCorpDeviz.DefaultCellStyle.Font, Drawing.FontStyle.Regular)
+                        seteazaFontLinie(ro, Drawing.FontStyle.Regular)
                     End If
             End Select
         End If
@@ -456,6 +456,14 @@ Partial Public Class frmSituatiiPlata
             ro.Cells(dgvCD_col_Adaugat.Name).ReadOnly = False
             ro.Cells(dgvCD_col_Adaugat.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
         End If
+    End Sub
+
+    Private Sub seteazaFontLinie(ByVal ro As DataGridViewRow, ByVal stil As Drawing.FontStyle)
+        Dim fontBaza As Drawing.Font = dgvCorpDeviz.DefaultCellStyle.Font
+        Dim fontVechi As Drawing.Font = ro.DefaultCellStyle.Font
+        If fontVechi IsNot Nothing AndAlso fontVechi.Style = stil AndAlso fontVechi.Name = fontBaza.Name AndAlso fontVechi.Size = fontBaza.Size AndAlso fontVechi.Unit = fontBaza.Unit Then Return
+        ro.DefaultCellStyle.Font = New Drawing.Font(fontBaza, stil)
+        If fontVechi IsNot Nothing AndAlso fontVechi IsNot fontBaza Then fontVechi.Dispose()
     End Sub
 #End Region
 
