@@ -318,6 +318,7 @@ Partial Public Class frmSituatiiPlata
         command.CommandTimeout = command.Connection.ConnectionTimeout
         command.Connection.Open()
 
+        Dim modifRealizatCompletParinte As Boolean = False
         Try
 
             Select Case e.Column.ColumnName
@@ -399,7 +400,7 @@ Partial Public Class frmSituatiiPlata
 
                     ' Only the call that first raised _realizatCompletParinte clears it again.
                     ' Nested child edits see it set and pass it to the dialog.
-                    Dim modifRealizatCompletParinte As Boolean = False
+                    modifRealizatCompletParinte = False
                     If e.Column.ColumnName = _dtGridDeviz.RzDBColumn.ColumnName Then
                         Select Case msgTipDepasire.Show(msgTipDepasire.enum_tipApelant.EditorSituatiePlata, CType(row, DataRow).Item("Simbol").ToString, CType(row, DataRow).Item("Denumire").ToString, Optim.getDecimalValue(CType(row, DataRow).Item("TotalOfertat")), Optim.getDecimalValue(CType(row, DataRow).Item("Rest")), Optim.getDecimalValue(CType(row, DataRow).Item("RzDB")), Optim.getDecimalValue(e.ProposedValue), _realizatCompletParinte)
                             Case msgTipDepasire.RezultatDepasire.Ingor
@@ -498,17 +499,15 @@ Partial Public Class frmSituatiiPlata
                             CType(row, DataRow).Item(column & "_" & row.Nivel - 1) = CType(e.ProposedValue, Decimal)
                     End Select
 
-
-                    If modifRealizatCompletParinte Then
-                        _realizatCompletParinte = False
-                    End If
-
                     ' A statement is marked as not calculated only by a direct user edit. It is
                     ' not marked by edits set from outside or by edits cascaded from another line.
                     If Not _setareExternaCalculatSP And Not (_modificareAlteLiniiCorpDeviz Or _linieModificataDinColumnChanging) Then SeteazaCalculatSP(False)
             End Select
 
         Finally
+            If modifRealizatCompletParinte Then
+                _realizatCompletParinte = False
+            End If
             command.Connection.Close()
         End Try
 
