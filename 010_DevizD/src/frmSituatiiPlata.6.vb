@@ -120,6 +120,7 @@ Partial Public Class frmSituatiiPlata
     ''' unchanged when the checkbox is clicked.
     ''' </summary>
     Private Sub dgvCorpDeviz_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvCorpDeviz.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         ' Reads CurrentRow, not e.RowIndex, so the clicked cell must already be the current one.
         Dim cntDevice As GarneTo.Utilitare.dsDeviz.corpDevizRow = CType(CType(CType(dgvCorpDeviz, DataGridView).CurrentRow.DataBoundItem, System.Data.DataRowView).Row, dsDeviz.corpDevizRow)
         Dim enumTip As enum_TipResursaSelectat = cntDevice.Tip
