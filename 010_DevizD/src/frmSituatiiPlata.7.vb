@@ -343,7 +343,7 @@ Partial Public Class frmSituatiiPlata
                     Butoane.Add(Cancel)
                     Butoane.Add(ContinueAndDeblock)
                     Butoane.Add(ContinueReadOnly)
-                    Dim rasp As String = MessageBoxMultipleOptions.Show("Baza de pret este blocata de " & deviz_BP_Blocat, _
+                    Dim rasp As String = MessageBoxMultipleOptions.Show("Baza de pret este blocata de " & deviz_Blocat, _
                                     "Atentie", _
                                     Butoane, -1, False, False).RezultatReturn(0)
                     ' Retry runs the whole handler again, type checks included. Cancel or a closed
@@ -452,6 +452,7 @@ Partial Public Class frmSituatiiPlata
     ''' </summary>
     Private Sub bgwDevize_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwDevize.RunWorkerCompleted
         ProgressBar1.Visible = False
+        If e.Error IsNot Nothing Then MessageBox.Show(e.Error.Message, "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Error)
         SeteazaCalculatSP(False)
         FillTree()
     End Sub
@@ -487,6 +488,7 @@ Partial Public Class frmSituatiiPlata
     ''' </summary>
     Private Sub bgwEchipamente_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwEchipamente.RunWorkerCompleted
         ProgressBar1.Visible = False
+        If e.Error IsNot Nothing Then MessageBox.Show(e.Error.Message, "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Error)
         FillTree()
     End Sub
 
