@@ -274,7 +274,7 @@ Partial Public Class frmSituatiiPlata
             lastRowOfertat.Material_Beneficiar_DupaRecap += CDec(IIf(tipMat = enum_tipMaterialBeneficiar.Dupa_Recap, sumateOfertate.MaterialBeneficiar, 0)) * (-1)
             lastRowRenuntatAnterior.Material_Beneficiar_DupaRecap += CDec(IIf(tipMat = enum_tipMaterialBeneficiar.Dupa_Recap, sumateRenuntateAnterior.MaterialBeneficiar, 0)) * (-1)
             lastRowRenuntat.Material_Beneficiar_DupaRecap += CDec(IIf(tipMat = enum_tipMaterialBeneficiar.Dupa_Recap, sumateRenuntateTotal.MaterialBeneficiar, 0)) * (-1)
-            lastRowRealizatAnterior.Material_Beneficiar_DupaRecap += CDec(IIf(tipMat = enum_tipMaterialBeneficiar.Dupa_Recap, sumateRealizateAnterior.MaterialBeneficiar, 0))
+            lastRowRealizatAnterior.Material_Beneficiar_DupaRecap += CDec(IIf(tipMat = enum_tipMaterialBeneficiar.Dupa_Recap, sumateRealizateAnterior.MaterialBeneficiar, 0)) * (-1)
             lastRowRealizat.Material_Beneficiar_DupaRecap += CDec(IIf(tipMat = enum_tipMaterialBeneficiar.Dupa_Recap, sumateRealizate.MaterialBeneficiar, 0)) * (-1)
 
             lastRowNerealizat.Material_Beneficiar_DupaRecap = (lastRowOfertat.Material_Beneficiar_DupaRecap - lastRowRenuntatAnterior.Material_Beneficiar_DupaRecap - lastRowRenuntat.Material_Beneficiar_DupaRecap - lastRowRealizatAnterior.Material_Beneficiar_DupaRecap - lastRowRealizat.Material_Beneficiar_DupaRecap) * (-1)
