@@ -170,20 +170,20 @@ Partial Public Class frmSituatiiPlata
 
     Private Sub SeteazaSumareEchipamente()
 
-        ' The rate stays 1 when the lookup below throws, for example on an empty tree or code
-        ' list, so lei and euro totals then come out equal.
+        ' The rate starts at 1 and is replaced by the lookup below; a failing lookup, for example
+        ' on an empty tree or code list, is passed on to the caller.
         Dim cursEuroLaTempus As Decimal = 1
         Try
             Dim coduriDecont As String = ""
             Dim codDecontPrincipal As String = ""
-            ' Nodes(0) is the tree's first root node; an empty tree throws here and is caught
+            ' Nodes(0) is the tree's first root node; an empty tree throws here and is passed on
             ' below.
             SeteazaCoduriDecontEchipament(CType(trvInvestitiiEchip.Nodes(0), DataSourceTreeNode).codNod, coduriDecont, codDecontPrincipal)
             ' Takes the largest rate over the structures of all listed deconts at the
             ' Intocmire_DevizD level.
             cursEuroLaTempus = Optim.getDecimalValue(utilDB.executeScalar("SELECT MAX(cursEuro) FROM Structura WHERE codStructura IN(SELECT codStructura FROM Decont WHERE codDecont IN(" & coduriDecont & ")) AND Nivel=" & CType(enum_TipInvestitieStructura.Intocmire_DevizD, Int64)), 1)
         Catch ex As Exception
-
+            Throw
         End Try
 
         Dim valSuplimentata As Decimal = 0
