@@ -37,6 +37,13 @@ Public Class frmTestImport
         InitializeComponent()
 
         _arr = arr
+        If _arr.Count > 0 Then
+            If TypeOf _arr(0) Is dsImportWinDev Then
+                _tipImpExp = frmImportExportNew2.tipuriImpExp.ImportWinDev
+            ElseIf TypeOf _arr(0) Is dsImportDocLib Then
+                _tipImpExp = frmImportExportNew2.tipuriImpExp.ImportDoclib
+            End If
+        End If
         If _tipImpExp = frmImportExportNew2.tipuriImpExp.ImportDoclib Or _tipImpExp = frmImportExportNew2.tipuriImpExp.ImportSituatiiPlataDoclib Then
             For Each ds As dsImportDocLib In _arr
                 
