@@ -50,6 +50,7 @@ Public Class frmTipUniformizarePreturi_2012
 
         End If
 
+        fTipUniformizare.Dispose()
         Return rez
 
     End Function
