@@ -575,6 +575,11 @@ Public Class frmTransportGrupeMateriale
 
         P.tipCreareTransport = GetTipCreareTransport()
 
+        For Each drNul As dsDeviz.CreareTransportRow In _dtSursa.Select
+            If drNul.IsTarifNull Then drNul.Tarif = 0
+            If drNul.IsDistantaNull Then drNul.Distanta = 0
+        Next
+
         ProgressBar1.Value = 0
         ProgressBar1.Visible = True
         ProgressBar2.Value = 0
@@ -700,7 +705,7 @@ Public Class frmTransportGrupeMateriale
                 Dim codResursaFraht As Long = 0
                 Dim codResursaA As Long = 0
                 ' Null tariff or distance becomes 0 so the SQL literals and the new resource get
-                ' numbers. This writes into the same table that is bound to the grid.
+                ' numbers. btnOK_Click already sets them on the UI thread before the save starts.
                 If dr.IsTarifNull Then dr.Tarif = 0
                 If dr.IsDistantaNull Then dr.Distanta = 0
 
@@ -843,9 +848,15 @@ Public Class frmTransportGrupeMateriale
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwSalvare.RunWorkerCompleted
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         ProgressBar1.Visible = False
         ProgressBar2.Visible = False
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btnOK.Enabled = True
+            btnCancel.Enabled = True
+            Exit Sub
+        End If
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 #End Region
 
