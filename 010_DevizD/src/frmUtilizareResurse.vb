@@ -193,10 +193,17 @@ Public Class frmUtilizareResurse
         Me.Close()
     End Sub
 
+    Private Sub frmUtilizareResurse_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Not IsNothing(_frmUtilizare) AndAlso Not _frmUtilizare.IsDisposed Then
+            _frmUtilizare.Close()
+        End If
+        _frmUtilizare = Nothing
+    End Sub
+
     Private Sub cmsUtilizare_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmsUtilizare.Opening
         ' Compound-norm rows cannot be opened, because Incarca has no query for that type and
         ' would only show the error message. The menu item is also disabled when no row is
-        ' current, since verificareUtilizare reads CurrentRow without checking it.
+        ' current, since verificareUtilizare then has no row to open.
         tsmiUtilizare.Enabled = Not (IsNothing(dgvUtilizare.CurrentRow) OrElse CLng(DirectCast(dgvUtilizare.CurrentRow.DataBoundItem, DataRowView).Row("TipNumeric")) = enum_TipResursaSelectat.NormaCompusa)
     End Sub
 
@@ -210,6 +217,8 @@ Public Class frmUtilizareResurse
     End Sub
 
     Private Sub verificareUtilizare()
+        If IsNothing(dgvUtilizare.CurrentRow) Then Exit Sub
+
         ' Only one nested window exists per form. It is reused while open and recreated only after
         ' it has been closed and disposed.
         If IsNothing(_frmUtilizare) OrElse _frmUtilizare.IsDisposed Then
