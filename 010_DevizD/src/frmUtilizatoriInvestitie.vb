@@ -315,9 +315,9 @@ Public Class frmUtilizatoriInvestitie
         Dim sql As String
 
         For Each dr As DataRow In dtUtilizatoriGrupuri.Select
-            ' Only rows changed since the last load or save are written. Each one becomes a single
-            ' INSERT or DELETE.
-            If dr.RowState = DataRowState.Modified Then
+            ' Only rows whose Atasat differs from the last load or save are written. Each one
+            ' becomes a single INSERT or DELETE.
+            If dr.RowState = DataRowState.Modified AndAlso GarneTo.Utilitare.Optim.getBoolValue(dr("Atasat")) <> GarneTo.Utilitare.Optim.getBoolValue(dr("Atasat", DataRowVersion.Original)) Then
                 codUtilizatorGrupSecuritate = CType(dr("Id"), Integer)
 
                 If codUtilizatorGrupSecuritate > 0 Then
