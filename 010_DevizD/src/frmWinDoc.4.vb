@@ -452,6 +452,7 @@ Partial Public Class frmWinDoc
     Private Sub mnuCurs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiCursEuro.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.CursEuro, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuSalMed_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiSalariuMediu.Click
