@@ -95,9 +95,8 @@ Partial Public Class frmWinDoc
     Private Sub frmWizAdModRes_AdaugatUtilaj() Handles frmWizAdModRes.AdaugatUtilaj
         If TypeOf ActiveMdiChild Is frmRetetaArticol AndAlso frmWizAdModRes.AdaugatResursa = True Then
             Dim reteta = DirectCast(ActiveMdiChild, frmRetetaArticol)
-            ' CDec parses with the current culture and throws on empty or non-numeric text. The
-            ' manopera handler uses Optim.getDecimalValue for the same field.
-            Dim val = CDec(frmWizAdModRes.txtRetetaUti.Text)
+            ' Parsed with Optim.getDecimalValue, as the manopera handler does for the same field.
+            Dim val = Optim.getDecimalValue(frmWizAdModRes.txtRetetaUti.Text)
             reteta.adaugareInReteta(val, frmWizAdModRes.codResursa, enum_TipResursaSelectat.Utilaj)
         ElseIf TypeOf ActiveMdiChild Is frmDeviz AndAlso frmWizAdModRes.AdaugatResursa = True Then
             Dim dev = DirectCast(ActiveMdiChild, frmDeviz)
@@ -110,8 +109,8 @@ Partial Public Class frmWinDoc
     Private Sub frmWizAdModRes_AdaugatTransport() Handles frmWizAdModRes.AdaugatTransport
         If TypeOf ActiveMdiChild Is frmRetetaArticol AndAlso frmWizAdModRes.AdaugatResursa = True Then
             Dim reteta = DirectCast(ActiveMdiChild, frmRetetaArticol)
-            ' Same CDec parsing rule as the utilaj handler.
-            Dim val = CDec(frmWizAdModRes.txtRetetaTra.Text)
+            ' Same parsing rule as the utilaj handler.
+            Dim val = Optim.getDecimalValue(frmWizAdModRes.txtRetetaTra.Text)
             reteta.adaugareInReteta(val, frmWizAdModRes.codResursa, enum_TipResursaSelectat.Transport)
         ElseIf TypeOf ActiveMdiChild Is frmDeviz AndAlso frmWizAdModRes.AdaugatResursa = True Then
             Dim dev = DirectCast(ActiveMdiChild, frmDeviz)
@@ -127,6 +126,7 @@ Partial Public Class frmWinDoc
         ' handlers.
         frm = New WizAdaugModifPartener("adaugare", "B", 0)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub mnuExecutantNou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -245,6 +245,7 @@ Partial Public Class frmWinDoc
         ' Opened modally, not as an MDI child.
         Dim frm As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.Parteneri, False)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
 #End Region
@@ -386,8 +387,9 @@ Partial Public Class frmWinDoc
         ModulDeschis = enum_ModululFerestrei.ProjectManagerState
 
         For Each It As ToolStripItem In tsFerestreActive.Items
-            ' Every item in tsFerestreActive must carry a tsFerestreActiveTag. Another type throws
-            ' InvalidCastException here, and a missing tag leaves TagPozitie Nothing.
+            ' Items without a tag are skipped. A tag of another type throws
+            ' InvalidCastException here.
+            If It.Tag Is Nothing Then Continue For
             Dim TagPozitie = DirectCast(It.Tag, tsFerestreActiveTag)
             If TypeOf TagPozitie.Formular Is ConstructPM.frmActivitati Then
                 refreshWindowList()
@@ -481,7 +483,7 @@ Partial Public Class frmWinDoc
         ' does nothing.
         If e.Button = Windows.Forms.MouseButtons.Middle Then
             Dim Bara = DirectCast(sender, ToolStrip)
-            If Not Bara.GetItemAt(e.X, e.Y) Is Nothing Then
+            If Not Bara.GetItemAt(e.X, e.Y) Is Nothing AndAlso Bara.GetItemAt(e.X, e.Y).Tag IsNot Nothing Then
                 Dim TagPoATra = DirectCast(Bara.GetItemAt(e.X, e.Y).Tag, tsFerestreActiveTag)
                 Dim frm As Form = TagPoATra.Formular
                 frm.BringToFront()
