@@ -190,6 +190,37 @@ Partial Public Class frmWinDoc
                         tslReturneaza.ToolTipText = frmLista.Text
                     End If
 
+                    ' A legacy list bound to this editor also gets a small button next to it,
+                    ' unless it already has a button from earlier in this pass.
+                    For Each lstVeche As Form In Me.MdiChildren
+                        If TypeOf lstVeche Is frmLista AndAlso CType(lstVeche, frmLista)._formularDeviz Is frm Then
+                            Dim areButon As Boolean = False
+                            For Each alta As KeyValuePair(Of Integer, ToolStripButton) In _ferestreStergere
+                                If CType(alta.Value.Tag, tsFerestreActiveTag).Formular Is lstVeche Then
+                                    areButon = True
+                                End If
+                            Next
+                            If Not areButon Then
+                                Dim tsLstVeche As New ToolStripButton
+                                pozitie = getPozitieButon(lstVeche, True)
+                                While _ferestreStergere.ContainsKey(pozitie)
+                                    pozitie += 1
+                                End While
+                                Dim tsLstVecheTTS As New tsFerestreActiveTag(lstVeche, pozitie)
+                                tsLstVeche.Tag = tsLstVecheTTS
+
+                                _ferestreStergere.Add(tsLstVecheTTS.Pozitie, tsLstVeche)
+
+                                tsLstVeche.DisplayStyle = ToolStripItemDisplayStyle.Image
+                                tsLstVeche.Image = getImagineButon(lstVeche)
+                                tsLstVeche.ImageTransparentColor = Color.Magenta
+                                tsLstVeche.Size = DimensiuneButonMic
+                                tsLstVeche.Text = ""
+                                tsLstVeche.ToolTipText = lstVeche.Text
+                            End If
+                        End If
+                    Next
+
 
                 ElseIf TypeOf frm Is frmLista Then
                     Dim frmLista = CType(frm, frmLista)
