@@ -106,8 +106,12 @@ Partial Public Class frmWinDoc
   End Sub
 
   Private Sub tsbtnDevizGeneral_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnDevizGeneral.MouseLeave
-    ' Always restores the Control colour, whatever the Checked state is.
-    DirectCast(sender, ToolStripButton).BackColor = Color.FromKnownColor(KnownColor.Control)
+    ' Restores the colour that matches the Checked state.
+    If DirectCast(sender, ToolStripButton).Checked Then
+      DirectCast(sender, ToolStripButton).BackColor = Color.Orange
+    Else
+      DirectCast(sender, ToolStripButton).BackColor = Color.FromKnownColor(KnownColor.Control)
+    End If
   End Sub
 
 
