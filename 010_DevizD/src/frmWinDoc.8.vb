@@ -390,9 +390,11 @@ Partial Public Class frmWinDoc
 
                 ' Children are closed one at a time through ActiveMdiChild until none remains.
                 ' Each child's Close must actually close it. A child that cancels its own closing
-                ' stays active, and this loop then repeats without end.
+                ' stays active, and the update is then abandoned with the remaining windows open.
                 Do While Not Me.ActiveMdiChild Is Nothing
-                    Me.ActiveMdiChild.Close()
+                    Dim copil As Form = Me.ActiveMdiChild
+                    copil.Close()
+                    If Me.ActiveMdiChild Is copil Then Exit Sub
                 Loop
                 ' The steps run in a fixed order: close the children, start the updater, close
                 ' this window. Process.Start does not wait, so the updater starts while the main
