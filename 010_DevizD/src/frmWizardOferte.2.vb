@@ -313,7 +313,7 @@ Partial Public Class frmWizardOferte
             cboJudete.DisplayMember = "Judet"
             cboJudete.ValueMember = "Judet"
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -457,7 +457,7 @@ Partial Public Class frmWizardOferte
                 bln = True
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         Finally
             sqlCmd.Connection.Close()
         End Try
