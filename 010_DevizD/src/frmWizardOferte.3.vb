@@ -241,7 +241,7 @@ Partial Public Class frmWizardOferte
             ' There is no Catch, so a database error reaches the caller after Finally closes the
             ' connection, and the timer stop below is not reached.
             cmd.ExecuteScalar()
-            _codPartener = CLng(lstFurnizori.SelectedValue.ToString)
+            _codPartener = CLng(cmd.Parameters("@CodPartener").Value)
             DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Finally
@@ -318,18 +318,21 @@ Partial Public Class frmWizardOferte
                     If frm.Inversat = True Then
                         raportCalcul = CSng(1D / frm.Raport)
                     End If
+                Else
+                    frm.Dispose()
+                    Exit Sub
                 End If
                 frm.Dispose()
             Else
                 raportCalcul = 1 'daca UM material este egala cu cea de la oferta
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
-        ' If the unit dialog is cancelled or anything in the block above throws, raportCalcul
-        ' keeps its last value: 0, the Single default, when nothing was assigned. That value is
-        ' still sent as @Raport.
+        ' If the unit dialog is cancelled or anything in the block above throws, nothing is
+        ' saved. Otherwise raportCalcul holds the ratio, which is sent as @Raport.
         cmd.Parameters.Add("@Raport", SqlDbType.Float).Value = raportCalcul
         Try
             con.Open()
