@@ -238,7 +238,7 @@ Partial Public Class frmWizardOferte
         'MenuItem4
         '
         Me.MenuItem4.Index = 2
-        Me.MenuItem4.Shortcut = System.Windows.Forms.Shortcut.CtrlC
+        Me.MenuItem4.Shortcut = System.Windows.Forms.Shortcut.None
         Me.MenuItem4.Text = "Cod existent in materiale"
         '
         'ContextMenu1
