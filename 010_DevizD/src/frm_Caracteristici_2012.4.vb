@@ -239,9 +239,9 @@ Partial Public Class frm_Caracteristici_2012
             ' The screen is chosen by the saved top-left point.
             Dim WorkingArea As Rectangle = Screen.GetWorkingArea(New Point(Loc_X, Loc_Y))
 
-            ' X is compared with the working area's width and Y with its height. A saved X of 2000
-            ' on a working area 1920 wide moves the window to (1, 1).
-            If Me.Location.X > WorkingArea.Width OrElse Me.Location.Y > WorkingArea.Height Then
+            ' X is compared with the working area's right edge and Y with its bottom edge. A saved
+            ' X beyond the right edge of that screen moves the window to (1, 1).
+            If Me.Location.X > WorkingArea.Right OrElse Me.Location.Y > WorkingArea.Bottom Then
                 Me.Location = New Point(1, 1)
             End If
 
@@ -270,8 +270,9 @@ Partial Public Class frm_Caracteristici_2012
         GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(_lista.LocatieRegistriSetari & "\Caracteristici", "InaltimeFereastra") = Me.Height
         GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(_lista.LocatieRegistriSetari & "\Caracteristici", "LatimeFereastra") = Me.Width
 
-        GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(_lista.LocatieRegistriSetari & "\Caracteristici", "LocatieX") = Me.Location.X
-        GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(_lista.LocatieRegistriSetari & "\Caracteristici", "LocatieY") = Me.Location.Y
+        Dim locatieSalvata As Point = If(Me.WindowState = FormWindowState.Normal, Me.Location, Me.RestoreBounds.Location)
+        GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(_lista.LocatieRegistriSetari & "\Caracteristici", "LocatieX") = locatieSalvata.X
+        GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(_lista.LocatieRegistriSetari & "\Caracteristici", "LocatieY") = locatieSalvata.Y
         GarneTo.FormatareControale.clsFormatareCheckBox.regKey_DevizD_Value(_lista.LocatieRegistriSetari & "\Caracteristici", "Maximizat") = (Me.WindowState = FormWindowState.Maximized)
 
 
