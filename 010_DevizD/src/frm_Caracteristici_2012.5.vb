@@ -126,8 +126,9 @@ Partial Public Class frm_Caracteristici_2012
     End Sub
 
     Private Sub dgv_Pret_Referinta_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Pret_Referinta.CellDoubleClick
-        ' The copied row is the reference grid's CurrentRow; the clicked row index in e is not
-        ' read.
+        ' The copied row is the reference grid's CurrentRow; the clicked row index in e only
+        ' filters out header clicks.
+        If e.RowIndex < 0 OrElse dgv_Pret_Referinta.CurrentRow Is Nothing Then Exit Sub
         Seteaza_Pret_Referinta()
     End Sub
     Private Sub Seteaza_Pret_Referinta()
