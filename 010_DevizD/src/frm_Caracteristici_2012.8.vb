@@ -179,9 +179,9 @@ Partial Public Class frm_Caracteristici_2012
 
         utilaj = CType(CType(_lista.gridCurent.CurrentRow.DataBoundItem, DataRowView).Row, dsLista_2012.TransportRow)
 
-        ' CantitateCuSpor is read through the typed accessor, which throws when the column is
-        ' null.
-        repartizareTransport = utilaj.CantitateCuSpor
+        ' CantitateCuSpor is read through the typed accessor only when the column is not null;
+        ' otherwise the value stays zero.
+        If Not utilaj.IsCantitateCuSporNull Then repartizareTransport = utilaj.CantitateCuSpor
 
         If String.IsNullOrEmpty(utilaj.Item(_lista.getPrefixColoanaPret + "StringCalcul").ToString) = True Then
             capacitateTransport = Optim.getDecimalValue(utilaj.Item(_lista.getPrefixColoanaPret + "CapacitateAuto"))
