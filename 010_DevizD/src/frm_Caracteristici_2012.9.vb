@@ -405,7 +405,7 @@ Partial Public Class frm_Caracteristici_2012
                             ' without a reload. The column name is the list's price prefix joined
                             ' to "Pret" or "Moneda": with a prefix "R" the column is "RPret".
                             linieDGVMaterialCurent(_lista.getPrefixColoanaPret & "Pret") = Optim.getDecimalValue(Optim.FormatareNumar(_pret.txtPret.Text))
-                            linieDGVMaterialCurent(_lista.getPrefixColoanaPret & "Moneda") = linieDgvPretReferintaMaterial.Item("Moneda").ToString
+                            linieDGVMaterialCurent(_lista.getPrefixColoanaPret & "Moneda") = _pret.cmbMoneda.Text
                             ' The reference-price grid is refilled so it shows the stored value.
                             Fill_Pret_Referinta_Material()
                         End If
