@@ -483,7 +483,7 @@ Public Class msgCnt
         ElseIf Not IsNumeric(Me.txtCntRes.Text) Then
             Me.err.SetError(Me.txtCntRes, "Trebuie sa introduceti o valoare!")
             Return False
-        ElseIf _sursa = enum_motivDeschidereMsgCnt.setarePozitieNumeric And Optim.getDecimalValue(Optim.getLongValue(Me.txtCntRes.Text)) <> Optim.getDecimalValue(Me.txtCntRes.Text) Then
+        ElseIf _sursa = enum_motivDeschidereMsgCnt.setarePozitieNumeric And (Optim.getDecimalValue(Optim.getLongValue(Me.txtCntRes.Text)) <> Optim.getDecimalValue(Me.txtCntRes.Text) OrElse Optim.getDecimalValue(Me.txtCntRes.Text) < 0) Then
             Me.err.SetError(Me.txtCntRes, "Trebuie sa introduceti o valoare intreaga, pozitiva!")
             Return False
         Else
@@ -645,7 +645,7 @@ Public Class msgCnt
     Private Sub btnFurn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFurn.Click
         Dim frm As New WizAdaugModifPartener("adaugare", "F", 0)
         frm.ShowDialog()
-        Call Me.fillFurnizori()
+        If Me._tblFurnizori IsNot Nothing Then Call Me.fillFurnizori()
     End Sub
 
 End Class
