@@ -52,7 +52,7 @@ Public Class msgProgres
     ''' </summary>
     Public Sub appendText(ByVal element As String)
         Dim vechi As String = Me.lstDate.Items(Me.lstDate.Items.Count - 1).ToString
-        stergeDinLista(vechi)
+        Me.lstDate.Items.RemoveAt(Me.lstDate.Items.Count - 1)
         addText(vechi & element)
         Me.Refresh()
     End Sub
