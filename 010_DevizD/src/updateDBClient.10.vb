@@ -121,6 +121,7 @@ Partial Public Class updateDBClient
    "			ELSE    " & vbNewLine & _
    "				SET @codMaterialOfertaReferinta = @codMaterialOfertaReferinta + 1    " & vbNewLine & _
    "    " & vbNewLine & _
+   "			SELECT @UM = UM FROM MaterialOferta WHERE codMaterialOferta = @codMaterialOferta    " & vbNewLine & _
    "			INSERT INTO MaterialOferta (codMaterialOferta, codEx, codPartener, Denumire, UM)    " & vbNewLine & _
    "			VALUES (@codMaterialOfertaReferinta, @codEx, 10, @denumMaterialOferta, @UM)    " & vbNewLine & _
    "    " & vbNewLine & _
@@ -466,7 +467,7 @@ Partial Public Class updateDBClient
                 "	ELSE " & vbNewLine & _
                 "		SET @codPretManopera = @codPretManopera + 1 " & vbNewLine & _
                 " " & vbNewLine & _
-                "	WHILE EXISTS(SELECT * FROM PretManopera WHERE DATEDIFF(day, Data, @Data) = 0) " & vbNewLine & _
+                "	WHILE EXISTS(SELECT * FROM PretManopera WHERE codManopera = @codManoperaNou AND DATEDIFF(day, Data, @Data) = 0) " & vbNewLine & _
                 "	BEGIN " & vbNewLine & _
                 "		SET @Data = DATEADD(day,1,@Data) " & vbNewLine & _
                 "	END " & vbNewLine & _
@@ -481,9 +482,8 @@ Partial Public Class updateDBClient
                 "END "
         _NrLiniiAfectate = executeNonQuery(query)
         ' Appends one labour price with IndexPretReferinta 0, with no date shifting and no
-        ' conversion. The MAX here has no upper bound, so the indexed codes written by
-        ' addManopera count. With 350000001 present, the next code is 350000002, a value that
-        ' the BETWEEN lookups in addManopera ignore. Nothing is returned.
+        ' conversion. The MAX here uses the same range as the BETWEEN lookups in addManopera,
+        ' so the indexed codes written by addManopera do not count. Nothing is returned.
         query = "CREATE PROCEDURE [dbo].[addPretManopera] " & vbNewLine & _
                 "	@codManopera int, " & vbNewLine & _
                 "	@Data datetime, " & vbNewLine & _
@@ -497,7 +497,7 @@ Partial Public Class updateDBClient
                 "	DECLARE @codPretNou int " & vbNewLine & _
                 " " & vbNewLine & _
                 "	SELECT @codPretNou = MAX(codPretManopera) FROM PretManopera " & vbNewLine & _
-                "	WHERE codPretManopera > 50000000 " & vbNewLine & _
+                "	WHERE codPretManopera BETWEEN 50000000 AND 100000000 " & vbNewLine & _
                 "	 " & vbNewLine & _
                 "	IF @codPretNou IS NULL " & vbNewLine & _
                 "		SET @codPretNou = 50000001 " & vbNewLine & _
