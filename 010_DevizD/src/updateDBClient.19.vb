@@ -34,14 +34,16 @@ Partial Public Class updateDBClient
             vbTab & "SET NOCOUNT ON" & vbCrLf & _
             vbTab & vbCrLf & _
             vbTab & "DECLARE @codNou int" & vbCrLf & vbCrLf & _
-            vbTab & "SELECT @codNou = MAX(codNormaCompusa) FROM NormaCompusa" & vbCrLf & _
+            vbTab & "BEGIN TRAN" & vbCrLf & _
+            vbTab & "SELECT @codNou = MAX(codNormaCompusa) FROM NormaCompusa WITH (UPDLOCK, HOLDLOCK)" & vbCrLf & _
             vbTab & "WHERE codNormaCompusa > 50000000" & vbCrLf & vbCrLf & _
             vbTab & "IF @codNou IS NULL" & vbCrLf & _
             vbTab & vbTab & "SET @codNou = 50000001" & vbCrLf & _
             vbTab & "ELSE" & vbCrLf & _
             vbTab & vbTab & "SET @codNou = @codNou + 1" & vbCrLf & vbCrLf & _
             vbTab & "INSERT INTO NormaCompusa(codNormaCompusa, Denumire, Simbol, UM)" & vbCrLf & _
-            vbTab & "VALUES (@codNou, @Denumire, @Simbol, @UM)" & vbCrLf & vbCrLf & _
+            vbTab & "VALUES (@codNou, @Denumire, @Simbol, @UM)" & vbCrLf & _
+            vbTab & "COMMIT TRAN" & vbCrLf & vbCrLf & _
             vbTab & "SELECT @codNou" & vbCrLf & vbCrLf & _
             "END"
 
@@ -267,14 +269,16 @@ Partial Public Class updateDBClient
             vbTab & vbTab & "@codUtilizator = codUtilizator" & vbCrLf & _
             vbTab & "FROM Articole" & vbCrLf & _
             vbTab & "WHERE codArticol = @codArticol" & vbCrLf & vbCrLf & _
-            vbTab & "SELECT @codNou = MAX(codNormaCompusa) FROM NormaCompusa" & vbCrLf & _
+            vbTab & "BEGIN TRAN" & vbCrLf & _
+            vbTab & "SELECT @codNou = MAX(codNormaCompusa) FROM NormaCompusa WITH (UPDLOCK, HOLDLOCK)" & vbCrLf & _
             vbTab & "WHERE codNormaCompusa > 50000000" & vbCrLf & vbCrLf & _
             vbTab & "IF @codNou IS NULL" & vbCrLf & _
             vbTab & vbTab & "SET @codNou = 50000001" & vbCrLf & _
             vbTab & "ELSE" & vbCrLf & _
             vbTab & vbTab & "SET @codNou = @codNou + 1" & vbCrLf & vbCrLf & _
             vbTab & "INSERT INTO NormaCompusa(codNormaCompusa, codArticol, Denumire, Simbol, UM, codUtilizator)" & vbCrLf & _
-            vbTab & "VALUES (@codNou, @codArticol, @DenumireParinte + @Denumire, @SimbolParinte + @Simbol, @UM, @codUtilizator)" & vbCrLf & vbCrLf & _
+            vbTab & "VALUES (@codNou, @codArticol, @DenumireParinte + @Denumire, @SimbolParinte + @Simbol, @UM, @codUtilizator)" & vbCrLf & _
+            vbTab & "COMMIT TRAN" & vbCrLf & vbCrLf & _
             vbTab & "SELECT @codNou" & vbCrLf & vbCrLf & _
             "END"
         _NrLiniiAfectate = executeNonQuery(s)
