@@ -32,7 +32,7 @@ Partial Public Class updateDBClient
         ' New partner codes start at 50000001. While the largest existing code is below 50000000
         ' the next code is 50000001; otherwise it is max + 1. A largest code of 120 gives
         ' 50000001, and 50000007 gives 50000008.
-        SQLQuery = SQLQuery + "SELECT @CodNou = max(CodPartener) from parteneri" + vbCrLf
+        SQLQuery = SQLQuery + "SELECT @CodNou = isnull(max(CodPartener), 0) from parteneri" + vbCrLf
         SQLQuery = SQLQuery + "if @CodNou < 50000000" + vbCrLf
         SQLQuery = SQLQuery + "   SET @CodNou = 50000001" + vbCrLf
         SQLQuery = SQLQuery + "Else" + vbCrLf
