@@ -277,7 +277,8 @@ Partial Public Class updateDBClient
 
             ' This repeats the substring expression from the grouping query, so a machine matches
             ' the group text including its trailing space.
-            strCmd = "select codUtilaj from Utilaj where substring(denumire, 1, charindex(' ', denumire)) = '" & _
+            strCmd = "select codUtilaj from Utilaj where case when charindex(' ', denumire) = 0 then denumire else " & _
+                      "substring(denumire, 1, charindex(' ', denumire)) end = '" & _
                       r("Denumire").ToString.Replace("'", "''") & "'"
             _cmm.CommandText = strCmd
             dataAdapter.SelectCommand = _cmm
