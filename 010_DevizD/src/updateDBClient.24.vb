@@ -448,9 +448,9 @@ Partial Public Class updateDBClient
 "		if @str = ''" & vbCrLf & _
 "			begin" & vbCrLf & _
 "				if @mari = 1" & vbCrLf & _
-"					return 'A'" & vbCrLf & _
+"					return 'A' + @rezFinal" & vbCrLf & _
 "				else" & vbCrLf & _
-"					return 'a'" & vbCrLf & _
+"					return 'a' + @rezFinal" & vbCrLf & _
 "			end" & vbCrLf & _
 "		" & vbCrLf & _
 "		declare @ultim varchar(1)" & vbCrLf & _
@@ -531,7 +531,7 @@ Partial Public Class updateDBClient
 "		select @pozitie = pozitie from inserted where codStructura = @codStructura" & vbCrLf & _
 "		select @modificat_pozitie = case when pozitie = @pozitie then 1 else 0 end from deleted where codStructura = @codStructura" & vbCrLf & _
 "" & vbCrLf & _
-"		if @modificat_tip_wbs = 1 or @modificat_pozitie = 1" & vbCrLf & _
+"		if @modificat_tip_wbs = 1 or @modificat_pozitie = 1 or (@modificat_tip_wbs = 0 and @modificat_pozitie = 0)" & vbCrLf & _
 "		begin" & vbCrLf & _
 "			-- daca e OBIECT sau DEVIZ" & vbCrLf & _
 "			if (@nivel > 100 and @nivel < 1001) or @nivel = 1001 or @nivel=1005" & vbCrLf & _
@@ -549,11 +549,13 @@ Partial Public Class updateDBClient
 "				--cifre_romane_mici = 3" & vbCrLf & _
 "				--cifre_romane_mari = 4" & vbCrLf & _
 "				if @tip_WBS = 0" & vbCrLf & _
+"				begin" & vbCrLf & _
 "					update Structura set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
 "						--Daca e DEVIZ" & vbCrLf & _
 "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
 "						update Deviz set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
-"						UPDATE Structura SET WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+"					UPDATE Structura SET WBS = @wbsParinte + CAST(@pozitie AS Varchar) + '.' + CAST(Pozitie AS Varchar) where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+"				end" & vbCrLf & _
 "						" & vbCrLf & _
 "				if @tip_WBS = 1 or @tip_WBS = 2" & vbCrLf & _
 "				begin" & vbCrLf & _
@@ -570,7 +572,7 @@ Partial Public Class updateDBClient
 "					--Daca e DEVIZ" & vbCrLf & _
 "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
 "						update Deviz set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
-"						UPDATE Structura SET WBS = @wbsParinte + @wbs_nou where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+"						UPDATE Structura SET WBS = @wbsParinte + @wbs_nou + '.' + CAST(Pozitie AS Varchar) where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
 "				end" & vbCrLf & _
 "				if @tip_WBS = 3 or @tip_WBS = 4" & vbCrLf & _
 "				begin" & vbCrLf & _
@@ -584,7 +586,7 @@ Partial Public Class updateDBClient
 "					--Daca e DEVIZ" & vbCrLf & _
 "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
 "						update Deviz set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
-"						UPDATE Structura SET WBS = @wbsParinte + @wbs_nou where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+"						UPDATE Structura SET WBS = @wbsParinte + @wbs_nou + '.' + CAST(Pozitie AS Varchar) where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
 "				end" & vbCrLf & _
 "			end" & vbCrLf & _
 "		end		" & vbCrLf & _
@@ -640,10 +642,12 @@ Partial Public Class updateDBClient
 "			--cifre_romane_mici = 3" & vbCrLf & _
 "			--cifre_romane_mari = 4" & vbCrLf & _
 "			if @tip_WBS = 0" & vbCrLf & _
-"				update Structura set WBS = @wbsParinte + Pozitie where codStructura = @codStructura" & vbCrLf & _
+"			begin" & vbCrLf & _
+"				update Structura set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
 "				--Daca e DEVIZ" & vbCrLf & _
 "				if @nivel = 1001" & vbCrLf & _
-"					update Deviz set WBS = @wbsParinte + Pozitie where codStructura = @codStructura" & vbCrLf & _
+"					update Deviz set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
+"			end" & vbCrLf & _
 "			if @tip_WBS = 1 or @tip_WBS = 2" & vbCrLf & _
 "			begin" & vbCrLf & _
 "				set @wbs_nou = ''" & vbCrLf & _
