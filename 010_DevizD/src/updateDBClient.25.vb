@@ -66,11 +66,15 @@ Partial Public Class updateDBClient
                     "				--cifre_romane_mici = 3" & vbCrLf & _
                     "				--cifre_romane_mari = 4" & vbCrLf & _
                     "				if @tip_WBS = 0" & vbCrLf & _
+                    "				begin" & vbCrLf & _
                     "					update Structura set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
-                    "						--Daca e DEVIZ" & vbCrLf & _
+                    "					--Daca e DEVIZ" & vbCrLf & _
                     "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+                    "					begin" & vbCrLf & _
                     "						update Deviz set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
                     "						UPDATE Structura SET WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+                    "					end" & vbCrLf & _
+                    "				end" & vbCrLf & _
                     "						" & vbCrLf & _
                     "				if @tip_WBS = 1 or @tip_WBS = 2" & vbCrLf & _
                     "				begin" & vbCrLf & _
@@ -86,8 +90,10 @@ Partial Public Class updateDBClient
                     "					update Structura set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
                     "					--Daca e DEVIZ" & vbCrLf & _
                     "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+                    "					begin" & vbCrLf & _
                     "						update Deviz set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
                     "						UPDATE Structura SET WBS = @wbsParinte + @wbs_nou where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+                    "					end" & vbCrLf & _
                     "				end" & vbCrLf & _
                     "				if @tip_WBS = 3 or @tip_WBS = 4" & vbCrLf & _
                     "				begin" & vbCrLf & _
@@ -100,8 +106,10 @@ Partial Public Class updateDBClient
                     "					update Structura set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
                     "					--Daca e DEVIZ" & vbCrLf & _
                     "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+                    "					begin" & vbCrLf & _
                     "						update Deviz set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
                     "						UPDATE Structura SET WBS = @wbsParinte + @wbs_nou where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+                    "					end" & vbCrLf & _
                     "				end" & vbCrLf & _
                     "			end" & vbCrLf & _
                     "		end		" & vbCrLf & _
