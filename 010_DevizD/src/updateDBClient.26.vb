@@ -142,7 +142,7 @@ Partial Public Class updateDBClient
         vbTab & vbTab & "IF @codPret IS NULL " & vbCrLf & _
         vbTab & vbTab & vbTab & "SET @codPret = 50000001 " & vbCrLf & _
         vbTab & vbTab & "ELSE " & vbCrLf & _
-        vbTab & vbTab & vbTab & "SET @codPret = @codPretRef + 1 " & vbCrLf & _
+        vbTab & vbTab & vbTab & "SET @codPret = @codPret + 1 " & vbCrLf & _
         " " & vbCrLf & _
         vbTab & vbTab & "INSERT INTO PretUtilaj (codUtilaj, codPretUtilaj, Data, Moneda, Pret, IndexPretReferinta) " & vbCrLf & _
         vbTab & vbTab & "VALUES (@codUtilaj, @codPret, @Data, @Moneda, @Pret, 0)  " & vbCrLf & vbCrLf & _
@@ -267,7 +267,7 @@ Partial Public Class updateDBClient
             ' Fill appends rows, so the previous group's codes are cleared first; otherwise they
             ' would be linked again and break the link table's primary key.
             dtDateTransport.Rows.Clear()
-            str = "select codTransport from Transport where substring(Denumire, 0, charindex(' dis', Denumire)) = '" & gd("Grupa").ToString.Replace("'", "''") & "'"
+            str = "select codTransport from Transport where substring(Denumire, 0, charindex(' dis', Denumire)) = '" & gd("Grupa", DataRowVersion.Original).ToString.Replace("'", "''") & "'"
             _cmm.CommandText = str
             ' Reuses the same command object, now holding the per-group query.
             da.SelectCommand = _cmm
