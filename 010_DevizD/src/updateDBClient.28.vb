@@ -33,7 +33,7 @@ Partial Public Class updateDBClient
         "BEGIN    " & vbNewLine & _
         "" & vbNewLine & _
         "	DECLARE @clauzaR varchar(max)" & vbNewLine & _
-        "	DECLARE @PrefixPretRef datetime  	" & vbNewLine & _
+        "	DECLARE @PrefixPretRef int  	" & vbNewLine & _
         "	IF @filtru = 'pret_selectat'		" & vbNewLine & _
         "		SELECT @clauzaR = ' AND PMT.codMaterial = ' + cast(@codMaterial as varchar(max)) + ' AND PMT.IndexPretReferinta = ' + cast(@IndexPretReferinta as varchar(max))" & vbNewLine & _
         "	ELSE IF @filtru = 'resursa_selectata'" & vbNewLine & _
@@ -46,8 +46,9 @@ Partial Public Class updateDBClient
         "		SELECT @clauzaF = ' AND Link_MaterialTehnologic_MaterialOferta.codMaterial = ' + cast(@codMaterial as varchar(max))" & vbNewLine & _
         "" & vbNewLine & _
         "	IF @tipIndexare = 'toate_preturile'	" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		IF @codCAEN IS NULL   					" & vbNewLine & _
-        "			UPDATE PretMaterialTehnologic SET Pret = ROUND(Pret * (1+(CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100)),4)   " & vbNewLine & _
+        "			UPDATE PretMaterialTehnologic SET Pret = ROUND(Pret * (1+(CAST(@ValoareIndexare AS decimal(10,5))/100)),4)   " & vbNewLine & _
         "			FROM PretMaterialTehnologic 		" & vbNewLine & _
         "		ELSE IF @codCAEN IS NOT NULL AND @codCPSA IS NOT NULL  " & vbNewLine & _
         "			BEGIN			 												" & vbNewLine & _
@@ -90,7 +91,7 @@ Partial Public Class updateDBClient
         ' appended to statements whose FROM contains both tables. @clauzaR uses the alias PMT and
         ' belongs with the reference-price statements. In T-SQL an IF or ELSE without BEGIN...END
         ' governs only the single statement after it, and an ELSE binds to the nearest IF that has
-        ' none. The chains in this procedure are grouped by position alone, so inserting, removing
+        ' none. The CAEN chains inside each mode are grouped by position alone, so inserting, removing
         ' or wrapping a statement between them changes which condition each following ELSE IF is
         ' attached to. A price row matched several times through the link tables is still updated
         ' once, since UPDATE ... FROM writes each target row a single time.
@@ -112,7 +113,9 @@ Partial Public Class updateDBClient
         "			EXEC(@sql)" & vbNewLine & _
         "			END" & vbNewLine & _
         "						" & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'preturile_referinta'	" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		IF @codCAEN IS NULL   		 " & vbNewLine & _
         "			UPDATE PretMaterialTehnologic SET Pret = ROUND(Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM PretMaterialTehnologic 		" & vbNewLine & _
@@ -137,7 +140,9 @@ Partial Public Class updateDBClient
         "			SELECT @sql = @sql + @clauzaR" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END		 		" & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'preturile_favorite'	" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		IF @codCAEN IS NULL   		" & vbNewLine & _
         "			UPDATE PretMaterialOferta SET Pret = ROUND(Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM PretMaterialOferta " & vbNewLine & _
@@ -177,7 +182,9 @@ Partial Public Class updateDBClient
         "			SELECT @sql = @sql + @clauzaF" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END		 	" & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'preturile_referinta_actuale'		" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "" & vbNewLine & _
         "		SELECT @PrefixPretRef = IndexPretReferinta FROM IndexReferinta where DataPretReferinta = " & vbNewLine & _
         "			(select MAX(DataPretReferinta) from IndexReferinta)" & vbNewLine & _
@@ -207,7 +214,9 @@ Partial Public Class updateDBClient
         "			SELECT @sql = @sql + @clauzaR" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END		  	 " & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'preturile_referinta_maxime'" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		IF @codCAEN IS NULL   	" & vbNewLine & _
         "			UPDATE PretMaterialTehnologic SET PretMaterialTehnologic.Pret = ROUND(PMAX.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM PretMaterialTehnologic inner join " & vbNewLine & _
@@ -258,7 +267,9 @@ Partial Public Class updateDBClient
         ' 'pret_selectat' at +10% therefore sets every price row of that offer to 110.0000. Items
         ' with no row in the link tables drop out of the inner joins and keep their prices.
         sqlResurse = sqlResurse & _
+        "		END" & vbNewLine & _
         "	else IF @tipIndexare = 'preturile_favorite_actuale'" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		IF @codCAEN IS NULL   	" & vbNewLine & _
         "			UPDATE PretMaterialOferta SET PretMaterialOferta.Pret = ROUND(PMAX.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM PretMaterialOferta inner join " & vbNewLine & _
@@ -306,7 +317,9 @@ Partial Public Class updateDBClient
         "							group by P.codMaterialOferta) as PMAX on PretMaterialOferta.codMaterialOferta = PMAX.codMaterialOferta	'" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END" & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'preturile_favorite_maxime'" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		IF @codCAEN IS NULL   	" & vbNewLine & _
         "			UPDATE PretMaterialOferta SET PretMaterialOferta.Pret = ROUND(PMAX.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM PretMaterialOferta inner join " & vbNewLine & _
@@ -366,7 +379,9 @@ Partial Public Class updateDBClient
         "							group by P.codMaterialOferta) as PMAX on PretMaterialOferta.codMaterialOferta = PMAX.codMaterialOferta	'" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END" & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'adauga_preturi_referinta_actuale'" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		" & vbNewLine & _
         "		SELECT @PrefixPretRef = IndexPretReferinta FROM IndexReferinta where DataPretReferinta = " & vbNewLine & _
         "			(select MAX(DataPretReferinta) from IndexReferinta)" & vbNewLine & _
@@ -391,6 +406,7 @@ Partial Public Class updateDBClient
         "				INNER JOIN Link_MaterialTehnologic_CPSA LMTC ON  " & vbNewLine & _
         "				MT.codMaterial = LMTC.codMaterial " & vbNewLine & _
         "			WHERE PMT.IndexPretReferinta = @PrefixPretRef AND LMTC.codCAEN = @codCAEN  	" & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'adauga_preturi_referinta_maxime'" & vbNewLine & _
         "		IF @codCAEN IS NULL   	" & vbNewLine & _
         "			INSERT INTO PretMaterialTehnologic " & vbNewLine & _
@@ -460,7 +476,7 @@ Partial Public Class updateDBClient
         "	IF @filtru = 'pret_selectat'" & vbNewLine & _
         "		SET @clauzaR = ' AND PU.codPretEchipament = ' + cast(@codPretEchipament as varchar(max))" & vbNewLine & _
         "	ELSE IF @filtru = 'resursa_selectata'" & vbNewLine & _
-        "		SELECT @clauzaR = ' AND PMT.codEchipament = ' + cast(@codEchipament as varchar(max))" & vbNewLine & _
+        "		SELECT @clauzaR = ' AND PU.codEchipament = ' + cast(@codEchipament as varchar(max))" & vbNewLine & _
         "	" & vbNewLine & _
         "	CREATE TABLE #Preturi   " & vbNewLine & _
         "	(   " & vbNewLine & _
@@ -505,7 +521,7 @@ Partial Public Class updateDBClient
         "						FROM PretEchipament PU INNER JOIN Echipamente U ON PU.codEchipament = U.codEchipament" & vbNewLine & _
         "							INNER JOIN Link_Echipament_GrupEchipament LUGU ON  " & vbNewLine & _
         "							U.codEchipament = LUGU.codEchipament " & vbNewLine & _
-        "						WHERE LUGU.codGrupEchipament = ' + cast(@codGrupEchipament as varchar(max)) + ' AND PU.Data = ' + cast(@PrefixPretRef as datetime)" & vbNewLine & _
+        "						WHERE LUGU.codGrupEchipament = ' + cast(@codGrupEchipament as varchar(max)) + ' AND PU.Data = ''' + CONVERT(varchar(30), @PrefixPretRef, 126) + ''''" & vbNewLine & _
         "			SELECT @sql = @sql + @clauzaR" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END	" & vbNewLine & _
@@ -574,7 +590,7 @@ Partial Public Class updateDBClient
         "			FROM PretEchipament PU INNER JOIN Echipamente U ON PU.codEchipament = U.codEchipament" & vbNewLine & _
         "				INNER JOIN Link_Echipament_GrupEchipament LUGU ON  " & vbNewLine & _
         "				U.codEchipament = LUGU.codEchipament " & vbNewLine & _
-        "			WHERE LUGU.codGrupEchipament = ' + cast(@codGrupEchipament as varchar(max)) + ' AND PU.Data = ' + cast(@PrefixPretRef as varchar(max))" & vbNewLine & _
+        "			WHERE LUGU.codGrupEchipament = ' + cast(@codGrupEchipament as varchar(max)) + ' AND PU.Data = ''' + CONVERT(varchar(30), @PrefixPretRef, 126) + ''''" & vbNewLine & _
         "			SELECT @sql = @sql + @clauzaR" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END	" & vbNewLine & _
@@ -723,6 +739,7 @@ Partial Public Class updateDBClient
         "	) " & vbNewLine & _
         "" & vbNewLine & _
         "	IF @tipIndexare = 'toate_preturile'	" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		IF @codCOR IS NULL   					" & vbNewLine & _
         "			UPDATE PretManopera SET Pret = ROUND(Pret * (1+(CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100)),4)   " & vbNewLine & _
         "			FROM PretManopera		" & vbNewLine & _
@@ -749,8 +766,10 @@ Partial Public Class updateDBClient
         "			EXEC(@sql)" & vbNewLine & _
         "			END		" & vbNewLine & _
         "" & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'preturile_referinta_actuale'" & vbNewLine & _
-        "		DECLARE @PrefixPretRef datetime  " & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
+        "		DECLARE @PrefixPretRef int  " & vbNewLine & _
         "" & vbNewLine & _
         "		SELECT @PrefixPretRef = IndexPretReferinta FROM IndexReferinta where DataPretReferinta = " & vbNewLine & _
         "			(select MAX(DataPretReferinta) from IndexReferinta)" & vbNewLine & _
@@ -765,7 +784,7 @@ Partial Public Class updateDBClient
         "							FROM PretManopera PMT INNER JOIN Manopera MT ON PMT.codManopera = MT.codManopera" & vbNewLine & _
         "								INNER JOIN Link_Manopera_COR LMTC ON  " & vbNewLine & _
         "								MT.codManopera = LMTC.codManopera" & vbNewLine & _
-        "							WHERE PMT.IndexPretReferinta = @PrefixPretRef AND LMTC.codCOR = ' + cast(@codCOR as varchar(max)) +" & vbNewLine & _
+        "							WHERE PMT.IndexPretReferinta = ' + cast(@PrefixPretRef as varchar(max)) + ' AND LMTC.codCOR = ' + cast(@codCOR as varchar(max)) +" & vbNewLine & _
         "								'AND LMTC.codCOR2 = ' + cast(@codCOR2 as varchar(max))" & vbNewLine & _
         "			SELECT @sql = @sql + @clauzaR" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
@@ -776,11 +795,13 @@ Partial Public Class updateDBClient
         "						FROM PretManopera PMT INNER JOIN Manopera MT ON PMT.codManopera = MT.codManopera" & vbNewLine & _
         "							INNER JOIN Link_Manopera_COR LMTC ON  " & vbNewLine & _
         "							MT.codManopera = LMTC.codManopera " & vbNewLine & _
-        "						WHERE IndexPretReferinta = @PrefixPretRef AND LMTC.codCOR = ' + cast(@codCOR as varchar(max))" & vbNewLine & _
+        "						WHERE IndexPretReferinta = ' + cast(@PrefixPretRef as varchar(max)) + ' AND LMTC.codCOR = ' + cast(@codCOR as varchar(max))" & vbNewLine & _
         "			SELECT @sql = @sql + @clauzaR" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END		  	 " & vbNewLine & _
+        "		END" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'preturile_referinta_maxime'" & vbNewLine & _
+        "		BEGIN" & vbNewLine & _
         "		IF @codCOR IS NULL   	" & vbNewLine & _
         "			UPDATE PretManopera SET PretManopera.Pret = ROUND(PMAX.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM PretManopera inner join " & vbNewLine & _
@@ -819,6 +840,7 @@ Partial Public Class updateDBClient
         "							group by P.codManopera) as PMAX on PretManopera.codManopera = PMAX.codManopera'" & vbNewLine & _
         "			EXEC(@sql)" & vbNewLine & _
         "			END	" & vbNewLine & _
+        "		END" & vbNewLine & _
         "" & vbNewLine
         ' Copies the prices of the latest reference set into new PretManopera rows. These staging
         ' statements compare @codCOR and @codCOR2 directly and append no clause, so @filtru has no
@@ -1000,7 +1022,7 @@ Partial Public Class updateDBClient
         "	IF @filtru = 'pret_selectat'" & vbNewLine & _
         "		SET @clauzaR = ' AND PU.codPretTransport = ' + cast(@codPretTransport as varchar(max))" & vbNewLine & _
         "	ELSE IF @filtru = 'resursa_selectata'" & vbNewLine & _
-        "		SELECT @clauzaR = ' AND PMT.codTransport = ' + cast(@codTransport as varchar(max))"
+        "		SELECT @clauzaR = ' AND PU.codTransport = ' + cast(@codTransport as varchar(max))"
         ' The previous chunk ends its last clause line without vbNewLine, so this continuation
         ' starts with one. Every chunk boundary in this method falls on a line break, so the last
         ' token of one chunk can never merge with the first token of the next.
@@ -1038,7 +1060,7 @@ Partial Public Class updateDBClient
         "	" & vbNewLine & _
         "	ELSE IF @tipIndexare = 'preturile_referinta_actuale'" & vbNewLine & _
         "		BEGIN" & vbNewLine & _
-        "		DECLARE @PrefixPretRef datetime  " & vbNewLine & _
+        "		DECLARE @PrefixPretRef int  " & vbNewLine & _
         "" & vbNewLine & _
         "		SELECT @PrefixPretRef = IndexPretReferinta FROM IndexReferinta where DataPretReferinta = " & vbNewLine & _
         "			(select MAX(DataPretReferinta) from IndexReferinta)" & vbNewLine & _
@@ -1250,7 +1272,7 @@ Partial Public Class updateDBClient
         "	IF @filtru = 'pret_selectat'" & vbNewLine & _
         "		SET @clauzaR = ' AND PU.codPretUtilaj = ' + cast(@codPretUtilaj as varchar(max))" & vbNewLine & _
         "	ELSE IF @filtru = 'resursa_selectata'" & vbNewLine & _
-        "		SELECT @clauzaR = ' AND PMT.codUtilaj = ' + cast(@codUtilaj	as varchar(max))" & vbNewLine & _
+        "		SELECT @clauzaR = ' AND PU.codUtilaj = ' + cast(@codUtilaj	as varchar(max))" & vbNewLine & _
         "	" & vbNewLine & _
         "	CREATE TABLE #Preturi   " & vbNewLine & _
         "	(   " & vbNewLine & _
@@ -1289,7 +1311,7 @@ Partial Public Class updateDBClient
         "" & vbNewLine & _
         "		IF @codGrupUtilaj IS NOT NULL " & vbNewLine & _
         " 			BEGIN			 															" & vbNewLine & _
-        "			SELECT @sql = 'UPDATE PretUtilaj SET PretUtilaj.Pret = ROUND(PretUtilaj.Pret * (1+' + CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max)) + '/100),4)" & vbNewLine & _
+        "			SELECT @sql = 'UPDATE PretUtilajOferta SET PretUtilajOferta.Pret = ROUND(PretUtilajOferta.Pret * (1+' + CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max)) + '/100),4)" & vbNewLine & _
         "							FROM         Link_Utilaj_GrupUtilaj INNER JOIN" & vbNewLine & _
         "										  Utilaj ON Link_Utilaj_GrupUtilaj.codUtilaj = Utilaj.codUtilaj INNER JOIN" & vbNewLine & _
         "										  Link_Utilaj_UtilajOferta ON Link_Utilaj_GrupUtilaj.codUtilaj = Link_Utilaj_UtilajOferta.codUtilaj INNER JOIN" & vbNewLine & _
@@ -1302,7 +1324,7 @@ Partial Public Class updateDBClient
         "			EXEC(@sql)" & vbNewLine & _
         "			END	" & vbNewLine & _
         "		ELSE" & vbNewLine & _
-        "			UPDATE PretUtilaj SET PretUtilaj.Pret = ROUND(PretUtilaj.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
+        "			UPDATE PretUtilajOferta SET PretUtilajOferta.Pret = ROUND(PretUtilajOferta.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM         Link_Utilaj_GrupUtilaj INNER JOIN" & vbNewLine & _
         "						  Utilaj ON Link_Utilaj_GrupUtilaj.codUtilaj = Utilaj.codUtilaj INNER JOIN" & vbNewLine & _
         "						  Link_Utilaj_UtilajOferta ON Link_Utilaj_GrupUtilaj.codUtilaj = Link_Utilaj_UtilajOferta.codUtilaj INNER JOIN" & vbNewLine & _
@@ -1336,7 +1358,7 @@ Partial Public Class updateDBClient
         "		BEGIN" & vbNewLine & _
         "		IF @codGrupUtilaj IS NOT NULL  " & vbNewLine & _
         "			BEGIN			 															" & vbNewLine & _
-        "			SELECT @sql = 'UPDATE PretUtilaj SET PretUtilaj.Pret = ROUND(PretUtilaj.Pret * (1+' + CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max)) + '/100),4)" & vbNewLine & _
+        "			SELECT @sql = 'UPDATE PretUtilajOferta SET PretUtilajOferta.Pret = ROUND(PretUtilajOferta.Pret * (1+' + CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max)) + '/100),4)" & vbNewLine & _
         "							FROM         Link_Utilaj_GrupUtilaj INNER JOIN" & vbNewLine & _
         "										  Utilaj ON Link_Utilaj_GrupUtilaj.codUtilaj = Utilaj.codUtilaj INNER JOIN" & vbNewLine & _
         "										  Link_Utilaj_UtilajOferta ON Link_Utilaj_GrupUtilaj.codUtilaj = Link_Utilaj_UtilajOferta.codUtilaj INNER JOIN" & vbNewLine & _
@@ -1349,7 +1371,7 @@ Partial Public Class updateDBClient
         "			EXEC(@sql)" & vbNewLine & _
         "			END	" & vbNewLine & _
         "		ELSE" & vbNewLine & _
-        "			UPDATE PretUtilaj SET PretUtilaj.Pret = ROUND(PretUtilaj.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
+        "			UPDATE PretUtilajOferta SET PretUtilajOferta.Pret = ROUND(PretUtilajOferta.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM         Link_Utilaj_GrupUtilaj INNER JOIN" & vbNewLine & _
         "						  Utilaj ON Link_Utilaj_GrupUtilaj.codUtilaj = Utilaj.codUtilaj INNER JOIN" & vbNewLine & _
         "						  Link_Utilaj_UtilajOferta ON Link_Utilaj_GrupUtilaj.codUtilaj = Link_Utilaj_UtilajOferta.codUtilaj INNER JOIN" & vbNewLine & _
@@ -1412,7 +1434,7 @@ Partial Public Class updateDBClient
         "	else IF @tipIndexare = 'preturile_favorite_actuale'" & vbNewLine & _
         "		IF @codGrupUtilaj IS NOT NULL " & vbNewLine & _
         "			BEGIN			 															" & vbNewLine & _
-        "			SELECT @sql = 'UPDATE PretMaterialOferta SET PretMaterialOferta.Pret = ROUND(PMAX.Pret * (1+ ' + CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max)) + '/100),4)   " & vbNewLine & _
+        "			SELECT @sql = 'UPDATE PretUtilajOferta SET PretUtilajOferta.Pret = ROUND(PMAX.Pret * (1+ ' + CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max)) + '/100),4)   " & vbNewLine & _
         "							FROM PretUtilajOferta inner join " & vbNewLine & _
         "							(select MAX(Data) as Data, P.codUtilajOferta, Max(Pret) as Pret" & vbNewLine & _
         "							from" & vbNewLine & _
@@ -1428,7 +1450,7 @@ Partial Public Class updateDBClient
         "			EXEC(@sql)" & vbNewLine & _
         "			END	" & vbNewLine & _
         "		ELSE" & vbNewLine & _
-        "			UPDATE PretMaterialOferta SET PretMaterialOferta.Pret = ROUND(PMAX.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
+        "			UPDATE PretUtilajOferta SET PretUtilajOferta.Pret = ROUND(PMAX.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM PretUtilajOferta inner join " & vbNewLine & _
         "			(select MAX(Data) as Data, P.codUtilajOferta, Max(Pret) as Pret" & vbNewLine & _
         "			from" & vbNewLine & _
@@ -1443,7 +1465,7 @@ Partial Public Class updateDBClient
         "	ELSE IF @tipIndexare = 'preturile_favorite_maxime'" & vbNewLine & _
         "		IF @codGrupUtilaj IS NOT NULL " & vbNewLine & _
         "			BEGIN			 															" & vbNewLine & _
-        "			SELECT @sql = 'UPDATE PretMaterialOferta SET PretMaterialOferta.Pret = ROUND(PMAX.Pret * (1+ ' + CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max)) + '/100),4)   " & vbNewLine & _
+        "			SELECT @sql = 'UPDATE PretUtilajOferta SET PretUtilajOferta.Pret = ROUND(PMAX.Pret * (1+ ' + CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max)) + '/100),4)   " & vbNewLine & _
         "							FROM PretUtilajOferta inner join " & vbNewLine & _
         "							(select Max(Pret) as Pret, P.codUtilajOferta" & vbNewLine & _
         "							from" & vbNewLine & _
@@ -1459,7 +1481,7 @@ Partial Public Class updateDBClient
         "			EXEC(@sql)" & vbNewLine & _
         "			END	" & vbNewLine & _
         "		ELSE" & vbNewLine & _
-        "			UPDATE PretMaterialOferta SET PretMaterialOferta.Pret = ROUND(PMAX.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
+        "			UPDATE PretUtilajOferta SET PretUtilajOferta.Pret = ROUND(PMAX.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbNewLine & _
         "			FROM PretUtilajOferta inner join " & vbNewLine & _
         "			(select  Max(Pret) as Pret, P.codUtilajOferta" & vbNewLine & _
         "			from" & vbNewLine & _
