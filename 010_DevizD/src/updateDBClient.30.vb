@@ -28,6 +28,7 @@ Partial Public Class updateDBClient
                 "AS   " & vbCrLf & _
                 "BEGIN    " & vbCrLf & _
                 "	DECLARE @clauzaR varchar(max)" & vbCrLf & _
+                "	SET @clauzaR = ''" & vbCrLf & _
                 "	IF @filtru = 'pret_selectat'" & vbCrLf & _
                 "		SET @clauzaR = ' AND PU.codPretAuto = ' + cast(@codPretAuto as varchar(max))" & vbCrLf & _
                 "	ELSE IF @filtru = 'resursa_selectata'" & vbCrLf & _
@@ -57,7 +58,7 @@ Partial Public Class updateDBClient
                 "			EXEC(@sql)" & vbCrLf & _
                 "			END	" & vbCrLf & _
                 "		ELSE" & vbCrLf & _
-                "			UPDATE PU SET PU.Pret = ROUND(PU.Pret * (1+CAST(CAST(@ValoareIndexare AS decimal(10,5)) AS varchar(max))/100),4)   " & vbCrLf & _
+                "			UPDATE PU SET PU.Pret = ROUND(PU.Pret * (1+CAST(@ValoareIndexare AS decimal(10,5))/100),4)   " & vbCrLf & _
                 "				FROM PretAuto PU INNER JOIN ParcAuto U ON PU.codAuto = U.codAuto" & vbCrLf & _
                 "					INNER JOIN Link_ParcAuto_GrupParcAuto LUGU ON  " & vbCrLf & _
                 "					U.codAuto = LUGU.codParcAuto 					" & vbCrLf & _
@@ -65,7 +66,7 @@ Partial Public Class updateDBClient
                 "	" & vbCrLf & _
                 "	ELSE IF @tipIndexare = 'preturile_referinta_actuale'" & vbCrLf & _
                 "		BEGIN" & vbCrLf & _
-                "		DECLARE @PrefixPretRef datetime  " & vbCrLf & vbCrLf & _
+                "		DECLARE @PrefixPretRef int  " & vbCrLf & vbCrLf & _
                 "		SELECT @PrefixPretRef = IndexPretReferinta FROM IndexReferinta where DataPretReferinta = " & vbCrLf & _
                 "			(select MAX(DataPretReferinta) from IndexReferinta)" & vbCrLf & vbCrLf & _
                 "		IF @codGrupParcAuto IS NOT NULL " & vbCrLf & _
@@ -96,7 +97,7 @@ Partial Public Class updateDBClient
                 "							(SELECT     PU.codAuto, PU.Pret as Pret" & vbCrLf & _
                 "							FROM         PretAuto PU INNER JOIN" & vbCrLf & _
                 "												  ParcAuto ON PU.codAuto = ParcAuto.codAuto INNER JOIN" & vbCrLf & _
-                "												  Link_ParcAuto_GrupParcAuto ON ParcAuto.codAuto = Link_ParcAuto_GrupParcAuto.codAuto " & vbCrLf & _
+                "												  Link_ParcAuto_GrupParcAuto ON ParcAuto.codAuto = Link_ParcAuto_GrupParcAuto.codParcAuto " & vbCrLf & _
                 "							where Link_ParcAuto_GrupParcAuto.codGrupParcAuto = ' + cast(@codGrupParcAuto as varchar(max)) + @clauzaR + ') as P" & vbCrLf & _
                 "							group by P.codAuto) as PMAX on PretAuto.codAuto = PMAX.codAuto'		" & vbCrLf & _
                 "			EXEC(@sql)" & vbCrLf & _
@@ -140,14 +141,14 @@ Partial Public Class updateDBClient
                 "			END	" & vbCrLf & _
                 "		ELSE" & vbCrLf & _
                 "			INSERT INTO #Preturi   " & vbCrLf & _
-                "			SELECT PU.codPretAuto,PU.codAuto,PU.Data,PU.Data,   " & vbCrLf & _
+                "			SELECT PU.codPretAuto,PU.codAuto,PU.Data,NULL,   " & vbCrLf & _
                 "				PU.Moneda, PU.Pret" & vbCrLf & _
                 "			FROM PretAuto PU INNER JOIN   " & vbCrLf & _
                 "				ParcAuto U ON PU.codAuto = U.codAuto INNER JOIN   " & vbCrLf & _
                 "				Link_ParcAuto_GrupParcAuto LUGU ON U.codAuto = LUGU.codParcAuto" & vbCrLf & _
                 "			WHERE PU.Data = @PrefixPretRef			" & vbCrLf & _
                 vbCrLf & _
-                "		DECLARE cursor_inserarePreturiNoi CURSOR FAST_FORWARD FOR   " & vbCrLf & _
+                "		DECLARE cursor_inserarePreturiNoi CURSOR LOCAL FAST_FORWARD FOR   " & vbCrLf & _
                 "			SELECT * FROM #Preturi   " & vbCrLf & _
                 "			   " & vbCrLf & _
                 "			OPEN cursor_inserarePreturiNoi   " & vbCrLf & _
@@ -187,7 +188,7 @@ Partial Public Class updateDBClient
                 "				(SELECT     PU.codAuto, PU.Pret as Pret" & vbCrLf & _
                 "				FROM         PretAuto PU INNER JOIN" & vbCrLf & _
                 "									  ParcAuto ON PU.codAuto = ParcAuto.codAuto INNER JOIN" & vbCrLf & _
-                "									  Link_ParcAuto_GrupParcAuto ON ParcAuto.codAuto = Link_ParcAuto_GrupParcAuto.codAuto " & vbCrLf & _
+                "									  Link_ParcAuto_GrupParcAuto ON ParcAuto.codAuto = Link_ParcAuto_GrupParcAuto.codParcAuto " & vbCrLf & _
                 "				where Link_ParcAuto_GrupParcAuto.codGrupParcAuto = ' + cast(@codGrupParcAuto as varchar(max)) + @clauzaR + ') as P" & vbCrLf & _
                 "				group by P.codAuto) as PMAX on PretAuto.codAuto = PMAX.codAuto'		" & vbCrLf & _
                 "			EXEC(@sql)" & vbCrLf & _
@@ -195,7 +196,7 @@ Partial Public Class updateDBClient
                 "		ELSE" & vbCrLf & _
                 "			INSERT INTO #Preturi   " & vbCrLf & _
                 "			SELECT PretAuto.codPretAuto,PretAuto.codAuto,PretAuto.Data," & vbCrLf & _
-                "					PretAuto.Moneda, PretAuto.Pret   " & vbCrLf & _
+                "					NULL, PretAuto.Moneda, PretAuto.Pret   " & vbCrLf & _
                 "			FROM PretAuto inner join " & vbCrLf & _
                 "			(select MAX(Pret) as Pret, P.codAuto" & vbCrLf & _
                 "			from" & vbCrLf & _
@@ -205,7 +206,7 @@ Partial Public Class updateDBClient
                 "								  Link_ParcAuto_GrupParcAuto ON ParcAuto.codAuto = Link_ParcAuto_GrupParcAuto.codParcAuto) as P" & vbCrLf & _
                 "			group by P.codAuto) as PMAX on PretAuto.codAuto = PMAX.codAuto " & vbCrLf & _
                 vbCrLf & _
-                "		DECLARE cursor_inserarePreturiNoi CURSOR FAST_FORWARD FOR   " & vbCrLf & _
+                "		DECLARE cursor_inserarePreturiNoi CURSOR LOCAL FAST_FORWARD FOR   " & vbCrLf & _
                 "		SELECT * FROM #Preturi   " & vbCrLf & _
                 "		   " & vbCrLf & _
                 "		OPEN cursor_inserarePreturiNoi   " & vbCrLf & _
@@ -646,7 +647,7 @@ Partial Public Class updateDBClient
                 "		end" & vbCrLf & _
                 "	ELSE IF @tipIndexare = 'preturile_referinta_actuale'" & vbCrLf & _
                 "		begin" & vbCrLf & _
-                "		DECLARE @PrefixPretRef datetime  " & vbCrLf & vbCrLf & _
+                "		DECLARE @PrefixPretRef int  " & vbCrLf & vbCrLf & _
                 "		SELECT @PrefixPretRef = IndexPretReferinta FROM IndexReferinta where DataPretReferinta = " & vbCrLf & _
                 "			(select MAX(DataPretReferinta) from IndexReferinta)" & vbCrLf & vbCrLf & _
                 "		IF @codCOR =-1   	 " & vbCrLf & _
@@ -659,7 +660,7 @@ Partial Public Class updateDBClient
                 "							FROM PretManopera PMT INNER JOIN Manopera MT ON PMT.codManopera = MT.codManopera" & vbCrLf & _
                 "								INNER JOIN Link_Manopera_COR LMTC ON  " & vbCrLf & _
                 "								MT.codManopera = LMTC.codManopera" & vbCrLf & _
-                "							WHERE PMT.IndexPretReferinta = @PrefixPretRef AND LMTC.codCOR = ' + cast(@codCOR as varchar(max)) +" & vbCrLf & _
+                "							WHERE PMT.IndexPretReferinta = ' + cast(@PrefixPretRef as varchar(max)) + ' AND LMTC.codCOR = ' + cast(@codCOR as varchar(max)) +" & vbCrLf & _
                 "								'AND LMTC.codCOR2 = ' + cast(@codCOR2 as varchar(max))" & vbCrLf & _
                 "			SELECT @sql = @sql + @clauzaR" & vbCrLf & _
                 "			EXEC(@sql)" & vbCrLf & _
@@ -670,7 +671,7 @@ Partial Public Class updateDBClient
                 "						FROM PretManopera PMT INNER JOIN Manopera MT ON PMT.codManopera = MT.codManopera" & vbCrLf & _
                 "							INNER JOIN Link_Manopera_COR LMTC ON  " & vbCrLf & _
                 "							MT.codManopera = LMTC.codManopera " & vbCrLf & _
-                "						WHERE IndexPretReferinta = @PrefixPretRef AND LMTC.codCOR = ' + cast(@codCOR as varchar(max))" & vbCrLf & _
+                "						WHERE IndexPretReferinta = ' + cast(@PrefixPretRef as varchar(max)) + ' AND LMTC.codCOR = ' + cast(@codCOR as varchar(max))" & vbCrLf & _
                 "			SELECT @sql = @sql + @clauzaR" & vbCrLf & _
                 "			EXEC(@sql)" & vbCrLf & _
                 "			END	" & vbCrLf & _
@@ -753,7 +754,7 @@ Partial Public Class updateDBClient
                 "					MT.codManopera = LMTC.codManopera" & vbCrLf & _
                 "				WHERE PMT.IndexPretReferinta = @PrefixPretRef AND LMTC.codCOR = @codCOR					" & vbCrLf & _
                 vbCrLf & _
-                "		DECLARE cursor_inserarePreturiNoi CURSOR FAST_FORWARD FOR   " & vbCrLf & _
+                "		DECLARE cursor_inserarePreturiNoi CURSOR LOCAL FAST_FORWARD FOR   " & vbCrLf & _
                 "			SELECT * FROM #Preturi   " & vbCrLf & _
                 "			   " & vbCrLf & _
                 "			OPEN cursor_inserarePreturiNoi   " & vbCrLf & _
@@ -768,7 +769,7 @@ Partial Public Class updateDBClient
                 "				FROM PretManopera" & vbCrLf & _
                 "				WHERE codPretManopera > 50000000   " & vbCrLf & _
                 "   " & vbCrLf & _
-                "				IF @codPrNou =-1   " & vbCrLf & _
+                "				IF @codPrNou IS NULL   " & vbCrLf & _
                 "					SET @codPrNou = 500000001   " & vbCrLf & _
                 "				ELSE   " & vbCrLf & _
                 "					SET @codPrNou = @codPrNou + 1   " & vbCrLf & _
@@ -827,7 +828,7 @@ Partial Public Class updateDBClient
                 "			EXEC(@sql)" & vbCrLf & _
                 "			END	" & vbCrLf & _
                 vbCrLf & _
-                "		DECLARE cursor_inserarePreturiNoi CURSOR FAST_FORWARD FOR   " & vbCrLf & _
+                "		DECLARE cursor_inserarePreturiNoi CURSOR LOCAL FAST_FORWARD FOR   " & vbCrLf & _
                 "		SELECT * FROM #Preturi   " & vbCrLf & _
                 "		   " & vbCrLf & _
                 "		OPEN cursor_inserarePreturiNoi   " & vbCrLf & _
@@ -842,7 +843,7 @@ Partial Public Class updateDBClient
                 "			FROM PretManopera" & vbCrLf & _
                 "			WHERE codPretManopera > 50000000   " & vbCrLf & _
                 vbCrLf & _
-                "			IF @codPrNou =-1   " & vbCrLf & _
+                "			IF @codPrNou IS NULL   " & vbCrLf & _
                 "				SET @codPrNou = 500000001   " & vbCrLf & _
                 "			ELSE   " & vbCrLf & _
                 "				SET @codPrNou = @codPrNou + 1   " & vbCrLf & _
@@ -918,7 +919,7 @@ Partial Public Class updateDBClient
                 "	" & vbCrLf & _
                 "	ELSE IF @tipIndexare = 'preturile_referinta_actuale'" & vbCrLf & _
                 "		BEGIN" & vbCrLf & _
-                "		DECLARE @PrefixPretRef datetime  " & vbCrLf & vbCrLf & _
+                "		DECLARE @PrefixPretRef int  " & vbCrLf & vbCrLf & _
                 "		SELECT @PrefixPretRef = IndexPretReferinta FROM IndexReferinta where DataPretReferinta = " & vbCrLf & _
                 "			(select MAX(DataPretReferinta) from IndexReferinta)" & vbCrLf & vbCrLf & _
                 "		IF @codGrupTransport IS NOT NULL " & vbCrLf & _
@@ -999,7 +1000,7 @@ Partial Public Class updateDBClient
                 "				Link_Transport_GrupTransport LUGU ON U.codTransport = LUGU.codTransport" & vbCrLf & _
                 "			WHERE PU.IndexPretReferinta = @PrefixPretRef			" & vbCrLf & _
                 vbCrLf & _
-                "		DECLARE cursor_inserarePreturiNoi CURSOR FAST_FORWARD FOR   " & vbCrLf & _
+                "		DECLARE cursor_inserarePreturiNoi CURSOR LOCAL FAST_FORWARD FOR   " & vbCrLf & _
                 "			SELECT * FROM #Preturi   " & vbCrLf & _
                 "			   " & vbCrLf & _
                 "			OPEN cursor_inserarePreturiNoi   " & vbCrLf & _
@@ -1057,7 +1058,7 @@ Partial Public Class updateDBClient
                 "								  Link_Transport_GrupTransport ON Transport.codTransport = Link_Transport_GrupTransport.codTransport) as P" & vbCrLf & _
                 "			group by P.codTransport) as PMAX on PretTransport.codTransport = PMAX.codTransport " & vbCrLf & _
                 vbCrLf & _
-                "		DECLARE cursor_inserarePreturiNoi CURSOR FAST_FORWARD FOR   " & vbCrLf & _
+                "		DECLARE cursor_inserarePreturiNoi CURSOR LOCAL FAST_FORWARD FOR   " & vbCrLf & _
                 "		SELECT * FROM #Preturi   " & vbCrLf & _
                 "		   " & vbCrLf & _
                 "		OPEN cursor_inserarePreturiNoi   " & vbCrLf & _
