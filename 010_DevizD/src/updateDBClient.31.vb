@@ -354,11 +354,15 @@ VALUES     (1, 5, 'Volum', '2*([L]+[l])*[H]', 'V', 'mc')"
                 "				--cifre_romane_mici = 3" & vbCrLf & _
                 "				--cifre_romane_mari = 4" & vbCrLf & _
                 "				if @tip_WBS = 0" & vbCrLf & _
+                "				begin" & vbCrLf & _
                 "					update Structura set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
                 "						--Daca e DEVIZ" & vbCrLf & _
                 "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+                "					begin" & vbCrLf & _
                 "						update Deviz set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
                 "						UPDATE Structura SET WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+                "					end" & vbCrLf & _
+                "				end" & vbCrLf & _
                 "						" & vbCrLf & _
                 "				if @tip_WBS = 1 or @tip_WBS = 2" & vbCrLf & _
                 "				begin" & vbCrLf & _
@@ -374,8 +378,10 @@ VALUES     (1, 5, 'Volum', '2*([L]+[l])*[H]', 'V', 'mc')"
                 "					update Structura set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
                 "					--Daca e DEVIZ" & vbCrLf & _
                 "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+                "					begin" & vbCrLf & _
                 "						update Deviz set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
                 "						UPDATE Structura SET WBS = @wbsParinte + @wbs_nou where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+                "					end" & vbCrLf & _
                 "				end" & vbCrLf & _
                 "				if @tip_WBS = 3 or @tip_WBS = 4" & vbCrLf & _
                 "				begin" & vbCrLf & _
@@ -388,8 +394,10 @@ VALUES     (1, 5, 'Volum', '2*([L]+[l])*[H]', 'V', 'mc')"
                 "					update Structura set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
                 "					--Daca e DEVIZ" & vbCrLf & _
                 "					if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+                "					begin" & vbCrLf & _
                 "						update Deviz set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
                 "						UPDATE Structura SET WBS = @wbsParinte + @wbs_nou where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+                "					end" & vbCrLf & _
                 "				end" & vbCrLf & _
                 "			end" & vbCrLf & _
                 "		end		" & vbCrLf & _
