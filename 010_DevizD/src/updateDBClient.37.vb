@@ -148,7 +148,7 @@ Partial Public Class updateDBClient
     Private Sub sesiunea_110_0006____110_0007_Garvaza_ProceduraStocata_scrieDataPrefixPretReferintaInVersiune()
         Dim sql As String
         ' The date is cut to the first day of its month before the prefix is computed. For
-        ' example, 2009-07-15 becomes '2009-7-01'.
+        ' example, 2009-07-15 becomes 2009-07-01.
         sql = "CREATE PROCEDURE [dbo].[scrieDataPrefixPretReferintaInVersiune] " & vbCrLf & _
                 "	@Data datetime " & vbCrLf & _
                 "AS " & vbCrLf & _
@@ -157,8 +157,7 @@ Partial Public Class updateDBClient
                 "	SET NOCOUNT ON; " & vbCrLf & _
                 " " & vbCrLf & _
                 "    -- se formateaza data sa fie de forma 01.ll.aaaa " & vbCrLf & _
-                "	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +  " & vbCrLf & _
-                "			CAST(MONTH(@Data) as varchar) + '-01' as datetime)	 " & vbCrLf & _
+                "	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0)	 " & vbCrLf & _
                 " " & vbCrLf & _
                 "	-- calcul prefix nou " & vbCrLf & _
                 "	UPDATE Versiune SET DataPretRef = @Data, PrefixPretRef = dbo.getPrefixDataIndiceCAEN(@Data) " & vbCrLf & _
