@@ -514,7 +514,7 @@ vbTab & "SELECT @codEchipament " & vbCrLf & _
                 Return sesiunea_120____121("120.0001")
 
             Case "120.0001"
-                sesiunea_LansareVersiune122()
+                sesiunea_LansareVersiune121()
                 Return sesiunea_120____121("121")
 
             Case "121"
