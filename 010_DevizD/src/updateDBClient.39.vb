@@ -128,10 +128,12 @@ Partial Public Class updateDBClient
 "			--cifre_romane_mici = 3" & vbCrLf & _
 "			--cifre_romane_mari = 4" & vbCrLf & _
 "			if @tip_WBS = 0" & vbCrLf & _
+"			begin" & vbCrLf & _
 "				update Structura set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
 "				--Daca e DEVIZ" & vbCrLf & _
 "				if @nivel = 1001  or @nivel=1005 " & vbCrLf & _
 "					update Deviz set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
+"			end" & vbCrLf & _
 "			if @tip_WBS = 1 or @tip_WBS = 2" & vbCrLf & _
 "			begin" & vbCrLf & _
 "				set @wbs_nou = ''" & vbCrLf & _
