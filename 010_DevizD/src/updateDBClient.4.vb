@@ -378,6 +378,8 @@ Partial Public Class updateDBClient
 "				FETCH NEXT FROM cursor_inserarePreturiNoi " & vbCrLf & _
 "				INTO @codMatOf, @codPrMatOf, @pr, @dt, @mon " & vbCrLf & _
 "			END  -- WHILE " & vbCrLf & _
+"			CLOSE cursor_inserarePreturiNoi " & vbCrLf & _
+"			DEALLOCATE cursor_inserarePreturiNoi " & vbCrLf & _
 " " & vbCrLf & _
 "		END -- ELSE " & vbCrLf & _
 "	END -- IF " & vbCrLf & _
@@ -438,6 +440,8 @@ Partial Public Class updateDBClient
 "				FETCH NEXT FROM cursor_inserarePreturiNoi " & vbCrLf & _
 "				INTO @codMatOf, @codPrMatOf, @pr, @dt, @mon " & vbCrLf & _
 "			END  -- WHILE " & vbCrLf & _
+"			CLOSE cursor_inserarePreturiNoi " & vbCrLf & _
+"			DEALLOCATE cursor_inserarePreturiNoi " & vbCrLf & _
 " " & vbCrLf & _
 "		END -- ELSE " & vbCrLf & _
 "		 " & vbCrLf & _
