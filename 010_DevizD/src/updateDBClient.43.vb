@@ -452,8 +452,8 @@ Partial Public Class updateDBClient
 		  codDeviz       bigint   NOT NULL
 		, codDevizSursa  bigint   NOT NULL
 		, dataBlocare    datetime     NULL
-		, numeCalculator bigint       NULL
-		, numeUtilizator bigint       NULL
+		, numeCalculator varchar(MAX) NULL
+		, numeUtilizator varchar(MAX) NULL
 		CONSTRAINT PK_EditariDevize PRIMARY KEY CLUSTERED 
 		(
 			codDeviz ASC
