@@ -837,7 +837,7 @@ Partial Public Class updateDBClient
               " ON DELETE CASCADE"
         _NrLiniiAfectate = Me.executeNonQuery(sql)
 
-        sql = " ALTER TABLE [dbo].[ComparativInvestitii] CHECK CONSTRAINT [FK_ComparativInvestitii_Structura]"
+        sql = " ALTER TABLE [dbo].[ComparativInvestitiiStructura] CHECK CONSTRAINT [FK_ComparativInvestitiiStructura_Structura]"
         _NrLiniiAfectate = Me.executeNonQuery(sql)
     End Sub
 
