@@ -345,25 +345,22 @@ Partial Public Class updateDBClient
     End Function
     Private Sub sesiunea_235_0000____235_0001_Melrerix_ModificareTriggereVarianteNormeCompuse()
 
-        ' These are the triggers created in step 233.0001, changed only by TOP 1. A scalar
+        ' These are the triggers created in step 233.0001, changed to count per chapter. A scalar
         ' subquery that yields more than one row raises an error, and any insert or delete of
-        ' several rows would yield more than one. With TOP 1, the whole count of the statement is
-        ' charged to the chapter of a single joined row.
+        ' several rows would yield more than one. Grouping by chapter charges each chapter with
+        ' the rows of its own articles.
         Dim comanda As String = "ALTER TRIGGER [dbo].[AdaugatVarianta]" & vbCrLf & _
             "ON [dbo].[Variante]" & vbCrLf & _
             vbCrLf & _
             vbTab & "AFTER INSERT" & vbCrLf & _
             vbTab & "AS" & vbCrLf & _
-            "Declare @codCapitol bigint" & vbCrLf & _
-            "select @codCapitol = (SELECT TOP 1     Articole.codCapitol" & vbCrLf & _
-            "FROM         Articole INNER JOIN" & vbCrLf & _
-            "                      inserted ON Articole.codArticol = inserted.codArticol)" & vbCrLf & _
-            "declare @numarInregistrari bigint" & vbCrLf & _
-            "select @numarInregistrari = (SELECT COUNT(codVarianta) FROM inserted)" & vbCrLf & _
-            vbCrLf & _
             "UPDATE    Capitole" & vbCrLf & _
-            "SET              numarNorme = ISNULL(numarNorme, 0) + @numarInregistrari" & vbCrLf & _
-            "WHERE     (codCapitol = @codCapitol)"
+            "SET              numarNorme = ISNULL(numarNorme, 0) + qNorme.numarInregistrari" & vbCrLf & _
+            "FROM         Capitole INNER JOIN" & vbCrLf & _
+            "                      (SELECT     Articole.codCapitol, COUNT(inserted.codVarianta) AS numarInregistrari" & vbCrLf & _
+            "FROM         Articole INNER JOIN" & vbCrLf & _
+            "                      inserted ON Articole.codArticol = inserted.codArticol" & vbCrLf & _
+            "GROUP BY Articole.codCapitol) AS qNorme ON Capitole.codCapitol = qNorme.codCapitol"
         executeNonQuery(comanda)
 
         comanda = "ALTER TRIGGER [dbo].[StersVarianta]" & vbCrLf & _
@@ -371,16 +368,13 @@ Partial Public Class updateDBClient
             vbCrLf & _
             vbTab & "AFTER DELETE" & vbCrLf & _
             vbTab & "AS" & vbCrLf & _
-            "Declare @codCapitol bigint" & vbCrLf & _
-            "select @codCapitol = (SELECT TOP 1     Articole.codCapitol" & vbCrLf & _
-            "FROM         Articole INNER JOIN" & vbCrLf & _
-            "                      deleted ON Articole.codArticol = deleted.codArticol)" & vbCrLf & _
-            "declare @numarInregistrari bigint" & vbCrLf & _
-            "select @numarInregistrari = (SELECT COUNT(codVarianta) FROM deleted)" & vbCrLf & _
-            vbCrLf & _
             "UPDATE    Capitole" & vbCrLf & _
-            "SET              numarNorme = ISNULL(numarNorme, 1) - @numarInregistrari" & vbCrLf & _
-            "WHERE     (codCapitol = @codCapitol)"
+            "SET              numarNorme = ISNULL(numarNorme, 1) - qNorme.numarInregistrari" & vbCrLf & _
+            "FROM         Capitole INNER JOIN" & vbCrLf & _
+            "                      (SELECT     Articole.codCapitol, COUNT(deleted.codVarianta) AS numarInregistrari" & vbCrLf & _
+            "FROM         Articole INNER JOIN" & vbCrLf & _
+            "                      deleted ON Articole.codArticol = deleted.codArticol" & vbCrLf & _
+            "GROUP BY Articole.codCapitol) AS qNorme ON Capitole.codCapitol = qNorme.codCapitol"
         executeNonQuery(comanda)
 
 
@@ -389,16 +383,13 @@ Partial Public Class updateDBClient
             vbCrLf & _
             vbTab & "AFTER INSERT" & vbCrLf & _
             vbTab & "AS" & vbCrLf & _
-            "Declare @codCapitol bigint" & vbCrLf & _
-            "select @codCapitol = (SELECT TOP 1     Articole.codCapitol" & vbCrLf & _
-            "FROM         Articole INNER JOIN" & vbCrLf & _
-            "                      inserted ON Articole.codArticol = inserted.codArticol)" & vbCrLf & _
-            "declare @numarInregistrari bigint" & vbCrLf & _
-            "select @numarInregistrari = (SELECT COUNT(codNormaCompusa) FROM inserted)" & vbCrLf & _
-            vbCrLf & _
             "UPDATE    Capitole" & vbCrLf & _
-            "SET              numarNorme = ISNULL(numarNorme, 0) + @numarInregistrari" & vbCrLf & _
-            "WHERE     (codCapitol = @codCapitol)"
+            "SET              numarNorme = ISNULL(numarNorme, 0) + qNorme.numarInregistrari" & vbCrLf & _
+            "FROM         Capitole INNER JOIN" & vbCrLf & _
+            "                      (SELECT     Articole.codCapitol, COUNT(inserted.codNormaCompusa) AS numarInregistrari" & vbCrLf & _
+            "FROM         Articole INNER JOIN" & vbCrLf & _
+            "                      inserted ON Articole.codArticol = inserted.codArticol" & vbCrLf & _
+            "GROUP BY Articole.codCapitol) AS qNorme ON Capitole.codCapitol = qNorme.codCapitol"
         executeNonQuery(comanda)
 
         comanda = "ALTER TRIGGER [dbo].[StersNormaCompusa]" & vbCrLf & _
@@ -406,16 +397,13 @@ Partial Public Class updateDBClient
             vbCrLf & _
             vbTab & "AFTER DELETE" & vbCrLf & _
             vbTab & "AS" & vbCrLf & _
-            "Declare @codCapitol bigint" & vbCrLf & _
-            "select @codCapitol = (SELECT TOP 1     Articole.codCapitol" & vbCrLf & _
-            "FROM         Articole INNER JOIN" & vbCrLf & _
-            "                      deleted ON Articole.codArticol = deleted.codArticol)" & vbCrLf & _
-            "declare @numarInregistrari bigint" & vbCrLf & _
-            "select @numarInregistrari = (SELECT COUNT(codNormaCompusa) FROM deleted)" & vbCrLf & _
-            vbCrLf & _
             "UPDATE    Capitole" & vbCrLf & _
-            "SET              numarNorme = ISNULL(numarNorme, 1) - @numarInregistrari" & vbCrLf & _
-            "WHERE     (codCapitol = @codCapitol)"
+            "SET              numarNorme = ISNULL(numarNorme, 1) - qNorme.numarInregistrari" & vbCrLf & _
+            "FROM         Capitole INNER JOIN" & vbCrLf & _
+            "                      (SELECT     Articole.codCapitol, COUNT(deleted.codNormaCompusa) AS numarInregistrari" & vbCrLf & _
+            "FROM         Articole INNER JOIN" & vbCrLf & _
+            "                      deleted ON Articole.codArticol = deleted.codArticol" & vbCrLf & _
+            "GROUP BY Articole.codCapitol) AS qNorme ON Capitole.codCapitol = qNorme.codCapitol"
         executeNonQuery(comanda)
 
 
