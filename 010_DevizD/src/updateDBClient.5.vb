@@ -238,7 +238,7 @@ Partial Public Class updateDBClient
                 vbTab & "@CuvantGrupa varchar(255) " & vbCrLf & _
                 "AS " & vbCrLf & _
                 "BEGIN " & vbCrLf & _
-                vbTab & "DECLARE cursor_manopera CURSOR FAST_FORWARD FOR " & vbCrLf & _
+                vbTab & "DECLARE cursor_manopera CURSOR LOCAL FAST_FORWARD FOR " & vbCrLf & _
                 vbTab & vbTab & "SELECT Manopera.codManopera FROM Manopera INNER JOIN Link_BazaPret_Manopera ON  " & vbCrLf & _
                 vbTab & vbTab & vbTab & "Manopera.codManopera = Link_BazaPret_Manopera.codManopera  " & vbCrLf & _
                 vbTab & vbTab & "WHERE Link_BazaPret_Manopera.codBazaPret = @codBazaPret AND Denumire LIKE @CuvantGrupa+'%' " & vbCrLf & _
@@ -304,7 +304,7 @@ Partial Public Class updateDBClient
                 vbTab & "@Moneda varchar(255) " & vbCrLf & _
                 "AS " & vbCrLf & _
                 "BEGIN " & vbCrLf & _
-                vbTab & "DECLARE cursor_manopera CURSOR FAST_FORWARD FOR " & vbCrLf & _
+                vbTab & "DECLARE cursor_manopera CURSOR LOCAL FAST_FORWARD FOR " & vbCrLf & _
                 vbTab & vbTab & "SELECT codManopera FROM Link_BazaPret_Manopera  " & vbCrLf & _
                 vbTab & vbTab & "WHERE Link_BazaPret_Manopera.codBazaPret = @codBazaPret  " & vbCrLf & _
                 vbTab & " " & vbCrLf & _
