@@ -23,7 +23,11 @@ Partial Public Class updateDBClient
         vbTab & "DISABLE TRIGGER DBO.[UPDATEWBSStructura] ON dbo.Structura;" & vbCrLf & _
         vbTab & "SET NOCOUNT ON;" & vbCrLf & _
         vbTab & "DECLARE @codStructura bigint" & vbCrLf & _
-        vbTab & "SELECT @codStructura = max(codStructura) FROM inserted" & vbCrLf & vbCrLf & _
+        vbTab & "DECLARE cursorul CURSOR FOR SELECT codStructura FROM inserted ORDER BY codStructura" & vbCrLf & _
+        vbTab & "open cursorul" & vbCrLf & _
+        vbTab & "FETCH cursorul into @codStructura" & vbCrLf & _
+        vbTab & "while (@@fetch_status=0)" & vbCrLf & _
+        vbTab & "begin" & vbCrLf & vbCrLf & _
         vbTab & "DECLARE @debug varchar(255)" & vbCrLf & _
         vbCrLf & _
         vbTab & "DECLARE @nivel bigint" & vbCrLf & _
@@ -39,12 +43,14 @@ Partial Public Class updateDBClient
         vbTab & vbTab & "-- daca e OBIECT sau DEVIZ" & vbCrLf & _
         vbTab & vbTab & "begin" & vbCrLf & _
         vbTab & vbTab & vbTab & "DECLARE @wbsParinte varchar(255)" & vbCrLf & _
+        vbTab & vbTab & vbTab & "SET @wbsParinte = NULL" & vbCrLf & _
         vbTab & vbTab & vbTab & "SELECT @wbsParinte = WBS FROM Structura WHERE codStructura IN (SELECT codParinte FROM Structura WHERE codStructura = @codStructura)" & vbCrLf & _
         vbTab & vbTab & vbTab & "if @wbsParinte is null" & vbCrLf & _
         vbTab & vbTab & vbTab & vbTab & "SET @wbsParinte = ''" & vbCrLf & _
         vbTab & vbTab & vbTab & "if @wbsParinte <> ''" & vbCrLf & _
         vbTab & vbTab & vbTab & vbTab & "SET @wbsParinte = @wbsParinte + '.'" & vbCrLf & vbCrLf & _
         vbTab & vbTab & vbTab & "DECLARE @wbsPropriuParinte varchar(255)" & vbCrLf & _
+        vbTab & vbTab & vbTab & "SET @wbsPropriuParinte = NULL" & vbCrLf & _
         vbTab & vbTab & vbTab & "SELECT @wbsPropriuParinte = WBS_Propriu FROM Structura WHERE codStructura IN (SELECT codParinte FROM Structura WHERE codStructura = @codStructura)" & vbCrLf & _
         vbTab & vbTab & vbTab & "if @wbsPropriuParinte is null" & vbCrLf & _
         vbTab & vbTab & vbTab & vbTab & "SET @wbsPropriuParinte = ''" & vbCrLf & _
@@ -116,6 +122,10 @@ Partial Public Class updateDBClient
         vbTab & vbTab & vbTab & "end" & vbCrLf & _
         vbTab & vbTab & "end" & vbTab & vbTab & vbCrLf & _
         vbTab & "end;" & vbCrLf & _
+        vbTab & "FETCH cursorul into @codStructura" & vbCrLf & _
+        vbTab & "end" & vbCrLf & _
+        vbTab & "Close cursorul" & vbCrLf & _
+        vbTab & "DEALLOCATE cursorul" & vbCrLf & _
         vbTab & "ENABLE TRIGGER DBO.[UPDATEWBSStructura] ON dbo.Structura;" & vbCrLf & _
         "END" & vbCrLf
 
@@ -124,11 +134,12 @@ Partial Public Class updateDBClient
         executeNonQuery(comanda)
 
         ' On update, the body runs only when WBS, WBS_Obiect, WBS_Deviz, TIP_WBS or Pozitie
-        ' appears in the SET list, whether or not the value changed. Unlike the insert trigger, a
+        ' appears in the SET list, whether or not the value changed. As in the insert trigger, a
         ' cursor walks every row in inserted. Each modificat flag is 1 when the old and new values
-        ' are equal, and 0 when they differ or either side is NULL. A row is renumbered unless
-        ' both flags are 0. Labels, prefixes and the Deviz copy follow the same rules and numbers
-        ' as the insert trigger. Only the row and its Deviz rows are rewritten, so children keep
+        ' are equal, and 0 when they differ or either side is NULL. A row is renumbered whatever
+        ' the flags, so SET TIP_WBS = TIP_WBS renumbers it. Labels, prefixes and the Deviz copy
+        ' follow the same rules and numbers as the insert trigger. Only the row and its Deviz
+        ' rows are rewritten, so children keep
         ' WBS values built from the parent's old WBS. Its own UPDATE sets WBS, so whether it fires
         ' itself again depends on the database's RECURSIVE_TRIGGERS setting.
         comanda = "ALTER TRIGGER [dbo].[UPDATEWBSStructura] " & vbCrLf & _
@@ -160,7 +171,7 @@ Partial Public Class updateDBClient
                     vbTab & vbTab & "DECLARE @modificat_pozitie bit" & vbCrLf & _
                     vbTab & vbTab & "SELECT @pozitie = pozitie FROM inserted WHERE codStructura = @codStructura" & vbCrLf & _
                     vbTab & vbTab & "SELECT @modificat_pozitie = CASE WHEN pozitie = @pozitie then 1 else 0 end FROM deleted WHERE codStructura = @codStructura" & vbCrLf & vbCrLf & _
-                    vbTab & vbTab & "if @modificat_tip_wbs = 1 or @modificat_pozitie = 1" & vbCrLf & _
+                    vbTab & vbTab & "if @modificat_tip_wbs = 1 or @modificat_pozitie = 1 or (@modificat_tip_wbs = 0 and @modificat_pozitie = 0)" & vbCrLf & _
                     vbTab & vbTab & "begin" & vbCrLf & _
                     vbTab & vbTab & vbTab & "-- daca e OBIECT sau DEVIZ" & vbCrLf & _
                     vbTab & vbTab & vbTab & "if (@nivel > 100 and @nivel < 1001) or @nivel = 1001 or @nivel=1005" & vbCrLf & _
@@ -356,11 +367,11 @@ Partial Public Class updateDBClient
 
     Private Sub sesiunea_274_0020____274_0021_Garvaza_AddTriggerVariante()
         ' When codArticol appears in an UPDATE on Variante, numarNorme drops by 1 in the chapter
-        ' of the old article and rises by 1 in the chapter of the new one. A NULL count is treated
-        ' as 0. Each side uses TOP 1, so a statement touching many rows still moves the counts by
-        ' one unit in one chapter each. Setting codArticol to its current value decrements and
-        ' then increments the same chapter, for a net change of 0. If no article matches, the
-        ' chapter variable stays NULL and that UPDATE changes nothing. CREATE TRIGGER fails if the
+        ' of the old article and rises by 1 in the chapter of the new one, for each updated row.
+        ' A NULL count is treated as 0. A statement touching many rows moves each chapter by the
+        ' number of those rows whose article belongs to it. Setting codArticol to its current value decrements and
+        ' then increments the same chapter, for a net change of 0. Rows whose article matches no
+        ' Articole row change no count. CREATE TRIGGER fails if the
         ' trigger already exists.
         Dim comanda As String = "CREATE TRIGGER [dbo].[ModificatVarianta] ON [dbo].[Variante]  " & vbCrLf & _
             "   AFTER UPDATE" & vbCrLf & _
@@ -376,15 +387,15 @@ Partial Public Class updateDBClient
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "  FROM    Articole INNER JOIN  deleted " & vbCrLf & _
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "  ON Articole.codArticol = deleted.codArticol)" & vbCrLf & _
             "UPDATE    Capitole" & vbCrLf & _
-            "SET       numarNorme = ISNULL(numarNorme, 0) - 1" & vbCrLf & _
-            "WHERE     (codCapitol = @codCapitolOrig)" & vbCrLf & vbCrLf & _
+            "SET       numarNorme = ISNULL(numarNorme, 0) - (SELECT COUNT(*) FROM Articole INNER JOIN deleted ON Articole.codArticol = deleted.codArticol WHERE Articole.codCapitol = Capitole.codCapitol)" & vbCrLf & _
+            "WHERE     codCapitol IN (SELECT Articole.codCapitol FROM Articole INNER JOIN deleted ON Articole.codArticol = deleted.codArticol)" & vbCrLf & vbCrLf & _
             "--incrementez in Capitolul destinatie" & vbCrLf & _
             "SELECT @codCapitolNou = (SELECT TOP 1     Articole.codCapitol" & vbCrLf & _
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "  FROM    Articole INNER JOIN  inserted " & vbCrLf & _
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "  ON Articole.codArticol = inserted.codArticol)" & vbCrLf & _
             "UPDATE    Capitole" & vbCrLf & _
-            "SET       numarNorme = ISNULL(numarNorme, 0) + 1" & vbCrLf & _
-            "WHERE     (codCapitol = @codCapitolNou)" & vbCrLf & vbCrLf & vbCrLf & _
+            "SET       numarNorme = ISNULL(numarNorme, 0) + (SELECT COUNT(*) FROM Articole INNER JOIN inserted ON Articole.codArticol = inserted.codArticol WHERE Articole.codCapitol = Capitole.codCapitol)" & vbCrLf & _
+            "WHERE     codCapitol IN (SELECT Articole.codCapitol FROM Articole INNER JOIN inserted ON Articole.codArticol = inserted.codArticol)" & vbCrLf & vbCrLf & vbCrLf & _
             "END" & vbCrLf & vbCrLf & _
             "END"
 
@@ -406,15 +417,15 @@ Partial Public Class updateDBClient
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "  FROM    Articole INNER JOIN  deleted " & vbCrLf & _
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "  ON Articole.codArticol = deleted.codArticol)" & vbCrLf & _
             "UPDATE    Capitole" & vbCrLf & _
-            "SET       numarNorme = ISNULL(numarNorme, 0) - 1" & vbCrLf & _
-            "WHERE     (codCapitol = @codCapitolOrig)" & vbCrLf & vbCrLf & _
+            "SET       numarNorme = ISNULL(numarNorme, 0) - (SELECT COUNT(*) FROM Articole INNER JOIN deleted ON Articole.codArticol = deleted.codArticol WHERE Articole.codCapitol = Capitole.codCapitol)" & vbCrLf & _
+            "WHERE     codCapitol IN (SELECT Articole.codCapitol FROM Articole INNER JOIN deleted ON Articole.codArticol = deleted.codArticol)" & vbCrLf & vbCrLf & _
             "--incrementez in Capitolul destinatie" & vbCrLf & _
             "SELECT @codCapitolNou = (SELECT TOP 1     Articole.codCapitol" & vbCrLf & _
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "  FROM    Articole INNER JOIN  inserted " & vbCrLf & _
             vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "  ON Articole.codArticol = inserted.codArticol)" & vbCrLf & _
             "UPDATE    Capitole" & vbCrLf & _
-            "SET       numarNorme = ISNULL(numarNorme, 0) + 1" & vbCrLf & _
-            "WHERE     (codCapitol = @codCapitolNou)" & vbCrLf & vbCrLf & vbCrLf & _
+            "SET       numarNorme = ISNULL(numarNorme, 0) + (SELECT COUNT(*) FROM Articole INNER JOIN inserted ON Articole.codArticol = inserted.codArticol WHERE Articole.codCapitol = Capitole.codCapitol)" & vbCrLf & _
+            "WHERE     codCapitol IN (SELECT Articole.codCapitol FROM Articole INNER JOIN inserted ON Articole.codArticol = inserted.codArticol)" & vbCrLf & vbCrLf & vbCrLf & _
             "END" & vbCrLf & vbCrLf & _
             "END"
 
