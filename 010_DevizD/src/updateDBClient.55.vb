@@ -369,7 +369,7 @@ Partial Public Class updateDBClient
        "       AFTER INSERT, UPDATE, DELETE" & vbCrLf & _
        "    AS " & vbCrLf & _
        "    BEGIN" & vbCrLf & _
-       "        IF UPDATE(IdGrupuriSecuritate)" & vbCrLf & _
+       "        IF UPDATE(IdGrupuriSecuritate) OR NOT EXISTS (SELECT * FROM INSERTED)" & vbCrLf & _
        "           BEGIN" & vbCrLf & _
        "               DECLARE @codStructura BIGINT" & vbCrLf & _
        "               DECLARE cursorLSUcodStr CURSOR FOR " & vbCrLf & _
