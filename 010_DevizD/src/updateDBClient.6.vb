@@ -174,6 +174,9 @@ Partial Public Class updateDBClient
 "	fetch next from crs into @cod " & vbCrLf & _
 "end " & vbCrLf & _
 " " & vbCrLf & _
+"close crs " & vbCrLf & _
+"deallocate crs " & vbCrLf & _
+" " & vbCrLf & _
 "select * from #tr " & vbCrLf & _
 "END "
         ' In the procedure above, the four variables are set to NULL on every pass because a
@@ -524,6 +527,8 @@ Partial Public Class updateDBClient
 " " & vbCrLf & _
 "						FETCH NEXT FROM crs INTO @codResCursor " & vbCrLf & _
 "					END " & vbCrLf & _
+"					CLOSE crs " & vbCrLf & _
+"					DEALLOCATE crs " & vbCrLf & _
 "					 " & vbCrLf & _
 "					DELETE FROM Link_ListaResurse_Material  " & vbCrLf & _
 "					WHERE codListaResurse = @codListaResurse AND codMaterial = @codResursa " & vbCrLf & _
@@ -574,6 +579,8 @@ Partial Public Class updateDBClient
 " " & vbCrLf & _
 "						FETCH NEXT FROM crs INTO @codResCursor " & vbCrLf & _
 "					END " & vbCrLf & _
+"					CLOSE crs " & vbCrLf & _
+"					DEALLOCATE crs " & vbCrLf & _
 "					 " & vbCrLf & _
 "					DELETE FROM Link_ListaResurse_Utilaj  " & vbCrLf & _
 "					WHERE codListaResurse = @codListaResurse AND codUtilaj = @codResursa " & vbCrLf & _
