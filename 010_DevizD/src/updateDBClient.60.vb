@@ -48,8 +48,15 @@ vbCrLf & _
 "ALTER TABLE [dbo].[ProprietatiInvestitiePM] CHECK CONSTRAINT [FK_ProprietatiInvestitiePM_Structura]"
         executeNonQuery(sqlQuery)
 
-        ' This runs only after the new table exists. Nothing in this method copies the values in
-        ' these four columns, so the drop discards them. SQL Server refuses the drop if a default
+        ' Copies the planning values of every Structura row that has any of them set, before the
+        ' columns are dropped. It is sent as its own command, after the table exists.
+        sqlQuery = "INSERT INTO [dbo].[ProprietatiInvestitiePM] (codStructura, TipComasare, DataInceputGantt, DataSfarsitGantt, tinContDS)" & vbCrLf & _
+            "SELECT codStructura, TipComasare, DataInceputGantt, DataSfarsitGantt, tinContDS FROM Structura" & vbCrLf & _
+            "WHERE TipComasare IS NOT NULL OR DataInceputGantt IS NOT NULL OR DataSfarsitGantt IS NOT NULL OR tinContDS IS NOT NULL"
+        executeNonQuery(sqlQuery)
+
+        ' This runs only after the values have been copied into the new table, so the drop loses
+        ' nothing. SQL Server refuses the drop if a default
         ' constraint, index or other object still depends on any of the columns, and then none of
         ' them is dropped.
         sqlQuery = "ALTER TABLE Structura DROP Column TipComasare, DataInceputGantt, DataSfarsitGantt, tinContDS"
