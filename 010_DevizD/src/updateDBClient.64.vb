@@ -51,6 +51,7 @@ Partial Public Class updateDBClient
         "			if (@nivel > 100 and @nivel < 1001) or @nivel = 1001 or @nivel=1005" & vbCrLf & _
         "			begin" & vbCrLf & _
         "				DECLARE @wbsParinte varchar(255)" & vbCrLf & _
+        "				SET @wbsParinte = NULL" & vbCrLf & _
         "				SELECT @wbsParinte = WBS FROM Structura WHERE codStructura IN (SELECT codParinte FROM Structura WHERE codStructura = @codStructura)" & vbCrLf & _
         "				if @wbsParinte is null" & vbCrLf & _
         "					SET @wbsParinte = ''" & vbCrLf & _
@@ -58,6 +59,7 @@ Partial Public Class updateDBClient
         "					SET @wbsParinte = @wbsParinte + '.'" & vbCrLf & _
         "				" & vbCrLf & _
         "				DECLARE @wbsPropriuParinte varchar(255)" & vbCrLf & _
+        "				SET @wbsPropriuParinte = NULL" & vbCrLf & _
         "				SELECT @wbsPropriuParinte = WBS_Propriu FROM Structura WHERE codStructura IN (SELECT codParinte FROM Structura WHERE codStructura = @codStructura)" & vbCrLf & _
         "				if @wbsPropriuParinte is null" & vbCrLf & _
         "					SET @wbsPropriuParinte = ''" & vbCrLf & _
@@ -145,7 +147,7 @@ Partial Public Class updateDBClient
 
         ' The insert trigger turns UpdateWBSStructura off before its own UPDATEs on Structura and
         ' back on at the end, so writing WBS here does not start a second renumbering pass. It
-        ' reads a single row, the one with the highest codStructura in inserted.
+        ' walks every row in inserted with a cursor, in codStructura order.
         query = "ALTER TRIGGER [dbo].[InsertWBSStructura] " & vbCrLf & _
         "   ON  [dbo].[Structura] " & vbCrLf & _
         "   AFTER INSERT" & vbCrLf & _
@@ -154,7 +156,11 @@ Partial Public Class updateDBClient
         "	DISABLE TRIGGER DBO.[UPDATEWBSStructura] ON dbo.Structura;" & vbCrLf & _
         "	SET NOCOUNT ON;" & vbCrLf & _
         "	DECLARE @codStructura bigint" & vbCrLf & _
-        "	SELECT @codStructura = max(codStructura) FROM inserted" & vbCrLf & vbCrLf & _
+        "	DECLARE cursorul CURSOR LOCAL FOR SELECT codStructura FROM inserted ORDER BY codStructura" & vbCrLf & _
+        "	open cursorul" & vbCrLf & _
+        "	FETCH cursorul into @codStructura" & vbCrLf & _
+        "	while (@@fetch_status=0)" & vbCrLf & _
+        "	begin" & vbCrLf & vbCrLf & _
         "	DECLARE @debug varchar(255)" & vbCrLf & vbCrLf & _
         "	DECLARE @nivel bigint" & vbCrLf & _
         "	SELECT @nivel = nivel FROM inserted WHERE codStructura = @codStructura" & vbCrLf & _
@@ -169,12 +175,14 @@ Partial Public Class updateDBClient
         "		-- daca e OBIECT sau DEVIZ" & vbCrLf & _
         "		begin" & vbCrLf & _
         "			DECLARE @wbsParinte varchar(255)" & vbCrLf & _
+        "			SET @wbsParinte = NULL" & vbCrLf & _
         "			SELECT @wbsParinte = WBS FROM Structura WHERE codStructura IN (SELECT codParinte FROM Structura WHERE codStructura = @codStructura)" & vbCrLf & _
         "			if @wbsParinte is null" & vbCrLf & _
         "				SET @wbsParinte = ''" & vbCrLf & _
         "			if @wbsParinte <> ''" & vbCrLf & _
         "				SET @wbsParinte = @wbsParinte + '.'" & vbCrLf & vbCrLf & _
         "			DECLARE @wbsPropriuParinte varchar(255)" & vbCrLf & _
+        "			SET @wbsPropriuParinte = NULL" & vbCrLf & _
         "			SELECT @wbsPropriuParinte = WBS_Propriu FROM Structura WHERE codStructura IN (SELECT codParinte FROM Structura WHERE codStructura = @codStructura)" & vbCrLf & _
         "			if @wbsPropriuParinte is null" & vbCrLf & _
         "				SET @wbsPropriuParinte = ''" & vbCrLf & _
@@ -246,6 +254,10 @@ Partial Public Class updateDBClient
         "			end" & vbCrLf & _
         "		end		" & vbCrLf & _
         "	end;" & vbCrLf & _
+        "	FETCH cursorul into @codStructura" & vbCrLf & _
+        "	end" & vbCrLf & _
+        "	Close cursorul" & vbCrLf & _
+        "	DEALLOCATE cursorul" & vbCrLf & _
         "	ENABLE TRIGGER DBO.[UPDATEWBSStructura] ON dbo.Structura;" & vbCrLf & _
         "END"
         ' In letter mode (tip_wbs 1 or 2), dbo.IncrementLitere is applied Pozitie times, starting
