@@ -144,7 +144,7 @@ Partial Public Class updateDBClient
                     ' A rollback undoes only the work done since the last intermediate commit, not
                     ' the versions already committed.
                     _updateReusit = False
-                    _cmm.Transaction.Rollback()
+                    If _cmm.Transaction IsNot Nothing Then _cmm.Transaction.Rollback()
                     _cmm.Connection.Close()
                     Exit Sub
                 End Try
