@@ -72,6 +72,7 @@ Partial Public Class updateDBClient
                     vbTab & "DECLARE @codMONou int  " & vbCrLf & _
                     vbTab & "  " & vbCrLf & _
                     vbTab & "SELECT @codMONou = MAX(codMaterialOferta) FROM MaterialOferta  " & vbCrLf & _
+                    vbTab & "WHERE codMaterialOferta < 100000000  " & vbCrLf & _
                     vbTab & "IF @codMONou IS NULL OR @codMONou < 50000000  " & vbCrLf & _
                     vbTab & vbTab & "SET @codMONou = 50000001  " & vbCrLf & _
                     vbTab & "ELSE  " & vbCrLf & _
@@ -340,6 +341,7 @@ Partial Public Class updateDBClient
                     vbTab & vbTab & vbTab & "ELSE  " & vbCrLf & _
                     vbTab & vbTab & vbTab & vbTab & "SET @codMaterialOfertaReferinta = @codMaterialOfertaReferinta + 1  " & vbCrLf & _
                     "  " & vbCrLf & _
+                    vbTab & vbTab & vbTab & "SELECT @UM = UM FROM MaterialOferta WHERE codMaterialOferta = @codMaterialOferta  " & vbCrLf & _
                     vbTab & vbTab & vbTab & "INSERT INTO MaterialOferta (codMaterialOferta, codEx, codPartener, Denumire, UM)  " & vbCrLf & _
                     vbTab & vbTab & vbTab & "VALUES (@codMaterialOfertaReferinta, @codEx, 10, @denumMaterialOferta, @UM)  " & vbCrLf & _
                     "  " & vbCrLf & _
