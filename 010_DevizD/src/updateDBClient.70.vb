@@ -6,6 +6,7 @@ Imports System.Data.SqlClient
 Imports GarneTo.Utilitare.utilDB
 Imports GarneTo.Utilitare
 Imports System.Management
+Imports System.Text.RegularExpressions
 
 Partial Public Class updateDBClient
 
@@ -323,10 +324,12 @@ Partial Public Class updateDBClient
 
          If rezTSJ = "TestScheduledJobs" Then
             ' Exit Function here leaves the Boolean result at its default, so the result is False
-            ' when the database already exists and True on every other path, including a failed
-            ' creation.
+            ' when the database already exists or its creation fails, and True otherwise.
             Exit Function
          Else
+            If Not IO.File.Exists(Application.StartupPath.ToString & "\TabelSchedule.txt") Then
+               Throw New Exception("Lipseste fisierul Creare Tabele Schedule JOBS nu va fi activa functia de salvare automata a bazelor de date")
+            End If
             mstrSql = "USE [master];" & vbCrLf & _
                      "CREATE DATABASE TestScheduledJobs; "
             utilDB.executeNonQuery(mstrSql)
@@ -352,11 +355,15 @@ Partial Public Class updateDBClient
             If fi.Exists() Then
                Dim fr As String
                fr = My.Computer.FileSystem.ReadAllText(fi.FullName)
-               ' Every occurrence of the exact text GO is stripped, not only separator lines,
-               ' because the whole script is sent as one batch. The queue below activates
-               ' usp_RunScheduledJob, so the script must create that procedure first.
-               mstrSql = fr.Replace("GO", "")
-               utilDB.executeNonQuery(mstrSql, cnAsigurareTester)
+               ' The script is split on GO separator lines and each batch is sent on its own.
+               ' The queue below activates usp_RunScheduledJob, so the script must create that
+               ' procedure first.
+               For Each lot As String In Regex.Split(fr, "^\s*GO\s*$", RegexOptions.Multiline Or RegexOptions.IgnoreCase)
+                  If lot.Trim() <> "" Then
+                     mstrSql = lot
+                     utilDB.executeNonQuery(mstrSql, cnAsigurareTester)
+                  End If
+               Next
                ' The initiator sends only DialogTimer messages, so the jobs are driven by
                ' conversation timers.
                mstrSql = "CREATE CONTRACT [//ScheduledJobContract]" & vbCrLf & vbCrLf & _
@@ -379,8 +386,8 @@ Partial Public Class updateDBClient
                utilDB.executeNonQuery(mstrSql, cnAsigurareTester)
 
             Else
-               ' The database has already been created by this point, so a later call finds it and
-               ' exits without creating the contract, queue or service.
+               ' The file was checked before the database was created; reaching here means it was
+               ' removed in the meantime.
                Throw New Exception("Lipseste fisierul Creare Tabele Schedule JOBS nu va fi activa functia de salvare automata a bazelor de date")
             End If
 
@@ -389,6 +396,7 @@ Partial Public Class updateDBClient
          If afisareMesajErr = True Then
             MessageBox.Show(ex.Message)
          End If
+         Return False
       End Try
 
       Return True
