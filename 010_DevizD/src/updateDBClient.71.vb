@@ -381,23 +381,23 @@ Partial Public Class updateDBClient
             Dim dataPretRef As Date, PrefixPretRef As Integer
             strCmd = "SELECT     DataPretRef, PrefixPretRef FROM         Versiune"
             ' This is a separate connection, not tied to _cmm's transaction.
-            Dim cnn As New SqlConnection(dataBaseConnectionString)
+            Using cnn As New SqlConnection(dataBaseConnectionString)
             cnn.Open()
             Dim cmm As New SqlCommand(strCmd, cnn)
             cmm.CommandTimeout = cnn.ConnectionTimeout
-            Dim dr = cmm.ExecuteReader()
+            Using dr = cmm.ExecuteReader()
             ' Versiune is read as a single row. With several rows the last one wins; with none,
             ' the date and prefix keep their defaults of Date.MinValue and 0.
             While dr.Read()
                 dataPretRef = getDateValue(dr("DataPretRef"))
                 PrefixPretRef = getIntegerValue(dr("PrefixPretRef"))
             End While
-            dr.Close()
+            End Using
 
             frmComponenteVariabile.IndexareCAEN.GenereazaPreturi(PrefixPretRef, dataPretRef, Nothing, False, False)
 
             utilDB.executeNonQuery("UPDATE Versiune SET ReindexarePreturi = 0")
-            cnn.Close()
+            End Using
         End If
     End Sub
     ''' <summary>
