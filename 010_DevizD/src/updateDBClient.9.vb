@@ -410,6 +410,7 @@ Partial Public Class updateDBClient
  "			ELSE " & vbCrLf & _
  "				SET @codMaterialOfertaReferinta = @codMaterialOfertaReferinta + 1 " & vbCrLf & _
  " " & vbCrLf & _
+ "			SELECT @UM = UM FROM MaterialOferta WHERE codMaterialOferta = @codMaterialOferta " & vbCrLf & _
  "			INSERT INTO MaterialOferta (codMaterialOferta, codEx, codPartener, Denumire, UM) " & vbCrLf & _
  "			VALUES (@codMaterialOfertaReferinta, @codEx, 10, @denumMaterialOferta, @UM) " & vbCrLf & _
  " " & vbCrLf & _
@@ -634,6 +635,8 @@ Partial Public Class updateDBClient
  "				FETCH NEXT FROM cursor_inserarePreturiNoi " & vbCrLf & _
  "				INTO @codMatOf, @codPrMatOf, @pr, @dt, @mon " & vbCrLf & _
  "			END  -- WHILE " & vbCrLf & _
+ "			CLOSE cursor_inserarePreturiNoi " & vbCrLf & _
+ "			DEALLOCATE cursor_inserarePreturiNoi " & vbCrLf & _
  " " & vbCrLf & _
  "		END -- ELSE " & vbCrLf & _
  "	END -- IF " & vbCrLf & _
@@ -694,6 +697,8 @@ Partial Public Class updateDBClient
  "				FETCH NEXT FROM cursor_inserarePreturiNoi " & vbCrLf & _
  "				INTO @codMatOf, @codPrMatOf, @pr, @dt, @mon " & vbCrLf & _
  "			END  -- WHILE " & vbCrLf & _
+ "			CLOSE cursor_inserarePreturiNoi " & vbCrLf & _
+ "			DEALLOCATE cursor_inserarePreturiNoi " & vbCrLf & _
  " " & vbCrLf & _
  "		END -- ELSE " & vbCrLf & _
  "		 " & vbCrLf & _
@@ -770,6 +775,8 @@ Partial Public Class updateDBClient
 " 		FETCH NEXT FROM cursor_manopera " & vbCrLf & _
 " 		INTO @codManopera " & vbCrLf & _
 " 	END " & vbCrLf & _
+" 	CLOSE cursor_manopera " & vbCrLf & _
+" 	DEALLOCATE cursor_manopera " & vbCrLf & _
 " END  "
 
         _NrLiniiAfectate = executeNonQuery(SQL)
@@ -833,6 +840,8 @@ Partial Public Class updateDBClient
   "		FETCH NEXT FROM cursor_manopera " & vbCrLf & _
   "		INTO @codManopera " & vbCrLf & _
   "	END " & vbCrLf & _
+  "	CLOSE cursor_manopera " & vbCrLf & _
+  "	DEALLOCATE cursor_manopera " & vbCrLf & _
   "END  "
 
         _NrLiniiAfectate = executeNonQuery(SQL)
