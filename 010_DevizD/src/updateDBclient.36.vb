@@ -42,9 +42,9 @@ Partial Public Class updateDBClient
 		adapter.SelectCommand = _cmm
 		adapter.SelectCommand.CommandText = "SELECT * FROM SablonDevizGeneral"
 		adapter.Fill(sdg)
-		' When any template code from the XML is missing, both fixed templates 1 and 2 are
-		' inserted and the loop ends. This block therefore runs at most once per call,
-		' whichever code was missing.
+		' When any template code from the XML is missing, whichever of the fixed templates 1
+		' and 2 is absent is inserted and the loop ends. This block therefore runs at most once
+		' per call, whichever code was missing.
 		For Each rowSdgXml As DataRow In cu.SablonDevizGeneral.Rows
 			' CLng throws if the XML row lacks a numeric codSablonDevizGeneral.
 			Dim dtSelect() As DataRow = sdg.Select("codSablonDevizGeneral=" & CLng(rowSdgXml("codSablonDevizGeneral")))
@@ -67,10 +67,10 @@ Partial Public Class updateDBClient
 
 				continut = " INSERT INTO [SablonDevizGeneral] (codSablonDevizGeneral,Denumire,ReadOnly,codStructura) VALUES (" _
 				& 1 & ",'Sablon HG 1179.2002','True'," & codStructuraSablon1 & ")"
-				_NrLiniiAfectate = executeNonQuery(continut)
+				If sdg.Select("codSablonDevizGeneral=" & 1).Length = 0 Then _NrLiniiAfectate = executeNonQuery(continut)
 				continut = " INSERT INTO [SablonDevizGeneral] (codSablonDevizGeneral,Denumire,ReadOnly,codStructura) VALUES (" _
 				& 2 & ",'Sablon HG 28.2008','True'," & codStructuraSablon2 & ")"
-				_NrLiniiAfectate = executeNonQuery(continut)
+				If sdg.Select("codSablonDevizGeneral=" & 2).Length = 0 Then _NrLiniiAfectate = executeNonQuery(continut)
 
 				Exit For
 			End If
