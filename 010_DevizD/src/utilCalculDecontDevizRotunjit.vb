@@ -107,7 +107,7 @@ Public Class utilCalculDecontDevizRotunjit
             _DSRap.Deviz.Clear()
             da.Fill(_DSRap.Deviz)
 
-            Dim nrZecValImport As Boolean = Optim.GetBoolValue(utilDB.executeScalar("SELECT P91 FROM Structura WHERE codStructura=" + CStr(codStructuraInvestitie)))
+            Dim nrZecValImport As Boolean = Optim.GetBoolValue(utilDB.executeScalar("SELECT P91 FROM Structura WHERE codStructura=" + CStr(codStructuraInvestitie), cmd))
 
             sqls = utilsRapoarte.getSQLS_FillIndiciRecapitulatii(coduriDeviz, coduriDecont)
 
@@ -139,8 +139,8 @@ Public Class utilCalculDecontDevizRotunjit
                 Dim codDevizNumeric As String = CStr(CLng(codDeviz))
                 ' The same rounded total goes to the estimate row and then to the Structura node
                 ' linked to it.
-                utilDB.executeNonQuery(" UPDATE Deviz  SET Valoare=" + utilDB.VirgulaInPunctDec(totalDeviz) + " WHERE codDeviz=" + codDevizNumeric)
-                utilDB.executeNonQuery(" UPDATE StrDev SET Valoare=" + utilDB.VirgulaInPunctDec(totalDeviz) + " FROM Structura StrDev  INNER JOIN Deviz Dev ON StrDev.codStructura=Dev.codStructura  WHERE Dev.codDeviz=" + codDevizNumeric)
+                utilDB.executeNonQuery(" UPDATE Deviz  SET Valoare=" + utilDB.VirgulaInPunctDec(totalDeviz) + " WHERE codDeviz=" + codDevizNumeric, cmd)
+                utilDB.executeNonQuery(" UPDATE StrDev SET Valoare=" + utilDB.VirgulaInPunctDec(totalDeviz) + " FROM Structura StrDev  INNER JOIN Deviz Dev ON StrDev.codStructura=Dev.codStructura  WHERE Dev.codDeviz=" + codDevizNumeric, cmd)
             Next
 
         Catch ex As Exception
