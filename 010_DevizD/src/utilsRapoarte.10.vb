@@ -92,10 +92,9 @@ Partial Public Class utilsRapoarte
 
                 ' Converts the lei total into the report currency. For example, 2 units at 100
                 ' euro with a rate of 5 give 1000 lei, 10% parts add 100 and transport of 50 lei
-                ' per unit adds 100, so the total is 1200 lei, or 240 in a euro report. IIf
-                ' evaluates both branches, so a curseuro of zero raises a division error even when
-                ' the report is in lei.
-                rowTabel_C2.Valoare = (valFaraTVA + valEchip + valTransp) * Optim.getDecimalValue(IIf(optiuniRow.MonedaRaport = "lei", 1, (1 / curseuro)))
+                ' per unit adds 100, so the total is 1200 lei, or 240 in a euro report. The rate
+                ' is only divided into when the report is not in lei.
+                rowTabel_C2.Valoare = (valFaraTVA + valEchip + valTransp) * Optim.getDecimalValue(If(optiuniRow.MonedaRaport = "lei", 1D, (1D / curseuro)))
                 rowTabel_C2.ValoareCM = 0
 
                 ' This depends only on codObiect and coduriSubcontractanti, so every equipment row
@@ -106,11 +105,11 @@ Partial Public Class utilsRapoarte
                 If pozitie >= 1 AndAlso pozitie <= 3 Then
                     ' Only the column that matches the partner position receives the row value.
                     ' The other two columns get zero.
-                    rowTabel_C2("ValoareSubcontr1") = (Optim.getDecimalValue(If(pozitie = 1, rowTabel_C2("Valoare"), 0))) * Optim.getDecimalValue(IIf(optiuniRow.MonedaRaport = "lei", 1, (1 / curseuro)))
+                    rowTabel_C2("ValoareSubcontr1") = (Optim.getDecimalValue(If(pozitie = 1, rowTabel_C2("Valoare"), 0)))
                     rowTabel_C2("ValoareSubcontr1CM") = 0
-                    rowTabel_C2("ValoareSubcontr2") = (Optim.getDecimalValue(IIf(pozitie = 2, rowTabel_C2("Valoare"), 0))) * Optim.getDecimalValue(IIf(optiuniRow.MonedaRaport = "lei", 1, (1 / curseuro)))
+                    rowTabel_C2("ValoareSubcontr2") = (Optim.getDecimalValue(IIf(pozitie = 2, rowTabel_C2("Valoare"), 0)))
                     rowTabel_C2("ValoareSubcontr2CM") = 0
-                    rowTabel_C2("ValoareSubcontr3") = (Optim.getDecimalValue(IIf(pozitie = 3, rowTabel_C2("Valoare"), 0))) * Optim.getDecimalValue(IIf(optiuniRow.MonedaRaport = "lei", 1, (1 / curseuro)))
+                    rowTabel_C2("ValoareSubcontr3") = (Optim.getDecimalValue(IIf(pozitie = 3, rowTabel_C2("Valoare"), 0)))
                     rowTabel_C2("ValoareSubcontr3CM") = 0
                 Else
                     rowTabel_C2("ValoareSubcontr1") = 0
