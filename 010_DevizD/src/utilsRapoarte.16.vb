@@ -301,10 +301,10 @@ Partial Public Class utilsRapoarte
                             dtProprietati.Rows.InsertAt(drProp, j)
                             j += 1
                         Else
-                            nrElem += 1
                             Dim drModif As DataRow() = dtProprietati.Select("codStructura=" & codStructuraParinte & " AND Nivel>" & _
                                                                100 & _
                                                                " AND Nivel<=" & 1000 & " AND codParinte=" & dr("codParinte").ToString)
+                            nrElem = dtProprietati.Select("codParinte=" & CLng(drModif(0)("codDevizGeneral"))).Length + 1
                             ' 03.08.2010 - start -> s-a introdus toata partea legata de tipul devizului
                             If CLng(dr("Nivel")) = 1001 Then
                                 If tipCentralizator = TipCentralizator.Tip2008 OrElse _
@@ -354,7 +354,7 @@ Partial Public Class utilsRapoarte
                             newCodParinte = CLng(drModif(0)("codDevizGeneral"))
                         End If
                         dr("codParinte") = newCodParinte
-                        dr("NrCrt") = dr("NrCrt").ToString.Substring(0, dr("NrCrt").ToString.LastIndexOf(".")) & "." & nrElementeDeEchivalentCM.ToString & "." & nrElem.ToString
+                        dr("NrCrt") = dtProprietati.Select("codDevizGeneral=" & newCodParinte)(0)("NrCrt").ToString & "." & nrElem.ToString
                     End If
                 End If
             Loop
