@@ -371,6 +371,9 @@ Partial Public Class frmResurse
                                 If frUM.Inversat Then
                                     raport = 1 / frUM.Raport
                                 End If
+                            Else
+                                frUM.Dispose()
+                                Continue For
                             End If
                             frUM.Dispose()
                         Else
