@@ -339,7 +339,7 @@ Partial Public Class frmResurse
                 ' anexe."
                 Texxt &= IIf(nVariante > 0, IIf(nVariante = 1, " intr-o varianta,", "in " & nVariante & " variante,"), "")
                 Texxt &= IIf(nBaze > 0, IIf(nBaze = 1, " intr-o baza de pret,", "in " & nBaze & " baze de pret,"), "")
-                Texxt &= IIf(nNorme > 0, IIf(nNorme = 1, " intr-o norma compusa, ", "in " & nNorme & " norme compuse,"), "")
+                Texxt &= IIf(nNorme > 0, IIf(nNorme = 1, " intr-o norma compusa,", "in " & nNorme & " norme compuse,"), "")
                 Texxt &= IIf(nListe > 0, IIf(nListe = 1, " intr-o lista anexe.", "in " & nListe & " liste anexe."), "")
                 ' The last character is dropped and replaced by a period, so a text that already
                 ' ends in the list fragment's period stays unchanged.
