@@ -220,12 +220,12 @@ Partial Public Class frmResurse
                 Try
                     sqltxt = "DELETE FROM UtilajOferta WHERE codUtilajOferta IN (" & coduriUtilajOferta & ")"
                     utilDB.executeNonQuery(sqltxt, connection, Transaction)
+                    Transaction.Commit()
 
                     Dim row As DataRow
                     For Each row In _tblUtOfertaJudet.Select("codUtilajOferta IN (" & coduriUtilajOferta & ")")
                         _tblUtOfertaJudet.Rows.Remove(row)
                     Next row
-                    Transaction.Commit()
                     fillgridPreturi()
                 Catch ex As Exception
                     If Transaction.Connection IsNot Nothing Then Transaction.Rollback()
@@ -285,16 +285,15 @@ Partial Public Class frmResurse
                 Try
                     sqltxt = "DELETE FROM MaterialOferta WHERE codMaterialOferta IN (" & coduriMaterialOferta & ")"
                     utilDB.executeNonQuery(sqltxt, connection, Transaction)
-
+                    Transaction.Commit()
 
                     Dim row As DataRow
                     For Each row In _tblMatOfertaCAEN.Select("codMaterialOferta IN (" & coduriMaterialOferta & ")")
                         _tblMatOfertaCAEN.Rows.Remove(row)
                     Next row
-                    Transaction.Commit()
                     fillgridPreturi()
                 Catch ex As Exception
-                    Transaction.Rollback()
+                    If Transaction.Connection IsNot Nothing Then Transaction.Rollback()
                     Throw ex
                 End Try
             End Using
