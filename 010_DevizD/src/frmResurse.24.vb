@@ -321,6 +321,7 @@ Partial Public Class frmResurse
                             utilDB.executeNonQuery(sSql)
                             _tblPreturiUtOfertaJudet.Rows.Remove(_tblPreturiUtOfertaJudet.Select("codPretUtilajOferta=" & CLng(dgvPreturi.CurrentRow.Cells("codPretUtilajOferta").Value))(0))
                         Catch ex As Exception
+                            MsgBox(ex.Message)
                         End Try
                     End If
                 End If
@@ -348,6 +349,7 @@ Partial Public Class frmResurse
                             ' same code used in the DELETE.
                             _tblPreturiMatOfertaCAEN.Rows.Remove(_tblPreturiMatOfertaCAEN.Select("codPretMaterialOferta=" & CLng(dgvPreturi.CurrentRow.Cells("codPretMaterialOferta").Value))(0))
                         Catch ex As Exception
+                            MsgBox(ex.Message)
                         End Try
                     End If
                 End If
