@@ -124,7 +124,9 @@ Partial Public Class frmResurse
                         Dim codNou As Long = infoMaterialOferta(cod, codParinte)
                         coduriMatOferta.Add(codNou)
                         coduriNoi.Add(codNou)
-                        strCoduri = strCoduri & ", " & CStr(cod)
+                        If codNou <> -1 Then
+                            strCoduri = strCoduri & ", " & CStr(cod)
+                        End If
                     Next
                     If eCut Then
                         stergeMaterialOferta(strCoduri, False)
@@ -168,7 +170,9 @@ Partial Public Class frmResurse
                         Dim codNou As Long = infoManopera(cod)
                         coduriManopera.Add(codNou)
                         coduriNoi.Add(codNou)
-                        strCoduri = strCoduri & ", " & CStr(cod)
+                        If codNou <> -1 Then
+                            strCoduri = strCoduri & ", " & CStr(cod)
+                        End If
                     Next
                     If eCut Then
                         stergeManopera_COR(strCoduri, False)
@@ -186,7 +190,9 @@ Partial Public Class frmResurse
                         Dim codNou As Long = infoUtilaj(cod)
                         coduriUtilaje.Add(codNou)
                         coduriNoi.Add(codNou)
-                        strCoduri = strCoduri & ", " & CStr(cod)
+                        If codNou <> -1 Then
+                            strCoduri = strCoduri & ", " & CStr(cod)
+                        End If
                     Next
                     If eCut Then
                         stergereUtilaj(strCoduri, False)
