@@ -294,9 +294,9 @@ Partial Public Class frmResurse
             comm.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = moneda
             comm.Parameters.Add("@ConsumCarburant", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(Optim.getDoubleValue(ConsumCarburant)))
             comm.Parameters.Add("@pretAlteCheltMoneda", SqlDbType.VarChar, 255).Value = pretAlteCheltMoneda
-            comm.Parameters.Add("@pretAlteChelt", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(Optim.getDoubleValue(pretAlteChelt)))
+            comm.Parameters.Add("@pretAlteChelt", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(Optim.getDoubleValue(pretAlteChelt)))
             comm.Parameters.Add("@pretManoperaMoneda", SqlDbType.VarChar, 255).Value = pretManoperaMoneda
-            comm.Parameters.Add("@pretManopera", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(Optim.getDoubleValue(pretManopera)))
+            comm.Parameters.Add("@pretManopera", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(Optim.getDoubleValue(pretManopera)))
             comm.Parameters.Add("@codEx", SqlDbType.VarChar, 255).Value = codEx
             comm.Parameters.Add("@UM", SqlDbType.VarChar, 255).Value = UM
             comm.Parameters.Add("@codPartener", SqlDbType.VarChar, 255).Value = codPartener
