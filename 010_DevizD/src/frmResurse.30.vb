@@ -63,7 +63,7 @@ Partial Public Class frmResurse
                 inpBox = New InputBox("Introduceti Denumirea", "Denumire")
                 inpBox.StartPosition = FormStartPosition.CenterParent
 
-                If inpBox.ShowDialog = Windows.Forms.DialogResult.OK And inpBox.Text <> "" Then
+                If inpBox.ShowDialog = Windows.Forms.DialogResult.OK AndAlso inpBox.Value.ToString <> "" Then
                     Dim verifCategEchip As Long
                     Dim codCategEchip As Long
                     Dim sqlAdaugCategEchip As String
@@ -89,7 +89,7 @@ Partial Public Class frmResurse
                 InptBox = New InputBox("Introduceti Denumirea", "Denumire")
                 InptBox.StartPosition = FormStartPosition.CenterParent
 
-                If InptBox.ShowDialog = Windows.Forms.DialogResult.OK And InptBox.Text <> "" Then
+                If InptBox.ShowDialog = Windows.Forms.DialogResult.OK AndAlso InptBox.Value.ToString <> "" Then
                     Dim verifCategTransp As Long
                     Dim codCategTransp As Long
                     Dim sqlAdaugCategTransp As String
@@ -115,7 +115,7 @@ Partial Public Class frmResurse
                 InptBox = New InputBox("Introduceti Denumirea", "Denumire")
                 InptBox.StartPosition = FormStartPosition.CenterParent
 
-                If InptBox.ShowDialog = Windows.Forms.DialogResult.OK And InptBox.Text <> "" Then
+                If InptBox.ShowDialog = Windows.Forms.DialogResult.OK AndAlso InptBox.Value.ToString <> "" Then
                     Dim verifCategTransp As Long
                     Dim codCategTransp As Long
                     Dim sqlAdaugCategTransp As String
