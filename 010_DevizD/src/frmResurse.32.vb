@@ -225,9 +225,7 @@ Partial Public Class frmResurse
             Case ModificariGrid.Denumire
                 Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
                 Dim codEx As String = Optim.getStringValue(randSelectat.Cells("CodEx").Value)
-                ' The key is read from the grid's current row, not from randSelectat, so the two
-                ' must be the same row when this is called.
-                Dim codMatOferta As Long = dgvResurse.CurrentRow.Cells("codMaterialOferta").Value
+                Dim codMatOferta As Long = randSelectat.Cells("codMaterialOferta").Value
                 Dim conexiune As SqlConnection = New SqlConnection(dataBaseConnectionString)
                 Dim comanda As SqlCommand = conexiune.CreateCommand
                 conexiune.Open()
@@ -265,7 +263,7 @@ Partial Public Class frmResurse
             Case ModificariGrid.CodEx
                 Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
                 Dim codEx As String = Optim.getStringValue(randSelectat.Cells("CodEx").Value)
-                Dim codMatOferta As Long = dgvResurse.CurrentRow.Cells("codMaterialOferta").Value
+                Dim codMatOferta As Long = randSelectat.Cells("codMaterialOferta").Value
                 Dim conexiune As SqlConnection = New SqlConnection(dataBaseConnectionString)
                 Dim comanda As SqlCommand = conexiune.CreateCommand
                 conexiune.Open()
@@ -337,8 +335,7 @@ Partial Public Class frmResurse
             Case ModificariGrid.Denumire
                 Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
                 Dim codEx As String = randSelectat.Cells("CodEx").Value.ToString
-                ' The key comes from the grid's current row, which must be the edited row.
-                Dim codUtOferta As Long = dgvResurse.CurrentRow.Cells("codUtilajOferta").Value
+                Dim codUtOferta As Long = randSelectat.Cells("codUtilajOferta").Value
                 Dim conexiune As SqlConnection = New SqlConnection(dataBaseConnectionString)
                 Dim comanda As SqlCommand = conexiune.CreateCommand
                 conexiune.Open()
@@ -370,7 +367,7 @@ Partial Public Class frmResurse
             Case ModificariGrid.CodEx
                 Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
                 Dim codEx As String = randSelectat.Cells("CodEx").Value.ToString
-                Dim codUtOferta As Long = dgvResurse.CurrentRow.Cells("codUtilajOferta").Value
+                Dim codUtOferta As Long = randSelectat.Cells("codUtilajOferta").Value
                 Dim conexiune As SqlConnection = New SqlConnection(dataBaseConnectionString)
                 Dim comanda As SqlCommand = conexiune.CreateCommand
                 conexiune.Open()
@@ -439,7 +436,7 @@ Partial Public Class frmResurse
         ' before going into a Decimal parameter.
         Dim greutate As String = randSelectat.Cells("Greutate").Value.ToString
         Dim codEx As String = randSelectat.Cells("CodEx").Value.ToString
-        Dim codMateriale As Long = dgvResurse.CurrentRow.Cells("codMaterial").Value
+        Dim codMateriale As Long = randSelectat.Cells("codMaterial").Value
 
         Select Case modifica
             Case ModificariGrid.Denumire
@@ -490,7 +487,7 @@ Partial Public Class frmResurse
     Private Sub modificaEchipamente(ByVal randSelectat As DataGridViewRow, ByVal modifica As frmResurse.ModificariGrid)
         Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
         Dim simbol As String = randSelectat.Cells("Simbol").Value.ToString
-        Dim codEchipament As Long = dgvResurse.CurrentRow.Cells("codEchipament").Value
+        Dim codEchipament As Long = randSelectat.Cells("codEchipament").Value
 
         Select Case modifica
             Case ModificariGrid.Denumire
@@ -544,7 +541,7 @@ Partial Public Class frmResurse
     Private Sub modificaManopera(ByVal randSelectat As DataGridViewRow, ByVal modifica As frmResurse.ModificariGrid)
         Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
         Dim codEx As String = randSelectat.Cells("CodEx").Value.ToString
-        Dim codManopera As Long = dgvResurse.CurrentRow.Cells("codManopera").Value
+        Dim codManopera As Long = randSelectat.Cells("codManopera").Value
         Select Case modifica
             Case ModificariGrid.Denumire
             Case ModificariGrid.CodEx
@@ -600,7 +597,7 @@ Partial Public Class frmResurse
     Private Sub modificaTransport(ByVal randSelectat As DataGridViewRow, ByVal modifica As frmResurse.ModificariGrid)
         Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
         Dim codEx As String = randSelectat.Cells("CodEx").Value.ToString
-        Dim codTransport As Long = dgvResurse.CurrentRow.Cells("codTransport").Value
+        Dim codTransport As Long = randSelectat.Cells("codTransport").Value
 
         Select Case modifica
             Case ModificariGrid.Denumire
@@ -648,7 +645,7 @@ Partial Public Class frmResurse
     ''' </summary>
     Private Sub modificaMijlocTransport(ByVal randSelectat As DataGridViewRow, ByVal modifica As frmResurse.ModificariGrid)
         Dim denumire As String = randSelectat.Cells("Denumire").Value.ToString
-        Dim codAuto As Long = dgvResurse.CurrentRow.Cells("codAuto").Value
+        Dim codAuto As Long = randSelectat.Cells("codAuto").Value
 
         Select Case modifica
             Case ModificariGrid.Denumire
