@@ -77,4 +77,23 @@ Public Class CorecturiTests
         Assert.True("Copie a Excavator".Equals(_db.Valoare("SELECT Denumire FROM UtilajOferta WHERE codUtilajOferta = " & codNou)), codNou & ": " & String.Join(" | ", mesaje))
     End Sub
 
+    <Fact>
+    Public Sub CopiaUnuiMaterial_PastreazaPretulMaterialului()
+        ' a material of class 0's "Diverse" group, priced 1234567.89 lei at the reference month
+        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, Greutate, codEx) VALUES (9421, 'Otel beton', 't', 1, 'OB01')")
+        _db.Executa("INSERT INTO Link_MaterialTehnologic_CPSA (codCAEN, codCPSA, codMaterial) VALUES (0, 0, 9421)")
+        _db.Executa("INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Moneda, Pret) SELECT 9421, PrefixPretRef, 'lei', 1234567.89 FROM Versiune")
+
+        ' frmResurse's paste of a copied material makes its copy by the material's code
+        Dim codNou As Long
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Dim frm As frmResurse = frmResurse.getInstance()
+                codNou = CLng(GetType(frmResurse).GetMethod("infoMaterial", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {9421, -1L}))
+                frm.Dispose()
+            End Sub)
+        Dim pret As Object = _db.Valoare("SELECT Pret FROM PretMaterialTehnologic WHERE codMaterial = " & codNou)
+        Assert.True(pret IsNot Nothing AndAlso Math.Abs(CDbl(pret) - 1234567.89) < 0.001, codNou & ": " & CStr(pret) & " | " & String.Join(" | ", mesaje))
+    End Sub
+
 End Class
