@@ -468,7 +468,7 @@ Partial Public Class frmRetetaArticol
                 _dtReteta.Columns.Remove(getNumeColoana(codVarianta))
             End If
 
-            _coduriVariante = _coduriVariante.Replace(", " & codVarianta, String.Empty)
+            _coduriVariante = (_coduriVariante & ",").Replace(", " & codVarianta & ",", ",").TrimEnd(","c)
         Next
 
         If _coduriVariante.StartsWith(", ") Then _coduriVariante = _coduriVariante.Remove(0, 2)
