@@ -95,7 +95,7 @@ Public Class frmSelectDataIntern
             .DataSource = datasetulPart.Tables(0)
             .DisplayMember = "Denumire"
             .ValueMember = "codPartener"
-            .SelectedIndex = 0
+            If datasetulPart.Tables(0).Rows.Count > 0 Then .SelectedIndex = 0
         End With
     End Sub
 
