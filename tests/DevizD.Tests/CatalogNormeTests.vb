@@ -462,6 +462,43 @@ Public Class CatalogNormeTests
     End Sub
 
     ''' <summary>
+    ''' The recipe editor on the chapter's two norms (ART01 with 2 of a material, ART02 with 3), the second
+    ''' chosen in its norms grid, "Salvare norma ca" into the chapter: the new norm is the second's, its
+    ''' symbol and its recipe.
+    ''' </summary>
+    <Fact>
+    Public Sub SalvareNormaCa_ADouaNormaAleasa_NormaNouaOCopiazaPeEa()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                adauga(norme, 3000000000000000 + capitol, "cmnAdd_Click", mesaje)
+                Dim varianta = Function(f As String) CLng(_db.Valoare("SELECT " & f & "(v.codVarianta) FROM Variante v JOIN Articole a ON a.codArticol=v.codArticol WHERE a.codCapitol=" & capitol))
+                Dim a1 As Long = varianta("MIN"), a2 As Long = varianta("MAX")
+                _db.Executa("UPDATE Variante SET Simbol='ART01' WHERE codVarianta=" & a1)
+                _db.Executa("UPDATE Variante SET Simbol='ART02' WHERE codVarianta=" & a2)
+                _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, codEx) VALUES (9705, 'Pietris', 'mc', 'MT05')")
+                _db.Executa("INSERT INTO Link_Variante_Material (codMaterial, codVarianta, Cantitate, Pozitie) VALUES (9705, " & a1 & ", 2, 1), (9705, " & a2 & ", 3, 1)")
+                Dim indicator As Long = CLng(_db.Valoare("SELECT codIndicator FROM Capitole WHERE codCapitol=" & capitol))
+                Dim reteta As frmRetetaArticol = retetaDeschisa(norme, capitol, mesaje, True)
+                Try
+                    Dim variante As DataGridView = CType(membru(reteta, "dgvVarianteVizibile"), DataGridView)
+                    Dim rand As DataGridViewRow = variante.Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(CType(r.DataBoundItem, DataRowView)("codVarianta")) = a2)
+                    variante.CurrentCell = rand.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                    variante.ClearSelection()
+                    rand.Selected = True
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() apel(reteta, "tsmiSalvareNormaCa_Click", Nothing, EventArgs.Empty), salvareIn({1000000000000001, 2000000000000000 + indicator, 3000000000000000 + capitol})))
+                    Dim noua As Long = CLng(_db.Valoare("SELECT MAX(codVarianta) FROM Variante"))
+                    Assert.True(noua > a2 AndAlso 1 = CInt(_db.Valoare("SELECT COUNT(*) FROM Variante v JOIN Link_Variante_Material l ON l.codVarianta=v.codVarianta WHERE v.codVarianta=" & noua & " AND v.Simbol LIKE 'ART02%' AND l.codMaterial=9705 AND l.Cantitate=3")),
+                                Convert.ToString(_db.Valoare("SELECT Simbol FROM Variante WHERE codVarianta=" & noua)) & " | " & String.Join(" | ", mesaje))
+                Finally
+                    reteta.Dispose()
+                    _db.Executa("DELETE FROM Link_Variante_Material WHERE codMaterial=9705")
+                    _db.Executa("DELETE FROM Variante WHERE codArticol IN (SELECT codArticol FROM Articole WHERE codCapitol=" & capitol & ")")
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The recipe editor's "Adaugare norma la editor": in the catalogue's chooser the chapter and its second
     ''' norm chosen, OK under the grid: the editor holds that norm too.
     ''' </summary>
