@@ -537,6 +537,9 @@ Partial Public Class frmResurse
         ' The chosen filter is written to the registry before Dispose, while cmbFiltre can still
         ' be read.
         clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Filtru selectat") = cmbFiltre.Text
+        If Not IsNothing(_frmUtilizare) AndAlso Not _frmUtilizare.IsDisposed Then
+            _frmUtilizare.Close()
+        End If
         Dispose()
 
         GC.Collect(GC.GetGeneration(Me))
