@@ -274,7 +274,9 @@ Partial Public Class frmIndicatoare
 #Region "Event-uri Form"
 
     Private Sub frmIndicatoare_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-
+        If Not IsNothing(_frmUtilizare) AndAlso Not _frmUtilizare.IsDisposed Then
+            _frmUtilizare.Close()
+        End If
 
         ' Only a Normal form is disposed and collected here. SaveAs and SelectVar instances are
         ' left undisposed when closed.
