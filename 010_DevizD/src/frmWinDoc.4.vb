@@ -458,11 +458,13 @@ Partial Public Class frmWinDoc
     Private Sub mnuSalMed_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiSalariuMediu.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.SalariuMediu, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuPretCarb_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiPretCarburant.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.PretCarburant, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub ImportExportDataDevizDToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportExportDataDevizDToolStripMenuItem.Click
@@ -527,41 +529,49 @@ Partial Public Class frmWinDoc
     Private Sub mnuPretEnEl_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiPretEnergieElectrica.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.PretEnergie, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuUM_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiUM.Click
         Dim f As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.UM, False)
 
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuTransp_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim f As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.CategMijlTr, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
     Private Sub mnuIndiciCAEN_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiIndiciCAEN.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.ICAEN, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuIndiciTotalGrupa_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiIndiceTotalPreturiDeConsum.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.ITPC, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuCpv_click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiCpv.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.CPV, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuCategoriiLucrari_click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiCategoriiDeLucrari.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.CategoriiLucrari, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuSetCoeficienti_click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiSetCoeficienti.Click
         Dim f As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.SetCoeficienti, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub mnuRecapitulatii_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiRecapitulatii.Click
@@ -572,11 +582,13 @@ Partial Public Class frmWinDoc
     Private Sub mniFiseTehnice_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiFiseTehnice.Click
         Dim f As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.FiseTehnice, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub tsmiDocumenteExterne_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiDocumenteExterne.Click
         Dim f As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.DocumenteExterne, False)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub tsmiIndiciRecapitulatii_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiIndiciRecapitulatii.Click
