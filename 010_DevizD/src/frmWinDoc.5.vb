@@ -133,30 +133,35 @@ Partial Public Class frmWinDoc
         Dim frm As WizAdaugModifPartener
         frm = New WizAdaugModifPartener("adaugare", "E", 0)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub mnuProiectantNou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim frm As WizAdaugModifPartener
         frm = New WizAdaugModifPartener("adaugare", "P", 0)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub mnuFurnizorNou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim frm As WizAdaugModifPartener
         frm = New WizAdaugModifPartener("adaugare", "F", 0)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub mnuAsociatNou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim frm As WizAdaugModifPartener
         frm = New WizAdaugModifPartener("adaugare", "A", 0)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub mnuSubcontractantNou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim frm As WizAdaugModifPartener
         frm = New WizAdaugModifPartener("adaugare", "S", 0)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
 #End Region
