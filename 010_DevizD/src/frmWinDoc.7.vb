@@ -221,11 +221,13 @@ Partial Public Class frmWinDoc
   Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiNoteSubsol.Click
     Dim f As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.NoteSubsol, False)
     f.ShowDialog()
+    f.Dispose()
   End Sub
 
   Private Sub tsmiIstoricCheiCautare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiIstoricCheiCautare.Click
     Dim f As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.CheiCautare, False)
     f.ShowDialog()
+    f.Dispose()
   End Sub
 
   Private Sub tsGeneral_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsGeneral.ItemClicked
