@@ -311,10 +311,12 @@ Partial Public Class frmWinDoc
 
     Private Function selectServer() As Boolean
 
-        ' Closes every open module before the database dialog. The loop ends only when no MDI
-        ' child remains.
+        ' Closes every open module before the database dialog. A child that cancels its closing
+        ' stays active, and the database is then kept with the remaining windows open.
         While ActiveMdiChild IsNot Nothing
-            ActiveMdiChild.Close()
+            Dim copil As Form = ActiveMdiChild
+            copil.Close()
+            If ActiveMdiChild Is copil Then Return True
         End While
 
         ' The splash is taken off top-most while the dialog is open and put back afterwards.
