@@ -990,6 +990,44 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Contracte)
     End Sub
 
+    ''' <summary>
+    ''' "Setare drepturi" on a project: the logged-in user attached with OK, then, the dialog opened again, taken off and
+    ''' put back before OK; the project keeps its one link, with no error.
+    ''' </summary>
+    <Fact>
+    Public Sub SetareDrepturi_UtilizatorScosSiPusInapoi_LegaturaRamaneFaraEroare()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda)
+                Dim arbore As Investitii_DataSourceTreeview = CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview)
+                Dim mesajeDrepturi As New List(Of String)
+                For Each butoane As String() In {New String() {"tsbAdaugare"}, New String() {"tsbEliminare", "tsbAdaugare"}}
+                    Dim apasat As Boolean = False
+                    Dim dialog As New Dictionary(Of Type, Action(Of Form)) From {
+                        {GetType(frmUtilizatoriInvestitie), Sub(d)
+                                                               ' Answered once; a dialog still open after OK is closed.
+                                                               If apasat Then d.Close() : Return
+                                                               apasat = True
+                                                               For Each buton As String In butoane
+                                                                   Dim grila As DataGridView = CType(membru(d, If(buton = "tsbAdaugare", "dgvNeadaugati", "dgvAdaugati")), DataGridView)
+                                                                   Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(CType(r.DataBoundItem, DataRowView)("Id")) = Utilizatori.codUtilizator)
+                                                                   grila.CurrentCell = rand.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                                                                   CType(membru(d, buton), ToolStripButton).PerformClick()
+                                                               Next
+                                                               CType(membru(d, "btnOK"), Button).PerformClick()
+                                                           End Sub}}
+                    mesajeDrepturi.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                        Sub()
+                            clicDreapta(arbore, proiect)
+                            CType(membru(frm, "tsmiSecuritate_SetareDrepturi"), ToolStripMenuItem).PerformClick()
+                            asteapta(200)
+                        End Sub, dialog))
+                Next
+                Assert.Empty(mesajeDrepturi)
+                Assert.Equal(1L, cod("SELECT COUNT(*) FROM Link_Structura_Utilizatori WHERE codStructura=" & proiect & " AND codUtilizator=" & Utilizatori.codUtilizator))
+            End Sub)
+    End Sub
+
     ''' <summary>The column brought into view as the user does: a click on the toolbar's first group button that shows it.</summary>
     Private Shared Sub grupulColoanei(ByVal frm As frmInvestitii_2011, ByVal coloana As String)
         Dim bara As ToolStrip = CType(membru(frm, "tsButoaneStandard"), ToolStrip)
