@@ -51,6 +51,9 @@ Partial Public Class frmWizardOferte
                         If formRap.Inversat Then
                             raport = CDbl(1 / formRap.Raport)
                         End If
+                    Else
+                        formRap.Dispose()
+                        Exit Sub
                     End If
 
                     formRap.Dispose()
