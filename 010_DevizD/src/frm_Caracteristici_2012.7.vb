@@ -148,6 +148,7 @@ Partial Public Class frm_Caracteristici_2012
 
         Dim cellCurenta As DataGridViewCell
             cellCurenta = dgv_Alias.CurrentCell
+            If cellCurenta IsNot Nothing Then
             Dim row As DataRow
             row = DirectCast(cellCurenta.OwningRow.DataBoundItem, DataRowView).Row
 
@@ -200,6 +201,7 @@ Partial Public Class frm_Caracteristici_2012
                     End If
 
                 End If
+            End If
 
         _lista.Reactivare_AlwaysOnTop_Caracteristici()
     End Sub
