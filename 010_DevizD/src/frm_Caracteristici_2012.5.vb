@@ -327,6 +327,7 @@ Partial Public Class frm_Caracteristici_2012
     End Sub
 
     Private Sub dgv_Pret_Favorit_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Pret_Favorit.CellDoubleClick
+        If e.RowIndex < 0 OrElse dgv_Pret_Favorit.CurrentRow Is Nothing Then Exit Sub
         Seteaza_Pret_Favorit()
     End Sub
 

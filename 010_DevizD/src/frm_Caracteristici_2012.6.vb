@@ -197,6 +197,7 @@ Partial Public Class frm_Caracteristici_2012
     End Sub
 
     Private Sub dgv_Pret_Furnizor_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Pret_Furnizor.CellDoubleClick
+        If e.RowIndex < 0 OrElse dgv_Pret_Furnizor.CurrentRow Is Nothing Then Exit Sub
         _tipCautareOferta = utilListePreturi_2012.tipCautareSurseOferta.Furnizori
         Me.Seteaza_Pret_Furnizor()
 

@@ -55,6 +55,7 @@ Partial Public Class frm_Caracteristici_2012
     End Sub
 
     Private Sub dgv_Alias_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Alias.CellDoubleClick
+        If e.RowIndex < 0 OrElse dgv_Alias.CurrentRow Is Nothing Then Exit Sub
         Seteaza_Alias()
     End Sub
 
@@ -499,6 +500,7 @@ Partial Public Class frm_Caracteristici_2012
     End Sub
 
     Private Sub dgv_Fraht_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Fraht.CellDoubleClick
+        If e.RowIndex < 0 OrElse dgv_Fraht.CurrentRow Is Nothing Then Exit Sub
         Seteaza_Pret_Fraht()
     End Sub
 #End Region
