@@ -322,6 +322,32 @@ Public Class CaracteristiciResursaTests
     End Sub
 
     ''' <summary>
+    ''' The machine's "Preturi de referinta" open and its grid's column header double-clicked: the machine keeps
+    ''' its price (only a row double-clicked gives the reference price).
+    ''' </summary>
+    <Fact>
+    Public Sub PreturiReferinta_DubluClicPeAntet_PretulRamane()
+        proiectCuCiment(9980, 99800, "CIM10")
+        resursaInDeviz(9982, 2, 3, "UT10", "Excavator antet", "ora", 100D, 10D)
+        EditorDevizTests.adaugaUtilajInCatalog(99801, "UT10", "Excavator antet", 50D)
+        Dim mesaje As List(Of String) = Nothing
+        inBazaDePret(9980,
+            Sub(lista)
+                mesaje = FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        comandaPePagina(lista, "rbtUtilaj", "dgv_Utilaj", "tsmi_Pret_Manual_Referinta_Click")
+                        asteapta(500)
+                        ' What the grid raises for a header double-click (row index -1).
+                        Dim f As frm_Caracteristici_2012 = frm_Caracteristici_2012.getInstance(lista)
+                        f.GetType.GetMethod("dgv_Pret_Referinta_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Nothing, New DataGridViewCellEventArgs(0, -1)})
+                    End Sub)
+                cuDa(Sub() lista.Close())
+            End Sub)
+        Dim pret As String = Convert.ToString(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz = 9982 AND Simbol = 'UT10'"), Globalization.CultureInfo.InvariantCulture)
+        Assert.True(pret = "100" AndAlso mesaje.Count = 0, pret & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
     ''' "Uniformizare preturi" on a selection: the material's two rows (1 and 2 lei, one in each estimate) selected
     ''' and "Selectie" chosen in the dialog (whose "page shown" choice names the materials page) get 1.5; the
     ''' other material (3 and 5 lei) keeps its prices.
