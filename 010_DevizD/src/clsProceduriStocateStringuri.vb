@@ -3881,6 +3881,8 @@ Partial Public Class clsProceduriStocateStringuri
 " " & vbCrLf &
 "						FETCH NEXT FROM crs INTO @codResCursor " & vbCrLf &
 "					END " & vbCrLf &
+"					CLOSE crs " & vbCrLf &
+"					DEALLOCATE crs " & vbCrLf &
 "					 " & vbCrLf &
 "					DELETE FROM Link_ListaResurse_Material  " & vbCrLf &
 "					WHERE codListaResurse = @codListaResurse AND codMaterial = @codResursa " & vbCrLf &
@@ -3931,6 +3933,8 @@ Partial Public Class clsProceduriStocateStringuri
 " " & vbCrLf &
 "						FETCH NEXT FROM crs INTO @codResCursor " & vbCrLf &
 "					END " & vbCrLf &
+"					CLOSE crs " & vbCrLf &
+"					DEALLOCATE crs " & vbCrLf &
 "					 " & vbCrLf &
 "					DELETE FROM Link_ListaResurse_Utilaj  " & vbCrLf &
 "					WHERE codListaResurse = @codListaResurse AND codUtilaj = @codResursa " & vbCrLf &
