@@ -331,7 +331,7 @@ Partial Public Class clsProceduriStocateStringuri
 "						  Manopera" & vbCrLf &
 "	WHERE     (IndiceCAEN.codCAEN = 2) AND (Manopera.codManopera = @codManoperaNou)" & vbCrLf &
 " " & vbCrLf &
-"	WHILE EXISTS(SELECT * FROM PretManopera WHERE DATEDIFF(day, Data, @Data) = 0) " & vbCrLf &
+"	WHILE EXISTS(SELECT * FROM PretManopera WHERE codManopera = @codManoperaNou AND DATEDIFF(day, Data, @Data) = 0) " & vbCrLf &
 "	BEGIN " & vbCrLf &
 "		SET @Data = DATEADD(day,1,@Data) " & vbCrLf &
 "	END " & vbCrLf &
