@@ -53,4 +53,19 @@ Public Class ProceduriTests
         Assert.Equal(0, CInt(_db.Valoare("SELECT Tip FROM ListaResurse WHERE codListaResurse = " & codLista)))
     End Sub
 
+    <Fact>
+    Public Sub SalvareResursa_DouaManopere_PretulFiecareiaLaDataData()
+        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, codSursa, Simbol, denumire, UM, pret, Moneda, tip, codGrup1, codGrup2) VALUES (990002, 9001, 0, 'M01', 'Zidar', 'ora', 25, 'lei', 2, 3, 4)")
+        _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, codSursa, Simbol, denumire, UM, pret, Moneda, tip, codGrup1, codGrup2) VALUES (990002, 9002, 0, 'M02', 'Fierar', 'ora', 30, 'lei', 2, 3, 4)")
+        Dim coduri As New List(Of Long)
+        Using cnn As New SqlConnection(utilDB.dataBaseConnectionString)
+            For Each codResursa As Integer In {9001, 9002}
+                coduri.Add(utilEdDev.SalvareResursa(cnn, enum_TipResursaSelectat.Manopera, 0, 990002, codResursa, utilEdDev.tipSalvare.salvare))
+            Next
+        End Using
+        ' Both are saved on the same day: the first one's price does not move the second's date.
+        Dim sql As String = "SELECT Data FROM PretManopera WHERE IndexPretReferinta = 0 AND codManopera = "
+        Assert.Equal(CDate(_db.Valoare(sql & coduri(0))), CDate(_db.Valoare(sql & coduri(1))))
+    End Sub
+
 End Class
