@@ -141,4 +141,11 @@ Public Class UpgradeTests
         Assert.Equal(-100L, CLng(_db.Valoare("SELECT dbo.getPrefixDataIndiceCAEN('2000-01-01')")))
     End Sub
 
+    <Fact>
+    Public Sub LitereleWBSDupaZ_CaInProgram()
+        ' 000.0077: the letter code the WBS triggers give position 27 carries past z (aa, not a again).
+        Assert.Equal(UtilInv.IncrementLitere("z", False), CStr(_db.Valoare("SELECT dbo.IncrementLitere('z', 0)")))
+        Assert.Equal(UtilInv.IncrementLitere("Z", True), CStr(_db.Valoare("SELECT dbo.IncrementLitere('Z', 1)")))
+    End Sub
+
 End Class
