@@ -145,9 +145,8 @@ Partial Public Class updateDBClient
         ' parent "2.1", Pozitie 3, TIP_WBS 0 gives "2.1.3". A missing or empty parent WBS gives
         ' just "3", with no leading dot. For TIP_WBS 1 and 2, IncrementLitere is applied Pozitie
         ' times, counting @pozitie down to 0. The branch for 3 and 4 therefore re-reads Pozitie
-        ' from inserted before calling ToRomanNumeral. Each "if @nivel = 1001 or @nivel=1005" has
-        ' no BEGIN/END, so only the Deviz update depends on it. The UPDATE of Structura rows two
-        ' levels down that follows it runs for every qualifying level.
+        ' from inserted before calling ToRomanNumeral. Each "if @nivel = 1001 or @nivel=1005" holds
+        ' both the Deviz update and the UPDATE of Structura rows two levels down.
         Dim sTxtSql As String = "ALTER TRIGGER [dbo].[UpdateWBSStructura] " & vbCrLf & _
 "     ON  [dbo].[Structura] " & vbCrLf & _
 "   AFTER UPDATE " & vbCrLf & _
@@ -202,11 +201,15 @@ vbTab & vbTab & vbTab & vbTab & "--litere_mari = 2" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "--cifre_romane_mici = 3" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "--cifre_romane_mari = 4" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "if @tip_WBS = 0" & vbCrLf & _
+vbTab & vbTab & vbTab & vbTab & "begin" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & "update Structura set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "--Daca e DEVIZ" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & "if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+vbTab & vbTab & vbTab & vbTab & vbTab & "begin" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "update Deviz set WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codStructura = @codStructura" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "UPDATE Structura SET WBS = @wbsParinte + CAST(Pozitie AS Varchar) where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+vbTab & vbTab & vbTab & vbTab & vbTab & "end" & vbCrLf & _
+vbTab & vbTab & vbTab & vbTab & "end" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "if @tip_WBS = 1 or @tip_WBS = 2" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "begin" & vbCrLf & _
@@ -222,8 +225,10 @@ vbTab & vbTab & vbTab & vbTab & vbTab & "end" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & "update Structura set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & "--Daca e DEVIZ" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & "if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+vbTab & vbTab & vbTab & vbTab & vbTab & "begin" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "update Deviz set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "UPDATE Structura SET WBS = @wbsParinte + @wbs_nou where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+vbTab & vbTab & vbTab & vbTab & vbTab & "end" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "end" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "if @tip_WBS = 3 or @tip_WBS = 4" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "begin" & vbCrLf & _
@@ -236,8 +241,10 @@ vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "set @wbs_Nou = dbo.ToRomanNumer
 vbTab & vbTab & vbTab & vbTab & vbTab & "update Structura set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & "--Daca e DEVIZ" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & "if @nivel = 1001 or @nivel=1005" & vbCrLf & _
+vbTab & vbTab & vbTab & vbTab & vbTab & "begin" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "update Deviz set WBS = @wbsParinte + @wbs_nou where codStructura = @codStructura" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "UPDATE Structura SET WBS = @wbsParinte + @wbs_nou where codParinte in  (select codStructura from Structura where codParinte = @codStructura)" & vbCrLf & _
+vbTab & vbTab & vbTab & vbTab & vbTab & "end" & vbCrLf & _
 vbTab & vbTab & vbTab & vbTab & "end" & vbCrLf & _
 vbTab & vbTab & vbTab & "end" & vbCrLf & _
 vbTab & vbTab & "end" & vbTab & vbTab & vbCrLf & _
