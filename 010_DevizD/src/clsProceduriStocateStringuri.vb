@@ -148,8 +148,7 @@ Partial Public Class clsProceduriStocateStringuri
 "	SET NOCOUNT ON; " & vbCrLf &
 " " & vbCrLf &
 " " & vbCrLf &
-"	SET @Data  = CAST(CAST(YEAR(@Data) AS varchar) + '-' +  " & vbCrLf &
-"				CAST(MONTH(@Data) AS varchar) + '-01' AS datetime) " & vbCrLf &
+"	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf &
 " " & vbCrLf &
 "	--SELECT @prefix = dbo.getPrefixDataIndiceCAEN(@Data) " & vbCrLf &
 " " & vbCrLf &
@@ -1185,8 +1184,7 @@ Partial Public Class clsProceduriStocateStringuri
 "	DECLARE @valIndici FLOAT  " & vbCrLf &
 "	  " & vbCrLf &
 "	-- se formateaza data sa fie de forma 01.ll.aaaa  " & vbCrLf &
-"	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +   " & vbCrLf &
-"			CAST(MONTH(@Data) as varchar) + '-01' as datetime)  " & vbCrLf &
+"	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf &
 "	  " & vbCrLf &
 "	print 'Data ' + cast(@data as varchar)  " & vbCrLf &
 "	  " & vbCrLf &
@@ -1235,8 +1233,7 @@ Partial Public Class clsProceduriStocateStringuri
 "	DECLARE @prefix bigint  " & vbCrLf &
 "		  " & vbCrLf &
 "	-- se formateaza data sa fie de forma 01.ll.aaaa  " & vbCrLf &
-"	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +   " & vbCrLf &
-"			CAST(MONTH(@Data) as varchar) + '-01' as datetime)  " & vbCrLf &
+"	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf &
 "  " & vbCrLf &
 "	-- calcul prefix nou  " & vbCrLf &
 "	SELECT @prefix = dbo.getPrefixDataIndiceCAEN(@Data)  " & vbCrLf &
@@ -1278,8 +1275,7 @@ Partial Public Class clsProceduriStocateStringuri
 "	DECLARE @valIndici FLOAT  " & vbCrLf &
 "	  " & vbCrLf &
 "	-- se formateaza data sa fie de forma 01.ll.aaaa  " & vbCrLf &
-"	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +   " & vbCrLf &
-"			CAST(MONTH(@Data) as varchar) + '-01' as datetime)	  " & vbCrLf &
+"	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf &
 "  " & vbCrLf &
 "	-- calcul prefix nou  " & vbCrLf &
 "	SELECT @prefixNou = dbo.getPrefixDataIndiceCAEN(@Data)  " & vbCrLf &
@@ -1329,8 +1325,7 @@ Partial Public Class clsProceduriStocateStringuri
 "	DECLARE @valIndiciElectric FLOAT  " & vbCrLf &
 "	  " & vbCrLf &
 "	-- se formateaza data sa fie de forma 01.ll.aaaa  " & vbCrLf &
-"	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +   " & vbCrLf &
-"			CAST(MONTH(@Data) as varchar) + '-01' as datetime)	  " & vbCrLf &
+"	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf &
 "  " & vbCrLf &
 "	-- calcul prefix nou  " & vbCrLf &
 "	SELECT @prefixNou = dbo.getPrefixDataIndiceCAEN(@Data)  " & vbCrLf &
@@ -1789,8 +1784,7 @@ Partial Public Class clsProceduriStocateStringuri
 "	 " & vbCrLf &
 "	DECLARE @codIndice int " & vbCrLf &
 " " & vbCrLf &
-"	SET @Data  = CAST(CAST(YEAR(@Data) AS varchar) + '-' +  " & vbCrLf &
-"					CAST(MONTH(@Data) AS varchar) + '-01' AS datetime) " & vbCrLf &
+"	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf &
 " " & vbCrLf &
 "	SET @codIndice = NULL		 " & vbCrLf &
 " " & vbCrLf &
@@ -3818,8 +3812,7 @@ Partial Public Class clsProceduriStocateStringuri
 "	SET NOCOUNT ON; " & vbCrLf &
 " " & vbCrLf &
 "    -- se formateaza data sa fie de forma 01.ll.aaaa " & vbCrLf &
-"	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +  " & vbCrLf &
-"			CAST(MONTH(@Data) as varchar) + '-01' as datetime)	 " & vbCrLf &
+"	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf &
 " " & vbCrLf &
 "	-- calcul prefix nou " & vbCrLf &
 "	UPDATE Versiune SET DataPretRef = @Data, PrefixPretRef = dbo.getPrefixDataIndiceCAEN(@Data) " & vbCrLf &

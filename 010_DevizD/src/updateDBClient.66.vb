@@ -263,8 +263,7 @@ Partial Public Class updateDBClient
                 & "	DECLARE @prefix bigint  " & vbCrLf _
                 & "		  " & vbCrLf _
                 & "	-- se formateaza data sa fie de forma 01.ll.aaaa  " & vbCrLf _
-                & "	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +   " & vbCrLf _
-                & "			CAST(MONTH(@Data) as varchar) + '-01' as datetime)  " & vbCrLf _
+                & "	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf _
                 & "  " & vbCrLf _
                 & "	-- calcul prefix nou  " & vbCrLf _
                 & "	SELECT @prefix = dbo.getPrefixDataIndiceCAEN(@Data)  " & vbCrLf _
@@ -330,8 +329,7 @@ Partial Public Class updateDBClient
                 & "	DECLARE @valIndici FLOAT  " & vbCrLf _
                 & "	  " & vbCrLf _
                 & "	-- se formateaza data sa fie de forma 01.ll.aaaa  " & vbCrLf _
-                & "	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +   " & vbCrLf _
-                & "			CAST(MONTH(@Data) as varchar) + '-01' as datetime)  " & vbCrLf _
+                & "	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf _
                 & "	  " & vbCrLf _
                 & "	print 'Data ' + cast(@data as varchar)  " & vbCrLf _
                 & "	  " & vbCrLf _
@@ -415,8 +413,7 @@ Partial Public Class updateDBClient
                 & "	DECLARE @valIndiciElectric FLOAT  " & vbCrLf _
                 & "	  " & vbCrLf _
                 & "	-- se formateaza data sa fie de forma 01.ll.aaaa  " & vbCrLf _
-                & "	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +   " & vbCrLf _
-                & "			CAST(MONTH(@Data) as varchar) + '-01' as datetime)	  " & vbCrLf _
+                & "	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf _
                 & "  " & vbCrLf _
                 & "	-- calcul prefix nou  " & vbCrLf _
                 & "	SELECT @prefixNou = dbo.getPrefixDataIndiceCAEN(@Data)  " & vbCrLf _
@@ -510,8 +507,7 @@ Partial Public Class updateDBClient
                 & "	DECLARE @valIndici FLOAT  " & vbCrLf _
                 & "	  " & vbCrLf _
                 & "	-- se formateaza data sa fie de forma 01.ll.aaaa  " & vbCrLf _
-                & "	SET @Data = CAST(CAST(YEAR(@Data) as varchar) + '-' +   " & vbCrLf _
-                & "			CAST(MONTH(@Data) as varchar) + '-01' as datetime)	  " & vbCrLf _
+                & "	SET @Data = DATEADD(month, DATEDIFF(month, 0, @Data), 0) " & vbCrLf _
                 & "  " & vbCrLf _
                 & "	-- calcul prefix nou  " & vbCrLf _
                 & "	SELECT @prefixNou = dbo.getPrefixDataIndiceCAEN(@Data)  " & vbCrLf _
