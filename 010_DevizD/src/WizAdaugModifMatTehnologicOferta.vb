@@ -612,9 +612,7 @@ Public Class WizAdaugModifMatTehnologicOferta
                 ' runs even when the insert then fails.
                 cmd.Parameters.Add("@codMaterial", SqlDbType.BigInt).Value = New clsGetCod("MaterialTehnologic", "codMaterial").getCod()
                 cmd.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = txtDenMatTeh.Text
-                ' Numbers go through Single, which keeps about 7 significant digits. 12345678.9 is
-                ' sent as 12345679.
-                cmd.Parameters.Add("@Pret", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(txtPretRef.Text))
+                cmd.Parameters.Add("@Pret", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(txtPretRef.Text))
                 cmd.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = cboMoneda.Text
                 cmd.Parameters.Add("@Greutate", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(txtGreutate.Text))
                 cmd.Parameters.Add("@Fraht", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(txtFraht.Text))
@@ -722,7 +720,7 @@ Public Class WizAdaugModifMatTehnologicOferta
             cmd.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = txtDenMatTeh.Text
             ' Price and currency come from the loaded material, not from the disabled boxes. No
             ' list or ratio is sent.
-            cmd.Parameters.Add("@Pret", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(_pret))
+            cmd.Parameters.Add("@Pret", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(_pret))
             cmd.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = _moneda
             cmd.Parameters.Add("@Greutate", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(txtGreutate.Text))
             cmd.Parameters.Add("@Fraht", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(txtFraht.Text))

@@ -31,9 +31,7 @@ Partial Public Class WizAdaugModifResurse
             sp.Parameters.Add("@codUtilajOferta", SqlDbType.BigInt).Value = New clsGetCod("UtilajOferta", "codUtilajOferta").getCod
             sp.Parameters.Add("@codPretUtilajOferta", SqlDbType.BigInt).Value = New clsGetCod("PretUtilajOferta", "codPretUtilajOferta").getCod
             sp.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = tbDenUtOferta.Text
-            ' CSng narrows the price to single precision before the Float parameter, keeping about
-            ' 7 significant digits: 1234567.89 is sent as 1234568.
-            sp.Parameters.Add("@Pret", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(tbPretUtOferta.Text))
+            sp.Parameters.Add("@Pret", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(tbPretUtOferta.Text))
             sp.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = cbMonedaUtOferta.Text
             sp.Parameters.Add("@Tip", SqlDbType.VarChar, 255).Value = cbTipUtOferta.SelectedItem
             sp.Parameters.Add("@UM", SqlDbType.VarChar, 255).Value = tbUmUtOferta.Text
@@ -106,7 +104,7 @@ Partial Public Class WizAdaugModifResurse
             sp.Parameters.Add("@CodMaterialOferta", SqlDbType.BigInt).Value = New clsGetCod("MaterialOferta", "codMaterialOferta").getCod
             sp.Parameters.Add("@DenumireOferta", SqlDbType.VarChar, 255).Value = tbDenMatOferta.Text
             sp.Parameters.Add("@CodPretMaterialOferta", SqlDbType.BigInt).Value = New clsGetCod("PretMaterialOferta", "codPretMaterialOferta").getCod
-            sp.Parameters.Add("@Pret", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(tbPrRefMatOferta.Text))
+            sp.Parameters.Add("@Pret", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(tbPrRefMatOferta.Text))
             sp.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = cbMonedaMatOferta.Text
             sp.Parameters.Add("@codCAEN", SqlDbType.Int).Value = CInt(cbCAENMatOferta.SelectedValue.ToString)
             sp.Parameters.Add("@codCPSA", SqlDbType.Int).Value = 0
@@ -211,7 +209,7 @@ Partial Public Class WizAdaugModifResurse
             sp.Parameters.Clear()
             sp.Parameters.Add("@codMaterial", SqlDbType.BigInt).Value = New clsGetCod("MaterialTehnologic", "codMaterial").getCod
             sp.Parameters.Add("@Denumire", SqlDbType.VarChar, 255).Value = utilDB.OptimizareStrForSql(txtDenMatTeh.Text, True)
-            sp.Parameters.Add("@Pret", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(txtPretRef.Text))
+            sp.Parameters.Add("@Pret", SqlDbType.Float).Value = CDbl(Optim.FormatareNumar(txtPretRef.Text))
             sp.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = cboMoneda.Text
             sp.Parameters.Add("@Greutate", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(txtGreutate.Text))
             sp.Parameters.Add("@Fraht", SqlDbType.Float).Value = CSng(Optim.FormatareNumar(txtFraht.Text))
