@@ -253,9 +253,9 @@ Partial Public Class frmDeviz
                 row.DefaultCellStyle.SelectionBackColor = dgvCorpDeviz.DefaultCellStyle.SelectionBackColor
                 row.DefaultCellStyle.ForeColor = Color.Black
                 row.DefaultCellStyle.SelectionForeColor = Color.Black
-                row.DefaultCellStyle.Font = New Font("Courier New", _
+                seteazaFontLinie(row, New Font("Courier New", _
                                                      dgvCorpDeviz.DefaultCellStyle.Font.Size, _
-                                                     FontStyle.Regular)
+                                                     FontStyle.Regular))
                 ' This sets alignment on the whole column, not on this row, so once any Informatii
                 ' row is painted it applies to every row in the grid.
                 dgvCD_col_DenumireAlternativa.DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopLeft
@@ -264,7 +264,7 @@ Partial Public Class frmDeviz
                     Case "SF" ' Formateaza culoare si font SF
                         row.DefaultCellStyle.ForeColor = CuloriTipResursa.StadiuFizic
                         ' Example: a 9 pt grid font gives a 13.5 pt bold SF row.
-                        row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font.FontFamily, dgvCorpDeviz.DefaultCellStyle.Font.Size * 1.5F, FontStyle.Bold)
+                        seteazaFontLinie(row, New Font(dgvCorpDeviz.DefaultCellStyle.Font.FontFamily, dgvCorpDeviz.DefaultCellStyle.Font.Size * 1.5F, FontStyle.Bold))
                         For Each cell As DataGridViewCell In row.Cells
                             Select Case cell.OwningColumn.Name
                                 Case dgvCD_col_DenumireAlternativa.Name
@@ -312,23 +312,23 @@ Partial Public Class frmDeviz
                     Case "NC"
                         row.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol
                         If cr.Expandat AndAlso cr.XpnDB Then
-                            row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Bold Or FontStyle.Italic)
+                            seteazaFontLinie(row, New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Bold Or FontStyle.Italic))
                         Else
-                            row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Bold)
+                            seteazaFontLinie(row, New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Bold))
                         End If
                     Case "A"
                         row.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol
                         If cr.Expandat AndAlso cr.XpnDB Then
-                            row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Italic)
+                            seteazaFontLinie(row, New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Italic))
                         Else
-                            row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Regular)
+                            seteazaFontLinie(row, New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Regular))
                         End If
                     Case Else
                         row.DefaultCellStyle.ForeColor = CuloriTipResursa.Articol
                         If cr.Expandat AndAlso cr.XpnDB Then
-                            row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Italic)
+                            seteazaFontLinie(row, New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Italic))
                         Else
-                            row.DefaultCellStyle.Font = New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Regular)
+                            seteazaFontLinie(row, New Font(dgvCorpDeviz.DefaultCellStyle.Font, FontStyle.Regular))
                         End If
                 End Select
         End Select
@@ -338,6 +338,20 @@ Partial Public Class frmDeviz
         FormateazaColoaneEditabileTemporar(row, cr.Sursa, cr.Tip, cr.Nivel)
 
         _lastPaintTime = Date.Now
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the row's font when it equals the new one, which is then disposed; a font that is
+    ''' replaced is disposed too, so repaints leave no font handles behind.
+    ''' </summary>
+    Private Sub seteazaFontLinie(ByVal row As DataGridViewRow, ByVal fontNou As Font)
+        Dim fontVechi As Font = row.DefaultCellStyle.Font
+        If fontNou.Equals(fontVechi) Then
+            fontNou.Dispose()
+        Else
+            row.DefaultCellStyle.Font = fontNou
+            If fontVechi IsNot Nothing Then fontVechi.Dispose()
+        End If
     End Sub
 
 
