@@ -29,15 +29,14 @@ Partial Public Class utilsRapoarte
         Dim val_DC As String = "-1"
         Dim conn As SqlConnection
         Dim capitolPrincipalVechi As Long = -1
-        ' Kept when the rate cannot be read. In the 2002 layout, euro values then equal lei
-        ' values.
+        ' Replaced by the rate read below; a failed read stops the report.
         Dim CursEuro As Decimal = 1
-        ' Whole-day OLE date number; today's date is kept if the read fails.
+        ' Whole-day OLE date number, replaced by the date read below.
         Dim dataCurs As Long = CLng(Fix(Today.ToOADate))
         Dim afisCap As Boolean = False
         Dim numar_zecimale_curs As Long
-        ' Holds the VAT rate, printed as a percentage in the 2002 labels. 19 is kept if the read
-        ' fails.
+        ' Holds the VAT rate, printed as a percentage in the 2002 labels. 19 is replaced by the
+        ' rate read below.
         Dim numar_zecimale_TVA As Decimal = 19
         Dim TOTAL_Lei As Decimal = 0
         Dim TOTAL_Euro As Decimal = 0
@@ -67,8 +66,8 @@ Partial Public Class utilsRapoarte
             sqlTran.Commit()
             conn.Close()
         Catch ex As Exception
-            ' Any read failure is swallowed. Values read before it are kept, the rest keep their
-            ' defaults, and the report is still built. Rollback can itself throw, for example
+            ' Any read failure is rethrown to the caller, so no report is built with default
+            ' values. Rollback can itself throw, for example
             ' after a successful Commit followed by a failed Close; that error is ignored so the
             ' connection is still closed.
             Try
@@ -76,6 +75,7 @@ Partial Public Class utilsRapoarte
             Catch
             End Try
             conn.Close()
+            Throw
         End Try
 
         optiuniRapoarte_row.CursEuro = CursEuro
@@ -104,7 +104,7 @@ Partial Public Class utilsRapoarte
                 For Each drw As DataRow In dtProprietati.Rows
                     If CType(drw("codCapitolPrincipal"), Long) = iCapitol Then
                         If capitolPrincipalVechi = -1 Then
-                            capitolPrincipalVechi = 1
+                            capitolPrincipalVechi = CType(drw("codCapitolPrincipal"), Long)
                             afisCap = True
                         End If
                         ' A row from a new chapter closes the previous one, so its total row comes
@@ -422,7 +422,7 @@ Partial Public Class utilsRapoarte
                 For Each drw As DataRow In dtProprietati.Rows
                     If CType(drw("codCapitolPrincipal"), Long) = iCapitol Then
                         If capitolPrincipalVechi = -1 Then
-                            capitolPrincipalVechi = 1
+                            capitolPrincipalVechi = CType(drw("codCapitolPrincipal"), Long)
                             afisCap = True
                         End If
                         If CType(drw("codCapitolPrincipal"), Long) <> capitolPrincipalVechi Then

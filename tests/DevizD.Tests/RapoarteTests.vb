@@ -591,3 +591,45 @@ Public Class RapoarteOptiuniTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The general estimate's reports (DO, F2) of a project whose general estimate (HG 28.2008) has only chapter
+''' 4.5 (equipment, the reports' main chapter III) filled: no main chapter I or II.
+''' </summary>
+Public Class RapoarteDevizGeneralTests
+    Implements IClassFixture(Of BazaDateActualizataFixture)
+
+    Private ReadOnly _db As BazaDateActualizataFixture
+
+    Public Sub New(ByVal db As BazaDateActualizataFixture)
+        _db = db
+        If CInt(_db.Valoare("SELECT COUNT(*) FROM Structura WHERE codStructura = 9200")) > 0 Then Exit Sub
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9200, 0, 100, 1, 'Sala sport', 'INV', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9202, 9200, 1010, 2, 'Deviz general HG 28.2008', 'DG', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO DevizGeneralStructura (codDevizGeneral, codStructura, Denumire, StrPozitie, codParinte, Nivel, PozitieInParinte) VALUES " & _
+                    "(92001, 9202, 'Investitia de baza', '4', 0, 1, 1), (92002, 9202, 'Dotari', '4.5', 92001, 2, 1)")
+        For Each capitol As Long In {92001, 92002}
+            Dim valori As String() = If(capitol = 92001, {"", "", "", "", ""}, {"1000", "200", "190", "1190", "238"})
+            _db.Executa("INSERT INTO CampuriDGStructura (codDevizGeneral, codStructura, denumire, Simbol, Continut, Tip, IndexCamp) VALUES " & _
+                        "(" & capitol & ", 9202, 'Valoare', 'Valoare', '" & valori(0) & "', '1', 1), (" & capitol & ", 9202, 'ValEuro', 'ValEuro', '" & valori(1) & "', '1', 2), " & _
+                        "(" & capitol & ", 9202, 'ValTVA', 'ValTVA', '" & valori(2) & "', '1', 3), (" & capitol & ", 9202, 'ValInclusivTVA lei', 'ValInclusivTVA lei', '" & valori(3) & "', '1', 4), " & _
+                        "(" & capitol & ", 9202, 'ValInclusivTVA euro', 'ValInclusivTVA euro', '" & valori(4) & "', '1', 5), (" & capitol & ", 9202, 'CM', 'CM', 'Nu', '2', 6), " & _
+                        "(" & capitol & ", 9202, 'din care CM', 'din care CM', '', '1', 7), (" & capitol & ", 9202, 'Sumar', 'Sumar', 'Nu', '2', 8)")
+        Next
+    End Sub
+
+    ''' <summary>The report's rows of the given table, as Tip:Denumire.</summary>
+    Private Shared Function randuri(ByVal codFisier As Long, ByVal simbol As String, ByVal tabel As String) As String
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, codFisier, 9200, 9200, True, False, False, simbol, 1, False, False))
+        Assert.True(rezultat IsNot Nothing AndAlso rezultat.Raport IsNot Nothing, String.Join(" | ", mesaje))
+        Return String.Join(" | ", rezultat.DataSource.Tables(tabel).Rows.Cast(Of DataRow).Select(Function(r) r("Tip").ToString & ":" & r("Denumire").ToString.Trim))
+    End Function
+
+    ''' <summary>DO starts with chapter III's heading: no empty "TOTAL I" before it.</summary>
+    <Fact>
+    Public Sub DO_FaraCapitolulI_IncepeCuCapitolulSau()
+        Assert.StartsWith("capitol:III. Procurare | detalii capitol:Dotari | total:TOTAL III.: | ", randuri(12, "DO.rpt", "Tabel_DO2008"))
+    End Sub
+
+End Class
