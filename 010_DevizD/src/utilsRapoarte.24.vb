@@ -315,8 +315,8 @@ Partial Public Class utilsRapoarte
                             dtProprietati.Rows.InsertAt(drO, i)
                             i = i + 1
                         Else
-                            nrStructuriObiect = nrStructuriObiect + 1
                             Dim drs() As DataRow = dtProprietati.Select("codStructura=" & codStructura & " AND Nivel>" & 100L & " AND Nivel<=" & 1000L & " AND codParinte=" & dr("codParinte").ToString)
+                            nrStructuriObiect = dtProprietati.Select("codParinte=" & drs(0)("codDevizGeneral").ToString).Length + 1
 
                             If CLng(dr.Item("Nivel")) = 1001 Then
                                 If tipCentralizator = TipCentralizator.Tip2008 OrElse tipCentralizator = TipCentralizator.Tip2016 Then
@@ -347,7 +347,7 @@ Partial Public Class utilsRapoarte
                             codDevizGeneral_ = CLng(drs(0)("codDevizGeneral"))
                         End If
                         dr.Item("codParinte") = codDevizGeneral_
-                        dr("NrCrt") = dr("NrCrt").ToString.Substring(0, dr("NrCrt").ToString.LastIndexOf(".")) & "." & _nr.ToString & "." & nrStructuriObiect.ToString
+                        dr("NrCrt") = dtProprietati.Select("codDevizGeneral=" & codDevizGeneral_)(0)("NrCrt").ToString & "." & nrStructuriObiect.ToString
                     End If
                 End If
             End While
@@ -438,8 +438,8 @@ Partial Public Class utilsRapoarte
                             dtProprietati.Rows.InsertAt(drO, i)
                             i = i + 1
                         Else
-                            nrStructuriObiect = nrStructuriObiect + 1
                             Dim drs() As DataRow = dtProprietati.Select("codStructura=" & codStructura & " AND Nivel>" & 100L & " AND Nivel<=" & 1000L & " AND codParinte=" & dr("codParinte").ToString)
+                            nrStructuriObiect = dtProprietati.Select("codParinte=" & drs(0)("codDevizGeneral").ToString).Length + 1
 
                             If CLng(dr.Item("Nivel")) = 1001 Then
                                 If tipCentralizator = TipCentralizator.Tip2008 OrElse tipCentralizator = TipCentralizator.Tip2016 Then
@@ -468,7 +468,7 @@ Partial Public Class utilsRapoarte
                             codDevizGeneral_ = CLng(drs(0)("codDevizGeneral"))
                         End If
                         dr.Item("codParinte") = codDevizGeneral_
-                        dr("NrCrt") = dr("NrCrt").ToString.Substring(0, dr("NrCrt").ToString.LastIndexOf(".")) & "." & _nr.ToString & "." & nrStructuriObiect.ToString
+                        dr("NrCrt") = dtProprietati.Select("codDevizGeneral=" & codDevizGeneral_)(0)("NrCrt").ToString & "." & nrStructuriObiect.ToString
                     End If
                 End If
             End While
