@@ -75,7 +75,7 @@ Partial Public Class utilsRapoarte
             For Each dr As DataRow In dtProprietati.Rows
                 If CLng(dr("codCapitolPrincipal")) = crtCap Then
                     If oldcapitolPrincipal = -1 Then
-                        oldcapitolPrincipal = 1
+                        oldcapitolPrincipal = crtCap
                         proc = True
                     End If
 

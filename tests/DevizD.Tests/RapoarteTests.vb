@@ -632,4 +632,12 @@ Public Class RapoarteDevizGeneralTests
         Assert.StartsWith("capitol:III. Procurare | detalii capitol:Dotari | total:TOTAL III.: | ", randuri(12, "DO.rpt", "Tabel_DO2008"))
     End Sub
 
+    ''' <summary>F2 likewise: no empty "TOTAL I" and its VAT row before chapter III.</summary>
+    <Fact>
+    Public Sub F2_FaraCapitolulI_IncepeCuCapitolulSau()
+        ' F2 without its objects' details (F1), as the options window sets it.
+        _db.Executa("INSERT INTO Link_OptiuniRaportare_Structura (codFisier, codOptiune, codStructura, Valoare, Pozitie) VALUES (32, 221, 9200, 'False', 221)")
+        Assert.StartsWith("capitol:III. Procurare | detalii capitol:Dotari | total:TOTAL III | totalTVApartial:", randuri(32, "F2.rpt", "Tabel_F2"))
+    End Sub
+
 End Class
