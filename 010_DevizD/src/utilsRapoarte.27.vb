@@ -137,7 +137,7 @@ Partial Public Class utilsRapoarte
     ''' </summary>
     Private ReadOnly Property getBCP() As Object
         Get
-            Dim frm As New frmInterval(_codStructuraSursa, frmInterval.TipInterval.BCP)
+            Using frm As New frmInterval(_codStructuraSursa, frmInterval.TipInterval.BCP)
 
             If (frm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 'optiuni raportare
@@ -167,6 +167,7 @@ Partial Public Class utilsRapoarte
                     Return Nothing
                 End If
             End If
+            End Using
 
             Return Nothing
         End Get
