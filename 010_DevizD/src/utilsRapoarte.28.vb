@@ -629,6 +629,9 @@ Partial Public Class utilsRapoarte
             ' This marks the whole table unchanged after all rows have been added, including the
             ' totals added last.
             _DSRap.Tabel_BCP.AcceptChanges()
+        Catch
+            conn.Close()
+            Throw
         Finally
             Try
                 ' The transaction is always rolled back, including after a successful build, so
@@ -644,9 +647,12 @@ Partial Public Class utilsRapoarte
         Dim cmd As New SqlClient.SqlCommand("", conn)
         ' The command timeout is tied to the connection's timeout value.
         cmd.CommandTimeout = conn.ConnectionTimeout
-        Fill_AntetRaport(cmd, linieOptiuni)
-        Fill_ElementeAntet(cmd, linieOptiuni)
-        cmd.Connection.Close()
+        Try
+            Fill_AntetRaport(cmd, linieOptiuni)
+            Fill_ElementeAntet(cmd, linieOptiuni)
+        Finally
+            cmd.Connection.Close()
+        End Try
     End Sub
 
 
