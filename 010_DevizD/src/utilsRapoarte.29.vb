@@ -143,6 +143,9 @@ Partial Public Class utilsRapoarte
                         ' The parent object's exchange rate is the divisor of the ratio for
                         ' initial settlements.
                         CursEuroCapitol = Optim.getDecimalValue(drrObiect.Item("CursEuro"))
+                        If CursEuroCapitol = 0 Then
+                            CursEuroCapitol = 1
+                        End If
 
                         DiferentaCC = 1
 
@@ -301,7 +304,7 @@ Partial Public Class utilsRapoarte
                 enum_NivelStructuri.Obiect_Utilaje_Cumulat, _
                 enum_NivelStructuri.Obiect_Utilaje_Asoc_Cumulat, _
                 enum_NivelStructuri.Obiect_Cheltuieli_Asoc_Cumulat
-                linieOptiuni.TitluRaport = CType(nivel, enum_NivelStructuri).ToString().Replace(CType(enum_NivelStructuri.Obiect_Cumulat, enum_NivelStructuri).ToString & "_", "").Replace("_Cumulat", "").Replace("_", " ")
+                linieOptiuni.TitluRaport = CType(nivel, enum_NivelStructuri).ToString().Replace("Obiect_", "").Replace("_Cumulat", "").Replace("_", " ")
 
             Case enum_NivelStructuri.Capitol_Situatie_Plata
                 linieOptiuni.TitluRaport = "Situatie de plata"
@@ -333,7 +336,7 @@ Partial Public Class utilsRapoarte
            Not String.IsNullOrEmpty(Me._coduriGrupResursa) OrElse _
            Me._PozitieInDeviz > 0 Then
 
-            Return " AND (CD.codDeviz = " & _codDeviz & " AND CD.codGrupResursa IN (" & _coduriGrupResursa & ") AND CD.PozitieInDeviz = " & _PozitieInDeviz & ")"
+            Return " AND (CD.codDeviz = " & _codDeviz & " AND CD.codGrupResursa IN (" & IIf(String.IsNullOrEmpty(_coduriGrupResursa), "NULL", _coduriGrupResursa).ToString() & ") AND CD.PozitieInDeviz = " & _PozitieInDeviz & ")"
         End If
 
         Return ""

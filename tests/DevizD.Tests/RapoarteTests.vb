@@ -590,6 +590,31 @@ Public Class RapoarteOptiuniTests
         Assert.True(CDec(valoare) = 1.67D, valoare.ToString & " | " & String.Join(" | ", mesaje))
     End Sub
 
+    ''' <summary>
+    ''' CSP of a project in lei whose payment statement holds an initial settlement of an estimate without a euro
+    ''' rate (0, as the settlement): the report builds and lists the settlement's value, 1000, unchanged.
+    ''' </summary>
+    <Fact>
+    Public Sub CSP_DecontInitialAlUnuiDevizFaraCurs_ValoareaNeschimbata()
+        proiectCuObiect(9400)
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9402, 9401, 1001, 1, 'Deviz', 'D1', 1, 0, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda, Valoare) VALUES (9403, 9402, 1002, 1, 'Decont', 'DC1', 1, 0, '2024-03-10', 'lei', 1000)")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9404, 9400, 1011, 2, 'Situatia 1', 'SP1', 1, 5, '2024-03-10', 'lei')")
+        _db.Executa("INSERT INTO Decont (codDecont, codStructura, CursEuro, Data, Denumire, TipDecont) VALUES (94030, 9403, 0, '2024-03-10', 'Decont', 0)")
+        _db.Executa("INSERT INTO Link_SituatiiPlata_Decont (codStructuraSituatiePlata, codStructuraDecont) VALUES (9404, 9403)")
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        ' The interval dialog answered with the year of the statement.
+        Dim interval As Action(Of Form) = Sub(f)
+                                                CType(f.Controls.Find("dtpInceput", True)(0), DateTimePicker).Value = #1/1/2024#
+                                                CType(f.Controls.Find("dtpSfarsit", True)(0), DateTimePicker).Value = #12/31/2024#
+                                                CType(f.Controls.Find("btnOk", True)(0), Button).PerformClick()
+                                            End Sub
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.cuDialoguri(Sub() rezultat = utilsRapoarte.getRaport(1, 15, 9400, 9400, True, False, False, "CSP.rpt", 1, False, False),
+                                                                             New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmInterval), interval}})
+        Assert.True(rezultat IsNot Nothing AndAlso rezultat.Raport IsNot Nothing, String.Join(" | ", mesaje))
+        Assert.Equal("Situatia 1 / Deviz: 1000", String.Join(" | ", rezultat.DataSource.Tabel_CSP.Select().Select(Function(r) r("DenumireSituatiePlata").ToString & " / " & r("DenumireDeviz").ToString & ": " & CDec(r("ValoareTotala")).ToString("0.##"))))
+    End Sub
+
 End Class
 
 ''' <summary>
