@@ -179,8 +179,8 @@ Partial Public Class utilsRapoarte
                             End If
                         ElseIf j = 1 AndAlso anStruct > 1 Then
                             ' January takes its mark from December of the previous year. A -1
-                            ' there continues only when getExistentaValoareUlterioara returns
-                            ' True. A real December value leaves January empty.
+                            ' or a real value there continues only when getExistentaValoareUlterioara
+                            ' returns True.
                             decO = Optim.getDecimalValue(tableDateExec.Select("codStructura=" & codStruct & " AND An=" & anStruct - 1, "")(0)("_12"), -666)
                             If decO = -1 Then
                                 existentaValoareUlterioara = getExistentaValoareUlterioara(tableDateExec, codStruct, anStruct, j, nrAniExecutie)
@@ -190,7 +190,12 @@ Partial Public Class utilsRapoarte
                                     rowExec("_" & Format(j, "00")) = -666
                                 End If
                             ElseIf decO > -1 Then
-                                rowExec("_" & Format(j, "00")) = -666
+                                existentaValoareUlterioara = getExistentaValoareUlterioara(tableDateExec, codStruct, anStruct, j, nrAniExecutie)
+                                If existentaValoareUlterioara Then
+                                    rowExec("_" & Format(j, "00")) = -1
+                                Else
+                                    rowExec("_" & Format(j, "00")) = -666
+                                End If
                             Else : rowExec("_" & Format(j, "00")) = -666
                             End If
                         Else : rowExec("_" & Format(j, "00")) = -666
