@@ -41,6 +41,7 @@ Partial Public Class utilsRapoarte
             dr_TEMP("GreutateMaterial") = 0
             dr_TEMP("GreutateSantier") = 0
             dr_TEMP("OreManopera") = 0
+            dr_TEMP("ValoareMaterialBeneficiar") = 0
         Next
 
         Dim drDeviz As DSRapoarte.DevizRow
@@ -99,9 +100,9 @@ Partial Public Class utilsRapoarte
                 drIndiciRecap("GreutateMaterial ".Trim) = getDecimalValue(drIndiciRecap("GreutateMaterial ".Trim)) + GreutateMaterial * 1000
                 drIndiciRecap("GreutateSantier  ".Trim) = getDecimalValue(drIndiciRecap("GreutateSantier  ".Trim)) + GreutateSantier * 1000
                 drIndiciRecap("OreManopera      ".Trim) = getDecimalValue(drIndiciRecap("OreManopera      ".Trim)) + OreManopera
-                ' This is assigned rather than added. A row shared by several estimates keeps the
-                ' value of the last estimate in PozInv, PozOb, PozDev order.
-                drIndiciRecap("ValoareMaterialBeneficiar".Trim) = getDecimalValue(drDeviz("ValoareMaterialBeneficiarInainteRecapSpor"))
+                ' This is added like the totals above. A row shared by several estimates collects
+                ' the values of all of them.
+                drIndiciRecap("ValoareMaterialBeneficiar".Trim) = getDecimalValue(drIndiciRecap("ValoareMaterialBeneficiar".Trim)) + getDecimalValue(drDeviz("ValoareMaterialBeneficiarInainteRecapSpor"))
             Next
 
             For Each drRecap In dsRap.Recapitulatie.Select("codDeviz=" & drDeviz.codDeviz)
@@ -216,7 +217,7 @@ Partial Public Class utilsRapoarte
                         ' In cumulated mode every row has codDeviz 0, so this looks up level n-1
                         ' across all estimates.
                         linkNivel2.ValoareMateriale = getDecimalValue(dtIndiciRecap.Select("Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString)(0)("ValoareMateriale")) + getDecimalValue(dtIndiciRecap.Compute("SUM(ValoareRecapMateriale)", "Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString)) + getDecimalValue(dtIndiciRecap.Compute("SUM(ValoareRecapMaterialeGr)", "Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString))
-                        linkNivel2.ValoareManopera = getDecimalValue(dtIndiciRecap.Select("Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString)(0)("ValoareManopera")) + getDecimalValue(dtIndiciRecap.Compute("SUM(ValoareRecapManopera)", "Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString))
+                        linkNivel2.ValoareManopera = getDecimalValue(dtIndiciRecap.Select("Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString)(0)("ValoareManopera")) + getDecimalValue(dtIndiciRecap.Compute("SUM(ValoareRecapManopera)", "Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString)) + getDecimalValue(dtIndiciRecap.Compute("SUM(ValoareRecapManoperaOre)", "Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString))
                         linkNivel2.ValoareUtilaj = getDecimalValue(dtIndiciRecap.Select("Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString)(0)("ValoareUtilaj")) + getDecimalValue(dtIndiciRecap.Compute("SUM(ValoareRecapUtilaje)", "Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString))
                         linkNivel2.ValoareTransport = getDecimalValue(dtIndiciRecap.Select("Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString)(0)("ValoareTransport")) + getDecimalValue(dtIndiciRecap.Compute("SUM(ValoareRecapTransport)", "Nivel=" & CStr(CInt(iNivel2 - 1)) & " AND codDeviz=" & linkNivel2.codDeviz.ToString))
                     Next

@@ -615,6 +615,31 @@ Public Class RapoarteOptiuniTests
         Assert.Equal("Situatia 1 / Deviz: 1000", String.Join(" | ", rezultat.DataSource.Tabel_CSP.Select().Select(Function(r) r("DenumireSituatiePlata").ToString & " / " & r("DenumireDeviz").ToString & ": " & CDec(r("ValoareTotala")).ToString("0.##"))))
     End Sub
 
+    ''' <summary>
+    ''' C5 with "Calcul rotunjit" of an estimate of 10 labour hours at 20 lei, whose recapitulation has 2 lei per
+    ''' labour hour at level 1, then 5% on labour: the 5% is taken of 200 + the 20 of the hours, not of 200 alone.
+    ''' </summary>
+    <Fact>
+    Public Sub C5Rotunjit_IndiceOreManoperaIntraInBazaNiveluluiUrmator()
+        proiectCuObiect(9390)
+        _db.Executa("UPDATE Structura SET CalculRotunjit = 1 WHERE codStructura = 9390")
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9392, 9391, 1001, 1, 'Deviz', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (93920, 9392, 'Deviz', 5, 'lei', '2024-03-01')")
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, 93920, 1, "A", "Zidarie", "TZ01", "mc", 1D, True)
+            Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, 93920, enum_TipResursaSelectat.Manopera, "Zidar", "MZ01", "ora", 0, 20D, "lei", False)
+            utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, 93920, articol, 1, resursa, 1, 10, "R", "")
+            utilCalculDecontDeviz.CalculareDevize("93920", cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+        _db.Executa("INSERT INTO Recapitulatie (codDeviz, codRecapitulatie, Denumire) VALUES (93920, 1, 'Recapitulatie')")
+        _db.Executa("INSERT INTO Indici (codDeviz, codIndice, codRecapitulatie, AplicatMaterial, AplicatGreutateMaterial, AplicatManopera, AplicatOreManopera, AplicatUtilaj, AplicatTransport, Denumire, Nivel, Pozitie, TipValoare, Valoare) VALUES (93920, 1, 1, 0, 0, 0, 1, 0, 0, 'Ore', 1, 1, 'lei/ora', 2)")
+        _db.Executa("INSERT INTO Indici (codDeviz, codIndice, codRecapitulatie, AplicatMaterial, AplicatGreutateMaterial, AplicatManopera, AplicatOreManopera, AplicatUtilaj, AplicatTransport, Denumire, Nivel, Pozitie, TipValoare, Valoare) VALUES (93920, 2, 1, 0, 0, 1, 0, 0, 0, 'Profit', 2, 2, '%', 5)")
+        Assert.Equal("Ore=2lei/ora:0 Profit=5%:11", RapoarteDevizTests.indiciC5(9392))
+    End Sub
+
 End Class
 
 ''' <summary>
