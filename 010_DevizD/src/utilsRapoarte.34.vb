@@ -169,6 +169,7 @@ Partial Public Class utilsRapoarte
                             If codDecont = rowCorpDeviz.codDecont And codDeviz2 = rowCorpDeviz.CodDeviz Then
                             Else
                                 PozitieNoua = Optim.getLongValue(_DSRap.tmpCorpDeviz.Compute("MAX(Poz_0)", where))
+                                poz0 = Long.MinValue
                                 codDecont = rowCorpDeviz.codDecont
                                 codDeviz2 = rowCorpDeviz.CodDeviz
                             End If
@@ -429,7 +430,11 @@ Partial Public Class utilsRapoarte
         Finally
             ' The rollback runs on success as well, discarding every UPDATE and calculation above.
             ' Committing instead would persist the temporary flags and recalculated prices.
-            tran.Rollback()
+            Try
+                tran.Rollback()
+            Catch ex As Exception
+
+            End Try
             coneækt.Close()
         End Try
         Fill_AntetRaport(cmd, linieOptiuni)
