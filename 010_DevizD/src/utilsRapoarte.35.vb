@@ -112,7 +112,7 @@ Partial Public Class utilsRapoarte
             contor += 1
             ' Selects direct children. Poz and CR must match the parent up to its level, CR at the
             ' parent's level must be nonzero, and every deeper level must be zero.
-            CRR_ = "TRUE"
+            CRR_ = "codDeviz=" & dr.CodDeviz
             For i As Long = 0 To dr.Nivel - 1
                 CRR_ &= " AND Poz_" & i & "=" & dr.Item("Poz_" & i).ToString
                 CRR_ &= " AND  CR_" & i & "= " & dr.Item("CR_" & i).ToString
