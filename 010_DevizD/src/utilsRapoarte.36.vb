@@ -103,6 +103,7 @@ Partial Public Class utilsRapoarte
                                 'am schimbat cod deviz si/sau decont
                                 PozitieActualCurent = getLongValue(_DSRap.tmpCorpDeviz.Compute(
                                 "MAX(Poz_0)", filtru_query_select_utilizate))
+                                PozitieActualAnt = getLongValue(linieCorpTmp.Poz_0) - 1
                                 codDecontAnterior = linieCorpTmp.codDecont
                                 codDevizAnterior = linieCorpTmp.CodDeviz
                             End If
@@ -348,8 +349,8 @@ Partial Public Class utilsRapoarte
         Fill_ElementeAntet(sqlCmdDeviz, linieOptiuni)
 
         If _coduriDecont.Length > 0 Then
-            linieOptiuni.TVA = getDecimalValue(utilDB.executeScalar("SELECT Tva FROM Link_Decont_Deviz WHERE codDecont=" &
-                                            _coduriDecont, dbConDeviz), 24)
+            linieOptiuni.TVA = getDecimalValue(utilDB.executeScalar("SELECT Tva FROM Link_Decont_Deviz WHERE codDecont IN(" &
+                                            _coduriDecont & ")", dbConDeviz), 24)
 
         Else
             linieOptiuni.TVA = getDecimalValue(utilDB.executeScalar("SELECT TVA FROM Structura WHERE codStructura=" &
