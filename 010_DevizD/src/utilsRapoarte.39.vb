@@ -197,6 +197,7 @@ Partial Public Class utilsRapoarte
             ' This runs on the same transaction, after the ordinary fill and before the percentage
             ' queries, which read GR through that transaction.
             utilCalculDecontDeviz.CalculareDeconturi(Connection, Transaction, _coduriDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.PreturiDeviz, True)
+            Dim randuriScazute As New System.Collections.Generic.List(Of DataRow)
             'Fill rec
             For Each codCol As utilCalculDecontDeviz.tipCantitateCalculDecont In getColoaneCantitati(Connection, Transaction, linieOptiuni, _codStructura)
                 strLogString = "CD." & codCol.ToString
@@ -212,7 +213,7 @@ Partial Public Class utilsRapoarte
                 ' Unlike the ordinary price, the resource currency is not checked here. The amount
                 ' is divided by the estimate's CursEuro whenever the report is not in lei and the
                 ' option's rate is not zero.
-                If linieOptiuni.Moneda_Tip <> "lei" AndAlso linieOptiuni.CursEuro <> 0 Then expresieCantitate_xSporConsum = expresieCantitate_xSporConsum & "/D.CursEuro"
+                If linieOptiuni.Moneda_Tip <> "lei" AndAlso linieOptiuni.CursEuro <> 0 Then expresieCantitate_xSporConsum = expresieCantitate_xSporConsum & "/ISNULL(NULLIF(D.CursEuro,0),1)"
 
                 expresieSelectPretUnitar = expresieCantitate_xSporConsum & "*(1+ISNULL(D.SporMat,0)/100)"              'Pret unitar
                 expresieSelectPretUnitar_UMGreutate = expresieSelectPretUnitar
@@ -307,7 +308,10 @@ Partial Public Class utilsRapoarte
                                     utilDB.VirgulaInPunctDec(Math.Round(Optim.getDecimalValue(electroDenumiti("PretUnitar")), 6, MidpointRounding.AwayFromZero) - 0.000001D) & _
                                     " AND PretUnitar<=" & _
                                     utilDB.VirgulaInPunctDec(Math.Round(Optim.getDecimalValue(electroDenumiti("PretUnitar")), 6, MidpointRounding.AwayFromZero) + 0.000001D))
-                                If lineRes.Length > 0 Then electroDenumiti.Cantitate -= Optim.getDecimalValue(lineRes(0)("Cantitate"))
+                                If lineRes.Length > 0 AndAlso Not randuriScazute.Contains(electroDenumiti) Then
+                                    electroDenumiti.Cantitate -= Optim.getDecimalValue(lineRes(0)("Cantitate"))
+                                    randuriScazute.Add(electroDenumiti)
+                                End If
                             Next
 
                             ' Rows without Simbol are matched with "Simbol Is NULL", since an
@@ -326,7 +330,10 @@ Partial Public Class utilsRapoarte
                                     utilDB.VirgulaInPunctDec(Math.Round(Optim.getDecimalValue(electroNedenumiti("PretUnitar")), 6, MidpointRounding.AwayFromZero) - 0.000001D) & _
                                     " AND PretUnitar<=" & _
                                     utilDB.VirgulaInPunctDec(Math.Round(Optim.getDecimalValue(electroNedenumiti("PretUnitar")), 6, MidpointRounding.AwayFromZero) + 0.000001D))
-                                If lineRes.Length > 0 Then electroNedenumiti.Cantitate -= Optim.getDecimalValue(lineRes(0)("Cantitate"))
+                                If lineRes.Length > 0 AndAlso Not randuriScazute.Contains(electroNedenumiti) Then
+                                    electroNedenumiti.Cantitate -= Optim.getDecimalValue(lineRes(0)("Cantitate"))
+                                    randuriScazute.Add(electroNedenumiti)
+                                End If
                             Next
                         End If
                     End If
@@ -337,8 +344,11 @@ Partial Public Class utilsRapoarte
             ' The transaction is always rolled back, never committed. Whatever SetareArticoleBP
             ' and CalculareDeconturi write through it is seen only by the queries run inside it,
             ' and it is discarded here, so building the report leaves the database unchanged.
-            Transaction.Rollback()
-            Connection.Close()
+            Try
+                If Transaction.Connection IsNot Nothing Then Transaction.Rollback()
+            Finally
+                Connection.Close()
+            End Try
         End Try
 
         Fill_AntetRaport(cmd, linieOptiuni)
@@ -402,6 +412,8 @@ Partial Public Class utilsRapoarte
                 If stergeLinie Then
                     'propagare cantitate
                     linie.Cantitate = cantitateTotal
+                    ' A zero total quantity divides by 1 instead of 0.
+                    If cantitateTotal = 0 Then cantitateTotal = 1
                     ' PretUnitar comes from the summed PretTotal column, while the other two come
                     ' from quantity times their unit prices.
                     linie("PretUnitar") = pretTotal / cantitateTotal
