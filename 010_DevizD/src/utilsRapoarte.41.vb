@@ -126,6 +126,7 @@ Partial Public Class utilsRapoarte
         ' run long.
         comm.CommandTimeout = conn.ConnectionTimeout
         Dim s As String
+        Try
         ' A failing DROP, for instance when the table does not exist yet, is ignored so the SELECT
         ' INTO below can create it.
         Try
@@ -276,7 +277,6 @@ Partial Public Class utilsRapoarte
         "   FROM xxxMaterialBeneficiar R" & vbCrLf & _
         "   ORDER BY " & DenumireColoana
 
-        Try
             Dim daExecutie As New SqlDataAdapter(comm)
             daExecutie.SelectCommand.CommandText = s
             If Not IsNothing(dtC6_Ben) Then
