@@ -216,6 +216,7 @@ Partial Public Class utilsRapoarte
 		' PretTotal depends on these expressions, so they must be set before SetareAlteManopere
 		' and the value sort.
 		setExpressions_Tabel_C7()
+		_DSRap.Tabel_C7.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
 		SetareAlteManopere(linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Afiseaza, linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Ponder)
 
 		If linieOptiuni.Sortare_resurse_Camp = "Valoare totala" Then
@@ -287,6 +288,8 @@ Partial Public Class utilsRapoarte
 	''' </summary>
 	Private Sub SetareAlteManopere(ByVal AfiseazAlteManopere As Boolean, ByVal valoareCumulare As Decimal)
 		If AfiseazAlteManopere Then
+			_DSRap.Tabel_C7.AlteManopereColumn.Expression = ""
+			_DSRap.Tabel_C7.AlteManopereColumn.ReadOnly = False
 			Dim totRowMat As Decimal = Optim.getDecimalValue(_DSRap.Tabel_C7.Compute("SUM(PretTotal)", ""))
 			Dim tot As Decimal = 0
 			For Each cR As DSRapoarte.Tabel_C7Row In _DSRap.Tabel_C7.Select("PretTotal>0 OR PretTotal<0", "PretTotal ASC")
@@ -305,7 +308,7 @@ Partial Public Class utilsRapoarte
 
 	Private Sub setExpressions_Tabel_C7()
 		_DSRap.Tabel_C7.PretMonedaRaportColumn.Expression = "PretUnitar"
-		' The report currency is always lei here, and PretMonedaRaport simply mirrors PretUnitar.
+		' The report currency defaults to lei here, and PretMonedaRaport simply mirrors PretUnitar.
 		_DSRap.Tabel_C7.MonedaRaportColumn.Expression = "'lei'"
 		_DSRap.Tabel_C7.PretTotalColumn.Expression = "PretMonedaRaport*Cantitate"
 		_DSRap.Tabel_C7.codAfisatColumn.Expression = "IIF(Simbol IS NULL, ' ', Simbol)"
