@@ -188,6 +188,7 @@ Partial Public Class utilsRapoarte
         ' Must run after the fill. PretTotal and the columns that depend on it are computed from
         ' these expressions.
         setExpressions_Tabel_C8()
+        _DSRap.Tabel_C8.MonedaRaportColumn.Expression = "'" + linieOptiuni.Moneda_Tip.Replace("'", "''") + "'"
 
         ' generare alte utilaje 
         SetareAlteUtilaje(linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Afiseaza, linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Ponder)
@@ -249,9 +250,9 @@ Partial Public Class utilsRapoarte
                 Next
                 If sumaEsteIncrementala Then
                     row.Cantitate = cantitate
-                    row("PretUnitar") = pretTotal / cantitate
-                    row("PretUnitarCuSporDeviz") = pretUnitarCuSporDeviz / cantitate
-                    row("PretUnitarCuRecap") = pretUnitarCuRecap / cantitate
+                    row("PretUnitar") = pretTotal / If(cantitate = 0, 1D, cantitate)
+                    row("PretUnitarCuSporDeviz") = pretUnitarCuSporDeviz / If(cantitate = 0, 1D, cantitate)
+                    row("PretUnitarCuRecap") = pretUnitarCuRecap / If(cantitate = 0, 1D, cantitate)
                 End If
             End If
         Next
@@ -263,6 +264,8 @@ Partial Public Class utilsRapoarte
         If AfiseazAlteUtilaje Then
             Dim sumaTotalaUtilaje As Decimal = Optim.getDecimalValue(_DSRap.Tabel_C8.Compute("SUM(PretTotal)", ""))
             Dim TempSomeColumn As Decimal = 0
+            _DSRap.Tabel_C8.AlteUtilajeColumn.Expression = ""
+            _DSRap.Tabel_C8.AlteUtilajeColumn.ReadOnly = False
             ' Walks rows from the smallest value up, keeping a running total. A row goes under
             ' other machinery while that total stays within valoareCumulare percent of the grand
             ' total. For example, with a total of 1000 and 5 percent, the threshold is 50. Rows of
@@ -279,7 +282,7 @@ Partial Public Class utilsRapoarte
     End Sub
 
     Private Sub setExpressions_Tabel_C8()
-        ' The report price equals PretUnitar, and the currency label is always 'lei'.
+        ' The report price equals PretUnitar, and the currency label defaults to 'lei'.
         _DSRap.Tabel_C8.PretMonedaRaportColumn.Expression = "PretUnitar"
         _DSRap.Tabel_C8.MonedaRaportColumn.Expression = "'lei'"
         _DSRap.Tabel_C8.PretTotalColumn.Expression = "PretMonedaRaport*Cantitate"
