@@ -95,13 +95,13 @@ Partial Public Class utilsRapoarte
         ' All later fills append to this table, so it is emptied first.
         _DSRap.Tabel_C9.Clear()
 
-        If SetareArticoleBP(linieOptiuni, _coduriDecont, coduriDeviz, cn, tranz) Then
-            ' comanda is bound to tranz, so this recalculation is also undone by the rollback
-            ' in Finally.
-            utilCalculDecontDeviz.CalculareDevize(coduriDeviz, comanda, False)
-        End If
-
         Try
+            If SetareArticoleBP(linieOptiuni, _coduriDecont, coduriDeviz, cn, tranz) Then
+                ' comanda is bound to tranz, so this recalculation is also undone by the rollback
+                ' in Finally.
+                utilCalculDecontDeviz.CalculareDevize(coduriDeviz, comanda, False)
+            End If
+
             If _coduriDecont.Length > 0 Then
                 utilCalculDecontDeviz.CalculareDeconturi(cn, tranz, _coduriDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Decontare, True)
             End If
@@ -663,6 +663,7 @@ Partial Public Class utilsRapoarte
                     End If
                     _SQLSExprCantitate &= "CASE WHEN CD." & _CampCantitati.ToString & " IS NULL THEN 0 ELSE CD." & _CampCantitati.ToString & " END"
                 Next
+                _SQLSExprCantitate = "(" & _SQLSExprCantitate & ")" & IIf(_luareInCalculTransportSantier, "*ISNULL(LGRR.Cantitate,0)*(1+ISNULL(LGRR.SporMaterial,0)/100)", "").ToString
             End If
 
             ' The site price is taken as stored on the group row, with no currency conversion
@@ -711,12 +712,12 @@ Partial Public Class utilsRapoarte
 "       , SUM(" & _SQLSExprPretUnitar & "*" & _SQLSExprCantitateTransport & ")/CASE WHEN SUM(" & _SQLSExprCantitateTransport & ")=0 THEN 1 ELSE SUM(" & _SQLSExprCantitateTransport & ") END AS PretUnitarCuRecap " & vbCrLf
             Else
                 ' Without tariff grouping the prices are plain weighted averages over the
-                ' group. This relies on HAVING to avoid a zero denominator.
+                ' group. A zero sum is divided by 1.
                 strSQLS &= _
 "         SUM(" & _SQLSExprCantitateTransport & ") AS Cantitate" & vbCrLf & _
-"       , SUM(" & _strSQLSPretUnitarSantier & "*" & _SQLSExprCantitateTransport & ")/SUM(" & _SQLSExprCantitateTransport & ") AS PretUnitarResursa" & vbCrLf & _
-"       , SUM(" & _strSQLSPretUnitarSantier & "*" & _SQLSExprCantitateTransport & ")/SUM(" & _SQLSExprCantitateTransport & ") AS PretUnitarCuSporDeviz" & vbCrLf & _
-"       , SUM(" & _SQLSExprPretUnitar & " *" & _SQLSExprCantitateTransport & ")/SUM(" & _SQLSExprCantitateTransport & ") AS PretUnitarCuRecap " & vbCrLf
+"       , SUM(" & _strSQLSPretUnitarSantier & "*" & _SQLSExprCantitateTransport & ")/CASE WHEN SUM(" & _SQLSExprCantitateTransport & ")=0 THEN 1 ELSE SUM(" & _SQLSExprCantitateTransport & ") END AS PretUnitarResursa" & vbCrLf & _
+"       , SUM(" & _strSQLSPretUnitarSantier & "*" & _SQLSExprCantitateTransport & ")/CASE WHEN SUM(" & _SQLSExprCantitateTransport & ")=0 THEN 1 ELSE SUM(" & _SQLSExprCantitateTransport & ") END AS PretUnitarCuSporDeviz" & vbCrLf & _
+"       , SUM(" & _SQLSExprPretUnitar & " *" & _SQLSExprCantitateTransport & ")/CASE WHEN SUM(" & _SQLSExprCantitateTransport & ")=0 THEN 1 ELSE SUM(" & _SQLSExprCantitateTransport & ") END AS PretUnitarCuRecap " & vbCrLf
             End If
 
             ' _cuPretUnitarPeANTETSantier is False here. So the transport name is appended to
