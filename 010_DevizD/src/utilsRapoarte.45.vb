@@ -135,12 +135,14 @@ Partial Public Class utilsRapoarte
 
             Case 100
                 'ia toate subcodurile grupului, care pot fi alte grupuri, faze de deviz, deconturi
+                _coduriDecont = ""
                 coduriStructuraDec = getCoduriSubStructuri(_codStructura.ToString, False, False, "")
                 If coduriStructuraDec.Length > 0 Then coduriStructuraDec &= ", "
                 coduriStructuraDec &= _codStructura.ToString
 
             Case 101 To 1000
                 'ia toate subcodurile grupului, care pot fi alte grupuri, faze de deviz, deconturi
+                _coduriDecont = ""
                 coduriStructuraDec = getCoduriSubStructuri(_codStructura.ToString, False, False, "")
                 If coduriStructuraDec.Length > 0 Then coduriStructuraDec &= ", "
                 coduriStructuraDec &= _codStructura.ToString
@@ -312,7 +314,7 @@ Partial Public Class utilsRapoarte
                           "SpecificatiiProducator", "AlteProducator"
                         filtru &= " AND " & colonana.ColumnName
                         If IsDBNull(dr(colonana.ColumnName)) Then
-                            filtru &= " IS NULL"
+                            filtru &= "=''"
 
                         Else
                             filtru &= "='" & OptimizareStrForSql(dr(colonana.ColumnName).ToString, True) & "'"

@@ -640,6 +640,25 @@ Public Class RapoarteOptiuniTests
         Assert.Equal("Ore=2lei/ora:0 Profit=5%:11", RapoarteDevizTests.indiciC5(9392))
     End Sub
 
+    ''' <summary>A project's equipment list (codes cod to cod+3), one piece per entry: name, quantity, sheet name, footnote (SQL).</summary>
+    Private Sub listaEchipamente(ByVal cod As Long, ByVal piese As String()())
+        proiectCuObiect(cod)
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & cod + 3 & ", " & cod + 1 & ", 1008, 2, 'Echipamente', 'E1', 1, 5, '2024-03-01', 'lei')")
+        For i As Integer = 0 To piese.Length - 1
+            _db.Executa("INSERT INTO Echipament (codEchipament, codStructura, Pozitie, Simbol, Denumire, Cantitate, UM, Pret, Moneda, DenumireFisa, NotaSubsol) VALUES (" & cod * 10 + i & ", " & cod + 3 & ", " & i + 1 & ", 'P" & i & "', '" & piese(i)(0) & "', " & piese(i)(1) & ", 'buc', 100, 'lei', '" & piese(i)(2) & "', " & piese(i)(3) & ")")
+        Next
+    End Sub
+
+    ''' <summary>C10 of two pumps with one sheet name and no specification texts: one sheet, for both.</summary>
+    <Fact>
+    Public Sub C10_AceeasiFisaFaraSpecificatii_OSinguraFisa()
+        listaEchipamente(9160, {New String() {"Pompa K", "1", "Fisa pompe", "NULL"}, New String() {"Pompa L", "1", "Fisa pompe", "NULL"}})
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 10, 9163, 9163, True, False, False, "C10.rpt", 1, False, False))
+        Assert.True(rezultat IsNot Nothing, String.Join(" | ", mesaje))
+        Assert.Equal("Pompa K" & vbCrLf & "Pompa L", String.Join(", ", rezultat.DataSource.FisaTehnica.Select().Select(Function(r) r("DennumireEchipament").ToString)))
+    End Sub
+
 End Class
 
 ''' <summary>
