@@ -212,11 +212,11 @@ Partial Public Class utilsRapoarte
                     nr.NumarNotaDeSubsol = r.NumarNotaDeSubsol
                     Exit For
                 Next
-                If nr.NumarNotaDeSubsol.Length = 0 Then
+                If nr.NumarNotaDeSubsol.Length = 0 AndAlso nr.Cantitate <> 0 Then
                     nrNota += 1
                     nr.NumarNotaDeSubsol = nrNota.ToString
                 End If
-                nr.NotaDeSubsol = rw("NotaSubsol").ToString()
+                nr.NotaDeSubsol = rw("NotaSubsol").ToString().Trim()
             End If
             If nr.Cantitate = 0 Then
                 ' Delete on a freshly added row removes it from the table, so a zero-quantity row

@@ -659,6 +659,20 @@ Public Class RapoarteOptiuniTests
         Assert.Equal("Pompa K" & vbCrLf & "Pompa L", String.Join(", ", rezultat.DataSource.FisaTehnica.Select().Select(Function(r) r("DennumireEchipament").ToString)))
     End Sub
 
+    ''' <summary>
+    ''' C11's footnotes: one note on two pieces (ending in a new line) has one number; a piece of quantity 0, left
+    ''' out of the list, takes none.
+    ''' </summary>
+    <Fact>
+    Public Sub C11_NoteDeSubsol_AceeasiNotaUnNumar_PiesaFaraCantitateFaraNumar()
+        listaEchipamente(9170, {New String() {"Pompa K", "2", "", "'Montaj inclus' + CHAR(13) + CHAR(10)"}, New String() {"Vana Z", "0", "", "'Fara montaj'"},
+                                New String() {"Pompa L", "1", "", "'Montaj inclus' + CHAR(13) + CHAR(10)"}, New String() {"Centrala K", "1", "", "'Garantie 5 ani'"}})
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 11, 9173, 9173, True, False, False, "C11.rpt", 1, False, False))
+        Assert.True(rezultat IsNot Nothing, String.Join(" | ", mesaje))
+        Assert.Equal("Pompa K:1 Pompa L:1 Centrala K:2", String.Join(" ", rezultat.DataSource.Tabel_C11.Select("", "Pozitie").Select(Function(r) r("Denumire").ToString & ":" & r("NumarNotaDeSubsol").ToString)))
+    End Sub
+
 End Class
 
 ''' <summary>
