@@ -97,7 +97,7 @@ Partial Public Class utilsRapoarte
         Dim cul As System.Drawing.Color = System.Drawing.Color.FromArgb(Optim.getIntegerValue(culoare))
         ' Silver means the report's own line colours are kept. Both the main sections and every
         ' subreport are skipped.
-        If cul <> System.Drawing.Color.Silver Then
+        If cul.ToArgb <> System.Drawing.Color.Silver.ToArgb Then
             Dim sectiune As Section
             For Each sectiune In sectiuni
                 Dim rap As ReportObject
@@ -134,7 +134,7 @@ Partial Public Class utilsRapoarte
     ''' </summary>
     Public Shared Sub formatareCuloareLiniiSubraport(ByRef subraport As ReportDocument, ByVal culoare As Integer, ByRef linieOptiuni As DevizD.DSRapoarte.OptiuniRaportareRow)
         Dim cul As System.Drawing.Color = System.Drawing.Color.FromArgb(Optim.getIntegerValue(culoare))
-        If cul <> System.Drawing.Color.Silver Then
+        If cul.ToArgb <> System.Drawing.Color.Silver.ToArgb Then
             Dim sectiune As Section
             For Each sectiune In subraport.ReportDefinition.Sections
                 Dim rap As ReportObject
@@ -190,6 +190,7 @@ Partial Public Class utilsRapoarte
                             Dim fTmp As System.Drawing.Font = CType(rap, FieldObject).Font
                             Dim font1 As New System.Drawing.Font(f.FontFamily, fTmp.Size + diferenta, fTmp.Style)
                             CType(rap, FieldObject).ApplyFont(font1)
+                            f.Dispose()
                         Else
                             Dim f As System.Drawing.Font = CType(rap, FieldObject).Font
                             Dim font1 As New System.Drawing.Font(font.FontFamily, f.Size + diferenta, f.Style)
@@ -225,6 +226,7 @@ Partial Public Class utilsRapoarte
                 Next
             Next
         Next
+        font.Dispose()
     End Sub
 
     Public Shared Sub formatareC5faraSimbol(ByRef sectiune As Section)

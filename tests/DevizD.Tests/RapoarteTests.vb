@@ -673,6 +673,25 @@ Public Class RapoarteOptiuniTests
         Assert.Equal("Pompa K:1 Pompa L:1 Centrala K:2", String.Join(" ", rezultat.DataSource.Tabel_C11.Select("", "Pozitie").Select(Function(r) r("Denumire").ToString & ":" & r("NumarNotaDeSubsol").ToString)))
     End Sub
 
+    ''' <summary>
+    ''' C5 of the sample estimate with the line colours installed (silver, which means the report's own): its
+    ''' lines and boxes, and those of its subreports, keep their colours.
+    ''' </summary>
+    <Fact>
+    Public Sub C5_CuloareaLiniilorInstalata_LiniilePastreazaCuloareaRaportului()
+        Dim deviz As Long = CLng(_db.Valoare("SELECT MIN(d.codStructura) FROM Structura d JOIN Structura o ON d.codParinte = o.codStructura JOIN Structura p ON o.codParinte = p.codStructura WHERE p.codParinte = -777 AND p.Denumire = 'Casa exemplu'"))
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 5, deviz, deviz, True, False, False, "C5.rpt", 1, False, False))
+        Dim sectiuni As New List(Of CrystalDecisions.CrystalReports.Engine.Section)(rezultat.Raport.ReportDefinition.Sections.Cast(Of CrystalDecisions.CrystalReports.Engine.Section))
+        For Each subraport As CrystalDecisions.CrystalReports.Engine.ReportDocument In rezultat.Raport.Subreports
+            sectiuni.AddRange(subraport.ReportDefinition.Sections.Cast(Of CrystalDecisions.CrystalReports.Engine.Section))
+        Next
+        Dim culori As List(Of Integer) = sectiuni.SelectMany(Function(s) s.ReportObjects.Cast(Of CrystalDecisions.CrystalReports.Engine.ReportObject)) _
+            .Select(Function(o) If(TypeOf o Is CrystalDecisions.CrystalReports.Engine.LineObject, CType(o, CrystalDecisions.CrystalReports.Engine.LineObject).LineColor.ToArgb,
+                                   If(TypeOf o Is CrystalDecisions.CrystalReports.Engine.BoxObject, CType(o, CrystalDecisions.CrystalReports.Engine.BoxObject).LineColor.ToArgb, 0))).Where(Function(c) c <> 0).ToList
+        Assert.True(culori.Count > 0 AndAlso culori.All(Function(c) c = Drawing.Color.Black.ToArgb), String.Join(", ", culori) & " / " & String.Join(" | ", mesaje))
+    End Sub
+
 End Class
 
 ''' <summary>
