@@ -54,7 +54,7 @@ Partial Public Class utilsRapoarte
                         ' column. Example: a difference of 300 and the name "left32" give a
                         ' width of 300 / 3 = 100 and a shift of 100 * (2 - 1) = 100. A zero
                         ' count, or a missing second digit, throws and ends in the red border.
-                        If (IsNumeric(obj.Name.Substring(obj.Name.IndexOf("left") + "left".Length, 1))) Then
+                        If obj.Name.IndexOf("left") + "left".Length < obj.Name.Length AndAlso (IsNumeric(obj.Name.Substring(obj.Name.IndexOf("left") + "left".Length, 1))) Then
                             nrElemente = CInt(obj.Name.Substring(obj.Name.IndexOf("left") + "left".Length, 1))
                             impartire = CInt(obj.Name.Substring(obj.Name.IndexOf("left") + "left".Length + 1, 1))
                             ' "/" yields a Double, which is rounded back to Integer on
@@ -122,6 +122,7 @@ Partial Public Class utilsRapoarte
             tmpb = True
             cmm.Connection.Open()
         End If
+        Try
 
         Dim codStructura As Long = _codStructuraSursa
         Dim nivelStructura As Long = Optim.getLongValue(utilDB.executeScalar("SELECT Nivel FROM Structura WHERE codStructura=" & codStructura, cmm))
@@ -347,7 +348,9 @@ Partial Public Class utilsRapoarte
             End If
 
         End With
-        If tmpb Then cmm.Connection.Close()
+        Finally
+            If tmpb Then cmm.Connection.Close()
+        End Try
     End Sub
 
     Private Sub Fill_ElementeAntet(ByVal cmm As SqlClient.SqlCommand, ByVal linieOptiuni As DSRapoarte.OptiuniRaportareRow)
@@ -358,6 +361,7 @@ Partial Public Class utilsRapoarte
             tmpb = True
             cmm.Connection.Open()
         End If
+        Try
         Dim strcmm As String = ""
         Dim daOptAnt As New SqlClient.SqlDataAdapter(cmm)
 
@@ -391,7 +395,9 @@ Partial Public Class utilsRapoarte
         incarcaDenumireVizibilitateElementeAntet(linieOptiuni)
         incarcaValoriElementeAntet(linieOptiuni)
 
-        If tmpb Then cmm.Connection.Close()
+        Finally
+            If tmpb Then cmm.Connection.Close()
+        End Try
     End Sub
 
     Private Sub incarcaDenumireVizibilitateElementeAntet(ByVal linieOptiuni As DSRapoarte.OptiuniRaportareRow)
