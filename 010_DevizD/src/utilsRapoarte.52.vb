@@ -22,7 +22,7 @@ Partial Public Class utilsRapoarte
             OrElse linieOptiuni.Stampila_Semnaturi_Ultima_Pagina_Afisare Then
                 If System.IO.File.Exists(linieOptiuni.Stampila_la_sfarsitul_paginii_din_imagine_Cale) Then
                     _PozaPusa = True
-                    oleIMG = New System.IO.FileStream(linieOptiuni.Stampila_la_sfarsitul_paginii_din_imagine_Cale, System.IO.FileMode.Open)
+                    oleIMG = New System.IO.FileStream(linieOptiuni.Stampila_la_sfarsitul_paginii_din_imagine_Cale, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                     ' A VB array bound is the upper index, so this array holds Length + 1 bytes
                     ' and only the first Length are filled by the read.
                     BytesP6 = New Byte(oleIMG.Length) {}
@@ -41,7 +41,7 @@ Partial Public Class utilsRapoarte
             ' on. Without one, only the space option unhides it, and the section is otherwise left
             ' as the report had it.
             If _PozaPusa Then
-                oleIMG.Close()
+                If oleIMG IsNot Nothing Then oleIMG.Close()
                 If linieOptiuni.Spatiu_pentru_stampila_la_sfarsitul_paginii_Afisare Or linieOptiuni.Stampila_la_sfarsitul_paginii_din_imagine_Afisare Then
                     spatiuStampila.SectionFormat.EnableSuppress = False
                 Else
@@ -144,11 +144,13 @@ Partial Public Class utilsRapoarte
                     Dim fs As System.IO.FileStream
                     Dim Bytes As Byte() = Nothing
                     fs = Nothing
-                    fs = New System.IO.FileStream(Text1, IO.FileMode.Open)
+                    fs = New System.IO.FileStream(Text1, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                    Try
                     Bytes = New Byte(fs.Length) {}
                     fs.Read(Bytes, 0, fs.Length)
 
                     linieOptiuni.SiglaID1 = Bytes
+                    fs.Position = 0
                     sgl = System.Drawing.Image.FromStream(fs)
 
                     If (sgl.Width <= 250) AndAlso (sgl.Height <= 100) Then
@@ -166,11 +168,14 @@ Partial Public Class utilsRapoarte
                     ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width > sgl.Height) Then
                         InaltimeBoxP1 = 1565
                         LungimeBoxP1 = CInt(InaltimeBoxP1 * (sgl.Width) / sgl.Height)
-                    ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width < sgl.Height) Then
+                    ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width <= sgl.Height) Then
                         InaltimeBoxP1 = 1565
                         LungimeBoxP1 = CInt(InaltimeBoxP1 * (sgl.Width) / sgl.Height)
                     End If
+                    sgl.Dispose()
+                    Finally
                     fs.Close()
+                    End Try
 
                     ' The header margin grows to the tallest loaded logo.
                     If InaltimeBoxP1 > LargeMargineTextIDpagina Then
@@ -201,10 +206,12 @@ Partial Public Class utilsRapoarte
                     Dim fs As System.IO.FileStream
                     Dim Bytes As Byte() = Nothing
                     fs = Nothing
-                    fs = New System.IO.FileStream(Text2, IO.FileMode.Open)
+                    fs = New System.IO.FileStream(Text2, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                    Try
                     Bytes = New Byte(fs.Length) {}
                     fs.Read(Bytes, 0, fs.Length)
                     linieOptiuni.SiglaID2 = Bytes
+                    fs.Position = 0
                     sgl = System.Drawing.Image.FromStream(fs)
 
                     If (sgl.Width <= 250) AndAlso (sgl.Height <= 100) Then
@@ -219,11 +226,14 @@ Partial Public Class utilsRapoarte
                     ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width > sgl.Height) Then
                         InaltimeBoxP2 = 1565
                         LungimeBoxP2 = CInt(InaltimeBoxP2 * (sgl.Width) / sgl.Height)
-                    ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width < sgl.Height) Then
+                    ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width <= sgl.Height) Then
                         InaltimeBoxP2 = 1565
                         LungimeBoxP2 = CInt(InaltimeBoxP2 * (sgl.Width) / sgl.Height)
                     End If
+                    sgl.Dispose()
+                    Finally
                     fs.Close()
+                    End Try
 
                     If InaltimeBoxP2 > LargeMargineTextIDpagina Then
                         LargeMargineTextIDpagina = InaltimeBoxP2
@@ -246,10 +256,12 @@ Partial Public Class utilsRapoarte
                     Dim fs As System.IO.FileStream
                     Dim Bytes As Byte() = Nothing
                     fs = Nothing
-                    fs = New System.IO.FileStream(Text3, IO.FileMode.Open)
+                    fs = New System.IO.FileStream(Text3, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                    Try
                     Bytes = New Byte(fs.Length) {}
                     fs.Read(Bytes, 0, fs.Length)
                     linieOptiuni.SiglaID3 = Bytes
+                    fs.Position = 0
                     sgl = System.Drawing.Image.FromStream(fs)
 
                     If (sgl.Width <= 250) AndAlso (sgl.Height <= 100) Then
@@ -264,11 +276,14 @@ Partial Public Class utilsRapoarte
                     ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width > sgl.Height) Then
                         InaltimeBoxP3 = 1565
                         LungimeBoxP3 = CInt((InaltimeBoxP3 * sgl.Width) / sgl.Height)
-                    ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width < sgl.Height) Then
+                    ElseIf (sgl.Width > 250) AndAlso (sgl.Height > 100) AndAlso (sgl.Width <= sgl.Height) Then
                         InaltimeBoxP3 = 1565
                         LungimeBoxP3 = CInt((InaltimeBoxP3 * sgl.Width) / sgl.Height)
                     End If
+                    sgl.Dispose()
+                    Finally
                     fs.Close()
+                    End Try
 
                     If InaltimeBoxP3 > LargeMargineTextIDpagina Then
                         LargeMargineTextIDpagina = InaltimeBoxP3

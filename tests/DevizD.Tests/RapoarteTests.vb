@@ -692,6 +692,42 @@ Public Class RapoarteOptiuniTests
         Assert.True(culori.Count > 0 AndAlso culori.All(Function(c) c = Drawing.Color.Black.ToArgb), String.Join(", ", culori) & " / " & String.Join(" | ", mesaje))
     End Sub
 
+    ''' <summary>
+    ''' C5 of a new estimate of a new project (codes cod to cod+2) with a 300 x 300 pixel logo, its path set as the
+    ''' options window saves it in the option given (codOptiuneCale) and the option that shows it (codOptiuneAfisare).
+    ''' </summary>
+    Private Function c5CuSiglaPatrata(ByVal cod As Long, ByVal codOptiuneAfisare As Integer, ByVal codOptiuneCale As Integer, ByRef octetiFisier As Long) As utilsRapoarte.RezultatRaport
+        proiectCuObiect(cod)
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (" & cod + 2 & ", " & cod + 1 & ", 1001, 1, 'Deviz', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (" & cod * 10 + 2 & ", " & cod + 2 & ", 'Deviz', 5, 'lei', '2024-03-01')")
+        RapoarteContracteTests.douaArticole(cod * 10 + 2)
+        Dim fisier As String = Path.Combine(Path.GetTempPath(), "sigla" & Guid.NewGuid.ToString("N") & ".png")
+        Try
+            Using sigla As New Drawing.Bitmap(300, 300)
+                sigla.Save(fisier, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            octetiFisier = New FileInfo(fisier).Length
+            ' A network path (\\...) is what the program takes for an image; MONO_IOMAP leads it to the file.
+            _db.Executa("INSERT INTO Link_OptiuniRaportare_Structura (codFisier, codOptiune, codStructura, Valoare, Pozitie) VALUES (5, " & codOptiuneAfisare & ", " & cod + 2 & ", 'True', 110)")
+            _db.Executa("INSERT INTO Link_OptiuniRaportare_Structura (codFisier, codOptiune, codStructura, Valoare, Pozitie) VALUES (5, " & codOptiuneCale & ", " & cod + 2 & ", '\" & fisier.Replace("/", "\") & "', 110)")
+            Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+            Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, 5, cod + 2, cod + 2, True, False, False, "C5.rpt", 1, False, False))
+            Assert.True(rezultat IsNot Nothing AndAlso rezultat.Raport IsNot Nothing, String.Join(" | ", mesaje))
+            Return rezultat
+        Finally
+            File.Delete(fisier)
+        End Try
+    End Function
+
+    ''' <summary>A square logo wider than 250 pixels as the header's first identifier (options 93, 2): shown, with a size.</summary>
+    <Fact>
+    Public Sub C5_SiglaPatrataInAntet_AreDimensiune()
+        Dim octeti As Long
+        Dim rezultat As utilsRapoarte.RezultatRaport = c5CuSiglaPatrata(9160, 93, 2, octeti)
+        Dim sigla As CrystalDecisions.CrystalReports.Engine.ReportObject = rezultat.Raport.Subreports("_IdentificatorPortret.rpt").ReportDefinition.Sections("sectiuneaID").ReportObjects("SiglaID1")
+        Assert.True(sigla.Width > 0 AndAlso sigla.Height > 0, sigla.Width & " x " & sigla.Height)
+    End Sub
+
 End Class
 
 ''' <summary>
