@@ -112,16 +112,18 @@ Partial Public Class utilsRapoarte
 				' type stays visible.
 				sect.ReportObjects("IDpaginatext1").ObjectFormat.EnableSuppress = True
 				If System.IO.File.Exists(cPagID1) Then
-					Dim img As System.Drawing.Image
+					Dim img As System.Drawing.Image = Nothing
 					Dim vtByteImagine(-1) As Byte
 					deschidereFis = Nothing
-					deschidereFis = New FileStream(cPagID1, System.IO.FileMode.Open)
+					deschidereFis = New FileStream(cPagID1, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+					Try
 					'determin numarul total de biti ai fisierului
-					ReDim vtByteImagine(CInt(deschidereFis.Length))
+					ReDim vtByteImagine(CInt(deschidereFis.Length) - 1)
 					'citesc si stochez imaginea in vector
 					deschidereFis.Read(vtByteImagine, 0, CInt(deschidereFis.Length))
 					'pun imaginea in dataset
 					linieOptiuni.SiglaSubsolID1 = vtByteImagine
+					deschidereFis.Position = 0
 					img = Image.FromStream(deschidereFis)
 					'trebuie determinata dimensiunea imaginii si redimensinata
 					If img.Width <= 250 AndAlso img.Height <= 100 Then
@@ -141,7 +143,7 @@ Partial Public Class utilsRapoarte
 						' px gives a height of 396.9, which rounds to 397.
 						dimensiuneText1 = 3969
 						H_Img1 = dimensiuneText1 * img.Height / img.Width  'proportional cu largimea, inaltimea
-					ElseIf img.Width > 250 AndAlso img.Height > 100 AndAlso img.Width > img.Height Then
+					ElseIf img.Width > 250 AndAlso img.Height > 100 AndAlso img.Width >= img.Height Then
 						'poate fi 617/260 sau 1565/650 dar pentru orizontala largimea 10 CM si inaltime 2,3 CM
 						H_Img1 = 1565 'daca imaginea are latime mai mare decat inaltimea vor fi proportional cu latimea
 						dimensiuneText1 = H_Img1 * img.Width / img.Height
@@ -150,7 +152,10 @@ Partial Public Class utilsRapoarte
 						dimensiuneText1 = H_Img1 * img.Width / img.Height
 					End If
 
-					deschidereFis.Close()
+					Finally
+						If img IsNot Nothing Then img.Dispose()
+						deschidereFis.Close()
+					End Try
 					'doar daca imaginea are inaltimea mai mare decat DimensiuneBoxSubsol modific dimensiuneBox
 					If H_Img1 > DimensiuneBoxSubsol Then
 						DimensiuneBoxSubsol = H_Img1
@@ -175,16 +180,18 @@ Partial Public Class utilsRapoarte
 				sect.ReportObjects("IDpaginatext2").ObjectFormat.EnableSuppress = True
 				' When the file is missing, slot 2's width and height stay 0.
 				If System.IO.File.Exists(cPagID2) Then
-					Dim img As System.Drawing.Image
+					Dim img As System.Drawing.Image = Nothing
 					Dim vtByteImagine(-1) As Byte
 					deschidereFis = Nothing
-					deschidereFis = New FileStream(cPagID2, System.IO.FileMode.Open)
+					deschidereFis = New FileStream(cPagID2, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+					Try
 					'determin numarul total de biti ai fisierului
-					ReDim vtByteImagine(CInt(deschidereFis.Length))
+					ReDim vtByteImagine(CInt(deschidereFis.Length) - 1)
 					'citesc si stochez imaginea in vector
 					deschidereFis.Read(vtByteImagine, 0, CInt(deschidereFis.Length))
 					'pun imaginea in dataset
 					linieOptiuni.SiglaSubsolID2 = vtByteImagine
+					deschidereFis.Position = 0
 					img = Image.FromStream(deschidereFis)
 					'trebuie determinata dimensiunea imaginii si redimensinata
 					If img.Width <= 250 AndAlso img.Height <= 100 Then
@@ -196,7 +203,7 @@ Partial Public Class utilsRapoarte
 					ElseIf img.Width > 250 AndAlso img.Height <= 100 Then
 						dimensiuneText2 = 3969
 						H_Img2 = dimensiuneText2 * img.Height / img.Width  'proportional cu largimea, inaltimea
-					ElseIf img.Width > 250 AndAlso img.Height > 100 AndAlso img.Width > img.Height Then
+					ElseIf img.Width > 250 AndAlso img.Height > 100 AndAlso img.Width >= img.Height Then
 						'poate fi 617/260 sau 1565/650 dar pentru orizontala largimea 10 CM si inaltime 2,3 CM
 						H_Img2 = 1565 'daca imaginea are latime mai mare decat inaltimea vor fi proportional cu latimea
 						dimensiuneText2 = H_Img2 * img.Width / img.Height
@@ -204,7 +211,10 @@ Partial Public Class utilsRapoarte
 						H_Img2 = 1565 'daca imaginea e mai inalta decat lata se face cu tangenta
 						dimensiuneText2 = H_Img2 * img.Width / img.Height
 					End If
-					deschidereFis.Close()
+					Finally
+						If img IsNot Nothing Then img.Dispose()
+						deschidereFis.Close()
+					End Try
 					'doar daca imaginea are inaltimea mai mare decat DimensiuneBoxSubsol modific dimensiuneBox
 					If H_Img2 > DimensiuneBoxSubsol Then
 						DimensiuneBoxSubsol = H_Img2
@@ -223,17 +233,19 @@ Partial Public Class utilsRapoarte
 				sect.ReportObjects("IDpaginatext3").ObjectFormat.EnableSuppress = True
 				' When the file is missing, slot 3's width and height stay 0.
 				If System.IO.File.Exists(cPagID3) Then
-					Dim img As System.Drawing.Image
+					Dim img As System.Drawing.Image = Nothing
 					Dim vtByteImagine(-1) As Byte
 					deschidereFis = Nothing
-					deschidereFis = New FileStream(cPagID3, System.IO.FileMode.Open)
+					deschidereFis = New FileStream(cPagID3, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+					Try
 					'determin numarul total de biti ai fisierului
-					ReDim vtByteImagine(CInt(deschidereFis.Length))
+					ReDim vtByteImagine(CInt(deschidereFis.Length) - 1)
 					'citesc si stochez imaginea in vector
 					deschidereFis.Read(vtByteImagine, 0, CInt(deschidereFis.Length))
 					'pun imaginea in dataset
 					linieOptiuni.SiglaSubsolID3 = vtByteImagine
 
+					deschidereFis.Position = 0
 					img = Image.FromStream(deschidereFis)
 					If img.Width <= 250 AndAlso img.Height <= 100 Then
 						dimensiuneText3 = img.Width / 250 * 7 * 567
@@ -244,7 +256,7 @@ Partial Public Class utilsRapoarte
 					ElseIf img.Width > 250 AndAlso img.Height <= 100 Then
 						dimensiuneText3 = 3969
 						H_Img3 = dimensiuneText3 * img.Height / img.Width  'proportional cu largimea, inaltimea
-					ElseIf img.Width > 250 AndAlso img.Height > 100 AndAlso img.Width > img.Height Then
+					ElseIf img.Width > 250 AndAlso img.Height > 100 AndAlso img.Width >= img.Height Then
 						'poate fi 617/260 sau 1565/650 dar pentru orizontala largimea 10 CM si inaltime 2,3 CM
 						H_Img3 = 1565 'daca imaginea are latime mai mare decat inaltimea vor fi proportional cu latimea
 						dimensiuneText3 = H_Img3 * img.Width / img.Height
@@ -252,7 +264,10 @@ Partial Public Class utilsRapoarte
 						H_Img3 = 1565 'daca imaginea e mai inalta decat lata se face cu tangenta
 						dimensiuneText3 = H_Img3 * img.Width / img.Height
 					End If
-					deschidereFis.Close()
+					Finally
+						If img IsNot Nothing Then img.Dispose()
+						deschidereFis.Close()
+					End Try
 					If H_Img3 > DimensiuneBoxSubsol Then
 						DimensiuneBoxSubsol = H_Img3
 					End If

@@ -728,6 +728,16 @@ Public Class RapoarteOptiuniTests
         Assert.True(sigla.Width > 0 AndAlso sigla.Height > 0, sigla.Width & " x " & sigla.Height)
     End Sub
 
+    ''' <summary>The same logo as the footer's first identifier (options 116, 113): shown, with a size, and its bytes those of the file.</summary>
+    <Fact>
+    Public Sub C5_SiglaPatrataInSubsol_AreDimensiuneSiOctetiiFisierului()
+        Dim octeti As Long
+        Dim rezultat As utilsRapoarte.RezultatRaport = c5CuSiglaPatrata(9165, 116, 113, octeti)
+        Dim sigla As CrystalDecisions.CrystalReports.Engine.ReportObject = rezultat.Raport.Subreports("_IdentificatorPortretSubsol.rpt").ReportDefinition.Sections("sectiuneaID").ReportObjects("SiglaID1")
+        Assert.True(sigla.Width > 0 AndAlso sigla.Height > 0, sigla.Width & " x " & sigla.Height)
+        Assert.Equal(octeti, CType(rezultat.DataSource.OptiuniRaportare.Rows(0), DSRapoarte.OptiuniRaportareRow).SiglaSubsolID1.LongLength)
+    End Sub
+
 End Class
 
 ''' <summary>
