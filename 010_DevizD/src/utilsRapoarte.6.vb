@@ -178,11 +178,11 @@ Partial Public Class utilsRapoarte
                         ' split columns stay as they were.
                         If poz >= 1 AndAlso poz <= 3 Then 'este un subcontractant
                             drProp("ValoareSubcontr1") = IIf(poz = 1, drProp("ValoareLei"), 0)
-                            drProp("ValoareSubcontr1CM") = IIf(poz = 1, drProp("ValoareLei"), 0)
+                            drProp("ValoareSubcontr1CM") = IIf(poz = 1, drProp("ValoareLeiCM"), 0)
                             drProp("ValoareSubcontr2") = IIf(poz = 2, drProp("ValoareLei"), 0)
-                            drProp("ValoareSubcontr2CM") = IIf(poz = 2, drProp("ValoareLei"), 0)
+                            drProp("ValoareSubcontr2CM") = IIf(poz = 2, drProp("ValoareLeiCM"), 0)
                             drProp("ValoareSubcontr3") = IIf(poz = 3, drProp("ValoareLei"), 0)
-                            drProp("ValoareSubcontr3CM") = IIf(poz = 3, drProp("ValoareLei"), 0)
+                            drProp("ValoareSubcontr3CM") = IIf(poz = 3, drProp("ValoareLeiCM"), 0)
                         End If
                     ElseIf CLng(drProp("Nivel")) = 1008 Then 'daca am gasit un regie materiale la dispozitia beneficiarului
                         ' Level 1008 rows find their subcontractor through the parent object of
@@ -289,9 +289,9 @@ Partial Public Class utilsRapoarte
                                 drProp1("ValoareSubcontr3") = IIf(poz = 3, drProp("ValoareLei"), 0)
                                 drProp1("ValoareSubcontr3CM") = 0
                                 If Optim.getBoolValue(dtProprietati.Select("codDevizGeneral=" & CLng(drProp("codParinte")))(0)("CM"), False) Then
-                                    drProp("ValoareSubcontr1CM") = IIf(poz = 1, drProp("ValoareLei"), 0)
-                                    drProp("ValoareSubcontr2CM") = IIf(poz = 2, drProp("ValoareLei"), 0)
-                                    drProp("ValoareSubcontr3CM") = IIf(poz = 3, drProp("ValoareLei"), 0)
+                                    drProp1("ValoareSubcontr1CM") = IIf(poz = 1, drProp("ValoareLei"), 0)
+                                    drProp1("ValoareSubcontr2CM") = IIf(poz = 2, drProp("ValoareLei"), 0)
+                                    drProp1("ValoareSubcontr3CM") = IIf(poz = 3, drProp("ValoareLei"), 0)
                                 End If
                             End If
                             Dim drTemp As DataRow = dtProprietati.Select("codDevizGeneral=" & CLng(drProp("codParinte")))(0)
