@@ -426,7 +426,7 @@ Imports System.Data.OleDb
                     End If
 
             End Select
-            If actpred.Predecesori.Count = 0 Then Exit Sub
+            If actpred.Predecesori.Count = 0 Then Continue For
             ParcurgereRecursiva(actpred)
         Next
     End Sub
@@ -607,17 +607,17 @@ Imports System.Data.OleDb
         Return ds
     End Function
     ''' <summary>
-    ''' index \ 26 picks a leading letter and index Mod 26 the next. Example: 1 gives "A" and 3
+    ''' (index - 1) \ 26 picks a leading letter and (index - 1) Mod 26 the next. Example: 1 gives "A" and 3
     ''' gives "C".
     ''' </summary>
     Private Function SimbolLitere(ByVal index As Integer) As String
         Dim s As String = ""
         Dim cat As Integer
         Dim r As Integer
-        cat = index \ 26
-        r = index Mod 26
+        cat = (index - 1) \ 26
+        r = (index - 1) Mod 26
         If cat = 0 Then
-            s = Chr(Convert.ToInt16("A"(0)) + r - 1)
+            s = Chr(Convert.ToInt16("A"(0)) + r)
         Else
             s = Chr(Convert.ToInt16("A"(0)) + cat - 1) & Chr(Convert.ToInt16("A"(0)) + r)
         End If
@@ -839,7 +839,9 @@ Imports System.Data.OleDb
         Else
             Durata = 1
         End If
-        DataSfarsit = SetareDataSfarsit(DataInceput, Durata, "+", False)
+        Dim zile As Integer = Durata
+        DataSfarsit = SetareDataSfarsit(DataInceput, zile, True)
+        Durata = zile
 
     End Sub
 
@@ -1040,7 +1042,7 @@ Imports System.Data.OleDb
         Dim durataOre As Integer = durata * CInt(_dt.DataSet.Tables("Proiect").Rows(0).Item("numarOreStandard"))
         Dim itDate As Date = ds
         While durataOre > 0
-            Dim ore As Integer = NumarOreZiLucratoare(itDate.AddDays(1))
+            Dim ore As Integer = NumarOreZiLucratoare(itDate.AddDays(-1))
             If IsZiLucratoare(itDate.AddDays(-1)) Then
                 durataOre = durataOre - ore
             End If
@@ -1251,7 +1253,7 @@ Imports System.Data.OleDb
         Else
             nivel = 0
             'caut parintele si vad ce simbol are
-            simbolParinte = CStr(dt.Select("codWindoc=" & idParinte.ToString & " AND codObiect=0")(0)("simbolActivitate"))
+            simbolParinte = CStr(dt.Select("codWindoc=" & idParinte.ToString)(0)("simbolActivitate"))
             numarNiveluriParinte = simbolParinte.Split(".").Length
 
             For Each re In dt.Select("codObiect=" & idParinte.ToString)
@@ -1552,6 +1554,9 @@ Imports System.Data.OleDb
 
                     dr.Item("durata") = _durata
                     dr.Item("durataOre") = Me.DurataOre
+                    dr.Item("procentRenuntat") = _procentrenuntat
+                    dr.Item("procentAdaugat") = _procentadaugat
+                    dr.Item("constrangere") = _constrangere
                     dr.Item("TipCalcul") = _tipCalcul
                     dr.Item("nrMuncitori") = _nrMuncitori
                     dr.Item("nrOreMan") = _nrOreMan
@@ -1583,7 +1588,8 @@ Imports System.Data.OleDb
                     If Me.IsDeleted Then
                         If Not Me.IsNew Then
                             .CommandText = "DELETE FROM Activitate " & _
-                                           "WHERE idActivitate = " & _idActivitate.ToString
+                                           "WHERE idActivitate = " & _idActivitate.ToString & _
+                                           " AND idSalvare = " & _idSalvare.ToString
                             .ExecuteNonQuery()
                         End If
                         Me.MarkNew()
@@ -1592,7 +1598,8 @@ Imports System.Data.OleDb
                             .CommandText = "INSERT INTO Activitate (idActivitate, indexInParent, " & _
                                 "simbolActivitate, codWindoc, codObiect, denumire, " & _
                                 "dataInceput, dataSfarsit, idSalvare, critica, " & _
-                                "procentIncheiat, [note], nrechipe, durata, durataOre) VALUES(" & _
+                                "procentIncheiat, [note], nrechipe, durata, durataOre, procentRenuntat, procentAdaugat, constrangere, " & _
+                                "tipCalcul, nrMuncitori, nrOreMan) VALUES(" & _
                                 _idActivitate.ToString & "," & _
                                 _indexInParent.ToString & ", ?," & _
                                 _codWindoc.ToString & "," & _
@@ -1603,7 +1610,13 @@ Imports System.Data.OleDb
                                 _critica.ToString & "," & _
                                 _procentIncheiat.ToString & ", ?, 1, " & _
                                 _durata.ToString & ", " & _
-                                _durataOre.ToString & ")"
+                                _durataOre.ToString & ", " & _
+                                _procentrenuntat.ToString & ", " & _
+                                _procentadaugat.ToString & ", " & _
+                                _constrangere.ToString & ", " & _
+                                CInt(_tipCalcul).ToString & ", " & _
+                                _nrMuncitori.ToString & ", " & _
+                                _nrOreMan.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                             ' OLE DB binds ? placeholders by position, so these three must
                             ' stay in the order simbolActivitate, denumire, note, as in the
                             ' SQL.
@@ -1621,7 +1634,13 @@ Imports System.Data.OleDb
                                          "critica = " & _critica.ToString & "," & _
                                          " [note] = ?, " & _
                                          "nrechipe = 1, durata = " & _durata.ToString & ", " & _
-                                         "durataOre = " & _durataOre.ToString & " WHERE idActivitate = " & _
+                                         "durataOre = " & _durataOre.ToString & ", procentRenuntat = " & _
+                                         _procentrenuntat.ToString & ", procentAdaugat = " & _
+                                         _procentadaugat.ToString & ", constrangere = " & _
+                                         _constrangere.ToString & ", tipCalcul = " & _
+                                         CInt(_tipCalcul).ToString & ", nrMuncitori = " & _
+                                         _nrMuncitori.ToString & ", nrOreMan = " & _
+                                         _nrOreMan.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE idActivitate = " & _
                                                                _idActivitate.ToString & _
                                          " AND idSalvare = " & _idSalvare.ToString
                             ' Same positional order as the ? marks: simbolActivitate,
@@ -1637,9 +1656,10 @@ Imports System.Data.OleDb
 
                 End With 'cmd
             Catch ex As Exception
-                ' The error is shown to the user and not rethrown, and the child lists below
-                ' are updated either way.
+                ' The error is shown to the user and rethrown, so the child lists below
+                ' are not updated.
                 MsgBox(ex.ToString)
+                Throw
             Finally
                 cn.Close()
             End Try
@@ -1664,7 +1684,7 @@ Imports System.Data.OleDb
                 With cmd
                     .Connection = cn
                     .CommandType = CommandType.Text
-                    .CommandText = "DELETE FROM Activitate WHERE idActivitate = " & cr.ID.ToString
+                    .CommandText = "DELETE FROM Activitate WHERE idActivitate = " & cr.ID.ToString & " AND idSalvare = " & cr.Salvare.ToString
                     .ExecuteNonQuery()
                 End With
             Finally

@@ -206,4 +206,73 @@ Public Class ActivitateTests
         Assert.Equal("4", Activitate.GetSimbolDS(dt, 0))
         Assert.Equal("3.5", Activitate.GetSimbolDS(dt, 5))
     End Sub
+
+    <Fact>
+    Public Sub Inapoi_MutaTotiPredecesoriiPredecesorului()
+        Dim dt As DataTable = Proiect()
+        Adauga(dt, 1, Luni, Luni.AddDays(2), 16)                   ' A: Mon-Tue
+        Adauga(dt, 2, Luni, Luni.AddDays(2), 16)                   ' B: Mon-Tue
+        Adauga(dt, 3, Luni.AddDays(2), Luni.AddDays(3), 8)         ' Wed, after A and B
+        Adauga(dt, 4, Luni.AddDays(3), Luni.AddDays(4), 8)         ' Thu, after 3
+        Leaga(dt, 3, 1, TipPrecedenta.FS).Salvare()
+        Leaga(dt, 3, 2, TipPrecedenta.FS).Salvare()
+        Leaga(dt, 4, 3, TipPrecedenta.FS).Salvare()
+
+        ' Moving the last one to Tuesday puts 3 on Monday and both A and B in the week before.
+        Dim d As Activitate = Activitate.GetActivitate(4, True, dt)
+        d.DataInceput = Luni.AddDays(1)
+        d.SalvareInvers()
+        Assert.Equal(Luni.AddDays(-2), Activitate.GetActivitate(1, True, dt).DataSfarsit)
+        Assert.Equal(Luni.AddDays(-2), Activitate.GetActivitate(2, True, dt).DataSfarsit)
+        Assert.Equal(Luni.AddDays(-4), Activitate.GetActivitate(2, True, dt).DataInceput)
+    End Sub
+
+    <Fact>
+    Public Sub SimbolLitere_AlDouazecisiSaselea_EsteZ()
+        Dim dt As DataTable = Proiect("LITERE MARI")
+        Adauga(dt, 1, Luni, Luni.AddDays(1), 8, 26, 0)
+        Adauga(dt, 2, Luni, Luni.AddDays(1), 8, 27, 0)
+
+        Assert.Equal("Z", Activitate.GetActivitate(1, True, dt).SimbolActivitate)
+        Assert.Equal("AA", Activitate.GetActivitate(2, True, dt).SimbolActivitate)
+    End Sub
+
+    <Fact>
+    Public Sub CalculDurata_NumaraZileleDinManopera()
+        Dim dt As DataTable = Proiect()
+        Adauga(dt, 1, Luni, Luni.AddDays(1), 8)
+        dt.DataSet.Tables("Atasata").Rows.Add(1, 7, 99, CInt(TipResursa.manopera), 0, 24D, 1D, "Zidar", "ora")
+        Dim act As Activitate = Activitate.GetActivitate(1, True, dt)
+
+        act.CalculDurata(8, 1)                                     ' 24 hours at 8 a day
+        Assert.Equal(3, act.Durata)
+        Assert.Equal(Luni.AddDays(3), act.DataSfarsit)             ' Mon-Wed, end Thursday
+    End Sub
+
+    <Fact>
+    Public Sub DataInceput_ScadeOreleZileiNumarate()
+        Dim dt As DataTable = Proiect()
+        dt.DataSet.Tables("Proiect").Rows(0)("zileLucratoare") = "1-8-2-8-3-8-4-8-5-4"   ' Friday 4 hours
+        Dim act As Activitate = Activitate.NewActivitate(True, dt)
+
+        ' One 8-hour day back from next Monday: Friday's 4 hours and 4 of Thursday's.
+        Assert.Equal(Luni.AddDays(3), act.SetareDataInceput(Luni.AddDays(7), 1))
+    End Sub
+
+    <Fact>
+    Public Sub Salvarea_PastreazaProcenteleSiConstrangerea()
+        Dim dt As DataTable = Proiect()
+        Adauga(dt, 1, Luni, Luni.AddDays(1), 8)
+        Dim act As Activitate = Activitate.GetActivitate(1, True, dt)
+        act.procentRenuntat = 10
+        act.ProcentAdaugat = 20
+        act.Constrangere = 2
+        act.Denumire = "Zidarie"
+        act.Save()
+
+        act = Activitate.GetActivitate(1, True, dt)
+        Assert.Equal(10, act.procentRenuntat)
+        Assert.Equal(20, act.ProcentAdaugat)
+        Assert.Equal(2, act.Constrangere)
+    End Sub
 End Class
