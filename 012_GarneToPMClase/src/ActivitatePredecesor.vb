@@ -1,6 +1,7 @@
 Imports System.Data.OleDb
 Imports GarneTo.PMClase.DBUtils
 
+<Serializable()> _
 Public Class ActivitatePredecesor
     Inherits CSLA.BusinessBase
 #Region " Child Class "
@@ -227,7 +228,8 @@ Public Class ActivitatePredecesor
                                "SET  tipPrecedenta = " & CInt(_tipPrecedenta).ToString & _
                                 ", intarziere = " & _intarziere.ToString & _
                                 " WHERE idActivitate = " & Project.IDActivitate.ToString & _
-                                " AND idPredecesor = " & _idPredecesor.ToString
+                                " AND idPredecesor = " & _idPredecesor.ToString & _
+                                " AND idSalvare = " & CType(99, String)
                     End If
                     .ExecuteNonQuery()
                     MarkOld()
