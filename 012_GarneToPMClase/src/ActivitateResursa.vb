@@ -203,7 +203,8 @@ Public Class ActivitateResursa
                         .CommandText = "UPDATE Atasata " & _
                                                            "SET  cantitate = " & Utils.DecimalToString(_cantitate) & _
                                                            " WHERE idActivitate = " & Project.IDActivitate.ToString & _
-                                                           " AND idResursa = " & _idResursa.ToString
+                                                           " AND idResursa = " & _idResursa.ToString & _
+                                                           " AND idSalvare = " & CType(99, String)
                     End If
                     .ExecuteNonQuery()
                     MarkOld()
