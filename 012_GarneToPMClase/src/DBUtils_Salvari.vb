@@ -77,7 +77,8 @@ Partial Public Class DBUtils
         Else
             idmax = CType(deletedObj, Integer) + 1
         End If
-        id = ds.Tables("Activitate").Compute("MAX(idActivitate)", "")
+        deletedObj = ds.Tables("Activitate").Compute("MAX(idActivitate)", "")
+        If Not IsDBNull(deletedObj) Then id = CType(deletedObj, Integer)
         idsal = idmax
 
         ' salvam tabelele de referinta

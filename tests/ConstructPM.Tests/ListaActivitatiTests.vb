@@ -22,4 +22,15 @@ Public Class ListaActivitatiTests
         Assert.Equal(3, ds.Activitate.Select("idSalvare = 99").Length)
     End Sub
 
+    <Fact>
+    Public Sub SalvareaReferintei_ProiectFaraActivitati_AdaugaReferintaSelectata()
+        ' A new project has no activities yet; frmActivitati saves a reference of it this way.
+        Dim ds As New pmDataSet
+        GarneTo.PMClase.DBUtils.SalveazaReferintaDS(ds, "Initial")
+        Assert.Equal(1, ds.Salvari.Count)
+        Dim s As pmDataSet.SalvariRow = ds.Salvari(0)
+        Assert.Equal(1, CInt(s.idSalvare))
+        Assert.True(s.selectata)
+    End Sub
+
 End Class
