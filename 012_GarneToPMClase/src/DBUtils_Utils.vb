@@ -150,9 +150,9 @@ Partial Public Class DBUtils
         Do While drvs.Length > 0
             drv = drvs(0)
             If str = "" Then
-                str = str & caracter & CStr(drv(coloana)) & caracter
+                str = str & caracter & Replace(CStr(drv(coloana)), caracter, caracter & caracter) & caracter
             Else
-                str = str & ", " & caracter & CStr(drv(coloana)) & caracter
+                str = str & ", " & caracter & Replace(CStr(drv(coloana)), caracter, caracter & caracter) & caracter
             End If
             h.Add(i, drv(coloana))
             filter = coloana & " NOT IN (" & str & ") AND NOT " & coloana & " IS NULL"

@@ -55,4 +55,16 @@ Public Class ListaResurseTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AdaugareResursa_UnitateCuApostrof_ListeazaToateUnitatile()
+        ' The add dialog that Adauga opens lists the units already used by the project.
+        Dim ds As pmDataSet = Proiect.Nou()
+        ds.Resursa.AddResursaRow(11, 99, 1001, "Teava", 5, 1, "m'")
+        ds.Resursa.AddResursaRow(12, 99, 1002, "Beton", 20, 1, "mc")
+        Using frm As New frmResursa(ds)
+            Dim um As ComboBox = CType(frm.Controls.Find("cmbUM", True)(0), ComboBox)
+            Assert.Equal(New String() {"m'", "mc"}, um.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray())
+        End Using
+    End Sub
+
 End Class
