@@ -42,7 +42,7 @@ Public Class Optiuni
         If node Is Nothing Then Throw New Exception("Nu am gasit sectiunea <appSettings> in fisierul '" & cale & "'")
 
         ' select the 'add' element that contains the key
-        Dim elem As XmlElement = CType(node.SelectSingleNode(String.Format("//add[@key='{0}']", key)), XmlElement)
+        Dim elem As XmlElement = gasesteAdd(node, key)
 
         ' A missing key and a key with an empty value both return "".
         If elem Is Nothing Then Return ""
@@ -59,7 +59,7 @@ Public Class Optiuni
         If node Is Nothing Then Throw New Exception("Nu am gasit sectiunea <appSettings> in fisierul '" & cale & "'")
 
         ' select the 'add' element that contains the key
-        Dim elem As XmlElement = CType(node.SelectSingleNode(String.Format("//add[@key='{0}']", key)), XmlElement)
+        Dim elem As XmlElement = gasesteAdd(node, key)
 
         ' add value for key
         If elem IsNot Nothing Then
@@ -81,9 +81,17 @@ Public Class Optiuni
         Dim node As XmlNode = doc.SelectSingleNode("//appSettings")
         If node Is Nothing Then Throw New Exception("Nu am gasit sectiunea <appSettings> in fisierul '" & cale & "'")
 
-        Dim elem As XmlNode = node.SelectSingleNode(String.Format("//add[@key='{0}']", key))
+        Dim elem As XmlNode = gasesteAdd(node, key)
         If elem IsNot Nothing Then node.RemoveChild(elem)
     End Sub
+
+    Private Function gasesteAdd(ByVal node As XmlNode, ByVal key As String) As XmlElement
+        For Each child As XmlNode In node.ChildNodes
+            Dim e As XmlElement = TryCast(child, XmlElement)
+            If e IsNot Nothing AndAlso e.LocalName = "add" AndAlso e.NamespaceURI = "" AndAlso e.HasAttribute("key") AndAlso e.GetAttribute("key") = key Then Return e
+        Next
+        Return Nothing
+    End Function
 
     Private Sub loadConfigDocument()
         doc = New XmlDocument()
