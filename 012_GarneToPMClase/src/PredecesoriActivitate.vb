@@ -47,7 +47,7 @@ Public Class PredecesoriActivitate
     End Sub
 
     ''' <summary>
-    ''' Rejects a predecessor that Contains already finds through PredecesorActivitate.Equals, so
+    ''' Rejects a predecessor whose activity ID Contains already finds in the list, so
     ''' the list holds no such duplicates.
     ''' </summary>
     Private Sub DoAdauga(ByVal pred As PredecesorActivitate)
@@ -85,7 +85,7 @@ Public Class PredecesoriActivitate
         Dim PredR As PredecesorActivitate
 
         For Each PredR In List
-            If PredR.Equals(pred) Then
+            If PredR.IDActivitate = pred.IDActivitate Then
                 Return True
             End If
         Next
