@@ -36,8 +36,14 @@ Public Class RepeatButton
         End If
     End Sub
 
+    Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
+        down = False
+        MyBase.OnMouseUp(e)
+    End Sub
+
     Private Sub RepeatButton_MouseDown(ByVal sender As Object, _
           ByVal e As MouseEventArgs) Handles MyBase.MouseDown
+        If e.Button <> MouseButtons.Left Then Exit Sub
         once = False
         m_timer.Interval = m_initdelay
         m_timer.Enabled = True
