@@ -149,7 +149,8 @@ Public Class ResursaAtasare
                             " SET " + _
                             " cantitate = " + Utils.DecimalToString(_cantitate) + _
                             " WHERE idActivitate = " + _idActivitate.ToString() + _
-                            " AND idResursa = " + Resource.IDResursa.ToString
+                            " AND idResursa = " + Resource.IDResursa.ToString + _
+                            " AND idSalvare = 99"
                     End If
                     .ExecuteNonQuery()
                     MarkOld()
