@@ -50,11 +50,11 @@ Public Class Utils
         If nr.IndexOf(",") > -1 Then
             ip = nr.Substring(0, nr.IndexOf(","))
             dp = nr.Substring(nr.IndexOf(",") + 1, nr.Length - nr.IndexOf(",") - 1)
-            Return Convert.ToDecimal(ip & "." & dp)
+            Return Convert.ToDecimal(ip & SeparatorZecimal() & dp)
         ElseIf nr.IndexOf(".") > -1 Then
             ip = nr.Substring(0, nr.IndexOf("."))
             dp = nr.Substring(nr.IndexOf(".") + 1, nr.Length - nr.IndexOf(".") - 1)
-            Return Convert.ToDecimal(ip & "," & dp)
+            Return Convert.ToDecimal(ip & SeparatorZecimal() & dp)
         End If
         Return nr
     End Function
