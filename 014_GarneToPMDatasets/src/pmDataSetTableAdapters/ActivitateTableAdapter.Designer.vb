@@ -73,8 +73,7 @@ Namespace pmDataSetTableAdapters
             impartit = Math.Abs(dec) - Fix(Math.Abs(dec))
             If dec < 0 Then semn = "-"
             If impartit <> 0 Then
-                Dim zecimale As String = impartit.ToString.Substring(2, impartit.ToString.Length - 2)
-                Return semn & intreg & "." & zecimale
+                Return semn & Math.Abs(dec).ToString("0.############################", Global.System.Globalization.CultureInfo.InvariantCulture)
             Else
                 Return semn & intreg
             End If
