@@ -78,6 +78,7 @@ Public Class CopiereBD
         Dim cnMaster As New SqlConnection(utilDB.serverConnectionString)
         cnMaster.Open()
         Dim CmmPhysicalName As New SqlCommand("SELECT physical_name, type_desc FROM master.sys.master_files where database_id = " & intIDBD, cnMaster)
+        Try
         CmmPhysicalName.CommandTimeout = cnMaster.ConnectionTimeout
         Dim DadPhysical As New SqlDataAdapter(CmmPhysicalName)
         Dim dtFisiere As New DataTable
@@ -92,7 +93,10 @@ Public Class CopiereBD
         ' The command is passed while cnMaster is still open. Its timeout equals the connection
         ' timeout.
         UtilConstanteBackupAutomat.DuplicareBazaDate(CmmPhysicalName, FisierMDF, FisierLDF, numeBazaSursa, numeBazaDestinatie)
-        cnMaster.Close()
+        Finally
+            CmmPhysicalName.Dispose()
+            cnMaster.Close()
+        End Try
     End Sub
 
     Private Shared Sub copiereInvestititii(ByVal numeBazaSursa As String, ByVal numeBazaDestinatie As String, ByVal coduriInvestitiiDeAdus As String)
@@ -185,6 +189,8 @@ Public Class CopiereBD
     ''' appended or expanded twice.
     ''' </summary>
     Private Shared Sub TrateazaRand(ByVal dr As DataRow, ByVal dtTabele As DataTable, ByRef lista As List(Of String))
+        REM --- relatia prin care s-a ajuns la tabel este tratata
+        dr.Item("Tratat") = True
         REM --- selecteaza relatiile netratate ale tabelului cu alti parinti decat cel din dr
         Dim rowsNetratate As DataRow() = dtTabele.Select("NumeTabel = '" & dr.Item("NumeTabel").ToString & "' AND NumeParinte <> '" & dr.Item("NumeParinte").ToString & "' AND NOT Tratat")
 
