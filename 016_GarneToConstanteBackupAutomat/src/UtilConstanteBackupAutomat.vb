@@ -124,13 +124,13 @@ Public Class UtilConstanteBackupAutomat
     Public Shared Sub ArhivareCuStergereBak(ByVal fileName As String)
         Dim numeInit As String = fileName + ".bak"
         Dim numeDest As String = fileName + ".isbak"
-        ' Every error is swallowed. The .bak is deleted last, so any failure leaves it in place.
+        ' Every error is passed on to the caller. The .bak is deleted last, so any failure leaves it in place.
         Try
 
             Dim fi As System.IO.FileInfo = New System.IO.FileInfo(numeInit)
-            Dim fsIn As System.IO.FileStream = IO.File.OpenRead(numeInit)
-            Dim fsOut As System.IO.FileStream = IO.File.Create(numeDest)
-            Dim zipStream As New ICSharpCode.SharpZipLib.Zip.ZipOutputStream(fsOut)
+            Using fsIn As System.IO.FileStream = IO.File.OpenRead(numeInit)
+            Using fsOut As System.IO.FileStream = IO.File.Create(numeDest)
+            Using zipStream As New ICSharpCode.SharpZipLib.Zip.ZipOutputStream(fsOut)
 
             zipStream.SetLevel(4)
 
@@ -154,11 +154,14 @@ Public Class UtilConstanteBackupAutomat
             fsIn.Close()
             ' Closing the zip stream writes the archive's end and also closes fsOut.
             zipStream.Close()
+            End Using
+            End Using
+            End Using
             'Delete BAK file.
             IO.File.Delete(numeInit)
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Shared Sub AdaugareBazaNouaDinBak(ByRef cmm As SqlClient.SqlCommand, _

@@ -60,4 +60,23 @@ Public Class UtilConstanteBackupAutomatTests
         Assert.Equal(New DateTime(2024, 3, 11, 22, 30, 0), UtilConstanteBackupAutomat.getUrmatoareaZiDinSaptamana("1", miercuri))
     End Sub
 
+    ''' <summary>
+    ''' When the archive cannot be written (a folder already holds its name), the error reaches the
+    ''' backup, which reports it, and the .bak stays, no longer held open.
+    ''' </summary>
+    <Fact>
+    Public Sub ArhivareEsuata_EroareaAjungeLaApelantSiBakRamaneLiber()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "bak-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder & "\ISDP.isbak")
+        Try
+            File.WriteAllText(folder & "\ISDP.bak", "salvare")
+            Assert.ThrowsAny(Of Exception)(Sub() UtilConstanteBackupAutomat.ArhivareCuStergereBak(folder & "\ISDP"))
+            Using fs As New FileStream(folder & "\ISDP.bak", FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                Assert.Equal(7L, fs.Length)
+            End Using
+        Finally
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
 End Class
