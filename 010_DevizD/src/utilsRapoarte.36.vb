@@ -341,7 +341,11 @@ Partial Public Class utilsRapoarte
             ' Everything written through this transaction (expanded groups, decont quantities,
             ' decont calculations) is only used to produce the report data and is rolled back
             ' here. Reads that need those changes must stay inside the Try.
-            trDeviz.Rollback()
+            Try
+                trDeviz.Rollback()
+            Catch
+
+            End Try
             dbConDeviz.Close()
         End Try
 
