@@ -291,7 +291,11 @@ Partial Public Class utilsRapoarte
         Finally
             ' Rolling back instead of committing discards everything done in this transaction,
             ' including the SELECT INTO work tables, once the rows have been read.
-            tran.Rollback()
+            Try
+                tran.Rollback()
+            Catch
+
+            End Try
             conn.Close()
         End Try
 
