@@ -370,7 +370,11 @@ Partial Public Class utilsRapoarte
                 rndDate("OreFunctionare") = OreFunctDistanta / 50
             Next
         Finally
-            tranzactie.Rollback()
+            Try
+                tranzactie.Rollback()
+            Catch
+
+            End Try
             Conn.Close()
         End Try
 
