@@ -124,7 +124,11 @@ Partial Public Class utilsRapoarte
         Finally
             ' The transaction is always rolled back, even after an exception, so nothing done
             ' inside it is kept. The connection closes before the shared header steps below run.
-            TrLoc.Rollback()
+            Try
+                TrLoc.Rollback()
+            Catch
+
+            End Try
             TrConc.Close()
         End Try
 
