@@ -257,7 +257,11 @@ Public Partial Class utilsRapoarte
             ' Always rolled back, on success and on failure alike. Anything written through com
             ' while the statement is prepared is undone, so preparing the statement leaves no
             ' lasting change in the database.
-            trans.Rollback()
+            Try
+                trans.Rollback()
+            Catch
+
+            End Try
             conn.Close()
         End Try
     End Sub
