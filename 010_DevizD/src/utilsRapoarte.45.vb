@@ -81,7 +81,7 @@ Partial Public Class utilsRapoarte
             _DSRap.Tabel_C9.PretTotalColumn.Expression = "PretMonedaRaport*Cantitate"
         End If
         ' The inner quotes make this a constant string expression.
-        _DSRap.Tabel_C9.MonedaRaportColumn.Expression = "'lei'"
+        _DSRap.Tabel_C9.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
         _DSRap.Tabel_C9.GreutateColumn.Expression = "Cantitate"
     End Sub
 

@@ -738,6 +738,37 @@ Public Class RapoarteOptiuniTests
         Assert.Equal(octeti, CType(rezultat.DataSource.OptiuniRaportare.Rows(0), DSRapoarte.OptiuniRaportareRow).SiglaSubsolID1.LongLength)
     End Sub
 
+    ''' <summary>
+    ''' C7, C8 and C9 of an estimate in lei reported in euro (each file's currency option): the labour, machine and
+    ''' transport prices, 50 lei at the rate 5, come as 10 and are labelled euro.
+    ''' </summary>
+    <Fact>
+    Public Sub C7C8C9_RaportInEuro_PreturileEtichetateEuro()
+        proiectCuObiect(9180)
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9182, 9181, 1001, 1, 'Deviz', 'D1', 1, 5, '2024-03-01', 'lei')")
+        _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (91820, 9182, 'Deviz', 5, 'lei', '2024-03-01')")
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("", cn, cn.BeginTransaction)
+            Dim articol As Long = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, 91820, 1, "A", "Zidarie", "CG01", "mc", 2D, True)
+            For Each tip As enum_TipResursaSelectat In {enum_TipResursaSelectat.Manopera, enum_TipResursaSelectat.Utilaj, enum_TipResursaSelectat.Transport}
+                Dim resursa As Long = clsAddInDeviz.AdaugareResursaNoua(cmd, 0, 91820, tip, "Resursa " & tip.ToString, "R" & CLng(tip), "ora", 1000, 50D, "lei", False)
+                utilEdDev.AtasareResursaLaGrupResursa(cmd, 0, 91820, articol, 1, resursa, CLng(tip), 1, "R", "")
+            Next
+            utilCalculDecontDeviz.CalculareDevize("91820", cmd, False)
+            cmd.Transaction.Commit()
+        End Using
+        Dim preturi As New List(Of String)
+        For Each fisier As Integer In {7, 8, 9}
+            _db.Executa("INSERT INTO Link_OptiuniRaportare_Structura (codFisier, codOptiune, codStructura, Valoare, Pozitie) VALUES (" & fisier & ", 14, 9182, 'euro', 14)")
+            Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+            Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = utilsRapoarte.getRaport(1, fisier, 9182, 9182, True, False, False, "C" & fisier & ".rpt", 1, False, False))
+            Assert.True(rezultat IsNot Nothing, String.Join(" | ", mesaje))
+            preturi.AddRange(rezultat.DataSource.Tables("Tabel_C" & fisier).Select().Select(Function(r) "C" & fisier & ":" & CDec(r("PretMonedaRaport")).ToString("0.##") & " " & r("MonedaRaport").ToString))
+        Next
+        Assert.Equal("C7:10 euro C8:10 euro C9:10 euro", String.Join(" ", preturi))
+    End Sub
+
 End Class
 
 ''' <summary>
