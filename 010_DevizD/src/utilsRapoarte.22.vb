@@ -138,7 +138,7 @@ Partial Public Class utilsRapoarte
                             ' indented name plus codParinte, so later 1001/1008 rows of the same
                             ' category under the same chapter are skipped; their values are
                             ' already in the sum below.
-                            If _DSRap.Tabel_F1.Select("Denumire='    " & rCateg("codCategorieLucrari").ToString & " " & rCateg("Denumire").ToString & "' AND " & " codParinte=" & codDevizGeneralDeviz).Length = 0 Then
+                            If _DSRap.Tabel_F1.Select("Denumire='    " & rCateg("codCategorieLucrari").ToString.Replace("'", "''") & " " & rCateg("Denumire").ToString.Replace("'", "''") & "' AND " & " codParinte=" & codDevizGeneralDeviz).Length = 0 Then
                                 _DSRap.Tabel_F1.AddTabel_F1Row(r_in_tabel)
                                 r_in_tabel.Tip = "detalii capitol"
                                 r_in_tabel.NrCrt = ndxDetaliu.ToString
@@ -156,8 +156,9 @@ Partial Public Class utilsRapoarte
                                 For Each rCtlc_set_It As DataRow In dtProprietati.Select("codParinte=" & codDevizGeneralDeviz.ToString & " AND Nivel>" & 100 & " AND Nivel<=" & 1000)
                                     codDevizGeneral_nodIarCateg &= "," & rCtlc_set_It("codDevizGeneral").ToString
                                 Next
-                                ' This drops the leading comma, so ",12,15" becomes "12,15".
-                                If codDevizGeneral_nodIarCateg.Length > 0 Then codDevizGeneral_nodIarCateg = codDevizGeneral_nodIarCateg.Substring(1)
+                                ' This drops the leading comma, so ",12,15" becomes "12,15". With no
+                                ' node the list is NULL, which matches no row, so the sums are 0.
+                                If codDevizGeneral_nodIarCateg.Length > 0 Then codDevizGeneral_nodIarCateg = codDevizGeneral_nodIarCateg.Substring(1) Else codDevizGeneral_nodIarCateg = "NULL"
 
                                 r_in_tabel.ValoareLei = getDecimalValue(dtProprietati.Compute("SUM(ValoareLeiFaraTVA)", "codCategorieLucrari='" & rCateg("codCategorieLucrari").ToString & "' AND codParinte IN (" & codDevizGeneral_nodIarCateg & ")"))
                                 r_in_tabel.ValoareEuro = getDecimalValue(dtProprietati.Compute("SUM(ValoareEuroFaraTVA)", "codCategorieLucrari='" & rCateg("codCategorieLucrari").ToString & "' AND codParinte IN (" & codDevizGeneral_nodIarCateg & ")"))
