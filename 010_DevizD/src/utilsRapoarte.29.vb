@@ -294,9 +294,9 @@ Partial Public Class utilsRapoarte
                 enum_NivelStructuri.Obiect_Utilaje, _
                 enum_NivelStructuri.Obiect_Diverse, _
                 enum_NivelStructuri.Obiect_Cheltuieli_Asoc
-                ' Drops the enum name of Obiect plus "_", then turns underscores into spaces. For
-                ' example, "Obiect_Investitii" becomes "Investitii".
-                linieOptiuni.TitluRaport = CType(nivel, enum_NivelStructuri).ToString().Replace(CType(enum_NivelStructuri.Obiect, enum_NivelStructuri).ToString & "_", "").Replace("_", " ")
+                ' Drops "Obiect_", then turns underscores into spaces. For example,
+                ' "Obiect_Investitii" becomes "Investitii".
+                linieOptiuni.TitluRaport = CType(nivel, enum_NivelStructuri).ToString().Replace("Obiect_", "").Replace("_", " ")
 
             Case _
                 enum_NivelStructuri.Obiect_Investitii_Cumulat, _
