@@ -12,7 +12,7 @@ Partial Public Class utilsRapoarte
 
     Private ReadOnly Property getCSP()
         Get
-            Dim frmI As New frmInterval(_codStructuraSursa, frmInterval.TipInterval.BCP)
+            Using frmI As New frmInterval(_codStructuraSursa, frmInterval.TipInterval.BCP)
             ' Cancelling the interval dialog returns Nothing, so callers must handle a missing
             ' report.
             If frmI.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -40,6 +40,7 @@ Partial Public Class utilsRapoarte
                     Return Nothing
                 End If
             End If
+            End Using
             Return Nothing
         End Get
     End Property
