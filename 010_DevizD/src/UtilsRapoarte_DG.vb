@@ -275,7 +275,7 @@ Partial Public Class utilsRapoarte
                 i += 1
             Else
                 Dim rowPtUpdate() As DataRow = dtProprietati.Select("codStructura=" & codStructCap_crt & " AND Nivel>" & structuraEnum.Nivel_Investitie & " AND Nivel<=" & structuraEnum.Nivel_Obiect & " AND codParinte=" & rowProp("codParinte").ToString())
-                nrCrtDetaliu += 1
+                nrCrtDetaliu = dtProprietati.Select("codParinte=" & rowPtUpdate(0)("codDevizGeneral").ToString()).Length + 1
                 If CLng(rowProp("Nivel")) = structuraEnum.Nivel_Obiect_rand Then
                     Select Case tipCentralizator
                         Case TipCentralizator.Tip2002
