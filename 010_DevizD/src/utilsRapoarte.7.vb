@@ -15,8 +15,7 @@ Partial Public Class utilsRapoarte
                                                   ByRef dtTree As GarneTo.DataSourceComponents.DSDate.TreeViewSourceDataTable, _
                                                   ByRef dtProprietati As DataTable, ByVal nivelStructuraApelant As Long, _
                                                   ByVal codInvestitie As Long, ByVal coduriSubcontractanti As String)
-        ' These defaults stay in effect if the lookups below throw, because the exception is
-        ' swallowed. If only the second lookup fails, the VAT value read first is kept.
+        ' Replaced by the lookups below; a failed lookup is passed on to the caller.
         Dim dTVA As Decimal = 19
         Dim curs As Decimal = 1
         Dim rowOptiuni As DSRapoarte.OptiuniRaportareRow
@@ -39,6 +38,7 @@ Partial Public Class utilsRapoarte
             Catch
 
             End Try
+            Throw
         Finally
             cnConstr.Close()
         End Try
