@@ -75,8 +75,8 @@ Partial Public Class utilsRapoarte
         Dim cn_c As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString)
         cn_c.Open()
         Dim tranz As SqlClient.SqlTransaction = cn_c.BeginTransaction
-        ' If either read fails, any rollback error is ignored and the method goes on with TVA 19
-        ' and curs 1. If only the curs read failed, it keeps the TVA already read.
+        ' If either read fails, any rollback error is ignored and the failure is passed on to the
+        ' caller.
         Try
             'Preluare curs valutar 29 Noiembrie 2012
             Dim cursSursaEUR As Boolean = False
@@ -89,6 +89,7 @@ Partial Public Class utilsRapoarte
                 tranz.Rollback()
             Catch
             End Try
+            Throw
         Finally
             cn_c.Close()
         End Try
