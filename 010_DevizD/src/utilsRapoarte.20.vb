@@ -38,18 +38,17 @@ Partial Public Class utilsRapoarte
         Dim tr As SqlTransaction = cn.BeginTransaction
         Try
             Dim isDataModified As Boolean = False
-            ' If either read throws, the catch keeps the defaults, TVA 19 and curs 1. If only
-            ' the curs read fails, TVA keeps the value already read.
+            ' If either read throws, the catch passes the failure on to the caller.
             TVA = UtilDG.GetValoare("TVA", isDataModified, codCentralizator, Nothing, cn, tr)
             curs = UtilDG.GetValoare("curs", isDataModified, codCentralizator, Nothing, cn, tr)
             tr.Commit()
         Catch ex As Exception
-            ' A failing rollback is swallowed, so the report is still built with the default
-            ' values.
+            ' A failing rollback is swallowed, so the read's own failure is the one passed on.
             Try
                 tr.Rollback()
             Catch
             End Try
+            Throw
         Finally
             cn.Close()
         End Try
