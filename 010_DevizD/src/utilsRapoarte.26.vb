@@ -18,8 +18,7 @@ Partial Public Class utilsRapoarte
         Dim conn As SqlConnection
         Dim oldcapitolPrincipal As Long = -1
 
-        ' Fallbacks kept when reading the rates fails: VAT 19 and exchange rate 1. If only the
-        ' second read fails, the VAT value already read is kept.
+        ' Replaced by the rates read below; a failed read is passed on to the caller.
         Dim curs As Decimal = 1, tva As Decimal = 19
 
 
@@ -47,12 +46,13 @@ Partial Public Class utilsRapoarte
 
             myTrans.Commit()
         Catch ex As Exception
-            ' Rollback can itself throw, so it is swallowed. The report then carries on with
-            ' whatever rates were read, or the fallbacks.
+            ' Rollback can itself throw, so it is swallowed; the read's own failure is then
+            ' passed on to the caller.
             Try
                 myTrans.Rollback()
             Catch
             End Try
+            Throw
         Finally
             conn.Close()
         End Try
