@@ -26,8 +26,7 @@ Partial Public Class utilsRapoarte
         Try
             Dim fromFormula As Boolean = False
             ' TVA and curs are read in one transaction that is committed only when both reads
-            ' succeed. If either read fails, the values read before the failure are kept and the
-            ' defaults 19 and 1 cover the rest.
+            ' succeed. If either read fails, the failure is passed on to the caller.
             TVA = GarneTo.DevizGeneral.UtilDG.GetValoare("TVA", fromFormula, codCentralizator, Nothing, conTVACurs, transTVACurs)
             curs = GarneTo.DevizGeneral.UtilDG.GetValoare("curs", fromFormula, codCentralizator, Nothing, conTVACurs, transTVACurs)
             transTVACurs.Commit()
@@ -36,11 +35,11 @@ Partial Public Class utilsRapoarte
                 transTVACurs.Rollback()
             Catch ex2 As Exception
             End Try
+            Throw
         Finally
             conTVACurs.Close()
         End Try
-        ' A rate of 0 becomes 1 so that every 1 / curs below cannot divide by zero. If reading the
-        ' rate fails, curs keeps its default of 1.
+        ' A rate of 0 becomes 1 so that every 1 / curs below cannot divide by zero.
         If curs = 0 Then curs = 1
 
 
