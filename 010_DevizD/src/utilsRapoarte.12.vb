@@ -20,7 +20,6 @@ Partial Public Class utilsRapoarte
     Private Sub fillTabelC3(ByVal codCentralizator As Long, ByRef dtTree As DSDate.TreeViewSourceDataTable, ByRef dtProprietati As DataTable, ByVal nivelStructuraApelant As Long)
         Dim tipCapitol2 As Long
         Dim valEuro2 As Decimal
-        ' The value 19 is kept only if the TVA lookup throws before assigning it.
         Dim valTva As Decimal = 19
         Dim cursValutar As Decimal
         Dim drCap2 As DSRapoarte.Tabel_C2Row
@@ -51,6 +50,7 @@ Partial Public Class utilsRapoarte
                 trans.Rollback()
             Catch
             End Try
+            Throw
         Finally
             conn.Close()
         End Try
