@@ -40,9 +40,8 @@ Partial Public Class utilsRapoarte
         cnT = New SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString)
         cnT.Open()
         tranzactieT = cnT.BeginTransaction()
-        ' If either read throws, the error is swallowed and the report still builds. TVA then
-        ' keeps its default of 19 unless the first read had already succeeded. The transaction
-        ' only groups the two reads.
+        ' If either read throws, the error is passed on to the caller. The transaction only groups
+        ' the two reads.
         Try
             Dim areCheltuieliTVA As Boolean = False
             TVA = GetValoare("TVA", areCheltuieliTVA, codCentralizator, Nothing, cnT, tranzactieT)
@@ -56,6 +55,7 @@ Partial Public Class utilsRapoarte
 
             End Try
             cnT.Close()
+            Throw
         End Try
 
         For Each DR As DataRow In dtProprietati.Rows
