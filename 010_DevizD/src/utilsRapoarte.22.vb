@@ -61,6 +61,7 @@ Partial Public Class utilsRapoarte
                 trans.Rollback()
             Catch
             End Try
+            Throw
         Finally
             cnn.Close()
         End Try
