@@ -308,6 +308,7 @@ Partial Public Class utilsRapoarte
 
 
         setExpressions_Tabel_C6(True)
+        _DSRap.Tabel_C6.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
         _DSRap.Tabel_C6.AlteMaterialeColumn.Expression = "FALSE"
 
         linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Afiseaza = False
