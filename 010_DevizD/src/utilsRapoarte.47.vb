@@ -421,7 +421,7 @@ Partial Public Class utilsRapoarte
                     ' trailing whitespace, which keeps the entry's indentation. For example, "
                     ' Obiect 1" yields "   " + name + " - Obiect 1".
                     dsc.Capitol = _
-                    dr.Descriere.Replace(dr.Descriere.Trim, "") & _
+                    If(dr.Descriere.Trim.Length = 0, dr.Descriere, dr.Descriere.Replace(dr.Descriere.Trim, "")) & _
                     denumireRaport. _
                     Replace(" - cumulat obiect", "") _
                     .Replace(", pe obiect", "") & " - " & dr.Descriere.Trim
@@ -482,9 +482,9 @@ Partial Public Class utilsRapoarte
         If System.IO.File.Exists(cale) Then
             Try
 
-                ' FileStream(path, FileMode.Open) asks for read/write access. A read-only file or
-                ' one locked by another program ends up in the Catch and shows the message.
-                fs = New System.IO.FileStream(cale, FileMode.Open)
+                ' The file is opened for reading only. A file locked by another program ends up
+                ' in the Catch and shows the message.
+                fs = New System.IO.FileStream(cale, FileMode.Open, FileAccess.Read)
                 Dim bin(fs.Length - 1) As Byte
                 fs.Read(bin, 0, fs.Length)
                 ' Clearing first leaves this image as the only row in the table.
@@ -529,6 +529,7 @@ Partial Public Class utilsRapoarte
 
             Dim cn As New SqlConnection(_DataBaseConnectionString)
             cn.Open()
+            Try
             Dim selCmd As New SqlCommand("", cn)
 
             ' The command is given the same time limit as the connection.
@@ -536,7 +537,9 @@ Partial Public Class utilsRapoarte
             ' Both header fills run on this one open connection, so they must precede Close.
             Fill_AntetRaport(selCmd, drOpt)
             Fill_ElementeAntet(selCmd, drOpt)
-            cn.Close()
+            Finally
+                cn.Close()
+            End Try
 
 
             Dim height As Integer

@@ -769,6 +769,27 @@ Public Class RapoarteOptiuniTests
         Assert.Equal("C7:10 euro C8:10 euro C9:10 euro", String.Join(" ", preturi))
     End Sub
 
+    ''' <summary>
+    ''' The contents of a dossier (8001), built as the dossier's "Deschide Raport" builds it, with a report of a
+    ''' structure whose name is blank: listed by the report's name.
+    ''' </summary>
+    <Fact>
+    Public Sub Cuprins_RaportAlUneiStructuriFaraDenumire_ListatDupaDenumireaRaportului()
+        proiectCuObiect(9170)
+        Dim dosar As New dsDosarRaportare.dtDosarRaportareDataTable
+        dosar.AdddtDosarRaportareRow(9170, 8001, "Cuprins", "Bloc C1", True, True, 1, "1", "1", 2, 0, "", "", 0, "", "1")
+        dosar.AdddtDosarRaportareRow(9171, 5, "C5 - Lista cuprinzand cantitatile de lucrari", " ", True, True, 2, "2", "1", 3, 0, "C5", "", 1, "", "2")
+        Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = New utilsRapoarte(1, 9170, 9170, 50, False, "", -1, False, False).getCuprins(dosar, "Bloc C1"))
+        Dim fisier As String = Path.Combine(Path.GetTempPath(), "Cuprins_" & Guid.NewGuid.ToString("N") & ".pdf")
+        Try
+            rezultat.Raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
+            Assert.Contains("Lista cuprinzand cantitatile de lucrari - ", File.ReadAllText(fisier))
+        Finally
+            File.Delete(fisier)
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
