@@ -23,9 +23,7 @@ Partial Public Class utilsRapoarte
                 If System.IO.File.Exists(linieOptiuni.Stampila_la_sfarsitul_paginii_din_imagine_Cale) Then
                     _PozaPusa = True
                     oleIMG = New System.IO.FileStream(linieOptiuni.Stampila_la_sfarsitul_paginii_din_imagine_Cale, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                    ' A VB array bound is the upper index, so this array holds Length + 1 bytes
-                    ' and only the first Length are filled by the read.
-                    BytesP6 = New Byte(oleIMG.Length) {}
+                    BytesP6 = New Byte(oleIMG.Length - 1) {}
                     oleIMG.Read(BytesP6, 0, oleIMG.Length)
                 End If
             End If
@@ -146,7 +144,7 @@ Partial Public Class utilsRapoarte
                     fs = Nothing
                     fs = New System.IO.FileStream(Text1, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                     Try
-                    Bytes = New Byte(fs.Length) {}
+                    Bytes = New Byte(fs.Length - 1) {}
                     fs.Read(Bytes, 0, fs.Length)
 
                     linieOptiuni.SiglaID1 = Bytes
@@ -208,7 +206,7 @@ Partial Public Class utilsRapoarte
                     fs = Nothing
                     fs = New System.IO.FileStream(Text2, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                     Try
-                    Bytes = New Byte(fs.Length) {}
+                    Bytes = New Byte(fs.Length - 1) {}
                     fs.Read(Bytes, 0, fs.Length)
                     linieOptiuni.SiglaID2 = Bytes
                     fs.Position = 0
@@ -258,7 +256,7 @@ Partial Public Class utilsRapoarte
                     fs = Nothing
                     fs = New System.IO.FileStream(Text3, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                     Try
-                    Bytes = New Byte(fs.Length) {}
+                    Bytes = New Byte(fs.Length - 1) {}
                     fs.Read(Bytes, 0, fs.Length)
                     linieOptiuni.SiglaID3 = Bytes
                     fs.Position = 0

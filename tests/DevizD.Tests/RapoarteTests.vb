@@ -719,13 +719,14 @@ Public Class RapoarteOptiuniTests
         End Try
     End Function
 
-    ''' <summary>A square logo wider than 250 pixels as the header's first identifier (options 93, 2): shown, with a size.</summary>
+    ''' <summary>A square logo wider than 250 pixels as the header's first identifier (options 93, 2): shown, with a size, and its bytes those of the file.</summary>
     <Fact>
-    Public Sub C5_SiglaPatrataInAntet_AreDimensiune()
+    Public Sub C5_SiglaPatrataInAntet_AreDimensiuneSiOctetiiFisierului()
         Dim octeti As Long
         Dim rezultat As utilsRapoarte.RezultatRaport = c5CuSiglaPatrata(9160, 93, 2, octeti)
         Dim sigla As CrystalDecisions.CrystalReports.Engine.ReportObject = rezultat.Raport.Subreports("_IdentificatorPortret.rpt").ReportDefinition.Sections("sectiuneaID").ReportObjects("SiglaID1")
         Assert.True(sigla.Width > 0 AndAlso sigla.Height > 0, sigla.Width & " x " & sigla.Height)
+        Assert.Equal(octeti, CType(rezultat.DataSource.OptiuniRaportare.Rows(0), DSRapoarte.OptiuniRaportareRow).SiglaID1.LongLength)
     End Sub
 
     ''' <summary>The same logo as the footer's first identifier (options 116, 113): shown, with a size, and its bytes those of the file.</summary>
