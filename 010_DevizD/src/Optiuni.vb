@@ -257,7 +257,7 @@ Public Class Optiuni
         ' report is still produced.
         Try
             If System.IO.File.Exists(optRap.Sigla_Cale) Then
-                Dim fs As New System.IO.FileStream(optRap.Sigla_Cale, IO.FileMode.Open)
+                Dim fs As New System.IO.FileStream(optRap.Sigla_Cale, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim buf(CInt(fs.Length) - 1) As Byte
                 fs.Read(buf, 0, CInt(fs.Length))
                 optRap.Sigla = buf
