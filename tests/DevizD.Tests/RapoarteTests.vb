@@ -723,7 +723,7 @@ Public Class RapoarteOptiuniTests
     <Fact>
     Public Sub C5_SiglaPatrataInAntet_AreDimensiuneSiOctetiiFisierului()
         Dim octeti As Long
-        Dim rezultat As utilsRapoarte.RezultatRaport = c5CuSiglaPatrata(9160, 93, 2, octeti)
+        Dim rezultat As utilsRapoarte.RezultatRaport = c5CuSiglaPatrata(9210, 93, 2, octeti)
         Dim sigla As CrystalDecisions.CrystalReports.Engine.ReportObject = rezultat.Raport.Subreports("_IdentificatorPortret.rpt").ReportDefinition.Sections("sectiuneaID").ReportObjects("SiglaID1")
         Assert.True(sigla.Width > 0 AndAlso sigla.Height > 0, sigla.Width & " x " & sigla.Height)
         Assert.Equal(octeti, CType(rezultat.DataSource.OptiuniRaportare.Rows(0), DSRapoarte.OptiuniRaportareRow).SiglaID1.LongLength)
@@ -733,7 +733,7 @@ Public Class RapoarteOptiuniTests
     <Fact>
     Public Sub C5_SiglaPatrataInSubsol_AreDimensiuneSiOctetiiFisierului()
         Dim octeti As Long
-        Dim rezultat As utilsRapoarte.RezultatRaport = c5CuSiglaPatrata(9165, 116, 113, octeti)
+        Dim rezultat As utilsRapoarte.RezultatRaport = c5CuSiglaPatrata(9215, 116, 113, octeti)
         Dim sigla As CrystalDecisions.CrystalReports.Engine.ReportObject = rezultat.Raport.Subreports("_IdentificatorPortretSubsol.rpt").ReportDefinition.Sections("sectiuneaID").ReportObjects("SiglaID1")
         Assert.True(sigla.Width > 0 AndAlso sigla.Height > 0, sigla.Width & " x " & sigla.Height)
         Assert.Equal(octeti, CType(rezultat.DataSource.OptiuniRaportare.Rows(0), DSRapoarte.OptiuniRaportareRow).SiglaSubsolID1.LongLength)
@@ -776,12 +776,12 @@ Public Class RapoarteOptiuniTests
     ''' </summary>
     <Fact>
     Public Sub Cuprins_RaportAlUneiStructuriFaraDenumire_ListatDupaDenumireaRaportului()
-        proiectCuObiect(9170)
+        proiectCuObiect(9220)
         Dim dosar As New dsDosarRaportare.dtDosarRaportareDataTable
-        dosar.AdddtDosarRaportareRow(9170, 8001, "Cuprins", "Bloc C1", True, True, 1, "1", "1", 2, 0, "", "", 0, "", "1")
-        dosar.AdddtDosarRaportareRow(9171, 5, "C5 - Lista cuprinzand cantitatile de lucrari", " ", True, True, 2, "2", "1", 3, 0, "C5", "", 1, "", "2")
+        dosar.AdddtDosarRaportareRow(9220, 8001, "Cuprins", "Bloc C1", True, True, 1, "1", "1", 2, 0, "", "", 0, "", "1")
+        dosar.AdddtDosarRaportareRow(9221, 5, "C5 - Lista cuprinzand cantitatile de lucrari", " ", True, True, 2, "2", "1", 3, 0, "C5", "", 1, "", "2")
         Dim rezultat As utilsRapoarte.RezultatRaport = Nothing
-        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = New utilsRapoarte(1, 9170, 9170, 50, False, "", -1, False, False).getCuprins(dosar, "Bloc C1"))
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() rezultat = New utilsRapoarte(1, 9220, 9220, 50, False, "", -1, False, False).getCuprins(dosar, "Bloc C1"))
         Dim fisier As String = Path.Combine(Path.GetTempPath(), "Cuprins_" & Guid.NewGuid.ToString("N") & ".pdf")
         Try
             rezultat.Raport.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, fisier)
