@@ -353,8 +353,7 @@ Partial Public Class utilsRapoarte
 
         Fill_AntetRaport(cmd, linieOptiuni)
         Fill_ElementeAntet(cmd, linieOptiuni)
-        setExpressions_Tabel_C6(False)
-        _DSRap.Tabel_C6.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
+        setExpressions_Tabel_C6(False, linieOptiuni)
         SetareAlteMateriale(linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Afiseaza, linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Ponder)
 
         ' Percentage rows with no report price, or a zero one, get quantity 0.

@@ -55,10 +55,10 @@ Partial Public Class utilsRapoarte
 
     End Sub
 
-    Private Sub setExpressions_Tabel_C6(ByVal C6beneficiar As Boolean)
+    Private Sub setExpressions_Tabel_C6(ByVal C6beneficiar As Boolean, ByVal linieOptiuni As DSRapoarte.OptiuniRaportareRow)
 
         _DSRap.Tabel_C6.PretMonedaRaportColumn.Expression = "PretUnitar"
-        _DSRap.Tabel_C6.MonedaRaportColumn.Expression = "'lei'"
+        _DSRap.Tabel_C6.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
         ' PretTotal is built on the PretMonedaRaport expression set just above. Change both
         ' together so the totals summed later stay consistent.
         _DSRap.Tabel_C6.PretTotalColumn.Expression = "PretMonedaRaport*Cantitate"

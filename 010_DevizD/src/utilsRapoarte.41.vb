@@ -307,8 +307,7 @@ Partial Public Class utilsRapoarte
         Fill_ElementeAntet(comm, linieOptiuni)
 
 
-        setExpressions_Tabel_C6(True)
-        _DSRap.Tabel_C6.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
+        setExpressions_Tabel_C6(True, linieOptiuni)
         _DSRap.Tabel_C6.AlteMaterialeColumn.Expression = "FALSE"
 
         linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Afiseaza = False

@@ -215,8 +215,7 @@ Partial Public Class utilsRapoarte
 		selectCmd.Fill(_DSRap.Tabel_C7)
 		' PretTotal depends on these expressions, so they must be set before SetareAlteManopere
 		' and the value sort.
-		setExpressions_Tabel_C7()
-		_DSRap.Tabel_C7.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
+		setExpressions_Tabel_C7(linieOptiuni)
 		SetareAlteManopere(linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Afiseaza, linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Ponder)
 
 		If linieOptiuni.Sortare_resurse_Camp = "Valoare totala" Then
@@ -306,10 +305,10 @@ Partial Public Class utilsRapoarte
 		End If
 	End Sub
 
-	Private Sub setExpressions_Tabel_C7()
+	Private Sub setExpressions_Tabel_C7(ByVal linieOptiuni As DSRapoarte.OptiuniRaportareRow)
 		_DSRap.Tabel_C7.PretMonedaRaportColumn.Expression = "PretUnitar"
-		' The report currency defaults to lei here, and PretMonedaRaport simply mirrors PretUnitar.
-		_DSRap.Tabel_C7.MonedaRaportColumn.Expression = "'lei'"
+		' The fill already converts PretUnitar into the report currency, so PretMonedaRaport simply mirrors it.
+		_DSRap.Tabel_C7.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
 		_DSRap.Tabel_C7.PretTotalColumn.Expression = "PretMonedaRaport*Cantitate"
 		_DSRap.Tabel_C7.codAfisatColumn.Expression = "IIF(Simbol IS NULL, ' ', Simbol)"
 		_DSRap.Tabel_C7.codCORColumn.Expression = "codGrup1"

@@ -187,8 +187,7 @@ Partial Public Class utilsRapoarte
         adapter0.Fill(_DSRap.Tabel_C8)
         ' Must run after the fill. PretTotal and the columns that depend on it are computed from
         ' these expressions.
-        setExpressions_Tabel_C8()
-        _DSRap.Tabel_C8.MonedaRaportColumn.Expression = "'" + linieOptiuni.Moneda_Tip.Replace("'", "''") + "'"
+        setExpressions_Tabel_C8(linieOptiuni)
 
         ' generare alte utilaje 
         SetareAlteUtilaje(linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Afiseaza, linieOptiuni.Cumulare_articole_resurse_cu_pondere_mica_Ponder)
@@ -281,10 +280,10 @@ Partial Public Class utilsRapoarte
         End If
     End Sub
 
-    Private Sub setExpressions_Tabel_C8()
-        ' The report price equals PretUnitar, and the currency label defaults to 'lei'.
+    Private Sub setExpressions_Tabel_C8(ByVal linieOptiuni As DSRapoarte.OptiuniRaportareRow)
+        ' The report price equals PretUnitar, already in the report currency, which is the label.
         _DSRap.Tabel_C8.PretMonedaRaportColumn.Expression = "PretUnitar"
-        _DSRap.Tabel_C8.MonedaRaportColumn.Expression = "'lei'"
+        _DSRap.Tabel_C8.MonedaRaportColumn.Expression = "'" & linieOptiuni.Moneda_Tip.Replace("'", "''") & "'"
         _DSRap.Tabel_C8.PretTotalColumn.Expression = "PretMonedaRaport*Cantitate"
         ' A null symbol shows as a single space.
         _DSRap.Tabel_C8.codExColumn.Expression = "IIF(Simbol IS NULL, ' ', Simbol)"
