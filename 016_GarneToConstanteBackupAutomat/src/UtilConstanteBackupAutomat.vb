@@ -125,7 +125,6 @@ Public Class UtilConstanteBackupAutomat
         Dim numeInit As String = fileName + ".bak"
         Dim numeDest As String = fileName + ".isbak"
         ' Every error is passed on to the caller. The .bak is deleted last, so any failure leaves it in place.
-        Try
 
             Dim fi As System.IO.FileInfo = New System.IO.FileInfo(numeInit)
             Using fsIn As System.IO.FileStream = IO.File.OpenRead(numeInit)
@@ -160,9 +159,6 @@ Public Class UtilConstanteBackupAutomat
             'Delete BAK file.
             IO.File.Delete(numeInit)
 
-        Catch ex As Exception
-            Throw
-        End Try
     End Sub
     Public Shared Sub AdaugareBazaNouaDinBak(ByRef cmm As SqlClient.SqlCommand, _
                                          ByVal directorSQLServer As String, ByVal folderPropriuBD As Boolean, _
