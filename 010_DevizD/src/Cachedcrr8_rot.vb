@@ -32,8 +32,8 @@ Public Class Cachedcrr8_rot
 
     Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
         ' Nothing means no custom cache key is supplied for any request.
-        Dim text As String = Nothing
-        Return text
+        Dim key As String = Nothing
+        Return key
     End Function
 
 

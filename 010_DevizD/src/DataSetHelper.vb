@@ -21,19 +21,19 @@ Public Class DataSetHelper
     Private Shared Function citesteCampuri(ByVal listaCampuri As String) As List(Of Camp)
         Dim campuri As New List(Of Camp)
         For Each parte As String In listaCampuri.Split(","c)
-            Dim text As String = parte.Trim
-            If text.Length = 0 Then Continue For
+            Dim definitieCamp As String = parte.Trim
+            If definitieCamp.Length = 0 Then Continue For
             Dim c As New Camp
-            Dim deschis As Integer = text.IndexOf("("c)
+            Dim deschis As Integer = definitieCamp.IndexOf("("c)
             If deschis > 0 Then
-                Dim inchis As Integer = text.IndexOf(")"c, deschis)
-                c.Agregat = text.Substring(0, deschis).Trim.ToUpper
-                c.Coloana = text.Substring(deschis + 1, inchis - deschis - 1).Trim
-                Dim rest As String = text.Substring(inchis + 1).Trim
+                Dim inchis As Integer = definitieCamp.IndexOf(")"c, deschis)
+                c.Agregat = definitieCamp.Substring(0, deschis).Trim.ToUpper
+                c.Coloana = definitieCamp.Substring(deschis + 1, inchis - deschis - 1).Trim
+                Dim rest As String = definitieCamp.Substring(inchis + 1).Trim
                 If rest.ToUpper.StartsWith("AS ") Then rest = rest.Substring(3).Trim
                 c.Nume = CStr(IIf(rest.Length > 0, rest, c.Coloana))
             Else
-                Dim bucati() As String = text.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                Dim bucati() As String = definitieCamp.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                 c.Coloana = bucati(0)
                 c.Nume = bucati(bucati.Length - 1)
             End If
