@@ -649,8 +649,7 @@ Public Class clsExportIndicatoareNC
         Dim _max4 As Long = Optim.getLongValue(_tblArticole.Compute("MAX(codArticol)", Nothing))
         Dim _max5 As Long = Optim.getLongValue(_tblVariante.Compute("MAX(codVarianta)", Nothing))
 
-        Dim maxim As Long = Math.Max(Math.Max(Math.Max(Math.Max(_max1, _max2), _max3), _max4), _max5)
-        Return maxim
+        Return Math.Max(Math.Max(Math.Max(Math.Max(_max1, _max2), _max3), _max4), _max5)
     End Function
 
     ''' <summary>

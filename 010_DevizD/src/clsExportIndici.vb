@@ -169,8 +169,7 @@ Public Class clsExportIndici
     Private Function getCodMax() As Long
         Dim maxCodIndiciUnitari As Long = Optim.getLongValue(dsExportIndici.IndiciCAEN.Compute("MAX(codIndice)", Nothing))
         Dim maxIndiciGeneral As Long = Optim.getLongValue(dsExportIndici.IndiceTotal.Compute("MAX(codIndiceTotal)", Nothing))
-        Dim maxim As Long = Math.Max(maxCodIndiciUnitari, maxIndiciGeneral)
-        Return maxim
+        Return Math.Max(maxCodIndiciUnitari, maxIndiciGeneral)
     End Function
 
 
