@@ -49,7 +49,7 @@ Partial Public Class clsImportToSQLServer
                    "   " & codStructuraInv & " AS codParinte, codPretInitial , codRecapitulatie, " & codStructuraDG & " AS codStructura, " & vbCrLf & _
                    "   codSubContractant, CorpDevizSalvat, culoareafisata , CursEuro , Data , DataCalcul, DataCurs , DataInceput, " & vbCrLf & _
                    "   DataSfarsit, 'DG Sablon HG 1179.2002', expanded, GreutateMateriale, MaterialBeneficiar, Moneda, " & vbCrLf & _
-                   "   " & 1004L & "  AS Nivel, OreManopera, 1 AS Pozitie, ReadOnly, Reprezentativ, '' AS Simbol, SporMan, " & vbCrLf & _
+                   "   " & enum_NivelStructuri.DevizGeneral & "  AS Nivel, OreManopera, 1 AS Pozitie, ReadOnly, Reprezentativ, '' AS Simbol, SporMan, " & vbCrLf & _
                    "   SporMat, SporTra, SporUti, TipColectie, UM, Valoare, ValoareActuala, ValoareCalculata, ValoareEstimata, " & vbCrLf & _
                    "   ValoareRecapitulatie " & vbCrLf & _
                    "FROM Structura " & vbCrLf & _

@@ -64,7 +64,7 @@ Partial Public Class clsImportToSQLServer
         "       0 AS CheltDirManopera, 0 AS CheltDirUtilaj, 0 AS CheltDirTransport, 0 AS ValoareRecapitulatie," + vbCrLf +
         "       0 AS MaterialBeneficiar, 0 AS Valoare, 0 AS ValoareActuala, 0 AS ValoareEstimata, 0 AS ValoareCalculata," + vbCrLf +
         "       0 AS GreutateMateriale, 0 AS OreManopera, Null AS DataCalcul, Null AS CorpDevizSalvat, FALSE AS Expanded, " + vbCrLf +
-        "       " & 100 & " AS Nivel, Investitii.Moneda, Investitii.Simbol as Simbol, Investitii.TipColectie" + vbCrLf +
+        "       " & enum_NivelStructuri.Investitie & " AS Nivel, Investitii.Moneda, Investitii.Simbol as Simbol, Investitii.TipColectie" + vbCrLf +
         "       , 0 AS codDictionar " + vbCrLf +
         "   FROM " + _PrfLkTbMainInv + "Investitii AS Investitii"
         _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBInvestitii)
@@ -112,7 +112,7 @@ Partial Public Class clsImportToSQLServer
         "       0 AS CheltDirTransport, 0 AS ValoareRecapitulatie, 0 AS MaterialBeneficiar, 0 AS Valoare," + vbCrLf +
         "       0 AS ValoareActuala, 0 AS ValoareEstimata, 0 AS ValoareCalculata, 0 AS GreutateMateriale," + vbCrLf +
         "       0 AS OreManopera, Null AS DataCalcul, Null AS CorpDevizSalvat, FALSE AS Expanded, " + vbCrLf +
-        "       " & 101 & " AS Nivel, Obiecte.Moneda, Obiecte.Simbol as Simbol, Obiecte.TipColectie" + vbCrLf +
+        "       " & enum_NivelStructuri.Obiect & " AS Nivel, Obiecte.Moneda, Obiecte.Simbol as Simbol, Obiecte.TipColectie" + vbCrLf +
         "       , 0 AS codDictionar " + vbCrLf +
         " FROM " + _PrfLkTbMainInv + "Obiecte AS Obiecte"
         _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBInvestitii)
@@ -159,7 +159,7 @@ Partial Public Class clsImportToSQLServer
         "       0 AS CheltDirTransport, 0 AS ValoareRecapitulatie, 0 AS MaterialBeneficiar, 0 AS Valoare," + vbCrLf +
         "       0 AS ValoareActuala, 0 AS ValoareEstimata, 0 AS ValoareCalculata, 0 AS GreutateMateriale," + vbCrLf +
         "       0 AS OreManopera, Null AS DataCalcul, Null AS CorpDevizSalvat, FALSE AS Expanded, " + vbCrLf +
-        "       " & 1001 & " AS Nivel, Devize.Moneda, Devize.Simbol as Simbol, Devize.TipColectie" + vbCrLf +
+        "       " & enum_NivelStructuri.Deviz & " AS Nivel, Devize.Moneda, Devize.Simbol as Simbol, Devize.TipColectie" + vbCrLf +
         "       , 0 AS codDictionar " + vbCrLf +
         "   FROM " & _PrfLkTbMainInv & "Devize AS Devize"
         _rezultatAccess = utilDBMSAccess.ExecuteNonQuery(_sqls, cnnDBInvestitii)
@@ -232,7 +232,7 @@ Partial Public Class clsImportToSQLServer
         "  INSERT INTO Structura" + vbCrLf +
         "   SELECT SituatiiPlata.codInvestitie-5e7+1*" & IncrementStructura & " AS codParinte, " + vbCrLf +
         "       SituatiiPlata.codDecont-5e7+4*" & IncrementStructura & " AS codStructura, " + vbCrLf +
-        "       " & 1002 & " AS Nivel, '' AS Simbol, " + vbCrLf +
+        "       " & enum_NivelStructuri.DecontDeviz & " AS Nivel, '' AS Simbol, " + vbCrLf +
         "       SituatiiPlata.Denumire, SituatiiPlata.Data, SituatiiPlata.Data AS DataInceput, " + vbCrLf +
         "       SituatiiPlata.Data AS DataSfarsit, SituatiiPlata.CursEuro, SituatiiPlata.DataCursEuro AS DataCurs, " + vbCrLf +
         "       0 AS SporMat, 0 AS SporMan, 0 AS SporUti, 0 AS SporTra, 1 AS Cantitate, 'Buc' AS UM, " + vbCrLf +

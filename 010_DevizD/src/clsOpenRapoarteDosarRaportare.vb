@@ -146,7 +146,7 @@ RepetaTiparire:
                         Dim rez As utilsRapoarte.RezultatRaport
 
                         ' Code 8001 is built by getCuprins from the whole table, not by getRaport.
-                        If linie.codFisier = 8001 Then  ' daca este cuprins
+                        If linie.codFisier = enum_NivelFisier.Cuprins Then  ' daca este cuprins
 
                             Dim ur8001 As New utilsRapoarte(linie.PaginaStart, linie.codStructura, linie.codStructura, 50, False, "", _nrPaginiTotale, False, False)
                             rez = ur8001.getCuprins(dtDosarRaportare, Utilitare.UtilInv.getDenumireInvestitie(linie.codStructura, "Denumire"))
@@ -311,7 +311,7 @@ RepetaTiparire:
 
                     Dim rez As utilsRapoarte.RezultatRaport
 
-                    If linie.codFisier = 8001 Then  ' daca este cuprins
+                    If linie.codFisier = enum_NivelFisier.Cuprins Then  ' daca este cuprins
 
                         Dim ur8001 As New utilsRapoarte(linie.PaginaStart, linie.codStructura, linie.codStructura, 50, False, "", -1, True, False)
                         rez = ur8001.getCuprins(dtDosarRaportare, Utilitare.UtilInv.getDenumireInvestitie(linie.codStructura, "Denumire"))
@@ -575,7 +575,7 @@ RepetaTiparire:
         ' AND binds tighter than OR, so rows with codFisier 8001 are always taken, whatever
         ' IncludeInCuprins says. Other rows need IncludeInCuprins and a code below 100. Sorting by
         ' Pozitia makes start pages add up in dossier order.
-        Dim filtru As String = "(IncludeInCuprins=TRUE AND codFisier < 100 OR codFisier=" & 8001L & ")"
+        Dim filtru As String = "(IncludeInCuprins=TRUE AND codFisier < 100 OR codFisier=" & enum_NivelFisier.Cuprins & ")"
         Dim sort As String = "Pozitia"
         Dim selectie As String = filtru
         Dim linii() As System.Data.DataRow = dtDosarRaportare.Select(selectie, sort)
@@ -615,7 +615,7 @@ RepetaTiparire:
 
                     Dim rez As utilsRapoarte.RezultatRaport = Nothing
 
-                    If linie.codFisier = 8001 Then  ' daca este cuprins
+                    If linie.codFisier = enum_NivelFisier.Cuprins Then  ' daca este cuprins
 
                         Dim ur8001 As New utilsRapoarte(linie.PaginaStart, linie.codStructura, linie.codStructura, 50, False, "", -1, False, False)
                         rez = ur8001.getCuprins(dtDosarRaportare, Utilitare.UtilInv.getDenumireInvestitie(linie.codStructura, "Denumire"))
