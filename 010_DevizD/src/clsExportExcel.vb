@@ -704,7 +704,7 @@ Public Class clsExportExcel
                 Get
                     ' Two underscores separate the format from the border, so the style name stays
                     ' unique for each pair.
-                    Return CStr(_stilFormatare.ToString & "__" & _stilBordura.ToString)
+                    Return _stilFormatare.ToString & "__" & _stilBordura.ToString
                 End Get
             End Property
 
@@ -1119,7 +1119,7 @@ Public Class clsExportExcel
 
             Public ReadOnly Property denumireExcel() As String
                 Get
-                    Return CStr(_stilFormatare.ToString & "__" & _stilBordura.ToString)
+                    Return _stilFormatare.ToString & "__" & _stilBordura.ToString
                 End Get
             End Property
 
@@ -1445,7 +1445,7 @@ Public Class clsExportExcel
 
             Public ReadOnly Property denumireExcel() As String
                 Get
-                    Return CStr(_stilFormatare.ToString & "__" & _stilBordura.ToString)
+                    Return _stilFormatare.ToString & "__" & _stilBordura.ToString
                 End Get
             End Property
         End Class

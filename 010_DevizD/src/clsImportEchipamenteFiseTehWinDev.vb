@@ -619,8 +619,8 @@ Public Class clsImportEchipamenteFiseTehWinDev
                     paramPro = paramPro & Optim.getStringValue(CType(rowFL("Linie").ToString.Substring(_coloana3Fisa.IndexInceput, _coloana3Fisa.Lungime), String)).Trim
                 Case _tipLinieFisaTehnica.param1_sfarsit
                     fiseTeh("Parametrii") = CType(param.Replace("Parametrii tehnici si functionali", "").Trim, String)
-                    fiseTeh("ParametriiPr") = CType(paramPr.Trim, String)
-                    fiseTeh("ParametriiProducator") = CType(paramPro.Trim, String)
+                    fiseTeh("ParametriiPr") = paramPr.Trim
+                    fiseTeh("ParametriiProducator") = paramPro.Trim
                     param = ""
                     paramPr = ""
                     paramPro = ""
@@ -631,8 +631,8 @@ Public Class clsImportEchipamenteFiseTehWinDev
                 Case _tipLinieFisaTehnica.param2_sfarsit
                     param = param.Replace("Specificatii de performanta si conditii privind", "").Trim
                     fiseTeh("Specificatii") = CType(param.Replace("siguranta in exploatare", "").Trim, String)
-                    fiseTeh("SpecificatiiPr") = CType(paramPr.Trim, String)
-                    fiseTeh("SpecificatiiProducator") = CType(paramPro.Trim, String)
+                    fiseTeh("SpecificatiiPr") = paramPr.Trim
+                    fiseTeh("SpecificatiiProducator") = paramPro.Trim
                     param = ""
                     paramPr = ""
                     paramPro = ""
@@ -642,8 +642,8 @@ Public Class clsImportEchipamenteFiseTehWinDev
                     paramPro = paramPro & Optim.getStringValue(CType(rowFL("Linie").ToString.Substring(_coloana3Fisa.IndexInceput, _coloana3Fisa.Lungime), String)).Trim
                 Case _tipLinieFisaTehnica.param3_sfarsit
                     fiseTeh("ConditiiS") = CType(param.Replace("Conditii privind conformitatea cu standarde relevante", "").Trim, String)
-                    fiseTeh("ConditiiSPr") = CType(paramPr.Trim, String)
-                    fiseTeh("ConditiiSProducator") = CType(paramPro.Trim, String)
+                    fiseTeh("ConditiiSPr") = paramPr.Trim
+                    fiseTeh("ConditiiSProducator") = paramPro.Trim
                     param = ""
                     paramPr = ""
                     paramPro = ""
@@ -653,8 +653,8 @@ Public Class clsImportEchipamenteFiseTehWinDev
                     paramPro = paramPro & Optim.getStringValue(CType(rowFL("Linie").ToString.Substring(_coloana3Fisa.IndexInceput, _coloana3Fisa.Lungime), String)).Trim
                 Case _tipLinieFisaTehnica.param4_sfarsit
                     fiseTeh("ConditiiG") = CType(param.Replace("Conditii de garantie si postgarantie", "").Trim, String)
-                    fiseTeh("ConditiiGPr") = CType(paramPr.Trim, String)
-                    fiseTeh("ConditiiGProducator") = CType(paramPro.Trim, String)
+                    fiseTeh("ConditiiGPr") = paramPr.Trim
+                    fiseTeh("ConditiiGProducator") = paramPro.Trim
                     param = ""
                     paramPr = ""
                     paramPro = ""
@@ -664,8 +664,8 @@ Public Class clsImportEchipamenteFiseTehWinDev
                     paramPro = paramPro & Optim.getStringValue(CType(rowFL("Linie").ToString.Substring(_coloana3Fisa.IndexInceput, _coloana3Fisa.Lungime), String)).Trim
                 Case _tipLinieFisaTehnica.param5_sfarsit
                     fiseTeh("Alte") = CType(param.Replace("Alte conditii cu caracter tehnic", "").Trim, String)
-                    fiseTeh("AltePr") = CType(paramPr.Trim, String)
-                    fiseTeh("AlteProducator") = CType(paramPro.Trim, String)
+                    fiseTeh("AltePr") = paramPr.Trim
+                    fiseTeh("AlteProducator") = paramPro.Trim
                     param = ""
                     paramPr = ""
                     paramPro = ""
