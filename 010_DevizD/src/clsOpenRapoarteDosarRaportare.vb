@@ -541,10 +541,10 @@ RepetaTiparire:
         If nr > 0 Then
 
             Dim nivel As Long = optim.getLongValue(utilDB.executeScalar("SELECT Nivel FROM Structura WHERE codStructura=" & codStructura))
-            If nivel < 100 Then
+            If nivel < enum_NivelStructuri.Investitie Then
                 'inainte de nivelul investitie
                 Return ""
-            ElseIf nivel = 100 Then
+            ElseIf nivel = enum_NivelStructuri.Investitie Then
                 ''''nivel investitie
                 If includeDenumireInvestitie Then
                     Return scoateCaractereIlegaleDinDenumireRaport(CStr(utilDB.executeScalar("SELECT " & coloana & " AS X FROM Structura WHERE codStructura=" & codStructura)))
@@ -639,9 +639,9 @@ RepetaTiparire:
                             ' Rows with no report get 0 pages and are dropped from printing. The
                             ' exception is codes 7001, 5001 and 6001, which keep their previous
                             ' page count and Tipareste value.
-                            If linie.codFisier <> 7001 AndAlso
-                            linie.codFisier <> 5001 AndAlso
-                            linie.codFisier <> 6001 Then 'TOTUS cu 0 pag si nu e tiparit
+                            If linie.codFisier <> enum_NivelFisier.PaginaAlba AndAlso
+                            linie.codFisier <> enum_NivelFisier.ImaginiDosarRaportare AndAlso
+                            linie.codFisier <> enum_NivelFisier.SeparatorSaltInPagina Then 'TOTUS cu 0 pag si nu e tiparit
                                 linie.NrPaginiRaport = "0"
                                 linie.Tipareste = False
                             End If
