@@ -326,9 +326,9 @@ Public Class frmParametriDG
                         ' conform accepts any text, including an empty one.
                         Case "conform"
                         Case Else
-                            Dim num1 As RaspunsNumeric
-                            num1 = isDecimal(e.FormattedValue.ToString)
-                            If num1 = RaspunsNumeric.RaspunsFALSE Then
+                            Dim verificareNumerica As RaspunsNumeric
+                            verificareNumerica = isDecimal(e.FormattedValue.ToString)
+                            If verificareNumerica = RaspunsNumeric.RaspunsFALSE Then
                                 raspuns = MessageBox.Show("Pe campul ""Valoare"" trebuie introduse numai valori numerice", "Atentie", MessageBoxButtons.RetryCancel, MessageBoxIcon.Asterisk)
                                 If raspuns = Windows.Forms.DialogResult.Retry Then
                                     e.Cancel = True

@@ -445,12 +445,12 @@ Partial Public Class frmActivitati
     ''' Marks the report database as imported by setting Import on every Proiect row.
     ''' </summary>
     Private Sub ImportRE1(ByVal strRE1 As String)
-        Dim str1 As String = "Update Proiect set Import='1'"
+        Dim comandaUpdate As String = "Update Proiect set Import='1'"
 
         Dim cnn As New OleDb.OleDbConnection(strRE1)
 
         cnn.Open()
-        Dim com As New OleDb.OleDbCommand(str1, cnn)
+        Dim com As New OleDb.OleDbCommand(comandaUpdate, cnn)
         com.ExecuteNonQuery()
         cnn.Close()
 
@@ -461,11 +461,11 @@ Partial Public Class frmActivitati
     ''' OleDb parameters are positional, so values bind to the '?' marks in the order given. Errors
     ''' are shown and not rethrown, so the caller continues. The connection is closed in Finally.
     ''' </summary>
-    Private Sub ComandaQuery(ByVal str3 As String, ByVal ParamArray valori() As Object)
+    Private Sub ComandaQuery(ByVal textComanda As String, ByVal ParamArray valori() As Object)
         Dim conn As New OleDb.OleDbConnection(DBUtils.ConnString)
         Try
             conn.Open()
-            Dim cmd As New OleDb.OleDbCommand(str3, conn)
+            Dim cmd As New OleDb.OleDbCommand(textComanda, conn)
             For Each valoare As Object In valori
                 cmd.Parameters.AddWithValue("?", valoare)
             Next

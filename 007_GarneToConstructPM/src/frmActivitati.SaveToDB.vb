@@ -223,7 +223,7 @@ Partial Public Class frmActivitati
     ''' hours each. Older projects store only day digits and are converted below.
     ''' </summary>
     Public Sub Proprietati(ByVal nou As Boolean)
-        Dim ds1 As frmProprietatiProiect
+        Dim fereastraProprietati As frmProprietatiProiect
         Dim zileLucratoareLoc As String = "1-8-2-8-3-8-4-8-5-8" 'default
 
         If Not IsDBNull(currentDS.Proiect(0).Item("zileLucratoare")) Then _
@@ -240,12 +240,12 @@ Partial Public Class frmActivitati
             zileLucratoareLoc = sir
         End If
 
-        ds1 = New frmProprietatiProiect(currentDS, Me, zileLucratoareLoc, nou)
-        If ds1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            zileLucratoare = ds1.ZileLucratoare
+        fereastraProprietati = New frmProprietatiProiect(currentDS, Me, zileLucratoareLoc, nou)
+        If fereastraProprietati.ShowDialog = Windows.Forms.DialogResult.OK Then
+            zileLucratoare = fereastraProprietati.ZileLucratoare
             ActualizeazaDurateDupaCalendar()
         End If
-        ds1.Dispose()
+        fereastraProprietati.Dispose()
     End Sub
 
     ''' <summary>

@@ -7,7 +7,7 @@ Partial Public Class frmActivitati
     Private Sub Gantt1_OnTimeItem_AfterMove(ByVal aGantt As PlexityHide.GTP.Gantt, ByVal e As PlexityHide.GTP.TimeItemEventArgs) Handles Gantt1.OnTimeItem_AfterMove
         Dim rowNode As System.Windows.Forms.CurrencyManager
         Dim bind As System.ComponentModel.PropertyDescriptorCollection
-        Dim obj As Object
+        Dim valoareIdActivitate As Object
         Dim filaNode As Object
         Dim result As Long
         Dim [continue] As Boolean = True
@@ -29,8 +29,8 @@ Partial Public Class frmActivitati
                     bind = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties()
                     rowNode = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager
                     filaNode = e.TimeItem.GanttRow.GridNode.ListItemWhenDataBound()
-                    obj = bind.Find("idActivitate", True).GetValue(filaNode)
-                    result = CType(obj, Integer)
+                    valoareIdActivitate = bind.Find("idActivitate", True).GetValue(filaNode)
+                    result = CType(valoareIdActivitate, Integer)
                     activAfterMove = Activitate.GetActivitate(result, True, currentDS.Tables("Activitate"), False, True, 99)
 
                     ' A zero Durata turns off the milestone check at the end of this handler.
@@ -99,8 +99,8 @@ Partial Public Class frmActivitati
                     bind = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties()
                     rowNode = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager
                     filaNode = e.TimeItem.GanttRow.GridNode.ListItemWhenDataBound()
-                    obj = bind.Find("idActivitate", True).GetValue(filaNode)
-                    result = CType(obj, Integer)
+                    valoareIdActivitate = bind.Find("idActivitate", True).GetValue(filaNode)
+                    result = CType(valoareIdActivitate, Integer)
                     activAfterMove = Activitate.GetActivitate(result, True, currentDS.Tables("Activitate"), False, True, 99)
 
                     If activAfterMove.Durata = 0 Then
