@@ -23,9 +23,9 @@ Partial Public Class frmActivitati
 
         ' Rows(0) needs at least one Proiect row; an empty table throws here. A DI contract
         ' anchors a move on the start date, and any other type anchors it on the end date.
-        If CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("tinContDIDS"), String).Equals("DI") Then 'daca contractul este de tip Durata Implicita
+        If CType(currentDS.Tables("Proiect").Rows(0).Item("tinContDIDS"), String).Equals("DI") Then 'daca contractul este de tip Durata Implicita
                 'analizez daca activitatea pe care o mut nu sta initial pe data de inceput a proiectului
-                If CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataInceput"), DateTime)) <= e.TimeItem.Start Then
+                If CType(currentDS.Tables("Proiect").Rows(0).Item("dataInceput"), DateTime) <= e.TimeItem.Start Then
                     bind = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties()
                     rowNode = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager
                     filaNode = e.TimeItem.GanttRow.GridNode.ListItemWhenDataBound()
@@ -65,7 +65,7 @@ Partial Public Class frmActivitati
                     inAfterMove = True
                     dataAux = e.TimeItem.Start
                     ' The bar is pulled back so that it starts exactly on the project start date.
-                    e.TimeItem.Start = CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataInceput"), DateTime))
+                    e.TimeItem.Start = CType(currentDS.Tables("Proiect").Rows(0).Item("dataInceput"), DateTime)
 
                     filaNodeAfterMove = e.TimeItem.GanttRow.GridNode.ListItemWhenDataBound()
                     rowNode = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager
@@ -95,7 +95,7 @@ Partial Public Class frmActivitati
 
             'verific daca exista date dupa care sa trasez flechele
             areDatePred2 = False
-            If CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataSfarsit"), DateTime)) >= e.TimeItem.Stop Then
+            If CType(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit"), DateTime) >= e.TimeItem.Stop Then
                     bind = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties()
                     rowNode = e.TimeItem.GanttRow.GridNode.OwningCollection.NodeDataConnect.CurrencyManager
                     filaNode = e.TimeItem.GanttRow.GridNode.ListItemWhenDataBound()
@@ -137,11 +137,11 @@ Partial Public Class frmActivitati
                     ' The round trip through ToShortDateString drops the time of day. Any end
                     ' later than midnight on the project's last day counts as past the project
                     ' end.
-                    If activAfterMove.DataSfarsit > CDate(CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataSfarsit"), DateTime)).ToShortDateString) Then
+                    If activAfterMove.DataSfarsit > CDate(CType(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit"), DateTime).ToShortDateString) Then
                         inAfterMove = True
                         dataAux = activAfterMove.DataSfarsit
-                        activAfterMove.DataSfarsit = CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataSfarsit"), DateTime))
-                        activAfterMove.DataInceput = activAfterMove.SetareDataSfarsit(CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataSfarsit"), DateTime)), activAfterMove.DurataOre, "-", False)
+                        activAfterMove.DataSfarsit = CType(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit"), DateTime)
+                        activAfterMove.DataInceput = activAfterMove.SetareDataSfarsit(CType(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit"), DateTime), activAfterMove.DurataOre, "-", False)
                         textExceptieQ = "Ati mutat activitatea  '" & activAfterMove.Denumire & "' pentru a se finaliza la data '" & dataAux.ToShortDateString & "'. " & Chr(13) & Chr(10) & _
                                     "Aceasta data este dupa data de sfarsit a proiectului ('" & CDate(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit")).ToShortDateString & "')"
                         If activAfterMove.DurataOre <> 0 Then
@@ -178,7 +178,7 @@ Partial Public Class frmActivitati
 
                 durActivSelectata = activSelectatData.Durata
                 dataSfarsitInainteDecalare = CDate(rowNode.GetItemProperties().Find("dataInceput", True).GetValue(filaNodeActivitate))
-                activSelectatData.DataInceput = activSelectatData.SetareDataSfarsit(CDate(CType(CType(currentDS.Tables("Proiect").Rows(0), System.Data.DataRow).Item("dataSfarsit"), DateTime)), activSelectatData.DurataOre, "-", False)
+                activSelectatData.DataInceput = activSelectatData.SetareDataSfarsit(CType(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit"), DateTime), activSelectatData.DurataOre, "-", False)
                 textExceptieQ = "Ati mutat activitatea  '" & activSelectatData.Denumire & "' pentru a se finaliza la data '" & dataAux.ToShortDateString & "'. " & Chr(13) & Chr(10) & _
                                 "Aceasta data este dupa data de sfarsit a proiectului ('" & CDate(currentDS.Tables("Proiect").Rows(0).Item("dataSfarsit")).ToShortDateString & "')"
                 activSelectatData.Salvare(False)
