@@ -455,7 +455,7 @@ Public Class frmRaportExecutie
 
             ' se cauta o valoare in tabela de resurse care va fi atasata, daca nu exista, se insereaza
 
-            Dim arr() As pmDataSet.ResursaRow = _dsPM.Resursa.Select("codWindoc = " & CType(adrow("codWindoc").ToString, String) & " AND tip = " & CType(adrow("tipResursa").ToString, String) & " AND pret=" & PMClase.Utils.DecimalToString(CType(adrow("pret"), Decimal)))
+            Dim arr() As pmDataSet.ResursaRow = _dsPM.Resursa.Select("codWindoc = " & adrow("codWindoc").ToString & " AND tip = " & adrow("tipResursa").ToString & " AND pret=" & PMClase.Utils.DecimalToString(CType(adrow("pret"), Decimal)))
             Dim r As PMClase.Resursa
 
             If arr.Length > 0 Then
