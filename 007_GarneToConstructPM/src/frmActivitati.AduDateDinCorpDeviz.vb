@@ -426,10 +426,10 @@ Partial Public Class frmActivitati
 
         Dim rac As New OleDb.OleDbConnection(str01)
 
-        Dim max1 As String = "select Import from proiect "
+        Dim comandaSelect As String = "select Import from proiect "
 
 
-        Dim c As New OleDb.OleDbCommand(max1, rac)
+        Dim c As New OleDb.OleDbCommand(comandaSelect, rac)
 
 
         Dim d As Object

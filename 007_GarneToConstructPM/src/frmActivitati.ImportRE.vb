@@ -334,12 +334,12 @@ Partial Public Class frmActivitati
                         'Modifica 
                         Dim codWinDocActual As Integer = -1
                         If arrayCoduri.Contains(CInt(row2("CodArt").ToString)) Then
-                            Dim aux1 As String = row2("CodArt").ToString
-                            Dim aux2 As String = row2("Pozitie").ToString
+                            Dim textCodArt As String = row2("CodArt").ToString
+                            Dim textPozitie As String = row2("Pozitie").ToString
                             ' For a code that repeats, the plan key is CodArt plus Pozitie, for
                             ' example 1200 + 3 = 1203. This must match how those activities were
                             ' keyed in Comasate.
-                            codWinDocActual = CType(aux1, Integer) + CType(aux2, Integer)
+                            codWinDocActual = CType(textCodArt, Integer) + CType(textPozitie, Integer)
                         Else
                             codWinDocActual = CInt(row2("CodArt").ToString)
                         End If
