@@ -38,7 +38,7 @@ Public Class Arhivare
         'Creez obiect FileInfo
         Dim fi As New System.IO.FileInfo(fisXML)
         'Deschid fisierul pe HDD pentru a fi arhivat
-        Dim str As System.IO.FileStream = System.IO.File.OpenRead(fisXML)
+        Dim sursaXml As System.IO.FileStream = System.IO.File.OpenRead(fisXML)
         Dim stream As System.IO.FileStream = Nothing
         Try
         'Creez fisierul-arhiva.
@@ -60,15 +60,15 @@ Public Class Arhivare
         temp = New Byte((8192) - 1) {}
         Dim citit As Integer
         Do
-            citit = str.Read(temp, 0, temp.Length)
+            citit = sursaXml.Read(temp, 0, temp.Length)
             If (citit > 0) Then compresStream.Write(temp, 0, citit)
         Loop Until citit = 0
         'Inchid fisier cu continutul tabelei.
-        str.Close()
+        sursaXml.Close()
         'Inchid fisier arhiva.
         compresStream.Close()
         Finally
-            str.Close()
+            sursaXml.Close()
             If stream IsNot Nothing Then stream.Close()
         End Try
         If modDeLucruRemote Then

@@ -113,17 +113,17 @@ Partial Public Class frmActivitati
                 activity_sumar.denumire = numeCamp & ": " & item.ToString
             End If
 
-            Dim str As String = "codObiect>0 AND idSalvare=99 AND "
+            Dim filtruSelectie As String = "codObiect>0 AND idSalvare=99 AND "
 
             If TypeOf item Is Double OrElse TypeOf item Is Integer OrElse TypeOf item Is Short Then
 
                 If camp.Equals("Realizari") Then
                     If CType(item, Short) = 0 OrElse CType(item, Short) = 100 Then
                         grupareDS.Activitate.AddActivitateRow(activity_sumar)
-                        str += (CampSelect & "=" & Utils.DecimalToString(CType(item, Decimal)))
+                        filtruSelectie += (CampSelect & "=" & Utils.DecimalToString(CType(item, Decimal)))
                         Dim x As Integer = 1
 
-                        For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(str)
+                        For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(filtruSelectie)
 
                             act.codObiect = activity_sumar.idActivitate
 
@@ -132,10 +132,10 @@ Partial Public Class frmActivitati
                         Next
                     ElseIf idInsertatHook = False Then
                         grupareDS.Activitate.AddActivitateRow(activity_sumar)
-                        str += (CampSelect & " > 0 AND " & CampSelect & " < 100 ")
+                        filtruSelectie += (CampSelect & " > 0 AND " & CampSelect & " < 100 ")
                         Dim j As Integer = 1
 
-                        For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(str)
+                        For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(filtruSelectie)
 
                             act.codObiect = activity_sumar.idActivitate
 
@@ -150,10 +150,10 @@ Partial Public Class frmActivitati
                 Else
                     grupareDS.Activitate.AddActivitateRow(activity_sumar)
 
-                    str += (camp & "=" & Utils.DecimalToString(CType(item, Decimal)))
+                    filtruSelectie += (camp & "=" & Utils.DecimalToString(CType(item, Decimal)))
                     Dim x As Integer = 1
 
-                    For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(str)
+                    For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(filtruSelectie)
 
                         act.codObiect = activity_sumar.idActivitate
 
@@ -167,17 +167,17 @@ Partial Public Class frmActivitati
                 If TypeOf item Is String Then
                     ' Single quotes are doubled to escape them inside the DataTable filter
                     ' expression.
-                    str += (CampSelect & "='" & item.ToString.Replace("'", "''") & "'")
+                    filtruSelectie += (CampSelect & "='" & item.ToString.Replace("'", "''") & "'")
                 ElseIf TypeOf item Is Date OrElse TypeOf item Is DateTime Then
                     ' Dates are wrapped in # as the DataTable filter syntax requires.
-                    str += (CampSelect & "=#" & Utils.DateToString(CType(item, Date)) & "#")
+                    filtruSelectie += (CampSelect & "=#" & Utils.DateToString(CType(item, Date)) & "#")
                 ElseIf TypeOf item Is Boolean Then
-                    str += (CampSelect & "=" & item.ToString)
+                    filtruSelectie += (CampSelect & "=" & item.ToString)
                 End If
 
                 Dim y As Integer = 1
 
-                For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(str)
+                For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(filtruSelectie)
 
                     act.codObiect = activity_sumar.idActivitate
 
@@ -202,10 +202,10 @@ Partial Public Class frmActivitati
 
             grupareDS.Activitate.AddActivitateRow(activity_sumar)
 
-            Dim str As String = "codObiect>0 AND idSalvare=99 AND " & CampSelect & " IS NULL"
+            Dim filtruSelectie As String = "codObiect>0 AND idSalvare=99 AND " & CampSelect & " IS NULL"
             Dim x As Integer = 1
 
-            For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(str)
+            For Each act As pmDataSet.ActivitateRow In grupareDS.Activitate.Select(filtruSelectie)
 
                 act.codObiect = activity_sumar.idActivitate
 

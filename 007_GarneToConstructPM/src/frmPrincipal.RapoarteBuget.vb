@@ -360,17 +360,17 @@ Partial Public Class frmPrincipal
                             ' The IN operator of a DataTable expression needs a parenthesised
                             ' list, so ActivitatiCeContinResurse must return one.
                             CType(main.ActiveMdiChild, frmActivitati).FiltrareActuala = "idActivitate IN " + CType(main.ActiveMdiChild, frmActivitati).ActivitatiCeContinResurse(frm.RanduriSelectate)
-                            Dim str As String = "activitati ce contin "
+                            Dim descriereFiltru As String = "activitati ce contin "
                             ' Joins the selected names with ", ". For example, A and B give
                             ' "activitati ce contin A, B".
                             For i = 0 To frm.DenumiriSelectate.Count - 1
                                 If i > 0 Then
-                                    str = str + ", " + frm.DenumiriSelectate.Item(i)
+                                    descriereFiltru = descriereFiltru + ", " + frm.DenumiriSelectate.Item(i)
                                 Else
-                                    str = str + frm.DenumiriSelectate.Item(i)
+                                    descriereFiltru = descriereFiltru + frm.DenumiriSelectate.Item(i)
                                 End If
                             Next
-                            CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport = str
+                            CType(main.ActiveMdiChild, frmActivitati).FiltrareActualaRaport = descriereFiltru
                         Else
                             main.cpm_tscbFiltrare.Text = _filtrareCurenta
                         End If
