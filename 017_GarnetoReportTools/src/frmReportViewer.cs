@@ -102,17 +102,17 @@ public class frmReportViewer : Form
 		[MethodImpl(MethodImplOptions.Synchronized)]
 		set
 		{
-			EventHandler value2 = btnCloseRap_Click;
+			EventHandler clickHandler = btnCloseRap_Click;
 			Button btnCloseRap = _btnCloseRap;
 			if (btnCloseRap != null)
 			{
-				btnCloseRap.Click -= value2;
+				btnCloseRap.Click -= clickHandler;
 			}
 			_btnCloseRap = value;
 			btnCloseRap = _btnCloseRap;
 			if (btnCloseRap != null)
 			{
-				btnCloseRap.Click += value2;
+				btnCloseRap.Click += clickHandler;
 			}
 		}
 	}
@@ -300,10 +300,10 @@ public class frmReportViewer : Form
 	{
 		// Missing or unreadable registry values fall back to not maximized and not minimized, and
 		// to 0 for sizes and position.
-		bool boolValue = frmReportViewer.getBoolValue(clsFormatareCheckBox.get_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "maximizat"), defaultReturnValue: false);
-		bool boolValue2 = frmReportViewer.getBoolValue(clsFormatareCheckBox.get_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "minimizat"), defaultReturnValue: false);
-		int integerValue = frmReportViewer.getIntegerValue(clsFormatareCheckBox.get_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "pagWidth"));
-		int integerValue2 = frmReportViewer.getIntegerValue(clsFormatareCheckBox.get_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "pagHeigth"));
+		bool maximizat = frmReportViewer.getBoolValue(clsFormatareCheckBox.get_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "maximizat"), defaultReturnValue: false);
+		bool minimizat = frmReportViewer.getBoolValue(clsFormatareCheckBox.get_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "minimizat"), defaultReturnValue: false);
+		int latime = frmReportViewer.getIntegerValue(clsFormatareCheckBox.get_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "pagWidth"));
+		int inaltime = frmReportViewer.getIntegerValue(clsFormatareCheckBox.get_regKey_DevizD_Value("\\Vizualizare Rapoarte\\", "pagHeigth"));
 		Point point = default(Point);
 		point = default(Point);
 		try
@@ -319,26 +319,26 @@ public class frmReportViewer : Form
 		}
 		// Saved size and position are used only for a normal window; zero or negative values keep
 		// the designer size, and a position of (0,0) keeps the centred start.
-		if (!boolValue && !boolValue2)
+		if (!maximizat && !minimizat)
 		{
-			if (!Information.IsNothing(integerValue) && integerValue > 0)
+			if (!Information.IsNothing(latime) && latime > 0)
 			{
-				Width = integerValue;
+				Width = latime;
 			}
-			if (!Information.IsNothing(integerValue2) && integerValue2 > 0)
+			if (!Information.IsNothing(inaltime) && inaltime > 0)
 			{
-				Height = integerValue2;
+				Height = inaltime;
 			}
 			if (!Information.IsNothing(point) && (point.X != 0 || point.Y != 0))
 			{
 				DesktopLocation = point;
 			}
 		}
-		else if (boolValue)
+		else if (maximizat)
 		{
 			WindowState = FormWindowState.Maximized;
 		}
-		else if (boolValue2)
+		else if (minimizat)
 		{
 			WindowState = FormWindowState.Minimized;
 		}
