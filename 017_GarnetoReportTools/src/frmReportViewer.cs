@@ -428,8 +428,7 @@ public class frmReportViewer : Form
 	/// </summary>
 	public void gotoFirstPage()
 	{
-		int selectedIndex = TabControlRapoarte.SelectedIndex;
-		if (selectedIndex >= 0)
+		if (TabControlRapoarte.SelectedIndex >= 0)
 		{
 			((reportViewTabPage)TabControlRapoarte.SelectedTab).ReportView.ShowFirstPage();
 		}
@@ -437,8 +436,7 @@ public class frmReportViewer : Form
 
 	public void previousPage()
 	{
-		int selectedIndex = TabControlRapoarte.SelectedIndex;
-		if (selectedIndex >= 0)
+		if (TabControlRapoarte.SelectedIndex >= 0)
 		{
 			((reportViewTabPage)TabControlRapoarte.SelectedTab).ReportView.ShowPreviousPage();
 		}
@@ -446,8 +444,7 @@ public class frmReportViewer : Form
 
 	public void nextPage()
 	{
-		int selectedIndex = TabControlRapoarte.SelectedIndex;
-		if (selectedIndex >= 0)
+		if (TabControlRapoarte.SelectedIndex >= 0)
 		{
 			((reportViewTabPage)TabControlRapoarte.SelectedTab).ReportView.ShowNextPage();
 		}
@@ -455,8 +452,7 @@ public class frmReportViewer : Form
 
 	public void gotoLastPage()
 	{
-		int selectedIndex = TabControlRapoarte.SelectedIndex;
-		if (selectedIndex >= 0)
+		if (TabControlRapoarte.SelectedIndex >= 0)
 		{
 			((reportViewTabPage)TabControlRapoarte.SelectedTab).ReportView.ShowLastPage();
 		}
@@ -464,8 +460,7 @@ public class frmReportViewer : Form
 
 	public void Zoom100()
 	{
-		int selectedIndex = TabControlRapoarte.SelectedIndex;
-		if (selectedIndex >= 0)
+		if (TabControlRapoarte.SelectedIndex >= 0)
 		{
 			((reportViewTabPage)TabControlRapoarte.SelectedTab).ReportView.Zoom(100);
 		}
@@ -473,8 +468,7 @@ public class frmReportViewer : Form
 
 	public void Zoom75()
 	{
-		int selectedIndex = TabControlRapoarte.SelectedIndex;
-		if (selectedIndex >= 0)
+		if (TabControlRapoarte.SelectedIndex >= 0)
 		{
 			((reportViewTabPage)TabControlRapoarte.SelectedTab).ReportView.Zoom(75);
 		}
@@ -482,8 +476,7 @@ public class frmReportViewer : Form
 
 	public void Zoom50()
 	{
-		int selectedIndex = TabControlRapoarte.SelectedIndex;
-		if (selectedIndex >= 0)
+		if (TabControlRapoarte.SelectedIndex >= 0)
 		{
 			((reportViewTabPage)TabControlRapoarte.SelectedTab).ReportView.Zoom(50);
 		}
@@ -491,8 +484,7 @@ public class frmReportViewer : Form
 
 	public void Zoom25()
 	{
-		int selectedIndex = TabControlRapoarte.SelectedIndex;
-		if (selectedIndex >= 0)
+		if (TabControlRapoarte.SelectedIndex >= 0)
 		{
 			((reportViewTabPage)TabControlRapoarte.SelectedTab).ReportView.Zoom(25);
 		}
