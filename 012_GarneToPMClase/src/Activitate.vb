@@ -639,14 +639,11 @@ Imports System.Data.OleDb
     End Function
 
     Private Function GetSimbolParinte(ByVal indexInParinte As Integer, ByVal idparinte As Int64) As String
-        Dim s As String
-
         Dim actparinte As Activitate
         ' The parent is loaded without resources or links, since only its symbol is used.
         actparinte = GetActivitate(idparinte, _fromDS, _dt, False, False)
         actparinte.RecalculeazaSimbolActivitate()
-        s = actparinte.SimbolActivitate
-        Return s
+        Return actparinte.SimbolActivitate
     End Function
 
     '---informatii aditionale pentru obiecte din WBS

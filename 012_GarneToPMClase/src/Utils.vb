@@ -7,7 +7,7 @@ Public Class Utils
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Shared Function DateToString(ByVal data As Date) As String
-        Dim MM, DD, res As String
+        Dim MM, DD As String
         If data.Day < 10 Then
             DD = "0" & data.Day
         Else
@@ -18,8 +18,7 @@ Public Class Utils
         Else
             MM = data.Month.ToString
         End If
-        res = MM & "/" & DD & "/" & data.Year
-        Return res
+        Return MM & "/" & DD & "/" & data.Year
     End Function
 
     ''' <summary>
