@@ -285,7 +285,7 @@ Partial Public Class updateDBClient
         Dim da As New SqlDataAdapter(_cmm)
         ' Permissions are set with one EXEC per structure at level 100, all inside the current
         ' transaction.
-        da.SelectCommand.CommandText = "SELECT codStructura FROM Structura WHERE Nivel=" & 100L
+        da.SelectCommand.CommandText = "SELECT codStructura FROM Structura WHERE Nivel=" & enum_NivelStructuri.Investitie
         da.Fill(dt)
         Dim drInv As DataRow
         For Each drInv In dt.Select

@@ -409,7 +409,7 @@ Partial Public Class updateDBClient
     Private Sub sesiunea_000_0062____000_0063_Gaby_UpdatareNivelStructuraAM()
         ' Moves structures from level 1701 to level 1005. The colour step later gives level 1005
         ' the Deviz colour, so this must run first.
-        Dim comanda As String = "	UPDATE Structura SET Nivel=" & 1005L & " WHERE Nivel=1701"
+        Dim comanda As String = "	UPDATE Structura SET Nivel=" & enum_NivelStructuri.Antemasurator & " WHERE Nivel=1701"
         _NrLiniiAfectate = executeNonQuery(comanda)
     End Sub
 
@@ -518,7 +518,7 @@ Partial Public Class updateDBClient
 
     Private Sub sesiunea_000_0065____000_0066_Cristi_ModificatPozitieFolderBazeDePret()
         Dim comanda As String
-        comanda = "update Structura set pozitie = 1999998 where Nivel = " & 1501L
+        comanda = "update Structura set pozitie = 1999998 where Nivel = " & enum_NivelStructuri.ColectieBP
         _NrLiniiAfectate = executeNonQuery(comanda)
     End Sub
 
@@ -527,15 +527,15 @@ Partial Public Class updateDBClient
         ' Levels map to colours as follows: 100 is Investitie, 101 to 1000 is Obiect, 1001 and
         ' 1005 are Deviz, and 1002 and 1009 are Decont. Each colour is stored as its Name text
         ' inside the SQL string.
-        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Investitie.Name.ToString & "' where Nivel = " & 100L
+        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Investitie.Name.ToString & "' where Nivel = " & enum_NivelStructuri.Investitie
         _NrLiniiAfectate = executeNonQuery(comanda)
-        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Obiect.Name.ToString & "' where Nivel > " & 100L & " and Nivel < " & 1001L
+        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Obiect.Name.ToString & "' where Nivel > " & enum_NivelStructuri.Investitie & " and Nivel < " & enum_NivelStructuri.Deviz
         _NrLiniiAfectate = executeNonQuery(comanda)
-        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Deviz.Name.ToString & "' where Nivel = " & 1001L & " or Nivel = " & 1005L
+        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Deviz.Name.ToString & "' where Nivel = " & enum_NivelStructuri.Deviz & " or Nivel = " & enum_NivelStructuri.Antemasurator
         _NrLiniiAfectate = executeNonQuery(comanda)
-        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Decont.Name.ToString & "' where Nivel = " & 1002L
+        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Decont.Name.ToString & "' where Nivel = " & enum_NivelStructuri.DecontDeviz
         _NrLiniiAfectate = executeNonQuery(comanda)
-        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Decont.Name.ToString & "' where Nivel = " & 1009L
+        comanda = "update Structura set culoareafisata = '" & CuloriTipResursa.Decont.Name.ToString & "' where Nivel = " & enum_NivelStructuri.DecontEchipament
         _NrLiniiAfectate = executeNonQuery(comanda)
     End Sub
 

@@ -242,7 +242,7 @@ Partial Public Class updateDBClient
 
         ' 100L concatenates as "100", so only rows with both structure levels equal to 100 are
         ' deleted.
-        SQL = " DELETE FROM FisierVizivbilitate WHERE codfisier IN (12, 32) AND NivelStructuraMaxim=" & 100L & " AND NivelStructuraMinim=" & 100L
+        SQL = " DELETE FROM FisierVizivbilitate WHERE codfisier IN (12, 32) AND NivelStructuraMaxim=" & enum_NivelStructuri.Investitie & " AND NivelStructuraMinim=" & enum_NivelStructuri.Investitie
         _NrLiniiAfectate = executeNonQuery(SQL)
     End Sub
 
@@ -268,7 +268,7 @@ Partial Public Class updateDBClient
 
         ' This must follow the delete above. It sets codParinte=0 on a TipColectie 10 row,
         ' which that delete would otherwise remove.
-        SQL = "UPDATE Structura SET codParinte=0 WHERE codStructura=50000006 AND TipColectie=10 AND Nivel=" & 1007L
+        SQL = "UPDATE Structura SET codParinte=0 WHERE codStructura=50000006 AND TipColectie=10 AND Nivel=" & enum_NivelStructuri.ListaSabloane
         _NrLiniiAfectate = executeNonQuery(SQL)
 
         ' The new root collection is created after the cleanup, so the delete above cannot
@@ -375,7 +375,7 @@ Partial Public Class updateDBClient
     Private Sub sesiunea_107_0000____107_0001_Garvaza_AfisezColectiaSabloaneDG()
         ' The match is on the exact name, type 10 and level 1007. Renamed collections are not
         ' reattached to the root.
-        Dim SQL As String = "UPDATE Structura SET codParinte=0 WHERE Denumire='Colectie Sabloane DG' AND TipColectie=10 AND Nivel=" & 1007L
+        Dim SQL As String = "UPDATE Structura SET codParinte=0 WHERE Denumire='Colectie Sabloane DG' AND TipColectie=10 AND Nivel=" & enum_NivelStructuri.ListaSabloane
         _NrLiniiAfectate = executeNonQuery(SQL)
     End Sub
 

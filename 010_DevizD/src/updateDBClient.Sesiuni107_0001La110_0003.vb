@@ -50,18 +50,18 @@ Partial Public Class updateDBClient
 			Dim dtSelect() As DataRow = sdg.Select("codSablonDevizGeneral=" & CLng(rowSdgXml("codSablonDevizGeneral")))
 			If dtSelect.Length = 0 Then
 				'creez/cau sablonul
-				continut = "SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG' AND TipColectie=10 AND Nivel=" & 1007L
+				continut = "SELECT codStructura FROM Structura WHERE codParinte=0 AND Denumire='Colectie Sabloane DG' AND TipColectie=10 AND Nivel=" & enum_NivelStructuri.ListaSabloane
 				' A lookup result of 0 counts as not found, and the collection node is then
 				' created. The two templates below hang under whatever code this yields.
 				Dim codStructuraColectieSablon As Long = Optim.getLongValue(executeScalar(continut))
 
 				If codStructuraColectieSablon = Nothing Then codStructuraColectieSablon = UtilInv.AddStructuraNoua(0, 1007, "Colectie Sabloane DG", False, _cmm.Connection, _cmm.Transaction, 10, False, Today)
 
-				continut = "SELECT codStructura FROM Structura WHERE codParinte=" & codStructuraColectieSablon & " AND Denumire='Sablon HG 1179.2002' AND TipColectie=10 AND Nivel=" & 1006L
+				continut = "SELECT codStructura FROM Structura WHERE codParinte=" & codStructuraColectieSablon & " AND Denumire='Sablon HG 1179.2002' AND TipColectie=10 AND Nivel=" & enum_NivelStructuri.Sabloane
 				Dim codStructuraSablon1 As Long = Optim.getLongValue(executeScalar(continut))
 				If codStructuraSablon1 = Nothing Then codStructuraSablon1 = UtilInv.AddStructuraNoua(codStructuraColectieSablon, 1006, "Sablon HG 1179.2002", False, _cmm.Connection, _cmm.Transaction, 10, False, Today)
 
-				continut = "SELECT codStructura FROM Structura WHERE codParinte=" & codStructuraColectieSablon & " AND Denumire='Sablon HG 28.2008' AND TipColectie=10 AND Nivel=" & 1006L
+				continut = "SELECT codStructura FROM Structura WHERE codParinte=" & codStructuraColectieSablon & " AND Denumire='Sablon HG 28.2008' AND TipColectie=10 AND Nivel=" & enum_NivelStructuri.Sabloane
 				Dim codStructuraSablon2 As Long = Optim.getLongValue(executeScalar(continut))
 				If codStructuraSablon2 = Nothing Then codStructuraSablon2 = UtilInv.AddStructuraNoua(codStructuraColectieSablon, 1006, "Sablon HG 28.2008", False, _cmm.Connection, _cmm.Transaction, 10, False, Today)
 

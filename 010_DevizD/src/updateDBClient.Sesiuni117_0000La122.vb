@@ -9,20 +9,20 @@ Partial Public Class updateDBClient
         ' Clears the visibility rows of files 1 and 36 for any range that includes level 100
         ' (BETWEEN is inclusive) before re-adding them, so this step can run again without leaving
         ' duplicate rows.
-        Dim sTxtSql As String = "DELETE FROM FisierVizivbilitate WHERE (" & 100L & " BETWEEN FisierVizivbilitate.NivelStructuraMinim " & _
+        Dim sTxtSql As String = "DELETE FROM FisierVizivbilitate WHERE (" & enum_NivelStructuri.Investitie & " BETWEEN FisierVizivbilitate.NivelStructuraMinim " & _
                                  "                                      AND FisierVizivbilitate.NivelStructuraMaxim) AND (FisierVizivbilitate.codFisier IN (1, 36))"
         _NrLiniiAfectate = Me.executeNonQuery(sTxtSql)
 
         ' Adds one visible row per file for collection types 1 and 4, each with a range of exactly
         ' 100..100.
         sTxtSql = " INSERT INTO FisierVizivbilitate (codFisier, NivelStructuraMaxim, NivelStructuraMinim, TipColectie, Vizibil)" & vbCrLf & _
-                  " VALUES(1, " & 100L & " ," & 100L & " , " & 1 & " , 'true');" & vbCrLf & _
+                  " VALUES(1, " & enum_NivelStructuri.Investitie & " ," & enum_NivelStructuri.Investitie & " , " & 1 & " , 'true');" & vbCrLf & _
                   " INSERT INTO FisierVizivbilitate (codFisier, NivelStructuraMaxim, NivelStructuraMinim, TipColectie, Vizibil)" & vbCrLf & _
-                  " VALUES(36, " & 100L & " ," & 100L & " , " & 1 & " , 'true');" & vbCrLf & _
+                  " VALUES(36, " & enum_NivelStructuri.Investitie & " ," & enum_NivelStructuri.Investitie & " , " & 1 & " , 'true');" & vbCrLf & _
                   " INSERT INTO FisierVizivbilitate (codFisier, NivelStructuraMaxim, NivelStructuraMinim, TipColectie, Vizibil)" & vbCrLf & _
-                  " VALUES(1, " & 100L & " ," & 100L & " , " & 4 & " , 'true');" & vbCrLf & _
+                  " VALUES(1, " & enum_NivelStructuri.Investitie & " ," & enum_NivelStructuri.Investitie & " , " & 4 & " , 'true');" & vbCrLf & _
                   " INSERT INTO FisierVizivbilitate (codFisier, NivelStructuraMaxim, NivelStructuraMinim, TipColectie, Vizibil)" & vbCrLf & _
-                  " VALUES(36, " & 100L & " ," & 100L & " , " & 4 & " , 'true');"
+                  " VALUES(36, " & enum_NivelStructuri.Investitie & " ," & enum_NivelStructuri.Investitie & " , " & 4 & " , 'true');"
         _NrLiniiAfectate = Me.executeNonQuery(sTxtSql)
 
         ' Runs after the inserts above because it joins on FisierVizivbilitate. Only links whose
@@ -33,8 +33,8 @@ Partial Public Class updateDBClient
                   "              Structura ON Link_Structura_Fisier.codStructura = Structura.codStructura INNER JOIN" & vbCrLf & _
                   "              FisierVizivbilitate ON Link_Structura_Fisier.codFisier = FisierVizivbilitate.codFisier " & vbCrLf & _
                   vbTab & vbTab & vbTab & "   AND Structura.TipColectie = FisierVizivbilitate.TipColectie" & vbCrLf & _
-                  " WHERE (" & 100L & " BETWEEN FisierVizivbilitate.NivelStructuraMinim AND FisierVizivbilitate.NivelStructuraMaxim) " & vbCrLf & _
-                  "       AND (FisierVizivbilitate.codFisier IN (1, 36)) And Nivel = " & 100L
+                  " WHERE (" & enum_NivelStructuri.Investitie & " BETWEEN FisierVizivbilitate.NivelStructuraMinim AND FisierVizivbilitate.NivelStructuraMaxim) " & vbCrLf & _
+                  "       AND (FisierVizivbilitate.codFisier IN (1, 36)) And Nivel = " & enum_NivelStructuri.Investitie
         _NrLiniiAfectate = Me.executeNonQuery(sTxtSql)
 
         ' Rebuilds the links for every level-100 Structura row whose collection type has a
@@ -43,7 +43,7 @@ Partial Public Class updateDBClient
         sTxtSql = "   INSERT INTO Link_Structura_Fisier (codStructura,codFisier)" & vbTab & "SELECT Structura.codStructura, FisierVizivbilitate.codFisier" & vbCrLf & _
                   vbTab & "FROM FisierVizivbilitate INNER JOIN" & vbCrLf & _
                   vbTab & "                                 Structura ON FisierVizivbilitate.TipColectie = Structura.TipColectie" & vbCrLf & _
-                  vbTab & "WHERE  (" & 100L & " BETWEEN NivelStructuraMinim AND NivelStructuraMaxim) AND  (FisierVizivbilitate.codFisier IN (1, 36))           And Nivel = " & 100L
+                  vbTab & "WHERE  (" & enum_NivelStructuri.Investitie & " BETWEEN NivelStructuraMinim AND NivelStructuraMaxim) AND  (FisierVizivbilitate.codFisier IN (1, 36))           And Nivel = " & enum_NivelStructuri.Investitie
         _NrLiniiAfectate = Me.executeNonQuery(sTxtSql)
     End Sub
     Private Sub sesiunea_LansareVersiune118()

@@ -93,9 +93,9 @@ UPDATE Fisier SET DescriereAlternativa='Borderoul centralizator al situatiilor d
 			 ON Structura_Deviz.codParinte  = Structura_Obiect.codStructura
 		INNER JOIN Structura AS Structura_Investitie 
 			 ON Structura_Obiect.codParinte = Structura_Investitie.codStructura
-	WHERE    Structura_Investitie.Nivel = " & 100 & "
-		AND Structura_Deviz.Nivel = " & 1001 & "
-		AND Structura_Decont.Nivel = " & 1002 & "
+	WHERE    Structura_Investitie.Nivel = " & enum_NivelStructuri.Investitie & "
+		AND Structura_Deviz.Nivel = " & enum_NivelStructuri.Deviz & "
+		AND Structura_Decont.Nivel = " & enum_NivelStructuri.DecontDeviz & "
 		AND NOT (Structura_Decont.Data IS NULL) 
 	GROUP BY Structura_Investitie.codStructura, YEAR(Structura_Decont.Data), MONTH(Structura_Decont.Data), DAY(Structura_Decont.Data)
 	ORDER BY An, Luna, Zi"

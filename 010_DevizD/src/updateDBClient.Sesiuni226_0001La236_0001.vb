@@ -33,11 +33,11 @@ Partial Public Class updateDBClient
                 ' type other than ProiectPreview searches under Deviz.
                 codstructura = getLongValue( _
                     utilDB.ExecuteScalar( _
-                        "SELECT codStructura FROM Structura WHERE TipColectie=" & enum_tipuriColectii.ProiectPreview & " AND Nivel= " & 100L & " AND codParinte=-666 AND Denumire='Casa exemplu'", _cmm.Connection, _cmm.Transaction))
+                        "SELECT codStructura FROM Structura WHERE TipColectie=" & enum_tipuriColectii.ProiectPreview & " AND Nivel= " & enum_NivelStructuri.Investitie & " AND codParinte=-666 AND Denumire='Casa exemplu'", _cmm.Connection, _cmm.Transaction))
             Case Else
                 codstructura = getLongValue( _
                 utilDB.ExecuteScalar( _
-                    "SELECT codStructura FROM Structura WHERE TipColectie=" & enum_tipuriColectii.Deviz & " AND Nivel= " & 100L & " AND codParinte=-666 AND Denumire='Casa exemplu'", _cmm.Connection, _cmm.Transaction))
+                    "SELECT codStructura FROM Structura WHERE TipColectie=" & enum_tipuriColectii.Deviz & " AND Nivel= " & enum_NivelStructuri.Investitie & " AND codParinte=-666 AND Denumire='Casa exemplu'", _cmm.Connection, _cmm.Transaction))
         End Select
 
         ' A code of 0 is treated as no sample project, and nothing is deleted.

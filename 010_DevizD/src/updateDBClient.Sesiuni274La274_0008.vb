@@ -174,7 +174,7 @@ Partial Public Class updateDBClient
 
         Dim sql As String
         ' Only one price-base node is read.
-        sql = "SELECT codStructura FROM Structura WHERE Nivel=" & 1501L
+        sql = "SELECT codStructura FROM Structura WHERE Nivel=" & enum_NivelStructuri.ColectieBP
         Dim codStructuraBazaDePret As Int64 = Optim.getLongValue(executeScalar(sql))
         ' 0 means no price-base node was found, and the whole step is skipped.
         If codStructuraBazaDePret <> 0 Then

@@ -31,7 +31,7 @@ Partial Public Class updateDBClient
         vbCrLf & "	WHERE   (SInv.Nivel = " & enumStructura_nivel.InvesticieDeBaza & "      ) " & _
         vbCrLf & "		AND ( SOb.Nivel > " & enumStructura_nivel.InvesticieDeBaza & "        AND  SOb.Nivel <= " & enumStructura_nivel.Obiect & ") " & _
         vbCrLf & "		AND (SDev.Nivel = " & enumStructura_nivel.Deviz_obiect & "           ) " & _
-        vbCrLf & "		AND (SDec.Nivel = " & enumStructura_nivel.Deviz_obiect_deviz_pe_faze & "        OR SDec.Nivel  = " & 1009L & ") " & _
+        vbCrLf & "		AND (SDec.Nivel = " & enumStructura_nivel.Deviz_obiect_deviz_pe_faze & "        OR SDec.Nivel  = " & enum_NivelStructuri.DecontEchipament & ") " & _
         vbCrLf & "		AND ( SSP.Nivel = " & enumStructura_nivel.SituatiePlata & ") " & _
         vbCrLf & "	GROUP BY SDec.codStructura, YEAR(SDec.Data), MONTH(SDec.Data), DAY(SDec.Data)"
 

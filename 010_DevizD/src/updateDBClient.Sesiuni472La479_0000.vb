@@ -47,7 +47,7 @@ Partial Public Class updateDBClient
 
                 '2. Verificam daca avem deja colectia "Colectie Sabloane DG"
                 sqlStr = "SELECT codStructura FROM Structura WHERE codParinte=0 " & _
-                            "AND Denumire='Colectie Sabloane DG' AND TipColectie=10 AND Nivel=" & 1007
+                            "AND Denumire='Colectie Sabloane DG' AND TipColectie=10 AND Nivel=" & enum_NivelStructuri.ListaSabloane
                 ' A result of 0 means the collection was not found. It is then created at the
                 ' root, so a rerun reuses the existing collection instead of adding a second one.
                 idParintSablon = Optim.getLongValue(executeScalar(sqlStr))
@@ -58,7 +58,7 @@ Partial Public Class updateDBClient
                 End If
                 '3. cream colectia "Sablon HG 907.2016" in "Colectie Sabloane DG"
                 sqlStr = "SELECT codStructura FROM Structura WHERE codParinte=" & idParintSablon & _
-                            " AND Denumire='Sablon HG 907.2016' AND TipColectie=10 AND Nivel=" & 1006
+                            " AND Denumire='Sablon HG 907.2016' AND TipColectie=10 AND Nivel=" & enum_NivelStructuri.Sabloane
                 codSablonDGDeTestat = Optim.getLongValue(executeScalar(sqlStr))
                 If codSablonDGDeTestat = 0 Then
                     codSablonDGDeTestat = UtilInv.AddStructuraNoua(idParintSablon, 1006, "Sablon HG 907.2016", False, _cmm.Connection, _cmm.Transaction, 10, , Today)

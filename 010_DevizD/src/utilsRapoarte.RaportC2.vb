@@ -60,7 +60,7 @@ Partial Public Class utilsRapoarte
         '###1. Determinarea codului devizului din cadrul investitiei
         codeSQL = "   SELECT codStructura " & vbCrLf & _
                   "   FROM Structura " & vbCrLf & _
-                  "   WHERE codParinte = " & codStructuraInvestitie & " AND Nivel=" & 1010L
+                  "   WHERE codParinte = " & codStructuraInvestitie & " AND Nivel=" & enum_NivelStructuri.DevizGeneralPrintare
         ' Picks the Nivel 1010 child of the investment. Every tree, field and value load below is
         ' keyed on this code.
         codStructuraDF = utilDB.executeScalar(codeSQL, sqlConn)

@@ -204,7 +204,7 @@ Partial Public Class utilsRapoarte
         concat = "   SELECT codStructura " & vbNewLine & _
                     "   FROM Structura " & vbNewLine & _
                     "   WHERE codParinte = " & codStructuraInvestitie & " AND " & _
-                    "Nivel=" & 1010L
+                    "Nivel=" & enum_NivelStructuri.DevizGeneralPrintare
         codVC = CLng(utilDB.executeScalar(concat, cn))
 
         'preiau arborele

@@ -397,13 +397,13 @@ Partial Public Class utilsRapoarte
         strSQL = " SELECT count(codStructura) " & _
             " FROM Structura " & _
             " WHERE codParinte = " & codStructuraInvestitie & _
-            " AND Nivel=" & 1010
+            " AND Nivel=" & enum_NivelStructuri.DevizGeneralPrintare
         nrDGprinci = CInt(utilDB.executeScalar(strSQL, cnSTRU))
 
         strSQL = " SELECT count(codStructura) " & _
             " FROM Structura " & _
             " WHERE codParinte = " & codStructuraInvestitie & _
-            " AND Nivel=" & 1004
+            " AND Nivel=" & enum_NivelStructuri.DevizGeneral
         nrDGcontractual = CInt(utilDB.executeScalar(strSQL, cnSTRU))
 
 
@@ -412,7 +412,7 @@ Partial Public Class utilsRapoarte
             strSQL = " SELECT codStructura " & _
              " FROM Structura " & _
              " WHERE codParinte = " & codStructuraInvestitie & _
-             " AND Nivel=" & 1010
+             " AND Nivel=" & enum_NivelStructuri.DevizGeneralPrintare
             codDGprintabil = CLng(utilDB.executeScalar(strSQL, cnSTRU))
             Return True
         End If
@@ -422,14 +422,14 @@ Partial Public Class utilsRapoarte
             strSQL = " SELECT codStructura " & _
             " FROM Structura " & _
             " WHERE codParinte = " & codStructuraInvestitie & _
-            " AND Nivel=" & 1004
+            " AND Nivel=" & enum_NivelStructuri.DevizGeneral
             codDGprintabil = CLng(utilDB.executeScalar(strSQL, cnSTRU))
 
             ' Promoting the contractual summary to level 1010 is written to the database, so later
             ' calls find it through the first branch and this branch runs at most once per
             ' investment.
             strSQL = " UPDATE Structura " & _
-                        " SET Nivel=" & 1010 & _
+                        " SET Nivel=" & enum_NivelStructuri.DevizGeneralPrintare & _
                         " WHERE codStructura = " & codDGprintabil
             utilDB.executeNonQuery(strSQL, cnSTRU)
 

@@ -416,7 +416,7 @@ Partial Public Class utilsRapoarte
         ' Looks up the general-estimate structure as the child of the investment with Nivel 1010.
         Dim sql As String = "   SELECT codStructura " & vbCrLf &
                             "   FROM Structura " & vbCrLf &
-                            "   WHERE codParinte = " & codStructuraInvestitie & " AND Nivel=" & 1010
+                            "   WHERE codParinte = " & codStructuraInvestitie & " AND Nivel=" & enum_NivelStructuri.DevizGeneralPrintare
 
         codStructuraDG = CStr(GarneTo.Utilitare.utilDB.executeScalar(sql, conn))
 

@@ -223,7 +223,7 @@ Partial Public Class utilsRapoarte
         ' The code is a Long, so only digits are concatenated into the query text.
         Dim sel As String = "   SELECT codStructura " & vbNewLine & _
                             "   FROM Structura " & vbNewLine & _
-                            "   WHERE codParinte = " & codStructuraInvestitie & " AND Nivel=" & 1010
+                            "   WHERE codParinte = " & codStructuraInvestitie & " AND Nivel=" & enum_NivelStructuri.DevizGeneralPrintare
 
         cod = CType(GarneTo.Utilitare.utilDB.executeScalar(sel, cn), Long)
 

@@ -253,7 +253,7 @@ Partial Public Class utilsRapoarte
         'obtinere cod DevizGeneral pentru objectul curent
         Dim strSql As String = "   SELECT codStructura " & vbCrLf & _
                                "   FROM Structura " & vbCrLf & _
-                               "   WHERE codParinte = " & codStructuraInvestitie & " AND Nivel=" & 1010L
+                               "   WHERE codParinte = " & codStructuraInvestitie & " AND Nivel=" & enum_NivelStructuri.DevizGeneralPrintare
 
         ' Finds the general estimate as the child of the investment at Nivel 1010.
         codDevizGeneral = CLng(utilDB.executeScalar(strSql, conn))
