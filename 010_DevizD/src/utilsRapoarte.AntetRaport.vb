@@ -94,7 +94,7 @@ Partial Public Class utilsRapoarte
                                 text.Left += deplasareLeft
                                 CType(CType(obj, CrystalDecisions.CrystalReports.Engine.TextObject), CrystalDecisions.CrystalReports.Engine.ReportObject).Width = latimeInitiala
                             Case Else
-                                CType(obj, CrystalDecisions.CrystalReports.Engine.ReportObject).Left += deplasareLeft
+                                obj.Left += deplasareLeft
                         End Select
                     End If
                 Catch ex As Exception

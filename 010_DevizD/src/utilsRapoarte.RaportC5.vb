@@ -33,7 +33,7 @@ Partial Public Class utilsRapoarte
             ' Uses the name of the type as requested, before any switch to a _Rot type, plus "D"
             ' when settlement codes are present. For example, C5 with settlement codes gives
             ' "C5D".
-            rorb.RaportDeschis = CType(tip, tipRaportC5).ToString & IIf(_coduriDecont.Length > 0, "D", "").ToString
+            rorb.RaportDeschis = tip.ToString & IIf(_coduriDecont.Length > 0, "D", "").ToString
             ' Defaults the shown title to the opened name. Only the rounded branch replaces it.
             rorb.TitluRaportC5RotAfisat = rorb.RaportDeschis
 

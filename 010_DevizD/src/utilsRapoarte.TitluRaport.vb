@@ -511,8 +511,8 @@ Partial Public Class utilsRapoarte
 			lnID1.Bottom = lnID1.Top
 			' The divider sits between slot 1's end and slot 2's start at w1 + 60. Likewise, w1 +
 			' w2 + 75 falls between slot 2 and slot 3 at w1 + w2 + 100.
-			lnID1.Right = CInt(dimensiuneText1) + 45
-			lnID1.Left = CInt(dimensiuneText1) + 45
+			lnID1.Right = dimensiuneText1 + 45
+			lnID1.Left = dimensiuneText1 + 45
 			lnID1.Bottom = topBottom
 			lnID1.LineStyle = stilLinie
 		Else
@@ -522,8 +522,8 @@ Partial Public Class utilsRapoarte
 		If dimensiuneText2 > 0 Then
 			topBottom = lnID2.Bottom
 			lnID2.Bottom = lnID2.Top
-			lnID2.Right = CInt(dimensiuneText1) + CInt(dimensiuneText2) + 75
-			lnID2.Left = CInt(dimensiuneText1) + CInt(dimensiuneText2) + 75
+			lnID2.Right = dimensiuneText1 + dimensiuneText2 + 75
+			lnID2.Left = dimensiuneText1 + dimensiuneText2 + 75
 			lnID2.Bottom = topBottom
 			lnID2.LineStyle = stilLinie
 		Else
@@ -532,8 +532,8 @@ Partial Public Class utilsRapoarte
 		If dimensiuneText3 > 0 Then
 			topBottom = lnID3.Bottom
 			lnID3.Bottom = lnID3.Top
-			lnID3.Right = CInt(dimensiuneText1) + CInt(dimensiuneText2) + CInt(dimensiuneText3) + 135
-			lnID3.Left = CInt(dimensiuneText1) + CInt(dimensiuneText2) + CInt(dimensiuneText3) + 135
+			lnID3.Right = dimensiuneText1 + dimensiuneText2 + dimensiuneText3 + 135
+			lnID3.Left = dimensiuneText1 + dimensiuneText2 + dimensiuneText3 + 135
 			lnID3.Bottom = topBottom
 			lnID3.LineStyle = stilLinie
 		Else
