@@ -218,13 +218,11 @@ Partial Public Class updateDBClient
     End Sub
     Private Function executeNonQuery(ByVal sqlString As String) As Integer
         _cmm.CommandText = sqlString
-        Dim i As Integer = _cmm.ExecuteNonQuery
-        Return i
+        Return _cmm.ExecuteNonQuery
     End Function
     Private Function executeScalar(ByVal sqlString As String) As Object
         _cmm.CommandText = sqlString
-        Dim o As Object = _cmm.ExecuteScalar
-        Return o
+        Return _cmm.ExecuteScalar
     End Function
     Private Sub fillDataTable(ByVal sqls As String, ByRef dt As DataTable)
         _cmm.CommandText = sqls

@@ -89,9 +89,7 @@ Partial Public Class utilsRapoarte
             ' Availability depends only on Tabel_C1 having rows. This report gets no orientation,
             ' colour or font formatting and no data source here.
             If _DSRap.Tabel_C1.Count > 0 Then
-                Dim rpt As crr6ISC
-                rpt = New crr6ISC
-                Return rpt
+                Return New crr6ISC
             Else
                 Return Nothing
             End If
