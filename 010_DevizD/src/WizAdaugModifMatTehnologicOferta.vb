@@ -912,10 +912,10 @@ Public Class WizAdaugModifMatTehnologicOferta
 
     Private Sub btnUMnoua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUMnoua.Click
         '    Purpose:	Verifica daca se poate adauga UM noua. Daca da, intreaba adaugarea UM noua si o insereaza in tabela specifica.
-        Dim frm2 As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.UM, False)
+        Dim dlgUM As New frmComponenteAnexe(frmComponenteAnexe.PaginaInitiala.UM, False)
         ' The unit list is reloaded whatever the dialog returned. Refilling the same table keeps
         ' the combo bound to it.
-        frm2.ShowDialog()
+        dlgUM.ShowDialog()
         'se incarca lista denumirilor UM
         Dim da As SqlDataAdapter
         Dim strSql As String = ""

@@ -14,7 +14,7 @@ Partial Public Class updateDBClient
     ''' this session starts from.
     ''' </summary>
     Private Sub sesiunea_000_0037____000_0038_Galrilor_SProcs_IndexarePreturiRefTransport()
-        Dim tmp As String
+        Dim scriptProcedura As String
 
         ' Inserts one lei price per transport at the month's prefix, using the code-0 indices.
         ' @Data is cut to the first of its month, so the DATEDIFF(day, ...) = 0 lookups match only
@@ -25,7 +25,7 @@ Partial Public Class updateDBClient
         ' running it twice for a month adds a second set of rows. New keys follow the largest key
         ' above 50000000, or start at 50000001 when there is none. With a largest key of 50000120
         ' and three transports, the rows get 50000121 to 50000123 in codTransport order.
-        tmp = "CREATE PROCEDURE [dbo].[indexarePreturiReferintaTransport]  " & vbCrLf & _
+        scriptProcedura = "CREATE PROCEDURE [dbo].[indexarePreturiReferintaTransport]  " & vbCrLf & _
               "	@Data datetime  " & vbCrLf & _
               "AS  " & vbCrLf & _
               "BEGIN  " & vbCrLf & _
@@ -80,7 +80,7 @@ Partial Public Class updateDBClient
               "		  " & vbCrLf & _
               "END  "
         ' Each call overwrites _NrLiniiAfectate, so only the last script's result is left in it.
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
 
         ' Copies euro transport prices from the prefix stored in Versiune.PrefixPretRef to the
@@ -88,7 +88,7 @@ Partial Public Class updateDBClient
         ' prefix takes that price and is marked 'euro'. It only updates rows already at the new
         ' prefix, so it has effect after indexarePreturiReferintaTransport has inserted them for
         ' the same month.
-        tmp = "CREATE PROCEDURE [dbo].[scrierePreturiReferintaValutaTransport]  " & vbCrLf & _
+        scriptProcedura = "CREATE PROCEDURE [dbo].[scrierePreturiReferintaValutaTransport]  " & vbCrLf & _
               "	@Data datetime  " & vbCrLf & _
               "AS  " & vbCrLf & _
               "BEGIN  " & vbCrLf & _
@@ -117,9 +117,9 @@ Partial Public Class updateDBClient
               "			PretTransport.codTransport = PU.codTransport  " & vbCrLf & _
               "       WHERE IndexPretReferinta = @prefixNou	 " & vbCrLf & _
               "END  "
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
-        tmp = "ALTER PROCEDURE [dbo].[reindexarePreturiReferintaPastrareBP] " & vbCrLf & _
+        scriptProcedura = "ALTER PROCEDURE [dbo].[reindexarePreturiReferintaPastrareBP] " & vbCrLf & _
               "	@Data datetime, " & vbCrLf & _
               "	@codCAEN int " & vbCrLf & _
               "AS" & vbCrLf & _
@@ -335,10 +335,10 @@ Partial Public Class updateDBClient
               "	END " & vbCrLf & _
               "	 " & vbCrLf & _
               "END"
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
 
-        tmp = "ALTER PROCEDURE [dbo].[scrierePreturiReferintaValutaReindexarePastrareBP]  " & vbCrLf & _
+        scriptProcedura = "ALTER PROCEDURE [dbo].[scrierePreturiReferintaValutaReindexarePastrareBP]  " & vbCrLf & _
               "	@Data datetime, " & vbCrLf & _
               "	@codCAEN int " & vbCrLf & _
               "AS" & vbCrLf & _
@@ -475,14 +475,14 @@ Partial Public Class updateDBClient
               "	  " & vbCrLf & _
               "  " & vbCrLf & _
               "END"
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
 
         ' Same lookback and branch choice as scrierePreturiReferintaValutaReindexarePastrareBP.
         ' The difference is that old euro rows are copied whether or not they are linked as base
         ' prices. There is no branch for code 0, so transport rows are not touched by this
         ' procedure.
-        tmp = "ALTER PROCEDURE [dbo].[scrierePreturiReferintaValutaReindexareSuprascriereBP]  " & vbCrLf & _
+        scriptProcedura = "ALTER PROCEDURE [dbo].[scrierePreturiReferintaValutaReindexareSuprascriereBP]  " & vbCrLf & _
               "	@Data datetime, " & vbCrLf & _
               "	@codCAEN int " & vbCrLf & _
               "AS" & vbCrLf & _
@@ -593,14 +593,14 @@ Partial Public Class updateDBClient
               "	  " & vbCrLf & _
               "  " & vbCrLf & _
               "END"
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
         ' Same steps as reindexarePreturiReferintaPastrareBP, except that each branch deletes
         ' every row at the prefix for its items, base-price links included, and reinserts every
         ' item. Repeating it for a month therefore replaces the previous run's rows for those
         ' items rather than adding to them. Utilaj rows of the other Tip, and rows at other
         ' prefixes, are left alone.
-        tmp = "ALTER PROCEDURE [dbo].[reindexarePreturiReferintaSuprascriereBP] " & vbCrLf & _
+        scriptProcedura = "ALTER PROCEDURE [dbo].[reindexarePreturiReferintaSuprascriereBP] " & vbCrLf & _
               "	@Data datetime, " & vbCrLf & _
               "	@codCAEN int " & vbCrLf & _
               "AS" & vbCrLf & _
@@ -790,7 +790,7 @@ Partial Public Class updateDBClient
               "	END " & vbCrLf & _
               "	 " & vbCrLf & _
               "END"
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
         ' Reindexes all transport prices for the month with the code-0 indices, keeping base
         ' prices. The delete keeps any row whose key appears anywhere in Link_BazaPret_Transport;
@@ -798,7 +798,7 @@ Partial Public Class updateDBClient
         ' prefix are inserted. If the month has no IndiceCAEN row, @prefixNou is NULL. The delete
         ' then matches nothing, the NOT IN subquery is empty, and every transport is inserted with
         ' a NULL prefix.
-        tmp = "CREATE PROCEDURE [dbo].[reindexareTotPreturiReferintaTransportPastrareBP]  " & vbCrLf & _
+        scriptProcedura = "CREATE PROCEDURE [dbo].[reindexareTotPreturiReferintaTransportPastrareBP]  " & vbCrLf & _
               "	@Data datetime  " & vbCrLf & _
               "AS" & vbCrLf & _
               "BEGIN  " & vbCrLf & _
@@ -852,7 +852,7 @@ Partial Public Class updateDBClient
               "  " & vbCrLf & _
               "	  " & vbCrLf & _
               "END"
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
 
         ' Copies transport euro prices from an earlier month, skipping old rows linked as base
@@ -860,7 +860,7 @@ Partial Public Class updateDBClient
         ' the per-code procedures, which counts PretMaterialOferta rows. A month therefore
         ' qualifies here by its material prices. If no month qualifies, nothing is updated.
         ' @prefixNou is taken from any one of the month's IndiceCAEN rows.
-        tmp = "CREATE PROCEDURE [dbo].[rescriereTotPreturiReferintaValutaTransportPastrareBP]  " & vbCrLf & _
+        scriptProcedura = "CREATE PROCEDURE [dbo].[rescriereTotPreturiReferintaValutaTransportPastrareBP]  " & vbCrLf & _
               "	@Data datetime  " & vbCrLf & _
               "AS" & vbCrLf & _
               "BEGIN  " & vbCrLf & _
@@ -919,13 +919,13 @@ Partial Public Class updateDBClient
               "	END " & vbCrLf & _
               " " & vbCrLf & _
               "END"
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
 
         ' Overwrite variant: deletes every transport row at the month's prefix, base prices
         ' included, and reinserts one row per transport priced with the code-0 factor. Keys are
         ' read after the delete, so they continue from the highest remaining key above 50000000.
-        tmp = "CREATE PROCEDURE [dbo].[reindexareTotPreturiReferintaTransportSuprascriereBP]  " & vbCrLf & _
+        scriptProcedura = "CREATE PROCEDURE [dbo].[reindexareTotPreturiReferintaTransportSuprascriereBP]  " & vbCrLf & _
               "	@Data datetime  " & vbCrLf & _
               "AS" & vbCrLf & _
               "BEGIN  " & vbCrLf & _
@@ -977,13 +977,13 @@ Partial Public Class updateDBClient
               "  " & vbCrLf & _
               "	  " & vbCrLf & _
               "END"
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
         ' Overwrite variant of the transport euro copy. The earlier month is the latest IndiceCAEN
         ' date before the month, with no row-count threshold, and every euro row at its prefix is
         ' copied. If there is no earlier date, the subquery gives NULL, @prefixVechi stays NULL,
         ' and nothing is updated.
-        tmp = "CREATE PROCEDURE [dbo].[rescriereTotPreturiReferintaValutaTransportSuprascriereBP]  " & vbCrLf & _
+        scriptProcedura = "CREATE PROCEDURE [dbo].[rescriereTotPreturiReferintaValutaTransportSuprascriereBP]  " & vbCrLf & _
               "	@Data datetime  " & vbCrLf & _
               "AS" & vbCrLf & _
               "BEGIN  " & vbCrLf & _
@@ -1023,7 +1023,7 @@ Partial Public Class updateDBClient
               "	END " & vbCrLf & _
               " " & vbCrLf & _
               "END"
-        _NrLiniiAfectate = executeNonQuery(tmp)
+        _NrLiniiAfectate = executeNonQuery(scriptProcedura)
 
 
     End Sub

@@ -177,7 +177,7 @@ Partial Public Class updateDBClient
 
     End Function
     Private Sub sesiunea_104_0000____104_0001_Gaby_AdaugareNiveleRecapitulatie()
-        Dim sql0 As String = "" & vbCrLf & _
+        Dim coloaneAdaugate As String = "" & vbCrLf & _
         "       ADD TotalIndiciGreutateMaterial_4 FLOAT" & vbCrLf & _
         "         , TotalIndiciGreutateMaterial_5 FLOAT" & vbCrLf & _
         "         , TotalIndiciOreManopera_4 FLOAT" & vbCrLf & _
@@ -190,11 +190,11 @@ Partial Public Class updateDBClient
         "         , TotalIndiciUtilaj_5 FLOAT" & vbCrLf & _
         "         , TotalIndiciTransport_4 FLOAT" & vbCrLf & _
         "         , TotalIndiciTransport_5 FLOAT"
-        ' sql0 starts with a line break, so each ALTER TABLE reads "ALTER TABLE Recapitulatie"
+        ' coloaneAdaugate starts with a line break, so each ALTER TABLE reads "ALTER TABLE Recapitulatie"
         ' followed by the ADD list. Both tables get the identical twelve FLOAT columns, and the
         ' ALTER fails if any of them already exists.
-        _NrLiniiAfectate = executeNonQuery("ALTER TABLE Recapitulatie" & sql0)
-        _NrLiniiAfectate = executeNonQuery("ALTER TABLE RecapitulatieDecont" & sql0)
+        _NrLiniiAfectate = executeNonQuery("ALTER TABLE Recapitulatie" & coloaneAdaugate)
+        _NrLiniiAfectate = executeNonQuery("ALTER TABLE RecapitulatieDecont" & coloaneAdaugate)
     End Sub
     Private Sub sesiunea_104_0001____104_0002_Gaby_AdaugareFisiereLaOferte()
         Dim sql As String

@@ -292,9 +292,9 @@ Partial Public Class updateDBClient
 
         ' Column lists are read once, before any copying. table_name is lower-cased so the
         ' dtSchema.Select filters below match.
-        For Each str1 As String In ListaTabeleLink
+        For Each numeTabelaLink As String In ListaTabeleLink
             Dim numeColoana As String = "codDecont"
-            Dim numeTabela As String = str1
+            Dim numeTabela As String = numeTabelaLink
 
             sSql = "   SELECT lower(table_name) AS table_name, column_name " & vbCrLf & _
                 "   FROM Information_schema.columns " & vbCrLf & _

@@ -429,7 +429,7 @@ Partial Public Class updateDBClient
     ''' <remarks></remarks>
     Private Sub sesiunea_419_0000____419_0001_Garvaza_ModificCAEN()
 
-        Dim cmm2 As Data.SqlClient.SqlDataAdapter = New Data.SqlClient.SqlDataAdapter
+        Dim daCAEN As Data.SqlClient.SqlDataAdapter = New Data.SqlClient.SqlDataAdapter
         Dim dtCAENDisc As dsUpdate.CAENDataTable
         Dim dtCAENNou As dsUpdate.CAENDataTable
 
@@ -451,12 +451,12 @@ Partial Public Class updateDBClient
 
         ' Reuses the shared command. Its CommandText is replaced here and again for the update and
         ' the insert.
-        cmm2.SelectCommand = _cmm
-        cmm2.SelectCommand.CommandText = "SELECT * FROM CAEN"
+        daCAEN.SelectCommand = _cmm
+        daCAEN.SelectCommand.CommandText = "SELECT * FROM CAEN"
 
         ' This is a snapshot of CAEN taken before any change. The delete, update and insert passes
         ' all compare against it, not against the live table.
-        cmm2.Fill(dtCAENDisc)
+        daCAEN.Fill(dtCAENDisc)
 
         ' Rows read from XML start as Added. Marking them all Unchanged lets only the rows flagged
         ' below with SetModified or SetAdded be sent by Update, and SetModified and SetAdded work
@@ -486,14 +486,14 @@ Partial Public Class updateDBClient
         strQuery = "ALTER TABLE [dbo].[CAEN] ADD [05-10] float NULL"
         Me.executeNonQuery(strQuery)
 
-        cmm2 = New Data.SqlClient.SqlDataAdapter
+        daCAEN = New Data.SqlClient.SqlDataAdapter
 
         ' Parameters left from earlier uses of the shared command would otherwise clash with the
         ' names added below.
         _cmm.Parameters.Clear()
 
-        cmm2.UpdateCommand = _cmm
-        cmm2.UpdateCommand.CommandText = " UPDATE CAEN " & _
+        daCAEN.UpdateCommand = _cmm
+        daCAEN.UpdateCommand.CommandText = " UPDATE CAEN " & _
                                         " SET      [90-92]=@9092, " & _
                                         "    [92-97]=@9297, " & _
                                         "    [97-2000]=@972000, " & _
@@ -504,17 +504,17 @@ Partial Public Class updateDBClient
                                         " WHERE codCAEN=@codCAEN"
         ' Each source column name maps a parameter to the XML column of the same name, such as
         ' "90-92".
-        cmm2.UpdateCommand.Parameters.Add("@codCAEN", SqlDbType.BigInt, 0, "codCAEN")
-        cmm2.UpdateCommand.Parameters.Add("@9092", SqlDbType.Float, 0, "90-92")
-        cmm2.UpdateCommand.Parameters.Add("@9297", SqlDbType.Float, 0, "92-97")
-        cmm2.UpdateCommand.Parameters.Add("@972000", SqlDbType.Float, 0, "97-2000")
-        cmm2.UpdateCommand.Parameters.Add("@0005", SqlDbType.Float, 0, "00-05")
-        cmm2.UpdateCommand.Parameters.Add("@0510", SqlDbType.Float, 0, "05-10")
-        cmm2.UpdateCommand.Parameters.Add("@Denumire", SqlDbType.VarChar, 255, "Denumire")
-        cmm2.UpdateCommand.Parameters.Add("@CuvantCheie", SqlDbType.VarChar, 255, "CuvantCheie")
+        daCAEN.UpdateCommand.Parameters.Add("@codCAEN", SqlDbType.BigInt, 0, "codCAEN")
+        daCAEN.UpdateCommand.Parameters.Add("@9092", SqlDbType.Float, 0, "90-92")
+        daCAEN.UpdateCommand.Parameters.Add("@9297", SqlDbType.Float, 0, "92-97")
+        daCAEN.UpdateCommand.Parameters.Add("@972000", SqlDbType.Float, 0, "97-2000")
+        daCAEN.UpdateCommand.Parameters.Add("@0005", SqlDbType.Float, 0, "00-05")
+        daCAEN.UpdateCommand.Parameters.Add("@0510", SqlDbType.Float, 0, "05-10")
+        daCAEN.UpdateCommand.Parameters.Add("@Denumire", SqlDbType.VarChar, 255, "Denumire")
+        daCAEN.UpdateCommand.Parameters.Add("@CuvantCheie", SqlDbType.VarChar, 255, "CuvantCheie")
         ' Only Modified rows are sent. No row is Added at this point, so the adapter needs no
         ' InsertCommand.
-        cmm2.Update(dtCAENNou)
+        daCAEN.Update(dtCAENNou)
         ' Clears the update parameters so the same command can take the insert parameters.
         _cmm.Parameters.Clear()
 
@@ -528,21 +528,21 @@ Partial Public Class updateDBClient
             End If
         Next
 
-        cmm2 = New Data.SqlClient.SqlDataAdapter
-        cmm2.InsertCommand = _cmm
-        cmm2.InsertCommand.CommandText = " INSERT INTO CAEN (codCAEN,[90-92],[92-97],[97-2000],[00-05],[05-10], Denumire, CuvantCheie) " & _
+        daCAEN = New Data.SqlClient.SqlDataAdapter
+        daCAEN.InsertCommand = _cmm
+        daCAEN.InsertCommand.CommandText = " INSERT INTO CAEN (codCAEN,[90-92],[92-97],[97-2000],[00-05],[05-10], Denumire, CuvantCheie) " & _
                                         " VALUES (@codCAEN, @9092, @9297, @972000, @0005, @0510, @Denumire, @CuvantCheie) "
 
-        cmm2.InsertCommand.Parameters.Add("@codCAEN", SqlDbType.BigInt, 0, "codCAEN")
-        cmm2.InsertCommand.Parameters.Add("@9092", SqlDbType.Float, 0, "90-92")
-        cmm2.InsertCommand.Parameters.Add("@9297", SqlDbType.Float, 0, "92-97")
-        cmm2.InsertCommand.Parameters.Add("@972000", SqlDbType.Float, 0, "97-2000")
-        cmm2.InsertCommand.Parameters.Add("@0005", SqlDbType.Float, 0, "00-05")
-        cmm2.InsertCommand.Parameters.Add("@0510", SqlDbType.Float, 0, "05-10")
-        cmm2.InsertCommand.Parameters.Add("@Denumire", SqlDbType.VarChar, 255, "Denumire")
-        cmm2.InsertCommand.Parameters.Add("@CuvantCheie", SqlDbType.VarChar, 255, "CuvantCheie")
+        daCAEN.InsertCommand.Parameters.Add("@codCAEN", SqlDbType.BigInt, 0, "codCAEN")
+        daCAEN.InsertCommand.Parameters.Add("@9092", SqlDbType.Float, 0, "90-92")
+        daCAEN.InsertCommand.Parameters.Add("@9297", SqlDbType.Float, 0, "92-97")
+        daCAEN.InsertCommand.Parameters.Add("@972000", SqlDbType.Float, 0, "97-2000")
+        daCAEN.InsertCommand.Parameters.Add("@0005", SqlDbType.Float, 0, "00-05")
+        daCAEN.InsertCommand.Parameters.Add("@0510", SqlDbType.Float, 0, "05-10")
+        daCAEN.InsertCommand.Parameters.Add("@Denumire", SqlDbType.VarChar, 255, "Denumire")
+        daCAEN.InsertCommand.Parameters.Add("@CuvantCheie", SqlDbType.VarChar, 255, "CuvantCheie")
         ' Only the rows marked Added above are sent.
-        cmm2.Update(dtCAENNou)
+        daCAEN.Update(dtCAENNou)
         _cmm.Parameters.Clear()
 
     End Sub

@@ -15,38 +15,38 @@ Partial Public Class utilsRapoarte
     Private Sub formatsectiuneRaport(ByRef sectiune As CrystalDecisions.CrystalReports.Engine.Section, ByVal diferentaLRLandscape As Integer)
         Dim o As CrystalDecisions.CrystalReports.Engine.ReportObject
         For Each o In sectiune.ReportObjects
-            Dim obj As CrystalDecisions.CrystalReports.Engine.ReportObject = o
+            Dim obiectRaport As CrystalDecisions.CrystalReports.Engine.ReportObject = o
             ' Layout is driven by object names. "right" objects grow to the right by the
             ' landscape difference, and "left" objects move right by it. A name containing
             ' both gets both.
-            If obj.Name.Contains("right") Or obj.Name.Contains("left") Then
+            If obiectRaport.Name.Contains("right") Or obiectRaport.Name.Contains("left") Then
                 Try
-                    If obj.Name.Contains("right") Then
-                        Select Case obj.Kind
+                    If obiectRaport.Name.Contains("right") Then
+                        Select Case obiectRaport.Kind
                             Case CrystalDecisions.Shared.ReportObjectKind.BoxObject
-                                Dim caseta As CrystalDecisions.CrystalReports.Engine.BoxObject = obj
+                                Dim caseta As CrystalDecisions.CrystalReports.Engine.BoxObject = obiectRaport
                                 caseta.Right += diferentaLRLandscape
                             Case CrystalDecisions.Shared.ReportObjectKind.TextObject
-                                Dim text As CrystalDecisions.CrystalReports.Engine.TextObject = obj
-                                text.Width += diferentaLRLandscape
+                                Dim obiectText As CrystalDecisions.CrystalReports.Engine.TextObject = obiectRaport
+                                obiectText.Width += diferentaLRLandscape
                             Case CrystalDecisions.Shared.ReportObjectKind.LineObject
-                                Dim linie As CrystalDecisions.CrystalReports.Engine.LineObject = obj
+                                Dim linie As CrystalDecisions.CrystalReports.Engine.LineObject = obiectRaport
                                 linie.Right += diferentaLRLandscape
                             Case CrystalDecisions.Shared.ReportObjectKind.FieldObject
-                                Dim Field As CrystalDecisions.CrystalReports.Engine.FieldObject = obj
+                                Dim Field As CrystalDecisions.CrystalReports.Engine.FieldObject = obiectRaport
                                 Field.Width += diferentaLRLandscape
                             Case Else
                                 ' An object kind with no resize rule is reported by its kind
                                 ' name and left unchanged.
-                                MessageBox.Show(obj.Kind.ToString())
+                                MessageBox.Show(obiectRaport.Kind.ToString())
                         End Select
                     End If
 
-                    If obj.Name.Contains("left") Then
-                        Dim nameObj As String = obj.Name
+                    If obiectRaport.Name.Contains("left") Then
+                        Dim nameObj As String = obiectRaport.Name
                         Dim nrElemente As Integer = 1
                         Dim impartire As Integer = 1
-                        Dim latimeInitiala As Integer = obj.Width
+                        Dim latimeInitiala As Integer = obiectRaport.Width
                         Dim deplasareLeft As Integer = diferentaLRLandscape
 
                         ' Two digits after "left" split the extra width into columns: the
@@ -54,9 +54,9 @@ Partial Public Class utilsRapoarte
                         ' column. Example: a difference of 300 and the name "left32" give a
                         ' width of 300 / 3 = 100 and a shift of 100 * (2 - 1) = 100. A zero
                         ' count, or a missing second digit, throws and ends in the red border.
-                        If obj.Name.IndexOf("left") + "left".Length < obj.Name.Length AndAlso (IsNumeric(obj.Name.Substring(obj.Name.IndexOf("left") + "left".Length, 1))) Then
-                            nrElemente = CInt(obj.Name.Substring(obj.Name.IndexOf("left") + "left".Length, 1))
-                            impartire = CInt(obj.Name.Substring(obj.Name.IndexOf("left") + "left".Length + 1, 1))
+                        If obiectRaport.Name.IndexOf("left") + "left".Length < obiectRaport.Name.Length AndAlso (IsNumeric(obiectRaport.Name.Substring(obiectRaport.Name.IndexOf("left") + "left".Length, 1))) Then
+                            nrElemente = CInt(obiectRaport.Name.Substring(obiectRaport.Name.IndexOf("left") + "left".Length, 1))
+                            impartire = CInt(obiectRaport.Name.Substring(obiectRaport.Name.IndexOf("left") + "left".Length + 1, 1))
                             ' "/" yields a Double, which is rounded back to Integer on
                             ' assignment. With no digits, the object keeps its width and moves
                             ' by the whole difference.
@@ -64,9 +64,9 @@ Partial Public Class utilsRapoarte
                             deplasareLeft = latimeInitiala * (impartire - 1)
                         End If
 
-                        Select Case obj.Kind
+                        Select Case obiectRaport.Kind
                             Case CrystalDecisions.Shared.ReportObjectKind.LineObject
-                                Dim linie As CrystalDecisions.CrystalReports.Engine.LineObject = obj
+                                Dim linie As CrystalDecisions.CrystalReports.Engine.LineObject = obiectRaport
                                 ' A vertical line (Right = Left) is moved with Bottom
                                 ' collapsed to Top. The saved Bottom and LineStyle are put
                                 ' back afterwards, so it keeps its height and style at the new
@@ -84,24 +84,24 @@ Partial Public Class utilsRapoarte
                                 End If
 
                             Case CrystalDecisions.Shared.ReportObjectKind.FieldObject
-                                Dim Field As CrystalDecisions.CrystalReports.Engine.FieldObject = obj
+                                Dim Field As CrystalDecisions.CrystalReports.Engine.FieldObject = obiectRaport
                                 Field.Left += deplasareLeft
                                 ' With column digits, the width becomes the column share of
                                 ' the difference, not the old width plus that share.
-                                CType(CType(obj, CrystalDecisions.CrystalReports.Engine.FieldObject), CrystalDecisions.CrystalReports.Engine.ReportObject).Width = latimeInitiala
+                                CType(CType(obiectRaport, CrystalDecisions.CrystalReports.Engine.FieldObject), CrystalDecisions.CrystalReports.Engine.ReportObject).Width = latimeInitiala
                             Case CrystalDecisions.Shared.ReportObjectKind.TextObject
-                                Dim text As CrystalDecisions.CrystalReports.Engine.TextObject = obj
-                                text.Left += deplasareLeft
-                                CType(CType(obj, CrystalDecisions.CrystalReports.Engine.TextObject), CrystalDecisions.CrystalReports.Engine.ReportObject).Width = latimeInitiala
+                                Dim obiectText As CrystalDecisions.CrystalReports.Engine.TextObject = obiectRaport
+                                obiectText.Left += deplasareLeft
+                                CType(CType(obiectRaport, CrystalDecisions.CrystalReports.Engine.TextObject), CrystalDecisions.CrystalReports.Engine.ReportObject).Width = latimeInitiala
                             Case Else
-                                obj.Left += deplasareLeft
+                                obiectRaport.Left += deplasareLeft
                         End Select
                     End If
                 Catch ex As Exception
                     ' Any object that fails to resize or move is marked with a red border
                     ' instead of stopping the report. A failure in the "right" step also skips
                     ' the "left" step for that object.
-                    obj.Border.BorderColor = Color.Red
+                    obiectRaport.Border.BorderColor = Color.Red
                 End Try
             End If
         Next

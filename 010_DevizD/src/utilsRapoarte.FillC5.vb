@@ -77,7 +77,7 @@ Partial Public Class utilsRapoarte
                                                             "		   AND L_D_GRD.codDecont IN (" & _coduriDecont & ")"
 
 
-                    Dim obj = utilDB.executeNonQuery(sqlCmdUpdateCantDecont, coneækt, tran)
+                    Dim nrRanduriActualizate = utilDB.executeNonQuery(sqlCmdUpdateCantDecont, coneækt, tran)
                     ' This pass joins on codParinte rather than codGrupResursa, so it flags parent
                     ' groups.
                     sqlCmdUpdateCantDecont = "   UPDATE L_D_GRD" & vbCrLf & _
@@ -93,7 +93,7 @@ Partial Public Class utilsRapoarte
                                             "		   AND L_D_GRD.codDecont IN (" & _coduriDecont & ")"
 
 
-                    obj = utilDB.executeNonQuery(sqlCmdUpdateCantDecont, coneækt, tran)
+                    nrRanduriActualizate = utilDB.executeNonQuery(sqlCmdUpdateCantDecont, coneækt, tran)
                 Next
 
 

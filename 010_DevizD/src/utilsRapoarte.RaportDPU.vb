@@ -42,10 +42,10 @@ Partial Public Class utilsRapoarte
         codCapitolID = Optim.getLongValue(utilDB.executeScalar("SELECT codStructura FROM Structura WHERE codStructura IN(" & coduriStructuriParinte & ") AND Nivel=" & 100L))
 
         '1. Query SQL - Legaturi Tabel Capitole - Devize
-        Dim str1 As String = UtilInv_2011.getSQLSFillInvestitiiGrid_2011_Investitie(codCapitolID, enum_TipFereastraInvestitii.Capitol)
+        Dim sqlsGridCapitol As String = UtilInv_2011.getSQLSFillInvestitiiGrid_2011_Investitie(codCapitolID, enum_TipFereastraInvestitii.Capitol)
         Dim da As New SqlDataAdapter(cm)
 
-        da.SelectCommand.CommandText = str1
+        da.SelectCommand.CommandText = sqlsGridCapitol
         Dim dtSDDLinii As New DSDateGrid.TreeViewSourceDataTable
 
         da.Fill(dtSDDLinii)
