@@ -21,20 +21,20 @@ Partial Public Class utilsRapoarte
 
         Dim da As SqlDataAdapter
         Dim cmd As SqlCommand
-        Dim coneækt As SqlConnection
+        Dim cnn As SqlConnection
         Dim codDeviz As String = ""
         Dim valCorpDeviz As Decimal
         ' codDeviz and _coduriDecont are comma-separated code lists spliced straight into IN(...)
         ' clauses, so a non-empty codDeviz is required for the SQL to parse.
         codDeviz = getCoduriDeviz()
-        coneækt = New SqlConnection(_DataBaseConnectionString)
-        coneækt.Open()
+        cnn = New SqlConnection(_DataBaseConnectionString)
+        cnn.Open()
         ' The transaction holds the scratch UPDATEs and recalculations. The SELECTs that follow
         ' must use the same connection and transaction to see those changes before the rollback
         ' discards them.
-        Dim tran As SqlTransaction = coneækt.BeginTransaction
-        cmd = New SqlCommand("", coneækt, tran)
-        cmd.CommandTimeout = coneækt.ConnectionTimeout
+        Dim tran As SqlTransaction = cnn.BeginTransaction
+        cmd = New SqlCommand("", cnn, tran)
+        cmd.CommandTimeout = cnn.ConnectionTimeout
         da = New SqlDataAdapter(cmd)
         valCorpDeviz = 0
         ' Invisible lines are hidden unless the stored setting equals the compared string.
@@ -52,11 +52,11 @@ Partial Public Class utilsRapoarte
                     linieOptiuni.Articole_Fara_Cantitate_Afisare = False
                 End If
                 utilCalculDecontDeviz.ModificCantitateDecont(_coduriDecont, codDeviz, "0", _
-                                                             utilCalculDecontDeviz.tipCantitateCalculDecont.Toate, coneækt, tran)
+                                                             utilCalculDecontDeviz.tipCantitateCalculDecont.Toate, cnn, tran)
                 ' Each quantity column is flagged in two passes. The first pass flags groups whose
                 ' own resource links hold a quantity. The second flags the parent groups of those
                 ' groups, so a parent shows whenever one of its children does.
-                For Each tipCantitateString In getColoaneCantitati(coneækt, tran, linieOptiuni, _codStructura)
+                For Each tipCantitateString In getColoaneCantitati(cnn, tran, linieOptiuni, _codStructura)
                     For Each codDecont In _coduriDecont.Split(","c)
                         ' CLng requires every item of _coduriDecont to be numeric, and a
                         ' non-numeric item throws.
@@ -77,7 +77,7 @@ Partial Public Class utilsRapoarte
                                                             "		   AND L_D_GRD.codDecont IN (" & _coduriDecont & ")"
 
 
-                    Dim nrRanduriActualizate = utilDB.executeNonQuery(sqlCmdUpdateCantDecont, coneækt, tran)
+                    Dim nrRanduriActualizate = utilDB.executeNonQuery(sqlCmdUpdateCantDecont, cnn, tran)
                     ' This pass joins on codParinte rather than codGrupResursa, so it flags parent
                     ' groups.
                     sqlCmdUpdateCantDecont = "   UPDATE L_D_GRD" & vbCrLf & _
@@ -93,22 +93,22 @@ Partial Public Class utilsRapoarte
                                             "		   AND L_D_GRD.codDecont IN (" & _coduriDecont & ")"
 
 
-                    nrRanduriActualizate = utilDB.executeNonQuery(sqlCmdUpdateCantDecont, coneækt, tran)
+                    nrRanduriActualizate = utilDB.executeNonQuery(sqlCmdUpdateCantDecont, cnn, tran)
                 Next
 
 
                 ' With several statements, the highest TipDecont decides. Type 1 calculates with
                 ' real prices and every other type with offer prices.
-                Dim tipDecont As Long = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(TipDecont) FROM Decont WHERE codDecont IN(" & _coduriDecont & ")", coneækt, tran))
+                Dim tipDecont As Long = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(TipDecont) FROM Decont WHERE codDecont IN(" & _coduriDecont & ")", cnn, tran))
                 If tipDecont = 1 Then '#Decont Furnizori.
-                    utilCalculDecontDeviz.CalculareDeconturi(coneækt, tran, _coduriDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Real, False)
+                    utilCalculDecontDeviz.CalculareDeconturi(cnn, tran, _coduriDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Real, False)
                 Else
-                    utilCalculDecontDeviz.CalculareDeconturi(coneækt, tran, _coduriDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Ofertare, False)
+                    utilCalculDecontDeviz.CalculareDeconturi(cnn, tran, _coduriDecont, utilCalculDecontDeviz.tipPreturiCalculDecont.Ofertare, False)
                 End If
 
-                For Each tipCantitateString In getColoaneCantitati(coneækt, tran, linieOptiuni, _codStructura)
+                For Each tipCantitateString In getColoaneCantitati(cnn, tran, linieOptiuni, _codStructura)
                     utilCalculDecontDeviz.ModificCantitateDecont(_coduriDecont, codDeviz, tipCantitateString.ToString, _
-                                                                 utilCalculDecontDeviz.tipCantitateCalculDecont.Toate, coneækt, tran)
+                                                                 utilCalculDecontDeviz.tipCantitateCalculDecont.Toate, cnn, tran)
 
                     ' The Cantitate column keeps rows where Ad_0 is nonzero. The other columns
                     ' keep rows where Ofe_0 is nonzero.
@@ -135,7 +135,7 @@ Partial Public Class utilsRapoarte
                     ' Only types 2 and 4 switch to settlement prices. Type 3 and all other types
                     ' stay on offer prices, and the Cantitate column always uses settlement
                     ' prices.
-                    Dim tipDecont2 As Long = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(TipDecont) FROM Decont WHERE codDecont IN(" & _coduriDecont & ")", coneækt, tran))
+                    Dim tipDecont2 As Long = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(TipDecont) FROM Decont WHERE codDecont IN(" & _coduriDecont & ")", cnn, tran))
                     If tipDecont2 <= 4 AndAlso tipDecont2 >= 2 Then
                         Select Case tipDecont2
                             Case 2, 4
@@ -146,7 +146,7 @@ Partial Public Class utilsRapoarte
                         tipPret = "Decontare"
                     End If
                     ' Prices are set inside the transaction before this column's Fill.
-                    utilEdDev.ModifPrDec(coneækt, tran, _coduriDecont.ToString, codDeviz.ToString, tipPret, "")
+                    utilEdDev.ModifPrDec(cnn, tran, _coduriDecont.ToString, codDeviz.ToString, tipPret, "")
                     If toate_liniile Then
                         _DSRap.tmpCorpDeviz.Clear()
                         da.Fill(_DSRap.tmpCorpDeviz)
@@ -237,7 +237,7 @@ Partial Public Class utilsRapoarte
             End If
             utilEdDev.SetExpressionsCorpDeviz(Not _coduriDecont = "", _DSRap.tmpCorpDeviz, linieOptiuni.Moneda_Tip, cursMoneda, "0", _
                                                              detalii_calcul, pozitie_in_reteta, pozitie_resursa_explicitata, _
-                                              getColoaneCantitati(coneækt, tran, linieOptiuni, _codStructura), _
+                                              getColoaneCantitati(cnn, tran, linieOptiuni, _codStructura), _
                                               _CalculRotunjit, linieOptiuni.CalculRotunjitNC, False, _
                                               linieOptiuni.Numar_zecimale_afisat_Cantitate, _
                                               linieOptiuni.Numar_zecimale_afisat_Pret_unitar, _
@@ -307,7 +307,7 @@ Partial Public Class utilsRapoarte
                     DevizRow.CheltDirManopera = 0
                     DevizRow.CheltDirUtilaj = 0
                     DevizRow.CheltDirTransport = 0
-                    For Each tipCantitateString In getColoaneCantitati(coneækt, tran, linieOptiuni, _codStructura)
+                    For Each tipCantitateString In getColoaneCantitati(cnn, tran, linieOptiuni, _codStructura)
                         DevizRow.CheltDirMaterial += Optim.getDecimalValue(DevizRow(tipCantitateString.ToString + "CheltDirMaterial"))
                         DevizRow.CheltDirManopera += Optim.getDecimalValue(DevizRow(tipCantitateString.ToString + "CheltDirManopera"))
                         DevizRow.CheltDirUtilaj += Optim.getDecimalValue(DevizRow(tipCantitateString.ToString + "CheltDirUtilaj"))
@@ -362,7 +362,7 @@ Partial Public Class utilsRapoarte
                                 Case "Total inclusiv profit"
                                     tipCategRecapHotarireK = utilCalculDecontDeviz.tipRecapitulatie.Directe_plus_indirecte_plus_profit
                             End Select
-                            k = RezultatActualizareK.claculFactoriK(paramDecontRow.codDecont, paramDecontRow.codDeviz, tipCategRecapHotarireK, 0, coneækt, tran, linieOptiuni.MonedaRaport, linieOptiuni.CursEuro, True)
+                            k = RezultatActualizareK.claculFactoriK(paramDecontRow.codDecont, paramDecontRow.codDeviz, tipCategRecapHotarireK, 0, cnn, tran, linieOptiuni.MonedaRaport, linieOptiuni.CursEuro, True)
                             paramDecontRow.a1 = k.a1
                             paramDecontRow.k1 = k.k1
                             paramDecontRow.a2 = k.a2
@@ -395,7 +395,7 @@ Partial Public Class utilsRapoarte
             '###########  Atribuim ValoareMaterialBeneficiari ##########################################
 
             If _coduriDecont.Length > 0 Then
-                Dim dlistTipCant2 As List(Of utilCalculDecontDeviz.tipCantitateCalculDecont) = getColoaneCantitati(coneækt, tran, linieOptiuni, _codStructura)
+                Dim dlistTipCant2 As List(Of utilCalculDecontDeviz.tipCantitateCalculDecont) = getColoaneCantitati(cnn, tran, linieOptiuni, _codStructura)
                 For Each RecapitulatieRow As DevizRow In _DSRap.Deviz
                     RecapitulatieRow("ValoareMaterialBeneficiar") = 0
                     For Each tipCantitateString In dlistTipCant2
@@ -435,7 +435,7 @@ Partial Public Class utilsRapoarte
             Catch ex As Exception
 
             End Try
-            coneækt.Close()
+            cnn.Close()
         End Try
         Fill_AntetRaport(cmd, linieOptiuni)
         Fill_ElementeAntet(cmd, linieOptiuni)
@@ -445,16 +445,16 @@ Partial Public Class utilsRapoarte
             linieOptiuni.TVA = Optim.getDecimalValue( _
                                utilDB.executeScalar( _
                                "SELECT MAX(TVA) FROM Structura WHERE codStructura IN " & _
-                               "(SELECT codStructura FROM Decont WHERE codDecont IN (" & _coduriDecont & "))", coneækt), 24)
+                               "(SELECT codStructura FROM Decont WHERE codDecont IN (" & _coduriDecont & "))", cnn), 24)
 
             ' This query and the DataCurs one below have no aggregate and no ORDER BY. With
             ' several statements, which row supplies the value is not fixed.
             linieOptiuni.CursEuro = Optim.getDecimalValue( _
                                 utilDB.executeScalar( _
-                                "SELECT CursEuro FROM Decont WHERE codDecont IN(" & _coduriDecont & ")", coneækt), 1)
+                                "SELECT CursEuro FROM Decont WHERE codDecont IN(" & _coduriDecont & ")", cnn), 1)
             linieOptiuni.DataCurs = Optim.getDateValue( _
                                 utilDB.executeScalar( _
-                                "SELECT DataCurs FROM Decont WHERE codDecont IN(" & _coduriDecont & ")", coneækt), Today)
+                                "SELECT DataCurs FROM Decont WHERE codDecont IN(" & _coduriDecont & ")", cnn), Today)
             Dim formatColoanaCursEuro As String = ""
             ' One "0" per decimal digit. For example, 2 decimals gives "#,###.00" and shows 4.9735
             ' as 4.97.
@@ -471,7 +471,7 @@ Partial Public Class utilsRapoarte
                 RecapitulatieRow.TVA = Optim.getDecimalValue(RecapitulatieRow.Item("TVADecont"))
             Next
         Else
-            linieOptiuni.TVA = Optim.getDecimalValue(utilDB.executeScalar("SELECT TVA FROM Structura WHERE codStructura=" & _codStructura, coneækt), 24)
+            linieOptiuni.TVA = Optim.getDecimalValue(utilDB.executeScalar("SELECT TVA FROM Structura WHERE codStructura=" & _codStructura, cnn), 24)
         End If
         ' The small-materials unit price is only calculated without rounded calculation and
         ' without statements.
