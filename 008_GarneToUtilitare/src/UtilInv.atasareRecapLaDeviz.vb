@@ -98,7 +98,7 @@ Partial Public Class UtilInv
         Dim nivelMaxim As Long
         Dim nivelMaximObj As Object
 
-        Dim obj As Object
+        Dim sumaObj As Object
         Dim val As Decimal
 
         Dim nivelCurent As Long
@@ -114,64 +114,64 @@ Partial Public Class UtilInv
             Else
                 nivelMaxim = 0
             End If
-            obj = Nothing
+            sumaObj = Nothing
             val = Nothing
             ' Recapitulatie must have a TotalIndici..._n column for every level from 0 to the
             ' highest Nivel. A higher level makes Item throw.
             For nivelCurent = 0 To nivelMaxim
-                obj = Nothing
+                sumaObj = Nothing
                 ' Setting a Decimal to Nothing gives 0. A level with no matching flag
                 ' therefore gets 0 and never keeps the previous sum.
                 val = Nothing
-                obj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
+                sumaObj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
                                             -codrecap & " AND Nivel = " & nivelCurent & " AND AplicatMaterial = 1")
-                If Not obj Is Nothing Then
-                    val = getDecimalValue(obj)
+                If Not sumaObj Is Nothing Then
+                    val = getDecimalValue(sumaObj)
                 End If
                 drDevizAtasareTotal.Item("TotalIndiciMaterial_" & nivelCurent) = val
 
-                obj = Nothing
+                sumaObj = Nothing
                 val = Nothing
-                obj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
+                sumaObj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
                                             -codrecap & " AND Nivel = " & nivelCurent & " AND AplicatManopera = 1")
-                If Not obj Is Nothing Then
-                    val = getDecimalValue(obj)
+                If Not sumaObj Is Nothing Then
+                    val = getDecimalValue(sumaObj)
                 End If
                 drDevizAtasareTotal.Item("TotalIndiciManopera_" & nivelCurent) = val
 
-                obj = Nothing
+                sumaObj = Nothing
                 val = Nothing
-                obj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
+                sumaObj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
                                             -codrecap & " AND Nivel = " & nivelCurent & " AND AplicatUtilaj = 1")
-                If Not obj Is Nothing Then
-                    val = getDecimalValue(obj)
+                If Not sumaObj Is Nothing Then
+                    val = getDecimalValue(sumaObj)
                 End If
                 drDevizAtasareTotal.Item("TotalIndiciUtilaj_" & nivelCurent) = val
 
-                obj = Nothing
+                sumaObj = Nothing
                 val = Nothing
-                obj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
+                sumaObj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
                                             -codrecap & " AND Nivel = " & nivelCurent & " AND AplicatTransport = 1")
-                If Not obj Is Nothing Then
-                    val = getDecimalValue(obj)
+                If Not sumaObj Is Nothing Then
+                    val = getDecimalValue(sumaObj)
                 End If
                 drDevizAtasareTotal.Item("TotalIndiciTransport_" & nivelCurent) = val
 
-                obj = Nothing
+                sumaObj = Nothing
                 val = Nothing
-                obj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
+                sumaObj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
                                             -codrecap & " AND Nivel = " & nivelCurent & " AND AplicatGreutateMaterial = 1")
-                If Not obj Is Nothing Then
-                    val = getDecimalValue(obj)
+                If Not sumaObj Is Nothing Then
+                    val = getDecimalValue(sumaObj)
                 End If
                 drDevizAtasareTotal.Item("TotalIndiciGreutateMaterial_" & nivelCurent) = val
 
-                obj = Nothing
+                sumaObj = Nothing
                 val = Nothing
-                obj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
+                sumaObj = dsConf.Indici.Compute("SUM(Valoare)", "codDeviz = " & codDeviz & " AND codRecapitulatie = " & _
                                             -codrecap & " AND Nivel = " & nivelCurent & " AND AplicatOreManopera = 1")
-                If Not obj Is Nothing Then
-                    val = getDecimalValue(obj)
+                If Not sumaObj Is Nothing Then
+                    val = getDecimalValue(sumaObj)
                 End If
                 drDevizAtasareTotal.Item("TotalIndiciOreManopera_" & nivelCurent) = val
             Next
@@ -344,12 +344,12 @@ Partial Public Class UtilInv
         Dim cmdStr As String = "SELECT MAX(Data) " & _
                                "FROM Structura " & _
                                "WHERE codParinte=" & getLongValue(codParinte) & " AND codStructura <>" & codNou
-        Dim obj As Object = utilDB.executeScalar(cmdStr, cnn, tran)
+        Dim dataMaximaObj As Object = utilDB.executeScalar(cmdStr, cnn, tran)
         ' The date must follow the newest sibling under codParinte. It is never earlier than
         ' today: if the newest sibling is ten days old, today is used; if it is dated
         ' tomorrow, the day after is used. When no sibling has a date, the fallback is
         ' yesterday, which becomes today.
-        Dim dataCurenta As Date = getDateValue(obj, Today.AddDays(-1))
+        Dim dataCurenta As Date = getDateValue(dataMaximaObj, Today.AddDays(-1))
         dataCurenta = dataCurenta.AddDays(1)
         If dataCurenta < Today Then
             dataCurenta = Today

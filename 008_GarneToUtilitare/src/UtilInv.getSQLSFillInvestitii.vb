@@ -104,13 +104,13 @@ Partial Public Class UtilInv
                 sTextHeader = "Contracte"
         End Select
 
-        Dim s1 As String = ""
+        Dim sRadacina As String = ""
         ' The root row is built only when no existing structures are chosen, so cond,
         ' tabelaStandardBifat and condIn are always empty in it. TOP 1 returns no root if
         ' Structura has no rows. TipColectie and the three flags come from whichever row is read
         ' first.
         If Not alegStructuraExistenta Then
-            s1 = s1 & _
+            sRadacina = sRadacina & _
                "SELECT TOP 1 0 AS codNod" & vbCrLf & _
                    "       , -1 AS codParinte" & vbCrLf & _
                    "       , '' AS Simbol" & vbCrLf & _
@@ -470,9 +470,9 @@ Partial Public Class UtilInv
                         vbCrLf
         End If
 
-        ' s1 ends with "UNION ALL " and sFields starts with a SELECT, so the two parts join
+        ' sRadacina ends with "UNION ALL " and sFields starts with a SELECT, so the two parts join
         ' directly. The root row comes first.
-        Return s1 & sFields
+        Return sRadacina & sFields
     End Function
 
 End Class

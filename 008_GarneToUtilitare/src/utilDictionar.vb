@@ -12,17 +12,17 @@ Public Class utilDictionar
         sql = "SELECT codDeviz FROM Deviz WHERE codStructura=" & codStructura.ToString
 
 
-        Dim obj As Object = utilDB.executeScalar(sql, cnn, tran)
+        Dim codDevizGasit As Object = utilDB.executeScalar(sql, cnn, tran)
         Dim codDeviz As String = ""
         ' No estimate hangs directly on the structure. Without propagation nothing is changed;
         ' with it, the codes of the estimates below are gathered.
-        If IsDBNull(obj) OrElse obj Is Nothing Then
+        If IsDBNull(codDevizGasit) OrElse codDevizGasit Is Nothing Then
             If cuPropagare = False Then
                 GoTo finalizare
             End If
             codDeviz = UtilInv.getCoduriDeviz(codStructura.ToString, cnn, tran)
         Else
-            codDeviz = obj.ToString
+            codDeviz = codDevizGasit.ToString
         End If
         ' codDeviz is placed inside IN (...), and an empty IN () is a SQL syntax error, so stop
         ' here.
@@ -110,15 +110,15 @@ finalizare:
         sql = "SELECT codDeviz FROM Deviz WHERE codStructura=" & codStructura.ToString
 
 
-        Dim obj As Object = utilDB.executeScalar(sql, cnn, tran)
+        Dim codDevizGasit As Object = utilDB.executeScalar(sql, cnn, tran)
         Dim codDeviz As String = ""
-        If IsDBNull(obj) OrElse obj Is Nothing Then
+        If IsDBNull(codDevizGasit) OrElse codDevizGasit Is Nothing Then
             If cuPropagare = False Then
                 GoTo finalizare
             End If
             codDeviz = UtilInv.getCoduriDeviz(codStructura.ToString, cnn, tran)
         Else
-            codDeviz = obj.ToString
+            codDeviz = codDevizGasit.ToString
         End If
         If codDeviz = "" Then
             Exit Sub
@@ -137,14 +137,14 @@ finalizare:
         da.SelectCommand = cmd
         Dim dt As New DataTable
         da.Fill(dt)
-        Dim c0 As DataRow
+        Dim drAlternativa As DataRow
         Dim numeTabel As String, tipCod As String, tipSursa As String, codTermen As Long
         Dim tip As String, denumireAlternativa As String
 
         Dim codNou As Long
 
-        For Each c0 In dt.Select
-            tip = c0("Tip").ToString
+        For Each drAlternativa In dt.Select
+            tip = drAlternativa("Tip").ToString
             tipCod = ""
             numeTabel = ""
             tipSursa = ""
@@ -185,22 +185,22 @@ finalizare:
                     tipSursa = "codNormaCompusa"
             End Select
             ' Single quotes are doubled because the name is written inside a SQL string literal.
-            denumireAlternativa = c0("DenumireAlternativa").ToString.Replace("'", "''")
+            denumireAlternativa = drAlternativa("DenumireAlternativa").ToString.Replace("'", "''")
 
             'verificare daca exista deja
-            sql = "SELECT COUNT(*) FROM " & tipCod & " WHERE Denumire='" & denumireAlternativa & "' AND " & tipSursa & "=" & c0("codSursa").ToString & " AND codDictionar=" & codDictionar
+            sql = "SELECT COUNT(*) FROM " & tipCod & " WHERE Denumire='" & denumireAlternativa & "' AND " & tipSursa & "=" & drAlternativa("codSursa").ToString & " AND codDictionar=" & codDictionar
             ' A term with the same name, source and dictionary already exists. It is reused
             ' instead of being inserted again.
             If CInt(utilDB.executeScalar(sql, cnn, tran)) > 0 Then
                 'deja exista
 
-                sql = "SELECT " & numeTabel & " FROM " & tipCod & " WHERE Denumire='" & denumireAlternativa & "' AND " & tipSursa & "=" & c0("codSursa").ToString & " AND codDictionar=" & codDictionar
+                sql = "SELECT " & numeTabel & " FROM " & tipCod & " WHERE Denumire='" & denumireAlternativa & "' AND " & tipSursa & "=" & drAlternativa("codSursa").ToString & " AND codDictionar=" & codDictionar
                 codTermen = CLng(utilDB.executeScalar(sql, cnn, tran))
 
                 ' Clearing every term of this source comes before setting the found one. The
                 ' reverse order would undo the flag just set, and this order leaves exactly one
                 ' Predefinit term.
-                sql = "UPDATE " & tipCod & " SET Predefinit = 0 WHERE " & tipSursa & "=" & c0("codSursa").ToString & " AND codDictionar=" & codDictionar
+                sql = "UPDATE " & tipCod & " SET Predefinit = 0 WHERE " & tipSursa & "=" & drAlternativa("codSursa").ToString & " AND codDictionar=" & codDictionar
                 utilDB.executeNonQuery(sql, cnn, tran)
                 sql = "UPDATE " & tipCod & " SET Predefinit = 1 WHERE " & numeTabel & "=" & codTermen
                 utilDB.executeNonQuery(sql, cnn, tran)
@@ -213,16 +213,16 @@ finalizare:
                 'setare celelalte ca nefiind predefinite 
 
                 ' numai daca nu exista implicitul
-                sql = "SELECT COUNT(*) FROM " & tipCod & " WHERE " & tipSursa & "=" & c0("codSursa").ToString & " AND codDictionar=" & codDictionar
+                sql = "SELECT COUNT(*) FROM " & tipCod & " WHERE " & tipSursa & "=" & drAlternativa("codSursa").ToString & " AND codDictionar=" & codDictionar
                 ' Other terms of the same source and dictionary lose Predefinit. The inserted row,
                 ' marked 1, is then the only default. The count only skips an update that would
                 ' touch no rows.
                 If CInt(utilDB.executeScalar(sql, cnn, tran)) > 0 Then
-                    sql = "UPDATE " & tipCod & " SET Predefinit = 0 WHERE " & tipSursa & "=" & c0("codSursa").ToString & " AND codDictionar=" & codDictionar
+                    sql = "UPDATE " & tipCod & " SET Predefinit = 0 WHERE " & tipSursa & "=" & drAlternativa("codSursa").ToString & " AND codDictionar=" & codDictionar
                     utilDB.executeNonQuery(sql, cnn, tran)
                 End If
                 sql = "INSERT INTO " & tipCod & " (" & numeTabel & ", " & tipSursa & ", codDictionar, Denumire, Predefinit)" & vbCrLf & _
-                      "VALUES (" & codNou & ", " & c0("codSursa").ToString & ", " & codDictionar & ", '" & denumireAlternativa & "', 1)"
+                      "VALUES (" & codNou & ", " & drAlternativa("codSursa").ToString & ", " & codDictionar & ", '" & denumireAlternativa & "', 1)"
                 utilDB.executeNonQuery(sql, cnn, tran)
             End If
 

@@ -486,7 +486,7 @@ Partial Public Class utilEdDev
         Dim CampTipId As String
         Dim CampId As String
         Dim sql As String
-        Dim rez1 As Object
+        Dim randuriAfectate As Object
         Dim cantitate As String
         Dim filtruDecont As String
         Dim delim As String
@@ -597,7 +597,7 @@ Partial Public Class utilEdDev
               "       (" & cantitate & ",        " & linieLGRR.Item("PozitieInArticol").ToString & _
               ", " & codParinte & ", " & rez & ")"
 
-        rez1 = utilDB.executeNonQuery(sql, cnn)
+        randuriAfectate = utilDB.executeNonQuery(sql, cnn)
 
 
     End Sub

@@ -48,11 +48,11 @@ Partial Public Class utilEdDev
             End If
         End If
 
-        Dim i1 As Long
+        Dim nivelCurent As Long
         SQLScv &= " SELECT CDNF.*"
         SQLScv &= ", CDNF.Cnt_0"
-        For i1 = 1 To nivMax
-            SQLScv &= "*CDNF.Cnt_" & i1
+        For nivelCurent = 1 To nivMax
+            SQLScv &= "*CDNF.Cnt_" & nivelCurent
         Next
         SQLScv &= " AS Cantitate"
         If coduriDecont.Length > 0 Then

@@ -52,7 +52,7 @@ Partial Public Class utilListePreturi_2012
         strCodDecontOUTINV &= " ELSE 0 END "
 
         Dim sqlString As String
-        Dim obj As Object
+        Dim randuriAfectate As Object
 
         ' Rows hanging off the original structure are deleted first and rebuilt from the clone
         ' below. Deleting before inserting keeps old and re-keyed rows from existing side by side.
@@ -60,29 +60,29 @@ Partial Public Class utilListePreturi_2012
         sqlString = "   DELETE FROM PIPM" & vbCrLf & _
                 "   FROM ProprietatiInvestitiePM AS PIPM" & vbCrLf & _
                 "   WHERE PIPM.codStructura IN (" & strCodStructuraInitiala & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
 
         sqlString = "   DELETE FROM A" & vbCrLf & _
                 "   FROM Alocare AS A" & vbCrLf & _
                 "   WHERE A.codStructura IN (" & strCodStructuraInitiala & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         sqlString = "   DELETE FROM LSF" & vbCrLf & _
                 "   FROM Link_Structura_Fisier AS LSF" & vbCrLf & _
                 "   WHERE LSF.codStructura IN (" & strCodStructuraInitiala & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         sqlString = "   DELETE FROM ZS" & vbCrLf & _
                 "   FROM ZileSpeciale AS ZS" & vbCrLf & _
                 "   WHERE ZS.codStructura IN (" & strCodStructuraInitiala & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
 
         sqlString = "   DELETE FROM PS" & vbCrLf & _
                 "   FROM PrecedentaStructura AS PS" & vbCrLf & _
                 "   WHERE PS.codStructuraPredecesor IN (" & strCodStructuraInitiala & ") OR PS.codStructuraSuccesor IN (" & strCodStructuraInitiala & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         ' tipLista picks either the settlement table set keyed by codDecont or the estimate set
         ' keyed by codDeviz. Only that one set is rewritten per call. IIf returns Object, hence
@@ -90,32 +90,32 @@ Partial Public Class utilListePreturi_2012
         sqlString = "   DELETE FROM PGR" & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "PrecedentaGrupResursaDecont", "PrecedentaGrupResursa").ToString & " AS PGR" & vbCrLf & _
                 "   WHERE PGR." & IIf(tipLista = enum_TipEditor.Decont, "codDecontPredecesor IN(" & strCodDecontInitiala & ") OR codDecontSuccesor IN(" & strCodDecontInitiala & ")", "codDevizPredecesor IN(" & strCodDevizInitiala & ") OR codDevizSuccesor IN(" & strCodDevizInitiala & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         sqlString = "   DELETE FROM LDGR" & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "Link_Deviz_GrupResursaDecont", "Link_Deviz_GrupResursa").ToString & " AS LDGR" & vbCrLf & _
                 "   WHERE LDGR." & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontInitiala & ")", "codDeviz IN(" & strCodDevizInitiala & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         sqlString = "   DELETE FROM LGRR" & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "Link_GrupResursaDecont_ResursaDecont", "Link_GrupResursa_Resursa").ToString & " AS LGRR" & vbCrLf & _
                 "   WHERE LGRR." & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontInitiala & ")", "codDeviz IN(" & strCodDevizInitiala & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         sqlString = "   DELETE FROM R" & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "ResursaDecont", "Resursa").ToString & " AS R" & vbCrLf & _
                 "   WHERE R." & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontInitiala & ")", "codDeviz IN(" & strCodDevizInitiala & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         sqlString = "   DELETE FROM GRP" & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "GrupResursaParintiDecont", "GrupResursaParinti").ToString & " AS GRP" & vbCrLf & _
                 "   WHERE GRP." & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontInitiala & ")", "codDeviz IN(" & strCodDevizInitiala & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         sqlString = "   DELETE FROM GR" & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "GrupResursaDecont", "GrupResursa").ToString & " AS GR" & vbCrLf & _
                 "   WHERE GR." & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontInitiala & ")", "codDeviz IN(" & strCodDevizInitiala & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         'CLONARE
         Dim strColDevizDecont As String = IIf(tipLista = enum_TipEditor.Decont, "codDecont", "codDeviz").ToString
@@ -148,7 +148,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertProprietatiInvestitie.Replace("<>Col_1<>", strCodInvestitiPRGSClonareOUT & " AS " & strColStructura) & vbCrLf & _
                 "   FROM ProprietatiInvestitiePM" & vbCrLf & _
                 "   WHERE codStructura IN(" & strCodInvestitiPRGSClonareIN & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
 
         strColInsertAlocare = ClonareStructuraInBloc.getColoaneInsertStringTabel("Alocare", strColStructura, "", "", "", "", "", "", "")
@@ -157,7 +157,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertAlocare.Replace("<>Col_1<>", strCodInvestitiPRGSClonareOUT & " AS " & strColStructura) & vbCrLf & _
                 "   FROM Alocare" & vbCrLf & _
                 "   WHERE codStructura IN(" & strCodInvestitiPRGSClonareIN & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         strColInsertLink_Structura_Fisier = ClonareStructuraInBloc.getColoaneInsertStringTabel("Link_Structura_Fisier", strColStructura, "", "", "", "", "", "", "")
         sqlString = "   INSERT INTO Link_Structura_Fisier" & vbCrLf & _
@@ -165,7 +165,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertLink_Structura_Fisier.Replace("<>Col_1<>", strCodInvestitiPRGSClonareOUT & " AS " & strColStructura) & vbCrLf & _
                 "   FROM Link_Structura_Fisier" & vbCrLf & _
                 "   WHERE codStructura IN(" & strCodInvestitiPRGSClonareIN & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         strColInsertZileSpeciale = ClonareStructuraInBloc.getColoaneInsertStringTabel("ZileSpeciale", strColStructura, "", "", "", "", "", "", "")
         sqlString = "   INSERT INTO ZileSpeciale" & vbCrLf & _
@@ -173,7 +173,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertZileSpeciale.Replace("<>Col_1<>", strCodInvestitiPRGSClonareOUT & " AS " & strColStructura) & vbCrLf & _
                 "   FROM ZileSpeciale" & vbCrLf & _
                 "   WHERE codStructura IN(" & strCodInvestitiPRGSClonareIN & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
 
         ' Groups are copied before the precedence, link, resource and parent rows that refer to
@@ -184,7 +184,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertGrupResursaDevizDecont.Replace("<>Col_1<>", IIf(tipLista = enum_TipEditor.Decont, strCodDecontClonareOUT, strCodDevizClonareOUT).ToString & " AS " & strColDevizDecont) & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "GrupResursaDecont", "GrupResursa").ToString & vbCrLf & _
                 "   WHERE " & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontClonareIN & ")", "codDeviz IN(" & strCodDevizClonareIN & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         gatherColPredecesor = strColStructura & "Predecesor"
         gatherColSuccesor = strColStructura & "Succesor"
@@ -200,7 +200,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertPrecedentaStructura.Replace("<>Col_1<>", strCodInvestitiPRGSClonareOUT.Replace("codStructura", "codStructuraPredecesor") & " AS " & gatherColPredecesor).Replace("<>Col_2<>", strCodInvestitiPRGSClonareOUT.Replace("codStructura", "codStructuraSuccesor") & " AS " & gatherColSuccesor) & vbCrLf & _
                 "   FROM PrecedentaStructura" & vbCrLf & _
                 "   WHERE codStructuraPredecesor IN(" & strCodInvestitiPRGSClonareIN & ") AND codStructuraSuccesor IN(" & strCodInvestitiPRGSClonareIN & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         gatherColPredecesor = strColDevizDecont & "Predecesor"
         gatherColSuccesor = strColDevizDecont & "Succesor"
@@ -210,7 +210,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertPrecedentaGrupResursaDevizDecont.Replace("<>Col_1<>", IIf(tipLista = enum_TipEditor.Decont, strCodDecontClonareOUT.Replace("codDecont", "codDecontPredecesor"), strCodDevizClonareOUT.Replace("codDeviz", "codDevizPredecesor")).ToString & " AS " & gatherColPredecesor).Replace("<>Col_2<>", IIf(tipLista = enum_TipEditor.Decont, strCodDecontClonareOUT.Replace("codDecont", "codDecontSuccesor"), strCodDevizClonareOUT.Replace("codDeviz", "codDevizSuccesor")).ToString & " AS " & gatherColSuccesor) & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "PrecedentaGrupResursaDecont", "PrecedentaGrupResursa").ToString & vbCrLf & _
                 "   WHERE " & IIf(tipLista = enum_TipEditor.Decont, "codDecontPredecesor IN(" & strCodDecontClonareIN & ") AND codDecontSuccesor IN(" & strCodDecontClonareIN & ")", "codDevizPredecesor IN(" & strCodDevizClonareIN & ") AND codDevizSuccesor IN(" & strCodDevizClonareIN & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         strColInsertLink_DevizDecont_GrupResursa = ClonareStructuraInBloc.getColoaneInsertStringTabel(IIf(tipLista = enum_TipEditor.Decont, "Link_Deviz_GrupResursaDecont", "Link_Deviz_GrupResursa").ToString, strColDevizDecont, "", "", "", "", "", "", "")
         sqlString = "   INSERT INTO " & IIf(tipLista = enum_TipEditor.Decont, "Link_Deviz_GrupResursaDecont", "Link_Deviz_GrupResursa").ToString & vbCrLf & _
@@ -218,7 +218,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertLink_DevizDecont_GrupResursa.Replace("<>Col_1<>", IIf(tipLista = enum_TipEditor.Decont, strCodDecontClonareOUT, strCodDevizClonareOUT).ToString & " AS " & strColDevizDecont) & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "Link_Deviz_GrupResursaDecont", "Link_Deviz_GrupResursa").ToString & vbCrLf & _
                 "   WHERE " & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontClonareIN & ")", "codDeviz IN(" & strCodDevizClonareIN & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         strColDevizDecontResursa = IIf(tipLista = enum_TipEditor.Decont, "codDecont", "codDeviz").ToString
         strColDevizDecontOUT = IIf(tipLista = enum_TipEditor.Decont, "codDecont", "codDeviz").ToString
@@ -228,7 +228,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertResursa.Replace("<>Col_1<>", IIf(tipLista = enum_TipEditor.Decont, strCodDecontClonareOUT, strCodDevizClonareOUT).ToString & " AS " & strColDevizDecontResursa) & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "ResursaDecont", "Resursa").ToString & vbCrLf & _
                 "   WHERE " & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontClonareIN & ")", "codDeviz IN(" & strCodDevizClonareIN & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         strColInsertLink_GrupResursa_DevizDecont_Resursa = ClonareStructuraInBloc.getColoaneInsertStringTabel(IIf(tipLista = enum_TipEditor.Decont, "Link_GrupResursaDecont_ResursaDecont", "Link_GrupResursa_Resursa").ToString, strColDevizDecont, "", "", "", "", "", "", "")
         sqlString = "   INSERT INTO " & IIf(tipLista = enum_TipEditor.Decont, "Link_GrupResursaDecont_ResursaDecont", "Link_GrupResursa_Resursa").ToString & vbCrLf & _
@@ -236,7 +236,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertLink_GrupResursa_DevizDecont_Resursa.Replace("<>Col_1<>", IIf(tipLista = enum_TipEditor.Decont, strCodDecontClonareOUT, strCodDevizClonareOUT).ToString & " AS " & strColDevizDecont) & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "Link_GrupResursaDecont_ResursaDecont", "Link_GrupResursa_Resursa").ToString & vbCrLf & _
                 "   WHERE " & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontClonareIN & ")", "codDeviz IN(" & strCodDevizClonareIN & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         strColInsertGrupResursaParinti = ClonareStructuraInBloc.getColoaneInsertStringTabel(IIf(tipLista = enum_TipEditor.Decont, "GrupResursaParintiDecont", "GrupResursaParinti").ToString, strColDevizDecont, "", "", "", "", "", "", "")
         sqlString = "   INSERT INTO " & IIf(tipLista = enum_TipEditor.Decont, "GrupResursaParintiDecont", "GrupResursaParinti").ToString & vbCrLf & _
@@ -244,7 +244,7 @@ Partial Public Class utilListePreturi_2012
                 "   SELECT " & strColInsertGrupResursaParinti.Replace("<>Col_1<>", IIf(tipLista = enum_TipEditor.Decont, strCodDecontClonareOUT, strCodDevizClonareOUT).ToString & " AS " & strColDevizDecont) & vbCrLf & _
                 "   FROM " & IIf(tipLista = enum_TipEditor.Decont, "GrupResursaParintiDecont", "GrupResursaParinti").ToString & vbCrLf & _
                 "   WHERE " & IIf(tipLista = enum_TipEditor.Decont, "codDecont IN(" & strCodDecontClonareIN & ")", "codDeviz IN(" & strCodDevizClonareIN & ")").ToString
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         ' Copies every Structura column except codStructura and codParinte from the clone row onto
         ' its original row, matched through EditariStructuriEchivalenteCoduri for this
@@ -266,14 +266,14 @@ Partial Public Class utilListePreturi_2012
                     "                      StructuraClona.codParinte = EditariStructuriEchivalenteCoduri_Parinte.codDestinatie AND EditariStructuriEchivalenteCoduri_Parinte.Tip = " & CInt(tipCodDuplicat.Structura) & vbCrLf & _
                     "WHERE     (EditariStructuriEchivalenteCoduri_Structura.codStructura = " & codInvestitieSursa & ") AND " & vbCrLf & _
                     "                      (EditariStructuriEchivalenteCoduri_Structura.codStructuraEditare = " & codInvestitieClona & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
 
         ' The root row at Nivel 100 gets back the parent it had before the update, so the
         ' rewritten tree stays attached where the original was.
         sqlString = "UPDATE    Structura" & vbCrLf & _
                     "SET              codParinte = " & codParinteInitial & vbCrLf & _
                     "WHERE     (codStructura = " & codInvestitieSursa & ") AND (Nivel = " & 100L & ")"
-        obj = executeNonQuery(sqlString, cmm)
+        randuriAfectate = executeNonQuery(sqlString, cmm)
     End Sub
 
     ''' <summary>
@@ -312,7 +312,7 @@ Partial Public Class utilListePreturi_2012
         Next
 
         Dim sqlString As String
-        Dim obj As Object
+        Dim randuriAfectate As Object
 
         'sterg decont
         If strCodDecont.Contains(",") = True Then
@@ -321,7 +321,7 @@ Partial Public Class utilListePreturi_2012
                 ' codDecontSuccesor rather than codDecont, so its filter uses the predecessor
                 ' column.
                 sqlString = "   DELETE FROM " & tabelClonare & " WHERE codDecont" & IIf(tabelClonare = "PrecedentaGrupResursaDecont", "Predecesor", "").ToString & " IN(" & strCodDecont & ")"
-                obj = executeNonQuery(sqlString, cmm)
+                randuriAfectate = executeNonQuery(sqlString, cmm)
             Next
         End If
 
@@ -332,7 +332,7 @@ Partial Public Class utilListePreturi_2012
                 ' Same rule as for settlements: the estimate precedence table is filtered on
                 ' codDevizPredecesor.
                 sqlString = "   DELETE FROM " & tabelClonare & " WHERE codDeviz" & IIf(tabelClonare = "PrecedentaGrupResursa", "Predecesor", "").ToString & " IN(" & strCodDeviz & ")"
-                obj = executeNonQuery(sqlString, cmm)
+                randuriAfectate = executeNonQuery(sqlString, cmm)
             Next
         End If
 
@@ -340,7 +340,7 @@ Partial Public Class utilListePreturi_2012
         If strCodStructura.Contains(",") = True Then
             ' Structura rows go after the estimate and settlement rows that hang off them.
             sqlString = "   DELETE FROM Structura WHERE codStructura IN(" & strCodStructura & ")"
-            obj = executeNonQuery(sqlString, cmm)
+            randuriAfectate = executeNonQuery(sqlString, cmm)
         End If
 
         'sterg inregistrarile din EditariStructuriEchivalente_Coduri
