@@ -88,13 +88,11 @@ Partial Public Class UtilInv
     Public Shared Function addListaEchipamenteNoua(ByVal codNod As Long, ByVal denumire As String, ByVal tipColectie As enum_tipuriColectii, ByRef cnn As SqlConnection, ByRef tran As SqlTransaction) As Long
         ' Level 1008 is also accepted beside 1001 as the middle tier when payment statements are
         ' linked.
-        Dim codStructura As Long = AddStructuraNoua(codNod, 1008L, denumire, True, cnn, tran, CInt(tipColectie), True, Today)
-        Return codStructura
+        Return AddStructuraNoua(codNod, 1008L, denumire, True, cnn, tran, CInt(tipColectie), True, Today)
     End Function
 
     Public Shared Function addListaEchipamenteNouaCodStructura(ByVal codNod As Long, ByVal denumire As String, ByVal tipColectie As enum_tipuriColectii, ByRef cnn As SqlConnection, ByRef tran As SqlTransaction, ByVal cuCodUnic As Boolean) As Long
-        Dim codStructura As Long = AddStructuraNoua(codNod, 1008L, denumire, True, cnn, tran, CInt(tipColectie), cuCodUnic, Today)
-        Return codStructura
+        Return AddStructuraNoua(codNod, 1008L, denumire, True, cnn, tran, CInt(tipColectie), cuCodUnic, Today)
     End Function
 
     ''' <summary>

@@ -382,8 +382,7 @@ Public Class utilDB
     <System.Diagnostics.DebuggerStepThrough()> _
     Public Shared Function executeScalar(ByVal sqlString As String, ByRef cmm As SqlClient.SqlCommand) As Object
         cmm.CommandText = sqlString
-        Dim rez As Object = cmm.ExecuteScalar()
-        Return rez
+        Return cmm.ExecuteScalar()
     End Function
     <System.Diagnostics.DebuggerStepThrough()> _
     Public Shared Function executeScalar(ByVal strSql As String) As Object
@@ -401,14 +400,12 @@ Public Class utilDB
     <System.Diagnostics.DebuggerStepThrough()> _
     Public Shared Function executeNonQuery(ByVal sqlString As String, ByRef cnn As SqlClient.SqlConnection, ByRef tran As SqlClient.SqlTransaction) As Integer
         Dim cmm As New SqlClient.SqlCommand(sqlString, cnn) With {.CommandTimeout = cnn.ConnectionTimeout, .Transaction = tran}
-        Dim rez As Integer = cmm.ExecuteNonQuery
-        Return rez
+        Return cmm.ExecuteNonQuery
     End Function
     <System.Diagnostics.DebuggerStepThrough()> _
     Public Shared Function executeNonQuery(ByVal sqlString As String, ByRef cnn As SqlClient.SqlConnection, ByRef tran As SqlClient.SqlTransaction, ByVal timeOut As Integer) As Integer
         Dim cmm As New SqlClient.SqlCommand(sqlString, cnn) With {.CommandTimeout = timeOut, .Transaction = tran}
-        Dim rez As Integer = cmm.ExecuteNonQuery
-        Return rez
+        Return cmm.ExecuteNonQuery
     End Function
     <System.Diagnostics.DebuggerStepThrough()> _
     Public Shared Function executeScalar(ByVal sqlString As String, ByRef cnn As SqlClient.SqlConnection, ByRef tran As SqlClient.SqlTransaction) As Object

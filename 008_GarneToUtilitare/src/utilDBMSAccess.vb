@@ -44,8 +44,7 @@ Public Class utilDBMSAccess
         Dim cmd As New System.Data.OleDb.OleDbCommand(commandText, cnn)
         Try
             cnn.Open()
-            Dim rezultat As Object = cmd.ExecuteScalar
-            Return rezultat
+            Return cmd.ExecuteScalar
         Finally
             cnn.Close()
             cnn.Dispose()
@@ -61,8 +60,7 @@ Public Class utilDBMSAccess
         Dim cmd As New System.Data.OleDb.OleDbCommand(commandText, cnn)
         Try
             cnn.Open()
-            Dim rezultat As Object = cmd.ExecuteNonQuery
-            Return rezultat
+            Return cmd.ExecuteNonQuery
         Finally
             cnn.Close()
             cnn.Dispose()
@@ -75,14 +73,12 @@ Public Class utilDBMSAccess
     ''' </summary>
     Public Shared Function ExecuteScalar(ByVal commandText As String, ByVal cnn As System.Data.OleDb.OleDbConnection) As Object
         Dim cmd As New System.Data.OleDb.OleDbCommand(commandText, cnn)
-        Dim rezultat As Object = cmd.ExecuteScalar
-        Return rezultat
+        Return cmd.ExecuteScalar
     End Function
 
     Public Shared Function ExecuteNonQuery(ByVal commandText As String, ByVal cnn As System.Data.OleDb.OleDbConnection) As Object
         Dim cmd As New System.Data.OleDb.OleDbCommand(commandText, cnn)
-        Dim rezultat As Object = cmd.ExecuteNonQuery
-        Return rezultat
+        Return cmd.ExecuteNonQuery
     End Function
 
     ''' <summary>

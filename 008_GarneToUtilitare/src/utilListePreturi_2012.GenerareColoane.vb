@@ -369,8 +369,7 @@ Partial Public Class utilListePreturi_2012
         SQLupd = SQLupd & vbCrLf _
                & "   WHERE " & conditieWhereDB
 
-        Dim rezultat As Long = Optim.getLongValue(utilDB.executeNonQuery(SQLupd))
-        Return rezultat
+        Return Optim.getLongValue(utilDB.executeNonQuery(SQLupd))
     End Function
 
     Private Shared Function getSQLFill_Resursa_ListaPreturi(ByVal coduriDeviz As String, _
