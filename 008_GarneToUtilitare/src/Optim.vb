@@ -377,8 +377,8 @@ Public Class Optim
         If Tabel.ToLower.Equals("structura") Then
             sql = "Select CASE WHEN Max(Pozitie) IS NULL THEN 0 ELSE Max(Pozitie) END from Structura where codParinte = " & codParinteNou
             Dim nivel As Long = utilDB.executeScalar("SELECT Nivel FROM Structura Where codStructura=" & codVechi, cnn, tran)
-            If nivel = 1003 Then
-                sql = "SELECT MAX(Pozitie) FROM Structura WHERE codParinte=" & codParinteNou & " AND Nivel=" & 1003
+            If nivel = enum_NivelStructuri.RaportPartial Then
+                sql = "SELECT MAX(Pozitie) FROM Structura WHERE codParinte=" & codParinteNou & " AND Nivel=" & enum_NivelStructuri.RaportPartial
                 Dim rez = utilDB.executeScalar(sql, cnn, tran)
                 If IsDBNull(rez) Then
                     pozitie = 0
@@ -393,8 +393,8 @@ Public Class Optim
                 Else
                     pozitie = pozitie + 1
                 End If
-            ElseIf nivel = 1008 Then ' daca e articol format la data asta, atunci ii dam pozitia 500+ in categoria articolelor
-                sql = "SELECT MAX(Pozitie) FROM Structura WHERE codParinte=" & codParinteNou & " AND Nivel=" & 1008
+            ElseIf nivel = enum_NivelStructuri.ListaEchipamente Then ' daca e articol format la data asta, atunci ii dam pozitia 500+ in categoria articolelor
+                sql = "SELECT MAX(Pozitie) FROM Structura WHERE codParinte=" & codParinteNou & " AND Nivel=" & enum_NivelStructuri.ListaEchipamente
                 Dim rez = utilDB.executeScalar(sql, cnn, tran)
                 If IsDBNull(rez) Then
                     pozitie = 0

@@ -88,11 +88,11 @@ Partial Public Class UtilInv
     Public Shared Function addListaEchipamenteNoua(ByVal codNod As Long, ByVal denumire As String, ByVal tipColectie As enum_tipuriColectii, ByRef cnn As SqlConnection, ByRef tran As SqlTransaction) As Long
         ' Level 1008 is also accepted beside 1001 as the middle tier when payment statements are
         ' linked.
-        Return AddStructuraNoua(codNod, 1008L, denumire, True, cnn, tran, CInt(tipColectie), True, Today)
+        Return AddStructuraNoua(codNod, enum_NivelStructuri.ListaEchipamente, denumire, True, cnn, tran, CInt(tipColectie), True, Today)
     End Function
 
     Public Shared Function addListaEchipamenteNouaCodStructura(ByVal codNod As Long, ByVal denumire As String, ByVal tipColectie As enum_tipuriColectii, ByRef cnn As SqlConnection, ByRef tran As SqlTransaction, ByVal cuCodUnic As Boolean) As Long
-        Return AddStructuraNoua(codNod, 1008L, denumire, True, cnn, tran, CInt(tipColectie), cuCodUnic, Today)
+        Return AddStructuraNoua(codNod, enum_NivelStructuri.ListaEchipamente, denumire, True, cnn, tran, CInt(tipColectie), cuCodUnic, Today)
     End Function
 
     ''' <summary>
@@ -184,7 +184,7 @@ Partial Public Class UtilInv
                                         Optim.getIntegerValue(row("DataNumeric").ToString.Substring(6, 2)))
             ' The link step joins on Data equality, so Data is set explicitly to this day after
             ' the row is created.
-            codSituatie = AddStructuraNoua(codInvestitie, 1011L, "Situatie de plata - " & CStr(dataSituatie), False, cmm.Connection, cmm.Transaction, 0L, True, dataSituatie)
+            codSituatie = AddStructuraNoua(codInvestitie, enum_NivelStructuri.DecontInvestitie, "Situatie de plata - " & CStr(dataSituatie), False, cmm.Connection, cmm.Transaction, 0L, True, dataSituatie)
             strSQL = "UPDATE Structura SET Data=" & Optim.DataInString(dataSituatie) & " WHERE codStructura=" & CStr(codSituatie)
             utilDB.executeNonQuery(strSQL, cmm)
         Next

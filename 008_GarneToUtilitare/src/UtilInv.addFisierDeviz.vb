@@ -17,14 +17,14 @@ Partial Public Class UtilInv
         ' Level 1003 links a fixed list of file codes and does not read FisierVizivbilitate. The
         ' other branches take the files whose TipColectie matches the node and whose level range
         ' contains nivel.
-        If nivel = 1003 Then
+        If nivel = enum_NivelStructuri.RaportPartial Then
 
             sql = "   INSERT INTO Link_Structura_Fisier (codStructura,codFisier) " & _
                   "   SELECT " & codStructura & ", codFisier " & _
                   "   FROM Fisier " & _
                   "   WHERE codFisier IN (4,5,6,7,8,9,10,11,20)"
 
-        ElseIf nivel = 1004 OrElse nivel = 1010 Then
+        ElseIf nivel = enum_NivelStructuri.DevizGeneral OrElse nivel = enum_NivelStructuri.DevizGeneralPrintare Then
             'compunelm, nu aleg deviz
 
             sql = "   INSERT INTO Link_Structura_Fisier (codStructura,codFisier)" & _
@@ -39,8 +39,8 @@ Partial Public Class UtilInv
             ' without the flag, the codes below are left out.
             sql = "  SELECT COUNT(codStructura)" & _
                   "FROM Structura " & _
-                  "WHERE codParinte=" & codParinte & " AND (Nivel=" & 1004L & _
-                  "              OR Nivel=" & 1010L & ")"
+                  "WHERE codParinte=" & codParinte & " AND (Nivel=" & enum_NivelStructuri.DevizGeneral & _
+                  "              OR Nivel=" & enum_NivelStructuri.DevizGeneralPrintare & ")"
             Dim NrParinti As Integer = Optim.getIntegerValue(utilDB.executeScalar(sql, cnn, tran))
             Dim clauzaParinteFactura = ""
             If NrParinti = 0 AndAlso atasezInclusivCentralizatoareInvestitie = False Then
@@ -97,7 +97,7 @@ Partial Public Class UtilInv
 
     Public Shared Function addBazaPretNoua_2011(ByVal codNod As Long, ByVal denumire As String, ByRef cnn As SqlClient.SqlConnection, ByRef tran As SqlClient.SqlTransaction, ByVal cuCodUnic As Boolean) As Long
 
-        Dim codStructura As Long = AddStructuraNoua(codNod, 1012L, denumire, False, cnn, tran, 0L, cuCodUnic, Today)
+        Dim codStructura As Long = AddStructuraNoua(codNod, enum_NivelStructuri.FolderBazaDePret, denumire, False, cnn, tran, 0L, cuCodUnic, Today)
 
         Return addFisierDeviz(codStructura, denumire, cnn, tran, Nothing, False)
     End Function
@@ -298,7 +298,7 @@ Partial Public Class UtilInv
     Public Shared Function addComparativInvestitiiNou(ByVal codNod As Long, ByVal denumire As String, ByRef cnn As SqlClient.SqlConnection, ByRef tran As SqlClient.SqlTransaction,
                                                       ByVal cuCodUnic As Boolean, ByRef codStr As Long) As Long
 
-        Dim codStructura As Long = AddStructuraNoua(codNod, 1607L, denumire, False, cnn, tran, 0L, cuCodUnic, Today)
+        Dim codStructura As Long = AddStructuraNoua(codNod, enum_NivelStructuri.ComparativInvestitii, denumire, False, cnn, tran, 0L, cuCodUnic, Today)
         ' codStr returns the structure key, while the function returns the comparison key.
         codStr = codStructura
         Return addComparativInvestitiiFisier(codStructura, denumire, cnn, tran)

@@ -87,7 +87,7 @@ Partial Public Class UtilInv
         ' since the main WHERE always has conditions before it. Nivel 1004 and 1010 are hidden
         ' from users without the DevizGeneral right, in the main branch only.
         If Not GarneTo.FormatareControale.clsDrepturiAplicatie.drepturiAplicatie.DevizGeneral Then
-            filtruColectie = filtruColectie & " AND Structura.Nivel<>" & 1004 & " AND Structura.Nivel<>" & 1010
+            filtruColectie = filtruColectie & " AND Structura.Nivel<>" & enum_NivelStructuri.DevizGeneral & " AND Structura.Nivel<>" & enum_NivelStructuri.DevizGeneralPrintare
         End If
 
         ' Both index columns use the same expression, so a node shows the same image whether
@@ -142,12 +142,12 @@ Partial Public Class UtilInv
             "       CASE WHEN Structura.codParinte IS NULL THEN 0 ELSE Structura.codParinte END AS codParinte,  " & vbCrLf &
             "       Structura.Simbol, Structura.Pozitie, " & vbCrLf &
             "            CASE WHEN Structura.Nivel = 100 THEN Structura.Denumire WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
-            "          1000 THEN '   ' + Structura.Denumire WHEN Structura.Nivel IN (" & 1001 & "," & 1005 & "," & 1008 & ") " & vbCrLf &
-            "          THEN '    ' + Structura.Denumire WHEN Structura.Nivel IN (" & 1002 & "," & 1009 & ") THEN '      ' + Structura.Denumire  ELSE Structura.Denumire END AS Denumire, 'f' AS ToolTip, " & culoareFont & " AS CuloareFont, " & vbCrLf &
+            "          1000 THEN '   ' + Structura.Denumire WHEN Structura.Nivel IN (" & enum_NivelStructuri.Deviz & "," & enum_NivelStructuri.Antemasurator & "," & enum_NivelStructuri.ListaEchipamente & ") " & vbCrLf &
+            "          THEN '    ' + Structura.Denumire WHEN Structura.Nivel IN (" & enum_NivelStructuri.DecontDeviz & "," & enum_NivelStructuri.DecontEchipament & ") THEN '      ' + Structura.Denumire  ELSE Structura.Denumire END AS Denumire, 'f' AS ToolTip, " & culoareFont & " AS CuloareFont, " & vbCrLf &
             "       " & imageIndex & " AS ImageIndex, " & selectedImageIndex & " AS SelectedImageIndex, " & vbCrLf &
-            "       Structura.Expanded, -1 AS IsFolder, -1 AS HasSubFolders, Structura.Nivel, Structura.TipColectie,CASE WHEN Structura.Nivel=" & 1008 & " THEN NULL ELSE  Structura.WBS END AS WBS, Structura.TIP_WBS, " & vbCrLf &
+            "       Structura.Expanded, -1 AS IsFolder, -1 AS HasSubFolders, Structura.Nivel, Structura.TipColectie,CASE WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN NULL ELSE  Structura.WBS END AS WBS, Structura.TIP_WBS, " & vbCrLf &
             "       Structura.WBS_Obiect, Structura.WBS_Deviz," & vbCrLf &
-            "      CASE WHEN (Structura.Nivel>" & 1399 & " AND Structura.Nivel<" & 1476 & ") OR (Structura.Nivel>" & 1200 & " AND Structura.Nivel<" & 1206 & ") THEN NULL ELSE Structura.Data END AS Data, " & vbCrLf &
+            "      CASE WHEN (Structura.Nivel>" & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim & " AND Structura.Nivel<" & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMaxim & ") OR (Structura.Nivel>" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim & " AND Structura.Nivel<" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMaxim & ") THEN NULL ELSE Structura.Data END AS Data, " & vbCrLf &
             "       CASE " & vbCrLf &
             "           WHEN Structura.codStructura IN (3,5) OR Structura.Nivel IN (" & 1501 & ", " & 1600 & ") THEN '' " & vbCrLf &
             "           ELSE CAST(Structura.Pozitie AS varchar) " & vbCrLf &
@@ -157,28 +157,28 @@ Partial Public Class UtilInv
             "                      CASE WHEN Structura.Nivel = 100 THEN CAST(Structura.Pozitie AS varchar) WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
             "                      1000 THEN CAST(Structura_1.Pozitie AS varchar) + '.' + CAST(Structura.Pozitie AS varchar) WHEN Structura.Nivel IN (1001, 1005) " & vbCrLf &
             "                      THEN CAST(Structura_2.Pozitie AS varchar) + '.' + CAST(Structura_1.Pozitie AS varchar) + '.' + CAST(Structura.Pozitie AS varchar) END AS PozitieConcatenat, Structura.Moneda, " & vbCrLf &
-            "                       CASE WHEN Structura.Nivel=" & 1008 & " THEN NULL ELSE Structura.SporMat END AS SporMat," & vbCrLf &
-            "                       CASE WHEN Structura.Nivel=" & 1008 & " THEN NULL ELSE Structura.SporMan  END AS SporMan," & vbCrLf &
-            "                       CASE WHEN Structura.Nivel=" & 1008 & " THEN NULL ELSE Structura.SporUti END AS SporUti," & vbCrLf &
-            "                       CASE WHEN Structura.Nivel=" & 1008 & " THEN NULL ELSE Structura.SporTra END AS SporTra, " & vbCrLf &
+            "                       CASE WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN NULL ELSE Structura.SporMat END AS SporMat," & vbCrLf &
+            "                       CASE WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN NULL ELSE Structura.SporMan  END AS SporMan," & vbCrLf &
+            "                       CASE WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN NULL ELSE Structura.SporUti END AS SporUti," & vbCrLf &
+            "                       CASE WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN NULL ELSE Structura.SporTra END AS SporTra, " & vbCrLf &
             "                      CASE WHEN Structura.Nivel = 100 THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
-            "                      1000 THEN Structura_1.Pozitie+100  WHEN Structura.Nivel IN (" & 1001 & ", " & 1005 & ") " & vbCrLf &
-            "                      THEN Structura_2.Pozitie+100 WHEN Structura.Nivel IN(" & 1002 & "," & 1009 & ") THEN 887 WHEN Structura.Nivel=" & 1606 & " THEN 777 WHEN Structura.Nivel=" & 1011 & " THEN Structura.Pozitie+1 WHEN Structura.Nivel=" & 1607 & " THEN 888 WHEN Structura.Nivel=" & 1008 & " THEN Structura_2.Pozitie+100 END AS PozitieInvestitie, " & vbCrLf &
-            "                      CASE WHEN Structura.Nivel = 100 OR Structura.Nivel=" & 1011 & " THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
-            "                      1000 THEN Structura.Pozitie WHEN Structura.Nivel IN (" & 1001 & ", " & 1005 & ") " & vbCrLf &
-            "                      THEN Structura_1.Pozitie  WHEN Structura.Nivel=" & 1008 & " THEN Structura_1.Pozitie WHEN Structura.Nivel IN (" & 1002 & ", " & 1009 & ") THEN Structura_2.Pozitie END AS PozitieObiect, " & vbCrLf &
+            "                      1000 THEN Structura_1.Pozitie+100  WHEN Structura.Nivel IN (" & enum_NivelStructuri.Deviz & ", " & enum_NivelStructuri.Antemasurator & ") " & vbCrLf &
+            "                      THEN Structura_2.Pozitie+100 WHEN Structura.Nivel IN(" & enum_NivelStructuri.DecontDeviz & "," & enum_NivelStructuri.DecontEchipament & ") THEN 887 WHEN Structura.Nivel=" & enum_NivelStructuri.DosarRaportare & " THEN 777 WHEN Structura.Nivel=" & enum_NivelStructuri.DecontInvestitie & " THEN Structura.Pozitie+1 WHEN Structura.Nivel=" & enum_NivelStructuri.ComparativInvestitii & " THEN 888 WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN Structura_2.Pozitie+100 END AS PozitieInvestitie, " & vbCrLf &
+            "                      CASE WHEN Structura.Nivel = 100 OR Structura.Nivel=" & enum_NivelStructuri.DecontInvestitie & " THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
+            "                      1000 THEN Structura.Pozitie WHEN Structura.Nivel IN (" & enum_NivelStructuri.Deviz & ", " & enum_NivelStructuri.Antemasurator & ") " & vbCrLf &
+            "                      THEN Structura_1.Pozitie  WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN Structura_1.Pozitie WHEN Structura.Nivel IN (" & enum_NivelStructuri.DecontDeviz & ", " & enum_NivelStructuri.DecontEchipament & ") THEN Structura_2.Pozitie END AS PozitieObiect, " & vbCrLf &
             "                      CASE WHEN Structura.Nivel = 100 THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
-            "                      1000 THEN 0 WHEN Structura.Nivel IN (" & 1001 & ", " & 1005 & ") " & vbCrLf &
-            "                      THEN Structura.Pozitie WHEN Structura.Nivel=" & 1008 & " THEN 200+Structura.Pozitie WHEN Structura.Nivel>" & 1200 & " AND Structura.Nivel<" & 1206 & vbCrLf &
-            "                       THEN 88  WHEN Structura.Nivel>" & 1300 & " AND Structura.Nivel<" & 1306 & " THEN 88 WHEN Structura.Nivel=" & 1002 & " THEN Structura_1.Pozitie WHEN Structura.Nivel=" & 1009 & " THEN Structura_1.Pozitie END  AS PozitieDeviz, " & vbCrLf &
+            "                      1000 THEN 0 WHEN Structura.Nivel IN (" & enum_NivelStructuri.Deviz & ", " & enum_NivelStructuri.Antemasurator & ") " & vbCrLf &
+            "                      THEN Structura.Pozitie WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN 200+Structura.Pozitie WHEN Structura.Nivel>" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim & " AND Structura.Nivel<" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMaxim & vbCrLf &
+            "                       THEN 88  WHEN Structura.Nivel>" & enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim & " AND Structura.Nivel<" & enum_NivelStructuri.DecontEchipament_FolderRapoarteMaxim & " THEN 88 WHEN Structura.Nivel=" & enum_NivelStructuri.DecontDeviz & " THEN Structura_1.Pozitie WHEN Structura.Nivel=" & enum_NivelStructuri.DecontEchipament & " THEN Structura_1.Pozitie END  AS PozitieDeviz, " & vbCrLf &
             "                      CASE WHEN Structura.Nivel = 100 THEN 0 WHEN Structura.Nivel BETWEEN 100 AND " & vbCrLf &
-            "                      1000 THEN 0 WHEN Structura.Nivel IN (" & 1001 & ", " & 1005 & ", " & 1008 & ") " & vbCrLf &
+            "                      1000 THEN 0 WHEN Structura.Nivel IN (" & enum_NivelStructuri.Deviz & ", " & enum_NivelStructuri.Antemasurator & ", " & enum_NivelStructuri.ListaEchipamente & ") " & vbCrLf &
             "                      THEN Structura_1.codParinte END  AS codInvestitie, "
 
         ' caseDeviz blanks a value for Nivel 1008 rows and each use must be closed with
         ' endCase; ValoareEstimataMaterial, ValoareCalculata and TotalGeneral are not wrapped,
         ' so those rows still show them.
-        Dim caseDeviz As String = " CASE WHEN Structura.Nivel=" & 1008 & " THEN NULL ELSE "
+        Dim caseDeviz As String = " CASE WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN NULL ELSE "
         Dim endCase As String = " END "
         ' With conditieValori fixed at 1=1 the outer ELSE NULL is never taken; a real
         ' condition here would blank every value column for rows that fail it.
@@ -208,9 +208,9 @@ Partial Public Class UtilInv
             "                   ELSE ISNULL(Structura.ValoareMaterialBeneficiar,0)".Trim() & " " &
             "               END".Trim() &
             "           " & endCase & "   ELSE NULL        END AS Recapitulatie," & vbCrLf &
-            "       CASE WHEN " & conditieValori & " THEN CASE WHEN Structura.Nivel=" & 1008 & " THEN ISNULL(Structura.Valoare,0.0) ELSE ISNULL(Structura.Valoare,0.0) END ELSE NULL END AS ValoareCalculata," & vbCrLf &
+            "       CASE WHEN " & conditieValori & " THEN CASE WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN ISNULL(Structura.Valoare,0.0) ELSE ISNULL(Structura.Valoare,0.0) END ELSE NULL END AS ValoareCalculata," & vbCrLf &
             "       CASE WHEN " & conditieValori & " THEN  " & caseDeviz & "  ISNULL(Structura.ValoareMaterialBeneficiar,0.0) " & endCase & "  ELSE NULL END AS MaterialBeneficiar," & vbCrLf &
-            "       CASE WHEN " & conditieValori & " THEN (CASE WHEN Structura.Nivel=" & 1008 & " THEN ISNULL(Structura.Valoare,0.0) ELSE ISNULL(Structura.Valoare,0.0) END) * (1+ISNULL(Structura.TVA,0)/100) ELSE NULL END AS TotalGeneral,Structura.TipMaterialBeneficiar AS TipMaterialBeneficiar,  " & vbCrLf &
+            "       CASE WHEN " & conditieValori & " THEN (CASE WHEN Structura.Nivel=" & enum_NivelStructuri.ListaEchipamente & " THEN ISNULL(Structura.Valoare,0.0) ELSE ISNULL(Structura.Valoare,0.0) END) * (1+ISNULL(Structura.TVA,0)/100) ELSE NULL END AS TotalGeneral,Structura.TipMaterialBeneficiar AS TipMaterialBeneficiar,  " & vbCrLf &
             caseDeviz & "   Structura.GreutateMateriale " & endCase & " AS GreutateMateriale, " & vbCrLf &
             caseDeviz & " Structura.OreManopera " & endCase & " as OreManopera, " & vbCrLf &
             "       Structura.codCPV as codCPV, Structura.CPV AS CPV, Structura.codCategorieLucrari AS codCategorieLucrari, Structura.CategorieLucrari as CategorieLucrari, " & vbCrLf &
@@ -319,7 +319,7 @@ Partial Public Class UtilInv
                 "       NULL AS SporPretTra, NULL AS InvestitieCalculata, NULL AS ValoarePunct, NULL AS PretUnitarTransportSantier, NULL AS PretUnitarTransportSantierInitial, NULL AS ValoareTRA, NULL AS ValoareFraht, " & vbCrLf &
                 "       NULL AS ValoareSantier, NULL as SporPretTRAart, NULL as SporPretFraht,NULL AS CalculRotunjit, NULL AS P91,NULL AS NrArticoleDeviz, NULL AS DenumireSetCoeficienti " & vbCrLf &
                 "   FROM Structura " & vbCrLf &
-                "   WHERE Nivel=" & 1008 & " " & sqlAnd & prefixStructura & conditieCod
+                "   WHERE Nivel=" & enum_NivelStructuri.ListaEchipamente & " " & sqlAnd & prefixStructura & conditieCod
 
             sql &= vbCrLf & "UNION ALL "
             ' Partial reports sit at Nivel 2003 with a fixed Simbol '1' and Pozitie 1.

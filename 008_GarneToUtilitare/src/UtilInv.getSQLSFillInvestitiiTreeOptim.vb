@@ -81,7 +81,7 @@ Partial Public Class UtilInv
         ' This applies whether or not separatOferteContracte is set. The text starts with " AND",
         ' so it always follows an existing WHERE condition.
         If clsDrepturiAplicatie.drepturiAplicatie.DevizGeneral = False Then
-            colectiiDeAfis = colectiiDeAfis & " AND Structura.Nivel<>" & 1004 & " AND Structura.Nivel<>" & 1010
+            colectiiDeAfis = colectiiDeAfis & " AND Structura.Nivel<>" & enum_NivelStructuri.DevizGeneral & " AND Structura.Nivel<>" & enum_NivelStructuri.DevizGeneralPrintare
         End If
 
         sqlStringImageIndex = getSQLSImageIndex()
@@ -135,7 +135,7 @@ Partial Public Class UtilInv
         "       CASE " & vbCrLf & _
         "           WHEN Structura.Nivel = " & 100 & " THEN CAST(Structura.Pozitie AS varchar) " & vbCrLf & _
         "           WHEN Structura.Nivel BETWEEN " & 100 & " AND " & 1000 & " THEN CAST(Structura_1.Pozitie AS varchar) + '.' + CAST(Structura.Pozitie AS varchar) " & vbCrLf & _
-        "           WHEN Structura.Nivel IN (" & 1001 & ", " & 1005 & ") THEN ISNULL(CAST(Structura_2.Pozitie AS varchar), '') + '.' + ISNULL(CAST(Structura_1.Pozitie AS varchar), '') + '.' + ISNULL(CAST(Structura.Pozitie AS varchar),'') " & vbCrLf & _
+        "           WHEN Structura.Nivel IN (" & enum_NivelStructuri.Deviz & ", " & enum_NivelStructuri.Antemasurator & ") THEN ISNULL(CAST(Structura_2.Pozitie AS varchar), '') + '.' + ISNULL(CAST(Structura_1.Pozitie AS varchar), '') + '.' + ISNULL(CAST(Structura.Pozitie AS varchar),'') " & vbCrLf & _
         "       END AS PozitieConcatenat, " & vbCrLf
         preselectoare = "1=1"
 

@@ -26,7 +26,7 @@ Partial Public Class UtilInv
             Dim da As New SqlDataAdapter(cmm)
             ' Only codes whose Nivel is 1011 are kept, so the result is the subset of the
             ' given structures and their sub-structures that sit at that level.
-            da.SelectCommand.CommandText = "SELECT codStructura FROM Structura WHERE codStructura IN(" + str + ") AND Nivel=" & 1011
+            da.SelectCommand.CommandText = "SELECT codStructura FROM Structura WHERE codStructura IN(" + str + ") AND Nivel=" & enum_NivelStructuri.DecontInvestitie
             da.Fill(dt)
             For Each dr As DataRow In dt.Select
                 res = res + ", " + dr("codStructura").ToString
@@ -212,7 +212,7 @@ Partial Public Class UtilInv
                     " ELSE " & 0 & _
                     " END END END" & _
                 " ELSE " & _
-                    " CASE WHEN (Structura.Nivel>" & 1300 & " AND Structura.Nivel<" & 1306 & ") OR (Structura.Nivel>" & 1200 & " AND Structura.Nivel<" & 1206 & ")  OR (Structura.Nivel>" & 1399 & " AND Structura.Nivel<" & 1476 & ") THEN " & 28 & _
+                    " CASE WHEN (Structura.Nivel>" & enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim & " AND Structura.Nivel<" & enum_NivelStructuri.DecontEchipament_FolderRapoarteMaxim & ") OR (Structura.Nivel>" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim & " AND Structura.Nivel<" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMaxim & ")  OR (Structura.Nivel>" & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim & " AND Structura.Nivel<" & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMaxim & ") THEN " & 28 & _
                     " ELSE " & 18 & _
                     " END" & _
                 " END END" & _

@@ -407,7 +407,7 @@ Public Class UtilInv_2011
         ' getCoduriSubStructuri is appended directly to the code, so it has to carry its own
         ' leading comma.
         Select Case nivel
-            Case 1002, 1009, 1011
+            Case enum_NivelStructuri.DecontDeviz, enum_NivelStructuri.DecontEchipament, enum_NivelStructuri.DecontInvestitie
                 winCodSelected &= UtilInv.getCoduriSubStructuri(winCodSelected, True, False, "")
         End Select
         ' Only files in the listed codFisier set get a Nivel tag between Denumire and Extensie.

@@ -24,7 +24,7 @@ Partial Public Class UtilInv
         culoareLinie = Drawing.Color.Black
         ' For levels above 2 with the folder check on, nothing is inserted, except for level
         ' 1008. The function then returns 0, the default Long.
-        If nivelNou > 2 And verificareNrFoldere = True And nivelNou <> 1008 Then
+        If nivelNou > 2 And verificareNrFoldere = True And nivelNou <> enum_NivelStructuri.ListaEchipamente Then
             Exit Function
         End If
         ' Levels not listed here, 1003 among them, keep black.
@@ -32,15 +32,15 @@ Partial Public Class UtilInv
             culoareLinie = CuloriTipResursa.Investitie
         ElseIf (nivelNou > 100) AndAlso (nivelNou < 1000) Then
             culoareLinie = CuloriTipResursa.Obiect
-        ElseIf (nivelNou = 1001) OrElse (nivelNou = 1005) OrElse (nivelNou = 1008) Then
+        ElseIf (nivelNou = enum_NivelStructuri.Deviz) OrElse (nivelNou = enum_NivelStructuri.Antemasurator) OrElse (nivelNou = enum_NivelStructuri.ListaEchipamente) Then
             culoareLinie = CuloriTipResursa.Deviz
-        ElseIf (nivelNou = 1002) Then
+        ElseIf (nivelNou = enum_NivelStructuri.DecontDeviz) Then
             culoareLinie = CuloriTipResursa.Decont
-        ElseIf (nivelNou = 1009) Then
+        ElseIf (nivelNou = enum_NivelStructuri.DecontEchipament) Then
             culoareLinie = CuloriTipResursa.Decont
-        ElseIf (nivelNou = 1606) Then
+        ElseIf (nivelNou = enum_NivelStructuri.DosarRaportare) Then
             culoareLinie = CuloriTipResursa.Utilaj
-        ElseIf (nivelNou = 1011) Then
+        ElseIf (nivelNou = enum_NivelStructuri.DecontInvestitie) Then
             culoareLinie = CuloriTipResursa.Decont
         End If
 
@@ -121,40 +121,40 @@ Partial Public Class UtilInv
                                         "       AND codStructura > 0 " & vbCrLf & _
                                         "       AND (Nivel>" & 100 & " AND Nivel<" & 1001 & ")" & vbCrLf & _
                                         "       AND Pozitie<" & GetPozitieMaximaStructura(nivelNou)
-                ElseIf (nivelNou = 1003) Then
+                ElseIf (nivelNou = enum_NivelStructuri.RaportPartial) Then
                     subInterogare = "   SELECT ISNULL(MAX(Pozitie)," & GetPozitieMinimaStructura(nivelNou) & ") " & vbCrLf & _
                                         "   FROM Structura " & vbCrLf & _
                                         "   WHERE codParinte = (" & codNod & ") " & vbCrLf & _
                                         "       AND codStructura > 0 " & vbCrLf & _
-                                        "       AND Nivel=" & 1003 & vbCrLf & _
+                                        "       AND Nivel=" & enum_NivelStructuri.RaportPartial & vbCrLf & _
                                         "       AND Pozitie<" & GetPozitieMaximaStructura(nivelNou)
-                ElseIf (nivelNou = 1001) Then
+                ElseIf (nivelNou = enum_NivelStructuri.Deviz) Then
                     subInterogare = "   SELECT ISNULL(MAX(Pozitie)," & GetPozitieMinimaStructura(nivelNou) & ") " & vbCrLf & _
                                         "   FROM Structura " & vbCrLf & _
                                         "   WHERE codParinte = (" & codNod & ") " & vbCrLf & _
                                         "       AND codStructura > 0 " & vbCrLf & _
-                                        "       AND Nivel=" & 1001 & vbCrLf & _
+                                        "       AND Nivel=" & enum_NivelStructuri.Deviz & vbCrLf & _
                                         "       AND Pozitie<" & GetPozitieMaximaStructura(nivelNou)
-                ElseIf (nivelNou = 1005) Then
+                ElseIf (nivelNou = enum_NivelStructuri.Antemasurator) Then
                     subInterogare = "   SELECT ISNULL(MAX(Pozitie)," & GetPozitieMinimaStructura(nivelNou) & ") " & vbCrLf & _
                                         "   FROM Structura " & vbCrLf & _
                                         "   WHERE codParinte = (" & codNod & ") " & vbCrLf & _
                                         "       AND codStructura > 0 " & vbCrLf & _
-                                        "       AND Nivel=" & 1005 & vbCrLf & _
+                                        "       AND Nivel=" & enum_NivelStructuri.Antemasurator & vbCrLf & _
                                         "       AND Pozitie<" & GetPozitieMaximaStructura(nivelNou)
-                ElseIf (nivelNou = 1008) Then
+                ElseIf (nivelNou = enum_NivelStructuri.ListaEchipamente) Then
                     subInterogare = "   SELECT ISNULL(MAX(Pozitie)," & GetPozitieMinimaStructura(nivelNou) & ") " & vbCrLf & _
                                         "   FROM Structura " & vbCrLf & _
                                         "   WHERE codParinte = (" & codNod & ") " & vbCrLf & _
                                         "       AND codStructura > 0 " & vbCrLf & _
-                                        "       AND Nivel=" & 1008 & vbCrLf & _
+                                        "       AND Nivel=" & enum_NivelStructuri.ListaEchipamente & vbCrLf & _
                                         "       AND Pozitie<" & GetPozitieMaximaStructura(nivelNou)
-                ElseIf (nivelNou = 1011) Then
+                ElseIf (nivelNou = enum_NivelStructuri.DecontInvestitie) Then
                     subInterogare = "   SELECT ISNULL(MAX(Pozitie)," & GetPozitieMinimaStructura(nivelNou) & ") " & vbCrLf & _
                                         "   FROM Structura " & vbCrLf & _
                                         "   WHERE codParinte = (" & codNod & ") " & vbCrLf & _
                                         "       AND codStructura > 0 " & vbCrLf & _
-                                        "       AND Nivel=" & 1011 & vbCrLf & _
+                                        "       AND Nivel=" & enum_NivelStructuri.DecontInvestitie & vbCrLf & _
                                         "       AND Pozitie<" & GetPozitieMaximaStructura(nivelNou)
                 Else
                     ' Other levels are numbered among all children of the parent that fall
@@ -168,7 +168,7 @@ Partial Public Class UtilInv
                 ' Level 1003 positions start at 501. Its band minimum is 0 because no branch
                 ' in GetPozitieMinimaStructura matches 1003. A found maximum of 500 or less
                 ' gives 501; otherwise the next position is maximum + 1.
-                If (nivelNou = 1003) Then
+                If (nivelNou = enum_NivelStructuri.RaportPartial) Then
                     pozitieNoua = Optim.getLongValue(utilDB.executeScalar(subInterogare, cnn, tran))
                     If pozitieNoua <= 500 Then
                         pozitieNoua = 501
@@ -393,7 +393,7 @@ Partial Public Class UtilInv
         result = AtasareFisiereLaStructura(nivelNou, codNod, codNou, adaugaFoldereullaArticol, cnn, tran)
 
         ' Payment-situation folders get their subfolders, with the same code mode and date.
-        If nivelNou = 1011 Then
+        If nivelNou = enum_NivelStructuri.DecontInvestitie Then
             AddStructuriSubFoldereSituatiePlata(codNou, cnn, tran, cuCodUnic, DataSituatiePlata)
         End If
 
@@ -407,21 +407,21 @@ Partial Public Class UtilInv
     ''' </summary>
     Public Shared Function GetPozitieMinimaStructura(ByVal nivel As Long) As Long
         Dim pozitie As Long = 0
-        If nivel = 1011 Then
+        If nivel = enum_NivelStructuri.DecontInvestitie Then
             pozitie = -1 * _IncrementPozitieMinimaStructura
         ElseIf (nivel > 100) And (nivel <= 1000) Then
             pozitie = 0 * _IncrementPozitieMinimaStructura
-        ElseIf (nivel = 1004) Or (nivel = 1010) Then
+        ElseIf (nivel = enum_NivelStructuri.DevizGeneral) Or (nivel = enum_NivelStructuri.DevizGeneralPrintare) Then
             pozitie = 1 * _IncrementPozitieMinimaStructura
-        ElseIf (nivel = 1606) Then
+        ElseIf (nivel = enum_NivelStructuri.DosarRaportare) Then
             pozitie = 2 * _IncrementPozitieMinimaStructura
-        ElseIf (nivel = 1607) Then
+        ElseIf (nivel = enum_NivelStructuri.ComparativInvestitii) Then
             pozitie = 3 * _IncrementPozitieMinimaStructura
         End If
         Select Case nivel
-            Case 1001
+            Case enum_NivelStructuri.Deviz
                 pozitie = 0 * _IncrementPozitieMinimaStructura
-            Case 1008
+            Case enum_NivelStructuri.ListaEchipamente
                 pozitie = 1 * _IncrementPozitieMinimaStructura
         End Select
         Return pozitie

@@ -127,7 +127,7 @@ Public Class clsPasteStructura
             ' Payment-situation links were copied with their old target codes. They are remapped
             ' only after the whole tree exists, because the target node may be copied later in the
             ' recursion. Only structure mappings recorded with Nivel 1002 or 1009 are visited.
-            For Each rowPaste In dtPaste.Select("denumireColoana='codStructura' AND (Nivel=" & 1002L & " OR Nivel=" & 1009L & ")")
+            For Each rowPaste In dtPaste.Select("denumireColoana='codStructura' AND (Nivel=" & enum_NivelStructuri.DecontDeviz & " OR Nivel=" & enum_NivelStructuri.DecontEchipament & ")")
                 strSQL = "   SELECT codStructuraSituatiePlata    FROM Link_SituatiiPlata_Decont    WHERE codStructuraDecont=" & rowPaste.codNou
                 codStructuraSituatiePlata = Optim.getLongValue(utilDB.executeScalar(strSQL, cnn, tran))
                 ' A node with no payment-situation link is left as it is. A linked payment-situation
@@ -139,7 +139,7 @@ Public Class clsPasteStructura
                 End If
                 ' For Nivel 1009 nodes, the equipment of the node's highest-coded settlement is
                 ' re-pointed to the node's parent.
-                If rowPaste.Nivel = 1009 Then
+                If rowPaste.Nivel = enum_NivelStructuri.DecontEchipament Then
                     strSQL = "   SELECT MAX(codDecont)    FROM Decont    WHERE codStructura=" & rowPaste.codNou
                     codDecont = Optim.getLongValue(utilDB.executeScalar(strSQL, cnn, tran))
                     strSQL = "   SELECT MAX(codParinte)    FROM Structura    WHERE codStructura=" & rowPaste.codNou
@@ -245,7 +245,7 @@ Public Class clsPasteStructura
         ' returns 0.
         If tipColectie <> 4 Then
             Select Case nivel
-                Case 1011, 1399 To 1476, 1002, 1200 To 1206, 1009, 1300 To 1306
+                Case enum_NivelStructuri.DecontInvestitie, enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim To enum_NivelStructuri.DecontInvestitie_FolderRapoarteMaxim, enum_NivelStructuri.DecontDeviz, enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim To enum_NivelStructuri.DecontDeviz_FolderRapoarteMaxim, enum_NivelStructuri.DecontEchipament, enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim To enum_NivelStructuri.DecontEchipament_FolderRapoarteMaxim
                     Return 0
             End Select
         End If
@@ -287,19 +287,19 @@ Public Class clsPasteStructura
             pozitie = Optim.getLongValue(utilDB.executeScalar("select Max(pozitie) from structura where codParinte = " & codParinteNou & " and Nivel in (select Nivel from Structura where codStructura = " & codStructura & ") and tipColectie in (select tipColectie from Structura where codStructura = " & codStructura & ")", cnn, tran)) + 1
             ' The level is translated between 1005 and 1001 to match the target TipColectie. The
             ' translated level is the one stored on the new row and used in the checks below.
-            If nivel = 1005 AndAlso tipColectie = 1 Then
-                nivel = 1001
-            ElseIf nivel = 1001 AndAlso tipColectie = 8 Then
-                nivel = 1005
-            ElseIf nivel = 1003 Then
-                pozitie = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(Pozitie) FROM Structura WHERE codParinte=" & codParinteNou & " and Nivel=" & 1003L, cnn, tran))
+            If nivel = enum_NivelStructuri.Antemasurator AndAlso tipColectie = 1 Then
+                nivel = enum_NivelStructuri.Deviz
+            ElseIf nivel = enum_NivelStructuri.Deviz AndAlso tipColectie = 8 Then
+                nivel = enum_NivelStructuri.Antemasurator
+            ElseIf nivel = enum_NivelStructuri.RaportPartial Then
+                pozitie = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(Pozitie) FROM Structura WHERE codParinte=" & codParinteNou & " and Nivel=" & enum_NivelStructuri.RaportPartial, cnn, tran))
                 If pozitie < 501 Then
                     pozitie = 501
                 Else
                     pozitie += 1
                 End If
-            ElseIf nivel = 1008 Then
-                pozitie = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(Pozitie) FROM Structura WHERE codParinte=" & codParinteNou & " and Nivel=" & 1008L, cnn, tran))
+            ElseIf nivel = enum_NivelStructuri.ListaEchipamente Then
+                pozitie = Optim.getLongValue(utilDB.executeScalar("SELECT MAX(Pozitie) FROM Structura WHERE codParinte=" & codParinteNou & " and Nivel=" & enum_NivelStructuri.ListaEchipamente, cnn, tran))
                 If pozitie < 501 Then
                     pozitie = 501
                 Else
@@ -366,7 +366,7 @@ Public Class clsPasteStructura
                 Optim.DuplicareLiniiTabel(cnn, tran, "ParteneriStructura", "codStructura", codStructura, codNou, "", 0)
             End If
 
-            If nivel = 1003 Then
+            If nivel = enum_NivelStructuri.RaportPartial Then
                 ' The new report code is one past the current maximum, read inside the
                 ' transaction. If the source node has several reports, only the first one returned
                 ' is copied.
@@ -410,7 +410,7 @@ Public Class clsPasteStructura
 
                 ' Counts the source node's children, because the new node has no children yet at
                 ' this point.
-                strSQL = "SELECT     COUNT(codStructura) AS numar" & vbCrLf & "FROM         Structura" & vbCrLf & "WHERE     (codParinte = " & codStructura & ") AND (Nivel IN (" & 1004L & ", " & 1010L & "))"
+                strSQL = "SELECT     COUNT(codStructura) AS numar" & vbCrLf & "FROM         Structura" & vbCrLf & "WHERE     (codParinte = " & codStructura & ") AND (Nivel IN (" & enum_NivelStructuri.DevizGeneral & ", " & enum_NivelStructuri.DevizGeneralPrintare & "))"
                 areDevize = CInt(utilDB.executeScalar(strSQL, cnn, tran)) > 0
                 If areDevize Then
                     ' Attaches a fixed set of files to the new node. The LEFT JOIN with IS NULL

@@ -1389,9 +1389,9 @@ Partial Public Class utilCalculDecontDeviz
                  vbTab & vbTab & vbTab & "AND LSPD.codStructuraDecont = SDec.codStructura" & vbNewLine & _
                  vbTab & "WHERE   D.codDecont IN (" & coduriDecont & ")" & vbNewLine & _
                  vbTab & vbTab & "AND SInv.Nivel = " & 100L & vbNewLine & _
-                 vbTab & vbTab & "AND (SDev.Nivel = " & 1001L & " OR SDev.Nivel = " & 1008L & ")" & vbNewLine & _
-                 vbTab & vbTab & "AND (SDec.Nivel = " & 1002L & " OR SDec.Nivel = " & 1009L & ")" & vbNewLine & _
-                 vbTab & vbTab & "AND  SSP.Nivel = " & 1011L & vbNewLine & _
+                 vbTab & vbTab & "AND (SDev.Nivel = " & enum_NivelStructuri.Deviz & " OR SDev.Nivel = " & enum_NivelStructuri.ListaEchipamente & ")" & vbNewLine & _
+                 vbTab & vbTab & "AND (SDec.Nivel = " & enum_NivelStructuri.DecontDeviz & " OR SDec.Nivel = " & enum_NivelStructuri.DecontEchipament & ")" & vbNewLine & _
+                 vbTab & vbTab & "AND  SSP.Nivel = " & enum_NivelStructuri.DecontInvestitie & vbNewLine & _
                  vbTab & "GROUP BY SSP.codStructura"
         ' The chain follows codParinte from SInv through SOb and SDev down to SDec, whose
         ' structure is a statement's codStructura. It then reaches SSP, another child of SInv,
@@ -1445,9 +1445,9 @@ Partial Public Class utilCalculDecontDeviz
                  vbTab & vbTab & vbTab & "AND LSPD.codStructuraDecont = SDec.codStructura" & vbNewLine & _
                  vbTab & "WHERE   LDD.codDecont IN (" & coduriDecont & ")" & vbNewLine & _
                  vbTab & vbTab & "AND SInv.Nivel = " & 100L & vbNewLine & _
-                 vbTab & vbTab & "AND SDev.Nivel = " & 1001L & vbNewLine & _
-                 vbTab & vbTab & "AND SDec.Nivel = " & 1002L & vbNewLine & _
-                 vbTab & vbTab & "AND  SSP.Nivel = " & 1011L & vbNewLine & _
+                 vbTab & vbTab & "AND SDev.Nivel = " & enum_NivelStructuri.Deviz & vbNewLine & _
+                 vbTab & vbTab & "AND SDec.Nivel = " & enum_NivelStructuri.DecontDeviz & vbNewLine & _
+                 vbTab & vbTab & "AND  SSP.Nivel = " & enum_NivelStructuri.DecontInvestitie & vbNewLine & _
                  vbTab & "GROUP BY SInv.codStructura"
         ' This sum is grouped by SInv. It keeps only the SDev level 1001 and the SDec level 1002,
         ' not the alternative levels the previous query accepts.

@@ -432,7 +432,7 @@ Partial Public Class utilCalculDecontDeviz
 
         Dim nivelCodStructuraSpecificat As Long = Optim.getLongValue(utilDB.executeScalar("SELECT Nivel FROM structura WHERE codStructura=" & CStr(codStructura), cmm))
 
-        If nivelCodStructuraSpecificat = 1011L Then
+        If nivelCodStructuraSpecificat = enum_NivelStructuri.DecontInvestitie Then
             coduriSituatiiPlata = coduriSituatiiPlata & ", " & CStr(codStructura)
             Exit Sub
         End If

@@ -307,7 +307,7 @@ ByVal tipPreturi As tipPreturiCalculDecont) As tipPrefixPreturiCalculDecont
                     "   FROM Structura AS Structura_Decont " & vbCrLf & _
                     "       INNER JOIN Structura" & vbCrLf & _
                     "            ON Structura_Decont.codStructura = Structura.codParinte" & vbCrLf & _
-                    "   WHERE Structura_Decont.Nivel IN(" & 1002L & ", " & 1009L & ")" & vbCrLf & _
+                    "   WHERE Structura_Decont.Nivel IN(" & enum_NivelStructuri.DecontDeviz & ", " & enum_NivelStructuri.DecontEchipament & ")" & vbCrLf & _
                     "            AND Structura.Nivel IN(" & 1202L & ", " & 1302L & ")"
 
         result = executeNonQuery(strSQL, cmm)
@@ -317,7 +317,7 @@ ByVal tipPreturi As tipPreturiCalculDecont) As tipPrefixPreturiCalculDecont
                     "   FROM Structura AS Structura_Decont " & vbCrLf & _
                     "       INNER JOIN Structura" & vbCrLf & _
                     "            ON Structura_Decont.codStructura = Structura.codParinte" & vbCrLf & _
-                    "   WHERE Structura_Decont.Nivel IN(" & 1002L & ", " & 1009L & ")" & vbCrLf & _
+                    "   WHERE Structura_Decont.Nivel IN(" & enum_NivelStructuri.DecontDeviz & ", " & enum_NivelStructuri.DecontEchipament & ")" & vbCrLf & _
                     "            AND Structura.Nivel IN(" & 1201L & ", " & 1301L & ")"
 
         result = executeNonQuery(strSQL, cmm)
@@ -327,7 +327,7 @@ ByVal tipPreturi As tipPreturiCalculDecont) As tipPrefixPreturiCalculDecont
                     "   FROM Structura AS Structura_Decont " & vbCrLf & _
                     "       INNER JOIN Structura" & vbCrLf & _
                     "            ON Structura_Decont.codStructura = Structura.codParinte" & vbCrLf & _
-                    "   WHERE Structura_Decont.Nivel IN(" & 1002L & ", " & 1009L & ")" & vbCrLf & _
+                    "   WHERE Structura_Decont.Nivel IN(" & enum_NivelStructuri.DecontDeviz & ", " & enum_NivelStructuri.DecontEchipament & ")" & vbCrLf & _
                     "            AND Structura.Nivel IN(" & 1203L & ", " & 1303L & ")"
 
         result = executeNonQuery(strSQL, cmm)
@@ -338,7 +338,7 @@ ByVal tipPreturi As tipPreturiCalculDecont) As tipPrefixPreturiCalculDecont
                     "   FROM Structura AS Structura_Decont " & vbCrLf & _
                     "       INNER JOIN Structura" & vbCrLf & _
                     "            ON Structura_Decont.codStructura = Structura.codParinte" & vbCrLf & _
-                    "   WHERE Structura_Decont.Nivel IN(" & 1002L & ", " & 1009L & ")" & vbCrLf & _
+                    "   WHERE Structura_Decont.Nivel IN(" & enum_NivelStructuri.DecontDeviz & ", " & enum_NivelStructuri.DecontEchipament & ")" & vbCrLf & _
                     "            AND Structura.Nivel IN(" & 1204L & ", " & 1304L & ")"
 
         result = executeNonQuery(strSQL, cmm)
@@ -434,7 +434,7 @@ ByVal tipPreturi As tipPreturiCalculDecont) As tipPrefixPreturiCalculDecont
                            "	(" & vbCrLf & _
                            "		SELECT codParinte AS codInvestitie, YEAR(Data)*100*100+MONTH(Data)*100+DAY(Data) AS DataNumeric " & vbCrLf & _
                            "		FROM Structura " & vbCrLf & _
-                           "		WHERE Nivel=" & 1011L & vbCrLf & _
+                           "		WHERE Nivel=" & enum_NivelStructuri.DecontInvestitie & vbCrLf & _
                            CStr(IIf(String.IsNullOrEmpty(coduriStructuriInvestitii), String.Empty, " AND codParinte IN (" & coduriStructuriInvestitii & ")" & vbCrLf)) & _
                            "	) AS DeconturiInvestitie" & vbCrLf & _
                            "		 ON DeconturiInvestitie.codInvestitie = DeconturiDevize.codInvestitie" & vbCrLf & _
@@ -451,7 +451,7 @@ ByVal tipPreturi As tipPreturiCalculDecont) As tipPrefixPreturiCalculDecont
                                         getIntegerValue(row("DataNumeric").ToString.Substring(4, 2)), _
                                         getIntegerValue(row("DataNumeric").ToString.Substring(6, 2)))
 
-            codSituatie = AddStructuraNoua(codInvestitie, 1011L, "Situatie de plata - " & dataSituatie, False, cmm.Connection, cmm.Transaction, 0, True, dataSituatie)
+            codSituatie = AddStructuraNoua(codInvestitie, enum_NivelStructuri.DecontInvestitie, "Situatie de plata - " & dataSituatie, False, cmm.Connection, cmm.Transaction, 0, True, dataSituatie)
 
             ' Data is written explicitly so that the DataNumeric join on the next run finds this
             ' statement and does not add it again.
