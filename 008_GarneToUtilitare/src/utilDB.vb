@@ -643,9 +643,9 @@ Public Class utilDB
 
         If partFract <> 0 Then
             Dim strPartFract As String = partFract.ToString.Substring(2, partFract.ToString.Length - 2)
-            Return semn & CStr(partIntreaga) & CStr(".") & strPartFract
+            Return semn & partIntreaga & "." & strPartFract
         Else
-            Return semn & CStr(partIntreaga) & CStr(".") & CStr("0")
+            Return semn & partIntreaga & "." & "0"
         End If
     End Function
 

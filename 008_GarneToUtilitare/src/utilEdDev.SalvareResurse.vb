@@ -68,8 +68,8 @@ Partial Public Class utilEdDev
                     cmd.Parameters.AddWithValue("@Fraht", CSng(drSel("PretAuto")) * CSng(drSel("Greutate")) / 1000)
                 End If
                 cmd.Parameters.AddWithValue("@MonedaFraht", drSel("MonedaPretAuto"))
-                cmd.Parameters.AddWithValue("@codCAEN", CInt(getIntegerValue(drSel("codGrup1"))))
-                cmd.Parameters.AddWithValue("@codCPSA", CInt(getIntegerValue(drSel("codGrup2"))))
+                cmd.Parameters.AddWithValue("@codCAEN", getIntegerValue(drSel("codGrup1")))
+                cmd.Parameters.AddWithValue("@codCPSA", getIntegerValue(drSel("codGrup2")))
                 cmd.Parameters.AddWithValue("@codEx", drSel("Simbol"))
                 cmd.Parameters.AddWithValue("@UM", drSel("UM"))
                 ' The boolean flag is sent to the procedure as 1 or 0.
@@ -153,8 +153,8 @@ Partial Public Class utilEdDev
                 cmd.Parameters.AddWithValue("@Denumire", drSel("Denumire"))
                 cmd.Parameters.AddWithValue("@Pret", CSng(drSel("Pret")))
                 cmd.Parameters.AddWithValue("@Moneda", drSel("Moneda"))
-                cmd.Parameters.AddWithValue("@codCOR", CInt(getIntegerValue(drSel("codGrup1"))))
-                cmd.Parameters.AddWithValue("@codCOR2", CInt(getIntegerValue(drSel("codGrup2"))))
+                cmd.Parameters.AddWithValue("@codCOR", getIntegerValue(drSel("codGrup1")))
+                cmd.Parameters.AddWithValue("@codCOR2", getIntegerValue(drSel("codGrup2")))
                 cmd.Parameters.AddWithValue("@codEx", drSel("Simbol"))
                 ' The price is dated with today's date, not a date from the source row.
                 cmd.Parameters.AddWithValue("@Data", Today)
