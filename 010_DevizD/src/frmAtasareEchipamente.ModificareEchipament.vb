@@ -305,10 +305,10 @@ Partial Public Class frmAtasareEchipamente
                     Dim SqlCursEuro As String = "SELECT     MAX(Structura.CursEuro)" & vbCrLf & _
             "FROM         Structura INNER JOIN" & vbCrLf & _
             "                      Structura AS StructuraObiect ON Structura.codParinte = StructuraObiect.codStructura" & vbCrLf & _
-            "WHERE     (StructuraObiect.codParinte = " & _codStructura & " AND Structura.Nivel = " & 1008L & ")"
+            "WHERE     (StructuraObiect.codParinte = " & _codStructura & " AND Structura.Nivel = " & enum_NivelStructuri.ListaEchipamente & ")"
                     CursEuro = Optim.getDecimalValue(utilDB.executeScalar(SqlCursEuro), 1)
                 Case NivelObiect > 100 And NivelObiect < 1000
-                    CursEuro = Optim.getDecimalValue(utilDB.executeScalar("SELECT     MAX(CursEuro) FROM         Structura WHERE     (codParinte = " & _codStructura & ") AND Nivel = " & 1008L), 1)
+                    CursEuro = Optim.getDecimalValue(utilDB.executeScalar("SELECT     MAX(CursEuro) FROM         Structura WHERE     (codParinte = " & _codStructura & ") AND Nivel = " & enum_NivelStructuri.ListaEchipamente), 1)
                 Case Else
                     CursEuro = Optim.getDecimalValue(utilDB.executeScalar("SELECT cursEuro FROM Structura WHERE codStructura=" & _codStructura), 1)
             End Select

@@ -311,7 +311,7 @@ Partial Public Class frmAtasareEchipamente
                     Dim coduriCapitole As String = Structura.getToateCodurileStructura(_codStructura, cmdSet)
                     ' executeScalar returns the first structure at Nivel 100 among the codes
                     ' returned for _codStructura.
-                    Dim codEchipCap As Long = getLongValue(utilDB.executeScalar("SELECT codStructura FROM Structura WHERE codStructura IN (" & coduriCapitole & ") AND Nivel = " & 100L, cmdSet))
+                    Dim codEchipCap As Long = getLongValue(utilDB.executeScalar("SELECT codStructura FROM Structura WHERE codStructura IN (" & coduriCapitole & ") AND Nivel = " & enum_NivelStructuri.Investitie, cmdSet))
                     If SetariFormatare.CalculAutomatInvestitie(SetariFormatare.Enum_CalculAutomatInvestitie.ListaEchipamente) Then
 
                         utilCalculDecontDeviz.calculareListaEchipamenteDecontat(codEchipCap, cmdSet)
@@ -319,7 +319,7 @@ Partial Public Class frmAtasareEchipamente
                     Else
                         Sql = "UPDATE    Structura" & vbCrLf & _
                         "SET              InvestitieCalculata = 0" & vbCrLf & _
-                        "WHERE     (Nivel = " & 100L & ") AND (codStructura IN (" & coduriCapitole & "))"
+                        "WHERE     (Nivel = " & enum_NivelStructuri.Investitie & ") AND (codStructura IN (" & coduriCapitole & "))"
                         ' cmdSet already carries the transaction, so this update is part of the
                         ' same commit.
                         Dim aaa As Integer = utilDB.executeNonQuery(Sql, cmdSet)

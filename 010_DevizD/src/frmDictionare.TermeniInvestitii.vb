@@ -18,7 +18,7 @@ Partial Public Class frmDictionare
         ' Both dialogs must end with OK. Cancelling either one changes nothing.
         If frmSelectDictionar.ShowDialog = Windows.Forms.DialogResult.OK Then
             lngCodDictionar = Optim.getLongValue(frmSelectDictionar.SelectedValueMember)
-            Dim frmSelectStructura As New GarneTo.Utilitare.frmSelectFromList("SELECT codStructura, Denumire FROM Structura WHERE Nivel=" & 100 & " AND codParinte > 0", "Structuri", "Denumire", "codStructura")
+            Dim frmSelectStructura As New GarneTo.Utilitare.frmSelectFromList("SELECT codStructura, Denumire FROM Structura WHERE Nivel=" & enum_NivelStructuri.Investitie & " AND codParinte > 0", "Structuri", "Denumire", "codStructura")
             If frmSelectStructura.ShowDialog = Windows.Forms.DialogResult.OK Then
                 lngCodStructura = GarneTo.Utilitare.Optim.getLongValue(frmSelectStructura.SelectedValueMember)
 

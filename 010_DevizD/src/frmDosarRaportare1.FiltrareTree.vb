@@ -516,7 +516,7 @@ Partial Public Class frmDosarRaportare1
         ' Clears every check first, so the result contains only the levels chosen below.
         tsbtnDeselAll_Click(sender, e)
 
-        For Each r As TreeViewSourceRow In _dtTree.Select("Nivel>" & 100 & " AND Nivel<" & 1000)
+        For Each r As TreeViewSourceRow In _dtTree.Select("Nivel>" & enum_NivelStructuri.Investitie & " AND Nivel<" & enum_NivelStructuri.StructuraMax)
             r.Checked = True
         Next
         filterRes()
@@ -527,7 +527,7 @@ Partial Public Class frmDosarRaportare1
         If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = 100 Then
             tsbtnDeselAll_Click(sender, e)
 
-            For Each r As TreeViewSourceRow In _dtTree.Select("Nivel=" & 1001 & " OR Nivel=" & 1005)
+            For Each r As TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.Deviz & " OR Nivel=" & enum_NivelStructuri.Antemasurator)
                 r.Checked = True
             Next
             filterRes()
@@ -536,7 +536,7 @@ Partial Public Class frmDosarRaportare1
             tsbtnDeselAll_Click(sender, e)
 
             ' Only direct children of the selected node are checked.
-            For Each r As TreeViewSourceRow In _dtTree.Select("codParinte=" & trvInvestitii.SelectedDataSourceNode.codNod & " AND (Nivel=" & 1001 & " OR Nivel=" & 1005 & ")")
+            For Each r As TreeViewSourceRow In _dtTree.Select("codParinte=" & trvInvestitii.SelectedDataSourceNode.codNod & " AND (Nivel=" & enum_NivelStructuri.Deviz & " OR Nivel=" & enum_NivelStructuri.Antemasurator & ")")
                 r.Checked = True
             Next
             filterRes()
@@ -548,7 +548,7 @@ Partial Public Class frmDosarRaportare1
 
         If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = 100 Then
             tsbtnDeselAll_Click(sender, e)
-            For Each r As TreeViewSourceRow In _dtTree.Select("Nivel=" & 1008)
+            For Each r As TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.ListaEchipamente)
                 r.Checked = True
             Next
             filterRes()
@@ -556,7 +556,7 @@ Partial Public Class frmDosarRaportare1
         Else
             tsbtnDeselAll_Click(sender, e)
 
-            For Each r As TreeViewSourceRow In _dtTree.Select("codParinte=" & trvInvestitii.SelectedDataSourceNode.codNod & " AND Nivel=" & 1008)
+            For Each r As TreeViewSourceRow In _dtTree.Select("codParinte=" & trvInvestitii.SelectedDataSourceNode.codNod & " AND Nivel=" & enum_NivelStructuri.ListaEchipamente)
                 r.Checked = True
             Next
             filterRes()

@@ -25,7 +25,7 @@ Partial Public Class frmDosarRaportare1
             "               SELECT Nivel AS NivelParinte, codStructura FROM Structura " & vbCrLf & _
             "           ) MMMMM ON MMMMM.codStructura=XXX.codParinte" & vbCrLf & _
             "   WHERE XXX.codParinte IN (" & coduriSubStructuri & ") AND " & vbCrLf & _
-            "       Nivel IN(" & 4001 & ")"
+            "       Nivel IN(" & enum_NivelFisier.Fisier & ")"
 
         ' The computed expression is removed while the table is cleared and loaded, and set again
         ' after the fill, so the rows load into a plain column.
@@ -50,18 +50,18 @@ Partial Public Class frmDosarRaportare1
         Dim filterWHeresCoduriSubStructuri As String = "codNod IN (" & coduriSubStructuri & ")"
         Dim filterNivelStructura As String = vbCrLf & _
         "       (" & vbCrLf & _
-        "               Nivel<" & 1000 & vbCrLf & _
-        "            OR Nivel=" & 1011 & vbCrLf & _
-        "            OR Nivel=" & 1475 & vbCrLf & _
-        "            OR Nivel=" & 1003 & vbCrLf & _
-        "            OR Nivel=" & 1001 & vbCrLf & _
-        "            OR Nivel=" & 1002 & vbCrLf & _
-        "            OR Nivel=" & 1008 & vbCrLf & _
-        "            OR Nivel=" & 1009 & vbCrLf & _
-        "            OR Nivel=" & 1005 & vbCrLf & _
-        "            OR (Nivel>" & 1200 & " AND Nivel<" & 1206 & ")" & _
-        "             OR (Nivel>" & 1300 & " AND Nivel<" & 1306 & ")" & _
-        "             OR (Nivel>" & 1450 & " AND Nivel<" & 1456 & ")" & _
+        "               Nivel<" & enum_NivelStructuri.StructuraMax & vbCrLf & _
+        "            OR Nivel=" & enum_NivelStructuri.DecontInvestitie & vbCrLf & _
+        "            OR Nivel=" & enum_NivelStructuri.DecontInvestitie_SubFolder_Cumulat & vbCrLf & _
+        "            OR Nivel=" & enum_NivelStructuri.RaportPartial & vbCrLf & _
+        "            OR Nivel=" & enum_NivelStructuri.Deviz & vbCrLf & _
+        "            OR Nivel=" & enum_NivelStructuri.DecontDeviz & vbCrLf & _
+        "            OR Nivel=" & enum_NivelStructuri.ListaEchipamente & vbCrLf & _
+        "            OR Nivel=" & enum_NivelStructuri.DecontEchipament & vbCrLf & _
+        "            OR Nivel=" & enum_NivelStructuri.Antemasurator & vbCrLf & _
+        "            OR (Nivel>" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMinim & " AND Nivel<" & enum_NivelStructuri.DecontDeviz_FolderRapoarteMaxim & ")" & _
+        "             OR (Nivel>" & enum_NivelStructuri.DecontEchipament_FolderRapoarteMinim & " AND Nivel<" & enum_NivelStructuri.DecontEchipament_FolderRapoarteMaxim & ")" & _
+        "             OR (Nivel>" & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Cumulat & " AND Nivel<" & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMaxim_Cumulat & ")" & _
         "        )"
 
         ' Levels 1203/1303 appear only with Flag_NCS, 1201/1301 only with Flag_Realizat, and
@@ -69,10 +69,10 @@ Partial Public Class frmDosarRaportare1
         ' Flag_Realizat. All other levels pass.
         Dim filterRefuzatiReal As String = vbCrLf & _
         "           (" & vbCrLf & _
-        "           (Nivel NOT IN (" & 1203 & "," & 1303 & ") OR Flag_NCS = 1) AND" & vbCrLf & _
-        "           (Nivel NOT IN (" & 1201 & "," & 1301 & ") OR Flag_Realizat = 1) AND" & vbCrLf & _
-        "           (Nivel NOT IN (" & 1202 & "," & 1302 & ") OR Flag_Renuntat = 1) AND" & vbCrLf & _
-        "           (Nivel NOT IN (" & 1204 & "," & 1304 & ") OR Flag_NCS = 1 OR Flag_Realizat = 1)" & vbCrLf & _
+        "           (Nivel NOT IN (" & enum_NivelStructuri.DecontDeviz_Note_de_Comanda_Suplimentara & "," & enum_NivelStructuri.DecontEchipament_Note_de_Comanda_Suplimentara & ") OR Flag_NCS = 1) AND" & vbCrLf & _
+        "           (Nivel NOT IN (" & enum_NivelStructuri.DecontDeviz_Realizare_lucrari_contractate & "," & enum_NivelStructuri.DecontEchipament_Realizare_lucrari_contractate & ") OR Flag_Realizat = 1) AND" & vbCrLf & _
+        "           (Nivel NOT IN (" & enum_NivelStructuri.DecontDeviz_Note_de_Renuntare & "," & enum_NivelStructuri.DecontEchipament_Note_de_Renuntare & ") OR Flag_Renuntat = 1) AND" & vbCrLf & _
+        "           (Nivel NOT IN (" & enum_NivelStructuri.DecontDeviz_Situatie_de_plata & "," & enum_NivelStructuri.DecontEchipament_Situatie_de_plata & ") OR Flag_NCS = 1 OR Flag_Realizat = 1)" & vbCrLf & _
         "           )"
         ' Every node starts ticked.
         Dim sql As String = "   SELECT XXX.*, -1 AS Checked FROM (" & UtilInv.getSQLSFillInvestitii(False, False, enum_TipFereastraInvestitii.Investitii, True, False, "", True, False) & ") XXX " & vbCrLf & _
@@ -92,12 +92,12 @@ Partial Public Class frmDosarRaportare1
         utilDB.FillDataTable(sql, _dtTree)
         utilDB.FillDataTable(sql, dsDateTree.TreeViewSourceBunelu)
         utilDB.FillDataTable(sql, dsDateTree.TreeViewSourceParinte)
-        dsDateTree.TreeViewSourceBunelu.PozitieConcatenatColumn.Expression = "IIF(Nivel>" & 100 & ",'',PozitieGrid)"
-        dsDateTree.TreeViewSourceParinte.PozitieConcatenatColumn.Expression = "IIF(Nivel=" & 100 & ",PozitieGrid, Parent.PozitieConcatenat+'.'+PozitieGrid )"
+        dsDateTree.TreeViewSourceBunelu.PozitieConcatenatColumn.Expression = "IIF(Nivel>" & enum_NivelStructuri.Investitie & ",'',PozitieGrid)"
+        dsDateTree.TreeViewSourceParinte.PozitieConcatenatColumn.Expression = "IIF(Nivel=" & enum_NivelStructuri.Investitie & ",PozitieGrid, Parent.PozitieConcatenat+'.'+PozitieGrid )"
         ' For example, a level-100 node "2" with a child "3" and a grandchild "1" gives "2.3.1". A
         ' node whose parent is below level 100 keeps only its own position.
         _dtTree.PozitieConcatenatColumn.Expression = _
-            "IIF(Nivel=" & 100 & ",PozitieGrid,IIF(Parent.Nivel<" & 100 & ",PozitieGrid,Parent.PozitieConcatenat+'.'+PozitieGrid))"
+            "IIF(Nivel=" & enum_NivelStructuri.Investitie & ",PozitieGrid,IIF(Parent.Nivel<" & enum_NivelStructuri.Investitie & ",PozitieGrid,Parent.PozitieConcatenat+'.'+PozitieGrid))"
         trvInvestitii.OrdonareNoduriInParinte = _dtTree.NivelColumn.ColumnName & ", " & _dtTree.PozitieColumn.ColumnName
         ' FindBycodNod returns Nothing when the investment is not among the loaded rows, and this
         ' line then throws. So _codStructuraInvestitie must be in coduriSubStructuri and must pass
@@ -256,7 +256,7 @@ Partial Public Class frmDosarRaportare1
             ' Levels between 100 and 1000 map to 101, the level given to file 3 in
             ' fillGridFisiere, so those files pass the NivelStructura filter.
             If rowStr.Nivel > 100 AndAlso rowStr.Nivel < 1000 Then
-                selNivelStructura &= ", " & 101
+                selNivelStructura &= ", " & enum_NivelStructuri.StructuraMin
             Else
                 selNivelStructura &= ", " & rowStr.Nivel
             End If

@@ -432,7 +432,7 @@ Partial Public Class frmDosarRaportare1
         Try
             ' 5001 and 6001 rows own Structura records made for this dossier. These are collected
             ' so they can be deleted and created again.
-            sql = "SELECT codStructura FROM Link_DosarRaportare_Structura where codFisier IN (" & 5001 & ", " & 6001 & ")" & vbCrLf & "AND codDosarRaportare = " & _codDosarRaportare
+            sql = "SELECT codStructura FROM Link_DosarRaportare_Structura where codFisier IN (" & enum_SimbolFisier.ImportImagine & ", " & enum_SimbolFisier.SaltInPagina & ")" & vbCrLf & "AND codDosarRaportare = " & _codDosarRaportare
 
             Dim reader As SqlDataReader = Nothing
             Dim cmd As New SqlCommand(sql, conexiune, tranzactie)
@@ -453,7 +453,7 @@ Partial Public Class frmDosarRaportare1
             End Try
 
             If coduri.Length > 0 Then
-                sql = "DELETE FROM Link_DosarRaportare_Structura where codFisier IN (" & 5001 & ", " & 6001 & ")" & vbCrLf & " AND codStructura IN (" & coduri & ")"
+                sql = "DELETE FROM Link_DosarRaportare_Structura where codFisier IN (" & enum_SimbolFisier.ImportImagine & ", " & enum_SimbolFisier.SaltInPagina & ")" & vbCrLf & " AND codStructura IN (" & coduri & ")"
                 utilDB.executeNonQuery(sql, conexiune, tranzactie)
                 sql = "DELETE FROM Structura where codStructura IN (" & coduri & ")"
                 utilDB.executeNonQuery(sql, conexiune, tranzactie)

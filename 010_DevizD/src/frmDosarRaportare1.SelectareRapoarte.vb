@@ -303,11 +303,11 @@ Partial Public Class frmDosarRaportare1
     End Sub
     Private Sub scoateCSP()
         If _tipFereastra = Utilitare.enum_TipFereastraInvestitii.RapoarteDecontare Then
-            ' Covers the levels from CSP_Extrase_Resurse to CSP_Centralizator, plus the literal
-            ' level 1011.
+            ' Covers the levels from CSP_Extrase_Resurse to CSP_Centralizator, plus the level
+            ' DecontInvestitie (1011).
             Dim comEliminareCSP As String = "codFisier IN(4,5,6,7,8,9,33,49) AND ((NivelStructura >= " & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMinim_Cumulat & _
                                             " AND NivelStructura <=" & enum_NivelStructuri.DecontInvestitie_FolderRapoarteMaxim_Cumulat & ") OR " & _
-                                            "NivelStructura = " & 1011L & ")"
+                                            "NivelStructura = " & enum_NivelStructuri.DecontInvestitie & ")"
 
             Dim dr As DataRow
             For Each dr In _dtFisiere.Select(comEliminareCSP)

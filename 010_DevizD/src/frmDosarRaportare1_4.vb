@@ -164,7 +164,7 @@ Partial Public Class frmDosarRaportare1
         Dim dr As dsDosarRaportare.dtDosarRaportareRow
         ' The special rows keep their existing relative order; 6001 and 7001 are the codes used
         ' for page breaks and blank pages below.
-        For Each dr In _dtDosarRaportare.Select(_dtDosarRaportare.codFisierColumn.ColumnName & " IN (" & 8001 & ", " & 6001 & ", " & 7001 & ")", _dtDosarRaportare.PozitiaColumn.ColumnName)
+        For Each dr In _dtDosarRaportare.Select(_dtDosarRaportare.codFisierColumn.ColumnName & " IN (" & enum_SimbolFisier.Cuprins & ", " & enum_SimbolFisier.SaltInPagina & ", " & enum_SimbolFisier.PaginaAlba & ")", _dtDosarRaportare.PozitiaColumn.ColumnName)
             dr.Pozitia = i
             i += 1
         Next
@@ -568,7 +568,7 @@ Partial Public Class frmDosarRaportare1
         frmWinDocBase.frmCronometru_startCronometrare()
         ' Level 100 holds the investments. Objects are levels 101 to 999, matching the range used
         ' in dgvFisiere_CellContentClick.
-        For Each dr As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & 100)
+        For Each dr As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.Investitie)
             dr.Checked = True
         Next
         frmWinDocBase.frmCronometru_timpIntermediar("Gata for cici")
@@ -584,7 +584,7 @@ Partial Public Class frmDosarRaportare1
     Private Sub tsbTreeSelectObiecte_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbTreeSelectObiecte.Click
         _incarcatDinCod = True
         frmWinDocBase.frmCronometru_startCronometrare()
-        For Each dr As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel>" & 100 & " AND Nivel<" & 1000)
+        For Each dr As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel>" & enum_NivelStructuri.Investitie & " AND Nivel<" & enum_NivelStructuri.StructuraMax)
             dr.Checked = True
         Next
         frmWinDocBase.frmCronometru_timpIntermediar("Gata for cici")

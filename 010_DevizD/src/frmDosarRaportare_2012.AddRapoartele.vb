@@ -175,7 +175,7 @@ Partial Public Class frmDosarRaportare_2012
 
         ' Sorting by the current Pozitia keeps the relative order of these rows when they are
         ' moved to the end.
-        For Each dRowRapoarte In Me._dtDosarRaportare.Select(Me._dtDosarRaportare.codFisierColumn.ColumnName & " IN (" & 8001 & ", " & 6001 & ", " & 7001 & ")", _
+        For Each dRowRapoarte In Me._dtDosarRaportare.Select(Me._dtDosarRaportare.codFisierColumn.ColumnName & " IN (" & enum_SimbolFisier.Cuprins & ", " & enum_SimbolFisier.SaltInPagina & ", " & enum_SimbolFisier.PaginaAlba & ")", _
                                                               Me._dtDosarRaportare.PozitiaColumn.ColumnName)
             dRowRapoarte.Pozitia = i
             i += 1

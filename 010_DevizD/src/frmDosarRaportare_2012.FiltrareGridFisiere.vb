@@ -379,7 +379,7 @@ Partial Public Class frmDosarRaportare_2012
                 ' Every level from 101 to 999 is treated as 101. For example, checked nodes at
                 ' levels 205 and 3 give "0, 101, 3".
                 Case 101 To 999
-                    coduriNivele &= ", " & 101
+                    coduriNivele &= ", " & enum_NivelStructuri.StructuraMin
                 Case Else
                     coduriNivele &= ", " & dr.Nivel
             End Select

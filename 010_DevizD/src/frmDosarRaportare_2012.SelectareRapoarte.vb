@@ -16,7 +16,7 @@ Partial Public Class frmDosarRaportare_2012
         frmWinDocBase.frmCronometru_startCronometrare()
         ' Setting the flag first keeps AfterCheck from refreshing the grid for every row checked
         ' here.
-        For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & 100L)
+        For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.Investitie)
             rand.Checked = True
         Next
         frmWinDocBase.frmCronometru_timpIntermediar("Gata for cici")
@@ -31,7 +31,7 @@ Partial Public Class frmDosarRaportare_2012
     Private Sub tsbTreeSelectObiecte_Click(sender As Object, e As EventArgs) Handles tsbTreeSelectObiecte.Click
         _incarcatDinCod = True
         frmWinDocBase.frmCronometru_startCronometrare()
-        For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel>" & 100L & " AND Nivel<" & 1000L)
+        For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel>" & enum_NivelStructuri.Investitie & " AND Nivel<" & enum_NivelStructuri.StructuraMax)
             rand.Checked = True
         Next
         frmWinDocBase.frmCronometru_timpIntermediar("Gata for cici")
@@ -46,11 +46,11 @@ Partial Public Class frmDosarRaportare_2012
         _incarcatDinCod = True
         frmWinDocBase.frmCronometru_startCronometrare()
         If _tipFereastra = enum_TipFereastraInvestitii.Investitii OrElse _tipFereastra = enum_TipFereastraInvestitii.Decontare Then
-            For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & 1001L)
+            For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.Deviz)
                 rand.Checked = True
             Next
         ElseIf _tipFereastra = enum_TipFereastraInvestitii.Antemasuratori Then
-            For Each randAM As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & 1005L)
+            For Each randAM As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.Antemasurator)
                 randAM.Checked = True
             Next
         End If
@@ -65,7 +65,7 @@ Partial Public Class frmDosarRaportare_2012
     Private Sub tsbTreeSelectListeEch_Click(sender As Object, e As EventArgs) Handles tsbTreeSelectareListeEch.Click
         _incarcatDinCod = True
         frmWinDocBase.frmCronometru_startCronometrare()
-        For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & 1008L)
+        For Each rand As DSDate.TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.ListaEchipamente)
             rand.Checked = True
         Next
         frmWinDocBase.frmCronometru_timpIntermediar("Gata for cici")
