@@ -45,7 +45,7 @@ Public Class frmAsistentaTehnica
         Return True
     End Function
     Private Sub executaInterogare()
-        Dim obj As Object
+        Dim rezultat As Object
         Dim strSQL As String = ""
         Dim tipInterogare As String = ""
         Dim tipRezultat As String = ""
@@ -61,11 +61,11 @@ Public Class frmAsistentaTehnica
 
                 Select Case tipInterogare
                     Case "ExecuteScalar"
-                        obj = GarneTo.Utilitare.utilDB.executeScalar(strSQL, cnn, tran)
-                        Me.afiseazaRezultat(obj.ToString, obj.ToString, tipRezultat, tipInterogare)
+                        rezultat = GarneTo.Utilitare.utilDB.executeScalar(strSQL, cnn, tran)
+                        Me.afiseazaRezultat(rezultat.ToString, rezultat.ToString, tipRezultat, tipInterogare)
                     Case "ExecuteNonQuery"
-                        obj = GarneTo.Utilitare.utilDB.executeNonQuery(strSQL, cnn, tran)
-                        Me.afiseazaRezultat(obj.ToString, obj.ToString, tipRezultat, tipInterogare)
+                        rezultat = GarneTo.Utilitare.utilDB.executeNonQuery(strSQL, cnn, tran)
+                        Me.afiseazaRezultat(rezultat.ToString, rezultat.ToString, tipRezultat, tipInterogare)
                     Case "ExecuteReader"
                         Dim adp As SqlClient.SqlDataAdapter = Nothing
                         adp = New SqlClient.SqlDataAdapter(strSQL, cnn)

@@ -14,7 +14,7 @@ Partial Public Class frmAtasareEchipamente
     Private Sub fillEchipamenteAtasate()
         Dim sqlSelEchip As String
         Dim sqlSelEchipDecont As String
-        Dim str As String
+        Dim coduriParintiSiStructura As String
         Dim queryParentConnectionString As String
         Dim queryParentResult As String
         Dim daAtasareEchipamente As SqlDataAdapter
@@ -127,10 +127,10 @@ Partial Public Class frmAtasareEchipamente
 
         End If
 
-        str = getCoduriStructuriParinte(codParinte.ToString)
+        coduriParintiSiStructura = getCoduriStructuriParinte(codParinte.ToString)
         ' Example: parents "3, 7" and current 12 give "3, 7, 12"; with no parents the result is
         ' "12".
-        str = str + CStr(IIf(str = "", "", ", ")).ToString + _codStructura.ToString
+        coduriParintiSiStructura = coduriParintiSiStructura + CStr(IIf(coduriParintiSiStructura = "", "", ", ")).ToString + _codStructura.ToString
 
         If _tipEditor = enum_TipEditor.Decontare Then
             _coduriListeDeschise = CStr(codParinte)

@@ -397,13 +397,13 @@ Partial Public Class frmAtasareEchipamente
     End Sub
 
     Private Sub tsmiEditNotaSubsol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiEditNotaSubsol.Click
-        Dim str1 As String
+        Dim textNotaSubsol As String
         If Not IsNothing(dgvEchipamenteAtasate.CurrentRow) Then
-            str1 = dgvEchipamenteAtasate.CurrentRow.Cells("dgvtbc_NotaSubsol").Value.ToString
+            textNotaSubsol = dgvEchipamenteAtasate.CurrentRow.Cells("dgvtbc_NotaSubsol").Value.ToString
         Else
-            str1 = String.Empty
+            textNotaSubsol = String.Empty
         End If
-        Dim frmNota As New frmRichTextBox(str1, "Editare nota subsol")
+        Dim frmNota As New frmRichTextBox(textNotaSubsol, "Editare nota subsol")
         If frmNota.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The menu item is enabled only when a row is current, so CurrentRow is set here.
             dgvEchipamenteAtasate.CurrentRow.Cells("dgvtbc_NotaSubsol").Value = frmNota.Continut

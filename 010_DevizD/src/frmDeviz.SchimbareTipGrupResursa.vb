@@ -146,7 +146,7 @@ Partial Public Class frmDeviz
                                             ByVal codDecont As Long, ByVal codDeviz As Long, ByVal tipResursa As Utilitare.enum_TipResursaSelectat, _
                                             ByVal greutateDefaultMateriale As Decimal, _
                                             ByVal codGrupaMateriale As Long, ByVal codCaenMateriale As Long, ByVal tipUtilaj As String) As Long
-        Dim obj As Object
+        Dim codResursaGasit As Object
         Dim strSelResurse, strAdaugareResursa As String
         Dim codResursaNext As Long
         Dim oPlaje As Utilitare.PlajeCoduri
@@ -155,10 +155,10 @@ Partial Public Class frmDeviz
                         "FROM         Resursa" & vbCrLf & _
                         "WHERE     (codDeviz = " & codDeviz & ") AND (Simbol = '" & Utilitare.utilDB.OptimizareStrForSql(drwcd.Simbol, True) & "')" & _
                         " AND (DenumireAlternativa = '" & Utilitare.utilDB.OptimizareStrForSql(drwcd.DenumireAlternativa, True) & "') AND (UM = '" & Utilitare.utilDB.OptimizareStrForSql(drwcd.UM, True) & "')"
-        obj = Utilitare.utilDB.executeScalar(strSelResurse, cmm)
+        codResursaGasit = Utilitare.utilDB.executeScalar(strSelResurse, cmm)
         ' Reuses an existing resource in the same estimate with the same symbol, alternative name
         ' and UM. A new one is created only when none matches.
-        If IsNothing(obj) OrElse IsDBNull(obj) Then
+        If IsNothing(codResursaGasit) OrElse IsDBNull(codResursaGasit) Then
 
 
             'Stabilesc codul de resursa nou
@@ -207,7 +207,7 @@ Partial Public Class frmDeviz
             End If
 
         Else
-            codResursaNext = Utilitare.Optim.getLongValue(obj)
+            codResursaNext = Utilitare.Optim.getLongValue(codResursaGasit)
         End If
         Return codResursaNext
     End Function

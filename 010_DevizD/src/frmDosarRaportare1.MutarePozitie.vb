@@ -20,25 +20,25 @@ Partial Public Class frmDosarRaportare1
 
 #Region "Evenimente"
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwDosarRaportare.ProgressChanged
-        Dim obj As clsOpenRapoarteDosarRaportare.actiuneProgressWindow
-        obj = e.UserState
-        SelectareLinii(" " & obj.linieMod.Pozitia & " ")
+        Dim linieProc As clsOpenRapoarteDosarRaportare.actiuneProgressWindow
+        linieProc = e.UserState
+        SelectareLinii(" " & linieProc.linieMod.Pozitia & " ")
         ' Any later progress report clears a stored error, so an error is rethrown at completion
         ' only if it came in the last report.
         _err_Print_Calcul = Nothing
-        Select Case obj.actiune
+        Select Case linieProc.actiune
             Case enum_actiuneDosarRaportare_ReportProgress.start
-                _progres.addText(obj.txt0)
+                _progres.addText(linieProc.txt0)
             Case enum_actiuneDosarRaportare_ReportProgress.SalvarePDF
-                _progres.setTextSursaDestinatie(obj.txt0, obj.txt1, obj.txt2, obj.txt3)
+                _progres.setTextSursaDestinatie(linieProc.txt0, linieProc.txt1, linieProc.txt2, linieProc.txt3)
             Case enum_actiuneDosarRaportare_ReportProgress.contor
                 _progres.contor()
             Case enum_actiuneDosarRaportare_ReportProgress.NuS
-                _progres.stergeDinLista(obj.txt0)
+                _progres.stergeDinLista(linieProc.txt0)
             Case enum_actiuneDosarRaportare_ReportProgress.eroare_Print_Calcul
-                _err_Print_Calcul = obj.err_Print_Calcul
+                _err_Print_Calcul = linieProc.err_Print_Calcul
             Case Else
-                MessageBox.Show(obj.actiune.ToString & "  CE REPREZINTA ASTA???", "", MessageBoxButtons.OK, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+                MessageBox.Show(linieProc.actiune.ToString & "  CE REPREZINTA ASTA???", "", MessageBoxButtons.OK, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
 
 
         End Select
