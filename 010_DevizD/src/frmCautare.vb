@@ -1891,9 +1891,9 @@ Public Class frmCautare
         Contine
     End Enum
 
-    Private Function compuneFiltru(ByVal Tipfiltru As enum_TipuriFiltreDictionar, ByVal text As String, ByVal dgv As DataGridView) As String
+    Private Function compuneFiltru(ByVal Tipfiltru As enum_TipuriFiltreDictionar, ByVal valoareFiltru As String, ByVal dgv As DataGridView) As String
         Dim DataPropertyName As String = dgv.Columns(dgv.CurrentCell.ColumnIndex).DataPropertyName
-        text = text.Replace("'", "''")
+        valoareFiltru = valoareFiltru.Replace("'", "''")
         Dim Filtru As String = ""
 
         Select Case Tipfiltru
@@ -1901,12 +1901,12 @@ Public Class frmCautare
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 End If
-                Filtru = DataPropertyName & " LIKE '" & text & "%'"
+                Filtru = DataPropertyName & " LIKE '" & valoareFiltru & "%'"
             Case enum_TipuriFiltreDictionar.IncepeCuSiContine
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 End If
-                Dim cuv() As String = text.Split(New Char() {" "c})
+                Dim cuv() As String = valoareFiltru.Split(New Char() {" "c})
                 Dim j As Integer
                 Filtru = DataPropertyName & " LIKE '" & cuv(0) & "%'"
                 For j = 1 To cuv.Length - 1
@@ -1916,7 +1916,7 @@ Public Class frmCautare
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 End If
-                Filtru = DataPropertyName & " LIKE '%" & text & "%'"
+                Filtru = DataPropertyName & " LIKE '%" & valoareFiltru & "%'"
         End Select
 
         Return Filtru
@@ -1925,7 +1925,7 @@ Public Class frmCautare
     Private Function compuneFiltru(ByVal dgv As DataGridView, ByVal tsmi As ToolStripMenuItem) As String
         Dim tip_filtru As String = tsmi.Text
         Dim DataPropertyName As String = dgv.Columns(dgv.CurrentCell.ColumnIndex).DataPropertyName
-        Dim text As String = dgv.CurrentCell.Value.ToString.Replace("'", "''")
+        Dim valoareCelula As String = dgv.CurrentCell.Value.ToString.Replace("'", "''")
         Dim Filtru As String = ""
 
         Select Case tip_filtru
@@ -1933,12 +1933,12 @@ Public Class frmCautare
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 End If
-                Filtru = DataPropertyName & " LIKE '" & text & "%'"
+                Filtru = DataPropertyName & " LIKE '" & valoareCelula & "%'"
             Case "Incepe cu ... si contine ... Valoare"
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 End If
-                Dim cuv() As String = text.Split(New Char() {" "c})
+                Dim cuv() As String = valoareCelula.Split(New Char() {" "c})
                 Dim j As Integer
                 Filtru = DataPropertyName & " LIKE '" & cuv(0) & "%'"
                 For j = 1 To cuv.Length - 1
@@ -1948,7 +1948,7 @@ Public Class frmCautare
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 End If
-                Filtru = DataPropertyName & " LIKE '%" & text & "%'"
+                Filtru = DataPropertyName & " LIKE '%" & valoareCelula & "%'"
         End Select
 
         Return Filtru

@@ -173,35 +173,35 @@ Handles dgvParteneri.DataError, dgvFiseTehnice.DataError, dgvDocumenteExterne.Da
     End Sub
 
     Private Sub btnCautare_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCautare.Click
-        Dim text As String = txtCauta.Text.Trim.ToString
+        Dim textCautat As String = txtCauta.Text.Trim.ToString
         ' A single quote would end the string literal in the RowFilter expression, so it is
         ' doubled; for example, O'Hara becomes O''Hara.
-        text = text.Replace("'", "''")
+        textCautat = textCautat.Replace("'", "''")
         ' Option Compare Text makes these option comparisons case-insensitive, and the search is
         ' applied only while the partners tab is selected.
         If cmbOptiuni.SelectedItem.ToString.Trim = "incepe cu..." Then
             If TabSelectat.Name = tpParteneri.Name Then
                 ' An empty search box gives LIKE '%', which matches every row whose Denumire is
                 ' not null.
-                dtParteneri.DefaultView.RowFilter = "Denumire LIKE '" & text & "%'"
+                dtParteneri.DefaultView.RowFilter = "Denumire LIKE '" & textCautat & "%'"
             End If
         ElseIf cmbOptiuni.SelectedItem.ToString.Trim = "contin..." Then
             If TabSelectat.Name = tpParteneri.Name Then
-                dtParteneri.DefaultView.RowFilter = "Denumire LIKE '%" & text & "%'"
+                dtParteneri.DefaultView.RowFilter = "Denumire LIKE '%" & textCautat & "%'"
             End If
         ElseIf cmbOptiuni.SelectedItem.ToString.Trim = "incepe cu... si contin..." Then
             If TabSelectat.Name = tpParteneri.Name Then
-                dtParteneri.DefaultView.RowFilter = "Denumire LIKE '%" & text & "' OR Denumire LIKE '%" & text & "%'"
+                dtParteneri.DefaultView.RowFilter = "Denumire LIKE '%" & textCautat & "' OR Denumire LIKE '%" & textCautat & "%'"
             End If
         ElseIf cmbOptiuni.SelectedItem.ToString.Trim = "se termina cu..." Then
             If TabSelectat.Name = tpParteneri.Name Then
-                dtParteneri.DefaultView.RowFilter = "Denumire LIKE '%" & text & "'"
+                dtParteneri.DefaultView.RowFilter = "Denumire LIKE '%" & textCautat & "'"
             End If
 
         ElseIf cmbOptiuni.SelectedItem.ToString.Trim = "exact" Then
             If TabSelectat.Name = tpParteneri.Name Then
                 ' Under RowFilter this match follows DataTable.CaseSensitive, not Option Compare.
-                dtParteneri.DefaultView.RowFilter = "Denumire = '" & text & "'"
+                dtParteneri.DefaultView.RowFilter = "Denumire = '" & textCautat & "'"
             End If
 
         End If

@@ -520,11 +520,11 @@ Partial Public Class frmDictionare
     ''' utilizatorul trebuie sa apese enter pentru a declansa compunerea filtrului
     ''' </summary>
     ''' <param name="Tipfiltru"></param>
-    ''' <param name="text"></param>
+    ''' <param name="valoareFiltru"></param>
     ''' <param name="dgv"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function compuneFiltru(ByVal Tipfiltru As enum_TipuriFiltreDictionar, ByVal text As String, ByVal dgv As DataGridView) As String
+    Private Function compuneFiltru(ByVal Tipfiltru As enum_TipuriFiltreDictionar, ByVal valoareFiltru As String, ByVal dgv As DataGridView) As String
         Dim filtru As String
         Dim dataPropertyName As String = dgv.Columns(dgv.CurrentCell.ColumnIndex).DataPropertyName
 
@@ -536,7 +536,7 @@ Partial Public Class frmDictionare
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 Else
-                    filtru = dataPropertyName & " LIKE '" & escapeazaValoareLike(text) & "%'"
+                    filtru = dataPropertyName & " LIKE '" & escapeazaValoareLike(valoareFiltru) & "%'"
                 End If
             Case enum_TipuriFiltreDictionar.IncepeCuSiContine
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
@@ -545,7 +545,7 @@ Partial Public Class frmDictionare
                     ' Example: "Beton armat" on Denumire gives "Denumire LIKE 'Beton%' AND
                     ' Denumire LIKE '%armat%'". Consecutive spaces give empty words, and an empty
                     ' word becomes LIKE '%%'.
-                    Dim words() As String = text.Split(" "c)
+                    Dim words() As String = valoareFiltru.Split(" "c)
                     filtru = dataPropertyName & " LIKE '" & escapeazaValoareLike(words(0)) & "%'"
                     For i As Integer = 1 To words.Length - 1
                         filtru = filtru & " AND " & dataPropertyName & " LIKE '%" & escapeazaValoareLike(words(i)) & "%'"
@@ -556,7 +556,7 @@ Partial Public Class frmDictionare
                 If dgv.CurrentCell.ValueType IsNot Type.GetType("System.String") Then
                     Return ""
                 Else
-                    filtru = dataPropertyName & " LIKE '%" & escapeazaValoareLike(text) & "%'"
+                    filtru = dataPropertyName & " LIKE '%" & escapeazaValoareLike(valoareFiltru) & "%'"
                 End If
         End Select
 

@@ -311,11 +311,11 @@ Partial Public Class frm_Caracteristici_2012
     End Sub
 
     Private Sub calculValoareUTIcalculat()
-        Dim text As String = ""
+        Dim textFormula As String = ""
         Dim pretUnitar As Decimal = 0
         Dim valoare As Decimal = 0
 
-        text = ""
+        textFormula = ""
 
         ' Any price marked "euro" is converted with the euro rate; anything else is taken as lei.
         ' Option Compare Text makes the "euro" test case-insensitive. Example: 10 l/h * (2 euro *
@@ -324,21 +324,21 @@ Partial Public Class frm_Caracteristici_2012
                     CDec(IIf(cmbMonedaPretManopera.Text = "euro", txtPretManopera.Valoare * txtCursEuro.Valoare, txtPretManopera.Valoare)) +
                     CDec(IIf(cmbMonedaAlteCheltuieli.Text = "euro", txtAlteCheltuieli.Valoare * txtCursEuro.Valoare, txtAlteCheltuieli.Valoare))
 
-        text = "PretUnitar = Consum_carburant l/ora * Pret_carburant lei/l + Pret_manopera lei/ora + Alte_cheltuieli lei/ora" & vbCrLf
-        text &= "PretUnitar = " & Format(pretUnitar, "#,##0.00") & " lei/ora" & vbCrLf & vbCrLf
+        textFormula = "PretUnitar = Consum_carburant l/ora * Pret_carburant lei/l + Pret_manopera lei/ora + Alte_cheltuieli lei/ora" & vbCrLf
+        textFormula &= "PretUnitar = " & Format(pretUnitar, "#,##0.00") & " lei/ora" & vbCrLf & vbCrLf
 
-        text &= "Valoare    = Ore_consum * (Consum_carburant l/ora * Pret_carburant lei/l + Pret_manopera lei/ora + Alte_cheltuieli lei/ora)" & vbCrLf
+        textFormula &= "Valoare    = Ore_consum * (Consum_carburant l/ora * Pret_carburant lei/l + Pret_manopera lei/ora + Alte_cheltuieli lei/ora)" & vbCrLf
         ' The value is the quantity times the unit price computed above.
-        text &= "Valoare    = " & Format((txtCantitate.Valoare * pretUnitar), "#,##0.00") & " lei"
+        textFormula &= "Valoare    = " & Format((txtCantitate.Valoare * pretUnitar), "#,##0.00") & " lei"
 
-        txtFormulaCalculUti.Text = text
+        txtFormulaCalculUti.Text = textFormula
     End Sub
 
     Private Sub calculValoareTRAcalculat()
-        Dim text As String = ""
+        Dim textFormula As String = ""
         Dim valoare As Decimal = 0
 
-        text = ""
+        textFormula = ""
 
         If txtCapacitateAuto.Valoare <> 0 Then
             ' Trips are rounded up, and each trip costs the same. Example: 25 t with a capacity of
@@ -348,14 +348,14 @@ Partial Public Class frm_Caracteristici_2012
             valoare = Math.Ceiling(txtToneTransportate.Valoare / txtCapacitateAuto.Valoare) * (txtOreFunctionare.Valoare * txtPretManoperaTRA.Valoare + txtKmParcursi.Valoare * txtCheltuieliTransport.Valoare)
         End If
 
-        text = "Valoare   = Rotunjire_prin_adaos(Tone_transportate / Capacitate_auto) * (Ore_cursa * Tarif_manopera_ora + Km_cursa * Tarif_km)"
+        textFormula = "Valoare   = Rotunjire_prin_adaos(Tone_transportate / Capacitate_auto) * (Ore_cursa * Tarif_manopera_ora + Km_cursa * Tarif_km)"
 
-        text &= vbCrLf & "Valoare   = " & Format((valoare), "#,##0.00") & " lei"
-        text &= vbCrLf & vbCrLf & "Pret tona = Valoare / Tone_transportate"
+        textFormula &= vbCrLf & "Valoare   = " & Format((valoare), "#,##0.00") & " lei"
+        textFormula &= vbCrLf & vbCrLf & "Pret tona = Valoare / Tone_transportate"
         ' A tonnage of zero shows a price per ton of 0 instead of dividing by zero.
-        text &= vbCrLf & "Pret tona = " & Format(If(txtToneTransportate.Valoare <> 0, valoare / txtToneTransportate.Valoare, 0D), "#,##0.00") & " lei/tona"
+        textFormula &= vbCrLf & "Pret tona = " & Format(If(txtToneTransportate.Valoare <> 0, valoare / txtToneTransportate.Valoare, 0D), "#,##0.00") & " lei/tona"
 
-        txtFormulaCalculTRA.Text = text
+        txtFormulaCalculTRA.Text = textFormula
     End Sub
 
     Private Sub txt_PretCalculatUtilaj_ValoareModificata(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPretManopera.ValoareModificata, txtAlteCheltuieli.ValoareModificata,
