@@ -19,8 +19,7 @@ Partial Public Class frmAddArtNew
 #Region "Prelucrari: Umplere DataGrid"
 
     Private Function getFiltruUm(ByVal Tabela As String, ByVal UM As String) As String
-        Dim sqlComm As String = ""
-        Return sqlComm
+        Return ""
     End Function
 
 

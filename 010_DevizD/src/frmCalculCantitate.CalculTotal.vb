@@ -478,7 +478,7 @@ Partial Public Class frmCalculCantitate
             cmdSir.CommandText = sir
             cmdSir.Parameters.Clear()
 
-            cmdSir.Parameters.Add("@sirCalcul", SqlDbType.NVarChar).Value = CStr(strCalcul.ToString)
+            cmdSir.Parameters.Add("@sirCalcul", SqlDbType.NVarChar).Value = strCalcul.ToString
             cmdSir.ExecuteNonQuery()
             ' The stored quantity is the rounded value in tbROT. cmdSir is passed still bound to
             ' tr, so this update can commit or roll back with the calculation rows.

@@ -173,7 +173,7 @@ Handles dgvParteneri.DataError, dgvFiseTehnice.DataError, dgvDocumenteExterne.Da
     End Sub
 
     Private Sub btnCautare_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCautare.Click
-        Dim textCautat As String = txtCauta.Text.Trim.ToString
+        Dim textCautat As String = txtCauta.Text.Trim
         ' A single quote would end the string literal in the RowFilter expression, so it is
         ' doubled; for example, O'Hara becomes O''Hara.
         textCautat = textCautat.Replace("'", "''")

@@ -89,8 +89,7 @@ Public Class frmConfigurareBackupAutomat
 
     Private Function getZileActive(ByVal jobid As Long) As String
         Dim sql As String = "SELECT AbsoluteSubFrequency FROM JobSchedules WHERE ID =" & jobid
-        Dim zile As String = utilDB.executeScalar(sql, cnn).ToString
-        Return zile
+        Return utilDB.executeScalar(sql, cnn).ToString
     End Function
 
     ''' <summary>
