@@ -301,13 +301,13 @@ Partial Public Class frmAtasareEchipamente
             ' highest rate among their direct children at level 1008, and any other level uses its
             ' own rate.
             Select Case True
-                Case NivelObiect = 100
+                Case NivelObiect = enum_NivelStructuri.Investitie
                     Dim SqlCursEuro As String = "SELECT     MAX(Structura.CursEuro)" & vbCrLf & _
             "FROM         Structura INNER JOIN" & vbCrLf & _
             "                      Structura AS StructuraObiect ON Structura.codParinte = StructuraObiect.codStructura" & vbCrLf & _
             "WHERE     (StructuraObiect.codParinte = " & _codStructura & " AND Structura.Nivel = " & enum_NivelStructuri.ListaEchipamente & ")"
                     CursEuro = Optim.getDecimalValue(utilDB.executeScalar(SqlCursEuro), 1)
-                Case NivelObiect > 100 And NivelObiect < 1000
+                Case NivelObiect > enum_NivelStructuri.Investitie And NivelObiect < enum_NivelStructuri.StructuraMax
                     CursEuro = Optim.getDecimalValue(utilDB.executeScalar("SELECT     MAX(CursEuro) FROM         Structura WHERE     (codParinte = " & _codStructura & ") AND Nivel = " & enum_NivelStructuri.ListaEchipamente), 1)
                 Case Else
                     CursEuro = Optim.getDecimalValue(utilDB.executeScalar("SELECT cursEuro FROM Structura WHERE codStructura=" & _codStructura), 1)

@@ -96,7 +96,7 @@ Public Class frmAtasareOptiuniDinSabloane
         If Not IsNothing(dr) Then
             ' Only Nivel 100 counts as an investment node. With no selection or any other level,
             ' OK shows a message and the dialog stays open.
-            If dr.Nivel = 100 Then
+            If dr.Nivel = enum_NivelStructuri.Investitie Then
                 vRez = True
             End If
         End If

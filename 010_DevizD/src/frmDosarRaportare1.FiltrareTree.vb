@@ -216,14 +216,14 @@ Partial Public Class frmDosarRaportare1
         With dstn.DataSource
             ' The three selection items appear only for Nivel 100 and for Nivel 101 to 999. On any
             ' other node the menu is hidden and all three items are disabled.
-            If .Nivel = 100 Then
+            If .Nivel = enum_NivelStructuri.Investitie Then
                 tsmiTreeSelecteazaObiecte.Enabled = True
                 tsmiTreeSelecteazaObiecte.Visible = True
                 tsmiTreeSelecteazaDevize.Enabled = True
                 tsmiTreeSelecteazaDevize.Visible = True
                 tsmiTreeSelectListEch.Enabled = True
                 tsmiTreeSelectListEch.Visible = True
-            ElseIf .Nivel > 100 AndAlso .Nivel < 1000 Then
+            ElseIf .Nivel > enum_NivelStructuri.Investitie AndAlso .Nivel < enum_NivelStructuri.StructuraMax Then
                 tsmiTreeSelecteazaObiecte.Enabled = False
                 tsmiTreeSelecteazaObiecte.Visible = False
                 tsmiTreeSelecteazaDevize.Enabled = True
@@ -509,7 +509,7 @@ Partial Public Class frmDosarRaportare1
 
     Private Sub tsmiTreeSelecteazaObiecte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiTreeSelecteazaObiecte.Click
         ' Selecting objects is allowed only from the Nivel 100 node.
-        If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel <> 100 Then
+        If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel <> enum_NivelStructuri.Investitie Then
             Exit Sub
         End If
 
@@ -524,7 +524,7 @@ Partial Public Class frmDosarRaportare1
     End Sub
     Private Sub tsmiTreeSelecteazaDevize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiTreeSelecteazaDevize.Click
 
-        If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = 100 Then
+        If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = enum_NivelStructuri.Investitie Then
             tsbtnDeselAll_Click(sender, e)
 
             For Each r As TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.Deviz & " OR Nivel=" & enum_NivelStructuri.Antemasurator)
@@ -546,7 +546,7 @@ Partial Public Class frmDosarRaportare1
     End Sub
     Private Sub tsmiTreeSelectListEch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiTreeSelectListEch.Click
 
-        If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = 100 Then
+        If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = enum_NivelStructuri.Investitie Then
             tsbtnDeselAll_Click(sender, e)
             For Each r As TreeViewSourceRow In _dtTree.Select("Nivel=" & enum_NivelStructuri.ListaEchipamente)
                 r.Checked = True

@@ -255,7 +255,7 @@ Partial Public Class frmDosarRaportare1
             codInvestitie &= ", " & rowStr.codNod
             ' Levels between 100 and 1000 map to 101, the level given to file 3 in
             ' fillGridFisiere, so those files pass the NivelStructura filter.
-            If rowStr.Nivel > 100 AndAlso rowStr.Nivel < 1000 Then
+            If rowStr.Nivel > enum_NivelStructuri.Investitie AndAlso rowStr.Nivel < enum_NivelStructuri.StructuraMax Then
                 selNivelStructura &= ", " & enum_NivelStructuri.StructuraMin
             Else
                 selNivelStructura &= ", " & rowStr.Nivel
@@ -290,9 +290,9 @@ Partial Public Class frmDosarRaportare1
         If repuntGauss <> "" Then selSuplimentarSP = " AND codFisier NOT IN(32, 33, 34, 35, 4, 5, 6, 7, 8, 9, 47)"
         If trvInvestitii.SelectedDataSourceNode IsNot Nothing Then
 
-            If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = 100 Then
+            If trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = enum_NivelStructuri.Investitie Then
                 selSuplimentarSP = ""
-            ElseIf trvInvestitii.SelectedDataSourceNode.DataSource.Nivel > 100 AndAlso trvInvestitii.SelectedDataSourceNode.DataSource.Nivel < 1000 Then
+            ElseIf trvInvestitii.SelectedDataSourceNode.DataSource.Nivel > enum_NivelStructuri.Investitie AndAlso trvInvestitii.SelectedDataSourceNode.DataSource.Nivel < enum_NivelStructuri.StructuraMax Then
                 selSuplimentar = ""
             Else
                 selSuplimentar = ""

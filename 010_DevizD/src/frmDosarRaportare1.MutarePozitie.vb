@@ -412,7 +412,7 @@ Partial Public Class frmDosarRaportare1
         ' end unchecked.
         For Each linie As DSDate.TreeViewSourceRow In _dtTree.Select()
             linie.Checked = False
-            If linie.Nivel = 100 Then linie.Checked = tsbtnSelInv.Checked
+            If linie.Nivel = enum_NivelStructuri.Investitie Then linie.Checked = tsbtnSelInv.Checked
             If linie.Nivel > 100 AndAlso linie.Nivel <= 1000 Then linie.Checked = tsbtnSelOb.Checked
             If linie.Nivel = 1001 Or linie.Nivel = 1005 Then linie.Checked = tsbtnSelDev.Checked
             If linie.Nivel = 1003 Then linie.Checked = tsbtnSelRapPart.Checked
