@@ -412,10 +412,10 @@ Partial Public Class frmAtasareEchipamente
 
     End Sub
 
-    Private Function getCuvinte(ByVal text As String) As List(Of String)
+    Private Function getCuvinte(ByVal textSql As String) As List(Of String)
 
         Dim cuvinte As New List(Of String)
-        Dim splits As String() = text.Split()
+        Dim splits As String() = textSql.Split()
 
         For Each cuv As String In splits
             If cuv.StartsWith("@") Then

@@ -328,9 +328,9 @@ Partial Public Class frmDeviz
             ' Clipboard items copied from this same estimate follow the shift, so a later paste
             ' from the clipboard still points at the moved rows.
             If ClipboardComponents.getClipboard.SursaCopiere = ConstanteClipboardValues.SursaResursaCopiata.SursaDeviz Then
-                For Each OBJ As GarneTo.ClipboardValues.ArticolDevizClipboardItem In ClipboardComponents.getClipboard.items
-                    If OBJ.codDeviz = _codDeviz AndAlso OBJ.pozitieInDeviz = poz Then
-                        OBJ.pozitieInDeviz += ValoareIncrement
+                For Each articolCopiat As GarneTo.ClipboardValues.ArticolDevizClipboardItem In ClipboardComponents.getClipboard.items
+                    If articolCopiat.codDeviz = _codDeviz AndAlso articolCopiat.pozitieInDeviz = poz Then
+                        articolCopiat.pozitieInDeviz += ValoareIncrement
                     End If
                 Next
             End If

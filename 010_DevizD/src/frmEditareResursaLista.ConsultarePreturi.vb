@@ -175,8 +175,8 @@ Partial Public Class frmEditareResursaLista
         Dim temp As String = cmbCriteriuFurnizor.Text.Trim.ToLower()
         If temp <> "" Then
             Dim areCheie As Boolean = False
-            For Each obj In cmbCriteriuFurnizor.Items
-                If obj.ToString.ToLower = temp Then areCheie = True : Exit For
+            For Each criteriu In cmbCriteriuFurnizor.Items
+                If criteriu.ToString.ToLower = temp Then areCheie = True : Exit For
             Next
             cmdSql = vbCrLf & _
                      "   SELECT COUNT(*) " & vbCrLf & _
@@ -259,8 +259,8 @@ Partial Public Class frmEditareResursaLista
         Dim temp As String = cmbCriteriuFurnizor.Text.Trim.ToLower()
         If temp <> "" Then
             Dim areCheie As Boolean = False
-            For Each obj In cmbCriteriuFurnizor.Items
-                If obj.ToString.ToLower = temp Then areCheie = True : Exit For
+            For Each criteriu In cmbCriteriuFurnizor.Items
+                If criteriu.ToString.ToLower = temp Then areCheie = True : Exit For
             Next
             cmdSql = vbCrLf & _
                      "   SELECT COUNT(*) " & vbCrLf & _
@@ -315,8 +315,8 @@ Partial Public Class frmEditareResursaLista
         Dim temp As String = cmbCriteriuFurnizor.Text.Trim.ToLower()
         If temp <> "" Then
             Dim areCheie As Boolean = False
-            For Each obj In cmbCriteriuFurnizor.Items
-                If obj.ToString.ToLower = temp Then areCheie = True : Exit For
+            For Each criteriu In cmbCriteriuFurnizor.Items
+                If criteriu.ToString.ToLower = temp Then areCheie = True : Exit For
             Next
             cmdSql = vbCrLf & _
                      "   SELECT COUNT(*) " & vbCrLf & _
