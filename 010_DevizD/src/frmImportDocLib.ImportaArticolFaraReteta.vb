@@ -8,14 +8,14 @@ Partial Public Class frmImportDocLib
 
 #Region "Import direct Materiale/Manopera/Utilaj/Transport => Articol (metoda noua)"
     ''' <summary>
-    ''' Imports one file row as an estimate entry at row1.Pozitie. If the symbol matches a catalogue
+    ''' Imports one file row as an estimate entry at randFisier.Pozitie. If the symbol matches a catalogue
     ''' variant, that variant is added, keeping the file's name and unit. Otherwise a new group gets
     ''' one resource per nonzero unit price. Later sub-rows are then attached, and for catalogue
     ''' items only, the file prices are compared with the catalogue prices.
     ''' </summary>
     Private Sub importaArticolDirect_faraReteta(ByVal codDevizDS As Integer, _
                                         ByVal codDevizBD As Long, _
-                                        ByVal row1 As dsImportDocLib.FisierRow, _
+                                        ByVal randFisier As dsImportDocLib.FisierRow, _
                                         ByRef randuriImportate As ArrayList, _
                                         ByRef cnn As SqlConnection, _
                                         ByRef tran As SqlTransaction, _
@@ -27,20 +27,20 @@ Partial Public Class frmImportDocLib
         cmd.Transaction = tran
         ' Apostrophes are doubled so the symbol stays one SQL literal. A positive code counts as a
         ' catalogue match; any other value takes the new-group path.
-        Dim simbolArticol As Long = Optim.getLongValue(utilDB.executeScalar("SELECT codVarianta FROM Variante WHERE Simbol='" & Replace(row1.Simbol, "'", "''") & "'", cmd))
+        Dim simbolArticol As Long = Optim.getLongValue(utilDB.executeScalar("SELECT codVarianta FROM Variante WHERE Simbol='" & Replace(randFisier.Simbol, "'", "''") & "'", cmd))
 
         Dim codGrupResNou As Long
         If simbolArticol > 0 Then
-            codGrupResNou = clsAddInDeviz.AdaugareInDeviz(cmd, 0, codDevizBD, simbolArticol, enum_TipResursaSelectat.Varianta, row1.Pozitie, 1, _
-                row1.Cantitate, 0, False)
-            utilEdDev.ModificareDenumireAlternativaGrupResursa(cmd, 0, codDevizBD, codGrupResNou, row1.Pozitie, row1.Denumire)
-            utilEdDev.ModificareUMGrupResursa(cmd, 0, codDevizBD, codGrupResNou, row1.Pozitie, row1.UM)
+            codGrupResNou = clsAddInDeviz.AdaugareInDeviz(cmd, 0, codDevizBD, simbolArticol, enum_TipResursaSelectat.Varianta, randFisier.Pozitie, 1, _
+                randFisier.Cantitate, 0, False)
+            utilEdDev.ModificareDenumireAlternativaGrupResursa(cmd, 0, codDevizBD, codGrupResNou, randFisier.Pozitie, randFisier.Denumire)
+            utilEdDev.ModificareUMGrupResursa(cmd, 0, codDevizBD, codGrupResNou, randFisier.Pozitie, randFisier.UM)
         Else
             '#1 Adaugam grup/resursa nou
-            codGrupResNou = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDevizBD, row1.Pozitie, "G", row1.Denumire, row1.Simbol, row1.UM, row1.Cantitate, True)
+            codGrupResNou = clsAddInDeviz.adaugareGrupResursaNou(cmd, 0, codDevizBD, randFisier.Pozitie, "G", randFisier.Denumire, randFisier.Simbol, randFisier.UM, randFisier.Cantitate, True)
             Dim NrLinieAtas As Integer = 0
             Dim codLinieAtas As Long = 0
-            If IsDBNull(row1.PUMateriale) = False AndAlso row1.PUMateriale <> 0 Then
+            If IsDBNull(randFisier.PUMateriale) = False AndAlso randFisier.PUMateriale <> 0 Then
                 NrLinieAtas += 1
                 codLinieAtas = NrLinieAtas
                 Dim Cod As New PlajeCoduri("Resursa", "codResursa", cmd)
@@ -58,18 +58,18 @@ Partial Public Class frmImportDocLib
                 End If
                 ' Material keeps the file's unit. Labour and equipment always use "ora" and
                 ' transport always uses "tona".
-                frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codMaterial_DinExcel, 0, row1.Simbol, _
-                "Material norma: " & row1.Denumire, row1.UM, row1.PUMateriale, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Material)
+                frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codMaterial_DinExcel, 0, randFisier.Simbol, _
+                "Material norma: " & randFisier.Denumire, randFisier.UM, randFisier.PUMateriale, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Material)
 
                 ' The attach call gets its own command on the same connection and transaction, so
                 ' it joins the import's unit of work. Its timeout is set to the connection
                 ' timeout.
                 Dim cmdR As New SqlCommand("", cnn, tran)
                 cmdR.CommandTimeout = cnn.ConnectionTimeout
-                utilEdDev.AtasareResursaLaGrupResursa(cmdR, 0, codDevizBD, codGrupResNou, row1.Pozitie, codMaterial_DinExcel, codLinieAtas, 1, _
+                utilEdDev.AtasareResursaLaGrupResursa(cmdR, 0, codDevizBD, codGrupResNou, randFisier.Pozitie, codMaterial_DinExcel, codLinieAtas, 1, _
                 "R", "", 0)
             End If
-            If IsDBNull(row1.PUManopera) = False AndAlso row1.PUManopera <> 0 Then
+            If IsDBNull(randFisier.PUManopera) = False AndAlso randFisier.PUManopera <> 0 Then
                 NrLinieAtas += 1
                 codLinieAtas = NrLinieAtas
                 Dim Cod As New PlajeCoduri("Resursa", "codResursa", cmd)
@@ -82,14 +82,14 @@ Partial Public Class frmImportDocLib
                     plajaLibera = codRes.getPlajaLibera
                     codManopera_DinExcel = (New clsGetCod("Resursa", "codResursa", cmd, plajaLibera, plajaLibera + intervalDisp)).getCodMax_PlajeCoduri()
                 End If
-                frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codManopera_DinExcel, 0, row1.Simbol, _
-                "Manopera norma: " & row1.Denumire, "ora", row1.PUManopera, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Manopera)
+                frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codManopera_DinExcel, 0, randFisier.Simbol, _
+                "Manopera norma: " & randFisier.Denumire, "ora", randFisier.PUManopera, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Manopera)
                 Dim cmdR As New SqlCommand("", cnn, tran)
                 cmdR.CommandTimeout = cnn.ConnectionTimeout
-                utilEdDev.AtasareResursaLaGrupResursa(cmdR, 0, codDevizBD, codGrupResNou, row1.Pozitie, codManopera_DinExcel, codLinieAtas, 1, _
+                utilEdDev.AtasareResursaLaGrupResursa(cmdR, 0, codDevizBD, codGrupResNou, randFisier.Pozitie, codManopera_DinExcel, codLinieAtas, 1, _
                 "R", "", 0)
             End If
-            If IsDBNull(row1.PUUtilaje) = False AndAlso row1.PUUtilaje <> 0 Then
+            If IsDBNull(randFisier.PUUtilaje) = False AndAlso randFisier.PUUtilaje <> 0 Then
                 NrLinieAtas += 1
                 codLinieAtas = NrLinieAtas
                 Dim Cod As New PlajeCoduri("Resursa", "codResursa", cmd)
@@ -102,14 +102,14 @@ Partial Public Class frmImportDocLib
                     plajaLibera = codRes.getPlajaLibera
                     codUtilaj_DinExcel = (New clsGetCod("Resursa", "codResursa", cmd, plajaLibera, plajaLibera + intervalDisp)).getCodMax_PlajeCoduri()
                 End If
-                frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codUtilaj_DinExcel, 0, row1.Simbol, _
-                "Utilaj norma: " & row1.Denumire, "ora", row1.PUUtilaje, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Utilaj)
+                frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codUtilaj_DinExcel, 0, randFisier.Simbol, _
+                "Utilaj norma: " & randFisier.Denumire, "ora", randFisier.PUUtilaje, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Utilaj)
                 Dim cmdR As New SqlCommand("", cnn, tran)
                 cmdR.CommandTimeout = cnn.ConnectionTimeout
-                utilEdDev.AtasareResursaLaGrupResursa(cmdR, 0, codDevizBD, codGrupResNou, row1.Pozitie, codUtilaj_DinExcel, codLinieAtas, 1, _
+                utilEdDev.AtasareResursaLaGrupResursa(cmdR, 0, codDevizBD, codGrupResNou, randFisier.Pozitie, codUtilaj_DinExcel, codLinieAtas, 1, _
                 "R", "", 0)
             End If
-            If IsDBNull(row1.PUTransport) = False AndAlso row1.PUTransport <> 0 Then
+            If IsDBNull(randFisier.PUTransport) = False AndAlso randFisier.PUTransport <> 0 Then
                 NrLinieAtas += 1
                 codLinieAtas = NrLinieAtas
                 Dim Cod As New PlajeCoduri("Resursa", "codResursa", cmd)
@@ -122,11 +122,11 @@ Partial Public Class frmImportDocLib
                     plajaLibera = codRes.getPlajaLibera
                     codTransport_DinExcel = (New clsGetCod("Resursa", "codResursa", cmd, plajaLibera, plajaLibera + intervalDisp)).getCodMax_PlajeCoduri()
                 End If
-                frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codTransport_DinExcel, 0, row1.Simbol, _
-                "Transport norma: " & row1.Denumire, "tona", row1.PUTransport, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Transport)
+                frmImportExportNew2.I01_ImportDevizeExcel.I01_AdaugaResursaFictiva(cnn, tran, codDevizBD, codTransport_DinExcel, 0, randFisier.Simbol, _
+                "Transport norma: " & randFisier.Denumire, "tona", randFisier.PUTransport, frmImportExportNew2.I01_ImportDevizeExcel.tipLinie.Transport)
                 Dim cmdR As New SqlCommand("", cnn, tran)
                 cmdR.CommandTimeout = cnn.ConnectionTimeout
-                utilEdDev.AtasareResursaLaGrupResursa(cmdR, 0, codDevizBD, codGrupResNou, row1.Pozitie, codTransport_DinExcel, codLinieAtas, 1, _
+                utilEdDev.AtasareResursaLaGrupResursa(cmdR, 0, codDevizBD, codGrupResNou, randFisier.Pozitie, codTransport_DinExcel, codLinieAtas, 1, _
                 "R", "", 0)
             End If
             ' Marks a group built here. It has no catalogue price to compare, so the index step
@@ -134,13 +134,13 @@ Partial Public Class frmImportDocLib
             trebuieAsambl = True
         End If
 
-        utilEdDev.ModificarePoz_SF_GrupResursa(cmd, 0, codDevizBD, codGrupResNou, row1.Pozitie, row1.Pozitie.ToString)
+        utilEdDev.ModificarePoz_SF_GrupResursa(cmd, 0, codDevizBD, codGrupResNou, randFisier.Pozitie, randFisier.Pozitie.ToString)
 
         ' Every file row with this estimate, position and symbol counts as imported, including
         ' repeats of the same item.
-        For Each rowArt As dsImportDocLib.FisierRow In dsImportDL.Fisier.Select("codDeviz=" & row1.codDeviz _
-                                                  & " AND Pozitie=" & row1.Pozitie _
-                                                  & " AND Simbol='" & Replace(row1.Simbol, "'", "''") & "'")
+        For Each rowArt As dsImportDocLib.FisierRow In dsImportDL.Fisier.Select("codDeviz=" & randFisier.codDeviz _
+                                                  & " AND Pozitie=" & randFisier.Pozitie _
+                                                  & " AND Simbol='" & Replace(randFisier.Simbol, "'", "''") & "'")
             randuriImportate.Add(rowArt.codLinie)
         Next rowArt
 
@@ -151,11 +151,11 @@ Partial Public Class frmImportDocLib
         ' sub-rows are later lines (higher codLinie) at the same position with another symbol, no
         ' recipe symbol, and a type other than Articol or NormaCompusa. Only the first row of each
         ' symbol is used; repeats are skipped.
-        If row1.NrComponenta = -1 AndAlso row1.codNormaCompusa = "" Then
-            For Each rowSub As dsImportDocLib.FisierRow In dsImportDL.Fisier.Select("codDeviz = " & row1.codDeviz _
-                                                      & " AND Pozitie=" & row1.Pozitie _
-                                                      & " AND Simbol<>'" & Replace(row1.Simbol, "'", "''") _
-                                                      & "' AND SimbolReteta='' AND Tip<>'Articol' AND Tip<>'NormaCompusa' AND codLinie > " & row1.codLinie _
+        If randFisier.NrComponenta = -1 AndAlso randFisier.codNormaCompusa = "" Then
+            For Each rowSub As dsImportDocLib.FisierRow In dsImportDL.Fisier.Select("codDeviz = " & randFisier.codDeviz _
+                                                      & " AND Pozitie=" & randFisier.Pozitie _
+                                                      & " AND Simbol<>'" & Replace(randFisier.Simbol, "'", "''") _
+                                                      & "' AND SimbolReteta='' AND Tip<>'Articol' AND Tip<>'NormaCompusa' AND codLinie > " & randFisier.codLinie _
                                                       & " AND NrComponenta=-1 AND codNormaCompusa=''")
                 If materialeSubResNou.IndexOf(rowSub.Simbol) = -1 Then
                     ' This reads as (Tip = "Articol") = False. Under Option Compare Text the
@@ -174,11 +174,11 @@ Partial Public Class frmImportDocLib
             Next rowSub
         Else
             ' For a component row, the sub-rows must carry the same component number.
-            For Each rowSub As dsImportDocLib.FisierRow In dsImportDL.Fisier.Select("codDeviz = " & row1.codDeviz _
-                                                      & " AND Pozitie=" & row1.Pozitie _
-                                                      & " AND Simbol<>'" & Replace(row1.Simbol, "'", "''") _
-                                                      & "' AND SimbolReteta='' AND Tip<>'Articol' AND codLinie > " & row1.codLinie _
-                                                      & " AND NrComponenta=" & row1.NrComponenta)
+            For Each rowSub As dsImportDocLib.FisierRow In dsImportDL.Fisier.Select("codDeviz = " & randFisier.codDeviz _
+                                                      & " AND Pozitie=" & randFisier.Pozitie _
+                                                      & " AND Simbol<>'" & Replace(randFisier.Simbol, "'", "''") _
+                                                      & "' AND SimbolReteta='' AND Tip<>'Articol' AND codLinie > " & randFisier.codLinie _
+                                                      & " AND NrComponenta=" & randFisier.NrComponenta)
                 If materialeSubResNou.IndexOf(rowSub.Simbol) = -1 Then
                     If rowSub.Tip = _tipArticol = False Then
                         If _matDinLista_confISDP = False Then Exit For
@@ -205,7 +205,7 @@ Partial Public Class frmImportDocLib
                     & "   WHERE " & vbCrLf _
                     & "           codDeviz      =" & codDevizBD & vbCrLf _
                     & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                    & "       AND PozitieInDeviz=" & row1.Pozitie
+                    & "       AND PozitieInDeviz=" & randFisier.Pozitie
             Dim PretMat As Decimal = Optim.getDecimalValue(utilDB.executeScalar(strSql, cmd))
 
             strSql = "   SELECT ISNULL(" & IIf(_tipValResDinLista = frmImportDocLib.tipValoareResursaDinLista.inclusInValArticol, "PretUnitarManopera", "PretUnitarManopera_Reteta").ToString _
@@ -214,7 +214,7 @@ Partial Public Class frmImportDocLib
                     & "   WHERE " & vbCrLf _
                     & "           codDeviz      =" & codDevizBD & vbCrLf _
                     & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                    & "       AND PozitieInDeviz=" & row1.Pozitie
+                    & "       AND PozitieInDeviz=" & randFisier.Pozitie
             Dim PretMan As Decimal = Optim.getDecimalValue(utilDB.executeScalar(strSql, cmd))
 
             strSql = "   SELECT ISNULL(" & IIf(_tipValResDinLista = frmImportDocLib.tipValoareResursaDinLista.inclusInValArticol, "PretUnitarUtilaj", "PretUnitarUtilaj_Reteta").ToString _
@@ -223,7 +223,7 @@ Partial Public Class frmImportDocLib
                     & "   WHERE " & vbCrLf _
                     & "           codDeviz      =" & codDevizBD & vbCrLf _
                     & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                    & "       AND PozitieInDeviz=" & row1.Pozitie
+                    & "       AND PozitieInDeviz=" & randFisier.Pozitie
             Dim PretUti As Decimal = Optim.getDecimalValue(utilDB.executeScalar(strSql, cmd))
 
             strSql = "   SELECT ISNULL(" & IIf(_tipValResDinLista = frmImportDocLib.tipValoareResursaDinLista.inclusInValArticol, "PretUnitarTransport", "PretUnitarTransport_Reteta").ToString _
@@ -232,7 +232,7 @@ Partial Public Class frmImportDocLib
                     & "   WHERE " & vbCrLf _
                     & "           codDeviz      =" & codDevizBD & vbCrLf _
                     & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                    & "       AND PozitieInDeviz=" & row1.Pozitie
+                    & "       AND PozitieInDeviz=" & randFisier.Pozitie
             Dim PretTra As Decimal = Optim.getDecimalValue(utilDB.executeScalar(strSql, cmd))
 
             strSql = "   SELECT ISNULL(GreutateSantier_Reteta,0) AS Greutate" & vbCrLf _
@@ -240,7 +240,7 @@ Partial Public Class frmImportDocLib
                     & "   WHERE " & vbCrLf _
                     & "           codDeviz      =" & codDevizBD & vbCrLf _
                     & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                    & "       AND PozitieInDeviz=" & row1.Pozitie
+                    & "       AND PozitieInDeviz=" & randFisier.Pozitie
             Dim GreutateSantier As Decimal = Optim.getDecimalValue(utilDB.executeScalar(strSql, cmd))
 
             Dim IndexMat As Decimal = 0
@@ -252,23 +252,23 @@ Partial Public Class frmImportDocLib
             ' Each index is the percent gap between the file price and the catalogue price, e.g.
             ' 110 against 100 gives 10. If either price is zero the index stays 0, which also
             ' avoids dividing by zero.
-            If row1.PUMateriale <> 0 AndAlso PretMat <> 0 Then
-                IndexMat = (row1.PUMateriale / PretMat - 1) * 100
+            If randFisier.PUMateriale <> 0 AndAlso PretMat <> 0 Then
+                IndexMat = (randFisier.PUMateriale / PretMat - 1) * 100
             End If
-            If row1.PUManopera <> 0 AndAlso PretMan <> 0 Then
-                IndexMan = (row1.PUManopera / PretMan - 1) * 100
+            If randFisier.PUManopera <> 0 AndAlso PretMan <> 0 Then
+                IndexMan = (randFisier.PUManopera / PretMan - 1) * 100
             End If
-            If row1.PUUtilaje <> 0 AndAlso PretUti <> 0 Then
-                IndexUti = (row1.PUUtilaje / PretUti - 1) * 100
+            If randFisier.PUUtilaje <> 0 AndAlso PretUti <> 0 Then
+                IndexUti = (randFisier.PUUtilaje / PretUti - 1) * 100
             End If
-            If row1.PUTransport <> 0 AndAlso PretTra <> 0 Then
-                IndexTra = (row1.PUTransport / PretTra - 1) * 100
+            If randFisier.PUTransport <> 0 AndAlso PretTra <> 0 Then
+                IndexTra = (randFisier.PUTransport / PretTra - 1) * 100
             End If
 
             ' When the catalogue has no transport price but the site weight is known, the file
             ' transport price is spread over the weight: 50 / 2000 * 1000 = 25.
-            If row1.PUTransport <> 0 AndAlso PretTra = 0 AndAlso GreutateSantier <> 0 Then
-                pretTraUnitarSantier = (row1.PUTransport / GreutateSantier) * 1000
+            If randFisier.PUTransport <> 0 AndAlso PretTra = 0 AndAlso GreutateSantier <> 0 Then
+                pretTraUnitarSantier = (randFisier.PUTransport / GreutateSantier) * 1000
             End If
 
             ' pretReferintaISDP keeps the catalogue prices, so nothing is written.
@@ -285,7 +285,7 @@ Partial Public Class frmImportDocLib
                             & "   WHERE " & vbCrLf _
                             & "           codDeviz      =" & codDevizBD & vbCrLf _
                             & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                            & "       AND PozitieInDeviz=" & row1.Pozitie
+                            & "       AND PozitieInDeviz=" & randFisier.Pozitie
                     utilDB.executeNonQuery(strSql, cmd)
 
                     ' Unless list resources count in the article value, resource links with Sursa
@@ -298,7 +298,7 @@ Partial Public Class frmImportDocLib
                             & "   WHERE " & vbCrLf _
                             & "           codDeviz      =" & codDevizBD & vbCrLf _
                             & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                            & "       AND PozitieInDeviz=" & row1.Pozitie _
+                            & "       AND PozitieInDeviz=" & randFisier.Pozitie _
                             & vbCrLf _
                             & IIf(_tipValResDinLista = frmImportDocLib.tipValoareResursaDinLista.inclusInValArticol, "", " AND Sursa<>'L'").ToString
                     utilDB.executeNonQuery(strSql, cmd)
@@ -311,7 +311,7 @@ Partial Public Class frmImportDocLib
                                & "   WHERE " & vbCrLf _
                                & "           codDeviz      =" & codDevizBD & vbCrLf _
                                & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                               & "       AND PozitieInDeviz=" & row1.Pozitie
+                               & "       AND PozitieInDeviz=" & randFisier.Pozitie
                         utilDB.executeNonQuery(strSql, cmd)
                     End If
 
@@ -326,7 +326,7 @@ Partial Public Class frmImportDocLib
                             & "   WHERE " & vbCrLf _
                             & "           codDeviz      =" & codDevizBD & vbCrLf _
                             & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                            & "       AND PozitieInDeviz=" & row1.Pozitie
+                            & "       AND PozitieInDeviz=" & randFisier.Pozitie
                     utilDB.executeNonQuery(strSql, cmd)
 
                     strSql = "   UPDATE Link_GrupResursa_Resursa" & vbCrLf _
@@ -337,7 +337,7 @@ Partial Public Class frmImportDocLib
                             & "   WHERE " & vbCrLf _
                             & "           codDeviz      =" & codDevizBD & vbCrLf _
                             & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                            & "       AND PozitieInDeviz=" & row1.Pozitie _
+                            & "       AND PozitieInDeviz=" & randFisier.Pozitie _
                             & vbCrLf _
                             & IIf(_tipValResDinLista = frmImportDocLib.tipValoareResursaDinLista.inclusInValArticol, "", " AND Sursa<>'L'").ToString
                     utilDB.executeNonQuery(strSql, cmd)
@@ -348,7 +348,7 @@ Partial Public Class frmImportDocLib
                                & "   WHERE " & vbCrLf _
                                & "           codDeviz      =" & codDevizBD & vbCrLf _
                                & "       AND codGrupResursa=" & codGrupResNou & vbCrLf _
-                               & "       AND PozitieInDeviz=" & row1.Pozitie
+                               & "       AND PozitieInDeviz=" & randFisier.Pozitie
                         utilDB.executeNonQuery(strSql, cmd)
                     End If
 
@@ -357,9 +357,9 @@ Partial Public Class frmImportDocLib
 
         ' Marks the item's rows again once sub-rows are done. The ArrayList keeps any repeats of
         ' codLinie.
-        For Each rowSub_Mat As dsImportDocLib.FisierRow In dsImportDL.Fisier.Select("codDeviz=" & row1.codDeviz _
-                                                  & " AND Pozitie=" & row1.Pozitie _
-                                                  & " AND Simbol='" & Replace(row1.Simbol, "'", "''") & "'")
+        For Each rowSub_Mat As dsImportDocLib.FisierRow In dsImportDL.Fisier.Select("codDeviz=" & randFisier.codDeviz _
+                                                  & " AND Pozitie=" & randFisier.Pozitie _
+                                                  & " AND Simbol='" & Replace(randFisier.Simbol, "'", "''") & "'")
             randuriImportate.Add(rowSub_Mat.codLinie)
         Next rowSub_Mat
 

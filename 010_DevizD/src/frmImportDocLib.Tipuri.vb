@@ -180,18 +180,18 @@ Partial Public Class frmImportDocLib
 
 
     Private Sub btnVizualizeaza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVizualizeaza.Click
-        Dim obj As Object
+        Dim numeColoana As Object
 
-        For Each obj In chklstColoane.Items
+        For Each numeColoana In chklstColoane.Items
             Dim State As CheckState
-            State = chklstColoane.GetItemCheckState(chklstColoane.Items.IndexOf(obj))
+            State = chklstColoane.GetItemCheckState(chklstColoane.Items.IndexOf(numeColoana))
 
             If State = CheckState.Checked Then
                 ' Each list item must match a column name in dgvDocLib, otherwise the column
                 ' lookup throws.
-                dgvDocLib.Columns.Item(obj.ToString()).Visible = True
+                dgvDocLib.Columns.Item(numeColoana.ToString()).Visible = True
             Else
-                dgvDocLib.Columns.Item(obj.ToString()).Visible = False
+                dgvDocLib.Columns.Item(numeColoana.ToString()).Visible = False
 
             End If
         Next

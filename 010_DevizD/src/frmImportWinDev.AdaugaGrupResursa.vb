@@ -16,7 +16,7 @@ Partial Public Class frmImportWinDev
 
     Private Shared Sub I1_AdaugaGrupResursa(ByRef codDecont As Long, ByVal codDeviz As Long, ByRef cnn As SqlClient.SqlConnection, ByRef tran As SqlClient.SqlTransaction, ByRef linie As DevizD.dsImportWinDev.FisierRow)
         Dim sql As String = ""
-        Dim obj
+        Dim nrRanduri
         sql = "	INSERT INTO GrupResursaDecont
 		(
 			  codDeviz
@@ -51,7 +51,7 @@ Partial Public Class frmImportWinDev
         cmdGrupResursa.Parameters.AddWithValue("@Simbol", If(linie.Simbol, String.Empty))
         cmdGrupResursa.Parameters.AddWithValue("@Tip", If(linie.Sursa, String.Empty))
         cmdGrupResursa.Parameters.AddWithValue("@UM", If(linie.UM, String.Empty))
-        obj = cmdGrupResursa.ExecuteNonQuery()
+        nrRanduri = cmdGrupResursa.ExecuteNonQuery()
 
         If linie.Tip <> _tipNormaCompusa Then
             sql = "	INSERT INTO Link_Decont_GrupResursaDecont
@@ -82,7 +82,7 @@ Partial Public Class frmImportWinDev
 			, '" & linie.Pozitie & "'
 			, CAST(0 AS BIT)
 		)"
-            obj = utilDB.executeNonQuery(sql, cnn, tran)
+            nrRanduri = utilDB.executeNonQuery(sql, cnn, tran)
 
         Else
             sql = "	INSERT INTO GrupResursaParintiDecont
@@ -113,7 +113,7 @@ Partial Public Class frmImportWinDev
 			, " & SetariFormatare.getDefaultRowHeightArtRes & "
 			, " & SetariFormatare.getDefaultRowHeightSirCalcul & "
 		)"
-            obj = utilDB.executeNonQuery(sql, cnn, tran)
+            nrRanduri = utilDB.executeNonQuery(sql, cnn, tran)
 
         End If
 
@@ -209,7 +209,7 @@ Partial Public Class frmImportWinDev
        AND PozitieInDeviz = " & linie.Pozitie & "
        AND          Sursa = 'R'"
                 'executa fara reCalculare
-                obj = utilDB.executeNonQuery(sql, cnn, tran)
+                nrRanduri = utilDB.executeNonQuery(sql, cnn, tran)
             Else
                 Dim linkCount As Integer = 0
                 Dim tag_link As Long = 0

@@ -45,9 +45,9 @@ Partial Public Class frmIndicatoare
             Dim codParinte = _dtList.FindBycodNod(_codVarianteArtCurent(0)).codParinte
             dv.RowFilter = "codParinte = " & codParinte
             Dim dt As DataTable = dv.ToTable()
-            Dim obj = Structura.getSimbolDenumire(dt, "Simbol", Me.txtSimbol.Text, "ToolTip", Me.txtDenumire.Text)
-            obj.UM = Me.cmbUM.Text
-            Return obj
+            Dim simbolDenumireVarianta = Structura.getSimbolDenumire(dt, "Simbol", Me.txtSimbol.Text, "ToolTip", Me.txtDenumire.Text)
+            simbolDenumireVarianta.UM = Me.cmbUM.Text
+            Return simbolDenumireVarianta
         End Get
     End Property
 
@@ -113,8 +113,8 @@ Partial Public Class frmIndicatoare
     Friend Shared Function checkAddArticol(ByVal codCapitolParinte As Int64, ByRef cmm As SqlCommand) As Int64
         Dim strSQL As String = _
             "SELECT TOP 1 codArticol FROM Articole WHERE codCapitol = " & codCapitolParinte
-        Dim obj = utilDB.executeScalar(strSQL, cmm)
-        If IsNothing(obj) OrElse IsDBNull(obj) Then
+        Dim codArticolExistent = utilDB.executeScalar(strSQL, cmm)
+        If IsNothing(codArticolExistent) OrElse IsDBNull(codArticolExistent) Then
             Dim cod As Int64 = New clsGetCod("Articole", "codArticol", cmm).getCod
             strSQL = "INSERT INTO Articole" & vbCrLf & _
                      "                      (codArticol, codCapitol, Denumire, Simbol)" & vbCrLf & _
@@ -122,7 +122,7 @@ Partial Public Class frmIndicatoare
             utilDB.executeNonQuery(strSQL, cmm)
             Return cod
         Else
-            Return Optim.getLongValue(obj)
+            Return Optim.getLongValue(codArticolExistent)
         End If
     End Function
 
@@ -243,7 +243,7 @@ Partial Public Class frmIndicatoare
             ' Structura.getSimbolDenumire then derives a pair for the new parent's children, and
             ' the update is skipped when both are empty.
             If Not String.IsNullOrEmpty(Simbol) OrElse Not String.IsNullOrEmpty(Denumire) Then
-                Dim obj = Structura.getSimbolDenumire(utilTab, codTab, codParinteNou, utilCodTab, codNou, _
+                Dim simbolDenumireNou = Structura.getSimbolDenumire(utilTab, codTab, codParinteNou, utilCodTab, codNou, _
                     "Simbol", Simbol, "Denumire", Denumire, _
                     cnn, tran)
                 strSql = "UPDATE " & utilTab & " SET Simbol = @Simbol, Denumire = @Denumire" & _
@@ -251,8 +251,8 @@ Partial Public Class frmIndicatoare
 
                 Dim cmdUpdate As New SqlCommand(strSql, cnn, tran)
                 cmdUpdate.CommandTimeout = cnn.ConnectionTimeout
-                cmdUpdate.Parameters.AddWithValue("@Simbol", If(obj.Simbol, String.Empty))
-                cmdUpdate.Parameters.AddWithValue("@Denumire", If(obj.Denumire, String.Empty))
+                cmdUpdate.Parameters.AddWithValue("@Simbol", If(simbolDenumireNou.Simbol, String.Empty))
+                cmdUpdate.Parameters.AddWithValue("@Denumire", If(simbolDenumireNou.Denumire, String.Empty))
                 cmdUpdate.ExecuteNonQuery()
             End If
 

@@ -62,11 +62,11 @@ Public Class frmInterval
                 "WHERE codStructura IN (" & codStructuri & ") AND Nivel = " & StructuraNivel.Obiect
         cnn = New SqlConnection(utilDB.dataBaseConnectionString)
         cms = New SqlCommand(q, cnn)
-        Dim obj = utilDB.executeScalar(q, cnn)
+        Dim codObiectGasit = utilDB.executeScalar(q, cnn)
         Dim propr As New ProprietatiInterval
         ' With no object-level row, the defaults stand: no limit, both dates today.
-        If Not IsDBNull(obj) Then
-            codInvestitie = obj
+        If Not IsDBNull(codObiectGasit) Then
+            codInvestitie = codObiectGasit
             ' An unset flag reads as no limit and unset dates read as today, so the pickers always
             ' get a date.
             q = "   SELECT ISNULL(CuLimitareDataCalculPret, CAST(0 AS Bit)) AS CuLimitareDataCalculPret, " & vbCrLf & _

@@ -58,19 +58,19 @@ Partial Public Class frmLista
                     ' quantity 0, price 12 gives True, so the row is editable. Extra 0, quantity
                     ' 3, price 0 gives True. Extra 0, quantity 3, price 12 gives False, so the row
                     ' is read-only.
-                    Dim flag As Boolean = True
-                    flag = (flag AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcMaterial_CantitateSuplimentara.Name).Value, 0) <> 0))
-                    flag = (flag AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcMaterial_Cantitate.Name).Value, 0) = 0))
+                    Dim randEditabil As Boolean = True
+                    randEditabil = (randEditabil AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcMaterial_CantitateSuplimentara.Name).Value, 0) <> 0))
+                    randEditabil = (randEditabil AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcMaterial_Cantitate.Name).Value, 0) = 0))
                     ' The test always reads the list price column, even in the modes where only
                     ' the settlement columns are unlocked.
-                    flag = (flag OrElse (Optim.getDecimalValue(.Cells(Me.dgvtbcMaterial_Pret.Name).Value, 0) = 0))
+                    randEditabil = (randEditabil OrElse (Optim.getDecimalValue(.Cells(Me.dgvtbcMaterial_Pret.Name).Value, 0) = 0))
 
                     ' A start mode not listed here leaves the cells as they were.
                     Select Case _pornireInitialaListeResurse
                         ' Breviar_DescarcaOferte is handled like Oferta, not like Breviar. It
                         ' unlocks the settlement columns.
                         Case enum_pornireInitialaListeResurse.Breviar_DescarcaOferte, enum_pornireInitialaListeResurse.Oferta
-                            If flag Then
+                            If randEditabil Then
                                 ' Cells are addressed by the column's Name, so the lookup does not
                                 ' depend on column order.
                                 .Cells(Me.dgvtbcMaterial_PretUnitarDecontare.Name).ReadOnly = False
@@ -100,7 +100,7 @@ Partial Public Class frmLista
                         ' In Breviar the list price columns are unlocked instead of the settlement
                         ' columns.
                         Case enum_pornireInitialaListeResurse.Breviar
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcMaterial_Pret.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcMaterial_Pret.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcMaterial_Moneda.Name).ReadOnly = False
@@ -123,7 +123,7 @@ Partial Public Class frmLista
                             End If
                         ' Contract unlocks the same settlement price, currency and date as Oferta.
                         Case enum_pornireInitialaListeResurse.Contract
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcMaterial_PretUnitarDecontare.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcMaterial_PretUnitarDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcMaterial_MonedaDecontare.Name).ReadOnly = False
@@ -139,9 +139,9 @@ Partial Public Class frmLista
                                 .Cells(Me.dgvtbcMaterial_dataDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleReadOnly
                             End If
 
-                            ' The supplier uses the same flag as the block above, so it is always
+                            ' The supplier uses the same randEditabil as the block above, so it is always
                             ' in the same state as the other settlement cells.
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcMaterial_FurnizorDecontare.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcMaterial_FurnizorDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                             Else
@@ -150,19 +150,19 @@ Partial Public Class frmLista
                             End If
                     End Select
 
-                ' Labour follows the same flag rule as materials. It switches price, currency and
+                ' Labour follows the same randEditabil rule as materials. It switches price, currency and
                 ' date only, with no supplier or partner cell in any mode.
                 Case enum_TipResursaSelectat.ManoperaSpecifica
-                    Dim flag As Boolean = True
-                    flag = (flag AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcManopera_CantitateSuplimentara.Name).Value, 0) <> 0))
-                    flag = (flag AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcManopera_Cantitate.Name).Value, 0) = 0))
-                    flag = (flag OrElse (Optim.getDecimalValue(.Cells(Me.dgvtbcManopera_Pret.Name).Value, 0) = 0))
+                    Dim randEditabil As Boolean = True
+                    randEditabil = (randEditabil AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcManopera_CantitateSuplimentara.Name).Value, 0) <> 0))
+                    randEditabil = (randEditabil AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcManopera_Cantitate.Name).Value, 0) = 0))
+                    randEditabil = (randEditabil OrElse (Optim.getDecimalValue(.Cells(Me.dgvtbcManopera_Pret.Name).Value, 0) = 0))
 
                     Select Case _pornireInitialaListeResurse
                         ' Breviar_DescarcaOferte and Oferta share this branch, as they do for
                         ' materials.
                         Case enum_pornireInitialaListeResurse.Breviar_DescarcaOferte, enum_pornireInitialaListeResurse.Oferta
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcManopera_PretDecontare.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcManopera_PretDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcManopera_MonedaDecontare.Name).ReadOnly = False
@@ -182,7 +182,7 @@ Partial Public Class frmLista
 
                         ' In Breviar, labour unlocks its list price, currency and date.
                         Case enum_pornireInitialaListeResurse.Breviar
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcManopera_Pret.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcManopera_Pret.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcManopera_Moneda.Name).ReadOnly = False
@@ -200,7 +200,7 @@ Partial Public Class frmLista
 
                         ' For labour, Contract switches exactly the same cells as Oferta.
                         Case enum_pornireInitialaListeResurse.Contract
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcManopera_PretDecontare.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcManopera_PretDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcManopera_MonedaDecontare.Name).ReadOnly = False
@@ -218,18 +218,18 @@ Partial Public Class frmLista
                     End Select
 
 
-                ' Equipment uses the same flag rule. Its settlement date column is
+                ' Equipment uses the same randEditabil rule. Its settlement date column is
                 ' DataPretDecontare.
                 Case enum_TipResursaSelectat.Utilaj
-                    Dim flag As Boolean = True
-                    flag = (flag AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcUtilaj_CantitateSuplimentara.Name).Value, 0) <> 0))
-                    flag = (flag AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcUtilaj_Cantitate.Name).Value, 0) = 0))
-                    flag = (flag OrElse (Optim.getDecimalValue(.Cells(Me.dgvtbcUtilaj_Pret.Name).Value, 0) = 0))
+                    Dim randEditabil As Boolean = True
+                    randEditabil = (randEditabil AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcUtilaj_CantitateSuplimentara.Name).Value, 0) <> 0))
+                    randEditabil = (randEditabil AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcUtilaj_Cantitate.Name).Value, 0) = 0))
+                    randEditabil = (randEditabil OrElse (Optim.getDecimalValue(.Cells(Me.dgvtbcUtilaj_Pret.Name).Value, 0) = 0))
 
                     Select Case _pornireInitialaListeResurse
                         ' Breviar_DescarcaOferte and Oferta share this branch.
                         Case enum_pornireInitialaListeResurse.Breviar_DescarcaOferte, enum_pornireInitialaListeResurse.Oferta
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcUtilaj_PretDecontare.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcUtilaj_PretDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcUtilaj_MonedaDecontare.Name).ReadOnly = False
@@ -246,9 +246,9 @@ Partial Public Class frmLista
                             End If
 
                         ' Equipment is the only type besides materials whose partner name follows
-                        ' the flag in Breviar.
+                        ' randEditabil in Breviar.
                         Case enum_pornireInitialaListeResurse.Breviar
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcUtilaj_Pret.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcUtilaj_Pret.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcUtilaj_Moneda.Name).ReadOnly = False
@@ -271,7 +271,7 @@ Partial Public Class frmLista
                         ' For equipment, Contract switches exactly the same cells as Oferta, with
                         ' no supplier cell.
                         Case enum_pornireInitialaListeResurse.Contract
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcUtilaj_PretDecontare.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcUtilaj_PretDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcUtilaj_MonedaDecontare.Name).ReadOnly = False
@@ -289,18 +289,18 @@ Partial Public Class frmLista
                     End Select
 
 
-                ' Transport uses the same flag rule. It switches price, currency and date only,
+                ' Transport uses the same randEditabil rule. It switches price, currency and date only,
                 ' with no supplier or partner cell in any mode.
                 Case enum_TipResursaSelectat.Transport
-                    Dim flag As Boolean = True
-                    flag = (flag AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcTransport_CantitateSuplimentara.Name).Value, 0) <> 0))
-                    flag = (flag AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcTransport_Cantitate.Name).Value, 0) = 0))
-                    flag = (flag OrElse (Optim.getDecimalValue(.Cells(Me.dgvtbcTransport_Pret.Name).Value, 0) = 0))
+                    Dim randEditabil As Boolean = True
+                    randEditabil = (randEditabil AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcTransport_CantitateSuplimentara.Name).Value, 0) <> 0))
+                    randEditabil = (randEditabil AndAlso (Optim.getDecimalValue(.Cells(Me.dgvtbcTransport_Cantitate.Name).Value, 0) = 0))
+                    randEditabil = (randEditabil OrElse (Optim.getDecimalValue(.Cells(Me.dgvtbcTransport_Pret.Name).Value, 0) = 0))
 
                     Select Case _pornireInitialaListeResurse
                         ' Breviar_DescarcaOferte and Oferta share this branch.
                         Case enum_pornireInitialaListeResurse.Breviar_DescarcaOferte, enum_pornireInitialaListeResurse.Oferta
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcTransport_PretDecontare.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcTransport_PretDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcTransport_MonedaDecontare.Name).ReadOnly = False
@@ -318,7 +318,7 @@ Partial Public Class frmLista
 
                         ' In Breviar, transport unlocks its list price, currency and date.
                         Case enum_pornireInitialaListeResurse.Breviar
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcTransport_Pret.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcTransport_Pret.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcTransport_Moneda.Name).ReadOnly = False
@@ -336,7 +336,7 @@ Partial Public Class frmLista
 
                         ' For transport, Contract switches exactly the same cells as Oferta.
                         Case enum_pornireInitialaListeResurse.Contract
-                            If flag Then
+                            If randEditabil Then
                                 .Cells(Me.dgvtbcTransport_PretDecontare.Name).ReadOnly = False
                                 .Cells(Me.dgvtbcTransport_PretDecontare.Name).Style.BackColor = SetariFormatare.CuloareFundalTabeleEditabil
                                 .Cells(Me.dgvtbcTransport_MonedaDecontare.Name).ReadOnly = False
