@@ -178,7 +178,7 @@ Partial Public Class frmImportDocLib
         ' Year, month and day are compared separately, so the time part of Data is ignored. At
         ' most one statement per calendar day is created under _codStructura by this method.
         _strsql = "SELECT count(codStructura) as sp FROM Structura WHERE codParinte=" & _codStructura & _
-            " AND Nivel=" & 1011L & _
+            " AND Nivel=" & enum_NivelStructuri.DecontInvestitie & _
             " AND YEAR(Data) = " & dataSP.Year & _
             " AND MONTH(Data)=" & dataSP.Month & _
             " AND DAY(Data)=" & dataSP.Day

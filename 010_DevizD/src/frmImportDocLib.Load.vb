@@ -79,7 +79,7 @@ Partial Public Class frmImportDocLib
                     rSit("codStructuraDoclib") = Me.DsStructImport.Obiecte.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "'")(0)("codObiect")
                     Me.DsStructImport.Obiecte.Select("Denumire='" & r("Denumire").ToString.Replace("'", "''") & "'")(0)("AreCorespondent") = True
                 End If
-            ElseIf CInt(r("Nivel")) = 1001 Then
+            ElseIf CInt(r("Nivel")) = enum_NivelStructuri.Deviz Then
                 Dim codObiect As Long
                 codObiect = -1
                 ' The object's doclib code is read from rows already added in this loop, so an
@@ -103,7 +103,7 @@ Partial Public Class frmImportDocLib
                 rSit("DenumireISDP") = "[ " & r("Pozitie").ToString & " ] - " & r("Denumire").ToString
             ElseIf CInt(r("Nivel")) > 100 AndAlso CInt(r("Nivel")) < 1001 Then
                 rSit("DenumireISDP") = "    [ " & r("Pozitie").ToString & " ] - " & r("Denumire").ToString
-            ElseIf CInt(r("Nivel")) = 1001 Then
+            ElseIf CInt(r("Nivel")) = enum_NivelStructuri.Deviz Then
                 rSit("DenumireISDP") = "        [ " & r("Pozitie").ToString & " ] - " & r("Denumire").ToString
             End If
             Me.DsStructImport.SituatiiPlataDoclib.AddSituatiiPlataDoclibRow(rSit)

@@ -125,7 +125,7 @@ Public Class frmImportExportNew2
     ''' </summary>
     Private Sub frmImportExportNew2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim sql As String = "SELECT * FROM (" & UtilInv_2011.getSQLSFillInvestitiiTree_2011(True, _tipFereastra, True, False, "", True, True, True, True) & _
-                            ") AS X WHERE X.Nivel <> " & 1009L & " AND X.Nivel <> " & 1002L
+                            ") AS X WHERE X.Nivel <> " & enum_NivelStructuri.DecontEchipament & " AND X.Nivel <> " & enum_NivelStructuri.DecontDeviz
         Dim dtTree As New DSDate.TreeViewSourceDataTable
         Dim da As New SqlDataAdapter(sql, utilDB.dataBaseConnectionString)
         da.Fill(dtTree)

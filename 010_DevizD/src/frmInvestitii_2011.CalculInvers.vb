@@ -34,7 +34,7 @@ Partial Public Class frmInvestitii_2011
             tipSporire = frmCalculSporuri.TipSporireValori.CalculSporPreturi
             ' A tree node at level 1008 skips the confirmation and the calculation form. Its
             ' prices are indexed through CalculInversEchipamente instead.
-            If _controlSelectat Is trvInvestitii AndAlso trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = 1008L Then
+            If _controlSelectat Is trvInvestitii AndAlso trvInvestitii.SelectedDataSourceNode.DataSource.Nivel = enum_NivelStructuri.ListaEchipamente Then
                 CalculInversEchipamente(tipSpor)
                 Exit Sub
             End If

@@ -30,14 +30,14 @@ Partial Public Class frmInvestitii_2011
 
 		' Date edits on Nivel 1011 rows are checked against siblings under the same parent. A
 		' declined duplicate jumps to revertData, which reloads the stored date into the cell.
-		If drColoana.Denumire = dgcolData.Name AndAlso drTree.Nivel = 1011 Then
+		If drColoana.Denumire = dgcolData.Name AndAlso drTree.Nivel = enum_NivelStructuri.DecontInvestitie Then
 			Dim sqlGetCount As String = _
 			   "   SELECT COUNT(codStructura) " & vbCrLf & _
 			   "	FROM Structura " & vbCrLf & _
 			   "	WHERE codParinte=" & drTree.codParinte & " " & vbCrLf & _
 			   "	        AND codStructura<>" & drTree.codNod & " " & vbCrLf & _
 			   "	        AND data=" & DataInString(lrSelectedRow.Cells(e.ColumnIndex).Value) & vbCrLf & _
-			   "	        AND nivel=" & 1011
+			   "	        AND nivel=" & enum_NivelStructuri.DecontInvestitie
 
 			Dim lnCount As Long = getLongValue(utilDB.executeScalar(sqlGetCount))
 			' No is the default button, and any answer other than Yes reverts.
@@ -71,7 +71,7 @@ Partial Public Class frmInvestitii_2011
 			  "	    INNER JOIN Decont AS Dec " & vbCrLf & _
 			  "	         ON SDec.codStructura=Dec.codStructura " & vbCrLf & _
 			  "   WHERE SSP.codStructura=" & drTree.codNod & vbCrLf & _
-			  "       AND (SDec.Nivel=" & 1002 & " OR SDec.Nivel=" & 1009 & ")"
+			  "       AND (SDec.Nivel=" & enum_NivelStructuri.DecontDeviz & " OR SDec.Nivel=" & enum_NivelStructuri.DecontEchipament & ")"
 
 			utilDB.executeNonQuery(sqlUpdateDec)
 
@@ -91,7 +91,7 @@ Partial Public Class frmInvestitii_2011
 			  "	         ON LSPD.codStructuraDecont       =SDec.codStructura " & vbCrLf & _
 			  "	        AND LSPD.codStructuraSituatiePlata= SSP.codStructura " & vbCrLf & _
 			  "   WHERE SSP.codStructura=" & drTree.codNod & vbCrLf & _
-			  "       AND (SDec.Nivel=" & 1002 & " OR SDec.Nivel=" & 1009 & ")"
+			  "       AND (SDec.Nivel=" & enum_NivelStructuri.DecontDeviz & " OR SDec.Nivel=" & enum_NivelStructuri.DecontEchipament & ")"
 
 			utilDB.executeNonQuery(sqlUpdateSDec)
 
@@ -155,7 +155,7 @@ endEvent:
 				sqlUpdateTreeAndOtherInvestments = _
 				 "UPDATE Structura SET TIP_WBS = TIP_WBS " & _
 				 "WHERE codStructura IN (" & listOfInvestments & ") " & _
-				 "AND Nivel=" & 1001
+				 "AND Nivel=" & enum_NivelStructuri.Deviz
 
 				utilDB.executeNonQuery(sqlUpdateTreeAndOtherInvestments)
 			End If

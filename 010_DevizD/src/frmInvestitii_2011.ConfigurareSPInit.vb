@@ -131,9 +131,9 @@ Partial Public Class frmInvestitii_2011
         "       ) AS SE ON SP.codStructura = SE.codParinte " & vbCrLf & _
         "   WHERE SP.codStructura IN(" & strCoduriSP & ") " & vbCrLf & _
         "       AND (" & vbCrLf & _
-        "               SP.Nivel=" & CStr(100) & vbCrLf & _
-        "            OR SP.Nivel=" & CStr(1001) & vbCrLf & _
-        "            OR SP.Nivel=" & CStr(1008) & vbCrLf & _
+        "               SP.Nivel=" & CStr(enum_NivelStructuri.Investitie) & vbCrLf & _
+        "            OR SP.Nivel=" & CStr(enum_NivelStructuri.Deviz) & vbCrLf & _
+        "            OR SP.Nivel=" & CStr(enum_NivelStructuri.ListaEchipamente) & vbCrLf & _
         "            OR (SP.Nivel>" & CStr(100) & " AND SP.Nivel<" & CStr(1000) & ")" & vbCrLf & _
         "           )"
 
@@ -150,7 +150,7 @@ Partial Public Class frmInvestitii_2011
         ' settlement get 0. For example, 1000 - 100 - NULL - 300 - 200 gives 400. Other levels
         ' have NULL amounts from the query, so for them RestEstimat equals Ofertat.
         With Me._dtConfigurareSP_DevizeSP.RestEstimatColumn
-            .Expression = "IIF(AtasatDecont OR (Nivel<>" & CStr(1001) & " AND Nivel<>" & CStr(1008) & _
+            .Expression = "IIF(AtasatDecont OR (Nivel<>" & CStr(enum_NivelStructuri.Deviz) & " AND Nivel<>" & CStr(enum_NivelStructuri.ListaEchipamente) & _
                                 "), IIF(Ofertat          IS NULL,0,Ofertat         ) - IIF(RenuntatAnterior IS NULL,0,RenuntatAnterior) - IIF(Renuntat         IS NULL,0,Renuntat        ) - IIF(RealizatAnterior IS NULL,0,RealizatAnterior) - IIF(RealizatEstimat  IS NULL,0,RealizatEstimat ),0)"
         End With
         ' Percentages are taken against Ofertat. When Ofertat is NULL or 0 the divisor becomes 1,

@@ -153,11 +153,11 @@ Partial Public Class frmInvestitii_2011
 
             dgvRow.DefaultCellStyle.ForeColor = System.Drawing.Color.FromName(dtrW.culoareFont)
 
-            If dtrW.Nivel = 1001 Or dtrW.Nivel = 1008 Then
+            If dtrW.Nivel = enum_NivelStructuri.Deviz Or dtrW.Nivel = enum_NivelStructuri.ListaEchipamente Then
                 dgvRow.Cells(dgColConfigurareSP_AtasatDecont.Name).Style.BackColor = CuloareFundalTabeleEditabil
             End If
 
-            If dtrW.Nivel = 1001 AndAlso dtrW.AtasatDecont Then
+            If dtrW.Nivel = enum_NivelStructuri.Deviz AndAlso dtrW.AtasatDecont Then
                 dgvRow.Cells(dgColConfigurareSP_RecapitulatiaDecont.Name).Style.BackColor = CuloareFundalTabeleEditabil
                 ' Only these three columns have ReadOnly switched here. The other columns only
                 ' change color.
@@ -169,7 +169,7 @@ Partial Public Class frmInvestitii_2011
                 dgvRow.Cells(dgColConfigurareSP_DataCursDecont.Name).Style.BackColor = CuloareFundalTabeleEditabil
                 dgvRow.Cells(dgColConfigurareSP_TipActualizare.Name).Style.BackColor = CuloareFundalTabeleEditabil
                 dgvRow.Cells(dgColConfigurareSP_ParametriiDecont.Name).Style.BackColor = CuloareFundalTabeleEditabil
-            ElseIf dtrW.Nivel = 1008 AndAlso dtrW.AtasatDecont Then
+            ElseIf dtrW.Nivel = enum_NivelStructuri.ListaEchipamente AndAlso dtrW.AtasatDecont Then
                 dgvRow.Cells(dgColConfigurareSP_RecapitulatiaDecont.Name).Style.BackColor = CuloareFundalTabeleReadOnly
                 dgvRow.Cells(dgColConfigurareSP_TVADecont.Name).ReadOnly = False
                 dgvRow.Cells(dgColConfigurareSP_TVADecont.Name).Style.BackColor = CuloareFundalTabeleEditabil
@@ -223,7 +223,7 @@ Partial Public Class frmInvestitii_2011
                 ' At this point the row still holds the old value, so the new checkbox state is
                 ' read from ProposedValue. Attaching a level 1001 row fills only the empty
                 ' settlement fields from their estimate counterparts.
-                If getBoolValue(e.ProposedValue) AndAlso _dtrW.Nivel = 1001 Then
+                If getBoolValue(e.ProposedValue) AndAlso _dtrW.Nivel = enum_NivelStructuri.Deviz Then
                     If _dtrW.IsTipActualizareNull Then
                         _dtrW.TipActualizare = frmTipDecont.getDenumireDecontare(enum_tipDecont.dInstalatii)
                         _dtrW.TipDecont = enum_tipDecont.dInstalatii

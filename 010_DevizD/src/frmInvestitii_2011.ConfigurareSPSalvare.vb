@@ -211,7 +211,7 @@ Partial Public Class frmInvestitii_2011
 
                 ' Only rows with Nivel 1001 can be attached or detached; other selected rows are
                 ' skipped.
-                If linie.Nivel = 1001 And Not linie.AtasatDecont Then linie.AtasatDecont = True
+                If linie.Nivel = enum_NivelStructuri.Deviz And Not linie.AtasatDecont Then linie.AtasatDecont = True
             End If
         Next
     End Sub
@@ -221,7 +221,7 @@ Partial Public Class frmInvestitii_2011
             If dgCell.OwningColumn.Name = dgColConfigurareSP_AtasatDecont.Name Then
                 Dim linie As dsMeniuInvestitii.DevizeSituatiiPlataRow = DirectCast(DirectCast(dgCell.OwningRow.DataBoundItem, DataRowView).Row, dsMeniuInvestitii.DevizeSituatiiPlataRow)
 
-                If linie.Nivel = 1001 And linie.AtasatDecont Then linie.AtasatDecont = False
+                If linie.Nivel = enum_NivelStructuri.Deviz And linie.AtasatDecont Then linie.AtasatDecont = False
             End If
         Next
     End Sub
@@ -244,7 +244,7 @@ Partial Public Class frmInvestitii_2011
 
         ' The rows are gathered on the UI thread before the worker starts. Only Nivel 1001 and
         ' 1008 rows are passed on.
-        For Each dr As dsMeniuInvestitii.DevizeSituatiiPlataRow In _dtConfigurareSP_DevizeSP.Select("Nivel=" & 1001L & " OR Nivel=" & 1008L)
+        For Each dr As dsMeniuInvestitii.DevizeSituatiiPlataRow In _dtConfigurareSP_DevizeSP.Select("Nivel=" & enum_NivelStructuri.Deviz & " OR Nivel=" & enum_NivelStructuri.ListaEchipamente)
             lstDevize.Add(dr)
         Next
 
@@ -341,7 +341,7 @@ Partial Public Class frmInvestitii_2011
         ' The update is chosen by priority: a nonzero percentage wins over RealizatRest, which
         ' wins over RealizatDeloc. If none applies, Realizat is left unchanged. Rows other than
         ' Nivel 1001 and 1008 are not touched.
-        If dr.Nivel = 1001 Then
+        If dr.Nivel = enum_NivelStructuri.Deviz Then
             Dim lstTabeleIerarhieDecont As New List(Of String)
             lstTabeleIerarhieDecont.Add("Link_Decont_GrupResursaDecont")
             lstTabeleIerarhieDecont.Add("GrupResursaParintiDecont")
