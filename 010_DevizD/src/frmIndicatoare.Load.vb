@@ -183,8 +183,7 @@ Partial Public Class frmIndicatoare
     ''' </summary>
     Friend Shared ReadOnly Property codNodReal(ByVal codNod As Long) As Long
         Get
-            Dim codReal As Long = codNod Mod 1000000000000000
-            Return codReal
+            Return codNod Mod 1000000000000000
         End Get
     End Property
 
