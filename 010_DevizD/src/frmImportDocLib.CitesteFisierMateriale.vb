@@ -291,22 +291,22 @@ Partial Public Class frmImportDocLib
             End If
             Dim den As String = rowM.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim & " " & rowU.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim & " " & rowT.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim
 
-            randuriRD.Add(CType(row, dsImportDocLib.FisierRow))
-            randuriRD.Add(CType(rowM, dsImportDocLib.FisierRow))
+            randuriRD.Add(row)
+            randuriRD.Add(rowM)
             If _tipFisierO60 = tipFisierO60.faraRetetaFaraPreturi Then
                 den = rowM.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim
             End If
             If _tipFisierO60 = tipFisierO60.faraRetetaFaraPreturi AndAlso eMT = False Then
-                randuriRD.Add(CType(rowU, dsImportDocLib.FisierRow))
+                randuriRD.Add(rowU)
                 den = rowM.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim & " " & rowU.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim
             ElseIf (_tipImport = tipImportDoclib.situatiiplata) OrElse (_tipImport = tipImportDoclib.oferte AndAlso _tipFisierO60 <> tipFisierO60.faraRetetaFaraPreturi) Then
-                randuriRD.Add(CType(rowU, dsImportDocLib.FisierRow))
+                randuriRD.Add(rowU)
             End If
             If _tipFisierO60 = tipFisierO60.faraRetetaFaraPreturi AndAlso eMT = False AndAlso eT = False Then
-                randuriRD.Add(CType(rowT, dsImportDocLib.FisierRow))
+                randuriRD.Add(rowT)
                 den = rowM.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim & " " & rowU.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim & " " & rowT.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim
             ElseIf (_tipImport = tipImportDoclib.situatiiplata) OrElse (_tipImport = tipImportDoclib.oferte AndAlso _tipFisierO60 <> tipFisierO60.faraRetetaFaraPreturi) Then
-                randuriRD.Add(CType(rowT, dsImportDocLib.FisierRow))
+                randuriRD.Add(rowT)
             End If
             If Me.dsImportDL.Fisier.Rows.IndexOf(rowT) + 1 >= Me.dsImportDL.Fisier.Rows.Count Then
                 GoTo asdfg
@@ -331,7 +331,7 @@ Partial Public Class frmImportDocLib
             ' marker, or a line past the footer start of the estimate.
             While Not Me.eResursaDirecta(rowfin) AndAlso rowfin.Linie.IndexOf("----------------------------------------------------") = -1 AndAlso rowfin.Linie.IndexOf("- D E S C R I E R E:") = -1 AndAlso rowfin.codLinie <= linieFin AndAlso rowfin.Linie.IndexOf(">>> componenta") = -1
                 den = den & " " & rowfin.Linie.Substring(_denumire.IndexInceput, _denumire.Lungime).Trim
-                randuriRD.Add(CType(rowfin, dsImportDocLib.FisierRow))
+                randuriRD.Add(rowfin)
                 Dim idxFin As Integer = Me.dsImportDL.Fisier.Rows.IndexOf(rowfin) + 1
                 If idxFin >= Me.dsImportDL.Fisier.Rows.Count Then
                     GoTo asdfg

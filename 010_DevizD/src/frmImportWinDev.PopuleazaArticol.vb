@@ -43,7 +43,7 @@ Partial Public Class frmImportWinDev
                     If codurileRes.StartsWith("TRA") Then
                         Exit Do
                     Else
-                        rowTotalArticol = CType(nextRow, dsImportWinDev.FisierRow)
+                        rowTotalArticol = nextRow
                         Exit Do
                     End If
                 End If
@@ -63,7 +63,7 @@ Partial Public Class frmImportWinDev
                                 nextRowx.Linie.IndexOf("Extras MATERIALE") = -1 AndAlso _
                                 nextRowx.Linie.IndexOf("Extras  MANOPERA") = -1 AndAlso _
                                 nextRowx.Linie.IndexOf("Extras   UTILAJE") = -1 Then
-                                rowTotalArticol = CType(nextRow, dsImportWinDev.FisierRow)
+                                rowTotalArticol = nextRow
                                 Exit Do
                             End If
                         End If

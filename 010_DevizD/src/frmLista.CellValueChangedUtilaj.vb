@@ -102,7 +102,7 @@ Partial Public Class frmLista
                          "       , PretUtilajNou = 0 " & vbNewLine &
                          "       , IndexPretReferinta = 0" &
                          "        , codPretSursa = 0" &
-                         "    WHERE codResursa=" & CStr(row.codResursa.ToString) &
+                         "    WHERE codResursa=" & row.codResursa.ToString &
                          " AND codDeviz IN(" & coduriDeviz & ")"
                 strSql = strSql & "       AND Cod='" & utilDB.OptimizareStrForSql(row.Cod.ToString, False) & "'" & "       AND DenumireAlternativa='" & utilDB.OptimizareStrForSql(row.DenumireAlternativa.ToString, False) & "'" & "       AND UM='" & utilDB.OptimizareStrForSql(row.UM.ToString, False) & "'"
 

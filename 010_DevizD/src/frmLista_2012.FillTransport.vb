@@ -259,7 +259,7 @@ Partial Public Class frmLista_2012
         If SetariFormatare.PretManual_ModificareDataPret And setareData Then
             Select Case SetariFormatare.PretManual_tipSetDataPret
                 Case SetariFormatare.TipSetarePret.Azi : linie(Me.getPrefixColoanaPret & "DataPret") = Today
-                Case SetariFormatare.TipSetarePret.DinPretul_Meu : linie(Me.getPrefixColoanaPret & "DataPret") = CType(linie, TransportRow).DataPretManual
+                Case SetariFormatare.TipSetarePret.DinPretul_Meu : linie(Me.getPrefixColoanaPret & "DataPret") = linie.DataPretManual
                 Case SetariFormatare.TipSetarePret.DinSetari : linie(Me.getPrefixColoanaPret & "DataPret") = SetariFormatare.PretManual_DataPret
             End Select
         End If

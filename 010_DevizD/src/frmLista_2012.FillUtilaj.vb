@@ -51,7 +51,7 @@ Partial Public Class frmLista_2012
             ' reused.
             sqlWhere = ""
             utilListePreturi_2012.get_Where_Manopera_Identificare_In_Deviz( _
-                _coduriDeviz, _coduriDecont, CType(liniaRes, GarneTo.Utilitare.dsLista_2012.ManoperaRow), _
+                _coduriDeviz, _coduriDecont, liniaRes, _
                 sqlWhere, "", _tipLista, _tipActualizare, utilListePreturi_2012.tipIdentificareSalvare.Manopera)
 
             ' MAX reduces several matching resources to a single name, so only one alias is taken
