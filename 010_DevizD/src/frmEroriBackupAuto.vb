@@ -23,9 +23,9 @@ Public Class frmEroriBackupAuto
 
         For Each fisier As FileInfo In fisiere
             Dim pagina As New TabPage(fisier.Name)
-            Dim text As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .WordWrap = False, .Dock = DockStyle.Fill}
-            text.Text = File.ReadAllText(fisier.FullName)
-            pagina.Controls.Add(text)
+            Dim txtJurnal As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .WordWrap = False, .Dock = DockStyle.Fill}
+            txtJurnal.Text = File.ReadAllText(fisier.FullName)
+            pagina.Controls.Add(txtJurnal)
             tcJurnale.TabPages.Add(pagina)
         Next
         lblInfo.Text = CStr(IIf(fisiere.Count = 0, "Nu exista erori inregistrate la salvarea automata.", "Jurnale: " & _folderBackup))

@@ -87,8 +87,8 @@ Partial Public Class frmImportWinDev
 
             sql = "SELECT nivel FROM GrupResursa WHERE codGrupResursa=" & codNorma & " AND codDeviz=" & codDevizBD & " AND PozitieInDeviz=" & row.Pozitie
             cmd.CommandText = sql
-            Dim o As Object = cmd.ExecuteScalar
-            Dim nivel As Long = CInt(IIf(IsDBNull(o), 0, o)) + 1
+            Dim nivelNorma As Object = cmd.ExecuteScalar
+            Dim nivel As Long = CInt(IIf(IsDBNull(nivelNorma), 0, nivelNorma)) + 1
 
             sql = "UPDATE GrupResursa SET Nivel=" & nivel & " WHERE codGrupResursa=" & codGrupResursa & " AND codDeviz=" & codDevizBD & " AND PozitieInDeviz=" & row.Pozitie
             cmd.CommandText = sql
@@ -190,8 +190,8 @@ Partial Public Class frmImportWinDev
 
             sql = "SELECT nivel FROM GrupResursa WHERE codGrupResursa=" & codNorma & " AND codDeviz=" & codDevizBD & " AND PozitieInDeviz=" & row.Pozitie
             cmd.CommandText = sql
-            Dim o As Object = cmd.ExecuteScalar
-            Dim nivel As Long = CInt(IIf(IsDBNull(o), 0, o)) + 1
+            Dim nivelNorma As Object = cmd.ExecuteScalar
+            Dim nivel As Long = CInt(IIf(IsDBNull(nivelNorma), 0, nivelNorma)) + 1
 
             sql = "UPDATE GrupResursa SET Nivel=" & nivel & " WHERE codGrupResursa=" & codGrupResursa & " AND codDeviz=" & codDevizBD & " AND PozitieInDeviz=" & row.Pozitie
             cmd.CommandText = sql

@@ -213,23 +213,23 @@ Partial Public Class frmIndicatoare
 
 
         For Each Specind As DSRapoarte.SpecIndRow In dsRap.SpecInd.Rows
-            Dim text As String = getTitlu(Specind.SimbolIndicator, textHTML)
-            If text.Length > 0 AndAlso textPrelucrat.Contains(text) Then
-                textPrelucrat = textPrelucrat.Replace(text, "----------------" & vbCrLf & text)
+            Dim titlu As String = getTitlu(Specind.SimbolIndicator, textHTML)
+            If titlu.Length > 0 AndAlso textPrelucrat.Contains(titlu) Then
+                textPrelucrat = textPrelucrat.Replace(titlu, "----------------" & vbCrLf & titlu)
             End If
         Next
 
         For Each SpecCap As DSRapoarte.SpecCapRow In dsRap.SpecCap.Rows
-            Dim text As String = getTitlu(SpecCap.SimbolCapitol, textHTML)
-            If text.Length > 0 AndAlso textPrelucrat.Contains(text) Then
-                textPrelucrat = textPrelucrat.Replace(text, "----------------" & vbCrLf & text)
+            Dim titlu As String = getTitlu(SpecCap.SimbolCapitol, textHTML)
+            If titlu.Length > 0 AndAlso textPrelucrat.Contains(titlu) Then
+                textPrelucrat = textPrelucrat.Replace(titlu, "----------------" & vbCrLf & titlu)
             End If
         Next
 
         For Each SpecArt As DSRapoarte.SpecArtRow In dsRap.SpecArt.Rows
-            Dim text As String = getTitlu(SpecArt.SimbolArticol, textHTML)
-            If text.Length > 0 AndAlso textPrelucrat.Contains(text) Then
-                textPrelucrat = textPrelucrat.Replace(text, "----------------" & vbCrLf & text)
+            Dim titlu As String = getTitlu(SpecArt.SimbolArticol, textHTML)
+            If titlu.Length > 0 AndAlso textPrelucrat.Contains(titlu) Then
+                textPrelucrat = textPrelucrat.Replace(titlu, "----------------" & vbCrLf & titlu)
             End If
         Next
 
@@ -258,7 +258,7 @@ Partial Public Class frmIndicatoare
         index = Math.Max(index, index3)
 
         If index > -1 Then
-            Dim text As String = String.Empty
+            Dim titlu As String = String.Empty
             Dim adaug As Boolean = False
             ' The search is limited to the markup between the anchor and the next "<br>" after it,
             ' or the end of the markup when there is none.
@@ -274,20 +274,20 @@ Partial Public Class frmIndicatoare
                         adaug = True
                     Case "<"c
                         adaug = False
-                        If text.Length > 0 Then
-                            Return text
+                        If titlu.Length > 0 Then
+                            Return titlu
                         End If
                     Case " "c, ControlChars.Cr
-                        If text.Length > 0 Then
-                            Return text
+                        If titlu.Length > 0 Then
+                            Return titlu
                         End If
                     Case Else
                         If adaug Then
-                            text += textCauta.Chars(i)
+                            titlu += textCauta.Chars(i)
                         End If
                 End Select
             Next
-            Return text
+            Return titlu
         Else
             Return String.Empty
         End If

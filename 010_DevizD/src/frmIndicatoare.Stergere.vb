@@ -429,7 +429,7 @@ Partial Public Class frmIndicatoare
     Public Sub tsmiAnulareCautare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAnulareCautare.Click
         ColapPanel1.Collapsed = True
     End Sub
-    Private Function getFiltru(ByVal text As String, ByVal general As Boolean) As String
+    Private Function getFiltru(ByVal textCautat As String, ByVal general As Boolean) As String
         Dim actualFiltru As String = ""
         actualFiltru &= "(Denumire LIKE '"
         If general Then
@@ -438,7 +438,7 @@ Partial Public Class frmIndicatoare
         ' The first word must start the name, unless general is set. Later words may appear
         ' anywhere. For example, "beton armat" gives (Denumire LIKE 'beton%' AND Denumire LIKE
         ' '%armat%'). Consecutive spaces give an empty word, whose '%%' term matches any name.
-        For Each subString As String In text.Split(" ")
+        For Each subString As String In textCautat.Split(" ")
             actualFiltru &= subString.Trim().Replace("'", "''") & "%'"
             actualFiltru &= " AND Denumire LIKE '%"
         Next

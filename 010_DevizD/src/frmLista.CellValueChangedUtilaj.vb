@@ -208,10 +208,10 @@ Partial Public Class frmLista
         If dgvListaPreturiUtilaj.SelectedCells.Count > 1 AndAlso Not _ModificareAlteColoaneUtilaj Then
             _ModificareAlteColoaneUtilaj = True
             Try
-                Dim o As Object = dgvListaPreturiUtilaj.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+                Dim valoareEditata As Object = dgvListaPreturiUtilaj.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
                 For Each cl As DataGridViewCell In dgvListaPreturiUtilaj.SelectedCells
                     ' Cells selected in other columns keep their values.
-                    If cl.ColumnIndex = e.ColumnIndex Then cl.Value = o
+                    If cl.ColumnIndex = e.ColumnIndex Then cl.Value = valoareEditata
                 Next
             Finally
                 _ModificareAlteColoaneUtilaj = False

@@ -296,11 +296,11 @@ Partial Public Class frmLista_2012
             ' Option Compare Text makes this comparison case-insensitive. Any mismatch, including
             ' an empty stored name, makes the form read-only for the rest of its life.
             If numeUtilizatorSalvare <> numeUtilizatorCurent Then
-                Dim text As String = "Din pacate va informam ca " & Optim.IIF(String.IsNullOrEmpty(numeUtilizatorSalvare), "o persoana necunoscuta", "utilizatorul '" & numeUtilizatorSalvare & "'") & _
+                Dim mesaj As String = "Din pacate va informam ca " & Optim.IIF(String.IsNullOrEmpty(numeUtilizatorSalvare), "o persoana necunoscuta", "utilizatorul '" & numeUtilizatorSalvare & "'") & _
                 " a deschis baza de pret cu toate " & _
                 "ca i s-a adus la cunostinta ca era blocata de dumneavoastra, fapt care va pune in imposibilitatea de a putea salva !"
 
-                MessageBox.Show(text, "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(mesaj, "Atentie", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' Read-only is set before the button, although the setter disables Save either
                 ' way.
                 _doarInCitire = True
