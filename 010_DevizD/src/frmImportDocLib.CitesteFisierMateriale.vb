@@ -309,7 +309,7 @@ Partial Public Class frmImportDocLib
                 randuriRD.Add(rowT)
             End If
             If Me.dsImportDL.Fisier.Rows.IndexOf(rowT) + 1 >= Me.dsImportDL.Fisier.Rows.Count Then
-                GoTo asdfg
+                GoTo completareRanduri
             End If
             Dim rowfin As dsImportDocLib.FisierRow = CType(Me.dsImportDL.Fisier.Rows(Me.dsImportDL.Fisier.Rows.IndexOf(rowT) + 1), dsImportDocLib.FisierRow)
 
@@ -317,14 +317,14 @@ Partial Public Class frmImportDocLib
             ' codLinieIncepFooter. When the block ends the file or that estimate is not in Devize,
             ' no continuation lines are taken.
             If Me.DsStructImport.Devize.Select("coddeviz=" & rowfin.codDeviz).Length = 0 Then
-                GoTo asdfg
+                GoTo completareRanduri
             End If
             Dim linieFin As Integer = CInt(Me.DsStructImport.Devize.Select("coddeviz=" & rowfin.codDeviz)(0)("codLinieIncepFooter").ToString)
 
             ' Price-less offers take no continuation lines, so the block is written as it stands.
             If Not (_tipImport = tipImportDoclib.situatiiplata OrElse _
             _tipImport = tipImportDoclib.oferte AndAlso (_tipFisierO60 = tipFisierO60.cuReteta OrElse _tipFisierO60 = tipFisierO60.faraReteta)) Then
-                GoTo asdfg
+                GoTo completareRanduri
             End If
             ' Continuation lines add to the description until one of these is reached: the next
             ' direct resource, a dashed separator, a description header, a ">>> componenta"
@@ -334,11 +334,11 @@ Partial Public Class frmImportDocLib
                 randuriRD.Add(rowfin)
                 Dim idxFin As Integer = Me.dsImportDL.Fisier.Rows.IndexOf(rowfin) + 1
                 If idxFin >= Me.dsImportDL.Fisier.Rows.Count Then
-                    GoTo asdfg
+                    GoTo completareRanduri
                 End If
                 rowfin = CType(Me.dsImportDL.Fisier.Rows(Me.dsImportDL.Fisier.Rows.IndexOf(rowfin) + 1), dsImportDocLib.FisierRow)
             End While
-asdfg:
+completareRanduri:
             ' Every row of the block gets the same values, so the totals appear once per row of
             ' the block, not once per resource.
             For Each dr As dsImportDocLib.FisierRow In randuriRD
