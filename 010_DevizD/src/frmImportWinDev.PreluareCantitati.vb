@@ -67,8 +67,7 @@ Partial Public Class frmImportWinDev
                 ' Numeric labour and equipment symbols lose their leading zeros, e.g. "007"
                 ' becomes "7".
                 If IsNumeric(simbolCmp) Then
-                    Dim x As Integer = CInt(simbolCmp)
-                    simbolCmp = x.ToString
+                    simbolCmp = CInt(simbolCmp).ToString
                 End If
 
             End If
