@@ -214,24 +214,24 @@ Partial Public Class frmIndicatoare
     ''' An index not listed here throws.
     ''' </summary>
     Private Shared Function getNumeTabela(ByVal _indexTip As Long, ByVal denPtClient As Boolean) As String
-        Dim x As String
+        Dim numeTabela As String
 
         Select Case _indexTip
             Case enum_IndexStructura.IndexCol
-                x = IIf(denPtClient, "Colectii de indicatoare", "ColectiiIndicatoare")
+                numeTabela = IIf(denPtClient, "Colectii de indicatoare", "ColectiiIndicatoare")
             Case enum_IndexStructura.IndexInd
-                x = IIf(denPtClient, "Indicatoare", "Indicatoare")
+                numeTabela = IIf(denPtClient, "Indicatoare", "Indicatoare")
             Case enum_IndexStructura.IndexCap
-                x = IIf(denPtClient, "Capitole", "Capitole")
+                numeTabela = IIf(denPtClient, "Capitole", "Capitole")
             Case enum_IndexStructura.IndexVar
-                x = IIf(denPtClient, "Norme", "Variante")
+                numeTabela = IIf(denPtClient, "Norme", "Variante")
             Case enum_IndexStructura.IndexNorme
-                x = IIf(denPtClient, "Norma compusa", "NormaCompusa")
+                numeTabela = IIf(denPtClient, "Norma compusa", "NormaCompusa")
             Case Else
                 Throw New System.Exception("Indexul " & _indexTip & " nu a fost prevazut pentru o tabela")
         End Select
 
-        Return x
+        Return numeTabela
     End Function
 
     Private ReadOnly Property codColectieInTree(ByVal codReal As Long) As Long
