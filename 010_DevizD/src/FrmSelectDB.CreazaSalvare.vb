@@ -155,17 +155,17 @@ Partial Public Class FrmSelectDB
     ''' element.
     ''' </summary>
     Private Function ConcateneazaStringuri(ByRef ArraySir() As String, ByVal indexStart As Integer, ByVal indexSfarsit As Integer, ByVal StringInterConcatenari As String) As String
-        Dim str As String = ""
+        Dim rezultat As String = ""
         If indexStart <> indexSfarsit Then
             For index As Integer = indexStart To indexSfarsit Step Math.Sign(indexSfarsit - indexStart)
-                str &= StringInterConcatenari & ArraySir(index)
+                rezultat &= StringInterConcatenari & ArraySir(index)
             Next
             ' Each pass prepends the separator, so the first one is cut off here.
-            str = str.Substring(StringInterConcatenari.Length)
+            rezultat = rezultat.Substring(StringInterConcatenari.Length)
         Else
-            str = ArraySir(indexStart)
+            rezultat = ArraySir(indexStart)
         End If
-        Return str
+        Return rezultat
     End Function
 
 

@@ -20,12 +20,12 @@ Partial Public Class frmPM
 "FROM         EditariStructuri" & vbCrLf & _
 "WHERE     (codStructura = " & _codInvestitieSursa & ") AND numeUtilizator='" & Replace(Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString), "'", "''") & "'" & _
 " AND TipDuplicare = " & CInt(GarneTo.Utilitare.Structura.enum_TipDuplicare.Proiect_PM)
-        Dim o = utilDB.executeScalar(sql)
+        Dim codClonaExistenta = utilDB.executeScalar(sql)
         ' An existing working copy is reused only when one is registered for this user and this
         ' duplication type, and the options window does not ask for a fresh clone. Otherwise any
         ' old copy is deleted and a new one is made, in one transaction.
-        If Not IsNothing(o) AndAlso Not IsDBNull(o) AndAlso Not frmOptiuniDeschidereDeviz.NecesaraClonareInvestitie() Then
-            _codInvestitieClona = Optim.getLongValue(o)
+        If Not IsNothing(codClonaExistenta) AndAlso Not IsDBNull(codClonaExistenta) AndAlso Not frmOptiuniDeschidereDeviz.NecesaraClonareInvestitie() Then
+            _codInvestitieClona = Optim.getLongValue(codClonaExistenta)
             sql = "SELECT     Tip, codSursa, codDestinatie, IncrementCod" & vbCrLf & _
 "FROM         EditariStructuriEchivalenteCoduri" & vbCrLf & _
 "WHERE     (codStructura = " & _codInvestitieSursa & ") AND (codStructuraEditare = " & _codInvestitieClona & ")"
@@ -40,8 +40,8 @@ Partial Public Class frmPM
                 cmm.Connection.Open()
                 cmm.Transaction = cmm.Connection.BeginTransaction
                 'stergem eventualul editat
-                If Optim.getLongValue(o) > 0 Then
-                    StergereEditat(_codInvestitieSursa, Optim.getLongValue(o), _dtEchivalente, cmm)
+                If Optim.getLongValue(codClonaExistenta) > 0 Then
+                    StergereEditat(_codInvestitieSursa, Optim.getLongValue(codClonaExistenta), _dtEchivalente, cmm)
                 End If
                 _codInvestitieClona = utilListePreturi_2012.DuplicareStructura(cmm, _codInvestitieSursa, _dtEchivalente, enum_TipEditor.ProiectPM, True, GarneTo.Utilitare.Structura.enum_TipDuplicare.Proiect_PM, Utilizatori.decriptare(Utilizatori.InfoUser("User").ToString))
                 cmm.Transaction.Commit()

@@ -408,8 +408,8 @@ Partial Public Class frmPM
         ' With rbtCurenta checked, the load is limited to the task of the focused Gantt row, found
         ' by its codTask.
         If rbtCurenta.Checked AndAlso Not gantt1.Grid.GridStructure.FocusedCell Is Nothing Then
-            Dim o As Object = gantt1.Grid.GridStructure.FocusedCell.Node.ListItemWhenDataBound
-            codRes = gantt1.Grid.GridStructure.FocusedCell.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find(DsGantt1.Task.codTaskColumn.ColumnName, True).GetValue(o)
+            Dim itemLegat As Object = gantt1.Grid.GridStructure.FocusedCell.Node.ListItemWhenDataBound
+            codRes = gantt1.Grid.GridStructure.FocusedCell.Node.OwningCollection.NodeDataConnect.CurrencyManager.GetItemProperties.Find(DsGantt1.Task.codTaskColumn.ColumnName, True).GetValue(itemLegat)
         End If
 
 

@@ -299,9 +299,9 @@ Partial Public Class frmPM
     End Sub
 
     Private Sub selectareNoduriCopii(ByVal nod As GridNode)
-        Dim obj As Object = nod.ListItemWhenDataBound
-        If Not IsNothing(obj) Then
-            Dim dr As dsGantt.TaskRow = CType(CType(obj, DataRowView).Row, dsGantt.TaskRow)
+        Dim itemLegat As Object = nod.ListItemWhenDataBound
+        If Not IsNothing(itemLegat) Then
+            Dim dr As dsGantt.TaskRow = CType(CType(itemLegat, DataRowView).Row, dsGantt.TaskRow)
             ' The list holds parent codes, so a node expands when it is the parent of a previously
             ' selected task.
             If ParintiActivitatiSelectate.Contains(dr.codTask) Then

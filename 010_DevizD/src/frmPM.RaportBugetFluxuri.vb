@@ -503,7 +503,7 @@ Partial Public Class frmPM
             End If
             Dim numeFisier As String
 
-            Dim num As String
+            Dim tipGrafic As String
             Dim tipRes As String
             Dim zecimale As Integer
 
@@ -524,25 +524,25 @@ Partial Public Class frmPM
 
             Select Case True
                 Case rbtValoric.Checked
-                    num = "valoric (ron)"
+                    tipGrafic = "valoric (ron)"
                     ' Value exports use the total-price decimals; hours and workers use the
                     ' quantity decimals.
                     zecimale = NumarZecimalePretTotal
                 Case rbtOre.Checked
-                    num = "(ore)"
+                    tipGrafic = "(ore)"
                     zecimale = NumarZecimaleCantitate
                 Case rbtMuncitori.Checked
-                    num = "cantitativ (muncitori)"
+                    tipGrafic = "cantitativ (muncitori)"
                     zecimale = NumarZecimaleCantitate
                 Case Else
-                    num = String.Empty
+                    tipGrafic = String.Empty
                     zecimale = 0
             End Select
 
             ' A new GUID for each file keeps repeated exports from overwriting one another. The
             ' files stay in the temp folder after opening.
             numeFisier = System.IO.Path.GetTempPath() & "GALDEZO_Temp\" & System.Guid.NewGuid.ToString & ".xls"
-            frmImportExportNew2.R05_GraficIncarcarePM.Export(CType(_pr, ProiectPM), dt, numeFisier, res, 20, enum_ListaStandardTip.ResurseNecesare, "Raport incarcare total " & tipRes & " " & num, zecimale)
+            frmImportExportNew2.R05_GraficIncarcarePM.Export(CType(_pr, ProiectPM), dt, numeFisier, res, 20, enum_ListaStandardTip.ResurseNecesare, "Raport incarcare total " & tipRes & " " & tipGrafic, zecimale)
             ' Opens the file with whatever program Windows associates with .xls.
             Process.Start(numeFisier)
         Finally

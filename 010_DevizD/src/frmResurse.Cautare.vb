@@ -23,7 +23,7 @@ Partial Public Class frmResurse
         Dim numeTbl As String 'numele tabelei
         Dim CAEN As Long
         Dim COR As Long
-        Dim tmp As String
+        Dim numeJudet As String
         Dim sql As String
 
         ' The branch comes from the selected node's type, by which fillGrid loads the grid, while
@@ -38,13 +38,13 @@ Partial Public Class frmResurse
                 tblTbls.AddTableInfoRow(numeTbl, "codEchipament", "codPartener", "codJudet", "Simbol", "Denumire", sql)
             Case TipNodTree.EchipamenteJudet
                 numeTbl = "Echipamente"
-                tmp = treeResurse.SelectedNode.Text
+                numeJudet = treeResurse.SelectedNode.Text
                 ' The node text becomes a quoted literal compared with Parteneri.Localitate.
                 ' Doubling each single quote keeps a name that contains an apostrophe inside the
                 ' literal.
                 sql = "SELECT 'Echipamente' AS Tabela, codEchipament, Echipamente.codPartener, Judete.codJudet, Echipamente.Simbol , Echipamente.Denumire " & _
                       "FROM Echipamente INNER JOIN Parteneri ON Echipamente.codPartener = Parteneri.codPartener INNER JOIN Judete ON Parteneri.Localitate = Judete.Judet " & _
-                      "WHERE Parteneri.Localitate = '" & tmp.Replace("'", "''") & "'"
+                      "WHERE Parteneri.Localitate = '" & numeJudet.Replace("'", "''") & "'"
                 tblTbls.AddTableInfoRow(numeTbl, "codEchipament", "codPartener", "codJudet", "Simbol", "Denumire", sql)
             Case TipNodTree.EchipamenteParteneri
                 numeTbl = "Echipamente"

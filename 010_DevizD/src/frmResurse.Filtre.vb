@@ -281,10 +281,10 @@ Partial Public Class frmResurse
                 sender_Cod = String.Empty
             End If
 
-            Dim str As String = "UPDATE " + sender_table + " SET Pozitie = " + e.Row("Pozitie").ToString + _
+            Dim sql As String = "UPDATE " + sender_table + " SET Pozitie = " + e.Row("Pozitie").ToString + _
                                 " WHERE codListaResurse = " + e.Row("codListaResurse").ToString + _
                                 " AND " + sender_Cod + " = " + e.Row(sender_Cod).ToString
-            utilDB.executeNonQuery(str)
+            utilDB.executeNonQuery(sql)
             Return
         End If
 
@@ -399,14 +399,14 @@ Partial Public Class frmResurse
     Private Sub _tblMatOfertaCAEN_ColumnChanged(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles _tblMatOfertaCAEN.ColumnChanged
         Dim modifColoana As String = e.Column.ColumnName
 
-        Dim str As String
+        Dim sql As String
         Select Case modifColoana
             Case "DataMax"
                 'leg datele din pret material oferta
-                str = "UPDATE    PretMaterialOferta" + vbNewLine + _
+                sql = "UPDATE    PretMaterialOferta" + vbNewLine + _
                 "SET              DataMax = " & Optim.DataInString(CDate(e.ProposedValue)) & vbNewLine + _
                 "WHERE     (codPretMaterialOferta = " & e.Row("codPretMaterialOferta").ToString & ")"
-                utilDB.executeNonQuery(str)
+                utilDB.executeNonQuery(sql)
 
 
         End Select

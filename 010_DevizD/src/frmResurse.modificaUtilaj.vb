@@ -27,11 +27,11 @@ Partial Public Class frmResurse
             Dim confirmat As Boolean = False
             Try
                 cmd.Transaction = tran
-                Dim str As String = "UPDATE Utilaj " & _
+                Dim sql As String = "UPDATE Utilaj " & _
                                        "SET Denumire = @Denumire, " & _
                                            "codEx = @codEx " & _
                                        "WHERE codUtilaj=@codUtilaj"
-                cmd.CommandText = str
+                cmd.CommandText = sql
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add("@Denumire", SqlDbType.VarChar).Value = utilDB.OptimizareStrForSql(denumire, True)
                 cmd.Parameters.Add("@codEx", SqlDbType.VarChar).Value = codEx

@@ -59,34 +59,34 @@ Partial Public Class frmWizardOferte
 
     Public ReadOnly Property DenumirePartener() As String
         Get
-            Dim str As String
+            Dim denumireFurnizor As String
             If rbtFurnNou.Checked = True Then
-                str = txtDenFurn.Text
+                denumireFurnizor = txtDenFurn.Text
             ElseIf lstFurnizori.SelectedValue IsNot Nothing Then
                 ' The name is read from the loaded supplier table by the selected code. This
                 ' expects the selected code to be present in that table.
-                str = _tblFurnizori.Select("codPartener=" & lstFurnizori.SelectedValue.ToString)(0)("Denumire").ToString
+                denumireFurnizor = _tblFurnizori.Select("codPartener=" & lstFurnizori.SelectedValue.ToString)(0)("Denumire").ToString
 
             Else
-                str = ""
+                denumireFurnizor = ""
             End If
 
-            Return str
+            Return denumireFurnizor
         End Get
     End Property
 
     Public ReadOnly Property Judet() As String
         Get
-            Dim str As String
+            Dim judetFurnizor As String
             If rbtFurnNou.Checked = True Then
                 ' The county is read only for a new supplier. For an existing one an empty string
                 ' is returned.
-                str = cboJudete.SelectedValue.ToString
+                judetFurnizor = cboJudete.SelectedValue.ToString
             Else
-                str = ""
+                judetFurnizor = ""
             End If
 
-            Return str
+            Return judetFurnizor
         End Get
     End Property
 
