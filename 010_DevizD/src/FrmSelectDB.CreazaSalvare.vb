@@ -484,8 +484,7 @@ Partial Public Class FrmSelectDB
     Private Function getNumarSalvare(ByVal fisier As String) As Integer
         ' Takes the text between the leading "S" and the first "-", so "S12-..." gives "12". A
         ' name without "-" makes Substring throw.
-        Dim numarSalvare As Integer = GarneTo.Utilitare.Optim.getIntegerValue(fisier.Substring("S".Length, fisier.IndexOf("-") - ("S".Length)))
-        Return numarSalvare
+        Return GarneTo.Utilitare.Optim.getIntegerValue(fisier.Substring("S".Length, fisier.IndexOf("-") - ("S".Length)))
     End Function
 
     ''' <summary>

@@ -44,8 +44,7 @@ Public Class Structura
     ''' Intoarce codul parinte.
     ''' </summary>
     Public Shared Function getCodParinte(ByVal codStructura As Long) As Long
-        Dim rez As Object = utilDB.executeScalar("SELECT codParinte FROM Structura WHERE codStructura = " & codStructura)
-        Return rez
+        Return utilDB.executeScalar("SELECT codParinte FROM Structura WHERE codStructura = " & codStructura)
     End Function
     ''' <summary>
     ''' Permite adaugarea unui fisier generic unui element de structura. Daca tranzactia nu este nula, atunci operatia

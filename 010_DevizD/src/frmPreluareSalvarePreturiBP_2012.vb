@@ -812,8 +812,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
         End Function
 
         Private Function getTipFisier(ByVal codS As Long) As enum_tipuriColectii
-            Dim txt As Integer = getIntegerValue(executeScalar("SELECT TipColectie FROM Deviz WHERE CodDeviz=" & codS.ToString), 1)
-            Return txt
+            Return getIntegerValue(executeScalar("SELECT TipColectie FROM Deviz WHERE CodDeviz=" & codS.ToString), 1)
         End Function
 
         ''' <summary>

@@ -222,13 +222,11 @@ Public Class frmPreluareSalvarePreturiBP_PA
     End Function
 
     Public Function getCoduriSelectateTreeList() As String
-        Dim s As String = ""
-        Return s
+        Return ""
     End Function
 
     Public Function getCoduriStructuriSelectateTreeList() As String
-        Dim s As String = ""
-        Return s
+        Return ""
     End Function
 
     Public Function getTipFisier(ByVal codS As Long) As enum_tipuriColectii
