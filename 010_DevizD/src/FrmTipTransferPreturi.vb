@@ -966,7 +966,7 @@ Public Class frmTipTransferPreturi
 
     Private Sub tsmiAddBPNou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAddBPNou.Click
         ' Adding a base needs at least one Nivel 1501 row. If the code read is 0, nothing is done.
-        Dim codStructura As Long = Optim.getLongValue(_dtTreeStructuri.Select("Nivel=" & 1501L)(0).Item("codNod"))
+        Dim codStructura As Long = Optim.getLongValue(_dtTreeStructuri.Select("Nivel=" & enum_NivelStructuri.ColectieBP)(0).Item("codNod"))
         If codStructura = 0 Then Exit Sub
         Dim cn As New SqlClient.SqlConnection(dataBaseConnectionString)
         Dim codBazaDePret As Long = Optim.getLongValue(executeScalar("SELECT MAX(codStructura) FROM Structura WHERE Nivel=" & 1501L.ToString, cn))

@@ -573,7 +573,7 @@ Public Class Structura
                         ' For levels between 100 and 1000, the parent row's position comes before
                         ' the node's own. Example: 2 and 5 give "2.5".
                         pozitie = (IIf(drnod.Pozitie < 999999, drbunic.Pozitie & "." & drnod.Pozitie, "")).ToString
-                    ElseIf drnod.Nivel = 1005 Then
+                    ElseIf drnod.Nivel = enum_NivelStructuri.Antemasurator Then
                         If drnod.Pozitie >= 999999 Or drbunic.Nivel < 100 Then
                             ' The condition repeats the If, so this is always the node's own
                             ' position.
@@ -616,7 +616,7 @@ Public Class Structura
             Else
                 If drnod.Nivel > 100 And drnod.Nivel < 1000 Then
                     pozitie = (IIf(drnod.Pozitie < 999999, drbunic.Pozitie & "." & drnod.Pozitie, "")).ToString
-                ElseIf drnod.Nivel = 1005 Then
+                ElseIf drnod.Nivel = enum_NivelStructuri.Antemasurator Then
                     If drnod.Pozitie >= 999999 Or drbunic.Nivel < 100 Then
                         pozitie = (IIf(drnod.Pozitie >= 999999 Or drbunic.Nivel < 100, drnod.Pozitie, "")).ToString
                     Else

@@ -127,11 +127,11 @@ Partial Public Class frmSituatiiPlata
         ' Collects level-1001 nodes that have no child rows. The walk stops at level-1002 nodes
         ' and descends through all others.
         Select Case rowParinte.Nivel
-            Case 1001
+            Case enum_NivelStructuri.Deviz
                 If _dtTreeDeviz.Select("codParinte=" & codNod).Length = 0 Then
                     rez.Add(codNod)
                 End If
-            Case 1002
+            Case enum_NivelStructuri.DecontDeviz
             Case Else
                 For Each rowCopil As TreeViewSourceRow In _dtTreeDeviz.Select("codParinte=" & codNod)
 
@@ -158,11 +158,11 @@ Partial Public Class frmSituatiiPlata
 
 
         Select Case rowParinte.Nivel
-            Case 1008
+            Case enum_NivelStructuri.ListaEchipamente
                 If _dtTreeEchip.Select("codParinte=" & codNod).Length = 0 Then
                     rez.Add(codNod)
                 End If
-            Case 1009
+            Case enum_NivelStructuri.DecontEchipament
             Case Else
                 For Each rowCopil As TreeViewSourceRow In _dtTreeEchip.Select("codParinte=" & codNod)
                     For Each codStructura As Integer In getCoduriStructuraListaEchipamenteFaraDecont(rowCopil.codNod)
@@ -187,7 +187,7 @@ Partial Public Class frmSituatiiPlata
 
         ' A level-1002 node is returned alone, without searching below it. Other nodes contribute
         ' only the level-1002 nodes found beneath them.
-        If rowParinte.Nivel = 1002 Then
+        If rowParinte.Nivel = enum_NivelStructuri.DecontDeviz Then
             rez.Add(codNod)
         Else
 
@@ -215,7 +215,7 @@ Partial Public Class frmSituatiiPlata
 
         ' A level-1009 node is returned alone. Other nodes contribute only the level-1009 nodes
         ' found beneath them.
-        If rowParinte.Nivel = 1009 Then
+        If rowParinte.Nivel = enum_NivelStructuri.DecontEchipament Then
             rez.Add(codNod)
         Else
 
