@@ -193,15 +193,15 @@ Public Class frmTipTransferPreturi
     ''' </summary>
     Private Sub rbtPreturiMultiple_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtIntreabaPret.CheckedChanged, rbtPretMaxim.CheckedChanged, rbtPretActualSetat.CheckedChanged, rbtPretulActual.CheckedChanged, rbtPretulAleator.CheckedChanged
         Select Case CType(sender, RadioButton).Name
-            Case CType(Me.rbtPretulAleator.Name, String)
+            Case Me.rbtPretulAleator.Name
                 Me._ActiunePreturiMultiple = enum_ActiunePreturiMultiple.Aleator
-            Case CType(Me.rbtPretulActual.Name, String)
+            Case Me.rbtPretulActual.Name
                 Me._ActiunePreturiMultiple = enum_ActiunePreturiMultiple.Actual
-            Case CType(Me.rbtPretMaxim.Name, String)
+            Case Me.rbtPretMaxim.Name
                 Me._ActiunePreturiMultiple = enum_ActiunePreturiMultiple.Maxim
-            Case CType(Me.rbtPretActualSetat.Name, String)
+            Case Me.rbtPretActualSetat.Name
                 Me._ActiunePreturiMultiple = enum_ActiunePreturiMultiple.RecentSetat
-            Case CType(Me.rbtIntreabaPret.Name, String)
+            Case Me.rbtIntreabaPret.Name
                 Me._ActiunePreturiMultiple = enum_ActiunePreturiMultiple.Intrebare
         End Select
     End Sub
@@ -1060,9 +1060,9 @@ Public Class frmTipTransferPreturi
 
     Private Sub rbIdentificareSimbDenUM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbIdentificareSimbDenUM.CheckedChanged, rbIdentificareSimbol.CheckedChanged
         Select Case CType(sender, RadioButton).Name
-            Case CType(Me.rbIdentificareSimbDenUM.Name, String)
+            Case Me.rbIdentificareSimbDenUM.Name
                 Me._CriteriuIdentificare = enum_CriteriuIdentificare.SimbolDenumireUM
-            Case CType(Me.rbIdentificareSimbol.Name, String)
+            Case Me.rbIdentificareSimbol.Name
                 Me._CriteriuIdentificare = enum_CriteriuIdentificare.Simbol
         End Select
     End Sub

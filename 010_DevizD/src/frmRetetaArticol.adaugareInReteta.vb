@@ -386,7 +386,7 @@ Partial Public Class frmRetetaArticol
         ' the grid is refreshed.
         calculareGreutateOreValoare(_dtReteta)
 
-        reImprospatareAdaugare(CStr(""))
+        reImprospatareAdaugare("")
 
         Return getLongValue(strPoz)
 

@@ -362,8 +362,8 @@ Partial Public Class frmSituatiiPlata
             col = CType(ctl.Tag, DataGridViewColumn)
             ' ctl.Text equals the HeaderText used as the key when loading, so saved and loaded
             ' keys match.
-            clsFormatareCheckBox.regKey_DevizD_Value("\Situatii Plata Investitie\Coloane Deviz", CType(ctl.Text, String) & " latime") = col.Width
-            clsFormatareCheckBox.regKey_DevizD_Value("\Situatii Plata Investitie\Coloane Deviz", CType(ctl.Text, String) & " vizibil") = ctl.Checked
+            clsFormatareCheckBox.regKey_DevizD_Value("\Situatii Plata Investitie\Coloane Deviz", ctl.Text & " latime") = col.Width
+            clsFormatareCheckBox.regKey_DevizD_Value("\Situatii Plata Investitie\Coloane Deviz", ctl.Text & " vizibil") = ctl.Checked
         Next
 
         Dim col2 As DataGridViewColumn
