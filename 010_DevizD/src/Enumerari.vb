@@ -254,7 +254,7 @@ Public Enum enum_NivelStructura As Long
 End Enum
 
 ''' <summary>Code offsets of the indicators tree's levels (frmIndicatoare.enum_IndexStructura):
-''' nivel_Niv2 is the chapters' offset and nivel_Niv3 the compound norms' (frmIndicatoare.3.vb).</summary>
+''' nivel_Niv2 is the chapters' offset and nivel_Niv3 the compound norms' (frmIndicatoare.MySetupList.vb).</summary>
 Public Enum enum_MultiploNivelTree As Long
     nivel_Niv0 = frmIndicatoare.enum_IndexStructura.IndexCol
     nivel_Niv2 = frmIndicatoare.enum_IndexStructura.IndexCap

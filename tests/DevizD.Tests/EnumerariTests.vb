@@ -22,7 +22,7 @@ Public Class EnumerariTests
 
     <Fact>
     Public Sub FereastraInvestitii_OferteSiContracte_DeschidFereastraCuMeniulEi()
-        ' As the main window's Offers and Contracts items ask for them (frmWinDoc.4.vb).
+        ' As the main window's Offers and Contracts items ask for them (frmWinDoc.Load.vb).
         Dim oferte As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Oferte)
         Dim contracte As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Contracte)
         Try
@@ -72,7 +72,7 @@ Public Class EnumerariTests
 
     <Fact>
     Public Sub WizardResurse_DenumireGoala_EsteRefuzataCuSemnulEi_CeaNouaTrece()
-        ' The main menu's "Adaugare nou" items (frmWinDoc.5.vb), each page's name check.
+        ' The main menu's "Adaugare nou" items (frmWinDoc.Ferestre.vb), each page's name check.
         Dim cazuri As String()() = {
             New String() {"addmanopera", "txtDenMan", "verificaDenumireManopera"},
             New String() {"addtransport", "txtDenumireTransport", "verificaDenumireTransport"},
@@ -97,7 +97,7 @@ Public Class EnumerariTests
 
     <Fact>
     Public Sub ProiectNouDinArbore_StaLaNivelulInvestitiei()
-        ' A collection of the offers window, where its tree adds a new project (frmInvestitii_2011.7.vb).
+        ' A collection of the offers window, where its tree adds a new project (frmInvestitii_2011.Cautare.vb).
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9110, 0, 1, 1, 'Colectie proiecte', 'C1', 1, 5, '2024-03-01', 'lei')")
         Dim nivel As Object = Nothing
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
@@ -136,11 +136,11 @@ Public Class EnumerariTests
             cnn.Open()
             Dim tran As SqlClient.SqlTransaction = cnn.BeginTransaction
             Dim cmm As New SqlClient.SqlCommand("", cnn, tran)
-            ' The price list of a price base works on the structure as it is (frmLista_2012.4.vb).
+            ' The price list of a price base works on the structure as it is (frmLista_2012.Load.vb).
             Dim echivalente As New dsLista_2012.EchivalenteCoduriDataTable
             Assert.Equal(9210L, utilListePreturi_2012.DuplicareStructura(cmm, 9210, echivalente, enum_TipEditor.BazaPret, False, GarneTo.Utilitare.Structura.enum_TipDuplicare.curent, "test"))
             Assert.NotNull(echivalente.FindByTipcodSursa(utilListePreturi_2012.tipCodDuplicat.Deviz, 9310))
-            ' The schedule of a project is made on a copy (frmPM.3.vb).
+            ' The schedule of a project is made on a copy (frmPM.Fill.vb).
             echivalente = New dsLista_2012.EchivalenteCoduriDataTable
             Dim clona As Long = utilListePreturi_2012.DuplicareStructura(cmm, 9210, echivalente, enum_TipEditor.ProiectPM, True, GarneTo.Utilitare.Structura.enum_TipDuplicare.Proiect_PM, "test")
             Dim devizCopiat As Long = echivalente.FindByTipcodSursa(utilListePreturi_2012.tipCodDuplicat.Deviz, 9310).codDestinatie
@@ -152,7 +152,7 @@ Public Class EnumerariTests
 
     <Fact>
     Public Sub DosarRaportare_DinFereastraOfertelor_SeDeschideCuRapoarteleEi()
-        ' A report folder of an investment, opened from the offers window's tree (frmInvestitii_2011.23.vb).
+        ' A report folder of an investment, opened from the offers window's tree (frmInvestitii_2011.OpenFolder.vb).
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9510, 0, 100, 1, 'Hala', 'INV', 1, 5, '2024-03-01', 'lei')")
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9511, 9510, 1001, 1, 'Deviz H', 'D1', 1, 5, '2024-03-01', 'lei')")
         _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9512, 9510, 1606, 999998, 'Dosar raportare', 'DR', 1, 5, '2024-03-01', 'lei')")
@@ -219,7 +219,7 @@ Public Class EnumerariTests
 
     <Fact>
     Public Sub CursEuro_ValoareNenumerica_PrimesteMesajul()
-        ' As the estimate's "Curs euro" item opens it (frmDeviz.33.vb).
+        ' As the estimate's "Curs euro" item opens it (frmDeviz.ActualizariDecont.vb).
         Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
             Sub()
                 Using frm As New frmComponenteVariabile(frmComponenteVariabile.TipPagina.CursEuro, True)

@@ -39,7 +39,7 @@ Public Class RapoarteContracteTests
 
     ''' <summary>
     ''' Two articles of one material each in the estimate, as the editor adds new ones (clsAddInDeviz,
-    ''' utilEdDev), then the totals as the estimate's save computes them (frmDeviz.7.vb).
+    ''' utilEdDev), then the totals as the estimate's save computes them (frmDeviz.FillDateDeviz.vb).
     ''' </summary>
     Friend Shared Sub douaArticole(ByVal codDeviz As Long)
         Using cn As New SqlConnection(utilDB.dataBaseConnectionString)

@@ -303,7 +303,7 @@ Public Class RapoarteDevizTests
         Dim mesaje As New List(Of String)
         Dim proiect As Long = structuri(mesaje)(0)
         ' A dossier of its own under the project, made as "Salvare ca" makes one, opened for editing
-        ' as the tree opens it for a user with the editors' right (frmInvestitii_2011.23.vb).
+        ' as the tree opens it for a user with the editors' right (frmInvestitii_2011.OpenFolder.vb).
         Dim cod As Long
         Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
             cn.Open()
@@ -322,7 +322,7 @@ Public Class RapoarteDevizTests
         Assert.Equal(7001, CInt(_db.Valoare("SELECT codFisier FROM Link_DosarRaportare_Structura WHERE codDosarRaportare=" & cod)))
     End Sub
 
-    ''' <summary>A new dossier under the structure, made as "Salvare ca" makes one, opened for editing as the tree opens it (frmInvestitii_2011.23.vb) in the window kind given.</summary>
+    ''' <summary>A new dossier under the structure, made as "Salvare ca" makes one, opened for editing as the tree opens it (frmInvestitii_2011.OpenFolder.vb) in the window kind given.</summary>
     Friend Shared Function dosarNou(ByVal parinte As Long, ByVal tipFereastra As enum_TipFereastraInvestitii) As frmDosarRaportare1
         Dim cod As Long
         Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
@@ -567,7 +567,7 @@ Public Class RapoarteOptiuniTests
     End Sub
 
     ''' <summary>
-    ''' "Recalculeaza valoarea devizelor" on a project with "Calcul rotunjit" (frmInvestitii_2011.17.vb): the
+    ''' "Recalculeaza valoarea devizelor" on a project with "Calcul rotunjit" (frmInvestitii_2011.RecalculareValoare.vb): the
     ''' estimate's value from the quantity and price rounded at C5's decimals (3.333 x 0.5), not 1.6665.
     ''' </summary>
     <Fact>
