@@ -2,7 +2,7 @@
 // "Windows Registry Editor Version 5.00") into the registry of the user running it - under Mono,
 // Mono's own registry, the one the program reads. Keys [HKEY_...\...] are created, [-HKEY_...] removed;
 // values "name"="text", "name"=dword:hex, @=... (the default value) are written, "name"=- removed.
-// The start script (010_DevizD/src/Template/pornire.sh) builds it with mcs and puts it where the
+// The start script (DevizD/src/Template/pornire.sh) builds it with mcs and puts it where the
 // program starts it (upgrade step 169.0027: <System folder>\regedt32.exe).
 using System;
 using System.IO;

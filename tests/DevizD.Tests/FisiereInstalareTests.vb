@@ -7,14 +7,14 @@ Imports GarneTo.Utilitare
 Imports Xunit
 
 ''' <summary>
-''' The workbooks that the windows read from the program folder (010_DevizD\src\Instalare, copied
+''' The workbooks that the windows read from the program folder (DevizD\src\Instalare, copied
 ''' beside the program: the test runner here), read by the windows' own code.
 ''' </summary>
 Public Class FisiereInstalareTests
 
     Shared Sub New()
         Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-        For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "010_DevizD", "src", "Instalare"))
+        For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "DevizD", "src", "Instalare"))
             File.Copy(fisier, Path.Combine(Application.StartupPath, Path.GetFileName(fisier)), True)
         Next
     End Sub

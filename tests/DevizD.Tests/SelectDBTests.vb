@@ -40,7 +40,7 @@ Public Class FrmSelectDBFixture
             Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
             Environment.SetEnvironmentVariable("PATH", Path.Combine(radacina, "stubs", "ServiceCommands") & ":" & _pathVechi)
             ' The templates as the start builds them: the schema script run on a database, written out.
-            Dim script As String = File.ReadAllText(Path.Combine(radacina, "010_DevizD", "src", "Template", "ISDP_Full.sql"))
+            Dim script As String = File.ReadAllText(Path.Combine(radacina, "DevizD", "src", "Template", "ISDP_Full.sql"))
             For Each lot As String In Text.RegularExpressions.Regex.Split(script, "^GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
                 If lot.Trim.Length > 0 Then Executa(lot)
             Next
@@ -52,7 +52,7 @@ Public Class FrmSelectDBFixture
                 File.WriteAllBytes(Path.Combine(folder, sablon & "_log.ldf"), New Byte() {})
             Next
             ' The install folder's files that the upgrade's steps read, and regedt32 where a step starts it.
-            For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "010_DevizD", "src", "Instalare"))
+            For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "DevizD", "src", "Instalare"))
                 File.Copy(fisier, Path.Combine(Application.StartupPath, Path.GetFileName(fisier)), True)
             Next
             BazaDateActualizataFixture.pozitioneazaRegedt32(radacina)

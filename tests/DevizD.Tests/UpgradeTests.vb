@@ -36,13 +36,13 @@ Public Class BazaDateActualizataFixture
             If _copie IsNot Nothing Then
                 copie("RESTORE DATABASE [" & NumeBazaDate & "] FROM DISK = @cale WITH REPLACE", _copie)
             Else
-                Dim script As String = File.ReadAllText(Path.Combine(radacina, "010_DevizD", "src", "Template", "ISDP_Full.sql"))
+                Dim script As String = File.ReadAllText(Path.Combine(radacina, "DevizD", "src", "Template", "ISDP_Full.sql"))
                 For Each lot As String In Text.RegularExpressions.Regex.Split(script, "^GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
                     If lot.Trim.Length > 0 Then Executa(lot)
                 Next
             End If
             ' The install folder's files that the steps read, beside the program (the test runner here).
-            For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "010_DevizD", "src", "Instalare"))
+            For Each fisier As String In Directory.GetFiles(Path.Combine(radacina, "DevizD", "src", "Instalare"))
                 File.Copy(fisier, Path.Combine(Application.StartupPath, Path.GetFileName(fisier)), True)
             Next
             pozitioneazaRegedt32(radacina)

@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the local MariaDB that ErrorReporting.Tests upload errors to (database garneto_erori,
-# user garneto/garneto on 127.0.0.1, table Erori from 005_GarneToErrorReporting/src/Erori.sql).
+# user garneto/garneto on 127.0.0.1, table Erori from GarneTo.ErrorReporting/src/Erori.sql).
 # Installs Debian's mariadb-server when missing; safe to run again.
 set -eu
 cd "$(dirname "$0")/../.."
@@ -17,4 +17,4 @@ mariadb -e "CREATE DATABASE IF NOT EXISTS garneto_erori;
   CREATE USER IF NOT EXISTS 'garneto'@'localhost' IDENTIFIED BY 'garneto';
   GRANT ALL ON garneto_erori.* TO 'garneto'@'127.0.0.1';
   GRANT ALL ON garneto_erori.* TO 'garneto'@'localhost';"
-mariadb garneto_erori < 005_GarneToErrorReporting/src/Erori.sql
+mariadb garneto_erori < GarneTo.ErrorReporting/src/Erori.sql

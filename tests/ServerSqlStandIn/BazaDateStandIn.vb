@@ -59,7 +59,7 @@ Public MustInherit Class BazaDateStandIn
     ''' <summary>The tables of the program's schema (010's Template\ISDP_Full.sql): the script's CREATE batches.</summary>
     Protected Sub CreeazaSchema()
         Dim radacina As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-        Dim script As String = File.ReadAllText(Path.Combine(radacina, "010_DevizD", "src", "Template", "ISDP_Full.sql"))
+        Dim script As String = File.ReadAllText(Path.Combine(radacina, "DevizD", "src", "Template", "ISDP_Full.sql"))
         For Each lot As String In Text.RegularExpressions.Regex.Split(script, "^GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
             If lot.Trim.Length > 0 AndAlso lot.Contains("CREATE") Then Executa(lot)
         Next
