@@ -167,10 +167,16 @@ EXEC usp_AddScheduledJobStep @ScheduledJobStepId OUT, @ScheduledJobId, @backupSQ
 
         codSqlAdaugaJob = "EXEC sp_configure 'show advanced options', 1;
 reconfigure"
-        ' The archiving step calls xp_cmdshell, so it is switched on before that step is added.
+        ' The archiving step calls xp_cmdshell, so it is switched on before that step is added. It
+        ' stays on, as each run of the step needs it; the advanced options, shown only to set it,
+        ' are hidden again.
         cnt = utilDB.executeNonQuery(codSqlAdaugaJob, cnn)
 
         codSqlAdaugaJob = "EXEC sp_configure 'xp_cmdshell', 1;
+reconfigure"
+        cnt = utilDB.executeNonQuery(codSqlAdaugaJob, cnn)
+
+        codSqlAdaugaJob = "EXEC sp_configure 'show advanced options', 0;
 reconfigure"
         cnt = utilDB.executeNonQuery(codSqlAdaugaJob, cnn)
         ' The first batch returns no ID, so the new job is found again by name. This must come
