@@ -88,7 +88,7 @@ Public Class frmConfigurareBackupAutomat
     End Function
 
     Private Function getZileActive(ByVal jobid As Long) As String
-        Dim sql As String = "SELECT AbsoluteSubFrequency FROM JobSchedules WHERE ID =" & jobid
+        Dim sql As String = "SELECT AbsoluteSubFrequency FROM JobSchedules WHERE ID = (SELECT JobScheduleId FROM ScheduledJobs WHERE ID =" & jobid & ")"
         Return utilDB.executeScalar(sql, cnn).ToString
     End Function
 
@@ -195,11 +195,18 @@ EXEC usp_StartScheduledJob @ScheduledJobId;"
     End Sub
 
     ''' <summary>
-    ''' Stops the job, removes it, then removes the schedule. Each step is in its own Try; a
-    ''' failure to stop does not stop the next step, but a failure to remove the job is passed on.
+    ''' Stops the job, removes it, then removes its schedule, whose ID is read before the job goes.
+    ''' Each step is in its own Try; a failure to stop does not stop the next step, but a failure
+    ''' to remove the job is passed on.
     ''' </summary>
     Private Sub DezactiveazaJob(ByVal JOBID As Long)
         Dim sqlDezactiveaza As String
+        Dim JOBSCHEDULEID As Long
+        Using cnnSchedule As New SqlClient.SqlConnection(utilDB.dataBaseConnectionString("TestScheduledJobs")), cmmSchedule As New SqlClient.SqlCommand("SELECT JobScheduleId FROM ScheduledJobs WHERE ID = @ScheduledJobId", cnnSchedule)
+            cmmSchedule.Parameters.AddWithValue("@ScheduledJobId", JOBID)
+            cnnSchedule.Open()
+            JOBSCHEDULEID = Optim.getLongValue(cmmSchedule.ExecuteScalar(), 0)
+        End Using
         Try
             sqlDezactiveaza = "DECLARE @RC int                                                
 DECLARE @ScheduledJobId int                                    
@@ -223,7 +230,7 @@ EXECUTE @RC = [TestScheduledJobs].[dbo].[usp_RemoveScheduledJob]
         End Try
         Try
             sqlDezactiveaza = "DECLARE @RC int, @JobScheduleId INT
-SELECT @JobScheduleId=" & JOBID & "
+SELECT @JobScheduleId=" & JOBSCHEDULEID & "
 EXECUTE @RC = [TestScheduledJobs].[dbo].[usp_RemoveJobSchedule] 
 @JobScheduleId;"
             utilDB.executeNonQuery(sqlDezactiveaza, cnn)

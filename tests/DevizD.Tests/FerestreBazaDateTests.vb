@@ -159,4 +159,52 @@ Public Class FerestreBazaDateTests
         Assert.Equal(1, exista)
     End Sub
 
+    ''' <summary>
+    ''' A backup job whose schedule's code differs from its own, as when a schedule was left
+    ''' without its job: the job shows its own days, and making it inactive removes its own
+    ''' schedule and leaves the other.
+    ''' </summary>
+    <Fact>
+    Public Sub JobulDeSalvare_CuProgramareaDeAltCod_SeArataSiSeStergeCuProgramareaLui()
+        Dim baze As New dsFileManagementNew.BazeDateDataTable
+        Dim rand As dsFileManagementNew.BazeDateRow = baze.NewBazeDateRow()
+        rand.Denumire = _db.NumeBazaDate
+        rand.Pozitie = rand.codDB
+        baze.AddBazeDateRow(rand)
+        Dim cnn As New SqlClient.SqlConnection(GarneTo.Utilitare.utilDB.dataBaseConnectionString("TestScheduledJobs"))
+
+        Dim aratat As Object() = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                ' the first window makes TestScheduledJobs; then a schedule with no job: Sunday at 00:00:01
+                Dim frm0 As New frmConfigurareBackupAutomat(baze)
+                frm0.Close()
+                GarneTo.Utilitare.utilDB.executeNonQuery("INSERT INTO JobSchedules (FrequencyType, Frequency, AbsoluteSubFrequency, RunAtInSecondsFromMidnight) VALUES (2, 1, '7', 1)", cnn)
+                ' Monday at 21:15
+                Dim frm As New frmConfigurareBackupAutomat(baze)
+                frm.Show()
+                Dim r As DataRow = randul(frm, _db.NumeBazaDate)
+                For Each zi As String In {"Luni", "Marti", "Miercuri", "Joi", "Vineri", "Sambata", "Duminica"}
+                    r(zi) = If(zi = "Luni", 1, 0)
+                Next
+                r("Activ") = 1
+                CType(frm.Controls.Find("pickOra", True)(0), DateTimePicker).Value = Today.AddHours(21).AddMinutes(15)
+                CType(frm.Controls.Find("btnOk", True)(0), Button).PerformClick()
+                ' opened again: it shows the job, then the job is made inactive
+                Dim frm2 As New frmConfigurareBackupAutomat(baze)
+                frm2.Show()
+                aratat = randul(frm2, _db.NumeBazaDate).ItemArray
+                randul(frm2, _db.NumeBazaDate)("Activ") = 0
+                CType(frm2.Controls.Find("btnOk", True)(0), Button).PerformClick()
+            End Sub)
+        Dim ramase As String = "SELECT COUNT(*) FROM JobSchedules WHERE AbsoluteSubFrequency = '{0}' AND RunAtInSecondsFromMidnight = {1}"
+        Dim aAltuia As Integer = CInt(GarneTo.Utilitare.utilDB.executeScalar(String.Format(ramase, "7", 1), cnn))
+        Dim aJobului As Integer = CInt(GarneTo.Utilitare.utilDB.executeScalar(String.Format(ramase, "1", 21 * 3600 + 15 * 60), cnn))
+        GarneTo.Utilitare.utilDB.executeNonQuery("DELETE FROM JobSchedules WHERE AbsoluteSubFrequency = '7' AND RunAtInSecondsFromMidnight = 1", cnn)
+        Assert.True(mesaje.Count = 0, String.Join(" | ", mesaje))
+        Assert.Equal(New Object() {_db.NumeBazaDate, 1, 1, 0, 0, 0, 0, 0, 0}, aratat)
+        Assert.Equal(1, aAltuia)
+        Assert.Equal(0, aJobului)
+    End Sub
+
 End Class
