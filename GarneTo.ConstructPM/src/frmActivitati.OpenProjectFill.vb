@@ -237,11 +237,14 @@ Partial Public Class frmActivitati
       i += 1
       Dim nod As plx.GridNode
       Dim lista As New ArrayList
-      For Each nod In cel.GridNode.Nodes.RootNodes
-        Dim currTimeItem As pmDataSet.ActivitateRow = CType(CType(nod.GetCell(0).Node.ListItemWhenDataBound, DataRowView).Row, pmDataSet.ActivitateRow)
-        lista.Add(currTimeItem.idActivitate)
-        DeCalculat(currTimeItem.idActivitate, nod.GetCell(0), lista)
-      Next
+      ' The grid and the rows bound to it belong to the UI thread, so they are read and edited there.
+      Me.Invoke(New MethodInvoker(Sub()
+        For Each nod In cel.GridNode.Nodes.RootNodes
+          Dim currTimeItem As pmDataSet.ActivitateRow = CType(CType(nod.GetCell(0).Node.ListItemWhenDataBound, DataRowView).Row, pmDataSet.ActivitateRow)
+          lista.Add(currTimeItem.idActivitate)
+          DeCalculat(currTimeItem.idActivitate, nod.GetCell(0), lista)
+        Next
+      End Sub))
 
       Dim j As Integer = 0
 
@@ -252,9 +255,11 @@ Partial Public Class frmActivitati
           e.Cancel = True
           Exit Sub
         End If
-        Dim a As Activitate = Activitate.GetActivitate(idAct, True, currentDS.Activitate, False, False, 99)
-
-        a.RecalculeazaSimbolActivitate()
+        Dim a As Activitate = Nothing
+        Me.Invoke(New MethodInvoker(Sub()
+          a = Activitate.GetActivitate(idAct, True, currentDS.Activitate, False, False, 99)
+          a.RecalculeazaSimbolActivitate()
+        End Sub))
         j += 1
         mesajCurent = "Refac simbol pentru: " & a.Denumire & "..."
         ' The / operator divides as floating point and the result is rounded to Integer. For
