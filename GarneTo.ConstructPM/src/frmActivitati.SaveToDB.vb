@@ -40,6 +40,7 @@ Partial Public Class frmActivitati
         Dim derowAlocare As pmDataSet.AlocareRow
 
         Dim intervalText As String = String.Empty
+        Dim activitatiSalvate As Boolean = True
 
         'cale Detectare connectie - task urgent 610
         DBUtils.ConnStringFromFile(caleBDAplicationData)
@@ -136,7 +137,7 @@ Partial Public Class frmActivitati
             ActivitateTableAdapter.Salvare(ds.Activitate)
         Catch exceptieSalvareActivitati
             MessageBox.Show("Eroare la salvarea activitatilor: " + vbCrLf + exceptieSalvareActivitati.Message)
-            Exit Sub
+            activitatiSalvate = False
         Finally
             'salvare ds.Precedente de inserat / modificat
             Try
@@ -212,8 +213,8 @@ Partial Public Class frmActivitati
             ds.Atasata.Columns("codres").Expression = originalExpressions(6).ToString
             ds.Activitate.Columns("incheiata").Expression = originalExpressions(7).ToString
             ' Every row is marked unchanged even when some updates above reported errors, so the
-            ' next save sends only later edits.
-            .AcceptChanges()
+            ' next save sends only later edits; only a failed save of the activities keeps them all.
+            If activitatiSalvate Then .AcceptChanges()
         End With
 
         Cursor = Windows.Forms.Cursors.Default
