@@ -23,7 +23,7 @@ Partial Public Class UtilInv
             ' dropped.
             str = ListaCoduriNumerice(str)
             Dim dt As New DataTable
-            Dim da As New SqlDataAdapter(cmm)
+            Dim da As SqlDataAdapter = If(IsNothing(cmm), New SqlDataAdapter("", utilDB.dataBaseConnectionString), New SqlDataAdapter(cmm))
             ' Only codes whose Nivel is 1011 are kept, so the result is the subset of the
             ' given structures and their sub-structures that sit at that level.
             da.SelectCommand.CommandText = "SELECT codStructura FROM Structura WHERE codStructura IN(" + str + ") AND Nivel=" & enum_NivelStructuri.DecontInvestitie

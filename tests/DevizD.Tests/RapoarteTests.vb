@@ -156,6 +156,20 @@ Public Class RapoarteTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The settlement structures under the investment (UtilInv.getCoduriStructuriSituatiiPlata) asked for
+    ''' without a command of the caller's: read on the program's own connection.
+    ''' </summary>
+    <Fact>
+    Public Sub CoduriStructuriSituatiiPlata_FaraComanda_CitesteDinBaza()
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, CursEuro, Data, Moneda) VALUES (13, 10, 1011, 2, 'Decont', 'DC1', 5, '2024-03-01', 'lei')")
+        Try
+            Assert.Equal("13", UtilInv.getCoduriStructuriSituatiiPlata("10", Nothing))
+        Finally
+            _db.Executa("DELETE FROM Structura WHERE codStructura=13")
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
