@@ -198,7 +198,8 @@ Public Class utilDBMSAccess
                     Case "System.DateTime"
                         comanda = comanda + coloana.ColumnName + " DateTime," + vbCrLf
                     Case Else
-                        comanda = ""
+                        ' A column of any other type is left out of the table, and out of the INSERTs below.
+                        excluzindColoanele = excluzindColoanele + "<" + coloana.ColumnName + ">"
                 End Select
             End If
         Next
