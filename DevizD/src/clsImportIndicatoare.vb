@@ -8,7 +8,7 @@ Imports GarneTo.FormatareControale
 
 ''' <summary>
 ''' One instance performs one import over its own connection and transaction. Steps insert parents
-''' before children: indicators, chapters, articles, norms, variants, resources, and then the link
+''' before children: indicators, chapters, articles, variants, norms, resources, and then the link
 ''' tables.
 ''' </summary>
 Public Class clsImportIndicatoare
@@ -92,14 +92,13 @@ Public Class clsImportIndicatoare
             ProcesareArticole()
             frmWinDocBase.frmCronometru_timpIntermediar("Transfer articole")
 
-            ' Norms are processed before variants. Their links to variants are inserted here too,
-            ' before ProcesareVariante adds the package variants.
-            bkgw.ReportProgress(10, "Procesare si transfer normecompuse")
-            ProcesareNC()
-
             bkgw.ReportProgress(10, "Procesare si transfer Variante")
             ProcesareVariante()
             frmWinDocBase.frmCronometru_timpIntermediar("Transfer variante")
+
+            ' Norms are processed after variants, so their links to variants find the package variants.
+            bkgw.ReportProgress(10, "Procesare si transfer normecompuse")
+            ProcesareNC()
 
             bkgw.ReportProgress(12, "Procesare si transfer Materiale")
             ProcesareMaterialTehnologic()
