@@ -50,10 +50,10 @@ Public Class clsSalvatorArticoleDeviz
 
                 Try
                     ' Compound norms are saved first, then articles with their recipes, then
-                    ' direct resources.
-                    SalvareNormeCompuse(codCapitolDest, CriteriuEchivalare_articole, CriteriuEchivalare_resurse, cmm)
-                    SalvareArticole(codCapitolDest, CriteriuEchivalare_articole, CriteriuEchivalare_resurse, cmm)
-                    SalvareResurseDirecte(CriteriuEchivalare_resurse, cmm)
+                    ' direct resources, each only when its category is chosen.
+                    If CategoriiSalvare.Contains(frmConfigurareSalvare.enum_CategoriiSalvare.NormeCompuse) Then SalvareNormeCompuse(codCapitolDest, CriteriuEchivalare_articole, CriteriuEchivalare_resurse, cmm)
+                    If CategoriiSalvare.Contains(frmConfigurareSalvare.enum_CategoriiSalvare.Articole) Then SalvareArticole(codCapitolDest, CriteriuEchivalare_articole, CriteriuEchivalare_resurse, cmm)
+                    If CategoriiSalvare.Contains(frmConfigurareSalvare.enum_CategoriiSalvare.ResurseDirecte) Then SalvareResurseDirecte(CriteriuEchivalare_resurse, cmm)
 
                     cmmTrans.Commit()
                     cnx.Close()

@@ -580,4 +580,40 @@ Public Class CatalogNormeTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' "Preluare articole din deviz" with the catalogue's save dialog cancelled, then again with "Articole"
+    ''' unchecked in its options: the second save writes none of the articles the first one read.
+    ''' </summary>
+    <Fact>
+    Public Sub PreluareArticoleDinDeviz_FaraArticoleDupaAnulare_NuSalveazaArticolele()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CursEuro, Data, Moneda) VALUES (882000, 0, 100, 1, 'Scoala', 5, '2024-03-01', 'lei'), (882001, 882000, 101, 1, 'Corp A', 5, '2024-03-01', 'lei'), (882002, 882001, 1001, 1, 'Fundatii', 5, '2024-03-01', 'lei')")
+                _db.Executa("INSERT INTO Deviz (codDeviz, codStructura, Denumire, CursEuro, Moneda, Data) VALUES (88200, 882002, 'Fundatii', 5, 'lei', '2024-03-01')")
+                _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, codSursa, Simbol, Denumire, DenumireAlternativa, UM, Tip, ProcentMaterialMarunt) VALUES (88200, 501, 1, 1, 88201, 'CA02B1', 'Beton turnat', 'Beton turnat', 'mc', 'A', 0)")
+                _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (88200, 501, 1, 1, 10)")
+                Dim indicator As Long = CLng(_db.Valoare("SELECT codIndicator FROM Capitole WHERE codCapitol=" & capitol))
+
+                Dim anulat As Boolean = False
+                Dim anulare As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmConfigurareSalvare), Sub(f) CType(membru(f, "btnOK"), Button).PerformClick()},
+                    {GetType(frmIndicatoare), Sub(f)
+                                                  If anulat Then Return
+                                                  anulat = True
+                                                  alesInArbore(f, New Long() {})
+                                                  f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                                              End Sub}}
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() clsSalvatorArticoleDeviz.salveaza(882002), anulare))
+
+                Dim faraArticole As Dictionary(Of Type, Action(Of Form)) = salvareIn({1000000000000001, 2000000000000000 + indicator, 3000000000000000 + capitol})
+                faraArticole(GetType(frmConfigurareSalvare)) = Sub(f)
+                                                                   CType(membru(f, "cbArticole"), CheckBox).Checked = False
+                                                                   CType(membru(f, "btnOK"), Button).PerformClick()
+                                                               End Sub
+                Dim salvate As List(Of String) = FereastraPrincipalaTests.cuDialoguri(Sub() clsSalvatorArticoleDeviz.salveaza(882002), faraArticole)
+                Assert.True(salvate.SequenceEqual({"Articolele s-au salvat cu succes!"}), String.Join(" | ", mesaje.Concat(salvate)))
+                Assert.Equal(0, CInt(_db.Valoare("SELECT COUNT(*) FROM Variante WHERE Simbol='CA02B1'")))
+            End Sub)
+    End Sub
+
 End Class
