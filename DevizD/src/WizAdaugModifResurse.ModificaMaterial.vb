@@ -146,7 +146,7 @@ Partial Public Class WizAdaugModifResurse
 
                     'Update codCAEN
                     Dim CpsaCurent As Long
-                    CpsaCurent = getIntegerValue("SELECT codCPSA WHERE codCAEN=" & cboCAEN.SelectedValue.ToString)
+                    CpsaCurent = getIntegerValue(utilDB.executeScalar("SELECT codCPSA FROM CPSA WHERE codCAEN=" & cboCAEN.SelectedValue.ToString, myCmd))
 
                     sqlStr = "UPDATE Link_MaterialTehnologic_CPSA " & _
                              "SET codCAEN=" & cboCAEN.SelectedValue.ToString & ", codCPSA=" & CpsaCurent.ToString & " WHERE codMaterial=" & Me._codResursa

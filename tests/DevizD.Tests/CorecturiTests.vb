@@ -96,4 +96,28 @@ Public Class CorecturiTests
         Assert.True(pret IsNot Nothing AndAlso Math.Abs(CDbl(pret) - 1234567.89) < 0.001, codNou & ": " & CStr(pret) & " | " & String.Join(" | ", mesaje))
     End Sub
 
+    <Fact>
+    Public Sub MaterialModificatInCatalog_IaGrupaClaseiAlese()
+        ' a material of class 0's "Diverse" group, moved by the user to a class whose group is 950107
+        _db.Executa("INSERT INTO CAEN (codCAEN, Denumire, CuvantCheie) VALUES (9501, 'Clasa editata', 'editata')")
+        _db.Executa("INSERT INTO CPSA (codCAEN, codCPSA, Denumire) VALUES (9501, 950107, 'Grupa editata')")
+        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM, Greutate, Fraht, MonedaFraht, codEx) VALUES (9502, 'Caramida editata', 'buc', 1, 0, 'lei', 'CE01')")
+        _db.Executa("INSERT INTO Link_MaterialTehnologic_CPSA (codCAEN, codCPSA, codMaterial) VALUES (0, 0, 9502)")
+        _db.Executa("INSERT INTO PretMaterialTehnologic (codMaterial, IndexPretReferinta, Moneda, Pret) SELECT 9502, PrefixPretRef, 'lei', 2 FROM Versiune")
+
+        ' the catalog's "modify material" wizard, its class changed, its OK pressed and the save confirmed
+        If Utilizatori.DrepturiAcces Is Nothing Then Utilizatori.DrepturiAcces = New Hashtable
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                Using wiz As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.modifmaterial, 9502L)
+                    wiz.GetType.GetField("Modificare", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(wiz, True)
+                    wiz.Show()
+                    membru(Of Windows.Forms.ComboBox)(wiz, "cboCAEN").SelectedValue = 9501
+                    membru(Of Windows.Forms.Button)(wiz, "btnOKFinish").PerformClick()
+                End Using
+            End Sub, New Dictionary(Of Type, Action(Of Windows.Forms.Form)) From {{GetType(msgSaveFull), Sub(f) f.AcceptButton.PerformClick()}})
+        Dim legatura As String = _db.Valoare("SELECT codCAEN FROM Link_MaterialTehnologic_CPSA WHERE codMaterial = 9502") & "/" & _db.Valoare("SELECT codCPSA FROM Link_MaterialTehnologic_CPSA WHERE codMaterial = 9502")
+        Assert.True(legatura = "9501/950107", legatura & " | " & String.Join(" | ", mesaje))
+    End Sub
+
 End Class
