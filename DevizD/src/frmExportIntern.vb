@@ -83,23 +83,30 @@ Public Class frmExportIntern
             exportTransportul = False
             exportLR = False
 
-            exportMaterile = ckbMateriale.Checked
-            exportManopera = ckbManopera.Checked
-            exportUtilajele = ckbUtilaj.Checked
-            exportTransportul = ckbTransport.Checked
-            exportLR = ckbListaResurse.Checked
-            
-            If txtCale.Text = "" Then
-                MessageBox.Show("Selecteaza Cale")
+            ' DoWork runs on the worker's thread: the boxes are read, and the messages shown, on the
+            ' window's own.
+            Dim cale As String = "", versiune As String = ""
+            Me.Invoke(New Action(Sub()
+                                     exportMaterile = ckbMateriale.Checked
+                                     exportManopera = ckbManopera.Checked
+                                     exportUtilajele = ckbUtilaj.Checked
+                                     exportTransportul = ckbTransport.Checked
+                                     exportLR = ckbListaResurse.Checked
+                                     cale = txtCale.Text
+                                     versiune = txtVersiune.Text
+                                 End Sub))
+
+            If cale = "" Then
+                Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Selecteaza Cale")))
                 Exit Sub
-            ElseIf txtVersiune.Text = "" OrElse txtVersiune.Text.Trim = "versiune..." Then
-                MessageBox.Show("Trebuie sa precizezi o versiune")
+            ElseIf versiune = "" OrElse versiune.Trim = "versiune..." Then
+                Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Trebuie sa precizezi o versiune")))
                 Exit Sub
-            ElseIf IsNumeric(txtVersiune.Text) = False Then
-                MessageBox.Show("Versiunea trebuie sa fie numeric")
+            ElseIf IsNumeric(versiune) = False Then
+                Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Versiunea trebuie sa fie numeric")))
                 Exit Sub
             Else
-                Dim e1 As New clsExportResurseIntern(exportMaterile, exportManopera, exportUtilajele, exportTransportul, exportLR, bgw, txtCale.Text.Trim(), txtVersiune.Text)
+                Dim e1 As New clsExportResurseIntern(exportMaterile, exportManopera, exportUtilajele, exportTransportul, exportLR, bgw, cale.Trim(), versiune)
             End If
 
         ElseIf CInt(e.Argument) = 1 Then
@@ -117,17 +124,22 @@ Public Class frmExportIntern
             exportManopera = False
             exportUtilajele = False
             exportTransportul = False
-            If txtCale.Text = "" Then
-                MessageBox.Show("Selecteaza Cale")
+            Dim cale As String = "", versiune As String = ""
+            Me.Invoke(New Action(Sub()
+                                     cale = txtCale.Text
+                                     versiune = txtVersiune.Text
+                                 End Sub))
+            If cale = "" Then
+                Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Selecteaza Cale")))
                 Exit Sub
-            ElseIf txtVersiune.Text = "" OrElse txtVersiune.Text.Trim = "versiune..." Then
-                MessageBox.Show("Trebuie sa precizezi o versiune")
+            ElseIf versiune = "" OrElse versiune.Trim = "versiune..." Then
+                Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Trebuie sa precizezi o versiune")))
                 Exit Sub
-            ElseIf IsNumeric(txtVersiune.Text) = False Then
-                MessageBox.Show("Versiunea trebuie sa fie numeric")
+            ElseIf IsNumeric(versiune) = False Then
+                Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Versiunea trebuie sa fie numeric")))
                 Exit Sub
             Else
-                Dim e2 As New clsExportPreturiActualeIntern(exportMaterile, exportManopera, exportUtilajele, exportTransportul, bgw, txtCale.Text.Trim(), txtVersiune.Text)
+                Dim e2 As New clsExportPreturiActualeIntern(exportMaterile, exportManopera, exportUtilajele, exportTransportul, bgw, cale.Trim(), versiune)
             End If
         End If
     End Sub
