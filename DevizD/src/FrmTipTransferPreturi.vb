@@ -264,7 +264,7 @@ Public Class frmTipTransferPreturi
         Dim _coduriDestinatie As String = getCoduriDestinatie()
         ' The worker gets a snapshot of the options, so changing the radio buttons during the run
         ' has no effect.
-        Dim TransferAction As New clsTransferaResurse(Me._connectionString, _coduriSursa, _coduriDestinatie, Me._ActiunePreturiMultiple, Me._ActiuneResurseNoi, Me._transferResurseSelectate, Me._coduriResurseSelectate, _tipPropagarePreturi, _strInnerJoinDeviz, _CriteriuIdentificare)
+        Dim TransferAction As New clsTransferaResurse(Me._connectionString, _coduriSursa, _coduriDestinatie, Me._ActiunePreturiMultiple, Me._ActiuneResurseNoi, Me._transferResurseSelectate, Me._coduriResurseSelectate, _tipPropagarePreturi, _strInnerJoinDeviz, _CriteriuIdentificare) With {._parinte = Me}
         bgwTransfer.RunWorkerAsync(TransferAction)
 
     End Sub
@@ -359,6 +359,8 @@ Public Class frmTipTransferPreturi
         Private _CriteriuIdentificare As enum_CriteriuIdentificare
         Private _coduriResSelectie As String
         Private _tipTransfer As enum_tipPropagarePreturi
+        ' The window that runs the transfer: the price dialog is shown on its thread, owned by it.
+        Friend _parinte As frmTipTransferPreturi
 
 
 
@@ -766,7 +768,7 @@ Public Class frmTipTransferPreturi
                     ' codDeviz to 0, and the UPDATE and INSERT below then filter the source by
                     ' codDeviz=0.
                     If frm.NumarPreturiDiferite > 1 Then
-                        If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        If CType(_parinte.Invoke(New Func(Of Windows.Forms.DialogResult)(Function() frm.ShowDialog(_parinte))), Windows.Forms.DialogResult) = Windows.Forms.DialogResult.OK Then
                             codDeviz = frm.codDevizSelectat
                             pret = frm.PretSelectat
                             moneda = frm.MonedaSelectat
@@ -778,7 +780,7 @@ Public Class frmTipTransferPreturi
                     ' Once set, STOP_BUGGING stays True. Every remaining duplicate then keeps the
                     ' codDeviz picked by MAX in the query.
                     STOP_BUGGING = STOP_BUGGING Or frm.stopBuggingMe
-                    frm.Dispose()
+                    _parinte.Invoke(New Action(AddressOf frm.Dispose))
                 End If
 
                 ' Every destination row matching the source on tip and simbol gets the copied
