@@ -98,12 +98,15 @@ Public Class frmExportIntern
 
             If cale = "" Then
                 Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Selecteaza Cale")))
+                e.Cancel = True
                 Exit Sub
             ElseIf versiune = "" OrElse versiune.Trim = "versiune..." Then
                 Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Trebuie sa precizezi o versiune")))
+                e.Cancel = True
                 Exit Sub
             ElseIf IsNumeric(versiune) = False Then
                 Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Versiunea trebuie sa fie numeric")))
+                e.Cancel = True
                 Exit Sub
             Else
                 Dim e1 As New clsExportResurseIntern(exportMaterile, exportManopera, exportUtilajele, exportTransportul, exportLR, bgw, cale.Trim(), versiune)
@@ -131,12 +134,15 @@ Public Class frmExportIntern
                                  End Sub))
             If cale = "" Then
                 Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Selecteaza Cale")))
+                e.Cancel = True
                 Exit Sub
             ElseIf versiune = "" OrElse versiune.Trim = "versiune..." Then
                 Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Trebuie sa precizezi o versiune")))
+                e.Cancel = True
                 Exit Sub
             ElseIf IsNumeric(versiune) = False Then
                 Me.Invoke(New Action(Sub() MessageBox.Show(Me, "Versiunea trebuie sa fie numeric")))
+                e.Cancel = True
                 Exit Sub
             Else
                 Dim e2 As New clsExportPreturiActualeIntern(exportMaterile, exportManopera, exportUtilajele, exportTransportul, bgw, cale.Trim(), versiune)
@@ -150,10 +156,14 @@ Public Class frmExportIntern
     End Sub
 
     ''' <summary>
-    ''' This also runs when DoWork left early after a validation message.
+    ''' This also runs when DoWork left early after a validation message (cancelled) or failed.
     ''' </summary>
     Private Sub bgw_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
-        MessageBox.Show("Export Complet")
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+        ElseIf Not e.Cancelled Then
+            MessageBox.Show("Export Complet")
+        End If
         baraprogres.Visible = False
     End Sub
 

@@ -190,4 +190,24 @@ Public Class ImportExportTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ExportResurseDCIntern_FaraCaleSauInCaleLipsa_NuSeAnuntaComplet()
+        ' "DC Intern > Export": no folder chosen, then a folder that does not exist, each with a version typed.
+        For Each cale As String In {"", Path.Combine(Path.GetTempPath(), "lipsa_" & Guid.NewGuid.ToString("N"))}
+            Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+                Sub()
+                    Using frm As New frmExportIntern()
+                        frm.Show()
+                        membru(Of TextBox)(frm, "txtCale").Text = cale
+                        membru(Of TextBox)(frm, "txtVersiune").Text = "12"
+                        membru(Of Button)(frm, "btnExportResurse").PerformClick()
+                        Dim bara As ProgressBar = membru(Of ProgressBar)(frm, "baraprogres")
+                        panaLaSfarsit(Function() Not bara.Visible)
+                    End Using
+                End Sub)
+            ' the request for a folder, or the failure that names it; no "Export Complet"
+            Assert.True(Not mesaje.Contains("Export Complet") AndAlso mesaje.Exists(Function(m) If(cale = "", m = "Selecteaza Cale", m.Contains(cale))), String.Join(" | ", mesaje))
+        Next
+    End Sub
+
 End Class
