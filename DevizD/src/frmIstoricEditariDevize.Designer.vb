@@ -90,7 +90,7 @@ Partial Class frmIstoricEditariDevize
         Me.trvSalvari.SelectedNodeForeColor = System.Drawing.Color.MidnightBlue
         Me.trvSalvari.SelectedNodeKeepsNodeIcon = False
         Me.trvSalvari.SelectNodeAfterEdit = True
-        Me.trvSalvari.SelectNodeOnMouseDown = False
+        Me.trvSalvari.SelectNodeOnMouseDown = True
         Me.trvSalvari.Size = New System.Drawing.Size(203, 511)
         Me.trvSalvari.TabIndex = 0
         '

@@ -150,6 +150,7 @@ Public Class frmIstoricEditariDevize
 
     Private Sub tsmiStergereAceastaSalvare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiStergereAceastaSalvare.Click
         Dim codEditare As Long = getCodEditare
+        If codEditare = 0 Then Exit Sub
 
         Dim comanda As String = ""
 

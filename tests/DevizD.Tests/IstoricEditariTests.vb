@@ -57,4 +57,39 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' With the earlier save selected, a right click on the later one and Stergere: the later save is
+    ''' deleted and the earlier one stays.
+    ''' </summary>
+    <Fact>
+    Public Sub IstoriculEditarilor_StergereDupaClicDreaptaPeAltaSalvare_StergeSalvareaDeSubMouse()
+        adaugaMaterialInCatalog(900013, "MAT013", "Nisip sters", 4D)
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                adaugaMaterial(editor, "Nisip sters", mesaje)
+                Dim ed As frmDeviz = salvatSiRedeschis(editor, coduri(2), mesaje)
+                ed = cuCantitateaSalvat(ed, coduri(2), 6D, mesaje)
+                ed = cuCantitateaSalvat(ed, coduri(2), 8D, mesaje)
+                Dim salvari As Long() = Nothing
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmIstoricEditariDevize),
+                     Sub(f)
+                         Dim trv As TreeView = CType(membru(f, "trvSalvari"), TreeView)
+                         If trv.Nodes.Count < 2 Then Return
+                         salvari = trv.Nodes.Cast(Of TreeNode).Select(Function(n) CLng(CType(n.Tag, DataRow)("codDevizEditare"))).ToArray
+                         trv.SelectedNode = trv.Nodes(0)
+                         asteapta(200)
+                         Dim nod As TreeNode = trv.Nodes(1)
+                         GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic) _
+                             .Invoke(trv, New Object() {New MouseEventArgs(MouseButtons.Right, 1, nod.Bounds.X + 2, nod.Bounds.Y + nod.Bounds.Height \ 2, 0)})
+                         CType(membru(f, "tsmiStergereAceastaSalvare"), ToolStripMenuItem).PerformClick()
+                         f.Close()
+                     End Sub}}
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(ed, "tsmiIstoricEditariDeviz"), ToolStripMenuItem).PerformClick(), raspunsuri))
+                Dim ramase As String = String.Join(" / ", salvari.Select(Function(c) _db.Valoare("SELECT COUNT(*) FROM Deviz WHERE codDeviz=" & c).ToString))
+                Assert.True(ramase = "1 / 0", ramase & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
 End Class
