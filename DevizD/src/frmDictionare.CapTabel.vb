@@ -164,6 +164,9 @@ Partial Public Class frmDictionare
                 Case enum_TipResursaSelectat.Varianta
                     table = "TermeniVariante"
                     col = "codTermenVarianta"
+                Case enum_TipResursaSelectat.ListaResurse
+                    table = "TermeniListaResurse"
+                    col = "codTermenListaResurse"
                 Case enum_TipResursaSelectat.NormaCompusa
                     table = "TermeniNormaCompusa"
                     col = "codTermenNormaCompusa"

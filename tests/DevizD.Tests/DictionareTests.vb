@@ -193,4 +193,39 @@ Public Class DictionareTests
         Return capitol
     End Function
 
+    ''' <summary>
+    ''' On a new dictionary's node, "Adaugare termen" with a catalogue resource list chosen in the chooser
+    ''' makes the list a term of the dictionary; its name changed in the terms' grid is stored.
+    ''' </summary>
+    <Fact>
+    Public Sub Dictionarul_TermenListaResurseRedenumitInGrila_SeStocheaza()
+        _db.Executa("INSERT INTO ListaResurse (codListaResurse, codEx, Denumire, UM, Tip) VALUES (9651, 'LRD01', 'Lista dictionar test', 'mc', 1)")
+        Dim mesaje As New List(Of String)
+        inDictionarNou("Dictionar liste", mesaje, Sub() normeInCatalog(_db, 1, mesaje),
+            Sub(dictionare, dictionar, codDictionar)
+                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensuine X") = 845
+                clsFormatareCheckBox.regKey_DevizD_Value("\Cautare Resurse Adaugare", "Dimensiune Y") = 597
+                Dim tratat As Boolean = False
+                Dim alese As New Dictionary(Of Type, Action(Of Form))
+                alese(GetType(frmAddArtNew)) = Sub(alege)
+                                                   If tratat Then Return
+                                                   tratat = True
+                                                   alege.BeginInvoke(New MethodInvoker(Sub() EditorDevizTests.aleasaSauRenuntata(alege, "Lista dictionar test", "rdbListeResurse")))
+                                               End Sub
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        CType(membru(dictionare, "trvDictionare"), TreeView).SelectedNode = dictionar
+                        asteapta(200)
+                        CType(membru(dictionare, "tsmiAdaugatermen"), ToolStripMenuItem).PerformClick()
+                        asteapta(200)
+                    End Sub, alese))
+                Assert.True(1 = CInt(_db.Valoare("SELECT COUNT(*) FROM TermeniListaResurse WHERE codDictionar=" & codDictionar & " AND codExListaResurse='LRD01'")), String.Join(" | ", mesaje))
+                ' The term's name changed in the grid.
+                Dim rand As DataRowView = CType(membru(dictionare, "dgvAliasuri"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView)).Single(Function(r) CStr(r("Denumire")) = "Lista dictionar test")
+                rand("Denumire") = "Lista redenumita"
+                rand.EndEdit()
+                Assert.Equal("Lista redenumita", CStr(_db.Valoare("SELECT Denumire FROM TermeniListaResurse WHERE codDictionar=" & codDictionar & " AND codExListaResurse='LRD01'")))
+            End Sub)
+    End Sub
+
 End Class
