@@ -499,6 +499,8 @@ Partial Public Class frmDosarRaportare_2012
 #Region "Printare"
 
     Private Sub btnTipareste_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTipareste.Click
+        ' An empty folder has nothing to print, and its start page is read from the first row.
+        If Me.dgvDosarRaportare.RowCount = 0 Then Exit Sub
         Dim printDialog1 As New PrintDialog()
         printDialog1.AllowPrintToFile = False
         printDialog1.AllowSelection = False
@@ -528,7 +530,7 @@ Partial Public Class frmDosarRaportare_2012
         actiunePrintare = enum_actiuneDosarRaportare_TipRaportare.Printare
 
         Me.objDeschrap = New clsOpenRapoarteDosarRaportare(actiunePrintare, printDialog1, _demo, calculareAutomat, False)
-        ' Reads the start page from the first grid row, so the grid must have at least one row.
+        ' Reads the start page from the first grid row; the check above leaves at least one row.
         Me.objDeschrap.paginaStartCurenta = getLongValue(Me.dgvDosarRaportare.Rows(0).Cells(Me.dgvtbc_PaginaStart.Name).Value)
         Me.objDeschrap.nrPaginiTotale = Me.getNumarPaginiTotale()
         ' RunWorkerAsync throws InvalidOperationException if the worker is still busy with an
@@ -542,7 +544,8 @@ Partial Public Class frmDosarRaportare_2012
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExport.Click
-
+        ' An empty folder has nothing to export, and its start page is read from the first row.
+        If Me.dgvDosarRaportare.RowCount = 0 Then Exit Sub
         Dim frmExportRap As New frmExportRaport
 
         If frmExportRap.ShowDialog = DialogResult.OK Then

@@ -499,6 +499,34 @@ Public Class RapoarteDevizTests
         End Try
     End Sub
 
+    ''' <summary>A new folder with no report, in the 2012 folder window of the investments: "Tipareste" (the printer dialog's OK) and "Exporta rapoarte" (as PDF) ask nothing and fail not.</summary>
+    <Fact>
+    Public Sub DosarRaportare2012_FaraRapoarte_TiparireaSiExportulNuCad()
+        Dim cod As Long
+        Using cn As New SqlConnection(utilDB.dataBaseConnectionString)
+            cn.Open()
+            Dim tran As SqlTransaction = cn.BeginTransaction
+            cod = UtilInv.addDosarRaportareNou(structuri(New List(Of String))(0), "Dosar gol", cn, tran, enum_NivelStructuri.DosarRaportare, True, 0)
+            tran.Commit()
+        End Using
+        ' The window as its GetInstance builds it (nothing in the program opens it yet, and its tree finds no investment of the offers).
+        Dim dosar As frmDosarRaportare_2012 = frmDosarRaportare_2012.GetInstance(cod, enum_NivelStructuri.DosarRaportare, enum_TipFereastraInvestitii.Investitii, clsDrepturiAplicatie.drepturiAplicatie.Demo, False)
+        Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic), Sub(f) f.AcceptButton.PerformClick()},
+            {GetType(frmExportRaport), Sub(f)
+                                           CType(membru(f, "txtCaleExport"), TextBox).Text = Path.GetTempPath()
+                                           CType(membru(f, "chkPortableDocFormat"), CheckBox).Checked = True
+                                           CType(membru(f, "btnExporta"), Button).PerformClick()
+                                       End Sub}}
+        Try
+            For Each buton As String In {"btnTipareste", "btnExport"}
+                Assert.Empty(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(dosar, buton), ToolStripButton).PerformClick(), raspunsuri))
+            Next
+        Finally
+            FereastraPrincipalaTests.cuDa(Sub() dosar.Close())
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
