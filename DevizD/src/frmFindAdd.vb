@@ -1050,7 +1050,7 @@ Public Class frmFindAdd
         ' looked for only among the 200 lowest codes of this CAEN/CPSA pair.
         Dim strSqlMat As String = "SELECT TOP 200 CAST(codEx AS INT) as Cod FROM MaterialTehnologic INNER JOIN " & _
                 "Link_MaterialTehnologic_CPSA ON MaterialTehnologic.codMaterial = Link_MaterialTehnologic_CPSA.codMaterial " & vbCrLf & _
-                "WHERE ISNUMERIC(codEx) = 1 AND codCAEN=" & _codCAEN & " AND codCPSA=" & _codCPSA & " ORDER BY Cod"
+                "WHERE ISNUMERIC(codEx) = 1 AND Link_MaterialTehnologic_CPSA.codCAEN=" & _codCAEN & " AND codCPSA=" & _codCPSA & " ORDER BY Cod"
 
         Dim sdpMat As New SqlDataAdapter(strSqlMat, utilDB.dataBaseConnectionString)
         Dim dtMat As DataTable
@@ -1096,8 +1096,9 @@ Public Class frmFindAdd
             Next
             'completez tabela principala cu coduri cat sunt mai libere
             If iCount < 10 Then
-                ' Continues from the last code found, not from the last existing code.
-                codCurent = CType(_tabFind.Rows(_tabFind.Rows.Count - 1)("Cod"), Int64) + 1
+                ' Continues from the last code found; with none found, from the last existing code
+                ' (from 1 when the pair has none).
+                codCurent = If(_tabFind.Rows.Count > 0, CType(_tabFind.Rows(_tabFind.Rows.Count - 1)("Cod"), Int64), If(dtMat.Rows.Count > 0, CType(dtMat.Rows(dtMat.Rows.Count - 1)("cod"), Int64), 0)) + 1
                 While iCount < 10
                     If CLng(utilDB.executeScalar("SELECT COUNT(*) FROM MaterialTehnologic WHERE codEx='" & codCurent & "'")) = 0 Then
                         rowOfertaFinal = Me._tabFind.NewRow

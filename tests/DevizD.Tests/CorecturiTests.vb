@@ -120,4 +120,25 @@ Public Class CorecturiTests
         Assert.True(legatura = "9501/950107", legatura & " | " & String.Join(" | ", mesaje))
     End Sub
 
+    <Fact>
+    Public Sub CoduriTehnologiceLibere_FaraGolIntreCoduri_UrmeazaDupaUltimul()
+        ' three materials of one CAEN/CPSA pair whose codes follow each other, so no gap is left
+        For i As Integer = 0 To 2
+            _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, codEx, Denumire, UM) VALUES (" & (9321 + i) & ", '" & (770001 + i) & "', 'Material cod " & i & "', 'kg')")
+            _db.Executa("INSERT INTO Link_MaterialTehnologic_CPSA (codCAEN, codCPSA, codMaterial) VALUES (9320, 932001, " & (9321 + i) & ")")
+        Next
+
+        ' the first ten free codes for the pair: those after the last one
+        Dim tab As DataTable = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Using frm As New frmFindAdd(frmFindAdd.enum_SursaFindAdd.coduritehnologice, 9320, 932001, "Coduri tehnologice")
+                    tab = CType(camp(frm, "_tabFind"), DataTable)
+                End Using
+            End Sub)
+        Assert.True(tab IsNot Nothing AndAlso tab.Rows.Count = 10, String.Join(" | ", mesaje))
+        Assert.Equal("770004", tab.Rows(0)("Cod"))
+        Assert.Equal("770013", tab.Rows(9)("Cod"))
+    End Sub
+
 End Class
