@@ -300,7 +300,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
 
         ' Choices are copied into the worker object here, so changing radio buttons during the run
         ' has no effect on it.
-        Dim objTransferaResurse As New clsTransferaResurse(dataBaseConnectionString, codsursa, codDestinatie, _ActiunePreturiMultiple, _ActiuneResurseNoi, _liniiResurseSelectate, _tipPropagarePreturi, _strInnerJoinDeviz, _CriteriuIdentificare, _tipResursa)
+        Dim objTransferaResurse As New clsTransferaResurse(dataBaseConnectionString, codsursa, codDestinatie, _ActiunePreturiMultiple, _ActiuneResurseNoi, _liniiResurseSelectate, _tipPropagarePreturi, _strInnerJoinDeviz, _CriteriuIdentificare, _tipResursa) With {._parinte = Me}
         bgwTransfer.RunWorkerAsync(objTransferaResurse)
 
     End Sub
@@ -588,6 +588,8 @@ Public Class frmPreluareSalvarePreturiBP_2012
         Private _liniiResurseSelectate As List(Of resurseSelectate)
         Private _tipTransfer As enum_tipPropagarePreturi
         Private _tipResursa As enum_TipResursaSelectat
+        ' The window that runs the transfer: the price dialog is shown on its thread, owned by it.
+        Friend _parinte As frmPreluareSalvarePreturiBP_2012
 
         Public Sub New(ByVal connectionString As String, ByVal coduriSursa As String, ByVal coduriDestinatie As String, ByVal ActiunePreturiMultiple As enum_ActiunePreturiMultiple, ByVal ActiuneResurseNoi As enum_ActiuneResurseNoi _
                        , ByVal liniiResurseSelectate As List(Of resurseSelectate), ByVal tipTransfer As enum_tipPropagarePreturi, ByVal strInnerJoinDevizeSursa As String, ByVal CriteriuIdentificare As enum_CriteriuIdentificare, ByVal tipResursa As enum_TipResursaSelectat)
@@ -1056,7 +1058,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
                              "   GROUP BY Simbol, DenumireAlternativa, UM, Tip, pret, moneda"
                     frmSelectare = New frmSelectarePretPropagare(_connectionString, strSQL)
                     If frmSelectare.NumarPreturiDiferite > 1 Then
-                        If frmSelectare.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                        If CType(_parinte.Invoke(New Func(Of Windows.Forms.DialogResult)(Function() frmSelectare.ShowDialog(_parinte))), Windows.Forms.DialogResult) = Windows.Forms.DialogResult.OK Then
                             codDeviz = frmSelectare.codDevizSelectat
                             pret = frmSelectare.PretSelectat
                             moneda = frmSelectare.MonedaSelectat
@@ -1065,7 +1067,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
                         End If
                     End If
                     nuMaiIntreba = nuMaiIntreba Or frmSelectare.stopBuggingMe
-                    frmSelectare.Dispose()
+                    _parinte.Invoke(New Action(AddressOf frmSelectare.Dispose))
                 End If
 
                 ' Overwrites every matching resource in every destination estimate with the
@@ -1299,7 +1301,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
                              "   GROUP BY Simbol, DenumireAlternativa, UM, Tip, pret, moneda"
                     frmSelectare = New frmSelectarePretPropagare(_connectionString, strSQL)
                     If frmSelectare.NumarPreturiDiferite > 1 Then
-                        If frmSelectare.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                        If CType(_parinte.Invoke(New Func(Of Windows.Forms.DialogResult)(Function() frmSelectare.ShowDialog(_parinte))), Windows.Forms.DialogResult) = Windows.Forms.DialogResult.OK Then
                             codDeviz = frmSelectare.codDevizSelectat
                             pret = frmSelectare.PretSelectat
                             moneda = frmSelectare.MonedaSelectat
@@ -1308,7 +1310,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
                         End If
                     End If
                     nuMaiIntreba = nuMaiIntreba Or frmSelectare.stopBuggingMe
-                    frmSelectare.Dispose()
+                    _parinte.Invoke(New Action(AddressOf frmSelectare.Dispose))
                 End If
 
                 strSQL = "UPDATE ResursaDestinatie " & vbCrLf & _

@@ -190,7 +190,7 @@ Public Class frmPreluareSalvarePreturiBP_PA
         Dim strCoduriDestinatie As String = getCoduriDestinatie()
         ' Every choice is copied into clsTransferaResurse before the worker starts, so DoWork
         ' reads no form controls.
-        Dim celMaiVechi As New clsTransferaResurse(utilDB.dataBaseConnectionString, strCoduriSursa, strCoduriDestinatie, _ActiunePreturiMultiple, _ActiuneResurseNoi, _liniiResurseSelectate, _tipPropagarePreturi, _strInnerJoinDeviz, _CriteriuIdentificare, _tipResursa)
+        Dim celMaiVechi As New clsTransferaResurse(utilDB.dataBaseConnectionString, strCoduriSursa, strCoduriDestinatie, _ActiunePreturiMultiple, _ActiuneResurseNoi, _liniiResurseSelectate, _tipPropagarePreturi, _strInnerJoinDeviz, _CriteriuIdentificare, _tipResursa) With {._parinte = Me}
 
         bgwTransfer.RunWorkerAsync(celMaiVechi)
     End Sub
@@ -252,6 +252,8 @@ Public Class frmPreluareSalvarePreturiBP_PA
         Private _liniiResurseSelectate As List(Of resurseSelectate)
         Private _tipTransfer As enum_tipPropagarePreturi
         Private _tipResursa As enum_TipResursaSelectat
+        ' The window that runs the transfer: the price dialog is shown on its thread, owned by it.
+        Friend _parinte As frmPreluareSalvarePreturiBP_PA
 
         Public Sub New(ByVal connectionString As String, _
                        ByVal coduriSursa As String, _
@@ -780,7 +782,7 @@ Public Class frmPreluareSalvarePreturiBP_PA
                     Dim frm As New frmSelectarePretPropagare(_connectionString, strSQL)
 
                     If frm.NumarPreturiDiferite > 1 Then
-                        If frm.ShowDialog = DialogResult.OK Then
+                        If CType(_parinte.Invoke(New Func(Of DialogResult)(Function() frm.ShowDialog(_parinte))), DialogResult) = DialogResult.OK Then
                             coddeviz = frm.codDevizSelectat
                             pret = frm.PretSelectat
                             moneda = frm.MonedaSelectat
@@ -793,7 +795,7 @@ Public Class frmPreluareSalvarePreturiBP_PA
                     ' Once the user asks not to be asked again, the remaining resources keep the
                     ' codDeviz from the group row, which is the largest code among the tied rows.
                     stopBuggingMe = stopBuggingMe Or frm.stopBuggingMe
-                    frm.Dispose()
+                    _parinte.Invoke(New Action(AddressOf frm.Dispose))
                 End If
 
                 'actualizare resurse care exista
