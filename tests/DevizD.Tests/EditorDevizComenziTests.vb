@@ -114,4 +114,41 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' "Transformare articole generice in resurse" in a settlement's editor, on the two generic lines of its
+    ''' estimate, with 7-character symbols (materials, the dialog's defaults, OK): each becomes its own
+    ''' resource of that settlement, linked to its line, with no message.
+    ''' </summary>
+    <Fact>
+    Public Sub Situatia_TransformareaArticolelorGenerice_DaResurseleSituatiei()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                liniiGenericeScrise(editor, {New Object() {"MTG0001", "Generic unu", "buc", 2D}, New Object() {"MTG0002", "Generic doi", "buc", 3D}}, mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        asteapta(500)
+                        editor.Close()
+                        asteapta(500)
+                    End Sub))
+                Dim decont As frmDeviz = situatiaInEditor(arb, coduri, mesaje)
+                Assert.True(decont IsNot Nothing AndAlso decont.tipEditor = GarneTo.Utilitare.enum_TipEditor.Decont, String.Join(" | ", mesaje))
+                Dim grid As DataGridView = CType(membru(decont, "dgvCorpDeviz"), DataGridView)
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form))
+                raspunsuri(GetType(frmTransformareResurseGenerice)) = Sub(f) CType(membru(f, "btnOK"), Button).PerformClick()
+                Dim faraMesaj As List(Of String) = FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        grid.CurrentCell = grid.Rows(0).Cells("dgvCD_col_Simbol")
+                        grid.ClearSelection()
+                        grid.Rows(0).Selected = True
+                        grid.Rows(1).Selected = True
+                        CType(membru(decont, "tsmiTransformareAGInResurse"), ToolStripItem).PerformClick()
+                    End Sub, raspunsuri)
+                Dim codDecont As Long = CLng(membru(decont, "_codDecont"))
+                Dim resurse As String = String.Join(",", {"MTG0001", "MTG0002"}.Select(Function(s) _db.Valoare("SELECT COUNT(*) FROM ResursaDecont R WHERE R.codDecont=" & codDecont & " AND R.Simbol='" & s & "' AND EXISTS (SELECT 1 FROM Link_GrupResursaDecont_ResursaDecont L WHERE L.codDecont=R.codDecont AND L.codDeviz=R.codDeviz AND L.codResursa=R.codResursa)").ToString))
+                Assert.True(resurse = "1,1" AndAlso faraMesaj.Count = 0, resurse & " | " & String.Join(" | ", faraMesaj) & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
 End Class
