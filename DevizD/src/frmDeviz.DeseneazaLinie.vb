@@ -52,7 +52,7 @@ Partial Public Class frmDeviz
                             _enableTimer1 = True
                         End If
                     End If
-                ElseIf Me.ActiveControl Is dgvCorpDeviz Then ' trece in modul editare cand apasa ENTER pe dgv
+                ElseIf Me.ActiveControl Is dgvCorpDeviz AndAlso dgvCorpDeviz.CurrentCell IsNot Nothing Then ' trece in modul editare cand apasa ENTER pe dgv
                     _ColumnIndexCelulaEditata = dgvCorpDeviz.CurrentCell.ColumnIndex
                     _RowIndexCelulaEditata = dgvCorpDeviz.CurrentCell.RowIndex
 

@@ -151,4 +151,19 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>ENTER on the editor's grid of an estimate with no lines (no current cell): no error.</summary>
+    <Fact>
+    Public Sub Devizul_FaraLinii_EnterPeGrilaNuDaEroare()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim grid As DataGridView = CType(membru(editor, "dgvCorpDeviz"), DataGridView)
+                editor.ActiveControl = grid
+                Assert.True(editor.ActiveControl Is grid AndAlso grid.CurrentCell Is Nothing)
+                Dim tasta As Object() = {New Message(), Keys.Enter}
+                Dim faraMesaj As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() GetType(frmDeviz).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(editor, tasta))
+                Assert.Empty(faraMesaj)
+            End Sub)
+    End Sub
+
 End Class
