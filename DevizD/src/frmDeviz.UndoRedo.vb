@@ -207,21 +207,21 @@ Partial Public Class frmDeviz
     End Sub
     Private Sub switchTipAdaugareExpert()
         If Not SetariFormatare.ActiveazaISDP2010 Then Exit Sub
-        ' Tag keeps its value, and each case only refreshes the image and text to match it. A Tag
-        ' that matches no case leaves the image and text unchanged, but the picker data is still
-        ' reloaded.
+        ' Each click moves Tag, image and text on to the next type: articles, materials, machinery,
+        ' then articles again. A Tag that matches no case leaves the image and text unchanged, but
+        ' the picker data is still reloaded.
         Select Case Optim.getIntegerValue(tsbtnTipAdaugareExpert.Tag, 0)
-            Case tipFillAdaugareExpert_ArtResDir.Materiale
+            Case tipFillAdaugareExpert_ArtResDir.Articole
                 tsbtnTipAdaugareExpert.Tag = tipFillAdaugareExpert_ArtResDir.Materiale
                 tsbtnTipAdaugareExpert.Image = My.Resources.EditorDeviz_AdaugareExpert_Material
                 tsbtnTipAdaugareExpert.Text = "Expert:" & vbCrLf & "materiale"
 
-            Case tipFillAdaugareExpert_ArtResDir.Utilaj
+            Case tipFillAdaugareExpert_ArtResDir.Materiale
                 tsbtnTipAdaugareExpert.Tag = tipFillAdaugareExpert_ArtResDir.Utilaj
                 tsbtnTipAdaugareExpert.Image = My.Resources.EditorDeviz_AdaugareExpert_Utilaj
                 tsbtnTipAdaugareExpert.Text = "Expert:" & vbCrLf & "utilaje"
 
-            Case tipFillAdaugareExpert_ArtResDir.Articole
+            Case tipFillAdaugareExpert_ArtResDir.Utilaj
                 tsbtnTipAdaugareExpert.Tag = tipFillAdaugareExpert_ArtResDir.Articole
                 tsbtnTipAdaugareExpert.Image = My.Resources.EditorDeviz_AdaugareExpert_Articol
                 tsbtnTipAdaugareExpert.Text = "Expert:" & vbCrLf & "articole"

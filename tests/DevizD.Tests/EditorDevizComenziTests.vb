@@ -166,4 +166,24 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>The expert type button clicked three times: materials, machinery, then articles again.</summary>
+    <Fact>
+    Public Sub Devizul_ButonulTipAdaugareExpert_TreceLaMaterialeUtilajeSiArticole()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim buton As ToolStripButton = CType(membru(editor, "tsbtnTipAdaugareExpert"), ToolStripButton)
+                Dim tipuri As New List(Of String)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        For i As Integer = 1 To 3
+                            buton.PerformClick()
+                            tipuri.Add(buton.Text.Replace(vbCrLf, " "))
+                        Next
+                    End Sub))
+                Assert.Equal({"Expert: materiale", "Expert: utilaje", "Expert: articole"}, tipuri)
+                Assert.Empty(mesaje)
+            End Sub)
+    End Sub
+
 End Class
