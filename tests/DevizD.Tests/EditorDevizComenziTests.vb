@@ -174,15 +174,15 @@ Partial Public Class EditorDevizTests
             Sub(editor, arb, coduri)
                 Dim buton As ToolStripButton = CType(membru(editor, "tsbtnTipAdaugareExpert"), ToolStripButton)
                 Dim tipuri As New List(Of String)
-                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                Dim faraMesaj As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
                     Sub()
                         For i As Integer = 1 To 3
                             buton.PerformClick()
                             tipuri.Add(buton.Text.Replace(vbCrLf, " "))
                         Next
-                    End Sub))
+                    End Sub)
                 Assert.Equal({"Expert: materiale", "Expert: utilaje", "Expert: articole"}, tipuri)
-                Assert.Empty(mesaje)
+                Assert.Empty(faraMesaj)
             End Sub)
     End Sub
 
