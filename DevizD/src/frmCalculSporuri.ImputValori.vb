@@ -427,7 +427,7 @@ Partial Public Class frmCalculSporuri
 
                 txtValIniGreutate.Valoare = ._GreutateMateriale / nrCantitati
                 txtValIniOre.Valoare = ._OreManopera / nrCantitati
-                ' VAT is applied as a factor to every base field after the division by quantity.
+                ' VAT is applied as a factor to every money field after the division by quantity.
                 ' For example, _TVA = 19 multiplies each value by 1.19.
                 If chkIncludeTVA.Checked = True Then
                     txtValIniDirMaterial.Valoare *= 1 + _TVA / 100
@@ -437,8 +437,6 @@ Partial Public Class frmCalculSporuri
                     txtValIniDirTransport_TRA.Valoare *= 1 + _TVA / 100
                     txtValIniDirTransport_Fraht.Valoare *= 1 + _TVA / 100
                     txtValIniDirTransport_Santier.Valoare *= 1 + _TVA / 100
-                    txtValIniGreutate.Valoare *= 1 + _TVA / 100
-                    txtValIniOre.Valoare *= 1 + _TVA / 100
                 End If
             End With
         End If

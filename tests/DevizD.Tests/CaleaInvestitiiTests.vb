@@ -1457,4 +1457,31 @@ Public Class CaleaInvestitiiTests
             End Sub, enum_TipFereastraInvestitii.Oferte)
     End Sub
 
+    ''' <summary>
+    ''' "Calcul invers" > "Spor la consumul de resurse" on an offer project of 10 lei of materials, 2 kg and 3 hours, at
+    ''' 19 % TVA, "Include TVA" ticked: the materials' value takes the TVA, the weight and the hours do not.
+    ''' </summary>
+    <Fact>
+    Public Sub CalculInvers_IncludeTVA_GreutateaSiOreleFaraTVA()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                comanda(cod("SELECT MIN(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "tsmiAdaugareNou_ColectieOferte_1")
+                Dim proiect As Long = proiectNou(frm, comanda, cod("SELECT MAX(codStructura) FROM Structura WHERE codParinte=0 AND Nivel=1 AND TipColectie=" & CInt(enum_tipuriColectii.oferte)), "Bloc TVA")
+                _db.Executa("UPDATE Structura SET CheltDirMaterial=10, GreutateMateriale=2, OreManopera=3, Tva=19 WHERE codStructura=" & proiect)
+                Dim valori As New List(Of Decimal)
+                mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                    Sub()
+                        clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
+                        CType(membru(frm, "tsmiCalculInvers_SporConsumDeResurse"), ToolStripMenuItem).PerformClick()
+                    End Sub,
+                    New Dictionary(Of Type, Action(Of Form)) From {{GetType(frmCalculSporuri),
+                        Sub(d)
+                            membru(Of CheckBox)(d, "chkIncludeTVA").Checked = True
+                            valori.AddRange({"txtValIniDirMaterial", "txtValIniGreutate", "txtValIniOre"}.Select(Function(n) membru(Of NumericTextBox)(d, n).Valoare))
+                            membru(Of Button)(d, "btnCancel").PerformClick()
+                        End Sub}}))
+                Assert.True(valori.SequenceEqual({11.9D, 2D, 3D}), String.Join(" ", valori) & " | " & String.Join(" | ", mesaje))
+            End Sub, enum_TipFereastraInvestitii.Oferte)
+    End Sub
+
 End Class
