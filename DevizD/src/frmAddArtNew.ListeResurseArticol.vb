@@ -212,6 +212,40 @@ Partial Public Class frmAddArtNew
                                             "		Utilaj ON Link_ListaResurse_Utilaj.codUtilaj = Utilaj.codUtilaj" & vbCrLf & _
                                             "	WHERE Link_ListaResurse_Utilaj.codListaResurse = " & linieListaResurse.codListaResurse
 
+                        Case enum_TipResursaSelectat.Manopera
+                            sqlComm = "	SELECT @Pozitie+ " & _
+                                                "CAST(row_number() over(order by Pozitie, " & dtgvRezultatAdaugare.Tag.ToString.Trim.Replace("Simbol", "codEx") & ")+" & _NrMaximLiniiTabel & "*10 AS Varchar) AS Pozitie, " & vbCrLf & _
+                                            "       " & linieListaResurse.PozitieAdaugare & " AS PozitieAdaugare, " & vbCrLf & _
+                                            "       " & linieListaResurse.codResursa & " AS codResursa, " & vbCrLf & _
+                                            "       " & linieListaResurse.TipResursa & " AS TipResursa, " & vbCrLf & _
+                                            "       Link_ListaResurse_Manopera.codListaResurse, " & vbCrLf & _
+                                            "		Link_ListaResurse_Manopera.codManopera AS codResursaDinLista, " & vbCrLf & _
+                                            "       " & enum_TipResursaSelectat.Manopera & " AS TipResursaDinLista, " & vbCrLf & _
+                                            "       " & tipResursa & "+'    '+'    '+'>>'+Manopera.codEx AS Simbol, " & vbCrLf & _
+                                            "		" & continutColoanaPozitie & "+'    '+'    '+Manopera.Denumire AS Denumire, " & vbCrLf & _
+                                            "		Manopera.UM, " & vbCrLf & _
+                                            "       @UM_Lista AS UM_Lista" & vbCrLf & _
+                                            "	FROM Link_ListaResurse_Manopera INNER JOIN" & vbCrLf & _
+                                            "		Manopera ON Link_ListaResurse_Manopera.codManopera = Manopera.codManopera" & vbCrLf & _
+                                            "	WHERE Link_ListaResurse_Manopera.codListaResurse = " & linieListaResurse.codListaResurse
+
+                        Case enum_TipResursaSelectat.Transport
+                            sqlComm = "	SELECT @Pozitie+ " & _
+                                                "CAST(row_number() over(order by Pozitie, " & dtgvRezultatAdaugare.Tag.ToString.Trim.Replace("Simbol", "codEx") & ")+" & _NrMaximLiniiTabel & "*10 AS Varchar) AS Pozitie, " & vbCrLf & _
+                                            "       " & linieListaResurse.PozitieAdaugare & " AS PozitieAdaugare, " & vbCrLf & _
+                                            "       " & linieListaResurse.codResursa & " AS codResursa, " & vbCrLf & _
+                                            "       " & linieListaResurse.TipResursa & " AS TipResursa, " & vbCrLf & _
+                                            "       Link_ListaResurse_Transport.codListaResurse, " & vbCrLf & _
+                                            "		Link_ListaResurse_Transport.codTransport AS codResursaDinLista, " & vbCrLf & _
+                                            "       " & enum_TipResursaSelectat.Transport & " AS TipResursaDinLista, " & vbCrLf & _
+                                            "       " & tipResursa & "+'    '+'    '+'>>'+Transport.codEx AS Simbol, " & vbCrLf & _
+                                            "		" & continutColoanaPozitie & "+'    '+'    '+Transport.Denumire AS Denumire, " & vbCrLf & _
+                                            "		Transport.UM, " & vbCrLf & _
+                                            "       @UM_Lista AS UM_Lista" & vbCrLf & _
+                                            "	FROM Link_ListaResurse_Transport INNER JOIN" & vbCrLf & _
+                                            "		Transport ON Link_ListaResurse_Transport.codTransport = Transport.codTransport" & vbCrLf & _
+                                            "	WHERE Link_ListaResurse_Transport.codListaResurse = " & linieListaResurse.codListaResurse
+
                     End Select
 
                     sqlResurseListaResurse.SelectCommand.CommandText = sqlComm
