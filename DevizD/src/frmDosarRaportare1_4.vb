@@ -407,7 +407,8 @@ Partial Public Class frmDosarRaportare1
         If frmConfigurare.WindowState = FormWindowState.Minimized Then frmConfigurare.WindowState = FormWindowState.Normal
     End Sub
     Private Sub btnTipareste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTipareste.Click
-
+        ' An empty folder has nothing to print, and its start page is read from the first row.
+        If dgvDosarRaportare.RowCount = 0 Then Exit Sub
         Dim pdPrint As New System.Windows.Forms.PrintDialog()
         Dim printSetupResult As DialogResult
 
@@ -437,7 +438,7 @@ Partial Public Class frmDosarRaportare1
             End If
         End If
         objDeschrap = New clsOpenRapoarteDosarRaportare(enum_actiuneDosarRaportare_TipRaportare.Tiparire, pdPrint, _demo, calculAutomatPagini, False)
-        ' Requires at least one row in the grid; the start page comes from the first row.
+        ' The start page comes from the first row; the check above leaves at least one row.
         objDeschrap.paginaStartCurenta = Optim.getLongValue(dgvDosarRaportare.Rows(0).Cells(dgvtbc_PaginaStart.Name).Value)
         objDeschrap.nrPaginiTotale = getNumarPaginiTotale()
         ' RunWorkerAsync throws if the worker is still busy from an earlier print or export.
@@ -452,7 +453,8 @@ Partial Public Class frmDosarRaportare1
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
-
+        ' An empty folder has nothing to export, and its start page is read from the first row.
+        If dgvDosarRaportare.RowCount = 0 Then Exit Sub
         Dim frmEx As New frmExportRaport
 
         If frmEx.ShowDialog() = Windows.Forms.DialogResult.OK Then

@@ -499,7 +499,7 @@ Public Class RapoarteDevizTests
         End Try
     End Sub
 
-    ''' <summary>A new folder with no report, in the 2012 folder window of the investments: "Tipareste" (the printer dialog's OK) and "Exporta rapoarte" (as PDF) ask nothing and fail not.</summary>
+    ''' <summary>A new folder with no report, in the 2012 folder window of the investments and in the offers' folder window: "Tipareste" (the printer dialog's OK) and "Exporta rapoarte" (as PDF) ask nothing and fail not.</summary>
     <Fact>
     Public Sub DosarRaportare2012_FaraRapoarte_TiparireaSiExportulNuCad()
         Dim cod As Long
@@ -524,6 +524,15 @@ Public Class RapoarteDevizTests
             Next
         Finally
             FereastraPrincipalaTests.cuDa(Sub() dosar.Close())
+        End Try
+        ' A folder, new and empty, in the window the offers' tree opens.
+        Dim dosar1 As frmDosarRaportare1 = dosarNou(structuri(New List(Of String))(0), enum_TipFereastraInvestitii.Oferte)
+        Try
+            For Each buton As String In {"btnTipareste", "btnExport"}
+                Assert.Empty(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(dosar1, buton), ToolStripButton).PerformClick(), raspunsuri))
+            Next
+        Finally
+            FereastraPrincipalaTests.cuDa(Sub() dosar1.Close())
         End Try
     End Sub
 
