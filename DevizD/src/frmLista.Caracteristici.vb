@@ -159,7 +159,7 @@ Partial Public Class frmLista
             ' redesenare linii
             RedesenareLiniiGridCorpDeviz(dgv)
 
-            clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, dgv, enum_tipIncrenentare.Incrementare, tsb___Cautare___tstbCautare.Text)
+            clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, dgv, enum_tipIncrenentare.DOWN, tsb___Cautare___tstbCautare.Text)
             ' Stops Enter from reaching the text box after the search has run.
             e.SuppressKeyPress = True
         End If
@@ -169,16 +169,16 @@ Partial Public Class frmLista
         ' redesenare linii
         RedesenareLiniiGridCorpDeviz(dgv)
 
-        ' Decrementare searches backwards from the current position. Incrementare, used by Enter
+        ' UP searches backwards (up the grid) from the current position. DOWN, used by Enter
         ' and Next, searches forwards.
-        clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, dgv, enum_tipIncrenentare.Decrementare, tsb___Cautare___tstbCautare.Text)
+        clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, dgv, enum_tipIncrenentare.UP, tsb___Cautare___tstbCautare.Text)
     End Sub
     Private Sub tsb___Cautare___btnUrmator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsb___Cautare___btnUrmator.Click
         Dim dgv As DataGridView = getCurrentGrid()
         ' redesenare linii
         RedesenareLiniiGridCorpDeviz(dgv)
 
-        clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, dgv, enum_tipIncrenentare.Incrementare, tsb___Cautare___tstbCautare.Text)
+        clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, dgv, enum_tipIncrenentare.DOWN, tsb___Cautare___tstbCautare.Text)
     End Sub
 
     Private Sub RedesenareLiniiGridCorpDeviz(ByVal dgv As DataGridView)

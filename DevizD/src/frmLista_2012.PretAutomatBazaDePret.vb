@@ -331,18 +331,18 @@ Partial Public Class frmLista_2012
     Private Sub tsb___Cautare___tstbCautare_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tsb___Cautare___tstbCautare.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter searches forward, the same as the Next button.
-            clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, gridCurent, enum_tipIncrenentare.Urmator, tsb___Cautare___tstbCautare.Text)
+            clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, gridCurent, enum_tipIncrenentare.DOWN, tsb___Cautare___tstbCautare.Text)
             ' Stops the Enter key from being processed further by the text box.
             e.SuppressKeyPress = True
         End If
     End Sub
 
     Private Sub tsb___Cautare___btnAnterior_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsb___Cautare___btnAnterior.Click
-        clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, gridCurent, enum_tipIncrenentare.Anterior, tsb___Cautare___tstbCautare.Text)
+        clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, gridCurent, enum_tipIncrenentare.UP, tsb___Cautare___tstbCautare.Text)
     End Sub
 
     Private Sub tsb___Cautare___btnUrmator_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsb___Cautare___btnUrmator.Click
-        clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, gridCurent, enum_tipIncrenentare.Urmator, tsb___Cautare___tstbCautare.Text)
+        clsAddInDeviz.cautareInGrid(SetAplVolatile.EdDevCriteriuCautareNULL, SetAplVolatile.EdDevCautareAjunsSfarsitFaraRezultat, SetAplVolatile.EdDevCautareFaraRezultat, gridCurent, enum_tipIncrenentare.DOWN, tsb___Cautare___tstbCautare.Text)
     End Sub
 
     Private Sub tsmi_Resursa_Adaugare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnAdaugare.Click, tsmi_Material_Adaugare.Click, tsmi_Manopera_Adaugare.Click, tsmi_Utilaj_Adaugare.Click, tsmi_Transport_Adaugare.Click

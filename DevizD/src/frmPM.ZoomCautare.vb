@@ -120,18 +120,18 @@ Partial Public Class frmPM
     End Sub
 
     Private Sub tsbtnInapoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnInapoi.Click
-        cautaUrmatorul(enum_tipIncrenentare.Scadere)
+        cautaUrmatorul(enum_tipIncrenentare.UP)
     End Sub
 
     Private Sub tsbtnInainte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnInainte.Click
-        cautaUrmatorul(enum_tipIncrenentare.Crestere)
+        cautaUrmatorul(enum_tipIncrenentare.DOWN)
     End Sub
 
     Private Sub tstxtCautare_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstxtCautare.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 ' Enter searches forward, the same as the next button.
-                cautaUrmatorul(enum_tipIncrenentare.Crestere)
+                cautaUrmatorul(enum_tipIncrenentare.DOWN)
         End Select
     End Sub
 

@@ -591,4 +591,24 @@ Public Class CaracteristiciResursaTests
             clsFormatareCheckBox.StergereValoareRegistru(cale, "GrupColoaneSelectat_ConfigurareSP")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Cautare_Urmator_MergeLaRandulUrmator()
+        proiectCuCiment(9990, 99900, "ZQ1")
+        For r As Integer = 2 To 3
+            _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (9992, " & r & ", 1, 'ZQ" & r & "', 'Var " & r & "', 'kg', 1, 'lei')")
+            _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, codResursa, PozitieInDeviz, PozitieInArticol, Cantitate, CantitateFaraSpor) VALUES (9992, 1, " & r & ", " & r & ", " & r & ", 2, 2)")
+        Next
+        inBazaDePret(9990,
+            Sub(lista)
+                Dim grid As DataGridView = lista.gridCurent
+                Assert.Equal(3, grid.RowCount)
+                Dim coloana As DataGridViewColumn = grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible AndAlso grid.Rows(1).Cells(c.Index).FormattedValue.ToString.ToLower.Contains("zq"))
+                grid.CurrentCell = grid.Rows(1).Cells(coloana.Index)
+                membru(Of ToolStripTextBox)(lista, "tsb___Cautare___tstbCautare").Text = "zq"
+                lista.GetType.GetMethod("tsb___Cautare___btnUrmator_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, {Nothing, EventArgs.Empty})
+                Assert.Equal(2, grid.CurrentCell.RowIndex)
+                cuDa(Sub() lista.Close())
+            End Sub)
+    End Sub
 End Class
