@@ -266,7 +266,8 @@ Partial Public Class frmLista_2012
             param.moneda = _moneda
 
             ' These are the same table objects the grids are bound to. The worker changes them
-            ' directly, and the grids are refilled only once it completes.
+            ' directly, so the window is disabled and the grids unbound until it completes, when
+            ' FillGrid binds and refills the grid shown (the others bind again when shown).
             param.dtMaterial = _dtMaterial
             param.dtManopera = _dtManopera
             param.dtUtilaj = _dtUtilaj
@@ -276,6 +277,13 @@ Partial Public Class frmLista_2012
             ' Stays masura for the whole run. It is set back to resursa in RunWorkerCompleted,
             ' which BackgroundWorker raises even when DoWork throws.
             _tipIdentificare = tipIdentificareSalvare.masura
+
+            Me.Enabled = False
+            dgv_Material.DataSource = Nothing
+            dgv_Manopera.DataSource = Nothing
+            dgv_Utilaj.DataSource = Nothing
+            dgv_Transport.DataSource = Nothing
+            dgv_Fraht.DataSource = Nothing
 
             ProgressBar1.Visible = True
             ProgressBar1.Minimum = 0
@@ -305,6 +313,7 @@ Partial Public Class frmLista_2012
     ''' Hides the bar and reloads the grids whether the run finished or failed.
     ''' </summary>
     Private Sub bgwUniformizare_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwUniformizare.RunWorkerCompleted
+        Me.Enabled = True
         ProgressBar1.Visible = False
         ' The grids are reloaded only after all five tables are done, so partial results are never
         ' shown.
