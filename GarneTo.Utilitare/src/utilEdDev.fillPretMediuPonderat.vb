@@ -122,6 +122,16 @@ Partial Public Class utilEdDev
 
 
             Try
+            ' A weighted average has no winning row: each group's rows first take the group's
+            ' price weighted by quantity (10 at 5 and 30 at 7 give 6.5), so the copy below keeps it.
+            If tipUniformizarePreturi = frmTipUniformizare.enum_TipUniformizare.PretMediuPonderat Then
+                queryExecute = utilDB.executeNonQuery("UPDATE " & denumireResursaTmp & " SET PretUnitar = qMedii.PretMediu" & vbCrLf & _
+                        " FROM " & denumireResursaTmp & " INNER JOIN " & vbCrLf & _
+                        "      (SELECT " & Replace(coloanaComasare, "ALIASRESURSA", "Resursa_1") & ", Resursa_1.Tip, SUM(Resursa_1.Cantitate * Resursa_1.PretUnitar) / SUM(Resursa_1.Cantitate) AS PretMediu" & vbCrLf & _
+                        "       FROM " & denumireResursaTmp & " AS Resursa_1 " & Replace(innerJoin, "ALIASRESURSA", "Resursa_1") & vbCrLf & _
+                        "       GROUP BY " & Replace(coloanaComasare, "ALIASRESURSA", "Resursa_1") & ", Resursa_1.Tip HAVING SUM(Resursa_1.Cantitate) <> 0) AS qMedii" & vbCrLf & _
+                        "   ON " & denumireResursaTmp & ".Tip = qMedii.Tip AND " & Replace(conditieCoduriGrupePreturiMediiPonderate, "p_stanga", denumireResursaTmp).Replace("p_dreapta", "qMedii"), connection)
+            End If
             queryExecute = utilDB.executeNonQuery(queryFiltruGrupe, connection)
 
 
