@@ -3,7 +3,7 @@ Imports GarneTo.Utilitare
 
 ''' <summary>
 ''' The constructor shows the dialog. On OK it copies the partner's prices to the new date inside
-''' one transaction.
+''' one transaction, raised by the percentage entered.
 ''' </summary>
 Public Class clsModicaiDataSiindexarePreturiCuprocent
     Dim dataseta As New DataSet
@@ -62,18 +62,20 @@ Public Class clsModicaiDataSiindexarePreturiCuprocent
                     dataLaCareSeSelecteazaPreturileIntial = Optim.getDateValue(utilDB.executeScalar(strSQL, cnn, tran))
                 End If
 
-                ' Moneda and Pret are copied unchanged. Only the date and the index prefix are
-                ' new.
+                ' Moneda is copied unchanged and Pret is raised by the percentage; for example 200
+                ' with 10 becomes 220, and 0 keeps it. The date and the index prefix are new.
                 strSQL = "INSERT INTO PretMaterialOferta (codMaterialOferta, codPretMaterialOferta, Data, IndexPretReferinta, Moneda, Pret) " & vbCrLf & _
                         "               SELECT Sub.codMaterialOferta, " & codMaxPretMaterialCurent & "+ Sub.Nr, " & _
-                            Optim.DataInString(dataNow) & ", " & prefixDataIndice & ", Sub.Moneda, Sub.Pret " & vbCrLf & _
+                            Optim.DataInString(dataNow) & ", " & prefixDataIndice & ", Sub.Moneda, Sub.Pret * (1 + @ValoareProcent / 100) " & vbCrLf & _
                          "                       FROM (SELECT PO.codMaterialOferta, ROW_NUMBER() OVER(ORDER By PO.codMaterialOferta ASC) AS Nr " & vbCrLf & _
                          "                      ,PO.Moneda, PO.Pret FROM PretMaterialOferta PO INNER JOIN MaterialOferta M ON M.codMaterialOferta=PO.codMaterialOferta " & vbCrLf & _
                             "               WHERE M.codPartener=" & codPartener & vbCrLf & _
                             "               AND PO.Data=" & Optim.DataInString(dataLaCareSeSelecteazaPreturileIntial) & ")Sub"
 
                 ' The number of inserted rows is what advances the stored maximum code.
-                NrInregistrariAdaugate = Optim.getLongValue(utilDB.executeNonQuery(strSQL, cnn, tran))
+                Dim cmm As New SqlClient.SqlCommand("", cnn, tran) With {.CommandTimeout = cnn.ConnectionTimeout}
+                cmm.Parameters.AddWithValue("@ValoareProcent", ValoareProcent)
+                NrInregistrariAdaugate = Optim.getLongValue(utilDB.executeNonQuery(strSQL, cmm))
 
                 ' The commit comes before setCodMAX, so the maximum only moves once the rows are
                 ' saved.
