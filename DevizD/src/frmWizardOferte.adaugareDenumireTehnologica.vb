@@ -33,7 +33,7 @@ Partial Public Class frmWizardOferte
                 Dim denTehnologica As String
                 Try
                     denTehnologica = utilDB.executeScalar("SELECT Denumire FROM MaterialTehnologic WHERE codMaterial=" & codResursa)
-                    codUM = utilDB.executeScalar("SELECT Denumire FROM MaterialTehnologic WHERE codMaterial=" & codResursa)
+                    codUM = utilDB.executeScalar("SELECT UM FROM MaterialTehnologic WHERE codMaterial=" & codResursa)
                 Catch ex As Exception
                     MsgBox(ex.Message)
                     Exit Sub

@@ -134,4 +134,35 @@ Public Class WizardOferteTests
         Assert.Equal(4322, CInt(_db.Valoare("SELECT L.codCAEN FROM Link_MaterialTehnologic_CPSA L INNER JOIN MaterialTehnologic M ON M.codMaterial = L.codMaterial WHERE M.Denumire = 'Tub PVC 110 de test'")))
     End Sub
 
+    <Fact>
+    Public Sub ConexiuneCuMaterialTehnologicDeAceeasiUM_SeSalveazaFaraRaport()
+        ' an offer sold by the kg and a technological material measured in kg
+        _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (99007, 'F', 'Depozit Test SRL')")
+        _db.Executa("INSERT INTO MaterialOferta (codMaterialOferta, Denumire, UM, codPartener) VALUES (99008, 'Ipsos de test', 'kg', 99007)")
+        _db.Executa("INSERT INTO MaterialTehnologic (codMaterial, Denumire, UM) VALUES (99009, 'Ipsos tehnologic de test', 'kg')")
+
+        ' the offer's links window: "add a technological name", the material chosen in the search
+        Dim raportCerut As Boolean = False
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                Using frm As New frmWizardOferte(99008L, "conexiuni")
+                    frm.Show()
+                    membru(Of ToolStripMenuItem)(frm, "AdaugareDenumireTehnologicaToolStripMenuItem").PerformClick()
+                End Using
+            End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                {GetType(frmFindAdd), Sub(f)
+                                          Dim grila As DataGridView = membru(Of DataGridView)(f, "dgvRezultate")
+                                          Dim rand As DataGridViewRow = grila.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) CLng(r.Cells("codMaterial").Value) = 99009)
+                                          If rand Is Nothing Then Return
+                                          grila.CurrentCell = rand.Cells("Denumire")
+                                          f.GetType.GetMethod("setareRezultatAles", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
+                                      End Sub},
+                {GetType(frmRaportUM), Sub(f)
+                                           raportCerut = True
+                                           f.Close()
+                                       End Sub}})
+        Assert.False(raportCerut, String.Join(" | ", mesaje))
+        Assert.Equal(1.0, CDbl(_db.Valoare("SELECT Raport FROM Link_MaterialTehnologic_MaterialOferta WHERE codMaterialOferta = 99008 AND codMaterial = 99009")))
+    End Sub
+
 End Class
