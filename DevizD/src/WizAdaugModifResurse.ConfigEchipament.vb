@@ -86,7 +86,7 @@ Partial Public Class WizAdaugModifResurse
         'Se pregateste furnizor pentru adaugarea in lista de echipamente atasata la antemasuratoare sau deviz
         If IsNothing(parinte) = False Then
             If parinte.treeResurse.GetTipNod = 111 Then
-                cboFurnizor.SelectedValue = parinte.treeResurse.GetCodNod - 220000000 - 100 * (CType(CType(parinte.treeResurse, System.Windows.Forms.TreeView).SelectedNode.Parent, DataSourceTreeNode).codNod - 210000000)
+                cboFurnizor.SelectedValue = frmResurse.codFurnizorEchipamentReal(CType(CType(parinte.treeResurse, System.Windows.Forms.TreeView).SelectedNode.Parent, DataSourceTreeNode).codNod - 210000000, parinte.treeResurse.GetCodNod)
             End If
         End If
 

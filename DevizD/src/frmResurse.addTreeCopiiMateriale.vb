@@ -276,10 +276,10 @@ Partial Public Class frmResurse
 
         Cursor = Cursors.WaitCursor
         Dim daEchipamente As SqlDataAdapter
-        ' Partner key is 220000000 + CodJudet * 100 + CodPartener, so county 12 and partner 34
-        ' give 220001234. Keys stay distinct only while CodPartener is below 100. The parent
+        ' Partner key is 220000000 + CodPartener, so partner 34 gives 220000034. A partner sits in
+        ' the one county its Localitate names, so keys stay distinct across counties. The parent
         ' key 210000000 + CodJudet matches the county node built in addTreeCopiiEchipamente.
-        Dim strSQL As String = "SELECT distinct " & 220000000L & " + Judete.CodJudet * 100 + Echipamente.CodPartener  AS CodNod, " & _
+        Dim strSQL As String = "SELECT distinct " & 220000000L & " + Echipamente.CodPartener  AS CodNod, " & _
             "    " & 210000000L & "+ CodJudet  AS CodParinte, " & vbCrLf & _
             "Parteneri.Denumire AS Denumire, Parteneri.Denumire as ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, " & vbCrLf & _
             vbTab & "-1 AS SelectedImageIndex, 0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, " & vbCrLf & _

@@ -58,21 +58,18 @@ Partial Public Class frmResurse
     End Property
     Public Shared ReadOnly Property codFurnizorEchipamentReal(ByVal codJudet As Int64, ByVal codPartenerTree As Int64) As Int64
         Get
-            ' This reverses codEchipamentePartenerTree. With county 12 and tree code 220001205,
-            ' the result is 220001205 - 220000000 - 1200 = 5. The pair only decodes to one answer
-            ' while the partner code stays between 0 and 99, because larger codes spill into the
-            ' county's hundreds.
-            Dim cod_partener_real As Int64 = codPartenerTree - 220000000 - codJudet * 100
+            ' This reverses codEchipamentePartenerTree. With tree code 220000005 the result is
+            ' 220000005 - 220000000 = 5, whatever the county.
+            Dim cod_partener_real As Int64 = codPartenerTree - 220000000
             Return cod_partener_real
         End Get
     End Property
 
     Public Shared ReadOnly Property codEchipamentePartenerTree(ByVal codEchipamentePartenerReal As Int64, ByVal codEchipamenteJudetReal As Int64) As Int64
         Get
-            ' Packs a partner under its county as 220000000 + county * 100 + partner, so partner 5
-            ' in county 12 becomes 220001205. codFurnizorEchipamentReal(Int64, Int64) must stay
-            ' its exact inverse.
-            Return codEchipamentePartenerReal + 220000000 + codEchipamenteJudetReal * 100
+            ' Keys a partner under its county as 220000000 + partner, so partner 5 becomes
+            ' 220000005. codFurnizorEchipamentReal(Int64, Int64) must stay its exact inverse.
+            Return codEchipamentePartenerReal + 220000000
         End Get
     End Property
 

@@ -26,13 +26,12 @@ Partial Public Class frmResurse
                     ' Each stored code is converted to Integer, so a code outside Integer range
                     ' throws OverflowException before anything is pasted.
                     For Each cod As Integer In _coduriCopy
-                        ' Decodes the county from the two node ids: group = parent id - 210000000,
-                        ' county = node id - 220000000 - 100 * group. For example, parent
-                        ' 210000003 and node 220000305 give group 3 and county 5. The result is
-                        ' the same for every pasted code, and it only decodes correctly while the
-                        ' county part stays below 100.
+                        ' Decodes the partner from the two node ids: group = parent id - 210000000,
+                        ' partner = node id - 220000000. For example, parent 210000003 and node
+                        ' 220000305 give group 3 and partner 305. The result is the same for every
+                        ' pasted code.
                         Dim codGrupa As Long = CType(treeResurse.SelectedNode.Parent, DataSourceTreeNode).codNod - 210000000L
-                        codJudet = treeResurse.SelectedDataSourceNode.codNod - 220000000L - 100L * codGrupa
+                        codJudet = codFurnizorEchipamentReal(codGrupa, treeResurse.SelectedDataSourceNode.codNod)
                         Dim codNou As Long = infoEchipament(cod, codJudet)
                         coduriEchipamente.Add(codNou)
                         coduriNoi.Add(codNou)
