@@ -230,14 +230,16 @@ Partial Public Class frmResurse
     ''' MaterialOferta.
     ''' </summary>
     Private Sub addTreeCopiiMatOfertaParteneri(ByVal codNodTree As Long)
-        Dim codJudet As Long = 0
-        Dim codCAEN As Long = codCAENOfertaReal()
-        If Me._tblTreeResurse.Select("codNod=" & -1 * (codCAEN + 1400000000L)).GetUpperBound(0) = 0 Then
-            _tblTreeResurse.Rows.Remove(_tblTreeResurse.Select("codNod=" & -1 * (codCAEN + 1400000000L))(0))
+        ' The expanded CPSA node, 1200000000 + codCAEN * 100 + codCPSA, gives both codes; codJudet
+        ' holds the CPSA code, whose placeholder addTreeCopiiMatOfertaCAEN wrote.
+        Dim codJudet As Long = codCPSAOfertaReal(codNodTree)
+        Dim codCAEN As Long = (codNodTree - 1200000000L) \ 100L
+        If Me._tblTreeResurse.Select("codNod=" & -1 * (codJudet + 1400000000L)).GetUpperBound(0) = 0 Then
+            _tblTreeResurse.Rows.Remove(_tblTreeResurse.Select("codNod=" & -1 * (codJudet + 1400000000L))(0))
             Me.Cursor = Cursors.WaitCursor
             'pun Materialele pentru oferta
             Dim strSQL As String = "SELECT distinct " & 1400000000L & " + CPSA.codCPSA*100 + Parteneri.codPartener  AS CodNod,    " & _
-                   1100000000L & " + CPSA.codCAEN  + CPSA.codCPSA AS CodParinte,  " & vbCrLf & _
+                   1200000000L & " + CPSA.codCAEN*100  + CPSA.codCPSA AS CodParinte,  " & vbCrLf & _
                 "	Parteneri.Denumire AS Denumire, Parteneri.Denumire AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex,  " & vbCrLf & _
                 "	-1 AS SelectedImageIndex, 0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder,  " & vbCrLf & _
                 "	" & TipNodTree.MatOfertaParteneri & " AS TipNod " & vbCrLf & _
