@@ -91,7 +91,11 @@ Partial Public Class WizAdaugModifResurse
         End If
         cmnd.Parameters.Add("@codGrupParcAuto", SqlDbType.BigInt).Value = CInt(cboCategMijTra.SelectedValue.ToString)
         cmnd.Connection.Open()
-        _codResursa = cmnd.ExecuteNonQuery
+        Try
+            _codResursa = cmnd.ExecuteNonQuery
+        Finally
+            cmnd.Connection.Close()
+        End Try
 
         If inchidForm = True Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -211,7 +215,11 @@ Partial Public Class WizAdaugModifResurse
         cmnd.Parameters.Add("@Data", SqlDbType.DateTime).Value = CDate(dtpDataMijlTran1.Text)
         cmnd.Parameters.Add("@Moneda", SqlDbType.VarChar, 255).Value = cboMonedaMijlTran1.Text
         cmnd.Connection.Open()
-        cmnd.ExecuteNonQuery()
+        Try
+            cmnd.ExecuteNonQuery()
+        Finally
+            cmnd.Connection.Close()
+        End Try
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
