@@ -22,10 +22,8 @@ Partial Public Class frmDosarRaportare1
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwDosarRaportare.ProgressChanged
         Dim linieProc As clsOpenRapoarteDosarRaportare.actiuneProgressWindow
         linieProc = e.UserState
-        SelectareLinii(" " & linieProc.linieMod.Pozitia & " ")
-        ' Any later progress report clears a stored error, so an error is rethrown at completion
-        ' only if it came in the last report.
-        _err_Print_Calcul = Nothing
+        ' An error report carries no row.
+        If linieProc.linieMod IsNot Nothing Then SelectareLinii(" " & linieProc.linieMod.Pozitia & " ")
         Select Case linieProc.actiune
             Case enum_actiuneDosarRaportare_ReportProgress.start
                 _progres.addText(linieProc.txt0)
@@ -332,6 +330,8 @@ Partial Public Class frmDosarRaportare1
     End Function
 
     Private Sub startProgress(ByVal Titlu As String, ByVal explicatie As String)
+        ' Each run starts with no stored error; one reported by its worker stays until completion.
+        _err_Print_Calcul = Nothing
         _progres = New msgProgres(Titlu, explicatie)
         _progres.setBtnCancelVisible(True)
         _progres.Show()
