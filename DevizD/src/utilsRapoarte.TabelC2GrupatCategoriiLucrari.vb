@@ -205,7 +205,7 @@ Partial Public Class utilsRapoarte
                                 ' they come after it in the table. This line's number is passed
                                 ' along to them.
                                 If RowOpiuni.Echipamente_Afisare = "detaliat" Then
-                                    fillEchipamenteDetaliat_C2(rowDeviz("codStructura"), numarCapitol.ToString & "." & numarLocalRand.ToString, curs, TVA, coduriSubcontractanti, row_Capitol("codStructura"))
+                                    fillEchipamenteDetaliat_C2(rowDeviz("codStructura"), numarCapitol.ToString & "." & numarLocalRand.ToString, curs, TVA, coduriSubcontractanti, Structura.getCodParinte(CLng(rowDeviz("codStructura"))))
 
                                 End If
                             Case "cumulat pe capitol"
