@@ -147,8 +147,9 @@ Public Class PredecesorActivitate
         If Not Me.IsDirty Then Exit Sub
 
         Dim r As DataRow
-        ' Key order must match the primary key columns of dt: predecessor id, owning activity id,
-        ' IDSalvare. Find needs dt to have a primary key.
+        ' Key order must match the primary key columns of dt: idActivitate (the later activity this
+        ' object holds), idPredecesor (the owning activity), IDSalvare. Find needs dt to have a
+        ' primary key.
         Dim cheie(2) As Object
         cheie(0) = Me.IDActivitate
         cheie(1) = Project.IDActivitate
@@ -164,8 +165,8 @@ Public Class PredecesorActivitate
         Else
             If Me.IsNew Then
                 r = dt.NewRow
-                r.Item("idActivitate") = Project.IDActivitate
-                r.Item("idPredecesor") = _idActivitate
+                r.Item("idActivitate") = _idActivitate
+                r.Item("idPredecesor") = Project.IDActivitate
                 r.Item("tipPrecedenta") = CType(_tipPrecedenta, Integer)
                 r.Item("intarziere") = _intarziere
                 ' New rows are always stored with idSalvare 99.

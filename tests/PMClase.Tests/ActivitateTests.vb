@@ -275,4 +275,21 @@ Public Class ActivitateTests
         Assert.Equal(20, act.ProcentAdaugat)
         Assert.Equal(2, act.Constrangere)
     End Sub
+
+    <Fact>
+    Public Sub Precede_LegaturaSalvataLaPredecesorEsteLegaturaSuccesorului()
+        Dim dt As DataTable = Proiect()
+        Adauga(dt, 1, Luni, Luni.AddDays(1), 8)
+        Adauga(dt, 2, Luni.AddDays(1), Luni.AddDays(2), 8)
+        Dim a As Activitate = Activitate.GetActivitate(1, True, dt)
+        a.Precede.Adauga(2, TipPrecedenta.FS, 0)
+        a.Denumire = "Sapatura"
+        a.Save()
+
+        ' 1 precedes 2: 2 has 1 as its predecessor, and 1 reloaded still precedes 2.
+        Dim b As Activitate = Activitate.GetActivitate(2, True, dt)
+        Assert.Equal(1, b.Predecesori.Count)
+        Assert.Equal(1L, CLng(b.Predecesori(0).IDPredecesor))
+        Assert.Equal(2, Activitate.GetActivitate(1, True, dt).Precede(0).IDActivitate)
+    End Sub
 End Class
