@@ -597,7 +597,7 @@ Public Class frmImportActivitati
                                     End If
                                 ElseIf refLine("Provenienta").Equals("D") Then     'In cazul resurselor poate fi codArticol poate fi codResursa
                                     If Not rowsDev(k).Item("codResursa").Equals(DBNull.Value) Then
-                                        If CType(refLine("codResursa"), Long) = CType(rowsDev(k).Item("codResursa"), Long) Then
+                                        If refLine("codResursa").Equals(rowsDev(k).Item("codResursa")) Then
                                             refNum += 1
                                             If refNum > 1 Then
                                                 If Not refArr.Contains(CType(refLine("codResursa"), Long)) Then
@@ -887,7 +887,7 @@ Public Class frmImportActivitati
                                     End If
                                 ElseIf refLine("Provenienta").Equals("D") Then     'In cazul resurselor poate fi codArticol poate fi codResursa
                                     If Not rowsDev(k).Item("codResursa").Equals(DBNull.Value) Then
-                                        If CType(refLine("codResursa"), Long) = CType(rowsDev(k).Item("codResursa"), Long) Then
+                                        If refLine("codResursa").Equals(rowsDev(k).Item("codResursa")) Then
                                             refNum += 1
                                             If refNum > 1 Then
                                                 If Not refArr.Contains(CType(refLine("codResursa"), Long)) Then
@@ -929,10 +929,13 @@ Public Class frmImportActivitati
                                         codRes1 = CType(dr3("codArticol"), Long)
                                     End If
                                 ElseIf dr3("Provenienta").Equals("D") Then
-                                    If refArr.Contains(CType(dr3("codResursa"), Long)) Then
-                                        codRes1 = CType(dr3("codResursa"), Long) + CType(dr3("pozitie"), Long)
+                                    If IsDBNull(dr3("codResursa")) Then
+                                        codRes1 = CType(dr3("codArticol"), Long)
                                     Else
                                         codRes1 = CType(dr3("codResursa"), Long)
+                                    End If
+                                    If refArr.Contains(codRes1) Then
+                                        codRes1 += CType(dr3("pozitie"), Long)
                                     End If
                                 ElseIf dr3("Provenienta").Equals("NC") Then
                                     If refArr.Contains(CType(dr3("codNC"), Long)) Then
@@ -1085,7 +1088,7 @@ Public Class frmImportActivitati
                                 End If
                             ElseIf refLine("Provenienta").Equals("D") Then     'In cazul resurselor poate fi codArticol poate fi codResursa
                                 If Not rowsDev(k).Item("codResursa").Equals(DBNull.Value) Then
-                                    If CType(refLine("codResursa"), Long) = CType(rowsDev(k).Item("codResursa"), Long) Then
+                                    If refLine("codResursa").Equals(rowsDev(k).Item("codResursa")) Then
                                         refNum += 1
                                         If refNum > 1 Then
                                             If Not refArr.Contains(CType(refLine("codResursa"), Long)) Then
@@ -1127,10 +1130,13 @@ Public Class frmImportActivitati
                                     codRes1 = CType(dr3("codArticol"), Long)
                                 End If
                             ElseIf dr3("Provenienta").Equals("D") Then
-                                If refArr.Contains(CType(dr3("codResursa"), Long)) Then
-                                    codRes1 = CType(dr3("codResursa"), Long) + CType(dr3("pozitie"), Long)
+                                If IsDBNull(dr3("codResursa")) Then
+                                    codRes1 = CType(dr3("codArticol"), Long)
                                 Else
                                     codRes1 = CType(dr3("codResursa"), Long)
+                                End If
+                                If refArr.Contains(codRes1) Then
+                                    codRes1 += CType(dr3("pozitie"), Long)
                                 End If
                             ElseIf dr3("Provenienta").Equals("NC") Then
                                 If refArr.Contains(CType(dr3("codNC"), Long)) Then

@@ -142,4 +142,17 @@ Public Class ImportActivitatiTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub ImportulPeDevizeComaseazaResursaDirectaFaraCodDupaArticol()
+        Dim frm As frmImportActivitati = Pregatit()
+        Dim pm As pmDataSet = Membru(Of pmDataSet)(frm, "PmDataSet")
+        ' A direct resource line with no resource code, beside the coded one of deviz 20.
+        Rand(Membru(Of dsReorganizareActivitati)(frm, "DsReorganizareActivitati").corpDeviz, "AutoNr", 6, "CodDeviz", 20L, "Pozitie", 6, "Provenienta", "D", "CodArticol", 800L,
+             "Denumire", "Nisip", "UM", "mc", "CantitateCuSpor", 3.0, "Tip", 1, "TipCorectat", 1)
+        Apel(frm, "Import", 2, New BackgroundWorker With {.WorkerReportsProgress = True}, New DoWorkEventArgs(Nothing), 0, 0, 3)
+
+        ' Like the article level, the line goes by its article code.
+        Assert.NotNull(pm.Comasate.FindByCodWindocparinte(800, 20))
+        Assert.NotNull(pm.Comasate.FindByCodWindocparinte(4711, 20))
+    End Sub
 End Class
