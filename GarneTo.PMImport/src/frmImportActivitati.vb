@@ -1612,6 +1612,14 @@ Public Class frmImportActivitati
     ''' activities and resources they point to.
     ''' </summary>
     Private Sub bgw_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
+        ' A failed import saves nothing: the window closes as Cancel, so the caller puts the
+        ' original project back.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Importul nu s-a realizat!" & vbCrLf & e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.DialogResult = DialogResult.Cancel
+            Me.Close()
+            Exit Sub
+        End If
         ' All adapters here write to caleDBPM, while the final INSERT and UPDATE use
         ' DBUtils.ConnString.
         Me.ActivitateTableAdapter.Connection = DBUtils.ConnectionFromFile(Me.caleDBPM)

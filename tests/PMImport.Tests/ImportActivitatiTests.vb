@@ -155,4 +155,24 @@ Public Class ImportActivitatiTests
         Assert.NotNull(pm.Comasate.FindByCodWindocparinte(800, 20))
         Assert.NotNull(pm.Comasate.FindByCodWindocparinte(4711, 20))
     End Sub
+
+    <Fact>
+    Public Sub ImportulCareEsueazaNuSeSalveazaSiNuSeAnuntaReusit()
+        Dim frm As frmImportActivitati = Formular()
+        Dim mesaje As New List(Of String)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToList()
+                                       mesaje.Add(CStr(f.GetType().GetField("msgbox_text", Flags)?.GetValue(f)))
+                                       f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            Apel(frm, "bgw_RunWorkerCompleted", Nothing, New RunWorkerCompletedEventArgs(Nothing, New InvalidCastException("Conversion from type 'DBNull' to type 'Long' is not valid."), False))
+        End Using
+
+        Assert.Equal(DialogResult.Cancel, frm.DialogResult)
+        Assert.Contains(mesaje, Function(m) m.Contains("DBNull"))
+        Assert.DoesNotContain(mesaje, Function(m) m.Contains("succes"))
+    End Sub
 End Class
