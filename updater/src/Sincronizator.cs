@@ -30,8 +30,8 @@ namespace updater
         private DirectoryInfo _dirServer;
         private DirectoryInfo _dirWorking;
 
-        private int _intVersionWorking;
-        private int _intVersionServer;
+        private long _intVersionWorking;
+        private long _intVersionServer;
         private string _Descripcion;
 
         private MD5 _md5;
@@ -88,7 +88,7 @@ namespace updater
                 assemblyWorking = Assembly.Load(File.ReadAllBytes(_pathCaleZipExe));
                 // The assembly version string is turned into a single integer so it can be
                 // compared with the whole number in the server list.
-                _intVersionWorking = int.Parse(assemblyWorking.GetName().Version.ToString().Replace(Resources.Main.b(), Resources.Main.a()));
+                _intVersionWorking = long.Parse(assemblyWorking.GetName().Version.ToString().Replace(Resources.Main.b(), Resources.Main.a()));
             }
             catch (Exception)
             {
@@ -151,7 +151,7 @@ namespace updater
                     // The version is the first line of the list and must be a plain integer. The
                     // update is offered only when this number is strictly greater than the
                     // installed one.
-                    if (!int.TryParse(Version, out _intVersionServer))
+                    if (!long.TryParse(Version, out _intVersionServer))
                     {
                         MessageBox.Show($"{Resources.Main.f()}{Environment.NewLine}{Resources.Main.d()}", Resources.Main.E());
                         Application.Exit();
