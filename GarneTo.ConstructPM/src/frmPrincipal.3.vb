@@ -522,15 +522,6 @@ Partial Public Class frmPrincipal
 
     Public Sub frmPrincipal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim mesaj As String
-        ' The Temp folder under the startup folder is created if missing, otherwise emptied of its
-        ' files at every start. Subfolders are left in place.
-        If (Not System.IO.Directory.Exists(Application.StartupPath + "\Temp")) Then
-            System.IO.Directory.CreateDirectory(Application.StartupPath + "\Temp")
-        Else
-            For Each mesaj In System.IO.Directory.GetFiles(Application.StartupPath + "\Temp")
-                System.IO.File.Delete(mesaj)
-            Next
-        End If
 
         Me.Text = "Construct Project Manager 3.8 SP31 Alfa 1"
         If demo Then
@@ -547,6 +538,15 @@ Partial Public Class frmPrincipal
             Me.Close()
             ' Return keeps the rest of Load from running on a form that is closing.
             Return
+        End If
+        ' The Temp folder under the startup folder is created if missing, otherwise emptied of its
+        ' files at every start once no other copy is running. Subfolders are left in place.
+        If (Not System.IO.Directory.Exists(Application.StartupPath + "\Temp")) Then
+            System.IO.Directory.CreateDirectory(Application.StartupPath + "\Temp")
+        Else
+            For Each mesaj In System.IO.Directory.GetFiles(Application.StartupPath + "\Temp")
+                System.IO.File.Delete(mesaj)
+            Next
         End If
         Try
             _setari = New Optiuni(Application.StartupPath + "\" + "ConstructPM.exe.config")
