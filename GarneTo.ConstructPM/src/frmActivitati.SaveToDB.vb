@@ -129,6 +129,7 @@ Partial Public Class frmActivitati
         Try
             If Not resurseDeleted Is Nothing Then AtasataTableAdapter.Update(resurseDeleted)
         Catch exceptieStergereAtasata
+            activitatiSalvate = False
             MessageBox.Show("Eroare la salvare stergere resurse atasate la activitati: " + vbCrLf + exceptieStergereAtasata.Message _
                                 + vbCrLf + exceptieStergereAtasata.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -144,6 +145,7 @@ Partial Public Class frmActivitati
                 If Not precMo Is Nothing Then PrecedentaTableAdapter.Update(precMo)
                 If Not prec Is Nothing Then PrecedentaTableAdapter.Update(prec)
             Catch exceptieSalvarePrec
+                activitatiSalvate = False
             End Try
             ResursaTableAdapter.Update(ds.Resursa)
 
@@ -152,6 +154,7 @@ Partial Public Class frmActivitati
                 If Not resurseAdded Is Nothing Then AtasataTableAdapter.Update(resurseAdded)
 
             Catch exceptieAdaugare
+                activitatiSalvate = False
                 MessageBox.Show("Eroare la salvare adaugare resurse atasate la activitati: " + vbCrLf + exceptieAdaugare.Message _
                                 + vbCrLf + exceptieAdaugare.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
@@ -159,6 +162,7 @@ Partial Public Class frmActivitati
             Try
                 If Not resurseModified Is Nothing Then AtasataTableAdapter.Update(resurseModified)
             Catch exceptieModificare
+                activitatiSalvate = False
                 MessageBox.Show("Eroare la salvare modificare resurse atasate la activitati: " + vbCrLf + exceptieModificare.Message _
                                 + vbCrLf + exceptieModificare.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
@@ -175,6 +179,7 @@ Partial Public Class frmActivitati
             Try
                 ComasateTableAdapter.Update(ds.Comasate)
             Catch exceptieUpdateCampuri
+                activitatiSalvate = False
             End Try
 
             'begin delete 612
@@ -212,8 +217,8 @@ Partial Public Class frmActivitati
             ds.Atasata.Columns("um").Expression = originalExpressions(5).ToString
             ds.Atasata.Columns("codres").Expression = originalExpressions(6).ToString
             ds.Activitate.Columns("incheiata").Expression = originalExpressions(7).ToString
-            ' Every row is marked unchanged even when some updates above reported errors, so the
-            ' next save sends only later edits; only a failed save of the activities keeps them all.
+            ' Rows are marked unchanged only when every update above succeeded; after a failed one
+            ' the changes stay and the next save sends them again.
             If activitatiSalvate Then .AcceptChanges()
         End With
 
