@@ -1,4 +1,4 @@
-Option Compare Text
+﻿Option Compare Text
 
 Imports GarneTo.Utilitare.dsDosarRaportare
 Imports GarneTo.DataSourceComponents
@@ -392,11 +392,9 @@ Partial Public Class frmDosarRaportare_2012
 
         ' The position is padded with spaces in the same format that getPozitiiSelectate writes
         ' for each entry.
-        SelectareLinii(" " & linieProc.linieMod.Pozitia & " ")
+        ' An error report carries no row.
+        If linieProc.linieMod IsNot Nothing Then SelectareLinii(" " & linieProc.linieMod.Pozitia & " ")
 
-        ' The error is cleared on every progress event, so only an Eroare sent as the last
-        ' progress report reaches RunWorkerCompleted and is rethrown there.
-        _err_Print_Calcul = Nothing
         Select Case linieProc.actiune
             Case enum_actiuneDosarRaportare_ReportProgress.AdaugareText
                 _progres.addText(linieProc.txt0)

@@ -1,4 +1,4 @@
-Option Compare Text
+﻿Option Compare Text
 
 Imports GarneTo.Utilitare
 Imports GarneTo.DataSourceComponents
@@ -194,6 +194,8 @@ Partial Public Class frmDosarRaportare_2012
 #Region "Generare raport"
 
     Private Sub startProgress(ByVal Titlu As String, ByVal explicatie As String)
+        ' Each run starts with no stored error; one reported by its worker stays until completion.
+        _err_Print_Calcul = Nothing
         _progres = New msgProgres(Titlu, explicatie)
         _progres.setBtnCancelVisible(True)
 

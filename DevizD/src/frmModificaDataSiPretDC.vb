@@ -87,7 +87,7 @@ Public Class frmModificaDataSiPretDC
     ''' </summary>
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         _data = dtData.Value
-        _valoare = Optim.getDoubleValue(txtProcent.Text)
+        If Me.ckbIndexeazaPret.Checked Then _valoare = Optim.getDoubleValue(txtProcent.Text)
 
         If Me.ckbSelectData.Checked Then
             _SelectPretLadata = True
