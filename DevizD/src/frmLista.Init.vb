@@ -123,7 +123,8 @@ Partial Public Class frmLista
 		' listed leaves nrCol at the value it already held.
 		Select Case _pornireInitialaListeResurse
 			Case enum_pornireInitialaListeResurse.ULTIMUL_TAB_DESCHIS
-				Select Case _pornireInitialaListeResurse.ToString
+				' The tab saved when a tab was last selected, compared by its name with the tags above.
+				Select Case CType(getLongValue(regKey_DevizD_Value("", "DeschidereInitialaListaResurse")), enum_tabDeschisListaResurse).ToString
 					Case tabMateriale.Tag.ToString
 						tcListaResurse.SelectedTab = tabMateriale
 					Case tabManopera.Tag.ToString
@@ -350,7 +351,8 @@ Partial Public Class frmLista
 		tsmiTransportAdaugare.Visible = (_tipLista = enum_TipEditor.ListaBazaPret)
 		tsmiTransportAdaugare.Enabled = (_tipLista = enum_TipEditor.ListaBazaPret)
 
-		rbtMateriale.Checked = True
+		' The button of the start tab chosen above is checked, so that tab stays selected.
+		CType(pnlRadioButoane.Controls(tcListaResurse.SelectedTab.Name.Replace("tab", "rbt")), RadioButton).Checked = True
 
 		frmWinDocBase.frmCronometru_timpIntermediar("formatare controale tip editor")
 

@@ -128,4 +128,22 @@ Public Class FereastreCuFisiereInstalareTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ListaResurse_PornitaPeUltimulTabDeschis_DeschideTabulAlesUltimaData()
+        ' The user turns to the labour tab of one list; the next list, started on the last open
+        ' tab, opens on the labour tab.
+        _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, Simbol, TipColectie, CursEuro, Data, Moneda) VALUES (9311, 0, 100, 1, 'Pod', 'INV', 1, 5, '2024-03-01', 'lei')")
+        Using mesaje As New MesajeInchise
+            Using prima As frmLista = frmLista.getInstance(9311, 9311, Nothing, enum_TipEditor.Editabil, enum_pornireInitialaListeResurse.BazaPret_3_Preturi, utilDB.dataBaseConnectionString, False)
+                Dim taburi As TabControl = CType(membru(prima, "tcListaResurse"), TabControl)
+                ' The tab control tells of a change only once its handle exists, as on screen.
+                Dim h As IntPtr = taburi.Handle
+                CType(membru(prima, "rbtManopera"), RadioButton).Checked = True
+            End Using
+            Using frm As frmLista = frmLista.getInstance(9311, 9311, Nothing, enum_TipEditor.Editabil, enum_pornireInitialaListeResurse.ULTIMUL_TAB_DESCHIS, utilDB.dataBaseConnectionString, False)
+                Assert.Same(membru(frm, "tabManopera"), CType(membru(frm, "tcListaResurse"), TabControl).SelectedTab)
+            End Using
+        End Using
+    End Sub
+
 End Class
