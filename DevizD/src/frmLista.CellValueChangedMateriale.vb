@@ -14,7 +14,7 @@ Partial Public Class frmLista
     ''' every estimate in getCoduriDeviz. Most columns build a single UPDATE that runs at the end.
     ''' Beneficiary quantity is saved inside its own branch.
     ''' </summary>
-    Private Sub dgvListaPreturiMateriale_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvListaPreturiFraht.CellValueChanged
+    Private Sub dgvListaPreturiMateriale_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvListaPreturiMateriale.CellValueChanged, dgvListaPreturiFraht.CellValueChanged
         frmCronometru_startCronometrare()
         ' When the flag is off, nothing is saved, spread or totalled. The timer has already
         ' started by this point.
@@ -343,7 +343,7 @@ Partial Public Class frmLista
                                      "'       AND DenumireAlternativa='" & utilDB.OptimizareStrForSql(.DenumireAlternativa.ToString, False) & _
                                      "'       AND UM='" & Replace(.UM.ToString, "'", "''") & "'"
                 End With
-            Case dgvtbcMaterial_PretUnitarDecontare.Name, dgvtbcMaterial_Moneda.Name, dgvtbcMaterial_dataDecontare.Name
+            Case dgvtbcMaterial_PretUnitarDecontare.Name, dgvtbcMaterial_MonedaDecontare.Name, dgvtbcMaterial_dataDecontare.Name
                 With CType(CType(CType(sender, DataGridView).Rows(e.RowIndex).DataBoundItem, DataRowView).Row, MaterialeRow)
                     Dim sCoduriDeviz$ = getCoduriDeviz
 
