@@ -16,10 +16,9 @@ Partial Public Class frmLista_2012
         ' Releases the lock only when Load set it, which is only when the form is not read-only.
         If Not _doarInCitire Then
             If _tipLista = enum_TipEditor.ListeSingleView Then
-                ' In single view the lock is released through the deviz's codStructura, looked up
-                ' from the Deviz table.
-                Dim codStructura As Long = Optim.getLongValue(utilDB.executeScalar("SELECT codStructura FROM Deviz WHERE codDeviz = " & _codStructuraSursaClonare))
-                Utilizatori.DeblocareDeviz(codStructura.ToString())
+                ' In single view Load locked the source structure at Structura level, so that lock
+                ' is the one released.
+                Utilizatori.UpdateBlocatBazaPret(_codStructuraSursaClonare, DBNull.Value, enum_NivelStructuri.Structura)
             ElseIf _tipLista = enum_TipEditor.FisaArticol Then
                 Utilizatori.UpdateBlocatBazaPret(_codStructuraSursaClonare, DBNull.Value, enum_NivelStructuri.Deviz)
             Else
