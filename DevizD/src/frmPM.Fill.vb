@@ -280,7 +280,7 @@ Partial Public Class frmPM
 "       ISNULL(GrupResursa.PretUnitarMateriale * Link_Deviz_GrupResursa.Cantitate, 0) AS ValoareTotalaMateriale, " & vbCrLf & _
 "       ISNULL(GrupResursa.PretUnitarManopera * Link_Deviz_GrupResursa.Cantitate, 0) AS ValoareTotalaManopera, " & vbCrLf & _
 "       ISNULL(GrupResursa.PretUnitarUtilaj * Link_Deviz_GrupResursa.Cantitate, 0) AS ValoareTotalaUtilaje, " & vbCrLf & _
-"       ISNULL(GrupResursa.PretUnitarTransport, 0) AS ValoareTotalaTransport, " & vbCrLf & _
+"       ISNULL(GrupResursa.PretUnitarTransport * Link_Deviz_GrupResursa.Cantitate, 0) AS ValoareTotalaTransport, " & vbCrLf & _
 "       ISNULL(GrupResursa.DataFixa, 0) AS DataFixa, " & vbCrLf & _
 "       'GR' AS TabelSursa, " & vbCrLf & _
 "       GrupResursa.PozitieInDeviz AS Pozitie, " & vbCrLf & _

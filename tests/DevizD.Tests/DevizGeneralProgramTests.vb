@@ -565,4 +565,48 @@ Public Class DevizGeneralProgramTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The schedule merged at article level, on an article of quantity 10 with unit prices 2 for
+    ''' materials and 3 for transport: its task's totals are 20 and 30.
+    ''' </summary>
+    <Fact>
+    Public Sub ProgramulInvestitiei_ArticolCuCantitate10_TransportulEsteTotalCaMaterialele()
+        inProgram(
+            Sub(mesaje)
+                Dim gazda As New Form With {.IsMdiContainer = True}
+                Try
+                    gazda.Show()
+                    Dim investitii As frmInvestitii_2011 = frmInvestitii_2011.getInstance(enum_TipFereastraInvestitii.Antemasuratoare)
+                    investitii.MdiParent = gazda
+                    mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(Sub() investitii.Show()))
+                    Dim deviz As Long
+                    Dim proiect As Long = proiectCuDeviz(investitii, mesaje, deviz)
+                    Dim codDeviz As Long = cod("SELECT codDeviz FROM Deviz WHERE codStructura=" & deviz)
+                    ' The article as the estimate's editor saves it.
+                    _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, Simbol, Denumire, UM, Tip, ProcentMaterialMarunt, PretUnitarMateriale, PretUnitarTransport) VALUES (" & codDeviz & ", 601, 1, 1, 'CA02A1', 'Beton', 'mc', 'A', 0, 2, 3)")
+                    _db.Executa("INSERT INTO Link_Deviz_GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, PozitieInParinte, Cantitate) VALUES (" & codDeviz & ", 601, 1, 1, 10)")
+
+                    ' "Planificare (PM)" on the project, merged at article level (the dialog's default).
+                    Dim arbore As Investitii_DataSourceTreeview = CType(membru(investitii, "trvInvestitii"), Investitii_DataSourceTreeview)
+                    arbore.SelectedNode = arbore.getNod(proiect)
+                    asteapta(200)
+                    mesaje.AddRange(cuDialoguri(Sub()
+                                                    CType(membru(investitii, "tsmiPM"), ToolStripMenuItem).PerformClick()
+                                                    panaLaSfarsit(Function() Application.OpenForms.OfType(Of frmPM).Any(Function(f) f.Visible AndAlso Not membru(Of Control)(f, "lgLoad").Visible))
+                                                End Sub, New Dictionary(Of Type, Action(Of Form)) From {
+                                                    {GetType(frmComasare), Sub(f)
+                                                                               Dim ok As Button = CType(membru(f, "btnOK"), Button)
+                                                                               If ok.Enabled Then ok.PerformClick()
+                                                                           End Sub}}))
+                    Dim pm As frmPM = Application.OpenForms.OfType(Of frmPM).SingleOrDefault
+                    Assert.True(pm IsNot Nothing, String.Join(" | ", mesaje))
+                    Dim articol As DataRow = CType(membru(pm, "DsGantt1"), DataSet).Tables("Task").Select("Tip='A'").Single
+                    Assert.Equal("20 30", CDec(articol("ValoareTotalaMateriale")).ToString("0.##", Globalization.CultureInfo.InvariantCulture) & " " & CDec(articol("ValoareTotalaTransport")).ToString("0.##", Globalization.CultureInfo.InvariantCulture))
+                    pm.Close()
+                Finally
+                    gazda.Dispose()
+                End Try
+            End Sub)
+    End Sub
+
 End Class
