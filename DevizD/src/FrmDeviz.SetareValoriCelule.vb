@@ -301,8 +301,9 @@ Partial Public Class frmDeviz
 
                     ' Rescales consumption so the line's total becomes the entered value, assuming
                     ' the total is proportional to cntDB. Example: cntDB 2, current total 10,
-                    ' entered 15 gives 15 / 10 * 2 = 3, so the total becomes 15.
-                    rowResursa("cntDB") = msgCnt.Suma / Optim.getDecimalValue(c.Value, 1) * Optim.getDecimalValue(rowResursa("cntDB"))
+                    ' entered 15 gives 15 / 10 * 2 = 3, so the total becomes 15. A line whose
+                    ' total is 0 keeps its cntDB.
+                    If Optim.getDecimalValue(c.Value, 1) <> 0 Then rowResursa("cntDB") = msgCnt.Suma / Optim.getDecimalValue(c.Value, 1) * Optim.getDecimalValue(rowResursa("cntDB"))
                 Next
 
             End If
