@@ -321,7 +321,7 @@ Partial Public Class updateDBClient
         "		GROUP BY LMOC.CodCAEN, LMOC.codCPSA, CPSA.Denumire  " & vbCrLf & _
         "  " & vbCrLf & _
         "	INSERT INTO #DSTree  " & vbCrLf & _
-        "		SELECT P.CodPartener + @IndexPartener +LMOC.CodCPSA + @IndexCPSA + LMOC.CodCAEN*100 ,  " & vbCrLf & _
+        "		SELECT ROW_NUMBER() OVER (ORDER BY LMOC.CodCAEN, LMOC.CodCPSA, P.CodPartener) + @IndexPartener + @IndexCPSA ,  " & vbCrLf & _
         "			LMOC.CodCPSA + @IndexCPSA +	LMOC.CodCAEN*100, P.denumire AS Denumire,  " & vbCrLf & _
         "			P.Denumire AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,   " & vbCrLf & _
         "			0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, 3 AS TipNod  " & vbCrLf & _

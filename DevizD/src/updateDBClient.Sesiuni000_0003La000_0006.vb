@@ -363,10 +363,10 @@ Partial Public Class updateDBClient
         SQLQuery = SQLQuery + "		GROUP BY LMOC.CodCAEN, LMOC.codCPSA, CPSA.Denumire " + vbCrLf
         SQLQuery = SQLQuery + " " + vbCrLf
         SQLQuery = SQLQuery + "	INSERT INTO #DSTree " + vbCrLf
-        ' A partner node id adds CodPartener + 400000000 to its CPSA node id, so partner 5 under
-        ' the node above gets 700001208. The parent expression repeats the CPSA node formula and
-        ' must change together with it.
-        SQLQuery = SQLQuery + "		SELECT P.CodPartener + @IndexPartener +LMOC.CodCPSA + @IndexCPSA + LMOC.CodCAEN*100 , " + vbCrLf
+        ' Partner nodes are numbered from 700000001 in the order of activity code, CPSA code and
+        ' partner, so two partners never share an id. The parent expression repeats the CPSA node
+        ' formula and must change together with it.
+        SQLQuery = SQLQuery + "		SELECT ROW_NUMBER() OVER (ORDER BY LMOC.CodCAEN, LMOC.CodCPSA, P.CodPartener) + @IndexPartener + @IndexCPSA , " + vbCrLf
         SQLQuery = SQLQuery + "			LMOC.CodCPSA + @IndexCPSA +	LMOC.CodCAEN*100, P.denumire AS Denumire, " + vbCrLf
         SQLQuery = SQLQuery + "			P.Denumire AS ToolTip, 'Black' AS CuloareFont, -1 AS ImageIndex, -1 AS SelectedImageIndex,  " + vbCrLf
         SQLQuery = SQLQuery + "			0 AS Expanded, 0 AS Simbol, ' ' AS SimbolAlfa, -1 AS IsFolder, 3 AS TipNod " + vbCrLf
