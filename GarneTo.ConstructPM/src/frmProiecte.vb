@@ -103,6 +103,8 @@ Public Class frmProiecte
         Try
             IO.File.Move(caleImport + ".mdb", caleBDtemp)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Eroare")
+            Exit Sub
         End Try
 
         ' Pentru a importa datele o sa generez o baza de date cu activitati.
