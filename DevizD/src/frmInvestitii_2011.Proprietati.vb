@@ -304,7 +304,7 @@ Partial Public Class frmInvestitii_2011
             For Each cell As DataGridViewCell In getSelectedCellsGridStructura(dgcolDenumireRecapitulatie.Name, True)
                 If frm.Value = 2 Then
                     cell.OwningRow.Cells(dgcolcodRecapitulatie.Name).Value = 5
-                    cell.OwningRow.Cells(dgcolcodRecapitulatie.Name).Value = 0
+                    cell.OwningRow.Cells(dgcolcodRecapitulatie.Name).Value = 2
                 Else
                     cell.OwningRow.Cells(dgcolcodRecapitulatie.Name).Value = frm.Value + 5
                     cell.OwningRow.Cells(dgcolcodRecapitulatie.Name).Value = frm.Value

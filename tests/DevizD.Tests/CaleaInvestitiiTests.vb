@@ -1255,6 +1255,23 @@ Public Class CaleaInvestitiiTests
     End Sub
 
     <Fact>
+    Public Sub RandulProiectului_RecapitulatiaCuCodul2_SeSalveazaCuCodulEi()
+        _db.Executa("INSERT INTO Recapitulatii (CodRecapitulatie, Denumire) VALUES (2, 'Recapitulatie 2')")
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                Dim proiect As Long = proiectNou(frm, comanda)
+                clicDreapta(CType(membru(frm, "trvInvestitii"), Investitii_DataSourceTreeview), proiect)
+                consulta(frm, proiect, "dgcolDenumireRecapitulatie", "tsmiConsultaRecapitulatie", GetType(frmSelectConfigConsult),
+                         Sub(f)
+                             CType(membru(f, "cmbRecapitulatia"), ComboBox).SelectedValue = 2L
+                             CType(membru(f, "btnOk"), Button).PerformClick()
+                         End Sub, mesaje)
+                Dim stocata As String = Convert.ToString(_db.Valoare("SELECT CAST(codRecapitulatie AS varchar(20)) + ' ' + DenumireRecapitulatie FROM Structura WHERE codStructura=" & proiect))
+                Assert.True("2 Recapitulatie 2" = stocata, stocata & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RandulProiectului_ConsultaAnulat_ObiectulIsiPastreazaExecutantul()
         ' The chooser tables of a new database are empty: two partners.
         _db.Executa("INSERT INTO Parteneri (codPartener, Atribute, Denumire) VALUES (98311, 'BEP', 'Alfa'), (98312, 'BEP', 'Beta')")
