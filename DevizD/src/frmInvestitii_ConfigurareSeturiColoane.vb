@@ -218,7 +218,7 @@ Public Class frmInvestitii_ConfigurareSeturiColoane
             'Seteaza coloanele cu pozitia noua
             AdaugareSetInRegistri(drSetare.NumeRegistru)
 
-            cmbSeturiColoaneStandard.SelectedText = frSchimbaDenumire.Denumire
+            cmbSeturiColoaneUtilizator.SelectedValue = pozitieNoua
 
             'Incarca seturile coloanelor
             cmbSeturiColoaneUtilizator_SelectedIndexChanged(sender, e)

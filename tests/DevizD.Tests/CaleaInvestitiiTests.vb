@@ -1141,6 +1141,40 @@ Public Class CaleaInvestitiiTests
     End Sub
 
     <Fact>
+    Public Sub SeturiDeColoane_SetNouDupaUnSetSalvat_EsteAlesFaraColoane()
+        inArbore(
+            Sub(frm, comanda, mesaje)
+                ' "Set nou" A with a column, saved, then "Set nou" B: B is the set chosen, with no column yet.
+                Dim ales As String = Nothing
+                Dim coloaneB As Integer = -1
+                Dim setNou = Function(nume As String) New Dictionary(Of Type, Action(Of Form)) From {{GetType(msgSchimbaDenumire), Sub(f)
+                                                                                                                                    CType(f, msgSchimbaDenumire).Denumire = nume
+                                                                                                                                    CType(membru(f, "btnDa"), Button).PerformClick()
+                                                                                                                                End Sub}}
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmInvestitii_ConfigurareSeturiColoane), Sub(f)
+                                                                           Dim seturi As ComboBox = CType(membru(RapoarteContracteTests.incarcata(f), "cmbSeturiColoaneUtilizator"), ComboBox)
+                                                                           mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(f, "btnSetNou"), Button).PerformClick(), setNou("Setul A")))
+                                                                           Dim coloane As DataGridView = CType(membru(f, "dgvSeturiColoaneStandard"), DataGridView)
+                                                                           coloane.CurrentCell = coloane.Rows(0).Cells(0)
+                                                                           CType(membru(f, "btnAdauga"), Button).PerformClick()
+                                                                           CType(membru(f, "btnSalvare"), Button).PerformClick()
+                                                                           mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(f, "btnSetNou"), Button).PerformClick(), setNou("Setul B")))
+                                                                           ales = seturi.Text
+                                                                           coloaneB = CType(membru(f, "dgvSeturiColoaneUtilizator"), DataGridView).RowCount
+                                                                           CType(membru(f, "btnCancel"), Button).PerformClick()
+                                                                       End Sub}}
+                Try
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(Sub() CType(membru(frm, "tsbConfigurareGrupuriColoane"), ToolStripButton).PerformClick(), raspunsuri))
+                    Assert.True(ales = "Setul B" AndAlso coloaneB = 0, ales & " / " & coloaneB & " | " & String.Join(" | ", mesaje))
+                Finally
+                    clsFormatareCheckBox.StergeSubCheieRegistru(clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.Antemasuratoare) & "\", "SetareUtilizator_01_Setul A")
+                    clsFormatareCheckBox.StergeSubCheieRegistru(clsProiecte.getCaleRegistriColoane(enum_TipFereastraInvestitii.Antemasuratoare) & "\", "SetareUtilizator_02_Setul B")
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FereastraDeschisa_ArataGrupurileDeColoane_GrupulSalvatSiFormatulValorilor()
         inArbore(
             Sub(frm, comanda, mesaje)
