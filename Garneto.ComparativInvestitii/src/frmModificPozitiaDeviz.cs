@@ -73,7 +73,7 @@ namespace Garneto.ComparativInvestitii
             {
                 case tip_mutare.PeUltimaPozitie:
                     // Se preia ultima pozitie
-                    poz = _celulaCurenta.DataGridView.RowCount - 1;
+                    poz = dgvArticole.RowCount - 1;
                     drPozitieSelectata = ((System.Data.DataRowView)(dgvArticole.Rows[poz].DataBoundItem)).Row;
 
                     break;
