@@ -144,9 +144,10 @@ Public Class utilCalculDecontDevizRotunjit
             Next
 
         Catch ex As Exception
-            ' Errors are shown in a message box and are not rethrown. Updates already run for
-            ' earlier codes in the loop remain.
+            ' Errors are shown in a message box. On the caller's transaction they are rethrown, so
+            ' the caller rolls back the updates already run for earlier codes instead of committing.
             MsgBox(ex.ToString)
+            If Not IsNothing(tran) Then Throw
         Finally
             ' Closes the connection only when this method opened it.
             If IsNothing(tran) Then
