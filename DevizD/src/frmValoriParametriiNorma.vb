@@ -794,6 +794,8 @@ Public Class frmValoriParametriiNorma
             tran.Rollback()
             Throw ex
 
+        Finally
+            conex.Close()
         End Try
     End Sub
 
