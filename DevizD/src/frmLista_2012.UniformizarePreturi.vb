@@ -115,31 +115,31 @@ Partial Public Class frmLista_2012
             _dtTransport_ColumnChanging_PermitePropagareLaLiniiSimilare = False
             _dtFraht_ColumnChanging_PermitePropagareLaLiniiSimilare = False
 
-            ' Every grid row is unmarked first, so the worker later handles only the rows chosen
-            ' by the mode below. Only rows currently bound to each grid are reached this way.
-            For Each row As DataGridViewRow In dgv_Material.Rows
+            ' Every row of the five tables is unmarked first, so the worker later handles only the
+            ' rows chosen by the mode below, also in a table whose grid a previous run left unbound.
+            For Each row As DataRow In _dtMaterial.Select()
                 Dim rMaterial As dsLista_2012.MaterialRow
-                rMaterial = CType(row.DataBoundItem, DataRowView).Row
+                rMaterial = row
                 rMaterial.Selectat = False
             Next
-            For Each row As DataGridViewRow In dgv_Manopera.Rows
+            For Each row As DataRow In _dtManopera.Select()
                 Dim rManopera As dsLista_2012.ManoperaRow
-                rManopera = CType(row.DataBoundItem, DataRowView).Row
+                rManopera = row
                 rManopera.Selectat = False
             Next
-            For Each row As DataGridViewRow In dgv_Utilaj.Rows
+            For Each row As DataRow In _dtUtilaj.Select()
                 Dim rUtilaj As dsLista_2012.UtilajRow
-                rUtilaj = CType(row.DataBoundItem, DataRowView).Row
+                rUtilaj = row
                 rUtilaj.Selectat = False
             Next
-            For Each row As DataGridViewRow In dgv_Transport.Rows
+            For Each row As DataRow In _dtTransport.Select()
                 Dim rTransport As dsLista_2012.TransportRow
-                rTransport = CType(row.DataBoundItem, DataRowView).Row
+                rTransport = row
                 rTransport.Selectat = False
             Next
-            For Each row As DataGridViewRow In dgv_Fraht.Rows
+            For Each row As DataRow In _dtFraht.Select()
                 Dim rFraht As dsLista_2012.FrahtRow
-                rFraht = CType(row.DataBoundItem, DataRowView).Row
+                rFraht = row
                 rFraht.Selectat = False
             Next
 

@@ -389,6 +389,47 @@ Public Class CaracteristiciResursaTests
     End Sub
 
     ''' <summary>
+    ''' "Uniformizare preturi" run twice: first on all resources as the dialog opens, then on a selection of the
+    ''' material's two rows (1 and 2 lei) by "Simbol, UM": the machine of the same symbol named "A ..." at 10 lei in
+    ''' one estimate and "B ..." at 30 lei in the other, kept apart by the first run, keeps its prices in the second.
+    ''' </summary>
+    <Fact>
+    Public Sub UniformizarePreturi_SelectieDupaToateResursele_DoarResursaAleasa()
+        proiectCuCiment(8170, 81700, "C8170")
+        devizB(8170)
+        resursaInDeviz(8174, 1, 1, "C8170", "Ciment Portland", "kg", 2D, 2D)
+        resursaInDeviz(8172, 2, 3, "UT8170", "A excavator", "ora", 10D, 2D)
+        resursaInDeviz(8174, 2, 3, "UT8170", "B excavator", "ora", 30D, 2D)
+        Dim mesaje As New List(Of String)
+        inBazaDePret(8170,
+            Sub(lista)
+                Dim selectie As Boolean = False
+                Dim raspunsuri As New Dictionary(Of Type, Action(Of Form)) From {
+                    {GetType(frmTipUniformizarePreturi_2012), Sub(d)
+                                                                  membru(Of RadioButton)(d, If(selectie, "rbt_Aplica_Selectie", "rbt_Aplica_ToateResursele")).Checked = True
+                                                                  membru(Of RadioButton)(d, If(selectie, "rbt_Identificare_SimbUm", "rbt_Identificare_SimbDenUm")).Checked = True
+                                                                  membru(Of Button)(d, "OK_Button").PerformClick()
+                                                              End Sub}}
+                For Each selectie In {False, True}
+                    mesaje.AddRange(FereastraPrincipalaTests.cuDialoguri(
+                        Sub()
+                            Dim dgv As DataGridView = membru(Of DataGridView)(lista, "dgv_Material")
+                            dgv.ClearSelection()
+                            For Each r As DataGridViewRow In dgv.Rows
+                                r.Selected = True
+                            Next
+                            membru(Of ToolStripButton)(lista, "tsbUniformizarePreturi").PerformClick()
+                            panaLaSfarsit(Function() Not membru(Of System.ComponentModel.BackgroundWorker)(lista, "bgwUniformizare").IsBusy)
+                            asteapta(500)
+                        End Sub, raspunsuri))
+                Next
+                mesaje.AddRange(cuDa(Sub() lista.Close()))
+            End Sub)
+        Dim preturi As String = String.Join(",", {"C8170", "UT8170"}.SelectMany(Function(s) {8172L, 8174L}.Select(Function(d) Convert.ToString(_db.Valoare("SELECT pret FROM Resursa WHERE codDeviz = " & d & " AND Simbol = '" & s & "'"), Globalization.CultureInfo.InvariantCulture))))
+        Assert.True(preturi = "1.5,1.5,10,30", preturi & " | " & String.Join(" | ", mesaje))
+    End Sub
+
+    ''' <summary>
     ''' "Uniformizare preturi" by "Simbol, UM" with "Pret maxim" and "Pastrare pret cu setare spor pret", the machines
     ''' page shown first: a machine named "A ..." with no price (as the catalogue gives one without a reference price)
     ''' and named "B ..." at 40 lei with a markup of 10 %. The pass ends without error; the row with no price keeps
