@@ -31,7 +31,6 @@ Partial Public Class utilsRapoarte
         tipCapitol2 = -1
         ' At least one OptiuniRaportare row must exist, or indexing (0) throws.
         drOpt = _DSRap.OptiuniRaportare.Select()(0)
-        ' If the rate lookup throws, this 1 stays and values are not converted.
         cursValutar = 1
 
         imbracaminte = "-1"
