@@ -98,6 +98,7 @@ Partial Public Class dsImportExportRecapitulatie
     
     <System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Protected Overrides Sub ReadXmlSerializable(ByVal reader As Global.System.Xml.XmlReader)
+        Me.Reset
         Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
         ds.ReadXml(reader)
         If (Not (ds.Tables("IndiciRecapitulatii")) Is Nothing) Then

@@ -119,4 +119,16 @@ Public Class DataSetsTests
         Assert.Equal(0, ds.Deviz.Select().Length)
     End Sub
 
+    <Fact>
+    Public Sub ImportExportRecapitulatie_CititPrinXmlSerializer_IsiPastreazaRandurile()
+        Dim ds As New dsImportExportRecapitulatie()
+        ds.Recapitulatii.AddRecapitulatiiRow(1, 71, "Recapitulatie A", 0)
+        Dim serializator As New Xml.Serialization.XmlSerializer(GetType(dsImportExportRecapitulatie))
+        Dim scris As New IO.StringWriter()
+        serializator.Serialize(scris, ds)
+
+        Dim citit As dsImportExportRecapitulatie = CType(serializator.Deserialize(New IO.StringReader(scris.ToString())), dsImportExportRecapitulatie)
+        Assert.Equal("Recapitulatie A", citit.Recapitulatii(0).Denumire)
+    End Sub
+
 End Class
