@@ -93,9 +93,10 @@ Public Class frmSelectConfigConsult
             _data = dtpSelectData.Value
         ElseIf _tip = 9 Then
             ' SelectedValue is Nothing when nothing is selected, for example when the list is
-            ' empty.
+            ' empty; the dialog then stays open.
             If cmbDictionar.SelectedValue Is Nothing Then
                 Me.err.SetError(Me.cmbDictionar, "Trebuie sa alegeti un dictionar!")
+                Me.DialogResult = DialogResult.None
                 Exit Sub
             Else
                 _text = cmbDictionar.Text
@@ -104,6 +105,7 @@ Public Class frmSelectConfigConsult
         ElseIf _tip = 10 Then
             If cmbRecapitulatia.SelectedValue Is Nothing Then
                 Me.err.SetError(Me.cmbRecapitulatia, "Trebuie sa alegeti o recapitulatie!")
+                Me.DialogResult = DialogResult.None
                 Exit Sub
             Else
                 _text = cmbRecapitulatia.Text
