@@ -71,14 +71,15 @@ Public Class msgProgres
     End Sub
 
     ''' <summary>
-    ''' Shrinks the list by 32 pixels (298 - 266) when the button is shown, for example from 264 to
-    ''' 232. Each True call shrinks it again, and False changes nothing.
+    ''' Shows or hides the button, and shrinks the list by 32 pixels (298 - 266) when the button is
+    ''' shown, for example from 264 to 232. Each True call shrinks it again.
     ''' </summary>
     Public Sub setBtnCancelVisible(ByVal vizibil As Boolean)
         Dim TempLB, TempBU As AnchorStyles
         TempLB = lstDate.Anchor
         TempBU = btnCancel.Anchor
 
+        btnCancel.Visible = vizibil
         btnCancel.Anchor = AnchorStyles.None
         lstDate.Anchor = AnchorStyles.None
         If vizibil = True Then
