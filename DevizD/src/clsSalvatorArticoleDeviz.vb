@@ -100,6 +100,8 @@ Public Class clsSalvatorArticoleDeviz
 
     Private Shared Sub fillContinutNormeCompuse(ByVal coduriDeviz As String)
         _ContinutNormaCompusa.Clear()
+        ' Structures with no estimates give an empty list, and IN () is not valid SQL.
+        If String.IsNullOrEmpty(coduriDeviz) Then Return
 
         Dim dtNivele As New DataTable
         Dim strSql As String = "SELECT codDeviz, MAX(Nivel) AS Nivel FROM GrupResursa WHERE GrupResursa.codDeviz IN (" & coduriDeviz & ") GROUP BY codDeviz"
@@ -136,6 +138,7 @@ Public Class clsSalvatorArticoleDeviz
     Private Shared Sub fillRetetaArticol(ByVal coduriDeviz As String, ByVal tip As String, ByVal tabelArticole As DataTable, ByVal tabelContinutArticole As DataTable)
         tabelArticole.Clear()
         tabelContinutArticole.Clear()
+        If String.IsNullOrEmpty(coduriDeviz) Then Return
 
         Dim strSql As String = "SELECT     codDeviz, codGrupResursa, codSursa, Simbol, DenumireAlternativa AS Denumire, UM, ISNULL(NumarPuncte,0) As NumarPuncte, PozitieInDeviz" & vbCrLf & _
         "FROM         GrupResursa" & vbCrLf & _

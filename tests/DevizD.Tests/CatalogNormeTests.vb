@@ -436,6 +436,22 @@ Public Class CatalogNormeTests
     End Sub
 
     ''' <summary>
+    ''' "Preluare articole din deviz" on a project whose object holds no estimate: the save ends with its
+    ''' message, as there is nothing to take.
+    ''' </summary>
+    <Fact>
+    Public Sub PreluareArticoleDinDeviz_StructuraFaraDevize_SeIncheieFaraEroare()
+        inCatalog(
+            Sub(norme, capitol, mesaje)
+                _db.Executa("INSERT INTO Structura (codStructura, codParinte, Nivel, Pozitie, Denumire, CursEuro, Data, Moneda) VALUES (883000, 0, 100, 1, 'Scoala', 5, '2024-03-01', 'lei'), (883001, 883000, 101, 1, 'Corp A', 5, '2024-03-01', 'lei')")
+                Dim indicator As Long = CLng(_db.Valoare("SELECT codIndicator FROM Capitole WHERE codCapitol=" & capitol))
+                Dim salvate As New List(Of String)
+                Dim eroare As Exception = Record.Exception(Sub() salvate = FereastraPrincipalaTests.cuDialoguri(Sub() clsSalvatorArticoleDeviz.salveaza(883000), salvareIn({1000000000000001, 2000000000000000 + indicator, 3000000000000000 + capitol})))
+                Assert.True(eroare Is Nothing AndAlso salvate.SequenceEqual({"Articolele s-au salvat cu succes!"}), If(eroare Is Nothing, "", eroare.Message & " | ") & String.Join(" | ", mesaje.Concat(salvate)))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The recipe editor of a norm (ART01, mc) with a material (2 of it), "Salvare ca" into its chapter
     ''' under a new symbol and name: the chapter holds the new norm with the recipe.
     ''' </summary>
