@@ -416,13 +416,16 @@ Partial Public Class frmDeviz
                                                "		Utilaj ON Link_ListaResurse_Utilaj.codUtilaj = Utilaj.codUtilaj" + vbCrLf + _
                                                "	WHERE Link_ListaResurse_Utilaj.codListaResurse = " + drListaArticolAdaugare.Item("codSursa").ToString
 
+            Case Else
+                ' No picker query for other lists: the list's own row is not shown as a choice.
+                da.SelectCommand.CommandText = String.Empty
         End Select
 
         lblAntetAdaugareExpert.Text += drListaResurse.Item("Denumire").ToString.Replace("Lista:", "").Trim
 
         ' -------------------
 
-        da.Fill(_dtAdaugareExpert)
+        If da.SelectCommand.CommandText <> String.Empty Then da.Fill(_dtAdaugareExpert)
 
         drListaArticolAdaugare.Item("ParcursAdaugare") = True
         setDataSourceAdaugareExpert(True)

@@ -186,4 +186,28 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The expert add walking the lists of an article whose recipe holds a labour list: its picker holds
+    ''' no row of the list itself.
+    ''' </summary>
+    <Fact>
+    Public Sub Devizul_AdaugareExpertCuListaDeManopera_NuAfiseazaListaInsasi()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                Dim codDeviz As Long = CLng(membru(editor, "_codDeviz"))
+                _db.Executa("INSERT INTO ListaResurse (codListaResurse, codEx, Denumire, Tip, UM) VALUES (990501, 'LM01', 'Lista: Zidari', '2', 'ore')")
+                _db.Executa("INSERT INTO Manopera (codManopera, codEx, Denumire, UM) VALUES (990502, 'M01', 'Zidar', 'ore')")
+                _db.Executa("INSERT INTO Link_ListaResurse_Manopera (codListaResurse, codManopera, Pozitie, Raport) VALUES (990501, 990502, 1, 1)")
+                _db.Executa("INSERT INTO GrupResursa (codDeviz, codGrupResursa, PozitieInDeviz, Nivel, codSursa, Simbol, Denumire, DenumireAlternativa, UM, Tip, ProcentMaterialMarunt) VALUES (" & codDeviz & ", 501, 1, 1, 0, 'ZID01', 'Zidarie', 'Zidarie', 'mc', 'A', 0)")
+                _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, codSursa, Simbol, denumire, UM, pret, Moneda, tip, Greutate) VALUES (" & codDeviz & ", 9001, 990501, 'LM01', 'Lista: Zidari', 'ore', 0, 'lei', 5, 0)")
+                _db.Executa("INSERT INTO Link_GrupResursa_Resursa (codDeviz, codGrupResursa, PozitieInDeviz, codResursa, PozitieInArticol, Cantitate, Sursa, R) VALUES (" & codDeviz & ", 501, 1, 9001, 1, 2, 'L', 'L')")
+                Dim alese As New List(Of String)
+                AddHandler CType(membru(editor, "_dtAdaugareExpert"), DataTable).RowChanged, Sub(s, e) If e.Action = DataRowAction.Add Then alese.Add(e.Row("Denumire").ToString)
+                Dim faraMesaj As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(Sub() GetType(frmDeviz).GetMethod("fillDatasetAdaugareExpert_ListeArticol", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(editor, New Object() {1L, 501L}))
+                Dim antet As String = CType(membru(editor, "lblAntetAdaugareExpert"), Label).Text
+                Assert.True(antet.Contains("Zidari") AndAlso alese.Count = 0 AndAlso faraMesaj.Count = 0, antet & " | " & String.Join(" / ", alese) & " | " & String.Join(" | ", faraMesaj))
+            End Sub)
+    End Sub
+
 End Class
