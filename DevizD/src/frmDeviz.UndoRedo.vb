@@ -316,8 +316,6 @@ Partial Public Class frmDeviz
     ''' </summary>
     Private Sub addUndoPoint(ByVal denumireUndoPoint As String, ByRef cmm As SqlClient.SqlCommand)
         Dim da As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter(cmm)
-        ' The DF editor keeps no undo points, so nothing is filled for it.
-        If _tipEditor = enum_TipEditor.DF Then Exit Sub
         Dim lstTabeleFillUndo As List(Of String) = getTabeleFillUndo()
 
         Dim uup As New clsUndoDevizPoint(denumireUndoPoint, New dsUndoDeviz)
@@ -331,7 +329,8 @@ Partial Public Class frmDeviz
                                 IIf(_tipEditor = enum_TipEditor.DF, vbCrLf & "       AND codDecont = " & _codDecont, "").ToString
 
             End With
-            ' Each name returned by getTabeleFillUndo must also be a table of dsUndoDeviz.
+            ' dsUndoDeviz holds the estimate's tables only; the DF editor's tables are added by name.
+            If uup.DsUndo.Tables(numeTabelaFillUndo) Is Nothing Then uup.DsUndo.Tables.Add(numeTabelaFillUndo)
             da.Fill(uup.DsUndo.Tables(numeTabelaFillUndo))
         Next
         'stergere toate punctele de undo de dupa pozitia actuala - se sterg rand cu rand

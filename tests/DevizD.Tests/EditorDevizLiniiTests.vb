@@ -68,6 +68,34 @@ Partial Public Class EditorDevizTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The settlement of an estimate of two generic lines: its second line deleted comes back at Undo.
+    ''' </summary>
+    <Fact>
+    Public Sub Situatia_OLinieStearsa_RevineLaUndo()
+        Dim mesaje As New List(Of String)
+        cuDevizDeschis(mesaje,
+            Sub(editor, arb, coduri)
+                liniiGenericeScrise(editor, {New Object() {"UND01", "Generic unu", "buc", 2D}, New Object() {"UND02", "Generic doi", "buc", 3D}}, mesaje)
+                mesaje.AddRange(FereastraPrincipalaTests.mesajeInTimp(
+                    Sub()
+                        CType(membru(editor, "tsbtnSalvare"), ToolStripButton).PerformClick()
+                        asteapta(500)
+                        editor.Close()
+                        asteapta(500)
+                    End Sub))
+                Dim decont As frmDeviz = situatiaInEditor(arb, coduri, mesaje)
+                Assert.True(decont IsNot Nothing AndAlso decont.tipEditor = enum_TipEditor.Decont, String.Join(" | ", mesaje))
+                Dim simboluri = Function() String.Join(",", CType(membru(decont, "_dtCorpDeviz"), DataTable).Select("Tip=0", "Poz_0").Select(Function(r) r("Simbol").ToString.Trim))
+                Dim inainte As String = simboluri()
+                Dim faraMesaj As New List(Of String)
+                faraMesaj.AddRange(comanda(decont, "tsb___Stergere", 1))
+                Dim sters As String = simboluri()
+                faraMesaj.AddRange(comanda(decont, "tsbUndo", 0))
+                Assert.True(inainte = "UND01,UND02" AndAlso sters = "UND01" AndAlso simboluri() = inainte AndAlso faraMesaj.Count = 0, inainte & " / " & sters & " / " & simboluri() & " | " & String.Join(" | ", faraMesaj))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub Devizul_OLinieMutataInSus_IsiSchimbaLocul()
         Dim mesaje As New List(Of String)
