@@ -35,6 +35,8 @@ Partial Public Class frmDeviz
         Dim hltParinte As Garneto.ClipboardValues.ArticolDevizClipboardItem
         Dim listaPozitiiGrid As New List(Of Long)
         Dim lista() As String
+        ' In a decont, the positions whose groups move; Nothing when every line in the range moves.
+        Dim dtPozitiiMutate As DataTable = Nothing
 
 
         ' In a decont only some groups move. Rows in the range are first flagged 0. Groups linked
@@ -88,6 +90,11 @@ Partial Public Class frmDeviz
 
             sir = String.Concat(lista)
             Utilitare.utilDB.executeNonQuery(sir, cmm)
+            dtPozitiiMutate = New DataTable
+            Dim cmdPozitiiMutate As New SqlCommand("", cmm.Connection, cmm.Transaction) With {.CommandTimeout = cmm.CommandTimeout}
+            cmdPozitiiMutate.Parameters.AddWithValue("@codDeviz", _codDeviz)
+            cmdPozitiiMutate.Parameters.AddWithValue("@codDecont", _codDecont)
+            Utilitare.utilDB.FillDataTable("SELECT DISTINCT PozitieInDeviz FROM GrupResursaDecont WHERE codDeviz=@codDeviz AND codDecont=@codDecont AND NumarVariabil=1", dtPozitiiMutate, cmdPozitiiMutate)
             'incrementare pozitie in deviz
             lista = {"   UPDATE GrupResursaDecont
    SET PozitieInDeviz=PozitieInDeviz+", ValoareIncrement.ToString, "
@@ -131,11 +138,12 @@ Partial Public Class frmDeviz
             IncrementanoEa = 1
             sortExpression = "ASC"
         End If
-        ' Only selected grid rows inside the range are moved here. Their new positions are
-        ' collected so the same lines can be reselected.
+        ' Only selected grid rows inside the range (in a decont, only those moved above) are moved
+        ' here. Their new positions are collected so the same lines can be reselected.
         For Each dr In getSelectedCorpDevizRows(True)
             If dr.Poz_0 <= pozitieMaximaIncrementare AndAlso _
-               dr.Poz_0 >= pozitieMinimaIncrementare Then
+               dr.Poz_0 >= pozitieMinimaIncrementare AndAlso _
+               (dtPozitiiMutate Is Nothing OrElse dtPozitiiMutate.Select("PozitieInDeviz=" & dr.Poz_0).Length > 0) Then
                 dr.Poz_0 += ValoareIncrement
                 listaPozitiiGrid.Add(dr.Poz_0)
             End If
@@ -146,12 +154,13 @@ Partial Public Class frmDeviz
             SelecteazaLiniiGrid(-1, -1, listaPozitiiGrid, dgvCorpDeviz.CurrentCell.RowIndex, dgvCorpDeviz.FirstDisplayedCell.RowIndex)
         End If
         ' Clipboard items copied from this estimate get the same shift, so a later paste or cut
-        ' still points at the lines that moved.
+        ' still points at the lines that moved (in a decont, only at those moved above).
         If Garneto.ClipboardValues.ClipboardComponents.getClipboard.SursaCopiere = Garneto.ClipboardValues.ConstanteClipboardValues.SursaResursaCopiata.Deviz Then
             For Each hltParinte In Garneto.ClipboardValues.ClipboardComponents.getClipboard.items
                 If hltParinte.codDeviz = _codDeviz AndAlso _
                    hltParinte.pozitieInDeviz <= pozitieMaximaIncrementare AndAlso _
-                   hltParinte.pozitieInDeviz >= pozitieMinimaIncrementare Then
+                   hltParinte.pozitieInDeviz >= pozitieMinimaIncrementare AndAlso _
+                   (dtPozitiiMutate Is Nothing OrElse dtPozitiiMutate.Select("PozitieInDeviz=" & hltParinte.pozitieInDeviz).Length > 0) Then
                     hltParinte.pozitieInDeviz += ValoareIncrement
                 End If
             Next
