@@ -490,16 +490,14 @@ Public Class Utilizatori
 
         utilDB.FillDataTable(sqlExec, dtLinkStructuraGrupuriSecuritate)
 
-        If dtLinkStructuraUtilizatori.Rows.Count > 0 Or dtLinkStructuraGrupuriSecuritate.Rows.Count > 0 Then
-            'pentru blocari vechi la nivel de investitie pentru care nu avem rint-uri
-            '   si/sau pentru sttructuri create de GarneTo
-            sqlExec = "SELECT codUtilizator, 'Eu' as [User] " & vbCrLf & _
-            "FROM Structura " & vbCrLf & _
-            "WHERE codStructura IN (" & codStructurile & ") " & vbCrLf & _
-            "   AND codUtilizator IS NOT NULL" & vbCrLf & _
-            "   AND Nivel=" & utilitare.enum_NivelStructuri.ManoperaGrup
-            utilDB.FillDataTable(sqlExec, dtLinkStructuraUtilizatori)
-        End If
+        'pentru blocari vechi la nivel de investitie pentru care nu avem rint-uri
+        '   si/sau pentru sttructuri create de GarneTo
+        sqlExec = "SELECT codUtilizator, (SELECT [User] FROM Utilizatori WHERE idUtilizator = Structura.codUtilizator) as [User] " & vbCrLf & _
+        "FROM Structura " & vbCrLf & _
+        "WHERE codStructura IN (" & codStructurile & ") " & vbCrLf & _
+        "   AND codUtilizator IS NOT NULL" & vbCrLf & _
+        "   AND Nivel=" & utilitare.enum_NivelStructuri.ManoperaGrup
+        utilDB.FillDataTable(sqlExec, dtLinkStructuraUtilizatori)
 
         Dim listaRestrictii As New List(Of enum_RestrictieStructura)
         Dim codUtilizator As Integer = Utilizatori.codUtilizator
@@ -586,19 +584,17 @@ Public Class Utilizatori
         utilDB.FillDataTable(sqlExec, dtLinkStructuraGrupuriSecuritate)
 
         Dim codUtilizator As Integer = Utilizatori.codUtilizator
-        If dtLinkStructuraUtilizatori.Rows.Count > 0 Or dtLinkStructuraGrupuriSecuritate.Rows.Count > 0 Then
-            'pentru blocari vechi la nivel de investitie pentru care nu avem rint-uri
-            '   si/sau pentru sttructuri create de GarneTo
-            If String.IsNullOrEmpty(codStructurile) Then
-                sqlClause = String.Empty
-            Else
-                sqlClause = " codStructura IN (" & codStructurile & ") AND"
-            End If
-            sqlExec = "SELECT codStructura, codUtilizator, 'Eu' as [User] " & vbCrLf & _
-            "FROM Structura " & vbCrLf & _
-            "WHERE" & sqlClause & " codUtilizator = " & codUtilizator
-            utilDB.FillDataTable(sqlExec, dtLinkStructuraUtilizatori)
+        'pentru blocari vechi la nivel de investitie pentru care nu avem rint-uri
+        '   si/sau pentru sttructuri create de GarneTo
+        If String.IsNullOrEmpty(codStructurile) Then
+            sqlClause = String.Empty
+        Else
+            sqlClause = " codStructura IN (" & codStructurile & ") AND"
         End If
+        sqlExec = "SELECT codStructura, codUtilizator, 'Eu' as [User] " & vbCrLf & _
+        "FROM Structura " & vbCrLf & _
+        "WHERE" & sqlClause & " codUtilizator = " & codUtilizator
+        utilDB.FillDataTable(sqlExec, dtLinkStructuraUtilizatori)
 
         'get list of struturi
         Dim listaCoduriStructuri As New List(Of Long)
