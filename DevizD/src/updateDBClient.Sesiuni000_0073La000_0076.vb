@@ -303,13 +303,15 @@ Partial Public Class updateDBClient
 
         ' ALTER PROCEDURE needs addUtilaj to exist already. After this step it also needs
         ' @codGrupUtilaj and adds the new machine to that group. It returns the new codUtilaj, or
-        ' -1 when no CAEN row is named 'Utilaj ' + @Tip, in which case nothing is inserted. New
+        ' -1 when no CAEN row is named 'Utilaj ' + @Tip or indiceCAEN has no row for that code on the
+        ' reference day, in which case nothing is inserted. New
         ' machine and price codes are taken above 50000000: the first is 50000001, and after that
         ' the current maximum plus one, so 50000007 is followed by 50000008. The stored Pret449 is
         ' the price in lei divided by the product of the four indices over 1e8. For example,
         ' indices whose product is 2e8 give a divisor of 2, so 1000 lei becomes 500. A euro price
-        ' is first multiplied by the latest CursEuro rate dated on or before @Data. If indiceCAEN
-        ' has a row for the reference day, its PrefixData replaces the prefix read from Versiune.
+        ' is first multiplied by the latest CursEuro rate dated on or before @Data. The indiceCAEN
+        ' row of the reference day gives the current index, and its PrefixData replaces the prefix
+        ' read from Versiune.
         ' Two price rows are written. The first is at the reference date and carries that prefix.
         ' The second is at @Data with prefix 0, moved one day later when @Data falls on the
         ' reference day, so the two rows never share a date.
@@ -360,6 +362,12 @@ Partial Public Class updateDBClient
                  " " & vbCrLf & _
                  vbTab & vbTab & "SELECT @indiceCurent = Valoare, @prefixPretRef = PrefixData FROM indiceCAEN  " & vbCrLf & _
                  vbTab & vbTab & "WHERE DATEDIFF(day,Data,@dataPretRef)=0 AND codCAEN = @codCAEN " & vbCrLf & _
+                 " " & vbCrLf & _
+                 vbTab & vbTab & "IF @indiceCurent IS NULL " & vbCrLf & _
+                 vbTab & vbTab & "BEGIN " & vbCrLf & _
+                 vbTab & vbTab & vbTab & "SELECT -1 " & vbCrLf & _
+                 vbTab & vbTab & vbTab & "RETURN " & vbCrLf & _
+                 vbTab & vbTab & "END " & vbCrLf & _
                  " " & vbCrLf & _
                  vbTab & vbTab & "SET @pretLei = @Pret " & vbCrLf & _
                  vbTab & vbTab & "IF LOWER(@Moneda) = 'euro' " & vbCrLf & _
