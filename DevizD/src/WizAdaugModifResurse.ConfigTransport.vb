@@ -92,7 +92,7 @@ Partial Public Class WizAdaugModifResurse
         cmnd.Parameters.Add("@codGrupParcAuto", SqlDbType.BigInt).Value = CInt(cboCategMijTra.SelectedValue.ToString)
         cmnd.Connection.Open()
         Try
-            _codResursa = cmnd.ExecuteNonQuery
+            _codResursa = CLng(cmnd.ExecuteScalar)
         Finally
             cmnd.Connection.Close()
         End Try
