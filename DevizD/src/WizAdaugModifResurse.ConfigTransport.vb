@@ -46,6 +46,10 @@ Partial Public Class WizAdaugModifResurse
             Exit Sub
         End If
 
+        If verificaSumaMijlocDeTransport(txtPretManMijTran) = False OrElse verificaSumaMijlocDeTransport(txtAlteCheltMijTran) = False Then
+            Exit Sub
+        End If
+
         Dim cmnd As SqlCommand = utilDB.createSProcCommand("addMijlocTransport")
         cmnd.Parameters.Clear()
         ' Both keys are read from clsGetCod before the call, one for the vehicle and one for its
@@ -117,9 +121,9 @@ Partial Public Class WizAdaugModifResurse
     End Sub
 
     ''' <summary>
-    ''' Only name, capacity, ownership and speed are checked, because price, currency and date are
-    ''' not part of this UPDATE. A box left empty omits its column, so the stored value is kept
-    ''' rather than cleared.
+    ''' Name, capacity, ownership, speed, labour, other costs and consumption are checked; price,
+    ''' currency and date are not, because they are not part of this UPDATE. A box left empty omits
+    ''' its column, so the stored value is kept rather than cleared.
     ''' </summary>
     Private Sub modificaMijlocTransport()
 
@@ -136,6 +140,9 @@ Partial Public Class WizAdaugModifResurse
             Exit Sub
         End If
         If verificaVitezaMedieMijlocDeTransport() = False Then
+            Exit Sub
+        End If
+        If verificaSumaMijlocDeTransport(txtAlteCheltMijTran) = False OrElse verificaSumaMijlocDeTransport(txtPretManMijTran) = False OrElse verificaSumaMijlocDeTransport(txtConsumMijTr) = False Then
             Exit Sub
         End If
 
@@ -186,6 +193,18 @@ Partial Public Class WizAdaugModifResurse
         frmWinDocBase.frmCronometru_stopCronometrare("Modificare Mijloc de Transport")
 
     End Sub
+
+    ''' <summary>
+    ''' An optional amount: an empty box passes, text that is not a number is marked on the box.
+    ''' </summary>
+    Private Function verificaSumaMijlocDeTransport(ByVal txt As TextBox) As Boolean
+        If txt.Text <> String.Empty AndAlso Validare.isDecimal(txt.Text) = Validare.RaspunsNumeric.NuEsteNumar Then
+            ErrorProvider1.SetError(txt, "Trebuie sa introduceti un numar real!")
+            Return False
+        End If
+        ErrorProvider1.SetError(txt, "")
+        Return True
+    End Function
 
     ''' <summary>
     ''' This adds a new price row to the existing vehicle _codResursa from the second set of price

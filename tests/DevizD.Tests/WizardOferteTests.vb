@@ -165,4 +165,29 @@ Public Class WizardOferteTests
         Assert.Equal(1.0, CDbl(_db.Valoare("SELECT Raport FROM Link_MaterialTehnologic_MaterialOferta WHERE codMaterialOferta = 99008 AND codMaterial = 99009")))
     End Sub
 
+    <Fact>
+    Public Sub MijlocDeTransportModificat_CuAlteCheltuieliNenumerice_ArataEroareaPeCaseta()
+        ' a vehicle with its price and its other costs
+        _db.Executa("INSERT INTO TipAuto (codTipAuto, Denumire) VALUES (99010, 'Basculanta de test')")
+        _db.Executa("INSERT INTO ParcAuto (codAuto, codTipAuto, Capacitatea, Denumire, Proprietatea, VitezaMedie, pretAlteChelt) VALUES (99011, 99010, 10, 'Camion de test', 'personala', 60, 5)")
+        _db.Executa("INSERT INTO PretAuto (codPretAuto, codAuto, Data, Moneda, Pret) VALUES (99012, 99011, '2024-01-01', 'lei', 3)")
+
+        ' the vehicle's edit wizard, its other costs typed as a word, its OK pressed and the save confirmed
+        If Utilizatori.DrepturiAcces Is Nothing Then Utilizatori.DrepturiAcces = New Hashtable
+        Dim eroare As String = Nothing
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.cuDialoguri(
+            Sub()
+                Using wiz As New WizAdaugModifResurse(WizAdaugModifResurse.enum_Sursa.modifmijloctransport, 99011L)
+                    wiz.GetType.GetField("Modificare", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(wiz, True)
+                    wiz.Show()
+                    Dim alteCheltuieli As TextBox = membru(Of TextBox)(wiz, "txtAlteCheltMijTran")
+                    alteCheltuieli.Text = "cinci"
+                    membru(Of Button)(wiz, "btnOKFinish").PerformClick()
+                    eroare = membru(Of ErrorProvider)(wiz, "ErrorProvider1").GetError(alteCheltuieli)
+                End Using
+            End Sub, New Dictionary(Of Type, Action(Of Form)) From {{GetType(GarneTo.Utilitare.msgSaveFull), Sub(f) f.AcceptButton.PerformClick()}})
+        Assert.True(eroare = "Trebuie sa introduceti un numar real!", eroare & " | " & String.Join(" | ", mesaje))
+        Assert.Equal(5.0, CDbl(_db.Valoare("SELECT pretAlteChelt FROM ParcAuto WHERE codAuto = 99011")))
+    End Sub
+
 End Class
