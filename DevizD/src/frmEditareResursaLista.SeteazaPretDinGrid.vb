@@ -328,7 +328,7 @@ Partial Public Class frmEditareResursaLista
 
 
         End Select
-        If dictAliasuri = "" Then Exit Sub
+        If dictAliasuri = "" OrElse lstSelectie.SelectedItem Is Nothing Then Exit Sub
         Dim rowTermen As DataRow
         For Each rowfiltru As DataGridViewRow In _dgv.SelectedRows
             rowTermen = CType(rowfiltru.DataBoundItem, DataRowView).Row
