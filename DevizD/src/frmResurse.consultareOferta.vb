@@ -424,7 +424,8 @@ Partial Public Class frmResurse
                         UM_BazaDate = dgvResurse.CurrentRow.Cells("UM").Value.ToString
                         Denum_BazaDate = dgvResurse.CurrentRow.Cells("Denumire").Value.ToString
 
-                        'Inseram in baza de date coeficientul aceleiasi resurse Material Tehnologic
+                        ' The unit ratio is asked as for materials (Cancel skips the offer), but
+                        ' Link_Utilaj_UtilajOferta keeps no ratio.
                         If Not UM_BazaDate.ToLower = fc.UMResurse(i).ToLower Then
                             Dim frUM As New frmRaportUM("1 " & fc.UMResurse(i) & " " & fc.DenumireResurse(i), UM_BazaDate & " " & Denum_BazaDate, "?,???")
                             If frUM.ShowDialog = DialogResult.OK Then
@@ -441,10 +442,10 @@ Partial Public Class frmResurse
                             raport = 1
                         End If
 
-                        utilDB.executeNonQuery("INSERT INTO Link_MaterialTehnologic_MaterialOferta (codMaterial, codMaterialOferta, Raport) VALUES (" & codUtga & "," & fc.CoduriMaterialOferta(i) & "," & utilDB.VirgulaInPunctDec(raport) & ")")
+                        Link_Utilaj_UtilajOferta.AdaugaLinkDacaNuEste(codUtga, fc.CoduriMaterialOferta(i))
 
                         'Reafisarea grid-ului
-                        fillPreturiMaterialeCAEN()
+                        fillPreturiUtilaje()
                         If dgvResurse.Rows.Count = 0 Then
                             fillGrid()
                         End If
