@@ -48,9 +48,11 @@ Public Class PredecesorActivitate
             Return _intarziere
         End Get
         Set(ByVal value As Integer)
-            ' This setter does not call MarkDirty. A new delay is written only if something else
-            ' has already made the object dirty.
-            _intarziere = value
+            ' Only a real change marks the object dirty, as for TipPrecedenta.
+            If Not _intarziere = value Then
+                _intarziere = value
+                MarkDirty()
+            End If
         End Set
     End Property
 

@@ -292,4 +292,22 @@ Public Class ActivitateTests
         Assert.Equal(1L, CLng(b.Predecesori(0).IDPredecesor))
         Assert.Equal(2, Activitate.GetActivitate(1, True, dt).Precede(0).IDActivitate)
     End Sub
+
+    <Fact>
+    Public Sub Precede_IntarziereaSchimbataSeSalveaza()
+        Dim dt As DataTable = Proiect()
+        Adauga(dt, 1, Luni, Luni.AddDays(1), 8)
+        Adauga(dt, 2, Luni.AddDays(1), Luni.AddDays(2), 8)
+        Dim a As Activitate = Activitate.GetActivitate(1, True, dt)
+        a.Precede.Adauga(2, TipPrecedenta.FS, 0)
+        a.Denumire = "Sapatura"
+        a.Save()
+
+        ' Of the stored link only the delay changes.
+        a = Activitate.GetActivitate(1, True, dt)
+        a.Precede(0).Intarziere = 3
+        a.Denumire = "Sapatura adanca"
+        a.Save()
+        Assert.Equal(3, Activitate.GetActivitate(1, True, dt).Precede(0).Intarziere)
+    End Sub
 End Class
