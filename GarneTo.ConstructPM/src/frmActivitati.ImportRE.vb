@@ -344,12 +344,14 @@ Partial Public Class frmActivitati
                             codWinDocActual = CInt(row2("CodArt").ToString)
                         End If
                         ' A code that is a parent in Comasate gets a weighted sum of its children.
-                        ' A code that is only a child is collected in dicParinte for averaging.
+                        ' A code that is only a child has its Realizat rows collected in dicParinte
+                        ' for averaging; its Renuntat rows are not counted there.
                         ' Any other code is updated directly.
                         Dim dr() As DataRow = currentDS.Comasate.Select("parinte = " & codWinDocActual.ToString)
                         If dr.Length = 0 Then
                             dr = currentDS.Comasate.Select("CodWindoc = " & codWinDocActual.ToString)
                             If dr.Length > 0 Then
+                                If row2("TipCorpDeviz").ToString = "Realizat" Then
                                 For Each row6 As DataRow In dr
                                     If Not dicParinte.ContainsKey(row6("parinte")) Then
                                         Dim lista As New List(Of Decimal)
@@ -369,6 +371,7 @@ Partial Public Class frmActivitati
                                     End If
 
                                 Next
+                                End If
 
                             Else
                                 Dim updt As String = String.Empty
@@ -390,11 +393,12 @@ Partial Public Class frmActivitati
                         Else
                             Dim p1 As Decimal = 0
                             For Each row7 As DataRow In dr
-                                Dim selectDSRE() As DataRow = dt2.Select("CodArt = " & row7("codWindoc").ToString)
+                                Dim selectDSRE() As DataRow = dt2.Select("CodArt = " & row7("codWindoc").ToString & " AND TipCorpDeviz = '" & row2("TipCorpDeviz").ToString & "'")
                                 If selectDSRE.Length > 0 Then
                                     ' Each child's percentage is weighted by raport. Children at
                                     ' 50% with raport 0.4 and at 100% with raport 0.6 give 20 + 60
-                                    ' = 80. Children missing from the report add nothing.
+                                    ' = 80. Children with no report row of this row's type
+                                    ' (Realizat or Renuntat) add nothing.
                                     p1 = p1 + CType(IIf(IsDBNull(selectDSRE(0)("Realizat")), 0, selectDSRE(0)("Realizat")), Decimal) / _
                                     CType(selectDSRE(0)("CantitateCuSpor"), Decimal) * 100 * CType(row7("raport"), Decimal)
                                 End If
