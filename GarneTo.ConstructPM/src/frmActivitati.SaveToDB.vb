@@ -146,6 +146,8 @@ Partial Public Class frmActivitati
                 If Not prec Is Nothing Then PrecedentaTableAdapter.Update(prec)
             Catch exceptieSalvarePrec
                 activitatiSalvate = False
+                MessageBox.Show("Eroare la salvarea legaturilor dintre activitati: " + vbCrLf + exceptieSalvarePrec.Message _
+                                + vbCrLf + exceptieSalvarePrec.StackTrace, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             ResursaTableAdapter.Update(ds.Resursa)
 
