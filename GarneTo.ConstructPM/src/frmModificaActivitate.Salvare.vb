@@ -515,8 +515,9 @@ Partial Public Class frmModificaActivitate
                     End If
                 End If
 
-                ' Notes are overwritten for every activity regardless of any checkbox.
-                actCurenta.Note = dictionar("txtNote")
+                ' Notes are written only while the notes page is on the form. Editing several
+                ' activities removes it, so each activity keeps its own notes.
+                If tbcNote.Parent IsNot Nothing Then actCurenta.Note = dictionar("txtNote")
 
                 ' Milestone handling is not applied in bulk. Every activity is saved with False.
                 actCurenta.Salvare(False)
