@@ -37,6 +37,8 @@ Public Class frmSendEroare
             Me.txtEroare.Visible = False
             Me.dgvInfo.Visible = True
             Me.dgvInfo.DataSource = eroare
+            ' The hidden text box carries the grid's text, so sending and logging transmit it.
+            Me.txtEroare.Text = eroare_txt
         End If
         Me.txtVersiune.Text = _versiune
         Me.txtDescriere.Text = "(Aici va rugam sa treceti circumstantele in care a aparut eroarea - operatia pe care o executati)"
@@ -297,8 +299,7 @@ Public Class frmSendEroare
             Me.MySqlCommand1.Parameters.Add("?InfoSistem", MySqlDbType.String)
 
             Me.MySqlCommand1.Parameters("?CheieHard").Value = _cheie
-            ' In grid mode txtEroare is never filled, so Eroare is sent as an empty string and the
-            ' grid contents are not uploaded.
+            ' In grid mode txtEroare holds eroare_txt, the grid contents as text.
             Me.MySqlCommand1.Parameters("?Eroare").Value = Me.txtEroare.Text
             Me.MySqlCommand1.Parameters("?Descriere").Value = Me.txtDescriere.Text
             Me.MySqlCommand1.Parameters("?Versiune").Value = Me.txtVersiune.Text

@@ -1,3 +1,4 @@
+Imports System.Data
 Imports System.IO
 Imports System.IO.Compression
 Imports CrystalDecisions.Shared
@@ -87,6 +88,27 @@ Public Class FrmSendEroareTests
                 Assert.Equal(0, Convert.ToInt32(r(7)))
                 Assert.False(r.Read())
             End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Trimite_RezultatInGrila_TrimiteTextulRezultatului()
+        Dim rezultat As String = "-C0:" & Guid.NewGuid().ToString("N") & vbCrLf
+        Dim grila As New DataTable()
+        grila.Columns.Add("C0")
+        grila.Rows.Add(rezultat.Substring(4, 32))
+        frmSendEroare.Conexiune = Conexiune
+        Dim frm As New frmSendEroare(grila, rezultat, "ExecuteReader")
+        frm.Show()
+        Using modale As New FerestreModale()
+            CType(FerestreModale.Control(frm, "btnTrimite"), Button).PerformClick()
+            Assert.EndsWith("Eroarea a fost trimisa!", modale.Mesaje.Single())
+        End Using
+        Using cn As New MySqlConnection(Conexiune)
+            cn.Open()
+            Dim cmd As New MySqlCommand("SELECT COUNT(*) FROM Erori WHERE Eroare = ?Eroare", cn)
+            cmd.Parameters.AddWithValue("?Eroare", rezultat)
+            Assert.Equal(1, Convert.ToInt32(cmd.ExecuteScalar()))
         End Using
     End Sub
 
