@@ -131,4 +131,17 @@ Public Class DataSetsTests
         Assert.Equal("Recapitulatie A", citit.Recapitulatii(0).Denumire)
     End Sub
 
+    <Fact>
+    Public Sub ImportExportRecapitulatie_CititPrinBinaryFormatter_IsiPastreazaRandurile()
+        Dim ds As New dsImportExportRecapitulatie()
+        ds.Recapitulatii.AddRecapitulatiiRow(1, 71, "Recapitulatie A", 0)
+        Dim formatare As New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+        Dim flux As New MemoryStream()
+        formatare.Serialize(flux, ds)
+        flux.Position = 0
+
+        Dim citit As dsImportExportRecapitulatie = CType(formatare.Deserialize(flux), dsImportExportRecapitulatie)
+        Assert.Equal("Recapitulatie A", citit.Recapitulatii(0).Denumire)
+    End Sub
+
 End Class
