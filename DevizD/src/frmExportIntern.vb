@@ -56,10 +56,11 @@ Public Class frmExportIntern
     ''' Pentru exportul de Resurse si Preturi Actuale
     ''' </summary>
     Private Sub btnExportResurse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportResurse.Click
+        ' A second click during an export is ignored (RunWorkerAsync throws while bgw is busy).
+        If Me.bgw.IsBusy Then Exit Sub
         baraprogres.Visible = True
         Dim tE As New tipExport()
-        ' RunWorkerAsync throws InvalidOperationException if bgw is still busy, for example on a
-        ' second click during an export. The enum value arrives in DoWork as e.Argument.
+        ' The enum value arrives in DoWork as e.Argument.
         Me.bgw.RunWorkerAsync(tipExport.tipExp.resurse)
     End Sub
     Public Class tipExport

@@ -210,4 +210,22 @@ Public Class ImportExportTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub ExportResurseDCIntern_ApasatDinNouInTimpulExportului_RuleazaOSinguraData()
+        ' "DC Intern > Export" clicked twice: the second click comes while the first export runs.
+        Dim mesaje As List(Of String) = FereastraPrincipalaTests.mesajeInTimp(
+            Sub()
+                Using frm As New frmExportIntern()
+                    frm.Show()
+                    membru(Of TextBox)(frm, "txtCale").Text = ""
+                    membru(Of TextBox)(frm, "txtVersiune").Text = "12"
+                    membru(Of Button)(frm, "btnExportResurse").PerformClick()
+                    membru(Of Button)(frm, "btnExportResurse").PerformClick()
+                    Dim bara As ProgressBar = membru(Of ProgressBar)(frm, "baraprogres")
+                    panaLaSfarsit(Function() Not bara.Visible)
+                End Using
+            End Sub)
+        Assert.Equal({"Selecteaza Cale"}, mesaje.ToArray())
+    End Sub
+
 End Class
