@@ -1061,8 +1061,8 @@ Public Class frmValoriParametriiNorma
 
         Try
             ' The stored sets are replaced as a whole: a delete, then the inserts, inside one
-            ' transaction. On any error both are rolled back, and the error is not passed on to
-            ' the caller.
+            ' transaction. On any error both are rolled back, and the error is passed on to the
+            ' caller.
             cmVal.CommandText = "DELETE FROM Valori_ParametriNC WHERE codDeviz = " & Me._codDeviz & " AND codGrupResursa = " & Me._codGrupResursa & " AND PozitieInDeviz = " & Me._PozitieInDeviz
             cmVal.ExecuteNonQuery()
             ' Rows are inserted in order of the local codValoareParametru. The stored code is read
@@ -1079,6 +1079,7 @@ Public Class frmValoriParametriiNorma
             tran.Commit()
         Catch
             tran.Rollback()
+            Throw
         Finally
             cnVal.Close()
         End Try
