@@ -1032,7 +1032,7 @@ Public Class frmPreluareSalvarePreturiBP_2012
 
                 ' dupaCodResursa is never set to True in this method. The source row is therefore
                 ' always found by tip, simbol, name and UM, whatever the criterion; the criterion
-                ' only shapes the join to the destination.
+                ' only shapes the match in the destination.
                 If dupaCodResursa Then
                     strWhereSursa = "                       codResursa=" & codResursa
                     strWhereCodResursa = "                       codResursa=" & codResursa
@@ -1041,7 +1041,9 @@ Public Class frmPreluareSalvarePreturiBP_2012
                                     "                   AND simbol='" & OptimizareStrForSql(simbol, True) & "'" & vbCrLf & _
                                     "                   AND DenumireAlternativa='" & denumire.ToString & "'" & vbCrLf & _
                                     "                   AND UM='" & OptimizareStrForSql(um, True) & "'"
-                    strWhereCodResursa = "                       codResursa=" & codResursa
+                    strWhereCodResursa = "                       tip=@tip AND simbol=@simbol" & _
+                                         IIf(_CriteriuIdentificare = enum_CriteriuIdentificare.SimbolDenumireUM, " AND DenumireAlternativa=@denumire", "").ToString & _
+                                         IIf(_CriteriuIdentificare <> enum_CriteriuIdentificare.Simbol, " AND UM=@um", "").ToString
                 End If
 
                 ' The user is asked only in Intrebare mode, only for keys found in more than one
@@ -1094,10 +1096,12 @@ Public Class frmPreluareSalvarePreturiBP_2012
 
                 nrActualizate = executeNonQuery(strSQL, cn, 120)
 
-                ' Adds a copy of the source row to each destination estimate that has no row with
-                ' the same codResursa; the CROSS JOIN gives one insert per such estimate. Example:
-                ' with destinations 3, 4 and 5, and 4 already holding codResursa 17, new rows go
-                ' into 3 and 5 only. A failed insert is ignored and the loop goes on.
+                ' Adds a copy of the source row to each destination estimate that has no row
+                ' matching it as the UPDATE above matches (tip and simbol, with the name and UM the
+                ' criterion asks for); the CROSS JOIN gives one insert per such estimate. Example:
+                ' with destinations 3, 4 and 5, and 4 already holding the resource under any
+                ' codResursa, new rows go into 3 and 5 only. A failed insert is ignored and the
+                ' loop goes on.
                 If _ActiuneResurseNoi = enum_ActiuneResurseNoi.Adaugare Then
                     Try
                         strSQL = "INSERT INTO Resursa" & vbCrLf & _
@@ -1124,7 +1128,17 @@ Public Class frmPreluareSalvarePreturiBP_2012
                                  strWhereSursa & vbCrLf & _
                                  "                   AND codDeviz=" & codDeviz & vbCrLf & _
                                  vbTab & ") ResurseSursa" & vbTab
-                        executeNonQuery(strSQL, cn, 120)
+                        Dim cmdInsert As New SqlCommand(strSQL, cn)
+                        cmdInsert.Parameters.AddWithValue("@tip", tip)
+                        cmdInsert.Parameters.AddWithValue("@simbol", simbol)
+                        cmdInsert.Parameters.AddWithValue("@denumire", dr("DenumireAlternativa").ToString)
+                        cmdInsert.Parameters.AddWithValue("@um", um)
+                        cn.Open()
+                        Try
+                            executeNonQuery(strSQL, cmdInsert, 120)
+                        Finally
+                            cn.Close()
+                        End Try
                     Catch
                     End Try
                 End If

@@ -162,6 +162,26 @@ Partial Public Class EditorDevizTests
     End Sub
 
     ''' <summary>
+    ''' "Salvare preturi in baza de pret" into a price base that already holds the material (same symbol, name
+    ''' and unit) under another resource code: that row takes the estimate's price and no second row is added.
+    ''' </summary>
+    <Fact>
+    Public Sub ListaResurse_SalvareInBazaDePretCuResursaExistenta_FaraRandDublat()
+        adaugaMaterialInCatalog(900722, "MTL22", "Ciment baza dubla", 12.5D)
+        Dim mesaje As New List(Of String)
+        cuDevizOfertaDeschis(mesaje,
+            Sub(editor, coduri)
+                Dim bazaPret As Long = bazaDePretNoua(mesaje)
+                Dim codBazaPret As Long = CLng(_db.Valoare("SELECT codDeviz FROM Deviz WHERE codStructura=" & bazaPret))
+                _db.Executa("INSERT INTO Resursa (codDeviz, codResursa, tip, Simbol, DenumireAlternativa, UM, pret, Moneda) VALUES (" & codBazaPret & ", 7, 1, 'MTL22', 'Ciment baza dubla', 'kg', 10, 'lei')")
+                Dim lista As frmLista_2012 = listaCuMaterial(salvatSiRedeschis(editor, coduri(1), mesaje), "Ciment baza dubla", mesaje)
+                mesaje.AddRange(prinTransfer(lista, "tsbtnSalvarePreturiInBP", bazaPret))
+                Dim inBaza As String = _db.Valoare("SELECT COUNT(*) FROM Resursa WHERE Simbol='MTL22' AND codDeviz=" & codBazaPret).ToString & ":" & Convert.ToString(_db.Valoare("SELECT MAX(Pret) FROM Resursa WHERE Simbol='MTL22' AND codDeviz=" & codBazaPret), Globalization.CultureInfo.InvariantCulture)
+                Assert.True(inBaza = "1:12.5", inBaza & " | " & String.Join(" | ", mesaje))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' "Calcul invers de pret" on the transport page: the percent computed from the value typed in the
     ''' dialog moves the selected transport's price, as on the material page.
     ''' </summary>
