@@ -310,15 +310,19 @@ Partial Public Class frmLista_2012
     End Sub
 
     ''' <summary>
-    ''' Hides the bar and reloads the grids whether the run finished or failed.
+    ''' Hides the bar and reloads the grids whether the run finished or failed; a failed run's
+    ''' error is shown.
     ''' </summary>
     Private Sub bgwUniformizare_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwUniformizare.RunWorkerCompleted
         Me.Enabled = True
         ProgressBar1.Visible = False
-        ' The grids are reloaded only after all five tables are done, so partial results are never
-        ' shown.
+        ' The grids are reloaded only once the run has ended; after a failure they show the prices
+        ' changed before it, and the error says so.
         FillGrid()
         _tipIdentificare = tipIdentificareSalvare.resursa
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Eroare", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     ''' <summary>
